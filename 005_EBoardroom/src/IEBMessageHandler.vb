@@ -1,0 +1,9 @@
+''' <summary>
+''' Handles messages
+''' </summary>
+Public Interface IEBMessageHandler
+
+  Sub HandleMessage( _
+    ByVal message As EBoardroom.Messages.MessageWrapper)
+
+End Interface

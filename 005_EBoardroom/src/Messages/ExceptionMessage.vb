@@ -1,0 +1,25 @@
+Namespace Messages
+    <Serializable()> _
+    Public Class ExceptionMessage
+        Implements IEBoardroomMessage
+        Implements ITextMessage
+
+#Region "Serialized Properties"
+        Private _ErrorMessage As String
+
+        ''' <summary>
+        ''' The error text is carried through ITextMessage.TextValue and kept unchanged in the
+        ''' backing field.
+        ''' </summary>
+        <Runtime.Serialization.DataMember()>
+        Public Property TextValue As String Implements ITextMessage.TextValue
+            Get
+                Return _ErrorMessage
+            End Get
+            Set(ByVal value As String)
+                _ErrorMessage = value
+            End Set
+        End Property
+#End Region
+    End Class
+End Namespace

@@ -1,0 +1,9 @@
+''' <summary>
+''' Byte-backed with no zero member, so a default 0 names no status.
+''' </summary>
+Public Enum AttachmentReviewStatus As Byte
+  Pending = 10
+  Final = 100
+  Rejected = 110
+  Completed = 120
+End Enum

@@ -1,0 +1,10 @@
+''' <summary>
+''' Byte-backed with no zero member, so an unset value names no status.
+''' </summary>
+Public Enum AttendanceStatus As Byte
+  Present = 10
+  Late = 20
+  Absent = 30
+  Excused = 40
+  Remote = 50
+End Enum

@@ -1,0 +1,7 @@
+''' <summary>
+''' Upload is 0, so a default-valued variable reads as Upload.
+''' </summary>
+Public Enum BigFileTransferDirection
+  Upload
+  Download
+End Enum

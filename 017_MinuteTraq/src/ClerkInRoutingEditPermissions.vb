@@ -1,0 +1,8 @@
+''' <summary>
+''' No member is 0, so a default value is not CanNotEdit.
+''' </summary>
+Public Enum ClerkInRoutingEditPermissions
+  CanNotEdit = 10
+  CanAlwaysEdit = 20
+  CanEditIfNotLockedByOther = 30
+End Enum

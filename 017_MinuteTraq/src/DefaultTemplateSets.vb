@@ -1,0 +1,6 @@
+Public Enum DefaultTemplateSets
+  ''' <summary>
+  ''' Default is bracketed because it is a Visual Basic keyword.
+  ''' </summary>
+  [Default] = 100
+End Enum

@@ -1,0 +1,89 @@
+Public Enum AttachmentType As Byte
+	File = 10
+	FileLink = 20
+	Note = 30
+	WebLink = 40
+
+End Enum
+
+''' <summary>
+''' This defines the numbering format for attachments
+''' </summary>
+Public Enum AttachmentNumberingFormat As Byte
+	''' <summary>
+	''' No numbers show.  This is the default.
+	''' </summary>
+	None = 0
+	''' <summary>
+	''' x.x
+	''' </summary>
+	Standard = 4
+	''' <summary>
+	''' x.xxx
+	''' </summary>
+	Full = 6
+	''' <summary>
+	''' 1
+	''' </summary>
+	SequentialNumbers = 10
+	''' <summary>
+	''' a
+	''' </summary>
+	SequentialLetters = 12
+End Enum
+
+''' <summary>
+''' This defines if an attachment is to be included in a minutes compilation
+''' </summary>
+Public Enum AttachmentIncludeOption As Byte
+	''' <summary>
+	''' This attachment is to be excluded
+	''' </summary>
+	None = 10
+	''' <summary>
+	''' Only include the reference (the title and the description of the attachment)
+	''' </summary>
+	ReferenceOnly = 20
+	''' <summary>
+	''' Include the entire attachment.
+	''' </summary>
+	''' <remarks>This must be used SPARSELY or MS Word crashes.  This works for PDFs.
+	''' It CANNOT be used for classic Word documents or works very slowly, even for small
+	''' documents.  A good rule of thumb is to merge 3 to 5 pages too MS Word at a time,
+	''' then combine the pages with a PDF editor, possibly even using command-line tools to 
+	''' perform the task</remarks>
+	Include = 30
+End Enum
+
+Public Enum AttachmentIncludeOptionX As Byte
+	None = 10
+	ReferenceOnly = 20
+	Include = 30
+End Enum
+
+''' <summary>
+''' Defines how the status of an attachment review
+''' </summary>
+Public Enum AttachmentReviewStatus As Byte
+
+	''' <summary>
+	''' Initial state where the document has not yet been reviewed
+	''' </summary>
+	Pending = 10
+
+	''' <summary>
+	''' Has been viewed, and the user would like it to become final.
+	''' </summary>
+	Final = 100
+
+	''' <summary>
+	''' This was viewed, but before it was accepted, it was rejected
+	''' </summary>
+	Rejected = 110
+
+	''' <summary>
+	''' The user has nothing more to review
+	''' </summary>
+	Completed = 120
+
+End Enum

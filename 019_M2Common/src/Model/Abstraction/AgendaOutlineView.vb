@@ -1,0 +1,5 @@
+Namespace Model.Abstraction
+Public Class AgendaOutlineView
+    Inherits AgendaOrMinutesOutlineView
+End Class
+End Namespace

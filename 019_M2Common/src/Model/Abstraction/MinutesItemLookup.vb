@@ -1,0 +1,8 @@
+Namespace Model.Abstraction
+''' <summary>
+''' Adds no members; the separate type only marks which kind of lookup is carried.
+''' </summary>
+Public Class MinutesItemLookup
+    Inherits Lookup
+End Class
+End Namespace

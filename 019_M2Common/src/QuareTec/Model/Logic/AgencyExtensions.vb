@@ -1,0 +1,13 @@
+Imports M2Common
+Imports QuareTec.Model.Abstraction
+
+Namespace Global.QuareTec.Model.Logic
+    Public Module AgencyExtensions
+        <Runtime.CompilerServices.Extension()>
+        Public Function ToSummaryView(oAgency As DB_1_0.AgencyRow) As AgencySummaryView
+            ' ServerURL takes the stored WebURL as is, without the https prefix and trailing slash
+            ' that ClientMasterData.WebURL adds.
+            Return New AgencySummaryView With {.ID = oAgency.AgencyID, .FormalName = oAgency.FormalName, .Logo = oAgency.CreateContentFileModel(ContentFileType.Logo), .Name = oAgency.AgencyName, .ServerURL = oAgency.WebURL, .TimeZone = oAgency.TimeZoneName}
+        End Function
+    End Module
+End Namespace

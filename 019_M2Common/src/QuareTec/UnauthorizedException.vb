@@ -1,0 +1,13 @@
+Imports M2Common
+Namespace Global.QuareTec
+''' <summary>
+''' Carries only a message; there is no inner-exception constructor.
+''' </summary>
+Public Class UnauthorizedException
+    Inherits Exception
+
+    Public Sub New(sMessage As String)
+        MyBase.New(sMessage)
+    End Sub
+End Class
+End Namespace

@@ -1,0 +1,59 @@
+Partial Class frmLetters
+    Inherits MinuteTraq.GarnoDor.Controls.Form
+
+    Friend WithEvents pgeLegalNotice As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents pgeLetter As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents pnlLetterInfo As System.Windows.Forms.Panel
+    Friend WithEvents layoutLetterInfo As Infragistics.Win.Misc.UltraGridBagLayoutManager
+    Friend WithEvents chkSendMail As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents chkSendEmail As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents txtEmail As MinuteTraq.GarnoDor.Controls.TextBox
+    Friend WithEvents txtAddress1 As MinuteTraq.GarnoDor.Controls.TextBox
+    Friend WithEvents txtAddress2 As MinuteTraq.GarnoDor.Controls.TextBox
+    Friend WithEvents txtCity As MinuteTraq.GarnoDor.Controls.TextBox
+    Friend WithEvents txtAddressee As MinuteTraq.GarnoDor.Controls.TextBox
+    Friend WithEvents lblAdressee As MinuteTraq.GarnoDor.Controls.Label
+    Friend WithEvents txtState As MinuteTraq.GarnoDor.Controls.TextBox
+    Friend WithEvents txtZip As MinuteTraq.GarnoDor.Controls.TextBox
+    Friend WithEvents pnlLegalNoticeInfo As System.Windows.Forms.Panel
+    Friend WithEvents txtLegalNoticeAddRecipient As MinuteTraq.GarnoDor.Controls.TextBox
+    Friend WithEvents cmdLegalNoticeAddRecipient As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents cmdLegalNoticeSelectRecipients As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents lstLegalNoticeRecipients As System.Windows.Forms.ListView
+    Friend WithEvents lblLegalNoticeStatus As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtLegalNoticeStatus As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtLegalNoticePublish As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtLegalNoticeOriginResolution As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lblLegalNoticePublish As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lblLegalNoticeOriginResolution As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents Panel3 As System.Windows.Forms.Panel
+    Friend WithEvents Panel4 As System.Windows.Forms.Panel
+    Friend WithEvents txtCompany As MinuteTraq.GarnoDor.Controls.TextBox
+    Friend WithEvents lblCompany As MinuteTraq.GarnoDor.Controls.Label
+    Friend WithEvents lblLegalNoticeAddRecipient As MinuteTraq.GarnoDor.Controls.Label
+    Friend WithEvents Panel5 As System.Windows.Forms.Panel
+    Friend WithEvents lstResolutionRecipients As System.Windows.Forms.ListView
+    Friend WithEvents Panel6 As System.Windows.Forms.Panel
+    Friend WithEvents lblResolutionAddRecipient As MinuteTraq.GarnoDor.Controls.Label
+    Friend WithEvents txtResolutionAddRecipient As MinuteTraq.GarnoDor.Controls.TextBox
+    Friend WithEvents cmdResolutionAddRecipient As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents Panel7 As System.Windows.Forms.Panel
+    Friend WithEvents cmdResolutionDeleteRecipients As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents cmdResolutionSelectRecipients As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents cmdLegalNoticeDeleteRecipients As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents Panel8 As System.Windows.Forms.Panel
+    Friend WithEvents gridMissing As Infragistics.Win.UltraWinGrid.UltraGrid
+    Friend WithEvents pgeMissing As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents dsMissing As System.Data.DataSet
+    Friend WithEvents dtMissing As System.Data.DataTable
+    Friend WithEvents DataColumn1 As System.Data.DataColumn
+    Friend WithEvents DataColumn2 As System.Data.DataColumn
+    Friend WithEvents DataColumn3 As System.Data.DataColumn
+    Friend WithEvents DataColumn4 As System.Data.DataColumn
+    Friend WithEvents cmdCreateAllLetters As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents chkSignOff As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents lnkSelectAll As System.Windows.Forms.LinkLabel
+    Friend WithEvents lnkSelectToBePrinted As System.Windows.Forms.LinkLabel
+
+End Class

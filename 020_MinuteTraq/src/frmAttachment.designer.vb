@@ -1,0 +1,56 @@
+Partial Class frmAttachment
+    Inherits MinuteTraq.GarnoDor.Controls.Form
+
+    Friend WithEvents grpLocked As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents lblLockedUserName As MinuteTraq.GarnoDor.Controls.Label
+    Friend WithEvents lblLockedUserPhone As MinuteTraq.GarnoDor.Controls.Label
+    Friend WithEvents lblLockedUserEmail As MinuteTraq.GarnoDor.Controls.Label
+    Friend WithEvents lnkLockedUserEmail As System.Windows.Forms.LinkLabel
+    Friend WithEvents txtLockedUserName As MinuteTraq.GarnoDor.Controls.Label
+    Friend WithEvents txtLockedUserPhone As MinuteTraq.GarnoDor.Controls.Label
+    Friend WithEvents lblLocked As MinuteTraq.GarnoDor.Controls.Label
+    Friend WithEvents txtLocked As MinuteTraq.GarnoDor.Controls.Label
+    Friend WithEvents txtLockedDuration As MinuteTraq.GarnoDor.Controls.Label
+    Friend WithEvents timLockInfo As System.Windows.Forms.Timer
+    Friend WithEvents lnkLockRefresh As System.Windows.Forms.LinkLabel
+    Friend WithEvents cmdLockUnlock As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents Label21 As MinuteTraq.GarnoDor.Controls.Label
+    Friend WithEvents cmdBrowse As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents Label2 As MinuteTraq.GarnoDor.Controls.Label
+    Friend WithEvents cmdOpen As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents cmdLockAndOpen As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents lblAutoUnlock As MinuteTraq.GarnoDor.Controls.Label
+    Friend WithEvents pgeReview As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents pnlReviewTop As System.Windows.Forms.Panel
+    Friend WithEvents lnkAddReview As System.Windows.Forms.LinkLabel
+    Friend WithEvents gridAttachmentReview As MinuteTraq.GarnoDor.Controls.Grid
+    Friend WithEvents pnlReviewAdd As System.Windows.Forms.Panel
+    Friend WithEvents lnkSendEmail As System.Windows.Forms.LinkLabel
+    Friend WithEvents cmdReviewed As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents tip As Infragistics.Win.UltraWinToolTip.UltraToolTipManager
+    Friend WithEvents cmdReviewUpdate As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents lblReviewer As MinuteTraq.GarnoDor.Controls.Label
+    Friend WithEvents cboReviewDescription As MinuteTraq.GarnoDor.Controls.ComboTextBox
+    Friend WithEvents lblReviewDueDate As MinuteTraq.GarnoDor.Controls.Label
+    Friend WithEvents txtReviewDueDate As MinuteTraq.GarnoDor.Controls.DateBox
+    Friend WithEvents cboReviewer As MinuteTraq.GarnoDor.Controls.ComboTextBox
+    Friend WithEvents lblReviewDescription As MinuteTraq.GarnoDor.Controls.Label
+    Friend WithEvents lblReviewInstructions As MinuteTraq.GarnoDor.Controls.Label
+    Friend WithEvents txtReviewInstructions As MinuteTraq.GarnoDor.Controls.TextBox
+    Friend WithEvents chkReviewExpand As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents cmdReviewCancel As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents lblIncludeInternalID As MinuteTraq.GarnoDor.Controls.Label
+    Friend WithEvents optIncludeInternal As Infragistics.Win.UltraWinEditors.UltraOptionSet
+    Friend WithEvents pgeHistory As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents pnlHistoryTop As System.Windows.Forms.Panel
+    Friend WithEvents LinkLabel1 As System.Windows.Forms.LinkLabel
+    Friend WithEvents lnkAddComment As System.Windows.Forms.LinkLabel
+    Friend WithEvents gridHistory As MinuteTraq.GarnoDor.Controls.Grid
+    Friend WithEvents gridAccessLog As MinuteTraq.GarnoDor.Controls.Grid
+    Friend WithEvents splitHistory As System.Windows.Forms.Splitter
+    Friend WithEvents lblAccessLog As MinuteTraq.GarnoDor.Controls.Label
+    Friend WithEvents pnlAccessLog As System.Windows.Forms.Panel
+    Friend WithEvents pnlRevisions As System.Windows.Forms.Panel
+    Friend WithEvents lblRevisions As MinuteTraq.GarnoDor.Controls.Label
+    Friend WithEvents gridRevisions As MinuteTraq.GarnoDor.Controls.Grid
+End Class

@@ -1,0 +1,57 @@
+Partial Class frmEBVoter
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents splitMain As System.Windows.Forms.SplitContainer
+    Friend WithEvents splitLeft As System.Windows.Forms.SplitContainer
+    Friend WithEvents splitRight As System.Windows.Forms.SplitContainer
+    Friend WithEvents tabDetail As Infragistics.Win.UltraWinTabControl.UltraTabControl
+    Friend WithEvents UltraTabSharedControlsPage1 As Infragistics.Win.UltraWinTabControl.UltraTabSharedControlsPage
+    Friend WithEvents pgeAgenda As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents moBrowser As System.Windows.Forms.WebBrowser
+    Friend WithEvents pgeVideo As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents pgeWeb As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents tbMain As Infragistics.Win.UltraWinToolbars.UltraToolbarsManager
+    Friend WithEvents tabSmallView As Infragistics.Win.UltraWinTabControl.UltraTabControl
+    Friend WithEvents UltraTabSharedControlsPage2 As Infragistics.Win.UltraWinTabControl.UltraTabSharedControlsPage
+    Friend WithEvents pgeNotes As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents pgeSocial As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents pgeItem As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents pgeHome As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents splitLeftBottom As System.Windows.Forms.SplitContainer
+    Friend WithEvents lstOnline As Infragistics.Win.UltraWinListView.UltraListView
+    Friend WithEvents lblAgenda As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lblOnline As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtNotes As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents cmdLogin As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents cmdExit As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents pnlLogin As Infragistics.Win.Misc.UltraPanel
+    Friend WithEvents pnlLoginCenter As System.Windows.Forms.Panel
+    Friend WithEvents txtPassword As System.Windows.Forms.TextBox
+    Friend WithEvents pbLogo As Infragistics.Win.UltraWinEditors.UltraPictureBox
+    Friend WithEvents pbIQM2 As Infragistics.Win.UltraWinEditors.UltraPictureBox
+    Friend WithEvents lblPassword As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents tabForm As Infragistics.Win.UltraWinTabControl.UltraTabControl
+    Friend WithEvents UltraTabSharedControlsPage3 As Infragistics.Win.UltraWinTabControl.UltraTabSharedControlsPage
+    Friend WithEvents pgeLogin As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents pgeMainUI As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents pgeMainUI_Fill_Panel As Infragistics.Win.Misc.UltraPanel
+    Friend WithEvents _pgeMainUI_Toolbars_Dock_Area_Left As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents _pgeMainUI_Toolbars_Dock_Area_Right As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents _pgeMainUI_Toolbars_Dock_Area_Top As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents _pgeMainUI_Toolbars_Dock_Area_Bottom As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents pgeResults As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents lblVoteTitle As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lblVoteSending As System.Windows.Forms.Label
+    Friend WithEvents EBRefresh As System.Windows.Forms.Timer
+    Friend WithEvents lblLoginError As System.Windows.Forms.Label
+    Friend WithEvents lblLoginWait As System.Windows.Forms.Label
+    Friend WithEvents cboServer As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents lblServer As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents Validator As Infragistics.Win.Misc.UltraValidator
+    Friend WithEvents lblVoteResult As System.Windows.Forms.Label
+    Friend WithEvents treeMain As ScrollableTree
+    Friend WithEvents pgeFiles As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents lstFileResources As Infragistics.Win.UltraWinListView.UltraListView
+    Friend WithEvents pbFile As Infragistics.Win.UltraWinProgressBar.UltraProgressBar
+    Friend WithEvents lblServerDescription As Infragistics.Win.Misc.UltraLabel
+End Class

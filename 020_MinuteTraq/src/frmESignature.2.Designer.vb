@@ -1,0 +1,55 @@
+Partial Class frmESignature
+    Inherits GarnoDor.Controls.Form
+
+    Friend WithEvents epRecipientsRequired As System.Windows.Forms.ErrorProvider
+    Friend WithEvents btnTagDocument As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents btnOk_ToWorkFlow As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents tabESignature As Infragistics.Win.UltraWinTabControl.UltraTabControl
+    Friend WithEvents UltraTabSharedControlsPage1 As Infragistics.Win.UltraWinTabControl.UltraTabSharedControlsPage
+    Friend WithEvents pageInitialSetup As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents pageTagging As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents Panel3 As System.Windows.Forms.Panel
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents btnTagOK As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents btnCancel As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents pnlPDFViewer As GarnoDor.Controls.Panel
+    Friend WithEvents pbSignHere As System.Windows.Forms.PictureBox
+    Friend WithEvents pbTitleHere As System.Windows.Forms.PictureBox
+    Friend WithEvents pbFullNameHere As System.Windows.Forms.PictureBox
+    Friend WithEvents pbCompanyHere As System.Windows.Forms.PictureBox
+    Friend WithEvents pbInitialHere As System.Windows.Forms.PictureBox
+    Friend WithEvents pbDateSigned As System.Windows.Forms.PictureBox
+    Friend WithEvents cboTagRecipients As Infragistics.Win.UltraWinGrid.UltraCombo
+    Friend WithEvents pnlTaggingTab As System.Windows.Forms.Panel
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents UltraLabel4 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel3 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel7 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel8 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel6 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel5 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lblName As GarnoDor.Controls.Label
+    Friend WithEvents lblEmail As GarnoDor.Controls.Label
+    Friend WithEvents Panel4 As System.Windows.Forms.Panel
+    Friend WithEvents Label21 As GarnoDor.Controls.Label
+    Friend WithEvents bntCancelESignature As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents lnkSubmitNow As System.Windows.Forms.LinkLabel
+    Friend WithEvents Panel5 As GarnoDor.Controls.Panel
+    Friend WithEvents pnlMessage As Infragistics.Win.Misc.UltraPanel
+    Friend WithEvents numWarnedDays As GarnoDor.Controls.NumberBox
+    Friend WithEvents numExpireDays As GarnoDor.Controls.NumberBox
+    Friend WithEvents txtMessageSubject As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents lblImportantInfoDetails As GarnoDor.Controls.Label
+    Friend WithEvents lblImportantInfoTitle As GarnoDor.Controls.Label
+    Friend WithEvents pnlAddRecipient As Infragistics.Win.Misc.UltraPanel
+    Friend WithEvents UltraLabel2 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel1 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents pbAddRecipient As Infragistics.Win.UltraWinEditors.UltraPictureBox
+    Friend WithEvents Label7 As GarnoDor.Controls.Label
+    Friend WithEvents cboOnSubmitStep As GarnoDor.Controls.ComboTextBox
+    Friend WithEvents txtMessageBody As GarnoDor.Controls.TextBox
+    Friend WithEvents chkSubmitforSigningAfterWorkflow As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents pnlRecipients As GarnoDor.Controls.Panel
+    Friend WithEvents Label6 As GarnoDor.Controls.Label
+    Friend WithEvents Label5 As GarnoDor.Controls.Label
+End Class

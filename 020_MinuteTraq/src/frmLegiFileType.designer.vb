@@ -1,0 +1,62 @@
+Partial Class frmLegiFileType
+	Inherits MinuteTraq.GarnoDor.Controls.Form
+#Region " Windows Form Designer generated code "
+	Friend WithEvents cmdOK As Infragistics.Win.Misc.UltraButton
+	Friend WithEvents cmdCancel As Infragistics.Win.Misc.UltraButton
+	Friend WithEvents cmdNext As Infragistics.Win.Misc.UltraButton
+	Friend WithEvents chkInactive As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+	Friend WithEvents lblTitle As Infragistics.Win.Misc.UltraLabel
+	Friend WithEvents txtLegiFileTypeName As MinuteTraq.GarnoDor.Controls.TextBox
+	Friend WithEvents cmdClose As Infragistics.Win.Misc.UltraButton
+	Friend WithEvents frmLegiFileType_Fill_Panel As System.Windows.Forms.Panel
+	Friend WithEvents _frmLegiFileType_Toolbars_Dock_Area_Left As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+	Friend WithEvents _frmLegiFileType_Toolbars_Dock_Area_Right As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+	Friend WithEvents _frmLegiFileType_Toolbars_Dock_Area_Top As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+	Friend WithEvents _frmLegiFileType_Toolbars_Dock_Area_Bottom As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+	Friend WithEvents tbForm As MinuteTraq.GarnoDor.Controls.ToolBarsManager
+	Friend WithEvents lblReadOnly As Infragistics.Win.Misc.UltraLabel
+	Friend WithEvents txtNumPrefix As MinuteTraq.GarnoDor.Controls.TextBox
+	Friend WithEvents lblNumPrefix As MinuteTraq.GarnoDor.Controls.Label
+	Friend WithEvents txtPluralName As MinuteTraq.GarnoDor.Controls.TextBox
+	Friend WithEvents lblPluralName As MinuteTraq.GarnoDor.Controls.Label
+	Friend WithEvents lblDefineVoteResult As Infragistics.Win.Misc.UltraLabel
+	Friend WithEvents cboPrintoutTemplate As MinuteTraq.GarnoDor.Controls.ComboTextBox
+	Friend WithEvents lblPrintoutTemplate As MinuteTraq.GarnoDor.Controls.Label
+	Friend WithEvents lblAppendixTemplateID As MinuteTraq.GarnoDor.Controls.Label
+	Friend WithEvents cboAppendixTemplateID As MinuteTraq.GarnoDor.Controls.ComboTextBox
+	Friend WithEvents chkRequireFinancialImpact As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+	Friend WithEvents chkRequireFunctionalCategory As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+	Friend WithEvents chkRequireSponsor As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+	Friend WithEvents lblMeetingGroupID As MinuteTraq.GarnoDor.Controls.Label
+	Friend WithEvents cboMeetingGroupID As MinuteTraq.GarnoDor.Controls.ComboTextBox
+	Friend WithEvents tipMain As Infragistics.Win.UltraWinToolTip.UltraToolTipManager
+	Friend WithEvents lblDiscussionTemplateID As MinuteTraq.GarnoDor.Controls.Label
+	Friend WithEvents cboDiscussionTemplateID As MinuteTraq.GarnoDor.Controls.ComboTextBox
+	Friend WithEvents chkRequireBody As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+	Friend WithEvents chkRequireProject As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+	Friend WithEvents Label1 As MinuteTraq.GarnoDor.Controls.Label
+	Friend WithEvents cboFullNumFormat As MinuteTraq.GarnoDor.Controls.ComboTextBox
+	Friend WithEvents cboVotePassBasisID As MinuteTraq.GarnoDor.Controls.ComboTextBox
+	Friend WithEvents Label2 As MinuteTraq.GarnoDor.Controls.Label
+	Friend WithEvents cboFormalNumResetPolicy As MinuteTraq.GarnoDor.Controls.ComboTextBox
+	Friend WithEvents Label3 As MinuteTraq.GarnoDor.Controls.Label
+	Friend WithEvents Label13 As MinuteTraq.GarnoDor.Controls.Label
+	Friend WithEvents lblHeader As MinuteTraq.GarnoDor.Controls.Label
+	Friend WithEvents Label6 As MinuteTraq.GarnoDor.Controls.Label
+	Friend WithEvents Label7 As MinuteTraq.GarnoDor.Controls.Label
+	Friend WithEvents Label4 As MinuteTraq.GarnoDor.Controls.Label
+	Friend WithEvents Label5 As MinuteTraq.GarnoDor.Controls.Label
+	Friend WithEvents tabMain As Infragistics.Win.UltraWinTabControl.UltraTabControl
+	Friend WithEvents UltraTabSharedControlsPage1 As Infragistics.Win.UltraWinTabControl.UltraTabSharedControlsPage
+	Friend WithEvents pgeRefFields As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+	Friend WithEvents txtUserDept2Label As MinuteTraq.GarnoDor.Controls.TextBox
+	Friend WithEvents chkUserDept2Label As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+	Friend WithEvents txtUserDept1Label As MinuteTraq.GarnoDor.Controls.TextBox
+	Friend WithEvents chkUserDept1Label As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+	Friend WithEvents chkUserDept1Require As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+	Friend WithEvents chkUserDept2Require As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+	Friend WithEvents txtUserUser2Label As MinuteTraq.GarnoDor.Controls.TextBox
+	Friend WithEvents chkUserUser2Label As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+	Friend WithEvents txtUserUser1Label As MinuteTraq.GarnoDor.Controls.TextBox
+#End Region
+End Class

@@ -1,0 +1,37 @@
+#Region "Imports"
+Imports MinuteTraqMisc
+#End Region
+
+#Region "Region"
+Public Partial Class frmSettings
+    Inherits System.Windows.Forms.Form
+
+    Public Sub New()
+
+        ' This call is required by the Windows Form Designer.
+        InitializeComponent()
+
+        ' Add any initialization after the InitializeComponent() call.
+
+    End Sub
+
+#End Region
+
+#Region "Click"
+    Private Sub cmdCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCancel.Click
+        Me.Close()
+    End Sub
+
+    Private Sub cmdSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Me.Hide()
+    End Sub
+
+#End Region
+
+    ''' <summary>
+    ''' Hides rather than closes, unlike Cancel, so this form instance can be shown again.
+    ''' </summary>
+    Private Sub cmdOK_Click(sender As Object, e As EventArgs)
+        Me.Hide()
+    End Sub
+End Class

@@ -1,0 +1,57 @@
+Partial Class frmUserAccount
+    Inherits MinuteTraq.GarnoDor.Controls.Form
+
+    Friend WithEvents cmdClose As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents lblUserName As MinuteTraq.GarnoDor.Controls.Label
+    Friend WithEvents txtUserName As MinuteTraq.GarnoDor.Controls.TextBox
+    Friend WithEvents gridUserDepartment As MinuteTraq.GarnoDor.Controls.Grid
+    Friend WithEvents lblFormTitle As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lblFirstName As MinuteTraq.GarnoDor.Controls.Label
+    Friend WithEvents txtLastName As MinuteTraq.GarnoDor.Controls.TextBox
+    Friend WithEvents txtPassword As MinuteTraq.GarnoDor.Controls.TextBox
+    Friend WithEvents lblPassword As MinuteTraq.GarnoDor.Controls.Label
+    Friend WithEvents txtPasswordConfirm As MinuteTraq.GarnoDor.Controls.TextBox
+    Friend WithEvents lblTitle As MinuteTraq.GarnoDor.Controls.Label
+    Friend WithEvents lblPasswordConfirm As MinuteTraq.GarnoDor.Controls.Label
+    Friend WithEvents lblLastName As MinuteTraq.GarnoDor.Controls.Label
+    Friend WithEvents chkClerkMinutes As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents lblUserDeparment As MinuteTraq.GarnoDor.Controls.Label
+    Friend WithEvents txtFirstName As MinuteTraq.GarnoDor.Controls.TextBox
+    Friend WithEvents txtEmail As MinuteTraq.GarnoDor.Controls.TextBox
+    Friend WithEvents lblEmail As MinuteTraq.GarnoDor.Controls.Label
+    Friend WithEvents cboTitle As MinuteTraq.GarnoDor.Controls.ComboTextBox
+    Friend WithEvents chkAdmin As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents chkManager As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents tbForm As MinuteTraq.GarnoDor.Controls.ToolBarsManager
+    Friend WithEvents frmUserAccount_Fill_Panel As System.Windows.Forms.Panel
+    Friend WithEvents _frmUserAccount_Toolbars_Dock_Area_Left As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents _frmUserAccount_Toolbars_Dock_Area_Right As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents _frmUserAccount_Toolbars_Dock_Area_Top As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents _frmUserAccount_Toolbars_Dock_Area_Bottom As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents chkDisabled As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents lblSalutation As MinuteTraq.GarnoDor.Controls.Label
+    Friend WithEvents cboSalutation As MinuteTraq.GarnoDor.Controls.ComboTextBox
+    Friend WithEvents lblReadOnly As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtPhone As MinuteTraq.GarnoDor.Controls.TextBox
+    Friend WithEvents lblPhone As MinuteTraq.GarnoDor.Controls.Label
+    Friend WithEvents UltraTabSharedControlsPage2 As Infragistics.Win.UltraWinTabControl.UltraTabSharedControlsPage
+    Friend WithEvents pnlTop As System.Windows.Forms.Panel
+    Friend WithEvents pbPortrait As Infragistics.Win.UltraWinEditors.UltraPictureBox
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents txtMiddleName As MinuteTraq.GarnoDor.Controls.TextBox
+    Friend WithEvents lblMiddleName As MinuteTraq.GarnoDor.Controls.Label
+    Friend WithEvents chkSponsor As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents chkNoApprovals As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents tipMain As Infragistics.Win.UltraWinToolTip.UltraToolTipManager
+    Friend WithEvents pgePermissions As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents tabMain As Infragistics.Win.UltraWinTabControl.UltraTabControl
+    Friend WithEvents lblMeetingGroupID As GarnoDor.Controls.Label
+    Friend WithEvents cboMeetingGroupID As GarnoDor.Controls.ComboTextBox
+    Friend WithEvents pgeOther As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents txtUserDelegate As MinuteTraq.GarnoDor.Controls.CSVBox
+    Friend WithEvents lblUserDelegate As MinuteTraq.GarnoDor.Controls.Label
+    Friend WithEvents Label13 As MinuteTraq.GarnoDor.Controls.Label
+    Friend WithEvents lblAgencyInformation As MinuteTraq.GarnoDor.Controls.Label
+    Friend WithEvents Label1 As GarnoDor.Controls.Label
+End Class

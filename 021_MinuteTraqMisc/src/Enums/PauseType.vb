@@ -1,0 +1,11 @@
+Namespace Enums
+    ''' <summary>
+    ''' None is zero, so an unset pause type reads as None.
+    ''' </summary>
+    Public Enum PauseType
+        None = 0
+        Normal = 10
+        Start = 20
+        ExecutiveSession = 30
+    End Enum
+End Namespace

@@ -1,0 +1,11 @@
+Namespace Enums
+    ''' <summary>
+    ''' Pending is 10 and every other state is 110 or above; no member is zero.
+    ''' </summary>
+    Public Enum ResolutionApprovalStatus As Byte
+        Pending = 10
+        Rejected = 110
+        Completed = 120
+        Skipped = 130
+    End Enum
+End Namespace

@@ -1,0 +1,24 @@
+Namespace Enums
+    ''' <summary>
+    ''' Byte-typed, so values must stay within 255; Amended, Replaced and Rescinded already sit at
+    ''' 200 to 220. No member is zero.
+    ''' </summary>
+    Public Enum ResolutionStatus As Byte
+        Draft = 10
+        Submitted = 20
+        Rejected = 30
+        Reviewed = 40
+        Scheduled = 50
+        Tabled = 70
+        Final = 100
+        Abandoned = 110
+        FileCompleted = 115
+        Withdrawn = 120
+        Defeated = 130
+        Adopted = 140
+        Completed = 150
+        Amended = 200
+        Replaced = 210
+        Rescinded = 220
+    End Enum
+End Namespace

@@ -1,0 +1,13 @@
+Namespace Enums
+    ''' <summary>
+    ''' The display text differs from the member name: WebUser shows "eCitizen" and ServiceUser
+    ''' shows "Encoder".
+    ''' </summary>
+    Public Enum UserType As Byte
+        <ComponentModel.Description("Unknown")> Unknown = 0
+        <ComponentModel.Description("Normal")> NormalUser = 10
+        <ComponentModel.Description("eCitizen")> WebUser = 20
+        <ComponentModel.Description("System")> SystemUser = 30
+        <ComponentModel.Description("Encoder")> ServiceUser = 40
+    End Enum
+End Namespace

@@ -1,0 +1,14 @@
+Namespace Enums
+    ''' <summary>
+    ''' Other at 200 stands apart from the 10 to 60 steps of the other types.
+    ''' </summary>
+    Public Enum WorkItemType As Byte
+        Review = 10
+        Meeting = 20
+        Attach = 30
+        Sign = 40
+        AttachSign = 50
+        eSignature = 60
+        Other = 200
+    End Enum
+End Namespace

@@ -1,0 +1,13 @@
+Imports System.ComponentModel.DataAnnotations
+
+''' <summary>
+''' Declares only a constructor; validation behavior is inherited from ValidationAttribute
+''' unchanged.
+''' </summary>
+Public Class AppointedByCorrect : Inherits ValidationAttribute
+
+    Public Sub New()
+        MyBase.New()
+    End Sub
+
+End Class

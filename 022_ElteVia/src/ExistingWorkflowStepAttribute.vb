@@ -1,0 +1,12 @@
+Imports System.ComponentModel.DataAnnotations
+
+''' <summary>
+''' Declares only a constructor; validation behavior is inherited from ValidationAttribute.
+''' </summary>
+Public Class ExistingWorkflowStepAttribute : Inherits ValidationAttribute
+
+    Public Sub New()
+        MyBase.New()
+    End Sub
+
+End Class

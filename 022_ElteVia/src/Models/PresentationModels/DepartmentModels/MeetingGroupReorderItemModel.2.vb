@@ -1,0 +1,6 @@
+Namespace Models.PresentationModels.DepartmentModels
+Partial Public Class MeetingGroupReorderItemModel
+
+End Class
+
+End Namespace

@@ -1,0 +1,8 @@
+Namespace Models.PresentationModels.ESignatureModels
+Public Class Position
+    Public Property PageNumber As Integer
+    Public Property PositionX As Integer
+    Public Property PositionY As Integer
+
+End Class
+End Namespace

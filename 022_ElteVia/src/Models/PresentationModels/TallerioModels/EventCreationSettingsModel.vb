@@ -1,0 +1,5 @@
+Namespace Models.PresentationModels.TallerioModels
+Public Class EventCreationSettingsModel
+
+End Class
+End Namespace

@@ -1,0 +1,5 @@
+Namespace Models.PresentationModels.TallerioModels
+Public Class MediaEventSyncModel
+
+End Class
+End Namespace

@@ -1,0 +1,5 @@
+Imports M2Common.Model.Abstraction
+Imports MinuteTraqMisc
+
+Namespace PresentationServiceInterfaces
+End Namespace

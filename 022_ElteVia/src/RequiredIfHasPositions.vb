@@ -1,0 +1,12 @@
+Imports System.ComponentModel.DataAnnotations
+
+''' <summary>
+''' Adds only a constructor, so its members are those of ValidationAttribute.
+''' </summary>
+Public Class RequiredIfHasPositions : Inherits ValidationAttribute
+
+    Public Sub New()
+        MyBase.New()
+    End Sub
+
+End Class

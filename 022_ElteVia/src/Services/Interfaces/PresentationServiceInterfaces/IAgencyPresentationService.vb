@@ -1,0 +1,6 @@
+Imports ElteVia.PresentationModels.AgencyModels
+
+Namespace Services.Interfaces.PresentationServiceInterfaces
+
+
+End Namespace

@@ -1,0 +1,2 @@
+Namespace Services.Interfaces.PresentationServiceInterfaces
+End Namespace

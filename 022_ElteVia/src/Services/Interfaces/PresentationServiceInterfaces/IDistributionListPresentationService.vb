@@ -1,0 +1,5 @@
+Imports ElteVia.PresentationModels
+
+Namespace Services.Interfaces.PresentationServiceInterfaces
+
+End Namespace

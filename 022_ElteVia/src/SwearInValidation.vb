@@ -1,0 +1,12 @@
+Imports System.ComponentModel.DataAnnotations
+
+''' <summary>
+''' Declares only a constructor, so its behavior is the base ValidationAttribute behavior.
+''' </summary>
+Public Class SwearInValidation : Inherits ValidationAttribute
+
+    Public Sub New()
+        MyBase.New()
+    End Sub
+
+End Class
