@@ -63,6 +63,7 @@ namespace CydeVio.GoodTimes
             }
             else
             {
+                mLastError = "no server asked yet";
                 mTimer = new Timer(Refresh, null, TimeSpan.Zero, Timeout.InfiniteTimeSpan);
             }
         }
@@ -154,7 +155,8 @@ namespace CydeVio.GoodTimes
                     throw new InvalidOperationException("no Date header");
                 DateTime serverUtc = DateTime.ParseExact(date, "r", CultureInfo.InvariantCulture,
                     DateTimeStyles.AdjustToUniversal | DateTimeStyles.AssumeUniversal);
-                return new TimeResult(serverUtc, received, source);
+                // The header is cut to whole seconds: take the middle of that second.
+                return new TimeResult(serverUtc.AddMilliseconds(500), received, source);
             }
         }
 
