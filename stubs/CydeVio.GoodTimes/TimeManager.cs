@@ -64,7 +64,8 @@ namespace CydeVio.GoodTimes
             else
             {
                 mLastError = "no server asked yet";
-                mTimer = new Timer(Refresh, null, TimeSpan.Zero, Timeout.InfiniteTimeSpan);
+                mTimer = new Timer(Refresh, null, Timeout.InfiniteTimeSpan, Timeout.InfiniteTimeSpan);
+                mTimer.Change(TimeSpan.Zero, Timeout.InfiniteTimeSpan);
             }
         }
 
