@@ -5,7 +5,6 @@ using System.Linq;
 using System.Text;
 using System.ServiceModel;
 using System.ServiceModel.Channels;
-using Socketeer;
 using System.Collections;
 using System.Xml.Linq; 
 
