@@ -1,0 +1,11 @@
+using System.Net;
+
+namespace TallerioPlatformClient.GPUtil
+{
+    /// <summary>
+    /// WebClient used for clip downloads from the media vault.
+    /// </summary>
+    public class WebClientExtended : WebClient
+    {
+    }
+}
