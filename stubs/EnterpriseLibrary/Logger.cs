@@ -1,37 +1,31 @@
 // Stand-in for Enterprise Library logging (Microsoft.Practices.EnterpriseLibrary.Logging.Logger):
-// Write hands the entry to the trace listeners registered with System.Diagnostics.Trace
-// (Trace.Listeners, filled in code or from <system.diagnostics><trace><listeners> in the
-// application config), once per category, with the category as the trace source name.
+// Write hands the entry to System.Diagnostics tracing, once per category, through a TraceSource
+// named after the category. Its listeners are the ones the application config registers for that
+// source (<system.diagnostics><sources><source name="Error">...<listeners>), as Enterprise
+// Library's category sources do; a source with no configured switch passes every severity.
+using System.Collections.Generic;
 using System.Diagnostics;
 
 namespace Microsoft.Practices.EnterpriseLibrary.Logging
 {
     public static class Logger
     {
+        private static readonly Dictionary<string, TraceSource> s_sources = new Dictionary<string, TraceSource>();
+
         public static void Write(LogEntry log)
         {
             foreach (string category in log.Categories)
             {
-                var eventCache = new TraceEventCache();
-                foreach (TraceListener listener in Trace.Listeners)
+                TraceSource source;
+                lock (s_sources)
                 {
-                    if (listener.Filter != null &&
-                        !listener.Filter.ShouldTrace(eventCache, category, log.Severity, log.EventId, null, null, log, null))
-                        continue;
-
-                    if (listener.IsThreadSafe || !Trace.UseGlobalLock)
+                    if (!s_sources.TryGetValue(category, out source))
                     {
-                        listener.TraceData(eventCache, category, log.Severity, log.EventId, log);
+                        source = new TraceSource(category, SourceLevels.All);
+                        s_sources.Add(category, source);
                     }
-                    else
-                    {
-                        lock (listener)
-                        {
-                            listener.TraceData(eventCache, category, log.Severity, log.EventId, log);
-                        }
-                    }
-                    if (Trace.AutoFlush) listener.Flush();
                 }
+                source.TraceData(log.Severity, log.EventId, log);
             }
         }
     }
