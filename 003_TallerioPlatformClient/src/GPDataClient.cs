@@ -38,13 +38,15 @@ namespace TallerioPlatformClient
         }
 
         // convenience method
-        private void ReportProgress(string message, double percentage)
+        private void ReportProgress(string message, double percentage, long newProgress = 0, long newTotal = 0)
         {
             // ProgressPercentage is nullable, but this helper always sets it.
             this.RaiseProgressChangedEvent(new GPProgressChangedEventArgs()
             {
                 Message = message,
-                ProgressPercentage = percentage
+                ProgressPercentage = percentage,
+                NewProgress = newProgress,
+                NewTotal = newTotal
             });
         }
 
@@ -52,6 +54,8 @@ namespace TallerioPlatformClient
         {
             public string Message { get; set; }
             public double? ProgressPercentage { get; set; }
+            public long NewProgress { get; set; }
+            public long NewTotal { get; set; }
         }        
 
         /// <summary>
@@ -309,7 +313,7 @@ namespace TallerioPlatformClient
                     wc.DownloadProgressChanged += (x, y) =>
                     {
                         // overall progress
-                        this.ReportProgress($"Downloading clip {clipID}", (double)y.ProgressPercentage);
+                        this.ReportProgress($"Downloading clip {clipID}", (double)y.ProgressPercentage, y.BytesReceived, y.TotalBytesToReceive);
                     };
 
                     wc.DownloadFileCompleted += (x, y) =>
