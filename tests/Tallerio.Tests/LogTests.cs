@@ -35,6 +35,22 @@ namespace Tallerio.Tests
         }
     }
 
+    [TestFixture]
+    public class ProxyFactoryTests
+    {
+        [Test]
+        public void CreateProxy_ReportsABadServerNameAndKeepsTheDefaultProxy()
+        {
+            string error = string.Empty;
+
+            var proxy = Tallerio.Components.ProxyFactory.ProxyFactory.CreateProxy(
+                true, "bad host name", 8080, false, false, null, null, ref error);
+
+            StringAssert.Contains("bad host name", error);
+            Assert.AreSame(System.Net.WebRequest.DefaultWebProxy, proxy);
+        }
+    }
+
     public class FailingListener : TraceListener
     {
         public override void TraceData(TraceEventCache eventCache, string source, TraceEventType eventType, int id, object data)
