@@ -10,7 +10,6 @@ using System.Windows.Forms;
 
 namespace Infragistics.Win.UltraWinEditors
 {
-    public enum ScrollBars2 { None = 0 }
 
     public class EditorButtonEventArgs : EventArgs
     {
@@ -219,7 +218,6 @@ namespace Infragistics.Win.UltraWinEditors
         public new bool Focus() { return Editor != null && Editor.CanFocus ? Editor.Focus() : base.Focus(); }
         public new bool Focused { get { return base.Focused || (Editor != null && Editor.Focused); } }
         public override string Text { get { return Editor == null ? base.Text : Editor.Text; } set { if (Editor != null) Editor.Text = value ?? ""; else base.Text = value; } }
-        [Browsable(false)] public Infragistics.Win.EmbeddableEditorBase Editor2 { get { return null; } }
     }
 
     /// <summary>Text editor: a TextBox with Value, MaxLength, buttons, null text.</summary>
@@ -277,7 +275,6 @@ namespace Infragistics.Win.UltraWinEditors
         public void Paste() { textBox.Paste(); }
         public void Undo() { textBox.Undo(); }
         public void ScrollToCaret() { textBox.ScrollToCaret(); }
-        public bool AutoSize2 { get; set; }
         public new BorderStyle BorderStyle { get { return textBox.BorderStyle; } set { textBox.BorderStyle = value; } }
         public UIElementBorderStyle BorderStyleOuter { get; set; }
     }
@@ -432,7 +429,6 @@ namespace Infragistics.Win.UltraWinEditors
         ScaleImage scale;
         public ScaleImage ScaleImage { get { return scale; } set { scale = value; SizeMode = value == ScaleImage.Never ? PictureBoxSizeMode.CenterImage : PictureBoxSizeMode.Zoom; } }
         public DefaultableBoolean UseFlatMode { get; set; }
-        public bool AutoSize2 { get; set; }
         public Appearance Appearance { get { return appearance ?? (appearance = new Appearance()); } set { appearance = value; value?.ApplyTo(this); } }
         public new UIElementBorderStyle BorderStyle { get; set; }
     }

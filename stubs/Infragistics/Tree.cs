@@ -1,0 +1,392 @@
+// Stand-in for the third-party Infragistics WinForms library (Infragistics.Win.UltraWinTree):
+// UltraTree on WinForms' TreeView with keyed nodes and multi-selection (SelectedNodes) shown by
+// highlighting the selected nodes, and the tree events with their Infragistics argument types.
+using System;
+using System.Collections;
+using System.Collections.Generic;
+using System.ComponentModel;
+using System.Drawing;
+using System.Linq;
+using System.Windows.Forms;
+
+namespace Infragistics.Win.UltraWinTree
+{
+    public enum SelectType { Default = 0, None, Single, Extended, SingleAutoDrag, ExtendedAutoDrag }
+    public enum NodePosition { First = 0, Last, Next, Previous }
+    public enum SortType { Default = 0, None, Ascending, Descending }
+    public enum UltraTreeAction { None = 0, ToggleExpansion, ExpandNode, CollapseNode, SelectNode, FirstNode, LastNode, NextNode, PreviousNode }
+    public enum ShowExpansionIndicator { Default = 0, Always, Never, CheckOnDisplay, CheckOnExpand }
+    public enum NodeStyle { Default = 0, Standard, CheckBox, CheckBoxTriState, OptionButton }
+    public enum ViewStyle { Default = 0, Standard, OutlookExpress, FreeForm, Grid }
+
+    public class NodeEventArgs : EventArgs
+    {
+        public NodeEventArgs(UltraTreeNode node) { TreeNode = node; }
+        public UltraTreeNode TreeNode { get; }
+    }
+    public class CancelableNodeEventArgs : CancelEventArgs
+    {
+        public CancelableNodeEventArgs(UltraTreeNode node) { TreeNode = node; }
+        public UltraTreeNode TreeNode { get; }
+    }
+    public class SelectEventArgs : EventArgs
+    {
+        public SelectEventArgs(SelectedNodesCollection nodes) { NewSelections = nodes; }
+        public SelectedNodesCollection NewSelections { get; }
+    }
+    public class BeforeSelectEventArgs : CancelEventArgs
+    {
+        public BeforeSelectEventArgs(SelectedNodesCollection nodes) { NewSelections = nodes; }
+        public SelectedNodesCollection NewSelections { get; }
+    }
+    public class BeforeNodesDeletedEventArgs : CancelEventArgs
+    {
+        public BeforeNodesDeletedEventArgs(UltraTreeNode[] nodes) { Nodes = nodes; }
+        public UltraTreeNode[] Nodes { get; }
+        public UltraTreeNode TreeNode { get { return Nodes != null && Nodes.Length > 0 ? Nodes[0] : null; } }
+        public bool DisplayPromptMsg { get; set; }
+    }
+    public delegate void AfterNodeSelectEventHandler(object sender, SelectEventArgs e);
+    public delegate void BeforeNodeSelectEventHandler(object sender, BeforeSelectEventArgs e);
+    public delegate void AfterNodeChangedEventHandler(object sender, NodeEventArgs e);
+    public delegate void BeforeNodeChangedEventHandler(object sender, CancelableNodeEventArgs e);
+    public delegate void BeforeNodesDeletedEventHandler(object sender, BeforeNodesDeletedEventArgs e);
+
+    /// <summary>Settings of the tree or of one node.</summary>
+    public class Override
+    {
+        public Appearance NodeAppearance { get; set; } = new Appearance();
+        public Appearance SelectedNodeAppearance { get; set; } = new Appearance();
+        public Appearance ActiveNodeAppearance { get; set; } = new Appearance();
+        public Appearance ExpandedNodeAppearance { get; set; } = new Appearance();
+        public Appearance HotTrackingNodeAppearance { get; set; } = new Appearance();
+        public int MaxLabelWidth { get; set; }
+        public DefaultableBoolean Multiline { get; set; }
+        public DefaultableBoolean AllowDelete { get; set; }
+        public DefaultableBoolean AllowAddNew { get; set; }
+        public DefaultableBoolean AllowUpdate { get; set; }
+        public DefaultableBoolean LabelEdit { get; set; }
+        public DefaultableBoolean HotTracking { get; set; }
+        public SelectType SelectionType { get; set; }
+        public ShowExpansionIndicator ShowExpansionIndicator { get; set; }
+        public NodeStyle NodeStyle { get; set; }
+        public SortType Sort { get; set; }
+        public int ItemHeight { get; set; }
+        public UIElementBorderStyle BorderStyleNode { get; set; }
+        public int NodeSpacingAfter { get; set; }
+        public int NodeSpacingBefore { get; set; }
+    }
+
+    /// <summary>Images shown before/after a node's text.</summary>
+    public class ImagesCollection : List<object>
+    {
+        internal event EventHandler Changed;
+        public new void Add(object image) { base.Add(image); Changed?.Invoke(this, EventArgs.Empty); }
+        public new void Clear() { base.Clear(); Changed?.Invoke(this, EventArgs.Empty); }
+    }
+
+    public class UltraTreeNodeCell { public object Value { get; set; } public string Text { get { return Convert.ToString(Value); } } }
+    public class UltraTreeNodeCellsCollection
+    {
+        readonly Dictionary<string, UltraTreeNodeCell> cells = new Dictionary<string, UltraTreeNodeCell>();
+        public UltraTreeNodeCell this[string key] { get { UltraTreeNodeCell c; if (!cells.TryGetValue(key, out c)) cells[key] = c = new UltraTreeNodeCell(); return c; } }
+        public UltraTreeNodeCell this[int index] { get { return this[index.ToString()]; } }
+    }
+
+    /// <summary>A tree node with a key, overrides, images and multi-selection.</summary>
+    public class UltraTreeNode : TreeNode
+    {
+        Override ovr;
+        readonly ImagesCollection left = new ImagesCollection(), right = new ImagesCollection();
+        public UltraTreeNode() { left.Changed += (s, e) => ApplyImage(); }
+        public UltraTreeNode(string key) : this() { Name = key; }
+        public UltraTreeNode(string key, string text) : this() { Name = key; Text = text; }
+        public string Key { get { return Name; } set { Name = value; } }
+        public object DataKey { get; set; }
+        public UltraTreeNodeCellsCollection Cells { get; } = new UltraTreeNodeCellsCollection();
+        public Override Override { get { if (ovr == null) { ovr = new Override(); ovr.NodeAppearance.Changed += (s, e) => ApplyAppearance(); } return ovr; } }
+        void ApplyAppearance()
+        {
+            var a = ovr.NodeAppearance;
+            if (!a.ForeColor.IsEmpty) ForeColor = a.ForeColor;
+            if (!a.BackColor.IsEmpty && !Selected) BackColor = a.BackColor;
+            if (a.FontData.Name != null || a.FontData.Bold != 0 || a.FontData.Italic != 0 || a.FontData.SizeInPoints > 0)
+            {
+                var baseFont = TreeView?.Font ?? System.Windows.Forms.Control.DefaultFont;
+                NodeFont = a.FontData.ToFont(baseFont);
+            }
+            ApplyImage();
+        }
+        void ApplyImage()
+        {
+            var tv = TreeView as UltraTree;
+            object img = left.Count > 0 ? left[0] : ovr?.NodeAppearance.Image;
+            if (img == null || tv == null) return;
+            var key = tv.ImageKeyFor(img);
+            if (key != null) { ImageKey = key; SelectedImageKey = key; }
+        }
+        internal void Attached() { if (ovr != null) ApplyAppearance(); else ApplyImage(); }
+        public ImagesCollection LeftImages { get { return left; } }
+        public ImagesCollection RightImages { get { return right; } }
+        public new TreeNodesCollection Nodes { get { return new TreeNodesCollection(base.Nodes, this); } }
+        public new UltraTreeNode Parent { get { return base.Parent as UltraTreeNode; } }
+        public TreeNodesCollection ParentNodesCollection { get { return base.Parent != null ? ((UltraTreeNode)base.Parent).Nodes : (TreeView as UltraTree)?.Nodes; } }
+        public UltraTree Control { get { return TreeView as UltraTree; } }
+        public bool Expanded { get { return IsExpanded; } set { if (value) Expand(); else Collapse(); } }
+        public bool Visible { get; set; } = true;
+        public bool Enabled { get; set; } = true;
+        public bool HasNodes { get { return base.Nodes.Count > 0; } }
+        public new bool IsSelected { get { return Selected; } }
+        /// <summary>Whether the node is in its tree's SelectedNodes.</summary>
+        public bool Selected
+        {
+            get { var t = TreeView as UltraTree; return t != null && t.SelectedNodes.Contains(this); }
+            set { var t = TreeView as UltraTree; if (t == null) return; if (value) t.SelectNode(this, true); else t.UnselectNode(this); }
+        }
+        public new Rectangle Bounds { get { return base.Bounds; } }
+        public void BringIntoView() { EnsureVisible(); }
+        public void BringIntoView(bool includeChildren) { EnsureVisible(); }
+        public new void BeginEdit() { base.BeginEdit(); }
+        public bool IsDescendantOf(UltraTreeNode node) { for (var p = Parent; p != null; p = p.Parent) if (p == node) return true; return false; }
+        public UltraTreeNode GetSibling(NodePosition pos)
+        {
+            switch (pos)
+            {
+                case NodePosition.Next: return NextNode as UltraTreeNode;
+                case NodePosition.Previous: return PrevNode as UltraTreeNode;
+                case NodePosition.First: return (base.Parent != null ? base.Parent.Nodes : base.TreeView?.Nodes)?.Cast<TreeNode>().FirstOrDefault() as UltraTreeNode;
+                default: return (base.Parent != null ? base.Parent.Nodes : base.TreeView?.Nodes)?.Cast<TreeNode>().LastOrDefault() as UltraTreeNode;
+            }
+        }
+        /// <summary>Moves this node next to another node.</summary>
+        public void Reposition(UltraTreeNode node, NodePosition pos)
+        {
+            var coll = node.base_ParentCollection;
+            if (coll == null || node == this) return;
+            bool sel = Selected;
+            Remove();
+            int i = node.Index;
+            switch (pos)
+            {
+                case NodePosition.Previous: coll.Insert(i, this); break;
+                case NodePosition.Next: coll.Insert(i + 1, this); break;
+                case NodePosition.First: coll.Insert(0, this); break;
+                default: coll.Add(this); break;
+            }
+            if (sel) Selected = true;
+        }
+        public void Reposition(TreeNodesCollection nodes) { Remove(); nodes.Add(this); }
+        internal TreeNodeCollection base_ParentCollection { get { return base.Parent != null ? base.Parent.Nodes : base.TreeView?.Nodes; } }
+    }
+
+    public class NodeEnumerator : IEnumerator
+    {
+        readonly IList<UltraTreeNode> list; int pos = -1;
+        internal NodeEnumerator(IList<UltraTreeNode> list) { this.list = list; }
+        public UltraTreeNode Current { get { return list[pos]; } }
+        object IEnumerator.Current { get { return Current; } }
+        public bool MoveNext() { return ++pos < list.Count; }
+        public void Reset() { pos = -1; }
+    }
+
+    /// <summary>The child nodes of a tree or node.</summary>
+    public class TreeNodesCollection : IEnumerable
+    {
+        readonly TreeNodeCollection inner;
+        readonly UltraTreeNode parent;
+        internal TreeNodesCollection(TreeNodeCollection inner, UltraTreeNode parent) { this.inner = inner; this.parent = parent; }
+        public int Count { get { return inner.Count; } }
+        public UltraTreeNode this[int index] { get { return (UltraTreeNode)inner[index]; } }
+        public UltraTreeNode this[string key] { get { return inner.Cast<TreeNode>().FirstOrDefault(n => n.Name == key) as UltraTreeNode; } }
+        public UltraTreeNode ParentNode { get { return parent; } }
+        public Override Override { get; } = new Override();
+        public UltraTreeNode Add(UltraTreeNode node) { inner.Add(node); node.Attached(); return node; }
+        public UltraTreeNode Add(string key) { return Add(new UltraTreeNode(key, key)); }
+        public UltraTreeNode Add(string key, string text) { return Add(new UltraTreeNode(key, text)); }
+        public UltraTreeNode Add() { return Add(new UltraTreeNode()); }
+        public void AddRange(UltraTreeNode[] nodes) { foreach (var n in nodes) Add(n); }
+        public UltraTreeNode Insert(int index, UltraTreeNode node) { inner.Insert(index, node); node.Attached(); return node; }
+        public UltraTreeNode Insert(int index, string key, string text) { return Insert(index, new UltraTreeNode(key, text)); }
+        public void Remove(UltraTreeNode node) { inner.Remove(node); }
+        public void RemoveAt(int index) { inner.RemoveAt(index); }
+        public void Clear() { inner.Clear(); }
+        public bool Exists(string key) { return inner.ContainsKey(key); }
+        public int IndexOf(UltraTreeNode node) { return inner.IndexOf(node); }
+        public NodeEnumerator GetEnumerator() { return new NodeEnumerator(inner.Cast<UltraTreeNode>().ToList()); }
+        IEnumerator IEnumerable.GetEnumerator() { return GetEnumerator(); }
+    }
+
+    /// <summary>The selected nodes of a tree (multi-select).</summary>
+    public class SelectedNodesCollection : IEnumerable
+    {
+        internal readonly List<UltraTreeNode> list = new List<UltraTreeNode>();
+        readonly UltraTree tree;
+        public SelectedNodesCollection() { }
+        internal SelectedNodesCollection(UltraTree tree) { this.tree = tree; }
+        public int Count { get { return list.Count; } }
+        public UltraTreeNode this[int index] { get { return list[index]; } }
+        public bool Contains(UltraTreeNode n) { return list.Contains(n); }
+        public void Add(UltraTreeNode n) { if (tree != null) tree.SelectNode(n, true); else if (!list.Contains(n)) list.Add(n); }
+        public void AddRange(UltraTreeNode[] nodes) { foreach (var n in nodes) Add(n); }
+        public void Remove(UltraTreeNode n) { if (tree != null) tree.UnselectNode(n); else list.Remove(n); }
+        public void Clear() { if (tree != null) tree.ClearSelection(); else list.Clear(); }
+        public void CopyTo(Array array, int index) { ((ICollection)list).CopyTo(array, index); }
+        public void SortByPosition() { list.Sort((a, b) => Position(a).CompareTo(Position(b))); }
+        static string Position(UltraTreeNode n) { var s = ""; for (TreeNode t = n; t != null; t = t.Parent) s = t.Index.ToString("D6") + "." + s; return s; }
+        public NodeEnumerator GetEnumerator() { return new NodeEnumerator(list.ToList()); }
+        IEnumerator IEnumerable.GetEnumerator() { return GetEnumerator(); }
+        public UltraTreeNode[] All { get { return list.ToArray(); } }
+    }
+
+    public class UltraTreeColumnSettings
+    {
+        public bool AutoFitColumns { get; set; }
+        public object RootColumnSet { get; set; }
+        public DefaultableBoolean ShowHeaders { get; set; }
+    }
+
+    /// <summary>Tree on WinForms' TreeView with keyed nodes and multi-selection.</summary>
+    public class UltraTree : TreeView, ISupportInitialize
+    {
+        readonly SelectedNodesCollection selected;
+        readonly Dictionary<object, string> imageKeys = new Dictionary<object, string>();
+        bool inSelect;
+        public UltraTree() { selected = new SelectedNodesCollection(this); HideSelection = false; FullRowSelect = false; }
+        public virtual void BeginInit() { }
+        public virtual void EndInit() { }
+        public new TreeNodesCollection Nodes { get { return new TreeNodesCollection(base.Nodes, null); } }
+        public SelectedNodesCollection SelectedNodes { get { return selected; } }
+        public Override Override { get; } = new Override();
+        public AppearancesCollection Appearances { get; } = new AppearancesCollection();
+        public Appearance Appearance { get; set; } = new Appearance();
+        public UltraTreeColumnSettings ColumnSettings { get; } = new UltraTreeColumnSettings();
+        public IUIElementDrawFilter DrawFilter { get; set; }
+        public ViewStyle ViewStyle { get; set; }
+        public bool UseAppStyling { get; set; }
+        public bool HideExpansionIndicators { get; set; }
+        public UltraTreeNode ActiveNode
+        {
+            get { return base.SelectedNode as UltraTreeNode; }
+            set { base.SelectedNode = value; }
+        }
+        public new UltraTreeNode TopNode { get { return base.TopNode as UltraTreeNode; } set { base.TopNode = value; } }
+        public UltraTreeNode GetNodeByKey(string key)
+        {
+            if (string.IsNullOrEmpty(key)) return null;
+            var found = base.Nodes.Find(key, true);
+            return found.Length > 0 ? found[0] as UltraTreeNode : null;
+        }
+        public UltraTreeNode GetNodeFromPoint(Point p) { return GetNodeAt(p) as UltraTreeNode; }
+        public UltraTreeNode GetNodeFromPoint(int x, int y) { return GetNodeAt(x, y) as UltraTreeNode; }
+        public void RefreshSort() { Sort(); }
+        public void PerformAction(UltraTreeAction action, bool shift, bool ctrl)
+        {
+            var n = ActiveNode;
+            switch (action)
+            {
+                case UltraTreeAction.ToggleExpansion: n?.Toggle(); break;
+                case UltraTreeAction.ExpandNode: n?.Expand(); break;
+                case UltraTreeAction.CollapseNode: n?.Collapse(); break;
+                case UltraTreeAction.SelectNode: if (n != null) SelectNode(n, !ctrl); break;
+            }
+        }
+        /// <summary>Key of the tree's image list holding this image (added on first use).</summary>
+        internal string ImageKeyFor(object img)
+        {
+            if (img is string s) return s;
+            if (img is int i) { if (ImageList != null && i >= 0 && i < ImageList.Images.Count) return ImageList.Images.Keys[i]; return null; }
+            var image = img as Image;
+            if (image == null) return null;
+            string key;
+            if (imageKeys.TryGetValue(image, out key)) return key;
+            if (ImageList == null) ImageList = new ImageList { ColorDepth = ColorDepth.Depth32Bit };
+            key = "img" + imageKeys.Count;
+            ImageList.Images.Add(key, image);
+            imageKeys[image] = key;
+            return key;
+        }
+
+        // ---- multi-selection ----
+        void Paint(UltraTreeNode n, bool on)
+        {
+            n.BackColor = on ? SystemColors.Highlight : Color.Empty;
+            n.ForeColor = on ? SystemColors.HighlightText : (n.Override.NodeAppearance.ForeColor.IsEmpty ? Color.Empty : n.Override.NodeAppearance.ForeColor);
+        }
+        internal void SelectNode(UltraTreeNode n, bool clearOthers)
+        {
+            if (n == null) return;
+            var newSel = new SelectedNodesCollection();
+            if (!clearOthers) newSel.list.AddRange(selected.list);
+            if (!newSel.list.Contains(n)) newSel.list.Add(n);
+            var b = new BeforeSelectEventArgs(newSel);
+            BeforeSelect?.Invoke(this, b);
+            if (b.Cancel) return;
+            if (clearOthers) foreach (var o in selected.list.ToList()) if (o != n) { selected.list.Remove(o); Paint(o, false); }
+            if (!selected.list.Contains(n)) { selected.list.Add(n); Paint(n, true); }
+            inSelect = true;
+            try { if (base.SelectedNode != n) base.SelectedNode = n; } finally { inSelect = false; }
+            AfterSelect?.Invoke(this, new SelectEventArgs(selected));
+        }
+        internal void UnselectNode(UltraTreeNode n)
+        {
+            if (!selected.list.Remove(n)) return;
+            Paint(n, false);
+            AfterSelect?.Invoke(this, new SelectEventArgs(selected));
+        }
+        internal void ClearSelection()
+        {
+            if (selected.list.Count == 0) return;
+            foreach (var o in selected.list) Paint(o, false);
+            selected.list.Clear();
+        }
+        protected override void OnBeforeSelect(TreeViewCancelEventArgs e)
+        {
+            base.OnBeforeSelect(e);
+            if (inSelect) return;
+            // the tree's own selection: a click with Ctrl adds the node to the selection
+            e.Cancel = true;
+            var n = e.Node as UltraTreeNode;
+            if (n == null) return;
+            bool ctrl = (ModifierKeys & Keys.Control) != 0 && Override.SelectionType == SelectType.Extended;
+            if (ctrl && selected.Contains(n)) UnselectNode(n); else SelectNode(n, !ctrl);
+        }
+        protected override void OnNodeMouseClick(TreeNodeMouseClickEventArgs e)
+        {
+            base.OnNodeMouseClick(e);
+            if (e.Button == MouseButtons.Left && e.Node == base.SelectedNode && e.Node is UltraTreeNode n && !selected.Contains(n)) SelectNode(n, (ModifierKeys & Keys.Control) == 0);
+        }
+        protected override void OnKeyDown(KeyEventArgs e)
+        {
+            base.OnKeyDown(e);
+            if (e.KeyCode == Keys.Delete && ActiveNode != null && Override.AllowDelete == DefaultableBoolean.True)
+            {
+                var a = new BeforeNodesDeletedEventArgs(selected.All.Length > 0 ? selected.All : new[] { ActiveNode });
+                BeforeDelete?.Invoke(this, a);
+                if (!a.Cancel) foreach (var n in a.Nodes) n.Remove();
+            }
+        }
+
+        // ---- events with the Infragistics argument types ----
+        public new event AfterNodeSelectEventHandler AfterSelect;
+        public new event BeforeNodeSelectEventHandler BeforeSelect;
+        public new event AfterNodeChangedEventHandler AfterExpand;
+        public new event AfterNodeChangedEventHandler AfterCollapse;
+        public new event AfterNodeChangedEventHandler AfterLabelEdit;
+        public new event BeforeNodeChangedEventHandler BeforeLabelEdit;
+        public new event BeforeNodeChangedEventHandler BeforeExpand;
+        public new event BeforeNodeChangedEventHandler BeforeCollapse;
+        public event BeforeNodesDeletedEventHandler BeforeDelete;
+        public event AfterNodeChangedEventHandler AfterActivate;
+        protected override void OnAfterSelect(TreeViewEventArgs e) { base.OnAfterSelect(e); if (e.Node is UltraTreeNode n) AfterActivate?.Invoke(this, new NodeEventArgs(n)); }
+        protected override void OnAfterExpand(TreeViewEventArgs e) { base.OnAfterExpand(e); if (e.Node is UltraTreeNode n) AfterExpand?.Invoke(this, new NodeEventArgs(n)); }
+        protected override void OnAfterCollapse(TreeViewEventArgs e) { base.OnAfterCollapse(e); if (e.Node is UltraTreeNode n) AfterCollapse?.Invoke(this, new NodeEventArgs(n)); }
+        protected override void OnBeforeExpand(TreeViewCancelEventArgs e) { base.OnBeforeExpand(e); if (e.Node is UltraTreeNode n) { var a = new CancelableNodeEventArgs(n); BeforeExpand?.Invoke(this, a); e.Cancel = a.Cancel; } }
+        protected override void OnBeforeCollapse(TreeViewCancelEventArgs e) { base.OnBeforeCollapse(e); if (e.Node is UltraTreeNode n) { var a = new CancelableNodeEventArgs(n); BeforeCollapse?.Invoke(this, a); e.Cancel = a.Cancel; } }
+        protected override void OnBeforeLabelEdit(NodeLabelEditEventArgs e) { base.OnBeforeLabelEdit(e); if (e.Node is UltraTreeNode n) { var a = new CancelableNodeEventArgs(n); BeforeLabelEdit?.Invoke(this, a); e.CancelEdit = a.Cancel; } }
+        protected override void OnAfterLabelEdit(NodeLabelEditEventArgs e)
+        {
+            base.OnAfterLabelEdit(e);
+            if (e.Node is UltraTreeNode n && !e.CancelEdit && e.Label != null) { n.Text = e.Label; AfterLabelEdit?.Invoke(this, new NodeEventArgs(n)); }
+        }
+    }
+}
