@@ -1,0 +1,674 @@
+// Stand-in for the third-party Infragistics WinForms library (Infragistics.Win.UltraWinGrid controls):
+// UltraGrid shows the rows of its DataSource in a hosted WinForms DataGridView and raises the
+// grid events from it; UltraCombo is a ComboBox over a DataSource; the Excel exporter writes the
+// visible columns and rows as a SpreadsheetML workbook.
+using System;
+using System.Collections;
+using System.Collections.Generic;
+using System.ComponentModel;
+using System.Data;
+using System.Drawing;
+using System.Linq;
+using System.Windows.Forms;
+using System.Xml.Linq;
+
+namespace Infragistics.Win.UltraWinGrid
+{
+    public class GridEventManager
+    {
+        public bool AllEventsEnabled { get; set; } = true;
+        public bool IsEnabled(GridEventIds id) { return AllEventsEnabled; }
+        public void SetEnabled(GridEventIds id, bool enabled) { }
+        public void SetEnabled(EventGroups group, bool enabled) { }
+    }
+    public enum GridEventIds { InitializeRow = 0, AfterCellUpdate, AfterSelectChange }
+    public enum EventGroups { AllEvents = 0, BeforeEvents, AfterEvents }
+
+    /// <summary>Base of the grid controls: data binding, layout, rows and selection over a DataGridView.</summary>
+    public abstract class UltraGridBase : UserControl, ISupportInitialize
+    {
+        readonly UltraGridLayout layout = new UltraGridLayout();
+        readonly Dictionary<object, UltraGridRow> cache = new Dictionary<object, UltraGridRow>();
+        object dataSource; string dataMember = "";
+        RowsCollection rows; IList list; IBindingList bindingList;
+        bool initializing, reloadPending, configuring; int updating, syncSuspended;
+        internal DataGridView View { get; private set; }
+
+        protected UltraGridBase()
+        {
+            layout.Grid = this;
+            View = new DataGridView
+            {
+                Dock = DockStyle.Fill, AutoGenerateColumns = false, AllowUserToAddRows = false, AllowUserToDeleteRows = false,
+                RowHeadersVisible = false, BackgroundColor = SystemColors.Window, BorderStyle = BorderStyle.FixedSingle,
+                SelectionMode = DataGridViewSelectionMode.FullRowSelect, MultiSelect = false, ReadOnly = false,
+                AllowUserToResizeRows = false, StandardTab = true
+            };
+            Controls.Add(View);
+            ActiveRowScrollRegion = new RowScrollRegion(this);
+            Selected = new Selected(this);
+        }
+        public virtual void BeginInit() { initializing = true; }
+        public virtual void EndInit() { initializing = false; if (dataSource != null) Bind(); else ConfigureView(); }
+
+        public UltraGridLayout DisplayLayout { get { return layout; } }
+        public Selected Selected { get; }
+        public RowScrollRegion ActiveRowScrollRegion { get; }
+        public GridEventManager EventManager { get; } = new GridEventManager();
+        public ImageList ImageList { get; set; }
+        public DefaultableBoolean UseFlatMode { get; set; }
+        public bool UseAppStyling { get; set; }
+        public IUIElementDrawFilter DrawFilter { get; set; }
+        public string Text2 { get { return Text; } }
+        public UIElement UIElement { get { return new GridUIElement(this); } }
+
+        /// <summary>The rows of band 0 of the bound data.</summary>
+        public RowsCollection Rows { get { return rows ?? (rows = new RowsCollection(this, layout.Bands[0], null, null)); } }
+
+        public object DataSource { get { return dataSource; } set { dataSource = value; if (!initializing) Bind(); } }
+        public string DataMember { get { return dataMember; } set { dataMember = value ?? ""; if (!initializing && dataSource != null) Bind(); } }
+        public void SetDataBinding(object source, string member) { dataSource = source; dataMember = member ?? ""; Bind(); }
+        public void SetDataBinding(object source, string member, bool hideNewColumns) { SetDataBinding(source, member); }
+        public void DataBind() { Bind(); }
+
+        public void BeginUpdate() { updating++; }
+        public void EndUpdate() { EndUpdate(true); }
+        public void EndUpdate(bool invalidate) { if (updating > 0) updating--; if (updating == 0 && reloadPending) Reload(true); View.Invalidate(); }
+        public bool IsUpdating { get { return updating > 0; } }
+        public void SuspendRowSynchronization() { syncSuspended++; }
+        public void ResumeRowSynchronization() { if (syncSuspended > 0) syncSuspended--; if (syncSuspended == 0 && reloadPending) Reload(true); }
+        public void UpdateData() { View.EndEdit(); if (View.DataSource != null && BindingContext != null) try { BindingContext[View.DataSource].EndCurrentEdit(); } catch { } }
+        public void Refresh2() { }
+
+        // ---- binding ----
+        void Bind()
+        {
+            if (bindingList != null) bindingList.ListChanged -= List_ListChanged;
+            list = dataSource == null ? null : ListBindingHelper.GetList(dataSource, dataMember) as IList;
+            bindingList = list as IBindingList;
+            if (bindingList != null) bindingList.ListChanged += List_ListChanged;
+            var band = ResolveBand();
+            band.Fields = dataSource == null ? null : ListBindingHelper.GetListItemProperties(dataSource, dataMember, null);
+            if (band.Fields != null)
+            {
+                int pos = band.Columns.Count == 0 ? 0 : band.Columns.list.Max(c => c.Header.VisiblePosition) + 1;
+                foreach (PropertyDescriptor pd in band.Fields)
+                {
+                    if (typeof(IList).IsAssignableFrom(pd.PropertyType) && pd.PropertyType != typeof(byte[])) continue;
+                    var c = band.Columns.Find(pd.Name);
+                    if (c == null)
+                    {
+                        c = band.Columns.Attach(new UltraGridColumn(pd.Name));
+                        c.Header.VisiblePosition = pos++;
+                        c.Hidden = layout.NewColumnLoadStyle == NewColumnLoadStyle.Hide;
+                    }
+                    c.IsUnbound = false;
+                    c.DataType = Nullable.GetUnderlyingType(pd.PropertyType) ?? pd.PropertyType;
+                }
+            }
+            cache.Clear();
+            BuildRows();
+            OnInitializeLayout(new InitializeLayoutEventArgs(layout));
+            ConfigureView();
+            foreach (var r in rows.Items) FireInitializeRow(r, false);
+            RefreshFilters();
+        }
+        UltraGridBand ResolveBand()
+        {
+            string name = null;
+            try { name = ListBindingHelper.GetListName(dataSource, null); } catch { }
+            if (!string.IsNullOrEmpty(dataMember)) name = dataMember;
+            if (dataSource is DataTable t) name = t.TableName;
+            if (dataSource is DataView v && v.Table != null) name = v.Table.TableName;
+            var b = (name == null ? null : layout.Bands[name]) ?? (layout.Bands.Count > 0 ? layout.Bands.list[0] : null);
+            if (b == null) b = layout.Bands.Add(new UltraGridBand(name ?? "Band 0", -1));
+            if (layout.Bands.list.IndexOf(b) != 0) { layout.Bands.list.Remove(b); layout.Bands.list.Insert(0, b); }
+            return b;
+        }
+        void BuildRows()
+        {
+            var band = layout.Bands[0];
+            var fresh = new RowsCollection(this, band, null, null);
+            if (list != null)
+                foreach (var o in list)
+                {
+                    var key = o is DataRowView drv ? (object)drv.Row : o;
+                    UltraGridRow r;
+                    if (key == null || !cache.TryGetValue(key, out r) || r.Band != band) { r = new UltraGridRow(this, band, o, null); if (key != null) cache[key] = r; }
+                    r.Owner = fresh;
+                    fresh.Items.Add(r);
+                }
+            rows = fresh;
+        }
+        void List_ListChanged(object sender, ListChangedEventArgs e)
+        {
+            if (e.ListChangedType == ListChangedType.PropertyDescriptorAdded || e.ListChangedType == ListChangedType.PropertyDescriptorDeleted || e.ListChangedType == ListChangedType.PropertyDescriptorChanged) return;
+            if (e.ListChangedType == ListChangedType.ItemChanged && e.NewIndex >= 0 && rows != null && e.NewIndex < rows.Count && !(updating > 0 || syncSuspended > 0))
+            {
+                var r = rows[e.NewIndex];
+                if (r.ListObject == list[e.NewIndex]) { FireInitializeRow(r, true); ApplyFilter(r); View.InvalidateRow(e.NewIndex); return; }
+            }
+            if (updating > 0 || syncSuspended > 0) { reloadPending = true; return; }
+            Reload(e.ListChangedType == ListChangedType.ItemAdded || e.ListChangedType == ListChangedType.Reset);
+        }
+        void Reload(bool fireNew)
+        {
+            reloadPending = false;
+            var known = new HashSet<UltraGridRow>(rows?.Items ?? new List<UltraGridRow>());
+            BuildRows();
+            foreach (var r in rows.Items) if (!known.Contains(r) || !fireNew) FireInitializeRow(r, known.Contains(r));
+            RefreshFilters();
+            View.Invalidate();
+        }
+        internal void FireInitializeRow(UltraGridRow r, bool reInit) { if (EventManager.AllEventsEnabled) OnInitializeRow(new InitializeRowEventArgs(r, reInit)); }
+
+        // ---- view configuration ----
+        /// <summary>Builds the DataGridView's columns from band 0's columns.</summary>
+        internal void ConfigureView()
+        {
+            if (initializing || configuring) return;
+            configuring = true;
+            try
+            {
+                var band = layout.Bands[0];
+                View.SuspendLayout();
+                if (View.DataSource != list) { View.DataSource = null; View.Columns.Clear(); }
+                var wanted = band.Columns.list.OrderBy(c => c.Header.VisiblePosition).ToList();
+                foreach (DataGridViewColumn dc in View.Columns.Cast<DataGridViewColumn>().ToList())
+                    if (!wanted.Any(c => c.Key == dc.Name)) View.Columns.Remove(dc);
+                foreach (var c in wanted)
+                {
+                    var dc = View.Columns[c.Key];
+                    if (dc == null)
+                    {
+                        dc = c.DataType == typeof(bool) && c.IsBound ? new DataGridViewCheckBoxColumn() : c.Style == ColumnStyle.Button ? (DataGridViewColumn)new DataGridViewButtonColumn() : new DataGridViewTextBoxColumn();
+                        dc.Name = c.Key;
+                        if (c.IsBound) dc.DataPropertyName = c.Key;
+                        View.Columns.Add(dc);
+                    }
+                    ApplyColumnTo(c, dc);
+                }
+                int i = 0;
+                foreach (var c in wanted) { var dc = View.Columns[c.Key]; if (dc != null) dc.DisplayIndex = Math.Min(i++, View.Columns.Count - 1); }
+                if (View.DataSource != list) View.DataSource = list;
+                ApplyOverride();
+                View.ResumeLayout();
+            }
+            finally { configuring = false; }
+            ApplyAllRowVisibility();
+        }
+        void ApplyColumnTo(UltraGridColumn c, DataGridViewColumn dc)
+        {
+            dc.HeaderText = c.Header.Caption ?? c.Key;
+            dc.Visible = !c.Hidden;
+            dc.ToolTipText = c.Header.ToolTipText;
+            if (c.Width > 0) dc.Width = c.Width;
+            if (c.MinWidth > 2) dc.MinimumWidth = c.MinWidth;
+            dc.ReadOnly = c.CellActivation != Activation.AllowEdit || !c.IsBound && c.Style == ColumnStyle.Button;
+            dc.DefaultCellStyle.Format = c.Format;
+            dc.SortMode = DataGridViewColumnSortMode.Automatic;
+            dc.AutoSizeMode = layout.AutoFitStyle == AutoFitStyle.ResizeAllColumns ? DataGridViewAutoSizeColumnMode.Fill : DataGridViewAutoSizeColumnMode.NotSet;
+            if (dc.AutoSizeMode == DataGridViewAutoSizeColumnMode.Fill && c.Width > 0) dc.FillWeight = c.Width;
+            if (c.HasCellAppearance()) c.CellAppearance.ApplyTo(dc.DefaultCellStyle);
+        }
+        internal void ApplyColumn(UltraGridColumn c)
+        {
+            if (initializing || configuring || c.Band != layout.Bands[0]) return;
+            var dc = View.Columns[c.Key];
+            if (dc == null) { ConfigureView(); return; }
+            ApplyColumnTo(c, dc);
+        }
+        internal void ApplyOverride()
+        {
+            var o = layout.Override;
+            var b = layout.Bands.Count > 0 ? layout.Bands[0].Override : null;
+            SelectType sel = b != null && b.SelectTypeRow != SelectType.Default ? b.SelectTypeRow : o.SelectTypeRow;
+            CellClickAction click = b != null && b.CellClickAction != CellClickAction.Default ? b.CellClickAction : o.CellClickAction;
+            View.MultiSelect = sel == SelectType.Extended || sel == SelectType.ExtendedAutoDrag || sel == SelectType.Default;
+            View.SelectionMode = click == CellClickAction.CellSelect || click == CellClickAction.Edit || click == CellClickAction.EditAndSelectText ? DataGridViewSelectionMode.RowHeaderSelect : DataGridViewSelectionMode.FullRowSelect;
+            var upd = b != null && b.AllowUpdate != DefaultableBoolean.Default ? b.AllowUpdate : o.AllowUpdate;
+            View.ReadOnly = upd == DefaultableBoolean.False;
+            var del = b != null && b.AllowDelete != DefaultableBoolean.Default ? b.AllowDelete : o.AllowDelete;
+            View.AllowUserToDeleteRows = del == DefaultableBoolean.True;
+            View.RowHeadersVisible = o.RowSelectors == DefaultableBoolean.True;
+            View.EditMode = click == CellClickAction.Edit || click == CellClickAction.EditAndSelectText ? DataGridViewEditMode.EditOnEnter : DataGridViewEditMode.EditOnKeystrokeOrF2;
+        }
+
+        // ---- rows, filters, appearance ----
+        internal UltraGridRow RowForViewIndex(int i) { return rows != null && i >= 0 && i < rows.Count ? rows[i] : null; }
+        internal int ViewIndexOf(UltraGridRow r) { return rows == null || r == null ? -1 : rows.IndexOf(r); }
+        internal UltraGridColumn ColumnFor(DataGridViewColumn dc) { return dc == null ? null : layout.Bands[0].Columns.Find(dc.Name); }
+        internal UltraGridCell CellFor(DataGridViewCell dc)
+        {
+            if (dc == null) return null;
+            var r = RowForViewIndex(dc.RowIndex); var c = ColumnFor(dc.OwningColumn);
+            return r == null || c == null ? null : r.Cells[c];
+        }
+        internal void RefreshRowView(UltraGridRow r) { var i = ViewIndexOf(r); if (i >= 0 && i < View.RowCount) View.InvalidateRow(i); }
+        internal void ApplyRowAppearance(UltraGridRow r) { RefreshRowView(r); }
+        internal void ApplyCellAppearance(UltraGridCell c) { RefreshRowView(c.Row); }
+        internal void ApplyRowVisibility(UltraGridRow r)
+        {
+            var i = ViewIndexOf(r);
+            if (i < 0 || i >= View.RowCount) return;
+            try { View.Rows[i].Visible = !r.HiddenResolved; }
+            catch (InvalidOperationException)
+            {
+                try { View.CurrentCell = null; View.Rows[i].Visible = !r.HiddenResolved; } catch { }
+            }
+        }
+        void ApplyAllRowVisibility() { if (rows != null) foreach (var r in rows.Items) if (r.HiddenResolved || (ViewIndexOf(r) < View.RowCount && !View.Rows[ViewIndexOf(r)].Visible)) ApplyRowVisibility(r); }
+        void ApplyFilter(UltraGridRow r)
+        {
+            bool outFlag = !r.Band.ColumnFilters.Passes(r);
+            var e = new FilterRowEventArgs(r, outFlag);
+            OnFilterRow(e);
+            if (r.IsFilteredOut != e.RowFilteredOut) { r.IsFilteredOut = e.RowFilteredOut; ApplyRowVisibility(r); }
+        }
+        internal void RefreshFilters() { if (rows == null) return; foreach (var r in rows.Items) ApplyFilter(r); }
+        internal void ApplySort(UltraGridBand band)
+        {
+            if (band != layout.Bands[0] || View.DataSource == null) return;
+            if (list is DataView dv)
+            {
+                dv.Sort = string.Join(", ", band.SortedColumns.list.Where(k => band.HasField(k.Key.Key)).Select(k => "[" + k.Key.Key + "]" + (k.Value ? " DESC" : "")));
+                return;
+            }
+            var first = band.SortedColumns.list.FirstOrDefault();
+            if (first.Key != null && View.Columns[first.Key.Key] != null) try { View.Sort(View.Columns[first.Key.Key], first.Value ? ListSortDirection.Descending : ListSortDirection.Ascending); } catch { }
+        }
+
+        // ---- selection and activation ----
+        internal List<UltraGridRow> SelectedRowList()
+        {
+            var l = new List<UltraGridRow>();
+            foreach (DataGridViewRow dr in View.SelectedRows) { var r = RowForViewIndex(dr.Index); if (r != null) l.Add(r); }
+            if (l.Count == 0 && View.SelectionMode != DataGridViewSelectionMode.FullRowSelect)
+                foreach (DataGridViewCell c in View.SelectedCells) { var r = RowForViewIndex(c.RowIndex); if (r != null && !l.Contains(r) && View.Rows[c.RowIndex].Selected) l.Add(r); }
+            l.Sort((a, b) => a.Index.CompareTo(b.Index));
+            return l;
+        }
+        internal bool IsRowSelected(UltraGridRow r) { var i = ViewIndexOf(r); return i >= 0 && i < View.RowCount && View.Rows[i].Selected; }
+        internal void SelectRow(UltraGridRow r, bool on) { var i = ViewIndexOf(r); if (i >= 0 && i < View.RowCount) View.Rows[i].Selected = on; }
+        internal void ClearSelectedRows() { View.ClearSelection(); }
+        internal bool ActivateRow(UltraGridRow r)
+        {
+            var i = ViewIndexOf(r);
+            if (i < 0 || i >= View.RowCount || !View.Rows[i].Visible) return false;
+            var col = View.CurrentCell != null && View.CurrentCell.Visible ? View.CurrentCell.ColumnIndex : View.Columns.Cast<DataGridViewColumn>().Where(c => c.Visible).Select(c => c.Index).DefaultIfEmpty(-1).First();
+            if (col < 0) return false;
+            try { View.CurrentCell = View[col, i]; return true; } catch { return false; }
+        }
+        internal bool ActivateCell(UltraGridCell c)
+        {
+            var i = ViewIndexOf(c.Row); var dc = View.Columns[c.Column.Key];
+            if (i < 0 || dc == null || !dc.Visible) return false;
+            try { View.CurrentCell = View[dc.Index, i]; return true; } catch { return false; }
+        }
+        public UltraGridRow ActiveRow
+        {
+            get { return View.CurrentRow == null ? null : RowForViewIndex(View.CurrentRow.Index); }
+            set { if (value == null) { try { View.CurrentCell = null; } catch { } } else ActivateRow(value); }
+        }
+        public UltraGridCell ActiveCell
+        {
+            get { return CellFor(View.CurrentCell); }
+            set { if (value == null) { try { View.CurrentCell = null; } catch { } } else ActivateCell(value); }
+        }
+        public UltraGridState CurrentState
+        {
+            get
+            {
+                var s = UltraGridState.None;
+                if (View.CurrentRow != null) s |= UltraGridState.Row;
+                if (View.CurrentCell != null) s |= UltraGridState.Cell;
+                if (View.IsCurrentCellInEditMode) s |= UltraGridState.InEdit;
+                if (View.CurrentRow != null && View.CurrentRow.Index == 0) s |= UltraGridState.RowFirst;
+                if (View.CurrentRow != null && View.CurrentRow.Index == View.RowCount - 1) s |= UltraGridState.RowLast;
+                return s;
+            }
+        }
+        /// <summary>Does a keyboard-style action on the grid.</summary>
+        public bool PerformAction(UltraGridAction action) { return PerformAction(action, false, false); }
+        public bool PerformAction(UltraGridAction action, bool shift, bool control)
+        {
+            var cur = View.CurrentCell;
+            switch (action)
+            {
+                case UltraGridAction.ExitEditMode: return View.EndEdit();
+                case UltraGridAction.EnterEditMode: case UltraGridAction.EnterEditModeAndDropdown: return View.BeginEdit(true);
+                case UltraGridAction.AcceptValue: case UltraGridAction.CommitRow: UpdateData(); return true;
+                case UltraGridAction.UndoCell: return View.CancelEdit();
+                case UltraGridAction.BelowCell: case UltraGridAction.NextRow: return Move(cur, 1, 0);
+                case UltraGridAction.AboveCell: case UltraGridAction.PrevRow: return Move(cur, -1, 0);
+                case UltraGridAction.NextCell: case UltraGridAction.NextCellByTab: return Move(cur, 0, 1);
+                case UltraGridAction.PrevCell: case UltraGridAction.PrevCellByTab: return Move(cur, 0, -1);
+                case UltraGridAction.FirstRowInGrid: return rows != null && rows.Count > 0 && ActivateRow(rows[0]);
+                case UltraGridAction.LastRowInGrid: return rows != null && rows.Count > 0 && ActivateRow(rows[rows.Count - 1]);
+                case UltraGridAction.DeleteRows: foreach (var r in SelectedRowList()) r.Delete(false); return true;
+                case UltraGridAction.ToggleCheckbox:
+                    var c = ActiveCell; if (c != null && c.Value is bool b) c.Value = !b; return true;
+                default: return false;
+            }
+        }
+        bool Move(DataGridViewCell cur, int dRow, int dCol)
+        {
+            if (cur == null) return false;
+            int r = cur.RowIndex + dRow, c = cur.ColumnIndex;
+            if (dCol != 0)
+            {
+                var cols = View.Columns.Cast<DataGridViewColumn>().Where(x => x.Visible).OrderBy(x => x.DisplayIndex).ToList();
+                int at = cols.FindIndex(x => x.Index == c) + dCol;
+                if (at < 0 || at >= cols.Count) return false;
+                c = cols[at].Index;
+            }
+            while (r >= 0 && r < View.RowCount && !View.Rows[r].Visible) r += dRow == 0 ? 1 : dRow;
+            if (r < 0 || r >= View.RowCount) return false;
+            try { View.CurrentCell = View[c, r]; return true; } catch { return false; }
+        }
+
+        // ---- events ----
+        public event InitializeRowEventHandler InitializeRow;
+        public event InitializeLayoutEventHandler InitializeLayout;
+        public event FilterRowEventHandler FilterRow;
+        public event ErrorEventHandler Error;
+        protected virtual void OnInitializeRow(InitializeRowEventArgs e) { InitializeRow?.Invoke(this, e); }
+        protected virtual void OnInitializeLayout(InitializeLayoutEventArgs e) { InitializeLayout?.Invoke(this, e); }
+        protected virtual void OnFilterRow(FilterRowEventArgs e) { FilterRow?.Invoke(this, e); }
+        protected virtual void OnError(ErrorEventArgs e)
+        {
+            if (Error != null) Error(this, e);
+            else if (!e.Cancel) MessageBox.Show(FindForm(), e.ErrorText, "Data Error", MessageBoxButtons.OK, MessageBoxIcon.Error);
+        }
+        internal void RaiseError(string text, Exception ex) { OnError(new ErrorEventArgs(text, ex)); }
+        internal virtual void RaiseBeforeRowsDeleted(BeforeRowsDeletedEventArgs e) { }
+        internal virtual void RaiseAfterRowsDeleted() { }
+    }
+
+    /// <summary>The grid: shows the rows of its DataSource and raises the grid events.</summary>
+    public class UltraGrid : UltraGridBase
+    {
+        Point dragStart; bool dragArmed;
+        public UltraGrid()
+        {
+            var v = View;
+            v.KeyDown += (s, e) => OnKeyDown(e);
+            v.KeyPress += (s, e) => OnKeyPress(e);
+            v.KeyUp += (s, e) => OnKeyUp(e);
+            v.MouseDown += (s, e) => { dragStart = e.Location; dragArmed = e.Button == MouseButtons.Left && v.HitTest(e.X, e.Y).RowIndex >= 0; OnMouseDown(e); };
+            v.MouseUp += (s, e) => { dragArmed = false; OnMouseUp(e); };
+            v.MouseMove += (s, e) =>
+            {
+                OnMouseMove(e);
+                if (dragArmed && (Math.Abs(e.X - dragStart.X) > SystemInformation.DragSize.Width || Math.Abs(e.Y - dragStart.Y) > SystemInformation.DragSize.Height))
+                { dragArmed = false; var a = new CancelEventArgs(); SelectionDrag?.Invoke(this, a); }
+            };
+            v.Click += (s, e) => OnClick(e);
+            v.DoubleClick += (s, e) => OnDoubleClick(e);
+            v.DragOver += (s, e) => OnDragOver(e);
+            v.DragDrop += (s, e) => OnDragDrop(e);
+            v.DragEnter += (s, e) => OnDragEnter(e);
+            v.AllowDrop = false;
+            v.CellClick += (s, e) => { var c = e.RowIndex >= 0 && e.ColumnIndex >= 0 ? CellFor(v[e.ColumnIndex, e.RowIndex]) : null; if (c != null) ClickCell?.Invoke(this, new ClickCellEventArgs(c)); };
+            v.CellContentClick += (s, e) => { if (e.RowIndex >= 0 && e.ColumnIndex >= 0 && v.Columns[e.ColumnIndex] is DataGridViewButtonColumn) { var c = CellFor(v[e.ColumnIndex, e.RowIndex]); if (c != null) ClickCellButton?.Invoke(this, new CellEventArgs(c)); } };
+            v.CellDoubleClick += (s, e) =>
+            {
+                if (e.RowIndex < 0) return;
+                var r = RowForViewIndex(e.RowIndex);
+                if (e.ColumnIndex >= 0) { var c = CellFor(v[e.ColumnIndex, e.RowIndex]); if (c != null) DoubleClickCell?.Invoke(this, new DoubleClickCellEventArgs(c)); }
+                if (r != null) DoubleClickRow?.Invoke(this, new DoubleClickRowEventArgs(r, e.ColumnIndex >= 0 ? RowArea.Cell : RowArea.RowSelector));
+            };
+            v.SelectionChanged += (s, e) => AfterSelectChange?.Invoke(this, new AfterSelectChangeEventArgs(typeof(UltraGridRow)));
+            UltraGridRow lastActive = null; UltraGridCell lastCell = null;
+            v.CurrentCellChanged += (s, e) =>
+            {
+                var r = ActiveRow; var c = ActiveCell;
+                if (r != lastActive) { lastActive = r; if (r != null) AfterRowActivate?.Invoke(this, EventArgs.Empty); }
+                if (c != lastCell) { lastCell = c; if (c != null) AfterCellActivate?.Invoke(this, EventArgs.Empty); }
+            };
+            v.CellBeginEdit += (s, e) =>
+            {
+                var c = CellFor(v[e.ColumnIndex, e.RowIndex]);
+                if (c != null && (c.Activation == Activation.NoEdit || c.Activation == Activation.Disabled || c.Row.Activation == Activation.NoEdit || c.Row.Activation == Activation.Disabled)) { e.Cancel = true; return; }
+                var a = new CancelEventArgs(); BeforeEnterEditMode?.Invoke(this, a); e.Cancel = a.Cancel;
+                if (!a.Cancel) AfterEnterEditMode?.Invoke(this, EventArgs.Empty);
+            };
+            v.CellValidating += (s, e) =>
+            {
+                if (!v.IsCurrentCellInEditMode) return;
+                var a = new BeforeExitEditModeEventArgs(false, false); BeforeExitEditMode?.Invoke(this, a);
+                if (a.Cancel) { e.Cancel = true; return; }
+                var c = CellFor(v[e.ColumnIndex, e.RowIndex]);
+                if (c != null && !Equals(Convert.ToString(e.FormattedValue), c.Text))
+                { var b = new BeforeCellUpdateEventArgs(c, e.FormattedValue); BeforeCellUpdate?.Invoke(this, b); if (b.Cancel) { v.CancelEdit(); } }
+            };
+            v.CellEndEdit += (s, e) => AfterExitEditMode?.Invoke(this, EventArgs.Empty);
+            v.CellValueChanged += (s, e) => { if (e.RowIndex >= 0 && e.ColumnIndex >= 0) { var c = CellFor(v[e.ColumnIndex, e.RowIndex]); if (c != null) AfterCellUpdate?.Invoke(this, new CellEventArgs(c)); } };
+            v.CurrentCellDirtyStateChanged += (s, e) => { if (v.IsCurrentCellDirty) { var c = ActiveCell; if (c != null) CellChange?.Invoke(this, new CellEventArgs(c)); if (v.CurrentCell is DataGridViewCheckBoxCell) v.CommitEdit(DataGridViewDataErrorContexts.Commit); } };
+            v.RowValidated += (s, e) => { var r = RowForViewIndex(e.RowIndex); if (r != null && r.DataChanged) AfterRowUpdate?.Invoke(this, new RowEventArgs(r)); };
+            v.UserDeletingRow += (s, e) =>
+            {
+                var sel = SelectedRowList().ToArray();
+                var a = new BeforeRowsDeletedEventArgs(sel.Length > 0 ? sel : new[] { RowForViewIndex(e.Row.Index) }, true);
+                BeforeRowsDeleted?.Invoke(this, a);
+                e.Cancel = a.Cancel || (a.DisplayPromptMsg && MessageBox.Show(FindForm(), "You have selected " + a.Rows.Length + " row(s) for deletion.\nChoose Yes to delete the rows or No to exit.", "Delete Rows", MessageBoxButtons.YesNo, MessageBoxIcon.Question) != DialogResult.Yes);
+            };
+            v.UserDeletedRow += (s, e) => AfterRowsDeleted?.Invoke(this, EventArgs.Empty);
+            v.UserAddedRow += (s, e) => { var r = RowForViewIndex(e.Row.Index); if (r != null) AfterRowInsert?.Invoke(this, new RowEventArgs(r)); };
+            v.DataError += (s, e) =>
+            {
+                var a = new CellDataErrorEventArgs(false); CellDataError?.Invoke(this, a);
+                e.ThrowException = false;
+                if (a.RaiseErrorEvent) RaiseError(e.Exception?.Message ?? "Data error", e.Exception);
+                if (a.RestoreOriginalValue) e.Cancel = false;
+            };
+            v.Scroll += (s, e) => { if (e.ScrollOrientation == ScrollOrientation.VerticalScroll) AfterRowRegionScroll?.Invoke(this, new RowScrollRegionEventArgs(ActiveRowScrollRegion)); };
+            v.EditingControlShowing += (s, e) => { if (e.Control is ComboBox) CellListSelect?.Invoke(this, new CellEventArgs(ActiveCell)); };
+            v.CellFormatting += View_CellFormatting;
+        }
+
+        void View_CellFormatting(object sender, DataGridViewCellFormattingEventArgs e)
+        {
+            var r = RowForViewIndex(e.RowIndex);
+            if (r == null || e.ColumnIndex < 0) return;
+            var col = ColumnFor(View.Columns[e.ColumnIndex]);
+            if (col == null) return;
+            if (col.IsUnbound) { e.Value = r.GetCellValue(col); e.FormattingApplied = false; }
+            var vl = col.ValueList as IValueList;
+            if (vl != null) { int i = -1; var t = vl.GetText(e.Value, ref i); if (t != null) { e.Value = t; e.FormattingApplied = true; } }
+            if (r.HasAppearance) ApplyStyle(r.Appearance, e.CellStyle);
+            var cell = r.Cells[col];
+            if (cell.HasAppearance) ApplyStyle(cell.Appearance, e.CellStyle);
+            if (cell.ToolTipText != null) View[e.ColumnIndex, e.RowIndex].ToolTipText = cell.ToolTipText;
+        }
+        static void ApplyStyle(Appearance a, DataGridViewCellStyle s)
+        {
+            a.ApplyTo(s);
+            if (a.FontData.Name != null || a.FontData.Bold != DefaultableBoolean.Default || a.FontData.Italic != DefaultableBoolean.Default || a.FontData.SizeInPoints > 0)
+                s.Font = a.FontData.ToFont(s.Font ?? DefaultFont);
+        }
+
+        internal override void RaiseBeforeRowsDeleted(BeforeRowsDeletedEventArgs e) { BeforeRowsDeleted?.Invoke(this, e); }
+        internal override void RaiseAfterRowsDeleted() { AfterRowsDeleted?.Invoke(this, EventArgs.Empty); }
+
+        public event CellEventHandler AfterCellUpdate;
+        public event CellEventHandler CellChange;
+        public event CellEventHandler ClickCellButton;
+        public event CellEventHandler AfterCellListCloseUp;
+        public event CellEventHandler CellListSelect;
+        public event ClickCellEventHandler ClickCell;
+        public event DoubleClickCellEventHandler DoubleClickCell;
+        public event DoubleClickRowEventHandler DoubleClickRow;
+        public event AfterSelectChangeEventHandler AfterSelectChange;
+        public event BeforeSelectChangeEventHandler BeforeSelectChange;
+        public event RowEventHandler AfterRowInsert;
+        public event RowEventHandler AfterRowUpdate;
+        public event CancelableRowEventHandler BeforeRowUpdate;
+        public event EventHandler AfterRowsDeleted;
+        public event EventHandler AfterRowActivate;
+        public event EventHandler AfterCellActivate;
+        public event EventHandler AfterEnterEditMode;
+        public event EventHandler AfterExitEditMode;
+        public event CancelEventHandler BeforeEnterEditMode;
+        public event CancelEventHandler SelectionDrag;
+        public event BeforeExitEditModeEventHandler BeforeExitEditMode;
+        public event BeforeCellUpdateEventHandler BeforeCellUpdate;
+        public event BeforeRowsDeletedEventHandler BeforeRowsDeleted;
+        public event BeforeRowEditTemplateDisplayedEventHandler BeforeRowEditTemplateDisplayed;
+        public event CellDataErrorEventHandler CellDataError;
+        public event RowScrollRegionEventHandler AfterRowRegionScroll;
+        public event InitializePrintEventHandler InitializePrint;
+        public event InitializePrintPreviewEventHandler InitializePrintPreview;
+        public event BeforeColRegionSizeEventHandler BeforeColRegionSize;
+        public event BeforeColRegionRemovedEventHandler BeforeColRegionRemoved;
+
+        public GridKeyActionMappings KeyActionMappings { get; } = new GridKeyActionMappings();
+
+        /// <summary>Lets the user show or hide the columns of band 0.</summary>
+        public void ShowColumnChooser() { ShowColumnChooser(null, false); }
+        public void ShowColumnChooser(string caption) { ShowColumnChooser(caption, false); }
+        public void ShowColumnChooser(string caption, bool modal)
+        {
+            using (var f = new Form { Text = caption ?? "Column Chooser", Size = new Size(260, 360), StartPosition = FormStartPosition.CenterParent, FormBorderStyle = FormBorderStyle.SizableToolWindow })
+            {
+                var list = new CheckedListBox { Dock = DockStyle.Fill, CheckOnClick = true };
+                var cols = DisplayLayout.Bands[0].Columns.list.Where(c => c.ExcludeFromColumnChooser != ExcludeFromColumnChooser.True).ToList();
+                foreach (var c in cols) list.Items.Add(c.Header.Caption ?? c.Key, !c.Hidden);
+                list.ItemCheck += (s, e) => cols[e.Index].Hidden = e.NewValue != CheckState.Checked;
+                f.Controls.Add(list);
+                f.ShowDialog(FindForm());
+            }
+        }
+        System.Drawing.Printing.PrintDocument MakePrintDocument()
+        {
+            var doc = new System.Drawing.Printing.PrintDocument();
+            var a = new CancelablePrintEventArgs { PrintDocument = doc, PrintLayout = DisplayLayout };
+            InitializePrint?.Invoke(this, a);
+            if (a.Cancel) return null;
+            doc.PrintPage += (s, e) =>
+            {
+                using (var bmp = new Bitmap(Math.Max(1, View.Width), Math.Max(1, View.Height)))
+                {
+                    View.DrawToBitmap(bmp, new Rectangle(Point.Empty, bmp.Size));
+                    e.Graphics.DrawImage(bmp, e.MarginBounds.Location);
+                }
+            };
+            return doc;
+        }
+        public void Print() { var d = MakePrintDocument(); d?.Print(); }
+        public void PrintPreview()
+        {
+            var d = MakePrintDocument();
+            if (d == null) return;
+            var a = new CancelablePrintPreviewEventArgs { PrintDocument = d, PrintLayout = DisplayLayout };
+            InitializePrintPreview?.Invoke(this, a);
+            if (a.Cancel) return;
+            using (var dlg = new PrintPreviewDialog { Document = d }) dlg.ShowDialog(FindForm());
+        }
+    }
+
+    public class UltraDropDown : UltraGridBase
+    {
+        public string ValueMember { get; set; }
+        public string DisplayMember { get; set; }
+    }
+
+    public class CheckedListSettings
+    {
+        public string CheckStateMember { get; set; }
+        public object EditorValueSource { get; set; }
+        public string ListSeparator { get; set; }
+        public object ItemCheckArea { get; set; }
+    }
+
+    /// <summary>Combo over a DataSource: shows DisplayMember, holds ValueMember as Value.</summary>
+    public class UltraCombo : UserControl, ISupportInitialize
+    {
+        readonly ComboBox combo = new ComboBox { Dock = DockStyle.Fill, DropDownStyle = ComboBoxStyle.DropDown };
+        object dataSource; string displayMember, valueMember; bool initializing;
+        public UltraCombo()
+        {
+            Controls.Add(combo);
+            Height = combo.PreferredHeight;
+            combo.SelectedIndexChanged += (s, e) => OnValueChanged(EventArgs.Empty);
+            combo.TextChanged += (s, e) => OnTextChanged(e);
+            combo.KeyDown += (s, e) => OnKeyDown(e);
+            combo.KeyPress += (s, e) => OnKeyPress(e);
+        }
+        public virtual void BeginInit() { initializing = true; }
+        public virtual void EndInit() { initializing = false; Bind(); }
+        void Bind()
+        {
+            if (initializing) return;
+            try
+            {
+                combo.DataSource = null;
+                if (dataSource == null) return;
+                combo.DisplayMember = displayMember ?? "";
+                combo.ValueMember = valueMember ?? "";
+                combo.DataSource = ListBindingHelper.GetList(dataSource, DataMember ?? "");
+                combo.SelectedIndex = -1;
+            }
+            catch (ArgumentException) { }
+        }
+        public UltraGridLayout DisplayLayout { get; } = new UltraGridLayout();
+        public object DataSource { get { return dataSource; } set { dataSource = value; Bind(); } }
+        public string DataMember { get; set; }
+        public string DisplayMember { get { return displayMember; } set { displayMember = value; Bind(); } }
+        public string ValueMember { get { return valueMember; } set { valueMember = value; Bind(); } }
+        public object Value
+        {
+            get { return combo.SelectedIndex >= 0 ? (string.IsNullOrEmpty(valueMember) ? combo.SelectedItem : combo.SelectedValue) : (string.IsNullOrEmpty(combo.Text) ? null : combo.Text); }
+            set { if (value == null || value is DBNull) combo.SelectedIndex = -1; else if (!string.IsNullOrEmpty(valueMember)) combo.SelectedValue = value; else combo.Text = Convert.ToString(value); }
+        }
+        public override string Text { get { return combo.Text; } set { combo.Text = value ?? ""; } }
+        UltraComboStyle style;
+        public UltraComboStyle DropDownStyle { get { return style; } set { style = value; combo.DropDownStyle = value == UltraComboStyle.DropDownList ? ComboBoxStyle.DropDownList : ComboBoxStyle.DropDown; } }
+        public int DropDownWidth { get { return combo.DropDownWidth; } set { if (value > 0) combo.DropDownWidth = value; } }
+        public Size PreferredDropDownSize { get; set; }
+        public CheckedListSettings CheckedListSettings { get; } = new CheckedListSettings();
+        public DefaultableBoolean UseFlatMode { get; set; }
+        public bool UseAppStyling { get; set; }
+        public Infragistics.Win.AutoCompleteMode AutoCompleteMode { get; set; }
+        public object SelectedRow { get { return combo.SelectedItem; } }
+        public bool ReadOnly { get { return !combo.Enabled; } set { combo.Enabled = !value; } }
+        public event EventHandler ValueChanged;
+        protected virtual void OnValueChanged(EventArgs e) { ValueChanged?.Invoke(this, e); }
+    }
+}
+
+namespace Infragistics.Win.UltraWinGrid.ExcelExport
+{
+    public enum FileLimitBehaviour { ThrowException = 0, TruncateData }
+
+    /// <summary>Writes a grid's visible columns and rows to a SpreadsheetML (Excel XML) workbook.</summary>
+    public class UltraGridExcelExporter : Component
+    {
+        public UltraGridExcelExporter() { }
+        public UltraGridExcelExporter(IContainer container) { container?.Add(this); }
+        public FileLimitBehaviour FileLimitBehaviour { get; set; }
+        public void Export(UltraGrid grid, string fileName)
+        {
+            var band = grid.DisplayLayout.Bands[0];
+            var cols = band.Columns.list.Where(c => !c.Hidden).OrderBy(c => c.Header.VisiblePosition).ToList();
+            XNamespace ss = "urn:schemas-microsoft-com:office:spreadsheet";
+            var table = new XElement(ss + "Table",
+                new XElement(ss + "Row", cols.Select(c => Cell(ss, c.Header.Caption ?? c.Key))));
+            foreach (UltraGridRow r in grid.Rows)
+            {
+                if (r.HiddenResolved) continue;
+                table.Add(new XElement(ss + "Row", cols.Select(c => Cell(ss, r.Cells[c].Value, r.Cells[c].Text))));
+            }
+            var doc = new XDocument(new XProcessingInstruction("mso-application", "progid=\"Excel.Sheet\""),
+                new XElement(ss + "Workbook", new XAttribute(XNamespace.Xmlns + "ss", ss.NamespaceName),
+                    new XElement(ss + "Worksheet", new XAttribute(ss + "Name", "Sheet1"), table)));
+            doc.Save(fileName);
+        }
+        static XElement Cell(XNamespace ss, object value, string text = null)
+        {
+            bool num = value is int || value is long || value is short || value is decimal || value is double || value is float;
+            return new XElement(ss + "Cell", new XElement(ss + "Data", new XAttribute(ss + "Type", num ? "Number" : "String"),
+                num ? Convert.ToString(value, System.Globalization.CultureInfo.InvariantCulture) : (text ?? Convert.ToString(value))));
+        }
+    }
+}
