@@ -214,6 +214,8 @@ namespace Infragistics.Win.UltraWinEditors
         public void EndUpdate() { if (updating > 0) updating--; ResumeLayout(); }
         public void EndUpdate(bool invalidate) { EndUpdate(); }
         protected bool IsUpdating { get { return updating > 0; } }
+        /// <summary>Moves the focus to the next (or previous) control in tab order.</summary>
+        protected void SetFocusToNextControl(bool forward) { var f = FindForm(); f?.SelectNextControl(this, forward, true, true, true); }
         protected override void OnGotFocus(EventArgs e) { base.OnGotFocus(e); Editor?.Focus(); }
         public new bool Focus() { return Editor != null && Editor.CanFocus ? Editor.Focus() : base.Focus(); }
         public new bool Focused { get { return base.Focused || (Editor != null && Editor.Focused); } }
@@ -388,6 +390,8 @@ namespace Infragistics.Win.UltraWinEditors
         protected virtual void OnSelectionChanged(EventArgs e) { SelectionChanged?.Invoke(this, e); }
         protected virtual void OnAfterCloseUp(EventArgs e) { AfterCloseUp?.Invoke(this, e); }
         public bool HasItems { get { return combo.Items.Count > 0; } }
+        /// <summary>The text typed in the edit portion.</summary>
+        protected string textValue { get { return combo.Text; } }
     }
 
     /// <summary>Check box with a Value and AfterCheckStateChanged.</summary>

@@ -306,6 +306,7 @@ namespace Infragistics.Win.UltraWinGrid
         public int Width { get; set; }
         public int Position { get; set; }
         public ColScrollRegion Split(int width) { return new ColScrollRegion { Width = width }; }
+        public ColScrollRegion Split() { return Split(Width / 2); }
         public void Scroll(ColScrollAction action) { }
     }
     public enum ColScrollAction { Left = 0, Right, LineLeft, LineRight }
@@ -619,6 +620,16 @@ namespace Infragistics.Win.UltraWinGrid
         public UltraGridColumn Add(string key) { var c = Attach(new UltraGridColumn(key) { IsUnbound = !band.HasField(key) }); c.Header.VisiblePosition = list.Count - 1; band.ColumnsChanged(); return c; }
         public UltraGridColumn Add(string key, string caption) { var c = Add(key); c.Header.Caption = caption; return c; }
         public UltraGridColumn Add(UltraGridColumn c) { Attach(c); band.ColumnsChanged(); return c; }
+        /// <summary>Inserts an unbound column at an index.</summary>
+        public UltraGridColumn Insert(int index, string key)
+        {
+            var c = new UltraGridColumn(key) { IsUnbound = !band.HasField(key) };
+            c.Band = band; c.Changed += (s, e) => band.ColumnChanged(c);
+            list.Insert(Math.Min(Math.Max(0, index), list.Count), c);
+            c.Header.VisiblePosition = index;
+            band.ColumnsChanged();
+            return c;
+        }
         public void AddRange(object[] columns) { foreach (UltraGridColumn c in columns) Attach(c); band.ColumnsChanged(); }
         public void Remove(UltraGridColumn c) { list.Remove(c); band.ColumnsChanged(); }
         public void Remove(string key) { var c = Find(key); if (c != null) Remove(c); }
@@ -969,6 +980,9 @@ namespace Infragistics.Win.UltraWinGrid
         }
         public void Refresh() { Grid?.RefreshRowView(this); }
         public void Refresh(RefreshRow action) { if (action == RefreshRow.FireInitializeRow) Grid?.FireInitializeRow(this, true); Grid?.RefreshRowView(this); }
+        public void Refresh(RefreshRow action, bool refreshChildRows) { Refresh(action); }
+        /// <summary>Applies the band's column filters (and the FilterRow event) to this row again.</summary>
+        public void RefreshFilters() { Grid?.ApplyFilterTo(this); }
         public void RefreshSortPosition() { }
         public bool Activate() { return Grid?.ActivateRow(this) ?? false; }
         public bool Delete() { return Delete(true); }
@@ -1029,6 +1043,8 @@ namespace Infragistics.Win.UltraWinGrid
         public UltraGridChildBand this[string key] { get { return list.Find(c => c.Key == key); } }
         public UltraGridChildBand this[UltraGridBand band] { get { return list.Find(c => c.Band == band); } }
         public bool Exists(string key) { return list.Exists(c => c.Key == key); }
+        /// <summary>The first row of the first child band.</summary>
+        public UltraGridRow FirstRow { get { return list.Count > 0 && list[0].Rows.Count > 0 ? list[0].Rows[0] : null; } }
         public IEnumerator GetEnumerator() { return list.GetEnumerator(); }
     }
 
@@ -1086,6 +1102,8 @@ namespace Infragistics.Win.UltraWinGrid
             return all;
         }
         public void ExpandAll(bool recursive) { foreach (var r in rows) r.Expanded = true; }
+        /// <summary>The add row (the new row being edited), if any.</summary>
+        public UltraGridRow TemplateAddRow { get { return rows.FirstOrDefault(r => r.IsAddRow); } }
         public void CollapseAll(bool recursive) { foreach (var r in rows) r.Expanded = false; }
         public UltraGridRow[] All2 { get { return rows.ToArray(); } }
         public RowEnumerator GetEnumerator() { return new RowEnumerator(rows); }

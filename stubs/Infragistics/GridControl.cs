@@ -266,6 +266,7 @@ namespace Infragistics.Win.UltraWinGrid
             if (r.IsFilteredOut != e.RowFilteredOut) { r.IsFilteredOut = e.RowFilteredOut; ApplyRowVisibility(r); }
         }
         internal void RefreshFilters() { if (rows == null) return; foreach (var r in rows.Items) ApplyFilter(r); }
+        internal void ApplyFilterTo(UltraGridRow r) { ApplyFilter(r); }
         internal void ApplySort(UltraGridBand band)
         {
             if (band != layout.Bands[0] || View.DataSource == null) return;

@@ -12,8 +12,13 @@ namespace Infragistics.Win.Misc
 {
     public enum SplitButtonDisplayStyle { Default = 0, DropDownButtonOnly, DropDownButtonOnRight, Normal }
 
+    /// <summary>Base of the auto-sizing controls (labels).</summary>
+    public abstract class AutoSizeControlBase : Label
+    {
+    }
+
     /// <summary>Label; its Appearance styles the WinForms label.</summary>
-    public class UltraLabel : Label, ISupportInitialize
+    public class UltraLabel : AutoSizeControlBase, ISupportInitialize
     {
         Appearance appearance, hotTrack;
         public UltraLabel() { }
@@ -203,6 +208,18 @@ namespace Infragistics.Win.Misc
             return s;
         }
         public Validation Validate() { return Validate((string)null, true, true); }
+        /// <summary>Validates one control.</summary>
+        public Validation Validate(Control c) { return Validate(c, true, true); }
+        public Validation Validate(Control c, bool showMessageBox, bool setFocus)
+        {
+            var result = new Validation();
+            ValidationSettings s;
+            if (c == null || !settings.TryGetValue(c, out s)) return result;
+            bool bad = s.IsRequired && string.IsNullOrWhiteSpace(c.Text);
+            errors.SetError(c, bad ? (s.NotificationMessage ?? "Required Field") : "");
+            if (bad) { result.IsValid = false; result.Errors.Add(c); if (setFocus) c.Focus(); }
+            return result;
+        }
         public Validation Validate(bool showMessageBox, bool setFocus) { return Validate((string)null, showMessageBox, setFocus); }
         public Validation Validate(ValidationGroup group, bool showMessageBox, bool setFocus) { return Validate(group?.Key, showMessageBox, setFocus); }
         public Validation Validate(string groupKey, bool showMessageBox, bool setFocus)

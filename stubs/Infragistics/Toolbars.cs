@@ -238,6 +238,7 @@ namespace Infragistics.Win.UltraWinToolbars
         public Appearance SideStripAppearance { get; set; } = new Appearance();
         public DefaultableBoolean UseLargeImages { get; set; }
         public int SideStripWidth { get; set; }
+        public ToolDisplayStyle ToolDisplayStyle { get; set; }
     }
 
     /// <summary>One entry of a list tool.</summary>
@@ -297,13 +298,12 @@ namespace Infragistics.Win.UltraWinToolbars
     }
 
     /// <summary>A combo box on a toolbar.</summary>
-    public class ComboBoxTool : ToolBase
+    public class ComboBoxTool : TextBoxTool
     {
         ValueList list = new ValueList();
         public ComboBoxTool(string key) : base(key) { }
         public ValueList ValueList { get { var r = Root as ComboBoxTool; return r != null && r != this ? r.ValueList : list; } set { list = value ?? new ValueList(); } }
         public object Value { get; set; }
-        public string Text { get; set; }
         public object SelectedItem { get { return Value == null ? null : ValueList.FindByDataValue(Value); } set { Value = (value as ValueListItem)?.DataValue; } }
         public int SelectedIndex { get; set; } = -1;
         public Appearance EditAppearance { get; set; } = new Appearance();
@@ -480,6 +480,8 @@ namespace Infragistics.Win.UltraWinToolbars
         public DefaultableBoolean FillEntireRow { get; set; }
         public DefaultableBoolean GrabHandleStyle { get; set; }
         public TextPlacement TextPlacement { get; set; }
+        public Infragistics.Win.TextPlacement CaptionPlacement { get; set; }
+        public int ToolSpacing { get; set; }
         public DefaultableBoolean ToolOrientation { get; set; }
         public Appearance HotTrackAppearance { get; set; } = new Appearance();
         public Appearance PressedAppearance { get; set; } = new Appearance();
@@ -591,6 +593,15 @@ namespace Infragistics.Win.UltraWinToolbars
         public Type DockWithinContainerBaseType { get; set; }
         public Control DockWithinContainer { get { return container; } set { container = value; Rebuild(); } }
         public void RefreshMerge() { Rebuild(); }
+        /// <summary>The state button tool of a key (Nothing when silent and missing or of another type).</summary>
+        public StateButtonTool GetCheckTool(string key, bool silent)
+        {
+            var t = tools.Find(key);
+            if (t == null && !silent) throw new KeyNotFoundException("Tool '" + key + "' not found.");
+            return t as StateButtonTool;
+        }
+        /// <summary>Sets a state button's checked state without raising ToolClick.</summary>
+        public void SetCheckTool(string key, bool isChecked) { GetCheckTool(key, true)?.InitializeChecked(isChecked); }
 
         // events
         public event ToolClickEventHandler ToolClick;

@@ -14,7 +14,8 @@ namespace Infragistics.Win.UltraWinTree
     public enum SelectType { Default = 0, None, Single, Extended, SingleAutoDrag, ExtendedAutoDrag }
     public enum NodePosition { First = 0, Last, Next, Previous }
     public enum SortType { Default = 0, None, Ascending, Descending }
-    public enum UltraTreeAction { None = 0, ToggleExpansion, ExpandNode, CollapseNode, SelectNode, FirstNode, LastNode, NextNode, PreviousNode }
+    public enum UltraTreeAction { None = 0, ToggleExpansion, ExpandNode, CollapseNode, SelectNode, FirstNode, LastNode, NextNode, PrevNode }
+    public enum AutoFitColumns { None = 0, ResizeAllColumns, ResizeAllColumnsWithoutNodeColumn }
     public enum ShowExpansionIndicator { Default = 0, Always, Never, CheckOnDisplay, CheckOnExpand }
     public enum NodeStyle { Default = 0, Standard, CheckBox, CheckBoxTriState, OptionButton }
     public enum ViewStyle { Default = 0, Standard, OutlookExpress, FreeForm, Grid }
@@ -176,6 +177,8 @@ namespace Infragistics.Win.UltraWinTree
             if (sel) Selected = true;
         }
         public void Reposition(TreeNodesCollection nodes) { Remove(); nodes.Add(this); }
+        /// <summary>Moves this node into a nodes collection at an index.</summary>
+        public void Reposition(TreeNodesCollection nodes, int index) { Remove(); nodes.Insert(Math.Min(index, nodes.Count), this); }
         internal TreeNodeCollection base_ParentCollection { get { return base.Parent != null ? base.Parent.Nodes : base.TreeView?.Nodes; } }
     }
 
@@ -217,13 +220,14 @@ namespace Infragistics.Win.UltraWinTree
     }
 
     /// <summary>The selected nodes of a tree (multi-select).</summary>
-    public class SelectedNodesCollection : IEnumerable
+    public class SelectedNodesCollection : Infragistics.Shared.SubObjectsCollectionBase
     {
+        protected override IEnumerator GetItemEnumerator() { return list.GetEnumerator(); }
         internal readonly List<UltraTreeNode> list = new List<UltraTreeNode>();
         readonly UltraTree tree;
         public SelectedNodesCollection() { }
         internal SelectedNodesCollection(UltraTree tree) { this.tree = tree; }
-        public int Count { get { return list.Count; } }
+        public override int Count { get { return list.Count; } }
         public UltraTreeNode this[int index] { get { return list[index]; } }
         public bool Contains(UltraTreeNode n) { return list.Contains(n); }
         public void Add(UltraTreeNode n) { if (tree != null) tree.SelectNode(n, true); else if (!list.Contains(n)) list.Add(n); }
@@ -234,13 +238,13 @@ namespace Infragistics.Win.UltraWinTree
         public void SortByPosition() { list.Sort((a, b) => Position(a).CompareTo(Position(b))); }
         static string Position(UltraTreeNode n) { var s = ""; for (TreeNode t = n; t != null; t = t.Parent) s = t.Index.ToString("D6") + "." + s; return s; }
         public NodeEnumerator GetEnumerator() { return new NodeEnumerator(list.ToList()); }
-        IEnumerator IEnumerable.GetEnumerator() { return GetEnumerator(); }
         public UltraTreeNode[] All { get { return list.ToArray(); } }
     }
 
     public class UltraTreeColumnSettings
     {
-        public bool AutoFitColumns { get; set; }
+        public AutoFitColumns AutoFitColumns { get; set; }
+        public DefaultableBoolean CellWrapText { get; set; }
         public object RootColumnSet { get; set; }
         public DefaultableBoolean ShowHeaders { get; set; }
     }
@@ -288,6 +292,9 @@ namespace Infragistics.Win.UltraWinTree
                 case UltraTreeAction.ExpandNode: n?.Expand(); break;
                 case UltraTreeAction.CollapseNode: n?.Collapse(); break;
                 case UltraTreeAction.SelectNode: if (n != null) SelectNode(n, !ctrl); break;
+                case UltraTreeAction.NextNode: var nx = n?.NextVisibleNode as UltraTreeNode; if (nx != null) SelectNode(nx, true); break;
+                case UltraTreeAction.PrevNode: var pv = n?.PrevVisibleNode as UltraTreeNode; if (pv != null) SelectNode(pv, true); break;
+                case UltraTreeAction.FirstNode: if (base.Nodes.Count > 0) SelectNode(base.Nodes[0] as UltraTreeNode, true); break;
             }
         }
         /// <summary>Key of the tree's image list holding this image (added on first use).</summary>

@@ -308,6 +308,7 @@ namespace Infragistics.Win
         public UIElement(Control control, Rectangle rect, object item) { Control = control; Rect = rect; SelectableItem = item; }
         public Control Control { get; set; }
         public Rectangle Rect { get; set; }
+        public Rectangle ClipRect { get { return Rect; } }
         public UIElement Parent { get; set; }
         public object SelectableItem { get; set; }
         public virtual UIElement ElementFromPoint(Point p) { return this; }
@@ -406,9 +407,9 @@ namespace Infragistics.Shared
     /// <summary>Base of the stand-in's keyed collections.</summary>
     public abstract class SubObjectsCollectionBase : IEnumerable
     {
-        protected readonly ArrayList InnerList = new ArrayList();
-        public int Count { get { return InnerList.Count; } }
-        public IEnumerator GetEnumerator() { return InnerList.GetEnumerator(); }
+        public abstract int Count { get; }
+        protected abstract IEnumerator GetItemEnumerator();
+        IEnumerator IEnumerable.GetEnumerator() { return GetItemEnumerator(); }
     }
 
     public abstract class KeyedSubObjectBase
