@@ -643,8 +643,10 @@ namespace Infragistics.Win.UltraWinGrid.ExcelExport
     public enum FileLimitBehaviour { ThrowException = 0, TruncateData }
 
     /// <summary>Writes a grid's visible columns and rows to a SpreadsheetML (Excel XML) workbook.</summary>
-    public class UltraGridExcelExporter : Component
+    public class UltraGridExcelExporter : Component, ISupportInitialize
     {
+        public void BeginInit() { }
+        public void EndInit() { }
         public UltraGridExcelExporter() { }
         public UltraGridExcelExporter(IContainer container) { container?.Add(this); }
         public FileLimitBehaviour FileLimitBehaviour { get; set; }

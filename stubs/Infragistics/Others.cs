@@ -306,7 +306,7 @@ namespace Infragistics.Win.UltraWinExplorerBar
     public delegate void ItemClickEventHandler(object sender, ItemEventArgs e);
 
     /// <summary>The control shown inside a group.</summary>
-    public class UltraExplorerBarContainerControl : Panel { }
+    public class UltraExplorerBarContainerControl : Panel, ISupportInitialize { public void BeginInit() { } public void EndInit() { } }
 
     /// <summary>Explorer bar: a panel of collapsible groups of link items; raises ItemClick and GroupClick.</summary>
     public class UltraExplorerBar : Panel, ISupportInitialize
@@ -476,8 +476,10 @@ namespace Infragistics.Win.UltraWinSchedule
     public delegate void InitializeDayEventHandler(object sender, InitializeDayEventArgs e);
 
     /// <summary>The calendar data: active day and selected dates.</summary>
-    public class UltraCalendarInfo : Component
+    public class UltraCalendarInfo : Component, ISupportInitialize
     {
+        public void BeginInit() { }
+        public void EndInit() { }
         Day active;
         public UltraCalendarInfo() { }
         public UltraCalendarInfo(IContainer c) { c?.Add(this); }

@@ -537,8 +537,10 @@ namespace Infragistics.Win.UltraWinToolbars
 
     // ---------- dock area and manager ----------
     /// <summary>A strip of the form edge where the manager's toolbars sit.</summary>
-    public class UltraToolbarsDockArea : Panel
+    public class UltraToolbarsDockArea : Panel, ISupportInitialize
     {
+        public void BeginInit() { }
+        public void EndInit() { }
         DockedPosition pos; UltraToolbarsManager manager;
         public UltraToolbarsDockArea() { AutoSize = true; AutoSizeMode = AutoSizeMode.GrowAndShrink; }
         public DockedPosition DockedPosition
