@@ -84,11 +84,11 @@ namespace Infragistics.Win.UltraWinGrid
         void Bind()
         {
             if (bindingList != null) bindingList.ListChanged -= List_ListChanged;
-            list = dataSource == null ? null : ListBindingHelper.GetList(dataSource, dataMember) as IList;
+            list = ResolveList(dataSource, dataMember);
             bindingList = list as IBindingList;
             if (bindingList != null) bindingList.ListChanged += List_ListChanged;
             var band = ResolveBand();
-            band.Fields = dataSource == null ? null : ListBindingHelper.GetListItemProperties(dataSource, dataMember, null);
+            band.Fields = ItemProperties(list);
             if (band.Fields != null)
             {
                 int pos = band.Columns.Count == 0 ? 0 : band.Columns.list.Max(c => c.Header.VisiblePosition) + 1;
@@ -103,7 +103,7 @@ namespace Infragistics.Win.UltraWinGrid
                         c.Hidden = layout.NewColumnLoadStyle == NewColumnLoadStyle.Hide;
                     }
                     c.IsUnbound = false;
-                    c.DataType = Nullable.GetUnderlyingType(pd.PropertyType) ?? pd.PropertyType;
+                    c.DataType = System.Nullable.GetUnderlyingType(pd.PropertyType) ?? pd.PropertyType;
                 }
             }
             cache.Clear();
@@ -113,10 +113,37 @@ namespace Infragistics.Win.UltraWinGrid
             foreach (var r in rows.Items) FireInitializeRow(r, false);
             RefreshFilters();
         }
+        /// <summary>The list a data source (and member) stands for.</summary>
+        internal static IList ResolveList(object source, string member)
+        {
+            if (source == null) return null;
+            if (source is DataSet ds)
+            {
+                if (string.IsNullOrEmpty(member)) return ds.Tables.Count > 0 ? ds.Tables[0].DefaultView : null;
+                var parts = member.Split('.');
+                var t = ds.Tables[parts[0]];
+                return t?.DefaultView;
+            }
+            if (source is DataTable dt) return dt.DefaultView;
+            if (source is IListSource ls) return ls.GetList();
+            if (source is IList l) return l;
+            if (source is IEnumerable e) { var a = new ArrayList(); foreach (var o in e) a.Add(o); return a; }
+            return new ArrayList { source };
+        }
+        /// <summary>The fields of the list's items.</summary>
+        internal static PropertyDescriptorCollection ItemProperties(IList list)
+        {
+            if (list == null) return null;
+            if (list is ITypedList tl) return tl.GetItemProperties(null);
+            var t = list.GetType();
+            var idx = t.GetProperty("Item", new[] { typeof(int) });
+            if (idx != null && idx.PropertyType != typeof(object)) return TypeDescriptor.GetProperties(idx.PropertyType);
+            return list.Count > 0 && list[0] != null ? TypeDescriptor.GetProperties(list[0]) : new PropertyDescriptorCollection(new PropertyDescriptor[0]);
+        }
+
         UltraGridBand ResolveBand()
         {
             string name = null;
-            try { name = ListBindingHelper.GetListName(dataSource, null); } catch { }
             if (!string.IsNullOrEmpty(dataMember)) name = dataMember;
             if (dataSource is DataTable t) name = t.TableName;
             if (dataSource is DataView v && v.Table != null) name = v.Table.TableName;
@@ -607,7 +634,7 @@ namespace Infragistics.Win.UltraWinGrid
                 if (dataSource == null) return;
                 combo.DisplayMember = displayMember ?? "";
                 combo.ValueMember = valueMember ?? "";
-                combo.DataSource = ListBindingHelper.GetList(dataSource, DataMember ?? "");
+                combo.DataSource = UltraGridBase.ResolveList(dataSource, DataMember ?? "");
                 combo.SelectedIndex = -1;
             }
             catch (ArgumentException) { }

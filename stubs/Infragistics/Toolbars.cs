@@ -187,16 +187,17 @@ namespace Infragistics.Win.UltraWinToolbars
         }
         /// <summary>Sets the state without raising ToolClick.</summary>
         public void InitializeChecked(bool value) { SetChecked(value, false); }
-        internal void SetChecked(bool value, bool raise)
+        internal void SetChecked(bool value, bool raise) { SetChecked(value, raise, false); }
+        void SetChecked(bool value, bool raise, bool fromOptionSet)
         {
             var r = Root as StateButtonTool;
-            if (r != null && r != this) { r.SetChecked(value, raise); return; }
+            if (r != null && r != this) { r.SetChecked(value, raise, fromOptionSet); return; }
             if (isChecked == value) return;
             var os = OptionSet;
-            if (!value && os != null && !os.AllowAllUp && os.SelectedTool == this) return;
+            if (!value && !fromOptionSet && os != null && !os.AllowAllUp && os.SelectedTool == this) return;
             isChecked = value;
             if (value && os != null)
-                foreach (var t in Manager.Tools.OfType<StateButtonTool>().Where(t => t != this && t.OptionSetKey == OptionSetKey).ToList()) t.SetChecked(false, false);
+                foreach (var t in Manager.Tools.OfType<StateButtonTool>().Where(t => t != this && t.OptionSetKey == OptionSetKey).ToList()) t.SetChecked(false, false, true);
             Manager?.RefreshTool(Key);
             if (raise) Manager?.RaiseToolClick(this, null);
         }
