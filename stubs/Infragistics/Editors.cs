@@ -168,7 +168,6 @@ namespace Infragistics.Win.UltraWinEditors
         protected virtual void OnAfterExitEditMode(EventArgs e) { AfterExitEditMode?.Invoke(this, e); }
 
         public EditorButtonsCollection ButtonsRight { get { return buttonsRight; } }
-        public EditorButtonsCollection ButtonsLeft { get { return buttonsLeft; } }
         internal void AttachButton(EditorButtonBase b)
         {
             b.Owner = this;
@@ -206,8 +205,6 @@ namespace Infragistics.Win.UltraWinEditors
         public EmbeddableElementDisplayStyle DisplayStyle { get; set; }
         public DefaultableBoolean UseOsThemes { get; set; }
         public bool UseAppStyling { get; set; }
-        public bool AlwaysInEditMode { get; set; }
-        public UIElementBorderStyle BorderStyleInner { get; set; }
         public bool IsInEditMode { get { return Editor != null && Editor.Focused; } }
         public virtual bool ReadOnly { get; set; }
         public void BeginUpdate() { updating++; SuspendLayout(); }
@@ -278,7 +275,6 @@ namespace Infragistics.Win.UltraWinEditors
         public void Undo() { textBox.Undo(); }
         public void ScrollToCaret() { textBox.ScrollToCaret(); }
         public new BorderStyle BorderStyle { get { return textBox.BorderStyle; } set { textBox.BorderStyle = value; } }
-        public UIElementBorderStyle BorderStyleOuter { get; set; }
     }
 
     /// <summary>Combo editor: a ComboBox over a value list (DataValue/DisplayText).</summary>
@@ -389,7 +385,6 @@ namespace Infragistics.Win.UltraWinEditors
         protected virtual void OnBeforeDropDown(CancelEventArgs e) { BeforeDropDown?.Invoke(this, e); }
         protected virtual void OnSelectionChanged(EventArgs e) { SelectionChanged?.Invoke(this, e); }
         protected virtual void OnAfterCloseUp(EventArgs e) { AfterCloseUp?.Invoke(this, e); }
-        public bool HasItems { get { return combo.Items.Count > 0; } }
         /// <summary>The text typed in the edit portion.</summary>
         protected string textValue { get { return combo.Text; } }
     }
@@ -415,8 +410,6 @@ namespace Infragistics.Win.UltraWinEditors
         public DefaultableBoolean UseOsThemes { get; set; }
         public bool UseAppStyling { get; set; }
         public EmbeddableElementDisplayStyle DisplayStyle { get; set; }
-        public UIElementButtonStyle GlyphStyle { get; set; }
-        public new ContentAlignment CheckAlign { get { return base.CheckAlign; } set { base.CheckAlign = value; } }
     }
 
     /// <summary>Picture box with a default image and border shadow settings.</summary>
@@ -504,7 +497,6 @@ namespace Infragistics.Win.UltraWinEditors
         public event EventHandler ValueChanged;
         protected virtual void OnValueChanged(EventArgs e) { ValueChanged?.Invoke(this, e); }
         public Appearance Appearance { get { return appearance ?? (appearance = new Appearance()); } set { appearance = value; value?.ApplyTo(this); } }
-        public Appearance ItemAppearance { get; set; } = new Appearance();
         public int TextIndentation { get; set; }
         public int ItemSpacingHorizontal { get; set; }
         public int ItemSpacingVertical { get; set; }

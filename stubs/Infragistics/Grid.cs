@@ -26,46 +26,44 @@ namespace Infragistics.Win.UltraWinGrid
     public enum NewColumnLoadStyle { Show = 0, Hide }
     public enum ScrollStyle { Deferred = 0, Immediate }
     public enum RowSizing { Default = 0, Fixed, Free, Synchronized, AutoFixed, AutoFree }
-    public enum HeaderClickAction { Default = 0, Select, SortSingle, SortMulti, ExternalSortSingle, ExternalSortMulti }
-    public enum AllowColMoving { Default = 0, NotAllowed, WithinBand, WithinGroup }
-    public enum AllowColSwapping { Default = 0, NotAllowed, WithinBand, WithinGroup }
+    public enum HeaderClickAction { Default = 0, Select, SortSingle, SortMulti }
+    public enum AllowColMoving { Default = 0, NotAllowed }
+    public enum AllowColSwapping { Default = 0, NotAllowed }
     public enum AllowColSizing { Default = 0, None, Free, Synchronized }
-    public enum AllowAddNew { Default = 0, No, Yes, TemplateOnBottom, TemplateOnTop, TemplateOnTopWithTabRepeat, FixedAddRowOnTop, FixedAddRowOnBottom }
+    public enum AllowAddNew { Default = 0, No, Yes, TemplateOnBottom, FixedAddRowOnTop }
     public enum SortIndicator { Default = 0, None, Ascending, Descending, Disabled }
     public enum ExcludeFromColumnChooser { Default = 0, True, False }
-    public enum ColumnStyle { Default = 0, Edit, EditButton, CheckBox, DropDown, DropDownList, DropDownValidate, Button, DropDownCalendar, Date, DateTime, Time, TimeWithSpin, DateWithSpin, URL, Image, Integer, Double, Currency, FormattedText }
-    public enum ButtonDisplayStyle { Always = 0, OnMouseEnter, OnCellActivate, OnRowActivate }
+    public enum ColumnStyle { Default = 0, Edit, EditButton, CheckBox, DropDown, DropDownList, Button, DropDownCalendar, Date, DateTime, Time, TimeWithSpin, URL, Image, Integer }
+    public enum ButtonDisplayStyle { Always = 0, OnMouseEnter }
     public enum TipStyle { Default = 0, Show, Hide }
     public enum FixedRowIndicator { Default = 0, None, Button }
-    public enum SummaryDisplayAreas { Default = 0, None = 1, Top = 2, Bottom = 4, InGroupByRows = 8, GroupByRowsFooter = 16, RootRowsFootersOnly = 32, TopFixed = 64, BottomFixed = 128 }
-    public enum SummaryType { Sum = 0, Average, Minimum, Maximum, Count, Formula, Custom }
+    public enum SummaryDisplayAreas { Default = 0, None = 1, Top = 2, Bottom = 4, InGroupByRows = 8, GroupByRowsFooter = 16 }
+    public enum SummaryType { Sum = 0, Minimum, Maximum, Count, Custom }
     public enum SummaryPosition { Left = 0, Center, Right, UseSummaryPositionColumn }
-    public enum SupportDataErrorInfo { Default = 0, None, RowsOnly, CellsOnly, RowsAndCells }
-    public enum GroupByRowInitialExpansionState { Default = 0, Collapsed, Expanded }
-    public enum RowLayoutStyle { None = 0, ColumnLayout, GroupLayout }
-    public enum RowConnectorStyle { Default = 0, None, Dotted, Dashed, Solid, Inset, Raised }
+    public enum SupportDataErrorInfo { Default = 0, None, RowsAndCells }
+    public enum GroupByRowInitialExpansionState { Default = 0, Expanded }
+    public enum RowLayoutStyle { None = 0, ColumnLayout }
+    public enum RowConnectorStyle { Default = 0, None, Dotted, Solid, Inset }
     public enum AddNewBoxStyle { Full = 0, Compact }
     public enum UltraComboStyle { DropDown = 0, DropDownList }
-    public enum ColumnAutoSizeMode { Default = 0, None, VisibleRows, SiblingRowsOnly, AllRowsInBand }
-    public enum FilterOperatorLocation { Default = 0, WithOperand, AboveOperand, Hidden }
-    public enum FilterComparisonType { Default = 0, CaseSensitive, CaseInsensitive }
-    public enum SortComparisonType { Default = 0, CaseSensitive, CaseInsensitive }
-    public enum FilterComparisionOperator { Equals = 0, NotEquals, LessThan, LessThanOrEqualTo, GreaterThan, GreaterThanOrEqualTo, Like, Match, NotLike, DoesNotMatch, StartsWith, DoesNotStartWith, EndsWith, DoesNotEndWith, Contains, DoesNotContain, Custom }
+    public enum ColumnAutoSizeMode { Default = 0, None }
+    public enum FilterOperatorLocation { Default = 0, Hidden }
+    public enum FilterComparisonType { Default = 0 }
+    public enum SortComparisonType { Default = 0 }
+    public enum FilterComparisionOperator { Equals = 0, NotEquals, LessThan, LessThanOrEqualTo, GreaterThan, GreaterThanOrEqualTo, Match, StartsWith, EndsWith, Contains, DoesNotContain, Custom }
     public enum FilterLogicalOperator { And = 0, Or }
-    public enum UltraGridAction { None = 0, ExitEditMode, EnterEditMode, AboveCell, BelowCell, NextCell, PrevCell, NextCellByTab, PrevCellByTab, NextRow, PrevRow, FirstRowInGrid, LastRowInGrid, ToggleDropdown, CommitRow, AcceptValue, UndoCell, DeleteRows, ActivateCell, ToggleCheckbox, EnterEditModeAndDropdown, CloseDropdown }
-    [Flags] public enum UltraGridState { None = 0, InEdit = 1, Row = 2, Cell = 4, CellFirst = 8, CellLast = 16, RowFirst = 32, RowLast = 64, HasDropdown = 128, IsDroppedDown = 256, AddRow = 512 }
+    public enum UltraGridAction { None = 0, ExitEditMode, EnterEditMode, AboveCell, BelowCell, NextCell, PrevCell, NextCellByTab, PrevCellByTab, NextRow, PrevRow, FirstRowInGrid, LastRowInGrid, ToggleDropdown, CommitRow, AcceptValue, UndoCell, DeleteRows, ToggleCheckbox, EnterEditModeAndDropdown }
+    [Flags] public enum UltraGridState { None = 0, InEdit = 1, Row = 2, Cell = 4, RowFirst = 32, RowLast = 64, IsDroppedDown = 256 }
     public enum RefreshRow { None = 0, FireInitializeRow, RefreshDisplay, ReloadData }
-    public enum GridRowType { DataRow = 0, GroupByRow }
+    public enum GridRowType { DataRow = 0 }
     public enum RowScrollAction { Top = 0, Bottom, LineUp, LineDown, PageUp, PageDown }
-    public enum DefaultableInteger { Default = 0 }
-    public enum ShowExpansionIndicator { Default = 0, Always, Never, CheckOnDisplay, CheckOnExpand }
-    public enum CellDisplayStyle { Default = 0, FullEditorDisplay, FormattedText, PlainText }
+    public enum ShowExpansionIndicator { Default = 0, Always, Never, CheckOnDisplay }
+    public enum CellDisplayStyle { Default = 0, FullEditorDisplay, PlainText }
     public enum RowSelectorHeaderStyle { Default = 0, None, ExtendFirstColumn, SeparateElement, ColumnChooserButton }
     public enum AllowGroupBy { Default = 0, True, False }
     public enum MultiCellSelectionMode { Default = 0, Standard, Snaking }
     public enum RowSelectorNumberStyle { None = 0, RowIndex, VisibleIndex, ListIndex }
-    public enum AllowRowSummaries { Default = 0, False, True, BasedOnDataType, SingleSummary, SingleSummaryBasedOnDataType }
-    public enum AllowRowFiltering2 { Default = 0 }
+    public enum AllowRowSummaries { Default = 0, False, True }
     public enum RowArea { Cell = 0, RowSelector, PreviewArea, Other }
 
     // ---------- event args ----------
@@ -151,7 +149,6 @@ namespace Infragistics.Win.UltraWinGrid
         public bool ForceExit { get; }
         public bool RaiseErrorEvent { get; set; } = true;
         public bool RestoreOriginalValue { get; set; } = true;
-        public bool StayInEditMode { get; set; }
     }
     public class ErrorEventArgs : EventArgs
     {
@@ -159,7 +156,6 @@ namespace Infragistics.Win.UltraWinGrid
         public string ErrorText { get; set; }
         public Exception Exception { get; }
         public bool Cancel { get; set; }
-        public DataErrorInfo DataErrorInfo { get; set; }
     }
     public class DataErrorInfo { public UltraGridRow Row { get; set; } public UltraGridCell Cell { get; set; } public Exception Exception { get; set; } }
     public class RowScrollRegionEventArgs : EventArgs
@@ -228,9 +224,7 @@ namespace Infragistics.Win.UltraWinGrid
         public AllowRowSummaries AllowRowSummaries { get; set; }
         public UIElementBorderStyle BorderStyleRow { get; set; }
         public UIElementBorderStyle BorderStyleCell { get; set; }
-        public UIElementBorderStyle BorderStyleHeader { get; set; }
         public int CellPadding { get; set; }
-        public int CellSpacing { get; set; }
         public int DefaultRowHeight { get; set; }
         public int RowSelectorWidth { get; set; }
         public int MaxSelectedRows { get; set; }
@@ -251,11 +245,8 @@ namespace Infragistics.Win.UltraWinGrid
         public string GroupByRowDescriptionMask { get; set; }
         public DefaultableBoolean WrapHeaderText { get; set; }
         public DefaultableBoolean CellMultiLine { get; set; }
-        public RowSelectorHeaderStyle RowSelectorHeaderStyle { get; set; }
-        public RowSelectorNumberStyle RowSelectorNumberStyle { get; set; }
         public ColumnAutoSizeMode ColumnAutoSizeMode { get; set; }
         public FilterOperatorLocation FilterOperatorLocation { get; set; }
-        public MultiCellSelectionMode MultiCellSelectionMode { get; set; }
         public Appearance RowAppearance { get; set; } = new Appearance();
         public Appearance RowAlternateAppearance { get; set; } = new Appearance();
         public Appearance RowPreviewAppearance { get; set; } = new Appearance();
@@ -264,25 +255,15 @@ namespace Infragistics.Win.UltraWinGrid
         public Appearance CellButtonAppearance { get; set; } = new Appearance();
         public Appearance HeaderAppearance { get; set; } = new Appearance();
         public Appearance ActiveRowAppearance { get; set; } = new Appearance();
-        public Appearance ActiveCellAppearance { get; set; } = new Appearance();
         public Appearance SelectedRowAppearance { get; set; } = new Appearance();
-        public Appearance SelectedCellAppearance { get; set; } = new Appearance();
         public Appearance HotTrackRowAppearance { get; set; } = new Appearance();
-        public Appearance HotTrackCellAppearance { get; set; } = new Appearance();
         public Appearance TemplateAddRowAppearance { get; set; } = new Appearance();
         public Appearance TemplateAddRowCellAppearance { get; set; } = new Appearance();
-        public Appearance AddRowAppearance { get; set; } = new Appearance();
         public Appearance DataErrorCellAppearance { get; set; } = new Appearance();
         public Appearance DataErrorRowAppearance { get; set; } = new Appearance();
         public Appearance GroupByRowAppearance { get; set; } = new Appearance();
-        public Appearance GroupByColumnHeaderAppearance { get; set; } = new Appearance();
         public Appearance ReadOnlyCellAppearance { get; set; } = new Appearance();
-        public Appearance SummaryFooterAppearance { get; set; } = new Appearance();
-        public Appearance SummaryValueAppearance { get; set; } = new Appearance();
-        public Appearance FilterRowAppearance { get; set; } = new Appearance();
         public Appearance FilterCellAppearance { get; set; } = new Appearance();
-        public Appearance FixedHeaderAppearance { get; set; } = new Appearance();
-        public Appearance ActiveRowCellAppearance { get; set; } = new Appearance();
     }
 
     public class GroupByBox
@@ -290,8 +271,6 @@ namespace Infragistics.Win.UltraWinGrid
         public bool Hidden { get; set; }
         public string Prompt { get; set; }
         public Appearance Appearance { get; set; } = new Appearance();
-        public Appearance BandLabelAppearance { get; set; } = new Appearance();
-        public Appearance PromptAppearance { get; set; } = new Appearance();
         public UIElementBorderStyle BorderStyle { get; set; }
     }
     public class AddNewBox
@@ -365,7 +344,7 @@ namespace Infragistics.Win.UltraWinGrid
         public SpecialKeys SpecialKeysDisallowed { get; set; }
         public SpecialKeys SpecialKeysRequired { get; set; }
     }
-    [Flags] public enum SpecialKeys { None = 0, Shift = 1, Ctrl = 2, Alt = 4, All = 7, ShiftCtrl = 3, AltShift = 5, AltCtrl = 6 }
+    [Flags] public enum SpecialKeys { None = 0, Shift = 1, Alt = 4, All = 7 }
     public class GridKeyActionMappings : List<GridKeyActionMapping>
     {
         public GridKeyActionMapping[] GetActionMappings(Keys key, UltraGridState state, SpecialKeys special) { return FindAll(m => m.KeyCode == key).ToArray(); }
@@ -473,8 +452,6 @@ namespace Infragistics.Win.UltraWinGrid
         public int SpanX { get; set; }
         public int SpanY { get; set; }
         public Size PreferredCellSize { get; set; }
-        public Size PreferredLabelSize { get; set; }
-        public LabelPosition LabelPosition { get; set; }
     }
     public enum LabelPosition { Default = 0, None, Left, Top, Right, Bottom, LabelOnly }
 
@@ -568,7 +545,6 @@ namespace Infragistics.Win.UltraWinGrid
         internal bool HasCellAppearance() { return cellAppearance != null; }
         public Appearance CellButtonAppearance { get; set; } = new Appearance();
         public object Editor { get; set; }
-        public object EditorComponent { get; set; }
         /// <summary>The value list (a ValueList, IValueList, or a key of the layout's ValueLists).</summary>
         public object ValueList
         {
@@ -585,8 +561,8 @@ namespace Infragistics.Win.UltraWinGrid
         public override string ToString() { return Key; }
     }
     public enum PerformAutoSizeType { None = 0, VisibleRows, AllRowsInBand }
-    public enum Nullable { Automatic = 0, Null, EmptyString, Nothing, Disallow }
-    public enum MaskMode { Raw = 0, IncludeLiterals, IncludePromptChars, IncludeBoth, IncludeLiteralsWithPadding }
+    public enum Nullable { Automatic = 0, Null, Nothing }
+    public enum MaskMode { Raw = 0 }
 
     public class ColumnEnumerator : IEnumerator
     {
@@ -673,7 +649,6 @@ namespace Infragistics.Win.UltraWinGrid
         internal int ParentIndex { get; set; }
         public UltraGridLayout Layout { get; internal set; }
         public int Index { get { return Layout == null ? -1 : Layout.Bands.IndexOf(this); } }
-        public UltraGridBand ParentBand { get { return Layout != null && ParentIndex >= 0 && ParentIndex < Layout.Bands.Count ? Layout.Bands[ParentIndex] : null; } }
         public ColumnsCollection Columns { get { return columns; } }
         public UltraGridOverride Override { get; } = new UltraGridOverride();
         public BandHeader Header { get; } = new BandHeader();
@@ -684,14 +659,11 @@ namespace Infragistics.Win.UltraWinGrid
         public string AutoPreviewField { get; set; }
         public int AutoPreviewIndentation { get; set; }
         public bool AutoPreviewEnabled { get; set; }
-        public int AutoPreviewMaxLines { get; set; }
         public bool Hidden { get; set; }
         public string SummaryFooterCaption { get; set; }
         public RowLayoutStyle RowLayoutStyle { get; set; }
         public bool ColHeadersVisible { get; set; } = true;
-        public bool HeaderVisible { get; set; }
         public int Indentation { get; set; }
-        public bool CardView { get; set; }
         public object Tag { get; set; }
         internal PropertyDescriptorCollection Fields;
         internal bool HasField(string key) { return Fields != null && Fields.Find(key, true) != null; }
@@ -756,7 +728,6 @@ namespace Infragistics.Win.UltraWinGrid
         public AutoFitStyle AutoFitStyle { get; set; }
         public ScrollBounds ScrollBounds { get; set; }
         public Appearance Appearance { get; set; } = new Appearance();
-        public Appearance CaptionAppearance { get; set; } = new Appearance();
         public Appearance SplitterBarHorizontalAppearance { get; set; } = new Appearance();
         public Appearance SplitterBarVerticalAppearance { get; set; } = new Appearance();
         public ViewStyle ViewStyle { get; set; }
@@ -771,7 +742,6 @@ namespace Infragistics.Win.UltraWinGrid
         public int MaxColScrollRegions { get; set; }
         public int MaxRowScrollRegions { get; set; }
         public UIElementBorderStyle BorderStyle { get; set; }
-        public UIElementBorderStyle BorderStyleCaption { get; set; }
         public ColScrollRegionsCollection ColScrollRegions { get; } = new ColScrollRegionsCollection();
         public RowConnectorStyle RowConnectorStyle { get; set; }
         public bool ColumnChooserEnabled { get; set; }
@@ -841,7 +811,6 @@ namespace Infragistics.Win.UltraWinGrid
                 return Convert.ToString(v);
             }
         }
-        public object OriginalValue { get { return Value; } }
         public string ToolTipText { get; set; }
         public Activation Activation { get; set; }
         public bool Hidden { get; set; }
@@ -849,7 +818,6 @@ namespace Infragistics.Win.UltraWinGrid
         public bool IsInEditMode { get { var dgv = Row.Grid?.View; return dgv != null && dgv.IsCurrentCellInEditMode && dgv.CurrentCell != null && Row.Grid.CellFor(dgv.CurrentCell) == this; } }
         public int SelStart { get; set; }
         public int SelLength { get; set; }
-        public string SelText { get; set; }
         public bool DroppedDown { get; set; }
         public object ValueList { get { return Column.ValueList; } set { } }
         public EmbeddableEditorBase EditorResolved { get { return new EditorWithCombo { Value = Value }; } }
@@ -861,7 +829,6 @@ namespace Infragistics.Win.UltraWinGrid
             set { appearance = value; if (value != null) value.Changed += (s, e) => Row.Grid?.ApplyCellAppearance(this); Row.Grid?.ApplyCellAppearance(this); }
         }
         internal bool HasAppearance { get { return appearance != null; } }
-        public Appearance ButtonAppearance { get; set; } = new Appearance();
         public bool Activate() { return Row.Grid?.ActivateCell(this) ?? false; }
         public void Refresh() { Row.Refresh(); }
         public void CancelUpdate() { }
@@ -915,7 +882,6 @@ namespace Infragistics.Win.UltraWinGrid
         public CellsCollection Cells { get; }
         internal RowsCollection Owner { get; set; }
         public int Index { get { return Owner == null ? -1 : Owner.IndexOf(this); } }
-        public int ListIndex { get { return Index; } }
         public int VisibleIndex { get { return Owner == null ? -1 : Owner.Where(r => !r.HiddenResolved).ToList().IndexOf(this); } }
         public bool IsDataRow { get { return true; } }
         public bool IsAddRow { get { return ListObject is DataRowView v && v.IsNew; } }
@@ -926,7 +892,6 @@ namespace Infragistics.Win.UltraWinGrid
         public bool HiddenResolved { get { return hidden || IsFilteredOut; } }
         public bool Expanded { get; set; }
         public bool IsExpanded { get { return Expanded; } }
-        public bool IsActiveRow { get { return Grid?.ActiveRow == this; } }
         public string ToolTipText { get; set; }
         public string Description { get; set; }
         public int Height { get; set; }
@@ -945,7 +910,6 @@ namespace Infragistics.Win.UltraWinGrid
         internal bool HasAppearance { get { return appearance != null; } }
         public Appearance RowSelectorAppearance { get; set; } = new Appearance();
         public Appearance CellAppearance { get; set; } = new Appearance();
-        public Appearance PreviewAppearance { get; set; } = new Appearance();
         /// <summary>The rows of the related child tables.</summary>
         public ChildBandsCollection ChildBands { get { return new ChildBandsCollection(this); } }
         public UltraGridRow GetChild(ChildRow which) { var cb = ChildBands; return cb.Count > 0 && cb[0].Rows.Count > 0 ? (which == ChildRow.Last ? cb[0].Rows[cb[0].Rows.Count - 1] : cb[0].Rows[0]) : null; }
@@ -1105,7 +1069,6 @@ namespace Infragistics.Win.UltraWinGrid
         /// <summary>The add row (the new row being edited), if any.</summary>
         public UltraGridRow TemplateAddRow { get { return rows.FirstOrDefault(r => r.IsAddRow); } }
         public void CollapseAll(bool recursive) { foreach (var r in rows) r.Expanded = false; }
-        public UltraGridRow[] All2 { get { return rows.ToArray(); } }
         public RowEnumerator GetEnumerator() { return new RowEnumerator(rows); }
         IEnumerator<UltraGridRow> IEnumerable<UltraGridRow>.GetEnumerator() { return rows.GetEnumerator(); }
         IEnumerator IEnumerable.GetEnumerator() { return GetEnumerator(); }

@@ -59,7 +59,6 @@ namespace Infragistics.Win.UltraWinGrid
         public DefaultableBoolean UseFlatMode { get; set; }
         public bool UseAppStyling { get; set; }
         public IUIElementDrawFilter DrawFilter { get; set; }
-        public string Text2 { get { return Text; } }
         public UIElement UIElement { get { return new GridUIElement(this); } }
 
         /// <summary>The rows of band 0 of the bound data.</summary>
@@ -74,11 +73,9 @@ namespace Infragistics.Win.UltraWinGrid
         public void BeginUpdate() { updating++; }
         public void EndUpdate() { EndUpdate(true); }
         public void EndUpdate(bool invalidate) { if (updating > 0) updating--; if (updating == 0 && reloadPending) Reload(true); View.Invalidate(); }
-        public bool IsUpdating { get { return updating > 0; } }
         public void SuspendRowSynchronization() { syncSuspended++; }
         public void ResumeRowSynchronization() { if (syncSuspended > 0) syncSuspended--; if (syncSuspended == 0 && reloadPending) Reload(true); }
         public void UpdateData() { View.EndEdit(); if (View.DataSource != null && BindingContext != null) try { BindingContext[View.DataSource].EndCurrentEdit(); } catch { } }
-        public void Refresh2() { }
 
         // ---- binding ----
         void Bind()
@@ -604,9 +601,6 @@ namespace Infragistics.Win.UltraWinGrid
     public class CheckedListSettings
     {
         public string CheckStateMember { get; set; }
-        public object EditorValueSource { get; set; }
-        public string ListSeparator { get; set; }
-        public object ItemCheckArea { get; set; }
     }
 
     /// <summary>Combo over a DataSource: shows DisplayMember, holds ValueMember as Value.</summary>
@@ -642,8 +636,6 @@ namespace Infragistics.Win.UltraWinGrid
         public UltraGridLayout DisplayLayout { get; } = new UltraGridLayout();
         public object DataSource { get { return dataSource; } set { dataSource = value; Bind(); } }
         public string DataMember { get; set; }
-        public string DisplayMember { get { return displayMember; } set { displayMember = value; Bind(); } }
-        public string ValueMember { get { return valueMember; } set { valueMember = value; Bind(); } }
         public object Value
         {
             get { return combo.SelectedIndex >= 0 ? (string.IsNullOrEmpty(valueMember) ? combo.SelectedItem : combo.SelectedValue) : (string.IsNullOrEmpty(combo.Text) ? null : combo.Text); }

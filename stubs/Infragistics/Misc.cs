@@ -46,8 +46,6 @@ namespace Infragistics.Win.Misc
         public Padding InnerBorderPadding { get; set; }
         public bool UseHotTracking { get; set; }
         public Size ImageSize { get; set; }
-        public UIElementBorderStyle BorderStyleInner { get; set; }
-        public UIElementBorderStyle BorderStyleOuter { get; set; }
         public bool UseAppStyling { get; set; }
     }
 
@@ -141,7 +139,6 @@ namespace Infragistics.Win.Misc
             set { appearance = value; if (value != null) { value.Changed += (s, e) => value.ApplyTo(this); value.ApplyTo(this); var img = value.Image as Image; if (img != null) BackgroundImage = img; } }
         }
         public bool UseAppStyling { get; set; }
-        public UIElementBorderStyle BorderStyleInner { get; set; }
     }
 
     /// <summary>Group box.</summary>
@@ -154,7 +151,6 @@ namespace Infragistics.Win.Misc
         public bool UseMnemonic { get; set; } = true;
         public Appearance Appearance { get { return appearance ?? (appearance = new Appearance()); } set { appearance = value; value?.ApplyTo(this); } }
         public Appearance HeaderAppearance { get; set; } = new Appearance();
-        public Appearance ContentAreaAppearance { get; set; } = new Appearance();
     }
 
     /// <summary>Validation settings of one control.</summary>
@@ -167,7 +163,7 @@ namespace Infragistics.Win.Misc
         public ValidationTrigger ValidationTrigger { get; set; }
     }
 
-    public enum ValidationTrigger { Programmatic = 0, OnPropertyValueChanged, OnValidating, Validating = OnValidating, OnLostFocus }
+    public enum ValidationTrigger { Programmatic = 0, OnPropertyValueChanged, OnValidating, Validating = OnValidating }
 
     public class ValidationGroup
     {
@@ -293,7 +289,6 @@ namespace Infragistics.Win.Misc
         public bool CanExtend(object o) { return o is Control; }
         public Control ContainerControl { get { return container; } set { if (container != null) container.Layout -= OnLayout; container = value; if (value != null) value.Layout += OnLayout; } }
         public Layout.Insets Insets { get; set; } = new Layout.Insets();
-        public bool ExpandToFitHeight { get; set; }
         public bool ExpandToFitWidth { get; set; }
         public void SetGridBagConstraint(Control c, Layout.GridBagConstraint g) { constraints[c] = g; DoLayout(); }
         public Layout.GridBagConstraint GetGridBagConstraint(Control c) { Layout.GridBagConstraint g; return constraints.TryGetValue(c, out g) ? g : null; }
@@ -331,11 +326,6 @@ namespace Infragistics.Win.FormattedLinkLabel
         public void EndInit() { }
         public string Value { get { return value; } set { this.value = value; Text = StripMarkup(value); } }
         public Appearance Appearance { get; set; } = new Appearance();
-        public Appearance LinkAppearance { get; set; } = new Appearance();
-        public Appearance VisitedLinkAppearance { get; set; } = new Appearance();
-        public Appearance HotTrackLinkAppearance { get; set; } = new Appearance();
-        public bool TreatValueAs { get; set; }
-        public bool UnderlineLinks { get; set; }
         internal static string StripMarkup(string s)
         {
             if (s == null) return "";
@@ -358,7 +348,6 @@ namespace Infragistics.Win.UltraWinToolTip
         public ToolTipImage ToolTipImage { get; set; }
         public DefaultableBoolean Enabled { get; set; }
         public Appearance Appearance { get; set; } = new Appearance();
-        public Image ToolTipImageCustom { get; set; }
     }
 
     /// <summary>Tooltips with titles, shown through a WinForms ToolTip.</summary>

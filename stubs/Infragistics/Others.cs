@@ -10,14 +10,14 @@ using System.Windows.Forms;
 
 namespace Infragistics.Win.UltraWinTabs
 {
-    public enum TabCloseButtonVisibility { Default = 0, Never, Always, WhenSelected, WhenSelectedOrHotTracked }
+    public enum TabCloseButtonVisibility { Default = 0, Never, Always }
 }
 
 namespace Infragistics.Win.UltraWinListView
 {
     public enum UltraListViewStyle { Details = 0, List, Icons, Thumbnails, Tiles }
     public enum SelectionType { Default = 0, None, Single, Extended }
-    public enum ColumnAutoSizeMode { None = 0, Header, VisibleItems, AllItems, HeaderAndCellContents }
+    public enum ColumnAutoSizeMode { None = 0, Header, HeaderAndCellContents }
     public enum AutoFitColumns { None = 0, ResizeAllColumns, HeaderAndCellContents }
 
     public class UltraListViewSubItem
@@ -131,8 +131,6 @@ namespace Infragistics.Win.UltraWinListView
         public SelectionType SelectionType { get; set; }
         public DefaultableBoolean HideSelection { get; set; }
         public Appearance Appearance { get; set; } = new Appearance();
-        public Appearance SelectedAppearance { get; set; } = new Appearance();
-        public DefaultableBoolean HotTracking { get; set; }
         public DefaultableBoolean AllowEdit { get; set; }
         public Image DefaultImage { get; set; }
     }
@@ -141,7 +139,6 @@ namespace Infragistics.Win.UltraWinListView
         public AutoFitColumns AutoFitColumns { get; set; }
         public DefaultableBoolean ColumnsShowSortIndicators { get; set; }
         public bool FullRowSelect { get; set; }
-        public bool ColumnHeadersVisible { get; set; } = true;
         public Size ImageSize { get; set; }
     }
     public class UltraListViewListSettings { public int ColumnWidth { get; set; } public Size ImageSize { get; set; } public bool MultiColumn { get; set; } = true; }
@@ -201,18 +198,18 @@ namespace Infragistics.Win.UltraWinExplorerBar
 {
     public class UltraExplorerBarItemSettings
     {
-        public AppearanceHolder2 AppearancesSmall { get; } = new AppearanceHolder2();
+        public ExplorerBarAppearances AppearancesSmall { get; } = new ExplorerBarAppearances();
         public DefaultableBoolean Enabled { get; set; }
         public DefaultableBoolean UseDefaultImage { get; set; }
     }
     public class UltraExplorerBarGroupSettings
     {
-        public AppearanceHolder2 AppearancesSmall { get; } = new AppearanceHolder2();
+        public ExplorerBarAppearances AppearancesSmall { get; } = new ExplorerBarAppearances();
         public int ContainerHeight { get; set; }
         public DefaultableBoolean Enabled { get; set; }
     }
     /// <summary>Appearances of an explorer bar element.</summary>
-    public class AppearanceHolder2
+    public class ExplorerBarAppearances
     {
         public Appearance Appearance { get; set; } = new Appearance();
         public Appearance HeaderAppearance { get; set; } = new Appearance();
@@ -374,7 +371,7 @@ namespace Infragistics.Win.UltraWinExplorerBar
 
 namespace Infragistics.Win.UltraWinStatusBar
 {
-    public enum PanelStyle { Text = 0, Progress, AutoStatusText, Button, ControlContainer, Date, Time, KeyState, MDIList, CursorPosition, Marquee }
+    public enum PanelStyle { Text = 0, Progress, Button, Date, Time }
 
     public class ProgressBarInfo
     {
@@ -501,7 +498,6 @@ namespace Infragistics.Win.UltraWinSchedule
     public class UltraCalendarLook
     {
         public ViewStyle ViewStyle { get; set; }
-        public Appearance DayAppearance { get; set; } = new Appearance();
     }
 
     /// <summary>Month calendar on WinForms' MonthCalendar.</summary>
@@ -555,8 +551,6 @@ namespace Infragistics.Win.UltraWinTabbedMdi
         public bool Enabled { get; set; } = true;
         public Form MdiParent { get; set; }
         public Appearance Appearance { get; set; } = new Appearance();
-        public object TabSettings { get; set; }
-        public object TabGroupSettings { get; set; }
         public object ViewStyle { get; set; }
     }
 }
@@ -582,7 +576,6 @@ namespace Infragistics.Win.UltraWinDock
         public UltraDockManager(IContainer c) { c?.Add(this); }
         public void BeginInit() { }
         public void EndInit() { }
-        public Control HostControl { get; set; }
         public bool Visible { get { return visible; } set { visible = value; foreach (var p in panes.Values) if (p.Control != null) p.Control.Visible = value && !p.Closed; } }
         public DockableControlPane PaneFromKey(string key) { DockableControlPane p; if (!panes.TryGetValue(key, out p)) panes[key] = p = new DockableControlPane(key); return p; }
         public DockableControlPane PaneFromControl(Control c) { return panes.Values.FirstOrDefault(p => p.Control == c); }

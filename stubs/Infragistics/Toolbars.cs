@@ -12,13 +12,13 @@ using System.Windows.Forms;
 
 namespace Infragistics.Win.UltraWinToolbars
 {
-    public enum DockedPosition { Top = 0, Bottom, Left, Right, Floating }
-    public enum ToolDisplayStyle { Default = 0, ImageOnlyOnToolbars, TextOnlyInMenus, TextOnlyAlways, ImageAndText, DefaultForToolType }
+    public enum DockedPosition { Top = 0, Bottom, Left, Right }
+    public enum ToolDisplayStyle { Default = 0, ImageOnlyOnToolbars, TextOnlyInMenus, TextOnlyAlways, ImageAndText }
     public enum StateButtonMenuDisplayStyle { Default = 0, DisplayCheckmark, DisplayToolImage }
     public enum DropDownArrowStyle { Default = 0, None, Standard, Segmented, SegmentedStateButton }
-    public enum ToolbarStyle { Default = 0, Office2000, OfficeXP, Office2003, VisualStudio2005, Office2007, Office2010, Office2013 }
-    public enum MenuAnimationStyle { Default = 0, None, Random, Unfold, Slide, Fade, System }
-    public enum TextPlacement { Default = 0, Bottom, RightOfImage }
+    public enum ToolbarStyle { Default = 0, OfficeXP, Office2003, Office2007, Office2010 }
+    public enum MenuAnimationStyle { Default = 0, None, Unfold, System }
+    public enum TextPlacement { Default = 0, Bottom }
 
     // ---------- event args ----------
     public class ToolEventArgs : EventArgs
@@ -89,7 +89,6 @@ namespace Infragistics.Win.UltraWinToolbars
         public string DescriptionOnMenu { get; set; }
         public bool Spring { get; set; }
         public int Width { get; set; }
-        public bool ShowInCustomizer { get; set; } = true;
         public AppearanceHolder AppearancesSmall { get { return small; } }
         public AppearanceHolder AppearancesLarge { get { return large; } }
     }
@@ -102,7 +101,6 @@ namespace Infragistics.Win.UltraWinToolbars
         public DefaultableBoolean Visible { get; set; }
         public int Width { get; set; }
         public string Caption { get; set; }
-        public int MinimumSizeOnRibbon { get; set; }
     }
 
     // ---------- tools ----------
@@ -222,7 +220,6 @@ namespace Infragistics.Win.UltraWinToolbars
         public ToolsCollection Tools { get { if (tools == null) tools = new ToolsCollection(this); var r = Root as PopupMenuTool; return r != null && r != this ? r.Tools : tools; } }
         public DropDownArrowStyle DropDownArrowStyle { get; set; }
         public PopupMenuSettings Settings { get; } = new PopupMenuSettings();
-        public bool IsOpen { get; internal set; }
         public void ShowPopup() { ShowPopup(Cursor.Position); }
         public void ShowPopup(Point screenPoint) { Manager?.BuildPopup(Key)?.Show(screenPoint); }
         public void ShowPopup(Point screenPoint, Control owner) { ShowPopup(screenPoint); }
@@ -236,9 +233,7 @@ namespace Infragistics.Win.UltraWinToolbars
     public class PopupMenuSettings
     {
         public Appearance Appearance { get; set; } = new Appearance();
-        public Appearance SideStripAppearance { get; set; } = new Appearance();
         public DefaultableBoolean UseLargeImages { get; set; }
-        public int SideStripWidth { get; set; }
         public ToolDisplayStyle ToolDisplayStyle { get; set; }
     }
 
@@ -463,36 +458,21 @@ namespace Infragistics.Win.UltraWinToolbars
     public class ToolbarSettings
     {
         public Appearance Appearance { get; set; } = new Appearance();
-        public Appearance DockedAppearance { get; set; } = new Appearance();
         public DefaultableBoolean AllowCustomize { get; set; }
-        public DefaultableBoolean AllowHiding { get; set; }
-        public DefaultableBoolean AllowFloating { get; set; }
-        public DefaultableBoolean AllowDockTop { get; set; }
-        public DefaultableBoolean AllowDockBottom { get; set; }
-        public DefaultableBoolean AllowDockLeft { get; set; }
-        public DefaultableBoolean AllowDockRight { get; set; }
-        public DefaultableBoolean ShowToolTips { get; set; }
         public DefaultableBoolean UseLargeImages { get; set; }
         public ToolDisplayStyle ToolDisplayStyle { get; set; }
-        public int PaddingLeft { get; set; }
-        public int PaddingRight { get; set; }
         public int PaddingTop { get; set; }
         public int PaddingBottom { get; set; }
         public DefaultableBoolean FillEntireRow { get; set; }
-        public DefaultableBoolean GrabHandleStyle { get; set; }
         public TextPlacement TextPlacement { get; set; }
         public Infragistics.Win.TextPlacement CaptionPlacement { get; set; }
         public int ToolSpacing { get; set; }
-        public DefaultableBoolean ToolOrientation { get; set; }
         public Appearance HotTrackAppearance { get; set; } = new Appearance();
-        public Appearance PressedAppearance { get; set; } = new Appearance();
         public Appearance ToolAppearance { get; set; } = new Appearance();
     }
 
     public class MenuSettings : ToolbarSettings
     {
-        public Appearance SideStripAppearance { get; set; } = new Appearance();
-        public DefaultableBoolean IsSideStripVisible { get; set; }
     }
 
     /// <summary>A toolbar (or the main menu bar) showing instances of tools.</summary>
@@ -512,7 +492,6 @@ namespace Infragistics.Win.UltraWinToolbars
         public Point FloatingLocation { get; set; }
         public ToolbarSettings Settings { get; } = new ToolbarSettings();
         public bool Visible { get { return visible; } set { visible = value; if (Strip != null) Strip.Visible = value; } }
-        public bool ShowInToolbarList { get; set; } = true;
         internal UltraToolbarsManager Manager { get; set; }
         internal ToolStrip Strip;
         public ToolsCollection NonInheritedTools { get { return tools; } }
@@ -576,9 +555,7 @@ namespace Infragistics.Win.UltraWinToolbars
         public ToolbarsCollection Toolbars { get { return toolbars; } }
         public OptionSetsCollection OptionSets { get { return optionSets; } }
         public ImageList ImageListSmall { get; set; }
-        public ImageList ImageListLarge { get; set; }
         public Size ImageSizeLarge { get; set; }
-        public Size ImageSizeSmall { get; set; }
         public ToolbarStyle Style { get; set; }
         public Appearance Appearance { get; set; } = new Appearance();
         public ToolbarSettings ToolbarSettings { get; } = new ToolbarSettings();
@@ -592,7 +569,6 @@ namespace Infragistics.Win.UltraWinToolbars
         public bool ShowMenuShadows { get; set; }
         public bool ShowShortcutsInToolTips { get; set; }
         public bool UseLargeImagesOnToolbar { get; set; }
-        public bool RuntimeCustomizationOptions { get; set; }
         public Type DockWithinContainerBaseType { get; set; }
         public Control DockWithinContainer { get { return container; } set { container = value; Rebuild(); } }
         public void RefreshMerge() { Rebuild(); }

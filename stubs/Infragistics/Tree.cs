@@ -14,9 +14,9 @@ namespace Infragistics.Win.UltraWinTree
     public enum SelectType { Default = 0, None, Single, Extended, SingleAutoDrag, ExtendedAutoDrag }
     public enum NodePosition { First = 0, Last, Next, Previous }
     public enum SortType { Default = 0, None, Ascending, Descending }
-    public enum UltraTreeAction { None = 0, ToggleExpansion, ExpandNode, CollapseNode, SelectNode, FirstNode, LastNode, NextNode, PrevNode }
-    public enum AutoFitColumns { None = 0, ResizeAllColumns, ResizeAllColumnsWithoutNodeColumn }
-    public enum ShowExpansionIndicator { Default = 0, Always, Never, CheckOnDisplay, CheckOnExpand }
+    public enum UltraTreeAction { None = 0, ToggleExpansion, ExpandNode, CollapseNode, SelectNode, FirstNode, NextNode, PrevNode }
+    public enum AutoFitColumns { None = 0, ResizeAllColumns }
+    public enum ShowExpansionIndicator { Default = 0, Always, Never, CheckOnDisplay }
     public enum NodeStyle { Default = 0, Standard, CheckBox, CheckBoxTriState, OptionButton }
     public enum ViewStyle { Default = 0, Standard, OutlookExpress, FreeForm, Grid }
 
@@ -57,25 +57,15 @@ namespace Infragistics.Win.UltraWinTree
     public class Override
     {
         public Appearance NodeAppearance { get; set; } = new Appearance();
-        public Appearance SelectedNodeAppearance { get; set; } = new Appearance();
-        public Appearance ActiveNodeAppearance { get; set; } = new Appearance();
-        public Appearance ExpandedNodeAppearance { get; set; } = new Appearance();
-        public Appearance HotTrackingNodeAppearance { get; set; } = new Appearance();
         public int MaxLabelWidth { get; set; }
         public DefaultableBoolean Multiline { get; set; }
         public DefaultableBoolean AllowDelete { get; set; }
         public DefaultableBoolean AllowAddNew { get; set; }
         public DefaultableBoolean AllowUpdate { get; set; }
         public DefaultableBoolean LabelEdit { get; set; }
-        public DefaultableBoolean HotTracking { get; set; }
         public SelectType SelectionType { get; set; }
-        public ShowExpansionIndicator ShowExpansionIndicator { get; set; }
-        public NodeStyle NodeStyle { get; set; }
         public SortType Sort { get; set; }
         public int ItemHeight { get; set; }
-        public UIElementBorderStyle BorderStyleNode { get; set; }
-        public int NodeSpacingAfter { get; set; }
-        public int NodeSpacingBefore { get; set; }
     }
 
     /// <summary>Images shown before/after a node's text.</summary>
@@ -136,7 +126,6 @@ namespace Infragistics.Win.UltraWinTree
         public bool Expanded { get { return IsExpanded; } set { if (value) Expand(); else Collapse(); } }
         public bool Visible { get; set; } = true;
         public bool Enabled { get; set; } = true;
-        public bool HasNodes { get { return base.Nodes.Count > 0; } }
         public new bool IsSelected { get { return Selected; } }
         /// <summary>Whether the node is in its tree's SelectedNodes.</summary>
         public bool Selected
@@ -245,8 +234,6 @@ namespace Infragistics.Win.UltraWinTree
     {
         public AutoFitColumns AutoFitColumns { get; set; }
         public DefaultableBoolean CellWrapText { get; set; }
-        public object RootColumnSet { get; set; }
-        public DefaultableBoolean ShowHeaders { get; set; }
     }
 
     /// <summary>Tree on WinForms' TreeView with keyed nodes and multi-selection.</summary>
@@ -267,7 +254,6 @@ namespace Infragistics.Win.UltraWinTree
         public IUIElementDrawFilter DrawFilter { get; set; }
         public ViewStyle ViewStyle { get; set; }
         public bool UseAppStyling { get; set; }
-        public bool HideExpansionIndicators { get; set; }
         public UltraTreeNode ActiveNode
         {
             get { return base.SelectedNode as UltraTreeNode; }

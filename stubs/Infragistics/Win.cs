@@ -12,23 +12,23 @@ namespace Infragistics.Win
 {
     public enum DefaultableBoolean { Default = 0, True = 1, False = 2 }
     public enum AutoCompleteMode { Default = 0, None, Append, Suggest, SuggestAppend }
-    public enum UIElementBorderStyle { Default = 0, None, Solid, Dotted, Dashed, Etched, Inset, Raised, RaisedSoft, InsetSoft, Rounded1, Rounded4, TwoColor, WindowsVista }
-    public enum GradientStyle { Default = 0, None, Vertical, Horizontal, BackwardDiagonal, ForwardDiagonal, Elliptical, Rectangular, Circular, VerticalBump, HorizontalBump, GlassTop37, GlassTop50, ReflectionPlanar, DiagonalUpwards, HorizontalReverseBump, HorizontalWithMirror, VerticalWithGlassBottom }
+    public enum UIElementBorderStyle { Default = 0, None, Solid, Dotted, Etched, Inset, RaisedSoft, WindowsVista }
+    public enum GradientStyle { Default = 0, None, Vertical, Horizontal, BackwardDiagonal, ForwardDiagonal, Elliptical, VerticalBump, GlassTop37, ReflectionPlanar, DiagonalUpwards, HorizontalReverseBump, HorizontalWithMirror }
     public enum HAlign { Default = 0, Left, Center, Right }
     public enum VAlign { Default = 0, Top, Middle, Bottom }
     public enum Alpha { Default = 0, UseAlphaLevel, Opaque, Transparent }
-    public enum UIElementButtonStyle { Default = 0, Flat, Button, Button3D, PopupBorderless, FlatBorderless, PopupSoftBorderless, Borderless, WindowsXPCommandButton, WindowsVistaButton, WindowsVista, VistaButton, Office2007RibbonButton, Office2010Button, ButtonSoft, Office2003ToolbarButton }
-    public enum TextTrimming { Default = 0, None, Character, Word, EllipsisCharacter, EllipsisWord, EllipsisPath }
-    public enum ValueListSortStyle { None = 0, Ascending, Descending, AscendingByValue, DescendingByValue }
-    public enum ValueListDisplayStyle { Default = 0, DisplayText, Picture, DisplayTextAndPicture }
+    public enum UIElementButtonStyle { Default = 0, Flat, Button, Button3D, FlatBorderless, PopupSoftBorderless, Borderless, WindowsXPCommandButton, WindowsVistaButton, WindowsVista, VistaButton, Office2007RibbonButton }
+    public enum TextTrimming { Default = 0, None, Character, Word, EllipsisCharacter, EllipsisWord }
+    public enum ValueListSortStyle { None = 0, Ascending, Descending }
+    public enum ValueListDisplayStyle { Default = 0, DisplayText, DisplayTextAndPicture }
     public enum ToolTipImage { Default = 0, None, Info, Warning, Error, Custom }
     public enum DropDownStyle { Default = 0, DropDown, DropDownList }
-    public enum ButtonDisplayStyle { Always = 0, OnMouseEnter, OnMouseEnterOrFocus, OnFocus, Never }
-    public enum EmbeddableElementDisplayStyle { Default = 0, Standard, OfficeXP, Office2000, Office2003, WindowsVista, Office2007, ScenicRibbon, Office2010, Office2013 }
-    public enum ScaleImage { Never = 0, OnlyWhenNeeded, Always }
-    public enum TextPlacement { Default = 0, LeftOfImage, RightOfImage, Top, Bottom }
-    public enum ImageBackgroundStyle { Default = 0, Centered, Stretched, Tiled }
-    [Flags] public enum DrawPhase { None = 0, BeforeDrawElement = 1, BeforeDrawBackColor = 2, BeforeDrawImageBackground = 4, BeforeDrawBorders = 8, BeforeDrawForeground = 16, BeforeDrawImage = 32, BeforeDrawFocus = 64, AfterDrawElement = 128 }
+    public enum ButtonDisplayStyle { Always = 0, OnMouseEnter, OnFocus, Never }
+    public enum EmbeddableElementDisplayStyle { Default = 0, Standard, OfficeXP, Office2003, WindowsVista, Office2007, Office2010 }
+    public enum ScaleImage { Never = 0, Always }
+    public enum TextPlacement { Default = 0, Top, Bottom }
+    public enum ImageBackgroundStyle { Default = 0, Stretched }
+    [Flags] public enum DrawPhase { None = 0, BeforeDrawBorders = 8, BeforeDrawFocus = 64, AfterDrawElement = 128 }
 
     /// <summary>Font settings of an appearance.</summary>
     public class FontData
@@ -185,7 +185,6 @@ namespace Infragistics.Win
         public string DisplayText { get { return text ?? (DataValue == null ? "" : Convert.ToString(DataValue)); } set { text = value; } }
         public object Tag { get; set; }
         public Appearance Appearance { get { return appearance ?? (appearance = new Appearance()); } set { appearance = value; } }
-        public bool HasAppearance { get { return appearance != null; } }
         public int Index { get { return ValueList == null ? -1 : ValueList.ValueListItems.IndexOf(this); } }
         public ValueList ValueList { get; internal set; }
         public override string ToString() { return DisplayText; }
@@ -373,7 +372,7 @@ namespace Infragistics.Win
 
 namespace Infragistics.Win.Layout
 {
-    public enum AnchorType { Center = 0, North, NorthEast, East, SouthEast, South, SouthWest, West, NorthWest }
+    public enum AnchorType { Center = 0, West }
     public enum FillType { None = 0, Horizontal, Vertical, Both }
     public enum DefaultableFlowLayoutAlignment { Default = 0, Near, Center, Far }
 
@@ -384,8 +383,6 @@ namespace Infragistics.Win.Layout
         public int OriginY { get; set; }
         public int SpanX { get; set; } = 1;
         public int SpanY { get; set; } = 1;
-        public float WeightX { get; set; }
-        public float WeightY { get; set; }
         public Infragistics.Win.Layout.Insets Insets { get; set; } = new Insets();
         public FillType Fill { get; set; }
         public AnchorType Anchor { get; set; }
