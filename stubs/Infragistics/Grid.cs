@@ -59,12 +59,7 @@ namespace Infragistics.Win.UltraWinGrid
     public enum RowScrollAction { Top = 0, Bottom, LineUp, LineDown, PageUp, PageDown }
     public enum ShowExpansionIndicator { Default = 0, Always, Never, CheckOnDisplay }
     public enum CellDisplayStyle { Default = 0, FullEditorDisplay, PlainText }
-    public enum RowSelectorHeaderStyle { Default = 0, None, ExtendFirstColumn, SeparateElement, ColumnChooserButton }
-    public enum AllowGroupBy { Default = 0, True, False }
-    public enum MultiCellSelectionMode { Default = 0, Standard, Snaking }
-    public enum RowSelectorNumberStyle { None = 0, RowIndex, VisibleIndex, ListIndex }
     public enum AllowRowSummaries { Default = 0, False, True }
-    public enum RowArea { Cell = 0, RowSelector, PreviewArea, Other }
 
     // ---------- event args ----------
     public class InitializeRowEventArgs : EventArgs
@@ -85,11 +80,6 @@ namespace Infragistics.Win.UltraWinGrid
     }
     public class ClickCellEventArgs : CellEventArgs { public ClickCellEventArgs(UltraGridCell cell) : base(cell) { } }
     public class DoubleClickCellEventArgs : CellEventArgs { public DoubleClickCellEventArgs(UltraGridCell cell) : base(cell) { } }
-    public class CancelableCellEventArgs : CancelEventArgs
-    {
-        public CancelableCellEventArgs(UltraGridCell cell) { Cell = cell; }
-        public UltraGridCell Cell { get; }
-    }
     public class BeforeCellUpdateEventArgs : CancelEventArgs
     {
         public BeforeCellUpdateEventArgs(UltraGridCell cell, object newValue) { Cell = cell; NewValue = newValue; }
@@ -108,16 +98,10 @@ namespace Infragistics.Win.UltraWinGrid
         public RowEventArgs(UltraGridRow row) { Row = row; }
         public UltraGridRow Row { get; }
     }
-    public class CancelableRowEventArgs : CancelEventArgs
-    {
-        public CancelableRowEventArgs(UltraGridRow row) { Row = row; }
-        public UltraGridRow Row { get; }
-    }
     public class DoubleClickRowEventArgs : EventArgs
     {
-        public DoubleClickRowEventArgs(UltraGridRow row, RowArea area) { Row = row; RowArea = area; }
+        public DoubleClickRowEventArgs(UltraGridRow row) { Row = row; }
         public UltraGridRow Row { get; }
-        public RowArea RowArea { get; }
     }
     public class FilterRowEventArgs : EventArgs
     {
@@ -129,12 +113,6 @@ namespace Infragistics.Win.UltraWinGrid
     {
         public AfterSelectChangeEventArgs(Type type) { Type = type; }
         public Type Type { get; }
-    }
-    public class BeforeSelectChangeEventArgs : CancelEventArgs
-    {
-        public BeforeSelectChangeEventArgs(Type type, Selected newSelections) { Type = type; NewSelections = newSelections; }
-        public Type Type { get; }
-        public Selected NewSelections { get; }
     }
     public class BeforeRowsDeletedEventArgs : CancelEventArgs
     {
@@ -157,7 +135,6 @@ namespace Infragistics.Win.UltraWinGrid
         public Exception Exception { get; }
         public bool Cancel { get; set; }
     }
-    public class DataErrorInfo { public UltraGridRow Row { get; set; } public UltraGridCell Cell { get; set; } public Exception Exception { get; set; } }
     public class RowScrollRegionEventArgs : EventArgs
     {
         public RowScrollRegionEventArgs(RowScrollRegion region) { RowScrollRegion = region; }
@@ -178,15 +155,12 @@ namespace Infragistics.Win.UltraWinGrid
     public delegate void CellEventHandler(object sender, CellEventArgs e);
     public delegate void ClickCellEventHandler(object sender, ClickCellEventArgs e);
     public delegate void DoubleClickCellEventHandler(object sender, DoubleClickCellEventArgs e);
-    public delegate void CancelableCellEventHandler(object sender, CancelableCellEventArgs e);
     public delegate void BeforeCellUpdateEventHandler(object sender, BeforeCellUpdateEventArgs e);
     public delegate void BeforeExitEditModeEventHandler(object sender, BeforeExitEditModeEventArgs e);
     public delegate void RowEventHandler(object sender, RowEventArgs e);
-    public delegate void CancelableRowEventHandler(object sender, CancelableRowEventArgs e);
     public delegate void DoubleClickRowEventHandler(object sender, DoubleClickRowEventArgs e);
     public delegate void FilterRowEventHandler(object sender, FilterRowEventArgs e);
     public delegate void AfterSelectChangeEventHandler(object sender, AfterSelectChangeEventArgs e);
-    public delegate void BeforeSelectChangeEventHandler(object sender, BeforeSelectChangeEventArgs e);
     public delegate void BeforeRowsDeletedEventHandler(object sender, BeforeRowsDeletedEventArgs e);
     public delegate void BeforeRowEditTemplateDisplayedEventHandler(object sender, BeforeRowEditTemplateDisplayedEventArgs e);
     public delegate void CellDataErrorEventHandler(object sender, CellDataErrorEventArgs e);
@@ -220,7 +194,6 @@ namespace Infragistics.Win.UltraWinGrid
         public AllowColSizing AllowColSizing { get; set; }
         public AllowColSwapping AllowColSwapping { get; set; }
         public DefaultableBoolean AllowRowFiltering { get; set; }
-        public AllowGroupBy AllowGroupBy { get; set; }
         public AllowRowSummaries AllowRowSummaries { get; set; }
         public UIElementBorderStyle BorderStyleRow { get; set; }
         public UIElementBorderStyle BorderStyleCell { get; set; }
@@ -286,9 +259,7 @@ namespace Infragistics.Win.UltraWinGrid
         public int Position { get; set; }
         public ColScrollRegion Split(int width) { return new ColScrollRegion { Width = width }; }
         public ColScrollRegion Split() { return Split(Width / 2); }
-        public void Scroll(ColScrollAction action) { }
     }
-    public enum ColScrollAction { Left = 0, Right, LineLeft, LineRight }
     public class ColScrollRegionsCollection : List<ColScrollRegion> { }
 
     /// <summary>The visible row region of a grid (scrolling).</summary>
@@ -453,7 +424,6 @@ namespace Infragistics.Win.UltraWinGrid
         public int SpanY { get; set; }
         public Size PreferredCellSize { get; set; }
     }
-    public enum LabelPosition { Default = 0, None, Left, Top, Right, Bottom, LabelOnly }
 
     public abstract class HeaderBase
     {
@@ -556,11 +526,8 @@ namespace Infragistics.Win.UltraWinGrid
             set { valueList = value; Raise(); }
         }
         public void PerformAutoResize() { }
-        public void PerformAutoResize(PerformAutoSizeType type) { }
-        public void PerformAutoResize(PerformAutoSizeType type, bool includeHeader) { }
         public override string ToString() { return Key; }
     }
-    public enum PerformAutoSizeType { None = 0, VisibleRows, AllRowsInBand }
     public enum Nullable { Automatic = 0, Null, Nothing }
     public enum MaskMode { Raw = 0 }
 
@@ -748,15 +715,12 @@ namespace Infragistics.Win.UltraWinGrid
         public Scrollbars Scrollbars { get; set; }
         public int InterBandSpacing { get; set; }
         public string Key { get; set; }
-        public UIElement UIElement { get { return new UIElement(Grid, Grid == null ? Rectangle.Empty : Grid.ClientRectangle, null) { }; } }
+        public UIElement UIElement { get { return Grid == null ? new UIElement() : new GridUIElement(Grid); } }
         public RowsCollection Rows { get { return Grid?.Rows; } }
         public void RefreshFilters() { Grid?.RefreshFilters(); }
-        public void PerformAutoResizeColumns(bool sibling, PerformAutoSizeType type) { Grid?.View?.AutoResizeColumns(); }
-        public UltraGridLayout Clone() { return (UltraGridLayout)MemberwiseClone(); }
-        public UltraGridLayout Clone(PropertyCategories categories) { return Clone(); }
-        /// <summary>Saves the column layout (order, width, hidden, caption) of each band as XML.</summary>
-        public void SaveAsXml(System.IO.Stream stream) { SaveAsXml(stream, PropertyCategories.All); }
-        public void SaveAsXml(System.IO.Stream stream, PropertyCategories categories)
+                public UltraGridLayout Clone() { return (UltraGridLayout)MemberwiseClone(); }
+                /// <summary>Saves the column layout (order, width, hidden, caption) of each band as XML.</summary>
+        public void SaveAsXml(System.IO.Stream stream)
         {
             var doc = new System.Xml.Linq.XElement("Layout",
                 bands.list.Select(b => new System.Xml.Linq.XElement("Band", new System.Xml.Linq.XAttribute("Key", b.Key ?? ""),
@@ -766,8 +730,7 @@ namespace Infragistics.Win.UltraWinGrid
             doc.Save(stream);
         }
         public void SaveAsXml(string file) { using (var s = System.IO.File.Create(file)) SaveAsXml(s); }
-        public void LoadFromXml(System.IO.Stream stream) { LoadFromXml(stream, PropertyCategories.All); }
-        public void LoadFromXml(System.IO.Stream stream, PropertyCategories categories)
+        public void LoadFromXml(System.IO.Stream stream)
         {
             var doc = System.Xml.Linq.XElement.Load(stream);
             foreach (var be in doc.Elements("Band"))
@@ -786,7 +749,6 @@ namespace Infragistics.Win.UltraWinGrid
         }
         public void LoadFromXml(string file) { using (var s = System.IO.File.OpenRead(file)) LoadFromXml(s); }
     }
-    [Flags] public enum PropertyCategories { None = 0, General = 1, Bands = 2, ColumnFilters = 4, SortedColumns = 8, Groups = 16, Summaries = 32, AppearanceCollection = 64, ValueLists = 128, All = 0xFFFF }
     public enum Scrollbars { Default = 0, None, Horizontal, Vertical, Both, Automatic }
 
     // ---------- rows and cells ----------
@@ -916,7 +878,6 @@ namespace Infragistics.Win.UltraWinGrid
         public UltraGridRow GetChild(ChildRow which, UltraGridBand band) { return GetChild(which); }
         public bool HasChild() { return GetChild(ChildRow.First) != null; }
         public bool HasChild(UltraGridBand band) { return HasChild(); }
-        public UltraGridRow GetSibling(SiblingRow which) { var i = Index; if (Owner == null) return null; i += which == SiblingRow.Next ? 1 : which == SiblingRow.Previous ? -1 : 0; return i >= 0 && i < Owner.Count ? Owner[i] : null; }
         public object GetCellValue(UltraGridColumn column)
         {
             if (column == null) return null;
@@ -969,7 +930,6 @@ namespace Infragistics.Win.UltraWinGrid
         public override string ToString() { return Convert.ToString(ListObject); }
     }
     public enum ChildRow { First = 0, Last }
-    public enum SiblingRow { First = 0, Last, Next, Previous }
 
     public class UltraGridGroupByRow : UltraGridRow
     {
@@ -1092,15 +1052,11 @@ namespace Infragistics.Win.UltraWinGrid
         IEnumerator IEnumerable.GetEnumerator() { return GetEnumerator(); }
         public UltraGridRow[] All { get { return Current().ToArray(); } }
     }
-    public class SelectedCellsCollection : List<UltraGridCell> { }
-    public class SelectedColsCollection : List<ColumnHeader> { }
     /// <summary>The selected rows, cells and columns.</summary>
     public class Selected
     {
         internal Selected(UltraGridBase grid) { Rows = new SelectedRowsCollection(grid); }
         public SelectedRowsCollection Rows { get; }
-        public SelectedCellsCollection Cells { get; } = new SelectedCellsCollection();
-        public SelectedColsCollection Columns { get; } = new SelectedColsCollection();
     }
 
     public class CellUIElement : UIElement

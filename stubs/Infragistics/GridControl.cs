@@ -17,12 +17,7 @@ namespace Infragistics.Win.UltraWinGrid
     public class GridEventManager
     {
         public bool AllEventsEnabled { get; set; } = true;
-        public bool IsEnabled(GridEventIds id) { return AllEventsEnabled; }
-        public void SetEnabled(GridEventIds id, bool enabled) { }
-        public void SetEnabled(EventGroups group, bool enabled) { }
     }
-    public enum GridEventIds { InitializeRow = 0, AfterCellUpdate, AfterSelectChange }
-    public enum EventGroups { AllEvents = 0, BeforeEvents, AfterEvents }
 
     /// <summary>Base of the grid controls: data binding, layout, rows and selection over a DataGridView.</summary>
     public abstract class UltraGridBase : UserControl, ISupportInitialize
@@ -59,7 +54,6 @@ namespace Infragistics.Win.UltraWinGrid
         public DefaultableBoolean UseFlatMode { get; set; }
         public bool UseAppStyling { get; set; }
         public IUIElementDrawFilter DrawFilter { get; set; }
-        public UIElement UIElement { get { return new GridUIElement(this); } }
 
         /// <summary>The rows of band 0 of the bound data.</summary>
         public RowsCollection Rows { get { return rows ?? (rows = new RowsCollection(this, layout.Bands[0], null, null)); } }
@@ -441,7 +435,7 @@ namespace Infragistics.Win.UltraWinGrid
                 if (e.RowIndex < 0) return;
                 var r = RowForViewIndex(e.RowIndex);
                 if (e.ColumnIndex >= 0) { var c = CellFor(v[e.ColumnIndex, e.RowIndex]); if (c != null) DoubleClickCell?.Invoke(this, new DoubleClickCellEventArgs(c)); }
-                if (r != null) DoubleClickRow?.Invoke(this, new DoubleClickRowEventArgs(r, e.ColumnIndex >= 0 ? RowArea.Cell : RowArea.RowSelector));
+                if (r != null) DoubleClickRow?.Invoke(this, new DoubleClickRowEventArgs(r));
             };
             v.SelectionChanged += (s, e) => AfterSelectChange?.Invoke(this, new AfterSelectChangeEventArgs(typeof(UltraGridRow)));
             UltraGridRow lastActive = null; UltraGridCell lastCell = null;
@@ -525,10 +519,8 @@ namespace Infragistics.Win.UltraWinGrid
         public event DoubleClickCellEventHandler DoubleClickCell;
         public event DoubleClickRowEventHandler DoubleClickRow;
         public event AfterSelectChangeEventHandler AfterSelectChange;
-        public event BeforeSelectChangeEventHandler BeforeSelectChange;
         public event RowEventHandler AfterRowInsert;
         public event RowEventHandler AfterRowUpdate;
-        public event CancelableRowEventHandler BeforeRowUpdate;
         public event EventHandler AfterRowsDeleted;
         public event EventHandler AfterRowActivate;
         public event EventHandler AfterCellActivate;
@@ -590,12 +582,6 @@ namespace Infragistics.Win.UltraWinGrid
             if (a.Cancel) return;
             using (var dlg = new PrintPreviewDialog { Document = d }) dlg.ShowDialog(FindForm());
         }
-    }
-
-    public class UltraDropDown : UltraGridBase
-    {
-        public string ValueMember { get; set; }
-        public string DisplayMember { get; set; }
     }
 
     public class CheckedListSettings

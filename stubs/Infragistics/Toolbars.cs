@@ -342,12 +342,6 @@ namespace Infragistics.Win.UltraWinToolbars
         internal override void UpdateItem(ToolStripItem item, bool inMenu) { base.UpdateItem(item, inMenu); }
     }
 
-    public class ControlContainerTool : ToolBase
-    {
-        public ControlContainerTool(string key) : base(key) { }
-        public Control Control { get; set; }
-    }
-
     // ---------- collections ----------
     public class ToolEnumerator : IEnumerator
     {
@@ -464,7 +458,6 @@ namespace Infragistics.Win.UltraWinToolbars
         public int PaddingTop { get; set; }
         public int PaddingBottom { get; set; }
         public DefaultableBoolean FillEntireRow { get; set; }
-        public TextPlacement TextPlacement { get; set; }
         public Infragistics.Win.TextPlacement CaptionPlacement { get; set; }
         public int ToolSpacing { get; set; }
         public Appearance HotTrackAppearance { get; set; } = new Appearance();

@@ -16,9 +16,6 @@ namespace Infragistics.Win.UltraWinTree
     public enum SortType { Default = 0, None, Ascending, Descending }
     public enum UltraTreeAction { None = 0, ToggleExpansion, ExpandNode, CollapseNode, SelectNode, FirstNode, NextNode, PrevNode }
     public enum AutoFitColumns { None = 0, ResizeAllColumns }
-    public enum ShowExpansionIndicator { Default = 0, Always, Never, CheckOnDisplay }
-    public enum NodeStyle { Default = 0, Standard, CheckBox, CheckBoxTriState, OptionButton }
-    public enum ViewStyle { Default = 0, Standard, OutlookExpress, FreeForm, Grid }
 
     public class NodeEventArgs : EventArgs
     {
@@ -252,7 +249,6 @@ namespace Infragistics.Win.UltraWinTree
         public Appearance Appearance { get; set; } = new Appearance();
         public UltraTreeColumnSettings ColumnSettings { get; } = new UltraTreeColumnSettings();
         public IUIElementDrawFilter DrawFilter { get; set; }
-        public ViewStyle ViewStyle { get; set; }
         public bool UseAppStyling { get; set; }
         public UltraTreeNode ActiveNode
         {

@@ -68,12 +68,8 @@ namespace Infragistics.Win
         }
     }
 
-    public abstract class AppearanceBase
-    {
-    }
-
     /// <summary>Look of a control or element: colours, font, image and alignment.</summary>
-    public class Appearance : AppearanceBase, ICloneable
+    public class Appearance : ICloneable
     {
         public event EventHandler Changed;
         readonly FontData fontData = new FontData();
@@ -409,9 +405,4 @@ namespace Infragistics.Shared
         IEnumerator IEnumerable.GetEnumerator() { return GetItemEnumerator(); }
     }
 
-    public abstract class KeyedSubObjectBase
-    {
-        public string Key { get; set; }
-        public object Tag { get; set; }
-    }
 }
