@@ -454,11 +454,12 @@ namespace Infragistics.Win.UltraWinGrid
         readonly ColumnHeader header = new ColumnHeader();
         bool hidden; int width; Activation activation; string format; object valueList; Appearance cellAppearance;
         internal event EventHandler Changed;
-        public UltraGridColumn(string key) { Key = key; header.Column = this; header.Changed += (s, e) => Raise(); }
-        public UltraGridColumn(string key, int visiblePosition) : this(key) { header.VisiblePosition = visiblePosition; IsUnbound = true; }
+        /// <summary>A column; it counts as unbound until bound data holds a field of its key.</summary>
+        public UltraGridColumn(string key) { Key = key; IsUnbound = true; header.Column = this; header.Changed += (s, e) => Raise(); }
+        public UltraGridColumn(string key, int visiblePosition) : this(key) { header.VisiblePosition = visiblePosition; }
         public UltraGridColumn(string key, int visiblePosition, object valueList) : this(key, visiblePosition) { this.valueList = valueList; }
         public UltraGridColumn(string key, int visiblePosition, object valueList, int sortIndex, SortIndicator sortIndicator, bool hidden) : this(key, visiblePosition, valueList)
-        { SortIndicator = sortIndicator; this.hidden = hidden; IsUnbound = visiblePosition >= 0 && false; }
+        { SortIndicator = sortIndicator; this.hidden = hidden; }
         void Raise() { Changed?.Invoke(this, EventArgs.Empty); }
         public string Key { get; set; }
         public object Tag { get; set; }

@@ -150,7 +150,7 @@ namespace Infragistics.Win.UltraWinToolbars
             item.Image = img;
             var disp = InstanceProps.DisplayStyle != ToolDisplayStyle.Default ? InstanceProps.DisplayStyle : sp.DisplayStyle;
             if (!inMenu) item.DisplayStyle = img == null || disp == ToolDisplayStyle.ImageAndText || disp == ToolDisplayStyle.TextOnlyAlways ? (img == null || disp == ToolDisplayStyle.TextOnlyAlways ? ToolStripItemDisplayStyle.Text : ToolStripItemDisplayStyle.ImageAndText) : ToolStripItemDisplayStyle.Image;
-            if (item is ToolStripMenuItem mi) mi.ShortcutKeys = sp.Shortcut == Shortcut.None ? Keys.None : (Keys)sp.Shortcut;
+            if (item is ToolStripMenuItem mi) mi.ShortcutKeyDisplayString = sp.Shortcut == Shortcut.None ? null : new KeysConverter().ConvertToString((Keys)sp.Shortcut);
         }
         public override string ToString() { return Key; }
     }
@@ -709,6 +709,28 @@ namespace Infragistics.Win.UltraWinToolbars
             }
         }
 
+        Form shortcutForm; Control shortcutHost;
+        /// <summary>Tool shortcuts work on the whole form: its key preview raises ToolClick for the tool of the key.</summary>
+        void HookShortcuts(Control host)
+        {
+            if (shortcutHost != host) { shortcutHost = host; host.ParentChanged += (s, e) => HookShortcuts(host); }
+            var f = host.FindForm();
+            if (f == null || f == shortcutForm) return;
+            if (shortcutForm != null) shortcutForm.KeyDown -= Form_KeyDown;
+            shortcutForm = f;
+            f.KeyPreview = true;
+            f.KeyDown += Form_KeyDown;
+        }
+        void Form_KeyDown(object sender, KeyEventArgs e)
+        {
+            if (e.Handled || e.KeyData == Keys.None) return;
+            var tool = tools.FirstOrDefault(t => t.SharedProps.Shortcut != Shortcut.None && (Keys)t.SharedProps.Shortcut == e.KeyData && t.SharedProps.Enabled && t.SharedProps.Visible);
+            if (tool == null) return;
+            e.Handled = true; e.SuppressKeyPress = true;
+            if (tool is StateButtonTool sb) { sb.SetChecked(!sb.Checked || (sb.OptionSet != null && !sb.OptionSet.AllowAllUp), false); RefreshTool(sb.Key); }
+            RaiseToolClick(tool, null);
+        }
+
         /// <summary>Builds the toolbars into the dock areas (or the container).</summary>
         internal void Rebuild()
         {
@@ -723,6 +745,7 @@ namespace Infragistics.Win.UltraWinToolbars
                 host = top;
             }
             if (host == null) return;
+            HookShortcuts(host);
             host.SuspendLayout();
             foreach (var old in host.Controls.OfType<ToolStrip>().ToList()) { host.Controls.Remove(old); old.Dispose(); }
             items.Clear();
