@@ -519,7 +519,7 @@ namespace Infragistics.Win.UltraWinSchedule
         }
         public UltraCalendarLook CalendarLook { get; set; } = new UltraCalendarLook();
         public Size MonthDimensions { get { return CalendarDimensions; } set { try { CalendarDimensions = value; } catch (ArgumentException) { } } }
-        public new UIElementBorderStyle BorderStyle { get; set; }
+        public UIElementBorderStyle BorderStyle { get; set; }
         public Day GetDayFromPoint(int x, int y)
         {
             var h = HitTest(x, y);
