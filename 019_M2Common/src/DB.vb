@@ -19,32 +19,32 @@ Public Class DB
 
 		' These defaults apply to rows created after construction; the deserializing
 		' constructor does not set them.
-		Me.Resolution.ResolutionStatusIDColumn.DefaultValue = ResolutionStatus.Draft
+		Me.Resolution.ResolutionStatusIDColumn.DefaultValue = Global.M2Common.ResolutionStatus.Draft
 		Me.Resolution.RevisionNumColumn.DefaultValue = 0
 		Me.Document.FileFormatColumn.DefaultValue = "txt"
 		Me.Template.FileFormatColumn.DefaultValue = "txt"
 		Me.Template.PredefinedTemplateColumn.DefaultValue = False
-		Me.ResolutionApproval.ResolutionApprovalStatusIDColumn.DefaultValue = ResolutionApprovalStatus.Pending
+		Me.ResolutionApproval.ResolutionApprovalStatusIDColumn.DefaultValue = Global.M2Common.ResolutionApprovalStatus.Pending
 
-		Me.PublicHearing.PublicHearingStatusIDColumn.DefaultValue = PublicHearingStatus.NewHearing
+		Me.PublicHearing.PublicHearingStatusIDColumn.DefaultValue = Global.M2Common.PublicHearingStatus.NewHearing
 		Me.MinutesItem.GUIExpandedColumn.DefaultValue = False
 		Me.AgendaItem.GUIExpandedColumn.DefaultValue = False
-		Me.Minutes.MinutesStatusIDColumn.DefaultValue = MinutesStatus.Draft
+		Me.Minutes.MinutesStatusIDColumn.DefaultValue = Global.M2Common.MinutesStatus.Draft
 		Me.Recipient.SendEmailColumn.DefaultValue = True
-		Me.Communication.CommunicationStatusIDColumn.DefaultValue = CommunicationStatus.NewCommunication
+		Me.Communication.CommunicationStatusIDColumn.DefaultValue = Global.M2Common.CommunicationStatus.NewCommunication
 		Me.ResolutionRecipient.SendLetterColumn.DefaultValue = False
 		Me.LegalNotice.FileFormatColumn.DefaultValue = "txt"
-		Me.LegalNotice.LegalNoticeStatusIDColumn.DefaultValue = LegalNoticeStatus.Draft
+		Me.LegalNotice.LegalNoticeStatusIDColumn.DefaultValue = Global.M2Common.LegalNoticeStatus.Draft
 		Me.Letter.SendMailColumn.DefaultValue = False
 		Me.Letter.SendEmailColumn.DefaultValue = False
 		Me.Letter.SignOffColumn.DefaultValue = False
 		Me.Recipient.SignOffColumn.DefaultValue = False
 
 
-		Me.Project.ProjectTypeIDColumn.DefaultValue = ProjectType.Project
+		Me.Project.ProjectTypeIDColumn.DefaultValue = Global.M2Common.ProjectType.Project
 		Me.FunctionalCategory.FunctionalCategoryNameColumn.DefaultValue = String.Empty
 		Me.FunctionalCategory.InactiveColumn.DefaultValue = False
-		Me.UserAccount.UserTypeIDColumn.DefaultValue = UserType.NormalUser
+		Me.UserAccount.UserTypeIDColumn.DefaultValue = Global.M2Common.UserType.NormalUser
 
 
 		Me.Attachment.IncludeAgendaIDColumn.DefaultValue = AttachmentIncludeOptionX.None
@@ -52,8 +52,8 @@ Public Class DB
 
 		Me.Attachment.AttachmentVisibilityIDColumn.DefaultValue = AttachmentVisibilityX.Internal
 
-		Me.Task.TaskPriorityIDColumn.DefaultValue = TaskPriority.Normal
-		Me.Task.TaskStatusIDColumn.DefaultValue = TaskStatus.NotStarted
+		Me.Task.TaskPriorityIDColumn.DefaultValue = Global.M2Common.TaskPriority.Normal
+		Me.Task.TaskStatusIDColumn.DefaultValue = Global.M2Common.TaskStatus.NotStarted
 		Me.Task.PercentCompletedColumn.DefaultValue = 0
 	End Sub
 
@@ -75,6 +75,21 @@ Public Class DB
 			Return moResolutionComparer
 		End Get
 	End Property
+
+	''' <summary>
+	''' Keys of the MinutesItemType lookup table, as the item type columns hold them.
+	''' </summary>
+	Public Enum lkupMinutesItemTypeKey As Byte
+		Resolution = Global.M2Common.MinutesItemType.Resolution
+	End Enum
+
+	''' <summary>
+	''' Bounds of the minutes statuses between the author's approval and the next step.
+	''' </summary>
+	Public Enum MinutesStatusKey As Byte
+		Approved = Global.M2Common.MinutesStatus.AuthorApproved
+		PostApproval = Global.M2Common.MinutesStatus.PhysicallySubmittedAtClerksOffice
+	End Enum
 
 	Public ReadOnly Property LetterItemComparer() As LetterItemComparer
 		Get

@@ -183,7 +183,7 @@ Public Module DBExtensions
 	<System.Runtime.CompilerServices.Extension()>
 	Public Function IsOldEncoder(ByVal oEncoder As MediaEncoderRow) As Boolean
 		Try
-			Dim oVers As New Version(Ne(oEncoder("Version"), "1.0.0.0"))
+			Dim oVers As New System.Version(Ne(oEncoder("Version"), "1.0.0.0"))
 			' Anything below 8.5 is old. For example 8.4 gives True, while 8.5 and 9.0 give
 			' False.
 			Return oVers.Major < 8 Or (oVers.Major = 8 And oVers.Minor < 5)

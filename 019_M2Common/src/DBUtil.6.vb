@@ -1,7 +1,7 @@
 Option Compare Text
 Imports System.Data.Common
 Imports System.IO
-Imports System.Text.Encoding
+Imports System.Text
 Imports System.Web
 Partial Public Class DBUtil
     Public Sub AddSnapshotIfNeeded(oFileRow As DB_1_0.CommunicationRow, oAgendaRow As DB_1_0.AgendaItemRow, sGeneratedFilePath As String)
@@ -224,7 +224,7 @@ Partial Public Class DBUtil
         End If
 
         Dim quorumVotes = QuorumCount(meetingId, minutesItem.MinutesItemID, voteOption, DS)
-        Return Tuple.Create(quorumVotes, quorumPercent)
+        Return New Tuple(Of Integer, Decimal)(quorumVotes, quorumPercent)
     End Function
     Public Function MinutesItemSuccessfulVote(oMinutesItem As DB_1_0.MinutesItemRow, iMeetingID As Integer, iUnanimousVoteOption As UnanimousVoteOption, Optional iYesCount As Integer = -1) As VoteSuccess
         Dim resultForNumbers = GetQuorumCountAndSuccessPercent(oMinutesItem, iMeetingID, iUnanimousVoteOption)

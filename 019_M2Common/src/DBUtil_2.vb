@@ -308,13 +308,13 @@ Partial Public Class DBUtil
                     " AND DepartmentID IS NOT NULL AND StageNum Is Not Null", _
                     "StageNum" & IIf(From, " DESC", " ASC")), DB_1_0.ResolutionApprovalRow())
             End If
-            If Not IsEmpty(oApproval) Then
+            If Not Util.IsEmpty(oApproval) Then
                 'select any approvals that aren't already approvals for this resolution and meeting
                 oApproval = oApproval.Where(Function(oA) Not CBool(DS.ResolutionApproval.Compute( _
                     "COUNT(ApprovalID)", "ResolutionID=" & oA.ResolutionID & " AND MeetingID=" & oTargetMtg.MeetingID & " AND WorkItemTypeID = " & CInt(WorkItemType.MeetingGroup)))).ToArray
             End If
         End If
-        If oApp Is Nothing AndAlso IsEmpty(oApproval) Then
+        If oApp Is Nothing AndAlso Util.IsEmpty(oApproval) Then
             Return String.Empty
         End If
         If oApproval Is Nothing OrElse oApproval.Length = 0 Then

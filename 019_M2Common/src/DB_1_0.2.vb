@@ -158,6 +158,7 @@ Partial Public Class DB_1_0
             Me.columnRefText3 = MyBase.Columns("RefText3")
             Me.columnRefText4 = MyBase.Columns("RefText4")
             Me.columnRefText5 = MyBase.Columns("RefText5")
+            Me.columnFax = MyBase.Columns("Fax")
         End Sub
 
         <System.Diagnostics.DebuggerNonUserCodeAttribute(), _
@@ -247,6 +248,8 @@ Partial Public Class DB_1_0
             MyBase.Columns.Add(Me.columnRefText4)
             Me.columnRefText5 = New DataColumn("RefText5", GetType(String), Nothing, System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnRefText5)
+            Me.columnFax = New DataColumn("Fax", GetType(String), Nothing, System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnFax)
             ' True marks UserID as the primary key. FindByUserID and Rows.Find depend on it.
             Me.Constraints.Add(New UniqueConstraint("PK_UserAccount", New DataColumn() {Me.columnUserID}, True))
             ' A seed of -1 and a step of -1 give new rows UserID -1, -2, -3 and so on. These

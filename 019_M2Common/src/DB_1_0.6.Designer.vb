@@ -408,7 +408,7 @@ Partial Public Class DB_1_0
         End Property
 
         Public Function GetFileFormat(ByVal iFileType As DataFileType) As String Implements IWithFile.GetFileFormat
-            Return Util.GetNullableField(Of String)(Me, "FileFormat", "")
+            Return M2Common.Util.GetNullableField(Of String)(Me, "FileFormat", "")
         End Function
 
         Public Function GetTitle(ByVal iDataFileType As DataFileType, Optional ByVal fFullTitle As Boolean = False) As String Implements ITitledItem.GetTitle

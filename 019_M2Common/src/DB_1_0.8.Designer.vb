@@ -159,7 +159,7 @@ Partial Public Class DB_1_0
 
         Private tableSnapshot As SnapshotDataTable
 
-        Public Function GetTitle(ByVal iDataFileType As DataFileType, ByVal fFullTitle As Boolean) As String Implements ITitledItem.GetTitle
+        Public Function GetTitle(ByVal iDataFileType As DataFileType, Optional ByVal fFullTitle As Boolean = False) As String Implements ITitledItem.GetTitle
             If Not IsResolutionIDNull() Then
                 'Snapshot is a resolution snapshot
                 Return ResolutionRow.GetTitle(iDataFileType, fFullTitle)
@@ -271,7 +271,7 @@ Partial Public Class DB_1_0
 
         <System.Diagnostics.DebuggerNonUserCodeAttribute(), _
          System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "16.0.0.0")> _
-        Public Property FileFormat() As String Implements IWithFile.FileFormat
+        Public Property FileFormat() As String
             Get
                 Try
                     Return CType(Me(Me.tableSnapshot.FileFormatColumn), String)
@@ -342,7 +342,7 @@ Partial Public Class DB_1_0
 
         <System.Diagnostics.DebuggerNonUserCodeAttribute(), _
          System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "16.0.0.0")> _
-        Public Property FileUpdated() As Date Implements IWithFile.FileUpdated
+        Public Property FileUpdated() As Date
             Get
                 Try
                     Return CType(Me(Me.tableSnapshot.FileUpdatedColumn), Date)
@@ -357,7 +357,7 @@ Partial Public Class DB_1_0
 
         <System.Diagnostics.DebuggerNonUserCodeAttribute(), _
          System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "16.0.0.0")> _
-        Public Property FileData() As Byte() Implements IWithFile.FileData
+        Public Property FileData() As Byte()
             Get
                 Try
                     Return CType(Me(Me.tableSnapshot.FileDataColumn), Byte())

@@ -273,7 +273,7 @@ Partial Public Class DB_1_0
                 If TemplateTypeID = 85 Then
                     types.Add(TemplateType.NewMinutesStatement)
                 End If
-                If Not Util.EqualsIgnoreCase(FileFormat, "xml") AndAlso Me.TemplateType = TemplateType.NewLegislativeFile Then
+                If Not M2Common.Util.EqualsIgnoreCase(FileFormat, "xml") AndAlso Me.TemplateType = TemplateType.NewLegislativeFile Then
                     types.Add(TemplateType.NewLegislativeBody)
                 End If
             End If
@@ -285,7 +285,7 @@ Partial Public Class DB_1_0
             Return types
         End Function
         
-        Public Function GetUsableReportNames() As IEnumerable(Of String)
+        Public Function GetUsableReportNames() As IEnumerable(Of String) Implements Model.Abstraction.ITemplate.GetUsableReportNames
             Dim names As New List(Of String)
             For Each usageRow As TemplateUsageRow In DBExtensions.FindTableRows(Of TemplateUsageRow)(DBExtensions.DS(Me).TemplateUsage, "TemplateID=" & TemplateID, "", Global.System.Data.DataViewRowState.None)
                 If Not usageRow.IsReportNameNull() Then
@@ -296,7 +296,7 @@ Partial Public Class DB_1_0
         End Function
         
         Public Function MatchesUsage(ByVal Usage As Model.Abstraction.TemplateUsage) As Boolean Implements Model.Abstraction.ITemplate.MatchesUsage
-            If Not Util.ContainsAny(Of TemplateType)(GetUsableTemplateTypes(Usage.UseStrictTemplateTypeMatching), Usage.AllowedTemplateTypes(True).ToArray()) Then
+            If Not M2Common.Util.ContainsAny(Of TemplateType)(GetUsableTemplateTypes(Usage.UseStrictTemplateTypeMatching), Usage.AllowedTemplateTypes(True).ToArray()) Then
                 Return False
             End If
             If Not MappingHelper.IsEmpty(Me.Department) AndAlso Main.Master.CurrentUserDepartment(DepartmentID) Is Nothing Then
@@ -309,7 +309,7 @@ Partial Public Class DB_1_0
                 If GetUsableReportNames().ToArray().Length = 0 Then
                     Return False
                 End If
-                If Not Util.IsEmpty(Usage.ReportNames) AndAlso Not Util.ContainsAny(GetUsableReportNames(), Usage.ReportNames.ToArray(), True) Then
+                If Not M2Common.Util.IsEmpty(Usage.ReportNames) AndAlso Not M2Common.Util.ContainsAny(GetUsableReportNames(), Usage.ReportNames.ToArray(), True) Then
                     Return False
                 End If
             End If
@@ -343,7 +343,7 @@ Partial Public Class DB_1_0
                 legacyTypes.Add(TemplateType.InsertSection)
                 legacyTypes.Add(TemplateType.InsertSignOffSheet)
                 legacyTypes.Add(TemplateType.InsertStatement)
-                Return TemplateExtensions.IsGeneratingTemplate(Me) AndAlso legacyTypes.Contains(Util.Cast(Of TemplateType)(TemplateTypeID)) AndAlso GetTemplateSetItemRows().Count() = 0
+                Return TemplateExtensions.IsGeneratingTemplate(Me) AndAlso legacyTypes.Contains(M2Common.Util.Cast(Of TemplateType)(TemplateTypeID)) AndAlso GetTemplateSetItemRows().Count() = 0
             End Get
         End Property
         
@@ -401,7 +401,7 @@ Partial Public Class DB_1_0
                 Return Description
             End Get
             Set(ByVal value As String)
-                If Util.IsNullOrEmpty(value) Then
+                If M2Common.Util.IsNullOrEmpty(value) Then
                     SetDescriptionNull()
                     Return
                 End If

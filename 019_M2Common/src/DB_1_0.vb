@@ -812,7 +812,7 @@ Partial Public Class DB_1_0
     ''' from oRow. The row is looked up again by its ID in this data set, so oRow itself may belong
     ''' to another copy of the data, and what comes back reflects the row held here.
     ''' </summary>
-    Public Function GetDataFile(oRow As IDataRow, Optional iFileType As Abstraction.DataFileType = Abstraction.DataFileType.Unknown) As Abstraction.DataFile Implements ILookupResolver.GetDataFile
+    Public Function GetDataFile(oRow As IDataRow, Optional iFileType As DataFileType = DataFileType.Unknown) As Abstraction.DataFile Implements ILookupResolver.GetDataFile
         ' The Case list is the complete set of tables that can produce a file through this
         ' resolver; the order of the cases carries no meaning, since each TableType matches only
         ' one of them.
@@ -822,11 +822,11 @@ Partial Public Class DB_1_0
                 ' always uses ResolutionPrintout and Communication always uses Communication, so a
                 ' caller asking these three tables for a different file type gets the fixed one
                 ' instead.
-                Return Attachment.FindByAttachmentID(oRow.ID).ToDataFileView(Abstraction.DataFileType.Attachment)
+                Return Attachment.FindByAttachmentID(oRow.ID).ToDataFileView(DataFileType.Attachment)
             Case M2Table.Resolution
-                Return Resolution.FindByResolutionID(oRow.ID).ToDataFileView(Abstraction.DataFileType.ResolutionPrintout)
+                Return Resolution.FindByResolutionID(oRow.ID).ToDataFileView(DataFileType.ResolutionPrintout)
             Case M2Table.Communication
-                Return Communication.FindByCommunicationID(oRow.ID).ToDataFileView(Abstraction.DataFileType.Communication)
+                Return Communication.FindByCommunicationID(oRow.ID).ToDataFileView(DataFileType.Communication)
             Case M2Table.Agenda
                 ' Agenda, Minutes and Meeting pass iFileType on unchanged, so which file comes
                 ' back depends on the caller. If the argument is omitted, Unknown is passed

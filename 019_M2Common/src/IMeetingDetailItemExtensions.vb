@@ -43,7 +43,7 @@ Public Module IMeetingDetailItemExtensions
         If oDetailItemLoaded Is Nothing Then
             Return String.Empty
         Else
-            Return oDetailItemLoaded.GetOutlineNumFull()
+            Return oDetailItemLoaded.OutlineNumFull()
         End If
     End Function
 

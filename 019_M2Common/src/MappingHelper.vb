@@ -5,6 +5,7 @@ Public Module MappingHelper
     ''' A Nothing row gives an empty lookup with ID 0 rather than Nothing, and IsEmpty treats
     ''' that as empty.
     ''' </summary>
+    <System.Runtime.CompilerServices.Extension()>
     Public Function ToLookup(Of T As {New, Model.Abstraction.Lookup})(oRow As INamedDataRow) As T
         Dim oLookup As New T()
         If oRow IsNot Nothing Then
@@ -14,6 +15,7 @@ Public Module MappingHelper
         Return oLookup
     End Function
 
+    <System.Runtime.CompilerServices.Extension()>
     Public Function ToTypedLookup(Of T As IDataRow)(oRow As T) As Model.Abstraction.TypedLookup
         ' Unlike ToLookup, a Nothing row gives Nothing here.
         If oRow Is Nothing Then

@@ -141,7 +141,7 @@ Public Class Transcript
 
                                 ' An item between a Time line and the Pause after it takes the
                                 ' pause line's position.
-                                If tupleResult.Item1.TranscriptLineRow.TranscriptLineTypeID = LiteModel.Enums.TranscriptLineType.Time AndAlso tupleResult.Item2.TranscriptLineRow.TranscriptLineTypeID = LiteModel.Enums.TranscriptLineType.Pause Then
+                                If tupleResult.Item1.TranscriptLineRow.TranscriptLineTypeID = TranscriptLineType.Time AndAlso tupleResult.Item2.TranscriptLineRow.TranscriptLineTypeID = TranscriptLineType.Pause Then
                                     iMediaPos = tupleResult.Item2.GetMediaPosition(Not useTrimmedTimes)
                                 Else
                                     Dim iDelta As Decimal
@@ -223,7 +223,7 @@ Public Class Transcript
     ''' </summary>
     Private Function GetNextSyncedNonPausePoint(ByVal dRealTime As Date, ByVal fUseOriginalTime As Boolean) As TranscriptLineEx
         Dim foundLine As TranscriptLineEx = (From line In Me.TranscriptLines
-                                             Where line.RealTime >= dRealTime AndAlso Not line.GetMediaPosition(fUseOriginalTime) Is Nothing AndAlso Not line.TranscriptLineRow.TranscriptLineTypeID = LiteModel.Enums.TranscriptLineType.Pause).FirstOrDefault
+                                             Where line.RealTime >= dRealTime AndAlso Not line.GetMediaPosition(fUseOriginalTime) Is Nothing AndAlso Not line.TranscriptLineRow.TranscriptLineTypeID = TranscriptLineType.Pause).FirstOrDefault
 
         If foundLine Is Nothing Then
             foundLine = (From line In TranscriptLines

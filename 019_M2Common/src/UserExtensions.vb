@@ -13,7 +13,7 @@ Public Module UserExtensions
         ' Gives Nothing for a missing user, a meeting ID of zero or below, or a user row with no
         ' DataSet.
         If oUser Is Nothing OrElse iMeetingID <= 0 Then Return Nothing
-        Dim soDB As DB_1_0.DB = oUser.DS
+        Dim soDB As DB = oUser.DS
         If soDB Is Nothing Then Return Nothing
         Return Util.FindRow(soDB.Attendance, "MeetingID=" & iMeetingID & " AND UserID=" & oUser.UserID)
     End Function

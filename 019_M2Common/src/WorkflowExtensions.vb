@@ -62,7 +62,7 @@ Public Class WorkflowDestinationStage
     ''' the action decides: Rejected gives Submitter, Completed or Pending gives Finished. A 0 with
     ''' any other action falls through to the row lookup.
     ''' </summary>
-    Public Sub New(ByVal iAction As ResolutionApprovalStatus, ByVal id As Integer, ByVal ds As DB_1_0.DB)
+    Public Sub New(ByVal iAction As ResolutionApprovalStatus, ByVal id As Integer, ByVal ds As DB)
         If id = SpecialID(WorkItemSpecialType.All) Then
             mSpecialType = WorkItemSpecialType.All
             Return

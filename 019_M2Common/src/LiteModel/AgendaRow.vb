@@ -12,7 +12,7 @@ Namespace LiteModel
         Public Sub New()
         End Sub
 
-        Public Overrides Sub SetNewID(oPool As LiteModel.DataPool)
+        Public Overrides Sub SetNewID(oPool As DataPool)
             ' The new ID goes through the AgendaID setter, so whether it counts as a change
             ' depends on TrackChanges at the time of the call.
             Me.AgendaID = oPool.GetNextFreeNewRecordID(Of AgendaRow)()

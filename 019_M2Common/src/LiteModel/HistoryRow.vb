@@ -9,7 +9,7 @@ Namespace LiteModel
 ''' </summary>
 <Serializable()> _
 Public Class HistoryRow
-  Inherits M2Common.LiteModel.LiteRow
+  Inherits M2Common.LiteRow
 
 #Region "Private/Protected vars"
 
@@ -49,7 +49,7 @@ Public Class HistoryRow
   End Sub
 
   'Sub: SetNewID
-  Public Overrides Sub SetNewID(oPool As M2Common.LiteModel.DataPool)
+  Public Overrides Sub SetNewID(oPool As M2Common.DataPool)
     ' This goes through the HistoryID setter. With TrackChanges on, the new ID makes the row
     ' report changes until AcceptChanges. With it off, the ID also becomes the original.
     Me.HistoryID = oPool.GetNextFreeNewRecordID(Of HistoryRow)()

@@ -7,7 +7,7 @@ Namespace LiteModel
 ''' </summary>
 <Serializable()> _
 Public Class LegalNoticeRow
-  Inherits M2Common.LiteModel.LiteRow
+  Inherits M2Common.LiteRow
 
 #Region "Private/Protected vars"
 
@@ -44,7 +44,7 @@ Public Class LegalNoticeRow
   End Sub
 
   'Sub: SetNewID
-  Public Overrides Sub SetNewID(oPool As M2Common.LiteModel.DataPool)
+  Public Overrides Sub SetNewID(oPool As M2Common.DataPool)
     ' The setter applies TrackChanges. When tracking is on, assigning a new ID marks the row
     ' changed until AcceptChanges.
     Me.LegalNoticeID = oPool.GetNextFreeNewRecordID(Of LegalNoticeRow)()

@@ -7,7 +7,7 @@ Namespace LiteModel
 ''' </summary>
 <Serializable()> _
 Public Class LegalNoticeStatusRow
-  Inherits M2Common.LiteModel.LiteRow
+  Inherits M2Common.LiteRow
 
 #Region "Private/Protected vars"
 
@@ -30,7 +30,7 @@ Public Class LegalNoticeStatusRow
   End Sub
 
   'Sub: SetNewID
-  Public Overrides Sub SetNewID(oPool As M2Common.LiteModel.DataPool)
+  Public Overrides Sub SetNewID(oPool As M2Common.DataPool)
     ' CByte throws OverflowException when the pool returns a value outside 0 to 255, such as 256
     ' or -1. The ID is then left unchanged.
     Me.LegalNoticeStatusID = CByte(oPool.GetNextFreeNewRecordID(Of LegalNoticeStatusRow)())

@@ -7,7 +7,7 @@ Namespace LiteModel
 ''' </summary>
 <Serializable()> _
 Public Class LegalNoticeTypeRow
-  Inherits M2Common.LiteModel.LiteRow
+  Inherits M2Common.LiteRow
 
 #Region "Private/Protected vars"
 
@@ -34,7 +34,7 @@ Public Class LegalNoticeTypeRow
   End Sub
 
   'Sub: SetNewID
-  Public Overrides Sub SetNewID(oPool As M2Common.LiteModel.DataPool)
+  Public Overrides Sub SetNewID(oPool As M2Common.DataPool)
     ' Assigning through the property means a tracked row reports the new ID as a change until
     ' AcceptChanges.
     Me.LegalNoticeTypeID = oPool.GetNextFreeNewRecordID(Of LegalNoticeTypeRow)()

@@ -10,7 +10,7 @@ Namespace LiteModel
 
 <Serializable()> _
 Partial Public Class MinutesItemRow
-    Inherits M2Common.LiteModel.LiteRow
+    Inherits M2Common.LiteRow
 
     Private mMinutesItemID As Long
     Private mMinutesItemID_Original As Long

@@ -18,7 +18,7 @@ Namespace LiteModel
     End Sub
     
     '----------------------------------------------------------------
-    Public Overrides Sub SetNewID(ByVal oPool As LiteModel.DataPool)
+    Public Overrides Sub SetNewID(ByVal oPool As DataPool)
       ' The ID is assigned through the property, not the field. With TrackChanges on, the old ID
       ' stays in the snapshot and the row reports a change. With it off, both move and the row
       ' looks unchanged.

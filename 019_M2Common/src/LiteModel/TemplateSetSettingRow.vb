@@ -16,7 +16,7 @@ Namespace LiteModel
     End Sub
     
     '----------------------------------------------------------------
-    Public Overrides Sub SetNewID(ByVal oPool As LiteModel.DataPool)
+    Public Overrides Sub SetNewID(ByVal oPool As DataPool)
     End Sub
 
     '----------------------------------------------------------------

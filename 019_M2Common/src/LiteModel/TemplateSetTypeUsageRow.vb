@@ -14,7 +14,7 @@ Namespace LiteModel
     End Sub
     
     '----------------------------------------------------------------
-    Public Overrides Sub SetNewID(ByVal oPool As LiteModel.DataPool)
+    Public Overrides Sub SetNewID(ByVal oPool As DataPool)
     End Sub
 
     '----------------------------------------------------------------

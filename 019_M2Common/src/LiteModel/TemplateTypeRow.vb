@@ -15,7 +15,7 @@ Namespace LiteModel
     End Sub
     
     '----------------------------------------------------------------
-    Public Overrides Sub SetNewID(ByVal oPool As LiteModel.DataPool)
+    Public Overrides Sub SetNewID(ByVal oPool As DataPool)
       ' TemplateTypeID is a Byte, so the number drawn from the pool must fall in 0 to 255 for this
       ' assignment to hold.
       TemplateTypeID = oPool.GetNextFreeNewRecordID(Of LiteModel.TemplateTypeRow)()

@@ -15,7 +15,7 @@ Namespace LiteModel
     End Sub
     
     '----------------------------------------------------------------
-    Public Overrides Sub SetNewID(ByVal oPool As LiteModel.DataPool)
+    Public Overrides Sub SetNewID(ByVal oPool As DataPool)
       ' Assigned through the property, so with TrackChanges on, the previous ID stays in the
       ' snapshot and the row reports a change.
       TemplateUsageID = oPool.GetNextFreeNewRecordID(Of LiteModel.TemplateUsageRow)()

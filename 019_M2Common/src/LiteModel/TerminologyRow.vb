@@ -15,7 +15,7 @@ Namespace LiteModel
     End Sub
     
     '----------------------------------------------------------------
-    Public Overrides Sub SetNewID(ByVal oPool As LiteModel.DataPool)
+    Public Overrides Sub SetNewID(ByVal oPool As DataPool)
       ' Assigned through the property, so with TrackChanges on, the old ID stays in the snapshot
       ' and the row reports a change.
       TerminologyID = oPool.GetNextFreeNewRecordID(Of LiteModel.TerminologyRow)()

@@ -15,7 +15,7 @@ Namespace LiteModel
     End Sub
     
     '----------------------------------------------------------------
-    Public Overrides Sub SetNewID(ByVal oPool As LiteModel.DataPool)
+    Public Overrides Sub SetNewID(ByVal oPool As DataPool)
       ' TranscodeStatusID is a Byte, so the number drawn from the pool must fall in 0 to 255.
       TranscodeStatusID = oPool.GetNextFreeNewRecordID(Of LiteModel.TranscodeStatusRow)()
 

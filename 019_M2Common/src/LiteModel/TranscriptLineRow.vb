@@ -16,7 +16,7 @@ Namespace LiteModel
     End Sub
     
     '----------------------------------------------------------------
-    Public Overrides Sub SetNewID(ByVal oPool As LiteModel.DataPool)
+    Public Overrides Sub SetNewID(ByVal oPool As DataPool)
       ' The line ID is a Long, so the pool's value is kept at full width. It is assigned through
       ' the property, so with tracking on, the row then reports a change.
       TranscriptLineID = oPool.GetNextFreeNewRecordID(Of LiteModel.TranscriptLineRow)()

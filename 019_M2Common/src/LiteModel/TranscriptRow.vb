@@ -14,7 +14,7 @@ Namespace LiteModel
     End Sub
     
     '----------------------------------------------------------------
-    Public Overrides Sub SetNewID(ByVal oPool As LiteModel.DataPool)
+    Public Overrides Sub SetNewID(ByVal oPool As DataPool)
       ' Assigned through the property, so with TrackChanges on, the old ID stays in the snapshot
       ' and the row reports a change.
       TranscriptID = oPool.GetNextFreeNewRecordID(Of LiteModel.TranscriptRow)()

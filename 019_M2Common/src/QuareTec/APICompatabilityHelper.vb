@@ -1,5 +1,5 @@
 Imports M2Common
-Namespace Global.QuareTec
+Namespace Global.M2Common
 Public Class APICompatabilityHelper
     Private Shared soInstance As APICompatabilityHelper
 

@@ -1,7 +1,7 @@
 Option Compare Text
 
 Imports M2Common
-Namespace Global.QuareTec
+Namespace Global.M2Common
 #Region " MasterData "
 
 	''' <summary>

@@ -1,5 +1,5 @@
 Imports M2Common
-Namespace Global.QuareTec
+Namespace Global.M2Common
 
 ''' <summary>
 ''' Plain result holder. Every field starts as an empty string, never Nothing.

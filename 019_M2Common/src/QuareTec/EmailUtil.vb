@@ -3,7 +3,7 @@ Option Compare Text
 Imports M2Common
 Imports System.Text
 
-Namespace Global.QuareTec
+Namespace Global.M2Common
 
 Public Module EmailUtil
 

@@ -2,7 +2,7 @@ Option Compare Text
 Option Strict On
 
 Imports M2Common
-Namespace Global.QuareTec
+Namespace Global.M2Common
 <ExUtil.FriendlyErrorIgnore()>
 Public Class ErrorHandler
 

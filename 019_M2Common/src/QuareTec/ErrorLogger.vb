@@ -5,7 +5,7 @@ Imports System.IO
 Imports System.Xml.Serialization
 Imports System.Web
 
-Namespace Global.QuareTec
+Namespace Global.M2Common
 ''' <summary>
 ''' Entries wait in moErrorList, guarded by moLock. Each entry is uploaded on the thread pool and
 ''' removed only after a successful upload. Whatever is still in the list is what LogSave writes to
@@ -138,7 +138,7 @@ Public Class ErrorLogger
         End SyncLock
 
         ' Without ExUtil initialized nothing is uploaded or saved. The entry stays in memory only.
-        If ExUtil.ExUtilInitialized Then
+        If ExUtil.ExUtilInitialized(False) Then
             '' Upload to server
             ThreadPool.QueueUserWorkItem(AddressOf ErrorLogEntryUploadThreadEntry, oEntry)
 

@@ -6,7 +6,7 @@ Imports Microsoft.Win32
 
 Imports log4net
 
-Namespace Global.QuareTec
+Namespace Global.M2Common
 <ExUtil.FriendlyErrorIgnore()>
 Public Module ExUtil
     Private ReadOnly Log As ILog = log4net.LogManager.GetLogger(MethodBase.GetCurrentMethod().DeclaringType)
@@ -37,7 +37,7 @@ Public Module ExUtil
         Get
             Try
                 ' Any exception while reading the handler counts as not initialized.
-                Return Master.ErrorHandler(fRequireErrorTranslation)
+                Return Master.ErrorHandler.IsInitialized(fRequireErrorTranslation)
             Catch
                 Return False
             End Try
@@ -276,7 +276,7 @@ Public Module ExUtil
     End Function
 
     Public Sub ExSaveErrorLog()
-        If MTErrorLogger IsNot Nothing Then MTErrorLogger.LogSave()
+        If MTErrorLogger IsNot Nothing Then MTErrorLogger.LogSave(Nothing)
     End Sub
 
     Public Function SubmitSupportTicket(sAgency As String, sUser As String, sProduct As String, sError As String) As Boolean

@@ -1,5 +1,5 @@
 Imports M2Common
-Namespace Global.QuareTec
+Namespace Global.M2Common
 Public Module GetMac
     Private Declare Function inet_addr Lib "wsock32.dll" (ByVal s As String) As Integer
     Private Declare Function SendARP Lib "iphlpapi.dll" (ByVal DestIP As Integer, ByVal SrcIP As Integer, ByRef pMacAddr As Long, ByRef PhyAddrLen As Integer) As Integer

@@ -1,9 +1,9 @@
 Imports M2Common
 Imports System.Linq
-Imports QuareTec.LiteModel
-Imports QuareTec.MediaTraq
+Imports M2Common.LiteModel
+Imports M2Common.MediaTraq
 
-Namespace Global.QuareTec
+Namespace Global.M2Common
 
     ''' <summary>
     ''' Wraps one encoder record held in the data pool. Most members read PrimaryRow directly and

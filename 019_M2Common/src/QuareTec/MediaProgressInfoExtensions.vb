@@ -1,7 +1,7 @@
 Option Strict On
 Option Infer Off
 Imports M2Common
-Namespace Global.QuareTec
+Namespace Global.M2Common
 Public Module MediaProgressInfoExtensions
 
     ''' <summary>

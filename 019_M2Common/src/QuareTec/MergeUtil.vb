@@ -1,5 +1,5 @@
 Imports M2Common
-Namespace Global.QuareTec
+Namespace Global.M2Common
 Public Module MergeUtil
     ''' <summary>
     ''' Merges the original array with the new array.

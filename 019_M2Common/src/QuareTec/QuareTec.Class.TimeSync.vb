@@ -2,7 +2,7 @@ Imports M2Common
 Imports TimeSync
 
 #Region "Module Time Sync"
-Namespace Global.QuareTec
+Namespace Global.M2Common
 
 Public Module TimeSyncManager
     Public Sub InitializeTimeSync()

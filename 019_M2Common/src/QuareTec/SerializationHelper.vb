@@ -5,7 +5,7 @@ Imports System.Web.Script.Serialization
 Imports System.Xml
 Imports System.Xml.Serialization
 
-Namespace Global.QuareTec
+Namespace Global.M2Common
 Public Class SerializationHelper
 
 #Region "JSON"

@@ -3,7 +3,7 @@ Imports System.IO
 Imports System.Reflection
 Imports QuareTec
 
-Namespace Global.QuareTec
+Namespace Global.M2Common
 Public Class StampResourceManager
 
     Private msTempRootPath As String

@@ -4,7 +4,7 @@ Imports M2Common
 Imports System.IO
 Imports System.Xml
 
-Namespace Global.QuareTec
+Namespace Global.M2Common
 Public Class TranscriptHelper
 
     Public Shared ReadOnly Property MinimumVersionForPauseTrimming As Version

@@ -1,5 +1,5 @@
 Imports M2Common
-Namespace Global.QuareTec
+Namespace Global.M2Common
 ''' <summary>
 ''' Carries only a message; there is no inner-exception constructor.
 ''' </summary>

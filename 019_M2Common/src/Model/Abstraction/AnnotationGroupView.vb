@@ -7,9 +7,9 @@ Public Class AnnotationGroupView
     Public Property ID() As Long
     Public Property ChildFileUpdated As DateTime Implements IAnnotationGroup.ChildFileUpdated
 
-    Public Property CreatedUserID() As Integer
+    Public Property CreatedUserID() As Integer Implements IAnnotationGroup.CreatedUserID
     Private moAnnotations As New List(Of IAnnotation)
-    Public Function GetAnnotations() As IEnumerable(Of IAnnotation)
+    Public Function GetAnnotations() As IEnumerable(Of IAnnotation) Implements IAnnotationGroup.GetAnnotations
         Return moAnnotations
     End Function
 
@@ -21,7 +21,7 @@ Public Class AnnotationGroupView
             Return CInt(ID)
         End Get
     End Property
-    Public Property MeetingID As Integer
+    Public Property MeetingID As Integer Implements IAnnotationGroup.MeetingID
     Public Sub AddItem(oItem As IAnnotation)
         moAnnotations.Add(oItem)
     End Sub
@@ -35,14 +35,14 @@ Public Class AnnotationGroupView
         End Get
     End Property
 
-    Public Sub RemoveItem(oItem As IAnnotation)
+    Public Sub RemoveItem(oItem As IAnnotation) Implements IAnnotationGroup.RemoveItem
         ' Removes every entry with the same ID, duplicates included; oItem must not be Nothing.
         moAnnotations.RemoveAll(Function(o) o.ID = oItem.ID)
     End Sub
 
-    Public Property Child As IDataRow
+    Public Property Child As IDataRow Implements IAnnotationGroup.Child
 
-    Public ReadOnly Property SupportedTableTypes As M2Table()
+    Public ReadOnly Property SupportedTableTypes As M2Table() Implements IAnnotationGroup.SupportedTableTypes
         Get
             Return New M2Table() {M2Table.Resolution, M2Table.Attachment, M2Table.Communication}
         End Get
@@ -51,7 +51,7 @@ Public Class AnnotationGroupView
     ''' <summary>
     ''' Always Full here, unlike AnnotationGroupDetail, which stores the version.
     ''' </summary>
-    Public ReadOnly Property AgendaVersion As AgendaMinutesType
+    Public ReadOnly Property AgendaVersion As AgendaMinutesType Implements IAnnotationGroup.AgendaVersion
         Get
             Return AgendaMinutesType.Full
         End Get

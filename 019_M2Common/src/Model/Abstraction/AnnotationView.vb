@@ -4,11 +4,11 @@ Namespace Model.Abstraction
 Public Class AnnotationView
     Implements IAnnotation
 
-    Public Property AnnotationType As AnnotationType
+    Public Property AnnotationType As AnnotationType Implements IAnnotation.AnnotationType
 
     Public Property Contents As String Implements IAnnotation.Contents
 
-    Public Property Group As IAnnotationGroup
+    Public Property Group As IAnnotationGroup Implements IAnnotation.Group
 
     Public Property ID As Integer
 

@@ -3,6 +3,7 @@ Public Interface ITranscript
     Inherits IDataRow
 
     ReadOnly Property Updated() As DateTime
+    ReadOnly Property MeetingOrEvent As TypedLookup
 
     Function GetPreviousSyncedPoint(dRealTime As Date, fUseOriginalTime As Boolean) As ITranscriptLine
     Function GetNextSyncedNonPausePoint(dRealTime As Date, fUseOriginalTime As Boolean) As ITranscriptLine

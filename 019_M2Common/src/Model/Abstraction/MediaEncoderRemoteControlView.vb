@@ -5,7 +5,7 @@ Public Class MediaEncoderRemoteControlView
     ''' <summary>
     ''' One ID property serves both interfaces.
     ''' </summary>
-    Public Property ID As Integer Implements IMediaEncoder.ID, IDataRow.ID
+    Public Property ID As Long Implements IMediaEncoder.ID, IDataRow.ID
     Public Property Name As String Implements IMediaEncoder.Name, INamedDataRow.Name
     Public Property MediaStatus As MediaStatus Implements IMediaEncoder.MediaStatus
 

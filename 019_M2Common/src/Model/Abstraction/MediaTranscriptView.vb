@@ -13,8 +13,8 @@ Public Class MediaTranscriptView
         End Get
     End Property
 
-    Public Property Created As Date Implements IDataRow.Created
-    Public Property Updated As Date Implements IDataRow.Updated
+    Public Property Created As Date Implements IDatedItem.Created
+    Public Property Updated As Date Implements IDatedItem.Updated
 
     Public Property FileFormat As String Implements IMedia.FileFormat
 

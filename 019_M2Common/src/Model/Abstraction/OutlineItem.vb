@@ -27,10 +27,10 @@ Public Class OutlineItem
         End Get
     End Property
 
-    Public Property WasDeleted As Boolean Implements IWithSingleChild.WasDeleted
+    Public Property WasDeleted As Boolean Implements IMergeable(Of OutlineItem).WasDeleted
 #End Region
 
-    Public Property ID As Long
+    Public Property ID As Long Implements IOutlineNode.ID
     Public Property Title As String
     ''' <summary>
     ''' The ToDoc decides which URL should be in the resulting outline. It might not be the same URL as originally designated in the minutes, 
@@ -57,7 +57,7 @@ Public Class OutlineItem
     ''' </summary>
     <Newtonsoft.Json.JsonConverter(GetType(Newtonsoft.Json.Converters.StringEnumConverter))>
     Public Property ItemType As MinutesItemType
-    Public Property ParentItemID As Long?
+    Public Property ParentItemID As Long? Implements IOutlineNode.ParentItemID
     Public Property Position As Short
 
     ''' <summary>
@@ -169,7 +169,7 @@ Public Class OutlineItem
         Return PageNumbers.FirstOrDefault(Function(p) p.Version = version AndAlso p.DocumentPart = DocumentPart.Appendix) IsNot Nothing
     End Function
 
-    ReadOnly Property SupportedTableTypes As M2Table()
+    ReadOnly Property SupportedTableTypes As M2Table() Implements IWithSingleChild.SupportedTableTypes
         Get
             Return {M2Table.Attachment, M2Table.Communication, M2Table.PublicHearing, M2Table.Resolution, M2Table.Minutes}
         End Get
@@ -363,6 +363,7 @@ End Class
 
 Public Module ITemplateExtensions
 
+    <System.Runtime.CompilerServices.Extension()>
     Function GetUsageRow(template As ITemplate, reportName As String, templateUsageRows As IEnumerable(Of ITemplateUsage)) As ITemplateUsage
 
 

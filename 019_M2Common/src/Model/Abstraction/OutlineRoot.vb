@@ -136,6 +136,17 @@ Public Class OutlineRoot
       Return True
     End Get
   End Property
+
+  ''' <summary>
+  ''' The root has no parent and is the only node at its level.
+  ''' </summary>
+  Public Function GetParent(root As OutlineRoot) As IOutlineNode Implements IOutlineNode.GetParent
+    Return Nothing
+  End Function
+
+  Public Function GetSiblingOrder(parent As IOutlineNode) As Integer Implements IOutlineNode.GetSiblingOrder
+    Return 0
+  End Function
 End Class
 
 Public Module OutlineRootExtensions

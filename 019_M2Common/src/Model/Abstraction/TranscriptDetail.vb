@@ -134,7 +134,7 @@ Public Class TranscriptDetail
         Return oRet
     End Function
 
-    Public ReadOnly Property MeetingOrEvent As TypedLookup
+    Public ReadOnly Property MeetingOrEvent As TypedLookup Implements ITranscript.MeetingOrEvent
         Get
             ' An ID equal to its type's default counts as unset. Meeting wins when both are set.
             ' Meeting must not be Nothing here.

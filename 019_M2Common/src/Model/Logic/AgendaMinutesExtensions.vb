@@ -141,7 +141,7 @@ Public Module AgendaMinutesExtensions
                                                  .VideoSeekTime = oItem.MediaPosition,
                                                  .ReferencedItem = MappingHelper.ToTypedLookup(oItem.Child),
                                                  .ItemNum = oItem.OutlineNumWithSeparator.Trim,
-                                                 .ItemNumFormatted = oItem.OutlineNumWithSeparatorAndMaxDepth,
+                                                 .ItemNumFormatted = oItem.OutlineNumFull(False),
                                                  .ItemType = oItem.ItemType,
                                                  .ParentItemID = oItem.GetParentID}
 

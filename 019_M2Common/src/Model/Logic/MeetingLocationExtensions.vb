@@ -13,7 +13,7 @@ Public Module MeetingLocationExtensions
         }
     End Function
     <System.Runtime.CompilerServices.Extension()>
-    Function ToAbstraction(oRow As MeetingLocationRow) As MeetingLocation
+    Function ToAbstraction(oRow As MeetingLocationRow) As Abstraction.MeetingLocation
         If oRow Is Nothing Then
             Return New Abstraction.MeetingLocation()
         End If

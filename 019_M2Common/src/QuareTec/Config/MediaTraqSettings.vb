@@ -1,7 +1,7 @@
 Imports M2Common
 Imports Microsoft.Win32
 
-Namespace Global.QuareTec.Config
+Namespace Config
 
     ''' <summary>
     ''' Settings for the encoder service. Its config file lives under the shared application data

@@ -1,7 +1,7 @@
 Imports M2Common
 Imports Microsoft.Win32
 
-Namespace Global.QuareTec.Config
+Namespace Config
 
     ''' <summary>
     ''' Per-user settings for the desktop client. The file lives in the roaming application data

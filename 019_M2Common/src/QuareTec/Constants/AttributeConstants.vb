@@ -1,5 +1,5 @@
 Imports M2Common
-Namespace Global.QuareTec.Constants
+Namespace Global.M2Common.Constants
     Public Class AttributeConstants
         ''' <summary>
         ''' Matches "(555) 010-0199" and, optionally, an extension such as " x12" of one to eight

@@ -1,7 +1,7 @@
 Option Compare Text
 
 Imports M2Common
-Namespace Global.QuareTec.LiteModel
+Namespace Global.M2Common.LiteModel
     ''' <summary>
     ''' AgencyFindRow carries an AgencyID and a Keyword with the same change tracking as the other
     ''' rows, but it has no identity of its own.

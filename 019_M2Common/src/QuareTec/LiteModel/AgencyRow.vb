@@ -1,7 +1,7 @@
 Option Compare Text
 
 Imports M2Common
-Namespace Global.QuareTec.LiteModel
+Namespace Global.M2Common.LiteModel
     ''' <summary>
     ''' AgencyRow holds one client organisation's settings. Each field has a twin named with
     ''' _Original that holds the last accepted value. HasChangesEX compares each pair, and

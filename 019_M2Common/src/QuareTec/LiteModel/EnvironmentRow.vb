@@ -1,7 +1,7 @@
 Option Compare Text
 
 Imports M2Common
-Namespace Global.QuareTec.LiteModel
+Namespace Global.M2Common.LiteModel
     ''' <summary>
     ''' EnvironmentRow holds an environment ID and name with the same field-pair change tracking.
     ''' </summary>

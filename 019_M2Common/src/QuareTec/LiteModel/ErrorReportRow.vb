@@ -1,7 +1,7 @@
 Option Compare Text
 
 Imports M2Common
-Namespace Global.QuareTec.LiteModel
+Namespace Global.M2Common.LiteModel
     ''' <summary>
     ''' ErrorReportRow holds one error report's header fields. ErrorReportTextID has the same name
     ''' and type as the ID of ErrorReportTextRow. The same field-pair change tracking applies as in

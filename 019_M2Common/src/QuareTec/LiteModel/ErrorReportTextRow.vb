@@ -1,7 +1,7 @@
 Option Compare Text
 
 Imports M2Common
-Namespace Global.QuareTec.LiteModel
+Namespace Global.M2Common.LiteModel
     ''' <summary>
     ''' ErrorReportTextRow holds the longer text of an error report: the message, the thrown and
     ''' handled locations, and the exception XML. It uses the same field-pair change tracking.

@@ -1,7 +1,7 @@
 Option Compare Text
 
 Imports M2Common
-Namespace Global.QuareTec.LiteModel
+Namespace Global.M2Common.LiteModel
     <Serializable()>
     Partial Public Class LetterRow
         Inherits LiteRow

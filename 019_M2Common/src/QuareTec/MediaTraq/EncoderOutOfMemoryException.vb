@@ -1,5 +1,5 @@
 Imports M2Common
-Namespace Global.QuareTec.MediaTraq
+Namespace Global.M2Common.MediaTraq
 
     Public Class EncoderOutOfMemoryException : Inherits Exception
 

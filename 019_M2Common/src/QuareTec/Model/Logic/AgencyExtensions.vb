@@ -1,7 +1,7 @@
 Imports M2Common
-Imports QuareTec.Model.Abstraction
+Imports M2Common.Model.Abstraction
 
-Namespace Global.QuareTec.Model.Logic
+Namespace Global.M2Common.Model.Logic
     Public Module AgencyExtensions
         <Runtime.CompilerServices.Extension()>
         Public Function ToSummaryView(oAgency As DB_1_0.AgencyRow) As AgencySummaryView

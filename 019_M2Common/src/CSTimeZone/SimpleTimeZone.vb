@@ -1,0 +1,234 @@
+Namespace CSTimeZone
+
+    ''' <summary>
+    ''' A yearly daylight saving change: the dayOfWeekIndex-th (0 = first, 4 = last) given weekday
+    ''' of a month, at a time of day.
+    ''' </summary>
+    <Serializable> Public Class DaylightTimeChange
+
+        Private _month As Integer
+        Private _dayOfWeek As DayOfWeek
+        Private _dayOfWeekIndex As Integer
+        Private _timeOfDay As TimeSpan
+
+        Public Sub New(ByVal month As Integer, ByVal dayOfWeek As DayOfWeek, ByVal dayOfWeekIndex As Integer, ByVal timeOfDay As TimeSpan)
+            If month < 1 OrElse month > 12 Then Throw New ArgumentOutOfRangeException("month")
+            If dayOfWeekIndex < 0 OrElse dayOfWeekIndex > 4 Then Throw New ArgumentOutOfRangeException("dayOfWeekIndex")
+            _month = month
+            _dayOfWeek = dayOfWeek
+            _dayOfWeekIndex = dayOfWeekIndex
+            _timeOfDay = timeOfDay
+        End Sub
+
+        Public ReadOnly Property Month As Integer
+            Get
+                Return _month
+            End Get
+        End Property
+
+        Public ReadOnly Property DayOfWeek As DayOfWeek
+            Get
+                Return _dayOfWeek
+            End Get
+        End Property
+
+        Public ReadOnly Property DayOfWeekIndex As Integer
+            Get
+                Return _dayOfWeekIndex
+            End Get
+        End Property
+
+        Public ReadOnly Property TimeOfDay As TimeSpan
+            Get
+                Return _timeOfDay
+            End Get
+        End Property
+
+        ''' <summary>
+        ''' The local date and time of the change in the given year. Index 4 is the last such weekday
+        ''' of the month, even in a month that has only four of them.
+        ''' </summary>
+        Public Function GetDate(ByVal year As Integer) As Date
+            Dim dFirst As New Date(year, _month, 1)
+            Dim iOffset As Integer = (CInt(_dayOfWeek) - CInt(dFirst.DayOfWeek) + 7) Mod 7
+            Dim dDay As Date = dFirst.AddDays(iOffset + 7 * _dayOfWeekIndex)
+            Do While dDay.Month <> _month
+                dDay = dDay.AddDays(-7)
+            Loop
+            Return dDay.Add(_timeOfDay)
+        End Function
+
+    End Class
+
+    ''' <summary>
+    ''' A time zone given by its standard offset and, optionally, a yearly daylight saving rule.
+    ''' </summary>
+    <Serializable> Public Class SimpleTimeZone
+        Inherits System.TimeZone
+
+        Private _standardOffset As TimeSpan
+        Private _standardName As String
+        Private _standardAbbreviation As String
+        Private _hasDaylightTime As Boolean
+        Private _daylightDelta As TimeSpan
+        Private _daylightName As String
+        Private _daylightAbbreviation As String
+        Private _daylightTimeChangeStart As DaylightTimeChange
+        Private _daylightTimeChangeEnd As DaylightTimeChange
+
+        ''' <summary>
+        ''' A zone without daylight saving time.
+        ''' </summary>
+        Public Sub New(ByVal standardOffset As TimeSpan, ByVal standardName As String, ByVal standardAbbreviation As String)
+            _standardOffset = standardOffset
+            _standardName = standardName
+            _standardAbbreviation = standardAbbreviation
+            _daylightName = standardName
+            _daylightAbbreviation = standardAbbreviation
+        End Sub
+
+        ''' <summary>
+        ''' A zone whose clocks move by daylightDelta between the start and end changes of each year.
+        ''' </summary>
+        Public Sub New(ByVal standardOffset As TimeSpan, ByVal standardName As String, ByVal standardAbbreviation As String, ByVal daylightDelta As TimeSpan, ByVal daylightName As String, ByVal daylightAbbreviation As String, ByVal daylightTimeChangeStart As DaylightTimeChange, ByVal daylightTimeChangeEnd As DaylightTimeChange)
+            Me.New(standardOffset, standardName, standardAbbreviation)
+            If daylightTimeChangeStart Is Nothing Then Throw New ArgumentNullException("daylightTimeChangeStart")
+            If daylightTimeChangeEnd Is Nothing Then Throw New ArgumentNullException("daylightTimeChangeEnd")
+            _hasDaylightTime = True
+            _daylightDelta = daylightDelta
+            _daylightName = daylightName
+            _daylightAbbreviation = daylightAbbreviation
+            _daylightTimeChangeStart = daylightTimeChangeStart
+            _daylightTimeChangeEnd = daylightTimeChangeEnd
+        End Sub
+
+        Public Overrides ReadOnly Property StandardName As String
+            Get
+                Return _standardName
+            End Get
+        End Property
+
+        Public Overrides ReadOnly Property DaylightName As String
+            Get
+                Return _daylightName
+            End Get
+        End Property
+
+        Public ReadOnly Property StandardAbbreviation As String
+            Get
+                Return _standardAbbreviation
+            End Get
+        End Property
+
+        Public ReadOnly Property DaylightAbbreviation As String
+            Get
+                Return _daylightAbbreviation
+            End Get
+        End Property
+
+        Public ReadOnly Property StandardOffset As TimeSpan
+            Get
+                Return _standardOffset
+            End Get
+        End Property
+
+        Public ReadOnly Property HasDaylightTime As Boolean
+            Get
+                Return _hasDaylightTime
+            End Get
+        End Property
+
+        ''' <summary>
+        ''' The daylight period of the year; a zone without daylight time gives a period of zero
+        ''' length.
+        ''' </summary>
+        Public Overrides Function GetDaylightChanges(ByVal year As Integer) As System.Globalization.DaylightTime
+            If Not _hasDaylightTime Then
+                Return New System.Globalization.DaylightTime(Date.MinValue, Date.MinValue, TimeSpan.Zero)
+            End If
+            Return New System.Globalization.DaylightTime(_daylightTimeChangeStart.GetDate(year), _daylightTimeChangeEnd.GetDate(year), _daylightDelta)
+        End Function
+
+        ''' <summary>
+        ''' The offset from UTC of a local time of this zone.
+        ''' </summary>
+        Public Overrides Function GetUtcOffset(ByVal time As Date) As TimeSpan
+            If _hasDaylightTime AndAlso IsDaylightSavingTime(time, GetDaylightChanges(time.Year)) Then
+                Return _standardOffset.Add(_daylightDelta)
+            End If
+            Return _standardOffset
+        End Function
+
+        ''' <summary>
+        ''' The local time of this zone at the given UTC time.
+        ''' </summary>
+        Public Overrides Function ToLocalTime(ByVal time As Date) As Date
+            If time.Kind = DateTimeKind.Local Then time = time.ToUniversalTime()
+            Dim dStandard As Date = Date.SpecifyKind(time.Add(_standardOffset), DateTimeKind.Unspecified)
+            If _hasDaylightTime AndAlso IsDaylightSavingTime(dStandard, GetDaylightChanges(dStandard.Year)) Then
+                Return dStandard.Add(_daylightDelta)
+            End If
+            Return dStandard
+        End Function
+
+        ''' <summary>
+        ''' The UTC time of a local time of this zone.
+        ''' </summary>
+        Public Overrides Function ToUniversalTime(ByVal time As Date) As Date
+            Return Date.SpecifyKind(time.Subtract(GetUtcOffset(time)), DateTimeKind.Utc)
+        End Function
+
+    End Class
+
+    ''' <summary>
+    ''' The time zones this machine knows, as Win32TimeZone objects.
+    ''' </summary>
+    Public NotInheritable Class TimeZones
+
+        Private Sub New()
+        End Sub
+
+        ''' <summary>
+        ''' The zone whose ID, standard name or display name is the given name (case ignored), or
+        ''' Nothing. The daylight rule is the one in force this year.
+        ''' </summary>
+        Public Shared Function GetTimeZone(ByVal name As String) As Win32TimeZone
+            If String.IsNullOrEmpty(name) Then Return Nothing
+            Dim aZones As System.Collections.ObjectModel.ReadOnlyCollection(Of TimeZoneInfo) = TimeZoneInfo.GetSystemTimeZones()
+            For i As Integer = 0 To aZones.Count - 1
+                Dim oZone As TimeZoneInfo = aZones(i)
+                If String.Equals(oZone.Id, name, StringComparison.OrdinalIgnoreCase) OrElse
+                   String.Equals(oZone.StandardName, name, StringComparison.OrdinalIgnoreCase) OrElse
+                   String.Equals(oZone.DisplayName, name, StringComparison.OrdinalIgnoreCase) Then
+                    Return FromTimeZoneInfo(i, oZone)
+                End If
+            Next
+            Try
+                Return FromTimeZoneInfo(-1, TimeZoneInfo.FindSystemTimeZoneById(name))
+            Catch ex As TimeZoneNotFoundException
+                Return Nothing
+            End Try
+        End Function
+
+        Private Shared Function FromTimeZoneInfo(ByVal index As Integer, ByVal oZone As TimeZoneInfo) As Win32TimeZone
+            Dim oRule As TimeZoneInfo.AdjustmentRule = Nothing
+            If oZone.SupportsDaylightSavingTime Then
+                Dim dToday As Date = Date.Today
+                oRule = oZone.GetAdjustmentRules().FirstOrDefault(Function(r) r.DateStart <= dToday AndAlso r.DateEnd >= dToday)
+            End If
+            If oRule Is Nothing OrElse oRule.DaylightTransitionStart.IsFixedDateRule OrElse oRule.DaylightTransitionEnd.IsFixedDateRule Then
+                Return New Win32TimeZone(index, oZone.DisplayName, oZone.BaseUtcOffset, oZone.StandardName, oZone.StandardName)
+            End If
+            Return New Win32TimeZone(index, oZone.DisplayName, oZone.BaseUtcOffset, oZone.StandardName, oZone.StandardName,
+                                     oRule.DaylightDelta, oZone.DaylightName, oZone.DaylightName,
+                                     ToChange(oRule.DaylightTransitionStart), ToChange(oRule.DaylightTransitionEnd))
+        End Function
+
+        Private Shared Function ToChange(ByVal oTransition As TimeZoneInfo.TransitionTime) As DaylightTimeChange
+            ' TransitionTime counts weeks 1 to 5, where 5 is the last week of the month.
+            Return New DaylightTimeChange(oTransition.Month, oTransition.DayOfWeek, oTransition.Week - 1, oTransition.TimeOfDay.TimeOfDay)
+        End Function
+
+    End Class
+
+End Namespace

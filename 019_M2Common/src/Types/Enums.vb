@@ -1,0 +1,1077 @@
+Imports System.ComponentModel
+
+' M2Common's own enumerations. Where MinuteTraqMisc.Enums (021) has an enumeration of the same name,
+' its members keep the same names and values here; the further members are the ones M2Common's code
+' and the parts that name M2Common.X use. Older names of the same value are kept as aliases.
+
+''' <summary>
+''' Stored as a Byte. The names ending in File (and a few older names) are aliases of the newer
+''' names with the same value, so either form selects the same cached file.
+''' </summary>
+Public Enum DataFileType As Byte
+    AgendaItem = 0
+    AgendaItemFile = 0
+    Agenda = 1
+    AgendaFile = 1
+    AgendaStaff = 2
+    StaffAgenda = 2
+    AgendaBoard = 3
+    BoardAgenda = 3
+    Attachment = 4
+    AttachmentFile = 4
+    BigFile = 5
+    Communication = 6
+    CommunicationFile = 6
+    ContentFile = 7
+    Document = 8
+    DocumentFile = 8
+    DocRevision = 9
+    DocRevisionFile = 9
+    ImportFile = 9
+    DocXml = 9
+    LegalNotice = 10
+    LegalNoticeFile = 10
+    Media = 11
+    LinkFile = 11
+    MediaFile = 61
+    MediaEventDoc = 26
+    MediaEventDocs = 26
+    Minutes = 12
+    MinutesFile = 12
+    MinutesBoard = 28
+    BoardMinutes = 28
+    MinutesStaff = 29
+    StaffMinutes = 29
+    MinutesItem = 13
+    MinutesItemFile = 13
+    ttRTFFileData = 13
+    PublicAgenda = 14
+    PublicAgendaFile = 14
+    AgendaPublic = 14
+    PublicMinutes = 15
+    PublicMinutesFile = 15
+    MinutesPublic = 15
+    ResolutionBody = 16
+    ResolutionFile = 16
+    ResolutionDiscussion = 17
+    ResolutionDiscussionFile = 17
+    ResolutionComments = 18
+    ResolutionCommentFile = 18
+    SystemFiles = 27
+    Task = 19
+    TaskFile = 19
+    Template = 20
+    TemplateFile = 20
+    TemplateSetItem = 21
+    TemplateItemFile = 21
+    Snapshot = 30
+    SnapshotFile = 30
+    DocumentPrintout = 22
+    DocumentPrintouts = 22
+    Letter = 23
+    UserLetter = 23
+    ResolutionPrintout = 24
+    ResolutionPrintouts = 24
+    TempImage = 25
+    TempFileRecipientImportExport = 31
+    TempVersionFile = 31
+    TempTransactionFile = 32
+
+    AgendaMeta = 40
+    AgendaFileMeta = 40
+    AgendaMetaPublic = 41
+    AgendaMetaBoard = 42
+    BoardAgendaMeta = 42
+    AgendaMetaStaff = 43
+    StaffAgendaMeta = 43
+    MinutesMeta = 44
+    MinutesFileMeta = 44
+    MinutesMetaPublic = 45
+    MinutesMetaBoard = 46
+    BoardMinutesMeta = 46
+    MinutesMetaStaff = 47
+    StaffMinutesMeta = 47
+
+    AgendaHeader = 50
+    AgendaFileHeader = 50
+    AgendaPublicHeader = 51
+    AgendaStaffHeader = 52
+    StaffAgendaHeader = 52
+    AgendaBoardHeader = 53
+    BoardAgendaHeader = 53
+    MinutesHeader = 54
+    MinutesFileHeader = 54
+    MinutesPublicHeader = 55
+    MinutesStaffHeader = 56
+    StaffMinutesHeader = 56
+    MinutesBoardHeader = 57
+    BoardMinutesHeader = 57
+
+    ApplicationAttachment = 60
+
+    SpeakerSignupItemAgendaComments = 70
+    SpeakerSignupItemMinutesComments = 71
+
+    TallerioVideo = 80
+
+    Unknown = 255
+    Undefined = 255
+End Enum
+
+''' <summary>
+''' Values step by ten; AcceptMinutes, Consent and SectionHeader are older names of
+''' MinutesAcceptance, ConsentAgenda and Section. Integer-based, so -1 can stand for no type.
+''' </summary>
+Public Enum MinutesItemType
+    Unknown = 0
+    Resolution = 10
+    PublicHearing = 20
+    MinutesAcceptance = 30
+    AcceptMinutes = 30
+    Communication = 40
+    Statement = 50
+    Motion = 60
+    Section = 70
+    SectionHeader = 70
+    RollCall = 80
+    Attachment = 90
+    ConsentAgenda = 100
+    Consent = 100
+    SpeakerSignup = 110
+    SpeakerSignupItem = 120
+    Monthly = 130
+    OtherReports = 140
+End Enum
+
+''' <summary>
+''' How an item is numbered in the outline, kept in the MinutesItemTypeID of rows that are not
+''' documents: Numbered items take the next number, Appendix items are listed apart.
+''' </summary>
+Public Enum MinutesItemTypeEnum As Byte
+    Numbered = 200
+    Appendix = 210
+End Enum
+
+''' <summary>
+''' The tables of the model, with the values of MinuteTraqMisc.Enums.M2Table; ResolutionNew is
+''' Resolution (a legislative file).
+''' </summary>
+Public Enum M2Table As Integer
+    [Default] = 0
+    Agenda = 1
+    Annotation = 2
+    AnnotationGroup = 3
+    Attachment = 4
+    Communication = 5
+    Department = 6
+    MediaEncoder = 7
+    Meeting = 8
+    Minutes = 9
+    PublicHearing = 10
+    Resolution = 11
+    ResolutionNew = 11
+    ResolutionApproval = 12
+    Seat = 13
+    Task = 14
+    TaskAssignment = 15
+    UserAccount = 16
+    UserAgent = 17
+    UserConnection = 18
+    UserDepartment = 19
+    MediaEventType = 20
+    MeetingType = 21
+    MeetingLocation = 22
+    UserComment = 23
+    Agency = 24
+    MediaEvent = 25
+    Media = 26
+    LegiFileType = 27
+    Template = 28
+    Snapshot = 29
+    LegalNotice = 30
+    Document = 31
+    DocRevision = 32
+    ContentFile = 33
+    TemplateUsage = 34
+    Transcript = 35
+    TranscriptLine = 36
+    SpeakerSignup = 37
+    ResolutionCategory = 38
+    VotePassBasis = 39
+    EncodingSettings = 40
+    MediaFile = 41
+    Project = 42
+    [Function] = 43
+    LegiLookup = 44
+    FunctionalCategory = 45
+    AgendaItem = 46
+    MinutesItem = 47
+    SpeakerSignupItem = 48
+    CategoryWorkItem = 49
+End Enum
+
+''' <summary>
+''' Ordered along a legislative file's life, so callers compare with &lt; and &gt;=. The routing
+''' names are the older names of the same steps (AuthorSubmittedRev1 is Submitted,
+''' Approval_Rejected is Rejected, Approved is Reviewed, Active is Scheduled, Published is Final).
+''' </summary>
+Public Enum ResolutionStatus As Byte
+    Draft = 10
+    Submitted = 20
+    AuthorSubmittedRev1 = 20
+    Routed_for_Approval = 25
+    Rejected = 30
+    Approval_Rejected = 30
+    ApprovalFailed = 35
+    Reviewed = 40
+    Approved = 40
+    PhysicallySubmittedAtClerksOffice = 45
+    Scheduled = 50
+    Active = 50
+    ActiveVoid = 60
+    Tabled = 70
+    TabledAtMeeting = 70
+    Final = 100
+    Published = 100
+    Abandoned = 110
+    FileCompleted = 115
+    Withdrawn = 120
+    Defeated = 130
+    Adopted = 140
+    VoidResolutionAfterAdoption = 145
+    Completed = 150
+    UserCompleted = 160
+    Amended = 200
+    Replaced = 210
+    Rescinded = 220
+End Enum
+
+''' <summary>
+''' Pending is the only open state; Final (100) separates it from the closed ones, so "less than
+''' Final" selects work items still waiting. Signed and SignatureSkipped are the outcomes of a
+''' signature work item and are sent by name. Integer-based, so a filter can use -1 for "any".
+''' </summary>
+Public Enum ResolutionApprovalStatus
+    Pending = 10
+    Final = 100
+    Rejected = 110
+    Completed = 120
+    Skipped = 130
+    Signed = 140
+    SignatureSkipped = 150
+End Enum
+
+Public Enum UserType As Byte
+    <Description("Unknown")> Unknown = 0
+    <Description("Normal")> NormalUser = 10
+    <Description("eCitizen")> WebUser = 20
+    <Description("System")> SystemUser = 30
+    <Description("Encoder")> ServiceUser = 40
+    <Description("Clerk")> Clerk = 50
+    <Description("Administrator")> Admin = 60
+    <Description("Digital Board Member")> Digital_Board_Member = 70
+End Enum
+
+''' <summary>
+''' Work item kinds of the approval workflow. MeetingGroup items route a file to a meeting group,
+''' PackageApproval items approve a whole meeting packet.
+''' </summary>
+Public Enum WorkItemType As Byte
+    Review = 10
+    Meeting = 20
+    Attach = 30
+    Sign = 40
+    AttachSign = 50
+    eSignature = 60
+    MeetingGroup = 70
+    PackageApproval = 80
+    ResolutionApproval = 90
+    Other = 200
+End Enum
+
+''' <summary>
+''' The special destinations of a workflow step; Normal (0) is an ordinary work item.
+''' </summary>
+Public Enum WorkItemSpecialType
+    Normal = 0
+    All = 1
+    Submitter = 2
+    Finished = 3
+End Enum
+
+''' <summary>
+''' Flags of the ClerkPermission column of UserAccount. All is Full, every bit; MinutesMaker is
+''' Minutes.
+''' </summary>
+<Flags()>
+Public Enum ClerkPermissions As Byte
+    <Description("None")> None = 0
+    <Description("Agenda")> Agenda = 1
+    <Description("Minutes")> Minutes = 2
+    MinutesMaker = 2
+    <Description("Letter Factory")> LetterFactory = 4
+    <Description("BoardTraq")> BoardTraq = 8
+    <Description("Full")> Full = 255
+    All = 255
+End Enum
+
+''' <summary>
+''' The clerk flags of ClerkPermissionsModel, the same bits as ClerkPermissions.
+''' </summary>
+<Flags()>
+Public Enum ClerkPermission As Byte
+    None = 0
+    AgendaClerk = 1
+    MinutesClerk = 2
+    LetterFactoryClerk = 4
+End Enum
+
+Public Enum ClerkInRoutingEditPermissions
+    CanNotEdit = 10
+    CanAlwaysEdit = 20
+    CanEditIfNotLockedByOther = 30
+End Enum
+
+Public Enum OutlineFormat
+    None = 0
+    Automatic = 10
+    RomanNumeralUpper = 20
+    RomanNumeralLower = 25
+    LetterUpper = 40
+    LetterLower = 45
+    Number = 60
+End Enum
+
+''' <summary>
+''' Stored as a Byte. Complete is Available and Recording24x7 is Live24x7; Paused and Live are
+''' the states of a recording that is held or being broadcast.
+''' </summary>
+Public Enum MediaStatus As Byte
+    Starting = 20
+    Paused = 30
+    Live = 35
+    Recording = 40
+    Live24x7 = 45
+    Recording24x7 = 45
+    Processing = 50
+    Uploading = 60
+    [Error] = 65
+    UploadError = 65
+    Uploaded = 70
+    Available = 100
+    Complete = 100
+    Archived = 200
+    [Stopped] = 220
+End Enum
+
+''' <summary>
+''' A meeting range is either one of these or a year (see Model.Abstraction.MeetingRange), so
+''' values stay below 1. DateRange is Specific: a range given by its dates.
+''' </summary>
+Public Enum MeetingRangeType
+    All = 0
+    Recent = 1
+    Upcoming = 2
+    [Past] = 3
+    Specific = 4
+    DateRange = 4
+    HistoryDefault = 5
+    Scheduled = 6
+    CurrentMonth = 7
+End Enum
+
+Public Enum TranscriptLineType As Byte
+    Text = 10
+    URL = 20
+    Time = 30
+    Pause = 40
+    Unrecognized = 100
+End Enum
+
+Public Enum VoterRole
+    Mover = 10
+    Seconder = 20
+    Voter = 30
+End Enum
+
+Public Enum MeetingStatus
+    Scheduled = 10
+    NeedsResolution = 20
+    Cancelled = 110
+    Closed = 120
+End Enum
+
+Public Enum RecordType As Byte
+    LegislativeFile = 10
+    PublicHearing = 20
+    Agenda = 30
+    Minutes = 40
+    LegalNotice = 50
+    Document = 60
+    Attachment = 70
+    Task = 80
+    Media = 90
+    ContentFile = 100
+    Communication = 110
+    Template = 120
+    TemplateSet = 125
+    Transcript = 130
+    MediaEncoder = 140
+    <Description("Application")> Application = 150
+    <Description("User info")> UserAccount = 160
+    ApplicationWorkflowStep = 170
+    <Description("Department")> Department = 180
+    Position = 181
+    CustomField = 182
+    <Description("Appointment")> Appointment = 190
+    <Description("Member info")> BoardMember = 200
+    <Description("Settings")> Settings = 210
+    Email = 211
+    MediaEvent = 220
+    GPEvent = 230
+    GPClip = 231
+End Enum
+
+Public Enum ClientType
+    MinuteTraq = 0
+    MediaTraqG1 = 1
+    MediaTraqG2 = 2
+    iPadApp = 3
+    Web = 4
+    Other = 5
+    [Default] = 6
+    MediaTraqG3 = 7
+End Enum
+
+''' <summary>
+''' Both is Full plus Public. _BothPublic is Both; it names the case where the public version is
+''' uploaded alongside the full one.
+''' </summary>
+Public Enum WebUploadVersions As Byte
+    Both = 30
+    _BothPublic = 30
+    Full = 10
+    [Public] = 20
+End Enum
+
+Public Enum LegalNoticeStatus As Byte
+    Draft = 10
+    Ready = 20
+    Published = 110
+End Enum
+
+''' <summary>
+''' Which version of an agenda or minutes a template set item (header, packet, page numbering)
+''' belongs to. The names of the form FullAgenda, PublicAgenda... are older names of AgendaFull,
+''' AgendaPublic...; Agenda and Minutes are the full versions.
+''' </summary>
+Public Enum TemplateSetDocType
+    AgendaFull = 10
+    Agenda = 10
+    FullAgenda = 10
+    AgendaPublic = 11
+    PublicAgenda = 11
+    AgendaBoard = 12
+    BoardAgenda = 12
+    AgendaStaff = 13
+    StaffAgenda = 13
+    AgendaAuto = 14
+    AgendaCC = 15
+    AgendaGA = 16
+    FullAgendaPortrait = 17
+    PublicAgendaPortrait = 18
+    BoardsAgenda = 19
+    MinutesFull = 20
+    Minutes = 20
+    FullMinutes = 20
+    MinutesPublic = 21
+    PublicMinutes = 21
+    MinutesBoard = 22
+    BoardMinutes = 22
+    MinutesStaff = 23
+    StaffMinutes = 23
+    MinutesAuto = 24
+    MinutesCC = 25
+    MinutesGA = 26
+    Full = 30
+    [Public] = 31
+    Board = 32
+    Staff = 33
+    Appendix = 34
+    PublicAppendix = 35
+    StaffAppendix = 36
+    AgendaPackets = 40
+    AgendaPacketFull = 40
+    PublicAgendaPackets = 41
+    AgendaPacketPublic = 41
+    BoardAgendaPackets = 42
+    AgendaPacketBoardMember = 42
+    StaffAgendaPackets = 43
+    AgendaPacketStaff = 43
+    MinutesPackets = 44
+    MinutesPacketFull = 44
+    PublicMinutesPackets = 45
+    MinutesPacketPublic = 45
+    BoardMinutesPackets = 46
+    MinutesPacketBoardMember = 46
+    StaffMinutesPackets = 47
+    MinutesPacketStaff = 47
+    PublicMeetingPacket = 48
+    BoardMeetingPacket = 49
+    StaffMeetingPacket = 50
+    CurrentPublicMeeting = 51
+    CurrentBoardMeeting = 52
+    CurrentStaffMeeting = 53
+    CurrentBoardMinutes = 54
+    AgendaItemBoardReport = 60
+    AgendaItemStaffReport = 61
+    MinutesItemBoardReport = 62
+    MinutesItemStaffReport = 63
+    CommunicationPacket = 64
+    RollCallList = 65
+    Letter = 70
+    SignoffLetter = 71
+    ActionLetter = 72
+    TranslationDeliveryLetter = 73
+    MemoCommunication = 74
+    LettersLegalNotices = 75
+    LettersLegiFiles = 76
+    Law = 77
+    Ordinance = 78
+    Resolution = 79
+    Committee = 80
+    Report = 81
+    CityCouncilMonthlyReport = 82
+    YoungBlood = 83
+    FormerActions = 84
+    FormerActionsMinutes = 85
+    FutureActions = 86
+    FutureActionsMinutes = 87
+    OldBusiness = 88
+    OldBusinessMinutes = 89
+    WebSession = 90
+    AdminFees = 91
+End Enum
+
+''' <summary>
+''' The TemplateTypeID of a template: the document it generates (Minutes, Resolution, Letter...)
+''' or the outline item it is inserted for (Insert...). NoType (0) is a template of no type.
+''' </summary>
+Public Enum TemplateType
+    NoType = 0
+    none = 0
+    Minutes = 10
+    HeaderMinutes = 11
+    MinutesArchiveIndex = 12
+    HeaderArchiveIndex = 13
+    MinutesComments = 14
+    MinutesVoteComments = 15
+    MinutesAcceptance = 16
+    AgendaRCMinutes = 17
+    SingleRollCallMinuteEntry = 18
+    HeaderAgenda = 20
+    CallToOrder = 21
+    ConsentAgenda = 22
+    Cover = 23
+    SupplementalReports = 24
+    Resolution = 30
+    Resolution_Body = 30
+    LegiFile = 30
+    Resolution_Comments = 31
+    Resolution_Discussion = 32
+    LegiFileDiscussion = 32
+    ResolutionInsert = 33
+    ResolutionPrintout = 34
+    HeaderLegislativeFile = 35
+    NewLegislativeFile = 36
+    NewLegislativeBody = 37
+    NewLegislativeComments = 38
+    NewLegislativeDiscussion = 39
+    Letter = 40
+    HeaderLetter = 41
+    Legal = 42
+    Form_SignOff = 43
+    InsertSignOffSheet = 44
+    InsertLegislativeFile = 50
+    InsertPublicHearing = 51
+    InsertMinutesAcceptance = 52
+    InsertCommunication = 53
+    InsertStatement = 54
+    InsertMotion = 55
+    InsertSection = 56
+    InsertRollCall = 57
+    InsertConsentAgenda = 58
+    InsertLegalNotice = 59
+    PublicHearing = 60
+    PublicHearingHeading = 61
+    Communication = 62
+    Statement = 63
+    NewMinutesStatement = 64
+    Motion = 65
+    NewMinutesMotion = 66
+    Section = 67
+    RollCall = 68
+    Attachment = 70
+    General = 71
+    ItemText = 72
+    Extended = 73
+    EnhancedTemplate = 80
+    HTMLTemplate = 81
+    HTMLTemplateMotion = 82
+    ApplicationPrintout = 90
+    AppointmentPrintout = 91
+End Enum
+
+''' <summary>
+''' What an outline item's template is used for.
+''' </summary>
+Public Enum TemplateKind
+    [Default] = 0
+    NewTemplate = 10
+    GeneratingTemplate = 20
+    LanguageGuideTemplate = 30
+    ContentSegment = 40
+    ItemTemplate = 50
+    UserReport = 60
+End Enum
+
+''' <summary>
+''' How the names of several people (sponsors, voters) are shortened in a sentence. Auto shortens
+''' by count; the longer names are older names of the same options.
+''' </summary>
+Public Enum NameCondenseOption
+    Auto = 0
+    [Default] = 0
+    Never = 10
+    NeverCondense = 10
+    None = 10
+    Always = 20
+    AlwaysCondense = 20
+    CondenseUnanimous = 25
+    FullNameTitle = 30
+    FullNameAndTitle = 30
+    TitleLastName = 40
+    TitleLast = 40
+    LastNameAndTitle = 40
+    LastName = 50
+    Last = 50
+    FullName = 60
+    FirstMiddleLastName = 60
+    List = 70
+    Tally = 80
+End Enum
+
+''' <summary>
+''' How a unanimous vote is written in the minutes.
+''' </summary>
+Public Enum UnanimousVoteOption As Byte
+    No = 0
+    AllPresent = 10
+    Yes = 10
+    AllMembers = 20
+    NoneOpposed = 30
+    AyeNaysOnly = 40
+    Unanimous = 50
+    ShowUnanimous = 50
+End Enum
+
+''' <summary>
+''' Severity of a reported error, matched to the message box icons.
+''' </summary>
+Public Enum MTErrorLevel
+    Normal = 0
+    Debug = 1
+    Informational = 10
+    Information = 10
+    Warning = 20
+    Warn = 20
+    Exclamation = 20
+    [Error] = 30
+    Err = 30
+    ErrorQuiet = 35
+    Critical = 40
+    CriticalError = 40
+End Enum
+
+Public Enum MinutesStatus As Byte
+    Draft = 10
+    AuthorSubmittedRev1 = 20
+    AuthorApproved = 30
+    PhysicallySubmittedAtClerksOffice = 40
+    Finalized = 100
+End Enum
+
+''' <summary>
+''' Visibility of an attachment, as in the AttachmentVisibility table.
+''' </summary>
+Public Enum AttachmentVisibilityX As Byte
+    [Private] = 20
+    Departmental = 40
+    Confidential = 50
+    Internal = 60
+    [Public] = 80
+End Enum
+
+''' <summary>
+''' Kind of an attachment, as in the AttachmentType table.
+''' </summary>
+Public Enum AttachmentTypeX As Byte
+    File = 10
+    FileLink = 20
+    Note = 30
+    WebLink = 40
+End Enum
+
+''' <summary>
+''' Whether a lookup may return Nothing (Normal) or returns an empty object instead (NeverNull).
+''' </summary>
+Public Enum NullOption
+    Normal = 0
+    NeverNull = 1
+End Enum
+
+''' <summary>
+''' Which previous minutes a new agenda's minutes acceptance item is filled with.
+''' </summary>
+Public Enum MinutesAutoFillOption As Byte
+    Never = 0
+    Finalized = 10
+    Any = 20
+End Enum
+
+''' <summary>
+''' What the minutes acceptance item carries into the packets: nothing, the minutes or the
+''' supporting document.
+''' </summary>
+Public Enum MinutesAcceptanceInclude As Byte
+    None = 0
+    Never = 0
+    Exclude = 0
+    Minutes = 10
+    Full = 10
+    FullMinutes = 10
+    Draft = 20
+    Supporting = 30
+End Enum
+
+''' <summary>
+''' How two legislative files are linked, as in the ResLinkType table.
+''' </summary>
+Public Enum ResLinkType As Byte
+    Link = 10
+    Reference = 20
+    Origin = 30
+    Amend = 40
+    Replace = 50
+    Rescind = 60
+End Enum
+
+Public Enum TranscodeMode As Byte
+    Off = 0
+    [On] = 10
+End Enum
+
+Public Enum PasswordStrength
+    None = 0
+    Low = 10
+    Medium = 20
+    High = 30
+End Enum
+
+Public Enum RecordUpdateAction
+    Created = 1
+    Updated = 2
+End Enum
+
+''' <summary>
+''' Pages of the web portal that MasterData.GetWebURL links to.
+''' </summary>
+Public Enum WebPages
+    Home = 0
+    MeetingDetail = 10
+    PublicMeetingDetails = 11
+    Transcript = 20
+    AgencyReports = 30
+    PreLiveDatePurge = 40
+    History = 50
+End Enum
+
+''' <summary>
+''' The feeds of the portal's RSS service; the name is sent in the Feed= query.
+''' </summary>
+Public Enum RSSFeeds
+    Meetings = 10
+    Agendas = 20
+    Minutes = 30
+    Media = 40
+End Enum
+
+Public Enum WebPortalVisibility
+    Hidden = 0
+    Internal = 10
+    InternalOnly = 10
+    [Public] = 20
+End Enum
+
+Public Enum WebPortalDiscussionVisibility
+    Off = 0
+    Internal = 10
+    [Public] = 20
+End Enum
+
+Public Enum WebPortalMeetingGroupPortraitType
+    None = 0
+    MeetingOrganizer = 10
+End Enum
+
+Public Enum WebPortalPublicCommentsNotificationType
+    None = 0
+    Clerks = 10
+End Enum
+
+Public Enum WebPortalLegiFileMinutesItemCommentsVisibility
+    None = 0
+    Any = 10
+End Enum
+
+Public Enum WebPortalBoardMemberDetailPage
+    Disabled = 0
+    Enabled = 1
+End Enum
+
+''' <summary>
+''' What a vote result sends the item on to, as in the VoteResultRouting table.
+''' </summary>
+Public Enum VoteResultRouting As Byte
+    NoReconsideration = 10
+    PassToMeeting = 20
+    PassToWorkItem = 30
+End Enum
+
+''' <summary>
+''' A member's vote, with the values of MinuteTraqMisc.Enums.Vote; Aye and Nay are Yes and No.
+''' </summary>
+Public Enum dpc_Vote As Byte
+    NoVote = 0
+    Yes = 10
+    Aye = 10
+    No = 20
+    Nay = 20
+    Abstain = 30
+    Absent = 40
+    Away = 50
+    Excused = 60
+    Recused = 70
+    OutOfOrder = 80
+    Guest = 90
+End Enum
+
+''' <summary>
+''' What the payload of an outline item on the portal refers to.
+''' </summary>
+Public Enum GPPayloadType
+    None = 0
+    DocumentReference = 10
+End Enum
+
+''' <summary>
+''' When a legislative file type's formal numbers start again.
+''' </summary>
+Public Enum FormalNumberResetPolicyX
+    Yearly = 10
+    Monthly = 20
+    Daily = 30
+    OperatingYear = 40
+    None = 50
+End Enum
+
+''' <summary>
+''' The change state of a LiteRow.
+''' </summary>
+Public Enum RowState
+    Unchanged = 0
+    Added = 1
+    Changed = 2
+End Enum
+
+Namespace Enums
+    ''' <summary>
+    ''' The kinds of entity that hold data files.
+    ''' </summary>
+    Public Enum EntityTypes
+        Meeting = 1
+        Agenda = 2
+        Minutes = 3
+    End Enum
+End Namespace
+
+Namespace MediaTraq
+    ''' <summary>
+    ''' The status an encoder reports, with the values of MinuteTraqMisc.Enums.MediaEncoderStatus.
+    ''' </summary>
+    Public Enum MediaEncoderStatusOld
+        Unknown = 0
+        Initialize = 10
+        Starting = 20
+        Paused = 30
+        Pausing = 35
+        Recording = 40
+        Stopping = 50
+        Stopped = 60
+        [Error] = 70
+        Disconnected = 80
+        Live24x7 = 90
+    End Enum
+End Namespace
+
+''' <summary>
+''' The OutlineFormatID of an agenda, minutes or item: Normal (0) keeps the default numbering, any
+''' other value is the OutlineFormat with the same number.
+''' </summary>
+Public Enum OutlineFormatEnum
+    Normal = 0
+    Automatic = 10
+    RomanNumeralUpper = 20
+    RomanNumeralLower = 25
+    LetterUpper = 40
+    LetterLower = 45
+    Number = 60
+End Enum
+
+''' <summary>
+''' Status of a public hearing, as in the PublicHearingStatus table.
+''' </summary>
+Public Enum PublicHearingStatus As Byte
+    NewHearing = 10
+    Noticed = 20
+End Enum
+
+''' <summary>
+''' Kind of a project, as in the ProjectType table.
+''' </summary>
+Public Enum ProjectType As Byte
+    Project = 10
+End Enum
+
+''' <summary>
+''' Priority of a task, as in the TaskPriority table.
+''' </summary>
+Public Enum TaskPriority As Byte
+    Normal = 20
+End Enum
+
+''' <summary>
+''' Status of a task, as in the TaskStatus table.
+''' </summary>
+Public Enum TaskStatus As Byte
+    NotStarted = 10
+    Completed = 100
+End Enum
+
+''' <summary>
+''' Rows of the VotePassBasis table; NA is the basis of an item without a vote.
+''' </summary>
+Public Enum VotePassBasisType As Byte
+    NA = 10
+End Enum
+
+''' <summary>
+''' The AttachmentVisibilityID values (see AttachmentVisibilityX).
+''' </summary>
+Public Enum AttachmentVisibilityType As Byte
+    [Private] = 20
+    Departmental = 40
+    Confidential = 50
+    Internal = 60
+    [Public] = 80
+End Enum
+
+''' <summary>
+''' The VoteResultRoutingID values (see VoteResultRouting); Continuation carries the item on to a
+''' later meeting.
+''' </summary>
+Public Enum VoteResultRoutingType As Byte
+    NoReconsideration = 10
+    PassToMeeting = 20
+    PassToWorkItem = 30
+    Continuation = 40
+End Enum
+
+''' <summary>
+''' The WorkItemTypeID of the work item that carries a continued item to its next meeting.
+''' </summary>
+Public Enum WorkItemTypeType As Byte
+    Continuation = 100
+End Enum
+
+''' <summary>
+''' Meeting group names that stand for an ID without a department lookup.
+''' </summary>
+Public Enum MeetingGroupSpecial
+    None = 0
+End Enum
+
+''' <summary>
+''' The predefined templates, with the values of MinuteTraqMisc.Enums.DefaultTemplates.
+''' </summary>
+Public Enum DefaultTemplates
+    ResolutionPrintoutSimple = 15
+    ResolutionPrintoutDetailed = 16
+    ResolutionPrintoutExecutive = 17
+    ResolutionInsertLong = 20
+    ResolutionInsertSimple = 21
+    ResolutionInsertFullPage = 22
+    ResolutionInsertExecutive = 23
+    AgendaHeader = 30
+    MinutesHeader = 40
+    HeaderLetter = 50
+    SignOffSheet = 55
+    MinutesIndex = 60
+    LegalNoticeHeading = 75
+    CommunicationHeading = 90
+    PublicHearingHeadingDetailed = 95
+    PublicHearingHeadingSimple = 96
+    SectionHeading = 100
+    MinutesAcceptanceHeading = 105
+    StatementHeading = 110
+    MotionHeading = 115
+    RollCallHeading = 120
+    RollCallWithIntro = 121
+    ConsentAgenda = 130
+    CallToOrder = 500
+End Enum
+
+''' <summary>
+''' What a generator run produces: a preview, a printout or the document inserted into an agenda
+''' or minutes.
+''' </summary>
+Public Enum GenerateMode
+    Normal = 0
+    Printout = 10
+    Print = 11
+    PrintPreview = 12
+    PreviewPDF = 13
+    Resolution = 20
+    ResolutionRaw = 21
+    Agenda = 30
+    Minutes = 40
+End Enum
+
+''' <summary>
+''' Which template a legislative file printout uses.
+''' </summary>
+Public Enum ResolutionTemplateSetting
+    None = 0
+    [Default] = 10
+    UseResolutionLayout = 20
+    PrintoutTemplate = 30
+    Appendix = 40
+    AppendixTemplate = 50
+End Enum
+
+''' <summary>
+''' The WorkItemTypeID of a workflow step; MeetingReview is a meeting step (WorkItemType.Meeting).
+''' </summary>
+Public Enum WorkflowWorkItemType As Byte
+    MeetingReview = 20
+End Enum

@@ -1,0 +1,71 @@
+Imports NUnit.Framework
+Imports M2Common
+
+''' <summary>
+''' Formal file numbers (FormalNumber) and outline labels (OutlineUtil).
+''' </summary>
+<TestFixture>
+Public Class NumberingTests
+
+    <Test>
+    Public Sub YearlyFormalNumberPacksTheYearAndFormats()
+        Dim oType As DB_1_0.LegiFileTypeRow = NewLegiFileType(DB_1_0.enumFullNumResetPolicy.Yearly, "{PRE}-{YEAR}-{NUM:0000}")
+        Dim oNumber As New FormalNumber(1, oType, Nothing, New DateTimeZ(#3/5/2014#))
+        oNumber.Number = 42
+
+        Assert.AreEqual(2014000000000000042L, oNumber.Value)
+        Assert.AreEqual("ORD-2014-0042", oNumber.ToString())
+        Assert.AreEqual("2014-42", Util.YearNumFormat(oNumber.Value))
+    End Sub
+
+    <Test>
+    Public Sub NumberWithoutResetUsesTheOperatingYear()
+        ' The operating year starts in July, so March 2014 still belongs to the one begun in 2013.
+        Dim oType As DB_1_0.LegiFileTypeRow = NewLegiFileType(DB_1_0.enumFullNumResetPolicy.None, "{OPYEAR}{OPEND}-{NUM}")
+        Dim oNumber As New FormalNumber(7, oType, Nothing, New DateTimeZ(#3/5/2014#))
+        oNumber.Number = 5
+
+        Assert.AreEqual(2013000000000000005L, oNumber.Value)
+        Assert.AreEqual("1314-5", oNumber.ToString())
+    End Sub
+
+    <Test>
+    Public Sub EmptyPlaceholdersLeaveNoStrayDashes()
+        Dim oType As DB_1_0.LegiFileTypeRow = NewLegiFileType(DB_1_0.enumFullNumResetPolicy.Yearly, "{PRE}-{NUM}")
+        oType.SetNumPrefixNull()
+        Dim oNumber As New FormalNumber(1, oType, Nothing, New DateTimeZ(#3/5/2014#))
+        oNumber.Number = 42
+
+        Assert.AreEqual("42", oNumber.ToString())
+    End Sub
+
+    <Test>
+    Public Sub OutlinePositionsBecomeLabelsOfTheirFormat()
+        Assert.AreEqual("IV", OutlineUtil.NumToOutlineFormat(4, OutlineFormat.RomanNumeralUpper))
+        Assert.AreEqual("mcmxciv", OutlineUtil.NumToOutlineFormat(1994, OutlineFormat.RomanNumeralLower))
+        Assert.AreEqual("AZ", OutlineUtil.NumToOutlineFormat(52, OutlineFormat.LetterUpper))
+        Assert.AreEqual("12", OutlineUtil.NumToOutlineFormat(12, OutlineFormat.Number))
+    End Sub
+
+    <Test>
+    Public Sub LetterLabelsReadBackAsTheirPosition()
+        Assert.AreEqual(27, OutlineUtil.LetterToNum("aa"))
+        Assert.AreEqual(Integer.MinValue, OutlineUtil.LetterToNum("4"))
+    End Sub
+
+    <Test>
+    Public Sub TitleLosesItsOutlineNumberOnlyWhenAsked()
+        Assert.AreEqual("Budget", OutlineUtil.RemoveOutlineTitleSeparator("IV. Budget", True))
+        Assert.AreEqual("IV. Budget", OutlineUtil.RemoveOutlineTitleSeparator("IV. Budget", False))
+    End Sub
+
+    Private Shared Function NewLegiFileType(ByVal iPolicy As DB_1_0.enumFullNumResetPolicy, ByVal sFormat As String) As DB_1_0.LegiFileTypeRow
+        Dim oData As New DB()
+        Dim oType As DB_1_0.LegiFileTypeRow = oData.LegiFileType.NewLegiFileTypeRow()
+        oType.FullNumResetPolicyID = iPolicy
+        oType.FullNumFormat = sFormat
+        oType.NumPrefix = "ORD"
+        Return oType
+    End Function
+
+End Class
