@@ -645,6 +645,14 @@ namespace ceTe.BelleTor.AxViewer.Control {
             this.ocx.CloseFile();
         }
 
+        // Called by the program before it opens another file; closes the open one.
+        public virtual void CloseFileX() {
+            if ((this.ocx == null)) {
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CloseFileX", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            this.ocx.CloseFile();
+        }
+
         public virtual bool OpenMemFile(int pBuffer, int size, string password) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("OpenMemFile", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
