@@ -488,7 +488,7 @@ Public Class frmUpdate
     End Function
 
     Private Function GetAppUser() As String
-        Return General.MinuteTraqSettings.AutoUpdateRunAsUserName(bEncrypt:=True)
+        Return General.MinuteTraqSettings.AutoUpdateRunAsUserName(True)
     End Function
 
     Private Function GetAppPassword() As String
