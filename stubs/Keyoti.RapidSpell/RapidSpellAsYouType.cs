@@ -164,6 +164,7 @@ namespace Keyoti.RapidSpell
             if (box.Text.Substring(word.Start, word.Text.Length) != word.Text) return;
             box.Select(word.Start, word.Text.Length);
             box.SelectedText = replacement;
+            box.Select(word.Start + replacement.Length, 0);
         }
 
         private void AddWord(string word)

@@ -193,6 +193,7 @@ namespace Keyoti.RapidSpell
                         if (answer == Answer.ChangeAll) changeAll[word.Text] = replacement;
                         box.Select(word.Start, word.Text.Length);
                         box.SelectedText = replacement;
+                        box.Select(word.Start + replacement.Length, 0);
                         at = word.Start + replacement.Length;
                         break;
                 }
