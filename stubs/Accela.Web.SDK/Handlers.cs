@@ -34,13 +34,14 @@ namespace Accela.Web.SDK
     internal class HandlerContext
     {
         private readonly string mAppId;
-        internal readonly LocalPlatform Platform;
 
         internal HandlerContext(string appId, IConfigurationProvider configurationProvider)
         {
             mAppId = appId;
-            Platform = LocalPlatform.Open(configurationProvider);
+            LocalPlatform.Open(configurationProvider);
         }
+
+        internal LocalPlatform Platform { get { return LocalPlatform.Current(); } }
 
         internal void CheckToken(LocalStore store, string accessToken)
         {

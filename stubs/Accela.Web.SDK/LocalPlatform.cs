@@ -16,7 +16,8 @@
 //
 // Tokens come from an OAuth password grant posted (form-encoded, as 007's TokenManager does) to the
 // setting "Accela.WebSDK.OAuth.TokenExchangeUrl"; when that URL is on 127.0.0.1 or localhost, the
-// first handler made in the process serves it there (unless another process already does).
+// first handler made in the process serves it there (unless another process already does). The store
+// is looked up at each call, so a change of the setting takes effect at once.
 using System;
 using System.Collections.Generic;
 using System.Configuration;
@@ -50,26 +51,32 @@ namespace Accela.Web.SDK
             mPath = path;
         }
 
-        /// <summary>The platform of the configured store; starts the token endpoint the configuration names.</summary>
-        internal static LocalPlatform Open(IConfigurationProvider config)
+        /// <summary>Starts the token endpoint the configuration names (once a URL, in this process).</summary>
+        internal static void Open(IConfigurationProvider config)
         {
-            LocalPlatform platform;
+            string tokenUrl = config == null ? null : config.GetValue(TokenUrlKey);
+            Uri uri;
+            if (string.IsNullOrWhiteSpace(tokenUrl) || !Uri.TryCreate(tokenUrl, UriKind.Absolute, out uri) || !uri.IsLoopback) return;
+            lock (Endpoints)
+            {
+                if (!Endpoints.ContainsKey(uri.AbsoluteUri)) Endpoints.Add(uri.AbsoluteUri, TokenEndpoint.Start(uri));
+            }
+        }
+
+        /// <summary>The platform of the store the settings name now.</summary>
+        internal static LocalPlatform Current()
+        {
             string path = Path.GetFullPath(StorePath());
             lock (Platforms)
             {
+                LocalPlatform platform;
                 if (!Platforms.TryGetValue(path, out platform))
                 {
                     platform = new LocalPlatform(path);
                     Platforms.Add(path, platform);
                 }
-                string tokenUrl = config == null ? null : config.GetValue(TokenUrlKey);
-                Uri uri;
-                if (!string.IsNullOrWhiteSpace(tokenUrl) && Uri.TryCreate(tokenUrl, UriKind.Absolute, out uri) && uri.IsLoopback && !Endpoints.ContainsKey(uri.AbsoluteUri))
-                {
-                    Endpoints.Add(uri.AbsoluteUri, TokenEndpoint.Start(uri, platform));
-                }
+                return platform;
             }
-            return platform;
         }
 
         private static string StorePath()
@@ -334,17 +341,15 @@ namespace Accela.Web.SDK
     {
         private readonly HttpListener mListener;
         private readonly string mPath;
-        private readonly LocalPlatform mPlatform;
 
-        private TokenEndpoint(HttpListener listener, string path, LocalPlatform platform)
+        private TokenEndpoint(HttpListener listener, string path)
         {
             mListener = listener;
             mPath = path;
-            mPlatform = platform;
         }
 
         /// <summary>Starts serving the URL; gives Nothing when the port is taken (another process serves it).</summary>
-        internal static TokenEndpoint Start(Uri url, LocalPlatform platform)
+        internal static TokenEndpoint Start(Uri url)
         {
             var listener = new HttpListener();
             listener.Prefixes.Add(url.Scheme + "://" + url.Host + ":" + url.Port + "/");
@@ -357,7 +362,7 @@ namespace Accela.Web.SDK
                 listener.Close();
                 return null;
             }
-            var endpoint = new TokenEndpoint(listener, url.AbsolutePath.TrimEnd('/'), platform);
+            var endpoint = new TokenEndpoint(listener, url.AbsolutePath.TrimEnd('/'));
             var thread = new Thread(endpoint.Serve) { IsBackground = true, Name = "Accela local token endpoint" };
             thread.Start();
             return endpoint;
@@ -406,7 +411,7 @@ namespace Accela.Web.SDK
                 string name = WebUtility.UrlDecode(eq < 0 ? pair : pair.Substring(0, eq));
                 form[name] = eq < 0 ? "" : WebUtility.UrlDecode(pair.Substring(eq + 1));
             }
-            KeyValuePair<int, string> answer = mPlatform.Update(store => store.IssueToken(form, DateTime.UtcNow));
+            KeyValuePair<int, string> answer = LocalPlatform.Current().Update(store => store.IssueToken(form, DateTime.UtcNow));
             Write(context.Response, answer.Key, answer.Value);
         }
 
