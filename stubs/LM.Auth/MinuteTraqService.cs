@@ -10,7 +10,7 @@ namespace LM.Auth
         private static ConnectionInfo mConnectionInfo;
 
         /// <summary>The connection given to InstanceInit; Nothing before.</summary>
-        public static ConnectionInfo ConnectionInfo
+        internal static ConnectionInfo ConnectionInfo
         {
             get { lock (mLock) { return mConnectionInfo; } }
         }

@@ -59,6 +59,58 @@ Public Class NumberingTests
         Assert.AreEqual("IV. Budget", OutlineUtil.RemoveOutlineTitleSeparator("IV. Budget", False))
     End Sub
 
+    <Test>
+    Public Sub AgendaItemsAreNumberedByLevel()
+        ' Two top-level sections; the second holds two numbered items, so the last item is the
+        ' second (B) of level 2 under the second (II) of level 1.
+        Dim oData As New DB()
+        Dim oAgenda As DB_1_0.AgendaRow = AddAgenda(oData, 1)
+        AddAgendaItem(oData, oAgenda, 11, Nothing, 1)
+        Dim oSection As DB_1_0.AgendaItemRow = AddAgendaItem(oData, oAgenda, 12, Nothing, 2)
+        AddAgendaItem(oData, oAgenda, 13, 12, 3)
+        Dim oItem As DB_1_0.AgendaItemRow = AddAgendaItem(oData, oAgenda, 14, 12, 4)
+
+        Assert.AreEqual("II", OutlineUtil.GetOutlineNum(oSection))
+        Assert.AreEqual("B", OutlineUtil.GetOutlineNum(oItem))
+        Assert.AreEqual("2.B", OutlineUtil.GetOutlineNumFull(oItem))
+        Assert.AreEqual("II.B", OutlineUtil.GetOutlineNumFull(oItem, ".", False))
+    End Sub
+
+    <Test>
+    Public Sub HiddenItemsGetNoNumber()
+        Dim oData As New DB()
+        Dim oAgenda As DB_1_0.AgendaRow = AddAgenda(oData, 1)
+        Dim oHidden As DB_1_0.AgendaItemRow = AddAgendaItem(oData, oAgenda, 11, Nothing, 1)
+        oHidden.DoNotNumber = True
+
+        Assert.AreEqual(String.Empty, OutlineUtil.GetOutlineNum(oHidden))
+        Assert.AreEqual(String.Empty, OutlineUtil.GetOutlineNumFull(oHidden))
+    End Sub
+
+    Private Shared Function AddAgenda(ByVal oData As DB, ByVal iAgendaID As Integer) As DB_1_0.AgendaRow
+        oData.EnforceConstraints = False
+        Dim oAgenda As DB_1_0.AgendaRow = oData.Agenda.NewAgendaRow()
+        oAgenda.AgendaID = iAgendaID
+        oAgenda.OutlineFormatID = OutlineFormatEnum.Normal
+        oData.Agenda.AddAgendaRow(oAgenda)
+        Return oAgenda
+    End Function
+
+    Private Shared Function AddAgendaItem(ByVal oData As DB, ByVal oAgenda As DB_1_0.AgendaRow, ByVal iID As Integer, ByVal iParentID As Integer?, ByVal iItemNum As Integer) As DB_1_0.AgendaItemRow
+        Dim oItem As DB_1_0.AgendaItemRow = oData.AgendaItem.NewAgendaItemRow()
+        oItem.AgendaItemID = iID
+        oItem.AgendaID = oAgenda.AgendaID
+        If iParentID.HasValue Then oItem.ParentItemID = iParentID.Value
+        oItem.ItemNum = iItemNum
+        oItem.MinutesItemTypeID = MinutesItemTypeEnum.Numbered
+        oItem.DoNotNumber = False
+        oItem.ContinuousNumbering = False
+        oItem.OutlineFormatID = OutlineFormatEnum.Normal
+        oItem.Title = "Item " & iID
+        oData.AgendaItem.AddAgendaItemRow(oItem)
+        Return oItem
+    End Function
+
     Private Shared Function NewLegiFileType(ByVal iPolicy As DB_1_0.enumFullNumResetPolicy, ByVal sFormat As String) As DB_1_0.LegiFileTypeRow
         Dim oData As New DB()
         Dim oType As DB_1_0.LegiFileTypeRow = oData.LegiFileType.NewLegiFileTypeRow()

@@ -185,12 +185,32 @@ Namespace CSTimeZone
     ''' </summary>
     Public NotInheritable Class TimeZones
 
+        ''' <summary>
+        ''' Windows names of the North American zones (as agencies store them) and the IANA zones a
+        ''' machine without the Windows names (Mono on Linux) knows them by.
+        ''' </summary>
+        Private Shared ReadOnly WindowsToIana As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase) From {
+            {"Eastern Standard Time", "America/New_York"},
+            {"US Eastern Standard Time", "America/Indiana/Indianapolis"},
+            {"Central Standard Time", "America/Chicago"},
+            {"Mountain Standard Time", "America/Denver"},
+            {"US Mountain Standard Time", "America/Phoenix"},
+            {"Pacific Standard Time", "America/Los_Angeles"},
+            {"Alaskan Standard Time", "America/Anchorage"},
+            {"Hawaiian Standard Time", "Pacific/Honolulu"},
+            {"Atlantic Standard Time", "America/Halifax"},
+            {"Newfoundland Standard Time", "America/St_Johns"},
+            {"GMT Standard Time", "Europe/London"}
+        }
+
         Private Sub New()
         End Sub
 
         ''' <summary>
         ''' The zone whose ID, standard name or display name is the given name (case ignored), or
-        ''' Nothing. The daylight rule is the one in force this year.
+        ''' Nothing. A Windows zone name this machine does not know is looked up by its IANA zone
+        ''' and keeps the Windows name as display name. The daylight rule is the one in force this
+        ''' year.
         ''' </summary>
         Public Shared Function GetTimeZone(ByVal name As String) As Win32TimeZone
             If String.IsNullOrEmpty(name) Then Return Nothing
@@ -200,33 +220,50 @@ Namespace CSTimeZone
                 If String.Equals(oZone.Id, name, StringComparison.OrdinalIgnoreCase) OrElse
                    String.Equals(oZone.StandardName, name, StringComparison.OrdinalIgnoreCase) OrElse
                    String.Equals(oZone.DisplayName, name, StringComparison.OrdinalIgnoreCase) Then
-                    Return FromTimeZoneInfo(i, oZone)
+                    Return FromTimeZoneInfo(i, oZone.DisplayName, oZone)
                 End If
             Next
+            Dim sIana As String = Nothing
+            If WindowsToIana.TryGetValue(name, sIana) Then
+                For i As Integer = 0 To aZones.Count - 1
+                    If String.Equals(aZones(i).Id, sIana, StringComparison.OrdinalIgnoreCase) Then Return FromTimeZoneInfo(i, name, aZones(i))
+                Next
+            End If
             Try
-                Return FromTimeZoneInfo(-1, TimeZoneInfo.FindSystemTimeZoneById(name))
+                Return FromTimeZoneInfo(-1, name, TimeZoneInfo.FindSystemTimeZoneById(If(sIana, name)))
             Catch ex As TimeZoneNotFoundException
                 Return Nothing
             End Try
         End Function
 
-        Private Shared Function FromTimeZoneInfo(ByVal index As Integer, ByVal oZone As TimeZoneInfo) As Win32TimeZone
+        Private Shared Function FromTimeZoneInfo(ByVal index As Integer, ByVal displayName As String, ByVal oZone As TimeZoneInfo) As Win32TimeZone
             Dim oRule As TimeZoneInfo.AdjustmentRule = Nothing
             If oZone.SupportsDaylightSavingTime Then
-                Dim dToday As Date = Date.Today
-                oRule = oZone.GetAdjustmentRules().FirstOrDefault(Function(r) r.DateStart <= dToday AndAlso r.DateEnd >= dToday)
+                Dim iYear As Integer = Date.Today.Year
+                oRule = oZone.GetAdjustmentRules().FirstOrDefault(Function(r) r.DaylightDelta <> TimeSpan.Zero AndAlso r.DateStart.Year <= iYear AndAlso r.DateEnd.Year >= iYear)
             End If
-            If oRule Is Nothing OrElse oRule.DaylightTransitionStart.IsFixedDateRule OrElse oRule.DaylightTransitionEnd.IsFixedDateRule Then
-                Return New Win32TimeZone(index, oZone.DisplayName, oZone.BaseUtcOffset, oZone.StandardName, oZone.StandardName)
+            If oRule Is Nothing Then
+                Return New Win32TimeZone(index, displayName, oZone.BaseUtcOffset, oZone.StandardName, oZone.StandardName)
             End If
-            Return New Win32TimeZone(index, oZone.DisplayName, oZone.BaseUtcOffset, oZone.StandardName, oZone.StandardName,
+            Return New Win32TimeZone(index, displayName, oZone.BaseUtcOffset, oZone.StandardName, oZone.StandardName,
                                      oRule.DaylightDelta, oZone.DaylightName, oZone.DaylightName,
-                                     ToChange(oRule.DaylightTransitionStart), ToChange(oRule.DaylightTransitionEnd))
+                                     ToChange(oRule.DaylightTransitionStart, oRule.DateStart.Year), ToChange(oRule.DaylightTransitionEnd, oRule.DateEnd.Year))
         End Function
 
-        Private Shared Function ToChange(ByVal oTransition As TimeZoneInfo.TransitionTime) As DaylightTimeChange
-            ' TransitionTime counts weeks 1 to 5, where 5 is the last week of the month.
-            Return New DaylightTimeChange(oTransition.Month, oTransition.DayOfWeek, oTransition.Week - 1, oTransition.TimeOfDay.TimeOfDay)
+        ''' <summary>
+        ''' A floating transition (the n-th weekday of a month; week 5 is the last) keeps its
+        ''' weekday and week. A fixed-date transition, as Mono gives one rule per year, becomes the
+        ''' weekday of that date in that year, counted from the start of the month, or the last
+        ''' such weekday when no later one falls in the month.
+        ''' </summary>
+        Private Shared Function ToChange(ByVal oTransition As TimeZoneInfo.TransitionTime, ByVal iYear As Integer) As DaylightTimeChange
+            If Not oTransition.IsFixedDateRule Then
+                Return New DaylightTimeChange(oTransition.Month, oTransition.DayOfWeek, oTransition.Week - 1, oTransition.TimeOfDay.TimeOfDay)
+            End If
+            Dim dDay As New Date(iYear, oTransition.Month, oTransition.Day)
+            Dim iIndex As Integer = (dDay.Day - 1) \ 7
+            If dDay.AddDays(7).Month <> dDay.Month Then iIndex = 4
+            Return New DaylightTimeChange(oTransition.Month, dDay.DayOfWeek, iIndex, oTransition.TimeOfDay.TimeOfDay)
         End Function
 
     End Class

@@ -3,6 +3,11 @@ Imports System.ComponentModel
 ' M2Common's own enumerations. Where MinuteTraqMisc.Enums (021) has an enumeration of the same name,
 ' its members keep the same names and values here; the further members are the ones M2Common's code
 ' and the parts that name M2Common.X use. Older names of the same value are kept as aliases.
+' Where several names share a value, ToString (and the JSON written by StringEnumConverter) gives
+' the one the runtime's sorted name table finds first, which depends on the order of the names. The
+' names of each such value are ordered here so that the name 021 uses (or, for M2Common-only
+' enumerations, the main name) is the one given: for example DataFileType.DocRevision rather than
+' DocXml, which table lookups by name and 021 rely on. Check this again after adding a member.
 
 ''' <summary>
 ''' Stored as a Byte. The names ending in File (and a few older names) are aliases of the newer
@@ -13,8 +18,8 @@ Public Enum DataFileType As Byte
     AgendaItemFile = 0
     Agenda = 1
     AgendaFile = 1
-    AgendaStaff = 2
     StaffAgenda = 2
+    AgendaStaff = 2
     AgendaBoard = 3
     BoardAgenda = 3
     Attachment = 4
@@ -25,12 +30,12 @@ Public Enum DataFileType As Byte
     ContentFile = 7
     Document = 8
     DocumentFile = 8
+    DocXml = 9
     DocRevision = 9
     DocRevisionFile = 9
     ImportFile = 9
-    DocXml = 9
-    LegalNotice = 10
     LegalNoticeFile = 10
+    LegalNotice = 10
     Media = 11
     LinkFile = 11
     MediaFile = 61
@@ -40,23 +45,23 @@ Public Enum DataFileType As Byte
     MinutesFile = 12
     MinutesBoard = 28
     BoardMinutes = 28
-    MinutesStaff = 29
     StaffMinutes = 29
+    MinutesStaff = 29
+    ttRTFFileData = 13
     MinutesItem = 13
     MinutesItemFile = 13
-    ttRTFFileData = 13
+    AgendaPublic = 14
     PublicAgenda = 14
     PublicAgendaFile = 14
-    AgendaPublic = 14
-    PublicMinutes = 15
     PublicMinutesFile = 15
     MinutesPublic = 15
+    PublicMinutes = 15
     ResolutionBody = 16
     ResolutionFile = 16
     ResolutionDiscussion = 17
     ResolutionDiscussionFile = 17
-    ResolutionComments = 18
     ResolutionCommentFile = 18
+    ResolutionComments = 18
     SystemFiles = 27
     Task = 19
     TaskFile = 19
@@ -68,10 +73,10 @@ Public Enum DataFileType As Byte
     SnapshotFile = 30
     DocumentPrintout = 22
     DocumentPrintouts = 22
-    Letter = 23
     UserLetter = 23
-    ResolutionPrintout = 24
+    Letter = 23
     ResolutionPrintouts = 24
+    ResolutionPrintout = 24
     TempImage = 25
     TempFileRecipientImportExport = 31
     TempVersionFile = 31
@@ -95,15 +100,15 @@ Public Enum DataFileType As Byte
     AgendaHeader = 50
     AgendaFileHeader = 50
     AgendaPublicHeader = 51
-    AgendaStaffHeader = 52
     StaffAgendaHeader = 52
-    AgendaBoardHeader = 53
+    AgendaStaffHeader = 52
     BoardAgendaHeader = 53
-    MinutesHeader = 54
+    AgendaBoardHeader = 53
     MinutesFileHeader = 54
+    MinutesHeader = 54
     MinutesPublicHeader = 55
-    MinutesStaffHeader = 56
     StaffMinutesHeader = 56
+    MinutesStaffHeader = 56
     MinutesBoardHeader = 57
     BoardMinutesHeader = 57
 
@@ -135,8 +140,8 @@ Public Enum MinutesItemType
     SectionHeader = 70
     RollCall = 80
     Attachment = 90
-    ConsentAgenda = 100
     Consent = 100
+    ConsentAgenda = 100
     SpeakerSignup = 110
     SpeakerSignupItem = 120
     Monthly = 130
@@ -168,8 +173,8 @@ Public Enum M2Table As Integer
     Meeting = 8
     Minutes = 9
     PublicHearing = 10
-    Resolution = 11
     ResolutionNew = 11
+    Resolution = 11
     ResolutionApproval = 12
     Seat = 13
     Task = 14
@@ -217,8 +222,8 @@ End Enum
 ''' </summary>
 Public Enum ResolutionStatus As Byte
     Draft = 10
-    Submitted = 20
     AuthorSubmittedRev1 = 20
+    Submitted = 20
     Routed_for_Approval = 25
     Rejected = 30
     Approval_Rejected = 30
@@ -226,13 +231,13 @@ Public Enum ResolutionStatus As Byte
     Reviewed = 40
     Approved = 40
     PhysicallySubmittedAtClerksOffice = 45
-    Scheduled = 50
     Active = 50
+    Scheduled = 50
     ActiveVoid = 60
     Tabled = 70
     TabledAtMeeting = 70
-    Final = 100
     Published = 100
+    Final = 100
     Abandoned = 110
     FileCompleted = 115
     Withdrawn = 120
@@ -261,15 +266,19 @@ Public Enum ResolutionApprovalStatus
     SignatureSkipped = 150
 End Enum
 
+''' <summary>
+''' The UserTypeID of a user account. Clerk and Digital_Board_Member are normal (internal) users
+''' and Admin is a system account: a clerk is a normal user with clerk permissions.
+''' </summary>
 Public Enum UserType As Byte
     <Description("Unknown")> Unknown = 0
+    <Description("Clerk")> Clerk = 10
+    <Description("Digital Board Member")> Digital_Board_Member = 10
     <Description("Normal")> NormalUser = 10
     <Description("eCitizen")> WebUser = 20
     <Description("System")> SystemUser = 30
+    <Description("Administrator")> Admin = 30
     <Description("Encoder")> ServiceUser = 40
-    <Description("Clerk")> Clerk = 50
-    <Description("Administrator")> Admin = 60
-    <Description("Digital Board Member")> Digital_Board_Member = 70
 End Enum
 
 ''' <summary>
@@ -307,12 +316,12 @@ End Enum
 Public Enum ClerkPermissions As Byte
     <Description("None")> None = 0
     <Description("Agenda")> Agenda = 1
-    <Description("Minutes")> Minutes = 2
     MinutesMaker = 2
+    <Description("Minutes")> Minutes = 2
     <Description("Letter Factory")> LetterFactory = 4
     <Description("BoardTraq")> BoardTraq = 8
-    <Description("Full")> Full = 255
     All = 255
+    <Description("Full")> Full = 255
 End Enum
 
 ''' <summary>
@@ -351,12 +360,12 @@ Public Enum MediaStatus As Byte
     Paused = 30
     Live = 35
     Recording = 40
-    Live24x7 = 45
     Recording24x7 = 45
+    Live24x7 = 45
     Processing = 50
     Uploading = 60
-    [Error] = 65
     UploadError = 65
+    [Error] = 65
     Uploaded = 70
     Available = 100
     Complete = 100
@@ -466,13 +475,13 @@ End Enum
 ''' AgendaPublic...; Agenda and Minutes are the full versions.
 ''' </summary>
 Public Enum TemplateSetDocType
+    FullAgenda = 10
     AgendaFull = 10
     Agenda = 10
-    FullAgenda = 10
-    AgendaPublic = 11
     PublicAgenda = 11
-    AgendaBoard = 12
+    AgendaPublic = 11
     BoardAgenda = 12
+    AgendaBoard = 12
     AgendaStaff = 13
     StaffAgenda = 13
     AgendaAuto = 14
@@ -481,9 +490,9 @@ Public Enum TemplateSetDocType
     FullAgendaPortrait = 17
     PublicAgendaPortrait = 18
     BoardsAgenda = 19
-    MinutesFull = 20
     Minutes = 20
     FullMinutes = 20
+    MinutesFull = 20
     MinutesPublic = 21
     PublicMinutes = 21
     MinutesBoard = 22
@@ -504,18 +513,18 @@ Public Enum TemplateSetDocType
     AgendaPacketFull = 40
     PublicAgendaPackets = 41
     AgendaPacketPublic = 41
-    BoardAgendaPackets = 42
     AgendaPacketBoardMember = 42
+    BoardAgendaPackets = 42
     StaffAgendaPackets = 43
     AgendaPacketStaff = 43
     MinutesPackets = 44
     MinutesPacketFull = 44
     PublicMinutesPackets = 45
     MinutesPacketPublic = 45
-    BoardMinutesPackets = 46
     MinutesPacketBoardMember = 46
-    StaffMinutesPackets = 47
+    BoardMinutesPackets = 46
     MinutesPacketStaff = 47
+    StaffMinutesPackets = 47
     PublicMeetingPacket = 48
     BoardMeetingPacket = 49
     StaffMeetingPacket = 50
@@ -574,9 +583,9 @@ Public Enum TemplateType
     ConsentAgenda = 22
     Cover = 23
     SupplementalReports = 24
-    Resolution = 30
     Resolution_Body = 30
     LegiFile = 30
+    Resolution = 30
     Resolution_Comments = 31
     Resolution_Discussion = 32
     LegiFileDiscussion = 32
@@ -640,23 +649,23 @@ End Enum
 ''' by count; the longer names are older names of the same options.
 ''' </summary>
 Public Enum NameCondenseOption
-    Auto = 0
     [Default] = 0
-    Never = 10
+    Auto = 0
     NeverCondense = 10
     None = 10
-    Always = 20
+    Never = 10
     AlwaysCondense = 20
+    Always = 20
     CondenseUnanimous = 25
-    FullNameTitle = 30
     FullNameAndTitle = 30
+    FullNameTitle = 30
+    LastNameAndTitle = 40
     TitleLastName = 40
     TitleLast = 40
-    LastNameAndTitle = 40
-    LastName = 50
     Last = 50
-    FullName = 60
+    LastName = 50
     FirstMiddleLastName = 60
+    FullName = 60
     List = 70
     Tally = 80
 End Enum
@@ -683,11 +692,11 @@ Public Enum MTErrorLevel
     Debug = 1
     Informational = 10
     Information = 10
+    Exclamation = 20
     Warning = 20
     Warn = 20
-    Exclamation = 20
-    [Error] = 30
     Err = 30
+    [Error] = 30
     ErrorQuiet = 35
     Critical = 40
     CriticalError = 40
@@ -744,9 +753,9 @@ End Enum
 ''' supporting document.
 ''' </summary>
 Public Enum MinutesAcceptanceInclude As Byte
+    Exclude = 0
     None = 0
     Never = 0
-    Exclude = 0
     Minutes = 10
     Full = 10
     FullMinutes = 10
@@ -853,8 +862,8 @@ End Enum
 ''' </summary>
 Public Enum dpc_Vote As Byte
     NoVote = 0
-    Yes = 10
     Aye = 10
+    Yes = 10
     No = 20
     Nay = 20
     Abstain = 30

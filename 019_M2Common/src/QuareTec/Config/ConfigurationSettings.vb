@@ -86,13 +86,6 @@ Namespace Config
             moDoc.Save(sPath)
         End Sub
 
-        ''' <summary>
-        ''' Drops the values in memory, so the next read loads the file again.
-        ''' </summary>
-        Public Sub Reload()
-            moDoc = Nothing
-        End Sub
-
 #End Region
 
 #Region "Private Functions"
