@@ -98,7 +98,9 @@ Namespace Config
             moDoc = New XmlDocument
             If File.Exists(sPath) Then
                 Try
-                    moDoc.Load(sPath)
+                    Using oStream As New FileStream(sPath, FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
+                        moDoc.Load(oStream)
+                    End Using
                 Catch ex As XmlException
                     ' An unreadable file starts over empty; it is replaced on the next save.
                     moDoc = New XmlDocument
