@@ -131,7 +131,7 @@ namespace Infragistics.Win.UltraWinEditors
             BackColor = SystemColors.Window;
         }
         /// <summary>The WinForms control doing the editing.</summary>
-        protected abstract Control Editor { get; }
+        protected abstract Control InnerControl { get; }
         protected void HookEditor(Control c)
         {
             c.Dock = DockStyle.Fill;
@@ -193,19 +193,19 @@ namespace Infragistics.Win.UltraWinEditors
         void ApplyAppearance()
         {
             if (appearance == null) return;
-            appearance.ApplyTo(Editor);
+            appearance.ApplyTo(InnerControl);
             if (!appearance.BackColor.IsEmpty) BackColor = appearance.BackColor;
-            if (Editor is TextBox t) t.TextAlign = appearance.TextHAlign == HAlign.Right ? HorizontalAlignment.Right : appearance.TextHAlign == HAlign.Center ? HorizontalAlignment.Center : HorizontalAlignment.Left;
+            if (InnerControl is TextBox t) t.TextAlign = appearance.TextHAlign == HAlign.Right ? HorizontalAlignment.Right : appearance.TextHAlign == HAlign.Center ? HorizontalAlignment.Center : HorizontalAlignment.Left;
         }
         public Appearance NullTextAppearance { get { return nullTextAppearance ?? (nullTextAppearance = new Appearance()); } set { nullTextAppearance = value; } }
-        public override Color BackColor { get { return base.BackColor; } set { base.BackColor = value; if (Editor != null) Editor.BackColor = value; } }
-        public override Color ForeColor { get { return base.ForeColor; } set { base.ForeColor = value; if (Editor != null) Editor.ForeColor = value; } }
+        public override Color BackColor { get { return base.BackColor; } set { base.BackColor = value; if (InnerControl != null) InnerControl.BackColor = value; } }
+        public override Color ForeColor { get { return base.ForeColor; } set { base.ForeColor = value; if (InnerControl != null) InnerControl.ForeColor = value; } }
         public string NullText { get; set; }
         public bool Nullable { get; set; } = true;
         public EmbeddableElementDisplayStyle DisplayStyle { get; set; }
         public DefaultableBoolean UseOsThemes { get; set; }
         public bool UseAppStyling { get; set; }
-        public bool IsInEditMode { get { return Editor != null && Editor.Focused; } }
+        public bool IsInEditMode { get { return InnerControl != null && InnerControl.Focused; } }
         public virtual bool ReadOnly { get; set; }
         public void BeginUpdate() { updating++; SuspendLayout(); }
         public void EndUpdate() { if (updating > 0) updating--; ResumeLayout(); }
@@ -213,10 +213,10 @@ namespace Infragistics.Win.UltraWinEditors
         protected bool IsUpdating { get { return updating > 0; } }
         /// <summary>Moves the focus to the next (or previous) control in tab order.</summary>
         protected void SetFocusToNextControl(bool forward) { var f = FindForm(); f?.SelectNextControl(this, forward, true, true, true); }
-        protected override void OnGotFocus(EventArgs e) { base.OnGotFocus(e); Editor?.Focus(); }
-        public new bool Focus() { return Editor != null && Editor.CanFocus ? Editor.Focus() : base.Focus(); }
-        public new bool Focused { get { return base.Focused || (Editor != null && Editor.Focused); } }
-        public override string Text { get { return Editor == null ? base.Text : Editor.Text; } set { if (Editor != null) Editor.Text = value ?? ""; else base.Text = value; } }
+        protected override void OnGotFocus(EventArgs e) { base.OnGotFocus(e); InnerControl?.Focus(); }
+        public new bool Focus() { return InnerControl != null && InnerControl.CanFocus ? InnerControl.Focus() : base.Focus(); }
+        public new bool Focused { get { return base.Focused || (InnerControl != null && InnerControl.Focused); } }
+        public override string Text { get { return InnerControl == null ? base.Text : InnerControl.Text; } set { if (InnerControl != null) InnerControl.Text = value ?? ""; else base.Text = value; } }
     }
 
     /// <summary>Text editor: a TextBox with Value, MaxLength, buttons, null text.</summary>
@@ -237,8 +237,8 @@ namespace Infragistics.Win.UltraWinEditors
         }
         protected virtual EditorWithText CreateEditorWithText() { return new EditorWithText(); }
         protected virtual EditorWithText CreateEditorWithText(EmbeddableEditorOwnerBase owner) { return new EditorWithText(owner); }
-        protected override Control Editor { get { return textBox; } }
-        public EditorWithText EditorWithText { get { return editor; } }
+        protected override Control InnerControl { get { return textBox; } }
+        public EditorWithText Editor { get { return editor; } }
         void RaiseValueChangedIfNew()
         {
             var v = Value;
@@ -293,7 +293,7 @@ namespace Infragistics.Win.UltraWinEditors
             combo.DropDown += (s, e) => { var a = new CancelEventArgs(); OnBeforeDropDown(a); };
             combo.DropDownClosed += (s, e) => OnAfterCloseUp(EventArgs.Empty);
         }
-        protected override Control Editor { get { return combo; } }
+        protected override Control InnerControl { get { return combo; } }
         void Reload()
         {
             syncing = true;
