@@ -86,13 +86,6 @@ Namespace Config
             moDoc.Save(sPath)
         End Sub
 
-        ''' <summary>
-        ''' Drops the values in memory, so the next read loads the file again.
-        ''' </summary>
-        Public Sub Reload()
-            moDoc = Nothing
-        End Sub
-
 #End Region
 
 #Region "Private Functions"
@@ -105,7 +98,9 @@ Namespace Config
             moDoc = New XmlDocument
             If File.Exists(sPath) Then
                 Try
-                    moDoc.Load(sPath)
+                    Using oStream As New FileStream(sPath, FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
+                        moDoc.Load(oStream)
+                    End Using
                 Catch ex As XmlException
                     ' An unreadable file starts over empty; it is replaced on the next save.
                     moDoc = New XmlDocument
