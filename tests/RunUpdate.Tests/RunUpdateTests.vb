@@ -20,6 +20,37 @@ Public Class RunUpdateTests
     Private msProgramPath As String
     Private moProgram As Process
     Private moRunUpdate As Process
+    Private moRunUpdateOutput As New System.Text.StringBuilder
+
+    <Runtime.InteropServices.DllImport("libX11")>
+    Private Shared Function XOpenDisplay(ByVal sDisplay As IntPtr) As IntPtr
+    End Function
+
+    <Runtime.InteropServices.DllImport("libX11")>
+    Private Shared Function XCloseDisplay(ByVal oDisplay As IntPtr) As Integer
+    End Function
+
+    Private moDisplay As IntPtr
+
+    ''' <summary>
+    ''' Holds a connection to the X display while the tests run: Xvfb starts over when its last client
+    ''' leaves, and refuses connections meanwhile, which other tests' windows can set off.
+    ''' </summary>
+    <OneTimeSetUp>
+    Public Sub ConnectToDisplay()
+        Dim dtStop As Date = Now.AddSeconds(10)
+        Do
+            moDisplay = XOpenDisplay(IntPtr.Zero)
+            If moDisplay <> IntPtr.Zero OrElse Now > dtStop Then Exit Do
+            Thread.Sleep(200)
+        Loop
+        Assert.AreNotEqual(IntPtr.Zero, moDisplay, "no X display (run the tests under xvfb-run)")
+    End Sub
+
+    <OneTimeTearDown>
+    Public Sub DisconnectFromDisplay()
+        If moDisplay <> IntPtr.Zero Then XCloseDisplay(moDisplay)
+    End Sub
 
     <SetUp>
     Public Sub SetUp()
@@ -70,7 +101,10 @@ Public Class RunUpdateTests
         Do
             Dim sLog As String = ReadLog()
             If CountOf(sLog, sText) >= iCount Then Return sLog
-            If Now > dtStop Then Assert.Fail("RunUpdate's log never got """ & sText & """:" & vbLf & sLog)
+            If Now > dtStop Then
+                Assert.Fail("RunUpdate's log never got """ & sText & """:" & vbLf & sLog & vbLf &
+                            "RunUpdate " & If(moRunUpdate.HasExited, "ended", "runs") & "; its output:" & vbLf & moRunUpdateOutput.ToString())
+            End If
             Thread.Sleep(200)
         Loop
     End Function
@@ -99,7 +133,22 @@ Public Class RunUpdateTests
         oInfo.UseShellExecute = False
         oInfo.WorkingDirectory = msFolder
         oInfo.EnvironmentVariables("XDG_CONFIG_HOME") = msConfigHome
-        moRunUpdate = Process.Start(oInfo)
+        oInfo.RedirectStandardOutput = True
+        oInfo.RedirectStandardError = True
+        moRunUpdateOutput.Clear()
+        moRunUpdate = New Process()
+        moRunUpdate.StartInfo = oInfo
+        AddHandler moRunUpdate.OutputDataReceived, AddressOf RunUpdateOutput
+        AddHandler moRunUpdate.ErrorDataReceived, AddressOf RunUpdateOutput
+        moRunUpdate.Start()
+        moRunUpdate.BeginOutputReadLine()
+        moRunUpdate.BeginErrorReadLine()
+    End Sub
+
+    Private Sub RunUpdateOutput(ByVal sender As Object, ByVal e As DataReceivedEventArgs)
+        SyncLock moRunUpdateOutput
+            moRunUpdateOutput.AppendLine(e.Data)
+        End SyncLock
     End Sub
 
     ''' <summary>Stores settings in the file RunUpdate reads</summary>
@@ -127,8 +176,8 @@ Public Class RunUpdateTests
         StartProgram()
         StartRunUpdate(msProgramPath)
 
-        Assert.IsTrue(moProgram.WaitForExit(30000), "the program to update is still running")
         StringAssert.Contains("Successfully closed", WaitForLog("Program exited"))
+        Assert.IsTrue(moProgram.HasExited, "the program to update is still running")
     End Sub
 
     <Test>
