@@ -236,6 +236,8 @@ Public Class RunUpdateTests
         WaitForLog("Unable to execute installer")
         Thread.Sleep(3000)
         Dim sLog As String = ReadLog()
+        ' With no saved run-as login, the current user's was the only attempt
+        Assert.AreEqual(1, CountOf(sLog, "GrantFullControlOfDirectory For : "))
         StringAssert.DoesNotContain("to restart MinuteTraq", sLog)
         StringAssert.DoesNotContain("Update Completed Successfully!", sLog)
         Assert.AreEqual(0, Process.GetProcessesByName(Path.GetFileName(msProgramPath)).Length, "the program was started again")
