@@ -348,6 +348,21 @@ namespace Aspose.Words
         }
     }
 
+    public enum HeaderFooterType { HeaderEven, HeaderPrimary, FooterEven, FooterPrimary, HeaderFirst, FooterFirst }
+
+    /// <summary>A header or footer of a section (read from and written to its own part of the package).</summary>
+    public class HeaderFooter : Story
+    {
+        public HeaderFooter(DocumentBase doc, HeaderFooterType headerFooterType) : base(doc) { HeaderFooterType = headerFooterType; }
+        public override NodeType NodeType => NodeType.HeaderFooter;
+        public HeaderFooterType HeaderFooterType { get; }
+        public bool IsHeader => HeaderFooterType == HeaderFooterType.HeaderPrimary || HeaderFooterType == HeaderFooterType.HeaderFirst || HeaderFooterType == HeaderFooterType.HeaderEven;
+        public Section ParentSection => parent as Section;
+        internal override Node CloneSelf() => new HeaderFooter(doc, HeaderFooterType);
+        // Header and footer text is not part of the section's body text.
+        public override string GetText() => base.GetText();
+    }
+
     public class Section : CompositeNode
     {
         internal W.SectionProperties sectPr;
@@ -356,6 +371,7 @@ namespace Aspose.Words
         public override NodeType NodeType => NodeType.Section;
 
         public Body Body => (Body)children.FirstOrDefault(c => c is Body);
+        public HeaderFooter[] HeadersFooters => children.OfType<HeaderFooter>().ToArray();
         public PageSetup PageSetup => new PageSetup(this);
 
         internal override Node CloneSelf() => new Section(doc) { sectPr = (W.SectionProperties)sectPr?.CloneNode(true) };
@@ -383,7 +399,7 @@ namespace Aspose.Words
 
         public void ClearContent() { Body?.RemoveAllChildren(); EnsureMinimum(); }
 
-        public override string GetText() => base.GetText();
+        public override string GetText() => Body?.GetText() ?? "";
 
         public override bool Accept(DocumentVisitor v)
         {
