@@ -13,7 +13,7 @@ namespace Aspose.Words
     public enum NodeType
     {
         Any, Document, Section, Body, HeaderFooter, Table, Row, Cell, Paragraph, BookmarkStart, BookmarkEnd,
-        Comment, Run, FieldStart, FieldSeparator, FieldEnd, Shape, SmartTag, Special
+        Comment, CommentRangeStart, CommentRangeEnd, Run, FieldStart, FieldSeparator, FieldEnd, Shape, SmartTag, Special
     }
 
     public enum VisitorAction { Continue, SkipThisNode, Stop }
@@ -553,6 +553,24 @@ namespace Aspose.Words
         public override string GetText() => "";
         internal string CommentText => base.GetText();
         internal override Node CloneSelf() => new Comment(doc) { Author = Author, Initial = Initial, DateTime = DateTime };
+    }
+
+    /// <summary>Where the text a comment speaks of begins.</summary>
+    public class CommentRangeStart : Node
+    {
+        public CommentRangeStart(DocumentBase doc, int id) : base(doc) { Id = id; }
+        public override NodeType NodeType => NodeType.CommentRangeStart;
+        public int Id { get; set; }
+        internal override Node CloneSelf() => new CommentRangeStart(doc, Id);
+    }
+
+    /// <summary>Where the text a comment speaks of ends.</summary>
+    public class CommentRangeEnd : Node
+    {
+        public CommentRangeEnd(DocumentBase doc, int id) : base(doc) { Id = id; }
+        public override NodeType NodeType => NodeType.CommentRangeEnd;
+        public int Id { get; set; }
+        internal override Node CloneSelf() => new CommentRangeEnd(doc, Id);
     }
 
     internal static class Ext

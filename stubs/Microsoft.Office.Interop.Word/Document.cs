@@ -69,6 +69,8 @@ namespace Microsoft.Office.Interop.Word
             foreach (var d in documents.Items.ToList()) d.Close(SaveChanges);
         }
 
+        public void Quit() => Quit(null, null, null);
+
         public void Activate() { }
     }
 
@@ -97,7 +99,7 @@ namespace Microsoft.Office.Interop.Word
             get
             {
                 if (Index is string name) return Items.FirstOrDefault(d => string.Equals(d.Name, name, StringComparison.OrdinalIgnoreCase) || string.Equals(d.FullName, name, StringComparison.OrdinalIgnoreCase));
-                return Items[Convert.ToInt32(Index) - 1];
+                return Items[System.Convert.ToInt32(Index) - 1];
             }
         }
         public IEnumerator GetEnumerator() => Items.ToList().GetEnumerator();
@@ -119,9 +121,9 @@ namespace Microsoft.Office.Interop.Word
                              object PasswordDocument = null, object PasswordTemplate = null, object Revert = null,
                              object WritePasswordDocument = null, object WritePasswordTemplate = null, object Format = null,
                              object Encoding = null, object Visible = null, object OpenAndRepair = null, object DocumentDirection = null,
-                             object NoEncodingDialog = null, object XMLTransform = null)
+                             object NoEncodingDialog = null)
         {
-            var path = Path.GetFullPath(Convert.ToString(FileName));
+            var path = Path.GetFullPath(System.Convert.ToString(FileName));
             var d = new Document(app, Load(path), path) { ReadOnly = Arg.Get(ReadOnly, false) };
             Items.Add(d);
             app.active = d;
@@ -130,8 +132,8 @@ namespace Microsoft.Office.Interop.Word
 
         public Document Add(object Template = null, object NewTemplate = null, object DocumentType = null, object Visible = null)
         {
-            var d = Arg.Given(Template) && File.Exists(Convert.ToString(Template))
-                ? new Document(app, Load(Convert.ToString(Template)), null)
+            var d = Arg.Given(Template) && File.Exists(System.Convert.ToString(Template))
+                ? new Document(app, Load(System.Convert.ToString(Template)), null)
                 : new Document(app, new AW.Document(), null);
             Items.Add(d);
             app.active = d;
@@ -180,7 +182,7 @@ namespace Microsoft.Office.Interop.Word
         public Range Content => new Range(main, 0, main.Length);
 
         public Range Range(object Start = null, object End = null) =>
-            new Range(main, Arg.Get(Start, 0), Arg.Given(End) ? Convert.ToInt32(End) : main.Length);
+            new Range(main, Arg.Get(Start, 0), Arg.Given(End) ? System.Convert.ToInt32(End) : main.Length);
 
         public Sections Sections => new Sections(this, () => Inner.Sections.ToArray().ToList());
         public Paragraphs Paragraphs => new Paragraphs(main, () => main.ParagraphsIn(0, main.Length));
@@ -210,7 +212,7 @@ namespace Microsoft.Office.Interop.Word
                            object SaveAsAOCELetter = null, object Encoding = null, object InsertLineBreaks = null,
                            object AllowSubstitutions = null, object LineEnding = null, object AddBiDiMarks = null)
         {
-            var path = Arg.Given(FileName) ? System.IO.Path.GetFullPath(Convert.ToString(FileName)) : fullName;
+            var path = Arg.Given(FileName) ? System.IO.Path.GetFullPath(System.Convert.ToString(FileName)) : fullName;
             var fmt = Arg.Get(FileFormat, WdSaveFormat.wdFormatDocumentDefault);
             AW.SaveFormat sf;
             switch (fmt)
@@ -234,6 +236,13 @@ namespace Microsoft.Office.Interop.Word
                             object AllowSubstitutions = null, object LineEnding = null, object AddBiDiMarks = null, object CompatibilityMode = null)
             => SaveAs(FileName, FileFormat);
 
+        public void SaveAs2(object FileName, object FileFormat) => SaveAs(FileName, FileFormat);
+
+        /// <summary>Brings a document in an older format up to the current one; documents here are always current.</summary>
+        public void Convert() { }
+
+        public void Close() => Close(null, null, null);
+
         public void Close(object SaveChanges = null, object OriginalFormat = null, object RouteDocument = null)
         {
             if (app.BeforeClose(this)) return;
@@ -248,7 +257,7 @@ namespace Microsoft.Office.Interop.Word
                              object From = null, object To = null, object Item = null, object Copies = null, object Pages = null,
                              object PageType = null, object PrintToFile = null, object Collate = null, object FileName = null)
         {
-            var target = Arg.Given(OutputFileName) ? Convert.ToString(OutputFileName)
+            var target = Arg.Given(OutputFileName) ? System.Convert.ToString(OutputFileName)
                 : System.IO.Path.Combine(System.IO.Path.GetTempPath(), System.IO.Path.GetFileNameWithoutExtension(Name) + ".print.pdf");
             Inner.Save(target, AW.SaveFormat.Pdf);
         }
@@ -548,7 +557,7 @@ namespace Microsoft.Office.Interop.Word
         {
             get
             {
-                AW.Style s = Index is string n ? doc.Inner.Styles[n] : doc.Inner.Styles[Convert.ToInt32(Index) - 1];
+                AW.Style s = Index is string n ? doc.Inner.Styles[n] : doc.Inner.Styles[System.Convert.ToInt32(Index) - 1];
                 if (s == null) throw new COMException("The requested member of the collection does not exist.");
                 return new Style(doc, s);
             }
@@ -577,7 +586,7 @@ namespace Microsoft.Office.Interop.Word
         public object BaseStyle
         {
             get => inner?.BaseStyleName ?? "";
-            set { if (inner != null) inner.BaseStyleName = value is Style s ? s.NameLocal : Convert.ToString(value); }
+            set { if (inner != null) inner.BaseStyleName = value is Style s ? s.NameLocal : System.Convert.ToString(value); }
         }
         public override string ToString() => NameLocal;
     }
@@ -685,7 +694,7 @@ namespace Microsoft.Office.Interop.Word
         {
             get
             {
-                var s = Index is string n ? Starts().FirstOrDefault(b => string.Equals(b.Name, n, StringComparison.OrdinalIgnoreCase)) : Starts()[Convert.ToInt32(Index) - 1];
+                var s = Index is string n ? Starts().FirstOrDefault(b => string.Equals(b.Name, n, StringComparison.OrdinalIgnoreCase)) : Starts()[System.Convert.ToInt32(Index) - 1];
                 if (s == null) throw new COMException("The requested member of the collection does not exist.");
                 return new Bookmark(doc, s);
             }
@@ -752,7 +761,7 @@ namespace Microsoft.Office.Interop.Word
         {
             var r = Anchor as Range ?? range;
             var story = r.story;
-            var text = Arg.Given(TextToDisplay) ? Convert.ToString(TextToDisplay) : (r.Text.Length > 0 ? r.Text : Convert.ToString(Address));
+            var text = Arg.Given(TextToDisplay) ? System.Convert.ToString(TextToDisplay) : (r.Text.Length > 0 ? r.Text : System.Convert.ToString(Address));
             var url = Arg.Get(Address, "");
             var sub = Arg.Get(SubAddress, "");
             int s = r.start;
