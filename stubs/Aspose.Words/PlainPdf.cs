@@ -19,6 +19,8 @@ namespace Aspose.Words
         private sealed class Page
         {
             public double W, H;
+            public Section Section;
+            public bool FirstOfSection;
             public List<Action<XGraphics>> Draw = new List<Action<XGraphics>>();
         }
 
@@ -29,10 +31,13 @@ namespace Aspose.Words
             public double Y, Left, Right, Top, Bottom, W, H;
             public bool Render;
             public Dictionary<Node, int> ParaPage = new Dictionary<Node, int>();
+            public Section Section;
+            public bool SectionStarted;
 
             public void NewPage()
             {
-                Cur = new Page { W = W, H = H };
+                Cur = new Page { W = W, H = H, Section = Section, FirstOfSection = !SectionStarted };
+                SectionStarted = true;
                 Pages.Add(Cur);
                 Y = Top;
             }
@@ -51,15 +56,73 @@ namespace Aspose.Words
             var pdf = new PdfDocument();
             pdf.Info.Title = doc.BuiltInDocumentProperties.Title ?? "";
             pdf.Info.Author = doc.BuiltInDocumentProperties.Author ?? "";
+            int number = 0;
             foreach (var p in lay.Pages)
             {
+                number++;
                 var page = pdf.AddPage();
                 page.Width = XUnit.FromPoint(p.W);
                 page.Height = XUnit.FromPoint(p.H);
                 using (var g = XGraphics.FromPdfPage(page))
+                {
                     foreach (var d in p.Draw) d(g);
+                    HeaderFooter(g, p, number, lay.Pages.Count);
+                }
             }
             pdf.Save(output, false);
+        }
+
+        /// <summary>The section's header at the top of the page and its footer at the bottom, PAGE and NUMPAGES filled in.</summary>
+        private static void HeaderFooter(XGraphics g, Page p, int number, int count)
+        {
+            var s = p.Section;
+            if (s == null) return;
+            var ps = s.PageSetup;
+            bool first = p.FirstOfSection && ps.DifferentFirstPageHeaderFooter;
+            bool even = !first && ps.OddAndEvenPagesHeaderFooter && number % 2 == 0;
+            HeaderFooter Find(bool header)
+            {
+                var want = header ? (first ? HeaderFooterType.HeaderFirst : even ? HeaderFooterType.HeaderEven : HeaderFooterType.HeaderPrimary)
+                                  : (first ? HeaderFooterType.FooterFirst : even ? HeaderFooterType.FooterEven : HeaderFooterType.FooterPrimary);
+                // A section without its own header or footer shows the previous section's.
+                for (var sec = s; sec != null; sec = sec.PreviousSibling as Section)
+                {
+                    var hf = sec.children.OfType<HeaderFooter>().FirstOrDefault(h => h.HeaderFooterType == want);
+                    if (hf != null) return hf;
+                }
+                return null;
+            }
+            double left = ps.LeftMargin, right = p.W - ps.RightMargin;
+            var head = Find(true);
+            if (head != null)
+            {
+                double y = Math.Min(36, ps.TopMargin / 2);
+                foreach (var para in head.Descendants().OfType<Paragraph>())
+                    y = DrawLines(g, para, VisibleText(para, number, count), left, right, y);
+            }
+            var foot = Find(false);
+            if (foot != null)
+            {
+                var paras = foot.Descendants().OfType<Paragraph>().ToList();
+                var texts = paras.Select(x => VisibleText(x, number, count)).ToList();
+                double h = paras.Select((x, i) => Wrap(texts[i], MakeFont(x), right - left).Count * MakeFont(x).Size * 1.2).Sum();
+                double y = p.H - Math.Min(36, ps.BottomMargin / 2) - h;
+                for (int i = 0; i < paras.Count; i++) y = DrawLines(g, paras[i], texts[i], left, right, y);
+            }
+        }
+
+        private static double DrawLines(XGraphics g, Paragraph para, string text, double left, double right, double y)
+        {
+            var font = MakeFont(para);
+            var align = para.ParagraphFormat.Alignment;
+            foreach (var line in Wrap(text.Replace('\f', ' '), font, right - left))
+            {
+                double w = Measure(line, font);
+                double x = align == ParagraphAlignment.Center ? left + (right - left - w) / 2 : align == ParagraphAlignment.Right ? right - w : left;
+                if (line.Length > 0) g.DrawString(line, font, XBrushes.Black, x, y + font.Size);
+                y += font.Size * 1.2;
+            }
+            return y;
         }
 
         internal static int CountPages(Document doc)
@@ -87,6 +150,8 @@ namespace Aspose.Words
                 lay.W = ps.PageWidth; lay.H = ps.PageHeight;
                 lay.Left = ps.LeftMargin; lay.Right = ps.RightMargin; lay.Top = ps.TopMargin; lay.Bottom = ps.BottomMargin;
                 if (lay.W - lay.Left - lay.Right < 72) { lay.Left = lay.Right = 36; }
+                lay.Section = s;
+                lay.SectionStarted = false;
                 if (newPage) lay.NewPage();
                 if (s.Body != null) Blocks(lay, s.Body, lay.Left, lay.W - lay.Right);
             }
@@ -116,12 +181,26 @@ namespace Aspose.Words
         }
 
         /// <summary>The paragraph's visible text: field codes are left out, their results kept.</summary>
-        internal static string VisibleText(CompositeNode p)
+        internal static string VisibleText(CompositeNode p) => VisibleText(p, 0, 0);
+
+        internal static string VisibleText(CompositeNode p, int pageNumber, int pageCount)
         {
             var sb = new StringBuilder();
             int depth = 0; var inCode = new Stack<bool>();
+            Node skipTo = null;
             foreach (var n in p.Descendants())
             {
+                if (skipTo != null) { if (n == skipTo) skipTo = null; continue; }
+                if (n is FieldStart fs && pageNumber > 0)
+                {
+                    var t = fs.FieldType;
+                    if (t == Fields.FieldType.FieldPage || t == Fields.FieldType.FieldNumPages)
+                    {
+                        sb.Append(t == Fields.FieldType.FieldPage ? pageNumber : pageCount);
+                        skipTo = fs.GetField()?.End;
+                        if (skipTo != null) continue;
+                    }
+                }
                 if (n is FieldStart) { inCode.Push(true); continue; }
                 if (n is FieldSeparator) { if (inCode.Count > 0) { inCode.Pop(); inCode.Push(false); } continue; }
                 if (n is FieldEnd) { if (inCode.Count > 0) inCode.Pop(); continue; }
@@ -220,8 +299,10 @@ namespace Aspose.Words
                     {
                         double x = x0 + i * cw;
                         var lines = cellLines[i];
+                        var fill = cells[i].CellFormat.Shading.BackgroundPatternColor;
                         lay.Cur.Draw.Add(g =>
                         {
+                            if (!fill.IsEmpty) g.DrawRectangle(new XSolidBrush(XColor.FromArgb(fill.R, fill.G, fill.B)), x, y, cw, rowH);
                             g.DrawRectangle(XPens.Gray, x, y, cw, rowH);
                             double yy = y + 2;
                             foreach (var (s, f) in lines)
