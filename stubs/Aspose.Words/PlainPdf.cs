@@ -186,7 +186,7 @@ namespace Aspose.Words
         internal static string VisibleText(CompositeNode p, int pageNumber, int pageCount)
         {
             var sb = new StringBuilder();
-            int depth = 0; var inCode = new Stack<bool>();
+            var inCode = new Stack<bool>();
             Node skipTo = null;
             foreach (var n in p.Descendants())
             {
@@ -207,7 +207,6 @@ namespace Aspose.Words
                 if (n is Run r && !(inCode.Count > 0 && inCode.Peek()) && !(r.parent is Comment) && r.GetAncestor(NodeType.Comment) == null)
                     sb.Append(r.Text);
             }
-            _ = depth;
             return sb.ToString();
         }
 
@@ -318,14 +317,19 @@ namespace Aspose.Words
             }
         }
 
-        private static readonly XGraphics measurer = null;
+
+        private static XGraphics measure;
+        private static readonly object measureGate = new object();
 
         private static double Measure(string s, XFont f)
         {
             try
             {
-                using (var g = XGraphics.CreateMeasureContext(new XSize(2000, 2000), XGraphicsUnit.Point, XPageDirection.Downwards))
-                    return g.MeasureString(s, f).Width;
+                lock (measureGate)
+                {
+                    if (measure == null) measure = XGraphics.CreateMeasureContext(new XSize(2000, 2000), XGraphicsUnit.Point, XPageDirection.Downwards);
+                    return measure.MeasureString(s, f).Width;
+                }
             }
             catch (Exception) { return s.Length * f.Size * 0.5; }
         }
