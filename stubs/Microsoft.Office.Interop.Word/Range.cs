@@ -395,6 +395,7 @@ namespace Microsoft.Office.Interop.Word
         public bool Format { get; set; }
         public Replacement Replacement { get; } = new Replacement();
         public bool Found { get; private set; }
+        private int lastStart = -1, lastEnd = -1;
 
         public void ClearFormatting() { }
 
@@ -421,6 +422,11 @@ namespace Microsoft.Office.Interop.Word
 
             int from = range.start, to = range.end;
             if (from == to) { if (this.Forward) to = story.Length; else from = 0; }
+            else if (from == lastStart && to == lastEnd)
+            {
+                // The range is what the last search found: the search goes on past it.
+                if (this.Forward) { from = range.end; to = story.Length; } else { from = 0; to = range.start; }
+            }
 
             if (mode == WdReplace.wdReplaceNone)
             {
@@ -428,7 +434,7 @@ namespace Microsoft.Office.Interop.Word
                 if (m == null && this.Wrap == WdFindWrap.wdFindContinue)
                     m = FindIn(rx, story.Text, 0, story.Length, this.Forward);
                 Found = m != null;
-                if (Found) { range.start = m.Index; range.end = m.Index + m.Length; }
+                if (Found) { range.start = m.Index; range.end = m.Index + m.Length; lastStart = range.start; lastEnd = range.end; }
                 return Found;
             }
 
