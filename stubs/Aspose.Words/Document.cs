@@ -244,6 +244,24 @@ namespace Aspose.Words
                     var mine = dst.Styles.Import(st);
                     p.pPr.ParagraphStyleId = new W.ParagraphStyleId { Val = mine.StyleId };
                 }
+                // Character and table styles come along too.
+                var all = n is CompositeNode cn ? cn.Descendants().Prepend(n) : new[] { n };
+                foreach (var r in all.OfType<Run>())
+                {
+                    var id = r.rPr?.RunStyle?.Val?.Value;
+                    if (id == null) continue;
+                    var st = from.ById(id);
+                    if (st == null) { r.rPr.RunStyle = null; continue; }
+                    r.rPr.RunStyle = new W.RunStyle { Val = dst.Styles.Import(st).StyleId };
+                }
+                foreach (var t in all.OfType<Tables.Table>())
+                {
+                    var id = t.tblPr?.TableStyle?.Val?.Value;
+                    if (id == null) continue;
+                    var st = from.ById(id);
+                    if (st == null) { t.tblPr.TableStyle = null; continue; }
+                    t.tblPr.TableStyle = new W.TableStyle { Val = dst.Styles.Import(st).StyleId };
+                }
             }
             return n;
         }
