@@ -107,13 +107,13 @@ Public Interface IOutlineItem
     Property GlobalSortOrder As Short
     ReadOnly Property FormatInfo As OutlineFormatInfo
     Property ClerkComments As DataFile
-    ReadOnly Property ClerkCommentsDataFileType As DataFileType
+    ReadOnly Property ClerkCommentsDataFileType As Enums.DataFileType
     Sub AddChild(ByVal child As IOutlineItem)
     Sub RemoveChild(ByVal child As IOutlineItem)
     Sub Remove()
     ReadOnly Property WasRemoved As Boolean
     Sub SetDoNotNumber(ByVal value As Boolean)
-    Sub SetOutlineFormat(ByVal value As OutlineFormat)
+    Sub SetOutlineFormat(ByVal value As Enums.OutlineFormat)
     Sub SetContinousNumbering(ByVal value As Boolean)
 End Interface
 
@@ -149,9 +149,9 @@ Public Interface IWithFile
     ''' The file type selects which of the held files comes back; replacing a file goes through
     ''' SetDataFile.
     ''' </summary>
-    Function GetDataFile(ByVal dataFileType As DataFileType) As DataFile
+    Function GetDataFile(ByVal dataFileType As Enums.DataFileType) As DataFile
     Sub SetDataFile(ByVal file As DataFile)
-    Function SupportedDataFileTypes() As DataFileType()
+    Function SupportedDataFileTypes() As Enums.DataFileType()
 End Interface
 #End Region
 

@@ -4,7 +4,7 @@ Imports Newtonsoft.Json.Linq
 
 Imports M2Common
 Imports M2Common.DBExtensions
-Namespace Global.DalvoVex
+Namespace Global.MinuteTraqMisc
 Public Module IFormattableExtensions
   <System.Runtime.CompilerServices.Extension()>
   Public Function FormatString(obj As IFormattable, format As String) As String

@@ -4,7 +4,7 @@ Imports System.Runtime.CompilerServices
 Imports M2Common
 Imports M2Common.DBExtensions
 
-Namespace Global.DalvoVex
+Namespace Global.MinuteTraqMisc
 Public Module IPrintableUtil
   <Extension()>
   Public Function ResolveMergeFieldGeneric(printable As IPrintable, item As Object, field As String, modifiers As String()) As MergeFieldReplacement

@@ -3,10 +3,10 @@ Imports System.Text.RegularExpressions
 
 Imports M2Common
 Imports M2Common.DBExtensions
-Imports DalvoVex.Utilities.EnumUtility
-Imports DalvoVex.LookupModels
+Imports MinuteTraqMisc.Utilities.EnumUtility
+Imports MinuteTraqMisc.LookupModels
 
-Namespace Global.DalvoVex
+Namespace Global.MinuteTraqMisc
 ''' <summary>
 ''' The message hides the inner text except for a recognised special-character failure. The original
 ''' exception is kept as InnerException.

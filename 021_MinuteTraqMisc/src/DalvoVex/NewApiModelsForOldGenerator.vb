@@ -2,7 +2,7 @@ Imports MinuteTraqMisc
 Imports M2Common
 Imports M2Common.DBExtensions
 
-Namespace Global.DalvoVex
+Namespace Global.MinuteTraqMisc
 ''' <summary>
 ''' This class provides the custom resolution fields to the templating system.  Legacy is a subset of the locations
 '''  where custom resolution fields need to be repopulated, therefore, the aim of this class is not to serialize to JSON,

@@ -1,9 +1,9 @@
 Imports MinuteTraqMisc
 Imports M2Common
 Imports M2Common.DBExtensions
-Imports DalvoVex.Enums
+Imports MinuteTraqMisc.Enums
 
-Namespace Global.DalvoVex
+Namespace Global.MinuteTraqMisc
 ''' <summary>
 ''' The report is stored in the dataset under the key "SecurityAuditReport". Load and Save must use
 ''' the same key.
@@ -32,7 +32,7 @@ End Class
 
 Public Class SecurityAuditEntry
   Public Property ID As Long
-  Public Property TableType As M2Table
+  Public Property TableType As Enums.M2Table
   Public Property PermissionMessage As String
   Public Property Description As String
 

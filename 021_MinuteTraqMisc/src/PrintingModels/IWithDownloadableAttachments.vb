@@ -4,6 +4,6 @@ Namespace PrintingModels
     ''' printout.
     ''' </summary>
     Public Interface IWithDownloadableAttachments
-        Function GetAttachments() As PrintingModels.DownloadFileDataModel()
+        Function GetAttachments() As DownloadFileDataModel()
     End Interface
 End Namespace
