@@ -46,6 +46,7 @@ Public Class TestHelper
         Return fileText
     End Function
     Public Shared Sub AssertTextStreamEquals(stream As Stream, expected As String, Optional failMessage As String = Nothing)
+        Assert.AreEqual(expected, GetTextFromStream(stream), failMessage)
     End Sub
     Public Shared Sub AssertFileTokenStreamEquals(token As FileToken, expected As String, Optional failMessage As String = Nothing)
         ' Opens the token through LocalFileService, which must already be set.
