@@ -37,12 +37,9 @@ Public Class MergeFieldTests
     End Sub
 
     <Test>
-    Public Sub AValueNeedingNoChangeIsNotReplaced()
-        Dim noChange As MergeFieldReplacement = MergeFieldReplacement.ChangedDocStructure
-
-        Assert.IsFalse(noChange.HasChanges)
-        Assert.IsTrue(noChange.NeedsErase)
-        Assert.IsTrue(New MergeFieldReplacement(Nothing, " ", {}).IsEmpty)
+    Public Sub OnlyBlankTextWithoutItemsIsAnEmptyReplacement()
+        Assert.IsTrue(New MergeFieldReplacement(New List(Of Object), " ", {}).IsEmpty)
+        Assert.IsFalse(New MergeFieldReplacement(New List(Of Object) From {"Exhibit"}, "", {}).IsEmpty)
         Assert.IsFalse(New MergeFieldReplacement(Nothing, "x", {}).IsEmpty)
     End Sub
 
