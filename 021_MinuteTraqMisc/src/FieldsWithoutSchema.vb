@@ -83,8 +83,8 @@ Public Module FieldsWithoutSchema
     <Extension>
     Public Sub SetSpeakerSignupPolicy(ByVal minutesItem As M2Common.DB_1_0.MinutesItemRow, ByVal value As Enums.SpeakerSignupPolicy?)
         If value.HasValue Then
-            ' The enum is written as an Integer.
-            minutesItem.SetFieldNoSchema("SpeakerSignupPolicyID", CInt(value.Value))
+            ' The enum is written as a Byte, the type the getters read back.
+            minutesItem.SetFieldNoSchema("SpeakerSignupPolicyID", CByte(value.Value))
             Return
         End If
         ' Nothing is written as DBNull rather than skipped, so an earlier policy is cleared.
@@ -116,7 +116,7 @@ Public Module FieldsWithoutSchema
     <Extension>
     Public Sub SetSpeakerSignupPolicy(ByVal AgendaItem As M2Common.DB_1_0.AgendaItemRow, ByVal value As Enums.SpeakerSignupPolicy?)
         If value.HasValue Then
-            AgendaItem.SetFieldNoSchema("SpeakerSignupPolicyID", CInt(value.Value))
+            AgendaItem.SetFieldNoSchema("SpeakerSignupPolicyID", CByte(value.Value))
             Return
         End If
         ' Nothing clears an earlier policy by writing DBNull.

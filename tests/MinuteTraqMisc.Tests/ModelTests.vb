@@ -104,6 +104,52 @@ Public Class ModelTests
         Assert.AreEqual(RemoteCommandType.None, New EncoderRemoteCommandModel("").CommandType)
     End Sub
 
+    <Test>
+    Public Sub AnItemsSpeakerPolicyIsKeptWithoutSchemaAndCanBeCleared()
+        Dim ds As New DB_1_0
+        ds.EnforceConstraints = False
+        Dim item As DB_1_0.MinutesItemRow = ds.MinutesItem.NewMinutesItemRow
+        ds.MinutesItem.Rows.Add(item)
+
+        item.SetSpeakerSignupPolicy(SpeakerSignupPolicy.AllowSignupOnItemsInSection)
+        Assert.AreEqual(SpeakerSignupPolicy.AllowSignupOnItemsInSection, item.GetSpeakerSignupPolicy)
+        item.SetSpeakerSignupPolicy(Nothing)
+        Assert.IsNull(item.GetSpeakerSignupPolicy)
+    End Sub
+
+    <Test>
+    Public Sub TheOldGeneratorGetsEachResolutionsMultiselectValuesInIDOrder()
+        Dim ds As New DB
+        ds.EnforceConstraints = False
+        For Each id As Integer In {5, 6}
+            Dim resolution As DB_1_0.ResolutionRow = ds.Resolution.NewResolutionRow
+            resolution.ResolutionID = id
+            ds.Resolution.Rows.Add(resolution)
+        Next
+        For Each lookup In {Tuple.Create(31, "Parks", 101S), Tuple.Create(30, "Arts", 101S), Tuple.Create(40, "Roads", 102S), Tuple.Create(50, "Other", 7S)}
+            Dim row As DB_1_0.LegiLookupRow = ds.LegiLookup.NewLegiLookupRow
+            row.LegiLookupID = lookup.Item1
+            row.LegiLookupName = lookup.Item2
+            row.RefNum = lookup.Item3
+            ds.LegiLookup.Rows.Add(row)
+        Next
+        Dim selections As DataTable = ds.Tables.Add("ResolutionMultiSelect")
+        selections.Columns.Add("ResolutionID", GetType(Integer))
+        selections.Columns.Add("LegiLookupID", GetType(Integer))
+        For Each pair As Integer() In {({5, 31}), ({5, 30}), ({5, 40}), ({5, 50}), ({5, 31}), ({6, 30}), ({5, 99})}
+            selections.Rows.Add(pair(0), pair(1))
+        Next
+
+        Dim models As New NewApiModelsForOldGenerator(ds)
+
+        Assert.AreEqual("Arts, Parks", models.GetMultiselectValues(1, 5))
+        Assert.AreEqual("Roads", models.GetMultiselectValues(2, 5))
+        Assert.AreEqual("", models.GetMultiselectValues(3, 5))
+        Assert.AreEqual("Arts", models.GetMultiselectValues(1, 6))
+        Assert.IsNull(models.GetMultiselectValues(1, 7))
+        Assert.Throws(Of Exception)(Sub() models.GetMultiselectValues(5, 5))
+    End Sub
+
     Public Class Meeting_Proxy
         Implements IEntity
         Public ReadOnly Property ID As Long Implements IEntity.ID
