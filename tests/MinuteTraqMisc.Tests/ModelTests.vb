@@ -150,6 +150,38 @@ Public Class ModelTests
         Assert.Throws(Of Exception)(Sub() models.GetMultiselectValues(5, 5))
     End Sub
 
+    <Test>
+    Public Sub AReaderWaitsForDataSetLater()
+        Dim resource As New AsyncResource(Of String)
+        Assert.IsNull(resource.GetItemWithoutWait)
+
+        Dim loader As New Threading.Thread(Sub()
+                                               Threading.Thread.Sleep(200)
+                                               resource.SetData("agenda loaded")
+                                           End Sub)
+        loader.Start()
+
+        Assert.AreEqual("agenda loaded", resource.Item)
+        resource.InvalidateData()
+        Assert.IsNull(resource.GetItemWithoutWait)
+        Assert.IsTrue(resource.IsWaitingForData)
+    End Sub
+
+    <Test>
+    Public Sub EachFieldShowsItsFirstValidationMessage()
+        Dim tracker As New ErrorTracker(Of Appointment)
+        Dim model As New Appointment
+        tracker.AddErrors({New ModelValidationError(Of Appointment)(model, "StartDate", "A start date is needed"),
+                           New ModelValidationError(Of Appointment)(model, "StartDate", "Too early"),
+                           New ModelValidationError(Of Appointment)(model, "SwornInDate", "Not sworn in")})
+
+        Assert.AreEqual("A start date is needed", tracker("StartDate"))
+        Assert.AreEqual("A start date is needed", tracker.Error)
+        Assert.IsNull(tracker("Name"))
+        tracker.ClearErrors()
+        Assert.IsNull(tracker.Error)
+    End Sub
+
     Public Class Meeting_Proxy
         Implements IEntity
         Public ReadOnly Property ID As Long Implements IEntity.ID
