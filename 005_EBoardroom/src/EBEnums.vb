@@ -87,6 +87,10 @@ End Enum
 Public Enum EBVote As Byte
 
   NoVote = 0
+  ''' <summary>
+  ''' No vote cast yet: the same value as NoVote.
+  ''' </summary>
+  Undefined = NoVote
   Yes = 1
   No = 2
   Abstain = 3

@@ -61,7 +61,7 @@ Public Class EBVoteInfo
 
     SyncLock mResultLock
       mResults.Clear()
-      For Each vote In message.Votes
+      For Each vote As UserVote In message.Votes
         ' Add throws when the message holds the same user twice. Any earlier votes have already
         ' been cleared by then.
         mResults.Add(CInt(vote.UserID), vote.Vote)
@@ -258,7 +258,7 @@ Public Class EBVoteInfo
       Dim oVS As New EBVoteSummary
 
       SyncLock mResultLock
-        For Each vote In mResults.Values
+        For Each vote As EBVote In mResults.Values
           Select Case vote
             Case EBVote.Yes : oVS.Yes += 1
             Case EBVote.No : oVS.No += 1
@@ -695,7 +695,7 @@ Public Class EBVoteInfo
     End If
   End Function
 
-  Public Function IsPartialMatch(ByVal items() As Long) As Boolean Implements IMergeable(Of EBVoteInfo).IsPartialMatch
+  Public Function IsPartialMatch(ByVal items() As Long) As Boolean
     If items.Length = 1 AndAlso
        VoteItems.Length = 1 Then
       Return items(0) = VoteItemID

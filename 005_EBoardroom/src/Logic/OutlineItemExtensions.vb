@@ -4,6 +4,7 @@ Imports M2Common.Model.Abstraction
 Namespace Logic
 Public Module OutlineItemExtensions
 
+	<System.Runtime.CompilerServices.Extension()>
 	Public Function GetVoteInfo(ByVal item As OutlineItem, ByVal voteManager As IVoteManager) As EBVoteInfo
 		Return voteManager.GetVoteInfoFromHistory(item.ID)
 	End Function	'GetVoteInfo
@@ -11,10 +12,12 @@ Public Module OutlineItemExtensions
 	''' <summary>
 	''' A vote counts as required exactly when the history holds an entry for the item's ID.
 	''' </summary>
+	<System.Runtime.CompilerServices.Extension()>
 	Public Function IsVoteRequired(ByVal item As OutlineItem, ByVal voteManager As IVoteManager) As Boolean
 		Return OutlineItemExtensions.GetVoteInfo(item, voteManager) IsNot Nothing
 	End Function	'IsVoteRequired
 
+	<System.Runtime.CompilerServices.Extension()>
 	Public Function HasVotes(ByVal item As OutlineItem, ByVal voteManager As IVoteManager) As Boolean
 		Dim voteInfo = OutlineItemExtensions.GetVoteInfo(item, voteManager)
 		If voteInfo Is Nothing Then Return False

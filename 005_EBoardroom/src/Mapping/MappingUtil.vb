@@ -28,10 +28,11 @@ Public Module MappingUtil
 		Return MessageWrapperMapper.TryMap(Of AgendaCurrentItemsMessage, Long())(message, defaultValue, Function(m) m.Items)
 	End Function
 
+	<System.Runtime.CompilerServices.Extension()>
 	Public Function ToAttendanceView(ByVal attendanceRow As AttendanceRow) As AttendanceView
-		' A null status column maps to NA rather than failing the cast.
-		Dim attendanceState = AttendanceStatus.NA
-		If Not attendanceRow.IsAttendanceStatusIDNull Then attendanceState = Util.Cast(Of AttendanceStatus)(attendanceRow.AttendanceStatusID)
+		' A null status column maps to no status (0) rather than failing the cast.
+		Dim attendanceState As M2Common.AttendanceStatus = Nothing
+		If Not attendanceRow.IsAttendanceStatusIDNull Then attendanceState = Util.Cast(Of M2Common.AttendanceStatus)(attendanceRow.AttendanceStatusID)
 		' UserAccountRow must be reachable for UserName, so the attendance row needs its related
 		' user row loaded.
 		Return New AttendanceView With {

@@ -18,13 +18,13 @@ Public Module OutlineMappingUtil
 
     ' Only items with ParentItemID 0 that are not deleted become roots, ordered by Position. An
     ' item whose parent is deleted or missing is never reached, so it is dropped from the tree.
-    rez.Items = item.AllItems _
+    rez.Children = item.AllItems _
       .Where(Function(i) i.ParentItemID = 0 AndAlso Not i.WasDeleted) _
       .OrderBy(Function(i) i.Position) _
       .Select(Function(i) i.ToOutlineItem) _
       .ToArray
 
-    For Each element In rez.Items
+    For Each element In rez.Children
       'root elements
       FillChildren(element, item.AllItems)
     Next
@@ -106,7 +106,7 @@ Public Module OutlineMappingUtil
     ' Leaves out IDs already collected, so a row found in both datasets is not sent twice.
     Dim deletedFilter As String = ""
     If altered.Count > 0 Then
-      deletedFilter = "MinutesItemID NOT IN (" & Util.StringJoin((From m In altered Select m.FieldValueSafe(Of Integer)("MinutesItemID", 0).ToString), ",") & ")"
+      deletedFilter = "MinutesItemID NOT IN (" & Util.StringJoin((From m In altered Select id = m.FieldValueSafe(Of Integer)("MinutesItemID", 0).ToString), ",") & ")"
     End If
     'get deleted
     Dim deleted = dsCopy.MinutesItem.FindTableRows(Of DB_1_0.MinutesItemRow)(deletedFilter, "", DataViewRowState.Deleted)
@@ -167,7 +167,7 @@ Public Module OutlineMappingUtil
     If agendaItem Is Nothing Then
       rez = New List(Of PageNumberView)
     Else
-      Dim nums = New AgendaOrMinutesItem(agendaItem, ds).GetPageNumbers()
+      Dim nums = GetPageNumbers(New AgendaOrMinutesItem(agendaItem, ds))
       rez = (From o In nums _
              Select New PageNumberView With {.AgendaPageNum = o.PageNum _
                                              , .DocumentPart = o.DocumentPart _

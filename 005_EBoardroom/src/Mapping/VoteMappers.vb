@@ -34,7 +34,7 @@ Public Module VoteMappers
         ' into one EBVoteInfo.
         If it.MinutesItemTypeID = 100 Then
           aVotingItems.AddRange(
-            (From i In it.GetAllDescendants Where i.VoteRequired Select i.MinutesItemID))
+            (From i In GetAllDescendants(it) Where i.VoteRequired Select i.MinutesItemID))
         End If
 
         Dim aVoteInfo As EBVoteInfo = VoteInfoGetFromDataset(minutes.DS,

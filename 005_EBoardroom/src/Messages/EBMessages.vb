@@ -23,7 +23,7 @@ Namespace Messages
     ''' </summary>
     <Serializable()>
     Public Class MeetingInfoMessage
-        Inherits IEBoardroomMessage
+        Implements IEBoardroomMessage
 
         <DataMember()> Public MeetingID As Integer
         <DataMember()> Public MeetingURL As String
@@ -45,7 +45,7 @@ Namespace Messages
 
     <Serializable()>
     Public Class AuthenticateMessage
-        Inherits IEBoardroomMessage
+        Implements IEBoardroomMessage
 
         <DataMember()> Public UserLogin As String
         <DataMember()> Public Password As String
@@ -53,7 +53,7 @@ Namespace Messages
 
     <Serializable()>
     Public Class SpeakerQueueMessage
-        Inherits IEBoardroomMessage
+        Implements IEBoardroomMessage
 
         <DataMember()> Public Property CurrentlySpeaking As Boolean
         <DataMember()> Public Property UnfilteredSpeakers() As EBSpeakerInQueue()
@@ -140,7 +140,7 @@ Namespace Messages
 
     <Serializable()>
     Public Class SpeakerQueueReorderRequestMessage
-        Inherits IEBoardroomMessage
+        Implements IEBoardroomMessage
 
         <DataMember()> Public Property Speakers() As EBSpeakerInQueue()
 
@@ -149,37 +149,37 @@ Namespace Messages
 
     <Serializable()>
     Public Class SpeakerQueueAddRequestMessage
-        Inherits IEBoardroomMessage
+        Implements IEBoardroomMessage
 
         <DataMember()> Public Property Speaker() As EBSpeakerInQueue
     End Class
 
     <Serializable()>
     Public Class SpeakerQueueRemoveRequestMessage
-        Inherits IEBoardroomMessage
+        Implements IEBoardroomMessage
 
         <DataMember()> Public Property Speaker() As EBSpeakerInQueue
     End Class
 
 
     <Serializable()> Public Class SpeakerSignupItemsRequestMessage
-        Inherits IEBoardroomMessage
+        Implements IEBoardroomMessage
 
         <DataMember()> Public MeetingID As Integer
     End Class
     <Serializable()> Public Class SpeakerSignupItemsMessage
-        Inherits IEBoardroomMessage
+        Implements IEBoardroomMessage
 
         <DataMember()> Public Items As ItemForSpeakerSignup()
     End Class
     <Serializable()> Public Class ItemForSpeakerSignup
         <DataMember()> Public MinutesItemID As Long
-        <DataMember()> Public ItemType As MinutesItemType
+        <DataMember()> Public ItemType As M2Common.MinutesItemType
         <DataMember()> Public Title As String
     End Class
 
     <Serializable()> Public Class SpeakerSignupRequestMessage
-        Inherits IEBoardroomMessage
+        Implements IEBoardroomMessage
 
         <DataMember()> Public Name As String
         <DataMember()> Public Phone As String
@@ -201,7 +201,7 @@ Namespace Messages
 
     <Serializable()>
     Public Class StatusResponseMessage
-        Inherits IEBoardroomMessage
+        Implements IEBoardroomMessage
 
         <DataMember()> Public IsVoting As Boolean
         <DataMember()> Public CurrentItems As Long()
@@ -210,7 +210,7 @@ Namespace Messages
 
     <Serializable()>
     Public Class TimerMessage
-        Inherits IEBoardroomMessage
+        Implements IEBoardroomMessage
 
         <DataMember()>
         Public Property Seconds As Integer
@@ -234,26 +234,26 @@ Namespace Messages
 
     <Serializable()>
     Public Class UserNotesMessage
-        Inherits IEBoardroomMessage
+        Implements IEBoardroomMessage
 
         <DataMember()> Public Items As UserNoteEntry()
     End Class
     <Serializable()>
     Public Class UserNoteUpdateMessage
-        Inherits IEBoardroomMessage
+        Implements IEBoardroomMessage
 
         <DataMember()> Public UserID As Integer
         <DataMember()> Public Item As UserNoteEntry
     End Class
     Public Class UserNoteEntry
         <DataMember()> Public ItemID As Long
-        <DataMember()> Public ItemTable As M2Table
+        <DataMember()> Public ItemTable As M2Common.M2Table
         <DataMember()> Public Comment As String
     End Class
 
     <Serializable()>
     Public Class UsersMessage
-        Inherits IEBoardroomMessage
+        Implements IEBoardroomMessage
 
         <DataMember()> Public Attendance As AttendanceView()
     End Class
@@ -269,7 +269,7 @@ Namespace Messages
 
     <Serializable()>
     Public Class UsersOnlineMessage
-        Inherits IEBoardroomMessage
+        Implements IEBoardroomMessage
 
         <DataMember()> Public UsersOnline As UserOnlineView()
     End Class
@@ -282,7 +282,7 @@ Namespace Messages
 
     <Serializable()>
     Public Class VersionInfoMessage
-        Inherits IEBoardroomMessage
+        Implements IEBoardroomMessage
 
         <DataMember()> Public ServerVersion As VersionNumber
         <DataMember()> Public AvailableVersion As VersionNumber
@@ -296,7 +296,7 @@ Namespace Messages
         ''' All four parts are copied as they stand. A Version made from only major and minor
         ''' carries -1 for Build and Revision.
         ''' </summary>
-        Public Sub New(version As Version)
+        Public Sub New(version As System.Version)
             Me.Major = version.Major
             Me.Minor = version.Minor
             Me.Build = version.Build
@@ -306,14 +306,14 @@ Namespace Messages
         ''' New Version rejects negative parts. This throws ArgumentOutOfRangeException unless all
         ''' four captured parts were zero or more.
         ''' </summary>
-        Public Function ToSystemVersion() As Version
-            Return New Version(Major, Minor, Build, Revision)
+        Public Function ToSystemVersion() As System.Version
+            Return New System.Version(Major, Minor, Build, Revision)
         End Function
     End Class
 
     <Serializable()>
     Public Class VideoMessage
-        Inherits IEBoardroomMessage
+        Implements IEBoardroomMessage
         Implements ITextMessage
 
         Private _VideoURL As String
@@ -333,19 +333,19 @@ Namespace Messages
     End Class
 
     <Serializable()> Public Class VoteEndRequestMessage
-        Inherits IEBoardroomMessage
+        Implements IEBoardroomMessage
 
         <DataMember()> Public Cancelled As Boolean
     End Class
 
     <Serializable()> Public Class VoteSubmitMessage
-        Inherits IEBoardroomMessage
+        Implements IEBoardroomMessage
 
         <DataMember()> Public Vote As EBVote
     End Class
 
     <Serializable()> Public Class VoteInfoMessage
-        Inherits IEBoardroomMessage
+        Implements IEBoardroomMessage
 
         ''' <summary>
         ''' The vote subject may be a ordinary Item or a VoteList
@@ -368,7 +368,7 @@ Namespace Messages
         <DataMember()> Public Property OrderingRank As Long
     End Class
     <Serializable()> Public Class VoteHistoryMessage
-        Inherits IEBoardroomMessage
+        Implements IEBoardroomMessage
 
         <DataMember()> Public Items As VoteInfoMessage()
     End Class

@@ -37,7 +37,7 @@ Namespace Messages
         ''' </summary>
         Public Shared Function IsAgendaMinutesType(sStandardFileType As String) As Boolean
             Try
-                Return ToAgendaMinutesType(sStandardFileType) <> M2Common.AgendaMinutesType.UNDEFINED
+                Return [Enum].IsDefined(GetType(M2Common.AgendaMinutesType), ToAgendaMinutesType(sStandardFileType))
             Catch ex As Exception
                 Return False
             End Try
