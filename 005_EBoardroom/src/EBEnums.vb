@@ -79,6 +79,12 @@ Public Enum EBConnectionStatus As Integer
   Closing
   Closed
 
+  ''' <summary>
+  ''' The names the program (020) also reads for Authenticated.
+  ''' </summary>
+  Authorized = Authenticated
+  LoggedIn = Authenticated
+
 End Enum
 
 ''' <summary>
@@ -94,6 +100,10 @@ Public Enum EBVote As Byte
   Yes = 1
   No = 2
   Abstain = 3
+  ''' <summary>
+  ''' Has voted; the choice is not known here (the user who starts a vote on the server).
+  ''' </summary>
+  Voted = 4
 
 End Enum
 
@@ -114,6 +124,13 @@ Public Enum EBAuthenticated
   Unauthenticated
   Valid
   Invalid
+
+  ''' <summary>
+  ''' The names the program (020) reads for the same three states.
+  ''' </summary>
+  Pending = Unauthenticated
+  Yes = Valid
+  No = Invalid
 
 End Enum
 
