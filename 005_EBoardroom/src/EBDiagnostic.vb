@@ -38,11 +38,11 @@ Public Class EBDiagnostic
             mListener.Dispose()
             mListener = Nothing
         End If
-        Dim sFileName As String = VerifyDir(Path.GetTempPath() & "e-Boardroom\Logs\", True) & _
+        Dim sFileName As String = VerifyDir(Path.Combine(Path.GetTempPath(), "e-Boardroom", "Logs") & Path.DirectorySeparatorChar, True) & _
                                   Date.Now.ToString("yyyy_MM_dd") & ".log"
         mListener = New TextWriterTraceListener(sFileName)
         Trace.Listeners.Add(mListener)
-        For Each f As FileInfo In (New DirectoryInfo(Path.GetTempPath() & "e-Boardroom\Logs\")).GetFiles()
+        For Each f As FileInfo In (New DirectoryInfo(Path.Combine(Path.GetTempPath(), "e-Boardroom", "Logs"))).GetFiles()
             If f.CreationTime < Date.Now.AddDays(-60) Then
                 Try
                     f.Delete()

@@ -209,4 +209,21 @@ Public Class MessageExchangeTests
         End Using
     End Sub
 
+    <Test>
+    Public Sub TrafficGoesToTheDaysLogOnceDiagnosticsStart()
+        EBDiagnostic.Initialize("CLERK")
+        Using oPair As New Loopback()
+            Loopback.Send(oPair.Server, EBMessageType.Ping, Nothing)
+            Loopback.Receive(oPair.Client)
+        End Using
+
+        Dim sLog = Path.Combine(Path.GetTempPath(), "e-Boardroom", "Logs", Date.Now.ToString("yyyy_MM_dd") & ".log")
+        Dim lines As String()
+        Using reader As New StreamReader(New FileStream(sLog, FileMode.Open, FileAccess.Read, FileShare.ReadWrite))
+            lines = reader.ReadToEnd().Split({vbLf}, StringSplitOptions.RemoveEmptyEntries)
+        End Using
+        Assert.IsTrue(lines.Any(Function(l) l.Contains("SENT MESSAGE" & vbTab & "{server}" & vbTab & "Valid Message: Ping")))
+        Assert.IsTrue(lines.Any(Function(l) l.Contains("RCVD MESSAGE" & vbTab & "{client}" & vbTab & "Valid Message: Ping")))
+    End Sub
+
 End Class
