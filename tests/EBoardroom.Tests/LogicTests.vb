@@ -84,6 +84,30 @@ Public Class LogicTests
     End Sub
 
     <Test>
+    Public Sub GroupVoteMergedIntoTheHistoryGivesItsResultToItsItems()
+        Dim motion As New EBVoteInfo(100L)
+        Dim item As New EBVoteInfo(201L)
+        Dim history As New EBVoteInfoCollection With {.Items = {motion, item}}
+        Dim group As New EBVoteInfo(New Long() {200, 201})
+        group.VoteStart()
+        group.Vote(1, EBVote.Yes)
+        group.VoteEnd(False)
+        group.Result = New VoteResultView With {.VoteSuccess = VoteSuccess.Unanimous}
+
+        history.Merge(group)
+
+        Assert.AreEqual({"100", "201", "200,201"}, history.Items.Select(Function(v) String.Join(",", v.VoteItems)).ToArray())
+        Assert.AreEqual(VoteSuccess.Unanimous, item.Result.VoteSuccess)
+        Assert.AreEqual(EBVote.Yes, item.GetUserVote(1))
+        Assert.IsNull(motion.Result)
+
+        Dim regroup As New EBVoteInfo(New Long() {200, 201})
+        history.Merge(regroup)
+        Assert.AreEqual(3, history.Items.Length)
+        Assert.AreSame(regroup, history.GetVoteInfo({200L, 201L}, Nothing, True))
+    End Sub
+
+    <Test>
     Public Sub BoardMembersQueueAheadOfCitizensButNotOfTheSpeaker()
         Dim queue As New EBSpeakerQueue(New CurrentItem With {.ID = 7})
         queue.AddSpeaker(New EBSpeakerInQueue With {.UserName = "Citizen A", .Key = "S1", .MinutesItemID = 7})
