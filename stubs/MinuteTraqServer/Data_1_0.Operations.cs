@@ -1,0 +1,1614 @@
+// Stand-in for the MinuteTraq server: the operations of MinuteTraqService/Data_1_0.asmx that follow
+// one pattern (XGet reads table X by the arguments named like its columns, X_FromIDList by a list of
+// keys, XUpdate saves the DataSet, XDelete removes a row with the rows it owns). Names, parameters
+// and results are those of the client's proxy (017 MinuteTraqService.Data_1_0).
+using System;
+using System.Data;
+using System.Web.Services;
+using System.Web.Services.Description;
+using System.Web.Services.Protocols;
+using System.Xml;
+using System.Xml.Serialization;
+using M2Common;
+
+namespace MinuteTraqServer
+{
+    public partial class Data_1_0
+    {
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/AccessLogGet", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 AccessLogGet(int RecordTypeID, long ID)
+        {
+            return Begin().Store.Get("AccessLog", "RecordTypeID", RecordTypeID, "ID", ID);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/AgencyFind", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 AgencyFind(string Search)
+        {
+            throw NotSupported("AgencyFind");
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/AgencyGet", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 AgencyGet(int AgencyID, string AgencyName)
+        {
+            return Begin().Store.Get("Agency", "AgencyID", AgencyID, "AgencyName", AgencyName);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/AgencySettingGet", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 AgencySettingGet()
+        {
+            return Begin().Store.Get("AgencySetting");
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/AgencySettingUpdate", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 AgencySettingUpdate(DB_1_0 ds)
+        {
+            return Save(ds);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/AgencySettingUpdateUnrestricted", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 AgencySettingUpdateUnrestricted(DB_1_0 ds)
+        {
+            throw NotSupported("AgencySettingUpdateUnrestricted");
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/AgendaDelete", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public void AgendaDelete(long AgendaID)
+        {
+            Remove("Agenda", AgendaID);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/AgendaGet", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 AgendaGet(int AgendaID, int MeetingID, DateTime GetFileDataIfNewerThan, DateTime GetPublicFileDataIfNewerThan)
+        {
+            return Begin().Store.Get("Agenda", "AgendaID", AgendaID, "MeetingID", MeetingID, "GetFileDataIfNewerThan", GetFileDataIfNewerThan, "GetPublicFileDataIfNewerThan", GetPublicFileDataIfNewerThan);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/AgendaGet_FromIDList", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 AgendaGet_FromIDList(string AgendaIDs)
+        {
+            return Begin().Store.GetList("Agenda", AgendaIDs);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/AgendaGet_Wizard", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 AgendaGet_Wizard(int AgendaID, int MeetingID, string ResStatus, MeetingFilter MeetingFilter)
+        {
+            throw NotSupported("AgendaGet_Wizard");
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/AgendaImport", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 AgendaImport([XmlElement(DataType = "base64Binary")] byte[] aWordDoc, long MeetingID, bool SaveImmediately, ImportingHint[] ImportingHints)
+        {
+            throw NotSupported("AgendaImport");
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/AgendaPublish", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 AgendaPublish(int AgendaID, DateTime FinalizeDate, DateTime PublishDate, byte WebUploadVersions, int DistributionListID_Full, int DistributionListID_Public, int DistributionListID_Board, int DistributionListID_Staff, string DistributionMessage, bool AttachDocuments)
+        {
+            throw NotSupported("AgendaPublish");
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/AgendaUpdate", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 AgendaUpdate(DB_1_0 ds)
+        {
+            return Save(ds);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/AgendaUpdateRequestGet", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 AgendaUpdateRequestGet(int AgendaID, int CreatedUserID)
+        {
+            return Begin().Store.Get("AgendaUpdateRequest", "AgendaID", AgendaID, "CreatedUserID", CreatedUserID);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/AgendaUpdateRequestUpdate", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 AgendaUpdateRequestUpdate(DB_1_0 ds)
+        {
+            return Save(ds);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/AttachmentDelete", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public void AttachmentDelete(long AttachmentID)
+        {
+            Remove("Attachment", AttachmentID);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/AttachmentGet", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 AttachmentGet(long AttachmentID, DateTime GetFileDataIfNewerThan)
+        {
+            return Begin().Store.Get("Attachment", "AttachmentID", AttachmentID, "GetFileDataIfNewerThan", GetFileDataIfNewerThan);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/AttachmentGet_FromIDList", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 AttachmentGet_FromIDList(string AttachmentIDs)
+        {
+            return Begin().Store.GetList("Attachment", AttachmentIDs);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/AttachmentLock", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 AttachmentLock(long AttachmentID)
+        {
+            throw NotSupported("AttachmentLock");
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/AttachmentUnlock", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 AttachmentUnlock(long AttachmentID)
+        {
+            throw NotSupported("AttachmentUnlock");
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/AttachmentUpdate", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 AttachmentUpdate(DB_1_0 ds)
+        {
+            return Save(ds);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/AutoLoginCredentialsGet", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 AutoLoginCredentialsGet()
+        {
+            throw NotSupported("AutoLoginCredentialsGet");
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/AutoLoginCredentialsUpdate", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 AutoLoginCredentialsUpdate(DB_1_0 ds)
+        {
+            throw NotSupported("AutoLoginCredentialsUpdate");
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/BigFileAppend", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 BigFileAppend(DB_1_0 ds)
+        {
+            throw NotSupported("BigFileAppend");
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/BigFileDelete", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public void BigFileDelete(int FileType, long ID)
+        {
+            throw NotSupported("BigFileDelete");
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/BigFileDownload", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 BigFileDownload(DB_1_0 ds, long Offset, long Length)
+        {
+            throw NotSupported("BigFileDownload");
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/BigFileGetDownloadInfo", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 BigFileGetDownloadInfo(int FileType, long ID)
+        {
+            throw NotSupported("BigFileGetDownloadInfo");
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/BigFileGetDownloadInfoFromIDList", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 BigFileGetDownloadInfoFromIDList(int FileType, string IDs)
+        {
+            throw NotSupported("BigFileGetDownloadInfoFromIDList");
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/BigFileGetUploadInfo", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 BigFileGetUploadInfo(int FileType, long ID)
+        {
+            throw NotSupported("BigFileGetUploadInfo");
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/BudgetSourceDelete", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public void BudgetSourceDelete(int BudgetSourceID)
+        {
+            Remove("BudgetSource", BudgetSourceID);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/BudgetSourceGet", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 BudgetSourceGet(int BudgetSourceID)
+        {
+            return Begin().Store.Get("BudgetSource", "BudgetSourceID", BudgetSourceID);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/BudgetSourceUpdate", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 BudgetSourceUpdate(DB_1_0 ds)
+        {
+            return Save(ds);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/CategoryWorkItemDelete", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public void CategoryWorkItemDelete(int CategoryWorkItemID)
+        {
+            Remove("CategoryWorkItem", CategoryWorkItemID);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/CategoryWorkItemGet", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 CategoryWorkItemGet(int CategoryWorkItemID)
+        {
+            return Begin().Store.Get("CategoryWorkItem", "CategoryWorkItemID", CategoryWorkItemID);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/CategoryWorkItemUpdate", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 CategoryWorkItemUpdate(DB_1_0 ds)
+        {
+            return Save(ds);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/CommunicationDelete", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public void CommunicationDelete(int CommunicationID)
+        {
+            Remove("Communication", CommunicationID);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/CommunicationFind", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 CommunicationFind(DateTime DateFrom, DateTime DateTo, int CommunicationTypeID, string Text, bool ActiveOnly, int MeetingID, int Limit, int MeetingGroupID)
+        {
+            throw NotSupported("CommunicationFind");
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/CommunicationGet", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 CommunicationGet(int CommunicationID, DateTime GetFileDataIfNewerThan)
+        {
+            return Begin().Store.Get("Communication", "CommunicationID", CommunicationID, "GetFileDataIfNewerThan", GetFileDataIfNewerThan);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/CommunicationGet_FromIDList", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 CommunicationGet_FromIDList(string CommunicationIDs)
+        {
+            return Begin().Store.GetList("Communication", CommunicationIDs);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/CommunicationTypeDelete", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public void CommunicationTypeDelete(int CommunicationTypeID)
+        {
+            Remove("CommunicationType", CommunicationTypeID);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/CommunicationTypeGet", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 CommunicationTypeGet(int CommunicationTypeID)
+        {
+            return Begin().Store.Get("CommunicationType", "CommunicationTypeID", CommunicationTypeID);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/CommunicationTypeUpdate", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 CommunicationTypeUpdate(DB_1_0 ds)
+        {
+            return Save(ds);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/CommunicationUpdate", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 CommunicationUpdate(DB_1_0 ds)
+        {
+            return Save(ds);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/ContentFileDelete", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public void ContentFileDelete(int ContentFileID)
+        {
+            Remove("ContentFile", ContentFileID);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/ContentFileGet", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 ContentFileGet(int ContentFileID, DateTime GetFileDataIfNewerThan)
+        {
+            return Begin().Store.Get("ContentFile", "ContentFileID", ContentFileID, "GetFileDataIfNewerThan", GetFileDataIfNewerThan);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/ContentFileUpdate", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 ContentFileUpdate(DB_1_0 ds)
+        {
+            return Save(ds);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/DashboardGet", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 DashboardGet(DateTime oStartDate, bool fIncludeSkippedSteps)
+        {
+            throw NotSupported("DashboardGet");
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/DepartmentDelete", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public void DepartmentDelete(int DepartmentID)
+        {
+            Remove("Department", DepartmentID);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/DepartmentGet", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 DepartmentGet(int DepartmentID)
+        {
+            return Begin().Store.Get("Department", "DepartmentID", DepartmentID);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/DepartmentLimitValidation", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public void DepartmentLimitValidation()
+        {
+            throw NotSupported("DepartmentLimitValidation");
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/DepartmentUpdate", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 DepartmentUpdate(DB_1_0 ds)
+        {
+            return Save(ds);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/DistributionListDelete", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public void DistributionListDelete(int DistributionListID)
+        {
+            Remove("DistributionList", DistributionListID);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/DistributionListGet", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 DistributionListGet(int DistributionListID)
+        {
+            return Begin().Store.Get("DistributionList", "DistributionListID", DistributionListID);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/DistributionListUpdate", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 DistributionListUpdate(DB_1_0 ds)
+        {
+            return Save(ds);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/DocRevisionGet", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 DocRevisionGet(long DocRevisionID)
+        {
+            return Begin().Store.Get("DocRevision", "DocRevisionID", DocRevisionID);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/DocumentDelete", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public void DocumentDelete(int DocumentID)
+        {
+            Remove("Document", DocumentID);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/DocumentFind", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 DocumentFind(int DocumentType, DocumentFindTextFields TextFields, string Text, DocumentFindDateFields DateFields, DateTime DateFrom, DateTime DateTo, DocumentFindLookupFields LookupFields, string Lookup, DocumentFindNumberFields NumberFields, long NumberFrom, long NumberTo, int Limit)
+        {
+            throw NotSupported("DocumentFind");
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/DocumentGet", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 DocumentGet(int DocumentID, DateTime GetFileDataIfNewerThan)
+        {
+            return Begin().Store.Get("Document", "DocumentID", DocumentID, "GetFileDataIfNewerThan", GetFileDataIfNewerThan);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/DocumentTypeDelete", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public void DocumentTypeDelete(int DocumentTypeID)
+        {
+            Remove("DocumentType", DocumentTypeID);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/DocumentTypeGet", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 DocumentTypeGet(int DocumentTypeID)
+        {
+            return Begin().Store.Get("DocumentType", "DocumentTypeID", DocumentTypeID);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/DocumentTypeUpdate", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 DocumentTypeUpdate(DB_1_0 ds)
+        {
+            return Save(ds);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/DocumentUpdate", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 DocumentUpdate(DB_1_0 ds)
+        {
+            return Save(ds);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/EmailSend", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public void EmailSend(string From, string ReplyTo, string Recipients, string RecipientsCC, string RecipientsBCC, string Subject, string Body, string AttachmentName, [XmlElement(DataType = "base64Binary")] byte[] Attachment, bool ReadReceipt)
+        {
+            throw NotSupported("EmailSend");
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/FunctionalCategoryDelete", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public void FunctionalCategoryDelete(long FunctionalCategoryID)
+        {
+            Remove("FunctionalCategory", FunctionalCategoryID);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/FunctionalCategoryGet", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 FunctionalCategoryGet(int FunctionalCategoryID)
+        {
+            return Begin().Store.Get("FunctionalCategory", "FunctionalCategoryID", FunctionalCategoryID);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/FunctionalCategoryUpdate", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 FunctionalCategoryUpdate(DB_1_0 ds)
+        {
+            return Save(ds);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/GetFullTextNoiseList", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public string GetFullTextNoiseList()
+        {
+            throw NotSupported("GetFullTextNoiseList");
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/GetHighestResYear", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public string GetHighestResYear()
+        {
+            throw NotSupported("GetHighestResYear");
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/LegalNoticeDelete", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public void LegalNoticeDelete(int LegalNoticeID)
+        {
+            Remove("LegalNotice", LegalNoticeID);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/LegalNoticeFind", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 LegalNoticeFind(string Text, string Status, DateTime DateFrom, DateTime DateTo, string Meetings, int Limit, string Types)
+        {
+            throw NotSupported("LegalNoticeFind");
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/LegalNoticeGet", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 LegalNoticeGet(int LegalNoticeID, DateTime GetFileDataIfNewerThan)
+        {
+            return Begin().Store.Get("LegalNotice", "LegalNoticeID", LegalNoticeID, "GetFileDataIfNewerThan", GetFileDataIfNewerThan);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/LegalNoticeGet_FromIDList", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 LegalNoticeGet_FromIDList(string LegalNoticeIDs)
+        {
+            return Begin().Store.GetList("LegalNotice", LegalNoticeIDs);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/LegalNoticeTypeDelete", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public void LegalNoticeTypeDelete(int LegalNoticeTypeID)
+        {
+            Remove("LegalNoticeType", LegalNoticeTypeID);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/LegalNoticeTypeGet", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 LegalNoticeTypeGet(int LegalNoticeTypeID)
+        {
+            return Begin().Store.Get("LegalNoticeType", "LegalNoticeTypeID", LegalNoticeTypeID);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/LegalNoticeTypeUpdate", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 LegalNoticeTypeUpdate(DB_1_0 ds)
+        {
+            return Save(ds);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/LegalNoticeUpdate", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 LegalNoticeUpdate(DB_1_0 ds)
+        {
+            return Save(ds);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/LegiFileTypeDelete", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public void LegiFileTypeDelete(int LegiFileTypeID)
+        {
+            Remove("LegiFileType", LegiFileTypeID);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/LegiFileTypeGet", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 LegiFileTypeGet(int LegiFileTypeID)
+        {
+            return Begin().Store.Get("LegiFileType", "LegiFileTypeID", LegiFileTypeID);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/LegiFileTypeUpdate", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 LegiFileTypeUpdate(DB_1_0 ds, bool ReformatDocuments)
+        {
+            return Save(ds);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/LetterDelete", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public void LetterDelete(long LetterID)
+        {
+            Remove("Letter", LetterID);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/LetterGet", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 LetterGet(long LetterID, int MinutesID, int MeetingID)
+        {
+            return Begin().Store.Get("Letter", "LetterID", LetterID, "MinutesID", MinutesID, "MeetingID", MeetingID);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/LetterUpdate", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 LetterUpdate(DB_1_0 ds)
+        {
+            return Save(ds);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/ListGet", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 ListGet(string ListString)
+        {
+            throw NotSupported("ListGet");
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/MediaDelete", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public void MediaDelete(int MediaID)
+        {
+            Remove("Media", MediaID);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/MediaEncoderDelete", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public void MediaEncoderDelete(int MediaEncoderID)
+        {
+            Remove("MediaEncoder", MediaEncoderID);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/MediaEncoderGet", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 MediaEncoderGet(int MediaEncoderID, DateTime HistoryLimit)
+        {
+            return Begin().Store.Get("MediaEncoder", "MediaEncoderID", MediaEncoderID, "HistoryLimit", HistoryLimit);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/MediaEncoderGetLatestErrors", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DataTable MediaEncoderGetLatestErrors(int MediaEncoderID, int iNumErrors)
+        {
+            throw NotSupported("MediaEncoderGetLatestErrors");
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/MediaEncoderGetStatus", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public int MediaEncoderGetStatus(int MediaEncoderID)
+        {
+            throw NotSupported("MediaEncoderGetStatus");
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/MediaEncoderGetStatusExtended", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public string MediaEncoderGetStatusExtended(int MediaEncoderID)
+        {
+            throw NotSupported("MediaEncoderGetStatusExtended");
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/MediaEncoderStartupData", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 MediaEncoderStartupData()
+        {
+            throw NotSupported("MediaEncoderStartupData");
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/MediaEncoderUpdate", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 MediaEncoderUpdate(DB_1_0 ds)
+        {
+            return Save(ds);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/MediaEncoderUpdateRemoteCommand", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public void MediaEncoderUpdateRemoteCommand(int MediaEncoderID, string sNewRemoteCommand)
+        {
+            throw NotSupported("MediaEncoderUpdateRemoteCommand");
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/MediaEncoderUpdateStatusAndGetCommand", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public string MediaEncoderUpdateStatusAndGetCommand(int MediaEncoderID, string sNewStatus)
+        {
+            throw NotSupported("MediaEncoderUpdateStatusAndGetCommand");
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/MediaEventDelete", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public void MediaEventDelete(int MediaEventID)
+        {
+            Remove("MediaEvent", MediaEventID);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/MediaEventGet", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 MediaEventGet(int MediaEventID)
+        {
+            return Begin().Store.Get("MediaEvent", "MediaEventID", MediaEventID);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/MediaEventTypeDelete", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public void MediaEventTypeDelete(int MediaEventTypeID)
+        {
+            Remove("MediaEventType", MediaEventTypeID);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/MediaEventTypeGet", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 MediaEventTypeGet(int MediaEventTypeID)
+        {
+            return Begin().Store.Get("MediaEventType", "MediaEventTypeID", MediaEventTypeID);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/MediaEventTypeUpdate", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 MediaEventTypeUpdate(DB_1_0 ds)
+        {
+            return Save(ds);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/MediaEventUpdate", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 MediaEventUpdate(DB_1_0 ds)
+        {
+            return Save(ds);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/MediaGet", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 MediaGet(int MediaID, int MeetingID, int MediaEventID, bool fRetrieveTranscript)
+        {
+            return Begin().Store.Get("Media", "MediaID", MediaID, "MeetingID", MeetingID, "MediaEventID", MediaEventID, "fRetrieveTranscript", fRetrieveTranscript);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/MediaGetStatusList", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DataTable MediaGetStatusList(int iEncoderID)
+        {
+            throw NotSupported("MediaGetStatusList");
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/MediaRoutingGet", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 MediaRoutingGet()
+        {
+            return Begin().Store.Get("MediaRouting");
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/MediaRoutingUpdate", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 MediaRoutingUpdate(DB_1_0 ds)
+        {
+            return Save(ds);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/MediaUpdate", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 MediaUpdate(DB_1_0 ds)
+        {
+            return Save(ds);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/MediaVaultStartupData", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 MediaVaultStartupData()
+        {
+            throw NotSupported("MediaVaultStartupData");
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/MediaVaultUpdate", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 MediaVaultUpdate(DB_1_0 ds)
+        {
+            throw NotSupported("MediaVaultUpdate");
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/MeetingDelete", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public void MeetingDelete(int MeetingID)
+        {
+            Remove("Meeting", MeetingID);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/MeetingLocationDelete", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public void MeetingLocationDelete(int MeetingLocationID)
+        {
+            Remove("MeetingLocation", MeetingLocationID);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/MeetingLocationGet", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 MeetingLocationGet(int MeetingLocationID)
+        {
+            return Begin().Store.Get("MeetingLocation", "MeetingLocationID", MeetingLocationID);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/MeetingLocationUpdate", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 MeetingLocationUpdate(DB_1_0 ds)
+        {
+            return Save(ds);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/MeetingTypeDelete", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public void MeetingTypeDelete(int MeetingTypeID)
+        {
+            Remove("MeetingType", MeetingTypeID);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/MeetingTypeGet", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 MeetingTypeGet(int MeetingTypeID)
+        {
+            return Begin().Store.Get("MeetingType", "MeetingTypeID", MeetingTypeID);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/MeetingTypeUpdate", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 MeetingTypeUpdate(DB_1_0 ds)
+        {
+            return Save(ds);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/MeetingUpdate", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 MeetingUpdate(DB_1_0 ds)
+        {
+            return Save(ds);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/MiniPacketGet_FromIDList", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 MiniPacketGet_FromIDList(string ResolutionIDs, bool fIncludeAttachment)
+        {
+            throw NotSupported("MiniPacketGet_FromIDList");
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/MinutesArchive", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 MinutesArchive(DateTime StartDate, DateTime EndDate, bool IncludeUnfinalized, long MeetingGroupID)
+        {
+            throw NotSupported("MinutesArchive");
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/MinutesDelete", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public void MinutesDelete(long MinutesID)
+        {
+            Remove("Minutes", MinutesID);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/MinutesFind", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 MinutesFind(MinutesFindTextFields TextFields, string Text, string Status, MinutesFindDateFields DateFields, DateTime DateFrom, DateTime DateTo, MinutesFindUserFields UserFields, string User, MinutesFindOtherFields OtherFields, string Other, string Meetings, string MeetingStatus, int Limit)
+        {
+            throw NotSupported("MinutesFind");
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/MinutesGet", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 MinutesGet(int MinutesID, int MeetingID, DateTime GetFileDataIfNewerThan, DateTime GetPublicFileDataIfNewerThan)
+        {
+            return Begin().Store.Get("Minutes", "MinutesID", MinutesID, "MeetingID", MeetingID, "GetFileDataIfNewerThan", GetFileDataIfNewerThan, "GetPublicFileDataIfNewerThan", GetPublicFileDataIfNewerThan);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/MinutesGetItemHistory", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 MinutesGetItemHistory(int iType, long ID)
+        {
+            throw NotSupported("MinutesGetItemHistory");
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/MinutesGetMediaPositions", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DataSet MinutesGetMediaPositions(int MinutesID)
+        {
+            throw NotSupported("MinutesGetMediaPositions");
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/MinutesGetUnaccepted", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 MinutesGetUnaccepted()
+        {
+            throw NotSupported("MinutesGetUnaccepted");
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/MinutesGet_FromIDList", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 MinutesGet_FromIDList(string MinutesIDs)
+        {
+            return Begin().Store.GetList("Minutes", MinutesIDs);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/MinutesGet_Wizard", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 MinutesGet_Wizard(int MinutesID, int MeetingID, string ResStatus, MeetingFilter MeetingFilter)
+        {
+            throw NotSupported("MinutesGet_Wizard");
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/MinutesImport", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 MinutesImport([XmlElement(DataType = "base64Binary")] byte[] aWordDoc, long MeetingID, bool SaveImmediately, ImportingHint[] ImportingHints)
+        {
+            throw NotSupported("MinutesImport");
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/MinutesIndexArchive", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 MinutesIndexArchive(DateTime StartDate, DateTime EndDate, long MeetingGroupID)
+        {
+            throw NotSupported("MinutesIndexArchive");
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/MinutesItemFind", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 MinutesItemFind(string Text, bool SearchFullText, DateTime DateFrom, DateTime DateTo, bool VideoOnly)
+        {
+            throw NotSupported("MinutesItemFind");
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/MinutesPublish", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 MinutesPublish(int MinutesID, DateTime FinalizeDate, DateTime PublishDate, byte WebUploadVersions, int DistributionListID_Full, int DistributionListID_Public, int DistributionListID_Board, int DistributionListID_Staff, string DistributionMessage, bool AttachDocuments)
+        {
+            throw NotSupported("MinutesPublish");
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/MinutesUpdate", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 MinutesUpdate(DB_1_0 ds)
+        {
+            return Save(ds);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/MinutesWebUpload", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public void MinutesWebUpload(int MinutesID, int MeetingID, string Recipients)
+        {
+            throw NotSupported("MinutesWebUpload");
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/OrgGroupTypeDelete", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public void OrgGroupTypeDelete(int OrgGroupTypeID)
+        {
+            Remove("OrgGroupType", OrgGroupTypeID);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/OrgGroupTypeGet", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 OrgGroupTypeGet(int OrgGroupTypeID)
+        {
+            return Begin().Store.Get("OrgGroupType", "OrgGroupTypeID", OrgGroupTypeID);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/OrgGroupTypeUpdate", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 OrgGroupTypeUpdate(DB_1_0 ds)
+        {
+            return Save(ds);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/ProjectDelete", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public void ProjectDelete(int ProjectID)
+        {
+            Remove("Project", ProjectID);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/ProjectGet", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 ProjectGet(int ProjectID)
+        {
+            return Begin().Store.Get("Project", "ProjectID", ProjectID);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/ProjectUpdate", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 ProjectUpdate(DB_1_0 ds)
+        {
+            return Save(ds);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/PublicHearingDelete", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public void PublicHearingDelete(int PublicHearingID)
+        {
+            Remove("PublicHearing", PublicHearingID);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/PublicHearingUpdate", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 PublicHearingUpdate(DB_1_0 ds)
+        {
+            return Save(ds);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/RecipientDelete", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public void RecipientDelete(int RecipientID)
+        {
+            Remove("Recipient", RecipientID);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/RecipientExportToFile", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 RecipientExportToFile(DB_1_0 ds)
+        {
+            throw NotSupported("RecipientExportToFile");
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/RecipientFind", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 RecipientFind(string Text, string Department, string DistributionList, bool ShowInactive)
+        {
+            throw NotSupported("RecipientFind");
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/RecipientGet", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 RecipientGet(int RecipientID)
+        {
+            return Begin().Store.Get("Recipient", "RecipientID", RecipientID);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/RecipientImportFromFile", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 RecipientImportFromFile(DB_1_0 ds)
+        {
+            throw NotSupported("RecipientImportFromFile");
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/RecipientMerge", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public void RecipientMerge(int RecipientID, string RecipientName)
+        {
+            throw NotSupported("RecipientMerge");
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/RecipientUpdate", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 RecipientUpdate(DB_1_0 ds)
+        {
+            return Save(ds);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/ResolutionAbandon", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 ResolutionAbandon(long ResolutionID)
+        {
+            throw NotSupported("ResolutionAbandon");
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/ResolutionApprovalUpdate", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 ResolutionApprovalUpdate(long ResolutionApprovalID, int ResolutionApprovalStatusID, string Comment, DateTime OriginalUpdated, long ToApprovalID, ref bool ClearApprovals)
+        {
+            throw NotSupported("ResolutionApprovalUpdate");
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/ResolutionCategoryDelete", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public void ResolutionCategoryDelete(long ResolutionCategoryID)
+        {
+            Remove("ResolutionCategory", ResolutionCategoryID);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/ResolutionCategoryGet", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 ResolutionCategoryGet(int ResolutionCategoryID)
+        {
+            return Begin().Store.Get("ResolutionCategory", "ResolutionCategoryID", ResolutionCategoryID);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/ResolutionCategoryUpdate", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 ResolutionCategoryUpdate(DB_1_0 ds)
+        {
+            return Save(ds);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/ResolutionChangePreparer", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 ResolutionChangePreparer(long ResolutionID, long PreparerID, long InitiatorID, long DepartmentID)
+        {
+            throw NotSupported("ResolutionChangePreparer");
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/ResolutionCheck", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DataSet ResolutionCheck(long ResolutionID)
+        {
+            throw NotSupported("ResolutionCheck");
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/ResolutionClerkLock", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 ResolutionClerkLock(string ResolutionIDs, int MeetingID)
+        {
+            throw NotSupported("ResolutionClerkLock");
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/ResolutionClerkUnLock", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 ResolutionClerkUnLock(string ResolutionIDs, bool fKeepMeetingID)
+        {
+            throw NotSupported("ResolutionClerkUnLock");
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/ResolutionDelete", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public void ResolutionDelete(long ResolutionID)
+        {
+            Remove("Resolution", ResolutionID);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/ResolutionFind", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 ResolutionFind(ResolutionFindTextFields TextFields, string Text, string Status, ResolutionFindDateFields DateFields, DateTime DateFrom, DateTime DateTo, string Department, ResolutionFindUserFields UserFields, string User, string Category, string Project, string FunctionalCategory, string Meetings, string MeetingStatus, int Limit, string DocType, string MeetingGroup, string Tags, string VoteResult)
+        {
+            throw NotSupported("ResolutionFind");
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/ResolutionGet", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 ResolutionGet(long ResolutionID, DateTime GetFileDataIfNewerThan)
+        {
+            return Begin().Store.Get("Resolution", "ResolutionID", ResolutionID, "GetFileDataIfNewerThan", GetFileDataIfNewerThan);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/ResolutionGetHistory", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 ResolutionGetHistory(long ResolutionID)
+        {
+            throw NotSupported("ResolutionGetHistory");
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/ResolutionGetIDandNameCSV", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public string ResolutionGetIDandNameCSV(string sSearchPrefix)
+        {
+            throw NotSupported("ResolutionGetIDandNameCSV");
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/ResolutionGetLinkHistory", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 ResolutionGetLinkHistory(long ResolutionID)
+        {
+            throw NotSupported("ResolutionGetLinkHistory");
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/ResolutionGetMeetingHistory", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 ResolutionGetMeetingHistory(long ResolutionID)
+        {
+            throw NotSupported("ResolutionGetMeetingHistory");
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/ResolutionGetResolutionNums", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DataSet ResolutionGetResolutionNums(int Year)
+        {
+            throw NotSupported("ResolutionGetResolutionNums");
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/ResolutionGetResolutionNumsFromRange", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DataSet ResolutionGetResolutionNumsFromRange(long iStartNum, long iLastNum)
+        {
+            throw NotSupported("ResolutionGetResolutionNumsFromRange");
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/ResolutionGet_FromIDList", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 ResolutionGet_FromIDList(string ResolutionIDs)
+        {
+            return Begin().Store.GetList("Resolution", ResolutionIDs);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/ResolutionLock", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 ResolutionLock(long ResolutionID)
+        {
+            throw NotSupported("ResolutionLock");
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/ResolutionMeetingFind", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 ResolutionMeetingFind(int MeetingID, string Status, string MeetingStatus, string MeetingGroup)
+        {
+            throw NotSupported("ResolutionMeetingFind");
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/ResolutionRequiresClerkSecurityPassword", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public bool ResolutionRequiresClerkSecurityPassword(int ResolutionID)
+        {
+            throw NotSupported("ResolutionRequiresClerkSecurityPassword");
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/ResolutionReset", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 ResolutionReset(long ResolutionID)
+        {
+            throw NotSupported("ResolutionReset");
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/ResolutionSaveReasonDelete", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public void ResolutionSaveReasonDelete(int ResolutionSaveReasonID)
+        {
+            Remove("ResolutionSaveReason", ResolutionSaveReasonID);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/ResolutionSaveReasonGet", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 ResolutionSaveReasonGet(int ResolutionSaveReasonID)
+        {
+            return Begin().Store.Get("ResolutionSaveReason", "ResolutionSaveReasonID", ResolutionSaveReasonID);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/ResolutionSaveReasonUpdate", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 ResolutionSaveReasonUpdate(DB_1_0 ds)
+        {
+            return Save(ds);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/ResolutionSubmit", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 ResolutionSubmit(long ResolutionID)
+        {
+            throw NotSupported("ResolutionSubmit");
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/ResolutionUnlock", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 ResolutionUnlock(long ResolutionID)
+        {
+            throw NotSupported("ResolutionUnlock");
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/ResolutionUpdate", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 ResolutionUpdate(DB_1_0 ds)
+        {
+            return Save(ds);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/SavedViewDelete", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public void SavedViewDelete(int SavedViewID)
+        {
+            Remove("SavedView", SavedViewID);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/SavedViewGet", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 SavedViewGet(int SavedViewID)
+        {
+            return Begin().Store.Get("SavedView", "SavedViewID", SavedViewID);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/SavedViewUpdate", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 SavedViewUpdate(DB_1_0 ds)
+        {
+            return Save(ds);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/SnapshotGet", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 SnapshotGet(long SnapshotID, int AgendaID, int MinutesID, DateTime GetFileDataIfNewerThan, string AttachmentIDCSV, string CommunicationIDCSV)
+        {
+            return Begin().Store.Get("Snapshot", "SnapshotID", SnapshotID, "AgendaID", AgendaID, "MinutesID", MinutesID, "GetFileDataIfNewerThan", GetFileDataIfNewerThan, "AttachmentIDCSV", AttachmentIDCSV, "CommunicationIDCSV", CommunicationIDCSV);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/SpeakerSignupGet", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 SpeakerSignupGet(int MeetingID)
+        {
+            return Begin().Store.Get("SpeakerSignup", "MeetingID", MeetingID);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/SpeakerSignupUpdate", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 SpeakerSignupUpdate(DB_1_0 ds)
+        {
+            return Save(ds);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/TagDelete", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public void TagDelete(long TagID)
+        {
+            Remove("Tag", TagID);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/TagGet", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 TagGet(int TagID)
+        {
+            return Begin().Store.Get("Tag", "TagID", TagID);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/TagUpdate", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 TagUpdate(DB_1_0 ds)
+        {
+            return Save(ds);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/TaidenConfigDelete", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public void TaidenConfigDelete(int TaidenConfigID)
+        {
+            Remove("TaidenConfig", TaidenConfigID);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/TaidenConfigGet", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 TaidenConfigGet(int TaidenConfigID)
+        {
+            return Begin().Store.Get("TaidenConfig", "TaidenConfigID", TaidenConfigID);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/TaidenConfigUpdate", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 TaidenConfigUpdate(DB_1_0 ds)
+        {
+            return Save(ds);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/TaskDelete", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public void TaskDelete(int TaskID)
+        {
+            Remove("Task", TaskID);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/TaskFind", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 TaskFind(string SearchText, DateTime DateFrom, DateTime DateTo, string TaskStatus, string AssignedUser, string CreatedUser, int UserDepartmentID)
+        {
+            throw NotSupported("TaskFind");
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/TaskGet", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 TaskGet(int TaskID, DateTime GetFileDataIfNewerThan)
+        {
+            return Begin().Store.Get("Task", "TaskID", TaskID, "GetFileDataIfNewerThan", GetFileDataIfNewerThan);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/TaskUpdate", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 TaskUpdate(DB_1_0 ds)
+        {
+            return Save(ds);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/TemplateDelete", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public void TemplateDelete(int TemplateID)
+        {
+            Remove("Template", TemplateID);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/TemplateDuplicate", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 TemplateDuplicate(int TemplateID, string NewName)
+        {
+            throw NotSupported("TemplateDuplicate");
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/TemplateGet", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 TemplateGet(int TemplateID, string TemplateTypes, DateTime GetFileDataIfNewerThan)
+        {
+            return Begin().Store.Get("Template", "TemplateID", TemplateID, "TemplateTypes", TemplateTypes, "GetFileDataIfNewerThan", GetFileDataIfNewerThan);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/TemplateGet_FromIDList", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 TemplateGet_FromIDList(string TemplateIDs)
+        {
+            return Begin().Store.GetList("Template", TemplateIDs);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/TemplateSetDelete", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public void TemplateSetDelete(int TemplateSetID)
+        {
+            Remove("TemplateSet", TemplateSetID);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/TemplateSetGet", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 TemplateSetGet(int TemplateSetID, bool GetFileData)
+        {
+            return Begin().Store.Get("TemplateSet", "TemplateSetID", TemplateSetID, "GetFileData", GetFileData);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/TemplateSetUpdate", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 TemplateSetUpdate(DB_1_0 ds)
+        {
+            return Save(ds);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/TemplateUpdate", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 TemplateUpdate(DB_1_0 ds)
+        {
+            return Save(ds);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/TerminologyUpdate", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 TerminologyUpdate(DB_1_0 ds)
+        {
+            return Save(ds);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/Transcode_CheckStatus", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public void Transcode_CheckStatus()
+        {
+            throw NotSupported("Transcode_CheckStatus");
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/Transcode_SubmitJob", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 Transcode_SubmitJob(int MediaID)
+        {
+            throw NotSupported("Transcode_SubmitJob");
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/TranscriptDelete", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public void TranscriptDelete(long TranscriptID)
+        {
+            Remove("Transcript", TranscriptID);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/TranscriptGet", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 TranscriptGet(int TranscriptID, int MeetingID)
+        {
+            return Begin().Store.Get("Transcript", "TranscriptID", TranscriptID, "MeetingID", MeetingID);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/TranscriptImport", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 TranscriptImport(int MeetingID, int MediaEventID, DateTime Published, [XmlElement(DataType = "base64Binary")] byte[] FileData, string FileFormat)
+        {
+            throw NotSupported("TranscriptImport");
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/TranscriptPublish", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public void TranscriptPublish(int TranscriptID, DateTime PublishDate)
+        {
+            throw NotSupported("TranscriptPublish");
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/TranscriptUpdate", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 TranscriptUpdate(DB_1_0 ds)
+        {
+            return Save(ds);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/UserAccountBeginPasswordReset", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 UserAccountBeginPasswordReset(string UserLoginorEmail)
+        {
+            throw NotSupported("UserAccountBeginPasswordReset");
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/UserAccountDelete", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public void UserAccountDelete(int UserID)
+        {
+            Remove("UserAccount", UserID);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/UserAccountForgotUserName", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public void UserAccountForgotUserName(string Email)
+        {
+            throw NotSupported("UserAccountForgotUserName");
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/UserAccountGet", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 UserAccountGet(int UserID)
+        {
+            return Begin().Store.Get("UserAccount", "UserID", UserID);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/UserAccountUpdate", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 UserAccountUpdate(DB_1_0 ds)
+        {
+            return Save(ds);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/UserCommentDelete", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public void UserCommentDelete(long UserCommentID)
+        {
+            Remove("UserComment", UserCommentID);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/UserCommentGet", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 UserCommentGet(int UserCommentID, int ResolutionID, int CommunicationID, int PublicHearingID, int AttachmentID, int AcceptMinutesID, int MeetingID)
+        {
+            return Begin().Store.Get("UserComment", "UserCommentID", UserCommentID, "ResolutionID", ResolutionID, "CommunicationID", CommunicationID, "PublicHearingID", PublicHearingID, "AttachmentID", AttachmentID, "AcceptMinutesID", AcceptMinutesID, "MeetingID", MeetingID);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/UserCommentGetFromList", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 UserCommentGetFromList(string UsersList, string ResolutionsList, string AttachmentsList, string CommunicationsList, string PublicHearingsList, string AcceptMinutesList, string MeetingList)
+        {
+            throw NotSupported("UserCommentGetFromList");
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/UserCommentUpdate", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 UserCommentUpdate(DB_1_0 ds)
+        {
+            return Save(ds);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/VerifyMissing", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 VerifyMissing(string ListName, string Name)
+        {
+            throw NotSupported("VerifyMissing");
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/VotePassBasisGet", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 VotePassBasisGet(int VotePassBasisID)
+        {
+            return Begin().Store.Get("VotePassBasis", "VotePassBasisID", VotePassBasisID);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/VotePassBasisUpdate", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 VotePassBasisUpdate(DB_1_0 ds)
+        {
+            return Save(ds);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/VoteResultDelete", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public void VoteResultDelete(int VoteResultID)
+        {
+            Remove("VoteResult", VoteResultID);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/VoteResultGet", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 VoteResultGet(int VoteResultID)
+        {
+            return Begin().Store.Get("VoteResult", "VoteResultID", VoteResultID);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/VoteResultUpdate", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 VoteResultUpdate(DB_1_0 ds)
+        {
+            return Save(ds);
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/VoteTermUpdate", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 VoteTermUpdate(DB_1_0 ds)
+        {
+            throw NotSupported("VoteTermUpdate");
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/WebsiteCurrentMeetingByMostRecentMediaGet", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 WebsiteCurrentMeetingByMostRecentMediaGet(int iMeetingGroupID)
+        {
+            throw NotSupported("WebsiteCurrentMeetingByMostRecentMediaGet");
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/WebsiteCurrentMeetingGet", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 WebsiteCurrentMeetingGet(int iMeetingGroupID)
+        {
+            throw NotSupported("WebsiteCurrentMeetingGet");
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/WebsiteDashboardGet", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 WebsiteDashboardGet(DateTime DateFrom, DateTime DateTo, string MeetingStatus, int DepartmentID)
+        {
+            throw NotSupported("WebsiteDashboardGet");
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/WebsiteMediaCenterGet", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 WebsiteMediaCenterGet(DateTime DateFrom, DateTime DateTo)
+        {
+            throw NotSupported("WebsiteMediaCenterGet");
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/WebsiteMeetingDetailGet", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 WebsiteMeetingDetailGet(int MeetingID)
+        {
+            throw NotSupported("WebsiteMeetingDetailGet");
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/WebsiteWebcastGet", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 WebsiteWebcastGet(int MeetingID, int MediaID, int MinutesItemID, int MediaEventID, long TranscriptLineID)
+        {
+            throw NotSupported("WebsiteWebcastGet");
+        }
+    }
+}

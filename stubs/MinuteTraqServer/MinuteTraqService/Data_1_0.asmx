@@ -1,0 +1,1 @@
+<%@ WebService Language="C#" Class="MinuteTraqServer.Data_1_0" %>

@@ -1,0 +1,73 @@
+// Stand-in for the MinuteTraq server: the first data of the agency "master" (the agency itself,
+// the user admin/admin, lookup tables from M2Common's enums, a few departments, a meeting
+// location, meeting types and meetings).
+using System;
+using System.Data;
+using M2Common;
+
+namespace MinuteTraqServer
+{
+    public static class Seed
+    {
+        public const byte ConnectionOpen = 1;
+        public const byte ConnectionClosed = 2;
+
+        public static void Fill(Store s)
+        {
+            // lookup tables that M2Common names as enums (MeetingStatus, UserType, ResolutionStatus...)
+            foreach (DataTable t in s.Db.Tables)
+            {
+                Type e = typeof(DB_1_0).Assembly.GetType("M2Common." + t.TableName);
+                if (e != null && e.IsEnum && t.PrimaryKey.Length == 1 && !t.PrimaryKey[0].AutoIncrement) s.FillLookup(t.TableName, e);
+            }
+            s.AddRow("UserConnectionStatus", r => { r["UserConnectionStatusID"] = ConnectionOpen; r["UserConnectionStatusName"] = "Connected"; r["Sort"] = 1; r["Final"] = false; });
+            s.AddRow("UserConnectionStatus", r => { r["UserConnectionStatusID"] = ConnectionClosed; r["UserConnectionStatusName"] = "Disconnected"; r["Sort"] = 2; r["Final"] = true; });
+
+            s.AddRow("Agency", r =>
+            {
+                r["AgencyName"] = "master"; r["FormalName"] = "Master Agency"; r["AccountName"] = "master";
+                r["Offline"] = false; r["ConcurrentUsers"] = (short)10; r["AllowWebUserAccess"] = true;
+                r["TimeZoneName"] = TimeZoneInfo.Local.Id;
+                r["HasMinuteTraq"] = true; r["HasMediaTraq"] = true; r["HasEBoardroom"] = true;
+            });
+
+            DataRow council = s.AddRow("Department", r => { r["DepartmentName"] = "City Council"; r["DepartmentFormalName"] = "City Council"; r["Initials"] = "CC"; r["MeetingGroup"] = true; });
+            DataRow planning = s.AddRow("Department", r => { r["DepartmentName"] = "Planning Commission"; r["DepartmentFormalName"] = "Planning Commission"; r["Initials"] = "PC"; r["MeetingGroup"] = true; });
+            DataRow clerk = s.AddRow("Department", r => { r["DepartmentName"] = "City Clerk"; r["DepartmentFormalName"] = "Office of the City Clerk"; r["Initials"] = "CLK"; });
+            s.AddRow("Department", r => { r["DepartmentName"] = "Public Works"; r["DepartmentFormalName"] = "Department of Public Works"; r["Initials"] = "PW"; });
+
+            DataRow admin = s.AddRow("UserAccount", r =>
+            {
+                r["UserTypeID"] = (byte)LM.Auth.Models.UserType.Basic;
+                r["UserName"] = "admin"; r["UserLogin"] = "admin"; r["Password"] = "admin";
+                r["FirstName"] = "System"; r["LastName"] = "Administrator"; r["Email"] = "admin@localhost";
+                r["MeetingGroupID"] = council["DepartmentID"];
+                r["Clerk"] = true; r["Admin"] = true; r["Manager"] = true; r["MediaManager"] = true; r["Sponsor"] = false;
+                r["ClerkPermissions"] = (byte)255; r["Updated"] = DateTime.Now;
+            });
+            s.AddRow("UserDepartment", r => { r["UserID"] = admin["UserID"]; r["DepartmentID"] = clerk["DepartmentID"]; r["Prime"] = true; r["Initiator"] = true; r["Preparer"] = true; r["Approver"] = true; });
+            council["OrganizerUserID"] = admin["UserID"];
+
+            DataRow chambers = s.AddRow("MeetingLocation", r => { r["MeetingLocationName"] = "Council Chambers"; r["Address1"] = "1 City Hall Plaza"; });
+            DataRow regular = s.AddRow("MeetingType", r => { r["MeetingGroupID"] = council["DepartmentID"]; r["MeetingTypeName"] = "Regular Council Meeting"; r["PublicMeeting"] = true; r["RecordedMeeting"] = true; r["Inactive"] = false; });
+            DataRow special = s.AddRow("MeetingType", r => { r["MeetingGroupID"] = council["DepartmentID"]; r["MeetingTypeName"] = "Special Council Meeting"; r["PublicMeeting"] = true; r["Inactive"] = false; });
+            DataRow pc = s.AddRow("MeetingType", r => { r["MeetingGroupID"] = planning["DepartmentID"]; r["MeetingTypeName"] = "Planning Commission Meeting"; r["PublicMeeting"] = true; r["Inactive"] = false; });
+
+            DateTime today = DateTime.Today;
+            AddMeeting(s, today.AddDays(-14).AddHours(18), regular, chambers, council, MeetingStatus.Closed);
+            AddMeeting(s, today.AddDays(7).AddHours(18), regular, chambers, council, MeetingStatus.Scheduled);
+            AddMeeting(s, today.AddDays(10).AddHours(17), special, chambers, council, MeetingStatus.Scheduled);
+            AddMeeting(s, today.AddDays(14).AddHours(19), pc, chambers, planning, MeetingStatus.Scheduled);
+        }
+
+        private static void AddMeeting(Store s, DateTime when, DataRow type, DataRow location, DataRow department, MeetingStatus status)
+        {
+            s.AddRow("Meeting", r =>
+            {
+                r["MeetingDate"] = when; r["ResolutionDueDate"] = when.Date.AddDays(-7);
+                r["MeetingTypeID"] = type["MeetingTypeID"]; r["MeetingLocationID"] = location["MeetingLocationID"];
+                r["MeetingStatusID"] = (byte)status; r["DepartmentID"] = department["DepartmentID"];
+            });
+        }
+    }
+}
