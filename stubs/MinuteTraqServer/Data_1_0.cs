@@ -40,18 +40,10 @@ namespace MinuteTraqServer
         private Caller Begin(bool needConnection = true)
         {
             if (mCaller != null) return mCaller;
-            try
-            {
-                var s = Caller.Authenticate(Context);
-                if (needConnection) s.RequireConnection();
-                mCaller = s;
-            }
-            catch (Exception)
-            {
-                Context.Response.AppendHeader("ConnectionID", "0");
-                throw;
-            }
-            if (needConnection) Context.Response.AppendHeader("ConnectionID", mCaller.ConnectionID.ToString("X"));
+            var s = Caller.Authenticate(Context);
+            if (needConnection) s.RequireConnection();
+            mCaller = s;
+            if (mCaller.Connection != null) Context.Items[ConnectionHeaderModule.ItemKey] = mCaller.ConnectionID;
             return mCaller;
         }
 
@@ -88,7 +80,7 @@ namespace MinuteTraqServer
         {
             Caller s = Begin(false);
             s.Open(Context);
-            Context.Response.AppendHeader("ConnectionID", s.ConnectionID.ToString("X"));
+            Context.Items[ConnectionHeaderModule.ItemKey] = s.ConnectionID;
             var result = Store.NewSet();
             lock (s.Store.Lock)
             {
@@ -164,7 +156,6 @@ namespace MinuteTraqServer
         private XmlNode UpdateInfo(string prefix)
         {
             Caller s = Begin(false);
-            if (s.Connection != null) Context.Response.AppendHeader("ConnectionID", s.ConnectionID.ToString("X"));
             var settings = new Dictionary<string, string>(StringComparer.OrdinalIgnoreCase);
             lock (s.Store.Lock)
             {

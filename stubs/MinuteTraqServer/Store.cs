@@ -318,7 +318,7 @@ namespace MinuteTraqServer
                         foreach (DataColumn c in t.Columns)
                         {
                             DataColumn sc = st.Columns[c.ColumnName];
-                            if (sc == null) continue;
+                            if (sc == null || (!fNew && sc.ReadOnly)) continue;
                             if (st.TableName == "UserAccount" && sc.ColumnName == "Password" && !fNew && string.IsNullOrEmpty(r[c] as string)) continue;
                             target[sc] = r[c] == DBNull.Value ? DBNull.Value : ToColumnType(sc, r[c]);
                         }
