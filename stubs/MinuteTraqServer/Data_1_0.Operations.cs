@@ -54,7 +54,7 @@ namespace MinuteTraqServer
         [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/AgencySettingUpdateUnrestricted", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
         public DB_1_0 AgencySettingUpdateUnrestricted(DB_1_0 ds)
         {
-            throw NotSupported("AgencySettingUpdateUnrestricted");
+            return Save(ds);
         }
 
         [WebMethod]
@@ -76,13 +76,6 @@ namespace MinuteTraqServer
         public DB_1_0 AgendaGet_FromIDList(string AgendaIDs)
         {
             return Begin().Store.GetList("Agenda", AgendaIDs);
-        }
-
-        [WebMethod]
-        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/AgendaGet_Wizard", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
-        public DB_1_0 AgendaGet_Wizard(int AgendaID, int MeetingID, string ResStatus, MeetingFilter MeetingFilter)
-        {
-            throw NotSupported("AgendaGet_Wizard");
         }
 
         [WebMethod]
@@ -139,20 +132,6 @@ namespace MinuteTraqServer
         public DB_1_0 AttachmentGet_FromIDList(string AttachmentIDs)
         {
             return Begin().Store.GetList("Attachment", AttachmentIDs);
-        }
-
-        [WebMethod]
-        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/AttachmentLock", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
-        public DB_1_0 AttachmentLock(long AttachmentID)
-        {
-            throw NotSupported("AttachmentLock");
-        }
-
-        [WebMethod]
-        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/AttachmentUnlock", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
-        public DB_1_0 AttachmentUnlock(long AttachmentID)
-        {
-            throw NotSupported("AttachmentUnlock");
         }
 
         [WebMethod]
@@ -265,13 +244,6 @@ namespace MinuteTraqServer
         public void CommunicationDelete(int CommunicationID)
         {
             Remove("Communication", CommunicationID);
-        }
-
-        [WebMethod]
-        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/CommunicationFind", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
-        public DB_1_0 CommunicationFind(DateTime DateFrom, DateTime DateTo, int CommunicationTypeID, string Text, bool ActiveOnly, int MeetingID, int Limit, int MeetingGroupID)
-        {
-            throw NotSupported("CommunicationFind");
         }
 
         [WebMethod]
@@ -450,13 +422,6 @@ namespace MinuteTraqServer
         }
 
         [WebMethod]
-        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/EmailSend", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
-        public void EmailSend(string From, string ReplyTo, string Recipients, string RecipientsCC, string RecipientsBCC, string Subject, string Body, string AttachmentName, [XmlElement(DataType = "base64Binary")] byte[] Attachment, bool ReadReceipt)
-        {
-            throw NotSupported("EmailSend");
-        }
-
-        [WebMethod]
         [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/FunctionalCategoryDelete", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
         public void FunctionalCategoryDelete(long FunctionalCategoryID)
         {
@@ -482,13 +447,6 @@ namespace MinuteTraqServer
         public string GetFullTextNoiseList()
         {
             throw NotSupported("GetFullTextNoiseList");
-        }
-
-        [WebMethod]
-        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/GetHighestResYear", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
-        public string GetHighestResYear()
-        {
-            throw NotSupported("GetHighestResYear");
         }
 
         [WebMethod]
@@ -863,24 +821,10 @@ namespace MinuteTraqServer
         }
 
         [WebMethod]
-        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/MinutesGetUnaccepted", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
-        public DB_1_0 MinutesGetUnaccepted()
-        {
-            throw NotSupported("MinutesGetUnaccepted");
-        }
-
-        [WebMethod]
         [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/MinutesGet_FromIDList", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
         public DB_1_0 MinutesGet_FromIDList(string MinutesIDs)
         {
             return Begin().Store.GetList("Minutes", MinutesIDs);
-        }
-
-        [WebMethod]
-        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/MinutesGet_Wizard", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
-        public DB_1_0 MinutesGet_Wizard(int MinutesID, int MeetingID, string ResStatus, MeetingFilter MeetingFilter)
-        {
-            throw NotSupported("MinutesGet_Wizard");
         }
 
         [WebMethod]
@@ -996,13 +940,6 @@ namespace MinuteTraqServer
         }
 
         [WebMethod]
-        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/RecipientFind", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
-        public DB_1_0 RecipientFind(string Text, string Department, string DistributionList, bool ShowInactive)
-        {
-            throw NotSupported("RecipientFind");
-        }
-
-        [WebMethod]
         [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/RecipientGet", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
         public DB_1_0 RecipientGet(int RecipientID)
         {
@@ -1028,13 +965,6 @@ namespace MinuteTraqServer
         public DB_1_0 RecipientUpdate(DB_1_0 ds)
         {
             return Save(ds);
-        }
-
-        [WebMethod]
-        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/ResolutionAbandon", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
-        public DB_1_0 ResolutionAbandon(long ResolutionID)
-        {
-            throw NotSupported("ResolutionAbandon");
         }
 
         [WebMethod]
@@ -1066,31 +996,10 @@ namespace MinuteTraqServer
         }
 
         [WebMethod]
-        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/ResolutionChangePreparer", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
-        public DB_1_0 ResolutionChangePreparer(long ResolutionID, long PreparerID, long InitiatorID, long DepartmentID)
-        {
-            throw NotSupported("ResolutionChangePreparer");
-        }
-
-        [WebMethod]
         [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/ResolutionCheck", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
         public DataSet ResolutionCheck(long ResolutionID)
         {
             throw NotSupported("ResolutionCheck");
-        }
-
-        [WebMethod]
-        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/ResolutionClerkLock", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
-        public DB_1_0 ResolutionClerkLock(string ResolutionIDs, int MeetingID)
-        {
-            throw NotSupported("ResolutionClerkLock");
-        }
-
-        [WebMethod]
-        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/ResolutionClerkUnLock", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
-        public DB_1_0 ResolutionClerkUnLock(string ResolutionIDs, bool fKeepMeetingID)
-        {
-            throw NotSupported("ResolutionClerkUnLock");
         }
 
         [WebMethod]
@@ -1108,17 +1017,10 @@ namespace MinuteTraqServer
         }
 
         [WebMethod]
-        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/ResolutionGet", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
-        public DB_1_0 ResolutionGet(long ResolutionID, DateTime GetFileDataIfNewerThan)
-        {
-            return Begin().Store.Get("Resolution", "ResolutionID", ResolutionID, "GetFileDataIfNewerThan", GetFileDataIfNewerThan);
-        }
-
-        [WebMethod]
         [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/ResolutionGetHistory", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
         public DB_1_0 ResolutionGetHistory(long ResolutionID)
         {
-            throw NotSupported("ResolutionGetHistory");
+            return Begin().Store.Get("ResLog", "ResolutionID", ResolutionID);
         }
 
         [WebMethod]
@@ -1132,7 +1034,7 @@ namespace MinuteTraqServer
         [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/ResolutionGetLinkHistory", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
         public DB_1_0 ResolutionGetLinkHistory(long ResolutionID)
         {
-            throw NotSupported("ResolutionGetLinkHistory");
+            return Begin().Store.Get("ResLink", "ResolutionID", ResolutionID);
         }
 
         [WebMethod]
@@ -1164,34 +1066,6 @@ namespace MinuteTraqServer
         }
 
         [WebMethod]
-        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/ResolutionLock", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
-        public DB_1_0 ResolutionLock(long ResolutionID)
-        {
-            throw NotSupported("ResolutionLock");
-        }
-
-        [WebMethod]
-        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/ResolutionMeetingFind", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
-        public DB_1_0 ResolutionMeetingFind(int MeetingID, string Status, string MeetingStatus, string MeetingGroup)
-        {
-            throw NotSupported("ResolutionMeetingFind");
-        }
-
-        [WebMethod]
-        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/ResolutionRequiresClerkSecurityPassword", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
-        public bool ResolutionRequiresClerkSecurityPassword(int ResolutionID)
-        {
-            throw NotSupported("ResolutionRequiresClerkSecurityPassword");
-        }
-
-        [WebMethod]
-        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/ResolutionReset", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
-        public DB_1_0 ResolutionReset(long ResolutionID)
-        {
-            throw NotSupported("ResolutionReset");
-        }
-
-        [WebMethod]
         [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/ResolutionSaveReasonDelete", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
         public void ResolutionSaveReasonDelete(int ResolutionSaveReasonID)
         {
@@ -1210,20 +1084,6 @@ namespace MinuteTraqServer
         public DB_1_0 ResolutionSaveReasonUpdate(DB_1_0 ds)
         {
             return Save(ds);
-        }
-
-        [WebMethod]
-        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/ResolutionSubmit", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
-        public DB_1_0 ResolutionSubmit(long ResolutionID)
-        {
-            throw NotSupported("ResolutionSubmit");
-        }
-
-        [WebMethod]
-        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/ResolutionUnlock", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
-        public DB_1_0 ResolutionUnlock(long ResolutionID)
-        {
-            throw NotSupported("ResolutionUnlock");
         }
 
         [WebMethod]
@@ -1350,13 +1210,6 @@ namespace MinuteTraqServer
         public void TemplateDelete(int TemplateID)
         {
             Remove("Template", TemplateID);
-        }
-
-        [WebMethod]
-        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/TemplateDuplicate", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
-        public DB_1_0 TemplateDuplicate(int TemplateID, string NewName)
-        {
-            throw NotSupported("TemplateDuplicate");
         }
 
         [WebMethod]
