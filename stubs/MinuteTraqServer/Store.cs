@@ -87,6 +87,8 @@ namespace MinuteTraqServer
             Db.WriteXml(sTemp, XmlWriteMode.IgnoreSchema);
             if (File.Exists(mPath)) File.Delete(mPath);
             File.Move(sTemp, mPath);
+            if (mIdentity != null)
+                File.WriteAllLines(IdentityPath, mIdentity.Select(x => x.Key + "=" + x.Value.ToString(System.Globalization.CultureInfo.InvariantCulture)).ToArray());
         }
 
         public DataTable Table(string name)
@@ -96,15 +98,32 @@ namespace MinuteTraqServer
             return t;
         }
 
-        /// <summary>Next free value of an auto-increment key (the server numbers from 1 up).</summary>
+        /// <summary>Highest key handed out per table, so keys of deleted rows are not used again (<agency>.identity).</summary>
+        private Dictionary<string, long> mIdentity;
+
+        private string IdentityPath { get { return Path.ChangeExtension(mPath, ".identity"); } }
+
+        /// <summary>Next free value of an auto-increment key (numbered from 1 up, never reused).</summary>
         public long NextId(DataTable table, DataColumn column)
         {
-            long iMax = 0;
+            if (mIdentity == null)
+            {
+                mIdentity = new Dictionary<string, long>();
+                if (File.Exists(IdentityPath))
+                    foreach (string sLine in File.ReadAllLines(IdentityPath))
+                    {
+                        int i = sLine.IndexOf('=');
+                        if (i > 0) mIdentity[sLine.Substring(0, i)] = long.Parse(sLine.Substring(i + 1), System.Globalization.CultureInfo.InvariantCulture);
+                    }
+            }
+            long iMax;
+            mIdentity.TryGetValue(table.TableName, out iMax);
             foreach (DataRow r in table.Rows)
             {
                 if (r.RowState == DataRowState.Deleted || r[column] == DBNull.Value) continue;
                 iMax = Math.Max(iMax, Convert.ToInt64(r[column]));
             }
+            mIdentity[table.TableName] = iMax + 1;
             return iMax + 1;
         }
 
@@ -260,7 +279,6 @@ namespace MinuteTraqServer
             lock (Lock)
             {
                 // 1. keys for the added rows
-                var next = new Dictionary<DataTable, long>();
                 foreach (DataTable t in ds.Tables)
                 {
                     DataTable st = Db.Tables[t.TableName];
@@ -272,9 +290,7 @@ namespace MinuteTraqServer
                         object oOld = r[sKey];
                         bool fTaken = oOld != DBNull.Value && st.Rows.Find(ToColumnType(st.PrimaryKey[0], oOld)) != null;
                         if (oOld != DBNull.Value && Convert.ToInt64(oOld) > 0 && !fTaken) continue;
-                        long iNew;
-                        if (!next.TryGetValue(st, out iNew)) iNew = NextId(st, st.PrimaryKey[0]);
-                        next[st] = iNew + 1;
+                        long iNew = NextId(st, st.PrimaryKey[0]);
                         bool fWasReadOnly = t.Columns[sKey].ReadOnly;
                         t.Columns[sKey].ReadOnly = false;
                         r[sKey] = Convert.ChangeType(iNew, t.Columns[sKey].DataType);
