@@ -1,0 +1,244 @@
+// Stand-in for the MinuteTraq server: the REST routes /api/{controller}/{action} that the program
+// calls on its start path (022 ElteVia remote clients), over the same data as the SOAP service.
+// JSON in and out (Newtonsoft, property names as the models write them). Callers are checked with
+// the same Authorization header; errors answer {"Model": {"Message": ...}}. Routes not listed
+// answer 404.
+using System;
+using System.Collections.Generic;
+using System.Data;
+using System.Globalization;
+using System.Linq;
+using System.Web;
+using System.Web.Services.Protocols;
+using M2Common;
+using Newtonsoft.Json;
+
+namespace MinuteTraqServer
+{
+    /// <summary>Hands the requests under /api/ to the ApiHandler.</summary>
+    public class ApiModule : IHttpModule
+    {
+        public void Init(HttpApplication app)
+        {
+            app.BeginRequest += (sender, e) =>
+            {
+                var a = (HttpApplication)sender;
+                if (!a.Context.Request.Path.StartsWith("/api/", StringComparison.OrdinalIgnoreCase)) return;
+                new ApiHandler().ProcessRequest(a.Context);
+                a.CompleteRequest();
+            };
+        }
+
+        public void Dispose() { }
+    }
+
+    public class ApiHandler : IHttpHandler
+    {
+        public bool IsReusable { get { return true; } }
+
+        private class ApiException : Exception
+        {
+            public readonly int Status;
+            public ApiException(int status, string message) : base(message) { Status = status; }
+        }
+
+        public void ProcessRequest(HttpContext context)
+        {
+            object result;
+            int iStatus = 200;
+            try
+            {
+                Caller c;
+                try
+                {
+                    c = Caller.Authenticate(context);
+                    c.RequireConnection();
+                }
+                catch (SoapException ex)
+                {
+                    throw new ApiException(401, ex.Message);
+                }
+                context.Items[ConnectionHeaderModule.ItemKey] = c.ConnectionID;
+                string[] path = context.Request.Path.Split(new[] { '/' }, StringSplitOptions.RemoveEmptyEntries);
+                // path[0] is "api"; "v1/{agency}/..." routes name the agency again
+                var route = path.Skip(1).ToList();
+                if (route.Count >= 2 && route[0].Equals("v1", StringComparison.OrdinalIgnoreCase)) route = route.Skip(2).ToList();
+                lock (c.Store.Lock) result = Route(context, c, context.Request.HttpMethod.ToUpperInvariant(), route);
+            }
+            catch (ApiException ex)
+            {
+                iStatus = ex.Status;
+                result = new { Model = new { Message = ex.Message } };
+            }
+            catch (Exception ex)
+            {
+                iStatus = 500;
+                result = new { Model = new { Message = ex.Message } };
+            }
+            context.Response.StatusCode = iStatus;
+            context.Response.ContentType = "application/json";
+            context.Response.Write(JsonConvert.SerializeObject(result));
+        }
+
+        private static object Route(HttpContext context, Caller c, string verb, List<string> route)
+        {
+            string sController = route.Count > 0 ? route[0].ToLowerInvariant() : "";
+            string sAction = route.Count > 1 ? route[1] : "";
+            DB_1_0 db = c.Store.Db;
+            if (verb == "GET" && sController == "agency")
+            {
+                switch (sAction.ToLowerInvariant())
+                {
+                    case "startupdata": return StartupData(context, db);
+                    case "globalsettings": return new { AllSettings = Settings(db) };
+                    case "":
+                        string sText = context.Request.QueryString["Text"] ?? "";
+                        return Rows(db.Agency).Where(a => ((a["AgencyName"] as string) ?? "").IndexOf(sText, StringComparison.OrdinalIgnoreCase) >= 0 ||
+                                                          ((a["FormalName"] as string) ?? "").IndexOf(sText, StringComparison.OrdinalIgnoreCase) >= 0)
+                                              .Select(a => AgencyView(context, a)).ToArray();
+                }
+            }
+            if (verb == "GET" && sController == "department")
+            {
+                switch (sAction.ToLowerInvariant())
+                {
+                    case "lookups":
+                        return Rows(db.Department).Where(d => !(bool)d["Inactive"]).Select(d => DepartmentLookup(d)).ToList();
+                    case "lookupswithmeetings":
+                        var withMeetings = new HashSet<int>(Rows(db.Meeting).Where(m => m["DepartmentID"] != DBNull.Value).Select(m => Convert.ToInt32(m["DepartmentID"])));
+                        return Rows(db.Department).Where(d => withMeetings.Contains(Convert.ToInt32(d["DepartmentID"])))
+                                                  .Select(d => new { ID = Convert.ToInt64(d["DepartmentID"]), Name = (string)d["DepartmentName"], NeedsToBeResolved = false }).ToList();
+                }
+            }
+            if (verb == "GET" && sController == "meeting" && sAction == "")
+                return MeetingList(context, db);
+            throw new ApiException(404, verb + " " + context.Request.Path + " is not supported by the stand-in MinuteTraq server.");
+        }
+
+        private static IEnumerable<DataRow> Rows(DataTable t)
+        {
+            return t.Rows.Cast<DataRow>().Where(r => r.RowState != DataRowState.Deleted);
+        }
+
+        private static Dictionary<string, string> Settings(DB_1_0 db)
+        {
+            return Rows(db.ServiceSetting).ToDictionary(r => (string)r["SettingName"], r => r["SettingValue"] as string);
+        }
+
+        private static object AgencyView(HttpContext context, DataRow a)
+        {
+            return new
+            {
+                ID = Convert.ToInt32(a["AgencyID"]),
+                Name = a["AgencyName"] as string,
+                FormalName = a["FormalName"] as string,
+                ServerURL = context.Request.Url.Authority,
+                Logo = (object)null,
+                TimeZone = a["TimeZoneName"] as string,
+                UseTallerioStreamingEngine = false,
+            };
+        }
+
+        private static object DepartmentLookup(DataRow d)
+        {
+            return new { ID = Convert.ToInt64(d["DepartmentID"]), Name = (string)d["DepartmentName"], NeedsToBeResolved = false, IsMeetingGroup = (bool)d["MeetingGroup"] };
+        }
+
+        /// <summary>The agency, its meeting groups and ranges, and the licence: nothing is licensed.</summary>
+        private static object StartupData(HttpContext context, DB_1_0 db)
+        {
+            DataRow agency = Rows(db.Agency).FirstOrDefault();
+            Dictionary<string, string> settings = Settings(db);
+            string sMinimum;
+            settings.TryGetValue("ClientMinimumVersionNum", out sMinimum);
+            return new
+            {
+                CurrentAgency = agency == null ? null : AgencyView(context, agency),
+                MeetingRanges = new[] { "All", "Recent", "Upcoming", "Past", "Specific" }.Select((n, i) => new { ID = (long)i, Name = n, NeedsToBeResolved = false }).ToList(),
+                MeetingGroups = Rows(db.Department).Where(d => (bool)d["MeetingGroup"] && !(bool)d["Inactive"])
+                                                   .Select(d => new { ID = Convert.ToInt64(d["DepartmentID"]), Name = (string)d["DepartmentName"], NeedsToBeResolved = false }).ToList(),
+                APIVersion = "1.0",
+                MinimumClientVersion = string.IsNullOrEmpty(sMinimum) ? null : sMinimum,
+                Terminology = (object)null,
+                LicenseInfo = new
+                {
+                    HasAgendasAndMinutes = false,
+                    HasCivicStreaming = false,
+                    HasCivicStreamingHD = false,
+                    HasDigitalBoardroom = false,
+                    HasESignatures = false,
+                    HasBoardsAndCommissions = false,
+                    EncryptedESignatureAccessToken = (string)null,
+                    MeetingGroupLimit = (int?)null,
+                    TallerioPlatformIntegrationEnabled = false,
+                    UseTallerioStreamingEngine = false,
+                },
+                ProxyURL = (string)null,
+            };
+        }
+
+        /// <summary>
+        /// Meetings by Range (All, Recent = last 30 days, Upcoming, Past, or a range
+        /// "yyyy-M-d[-H-m-s]~yyyy-M-d[-H-m-s]") and Group (All or a department ID).
+        /// </summary>
+        private static object MeetingList(HttpContext context, DB_1_0 db)
+        {
+            string sRange = context.Request.QueryString["Range"] ?? "All";
+            string sGroup = context.Request.QueryString["Group"] ?? "All";
+            int iGroup;
+            int.TryParse(sGroup, NumberStyles.Integer, CultureInfo.InvariantCulture, out iGroup);
+            DateTime dFrom = DateTime.MinValue, dTo = DateTime.MaxValue;
+            bool fDescending = false;
+            DateTime today = DateTime.Today;
+            switch (sRange.ToLowerInvariant())
+            {
+                case "all": break;
+                case "recent": dFrom = today.AddDays(-30); dTo = today.AddDays(1); fDescending = true; break;
+                case "upcoming": dFrom = today; break;
+                case "past": dTo = today; fDescending = true; break;
+                default:
+                    string[] ends = sRange.Split('~');
+                    if (ends.Length != 2) throw new ApiException(400, "Range '" + sRange + "' is not understood.");
+                    dFrom = ParseQueryDate(ends[0]);
+                    dTo = ParseQueryDate(ends[1]);
+                    if (ends[1].Count(ch => ch == '-') <= 2) dTo = dTo.AddDays(1);
+                    break;
+            }
+            var meetings = Rows(db.Meeting).Where(m =>
+            {
+                var d = (DateTime)m["MeetingDate"];
+                return d >= dFrom && d < dTo && (iGroup == 0 || (m["DepartmentID"] != DBNull.Value && Convert.ToInt32(m["DepartmentID"]) == iGroup));
+            });
+            meetings = fDescending ? meetings.OrderByDescending(m => (DateTime)m["MeetingDate"]) : meetings.OrderBy(m => (DateTime)m["MeetingDate"]);
+            return meetings.Take(500).Select(m =>
+            {
+                DataRow dept = m["DepartmentID"] == DBNull.Value ? null : db.Department.Rows.Find(m["DepartmentID"]);
+                DataRow type = db.MeetingType.Rows.Find(m["MeetingTypeID"]);
+                DataRow loc = db.MeetingLocation.Rows.Find(m["MeetingLocationID"]);
+                return new
+                {
+                    ID = Convert.ToInt32(m["MeetingID"]),
+                    Meeting = new
+                    {
+                        ID = Convert.ToInt32(m["MeetingID"]),
+                        Department = dept == null ? null : DepartmentLookup(dept),
+                        Date = (DateTime)m["MeetingDate"],
+                        Type = type == null ? null : new { ID = Convert.ToInt64(type["MeetingTypeID"]), Name = type["MeetingTypeName"] as string, NeedsToBeResolved = false },
+                        Location = loc == null ? null : new { ID = Convert.ToInt64(loc["MeetingLocationID"]), Name = loc["MeetingLocationName"] as string, Address = (object)null },
+                        Status = Convert.ToInt32(m["MeetingStatusID"]),
+                    },
+                    Agenda = (object)null,
+                    Minutes = (object)null,
+                    Media = (object)null,
+                };
+            }).ToList();
+        }
+
+        private static DateTime ParseQueryDate(string s)
+        {
+            int[] p = s.Split('-').Select(x => int.Parse(x, CultureInfo.InvariantCulture)).ToArray();
+            if (p.Length >= 6) return new DateTime(p[0], p[1], p[2], p[3], p[4], p[5], DateTimeKind.Utc).ToLocalTime();
+            return new DateTime(p[0], p[1], p[2]);
+        }
+    }
+}
