@@ -58,8 +58,10 @@ namespace MinuteTraqServer
             Begin().Store.Delete(table, id);
         }
 
-        private static SoapException NotSupported(string operation)
+        /// <summary>The refusal of an operation the stand-in does not carry out (after checking the caller).</summary>
+        private SoapException NotSupported(string operation)
         {
+            Begin();
             return new SoapException(operation + " is not supported by the stand-in MinuteTraq server.", SoapException.ServerFaultCode);
         }
 

@@ -94,7 +94,7 @@ namespace MinuteTraqServer
         public DataTable Table(string name)
         {
             DataTable t = Db.Tables[name];
-            if (t == null) throw new ArgumentException("The server has no table " + name + ".");
+            if (t == null) throw Caller.Fault("The server has no list '" + name + "'.", true);
             return t;
         }
 
