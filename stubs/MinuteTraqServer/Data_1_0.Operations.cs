@@ -1,7 +1,8 @@
 // Stand-in for the MinuteTraq server: the operations of MinuteTraqService/Data_1_0.asmx that follow
 // one pattern (XGet reads table X by the arguments named like its columns, X_FromIDList by a list of
-// keys, XUpdate saves the DataSet, XDelete removes a row with the rows it owns). Names, parameters
-// and results are those of the client's proxy (017 MinuteTraqService.Data_1_0).
+// keys, XUpdate saves the DataSet, XDelete removes a row with the rows it owns), and those the
+// stand-in refuses with a SOAP fault. Names, parameters and results are those of the client's proxy
+// (017 MinuteTraqService.Data_1_0).
 using System;
 using System.Data;
 using System.Web.Services;
