@@ -1,5 +1,6 @@
 // Stand-in for the MinuteTraq server: the REST routes /api/{controller}/{action} that the program
-// calls on its start path (022 ElteVia remote clients), over the same data as the SOAP service.
+// calls on its start path and the minutes form's speaker list (022 ElteVia remote clients), over
+// the same data as the SOAP service.
 // JSON in and out (Newtonsoft, property names as the models write them). Callers are checked with
 // the same Authorization header; errors answer {"Model": {"Message": ...}}. Routes not listed
 // answer 404.
@@ -112,6 +113,10 @@ namespace MinuteTraqServer
             }
             if (verb == "GET" && sController == "meeting" && sAction == "")
                 return MeetingList(context, db);
+            if (verb == "GET" && sController == "meeting" && route.Count == 3 && route[2].Equals("Speakers", StringComparison.OrdinalIgnoreCase))
+                return Speakers(db, int.Parse(sAction, CultureInfo.InvariantCulture));
+            if (verb == "POST" && sController == "meeting" && sAction.Equals("Speakers", StringComparison.OrdinalIgnoreCase))
+                return SaveSpeakers(context, c, db);
             throw new ApiException(404, verb + " " + context.Request.Path + " is not supported by the stand-in MinuteTraq server.");
         }
 
@@ -232,6 +237,85 @@ namespace MinuteTraqServer
                     Media = (object)null,
                 };
             }).ToList();
+        }
+
+        private static object MeetingLookup(DB_1_0 db, object meetingId)
+        {
+            DataRow m = meetingId == DBNull.Value ? null : db.Meeting.Rows.Find(meetingId);
+            if (m == null) return null;
+            DataRow type = db.MeetingType.Rows.Find(m["MeetingTypeID"]);
+            string sName = (type == null ? "" : type["MeetingTypeName"] + " ") + ((DateTime)m["MeetingDate"]).ToString("d", CultureInfo.InvariantCulture);
+            return new { ID = Convert.ToInt64(m["MeetingID"]), Name = sName, NeedsToBeResolved = false };
+        }
+
+        /// <summary>The speakers signed up for a meeting (SpeakerSignup rows; the stand-in keeps no speaker items).</summary>
+        private static object Speakers(DB_1_0 db, int meetingId)
+        {
+            return Rows(db.SpeakerSignup).Where(r => r["MeetingID"] != DBNull.Value && Convert.ToInt32(r["MeetingID"]) == meetingId)
+                                         .Select(r => SpeakerView(db, r)).ToArray();
+        }
+
+        private static object SpeakerView(DB_1_0 db, DataRow r)
+        {
+            DataRow u = r["UserID"] == DBNull.Value ? null : db.UserAccount.Rows.Find(r["UserID"]);
+            return new
+            {
+                ID = Convert.ToInt32(r["SpeakerSignupID"]),
+                Meeting = MeetingLookup(db, r["MeetingID"]),
+                ContactInfo = new
+                {
+                    Name = r["Name"] as string,
+                    Email = u == null ? null : u["Email"] as string,
+                    Phone = r["Phone"] as string,
+                    Address = r["Address"] as string,
+                    User = u == null ? null : new { ID = Convert.ToInt64(u["UserID"]), Name = (string)u["UserName"], NeedsToBeResolved = false },
+                },
+                Date = r["Created"] == DBNull.Value ? DateTime.MinValue : (DateTime)r["Created"],
+                Comment = r["Comment"] as string,
+                Items = new object[0],
+                Deleted = false,
+                WasDeleted = false,
+            };
+        }
+
+        /// <summary>
+        /// Saves speakers (new when ID is 0 or less, removed when Deleted). Speaker items (agenda
+        /// positions, comment files) are refused: the data set has no table for them.
+        /// </summary>
+        private static object SaveSpeakers(HttpContext context, Caller c, DB_1_0 db)
+        {
+            string sBody;
+            using (var reader = new System.IO.StreamReader(context.Request.InputStream)) sBody = reader.ReadToEnd();
+            var views = Newtonsoft.Json.Linq.JArray.Parse(sBody);
+            if (views.Any(v => v["Items"] is Newtonsoft.Json.Linq.JArray items && items.Count > 0))
+                throw new ApiException(400, "Speaker items (agenda positions, comment files) are not kept by the stand-in MinuteTraq server.");
+            var saved = new List<DataRow>();
+            foreach (var v in views)
+            {
+                int iId = (int?)v["ID"] ?? 0;
+                DataRow r = iId > 0 ? db.SpeakerSignup.Rows.Find(iId) : null;
+                if ((bool?)v["Deleted"] == true)
+                {
+                    if (r != null) r.Delete();
+                    continue;
+                }
+                var contact = v["ContactInfo"];
+                Action<DataRow> fill = row =>
+                {
+                    if (v["Meeting"] != null && v["Meeting"].Type == Newtonsoft.Json.Linq.JTokenType.Object) row["MeetingID"] = (int)(long)v["Meeting"]["ID"];
+                    row["Name"] = (string)contact?["Name"] ?? (object)DBNull.Value;
+                    row["Phone"] = (string)contact?["Phone"] ?? (object)DBNull.Value;
+                    row["Address"] = (string)contact?["Address"] ?? (object)DBNull.Value;
+                    var user = contact?["User"];
+                    row["UserID"] = user != null && user.Type == Newtonsoft.Json.Linq.JTokenType.Object ? (object)(int)(long)user["ID"] : DBNull.Value;
+                    row["Comment"] = (string)v["Comment"] ?? (object)DBNull.Value;
+                };
+                if (r == null) r = c.Store.AddRow("SpeakerSignup", row => { fill(row); row["Created"] = DateTime.Now; });
+                else fill(r);
+                saved.Add(r);
+            }
+            c.Store.Save();
+            return saved.Select(r => SpeakerView(db, r)).ToList();
         }
 
         private static DateTime ParseQueryDate(string s)
