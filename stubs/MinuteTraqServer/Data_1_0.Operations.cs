@@ -332,13 +332,6 @@ namespace MinuteTraqServer
         }
 
         [WebMethod]
-        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/DepartmentLimitValidation", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
-        public void DepartmentLimitValidation()
-        {
-            throw NotSupported("DepartmentLimitValidation");
-        }
-
-        [WebMethod]
         [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/DepartmentUpdate", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
         public DB_1_0 DepartmentUpdate(DB_1_0 ds)
         {
@@ -455,13 +448,6 @@ namespace MinuteTraqServer
         public void LegalNoticeDelete(int LegalNoticeID)
         {
             Remove("LegalNotice", LegalNoticeID);
-        }
-
-        [WebMethod]
-        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/LegalNoticeFind", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
-        public DB_1_0 LegalNoticeFind(string Text, string Status, DateTime DateFrom, DateTime DateTo, string Meetings, int Limit, string Types)
-        {
-            throw NotSupported("LegalNoticeFind");
         }
 
         [WebMethod]
@@ -1011,13 +997,6 @@ namespace MinuteTraqServer
         }
 
         [WebMethod]
-        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/ResolutionFind", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
-        public DB_1_0 ResolutionFind(ResolutionFindTextFields TextFields, string Text, string Status, ResolutionFindDateFields DateFields, DateTime DateFrom, DateTime DateTo, string Department, ResolutionFindUserFields UserFields, string User, string Category, string Project, string FunctionalCategory, string Meetings, string MeetingStatus, int Limit, string DocType, string MeetingGroup, string Tags, string VoteResult)
-        {
-            throw NotSupported("ResolutionFind");
-        }
-
-        [WebMethod]
         [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/ResolutionGetHistory", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
         public DB_1_0 ResolutionGetHistory(long ResolutionID)
         {
@@ -1183,13 +1162,6 @@ namespace MinuteTraqServer
         public void TaskDelete(int TaskID)
         {
             Remove("Task", TaskID);
-        }
-
-        [WebMethod]
-        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/TaskFind", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
-        public DB_1_0 TaskFind(string SearchText, DateTime DateFrom, DateTime DateTo, string TaskStatus, string AssignedUser, string CreatedUser, int UserDepartmentID)
-        {
-            throw NotSupported("TaskFind");
         }
 
         [WebMethod]
@@ -1372,13 +1344,6 @@ namespace MinuteTraqServer
         public DB_1_0 UserCommentUpdate(DB_1_0 ds)
         {
             return Save(ds);
-        }
-
-        [WebMethod]
-        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/VerifyMissing", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
-        public DB_1_0 VerifyMissing(string ListName, string Name)
-        {
-            throw NotSupported("VerifyMissing");
         }
 
         [WebMethod]

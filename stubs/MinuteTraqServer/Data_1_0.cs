@@ -419,6 +419,45 @@ namespace MinuteTraqServer
             return result;
         }
 
+        /// <summary>
+        /// The row of a list whose name (column ListName + "Name") is Name, made active again when it was
+        /// inactive; Nothing when the list has no such row.
+        /// </summary>
+        [WebMethod]
+        [SoapDocumentMethod(Ns + "/VerifyMissing", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 VerifyMissing(string ListName, string Name)
+        {
+            Caller s = Begin();
+            lock (s.Store.Lock)
+            {
+                DataTable t = s.Store.Table(ListName);
+                DataColumn name = t.Columns[ListName + "Name"];
+                if (name == null) throw Caller.Fault("The list " + ListName + " has no name column.", true);
+                string sName = (Name ?? "").Trim();
+                DataRow r = t.Rows.Cast<DataRow>().FirstOrDefault(x => x.RowState != DataRowState.Deleted &&
+                    string.Equals(((x[name] as string) ?? "").Trim(), sName, StringComparison.OrdinalIgnoreCase));
+                if (r == null) return null;
+                if (t.Columns.Contains("Inactive") && r["Inactive"] is bool && (bool)r["Inactive"])
+                {
+                    r["Inactive"] = false;
+                    s.Store.Save();
+                }
+                var result = Store.NewSet();
+                Store.CopyRows(result, new[] { r });
+                result.AcceptChanges();
+                return result;
+            }
+        }
+
+        /// <summary>The number of meeting groups is bounded by the licence; no licence is granted, so this always refuses.</summary>
+        [WebMethod]
+        [SoapDocumentMethod(Ns + "/DepartmentLimitValidation", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public void DepartmentLimitValidation()
+        {
+            Begin();
+            throw Unlicensed();
+        }
+
         private void SetInactive(string ListName, long ID, bool inactive)
         {
             Caller s = Begin();

@@ -1,0 +1,182 @@
+// Stand-in for the MinuteTraq server: the searches over legislative files, legal notices and
+// tasks. Lists are comma-separated IDs (or names); text is matched as a part of the fields, without
+// the full-text index the real server has (documents' contents are not searched).
+using System;
+using System.Collections.Generic;
+using System.Data;
+using System.Globalization;
+using System.Linq;
+using System.Web.Services;
+using System.Web.Services.Description;
+using System.Web.Services.Protocols;
+using M2Common;
+
+namespace MinuteTraqServer
+{
+    public partial class Data_1_0
+    {
+        private static bool Contains(DataRow r, string text, params string[] columns)
+        {
+            return columns.Any(c => r.Table.Columns.Contains(c) && (r[c] as string ?? "").IndexOf(text, StringComparison.OrdinalIgnoreCase) >= 0);
+        }
+
+        private static bool IdIn(HashSet<string> list, object id)
+        {
+            return list.Count == 0 || (id != DBNull.Value && list.Contains(Convert.ToString(id, CultureInfo.InvariantCulture)));
+        }
+
+        private static bool AnyDateIn(DataRow r, DateTime from, DateTime to, IEnumerable<object> dates)
+        {
+            return dates.Any(d => d != DBNull.Value && d != null && InRange(d, from, to));
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod(Ns + "/ResolutionFind", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 ResolutionFind(ResolutionFindTextFields TextFields, string Text, string Status, ResolutionFindDateFields DateFields, DateTime DateFrom, DateTime DateTo, string Department, ResolutionFindUserFields UserFields, string User, string Category, string Project, string FunctionalCategory, string Meetings, string MeetingStatus, int Limit, string DocType, string MeetingGroup, string Tags, string VoteResult)
+        {
+            Caller s = Begin();
+            var result = Store.NewSet();
+            lock (s.Store.Lock)
+            {
+                DB_1_0 db = s.Store.Db;
+                string sText = (Text ?? "").Trim();
+                HashSet<string> statuses = Csv(Status), departments = Csv(Department), users = Csv(User), categories = Csv(Category),
+                    projects = Csv(Project), functions = Csv(FunctionalCategory), meetings = Csv(Meetings), meetingStatuses = Csv(MeetingStatus),
+                    docTypes = Csv(DocType), groups = Csv(MeetingGroup), tags = Csv(Tags), voteResults = Csv(VoteResult);
+                Func<DataTable, string, long, IEnumerable<DataRow>> linked = (t, col, id) =>
+                    Live(t).Where(x => x[col] != DBNull.Value && Convert.ToInt64(x[col]) == id);
+                bool fDates = DateFrom != DateTime.MinValue || DateTo != DateTime.MinValue;
+
+                IEnumerable<DataRow> rows = Live(db.Resolution).Where(r =>
+                {
+                    long id = Convert.ToInt64(r["ResolutionID"]);
+                    if (sText.Length > 0)
+                    {
+                        bool fFound;
+                        switch (TextFields)
+                        {
+                            case ResolutionFindTextFields.rftTitle: fFound = Contains(r, sText, "Title", "ShortTitle"); break;
+                            case ResolutionFindTextFields.rftDescription: fFound = Contains(r, sText, "ShortTitle", "FinImpDescription"); break;
+                            case ResolutionFindTextFields.rftKeywords:
+                            case ResolutionFindTextFields.rftMemo: fFound = Contains(r, sText, "UserText1", "UserText2", "DataColumn1"); break;
+                            case ResolutionFindTextFields.rftDocNumFull: fFound = Contains(r, sText, "ResolutionNumFormatted"); break;
+                            case ResolutionFindTextFields.rftAttachments: fFound = linked(db.Attachment, "ResolutionID", id).Any(a => Contains(a, sText, "Title", "FormalNumber")); break;
+                            case ResolutionFindTextFields.rftDoc: fFound = false; break;
+                            default:
+                                fFound = Contains(r, sText, "Title", "ShortTitle", "ResolutionNumFormatted", "UserText1", "UserText2", "FinImpDescription", "DataColumn1") ||
+                                         Convert.ToString(id, CultureInfo.InvariantCulture) == sText;
+                                break;
+                        }
+                        if (!fFound) return false;
+                    }
+                    if (!InList(statuses, r, "ResolutionStatusID", "ResolutionStatus", "ResolutionStatusName")) return false;
+                    if (!InList(departments, r, "DepartmentID", "Department", "DepartmentName")) return false;
+                    if (!InList(categories, r, "ResolutionCategoryID", "ResolutionCategory", "ResolutionCategoryName")) return false;
+                    if (!IdIn(docTypes, r["LegiFileTypeID"]) || !IdIn(groups, r["MeetingGroupID"]) || !IdIn(meetings, r["MeetingID"])) return false;
+                    if (projects.Count > 0 && !linked(db.ResolutionProject, "ResolutionID", id).Any(x => IdIn(projects, x["ProjectID"]))) return false;
+                    if (functions.Count > 0 && !linked(db.ResolutionFunction, "ResolutionID", id).Any(x => IdIn(functions, x["FunctionID"]))) return false;
+                    if (tags.Count > 0 && !linked(db.AgendaItem, "ResolutionID", id).Concat(linked(db.MinutesItem, "ResolutionID", id)).Any(x => x["TagID"] != DBNull.Value && IdIn(tags, x["TagID"]))) return false;
+                    if (voteResults.Count > 0 && !linked(db.MinutesItem, "ResolutionID", id).Any(x => x["VoteResultID"] != DBNull.Value && IdIn(voteResults, x["VoteResultID"]))) return false;
+                    DataRow meeting = r["MeetingID"] == DBNull.Value ? null : db.Meeting.Rows.Find(r["MeetingID"]);
+                    if (meetingStatuses.Count > 0 && (meeting == null || !InList(meetingStatuses, meeting, "MeetingStatusID", "MeetingStatus", "MeetingStatusName"))) return false;
+                    if (users.Count > 0)
+                    {
+                        bool fInitiator = IdIn(users, r["InitiatorUserID"]), fPreparer = IdIn(users, r["PreparerUserID"]);
+                        bool fSponsor = linked(db.ResolutionSponsor, "ResolutionID", id).Any(x => IdIn(users, x["UserID"]));
+                        bool fUser = UserFields == ResolutionFindUserFields.rfuInitiator ? fInitiator
+                                   : UserFields == ResolutionFindUserFields.rfuPreparer ? fPreparer
+                                   : UserFields == ResolutionFindUserFields.rfuSponsor ? fSponsor
+                                   : fInitiator || fPreparer || fSponsor;
+                        if (!fUser) return false;
+                    }
+                    if (fDates)
+                    {
+                        object meetingDate = meeting == null ? (object)DBNull.Value : meeting["MeetingDate"];
+                        IEnumerable<object> dates;
+                        switch (DateFields)
+                        {
+                            case ResolutionFindDateFields.rfdtCreated: dates = new[] { r["Created"] }; break;
+                            case ResolutionFindDateFields.rfdtSubmitted: dates = new[] { r["Submitted"] }; break;
+                            case ResolutionFindDateFields.rfdtUpdated: dates = new[] { r["Updated"] }; break;
+                            case ResolutionFindDateFields.rfdtAdopted: dates = new[] { r["Adopted"] }; break;
+                            case ResolutionFindDateFields.rfdtMeeting: dates = new[] { meetingDate }; break;
+                            case ResolutionFindDateFields.rfdtAnyMeeting:
+                                dates = linked(db.AgendaItem, "ResolutionID", id).Select(x => db.Agenda.Rows.Find(x["AgendaID"]))
+                                    .Where(a => a != null && a["MeetingID"] != DBNull.Value).Select(a => db.Meeting.Rows.Find(a["MeetingID"]))
+                                    .Where(m => m != null).Select(m => m["MeetingDate"]).Concat(new[] { meetingDate });
+                                break;
+                            case ResolutionFindDateFields.rfdtApprovals: dates = linked(db.ResolutionApproval, "ResolutionID", id).SelectMany(x => x.Table.Columns.Cast<DataColumn>().Where(c => c.DataType == typeof(DateTime)).Select(c => x[c])); break;
+                            case ResolutionFindDateFields.rfdtLog: dates = linked(db.ResLog, "ResolutionID", id).Select(x => x["Created"]); break;
+                            case ResolutionFindDateFields.rfdtUser: dates = new[] { r["UserDate1"], r["UserDate2"] }; break;
+                            case ResolutionFindDateFields.rfdtAllWithUserDates: dates = new[] { r["Created"], r["Submitted"], r["Updated"], r["Adopted"], meetingDate, r["UserDate1"], r["UserDate2"] }; break;
+                            default: dates = new[] { r["Created"], r["Submitted"], r["Updated"], r["Adopted"], meetingDate }; break;
+                        }
+                        if (!AnyDateIn(r, DateFrom, DateTo, dates)) return false;
+                    }
+                    return true;
+                });
+                if (Limit > 0) rows = rows.Take(Limit);
+                CopyResolutionHeaders(result, rows);
+            }
+            result.AcceptChanges();
+            return result;
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod(Ns + "/LegalNoticeFind", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 LegalNoticeFind(string Text, string Status, DateTime DateFrom, DateTime DateTo, string Meetings, int Limit, string Types)
+        {
+            Caller s = Begin();
+            var result = Store.NewSet();
+            lock (s.Store.Lock)
+            {
+                DB_1_0 db = s.Store.Db;
+                string sText = (Text ?? "").Trim();
+                HashSet<string> statuses = Csv(Status), meetings = Csv(Meetings), types = Csv(Types);
+                IEnumerable<DataRow> rows = Live(db.LegalNotice).Where(r =>
+                    (sText.Length == 0 || Contains(r, sText, "ShortTitle", "Description")) &&
+                    InList(statuses, r, "LegalNoticeStatusID", "LegalNoticeStatus", "LegalNoticeStatusName") &&
+                    InList(types, r, "LegalNoticeTypeID", "LegalNoticeType", "LegalNoticeTypeName") &&
+                    ((DateFrom == DateTime.MinValue && DateTo == DateTime.MinValue) || InRange(r["Publish"], DateFrom, DateTo)) &&
+                    (meetings.Count == 0 || (r["OriginResolutionID"] != DBNull.Value && db.Resolution.Rows.Find(r["OriginResolutionID"]) is DataRow res && IdIn(meetings, res["MeetingID"]))));
+                if (Limit > 0) rows = rows.Take(Limit);
+                Store.CopyRows(result, rows);
+                foreach (DataRow r in result.LegalNotice.Rows) r["FileData"] = DBNull.Value;
+            }
+            result.AcceptChanges();
+            return result;
+        }
+
+        /// <summary>Tasks by text, due date range, status, assigned and creating users (IDs or names) and department of the assignees.</summary>
+        [WebMethod]
+        [SoapDocumentMethod(Ns + "/TaskFind", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 TaskFind(string SearchText, DateTime DateFrom, DateTime DateTo, string TaskStatus, string AssignedUser, string CreatedUser, int UserDepartmentID)
+        {
+            Caller s = Begin();
+            var result = Store.NewSet();
+            lock (s.Store.Lock)
+            {
+                DB_1_0 db = s.Store.Db;
+                string sText = (SearchText ?? "").Trim();
+                HashSet<string> statuses = Csv(TaskStatus), assigned = Csv(AssignedUser), created = Csv(CreatedUser);
+                var deptUsers = new HashSet<int>(Live(db.UserDepartment).Where(u => UserDepartmentID != 0 && ToInt(u["DepartmentID"]) == UserDepartmentID).Select(u => ToInt(u["UserID"])));
+                var rows = Live(db.Task).Where(r =>
+                {
+                    int id = ToInt(r["TaskID"]);
+                    var assignees = Live(db.TaskAssignment).Where(a => ToInt(a["TaskID"]) == id).ToList();
+                    return (sText.Length == 0 || Contains(r, sText, "Subject", "Summary")) &&
+                        ((DateFrom == DateTime.MinValue && DateTo == DateTime.MinValue) || InRange(r["DueDate"], DateFrom, DateTo)) &&
+                        InList(statuses, r, "TaskStatusID", "TaskStatus", "TaskStatusName") &&
+                        (assigned.Count == 0 || assignees.Any(a => InList(assigned, a, "UserID", "UserAccount", "UserName"))) &&
+                        (created.Count == 0 || InList(created, r, "CreatedUserID", "UserAccount", "UserName")) &&
+                        (UserDepartmentID == 0 || assignees.Any(a => deptUsers.Contains(ToInt(a["UserID"]))));
+                }).ToList();
+                Store.CopyRows(result, rows);
+                Store.CopyRows(result, rows.SelectMany(r => Live(db.TaskAssignment).Where(a => ToInt(a["TaskID"]) == ToInt(r["TaskID"]))));
+                foreach (DataRow r in result.Task.Rows) r["FileData"] = DBNull.Value;
+            }
+            result.AcceptChanges();
+            return result;
+        }
+    }
+}
