@@ -176,8 +176,9 @@ Public Class RunUpdateTests
         StartProgram()
         StartRunUpdate(msProgramPath)
 
-        StringAssert.Contains("Successfully closed", WaitForLog("Program exited"))
-        Assert.IsTrue(moProgram.HasExited, "the program to update is still running")
+        ' Mono may end the process inside CloseMainWindow, so the log says either way of closing it.
+        StringAssert.Contains("Attempting to close", WaitForLog("Program exited"))
+        Assert.IsTrue(moProgram.WaitForExit(5000), "the program to update is still running")
     End Sub
 
     <Test>
