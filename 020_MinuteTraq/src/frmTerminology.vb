@@ -10,7 +10,6 @@ Imports MinuteTraq.MTCUtil
 Public Class frmTerminology
 
     Private mfQuietClose As Boolean
-    Private mfLoading As Boolean
 
     Public Sub New()
         MyBase.New()
@@ -24,12 +23,6 @@ Public Class frmTerminology
 
     Protected Overrides Sub OnLoad(ByVal e As System.EventArgs)
         MyBase.OnLoad(e)
-        mfLoading = True
-        Try
-            LoadLists()
-        Finally
-            mfLoading = False
-        End Try
         ShowList()
 
         ' Only clerks or managers may edit; everyone else gets the read-only view.
@@ -72,12 +65,6 @@ Public Class frmTerminology
 #Region "Fetch"
 
     ''' <summary>
-    ''' Fills the grid's drop-down lists from the data cache.
-    ''' </summary>
-    Private Sub LoadLists()
-    End Sub
-
-    ''' <summary>
     ''' Copies the cached rows into the grid's data set.
     ''' </summary>
     Private Sub ShowList()
@@ -97,7 +84,7 @@ Public Class frmTerminology
 #Region "Save"
 
     ''' <summary>
-    ''' The first broken rule among the rows shown, or Nothing when all are valid.
+    ''' The first broken rule among the rows, or Nothing when all are valid.
     ''' </summary>
     Private Function RowsError() As String
         For Each oRow As TerminologyRow In dsMain.Terminology.Select(Nothing, Nothing, DataViewRowState.CurrentRows)

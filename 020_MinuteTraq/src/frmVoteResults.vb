@@ -207,7 +207,7 @@ Public Class frmVoteResults
 #Region "Save"
 
     ''' <summary>
-    ''' The first broken rule among the rows shown, or Nothing when all are valid.
+    ''' The first broken rule among the rows, or Nothing when all are valid.
     ''' </summary>
     Private Function RowsError() As String
         For Each oRow As VoteResultRow In dsMain.VoteResult.Select(Nothing, Nothing, DataViewRowState.CurrentRows)

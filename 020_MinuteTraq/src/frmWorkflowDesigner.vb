@@ -179,7 +179,7 @@ Public Class frmWorkflowDesigner
 #Region "Save"
 
     ''' <summary>
-    ''' The first broken rule among the rows shown, or Nothing when all are valid.
+    ''' The first broken rule among the rows, or Nothing when all are valid.
     ''' </summary>
     Private Function RowsError() As String
         For Each oRow As CategoryWorkItemRow In dsMain.CategoryWorkItem.Select(Nothing, Nothing, DataViewRowState.CurrentRows)
