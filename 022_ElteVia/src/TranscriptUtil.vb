@@ -1,5 +1,4 @@
 Imports ElteVia.Models.Interfaces.MeetingInterfaces
-Imports MinuteTraqMisc.IHasTimestamp
 Imports ElteVia.PresentationModels.TranscriptModels
 Imports M2Common
 Imports ElteVia.Models.Interfaces.UserAccountInterfaces

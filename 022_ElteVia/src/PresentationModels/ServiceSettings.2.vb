@@ -1,5 +1,5 @@
 Namespace PresentationModels
-Public Class ServiceSettings
+Partial Public Class ServiceSettings
 
     ''' <summary>
     ''' There is no initializer, so Settings stays Nothing until a caller assigns a dictionary.

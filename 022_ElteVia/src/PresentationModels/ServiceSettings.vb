@@ -10,7 +10,7 @@ Namespace PresentationModels
     ''' <summary>
     ''' Viewable information about the Service
     ''' </summary>
-    Public Class ServiceSettings
+    Partial Public Class ServiceSettings
 
         Public Property DefaultMediaTraqAudioDevices As String()
         Public Property DefaultMediaTraqVideoDevices As String()

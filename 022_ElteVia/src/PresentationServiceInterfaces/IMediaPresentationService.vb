@@ -98,9 +98,9 @@ Public Interface IMediaPresentationService
     ''' UpdateStatus, AddUpdateMediaFile and UpdateMediaStatus share one signature, so only the name
     ''' decides which one runs.
     ''' </summary>
-    Function UpdateStatus(id As Integer, status As MediaStatus) As OperationResult
-    Function AddUpdateMediaFile(id As Integer, status As MediaStatus) As OperationResult
-    Function UpdateMediaStatus(id As Integer, status As MediaStatus) As OperationResult
+    Function UpdateStatus(id As Integer, status As MinuteTraqMisc.Enums.MediaStatus) As OperationResult
+    Function AddUpdateMediaFile(id As Integer, status As MinuteTraqMisc.Enums.MediaStatus) As OperationResult
+    Function UpdateMediaStatus(id As Integer, status As MinuteTraqMisc.Enums.MediaStatus) As OperationResult
     Function Delete(id As Integer) As OperationResult
     Function PostTranscript(id As Integer, Transcript As MediaTranscriptUploadView) As OperationResult
     Function StartTranscoding(id As Integer, request As MediaTranscodeRequestView) As MediaTranscodeResponseView

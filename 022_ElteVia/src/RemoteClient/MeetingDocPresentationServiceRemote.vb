@@ -30,7 +30,7 @@ Namespace RemoteClient
             Return [Get](Of MeetingDocGeneralModel)(id.ToString, Nothing)
         End Function
 
-        Public Function GetNewMeetingDoc(Clone As Lookup, Template As Lookup, DocType As Lookup) As MeetingDocGeneralModel _
+        Public Function GetNewMeetingDoc(Clone As MinuteTraqMisc.LookupModels.Lookup, Template As MinuteTraqMisc.LookupModels.Lookup, DocType As MinuteTraqMisc.LookupModels.Lookup) As MeetingDocGeneralModel _
             Implements IMeetingDocPresentationService.GetNewMeetingDoc
             ' Each supplied lookup adds "&name=value", and the leading "&" is trimmed afterwards.
             ' For example, Clone 7 and Template 3 give "new?Clone=7&Template=3". If all three are
@@ -54,7 +54,7 @@ Namespace RemoteClient
             Return Post(Of MeetingDocFilter, List(Of Models.PresentationModels.MeetingDocModels.MeetingDocStatusView))("List", Filter)
         End Function
 
-        Public Function ReformatNumbers(MeetingDocType As Lookup, PreviewOnly As Boolean) As IEnumerable(Of MeetingDocHeader) Implements IMeetingDocPresentationService.ReformatNumbers
+        Public Function ReformatNumbers(MeetingDocType As MinuteTraqMisc.LookupModels.Lookup, PreviewOnly As Boolean) As IEnumerable(Of MeetingDocHeader) Implements IMeetingDocPresentationService.ReformatNumbers
             ' MeetingDocType must not be Nothing. Both arguments travel in the query, and the body
             ' is always False.
             Return Post(Of Boolean, List(Of MeetingDocHeader))("ReformatNumbers?DocType=" & MeetingDocType.IDorName & "&PreviewOnly=" & PreviewOnly.ToString, False)

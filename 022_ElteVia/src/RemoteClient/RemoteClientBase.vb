@@ -745,7 +745,7 @@ Public Class RemoteClientBase
         Return Image.FromStream(New MemoryStream(imageBytes))
     End Function
 
-    Protected Function DownloadAndCacheFile(action As String, id As Long, fileType As DataFileType) As DownloadStreamDataModel
+    Protected Function DownloadAndCacheFile(action As String, id As Long, fileType As M2Common.DataFileType) As DownloadStreamDataModel
 
         ' LocalFileHelper is a protected field that subclasses must set before any download.
         If LocalFileHelper Is Nothing Then

@@ -21,7 +21,7 @@ Namespace PresentationModels.MediaModels
 		Public Property Updated As DateTime
 		Public Property FileFormat As String
 		Public Property FileUpdated As DateTime
-		Public Property Status As MediaStatus
+		Public Property Status As MinuteTraqMisc.Enums.MediaStatus
 		Public Property URLInfo As New MediaURLInfo
 		Public Property Encoder As Lookup
 		Public Property Meeting As MeetingSummary
@@ -238,19 +238,19 @@ Namespace PresentationModels.MediaModels
 	''' </summary>
 	Public Class MediaPositionEstimate
 		Private miPositionEstimate As Decimal?
-		Private miClosestTranscriptTypeID As TranscriptLineType
+		Private miClosestTranscriptTypeID As M2Common.TranscriptLineType
 		Public ReadOnly Property PositionEstimate As Decimal?
 			Get
 				Return miPositionEstimate
 			End Get
 		End Property
-		Public ReadOnly Property ClosestTranscriptLineType As TranscriptLineType
+		Public ReadOnly Property ClosestTranscriptLineType As M2Common.TranscriptLineType
 			Get
 				Return miClosestTranscriptTypeID
 			End Get
 		End Property
 
-        Public Sub New(iEstimate As Decimal?, iType As TranscriptLineType)
+        Public Sub New(iEstimate As Decimal?, iType As M2Common.TranscriptLineType)
             miPositionEstimate = iEstimate
             miClosestTranscriptTypeID = iType
         End Sub

@@ -1,6 +1,6 @@
 Namespace PresentationModels.OtherDocumentsModels
 ''' <summary>
-''' Implemented by OtherDocumentCustomFieldEditModel, which is also the type of the Field property.
+''' Implemented by OtherDocumentCustomField(Of T); its Field property is an OtherDocumentCustomFieldEditModel.
 ''' </summary>
 Public Interface IOtherDocumentCustomField
 
@@ -17,7 +17,6 @@ Public Interface IOtherDocumentCustomField
 End Interface
 
 Partial Public Class OtherDocumentCustomFieldEditModel
-    Implements IOtherDocumentCustomField
 
 End Class
 End Namespace

@@ -18,15 +18,15 @@ Public Class SpeakerSignupItemOutlineView
     Public Property AutofillMinutes As Boolean?
     Public Property AgendaSort As Short?
     Public Property MinutesSort As Short?
-    Public Property StartTime As Date? Implements IHasTimestamp.AsOf
-    Public Property Duration As Nullable(Of Integer)
-    Public Property MediaPosition As Decimal?
+    Public Property StartTime As Date? Implements IHasTimestamp.StartTime
+    Public Property Duration As Nullable(Of Integer) Implements IHasTimestamp.Duration
+    Public Property MediaPosition As Decimal? Implements IHasTimestamp.MediaPosition
     Public Property ClerkAgendaCommentsFile As FileToken
     Public Property ClerkMinutesCommentsFile As FileToken
     ''' <summary>
     ''' Checkout-option tables share the agenda or minutes value, and any other table gives Nothing.
     ''' </summary>
-    Public Function GetSortOrder(ByVal tableType As M2Table) As Short?
+    Public Function GetSortOrder(ByVal tableType As M2Common.M2Table) As Short?
         Select Case tableType
             Case M2Table.agenda
                 Return AgendaSort
@@ -40,7 +40,7 @@ Public Class SpeakerSignupItemOutlineView
                 Return Nothing
         End Select
     End Function
-    Public Function GetAutoFillAgendaOrMinutes(ByVal tableType As M2Table) As Boolean?
+    Public Function GetAutoFillAgendaOrMinutes(ByVal tableType As M2Common.M2Table) As Boolean?
         Select Case tableType
             Case M2Table.agenda
                 Return AutofillAgenda
@@ -56,7 +56,7 @@ Public Class SpeakerSignupItemOutlineView
     ''' <summary>
     ''' Tables other than these four are ignored without error.
     ''' </summary>
-    Public Sub SetAutoFillAgendaOrMinutes(ByVal tableType As M2Table, value As Boolean?)
+    Public Sub SetAutoFillAgendaOrMinutes(ByVal tableType As M2Common.M2Table, value As Boolean?)
         Select Case tableType
             Case M2Table.agenda
                 AutofillAgenda = value

@@ -39,7 +39,7 @@ Public Class TranscriptView
         Return oPos.PositionEstimate
     End Function
 
-    Public Function GetMediaPositionFromTimeEx(dTime As Date, fUseOriginalTime As Boolean) As MediaPositionEstimate
+    Public Function GetMediaPositionFromTimeEx(dTime As Date, fUseOriginalTime As Boolean) As PresentationModels.MediaModels.MediaPositionEstimate
         ' This is Nothing only when no line has a position in the chosen track.
         Dim oPoint As TranscriptLineView = GetPreviousSyncedPoint(dTime, fUseOriginalTime)
         If oPoint Is Nothing Then Return Nothing
@@ -105,7 +105,7 @@ Public Class TranscriptView
 End Class
 
 Public Class TranscriptLineView
-    Public Property LineType As TranscriptLineType
+    Public Property LineType As M2Common.TranscriptLineType
     Public Property RealTime As Date
     Public Property MediaPosition As Decimal?
     Public Property OriginalMediaPosition As Decimal?

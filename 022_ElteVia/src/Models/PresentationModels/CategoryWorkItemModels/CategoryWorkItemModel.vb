@@ -22,7 +22,7 @@ Namespace Models.PresentationModels.CategoryWorkItemModels
         Public Property StageNum As Byte
         Public Property Description As String
         Public Property Instructions As String
-        Public Property WorkItemType As WorkItemType
+        Public Property WorkItemType As M2Common.WorkItemType
         Public Property Filter As New TypedLookup
         Public Property WasDeleted As Boolean
 

@@ -10,7 +10,7 @@ Public Class MeetingDetailModel
     Public Property [Date] As Date
     Public Property Type As Lookup
     Public Property Location As MeetingLocationShortModel
-    Public Property Status As MeetingStatus
+    Public Property Status As M2Common.MeetingStatus
 
     Public Function GetDescription() As String
         ' Gives the formatted date, then department name, then type name, joined by " - ". It
@@ -29,7 +29,7 @@ Public Class MeetingDetailModelWithMeetingType
     Public Property [Date] As Date
     Public Property Type As Lookup
     Public Property Location As MeetingLocationShortModel
-    Public Property Status As MeetingStatus
+    Public Property Status As M2Common.MeetingStatus
 
     Public Function GetDescription() As String
         Return Util.ToStandardDateFormat([Date]) & " - " & CType(Department, Lookup).Name & " - " & Type.Name

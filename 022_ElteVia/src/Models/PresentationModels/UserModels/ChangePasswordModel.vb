@@ -10,7 +10,7 @@ Namespace Models.PresentationModels.UserModels
         <MinPasswordLength()>
         <StringLength(20, ErrorMessageResourceName:=NameOf(ValidationMessages.Must_Be_Less_Than), ErrorMessageResourceType:=GetType(ValidationMessages))>
         <NotEqualOldPassword()>
-        <NotEqualCurrentPassword()>
+        <NotEqualCurrentPasswordAttribute.NotEqualCurrentPassword()>
         <PasswordStrength()>
         Public Property Password As String
     End Class

@@ -17,7 +17,7 @@ Public Class UserDetail
     ''' Writes Type as the enum member name instead of its number.
     ''' </summary>
     <JsonConverter(GetType(Newtonsoft.Json.Converters.StringEnumConverter))>
-    Public Property Type As UserType
+    Public Property Type As M2Common.UserType
     Public Property Name As String
     Public Property UserLogin As String
     Public Property ContactInfo As ContactInfo
@@ -43,7 +43,7 @@ Public Class UserDetail
     End Property
 
     <JsonIgnore>
-    Private ReadOnly Property IDataRow_TableType As M2Table Implements IDataRow.TableType
+    Private ReadOnly Property IDataRow_TableType As M2Common.M2Table Implements IDataRow.TableType
         Get
             ' Every instance reports the User table, whatever its ID.
             Return M2Table.User

@@ -8,7 +8,7 @@ Imports Newtonsoft.Json
 Namespace Models.PresentationModels.WorkflowModels
     Public Class ResolutionWorkflowModel
         Public Property ID As Long
-        Public Property Status As ResolutionStatus
+        Public Property Status As M2Common.ResolutionStatus
         Public Property WorkItems As List(Of ResolutionWorkStep)
         Public Property WorkflowDesignerItems As List(Of WorkflowDesignerItem)
 
@@ -44,13 +44,13 @@ Namespace Models.PresentationModels.WorkflowModels
         Public Property ID As Long Implements MinuteTraqMisc.IWithIDLong.ID
 
         Public StageNum As Byte
-        Public WorkItemType As WorkItemType
+        Public WorkItemType As M2Common.WorkItemType
         Public IntendedApprover As TypedLookup
         Public Attachment As Lookup
         Public Meeting As Lookup
         Public WorkflowDesignerItem As WorkflowDesignerItem
         Public Resolution As ResolutionWorkflowModel
-        Public Status As ResolutionApprovalStatus
+        Public Status As M2Common.ResolutionApprovalStatus
         Public StatusUpdated As DateTime
         Public Description As String
         Public Instructions As String
@@ -133,7 +133,7 @@ Namespace Models.PresentationModels.WorkflowModels
             End Set
         End Property
 
-        Public WorkItemType As WorkItemType
+        Public WorkItemType As M2Common.WorkItemType
         Public SpecialDestination As WorkItemSpecialDestination
         Public StageNum As Byte
         Public AlwaysPushToEnd As Boolean

@@ -23,9 +23,9 @@ Public Interface IUserAccountPresentationService
     ''' Of the three Save overloads, this is the only one that takes a UserDetail and returns a
     ''' RecordUpdateResult. The edit-model overloads return an Integer.
     ''' </summary>
-    Function Save(User As UserDetail) As RecordUpdateResult(Of [UserDetail])
+    Function Save(User As Models.PresentationModels.UserModels.UserDetail) As RecordUpdateResult(Of Models.PresentationModels.UserModels.UserDetail)
 
-    Function GetById(UserId As Long) As UserDetail
+    Function GetById(UserId As Long) As Models.PresentationModels.UserModels.UserDetail
 
     Function GetUserAccountModel(UserID As Integer) As UserAccountEditModel
 
@@ -36,7 +36,7 @@ Public Interface IUserAccountPresentationService
     ''' logger.
     ''' </summary>
     Function Save(Model As UserAccountEditModel,
-                  FileTransactionLogger As IFileTransactionLogger) As Integer
+                  FileTransactionLogger As M2Common.IFileTransactionLogger) As Integer
 
     Sub UpdatePassword(Model As ChangePasswordModel)
 
