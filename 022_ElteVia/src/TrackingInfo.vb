@@ -1,5 +1,7 @@
 Imports System.ComponentModel.DataAnnotations
 
+Namespace ValidationAttributes.Application
+
 ''' <summary>
 ''' Declares only a constructor; name lacks the Attribute suffix, so apply it as TrackingInfo.
 ''' </summary>
@@ -9,3 +11,4 @@ Public Class TrackingInfo : Inherits ValidationAttribute
         MyBase.New()
     End Sub
 End Class
+End Namespace

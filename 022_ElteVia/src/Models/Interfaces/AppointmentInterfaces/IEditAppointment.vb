@@ -9,6 +9,8 @@ Public Interface IEditAppointment
     Inherits IUserLookup
 
     Property AppointmentID As Integer
+    Property Position As Lookup
+    Property Board As Lookup
     ReadOnly Property StartDate As Date
     ''' <summary>
     ''' EndDate may be Nothing, unlike StartDate.

@@ -34,26 +34,26 @@ Namespace Models.PresentationModels.ApplicationModels
         ''' StringLength's maximum is inclusive, so 50 characters pass and 51 fail.
         ''' </summary>
         <StringLength(50, ErrorMessageResourceName:="Must_Be_Less_Than", ErrorMessageResourceType:=GetType(My.Resources.ValidationMessages))>
-        Public Property Address1() As [String] Implements IWithAddress.Address1
+        Public Property Address1() As [String]
 
         <StringLength(50, ErrorMessageResourceName:="Must_Be_Less_Than", ErrorMessageResourceType:=GetType(My.Resources.ValidationMessages))>
-        Public Property Address2() As [String] Implements IWithAddress.Address2
+        Public Property Address2() As [String]
 
         <StringLength(50, ErrorMessageResourceName:="Must_Be_Less_Than", ErrorMessageResourceType:=GetType(My.Resources.ValidationMessages))>
-        Public Property City() As [String] Implements IWithAddress.City
+        Public Property City() As [String]
 
         ''' <summary>
         ''' At most 2 characters.
         ''' </summary>
         <StringLength(2, ErrorMessageResourceName:="Must_Be_Less_Than", ErrorMessageResourceType:=GetType(My.Resources.ValidationMessages))>
-        Public Property State() As [String] Implements IWithAddress.State
+        Public Property State() As [String]
 
         ''' <summary>
         ''' At most 10 characters, so "12345-6789" (10 characters) passes. Maps to
         ''' IWithAddress.Postal.
         ''' </summary>
         <StringLength(10, ErrorMessageResourceName:="Must_Be_Less_Than", ErrorMessageResourceType:=GetType(My.Resources.ValidationMessages))>
-        Public Property ZIP() As [String] Implements IWithAddress.Postal
+        Public Property ZIP() As [String]
 
 
         <StringLength(50, ErrorMessageResourceName:="Must_Be_Less_Than", ErrorMessageResourceType:=GetType(My.Resources.ValidationMessages))>
@@ -117,7 +117,7 @@ Namespace Models.PresentationModels.ApplicationModels
         ''' Unique string for Letter-Number Application ID
         ''' </summary>
         <JsonIgnore>
-        Public ReadOnly Property ID As String Implements IWithIDInt.ID
+        Public ReadOnly Property ID As String
             Get
                 ' For example, Prefix "A" and ApplicationID 42 give "A42". String.Concat treats a
                 ' Nothing Prefix as empty, giving "42". This property is JsonIgnore, so it is

@@ -14,7 +14,7 @@ Namespace Models.PresentationModels.ApplicationModels
     ''' </summary>
     Public Class ApplicationDetailModel
         Implements IApplicationPositionIntentsModel
-        Public Property ApplicationID As Integer
+        Public Property ApplicationID As Integer Implements IApplicationPositionIntentsModel.ApplicationID
         Public Property IsDraft As Boolean
         Public ReadOnly Property ApplicationPageMessage As String
             Get

@@ -26,7 +26,7 @@ Public Class AppointmentEditModel
     <NewOrTakenAppointment>
     Public Property AppointmentID As Integer Implements AppointmentInterfaces.IEditAppointment.AppointmentID
 
-    Public Property User As Lookup
+    Public Property User As Lookup Implements AppointmentInterfaces.IEditAppointment.User
 
     Private mPositionLookup As Lookup
 
@@ -77,8 +77,8 @@ Public Class AppointmentEditModel
         End Set
     End Property
 
-    Public Property PositionID As Integer Implements AppointmentInterfaces.IEditAppointment.PositionID
-    Public Property BoardID As Integer Implements AppointmentInterfaces.IEditAppointment.BoardID
+    Public Property PositionID As Integer
+    Public Property BoardID As Integer
 
     Public ReadOnly Property Status As String
         Get
@@ -92,7 +92,7 @@ Public Class AppointmentEditModel
         End Get
     End Property
 
-    Public ReadOnly Property Prefix As String Implements AppointmentInterfaces.IEditAppointment.Prefix
+    Public ReadOnly Property Prefix As String
         Get
             Return mPrefix
         End Get
@@ -188,7 +188,7 @@ Public Class AppointmentEditModel
     <Newtonsoft.Json.JsonConverter(GetType(DescriptionEnumConverter))>
     Public Property AppointedBy As Enums.AppointmentTypes? Implements DepartmentInterfaces.IAppointedBy.AppointedBy
 
-    <UserType(Enums.UserType.Administrator)>
+    <UserType(PortalUserType.Administrator)>
     Public Property AppointedByUser As Lookup Implements DepartmentInterfaces.IAppointedBy.AppointedByUser
 
     <DepartmentLookupExists(ErrorMessageResourceType:=GetType(My.Resources.ValidationMessages), ErrorMessageResourceName:="Does_Not_Exists")>

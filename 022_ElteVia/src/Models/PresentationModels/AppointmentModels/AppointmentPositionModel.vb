@@ -20,16 +20,16 @@ Namespace Models.PresentationModels.AppointmentModels
         Public Property Application() As Lookup Implements IApplicationLookup.Application
 #End Region
 
-        <UserType(UserType.Member, UserType.Citizen)>
+        <UserType(PortalUserType.Member, PortalUserType.Citizen)>
         <WebUserToNormal>
         Public Property User() As Lookup Implements IEditAppointment.User
 
         <NewOrTakenAppointment()>
         Public Property AppointmentID() As Integer Implements IEditAppointment.AppointmentID
 
-        Public Property Position() As Lookup
+        Public Property Position() As Lookup Implements IEditAppointment.Position
 
-        Public Property Board() As Lookup
+        Public Property Board() As Lookup Implements IEditAppointment.Board
 
         ''' <summary>
         ''' Dates before 1 Jan 1753 fail validation. The same floor applies to EndDate.

@@ -25,7 +25,7 @@ Namespace Models.PresentationModels.UserModels
 
 #Region "Public Properties"
 
-        Public Property UserAccountID As Integer
+        Public Property UserAccountID As Integer Implements Interfaces.UserAccountInterfaces.IUserNameLookup.UserID
 
         ''' <summary>
         ''' IsBoardMember, CurrentUserCanEditGeneralDetails, UserType and DelegatedTo have no public
@@ -102,28 +102,28 @@ Namespace Models.PresentationModels.UserModels
         ''' </summary>
         <StringLength(50, ErrorMessageResourceType:=GetType(My.Resources.ValidationMessages),
                       ErrorMessageResourceName:=NameOf(My.Resources.ValidationMessages.Must_Be_Less_Than))>
-        Public Property Salutation As String
+        Public Property Salutation As String Implements Interfaces.UserAccountInterfaces.IUserNameLookup.Salutation
 
         <Required()>
         <StringLength(50, ErrorMessageResourceType:=GetType(My.Resources.ValidationMessages),
                       ErrorMessageResourceName:=NameOf(My.Resources.ValidationMessages.Must_Be_Less_Than))>
         <NotContainsSimbols("^:;")>
-        Public Property FirstName As String
+        Public Property FirstName As String Implements Interfaces.UserAccountInterfaces.IUserNameLookup.FirstName
 
         <StringLength(50, ErrorMessageResourceType:=GetType(My.Resources.ValidationMessages),
                       ErrorMessageResourceName:=NameOf(My.Resources.ValidationMessages.Must_Be_Less_Than))>
         <NotContainsSimbols("^:;")>
-        Public Property MiddleName As String
+        Public Property MiddleName As String Implements Interfaces.UserAccountInterfaces.IUserNameLookup.MiddleName
 
         <Required()>
         <StringLength(50, ErrorMessageResourceType:=GetType(My.Resources.ValidationMessages),
                       ErrorMessageResourceName:=NameOf(My.Resources.ValidationMessages.Must_Be_Less_Than))>
         <NotContainsSimbols("^:;")>
-        Public Property LastName As String
+        Public Property LastName As String Implements Interfaces.UserAccountInterfaces.IUserNameLookup.LastName
 
         <StringLength(50, ErrorMessageResourceType:=GetType(My.Resources.ValidationMessages),
                       ErrorMessageResourceName:=NameOf(My.Resources.ValidationMessages.Must_Be_Less_Than))>
-        Public Property Title As String
+        Public Property Title As String Implements Interfaces.UserAccountInterfaces.IUserNameLookup.Title
 
         ''' <summary>
         ''' Both email fields allow up to 100 characters, and StringLength lets an empty value

@@ -28,7 +28,7 @@ Namespace Models.PresentationModels.WorkflowModels
         ''' <summary>
         ''' The three user types are combined with Or into one flags value passed to UserType.
         ''' </summary>
-        <UserType(UserType.MOM_Apartment Or UserType.MOM_Condo Or UserType.Management_Committee_Member)>
+        <UserType(PortalUserType.MOM_Apartment Or PortalUserType.MOM_Condo Or PortalUserType.Management_Committee_Member)>
         Public Property ReviewerUser As Lookup
         <DepartmentLookupExists(ErrorMessageResourceType:=GetType(My.Resources.ValidationMessages), ErrorMessageResourceName:="Does_Not_Exists")>
         Public Property ReviewerDepartment As Lookup

@@ -28,7 +28,7 @@ Namespace Models.PresentationModels.DepartmentModels.ApiModels
         ''' <summary>
         ''' Validated by UserType against the Attendee and Guest user types.
         ''' </summary>
-        <UserType(UserType.Attendee, UserType.Guest)>
+        <UserType(PortalUserType.Attendee, PortalUserType.Guest)>
         Public Property User As Lookup Implements IUserLookup.User
             Get
                 Return _Member

@@ -82,10 +82,10 @@ Namespace Models.PresentationModels.DepartmentModels.ApiModels
         <StringLength(7000, ErrorMessageResourceName:="Must_Be_Less_Than", ErrorMessageResourceType:=GetType(ValidationMessages))>
         Public Property AffectingLegislation As String
 
-        <UserType(UserType.Clerk)>
+        <UserType(PortalUserType.Clerk)>
         Public Property ChairpersonUser As Lookup
 
-        <UserType(UserType.Clerk)>
+        <UserType(PortalUserType.Clerk)>
         <RequiredForMeetingGroup>
         Public Property OrganizerUser As Lookup
 
@@ -107,7 +107,7 @@ Namespace Models.PresentationModels.DepartmentModels.ApiModels
         <JsonConverter(GetType(DescriptionEnumConverter))>
         Public Property AppointedBy As AppointmentTypes? Implements IAppointedBy.AppointedBy
 
-        <UserType(UserType.Clerk)>
+        <UserType(PortalUserType.Clerk)>
         Public Property AppointedByUser As Lookup Implements IAppointedBy.AppointedByUser
         <DepartmentLookupExists(ErrorMessageResourceType:=GetType(ValidationMessages), ErrorMessageResourceName:="Does_Not_Exists")>
         Public Property AppointedByDepartment As Lookup Implements IAppointedBy.AppointedByDepartment

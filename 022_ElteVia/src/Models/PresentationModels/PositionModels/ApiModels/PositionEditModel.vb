@@ -59,7 +59,7 @@ Namespace Models.PresentationModels.PositionModels.ApiModels
         <AppointedByCorrect()>
         <AppointedBySpecifiedSettingOne()>
         <JsonConverter(GetType(DescriptionEnumConverter))> Public Property AppointedBy As AppointmentTypes? Implements IAppointedBy.AppointedBy
-        <UserType(UserType.Member)>
+        <UserType(PortalUserType.Member)>
         Public Property AppointedByUser As Lookup Implements IAppointedBy.AppointedByUser
         <DepartmentLookupExists(ErrorMessageResourceType:=GetType(My.Resources.ValidationMessages), ErrorMessageResourceName:="Does_Not_Exists")>
         Public Property AppointedByDepartment As Lookup Implements IAppointedBy.AppointedByDepartment
