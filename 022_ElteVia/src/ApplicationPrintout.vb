@@ -94,7 +94,7 @@ Public Class PrintableApplication
     ''' <param name="TemplateID"></param>
     Sub New(TemplateID As Integer, IncludeAttachments As Boolean, downloadAttachments As IEnumerable(Of MinuteTraqMisc.DownloadFileDataModel))
         ' The base document is always a Word template with the given ID.
-        Me.BaseDocument = New MinuteTraqMisc.LookupModels.DataFileLookup With {.ID = TemplateID, .DataFileType = DataFileType.WordTemplate}
+        Me.BaseDocument = New MinuteTraqMisc.LookupModels.DataFileLookup With {.ID = TemplateID, .DataFileType = MinuteTraqMisc.Enums.DataFileType.Template}
         ' ToArray copies the sequence once at construction. Passing Nothing throws
         ' ArgumentNullException.
         Me.mDownloadAttachments = downloadAttachments.ToArray()

@@ -26,13 +26,13 @@ Public Class PrintableUser
 
 		Select Case phone.Name
 
-			Case Contacts.BusinessPhone
+			Case Contacts.Business
 				BusinessPhone = phone.Value
 
-			Case Contacts.CellPhone
+			Case Contacts.Cell
 				CellPhone = phone.Value
 
-			Case Contacts.HomePhone
+			Case Contacts.Home
 				HomePhone = phone.Value
 		End Select
 	End Sub

@@ -155,9 +155,9 @@ Namespace PresentationModels
                 Select Case Me.ClientType
                     Case ClientType.iPadApp
                         Return "iPadAppUpdate"
-                    Case ClientType.MobileEncoderGen1
+                    Case ClientType.MediaTraqG1
                         Return "EncoderUpdate"
-                    Case ClientType.MobileEncoderGen2
+                    Case ClientType.MediaTraqG2
                         Return "EncoderUpdateG2"
                     Case Else
                         Return Me.ClientType.ToString & "Update"

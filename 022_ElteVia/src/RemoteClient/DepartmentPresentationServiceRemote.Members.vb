@@ -93,7 +93,9 @@ Namespace RemoteClient
         End Sub
 
         Public Function ApplyActionToDepartments(Model As PerformDepartmentActionModel) As BulkOperationResult Implements IDepartmentPresentationService.ApplyActionToDepartments
-            Return Post(Of PerformDepartmentActionModel, BulkOperationResult)("BulkAction", Model)
+            ' The reply lists the departments the action failed on: {"FailedIDs": [3]}.
+            Dim oReply = Post(Of PerformDepartmentActionModel, BulkActionReply)("BulkAction", Model)
+            Return New BulkOperationResult(If(oReply.FailedIDs, New List(Of Integer)))
         End Function
 
         Public Function GetPublicDepartmentsList() As ICollection(Of DepartmentPublicShortModel) Implements IDepartmentPresentationService.GetPublicDepartmentsList
@@ -107,6 +109,10 @@ Namespace RemoteClient
         Public Function GetMembers(ID As Integer) As ICollection(Of MemberDetails) Implements IDepartmentPresentationService.GetMembers
             Return [Get](Of List(Of MemberDetails))(ID & "/Members", Nothing)
         End Function
+
+        Private Class BulkActionReply
+            Public Property FailedIDs As List(Of Integer)
+        End Class
 
     End Class
 End Namespace

@@ -51,7 +51,7 @@ Public Class OtherDocumentsPresentationServiceRemote
         document.File = UploadFileIfNeeded(document.File, document.ID, filePath, "Upload", progressCallback)
         Dim returnVal As OtherDocumentView = CreateOrUpdate(document)
         ' Cached under the ID the server returned, not document.ID.
-        Me.LocalFileHelper.CacheUploadedFile(document.File, returnVal.ID, filePath)
+        LocalFileHelperExtensions.CacheUploadedFile(Me.LocalFileHelper, document.File, returnVal.ID, filePath)
         Return returnVal
     End Function
 

@@ -165,7 +165,7 @@ Public Class RemoteClientBase
     End Sub
 
     Protected Sub DownloadFileIfNeeded(token As FileToken, recordID As Long, fnDownload As Func(Of Long, DownloadStreamDataModel))
-        If Not LocalFileHelper.IsLocalFileUpToDate(token, recordID) Then
+        If Not LocalFileHelperExtensions.IsLocalFileUpToDate(LocalFileHelper, token, recordID) Then
             Dim localPath = LocalFileHelper.GetDataFilePath(token.DataFileType, recordID, token.Format)
             fnDownload(recordID)
             If token.Updated.HasValue Then
@@ -745,7 +745,7 @@ Public Class RemoteClientBase
         Return Image.FromStream(New MemoryStream(imageBytes))
     End Function
 
-    Protected Function DownloadAndCacheFile(action As String, id As Long, fileType As M2Common.DataFileType) As DownloadStreamDataModel
+    Protected Function DownloadAndCacheFile(action As String, id As Long, fileType As MinuteTraqMisc.Enums.DataFileType) As DownloadStreamDataModel
 
         ' LocalFileHelper is a protected field that subclasses must set before any download.
         If LocalFileHelper Is Nothing Then

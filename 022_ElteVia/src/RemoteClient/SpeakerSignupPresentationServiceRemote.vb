@@ -74,12 +74,12 @@ Namespace RemoteClient
     Public Function DownloadClerkAgendaCommentsFile(id As Integer) As MinuteTraqMisc.DownloadStreamDataModel Implements ISpeakerSignupPresentationService.DownloadClerkAgendaCommentsFile
       ' id is used in the path and passed again with the file type. Keep the route and
       ' DataFileType paired, agenda with agenda.
-      Return DownloadAndCacheFile("SpeakerSignupAgendaComments/" & id, id, Enums.DataFileType.ClerkAgendaCommentsFile)
+      Return DownloadAndCacheFile("SpeakerSignupAgendaComments/" & id, id, Enums.DataFileType.SpeakerSignupItemAgendaComments)
     End Function
 
     Public Function DownloadClerkMinutesCommentsFile(id As Integer) As MinuteTraqMisc.DownloadStreamDataModel Implements ISpeakerSignupPresentationService.DownloadClerkMinutesCommentsFile
       ' This is the minutes counterpart. The route and file type must both say minutes.
-      Return DownloadAndCacheFile("SpeakerSignupMinutesComments/" & id, id, Enums.DataFileType.ClerkMinutesCommentsFile)
+      Return DownloadAndCacheFile("SpeakerSignupMinutesComments/" & id, id, Enums.DataFileType.SpeakerSignupItemMinutesComments)
     End Function
   End Class
 

@@ -79,7 +79,7 @@ Namespace RemoteClient
             ' Each date is wrapped in its own DateRange with only StartDate set, just to reuse its
             ' query-string formatting. The query begins with "?", so the final route reads
             ' "SyncHistory?DateFrom=…".
-            query.AppendFormat("?DateFrom={0}&DateTo={1}", (New DateRange With {.StartDate = dateFrom}).ToQueryStringFormat(), (New DateRange With {.StartDate = dateTo}).ToQueryStringFormat())
+            query.AppendFormat("?DateFrom={0}&DateTo={1}", (New MinuteTraqMisc.DateRange With {.StartDate = dateFrom}).ToQueryStringFormat(), (New MinuteTraqMisc.DateRange With {.StartDate = dateTo}).ToQueryStringFormat())
             If startingHistoryID.HasValue Then
                 query.AppendFormat("&StartingHistoryID={0}", startingHistoryID.Value)
             End If

@@ -41,7 +41,7 @@ Public Class Live24x7ChannelSummary
         End Get
     End Property
 
-    Private ReadOnly Property IMediaLite_Status As MinuteTraqMisc.Enums.MediaStatus
+    Private ReadOnly Property IMediaLite_Status As MinuteTraqMisc.Enums.MediaStatus Implements IMediaLite.Status
         Get
             Return MediaStatus.LiveChannel
         End Get

@@ -8,6 +8,7 @@ Public Interface IMediaLite
     ReadOnly Property MeetingOrEvent As TypedLookup
     ReadOnly Property Description As String
     ReadOnly Property Encoder As Lookup
+    ReadOnly Property Status As MinuteTraqMisc.Enums.MediaStatus
 
 End Interface
 

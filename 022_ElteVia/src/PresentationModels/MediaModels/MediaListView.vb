@@ -17,7 +17,7 @@ Public Class MediaListView
     Public Property [Type] As String
     Public Property Description As String
     Public Property LocalVaultStatus As Enums.MediaVaultStatus
-    Public Property Status As Enums.MediaStatus
+    Public Property Status As Enums.MediaStatus Implements IMediaLite.Status
     Public Property StatusMessage As String
     Public Property DurationSeconds As Integer
     Public Property Preset As Enums.MediaEncoderPreset?

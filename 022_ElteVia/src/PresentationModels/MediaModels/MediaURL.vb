@@ -21,7 +21,7 @@ Namespace PresentationModels.MediaModels
 		Public Property Updated As DateTime
 		Public Property FileFormat As String
 		Public Property FileUpdated As DateTime
-		Public Property Status As MinuteTraqMisc.Enums.MediaStatus
+		Public Property Status As MinuteTraqMisc.Enums.MediaStatus Implements IMediaLite.Status
 		Public Property URLInfo As New MediaURLInfo
 		Public Property Encoder As Lookup
 		Public Property Meeting As MeetingSummary
@@ -92,8 +92,8 @@ Namespace PresentationModels.MediaModels
         End Function
         Public Function CalcMediaPositionFromStartTimeEx(dTime As DateTime, fUseOriginalTime As Boolean) As MediaPositionEstimate
             If Transcript Is Nothing OrElse Util.IsEmpty(Transcript.Lines) Then
-                ' The Unknown line type marks an estimate that was made without a transcript.
-                Return New MediaPositionEstimate(CDec((dTime - Created).TotalSeconds), TranscriptLineType.Unknown)
+                ' The Unrecognized line type marks an estimate that was made without a transcript.
+                Return New MediaPositionEstimate(CDec((dTime - Created).TotalSeconds), M2Common.TranscriptLineType.Unrecognized)
             Else
                 Return Transcript.GetMediaPositionFromTimeEx(dTime, fUseOriginalTime)
             End If
@@ -162,7 +162,7 @@ Namespace PresentationModels.MediaModels
             Get
                 Return New TypedLookup() With {
                     .ID = Meeting.ID,
-                    .TableType = M2Table.Meeting
+                    .TableType = MinuteTraqMisc.Enums.M2Table.Meeting
                 }
             End Get
         End Property
@@ -223,7 +223,7 @@ Namespace PresentationModels.MediaModels
             Get
                 If Util.IsNullOrEmpty(FileFormat) Then
                     Return String.Empty
-                ElseIf Status >= MediaStatus.OnDemandProcessingComplete AndAlso Util.EqualsIgnoreCase(FileFormat, "ismv") Then
+                ElseIf Status >= MinuteTraqMisc.Enums.MediaStatus.OnDemandProcessingComplete AndAlso Util.EqualsIgnoreCase(FileFormat, "ismv") Then
                     Return "mp4"
                 Else
                     Return FileFormat
@@ -494,9 +494,9 @@ Namespace PresentationModels.MediaModels
         ''' </summary>
         Private Function CalcDisplayName(ByVal URLType As MediaURLType) As String
             Select Case URLType
-                Case MediaURLType.Streaming
+                Case MediaURLType.Live
                     Return "Live" & Util.IifT(IsHD, " (HD)", "")
-                Case MediaURLType.TimeShifted
+                Case MediaURLType.DVR
                     Return "DVR" & Util.IifT(IsHD, " (HD)", "")
                 Case MediaURLType.Transcode
                     If IsHD Then
@@ -555,7 +555,7 @@ Namespace PresentationModels.MediaModels
             'For now, we disqualify based on the format and quality.
             If Util.EqualsIgnoreCase(Me.Format, "ismv") Then
                 ' ismv plays only as a live or DVR stream, never as an on-demand file.
-                Return Me.URLType = MediaURLType.Streaming Or Me.URLType = MediaURLType.TimeShifted
+                Return Me.URLType = MediaURLType.Live Or Me.URLType = MediaURLType.DVR
             End If
             Return True
         End Function

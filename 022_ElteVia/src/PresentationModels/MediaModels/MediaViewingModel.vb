@@ -26,7 +26,7 @@ Namespace PresentationModels.MediaModels
         ''' only files still counts as empty.
         ''' </summary>
         Public Function IsEmpty() As Boolean
-            Return M2Common.IsEmpty(Me.StreamURLs) AndAlso M2Common.IsEmpty(Me.DownloadURLS)
+            Return M2Common.Util.IsEmpty(Me.StreamURLs) AndAlso M2Common.Util.IsEmpty(Me.DownloadURLS)
         End Function
 
         Public ReadOnly Property HasTranscript As Boolean
@@ -51,7 +51,7 @@ Namespace PresentationModels.MediaModels
             End Get
         End Property
 
-        Public ReadOnly Property Status As MinuteTraqMisc.Enums.MediaStatus
+        Public ReadOnly Property Status As MinuteTraqMisc.Enums.MediaStatus Implements IMediaLite.Status
             Get
                 Return mStatus
             End Get

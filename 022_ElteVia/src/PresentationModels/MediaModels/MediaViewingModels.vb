@@ -11,7 +11,7 @@ Namespace PresentationModels.MediaModels
         ''' </summary>
         Public Function BestQuality(ByVal urls As IEnumerable(Of PresentationModels.MediaModels.MediaURL)) As PresentationModels.MediaModels.MediaURL
             ' Callers get Nothing when there are no URLs and must check for it before use.
-            If M2Common.IsEmpty(urls) Then Return Nothing
+            If M2Common.Util.IsEmpty(urls) Then Return Nothing
             Return M2Common.MaxElement(urls, Function(u) (u.Quality * 10) + If(MediaURL.GetSourceFormatFromFile(u.Format).ToLower = "mp4", 1, 0))
         End Function
 

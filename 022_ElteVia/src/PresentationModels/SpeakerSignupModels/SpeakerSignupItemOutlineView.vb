@@ -28,13 +28,13 @@ Public Class SpeakerSignupItemOutlineView
     ''' </summary>
     Public Function GetSortOrder(ByVal tableType As M2Common.M2Table) As Short?
         Select Case tableType
-            Case M2Table.agenda
+            Case M2Common.M2Table.agenda
                 Return AgendaSort
-            Case M2Table.agendacheckoutoptions
+            Case M2Common.M2Table.agendacheckoutoptions
                 Return AgendaSort
-            Case M2Table.minutes
+            Case M2Common.M2Table.minutes
                 Return MinutesSort
-            Case M2Table.minutescheckoutoptions
+            Case M2Common.M2Table.minutescheckoutoptions
                 Return MinutesSort
             Case Else
                 Return Nothing
@@ -42,13 +42,13 @@ Public Class SpeakerSignupItemOutlineView
     End Function
     Public Function GetAutoFillAgendaOrMinutes(ByVal tableType As M2Common.M2Table) As Boolean?
         Select Case tableType
-            Case M2Table.agenda
+            Case M2Common.M2Table.agenda
                 Return AutofillAgenda
-            Case M2Table.agendacheckoutoptions
+            Case M2Common.M2Table.agendacheckoutoptions
                 Return AutofillAgenda
-            Case M2Table.minutes
+            Case M2Common.M2Table.minutes
                 Return AutofillMinutes
-            Case M2Table.minutescheckoutoptions
+            Case M2Common.M2Table.minutescheckoutoptions
                 Return AutofillMinutes
         End Select
         Return Nothing
@@ -58,13 +58,13 @@ Public Class SpeakerSignupItemOutlineView
     ''' </summary>
     Public Sub SetAutoFillAgendaOrMinutes(ByVal tableType As M2Common.M2Table, value As Boolean?)
         Select Case tableType
-            Case M2Table.agenda
+            Case M2Common.M2Table.agenda
                 AutofillAgenda = value
-            Case M2Table.agendacheckoutoptions
+            Case M2Common.M2Table.agendacheckoutoptions
                 AutofillAgenda = value
-            Case M2Table.minutes
+            Case M2Common.M2Table.minutes
                 AutofillMinutes = value
-            Case M2Table.minutescheckoutoptions
+            Case M2Common.M2Table.minutescheckoutoptions
                 AutofillMinutes = value
         End Select
     End Sub

@@ -34,7 +34,7 @@ Public Class TranscriptView
     End Function
 
     Public Function GetMediaPositionFromTime(dTime As Date, fUseOriginalTime As Boolean) As Decimal?
-        Dim oPos As MediaPositionEstimate = GetMediaPositionFromTimeEx(dTime, fUseOriginalTime)
+        Dim oPos As PresentationModels.MediaModels.MediaPositionEstimate = GetMediaPositionFromTimeEx(dTime, fUseOriginalTime)
         If oPos Is Nothing Then Return Nothing
         Return oPos.PositionEstimate
     End Function
@@ -44,7 +44,7 @@ Public Class TranscriptView
         Dim oPoint As TranscriptLineView = GetPreviousSyncedPoint(dTime, fUseOriginalTime)
         If oPoint Is Nothing Then Return Nothing
 
-        Dim eType = TranscriptLineType.Undefined
+        Dim eType = M2Common.TranscriptLineType.Unrecognized
         If Not oPoint Is Nothing Then eType = oPoint.LineType
 
         Dim oNextPoint As TranscriptLineView = GetNextSyncedNonPausePoint(dTime, fUseOriginalTime)
@@ -52,37 +52,37 @@ Public Class TranscriptView
         ' Missing positions count as 0 in this comparison.
         Dim oNextLine As TranscriptLineView = Lines.FirstOrDefault(Function(t) t.GetMediaPosition(fUseOriginalTime).GetValueOrDefault() > oPoint.GetMediaPosition(fUseOriginalTime).GetValueOrDefault())
 
-        If oNextLine IsNot Nothing AndAlso oNextLine IsNot Nothing AndAlso oNextLine.LineType = TranscriptLineType.Pause Then
+        If oNextLine IsNot Nothing AndAlso oNextLine IsNot Nothing AndAlso oNextLine.LineType = M2Common.TranscriptLineType.Pause Then
             'If transcript point is allowed for pauses anyway (trim sounds set "split intermediate transcript points during long pauses" then use that time point
             If oNextPoint IsNot Nothing Then
-                Return New MediaPositionEstimate(oNextPoint.GetMediaPosition(fUseOriginalTime), TranscriptLineType.Pause)
+                Return New PresentationModels.MediaModels.MediaPositionEstimate(oNextPoint.GetMediaPosition(fUseOriginalTime), M2Common.TranscriptLineType.Pause)
             Else
-                Return New MediaPositionEstimate(oPoint.GetMediaPosition(fUseOriginalTime), TranscriptLineType.Pause)
+                Return New PresentationModels.MediaModels.MediaPositionEstimate(oPoint.GetMediaPosition(fUseOriginalTime), M2Common.TranscriptLineType.Pause)
             End If
         End If
         'app can not tell if it is within a pause... if on last line, return the last line, otherwise project a position forward from the point
         If oPoint.GetMediaPosition(fUseOriginalTime) = Lines.Last.GetMediaPosition(fUseOriginalTime) Then
-            Return New MediaPositionEstimate(oPoint.GetMediaPosition(fUseOriginalTime), eType)
+            Return New PresentationModels.MediaModels.MediaPositionEstimate(oPoint.GetMediaPosition(fUseOriginalTime), eType)
         End If
 
         Dim dTimeDiff As TimeSpan = dTime - oPoint.RealTime
         ' The difference is negative when the fallback point lies after dTime, so the position is
         ' clamped there instead of projected backwards.
         If dTimeDiff.TotalMilliseconds < 0 Then
-            Return New MediaPositionEstimate(oPoint.GetMediaPosition(fUseOriginalTime), eType)
+            Return New PresentationModels.MediaModels.MediaPositionEstimate(oPoint.GetMediaPosition(fUseOriginalTime), eType)
         End If
 
         ' This assumes the media runs at real time. Example: a point at 120.5 s and 10:00:00 with
         ' dTime 10:00:05 gives 125.5.
         Dim iPos As Decimal? = oPoint.GetMediaPosition(fUseOriginalTime) + CDec(dTimeDiff.TotalSeconds)
-        Return New MediaPositionEstimate(iPos, eType)
+        Return New PresentationModels.MediaModels.MediaPositionEstimate(iPos, eType)
     End Function
 
     ''' <summary>
     ''' Falls back to the first synced line, which may come before dRealTime or be a pause.
     ''' </summary>
     Public Function GetNextSyncedNonPausePoint(dRealTime As Date, fUseOriginalTime As Boolean) As TranscriptLineView
-        Dim oPoint As TranscriptLineView = Lines.Where(Function(line) line.RealTime >= dRealTime AndAlso line.GetMediaPosition(fUseOriginalTime) IsNot Nothing AndAlso line.LineType <> TranscriptLineType.Pause).FirstOrDefault
+        Dim oPoint As TranscriptLineView = Lines.Where(Function(line) line.RealTime >= dRealTime AndAlso line.GetMediaPosition(fUseOriginalTime) IsNot Nothing AndAlso line.LineType <> M2Common.TranscriptLineType.Pause).FirstOrDefault
             If oPoint Is Nothing Then
                 oPoint = Lines.FirstOrDefault(Function(line) line.GetMediaPosition(fUseOriginalTime) IsNot Nothing)
             End If

@@ -4,7 +4,7 @@ Imports System.ServiceModel
 Imports System.ServiceModel.Description
 
 Imports M2Common
-Imports JaltaDexMisc
+Imports MinuteTraqMisc
 Imports ElteVia.RemoteClient
 Imports ElteVia.Models.PresentationModels.ESignatureModels
 

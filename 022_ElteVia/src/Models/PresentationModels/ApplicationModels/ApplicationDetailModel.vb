@@ -53,7 +53,7 @@ Namespace Models.PresentationModels.ApplicationModels
             ' accepts. An earlier date such as 1700-05-01 is reported here, not left to fail when
             ' saved.
             Dim MinDate As Date = CDate(SqlTypes.SqlDateTime.MinValue)
-            For Each CF In CustomFields.Where(Function(X) X.EditorType = EditorTypes.Date AndAlso X.GetDateValue.HasValue _
+            For Each CF In CustomFields.Where(Function(X) X.EditorType = EditorTypes.Datepicker AndAlso X.GetDateValue.HasValue _
                                                   AndAlso X.GetDateValue() < MinDate)
                 ' Posted fields with no matching setting are skipped without an error.
                 Dim EntitySettingField = CustomFieldEntitis.FirstOrDefault(Function(CFL) CFL.ID = CF.ID)

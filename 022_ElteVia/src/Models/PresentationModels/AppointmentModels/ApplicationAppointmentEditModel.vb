@@ -27,7 +27,7 @@ Public Class ApplicationAppointmentEditModel
         mBeSkipped = BeSkipped
         mNotRecommendation = NotRecommendation
         ' The flag is True only for the ECitizen user type. Every other type gives False.
-        mIsECitizen = UserType = Enums.UserType.ECitizen
+        mIsECitizen = UserType = Enums.UserType.WebUser
     End Sub
 
     Public ReadOnly Property Appointments As ICollection(Of AppointmentViewEditModel)

@@ -64,17 +64,17 @@ Namespace Models.PresentationModels.CategoryWorkItemModels
             ' Only the first non-null filter column is used, in this order, so a row with several
             ' set keeps the earlier one. With none set, Filter stays an empty TypedLookup.
             If Not model.IsResolutionCategoryIDNull Then
-                Filter = New TypedLookup(model.ResolutionCategoryID, M2Table.ResolutionCategory)
+                Filter = New TypedLookup(model.ResolutionCategoryID, MinuteTraqMisc.Enums.M2Table.ResolutionCategory)
             ElseIf Not model.IsFromDepartmentIDNull Then
-                Filter = New TypedLookup(model.FromDepartmentID, M2Table.Department)
+                Filter = New TypedLookup(model.FromDepartmentID, MinuteTraqMisc.Enums.M2Table.Department)
             ElseIf Not model.IsProjectIDNull Then
-                Filter = New TypedLookup(model.ProjectID, M2Table.Project)
+                Filter = New TypedLookup(model.ProjectID, MinuteTraqMisc.Enums.M2Table.Project)
             ElseIf Not model.IsFunctionalCategoryIDNull Then
-                Filter = New TypedLookup(model.FunctionalCategoryID, M2Table.FunctionalCategory)
+                Filter = New TypedLookup(model.FunctionalCategoryID, MinuteTraqMisc.Enums.M2Table.FunctionalCategory)
             ElseIf Not model.IsLegiFileTypeIDNull Then
-                Filter = New TypedLookup(model.LegiFileTypeID, M2Table.LegiFileType)
+                Filter = New TypedLookup(model.LegiFileTypeID, MinuteTraqMisc.Enums.M2Table.LegiFileType)
             ElseIf Not model.IsNull("LegiLookupID") Then
-                Filter = New TypedLookup(CInt(model("LegiLookupID")), M2Table.LegiLookup)
+                Filter = New TypedLookup(CInt(model("LegiLookupID")), MinuteTraqMisc.Enums.M2Table.LegiLookup)
             End If
         End Sub
 
@@ -154,7 +154,7 @@ Namespace Models.PresentationModels.CategoryWorkItemModels
         ''' single-select field holds the filter ID or a multi-select field contains it.
         ''' </summary>
         Public Function ShouldBeInWorkflow(customFields As MeetingDocCustomFieldsModel) As Boolean
-            If Filter.TableType <> M2Table.LegiLookup Then Throw New Exception("This method is only implemented for lookup values")
+            If Filter.TableType <> MinuteTraqMisc.Enums.M2Table.LegiLookup Then Throw New Exception("This method is only implemented for lookup values")
 
             For Each c In customFields.Lookup
                 If FieldValueOrDefault(c).IDOrDefault(0) = Filter.ID Then

@@ -71,7 +71,7 @@ Namespace Models.PresentationModels.CustomFieldModels
 		''' </summary>
 		Public Function ValueIsNothingOrEmpty() As Boolean
 			Select Case EditorType
-				Case EditorTypes.DateTimeEditor
+				Case EditorTypes.Datepicker
 					Return Not GetDateValue().HasValue
 				Case Else
 					Return String.IsNullOrEmpty(GetStringValue())

@@ -8,7 +8,7 @@ Namespace Models.PresentationModels.UploadModels
     Public Module UploadConfigSettings
 
         Public ReadOnly UploadConfigs As New Dictionary(Of UploadTypes, UploadConfig) From {
-                            {UploadTypes.ApplicationAttacmentType, New UploadConfig() With {.Path = UploadConstants.ApplicationAttachmentUploadFolder, .Extensions = String.Empty, .IsImage = False}}
+                            {UploadTypes.ApplicationAttachment, New UploadConfig() With {.Path = UploadConstants.ApplicationAttachmentUploadFolder, .Extensions = String.Empty, .IsImage = False}}
                         }
 
         ''' <summary>

@@ -46,7 +46,7 @@ Public Class UserDetail
     Private ReadOnly Property IDataRow_TableType As M2Common.M2Table Implements IDataRow.TableType
         Get
             ' Every instance reports the User table, whatever its ID.
-            Return M2Table.User
+            Return M2Common.M2Table.UserAccount
         End Get
     End Property
 End Class

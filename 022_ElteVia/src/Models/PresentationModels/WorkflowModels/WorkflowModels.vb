@@ -17,7 +17,7 @@ Namespace Models.PresentationModels.WorkflowModels
         ''' throws if WorkItems has not been set.
         ''' </summary>
         Public Function GetESignatureWorkItem(attachmentID As Long) As ResolutionWorkStep
-            Return WorkItems.FirstOrDefault(Function(i) i.WorkItemType = WorkItemType.ESignature AndAlso i.Attachment.IDOrDefault(0) = attachmentID)
+            Return WorkItems.FirstOrDefault(Function(i) i.WorkItemType = M2Common.WorkItemType.ESignature AndAlso i.Attachment.IDOrDefault(0) = attachmentID)
         End Function
 
         ''' <summary>
@@ -25,7 +25,7 @@ Namespace Models.PresentationModels.WorkflowModels
         ''' or Nothing if there is none.
         ''' </summary>
         Public Function GetESignatureWorkflowDesignerItem() As WorkflowDesignerItem
-            Return WorkflowDesignerItems.FirstOrDefault(Function(i) i.WorkItemType = WorkItemType.ESignature)
+            Return WorkflowDesignerItems.FirstOrDefault(Function(i) i.WorkItemType = M2Common.WorkItemType.ESignature)
         End Function
     End Class
 
