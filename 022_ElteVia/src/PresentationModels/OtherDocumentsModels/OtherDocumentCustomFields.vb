@@ -25,8 +25,8 @@ Namespace PresentationModels.OtherDocumentsModels
         <Extension>
         Public Function GetLookupFieldByRefNum(collection As ICollection(Of OtherDocumentCustomFieldEditModel), refNum As OtherDocRefNum) As OtherDocumentCustomFieldEditModel
 
-            ' The Department ref num maps to MultiSelect1 and User maps to MultiSelect2. Any other
-            ' ref num throws.
+            ' The MultiSelect1 ref num (departments) maps to MultiSelect1 and MultiSelect2 (users) to
+            ' MultiSelect2. Any other ref num throws.
             Select Case refNum
                 Case OtherDocRefNum.Lookup1
                     Return collection.GetByType(OtherDocumentCustomFieldType.Lookup1)
@@ -34,10 +34,10 @@ Namespace PresentationModels.OtherDocumentsModels
                 Case OtherDocRefNum.Lookup2
                     Return collection.GetByType(OtherDocumentCustomFieldType.Lookup2)
 
-                Case OtherDocRefNum.Department
+                Case OtherDocRefNum.MultiSelect1
                     Return collection.GetByType(OtherDocumentCustomFieldType.MultiSelect1)
 
-                Case OtherDocRefNum.User
+                Case OtherDocRefNum.MultiSelect2
                     Return collection.GetByType(OtherDocumentCustomFieldType.MultiSelect2)
 
                 Case Else

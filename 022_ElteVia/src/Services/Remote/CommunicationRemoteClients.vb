@@ -136,8 +136,8 @@ Namespace Services.Remote
                 '286807:  attachment_E_signature table seems to allow multiple records with the same adId and esId
                 '           If for some reason that happens, attempting to set status to 'deleted' will throw an error
 
-                '4/27/2021: Permanently deleting folders from E-Sig servers by setting status to 'Unused' at user's request
-                folder.Status = Enums.FolderStatus.Unused
+                '4/27/2021: Permanently deleting folders from E-Sig servers by setting status to 'Purged' at user's request
+                folder.Status = MinuteTraqMisc.Enums.FolderStatus.Purged
                 ' Attachment id 0 still counts as a value, so the JaltaDexAuthToken header is sent
                 ' with 0 as its first field. With inWorkflow False, no callback headers are added.
                 Me.UpdateFolderStatus(folder, 0, False)

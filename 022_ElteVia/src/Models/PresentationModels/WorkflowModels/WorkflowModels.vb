@@ -86,15 +86,15 @@ Namespace Models.PresentationModels.WorkflowModels
             ' OriginTargetMeeting is checked first, so it wins even when the step is an
             ' e-signature step.
             If Me.OriginTargetMeeting Then
-                ' When several NextMeeting items exist, the one with the highest StageNum is used.
-                Me.WorkflowDesignerItem = Resolution.WorkflowDesignerItems.OrderByDescending(Function(i) i.StageNum).FirstOrDefault(Function(i) i.SpecialDestination = WorkItemSpecialDestination.NextMeeting)
+                ' When several TargetMeeting items exist, the one with the highest StageNum is used.
+                Me.WorkflowDesignerItem = Resolution.WorkflowDesignerItems.OrderByDescending(Function(i) i.StageNum).FirstOrDefault(Function(i) i.SpecialDestination = WorkItemSpecialDestination.TargetMeeting)
                 If Me.WorkflowDesignerItem Is Nothing Then
                     ' The created item is cached on this step, so later calls reuse it instead of
                     ' adding another.
                     Me.WorkflowDesignerItem = Resolution.WorkflowDesignerItems.AddItemAndReturn(New WorkflowDesignerItem With {
                                                                     .AlwaysPushToEnd = True,
                                                                     .WorkItemType = WorkItemType.OutboundMail,
-                                                                    .SpecialDestination = WorkItemSpecialDestination.NextMeeting
+                                                                    .SpecialDestination = WorkItemSpecialDestination.TargetMeeting
                                                                     })
 
                 End If
