@@ -300,8 +300,8 @@ Public Class RemoteClientBase
 
         Catch ex As Exception
 
-            ' With a handler, the handler runs and the original exception is rethrown unwrapped,
-            ' leaving LatestError unchanged.
+            ' With a handler, or without a login, the original exception is rethrown unwrapped (after
+            ' the handler runs), leaving LatestError unchanged.
             If AuthorizationHeader IsNot Nothing AndAlso
                     webExceptionHandler Is Nothing Then
 
@@ -309,7 +309,7 @@ Public Class RemoteClientBase
                 Throw mLatestError
             Else
 
-                webExceptionHandler(ex)
+                webExceptionHandler?.Invoke(ex)
                 Throw
 
             End If
@@ -362,7 +362,7 @@ Public Class RemoteClientBase
                 Throw mLatestError
             Else
 
-                webExceptionHandler(ex)
+                webExceptionHandler?.Invoke(ex)
                 Throw
 
             End If
@@ -477,7 +477,7 @@ Public Class RemoteClientBase
                 Throw mLatestError
             Else
 
-                fnError(ex)
+                fnError?.Invoke(ex)
                 Throw
             End If
 
