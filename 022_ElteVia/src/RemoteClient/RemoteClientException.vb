@@ -99,7 +99,7 @@ Public Class RemoteClientException
         '' Save a debug log just in case
         Try
             ' One fixed file name, so only the most recent failed request is kept.
-            Dim errorFilePath As String = IO.Path.GetTempPath() & "\MinuteTraq\ErrorLog\lastfailedrequest.txt"
+            Dim errorFilePath As String = IO.Path.Combine(IO.Path.GetTempPath(), "MinuteTraq", "ErrorLog", "lastfailedrequest.txt")
             If IO.File.Exists(errorFilePath) Then IO.File.Delete(errorFilePath)
             Dim requestText As String = rce.BuildHTTPRequest()
             ' Masks the credential before it reaches disk; the exception object itself still holds
