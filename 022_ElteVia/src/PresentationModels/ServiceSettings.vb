@@ -10,7 +10,7 @@ Namespace PresentationModels
     ''' <summary>
     ''' Viewable information about the Service
     ''' </summary>
-    Public Class ServiceSettings
+    Partial Public Class ServiceSettings
 
         Public Property DefaultMediaTraqAudioDevices As String()
         Public Property DefaultMediaTraqVideoDevices As String()
@@ -155,9 +155,9 @@ Namespace PresentationModels
                 Select Case Me.ClientType
                     Case ClientType.iPadApp
                         Return "iPadAppUpdate"
-                    Case ClientType.MobileEncoderGen1
+                    Case ClientType.MediaTraqG1
                         Return "EncoderUpdate"
-                    Case ClientType.MobileEncoderGen2
+                    Case ClientType.MediaTraqG2
                         Return "EncoderUpdateG2"
                     Case Else
                         Return Me.ClientType.ToString & "Update"

@@ -165,7 +165,7 @@ Public Class RemoteClientBase
     End Sub
 
     Protected Sub DownloadFileIfNeeded(token As FileToken, recordID As Long, fnDownload As Func(Of Long, DownloadStreamDataModel))
-        If Not LocalFileHelper.IsLocalFileUpToDate(token, recordID) Then
+        If Not LocalFileHelperExtensions.IsLocalFileUpToDate(LocalFileHelper, token, recordID) Then
             Dim localPath = LocalFileHelper.GetDataFilePath(token.DataFileType, recordID, token.Format)
             fnDownload(recordID)
             If token.Updated.HasValue Then
@@ -300,8 +300,8 @@ Public Class RemoteClientBase
 
         Catch ex As Exception
 
-            ' With a handler, the handler runs and the original exception is rethrown unwrapped,
-            ' leaving LatestError unchanged.
+            ' With a handler, or without a login, the original exception is rethrown unwrapped (after
+            ' the handler runs), leaving LatestError unchanged.
             If AuthorizationHeader IsNot Nothing AndAlso
                     webExceptionHandler Is Nothing Then
 
@@ -309,7 +309,7 @@ Public Class RemoteClientBase
                 Throw mLatestError
             Else
 
-                webExceptionHandler(ex)
+                webExceptionHandler?.Invoke(ex)
                 Throw
 
             End If
@@ -362,7 +362,7 @@ Public Class RemoteClientBase
                 Throw mLatestError
             Else
 
-                webExceptionHandler(ex)
+                webExceptionHandler?.Invoke(ex)
                 Throw
 
             End If
@@ -477,7 +477,7 @@ Public Class RemoteClientBase
                 Throw mLatestError
             Else
 
-                fnError(ex)
+                fnError?.Invoke(ex)
                 Throw
             End If
 
@@ -745,7 +745,7 @@ Public Class RemoteClientBase
         Return Image.FromStream(New MemoryStream(imageBytes))
     End Function
 
-    Protected Function DownloadAndCacheFile(action As String, id As Long, fileType As DataFileType) As DownloadStreamDataModel
+    Protected Function DownloadAndCacheFile(action As String, id As Long, fileType As MinuteTraqMisc.Enums.DataFileType) As DownloadStreamDataModel
 
         ' LocalFileHelper is a protected field that subclasses must set before any download.
         If LocalFileHelper Is Nothing Then

@@ -18,37 +18,37 @@ Public Class SpeakerSignupItemOutlineView
     Public Property AutofillMinutes As Boolean?
     Public Property AgendaSort As Short?
     Public Property MinutesSort As Short?
-    Public Property StartTime As Date? Implements IHasTimestamp.AsOf
-    Public Property Duration As Nullable(Of Integer)
-    Public Property MediaPosition As Decimal?
+    Public Property StartTime As Date? Implements IHasTimestamp.StartTime
+    Public Property Duration As Nullable(Of Integer) Implements IHasTimestamp.Duration
+    Public Property MediaPosition As Decimal? Implements IHasTimestamp.MediaPosition
     Public Property ClerkAgendaCommentsFile As FileToken
     Public Property ClerkMinutesCommentsFile As FileToken
     ''' <summary>
     ''' Checkout-option tables share the agenda or minutes value, and any other table gives Nothing.
     ''' </summary>
-    Public Function GetSortOrder(ByVal tableType As M2Table) As Short?
+    Public Function GetSortOrder(ByVal tableType As M2Common.M2Table) As Short?
         Select Case tableType
-            Case M2Table.agenda
+            Case M2Common.M2Table.agenda
                 Return AgendaSort
-            Case M2Table.agendacheckoutoptions
+            Case M2Common.M2Table.agendacheckoutoptions
                 Return AgendaSort
-            Case M2Table.minutes
+            Case M2Common.M2Table.minutes
                 Return MinutesSort
-            Case M2Table.minutescheckoutoptions
+            Case M2Common.M2Table.minutescheckoutoptions
                 Return MinutesSort
             Case Else
                 Return Nothing
         End Select
     End Function
-    Public Function GetAutoFillAgendaOrMinutes(ByVal tableType As M2Table) As Boolean?
+    Public Function GetAutoFillAgendaOrMinutes(ByVal tableType As M2Common.M2Table) As Boolean?
         Select Case tableType
-            Case M2Table.agenda
+            Case M2Common.M2Table.agenda
                 Return AutofillAgenda
-            Case M2Table.agendacheckoutoptions
+            Case M2Common.M2Table.agendacheckoutoptions
                 Return AutofillAgenda
-            Case M2Table.minutes
+            Case M2Common.M2Table.minutes
                 Return AutofillMinutes
-            Case M2Table.minutescheckoutoptions
+            Case M2Common.M2Table.minutescheckoutoptions
                 Return AutofillMinutes
         End Select
         Return Nothing
@@ -56,15 +56,15 @@ Public Class SpeakerSignupItemOutlineView
     ''' <summary>
     ''' Tables other than these four are ignored without error.
     ''' </summary>
-    Public Sub SetAutoFillAgendaOrMinutes(ByVal tableType As M2Table, value As Boolean?)
+    Public Sub SetAutoFillAgendaOrMinutes(ByVal tableType As M2Common.M2Table, value As Boolean?)
         Select Case tableType
-            Case M2Table.agenda
+            Case M2Common.M2Table.agenda
                 AutofillAgenda = value
-            Case M2Table.agendacheckoutoptions
+            Case M2Common.M2Table.agendacheckoutoptions
                 AutofillAgenda = value
-            Case M2Table.minutes
+            Case M2Common.M2Table.minutes
                 AutofillMinutes = value
-            Case M2Table.minutescheckoutoptions
+            Case M2Common.M2Table.minutescheckoutoptions
                 AutofillMinutes = value
         End Select
     End Sub
