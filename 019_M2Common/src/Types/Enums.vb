@@ -213,6 +213,8 @@ Public Enum M2Table As Integer
     MinutesItem = 47
     SpeakerSignupItem = 48
     CategoryWorkItem = 49
+    AgendaCheckoutOptions = 50
+    MinutesCheckoutOptions = 51
 End Enum
 
 ''' <summary>
@@ -296,6 +298,7 @@ Public Enum WorkItemType As Byte
     PackageApproval = 80
     ResolutionApproval = 90
     Other = 200
+    OutboundMail = 100
 End Enum
 
 ''' <summary>

@@ -320,6 +320,10 @@ Namespace Enums
         Available = 100
         Archived = 200
         [Stopped] = 220
+        ReadyForMeeting = 10
+        Live = 35
+        LiveChannel = 46
+        OnDemandProcessingComplete = 90
     End Enum
 
     Public Enum MediaVaultStatus As Byte
@@ -333,6 +337,7 @@ Namespace Enums
         HTTPProgressive = 20
         HTTPDownload = 30
         SmoothStreaming = 60
+        MpegRsplus = 70
     End Enum
 
 #End Region
@@ -424,6 +429,7 @@ Namespace Enums
         ''' is turned into text.
         ''' </summary>
         Undefined = 255
+        OtherDocument = 62
     End Enum
 #End Region
 
@@ -529,6 +535,8 @@ Namespace Enums
         HiDef = 20
         <Description("Audio Only")>
         AudioOnly = 30
+        <Description("RTMP Live Stream")>
+        RTMP = 40
     End Enum
 
 #End Region
@@ -546,6 +554,8 @@ Namespace Enums
         [Error] = 70
         Disconnected = 80
         [Live24x7] = 90
+        StartingFinal = 25
+        Live = 45
     End Enum
 #End Region
 
@@ -564,6 +574,8 @@ Namespace Enums
         DVR = 20
         OnDemand = 30
         Download = 50
+        Transcode = 40
+        Archived = 60
     End Enum
 
     ''' <summary>

@@ -12,5 +12,6 @@ Namespace Enums
         Dept1 = 6
         Dept2 = 7
         OriginatingDepartment = 8
+        NextPendingItemWithSameIntendedApprover = 9
     End Enum
 End Namespace

@@ -5,5 +5,6 @@ Namespace Enums
     Public Enum WorkflowSpecialDestination As Byte
         <ComponentModel.Description("Selected Boards")> SelectedBoards = 1
         <ComponentModel.Description("Clerks")> Clerks = 2
+        <ComponentModel.Description("Board Member")> BoardMember = 3
     End Enum
 End Namespace
