@@ -146,10 +146,10 @@ Partial Public Class MinuteTraqData
 
             ' These calls work on ds before it is sent, so whatever they change in its rows
             ' reaches MyBase.ResolutionUpdate. They must stay ahead of the server call.
-            UploadBigFileIfNeeded(DataFileType.ResolutionFileData, ds.Resolution)
-            UploadBigFileIfNeeded(DataFileType.ResolutionFileDataComments, ds.Resolution, "FileDataComments")
-            UploadBigFileIfNeeded(DataFileType.ResolutionFileDataDiscussion, ds.Resolution, "FileDataDiscussion")
-            UploadBigFileIfNeeded(DataFileType.ResolutionAttachment, ds.Attachment)
+            UploadBigFileIfNeeded(DataFileType.ResolutionFile, ds.Resolution)
+            UploadBigFileIfNeeded(DataFileType.ResolutionCommentFile, ds.Resolution, "FileDataComments")
+            UploadBigFileIfNeeded(DataFileType.ResolutionDiscussionFile, ds.Resolution, "FileDataDiscussion")
+            UploadBigFileIfNeeded(DataFileType.Attachment, ds.Attachment)
 
             ResolutionUpdate.Merge(MyBase.ResolutionUpdate(ds))
             ' The sent dataset is passed as well as the reply. UpdateCachedResolutionDateTimes
@@ -188,9 +188,9 @@ Partial Public Class MinuteTraqData
 
             ' With fOnlyDownloadResoWithID the row filter limits saving to the requested ID.
             ' Nothing applies no filter.
-            SaveCachedFiles(DataFileType.ResolutionFileData, ResolutionGet, "Resolution", "FileData", "FileUpdated", "ResolutionID", If(fOnlyDownloadResoWithID, "ResolutionID=" & ResolutionID, Nothing))
-            SaveCachedFiles(DataFileType.ResolutionFileDataComments, ResolutionGet, "Resolution", "FileDataComments", "FileUpdatedComments", "ResolutionID", If(fOnlyDownloadResoWithID, "ResolutionID=" & ResolutionID, Nothing))
-            SaveCachedFiles(DataFileType.ResolutionFileDataDiscussion, ResolutionGet, "Resolution", "FileDataDiscussion", "FileUpdatedDiscussion", "ResolutionID", If(fOnlyDownloadResoWithID, "ResolutionID=" & ResolutionID, Nothing))
+            SaveCachedFiles(DataFileType.ResolutionFile, ResolutionGet, "Resolution", "FileData", "FileUpdated", "ResolutionID", If(fOnlyDownloadResoWithID, "ResolutionID=" & ResolutionID, Nothing))
+            SaveCachedFiles(DataFileType.ResolutionCommentFile, ResolutionGet, "Resolution", "FileDataComments", "FileUpdatedComments", "ResolutionID", If(fOnlyDownloadResoWithID, "ResolutionID=" & ResolutionID, Nothing))
+            SaveCachedFiles(DataFileType.ResolutionDiscussionFile, ResolutionGet, "Resolution", "FileDataDiscussion", "FileUpdatedDiscussion", "ResolutionID", If(fOnlyDownloadResoWithID, "ResolutionID=" & ResolutionID, Nothing))
 
             CacheMerge(Nothing, ResolutionGet)
 
@@ -295,9 +295,9 @@ Partial Public Class MinuteTraqData
         ResolutionGet_FromIDList = New DB
         Try
             ResolutionGet_FromIDList.Merge(MyBase.ResolutionGet_FromIDList(ResolutionIDs))
-            SaveCachedFiles(DataFileType.ResolutionFileData, ResolutionGet_FromIDList, "Resolution", "FileData", "FileUpdated", "ResolutionID", Nothing)
-            SaveCachedFiles(DataFileType.ResolutionFileDataComments, ResolutionGet_FromIDList, "Resolution", "FileDataComments", "FileUpdatedComments", "ResolutionID", Nothing)
-            SaveCachedFiles(DataFileType.ResolutionFileDataDiscussion, ResolutionGet_FromIDList, "Resolution", "FileDataDiscussion", "FileUpdatedDiscussion", "ResolutionID", Nothing)
+            SaveCachedFiles(DataFileType.ResolutionFile, ResolutionGet_FromIDList, "Resolution", "FileData", "FileUpdated", "ResolutionID", Nothing)
+            SaveCachedFiles(DataFileType.ResolutionCommentFile, ResolutionGet_FromIDList, "Resolution", "FileDataComments", "FileUpdatedComments", "ResolutionID", Nothing)
+            SaveCachedFiles(DataFileType.ResolutionDiscussionFile, ResolutionGet_FromIDList, "Resolution", "FileDataDiscussion", "FileUpdatedDiscussion", "ResolutionID", Nothing)
             CacheMerge(Nothing, ResolutionGet_FromIDList)
             RaiseEvent RefreshResolutions(MTDataAction.ResolutionGet, ResolutionGet_FromIDList)
         Catch ex As Exception
@@ -445,9 +445,9 @@ Partial Public Class MinuteTraqData
                 ' The next ResolutionGet then asks only for data newer than the server's own save
                 ' time. Each of the three documents is written only when both the sent data and
                 ' the returned date are present.
-                If Not oReso.IsFileDataNull AndAlso Not oRes.IsFileUpdatedNull Then SaveCachedResolution(oRes.ResolutionID, GetCachedFilePath(DataFileType.ResolutionFileData, oRes.ResolutionID, Nothing), oReso.FileData, oRes.FileUpdated)
-                If Not oReso.IsFileDataCommentsNull AndAlso Not oRes.IsFileUpdatedCommentsNull Then SaveCachedResolution(oRes.ResolutionID, GetCachedFilePath(DataFileType.ResolutionFileDataComments, oRes.ResolutionID, Nothing), oReso.FileDataComments, oRes.FileUpdatedComments)
-                If Not oReso.IsFileDataDiscussionNull AndAlso Not oRes.IsFileUpdatedDiscussionNull Then SaveCachedResolution(oRes.ResolutionID, GetCachedFilePath(DataFileType.ResolutionFileDataDiscussion, oRes.ResolutionID, Nothing), oReso.FileDataDiscussion, oRes.FileUpdatedDiscussion)
+                If Not oReso.IsFileDataNull AndAlso Not oRes.IsFileUpdatedNull Then SaveCachedResolution(oRes.ResolutionID, GetCachedFilePath(DataFileType.ResolutionFile, oRes.ResolutionID, Nothing), oReso.FileData, oRes.FileUpdated)
+                If Not oReso.IsFileDataCommentsNull AndAlso Not oRes.IsFileUpdatedCommentsNull Then SaveCachedResolution(oRes.ResolutionID, GetCachedFilePath(DataFileType.ResolutionCommentFile, oRes.ResolutionID, Nothing), oReso.FileDataComments, oRes.FileUpdatedComments)
+                If Not oReso.IsFileDataDiscussionNull AndAlso Not oRes.IsFileUpdatedDiscussionNull Then SaveCachedResolution(oRes.ResolutionID, GetCachedFilePath(DataFileType.ResolutionDiscussionFile, oRes.ResolutionID, Nothing), oReso.FileDataDiscussion, oRes.FileUpdatedDiscussion)
             End If
             ' A sent row with no file data, format or date removes the cached main document.
             ' Comments and discussion files are left alone. File.Delete does not fail on a missing

@@ -445,7 +445,7 @@ Partial Public Class MinuteTraqData
         Return Me.CanWrite(oTask, ThrowException)
     End Function
     
-    Function CanWrite(ByVal oTasks As DB.TaskDataTable, Optional ByVal ThrowException As Boolean = True) As Boolean
+    Overloads Function CanWrite(ByVal oTasks As DB.TaskDataTable, Optional ByVal ThrowException As Boolean = True) As Boolean
         For Each dr As DB.TaskRow In oTasks
             If Me.CanWrite(dr, ThrowException) = False Then Return False
         Next
@@ -456,9 +456,9 @@ Partial Public Class MinuteTraqData
     ''' Only users of type Normal pass the first check. An assigned user then passes, and the
     ''' creating user passes only when also a clerk.
     ''' </summary>
-    Function CanWrite(ByVal oTask As DB.TaskRow, Optional ByVal ThrowException As Boolean = True) As Boolean
+    Overloads Function CanWrite(ByVal oTask As DB.TaskRow, Optional ByVal ThrowException As Boolean = True) As Boolean
         
-        If Main.Master.CurrentUser.UserTypeID <> UserType.Normal Then
+        If Main.Master.CurrentUser.UserTypeID <> UserType.NormalUser Then
             If ThrowException Then
                 Throw New Exception("Only Normal Users can create and edit tasks.")
             Else

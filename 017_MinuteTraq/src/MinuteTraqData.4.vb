@@ -216,24 +216,24 @@ Partial Public Class MinuteTraqData
         Select Case FileType
             ' The name is the ID plus the format, given without a dot: ID 42 and "docx" give
             ' Agendas\42.docx.
-            Case DataFileType.AgendaDoc : FilePath = WorkPath & "Agendas\" & ID & "." & FileFormat
-            Case DataFileType.BoardAgendaDoc : FilePath = WorkPath & "Board Agendas\" & ID & "." & FileFormat
-            Case DataFileType.StaffAgendaDoc : FilePath = WorkPath & "Staff Agendas\" & ID & "." & FileFormat
+            Case DataFileType.Agenda : FilePath = WorkPath & "Agendas\" & ID & "." & FileFormat
+            Case DataFileType.BoardAgenda : FilePath = WorkPath & "Board Agendas\" & ID & "." & FileFormat
+            Case DataFileType.StaffAgenda : FilePath = WorkPath & "Staff Agendas\" & ID & "." & FileFormat
             Case DataFileType.AgendaItem : FilePath = WorkPath & "Agenda Item\" & ID & "." & FileFormat
             Case DataFileType.Attachment : FilePath = WorkPath & "Attachments\" & ID & "." & FileFormat
             Case DataFileType.Communication : FilePath = WorkPath & "Communications\" & ID & "." & FileFormat
             Case DataFileType.ContentFile : FilePath = WorkPath & "Content Files\" & ID & "." & FileFormat
             Case DataFileType.Document : FilePath = WorkPath & "Documents\" & ID & "." & FileFormat
-            Case DataFileType.LegalNoticeDoc : FilePath = WorkPath & "Legal Notices\" & ID & "." & FileFormat
+            Case DataFileType.LegalNotice : FilePath = WorkPath & "Legal Notices\" & ID & "." & FileFormat
             Case DataFileType.Media : FilePath = WorkPath & "Media\" & ID & "." & FileFormat
             Case DataFileType.MediaEventDoc : FilePath = WorkPath & "Media Event Docs\" & ID & "." & FileFormat
-            Case DataFileType.MinutesDoc : FilePath = WorkPath & "Minutes\" & ID & "." & FileFormat
-            Case DataFileType.BoardMinutesDoc : FilePath = WorkPath & "Board Minutes\" & ID & "." & FileFormat
-            Case DataFileType.StaffMinutesDoc : FilePath = WorkPath & "Staff Minutes\" & ID & "." & FileFormat
+            Case DataFileType.Minutes : FilePath = WorkPath & "Minutes\" & ID & "." & FileFormat
+            Case DataFileType.BoardMinutes : FilePath = WorkPath & "Board Minutes\" & ID & "." & FileFormat
+            Case DataFileType.StaffMinutes : FilePath = WorkPath & "Staff Minutes\" & ID & "." & FileFormat
             Case DataFileType.MinutesItem : FilePath = WorkPath & "Minutes Item\" & ID & "." & FileFormat
-            Case DataFileType.PublicAgendaDoc : FilePath = WorkPath & "Public Agendas\" & ID & "." & FileFormat
-            Case DataFileType.PublicMinutesDoc : FilePath = WorkPath & "Public Minutes\" & ID & "." & FileFormat
-            Case DataFileType.Resolution : FilePath = WorkPath & "Resolutions\" & ID & "." & FileFormat
+            Case DataFileType.PublicAgenda : FilePath = WorkPath & "Public Agendas\" & ID & "." & FileFormat
+            Case DataFileType.PublicMinutes : FilePath = WorkPath & "Public Minutes\" & ID & "." & FileFormat
+            Case DataFileType.ResolutionFile : FilePath = WorkPath & "Resolutions\" & ID & "." & FileFormat
             ' Discussion and comments share the Resolutions work folder and differ by suffix: ID
             ' 42 gives "42 Discussion.rtf" and "42 Comments.rtf".
             Case DataFileType.ResolutionDiscussion : FilePath = WorkPath & "Resolutions\" & ID & " Discussion." & FileFormat
@@ -241,8 +241,8 @@ Partial Public Class MinuteTraqData
             Case DataFileType.Snapshot : FilePath = WorkPath & "Snapshots\" & ID & "." & FileFormat
             Case DataFileType.Task : FilePath = WorkPath & "Tasks\" & ID & "." & FileFormat
             Case DataFileType.Template : FilePath = WorkPath & "Templates\" & ID & "." & FileFormat
-            Case DataFileType.TemplateSetItems : FilePath = WorkPath & "Template Set Items\" & ID & "." & FileFormat
-            Case DataFileType.TempImportExport : FilePath = WorkPath & "Temp ImportExport\" & ID & "." & FileFormat
+            Case DataFileType.TemplateItemFile : FilePath = WorkPath & "Template Set Items\" & ID & "." & FileFormat
+            Case DataFileType.TempVersionFile : FilePath = WorkPath & "Temp ImportExport\" & ID & "." & FileFormat
             Case DataFileType.DocumentPrintout : FilePath = WorkPath & "Document Printouts\" & ID & "." & FileFormat
             Case DataFileType.Letter : FilePath = WorkPath & "Letters\" & ID & "." & FileFormat
             Case DataFileType.ResolutionPrintout : FilePath = WorkPath & "Resolution Printouts\" & ID & "." & FileFormat

@@ -154,13 +154,13 @@ Partial Public Class MinuteTraqData
     Try
       'upload files first
       If UploadHeaderAndSnapshotsSeparately = True Then
-        UploadAgendaBigFile(DataFileType.Agenda, DataFileType.AgendaPDFHeader, DataFileType.AgendaPDFSnapshot, ds.Agenda, "FileData", "FileDataHeader", "FileDataMeta")
-        UploadAgendaBigFile(DataFileType.AgendaPublic, DataFileType.AgendaPublicPDFHeader, DataFileType.AgendaPublicPDFSnapshot, ds.Agenda, "FileDataPublic", "FileDataHeaderPublic", "FileDataMetaPublic")
-        UploadAgendaBigFile(DataFileType.AgendaBoard, DataFileType.AgendaBoardPDFHeader, DataFileType.AgendaBoardPDFSnapshot, ds.Agenda, "FileDataBoard", "FileDataHeaderBoard", "FileDataMetaBoard")
-        UploadAgendaBigFile(DataFileType.AgendaStaff, DataFileType.AgendaStaffPDFHeader, DataFileType.AgendaStaffPDFSnapshot, ds.Agenda, "FileDataStaff", "FileDataHeaderStaff", "FileDataMetaStaff")
+        UploadAgendaBigFile(DataFileType.Agenda, DataFileType.AgendaHeader, DataFileType.AgendaMeta, ds.Agenda, "FileData", "FileDataHeader", "FileDataMeta")
+        UploadAgendaBigFile(DataFileType.AgendaPublic, DataFileType.AgendaPublicHeader, DataFileType.AgendaMetaPublic, ds.Agenda, "FileDataPublic", "FileDataHeaderPublic", "FileDataMetaPublic")
+        UploadAgendaBigFile(DataFileType.AgendaBoard, DataFileType.AgendaBoardHeader, DataFileType.AgendaMetaBoard, ds.Agenda, "FileDataBoard", "FileDataHeaderBoard", "FileDataMetaBoard")
+        UploadAgendaBigFile(DataFileType.AgendaStaff, DataFileType.AgendaStaffHeader, DataFileType.AgendaMetaStaff, ds.Agenda, "FileDataStaff", "FileDataHeaderStaff", "FileDataMetaStaff")
         ' The Snapshot table must have a primary key; its first key column names each file.
         ' PrimaryKey(0) throws if the table has none.
-        UploadBigFileIfNeededMulti(DataFileType.AutoSnapshotImage, ds.Snapshot, ds.Snapshot.PrimaryKey(0).ColumnName, "FileData")
+        UploadBigFileIfNeededMulti(DataFileType.Snapshot, ds.Snapshot, ds.Snapshot.PrimaryKey(0).ColumnName, "FileData")
       Else
         UploadBigFileIfNeeded(DataFileType.Agenda, ds.Agenda, "FileData")
         UploadBigFileIfNeeded(DataFileType.AgendaPublic, ds.Agenda, "FileDataPublic")
@@ -178,7 +178,7 @@ Partial Public Class MinuteTraqData
       UpdateCachedFileDateTimes(DataFileType.AgendaBoard, ds, dsChanges, "Agenda", "FileDataBoard", "FileUpdatedBoard", Nothing)
       UpdateCachedFileDateTimes(DataFileType.AgendaStaff, ds, dsChanges, "Agenda", "FileDataStaff", "FileUpdatedStaff", Nothing)
 
-      UpdateCachedFileDateTimesFixed(DataFileType.AutoSnapshotImage, ds, dsChanges, "Snapshot", "FileData", "FileUpdated", Nothing)
+      UpdateCachedFileDateTimesFixed(DataFileType.Snapshot, ds, dsChanges, "Snapshot", "FileData", "FileUpdated", Nothing)
 
 
       RaiseEvent RefreshAgendas(MTDataAction.AgendaUpdate, dsChanges)
@@ -295,7 +295,7 @@ Partial Public Class MinuteTraqData
       dsChanges.EnforceConstraints = False
       dsChanges.Merge(MyBase.EndAgendaGet_Wizard(ar))
       dsChanges.EnforceConstraints = OrigEnforce
-      SaveCachedFiles(DataFileType.AgendaItemAttachment, dsChanges, "MinutesItem", "FileData", "FileUpdated", Nothing, Nothing)
+      SaveCachedFiles(DataFileType.AgendaItem, dsChanges, "MinutesItem", "FileData", "FileUpdated", Nothing, Nothing)
       CacheMerge(Nothing, dsChanges)
       RaiseEvent RefreshAgendas(MTDataAction.AgendaGet, dsChanges)
       RaiseEvent RefreshResolutions(MTDataAction.ResolutionFind, dsChanges)

@@ -157,10 +157,10 @@ Partial Public Class MinuteTraqData
     Try
       ' The file is handled before the dataset goes to the service. File dates are refreshed
       ' only after the reply has been merged into the cache.
-      UploadBigFileIfNeeded(DataFileType.MediaEvent, ds.MediaEvent)
+      UploadBigFileIfNeeded(DataFileType.MediaEventDoc, ds.MediaEvent)
       dsCache.Merge(MyBase.MediaEventUpdate(ds))
       CacheMerge(ds, dsCache)
-      Call UpdateCachedFileDateTimes(DataFileType.MediaEvent, ds, dsCache, "MediaEvent", "FileData", "FileUpdated", Nothing)
+      Call UpdateCachedFileDateTimes(DataFileType.MediaEventDoc, ds, dsCache, "MediaEvent", "FileData", "FileUpdated", Nothing)
       RaiseEvent RefreshMediaEvents(MTDataAction.MediaEventUpdate, dsCache)
     Catch ex As Exception
       Call ExUtil.ExRethrow(ex, False)
@@ -177,7 +177,7 @@ Partial Public Class MinuteTraqData
       ' Files are saved only for a single-record fetch. A full reload with ID 0 brings rows
       ' without writing any files.
       If MediaEventID <> 0 Then
-        Call SaveCachedFiles(DataFileType.MediaEvent, dsCache, "MediaEvent", "FileData", "FileUpdated", Nothing, Nothing)
+        Call SaveCachedFiles(DataFileType.MediaEventDoc, dsCache, "MediaEvent", "FileData", "FileUpdated", Nothing, Nothing)
       End If
       CacheMerge(Nothing, dsCache)
       RaiseEvent RefreshMediaEvents(MTDataAction.MediaEventGet, dsCache)
@@ -399,11 +399,11 @@ Partial Public Class MinuteTraqData
       dsCache.Merge(MyBase.MiniPacketGet_FromIDList(ResolutionIDs, fIncludeAttachment))
 
       ' Resolutions
-      Call SaveCachedFiles(DataFileType.ResolutionMemo, dsCache, "Resolution", "FileData", "FileUpdated", "ResolutionID", Nothing)
+      Call SaveCachedFiles(DataFileType.ResolutionFile, dsCache, "Resolution", "FileData", "FileUpdated", "ResolutionID", Nothing)
       ' Each of the three resolution file columns is stored under its own DataFileType and keyed
       ' by ResolutionID. All files are written before CacheMerge runs.
-      Call SaveCachedFiles(DataFileType.ResolutionMemoComments, dsCache, "Resolution", "FileDataComments", "FileUpdatedComments", "ResolutionID", Nothing)
-      Call SaveCachedFiles(DataFileType.ResolutionMemoAttached, dsCache, "Resolution", "FileDataDiscussion", "FileUpdatedDiscussion", "ResolutionID", Nothing)
+      Call SaveCachedFiles(DataFileType.ResolutionComments, dsCache, "Resolution", "FileDataComments", "FileUpdatedComments", "ResolutionID", Nothing)
+      Call SaveCachedFiles(DataFileType.ResolutionDiscussion, dsCache, "Resolution", "FileDataDiscussion", "FileUpdatedDiscussion", "ResolutionID", Nothing)
 
       ' Attachments
       If fIncludeAttachment Then

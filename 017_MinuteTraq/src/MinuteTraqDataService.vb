@@ -75,12 +75,12 @@ Partial Public Class MinuteTraqData
     Dim dsResults As New DB
     Try
       ' Upload any big files in Temp folder.
-      UploadBigFileIfNeeded(DataFileType.Import, ds.TempFile, "FileData")
+      UploadBigFileIfNeeded(DataFileType.TempVersionFile, ds.TempFile, "FileData")
       dsResults.Merge(MyBase.RecipientImportFromFile(ds))
 
       Try
         If ds.TempFile.Count = 1 Then
-          GetBigFileIfNeeded(DataFileType.Import, ds.TempFile(0).TempFileID, Date.MinValue, ds.TempFile(0).FileFormat)
+          GetBigFileIfNeeded(DataFileType.TempVersionFile, ds.TempFile(0).TempFileID, Date.MinValue, ds.TempFile(0).FileFormat)
         Else
           Throw New Exception("Only one export file may be downloaded at a time.")
         End If
@@ -100,7 +100,7 @@ Partial Public Class MinuteTraqData
       dsResults.Merge(MyBase.RecipientExportToFile(ds))
 
       If ds.TempFile.Count = 1 Then
-        GetBigFileIfNeeded(DataFileType.Import, ds.TempFile(0).TempFileID, Date.MinValue, ds.TempFile(0).FileFormat)
+        GetBigFileIfNeeded(DataFileType.TempVersionFile, ds.TempFile(0).TempFileID, Date.MinValue, ds.TempFile(0).FileFormat)
       Else
         Throw New Exception("Only one export file may be downloaded at a time.")
       End If

@@ -225,7 +225,7 @@ Partial Public Class MinuteTraqData
 				Return True
 			Case AttachmentVisibility.Internal
 				' Only accounts of UserType.User see Internal attachments.
-				Return Main.Master.CurrentUser.UserTypeID = UserType.User
+				Return Main.Master.CurrentUser.UserTypeID = LM.Auth.Models.UserType.User
 			Case AttachmentVisibility.Public
 				Return True
 		End Select
@@ -280,8 +280,8 @@ Partial Public Class MinuteTraqData
 		Dim oRes As DB.ResolutionRow = Me.Cache.Resolution.FindByResolutionID(ResolutionID)
 		Dim aoApprovals() As DB.ResolutionApprovalRow
 		If oRes Is Nothing Then Return String.Empty
-		' Resolutions before WorkInProgress have no approval work yet.
-		If oRes.ResolutionStatusID < ResolutionStatus.WorkInProgress Then
+		' Resolutions before Submitted have no approval work yet.
+		If oRes.ResolutionStatusID < ResolutionStatus.Submitted Then
 			Return String.Empty
 		End If
 		' An abandoned resolution that was never filed is left out of every group.

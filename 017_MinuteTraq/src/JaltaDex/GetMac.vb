@@ -4,7 +4,7 @@ Option Strict On
 Imports MinuteTraq
 Imports System
 
-Namespace Global.JaltaDex
+Namespace Global.MinuteTraq
     Public Module GetMac
 
         ''' <summary>

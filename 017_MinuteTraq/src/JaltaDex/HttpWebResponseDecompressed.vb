@@ -1,7 +1,7 @@
 Option Explicit On
 
 Imports MinuteTraq
-Namespace Global.JaltaDex
+Namespace Global.MinuteTraq
 ''' <summary>
 ''' Wraps an HttpWebResponse so that gzip or deflate bodies are read fully into memory and returned
 ''' unpacked.
@@ -13,14 +13,14 @@ Friend Class HttpWebResponseDecompressed
 
     Private moResponse As Net.HttpWebResponse
     Private moDecompressedStream As IO.MemoryStream = New IO.MemoryStream
-    Private moData As JaltaDexData
+    Private moData As MinuteTraqData
 
     Public Sub New(ByVal serializationInfo As System.Runtime.Serialization.SerializationInfo, ByVal streamingContext As System.Runtime.Serialization.StreamingContext)
         MyBase.New(serializationInfo, streamingContext)
     End Sub
 
     <System.Diagnostics.DebuggerStepThrough()> _
-    Public Sub New(ByVal oResponse As System.Net.WebResponse, ByVal oData As JaltaDexData)
+    Public Sub New(ByVal oResponse As System.Net.WebResponse, ByVal oData As MinuteTraqData)
         moResponse = CType(oResponse, Net.HttpWebResponse)
         moData = oData
     End Sub

@@ -1,5 +1,5 @@
 Imports MinuteTraq
-Namespace Global.JaltaDex
+Namespace Global.MinuteTraq
 ''' <summary>
 ''' Carries the fixed message "Thread has been terminated"; no other constructor is defined.
 ''' </summary>

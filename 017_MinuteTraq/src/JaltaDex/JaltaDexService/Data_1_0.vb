@@ -6,7 +6,7 @@ Imports System.Web.Services
 Imports System.Web.Services.Protocols
 Imports System.Xml.Serialization
 
-Namespace Global.JaltaDex.JaltaDexService
+Namespace Global.MinuteTraq.MinuteTraqService
     
     Partial Public Class Data_1_0
         Inherits System.Web.Services.Protocols.SoapHttpClientProtocol

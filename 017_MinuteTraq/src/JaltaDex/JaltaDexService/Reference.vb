@@ -4,60 +4,10 @@ Imports System.Web.Services
 Imports System.Web.Services.Protocols
 Imports System.Xml.Serialization
 
-Namespace Global.JaltaDex.JaltaDexService
+Namespace Global.MinuteTraq.MinuteTraqService
 
     Partial Public Class Data_1_0
         Inherits System.Web.Services.Protocols.SoapHttpClientProtocol
-
-        ''' <summary>
-        ''' Each of the nine operations has a blocking call, a Begin/End pair and an event-based
-        ''' Async call with a Completed event. These fields cache the delegate that the event-based
-        ''' form passes to InvokeAsync, one per operation.
-        ''' </summary>
-        Private DisconnectOperationCompleted As System.Threading.SendOrPostCallback
-
-        Private KeepAliveOperationCompleted As System.Threading.SendOrPostCallback
-
-        Private StartupDataGetOperationCompleted As System.Threading.SendOrPostCallback
-
-        Private GetFullTextNoiseListOperationCompleted As System.Threading.SendOrPostCallback
-
-        Private GetClientUpdateInfoOperationCompleted As System.Threading.SendOrPostCallback
-
-        Private GetEncoderUpdateInfoOperationCompleted As System.Threading.SendOrPostCallback
-
-        Private GetEncoderG2UpdateInfoOperationCompleted As System.Threading.SendOrPostCallback
-
-        Private LicenseGetOperationCompleted As System.Threading.SendOrPostCallback
-
-        Private LicenseGetSerialOperationCompleted As System.Threading.SendOrPostCallback
-
-        '''<remarks/>
-        Public Event DisconnectCompleted As DisconnectCompletedEventHandler
-
-        '''<remarks/>
-        Public Event KeepAliveCompleted As KeepAliveCompletedEventHandler
-
-        '''<remarks/>
-        Public Event StartupDataGetCompleted As StartupDataGetCompletedEventHandler
-
-        '''<remarks/>
-        Public Event GetFullTextNoiseListCompleted As GetFullTextNoiseListCompletedEventHandler
-
-        '''<remarks/>
-        Public Event GetClientUpdateInfoCompleted As GetClientUpdateInfoCompletedEventHandler
-
-        '''<remarks/>
-        Public Event GetEncoderUpdateInfoCompleted As GetEncoderUpdateInfoCompletedEventHandler
-
-        '''<remarks/>
-        Public Event GetEncoderG2UpdateInfoCompleted As GetEncoderG2UpdateInfoCompletedEventHandler
-
-        '''<remarks/>
-        Public Event LicenseGetCompleted As LicenseGetCompletedEventHandler
-
-        '''<remarks/>
-        Public Event LicenseGetSerialCompleted As LicenseGetSerialCompletedEventHandler
 
         '''<remarks/>
         Public Overloads Sub DisconnectAsync(ByVal userState As Object)
@@ -92,7 +42,7 @@ Namespace Global.JaltaDex.JaltaDexService
         End Sub
 
         '''<remarks/>
-        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://tempuri.org/JaltaDexService/Data_1_0/KeepAlive", RequestNamespace:="http://tempuri.org/JaltaDexService/Data_1_0", ResponseNamespace:="http://tempuri.org/JaltaDexService/Data_1_0", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)> _
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://tempuri.org/MinuteTraqService/Data_1_0/KeepAlive", RequestNamespace:="http://tempuri.org/MinuteTraqService/Data_1_0", ResponseNamespace:="http://tempuri.org/MinuteTraqService/Data_1_0", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)> _
         Public Sub KeepAlive()
             ' The string must match this method's name, because Invoke uses it to find this
             ' method's SOAP attribute and message layout. Renaming one without the other breaks
@@ -137,7 +87,7 @@ Namespace Global.JaltaDex.JaltaDexService
         End Sub
 
         '''<remarks/>
-        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://tempuri.org/JaltaDexService/Data_1_0/StartupDataGet", RequestNamespace:="http://tempuri.org/JaltaDexService/Data_1_0", ResponseNamespace:="http://tempuri.org/JaltaDexService/Data_1_0", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)> _
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://tempuri.org/MinuteTraqService/Data_1_0/StartupDataGet", RequestNamespace:="http://tempuri.org/MinuteTraqService/Data_1_0", ResponseNamespace:="http://tempuri.org/MinuteTraqService/Data_1_0", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)> _
         Public Function StartupDataGet() As M2Common.DB_1_0
             ' With the wrapped parameter style, the single return value sits at index 0. CType
             ' throws InvalidCastException if the response holds another type, and a Nothing result
@@ -186,7 +136,7 @@ Namespace Global.JaltaDex.JaltaDexService
         End Sub
 
         '''<remarks/>
-        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://tempuri.org/JaltaDexService/Data_1_0/GetFullTextNoiseList", RequestNamespace:="http://tempuri.org/JaltaDexService/Data_1_0", ResponseNamespace:="http://tempuri.org/JaltaDexService/Data_1_0", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)> _
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://tempuri.org/MinuteTraqService/Data_1_0/GetFullTextNoiseList", RequestNamespace:="http://tempuri.org/MinuteTraqService/Data_1_0", ResponseNamespace:="http://tempuri.org/MinuteTraqService/Data_1_0", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)> _
         Public Function GetFullTextNoiseList() As String
             ' The noise list arrives as a single string. Any splitting into words is left to the
             ' caller.
@@ -226,7 +176,7 @@ Namespace Global.JaltaDex.JaltaDexService
         End Sub
 
         '''<remarks/>
-        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://tempuri.org/JaltaDexService/Data_1_0/GetClientUpdateInfo", RequestNamespace:="http://tempuri.org/JaltaDexService/Data_1_0", ResponseNamespace:="http://tempuri.org/JaltaDexService/Data_1_0", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)> _
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://tempuri.org/MinuteTraqService/Data_1_0/GetClientUpdateInfo", RequestNamespace:="http://tempuri.org/MinuteTraqService/Data_1_0", ResponseNamespace:="http://tempuri.org/MinuteTraqService/Data_1_0", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)> _
         Public Function GetClientUpdateInfo() As System.Xml.XmlNode
             ' Returns the response element as a raw XmlNode, so the caller must read its structure
             ' itself and gets no type checking from this proxy.
@@ -266,7 +216,7 @@ Namespace Global.JaltaDex.JaltaDexService
         End Sub
 
         '''<remarks/>
-        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://tempuri.org/JaltaDexService/Data_1_0/GetEncoderUpdateInfo", RequestNamespace:="http://tempuri.org/JaltaDexService/Data_1_0", ResponseNamespace:="http://tempuri.org/JaltaDexService/Data_1_0", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)> _
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://tempuri.org/MinuteTraqService/Data_1_0/GetEncoderUpdateInfo", RequestNamespace:="http://tempuri.org/MinuteTraqService/Data_1_0", ResponseNamespace:="http://tempuri.org/MinuteTraqService/Data_1_0", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)> _
         Public Function GetEncoderUpdateInfo() As System.Xml.XmlNode
             ' Same shape as GetClientUpdateInfo: a raw XmlNode, with no parameters sent.
             Dim results() As Object = Me.Invoke("GetEncoderUpdateInfo", New Object(-1) {})
@@ -305,7 +255,7 @@ Namespace Global.JaltaDex.JaltaDexService
         End Sub
 
         '''<remarks/>
-        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://tempuri.org/JaltaDexService/Data_1_0/GetEncoderG2UpdateInfo", RequestNamespace:="http://tempuri.org/JaltaDexService/Data_1_0", ResponseNamespace:="http://tempuri.org/JaltaDexService/Data_1_0", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)> _
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://tempuri.org/MinuteTraqService/Data_1_0/GetEncoderG2UpdateInfo", RequestNamespace:="http://tempuri.org/MinuteTraqService/Data_1_0", ResponseNamespace:="http://tempuri.org/MinuteTraqService/Data_1_0", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)> _
         Public Function GetEncoderG2UpdateInfo() As System.Xml.XmlNode
             ' Same shape as GetEncoderUpdateInfo, but under its own SOAP action, so the server
             ' tells the two requests apart.
@@ -345,7 +295,7 @@ Namespace Global.JaltaDex.JaltaDexService
         End Sub
 
         '''<remarks/>
-        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://tempuri.org/JaltaDexService/Data_1_0/LicenseGet", RequestNamespace:="http://tempuri.org/JaltaDexService/Data_1_0", ResponseNamespace:="http://tempuri.org/JaltaDexService/Data_1_0", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)> _
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://tempuri.org/MinuteTraqService/Data_1_0/LicenseGet", RequestNamespace:="http://tempuri.org/MinuteTraqService/Data_1_0", ResponseNamespace:="http://tempuri.org/MinuteTraqService/Data_1_0", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)> _
         Public Function LicenseGet() As M2Common.DB_1_0
             ' LicenseGet sends no parameters and returns the same DB_1_0 type as StartupDataGet,
             ' cast from index 0.
@@ -385,7 +335,7 @@ Namespace Global.JaltaDex.JaltaDexService
         End Sub
 
         '''<remarks/>
-        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://tempuri.org/JaltaDexService/Data_1_0/LicenseGetSerial", RequestNamespace:="http://tempuri.org/JaltaDexService/Data_1_0", ResponseNamespace:="http://tempuri.org/JaltaDexService/Data_1_0", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)> _
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://tempuri.org/MinuteTraqService/Data_1_0/LicenseGetSerial", RequestNamespace:="http://tempuri.org/MinuteTraqService/Data_1_0", ResponseNamespace:="http://tempuri.org/MinuteTraqService/Data_1_0", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)> _
         Public Function LicenseGetSerial() As String
             ' The serial number comes back as a string at index 0, and Nothing passes through
             ' unchanged.
