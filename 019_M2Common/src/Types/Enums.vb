@@ -295,6 +295,7 @@ Public Enum WorkItemType As Byte
     MeetingGroup = 70
     PackageApproval = 80
     ResolutionApproval = 90
+    CalculateTime = 100
     Other = 200
 End Enum
 
