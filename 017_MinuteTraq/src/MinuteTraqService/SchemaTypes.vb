@@ -5,7 +5,7 @@ Imports System
 Imports System.Xml.Serialization
 
 ' The schema types of the Data_1_0 service that its operations take as parameters, in the
-' generated form of the proxy's other pieces. Each is serialized by name on the wire.
+' generated form of the proxy's other pieces. The enumerations go on the wire by name.
 Namespace MinuteTraqService
     
     '''<remarks/>
@@ -30,12 +30,35 @@ Namespace MinuteTraqService
     '''<remarks/>
     <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.7.2053.0"),  _
      System.SerializableAttribute(),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code"),  _
      System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://tempuri.org/MinuteTraqService/Data_1_0")>  _
-    Public Enum ImportingHint
+    Partial Public Class ImportingHint
+        
+        Private nameField As String
+        
+        Private valueField As String
         
         '''<remarks/>
-        None
-    End Enum
+        Public Property Name() As String
+            Get
+                Return Me.nameField
+            End Get
+            Set
+                Me.nameField = value
+            End Set
+        End Property
+        
+        '''<remarks/>
+        Public Property Value() As String
+            Get
+                Return Me.valueField
+            End Get
+            Set
+                Me.valueField = value
+            End Set
+        End Property
+    End Class
     
     '''<remarks/>
     <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.7.2053.0"),  _
