@@ -116,7 +116,7 @@ namespace MinutetraqGPTransferUtility
                         // GetAgendaDB downloads the agenda files to the paths returned by
                         // GetAgendaFileFull and GetAgendaFilePublic. Those paths are deleted below
                         // once the upload is done.
-                        _mtClient.GetAgendaDB(agendaSyncDetails.AgendaID);
+                        _mtClient.GetAgendaDB(agendaSyncDetails.AgendaID, agendaSyncDetails.MeetingID);
 
                         ReportProgress($"Uploading agenda file for Meeting ({meetingSyncDetails.MeetingID})");
                         OneWaySyncAgendaDocToEventAgendaDoc(agendaSyncDetails, eventID);
@@ -215,7 +215,7 @@ namespace MinutetraqGPTransferUtility
                     OneWaySyncMinutesOutlineToClipMetadata(minutesSyncDetails, clipID);
 
                     ReportProgress($"Downloading minutes file for Meeting ({meetingSyncDetails.MeetingID})");
-                    _mtClient.GetMinutesDB(minutesSyncDetails.MinutesID);
+                    _mtClient.GetMinutesDB(minutesSyncDetails.MinutesID, minutesSyncDetails.MeetingID);
 
                     ReportProgress($"Uploading minutes file for Meeting ({meetingSyncDetails.MeetingID})");
                     OneWaySyncMinutesDocToEventMinutesDoc(minutesSyncDetails, clipID);
@@ -320,7 +320,7 @@ namespace MinutetraqGPTransferUtility
                         OneWaySyncAgendaOutlineToEventMetadata(agendaSyncDetails, eventID);
 
                         ReportProgress($"Downloading agenda file for Meeting ({meetingSyncDetails.MeetingID})");
-                        _mtClient.GetAgendaDB(agendaSyncDetails.AgendaID);
+                        _mtClient.GetAgendaDB(agendaSyncDetails.AgendaID, agendaSyncDetails.MeetingID);
 
                         ReportProgress($"Uploading agenda file for Meeting ({meetingSyncDetails.MeetingID})");
                         OneWaySyncAgendaDocToEventAgendaDoc(agendaSyncDetails, eventID);
@@ -412,7 +412,7 @@ namespace MinutetraqGPTransferUtility
                         OneWaySyncMinutesOutlineToClipMetadata(minutesSyncDetails, clipID);
 
                         ReportProgress($"Downloading minutes file for Meeting ({meetingSyncDetails.MeetingID})");
-                        _mtClient.GetMinutesDB(minutesSyncDetails.MinutesID);
+                        _mtClient.GetMinutesDB(minutesSyncDetails.MinutesID, minutesSyncDetails.MeetingID);
 
                         ReportProgress($"Uploading minutes file for Meeting ({meetingSyncDetails.MeetingID})");
                         OneWaySyncMinutesDocToEventMinutesDoc(minutesSyncDetails, clipID);
@@ -884,7 +884,7 @@ namespace MinutetraqGPTransferUtility
                     // check that follows skips the upload if the fetch still produced nothing.
                     if (!File.Exists(fileLocation))
                     {
-                        _mtClient.GetMinutesDB(minutes.MinutesID);
+                        _mtClient.GetMinutesDB(minutes.MinutesID, minutes.MeetingID);
                     }
 
                     if (File.Exists(fileLocation))
@@ -917,7 +917,7 @@ namespace MinutetraqGPTransferUtility
                     string fileLocation = _mtClient.GetMinutesFilePublic(minutes.MinutesID);
                     if (!File.Exists(fileLocation))
                     {
-                        _mtClient.GetMinutesDB(minutes.MinutesID);
+                        _mtClient.GetMinutesDB(minutes.MinutesID, minutes.MeetingID);
                     }
 
                     if (File.Exists(fileLocation))
@@ -1033,7 +1033,7 @@ namespace MinutetraqGPTransferUtility
             // unchanged.
             int vID = 0;
             ElteVia.PresentationModels.MediaModels.MediaRecordingView iqMedia = _mtClient.GetMediaByMeetingID(iqMeetingID);
-            M2Common.DB iqDataSet = _mtClient.GetMeetingDB(iqMeetingID);
+            M2Common.DB iqDataSet = _mtClient.GetMeetingDB(iqMeetingID, DateTime.MinValue, DateTime.MinValue, null, 0);
             if (iqMedia != null && iqMedia.URLInfo != null && iqMedia.URLInfo.DownloadURLS != null && iqMedia.URLInfo.DownloadURLS.Any())
             {
                 //take the video with the highest bitrate, representing the highest quality
