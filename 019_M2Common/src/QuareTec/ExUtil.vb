@@ -98,7 +98,9 @@ Public Module ExUtil
         'Windows Tray App. Registry Functionality is there
         'by default in SCM, and would access it In WCF Service
 
-        ndpKey = RegistryKey.OpenRemoteBaseKey(RegistryHive.LocalMachine, String.Empty).OpenSubKey("SOFTWARE\Microsoft\NET Framework Setup\NDP\")
+        ndpKey = RegistryKey.OpenBaseKey(RegistryHive.LocalMachine, RegistryView.Default).OpenSubKey("SOFTWARE\Microsoft\NET Framework Setup\NDP\")
+        ' Machines without the .NET Framework's setup keys (Mono) have no versions to give.
+        If ndpKey Is Nothing Then Return result
 
         Try
             For Each versionKeyName As String In ndpKey.GetSubKeyNames()
