@@ -1,0 +1,111 @@
+using System;
+using System.IO;
+using System.Linq;
+using ElteVia.Models.PresentationModels.TallerioModels;
+using M2Common;
+using MinutetraqDataClient;
+using MinutetraqDataClient.Tests;
+using NUnit.Framework;
+using TallerioPlatformClient;
+
+namespace MinutetraqGPTransferUtility.Tests
+{
+    // The one-way sync into the media platform: the platform is the MediaManager SDK's stand-in
+    // (in memory, one store per server name), the MinuteTraq side a local stand-in of its REST routes.
+    [TestFixture]
+    public class MTGPTransferUtilityTests
+    {
+        private FakeMinuteTraqHost _host;
+        private GPDataClient _gp;
+        private MTGPTransferUtility _sync;
+        private string _tempDir;
+
+        [SetUp]
+        public void SetUp()
+        {
+            _host = new FakeMinuteTraqHost();
+            var data = new MinuteTraq.MinuteTraqData();
+            var master = new ClientMasterData("MinuteTraq", new Version(1, 0), () => data.Cache, (t, id, f) => data.GetCachedFilePath(t, id, f));
+            M2Common.Main.Initialize(() => master);
+            data.ConnectSetup(false, _host.Host, "master", 5000, LM.Auth.Models.UserType.Basic, "admin", "admin");
+            data.Connected = true;
+            _gp = GPDataClient.CreateAndConnect("http://" + _host.Host + "/", "secret", "Bearer");
+            _tempDir = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName());
+            Directory.CreateDirectory(_tempDir);
+            _sync = new MTGPTransferUtility(new MTDataClient(master, data), _gp, _tempDir);
+        }
+
+        [TearDown]
+        public void TearDown()
+        {
+            _host.Dispose();
+            Directory.Delete(_tempDir, true);
+        }
+
+        private void AnswerPortalViews(long homePage, long meetingList)
+        {
+            _host.AnswerRest("GET", "/api/Internal/TallerioIntegration/Settings/System",
+                "{\"WebPortalHomePageViewID\":" + homePage + ",\"WebPortalMeetingListViewID\":" + meetingList + "}");
+        }
+
+        [Test]
+        public void OneWaySyncDepartmentNameToFolder_ReusesTheFolderOfThatName()
+        {
+            int folderID = _gp.CreateFolder("Planning Board", null);
+
+            Assert.AreEqual(folderID, _sync.OneWaySyncDepartmentNameToFolder("Planning Board"));
+            Assert.AreEqual(1, _gp.GetFolders().Length);
+        }
+
+        [Test]
+        public void OneWaySyncDepartmentNameToFolder_CreatesAMissingFolderOnThePortalViews()
+        {
+            AnswerPortalViews(5, 0);
+
+            int folderID = _sync.OneWaySyncDepartmentNameToFolder("City Council");
+
+            var folder = _gp.GetFolderByName("City Council");
+            Assert.AreEqual(folderID, folder.ID);
+            CollectionAssert.AreEqual(new[] { 5 }, folder.Views.ToArray());
+        }
+
+        [Test]
+        public void OneWaySyncMeetingToEvent_CreatesTheEventOnTheNoVideoEncoderAndRecordsIt()
+        {
+            AnswerPortalViews(5, 9);
+            _host.AnswerRest("PATCH", "/api/Internal/TallerioIntegration/Meeting/12", "null");
+            _host.AnswerRest("GET", "/api/Internal/TallerioIntegration/Meeting/12", "{\"MeetingID\":12,\"EventSyncDetails\":{\"GPRemoteID\":1}}");
+            int folderID = _gp.CreateFolder("City Council", null);
+            var date = new DateTime(2021, 3, 4, 18, 30, 0);
+            var meeting = new MeetingSyncReadModel { MeetingID = 12, MeetingDate = date, MeetingGroupFormalName = "City Council", MeetingType = "Regular" };
+
+            MeetingSyncReadModel synced = _sync.OneWaySyncMeetingToEvent(meeting, folderID);
+
+            var ev = _gp.GetEventByDetails(date.ToString("MMM d, yyyy h:mm tt") + " - City Council - Regular", date, folderID);
+            Assert.IsNotNull(ev);
+            Assert.AreEqual("No Video", _gp.GetEncoders().Single(c => c.ID == ev.CameraID).Name);
+            CollectionAssert.AreEqual(new[] { 5, 9 }, ev.Views.ToArray());
+            var patch = _host.Requests.Single(r => r.Method == "PATCH");
+            StringAssert.Contains("\"GPEventRemoteID\":" + ev.ID, patch.Body);
+            Assert.AreEqual(1, synced.EventSyncDetails.GPRemoteID);
+        }
+
+        [Test]
+        public void OneWaySyncMeetingToClip_MakesANoVideoClipForTheEvent()
+        {
+            _host.AnswerRest("PATCH", "/api/Internal/TallerioIntegration/Meeting/12", "null");
+            _host.AnswerRest("GET", "/api/Internal/TallerioIntegration/Meeting/12", "{\"MeetingID\":12}");
+            int folderID = _gp.CreateFolder("City Council", null);
+            var date = new DateTime(2021, 3, 4, 18, 30, 0);
+            int eventID = _gp.CreateEvent(new Tallerio.MediaManager.SDK.EventData { Name = "Council", StartTime = date, MeetingTime = date, FolderID = folderID });
+            var ev = _gp.GetEventByID(eventID);
+            var meeting = new MeetingSyncReadModel { MeetingID = 12, MeetingDate = date, EventSyncDetails = new EventSyncDetailsModel { GPRemoteID = eventID } };
+
+            _sync.OneWaySyncMeetingToClip(meeting, false);
+
+            var clip = _gp.SearchForClipByEventUID(folderID, ev.UID);
+            Assert.AreEqual("No Video - Council", clip.Name);
+            StringAssert.Contains("\"GPClipRemoteID\":" + clip.ID, _host.Requests.Single(r => r.Method == "PATCH").Body);
+        }
+    }
+}
