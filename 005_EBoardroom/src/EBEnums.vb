@@ -59,6 +59,83 @@ Public Enum EBMessageType
 
   WinClientVersion = 100
 
+  ''' <summary>
+  ''' The names the program (020) sends and handles: the EB server (EBServer), its clients (EBClient,
+  ''' the voter, the kiosk, the clerk's minutes) and the tests. Each pair that a sender and a handler
+  ''' share stands for the message above of the same job; the last ones have no counterpart above.
+  ''' </summary>
+  StatusRequest = Status
+  Heartbeat = Status
+  AuthenticateRequest = Authenticate
+  DisconnectRequest = Disconnect
+  CreateVoteMessage = VoteStart
+  VotePrompt = VoteProgress
+  VoteRequestMessage = VoteProgress
+  VoteSubmit = VoteSend
+  VoteSubmitMessage = VoteSend
+  BroadcastVoteEndRequest = VoteEnd
+  VoteInfo = VoteUpdateMoverAndSeconder
+  VoteRequestResponseMessage = VoteUpdateMoverAndSeconder
+  Vote = VoteUpdateMoverAndSeconder
+  BroadcastVoteEvent = VoteHistory
+  FileListRequest = FileList
+  FileResourceListRequest = FileList
+  FileTransferChunkRequest = FileRequest
+  FileResourceRequest = FileRequest
+  FileTransferRequest = FileStart
+  FileResourceStart = FileStart
+  FileTransferBytes = FileSend
+  FileResourceChunk = FileSend
+  Outline = AgendaRefresh
+  AgendaSendFullResponse = AgendaRefresh
+  OutlineMergeToServer = AgendaUpdate
+  AgendaSendChangesResponse = AgendaUpdate
+  AgendaCurrentItems = AgendaCurrentItem
+  AgendaCurrentItemSet = AgendaCurrentItem
+  AgendaCurrentItemsUpdate = AgendaCurrentItem
+  OutlineRequest = AgendaRequestFull
+  AgendaSendFullRequest = AgendaRequestFull
+  VideoURLUpdate = VideoUpdate
+  ReloadVideoURL = VideoUpdate
+  OnlineUsers = UsersOnlineList
+  USERLIST_ONLINE_EBV = UsersOnlineList
+  GetStickyNotes = StickyNotes
+  UserNoteUpdate = StickyNotes
+  GetDocumentAnnotations = Annotations
+  AttendanceList = Attendance
+  TimerStarted = TimerStart
+  TimerPaused = TimerPause
+  TimerRestart = TimerResume
+  TimerResumed = TimerResume
+  TimerStopped = TimerStop
+  TimerInfo = TimerUpdate
+  SpeakerSignupRequest = SpeakerSignup
+  SpeakerQueueAdd = SpeakerQueueRequest
+  SpeakerQueueAddRequest = SpeakerQueueRequest
+  Client_OptionalSpeakerAdd_Request = SpeakerQueueRequest
+  SpeakerQueueStatusUpdate = SpeakerQueue
+  SpeakerQueueUpdate = SpeakerQueue
+  SpeakerQueueSync = SpeakerQueue
+  SpeakerQueueNextSpeaker = SpeakerQueueNext
+  Client_AdvanceSpeakerQueue_Request = SpeakerQueueNext
+  SpeakerQueueStopSpeaking = SpeakerQueueStop
+  Client_StopSpeakerQueue_Request = SpeakerQueueStop
+  Client_SpeakerRemove_Request = SpeakerQueueRemove
+  SpeakerQueueReorderRequest = SpeakerQueueReorder
+  Client_SpeakerQueue_ReorderRequest = SpeakerQueueReorder
+  SpeakerSignupItemRequest = SpeakerSignupItems
+  VersionInfo = WinClientVersion
+  VersionRequest = WinClientVersion
+
+  DeAuthenticate = 14
+  VoteHistoryUpdate = 37
+  SpeakerQueueAction = 87
+  SpeakerQueueItemRequest = 88
+  TreeChanged = 91
+  UpdateLogo = 101
+  LogText = 110
+  ExceptionText = 111
+
 End Enum
 
 Public Enum EBConnectionMode As Integer
