@@ -21,5 +21,17 @@ Namespace Messages
             End Set
         End Property
 #End Region
+
+        ''' <summary>
+        ''' The name the program (020) sets the error text under: the same text as TextValue.
+        ''' </summary>
+        Public Property ErrorMessage As String
+            Get
+                Return _ErrorMessage
+            End Get
+            Set(ByVal value As String)
+                _ErrorMessage = value
+            End Set
+        End Property
     End Class
 End Namespace
