@@ -625,6 +625,12 @@ Partial Public Class frmEBVoter
 #Region " Documents "
 
     ''' <summary>
+    ''' The agenda viewer's last horizontal scroll position, which tmrAnimation compares to correct
+    ''' the panning after a scroll.
+    ''' </summary>
+    Private nz As Integer
+
+    ''' <summary>
     ''' Asks the server for a file; one already here is opened at once. RefreshFileTransfer opens
     ''' the requested file when its transfer completes.
     ''' </summary>
