@@ -50,10 +50,13 @@ Public Module EBMeetings
             ImportMeetings()
         Catch ex As Exception
             logger.Error("EBMeetings import failed: " & ex.Message, ex)
-        Finally
+        End Try
+        Try
             SyncLock moLock
                 If moTimer IsNot Nothing Then ScheduleNextRun()
             End SyncLock
+        Catch ex As Exception
+            logger.Error("EBMeetings could not schedule the next import: " & ex.Message, ex)
         End Try
     End Sub
 
