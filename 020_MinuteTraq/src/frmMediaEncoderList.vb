@@ -1,0 +1,122 @@
+Option Compare Text
+
+Imports M2Common
+Imports M2Common.DB_1_0
+Imports MinuteTraq.MTCUtil
+
+''' <summary>
+''' Lists the MediaEncoder rows of the data cache (Lists > Media Encoders). New and a double-click
+''' open the Media Encoder window; the list follows the data layer's RefreshMediaEncoders event.
+''' </summary>
+Public Class frmMediaEncoderList
+
+    Public Sub New()
+        MyBase.New()
+
+        'This call is required by the Windows Form Designer.
+        InitializeComponent()
+
+    End Sub
+
+    Protected Overrides Sub OnLoad(ByVal e As System.EventArgs)
+        MyBase.OnLoad(e)
+        AddHandler Main.Data.RefreshMediaEncoders, AddressOf Data_RefreshMediaEncoders
+        ShowList()
+    End Sub
+
+    Protected Overrides Sub OnClosed(ByVal e As System.EventArgs)
+        MyBase.OnClosed(e)
+        ' The data layer outlives this window, so its event is let go.
+        RemoveHandler Main.Data.RefreshMediaEncoders, AddressOf Data_RefreshMediaEncoders
+    End Sub
+
+    Private Sub Data_RefreshMediaEncoders(ByVal Action As MTDataAction, ByVal dsReturn As M2Common.DB)
+        ShowList()
+    End Sub
+
+    ''' <summary>
+    ''' Copies the cached rows into the grid's data set, keeping the selected row selected.
+    ''' </summary>
+    Private Sub ShowList()
+        Dim iSelectedID As Integer = SelectedID()
+        dsMain.MediaEncoder.Clear()
+        dsMain.Merge(Main.Data.Cache.MediaEncoder)
+        dsMain.MediaEncoder.AcceptChanges()
+        If iSelectedID <> 0 Then
+            Dim oRow As Infragistics.Win.UltraWinGrid.UltraGridRow = InfragisticsUtil.Grid_FindRow(gridMain, "MediaEncoderID", CStr(iSelectedID))
+            If oRow IsNot Nothing Then gridMain.ActiveRow = oRow
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Reloads the rows from the server; the data layer refills its cache and raises RefreshMediaEncoders.
+    ''' </summary>
+    Public Sub RefreshList()
+        Try
+            Me.Cursor = Cursors.WaitCursor
+            Main.Data.MediaEncoderGet()
+        Catch ex As Exception
+            ExUtil.ExBox(ex, MsgBoxStyle.Critical, "Error Loading Media Encoders")
+        Finally
+            Me.Cursor = Cursors.Default
+        End Try
+        ShowList()
+    End Sub
+
+    ''' <summary>
+    ''' The ID of the active row, or 0 when none is active.
+    ''' </summary>
+    Private Function SelectedID() As Integer
+        Dim oRow As Infragistics.Win.UltraWinGrid.UltraGridRow = gridMain.ActiveRow
+        If oRow Is Nothing OrElse Not oRow.IsDataRow Then Return 0
+        Return CInt(M2Common.Util.Nz(oRow.Cells("MediaEncoderID").Value, 0))
+    End Function
+
+    Private Sub EditSelected()
+        Dim iID As Integer = SelectedID()
+        If iID <> 0 Then Main.App.OpenMediaEncoder(iID)
+    End Sub
+
+    Private Sub DeleteSelected()
+        Dim iID As Integer = SelectedID()
+        If iID = 0 Then Return
+        If StandardUtil.PromptDelete("Media Encoder") <> MsgBoxResult.Ok Then Return
+        Try
+            ' The data layer removes the row from its cache and raises RefreshMediaEncoders.
+            Main.Data.MediaEncoderDelete(iID)
+            StandardUtil.PlaySound(ApplicationSound.Delete)
+        Catch ex As Exception
+            ExUtil.ExBox(ex, MsgBoxStyle.Critical, "Error Deleting Media Encoder")
+        End Try
+        ShowList()
+    End Sub
+
+    Private Sub tbForm_ToolClick(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinToolbars.ToolClickEventArgs) Handles tbForm.ToolClick
+        Select Case e.Tool.Key
+            Case "MediaEncoderNew"
+                Main.App.OpenMediaEncoder(0)
+            Case "MediaEncoderEdit"
+                EditSelected()
+            Case "MediaEncoderDelete"
+                DeleteSelected()
+            Case "MediaEncoderRefresh"
+                RefreshList()
+        End Select
+    End Sub
+
+    Private Sub gridMain_DoubleClickRow(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.DoubleClickRowEventArgs) Handles gridMain.DoubleClickRow
+        EditSelected()
+    End Sub
+
+    Private Sub gridMain_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles gridMain.KeyDown
+        Select Case e.KeyCode
+            Case Keys.Enter
+                EditSelected()
+                e.Handled = True
+            Case Keys.Delete
+                DeleteSelected()
+                e.Handled = True
+        End Select
+    End Sub
+
+End Class
