@@ -1,0 +1,348 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class frmTemplateSet
+    Inherits Global.MinuteTraq.GarnoDor.Controls.Form
+
+    'Form overrides dispose to clean up the component list.
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    Friend WithEvents cmdOK As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents cmdCancel As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents cmdNext As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents chkInactive As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents dsMain As M2Common.DB
+    Friend WithEvents lblTitle As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lblTemplateSetName As MinuteTraq.GarnoDor.Controls.Label
+    Friend WithEvents txtTemplateSetName As MinuteTraq.GarnoDor.Controls.TextBox
+    Friend WithEvents lblMeetingGroupID As MinuteTraq.GarnoDor.Controls.Label
+    Friend WithEvents cboMeetingGroupID As MinuteTraq.GarnoDor.Controls.ComboTextBox
+    Friend WithEvents lblItems As MinuteTraq.GarnoDor.Controls.Label
+    Friend WithEvents gridItems As Infragistics.Win.UltraWinGrid.UltraGrid
+    Friend WithEvents frmTemplateSet_Fill_Panel As System.Windows.Forms.Panel
+    Friend WithEvents _frmTemplateSet_Toolbars_Dock_Area_Left As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents _frmTemplateSet_Toolbars_Dock_Area_Right As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents _frmTemplateSet_Toolbars_Dock_Area_Top As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents _frmTemplateSet_Toolbars_Dock_Area_Bottom As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents tbForm As MinuteTraq.GarnoDor.Controls.ToolBarsManager
+    Friend WithEvents lblReadOnly As Infragistics.Win.Misc.UltraLabel
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()>
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
+        Dim Appearance1 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim Appearance2 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim UltraToolbar1 As Infragistics.Win.UltraWinToolbars.UltraToolbar = New Infragistics.Win.UltraWinToolbars.UltraToolbar("Main Menu")
+        Dim PopupMenuTool1 As Infragistics.Win.UltraWinToolbars.PopupMenuTool = New Infragistics.Win.UltraWinToolbars.PopupMenuTool("File")
+        Dim UltraToolbar2 As Infragistics.Win.UltraWinToolbars.UltraToolbar = New Infragistics.Win.UltraWinToolbars.UltraToolbar("Standard")
+        Dim ButtonTool1 As Infragistics.Win.UltraWinToolbars.ButtonTool = New Infragistics.Win.UltraWinToolbars.ButtonTool("FileSave")
+        Dim PopupMenuTool2 As Infragistics.Win.UltraWinToolbars.PopupMenuTool = New Infragistics.Win.UltraWinToolbars.PopupMenuTool("File")
+        Dim ButtonTool2 As Infragistics.Win.UltraWinToolbars.ButtonTool = New Infragistics.Win.UltraWinToolbars.ButtonTool("FileSave")
+        Dim ButtonTool3 As Infragistics.Win.UltraWinToolbars.ButtonTool = New Infragistics.Win.UltraWinToolbars.ButtonTool("FileSave")
+        Dim UltraGridBand1 As Infragistics.Win.UltraWinGrid.UltraGridBand = New Infragistics.Win.UltraWinGrid.UltraGridBand("TemplateSetItem", -1)
+        Dim UltraGridColumn1 As Infragistics.Win.UltraWinGrid.UltraGridColumn = New Infragistics.Win.UltraWinGrid.UltraGridColumn("TemplateSetDocTypeID")
+        Dim UltraGridColumn2 As Infragistics.Win.UltraWinGrid.UltraGridColumn = New Infragistics.Win.UltraWinGrid.UltraGridColumn("TemplateTypeID")
+        Dim UltraGridColumn3 As Infragistics.Win.UltraWinGrid.UltraGridColumn = New Infragistics.Win.UltraWinGrid.UltraGridColumn("TemplateID")
+        Me.cmdOK = New Infragistics.Win.Misc.UltraButton()
+        Me.cmdCancel = New Infragistics.Win.Misc.UltraButton()
+        Me.cmdNext = New Infragistics.Win.Misc.UltraButton()
+        Me.chkInactive = New Infragistics.Win.UltraWinEditors.UltraCheckEditor()
+        Me.dsMain = New M2Common.DB()
+        Me.lblTitle = New Infragistics.Win.Misc.UltraLabel()
+        Me.lblTemplateSetName = New MinuteTraq.GarnoDor.Controls.Label()
+        Me.txtTemplateSetName = New MinuteTraq.GarnoDor.Controls.TextBox()
+        Me.lblMeetingGroupID = New MinuteTraq.GarnoDor.Controls.Label()
+        Me.cboMeetingGroupID = New MinuteTraq.GarnoDor.Controls.ComboTextBox()
+        Me.lblItems = New MinuteTraq.GarnoDor.Controls.Label()
+        Me.gridItems = New Infragistics.Win.UltraWinGrid.UltraGrid()
+        Me.frmTemplateSet_Fill_Panel = New System.Windows.Forms.Panel()
+        Me._frmTemplateSet_Toolbars_Dock_Area_Left = New Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea()
+        Me._frmTemplateSet_Toolbars_Dock_Area_Right = New Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea()
+        Me._frmTemplateSet_Toolbars_Dock_Area_Top = New Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea()
+        Me._frmTemplateSet_Toolbars_Dock_Area_Bottom = New Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea()
+        Me.tbForm = New MinuteTraq.GarnoDor.Controls.ToolBarsManager(Me.components)
+        Me.lblReadOnly = New Infragistics.Win.Misc.UltraLabel()
+        CType(Me.dsMain, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtTemplateSetName, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.cboMeetingGroupID, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.gridItems, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.tbForm, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.frmTemplateSet_Fill_Panel.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'lblTemplateSetName
+        '
+        Me.lblTemplateSetName.BackColorInternal = System.Drawing.Color.Transparent
+        Me.lblTemplateSetName.Location = New System.Drawing.Point(12, 36)
+        Me.lblTemplateSetName.Name = "lblTemplateSetName"
+        Me.lblTemplateSetName.Size = New System.Drawing.Size(120, 16)
+        Me.lblTemplateSetName.TabIndex = 1
+        Me.lblTemplateSetName.Text = "Name"
+        '
+        'txtTemplateSetName
+        '
+        Me.txtTemplateSetName.Location = New System.Drawing.Point(136, 32)
+        Me.txtTemplateSetName.MaxLength = 100
+        Me.txtTemplateSetName.Name = "txtTemplateSetName"
+        Me.txtTemplateSetName.RequiredField = True
+        Me.txtTemplateSetName.Size = New System.Drawing.Size(264, 21)
+        Me.txtTemplateSetName.TabIndex = 2
+        '
+        'lblMeetingGroupID
+        '
+        Me.lblMeetingGroupID.BackColorInternal = System.Drawing.Color.Transparent
+        Me.lblMeetingGroupID.Location = New System.Drawing.Point(12, 64)
+        Me.lblMeetingGroupID.Name = "lblMeetingGroupID"
+        Me.lblMeetingGroupID.Size = New System.Drawing.Size(120, 16)
+        Me.lblMeetingGroupID.TabIndex = 3
+        Me.lblMeetingGroupID.Text = "Meeting Group"
+        '
+        'cboMeetingGroupID
+        '
+        Me.cboMeetingGroupID.AutoCompleteMode = Infragistics.Win.AutoCompleteMode.Append
+        Me.cboMeetingGroupID.LimitToList = True
+        Me.cboMeetingGroupID.Location = New System.Drawing.Point(136, 60)
+        Me.cboMeetingGroupID.MaxDropDownItems = 20
+        Me.cboMeetingGroupID.Name = "cboMeetingGroupID"
+        Me.cboMeetingGroupID.Size = New System.Drawing.Size(264, 21)
+        Me.cboMeetingGroupID.SortStyle = Infragistics.Win.ValueListSortStyle.Ascending
+        Me.cboMeetingGroupID.TabIndex = 4
+        '
+        'lblItems
+        '
+        Me.lblItems.BackColorInternal = System.Drawing.Color.Transparent
+        Me.lblItems.Location = New System.Drawing.Point(12, 120)
+        Me.lblItems.Name = "lblItems"
+        Me.lblItems.Size = New System.Drawing.Size(120, 16)
+        Me.lblItems.TabIndex = 20
+        Me.lblItems.Text = "Templates"
+        '
+        'gridItems
+        '
+        Me.gridItems.DataSource = Me.dsMain.TemplateSetItem
+        UltraGridColumn1.Header.Caption = "Document"
+        UltraGridColumn1.Header.VisiblePosition = 0
+        UltraGridColumn1.Width = 160
+        UltraGridColumn2.Header.Caption = "Template Type"
+        UltraGridColumn2.Header.VisiblePosition = 1
+        UltraGridColumn2.Width = 160
+        UltraGridColumn3.Header.Caption = "Template"
+        UltraGridColumn3.Header.VisiblePosition = 2
+        UltraGridColumn3.Width = 200
+        UltraGridBand1.Columns.AddRange(New Object() {UltraGridColumn1, UltraGridColumn2, UltraGridColumn3})
+        UltraGridBand1.Header.Caption = ""
+        Me.gridItems.DisplayLayout.BandsSerializer.Add(UltraGridBand1)
+        Me.gridItems.DisplayLayout.AutoFitStyle = Infragistics.Win.UltraWinGrid.AutoFitStyle.ResizeAllColumns
+        Me.gridItems.DisplayLayout.GroupByBox.Hidden = True
+        Me.gridItems.DisplayLayout.MaxBandDepth = 1
+        Me.gridItems.DisplayLayout.NewBandLoadStyle = Infragistics.Win.UltraWinGrid.NewBandLoadStyle.Hide
+        Me.gridItems.DisplayLayout.NewColumnLoadStyle = Infragistics.Win.UltraWinGrid.NewColumnLoadStyle.Hide
+        Me.gridItems.DisplayLayout.Override.AllowAddNew = Infragistics.Win.UltraWinGrid.AllowAddNew.TemplateOnBottom
+        Me.gridItems.DisplayLayout.Override.AllowDelete = Infragistics.Win.DefaultableBoolean.[True]
+        Me.gridItems.DisplayLayout.Override.RowSelectors = Infragistics.Win.DefaultableBoolean.[True]
+        Me.gridItems.DisplayLayout.ViewStyle = Infragistics.Win.UltraWinGrid.ViewStyle.SingleBand
+        Me.gridItems.Location = New System.Drawing.Point(136, 116)
+        Me.gridItems.Name = "gridItems"
+        Me.gridItems.Size = New System.Drawing.Size(520, 240)
+        Me.gridItems.TabIndex = 21
+        '
+        'cmdOK
+        '
+        Me.cmdOK.DialogResult = System.Windows.Forms.DialogResult.OK
+        Me.cmdOK.Location = New System.Drawing.Point(668, 32)
+        Me.cmdOK.Name = "cmdOK"
+        Me.cmdOK.Size = New System.Drawing.Size(92, 23)
+        Me.cmdOK.TabIndex = 100
+        Me.cmdOK.Text = "OK"
+        Me.cmdOK.UseHotTracking = Infragistics.Win.DefaultableBoolean.[True]
+        '
+        'cmdCancel
+        '
+        Me.cmdCancel.DialogResult = System.Windows.Forms.DialogResult.Cancel
+        Me.cmdCancel.Location = New System.Drawing.Point(668, 60)
+        Me.cmdCancel.Name = "cmdCancel"
+        Me.cmdCancel.Size = New System.Drawing.Size(92, 23)
+        Me.cmdCancel.TabIndex = 101
+        Me.cmdCancel.Text = "Cancel"
+        Me.cmdCancel.UseHotTracking = Infragistics.Win.DefaultableBoolean.[True]
+        '
+        'cmdNext
+        '
+        Me.cmdNext.Location = New System.Drawing.Point(668, 88)
+        Me.cmdNext.Name = "cmdNext"
+        Me.cmdNext.Size = New System.Drawing.Size(92, 23)
+        Me.cmdNext.TabIndex = 102
+        Me.cmdNext.Text = "Save && New"
+        Me.cmdNext.UseHotTracking = Infragistics.Win.DefaultableBoolean.[True]
+        '
+        'chkInactive
+        '
+        Me.chkInactive.BackColor = System.Drawing.Color.Transparent
+        Me.chkInactive.BackColorInternal = System.Drawing.Color.Transparent
+        Me.chkInactive.Location = New System.Drawing.Point(672, 120)
+        Me.chkInactive.Name = "chkInactive"
+        Me.chkInactive.Size = New System.Drawing.Size(84, 16)
+        Me.chkInactive.TabIndex = 99
+        Me.chkInactive.TabStop = False
+        Me.chkInactive.Text = "Inactive"
+        '
+        'dsMain
+        '
+        Me.dsMain.DataSetName = "DB_1_0"
+        Me.dsMain.EnforceConstraints = False
+        Me.dsMain.Locale = New System.Globalization.CultureInfo("en-US")
+        Me.dsMain.SchemaSerializationMode = System.Data.SchemaSerializationMode.IncludeSchema
+        '
+        'lblTitle
+        '
+        Appearance1.BackColor = System.Drawing.Color.FromArgb(CType(CType(121, Byte), Integer), CType(CType(25, Byte), Integer), CType(CType(77, Byte), Integer))
+        Appearance1.BackColor2 = System.Drawing.Color.FromArgb(CType(CType(206, Byte), Integer), CType(CType(87, Byte), Integer), CType(CType(100, Byte), Integer))
+        Appearance1.BackGradientStyle = Infragistics.Win.GradientStyle.ForwardDiagonal
+        Appearance1.ForeColor = System.Drawing.Color.FromArgb(CType(CType(253, Byte), Integer), CType(CType(233, Byte), Integer), CType(CType(236, Byte), Integer))
+        Appearance1.TextVAlignAsString = "Middle"
+        Me.lblTitle.Appearance = Appearance1
+        Me.lblTitle.Dock = System.Windows.Forms.DockStyle.Top
+        Me.lblTitle.Font = New System.Drawing.Font("Verdana", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblTitle.Location = New System.Drawing.Point(0, 0)
+        Me.lblTitle.Name = "lblTitle"
+        Me.lblTitle.Size = New System.Drawing.Size(780, 20)
+        Me.lblTitle.TabIndex = 0
+        Me.lblTitle.Text = " Edit Template Set"
+        '
+        'lblReadOnly
+        '
+        Appearance2.ForeColor = System.Drawing.Color.DarkOliveGreen
+        Appearance2.ImageVAlign = Infragistics.Win.VAlign.Top
+        Me.lblReadOnly.Appearance = Appearance2
+        Me.lblReadOnly.BackColorInternal = System.Drawing.Color.Transparent
+        Me.lblReadOnly.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.lblReadOnly.Location = New System.Drawing.Point(0, 400)
+        Me.lblReadOnly.Name = "lblReadOnly"
+        Me.lblReadOnly.Size = New System.Drawing.Size(780, 24)
+        Me.lblReadOnly.TabIndex = 105
+        Me.lblReadOnly.Text = "Your user account has read-only access."
+        Me.lblReadOnly.Visible = False
+        '
+        'tbForm
+        '
+        Me.tbForm.DesignerFlags = 1
+        Me.tbForm.DockWithinContainer = Me
+        Me.tbForm.DockWithinContainerBaseType = GetType(MinuteTraq.GarnoDor.Controls.Form)
+        Me.tbForm.ShowFullMenusDelay = 500
+        UltraToolbar1.DockedColumn = 0
+        UltraToolbar1.DockedRow = 0
+        UltraToolbar1.IsMainMenuBar = True
+        UltraToolbar1.NonInheritedTools.AddRange(New Infragistics.Win.UltraWinToolbars.ToolBase() {PopupMenuTool1})
+        UltraToolbar1.Text = "Main Menu"
+        UltraToolbar2.DockedColumn = 0
+        UltraToolbar2.DockedRow = 1
+        UltraToolbar2.NonInheritedTools.AddRange(New Infragistics.Win.UltraWinToolbars.ToolBase() {ButtonTool1})
+        UltraToolbar2.Text = "Standard"
+        Me.tbForm.Toolbars.AddRange(New Infragistics.Win.UltraWinToolbars.UltraToolbar() {UltraToolbar1, UltraToolbar2})
+        PopupMenuTool2.SharedProps.Caption = "&File"
+        ButtonTool2.InstanceProps.IsFirstInGroup = True
+        PopupMenuTool2.Tools.AddRange(New Infragistics.Win.UltraWinToolbars.ToolBase() {ButtonTool2})
+        ButtonTool3.SharedProps.Caption = "&Save Template Set"
+        ButtonTool3.SharedProps.Shortcut = System.Windows.Forms.Shortcut.CtrlS
+        Me.tbForm.Tools.AddRange(New Infragistics.Win.UltraWinToolbars.ToolBase() {PopupMenuTool2, ButtonTool3})
+        '
+        'frmTemplateSet_Fill_Panel
+        '
+        Me.frmTemplateSet_Fill_Panel.BackColor = System.Drawing.Color.Transparent
+        Me.frmTemplateSet_Fill_Panel.Controls.Add(Me.lblReadOnly)
+        Me.frmTemplateSet_Fill_Panel.Controls.Add(Me.lblTitle)
+        Me.frmTemplateSet_Fill_Panel.Controls.Add(Me.chkInactive)
+        Me.frmTemplateSet_Fill_Panel.Controls.Add(Me.cmdNext)
+        Me.frmTemplateSet_Fill_Panel.Controls.Add(Me.cmdCancel)
+        Me.frmTemplateSet_Fill_Panel.Controls.Add(Me.cmdOK)
+        Me.frmTemplateSet_Fill_Panel.Controls.Add(Me.gridItems)
+        Me.frmTemplateSet_Fill_Panel.Controls.Add(Me.lblItems)
+        Me.frmTemplateSet_Fill_Panel.Controls.Add(Me.cboMeetingGroupID)
+        Me.frmTemplateSet_Fill_Panel.Controls.Add(Me.lblMeetingGroupID)
+        Me.frmTemplateSet_Fill_Panel.Controls.Add(Me.txtTemplateSetName)
+        Me.frmTemplateSet_Fill_Panel.Controls.Add(Me.lblTemplateSetName)
+        Me.frmTemplateSet_Fill_Panel.Cursor = System.Windows.Forms.Cursors.Default
+        Me.frmTemplateSet_Fill_Panel.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.frmTemplateSet_Fill_Panel.Location = New System.Drawing.Point(0, 48)
+        Me.frmTemplateSet_Fill_Panel.Name = "frmTemplateSet_Fill_Panel"
+        Me.frmTemplateSet_Fill_Panel.Size = New System.Drawing.Size(780, 424)
+        Me.frmTemplateSet_Fill_Panel.TabIndex = 0
+        '
+        '_frmTemplateSet_Toolbars_Dock_Area_Left
+        '
+        Me._frmTemplateSet_Toolbars_Dock_Area_Left.AccessibleRole = System.Windows.Forms.AccessibleRole.Grouping
+        Me._frmTemplateSet_Toolbars_Dock_Area_Left.BackColor = System.Drawing.SystemColors.Control
+        Me._frmTemplateSet_Toolbars_Dock_Area_Left.DockedPosition = Infragistics.Win.UltraWinToolbars.DockedPosition.Left
+        Me._frmTemplateSet_Toolbars_Dock_Area_Left.ForeColor = System.Drawing.SystemColors.ControlText
+        Me._frmTemplateSet_Toolbars_Dock_Area_Left.Location = New System.Drawing.Point(0, 48)
+        Me._frmTemplateSet_Toolbars_Dock_Area_Left.Name = "_frmTemplateSet_Toolbars_Dock_Area_Left"
+        Me._frmTemplateSet_Toolbars_Dock_Area_Left.Size = New System.Drawing.Size(0, 424)
+        Me._frmTemplateSet_Toolbars_Dock_Area_Left.ToolbarsManager = Me.tbForm
+        '
+        '_frmTemplateSet_Toolbars_Dock_Area_Right
+        '
+        Me._frmTemplateSet_Toolbars_Dock_Area_Right.AccessibleRole = System.Windows.Forms.AccessibleRole.Grouping
+        Me._frmTemplateSet_Toolbars_Dock_Area_Right.BackColor = System.Drawing.SystemColors.Control
+        Me._frmTemplateSet_Toolbars_Dock_Area_Right.DockedPosition = Infragistics.Win.UltraWinToolbars.DockedPosition.Right
+        Me._frmTemplateSet_Toolbars_Dock_Area_Right.ForeColor = System.Drawing.SystemColors.ControlText
+        Me._frmTemplateSet_Toolbars_Dock_Area_Right.Location = New System.Drawing.Point(780, 48)
+        Me._frmTemplateSet_Toolbars_Dock_Area_Right.Name = "_frmTemplateSet_Toolbars_Dock_Area_Right"
+        Me._frmTemplateSet_Toolbars_Dock_Area_Right.Size = New System.Drawing.Size(0, 424)
+        Me._frmTemplateSet_Toolbars_Dock_Area_Right.ToolbarsManager = Me.tbForm
+        '
+        '_frmTemplateSet_Toolbars_Dock_Area_Top
+        '
+        Me._frmTemplateSet_Toolbars_Dock_Area_Top.AccessibleRole = System.Windows.Forms.AccessibleRole.Grouping
+        Me._frmTemplateSet_Toolbars_Dock_Area_Top.BackColor = System.Drawing.SystemColors.Control
+        Me._frmTemplateSet_Toolbars_Dock_Area_Top.DockedPosition = Infragistics.Win.UltraWinToolbars.DockedPosition.Top
+        Me._frmTemplateSet_Toolbars_Dock_Area_Top.ForeColor = System.Drawing.SystemColors.ControlText
+        Me._frmTemplateSet_Toolbars_Dock_Area_Top.Location = New System.Drawing.Point(0, 0)
+        Me._frmTemplateSet_Toolbars_Dock_Area_Top.Name = "_frmTemplateSet_Toolbars_Dock_Area_Top"
+        Me._frmTemplateSet_Toolbars_Dock_Area_Top.Size = New System.Drawing.Size(780, 48)
+        Me._frmTemplateSet_Toolbars_Dock_Area_Top.ToolbarsManager = Me.tbForm
+        '
+        '_frmTemplateSet_Toolbars_Dock_Area_Bottom
+        '
+        Me._frmTemplateSet_Toolbars_Dock_Area_Bottom.AccessibleRole = System.Windows.Forms.AccessibleRole.Grouping
+        Me._frmTemplateSet_Toolbars_Dock_Area_Bottom.BackColor = System.Drawing.SystemColors.Control
+        Me._frmTemplateSet_Toolbars_Dock_Area_Bottom.DockedPosition = Infragistics.Win.UltraWinToolbars.DockedPosition.Bottom
+        Me._frmTemplateSet_Toolbars_Dock_Area_Bottom.ForeColor = System.Drawing.SystemColors.ControlText
+        Me._frmTemplateSet_Toolbars_Dock_Area_Bottom.Location = New System.Drawing.Point(0, 472)
+        Me._frmTemplateSet_Toolbars_Dock_Area_Bottom.Name = "_frmTemplateSet_Toolbars_Dock_Area_Bottom"
+        Me._frmTemplateSet_Toolbars_Dock_Area_Bottom.Size = New System.Drawing.Size(780, 0)
+        Me._frmTemplateSet_Toolbars_Dock_Area_Bottom.ToolbarsManager = Me.tbForm
+        '
+        'frmTemplateSet
+        '
+        Me.AcceptButton = Me.cmdOK
+        Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
+        Me.CancelButton = Me.cmdCancel
+        Me.ClientSize = New System.Drawing.Size(780, 472)
+        Me.Controls.Add(Me.frmTemplateSet_Fill_Panel)
+        Me.Controls.Add(Me._frmTemplateSet_Toolbars_Dock_Area_Left)
+        Me.Controls.Add(Me._frmTemplateSet_Toolbars_Dock_Area_Right)
+        Me.Controls.Add(Me._frmTemplateSet_Toolbars_Dock_Area_Top)
+        Me.Controls.Add(Me._frmTemplateSet_Toolbars_Dock_Area_Bottom)
+        Me.Name = "frmTemplateSet"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
+        Me.Text = "Template Set"
+        CType(Me.dsMain, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtTemplateSetName, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.cboMeetingGroupID, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.gridItems, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.tbForm, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.frmTemplateSet_Fill_Panel.ResumeLayout(False)
+        Me.frmTemplateSet_Fill_Panel.PerformLayout()
+        Me.ResumeLayout(False)
+
+    End Sub
+
+End Class

@@ -1,0 +1,126 @@
+Option Compare Text
+
+Imports M2Common
+Imports M2Common.DB_1_0
+Imports MinuteTraq.MTCUtil
+
+''' <summary>
+''' Lists the TemplateSet rows of the data cache (Lists > Template Sets). New and a double-click open
+''' the Template Set window; the list follows the data layer's RefreshTemplateSets event.
+''' </summary>
+Public Class frmTemplateSetList
+
+    Public Sub New()
+        MyBase.New()
+
+        'This call is required by the Windows Form Designer.
+        InitializeComponent()
+
+    End Sub
+
+    Protected Overrides Sub OnLoad(ByVal e As System.EventArgs)
+        MyBase.OnLoad(e)
+        AddHandler Main.Data.RefreshTemplateSets, AddressOf Data_RefreshTemplateSets
+        ' The meeting group column shows the group's name rather than its ID.
+        Dim vlLookup As New Infragistics.Win.ValueList
+        InfragisticsUtil.TableToValueList(vlLookup, Main.Data.Cache.Department, "DepartmentName")
+        gridMain.DisplayLayout.Bands(0).Columns("MeetingGroupID").ValueList = vlLookup
+        ShowList()
+    End Sub
+
+    Protected Overrides Sub OnClosed(ByVal e As System.EventArgs)
+        MyBase.OnClosed(e)
+        ' The data layer outlives this window, so its event is let go.
+        RemoveHandler Main.Data.RefreshTemplateSets, AddressOf Data_RefreshTemplateSets
+    End Sub
+
+    Private Sub Data_RefreshTemplateSets(ByVal Action As MTDataAction, ByVal dsReturn As M2Common.DB)
+        ShowList()
+    End Sub
+
+    ''' <summary>
+    ''' Copies the cached rows into the grid's data set, keeping the selected row selected.
+    ''' </summary>
+    Private Sub ShowList()
+        Dim iSelectedID As Integer = SelectedID()
+        dsMain.TemplateSet.Clear()
+        dsMain.Merge(Main.Data.Cache.TemplateSet)
+        dsMain.TemplateSet.AcceptChanges()
+        If iSelectedID <> 0 Then
+            Dim oRow As Infragistics.Win.UltraWinGrid.UltraGridRow = InfragisticsUtil.Grid_FindRow(gridMain, "TemplateSetID", CStr(iSelectedID))
+            If oRow IsNot Nothing Then gridMain.ActiveRow = oRow
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Reloads the rows from the server; the data layer refills its cache and raises RefreshTemplateSets.
+    ''' </summary>
+    Public Sub RefreshList()
+        Try
+            Me.Cursor = Cursors.WaitCursor
+            Main.Data.TemplateSetGet(0, False)
+        Catch ex As Exception
+            ExUtil.ExBox(ex, MsgBoxStyle.Critical, "Error Loading Template Sets")
+        Finally
+            Me.Cursor = Cursors.Default
+        End Try
+        ShowList()
+    End Sub
+
+    ''' <summary>
+    ''' The ID of the active row, or 0 when none is active.
+    ''' </summary>
+    Private Function SelectedID() As Integer
+        Dim oRow As Infragistics.Win.UltraWinGrid.UltraGridRow = gridMain.ActiveRow
+        If oRow Is Nothing OrElse Not oRow.IsDataRow Then Return 0
+        Return CInt(M2Common.Util.Nz(oRow.Cells("TemplateSetID").Value, 0))
+    End Function
+
+    Private Sub EditSelected()
+        Dim iID As Integer = SelectedID()
+        If iID <> 0 Then Main.App.OpenTemplateSet(iID)
+    End Sub
+
+    Private Sub DeleteSelected()
+        Dim iID As Integer = SelectedID()
+        If iID = 0 Then Return
+        If StandardUtil.PromptDelete("Template Set") <> MsgBoxResult.Ok Then Return
+        Try
+            ' The data layer removes the row from its cache and raises RefreshTemplateSets.
+            Main.Data.TemplateSetDelete(iID)
+            StandardUtil.PlaySound(ApplicationSound.Delete)
+        Catch ex As Exception
+            ExUtil.ExBox(ex, MsgBoxStyle.Critical, "Error Deleting Template Set")
+        End Try
+        ShowList()
+    End Sub
+
+    Private Sub tbForm_ToolClick(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinToolbars.ToolClickEventArgs) Handles tbForm.ToolClick
+        Select Case e.Tool.Key
+            Case "TemplateSetNew"
+                Main.App.OpenTemplateSet(0)
+            Case "TemplateSetEdit"
+                EditSelected()
+            Case "TemplateSetDelete"
+                DeleteSelected()
+            Case "TemplateSetRefresh"
+                RefreshList()
+        End Select
+    End Sub
+
+    Private Sub gridMain_DoubleClickRow(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.DoubleClickRowEventArgs) Handles gridMain.DoubleClickRow
+        EditSelected()
+    End Sub
+
+    Private Sub gridMain_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles gridMain.KeyDown
+        Select Case e.KeyCode
+            Case Keys.Enter
+                EditSelected()
+                e.Handled = True
+            Case Keys.Delete
+                DeleteSelected()
+                e.Handled = True
+        End Select
+    End Sub
+
+End Class
