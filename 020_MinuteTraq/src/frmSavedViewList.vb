@@ -1,0 +1,128 @@
+Option Compare Text
+
+Imports M2Common
+Imports M2Common.DB_1_0
+Imports MinuteTraq.MTCUtil
+
+''' <summary>
+''' Lists the SavedView rows of the data cache (Reports > Saved Views). Run opens a view in its list
+''' (Main.App.RunSavedView); Edit and a double-click open the Saved View window. Views are made with
+''' Reports > Save from the lists. The list follows the data layer's RefreshSavedViews event.
+''' </summary>
+Public Class frmSavedViewList
+
+    Public Sub New()
+        MyBase.New()
+
+        'This call is required by the Windows Form Designer.
+        InitializeComponent()
+
+    End Sub
+
+    Protected Overrides Sub OnLoad(ByVal e As System.EventArgs)
+        MyBase.OnLoad(e)
+        AddHandler Main.Data.RefreshSavedViews, AddressOf Data_RefreshSavedViews
+        ' The list column shows the kind of list rather than its ID.
+        Dim vlLookup As New Infragistics.Win.ValueList
+        InfragisticsUtil.TableToValueList(vlLookup, Main.Data.Cache.ViewType, "ViewTypeName")
+        gridMain.DisplayLayout.Bands(0).Columns("ViewTypeID").ValueList = vlLookup
+        ShowList()
+    End Sub
+
+    Protected Overrides Sub OnClosed(ByVal e As System.EventArgs)
+        MyBase.OnClosed(e)
+        ' The data layer outlives this window, so its event is let go.
+        RemoveHandler Main.Data.RefreshSavedViews, AddressOf Data_RefreshSavedViews
+    End Sub
+
+    Private Sub Data_RefreshSavedViews(ByVal Action As MTDataAction, ByVal dsReturn As M2Common.DB)
+        ShowList()
+    End Sub
+
+    ''' <summary>
+    ''' Copies the cached rows into the grid's data set, keeping the selected row selected.
+    ''' </summary>
+    Private Sub ShowList()
+        Dim iSelectedID As Integer = SelectedID()
+        dsMain.SavedView.Clear()
+        dsMain.Merge(Main.Data.Cache.SavedView)
+        dsMain.SavedView.AcceptChanges()
+        If iSelectedID <> 0 Then
+            Dim oRow As Infragistics.Win.UltraWinGrid.UltraGridRow = InfragisticsUtil.Grid_FindRow(gridMain, "SavedViewID", CStr(iSelectedID))
+            If oRow IsNot Nothing Then gridMain.ActiveRow = oRow
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Reloads the rows from the server; the data layer refills its cache and raises RefreshSavedViews.
+    ''' </summary>
+    Public Sub RefreshList()
+        Try
+            Me.Cursor = Cursors.WaitCursor
+            Main.Data.SavedViewGet(0)
+        Catch ex As Exception
+            ExUtil.ExBox(ex, MsgBoxStyle.Critical, "Error Loading Saved Views")
+        Finally
+            Me.Cursor = Cursors.Default
+        End Try
+        ShowList()
+    End Sub
+
+    ''' <summary>
+    ''' The ID of the active row, or 0 when none is active.
+    ''' </summary>
+    Private Function SelectedID() As Integer
+        Dim oRow As Infragistics.Win.UltraWinGrid.UltraGridRow = gridMain.ActiveRow
+        If oRow Is Nothing OrElse Not oRow.IsDataRow Then Return 0
+        Return CInt(M2Common.Util.Nz(oRow.Cells("SavedViewID").Value, 0))
+    End Function
+
+    Private Sub EditSelected()
+        Dim iID As Integer = SelectedID()
+        If iID <> 0 Then Main.App.OpenSavedView(iID)
+    End Sub
+
+    Private Sub DeleteSelected()
+        Dim iID As Integer = SelectedID()
+        If iID = 0 Then Return
+        If StandardUtil.PromptDelete("Saved View") <> MsgBoxResult.Ok Then Return
+        Try
+            ' The data layer removes the row from its cache and raises RefreshSavedViews.
+            Main.Data.SavedViewDelete(iID)
+            StandardUtil.PlaySound(ApplicationSound.Delete)
+        Catch ex As Exception
+            ExUtil.ExBox(ex, MsgBoxStyle.Critical, "Error Deleting Saved View")
+        End Try
+        ShowList()
+    End Sub
+
+    Private Sub tbForm_ToolClick(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinToolbars.ToolClickEventArgs) Handles tbForm.ToolClick
+        Select Case e.Tool.Key
+            Case "SavedViewEdit"
+                EditSelected()
+            Case "SavedViewDelete"
+                DeleteSelected()
+            Case "SavedViewRun"
+                Dim iID As Integer = SelectedID()
+                If iID <> 0 Then Main.App.RunSavedView(iID)
+            Case "SavedViewRefresh"
+                RefreshList()
+        End Select
+    End Sub
+
+    Private Sub gridMain_DoubleClickRow(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.DoubleClickRowEventArgs) Handles gridMain.DoubleClickRow
+        EditSelected()
+    End Sub
+
+    Private Sub gridMain_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles gridMain.KeyDown
+        Select Case e.KeyCode
+            Case Keys.Enter
+                EditSelected()
+                e.Handled = True
+            Case Keys.Delete
+                DeleteSelected()
+                e.Handled = True
+        End Select
+    End Sub
+
+End Class
