@@ -60,7 +60,7 @@ Public Class frmTemplateSelect
     ''' <summary>
     ''' A new legislative file's type and template (TemplateID 0 starts it blank).
     ''' </summary>
-    Public Shared Function ShowSelector(ByVal TemplateType As TemplateType, ByVal LegiFileTypeID As Integer) As Result
+    Public Shared Function ShowSelector(ByVal TemplateType As M2Common.TemplateType, ByVal LegiFileTypeID As Integer) As Result
         Using frm As New frmTemplateSelect(New M2Common.Model.Abstraction.TemplateUsage(TemplateType), True, LegiFileTypeID)
             Return frm.ShowAndRead()
         End Using
