@@ -1,0 +1,62 @@
+Imports M2Common
+Imports M2Common.DB_1_0
+Imports MinuteTraq.GarnoDor.Controls
+
+''' <summary>
+''' Asks whether and when an agenda or minutes is published to the web site, and which versions
+''' (frmAgenda and frmMinutes, Publish). Opens with the record's current publish settings; on OK
+''' the caller reads chkPublish, txtPublish and cboWebUploadVersions and saves them on the record.
+''' </summary>
+Public Class frmPublish
+
+    Public Sub New()
+        MyBase.New()
+
+        'This call is required by the Windows Form Designer.
+        InitializeComponent()
+
+        cboWebUploadVersions.Items.Add(CLng(WebUploadVersions.Both), "Full and Public")
+        cboWebUploadVersions.Items.Add(CLng(WebUploadVersions.Full), "Full")
+        cboWebUploadVersions.Items.Add(CLng(WebUploadVersions.Public), "Public")
+    End Sub
+
+    ''' <param name="Type">RecordType.Agenda or RecordType.Minutes.</param>
+    ''' <param name="ID">The AgendaID or MinutesID.</param>
+    Public Sub New(ByVal Type As M2Common.RecordType, ByVal ID As Long)
+        Me.New()
+
+        Dim oRow As DataRow = Nothing
+        If Type = M2Common.RecordType.Agenda Then
+            Me.Text = "Publish Agenda"
+            Dim ds As M2Common.DB = Main.Data.AgendaGet(ID, 0)
+            oRow = ds.Agenda.FindByAgendaID(ID)
+        Else
+            Me.Text = "Publish Minutes"
+            Dim ds As M2Common.DB = Main.Data.MinutesGet(ID, 0)
+            oRow = ds.Minutes.FindByMinutesID(ID)
+        End If
+
+        ' A record never published is offered for publishing today, in both versions.
+        Dim fPublished As Boolean = oRow IsNot Nothing AndAlso Not IsDBNull(oRow("WebUpload"))
+        chkPublish.Checked = True
+        txtPublish.ValueDateTime = If(fPublished, CDate(oRow("WebUpload")), Today)
+        If oRow IsNot Nothing AndAlso Not IsDBNull(oRow("WebUploadVersions")) AndAlso CLng(oRow("WebUploadVersions")) <> 0 Then
+            cboWebUploadVersions.SelectedValue = CLng(oRow("WebUploadVersions"))
+        Else
+            cboWebUploadVersions.SelectedValue = CLng(WebUploadVersions.Both)
+        End If
+    End Sub
+
+    Private Sub chkPublish_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkPublish.CheckedChanged
+        txtPublish.Enabled = chkPublish.Checked
+        cboWebUploadVersions.Enabled = chkPublish.Checked
+    End Sub
+
+    Private Sub cmdOK_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdOK.Click
+        If chkPublish.Checked AndAlso (txtPublish.ValueDateTimeNullable Is Nothing OrElse cboWebUploadVersions.SelectedValue Is Nothing) Then
+            MsgBox("Enter the publish date and the versions to publish.", MsgBoxStyle.Exclamation, Me.Text)
+            Me.DialogResult = System.Windows.Forms.DialogResult.None
+        End If
+    End Sub
+
+End Class
