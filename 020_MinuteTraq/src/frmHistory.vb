@@ -30,11 +30,11 @@ Public Class frmHistory
             Dim sFilter As String
             Dim ds As M2Common.DB = Nothing
             If sType.StartsWith("Agenda") Then
-                ds = Main.Data.AgendaGet(iRecordID, 0)
+                ds = Main.Data.AgendaGet(iRecordID, 0, #12/29/9999#, #12/29/9999#, #12/29/9999#, #12/29/9999#)
                 sFilter = "AgendaID = " & iRecordID
                 lblTitle.Text = "History of the Agenda"
             ElseIf sType.StartsWith("Minutes") Then
-                ds = Main.Data.MinutesGet(iRecordID, 0)
+                ds = Main.Data.MinutesGet(iRecordID, 0, #12/29/9999#, #12/29/9999#, #12/29/9999#, #12/29/9999#)
                 sFilter = "MinutesID = " & iRecordID
                 lblTitle.Text = "History of the Minutes"
             ElseIf sType.StartsWith("Template") Then

@@ -28,11 +28,11 @@ Public Class frmPublish
         Dim oRow As DataRow = Nothing
         If Type = M2Common.RecordType.Agenda Then
             Me.Text = "Publish Agenda"
-            Dim ds As M2Common.DB = Main.Data.AgendaGet(ID, 0)
+            Dim ds As M2Common.DB = Main.Data.AgendaGet(ID, 0, #12/29/9999#, #12/29/9999#, #12/29/9999#, #12/29/9999#)
             oRow = ds.Agenda.FindByAgendaID(ID)
         Else
             Me.Text = "Publish Minutes"
-            Dim ds As M2Common.DB = Main.Data.MinutesGet(ID, 0)
+            Dim ds As M2Common.DB = Main.Data.MinutesGet(ID, 0, #12/29/9999#, #12/29/9999#, #12/29/9999#, #12/29/9999#)
             oRow = ds.Minutes.FindByMinutesID(ID)
         End If
 
