@@ -87,9 +87,9 @@ Public Class HeaderFunctions
 				  AttributeBuffer, _
 				  AttributeBufferLen)
 
-				' VB array bounds are upper indexes, so this holds one byte more than
-				' reported. A 10-byte value gets an 11-byte array.
-				barray = New Byte(AttributeBufferLen) {}
+				' VB array bounds are upper indexes, so the bound is one less than the
+				' reported size. A 10-byte value gets a 10-byte array.
+				barray = New Byte(AttributeBufferLen - 1) {}
 				AttributeBuffer = barray
 
 				' The placeholder characters only size the buffer for the second call, which
