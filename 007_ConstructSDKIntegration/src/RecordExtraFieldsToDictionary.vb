@@ -67,7 +67,7 @@ Public Class RecordExtraFieldsToDictionary
         Return True
     End Function
 
-    Private Function TryAddObjectProperties(key As String, propertyValue) As Boolean
+    Private Function TryAddObjectProperties(key As String, propertyValue As Object) As Boolean
         Dim ret As Boolean = False
         If propertyValue IsNot Nothing Then
             mObservedObjects.Add(propertyValue)

@@ -4,7 +4,7 @@ Option Compare Text
 ''' Each option maps to a key in the agency settings store, with a default returned when the key
 ''' is unset. Subclasses supply the storage, and board lookups use the DB from the constructor's
 ''' delegate. Most keys equal the property name, but some differ, such as PreviewInPDF and the
-''' ZenralioIntegration properties. Renaming a property keeps its stored data, while changing a
+''' AccelaIntegration properties. Renaming a property keeps its stored data, while changing a
 ''' key string orphans existing values.
 ''' </summary>
 Public MustInherit Class AgencySettingsHelperBase
@@ -2200,7 +2200,7 @@ Protected MustOverride Sub SetAgencySetting(ByVal SettingName As String, ByVal V
         End Set
     End Property
 
-    Public Property ZenralioIntegrationDefaultLegiFileTypeID() As Integer
+    Public Property AccelaIntegrationDefaultLegiFileTypeID() As Integer
         Get
             ' Stored under IntegrationLegiFile, not the property name. The next three
             ' integration settings likewise use short Integration keys.
@@ -2212,7 +2212,7 @@ Protected MustOverride Sub SetAgencySetting(ByVal SettingName As String, ByVal V
     End Property
 
 
-    Public Property ZenralioIntegrationDefaultTemplateID() As Integer
+    Public Property AccelaIntegrationDefaultTemplateID() As Integer
         Get
             Return CInt(GetAgencySetting("IntegrationTemplate", 0))
         End Get
@@ -2221,7 +2221,7 @@ Protected MustOverride Sub SetAgencySetting(ByVal SettingName As String, ByVal V
         End Set
     End Property
 
-    Public Property ZenralioIntegrationUserName() As String
+    Public Property AccelaIntegrationUserName() As String
         Get
             Return CStr(GetAgencySetting("IntegrationUserName", ""))
         End Get
@@ -2230,9 +2230,9 @@ Protected MustOverride Sub SetAgencySetting(ByVal SettingName As String, ByVal V
         End Set
     End Property
 
-    Public Property ZenralioIntegrationPassword() As String
+    Public Property AccelaIntegrationPassword() As String
         Get
-            ' Encrypted and decrypted with a fixed key that ZenralioIntegrationEnvironment
+            ' Encrypted and decrypted with a fixed key that AccelaIntegrationEnvironment
             ' also uses. Changing that literal leaves values already stored undecryptable.
             Return Util.DecryptString(CStr(GetAgencySetting("IntegrationPassword", "")), "INTEGRATION_ENCRYPTION_KEY")
         End Get
@@ -2244,9 +2244,9 @@ Protected MustOverride Sub SetAgencySetting(ByVal SettingName As String, ByVal V
         End Set
     End Property
 
-    Public Property ZenralioIntegrationEnvironment() As String
+    Public Property AccelaIntegrationEnvironment() As String
         Get
-            ' Uses the same fixed key as ZenralioIntegrationPassword. Both must change
+            ' Uses the same fixed key as AccelaIntegrationPassword. Both must change
             ' together, or existing values stop decrypting.
             Return Util.DecryptString(CStr(GetAgencySetting("IntegrationEnvironment", "")), "INTEGRATION_ENCRYPTION_KEY")
         End Get
@@ -2256,7 +2256,7 @@ Protected MustOverride Sub SetAgencySetting(ByVal SettingName As String, ByVal V
         End Set
     End Property
 
-    Public Property ZenralioIntegrationAgency() As String
+    Public Property AccelaIntegrationAgency() As String
         Get
             Return CStr(GetAgencySetting("ZenralioIntegrationAgency", ""))
         End Get

@@ -53,7 +53,7 @@ Namespace Enums
         ''' Unresolved.
         ''' </summary>
         None = 0
-        AccelaPlatform = 1
+        Accela = 1
     End Enum
 
     Public Enum ClientType
