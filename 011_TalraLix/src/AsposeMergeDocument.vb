@@ -60,7 +60,7 @@ Public Class AsposeMergeDocument
 #End Region
 #Region "Replacing Merge Fields"
 
-    Public Function ReplaceMergeFields(ByVal LocalFileHelper As ILocalFileHelperService, ByVal Replacer As MergeFieldReplacer) As Enums.MergeFieldReplaceResult Implements IWithMergeFields.ReplaceMergeFields
+    Public Function ReplaceMergeFields(ByVal LocalFileHelper As ILocalFileHelperService, ByVal Replacer As MinuteTraqMisc.MergeFieldReplacer) As Enums.MergeFieldReplaceResult Implements IWithMergeFields.ReplaceMergeFields
         ' Each call makes only one kind of change. The image and hyperlink pass runs only when the
         ' text pass replaced nothing.
         Dim result As Enums.MergeFieldReplaceResult = ReplaceTextMergeFields(LocalFileHelper, Replacer)
@@ -68,7 +68,7 @@ Public Class AsposeMergeDocument
         Return result
     End Function
 
-    Private Function ReplaceTextMergeFields(ByVal LocalFileHelper As ILocalFileHelperService, ByVal Replacer As MergeFieldReplacer) As Enums.MergeFieldReplaceResult
+    Private Function ReplaceTextMergeFields(ByVal LocalFileHelper As ILocalFileHelperService, ByVal Replacer As MinuteTraqMisc.MergeFieldReplacer) As Enums.MergeFieldReplaceResult
         Try
             Dim callback As New ReplacerCallback(Replacer, Me)
 
@@ -93,7 +93,7 @@ Public Class AsposeMergeDocument
 
 #Region "Member Data"       '//////////////////////////////////////////////////////////////////////////////////////////////
 
-        Private mReplacer As MergeFieldReplacer
+        Private mReplacer As MinuteTraqMisc.MergeFieldReplacer
         Private mDoc As IWithTemplateBlocks
 
         Private mReplacedSomething As Boolean
@@ -113,7 +113,7 @@ Public Class AsposeMergeDocument
             End Get
         End Property
 
-        Public Sub New(ByVal replacer As MergeFieldReplacer, ByVal doc As IWithTemplateBlocks)
+        Public Sub New(ByVal replacer As MinuteTraqMisc.MergeFieldReplacer, ByVal doc As IWithTemplateBlocks)
             mReplacer = replacer
             mDoc = doc
         End Sub
@@ -147,7 +147,7 @@ Public Class AsposeMergeDocument
 
     End Class
 
-    Private Function ReplaceImageAndHyperlinkMergeFields(ByVal LocalFileHelper As ILocalFileHelperService, ByVal Replacer As MergeFieldReplacer) As Enums.MergeFieldReplaceResult
+    Private Function ReplaceImageAndHyperlinkMergeFields(ByVal LocalFileHelper As ILocalFileHelperService, ByVal Replacer As MinuteTraqMisc.MergeFieldReplacer) As Enums.MergeFieldReplaceResult
         Return ReplaceImagesAndHyperlinks(mDoc, Replacer)
     End Function
 
@@ -156,7 +156,7 @@ Public Class AsposeMergeDocument
     ''' below never continues over a child list that was just modified. Shapes go to the replacer,
     ''' and their children are not visited.
     ''' </summary>
-    Private Function ReplaceImagesAndHyperlinks(ByVal node As Node, ByVal Replacer As MergeFieldReplacer) As Enums.MergeFieldReplaceResult
+    Private Function ReplaceImagesAndHyperlinks(ByVal node As Node, ByVal Replacer As MinuteTraqMisc.MergeFieldReplacer) As Enums.MergeFieldReplaceResult
         If node.NodeType = NodeType.Shape Then
             Return ReplaceShapeImages(TryCast(node, Aspose.Words.Drawing.Shape), Replacer)
         End If
@@ -185,7 +185,7 @@ Public Class AsposeMergeDocument
         Return Enums.MergeFieldReplaceResult.None
     End Function
 
-    Private Function ReplaceShapeImages(ByVal shape As Aspose.Words.Drawing.Shape, ByVal Replacer As MergeFieldReplacer) As Enums.MergeFieldReplaceResult
+    Private Function ReplaceShapeImages(ByVal shape As Aspose.Words.Drawing.Shape, ByVal Replacer As MinuteTraqMisc.MergeFieldReplacer) As Enums.MergeFieldReplaceResult
         Dim instance As New AsposeShapeMergeFieldInstance(shape)
         Return Replacer.Replace(instance)
     End Function

@@ -1,7 +1,7 @@
 Imports Aspose.Words
 Imports Aspose.Words.Drawing
-Imports JaltaDexMisc
-Imports JaltaDexMisc.Enums
+Imports MinuteTraqMisc
+Imports MinuteTraqMisc.Enums
 Imports M2BaseModel
 Imports M2Common
 Imports System.Text.RegularExpressions

@@ -75,7 +75,7 @@ Public Module BelleTorAnnotationsHelper
     Private Sub AddAnnotation(oPage As ceTe.BelleTor.Page, oAnnotation As Model.Abstraction.IAnnotation)
         Dim oElement As PageElement
         Select Case oAnnotation.AnnotationType
-            Case AnnotationType.Comment
+            Case AnnotationType.Note
                 ' PDF Y runs up from the bottom, so the top-based Y is flipped. For example, page
                 ' height 792 and Y 100 give 692.
                 oElement = New PageElements.Note(oAnnotation.Contents, _
@@ -97,7 +97,7 @@ Public Module BelleTorAnnotationsHelper
                 Dim oTransGroup As New PageElements.TransparencyGroup(1, CType(3, BlendMode))
                 oTransGroup.Add(oRect)
                 oElement = oTransGroup
-            Case AnnotationType.Stamp
+            Case AnnotationType.Image
                 oElement = New PageElements.Image(StampResourceManager.GetStampImage(oAnnotation.Contents), oAnnotation.Rectangle.Left, oPage.Dimensions.Height - oAnnotation.Rectangle.Top)
             Case Else
                 ' Callers catch this, log it, and return False.

@@ -223,7 +223,7 @@ Friend Class EnhancedTemplateItem
         ' A repeater's current data item type takes precedence over a legal notice, which takes
         ' precedence over the item's own type.
         If Generator.CurrentRepeater IsNot Nothing Then
-            sItemType = Generator.CurrentRepeater.CurrentDataItem.Type
+            sItemType = CObj(Generator.CurrentRepeater.CurrentDataItem).Type
         ElseIf moHelper.Generator.CurrentLegalNotice IsNot Nothing Then
             sItemType = "LegalNotice"
         Else
@@ -236,7 +236,7 @@ Friend Class EnhancedTemplateItem
         ' For the two letter versions, "Legi File" and "Legal Notice" act as the patterns. The
         ' attribute value itself must read that text, ignoring case.
         If Generator.CurrentRepeater IsNot Nothing Then
-            Return TextMatches(sValue, Generator.CurrentRepeater.CurrentDataItem.SubType)
+            Return TextMatches(sValue, CObj(Generator.CurrentRepeater.CurrentDataItem).SubType)
         ElseIf Generator.Version = TemplateSetDocType.CommunicationPacket AndAlso TextMatches("Legi File", sValue) Then
             Return True
         ElseIf Generator.Version = TemplateSetDocType.TranslationDeliveryLetter AndAlso TextMatches("Legal Notice", sValue) Then

@@ -73,7 +73,7 @@ Public Class Generator
     ''' <typeparam name="T">The class implemented by the model. The properties of the model represent the merge fields in the document.</typeparam>
     ''' <param name="model">The model that encapsulates all the data to be placed in the document.</param>
     ''' <param name="outputStream">A Stream instance to write the document to.</param>
-    Public Overloads Function GeneratePrintoutFromModel(Of T As IPrintable)(model As T, outputStream As System.IO.Stream) As Boolean
+    Public Overloads Function GeneratePrintoutFromModel(Of T As IPrintable)(model As T, outputStream As System.IO.Stream) As Boolean Implements IGenerator.GeneratePrintoutFromModel
         CleanUp()
         mGenericModel = model
         moDataCache = New DB
@@ -387,7 +387,7 @@ Public Class Generator
         Get
             ' Always looks up the template set for Letters, whatever document is being
             ' generated.
-            Return DataCacheUtil.GetTemplateSetID(Me.MeetingRow, DefaultTemplateSets.Letters)
+            Return DataCacheUtil.GetTemplateSetID(Me.MeetingRow, DefaultTemplateSets.[Default])
         End Get
     End Property
 
@@ -1053,7 +1053,7 @@ Public Class Generator
         If oParagraph IsNot Nothing Then oParagraph.ParagraphFormat.LeftIndent += Util.InchesToPoints(CSng(iAutoIndent))
         ' Recurse into every composite child, so paragraphs nested in tables or other
         ' containers get the same added left indent.
-        For Each oChildCompositeNode As CompositeNode In From oChildNode As Node In oNode.ChildNodes Let oCompositeNode As CompositeNode = TryCast(oChildNode, CompositeNode) Where oCompositeNode IsNot Nothing
+        For Each oChildCompositeNode As CompositeNode In From oChildNode As Node In oNode.ChildNodes Let oCompositeNode As CompositeNode = TryCast(oChildNode, CompositeNode) Where oCompositeNode IsNot Nothing Select oCompositeNode
             ApplyAutoIndent(oChildCompositeNode, iItemAutoIndent, iDepth)
         Next
     End Sub

@@ -1,4 +1,4 @@
-Imports JaltaDexMisc
+Imports MinuteTraqMisc
 
 Public Class ItemWithDataFileProperties
   Implements IWithMergeFields
@@ -46,7 +46,7 @@ Public Class ItemWithDataFileProperties
 
   End Function
 
-  Public Function ReplaceMergeFields(LocalFileHelper As ILocalFileHelperService, Replacer As MergeFieldReplacer) As Enums.MergeFieldReplaceResult Implements IWithMergeFields.ReplaceMergeFields
+  Public Function ReplaceMergeFields(LocalFileHelper As ILocalFileHelperService, Replacer As MinuteTraqMisc.MergeFieldReplacer) As Enums.MergeFieldReplaceResult Implements IWithMergeFields.ReplaceMergeFields
     For Each file In mObject.GetFiles
       GetMergeDocument(file, LocalFileHelper).ReplaceMergeFields(LocalFileHelper, Replacer)
     Next

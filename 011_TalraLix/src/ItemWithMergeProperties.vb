@@ -1,4 +1,4 @@
-Imports JaltaDexMisc
+Imports MinuteTraqMisc
 
 Public Class ItemWithMergeProperties
     Implements IWithMergeFields
@@ -20,7 +20,7 @@ Public Class ItemWithMergeProperties
         Return Enums.MergeDocumentSaveResult.NoChanges
     End Function
 
-    Public Function ReplaceMergeFields(LocalFileHelper As ILocalFileHelperService, Replacer As MergeFieldReplacer) As Enums.MergeFieldReplaceResult Implements IWithMergeFields.ReplaceMergeFields
+    Public Function ReplaceMergeFields(LocalFileHelper As ILocalFileHelperService, Replacer As MinuteTraqMisc.MergeFieldReplacer) As Enums.MergeFieldReplaceResult Implements IWithMergeFields.ReplaceMergeFields
         Dim OverallReplaceResult As Enums.MergeFieldReplaceResult = Enums.MergeFieldReplaceResult.NotFound
 
         For Each __mstringPropertyInfo As Reflection.PropertyInfo In mStringProperties

@@ -48,11 +48,11 @@ Friend Class LegHistoryItem
     [Type] = LegHistoryType.Workflow
     ' Work item types not listed here leave SubType at its default value.
     Select Case workflow.WorkItemTypeID
-      Case WorkItemType.AttachmentReview
+      Case WorkItemType.Attach
         SubType = LegHistorySubType.AttachmentReview
-      Case WorkItemType.AttachmentSign
+      Case WorkItemType.AttachSign
         SubType = LegHistorySubType.AttachmentSign
-      Case WorkItemType.DocSign
+      Case WorkItemType.Sign
         SubType = LegHistorySubType.Sign
       Case WorkItemType.Meeting
         SubType = LegHistorySubType.Meeting

@@ -13,7 +13,7 @@ Imports System.Reflection
 Partial Public MustInherit Class MergeFieldInstance
   Implements IMergeFieldInstance
 
-  Public ReadOnly Property IsList As Boolean Implements IMergeFieldInstance.IsList
+  Public ReadOnly Property IsList As Boolean
     Get
       Return mIsList
     End Get

@@ -319,56 +319,56 @@ Partial Friend Class MergeFieldReplacer
             ' A Version not listed here adds none of DocType, DocVersion or DocTypeFull, so
             ' those fields return the skip marker.
             Select Case moGenerator.Version
-                Case TemplateSetDocType.AgendaFull '///<summary>Full Agenda Type </summary>
+                Case M2Common.TemplateSetDocType.AgendaFull '///<summary>Full Agenda Type </summary>
                     '/// <summary> The Document Type </summary>
                     moStaticMergeFields.Add("DocType".ToLower(), "Agenda")
                     '/// <summary> The Document Version </summary>
                     moStaticMergeFields.Add("DocVersion".ToLower(), "Full")
                     '/// <summary> The Document Type Full Text </summary>
                     moStaticMergeFields.Add("DocTypeFull".ToLower(), Main.Master.Terminology.FullAgenda)
-                Case TemplateSetDocType.AgendaPublic '///<summary>Public Agenda Type </summary>
+                Case M2Common.TemplateSetDocType.AgendaPublic '///<summary>Public Agenda Type </summary>
                     '/// <summary> The Document Type </summary>
                     moStaticMergeFields.Add("DocType".ToLower(), "Agenda")
                     '/// <summary> The Document Version </summary>
                     moStaticMergeFields.Add("DocVersion".ToLower(), "Public")
                     '/// <summary> The Document Type Full Text </summary>
                     moStaticMergeFields.Add("DocTypeFull".ToLower(), Main.Master.Terminology.PublicAgenda)
-                Case TemplateSetDocType.AgendaBoard
+                Case M2Common.TemplateSetDocType.AgendaBoard
                     '/// <summary> The Document Type </summary>
                     moStaticMergeFields.Add("DocType".ToLower(), "Agenda")
                     '/// <summary> The Document Version </summary>
                     moStaticMergeFields.Add("DocVersion".ToLower(), "Board")
                     '/// <summary> The Document Type Full Text </summary>
                     moStaticMergeFields.Add("DocTypeFull".ToLower(), Main.Master.Terminology.BoardAgenda)
-                Case TemplateSetDocType.AgendaStaff '///<summary>Staff Agenda Type </summary>
+                Case M2Common.TemplateSetDocType.AgendaStaff '///<summary>Staff Agenda Type </summary>
                     '/// <summary> The Document Type </summary>
                     moStaticMergeFields.Add("DocType".ToLower(), "Agenda")
                     '/// <summary> The Document Version </summary>
                     moStaticMergeFields.Add("DocVersion".ToLower(), "Staff")
                     '/// <summary> The Document Type Full Text </summary>
                     moStaticMergeFields.Add("DocTypeFull".ToLower(), Main.Master.Terminology.StaffAgenda)
-                Case TemplateSetDocType.MinutesFull '///<summary>Full Minutes Type </summary>
+                Case M2Common.TemplateSetDocType.MinutesFull '///<summary>Full Minutes Type </summary>
                     '/// <summary> The Document Type </summary>
                     moStaticMergeFields.Add("DocType".ToLower(), "Minutes")
                     '/// <summary> The Document Version </summary>
                     moStaticMergeFields.Add("DocVersion".ToLower(), "Full")
                     '/// <summary> The Document Type Full Text </summary>
                     moStaticMergeFields.Add("DocTypeFull".ToLower(), Main.Master.Terminology.FullMinutes)
-                Case TemplateSetDocType.MinutesPublic '///<summary>Public Minutes Type </summary>
+                Case M2Common.TemplateSetDocType.MinutesPublic '///<summary>Public Minutes Type </summary>
                     '/// <summary> The Document Type </summary>
                     moStaticMergeFields.Add("DocType".ToLower(), "Minutes")
                     '/// <summary> The Document Version </summary>
                     moStaticMergeFields.Add("DocVersion".ToLower(), "Public")
                     '/// <summary> The Document Type Full Text </summary>
                     moStaticMergeFields.Add("DocTypeFull".ToLower(), Main.Master.Terminology.PublicMinutes)
-                Case TemplateSetDocType.MinutesBoard
+                Case M2Common.TemplateSetDocType.MinutesBoard
                     '/// <summary> The Document Type </summary>
                     moStaticMergeFields.Add("DocType".ToLower(), "Minutes")
                     '/// <summary> The Document Version </summary>
                     moStaticMergeFields.Add("DocVersion".ToLower(), "Board")
                     '/// <summary> The Document Type Full Text </summary>
                     moStaticMergeFields.Add("DocTypeFull".ToLower(), Main.Master.Terminology.BoardMinutes)
-                Case TemplateSetDocType.MinutesStaff '///<summary>Staff Minutes Type </summary>
+                Case M2Common.TemplateSetDocType.MinutesStaff '///<summary>Staff Minutes Type </summary>
                     '/// <summary> The Document Type </summary>
                     moStaticMergeFields.Add("DocType".ToLower(), "Minutes")
                     '/// <summary> The Document Version </summary>
@@ -378,7 +378,7 @@ Partial Friend Class MergeFieldReplacer
 
                 ' DocVersion is blank for these reports, so a ClearLine modifier on it removes
                 ' its line.
-                Case TemplateSetDocType.CityCouncilMonthlyReport, TemplateSetDocType.YoungBlood
+                Case M2Common.TemplateSetDocType.CityCouncilMonthlyReport, M2Common.TemplateSetDocType.YoungBlood
                     '/// <summary> The Document Type </summary>
                     moStaticMergeFields.Add("DocType".ToLower(), moGenerator.SupplementalReportName)
                     '/// <summary> The Document Version. Not Necessary In This Version. </summary>

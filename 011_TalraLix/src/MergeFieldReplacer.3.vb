@@ -61,10 +61,10 @@ Partial Friend Class MergeFieldReplacer
             Case MinutesItemType.Communication
                 If Not Empty(sTitle) Then Return FormatValue(sTitle, oModifiers)
                 Return FillCommTitle(oNode, oModifiers)
-            Case MinutesItemType.Publication
+            Case MinutesItemType.PublicHearing
                 If Not Empty(sTitle) Then Return FormatValue(sTitle, oModifiers)
                 Return FillPubTitle(oNode, oModifiers)
-            Case MinutesItemType.Meeting
+            Case MinutesItemType.MinutesAcceptance
                 If Not Empty(sTitle) Then Return FormatValue(sTitle, oModifiers)
                 Dim oAcceptMinutesRow As DB.MinutesRow = Me.moGenerator.CurrentItem.GetAcceptMinutes()
                 ' A meeting item is titled from the meeting referenced by its accept-minutes row,
@@ -72,7 +72,7 @@ Partial Friend Class MergeFieldReplacer
                 Dim sMeetingDescription As String = Me.moGenerator.DataCacheUtil.GetMeetingDescription(oAcceptMinutesRow.MeetingID, "{MeetingGroupName} - {MeetingTypeName} - {MeetingDate:MMM d, yyyy h:mm tt}", Nothing)
                 Return FormatValue(sMeetingDescription, oModifiers)
             ' Sections and section ranges ignore any stored Title.
-            Case MinutesItemType.Section, MinutesItemType.SectionRange
+            Case MinutesItemType.Section, MinutesItemType.SectionHeader
                 Return FillSectTitle(oNode, oModifiers)
             Case Else
                 Return FormatValue(sTitle, oModifiers)

@@ -131,7 +131,7 @@ Partial Friend Class MergeFieldReplacer
 
         Dim lsDiscussionPath As String = moGenerator.FileRetriever.GetResolutionDiscussionPath( _
          moGenerator.CurrentItem.GetResolution().ResolutionID)
-        Dim oDrAry As List(Of DataRow) = MergeFileHelper.InsertFileData(moGenerator, oNode, oModifiers, lbAsTable, "ResDiscussion", moGenerator.CurrentItem.GetResolution(), "FileDataDiscussion", "FileFormatDiscussion", lsDiscussionPath)
+        Dim oDrAry As List(Of Node) = MergeFileHelper.InsertFileData(moGenerator, oNode, oModifiers, lbAsTable, "ResDiscussion", moGenerator.CurrentItem.GetResolution(), "FileDataDiscussion", "FileFormatDiscussion", lsDiscussionPath)
 
         ' An empty result means no file data was inserted, so the field is filled with a formatted
         ' blank instead.
@@ -154,7 +154,7 @@ Partial Friend Class MergeFieldReplacer
 
         Dim lsCommentsPath As String = moGenerator.FileRetriever.GetResolutionCommentsPath( _
          moGenerator.CurrentItem.GetResolution().ResolutionID)
-        Dim oDrAry As List(Of DataRow) = MergeFileHelper.InsertFileData(moGenerator, oNode, oModifiers, lbAsTable, "ResComments", moGenerator.CurrentItem.GetResolution(), "FileDataComments", "FileFormatComments", lsCommentsPath)
+        Dim oDrAry As List(Of Node) = MergeFileHelper.InsertFileData(moGenerator, oNode, oModifiers, lbAsTable, "ResComments", moGenerator.CurrentItem.GetResolution(), "FileDataComments", "FileFormatComments", lsCommentsPath)
 
         If oDrAry.Count = 0 Then
             'Nothing was merged in, insert blank
@@ -175,7 +175,7 @@ Partial Friend Class MergeFieldReplacer
         Dim lbAsTable As Boolean = Not oModifiers.Contains("NoStyle")
 
         Dim lsPath As String = moGenerator.FileRetriever.GetResolutionPath(moGenerator.CurrentItem.GetResolution().ResolutionID)
-        Dim oDrAry As List(Of DataRow) = MergeFileHelper.InsertFileData(moGenerator, oNode, oModifiers, lbAsTable, "ResBody", moGenerator.CurrentItem.GetResolution(), "FileData", "FileFormat", lsPath)
+        Dim oDrAry As List(Of Node) = MergeFileHelper.InsertFileData(moGenerator, oNode, oModifiers, lbAsTable, "ResBody", moGenerator.CurrentItem.GetResolution(), "FileData", "FileFormat", lsPath)
 
         If oDrAry.Count = 0 Then
             'Nothing was merged in, insert blank
@@ -219,7 +219,7 @@ Partial Friend Class MergeFieldReplacer
         If Not moGenerator.CurrentItem.HasResolution Then Return FormatValue(String.Empty, oModifiers)
         Dim oResolutionRow As DB_1_0.ResolutionRow = moGenerator.CurrentItem.GetResolution
         Dim lsHistory As String = moGenerator.DataCacheUtil.GetMeetingHistorySentence( _
-            MinutesItemType.Resolution, oResolutionRow.ResolutionID, moGenerator.MeetingRow, _
+            M2Common.MinutesItemType.Resolution, oResolutionRow.ResolutionID, moGenerator.MeetingRow, _
             "M/d/yyyy h:mm tt", ", ", False)
         Return FormatValue(lsHistory, oModifiers)
     End Function
@@ -452,8 +452,8 @@ Partial Friend Class MergeFieldReplacer
         Dim signatureRow As DB_1_0.ResolutionApprovalRow
         ' Only signing-authority approvals in the approved-signed status produce signatures, taken
         ' in stage order and then by status time.
-        Dim criteria As String = "ResolutionID = " & res.ResolutionID & " and WorkItemTypeID=" & CByte(WorkItemType.SigningAuthority) &
-            " and ResolutionApprovalStatusID = " & ApprovalStatusType.ApprovedSigned
+        Dim criteria As String = "ResolutionID = " & res.ResolutionID & " and WorkItemTypeID=" & CByte(M2Common.WorkItemType.Sign) &
+            " and ResolutionApprovalStatusID = " & M2Common.ResolutionApprovalStatus.Signed
 
         Dim signatures() As DataRow = moGenerator.DataCache.ResolutionApproval.Select(criteria, "StageNum ASC, StatusUpdated ASC")
 

@@ -435,7 +435,7 @@ Partial Friend Class MergeFieldReplacer
 
     ' Only roll call items produce output. On any other item the field is simply formatted as
     ' empty.
-    If moGenerator.CurrentItem.ItemType <> CInt(MinutesItemType.RollCall) Then Return FormatValue(String.Empty, oModifiers)
+    If moGenerator.CurrentItem.ItemType <> CInt(M2Common.MinutesItemType.RollCall) Then Return FormatValue(String.Empty, oModifiers)
 
     If moGenerator.GeneratingAgenda Then
       GenerateAgendaRollCallTable(oNode)

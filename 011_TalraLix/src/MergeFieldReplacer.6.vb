@@ -86,9 +86,9 @@ Implements IReplacingCallback
           ' five listed.
           If Not oAttendee.IsAttendanceStatusIDNull Then
             Select Case oAttendee.AttendanceStatusID
-              Case AttendanceStatusItem.Present, AttendanceStatusItem.Late, AttendanceStatusItem.Remote
+              Case M2Common.AttendanceStatus.Present, M2Common.AttendanceStatus.Late, M2Common.AttendanceStatus.Remote
                 sPresentNames &= OutputRollCallUser(oAttendee, oCondense) & ", "
-              Case AttendanceStatusItem.Absent, AttendanceStatusItem.Excused
+              Case M2Common.AttendanceStatus.Absent, M2Common.AttendanceStatus.Excused
                 sAbsentNames &= OutputRollCallUser(oAttendee, oCondense) & ", "
             End Select
           End If
@@ -190,15 +190,15 @@ skipAssignColumns:
 
           Case 2
             oTable.WriteText(oAttendeeRow, 0, oAttendee.FullName, "", 0, False)
-            oTable.DrawCheckbox(oAttendeeRow, 1, Not oAttendee.IsAttendanceStatusIDNull AndAlso oAttendee.AttendanceStatusID = AttendanceStatusItem.Present, 13)
-            oTable.DrawCheckbox(oAttendeeRow, 2, Not oAttendee.IsAttendanceStatusIDNull AndAlso oAttendee.AttendanceStatusID = AttendanceStatusItem.Absent, 13)
-            If Not oAttendee.IsAttendanceStatusIDNull AndAlso oAttendee.AttendanceStatusID = AttendanceStatusItem.Excused Then
+            oTable.DrawCheckbox(oAttendeeRow, 1, Not oAttendee.IsAttendanceStatusIDNull AndAlso oAttendee.AttendanceStatusID = M2Common.AttendanceStatus.Present, 13)
+            oTable.DrawCheckbox(oAttendeeRow, 2, Not oAttendee.IsAttendanceStatusIDNull AndAlso oAttendee.AttendanceStatusID = M2Common.AttendanceStatus.Absent, 13)
+            If Not oAttendee.IsAttendanceStatusIDNull AndAlso oAttendee.AttendanceStatusID = M2Common.AttendanceStatus.Excused Then
               oTable.WriteText(oAttendeeRow, 2, "Excused", "Verdana", 8, False)
             End If
-            If Not oAttendee.IsAttendanceStatusIDNull AndAlso oAttendee.AttendanceStatusID = AttendanceStatusItem.Remote Then
+            If Not oAttendee.IsAttendanceStatusIDNull AndAlso oAttendee.AttendanceStatusID = M2Common.AttendanceStatus.Remote Then
               oTable.WriteText(oAttendeeRow, 1, "Remote", "Verdana", 8, False)
             End If
-            oTable.DrawCheckbox(oAttendeeRow, 3, Not oAttendee.IsAttendanceStatusIDNull AndAlso oAttendee.AttendanceStatusID = AttendanceStatusItem.Late, 13)
+            oTable.DrawCheckbox(oAttendeeRow, 3, Not oAttendee.IsAttendanceStatusIDNull AndAlso oAttendee.AttendanceStatusID = M2Common.AttendanceStatus.Late, 13)
             oTable.WriteText(oAttendeeRow, 4, oAttendee.GetArrivalTime, "", 0, False)
         End Select
       Next
@@ -267,23 +267,23 @@ skipAssignColumns:
     Dim dtDeparted As Date = Date.MaxValue ' Assume for the whole length of meeting
 
     Select Case oAttendee.AttendanceStatusID
-      Case AttendanceStatusItem.Present
+      Case M2Common.AttendanceStatus.Present
         ' A Present attendee who left early shows the range from meeting start to departure. A
         ' Present attendee with no departure gets no time at all.
         If Not oAttendee.IsDepartedNull Then ' Departed
           dtDeparted = oAttendee.Departed
           dtArrived = oMeeting.MeetingDate
         End If
-      Case AttendanceStatusItem.Late, AttendanceStatusItem.Remote
+      Case M2Common.AttendanceStatus.Late, M2Common.AttendanceStatus.Remote
         If Not oAttendee.IsDepartedNull Then 'Departed
           dtDeparted = oAttendee.Departed
         End If
         If Not oAttendee.IsArrivedNull Then
           dtArrived = oAttendee.Arrived
         End If
-      Case AttendanceStatusItem.Excused
+      Case M2Common.AttendanceStatus.Excused
         sName &= " (Excused)"
-      Case AttendanceStatusItem.Absent
+      Case M2Common.AttendanceStatus.Absent
         'Nothing to do
     End Select
     ' Arrival only gives "Doe (7:05 PM)". Arrival and departure give "Doe (7:00 PM - 8:30 PM)". A
@@ -296,10 +296,10 @@ skipAssignColumns:
 
     ' Remote is merged into the existing parenthesis, so "Doe (7:05 PM)" becomes "Doe (Remote 7:05
     ' PM)".
-    If oAttendee.AttendanceStatusID = AttendanceStatusItem.Remote And sName.Contains("(") Then
+    If oAttendee.AttendanceStatusID = M2Common.AttendanceStatus.Remote And sName.Contains("(") Then
       sName = sName.Replace("(", "(Remote ")
     End If
-    If oAttendee.AttendanceStatusID = AttendanceStatusItem.Remote And Not sName.Contains("(") Then
+    If oAttendee.AttendanceStatusID = M2Common.AttendanceStatus.Remote And Not sName.Contains("(") Then
       sName &= " (Remote)"
     End If
 
@@ -312,7 +312,7 @@ skipAssignColumns:
   Public Function FillCommTitle(oNode As Node, oModifiers As List(Of String)) As String
 
     ' Templates that use this field on other item types get an empty value rather than an error.
-    If moGenerator.CurrentItem.ItemType <> MinutesItemType.Communication Then
+    If moGenerator.CurrentItem.ItemType <> M2Common.MinutesItemType.Communication Then
       Return FormatValue(String.Empty, oModifiers)
     End If
 
@@ -325,7 +325,7 @@ skipAssignColumns:
   <MergeFieldAttribute("CommReceived")>
   Public Function FillCommReceived(oNode As Node, oModifiers As List(Of String)) As String
 
-    If moGenerator.CurrentItem.ItemType <> MinutesItemType.Communication Then
+    If moGenerator.CurrentItem.ItemType <> M2Common.MinutesItemType.Communication Then
       Return FormatValue(String.Empty, oModifiers)
     End If
 
@@ -338,7 +338,7 @@ skipAssignColumns:
   <MergeFieldAttribute("CommType")>
   Public Function FillCommType(oNode As Node, oModifiers As List(Of String)) As String
 
-    If moGenerator.CurrentItem.ItemType <> MinutesItemType.Communication Then
+    If moGenerator.CurrentItem.ItemType <> M2Common.MinutesItemType.Communication Then
       Return FormatValue(String.Empty, oModifiers)
     End If
 
@@ -349,7 +349,7 @@ skipAssignColumns:
   <MergeFieldAttribute("CommBody")>
   Public Function FillCommBody(oNode As Node, oModifiers As List(Of String)) As String
 
-    If moGenerator.CurrentItem.ItemType <> MinutesItemType.Communication Then
+    If moGenerator.CurrentItem.ItemType <> M2Common.MinutesItemType.Communication Then
       Return FormatValue(String.Empty, oModifiers)
     End If
 
@@ -366,7 +366,7 @@ skipAssignColumns:
   <MergeFieldAttribute("PubTitle")>
   Public Function FillPubTitle(oNode As Node, oModifiers As List(Of String)) As String
 
-    If moGenerator.CurrentItem.ItemType <> MinutesItemType.PublicHearing Then
+    If moGenerator.CurrentItem.ItemType <> M2Common.MinutesItemType.PublicHearing Then
       Return FormatValue(String.Empty, oModifiers)
     End If
 
@@ -379,20 +379,20 @@ skipAssignColumns:
   <MergeFieldAttribute("PubHistory")>
   Public Function FillPubHistory(oNode As Node, oModifiers As List(Of String)) As String
 
-    If moGenerator.CurrentItem.ItemType <> MinutesItemType.PublicHearing Then
+    If moGenerator.CurrentItem.ItemType <> M2Common.MinutesItemType.PublicHearing Then
       Return FormatValue(String.Empty, oModifiers)
     End If
 
     Dim oRow = moGenerator.CurrentItem.GetPublicHearing
 
-    Return FormatValue(moGenerator.DataCacheUtil.GetMeetingHistorySentence(MinutesItemType.PublicHearing, oRow.PublicHearingID, moGenerator.MeetingRow, "M/d/yyyy h:mm tt", ", ", False), oModifiers)
+    Return FormatValue(moGenerator.DataCacheUtil.GetMeetingHistorySentence(M2Common.MinutesItemType.PublicHearing, oRow.PublicHearingID, moGenerator.MeetingRow, "M/d/yyyy h:mm tt", ", ", False), oModifiers)
 
   End Function
 
   <MergeFieldAttribute("OriginNum")>
   Public Function FillOriginNum(oNode As Node, oModifiers As List(Of String)) As String
 
-    If moGenerator.CurrentItem.ItemType <> MinutesItemType.PublicHearing Then
+    If moGenerator.CurrentItem.ItemType <> M2Common.MinutesItemType.PublicHearing Then
       Return FormatValue(String.Empty, oModifiers)
     End If
 
@@ -405,7 +405,7 @@ skipAssignColumns:
   <MergeFieldAttribute("OriginTitle")>
   Public Function FillOriginTitle(oNode As Node, oModifiers As List(Of String)) As String
 
-    If moGenerator.CurrentItem.ItemType <> MinutesItemType.PublicHearing Then
+    If moGenerator.CurrentItem.ItemType <> M2Common.MinutesItemType.PublicHearing Then
       Return FormatValue(String.Empty, oModifiers)
     End If
 
@@ -478,7 +478,7 @@ skipAssignColumns:
   <MergeFieldAttribute("MinDate")>
   Public Function FillMinDate(oNode As Node, oModifiers As List(Of String)) As String
 
-    If moGenerator.CurrentItem.ItemType <> MinutesItemType.AcceptMinutes Then
+    If moGenerator.CurrentItem.ItemType <> M2Common.MinutesItemType.AcceptMinutes Then
       Return FormatValue(String.Empty, oModifiers)
     End If
 
@@ -494,7 +494,7 @@ skipAssignColumns:
   <MergeFieldAttribute("MinType")>
   Public Function FillMinType(oNode As Node, oModifiers As List(Of String)) As String
 
-    If moGenerator.CurrentItem.ItemType <> MinutesItemType.AcceptMinutes Then
+    If moGenerator.CurrentItem.ItemType <> M2Common.MinutesItemType.AcceptMinutes Then
       Return FormatValue(String.Empty, oModifiers)
     End If
 

@@ -202,7 +202,7 @@ Partial Class MergeFieldReplacer
     End Function
 
 
-    Private Function GetVoteResultsForVoteRecord(iType As MinutesItemType, oLegiFileType As LegiFileTypeRow, Optional oItem As MinutesItemRow = Nothing) As VoteResultRow()
+    Private Function GetVoteResultsForVoteRecord(iType As M2Common.MinutesItemType, oLegiFileType As LegiFileTypeRow, Optional oItem As MinutesItemRow = Nothing) As VoteResultRow()
         If oItem IsNot Nothing Then
             ' A minutes row's own item type takes precedence over the iType argument.
             iType = oItem.MinutesItemTypeID
@@ -273,8 +273,8 @@ Partial Class MergeFieldReplacer
                "Next: " & moGenerator.DataCacheUtil.GetMeetingDate(iNextMeetingID, "Unknown", "M/d/yyyy h:mm tt")
         End If
         ' Mover and seconder are always listed by name, whatever the condense option.
-        Dim sMover = moGenerator.DataCacheUtil.GetVoterSentenceByRole(oItem.DataRow, VoterRole.Mover, ", ", NameCondenseOption.List)
-        Dim sSeconder = moGenerator.DataCacheUtil.GetVoterSentenceByRole(oItem.DataRow, VoterRole.Seconder, ", ", NameCondenseOption.List)
+        Dim sMover = moGenerator.DataCacheUtil.GetVoterSentenceByRole(oItem.DataRow, M2Common.VoterRole.Mover, ", ", NameCondenseOption.List)
+        Dim sSeconder = moGenerator.DataCacheUtil.GetVoterSentenceByRole(oItem.DataRow, M2Common.VoterRole.Seconder, ", ", NameCondenseOption.List)
         Dim sAyes = moGenerator.DataCacheUtil.GetVoterSentenceByVote(oItem.DataRow, dpc_Vote.Aye, ", ", tnco)
         Dim sNayes = moGenerator.DataCacheUtil.GetVoterSentenceByVote(oItem.DataRow, dpc_Vote.Nay, ", ", tnco)
         Dim sAbsents = moGenerator.DataCacheUtil.GetVoterSentenceByVote(oItem.DataRow, dpc_Vote.Absent, ", ", tnco)
@@ -305,13 +305,13 @@ Partial Class MergeFieldReplacer
         ' Vote lines are left out only when names are condensed to a tally and the vote succeeded.
         ' In every other case each non-empty vote group gets its own line.
         If tnco <> NameCondenseOption.Tally OrElse Not b Then
-            WriteMotionBlockLine(oBuilder, sTab, sNewLine, GetMotionBlockVotePrefix(Vote.Aye), sAyes)
-            WriteMotionBlockLine(oBuilder, sTab, sNewLine, GetMotionBlockVotePrefix(Vote.Nay), sNayes)
-            WriteMotionBlockLine(oBuilder, sTab, sNewLine, GetMotionBlockVotePrefix(Vote.Absent), sAbsents)
-            WriteMotionBlockLine(oBuilder, sTab, sNewLine, GetMotionBlockVotePrefix(Vote.Abstain), sAbstentions)
-            WriteMotionBlockLine(oBuilder, sTab, sNewLine, GetMotionBlockVotePrefix(Vote.OutOfOrder), sOutOfOrder)
-            WriteMotionBlockLine(oBuilder, sTab, sNewLine, GetMotionBlockVotePrefix(Vote.Guest), sGuests)
-            WriteMotionBlockLine(oBuilder, sTab, sNewLine, GetMotionBlockVotePrefix(Vote.NoVote), sNoVote)
+            WriteMotionBlockLine(oBuilder, sTab, sNewLine, GetMotionBlockVotePrefix(MinuteTraqMisc.Enums.Vote.Aye), sAyes)
+            WriteMotionBlockLine(oBuilder, sTab, sNewLine, GetMotionBlockVotePrefix(MinuteTraqMisc.Enums.Vote.Nay), sNayes)
+            WriteMotionBlockLine(oBuilder, sTab, sNewLine, GetMotionBlockVotePrefix(MinuteTraqMisc.Enums.Vote.Absent), sAbsents)
+            WriteMotionBlockLine(oBuilder, sTab, sNewLine, GetMotionBlockVotePrefix(MinuteTraqMisc.Enums.Vote.Abstain), sAbstentions)
+            WriteMotionBlockLine(oBuilder, sTab, sNewLine, GetMotionBlockVotePrefix(MinuteTraqMisc.Enums.Vote.OutOfOrder), sOutOfOrder)
+            WriteMotionBlockLine(oBuilder, sTab, sNewLine, GetMotionBlockVotePrefix(MinuteTraqMisc.Enums.Vote.Guest), sGuests)
+            WriteMotionBlockLine(oBuilder, sTab, sNewLine, GetMotionBlockVotePrefix(MinuteTraqMisc.Enums.Vote.NoVote), sNoVote)
         End If
         Return Nothing
     End Function
@@ -396,9 +396,9 @@ Partial Class MergeFieldReplacer
     <MergeFieldAttribute("MotionName")>
     Public Function FillMotionName(ByVal oNode As Node, ByVal oModifiers As List(Of String)) As String
         ' The motion name is given only for Motion, Resolution and Uncodified items.
-        If moGenerator.CurrentItem.ItemType <> MinutesItemType.Motion AndAlso
-           moGenerator.CurrentItem.ItemType <> MinutesItemType.Resolution AndAlso
-           moGenerator.CurrentItem.ItemType <> MinutesItemType.Uncodified Then Return FormatValue(String.Empty, oModifiers)
+        If moGenerator.CurrentItem.ItemType <> M2Common.MinutesItemType.Motion AndAlso
+           moGenerator.CurrentItem.ItemType <> M2Common.MinutesItemType.Resolution AndAlso
+           moGenerator.CurrentItem.ItemType <> M2Common.MinutesItemType.Uncodified Then Return FormatValue(String.Empty, oModifiers)
 
         Dim oVoteResult As VoteResultRow = moGenerator.CurrentItem.VoteResult
         If oVoteResult Is Nothing Then Return FormatValue(String.Empty, oModifiers)
@@ -412,10 +412,10 @@ Partial Class MergeFieldReplacer
     <MergeFieldAttribute("MotionResultName")>
     Public Function FillMotionResultName(ByVal oNode As Node, ByVal oModifiers As List(Of String)) As String
         ' Unlike MotionName, MotionNoAction items also get a result name.
-        If moGenerator.CurrentItem.ItemType <> MinutesItemType.Motion AndAlso
-           moGenerator.CurrentItem.ItemType <> MinutesItemType.Resolution AndAlso
-           moGenerator.CurrentItem.ItemType <> MinutesItemType.Uncodified AndAlso
-           moGenerator.CurrentItem.ItemType <> MinutesItemType.MotionNoAction Then Return FormatValue(String.Empty, oModifiers)
+        If moGenerator.CurrentItem.ItemType <> M2Common.MinutesItemType.Motion AndAlso
+           moGenerator.CurrentItem.ItemType <> M2Common.MinutesItemType.Resolution AndAlso
+           moGenerator.CurrentItem.ItemType <> M2Common.MinutesItemType.Uncodified AndAlso
+           moGenerator.CurrentItem.ItemType <> M2Common.MinutesItemType.MotionNoAction Then Return FormatValue(String.Empty, oModifiers)
 
         Dim fShowAlways As Boolean = oModifiers.Contains("ShowAlways")
         ' ShowAlways is passed on to VoteResult, so it can change which result, if any, is

@@ -36,7 +36,7 @@ Partial Friend Class MergeFieldReplacer
             Return FormatValue(String.Empty, oModifiers)
         End If
 
-        oUserRow = moGenerator.DataCacheUtil.GetVoterByRole(oAgendaItem, VoterRole.Mover)
+        oUserRow = moGenerator.DataCacheUtil.GetVoterByRole(oAgendaItem, M2Common.VoterRole.Mover)
         If oUserRow Is Nothing Then
             Return FormatValue(String.Empty, oModifiers)
         End If
@@ -77,7 +77,7 @@ Partial Friend Class MergeFieldReplacer
             Return FormatValue(String.Empty, oModifiers)
         End If
 
-        oUserRow = moGenerator.DataCacheUtil.GetVoterByRole(oAgendaItem, VoterRole.Seconder)
+        oUserRow = moGenerator.DataCacheUtil.GetVoterByRole(oAgendaItem, M2Common.VoterRole.Seconder)
         If oUserRow Is Nothing Then
             Return FormatValue(String.Empty, oModifiers)
         End If
@@ -233,7 +233,7 @@ Partial Friend Class MergeFieldReplacer
             ' Rows whose IncludeAgendaID is None are left out. The result is ordered by Sort,
             ' then Title. The resolution ID is numeric, so it is concatenated into the filter
             ' unquoted.
-            Dim rows() As DataRow = moGenerator.DataCache.Attachment.Select("ResolutionID = " & oResolution.ResolutionID & " AND IncludeAgendaID <> " & CByte(IncludeAgendaItemCode.None), "Sort, Title")
+            Dim rows() As DataRow = moGenerator.DataCache.Attachment.Select("ResolutionID = " & oResolution.ResolutionID & " AND IncludeAgendaID <> " & CByte(MinuteTraqMisc.Enums.AttachmentIncludeOption.None), "Sort, Title")
 
             For Each row As DB_1_0.AttachmentRow In rows
 
@@ -312,16 +312,16 @@ Partial Friend Class MergeFieldReplacer
                 ' and no tab.
                 Select Case moGenerator.TemplateSetSettings.AttachmentNumberingFormat
 
-                    Case AttachmentNumberingFormat.AlphanumericFull
+                    Case AttachmentNumberingFormat.Standard
                         sNumber = OutlineUtil.GetOutlineNum(RowToUseForOutline)
 
-                    Case AttachmentNumberingFormat.AlphanumericFullWithSort
+                    Case AttachmentNumberingFormat.Full
                         sNumber = OutlineUtil.GetOutlineNumFull(RowToUseForOutline)
 
-                    Case AttachmentNumberingFormat.NumericFull
+                    Case AttachmentNumberingFormat.SequentialNumbers
                         sNumber = OutlineUtil.GetSortNum(RowToUseForOutline, True)
 
-                    Case AttachmentNumberingFormat.AlphaFull
+                    Case AttachmentNumberingFormat.SequentialLetters
                         ' The same sort number as NumericFull, turned into letters by
                         ' OutlineUtil.
                         sNumber = OutlineUtil.NumToLetter(OutlineUtil.GetSortNum(RowToUseForOutline, True), True)
@@ -356,12 +356,12 @@ Partial Friend Class MergeFieldReplacer
 
             If UseStyle Then SetStyle(bldr, "Attachments Line")
 
-            Dim eType As AttachmentType = CType(oAttach.AttachmentTypeID, AttachmentType)
+            Dim eType As M2Common.AttachmentType = CType(oAttach.AttachmentTypeID, M2Common.AttachmentType)
 
             ' Only hyperlink and PDF attachments that have a path become links. The False
             ' argument makes Aspose treat the path as a URL rather than a bookmark name. All
             ' other attachments get the plain title.
-            If eType = AttachmentType.HyperLink OrElse eType = AttachmentType.Pdf Then
+            If eType = M2Common.AttachmentType.HyperLink OrElse eType = M2Common.AttachmentType.Pdf Then
                 If Not oAttach.IsPathNull Then
                     bldr.InsertHyperlink(oAttach.Title, oAttach.Path, False)
                 Else
@@ -427,7 +427,7 @@ Partial Friend Class MergeFieldReplacer
     <MergeField("IndexName")> _
     Public Function FillIndexName(ByVal oNode As Aspose.Words.Node, ByVal oModifiers As List(Of String)) As String
 
-        Dim eType As AgendaItemType = moGenerator.CurrentItem.ItemType
+        Dim eType As M2Common.MinutesItemType = moGenerator.CurrentItem.ItemType
 
         Dim sIndexName As String = String.Empty
 

@@ -121,7 +121,7 @@ Partial Friend Class MergeFieldReplacer
     <MergeFieldAttribute("SpeakerSignup")> _
     Public Function FillSpeakerSignup(ByVal oNode As Node, ByVal oModifiers As List(Of String)) As String
         ' Outside speaker signup items both signup fields print as empty.
-        If moGenerator.CurrentItem.ItemType <> MinutesItemType.SpeakerSignup Then
+        If moGenerator.CurrentItem.ItemType <> M2Common.MinutesItemType.SpeakerSignup Then
             Return FormatValue("", oModifiers)
         Else
             'SpeakerName row object
@@ -137,7 +137,7 @@ Partial Friend Class MergeFieldReplacer
 
     <MergeFieldAttribute("SpeakerSignupUser")> _
     Public Function FillSpeakerSignupUser(ByVal oNode As Node, ByVal oModifiers As List(Of String)) As String
-        If moGenerator.CurrentItem.ItemType <> MinutesItemType.SpeakerSignup Then
+        If moGenerator.CurrentItem.ItemType <> M2Common.MinutesItemType.SpeakerSignup Then
             Return FormatValue("", oModifiers)
         Else
             Dim oUser As M2Common.DB_1_0.UserAccountRow = moGenerator.DataCache.UserAccount.FindByUserID(moGenerator.CurrentItem.GetSpeakerSignup.UserID)
@@ -187,18 +187,18 @@ Partial Friend Class MergeFieldReplacer
             ' Label names print the label set up for that user field on the file's legislative
             ' file type; multiselect labels are fetched per resolution.
             Select Case sField
-                Case "ResUserText1Label" : eFieldType = LegiFileTypeUserFields.ResUserText1
-                Case "ResUserText2Label" : eFieldType = LegiFileTypeUserFields.ResUserText2
-                Case "ResUserDate1Label" : eFieldType = LegiFileTypeUserFields.ResUserDate1
-                Case "ResUserDate2Label" : eFieldType = LegiFileTypeUserFields.ResUserDate2
-                Case "ResUserLookup1Label" : eFieldType = LegiFileTypeUserFields.ResUserLookup1
-                Case "ResUserLookup2Label" : eFieldType = LegiFileTypeUserFields.ResUserLookup2
-                Case "ResUserLookup3Label" : eFieldType = LegiFileTypeUserFields.ResUserLookup3
-                Case "ResUserLookup4Label" : eFieldType = LegiFileTypeUserFields.ResUserLookup4
-                Case "ResUserDept1Label" : eFieldType = LegiFileTypeUserFields.ResUserDept1
-                Case "ResUserDept2Label" : eFieldType = LegiFileTypeUserFields.ResUserDept2
-                Case "ResUserUser1Label" : eFieldType = LegiFileTypeUserFields.ResUserUser1
-                Case "ResUserUser2Label" : eFieldType = LegiFileTypeUserFields.ResUserUser2
+                Case "ResUserText1Label" : eFieldType = LegiFileTypeUserFields.Text1
+                Case "ResUserText2Label" : eFieldType = LegiFileTypeUserFields.Text2
+                Case "ResUserDate1Label" : eFieldType = LegiFileTypeUserFields.Date1
+                Case "ResUserDate2Label" : eFieldType = LegiFileTypeUserFields.Date2
+                Case "ResUserLookup1Label" : eFieldType = LegiFileTypeUserFields.Lookup1
+                Case "ResUserLookup2Label" : eFieldType = LegiFileTypeUserFields.Lookup2
+                Case "ResUserLookup3Label" : eFieldType = LegiFileTypeUserFields.Lookup3
+                Case "ResUserLookup4Label" : eFieldType = LegiFileTypeUserFields.Lookup4
+                Case "ResUserDept1Label" : eFieldType = LegiFileTypeUserFields.Dept1
+                Case "ResUserDept2Label" : eFieldType = LegiFileTypeUserFields.Dept2
+                Case "ResUserUser1Label" : eFieldType = LegiFileTypeUserFields.User1
+                Case "ResUserUser2Label" : eFieldType = LegiFileTypeUserFields.User2
                 Case "ResUserMultiselect1Label" : Return FormatValue(moGenerator.FileRetriever.GetNewAPIData().GetMultiselectLabel(1, oRes.ResolutionID), oModifiers)
                 Case "ResUserMultiselect2Label" : Return FormatValue(moGenerator.FileRetriever.GetNewAPIData().GetMultiselectLabel(2, oRes.ResolutionID), oModifiers)
                 Case "ResUserMultiselect3Label" : Return FormatValue(moGenerator.FileRetriever.GetNewAPIData().GetMultiselectLabel(3, oRes.ResolutionID), oModifiers)
@@ -307,12 +307,12 @@ Partial Friend Class MergeFieldReplacer
         ' appendix doc type is one; the flags are not exclusive.
         Dim bcouldBeStaffReport As Boolean = moGenerator.GeneratingAgendaStaff _
                                                         Or moGenerator.GeneratingMinutesStaff _
-                                                        Or moGenerator.GetDocTypeForAppendix = TemplateSetDocType.AgendaItemStaffReport _
-                                                        Or moGenerator.GetDocTypeForAppendix = TemplateSetDocType.MinutesItemStaffReport
+                                                        Or moGenerator.GetDocTypeForAppendix = M2Common.TemplateSetDocType.AgendaItemStaffReport _
+                                                        Or moGenerator.GetDocTypeForAppendix = M2Common.TemplateSetDocType.MinutesItemStaffReport
         Dim bcouldBeBoardReport As Boolean = moGenerator.GeneratingAgendaBoard _
                                                       Or moGenerator.GeneratingMinutesBoard _
-                                                      Or moGenerator.GetDocTypeForAppendix = TemplateSetDocType.AgendaItemBoardReport _
-                                                      Or moGenerator.GetDocTypeForAppendix = TemplateSetDocType.MinutesItemBoardReport
+                                                      Or moGenerator.GetDocTypeForAppendix = M2Common.TemplateSetDocType.AgendaItemBoardReport _
+                                                      Or moGenerator.GetDocTypeForAppendix = M2Common.TemplateSetDocType.MinutesItemBoardReport
         Dim bcouldBeMiniPacket As Boolean = moGenerator.GeneratingMiniPacket
 
         ' StaffOnly is wider than BoardOnly: for example, a staff report prints StaffOnly fields

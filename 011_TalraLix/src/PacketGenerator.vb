@@ -157,8 +157,8 @@ Public Class PacketGenerator
 
 								' Resolutions get no type prefix, and other items start with
 								' their type name.
-								Dim sDesc As String = IIf(oItem.ItemType = MinutesItemType.Resolution, String.Empty, moGenerator.DataCacheUtil.GetMinutesItemTypeName(oItem.ItemType, "Unknown"))
-								If oItem.ItemType = MinutesItemType.ResolutionAttachment Then
+								Dim sDesc As String = IIf(oItem.ItemType = M2Common.MinutesItemType.Resolution, String.Empty, moGenerator.DataCacheUtil.GetMinutesItemTypeName(oItem.ItemType, "Unknown"))
+								If oItem.ItemType = M2Common.MinutesItemType.Attachment Then
 									If moGenerator.TemplateSetSettings.AttachmentNumberingFormat <> AttachmentNumberingFormat.None AndAlso moGenerator.TemplateSetSettings.AttachmentNumberingPrefix.Length > 0 Then
 										sDesc = moGenerator.TemplateSetSettings.AttachmentNumberingPrefix
 									End If
@@ -167,13 +167,13 @@ Public Class PacketGenerator
 									' the type name is kept.
 									Select Case moGenerator.TemplateSetSettings.AttachmentNumberingFormat
 
-										Case AttachmentNumberingFormat.DecimalReset
+										Case AttachmentNumberingFormat.Full
 											sDesc &= GetOutlineNumFull(oItem.DataRow, ".")
 
-										Case AttachmentNumberingFormat.DecimalSort
+										Case AttachmentNumberingFormat.SequentialNumbers
 											sDesc &= GetSortNum(oItem.DataRow, True)
 
-										Case AttachmentNumberingFormat.NumeralReset
+										Case AttachmentNumberingFormat.SequentialLetters
 											sDesc &= NumToLetter(GetSortNum(oItem.DataRow, True), True)
 
 									End Select
@@ -235,7 +235,7 @@ Public Class PacketGenerator
 								End If
 
 								'Set the Legislative File Outline Num and Title, on the right side.
-								If moGenerator.TemplateSetSettings.AppendixWatermarkRightSide AndAlso oItem.ItemType <> MinutesItemType.Resolution Then
+								If moGenerator.TemplateSetSettings.AppendixWatermarkRightSide AndAlso oItem.ItemType <> M2Common.MinutesItemType.Resolution Then
 									Dim iWidth As Single
 									' The right-side label runs the full visible height less
 									' the top and bottom margins and one extra inch. On a
@@ -448,7 +448,7 @@ Public Class PacketGenerator
 		End If
 
 		Select Case oItem.ItemType
-			Case MinutesItemType.Resolution
+			Case M2Common.MinutesItemType.Resolution
 				Dim oResRow As DB_1_0.ResolutionRow = oItem.GetResolution
 				bIncludeConversionInPacket = oResRow.Confidential
 
@@ -468,7 +468,7 @@ Public Class PacketGenerator
 
 				End If
 
-			Case MinutesItemType.ResolutionAttachment
+			Case M2Common.MinutesItemType.Attachment
 				With oItem.GetAttachment
 					bIncludeConversionInPacket = .AttachmentVisibilityID = AttachmentVisibility.Confidential OrElse .ResolutionRow.Confidential
 
@@ -486,7 +486,7 @@ Public Class PacketGenerator
 					End Select
 				End With
 
-			Case MinutesItemType.AcceptMinutes
+			Case M2Common.MinutesItemType.AcceptMinutes
 				' With the Never setting no path is returned, even if a snapshot exists.
 				If Main.Master.AgencySettings.MinutesAcceptanceInclude = MinutesAcceptanceInclude.Never Then
 					'Skip this area completely
@@ -497,7 +497,7 @@ Public Class PacketGenerator
 					'Skip the pre-published designation if this setting is turned on.
 					'But if the current version should contain the minutes, continue.
 					If Not Main.Master.AgencySettings.MinutesConfidentialUntilPublished OrElse moGenerator.Version = TemplateSetDocType.BoardAgenda OrElse moGenerator.Version = TemplateSetDocType.BoardMinutes OrElse Not oMinRow.IsWebUploadNull Then
-						Dim eFileKind As DataFileType = IIf(Main.Master.AgencySettings.MinutesAcceptanceInclude = MinutesAcceptanceInclude.Draft, DataFileType.MinutesDraftPDF, DataFileType.MinutesFinalPDF)
+						Dim eFileKind As M2Common.DataFileType = IIf(Main.Master.AgencySettings.MinutesAcceptanceInclude = MinutesAcceptanceInclude.Draft, M2Common.DataFileType.MinutesDraftPDF, M2Common.DataFileType.MinutesFinalPDF)
 						sConvertedPath = moGenerator.FileRetriever.GetDataFilePath(eFileKind, oMinRow.MinutesID, "pdf")  'could be changed later to doc or docx
 
 						If Not IO.File.Exists(sConvertedPath) Then
@@ -524,7 +524,7 @@ Public Class PacketGenerator
 					End If
 				End If
 
-			Case MinutesItemType.Communication
+			Case M2Common.MinutesItemType.Communication
 				bIncludeConversionInPacket = True
 				Dim oComm As DB_1_0.CommunicationRow = oItem.GetCommunication
 				' A communication contributes pages only when its row exists and has a file
@@ -543,7 +543,7 @@ Public Class PacketGenerator
 					sFullPacketItemPath = sConvertedPath
 			Else
 				Select Case oItem.ItemType
-					Case MinutesItemType.ResolutionAttachment
+					Case M2Common.MinutesItemType.Attachment
 						Throw New Exception("The attachment """ & oItem.Title(False) & """ of " & moGenerator.DataCacheUtil.GetResolutionTypeAndNum(oItem.GetAttachment.ResolutionID, False) & " could not be converted to PDF. Please make sure that this item is in a format that can be converted to PDF, or remove this attachment from the outline.")
 					Case Else
 						Throw New Exception("Unable to find the converted PDF file " & sConvertedPath)
@@ -646,7 +646,7 @@ Public Class PacketGenerator
 		Dim lstAppendix As New List(Of AgendaOrMinutesItem)
 
 		Dim oMain As Outline = AddPDFBookmark(oPacket, Nothing, GetOutlineBookmarkName(), 1)
-		oMain.Expanded = (moParams.PDFBookmarkExpand = PDFBookmarkExpand.AllOutline)
+		oMain.Expanded = (moParams.PDFBookmarkExpand = PDFBookmarkExpand.Outline)
 
 		If moGenerator.GeneratingAgenda Then
 
@@ -668,10 +668,10 @@ Public Class PacketGenerator
 			' The Appendix section opens at the first appendix item in outline order, falling
 			' back to page 1.
 			Dim oAppendix As Outline = AddPDFBookmark(oPacket, Nothing, "Appendix", lstAppendix.Item(0).GetPropertyValue(Of Integer)(sColName, 1))
-			oAppendix.Expanded = (moParams.PDFBookmarkExpand = PDFBookmarkExpand.AppendixAndAllSub)
+			oAppendix.Expanded = (moParams.PDFBookmarkExpand = PDFBookmarkExpand.Appendix)
 
 			'Add the resolutions, and the attachments whose parent is not in the appendix
-			For Each oRes As AgendaOrMinutesItem In lstAppendix.Where(Function(o) o.ItemType <> MinutesItemType.ResolutionAttachment OrElse Not lstAppendix.Exists(Function(p) p.IDValue = o.GetParentID.GetValueOrDefault))
+			For Each oRes As AgendaOrMinutesItem In lstAppendix.Where(Function(o) o.ItemType <> M2Common.MinutesItemType.Attachment OrElse Not lstAppendix.Exists(Function(p) p.IDValue = o.GetParentID.GetValueOrDefault))
 				Dim oResItem As Outline = AddPDFBookmark(oPacket, oAppendix.ChildOutlines, GetOutlineNumFullWithSeparator(oRes.DataRow, " · ", True) & oRes.Title(Main.Master.AgencySettings.ResolutionHideIDFromPublic), oRes.GetPropertyValue(Of Integer)(sColName, 1))
 				oResItem.Expanded = False
 
@@ -700,10 +700,10 @@ Public Class PacketGenerator
 		Dim sTitle As String = GetOutlineNumWithSeparator(oItem.DataRow) & oItem.Title(Main.Master.AgencySettings.ResolutionHideIDFromPublic)
 
            Dim sLink As String = Nothing
-		If oItem.ItemType = MinutesItemType.ResolutionAttachment Then
+		If oItem.ItemType = M2Common.MinutesItemType.Attachment Then
 			Dim oAtt As DB_1_0.AttachmentRow = oItem.GetAttachment
-			If oAtt.AttachmentTypeID = AttachmentType.Legislative OrElse oAtt.IncludeAgendaID = 20 Then
-                   sLink = Main.Master.WebURL & "Citizens/FileOpen.aspx?Type=" & DataFileType.AttachPDF & "&ID=" & oAtt.AttachmentID
+			If oAtt.AttachmentTypeID = M2Common.AttachmentType.Legislative OrElse oAtt.IncludeAgendaID = 20 Then
+                   sLink = Main.Master.WebURL & "Citizens/FileOpen.aspx?Type=" & M2Common.DataFileType.AttachPDF & "&ID=" & oAtt.AttachmentID
 			End If
 		End If
 
@@ -714,11 +714,11 @@ Public Class PacketGenerator
 		' Communications get an "Attachment" child bookmark and other numbered non-attachment
 		' items get a print-out bookmark. Attachments get none here, since they are listed
 		' under the Appendix section instead.
-		If oItem.ItemType = MinutesItemType.Communication AndAlso iPageNum > 0 Then
+		If oItem.ItemType = M2Common.MinutesItemType.Communication AndAlso iPageNum > 0 Then
 			sTitle = "Attachment: " & oItem.Title(False)
 			AddPDFBookmark(oDoc, bmkItem.ChildOutlines, sTitle, iPageNum)
 
-		ElseIf oItem.ItemType <> MinutesItemType.ResolutionAttachment AndAlso iPageNum > 0 Then
+		ElseIf oItem.ItemType <> M2Common.MinutesItemType.Attachment AndAlso iPageNum > 0 Then
 			sTitle = Main.Master.Terminology.LegislativeFilePrintOut & ": " & oItem.Title(Main.Master.AgencySettings.ResolutionHideIDFromPublic)
 			AddPDFBookmark(oDoc, bmkItem.ChildOutlines, sTitle, iPageNum)
 		End If

@@ -1,6 +1,6 @@
 Imports System.Collections.ObjectModel
 Imports System.Text
-Imports JaltaDexMisc
+Imports MinuteTraqMisc
 Imports Aspose.Words
 Imports ElteVia.Models.PresentationModels.ApplicationModels.VoteModels
 

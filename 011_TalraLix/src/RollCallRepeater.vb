@@ -79,7 +79,7 @@ Friend Class RollCallRepeater
         Dim sort As Integer = CurrentDataItem.Attendee.Sort
         Dim str As New Text.StringBuilder
         str.Append("{Attendee(").Append(sort).Append(")")
-        If Not IsEmpty(modifiers) Then
+        If Not Util.IsEmpty(modifiers) Then
             str.Append(":").Append(StringJoin(modifiers.Skip(1), " "))
         End If
         str.Append("}")
