@@ -64,7 +64,7 @@ Public Class AsposeMergeDocument
         ' Each call makes only one kind of change. The image and hyperlink pass runs only when the
         ' text pass replaced nothing.
         Dim result As Enums.MergeFieldReplaceResult = ReplaceTextMergeFields(LocalFileHelper, Replacer)
-        If result = Enums.MergeFieldReplaceResult.None Then result = ReplaceImageAndHyperlinkMergeFields(LocalFileHelper, Replacer)
+        If result = Enums.MergeFieldReplaceResult.NoAction Then result = ReplaceImageAndHyperlinkMergeFields(LocalFileHelper, Replacer)
         Return result
     End Function
 
@@ -78,14 +78,14 @@ Public Class AsposeMergeDocument
             Me.mDoc.Range.Replace(mergeFieldsRegEx, callback, False)
 
             ' A structure change outranks a text replacement because the scan stopped early.
-            If callback.ChangedDocumentStructure Then Return MinuteTraqMisc.Enums.MergeFieldReplaceResult.DocumentStructure
-            If callback.ReplacedSomething Then Return MinuteTraqMisc.Enums.MergeFieldReplaceResult.Text
+            If callback.ChangedDocumentStructure Then Return MinuteTraqMisc.Enums.MergeFieldReplaceResult.ChangedDocumentStructure
+            If callback.ReplacedSomething Then Return MinuteTraqMisc.Enums.MergeFieldReplaceResult.Replaced
         Catch ex As MinuteTraqMisc.MergeFieldException
             Throw
         Catch ex As Exception
             Throw New MergeFieldException("Error replacing merge fields", ex)
         End Try
-        Return MinuteTraqMisc.Enums.MergeFieldReplaceResult.None
+        Return MinuteTraqMisc.Enums.MergeFieldReplaceResult.NoAction
     End Function
 
     Private Class ReplacerCallback
@@ -133,8 +133,8 @@ Public Class AsposeMergeDocument
                 ' and Aspose does not substitute the match itself. After a structure change the
                 ' scan stops, because later matches may point at nodes that have changed.
                 Select Case mReplacer.Replace(New AsposeMergeFieldInstance(args, mDoc))
-                    Case MergeFieldReplaceResult.Text : mReplacedSomething = True
-                    Case MergeFieldReplaceResult.DocumentStructure : mChangedDocumentStructure = True : mReplacedSomething = True : Return ReplaceAction.Stop
+                    Case MergeFieldReplaceResult.Replaced : mReplacedSomething = True
+                    Case MergeFieldReplaceResult.ChangedDocumentStructure : mChangedDocumentStructure = True : mReplacedSomething = True : Return ReplaceAction.Stop
                 End Select
                 Return ReplaceAction.Skip
             Catch ex As Exception
@@ -169,7 +169,7 @@ Public Class AsposeMergeDocument
                 Dim textRun As Run = TryCast(node, Run)
                 If textRun IsNot Nothing AndAlso textRun.Text.Contains("%7b") Then
                     textRun.Text = textRun.Text.Replace("%7b", "{").Replace("%7d", "}")
-                    Return Enums.MergeFieldReplaceResult.Text
+                    Return Enums.MergeFieldReplaceResult.Replaced
                 End If
             End While
         End If
@@ -178,11 +178,11 @@ Public Class AsposeMergeDocument
         If composite IsNot Nothing Then
             For Each child As Node In composite.ChildNodes
                 Dim childResult As Enums.MergeFieldReplaceResult = ReplaceImagesAndHyperlinks(child, Replacer)
-                If childResult <> Enums.MergeFieldReplaceResult.None Then Return childResult
+                If childResult <> Enums.MergeFieldReplaceResult.NoAction Then Return childResult
             Next
         End If
 
-        Return Enums.MergeFieldReplaceResult.None
+        Return Enums.MergeFieldReplaceResult.NoAction
     End Function
 
     Private Function ReplaceShapeImages(ByVal shape As Aspose.Words.Drawing.Shape, ByVal Replacer As MinuteTraqMisc.MergeFieldReplacer) As Enums.MergeFieldReplaceResult
@@ -194,7 +194,7 @@ Public Class AsposeMergeDocument
 
     Public Function SaveChanges(ByVal LocalFileHelper As ILocalFileHelperService) As Enums.MergeDocumentSaveResult Implements IWithMergeFields.SaveChanges
         ' A blank document returns EmptyDoc and leaves the token's data unchanged.
-        If AsposeHelper.DocumentIsBlank(Me.mDoc) Then Return Enums.MergeDocumentSaveResult.EmptyDoc
+        If AsposeHelper.DocumentIsBlank(Me.mDoc) Then Return Enums.MergeDocumentSaveResult.DocumentWasBlank
 
         ' Formats not listed here are saved as Doc.
         Dim docSaveFormat As Aspose.Words.SaveFormat = Aspose.Words.SaveFormat.Doc
@@ -222,7 +222,7 @@ Public Class AsposeMergeDocument
             mToken.SetData(strm)
         End Using
 
-        Return Enums.MergeDocumentSaveResult.Complete
+        Return Enums.MergeDocumentSaveResult.Success
     End Function
 #End Region
 

@@ -39,13 +39,13 @@ Public Class AsposeMergeFieldInstance : Inherits MergeFieldInstance
 
     If Not replacement.HasChanges Then
       '' No changes, use empty result
-      Return MergeFieldReplaceResult.None
+      Return MergeFieldReplaceResult.NoAction
     End If
 
     ' Clearing a line is checked before list and text handling. It only applies to empty
     ' replacements carrying the ClearLine modifier.
     If HandleClearLine(replacement) Then
-      Return MergeFieldReplaceResult.Other
+      Return MergeFieldReplaceResult.ChangedDocumentStructure
     End If
 
     If IsList Then
@@ -84,10 +84,10 @@ Public Class AsposeMergeFieldInstance : Inherits MergeFieldInstance
 
       ' Inline is reported only when at least one occurrence was actually replaced.
       If replaceResult > 0 Then
-        Return MergeFieldReplaceResult.Inline
+        Return MergeFieldReplaceResult.Replaced
 
       Else
-        Return MergeFieldReplaceResult.None
+        Return MergeFieldReplaceResult.NoAction
 
       End If
 
@@ -122,7 +122,7 @@ Public Class AsposeMergeFieldInstance : Inherits MergeFieldInstance
     '' Erase merge field from start node
     AsposeHelper.EraseMergeField(mMatchNode, True)
 
-    Return MergeFieldReplaceResult.Other
+    Return MergeFieldReplaceResult.ChangedDocumentStructure
 
   End Function
 
@@ -144,7 +144,7 @@ Public Class AsposeMergeFieldInstance : Inherits MergeFieldInstance
 
     If listBlock Is Nothing Then
       '' no list of this name exists in this template, can't do anything more
-      Return MergeFieldReplaceResult.None
+      Return MergeFieldReplaceResult.NoAction
     End If
 
     '' The target block exists
@@ -169,7 +169,7 @@ Public Class AsposeMergeFieldInstance : Inherits MergeFieldInstance
     '' success-- erase the merge field
     AsposeHelper.EraseMergeField(mMatchNode, True)
 
-    Return MergeFieldReplaceResult.Other
+    Return MergeFieldReplaceResult.ChangedDocumentStructure
 
   End Function
 
@@ -274,7 +274,7 @@ Public Class AsposeShapeMergeFieldInstance : Inherits MergeFieldInstance
     If txt.IsNullOrEmptyOrWhitespace Then
       '' empty string, remove field image
       mShape.Remove()
-      Return MergeFieldReplaceResult.Other
+      Return MergeFieldReplaceResult.ChangedDocumentStructure
     End If
 
     ' A missing file throws instead of leaving the placeholder shape in place.
@@ -300,7 +300,7 @@ Public Class AsposeShapeMergeFieldInstance : Inherits MergeFieldInstance
     ' The old shape is removed only after the image has been inserted.
     mShape.ParentNode.RemoveChild(mShape)
 
-    Return MergeFieldReplaceResult.Other
+    Return MergeFieldReplaceResult.ChangedDocumentStructure
   End Function
 
 End Class

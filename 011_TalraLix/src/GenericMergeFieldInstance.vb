@@ -50,7 +50,7 @@ Public Class GenericMergeFieldInstance
     End Property
 
     Public Function ReplaceText(replacement As MergeFieldReplacement) As Enums.MergeFieldReplaceResult Implements IMergeFieldInstance.ReplaceText
-        Return Enums.MergeFieldReplaceResult.None
+        Return Enums.MergeFieldReplaceResult.NoAction
     End Function
 #End Region
 

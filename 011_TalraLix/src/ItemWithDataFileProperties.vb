@@ -38,7 +38,7 @@ Public Class ItemWithDataFileProperties
     Next
 
     If hasUnsaved Then
-      Return Enums.MergeDocumentSaveResult.InternalFailure
+      Return Enums.MergeDocumentSaveResult.DocumentWasBlank
     Else
       Return Enums.MergeDocumentSaveResult.Success
     End If

@@ -17,11 +17,11 @@ Public Class ItemWithMergeProperties
     End Sub
 
     Public Function SaveChanges(LocalFileHelper As ILocalFileHelperService) As Enums.MergeDocumentSaveResult Implements IWithMergeFields.SaveChanges
-        Return Enums.MergeDocumentSaveResult.NoChanges
+        Return Enums.MergeDocumentSaveResult.Success
     End Function
 
     Public Function ReplaceMergeFields(LocalFileHelper As ILocalFileHelperService, Replacer As MinuteTraqMisc.MergeFieldReplacer) As Enums.MergeFieldReplaceResult Implements IWithMergeFields.ReplaceMergeFields
-        Dim OverallReplaceResult As Enums.MergeFieldReplaceResult = Enums.MergeFieldReplaceResult.NotFound
+        Dim OverallReplaceResult As Enums.MergeFieldReplaceResult = Enums.MergeFieldReplaceResult.NoAction
 
         For Each __mstringPropertyInfo As Reflection.PropertyInfo In mStringProperties
             Dim __sPropertyValue As String = M2Common.Util.GetStringValue(__mstringPropertyInfo, mObject)
@@ -34,17 +34,17 @@ Public Class ItemWithMergeProperties
                 __replResult = Replacer.Replace(New StringPropertyMergeFieldInstance(__mFind, mObject, __mstringPropertyInfo))
             End If
 
-            If __replResult = Enums.MergeFieldReplaceResult.Replaced_Yes_ContinueReplacing Then
-                OverallReplaceResult = Enums.MergeFieldReplaceResult.Replaced_Yes_ContinueReplacing
-            ElseIf __replResult = Enums.MergeFieldReplaceResult.Replaced_Yes_FirstInstance Then
+            If __replResult = Enums.MergeFieldReplaceResult.Replaced Then
+                OverallReplaceResult = Enums.MergeFieldReplaceResult.Replaced
+            ElseIf __replResult = Enums.MergeFieldReplaceResult.ChangedDocumentStructure Then
                 ' Searches the value read before the first replacement, starting just past the
                 ' first match. At most one further field per property is tried.
                 __mFind = __regFind.Match(__sPropertyValue, __mFind.Index + __mFind.Length)
                 If __mFind.Success = True Then
                     ' Only a ContinueReplacing result from this second call changes the overall
                     ' result.
-                    If Replacer.Replace(New StringPropertyMergeFieldInstance(__mFind, mObject, __mstringPropertyInfo)) = Enums.MergeFieldReplaceResult.Replaced_Yes_ContinueReplacing Then
-                        OverallReplaceResult = Enums.MergeFieldReplaceResult.Replaced_Yes_ContinueReplacing
+                    If Replacer.Replace(New StringPropertyMergeFieldInstance(__mFind, mObject, __mstringPropertyInfo)) = Enums.MergeFieldReplaceResult.Replaced Then
+                        OverallReplaceResult = Enums.MergeFieldReplaceResult.Replaced
                     End If
                 End If
             End If

@@ -147,9 +147,9 @@ Partial Public Class StringPropertyMergeFieldInstance
       Dim sNewText As String = d.Substring(0, Match.Index) & replacement.Text & d.Substring(Match.Index + Match.Length)
       If sNewText <> d Then
         mProperty.SetValue(mObject, sNewText, Nothing)
-        Return MinuteTraqMisc.Enums.MergeFieldReplaceResult.Success
+        Return MinuteTraqMisc.Enums.MergeFieldReplaceResult.Replaced
       Else
-        Return MinuteTraqMisc.Enums.MergeFieldReplaceResult.NoChange
+        Return MinuteTraqMisc.Enums.MergeFieldReplaceResult.NoAction
       End If
     End If
   End Function

@@ -305,13 +305,13 @@ Partial Class MergeFieldReplacer
         ' Vote lines are left out only when names are condensed to a tally and the vote succeeded.
         ' In every other case each non-empty vote group gets its own line.
         If tnco <> NameCondenseOption.Tally OrElse Not b Then
-            WriteMotionBlockLine(oBuilder, sTab, sNewLine, GetMotionBlockVotePrefix(MinuteTraqMisc.Enums.Vote.Aye), sAyes)
-            WriteMotionBlockLine(oBuilder, sTab, sNewLine, GetMotionBlockVotePrefix(MinuteTraqMisc.Enums.Vote.Nay), sNayes)
-            WriteMotionBlockLine(oBuilder, sTab, sNewLine, GetMotionBlockVotePrefix(MinuteTraqMisc.Enums.Vote.Absent), sAbsents)
-            WriteMotionBlockLine(oBuilder, sTab, sNewLine, GetMotionBlockVotePrefix(MinuteTraqMisc.Enums.Vote.Abstain), sAbstentions)
-            WriteMotionBlockLine(oBuilder, sTab, sNewLine, GetMotionBlockVotePrefix(MinuteTraqMisc.Enums.Vote.OutOfOrder), sOutOfOrder)
-            WriteMotionBlockLine(oBuilder, sTab, sNewLine, GetMotionBlockVotePrefix(MinuteTraqMisc.Enums.Vote.Guest), sGuests)
-            WriteMotionBlockLine(oBuilder, sTab, sNewLine, GetMotionBlockVotePrefix(MinuteTraqMisc.Enums.Vote.NoVote), sNoVote)
+            WriteMotionBlockLine(oBuilder, sTab, sNewLine, GetMotionBlockVotePrefix(M2Common.dpc_Vote.Aye), sAyes)
+            WriteMotionBlockLine(oBuilder, sTab, sNewLine, GetMotionBlockVotePrefix(M2Common.dpc_Vote.Nay), sNayes)
+            WriteMotionBlockLine(oBuilder, sTab, sNewLine, GetMotionBlockVotePrefix(M2Common.dpc_Vote.Absent), sAbsents)
+            WriteMotionBlockLine(oBuilder, sTab, sNewLine, GetMotionBlockVotePrefix(M2Common.dpc_Vote.Abstain), sAbstentions)
+            WriteMotionBlockLine(oBuilder, sTab, sNewLine, GetMotionBlockVotePrefix(M2Common.dpc_Vote.OutOfOrder), sOutOfOrder)
+            WriteMotionBlockLine(oBuilder, sTab, sNewLine, GetMotionBlockVotePrefix(M2Common.dpc_Vote.Guest), sGuests)
+            WriteMotionBlockLine(oBuilder, sTab, sNewLine, GetMotionBlockVotePrefix(M2Common.dpc_Vote.NoVote), sNoVote)
         End If
         Return Nothing
     End Function
@@ -398,7 +398,7 @@ Partial Class MergeFieldReplacer
         ' The motion name is given only for Motion, Resolution and Uncodified items.
         If moGenerator.CurrentItem.ItemType <> M2Common.MinutesItemType.Motion AndAlso
            moGenerator.CurrentItem.ItemType <> M2Common.MinutesItemType.Resolution AndAlso
-           moGenerator.CurrentItem.ItemType <> M2Common.MinutesItemType.Uncodified Then Return FormatValue(String.Empty, oModifiers)
+           moGenerator.CurrentItem.ItemType <> M2Common.MinutesItemType.Motion Then Return FormatValue(String.Empty, oModifiers)
 
         Dim oVoteResult As VoteResultRow = moGenerator.CurrentItem.VoteResult
         If oVoteResult Is Nothing Then Return FormatValue(String.Empty, oModifiers)
@@ -414,8 +414,8 @@ Partial Class MergeFieldReplacer
         ' Unlike MotionName, MotionNoAction items also get a result name.
         If moGenerator.CurrentItem.ItemType <> M2Common.MinutesItemType.Motion AndAlso
            moGenerator.CurrentItem.ItemType <> M2Common.MinutesItemType.Resolution AndAlso
-           moGenerator.CurrentItem.ItemType <> M2Common.MinutesItemType.Uncodified AndAlso
-           moGenerator.CurrentItem.ItemType <> M2Common.MinutesItemType.MotionNoAction Then Return FormatValue(String.Empty, oModifiers)
+           moGenerator.CurrentItem.ItemType <> M2Common.MinutesItemType.Motion AndAlso
+           moGenerator.CurrentItem.ItemType <> M2Common.MinutesItemType.Motion Then Return FormatValue(String.Empty, oModifiers)
 
         Dim fShowAlways As Boolean = oModifiers.Contains("ShowAlways")
         ' ShowAlways is passed on to VoteResult, so it can change which result, if any, is
