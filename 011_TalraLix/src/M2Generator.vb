@@ -26,7 +26,7 @@ Public Module M2Generator
     ''' </summary>
     Public Function DoesAgencySupportDocx() As Boolean
         Dim shouldGenerateDocx = Main.Master.AgencySettings.GenerateInDocx
-        Dim verMin = OfficeUtils.GetWordVersion().FileMajorPart
+        Dim verMin = If(OfficeUtils.GetWordVersion()?.FileMajorPart, 0)
         Dim wordVersionSupportsDocx = (verMin >= 14) 'Need at least version 2010 of MS Word for docx support
         Return shouldGenerateDocx AndAlso wordVersionSupportsDocx
     End Function
@@ -259,7 +259,7 @@ Public Module M2Generator
             Dim sFileExtProduced As String
             ' Output is docx only when the template is a doc, the agency asks for docx, and Word's
             ' major version is at least 14.
-            If oTemplateRow.FileFormat = "doc" AndAlso Main.Master.AgencySettings.GenerateInDocx AndAlso OfficeUtils.GetWordVersion().FileMajorPart >= 14 Then
+            If oTemplateRow.FileFormat = "doc" AndAlso Main.Master.AgencySettings.GenerateInDocx AndAlso If(OfficeUtils.GetWordVersion()?.FileMajorPart, 0) >= 14 Then
                 'Changing the generator to produce .docx instead of .doc
                 sFileExtProduced = "docx"
             Else
