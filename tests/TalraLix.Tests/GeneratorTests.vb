@@ -38,25 +38,97 @@ Public Class GeneratorTests
     AddRow(ds.Agenda, "AgendaID", 1, "MeetingID", 1, "OutlineFormatID", 10)
     AddRow(ds.AgendaItem, "AgendaItemID", 11, "AgendaID", 1, "ItemNum", 1, "Sort", 1, "Title", "Call to Order", "MinutesItemTypeID", CInt(MinutesItemType.Section))
     AddRow(ds.AgendaItem, "AgendaItemID", 12, "AgendaID", 1, "ItemNum", 2, "Sort", 2, "Title", "Budget Report", "MinutesItemTypeID", CInt(MinutesItemType.Statement))
+    AddRow(ds.Minutes, "MinutesID", 1, "MeetingID", 1, "OutlineFormatID", 10)
+    AddRow(ds.MinutesItem, "MinutesItemID", 21, "MinutesID", 1, "ItemNum", 1, "Sort", 1, "Title", "Call to Order", "MinutesItemTypeID", CInt(MinutesItemType.Section))
+    AddRow(ds.MinutesItem, "MinutesItemID", 22, "MinutesID", 1, "ItemNum", 2, "Sort", 2, "Title", "Budget Report", "MinutesItemTypeID", CInt(MinutesItemType.Statement))
     Return ds
   End Function
+
+  Private Sub WriteItemTemplates()
+    WriteTemplate(mRetriever.ItemTemplatePath(TemplateType.InsertSection), "{OutlineNum} {ItemTitle}")
+    WriteTemplate(mRetriever.ItemTemplatePath(TemplateType.InsertStatement), "{OutlineNum} {ItemTitle}")
+  End Sub
 
   <Test>
   Public Sub GeneratesAnAgendaFromTheMeetingData()
     WriteTemplate(mRetriever.ItemTemplatePath(30), "{DocType} of the {MeetName}", "{MeetType}, {MeetDate:MMMM d, yyyy}")
-    WriteTemplate(mRetriever.ItemTemplatePath(TemplateType.InsertSection), "{OutlineNum} {ItemTitle}")
-    WriteTemplate(mRetriever.ItemTemplatePath(TemplateType.InsertStatement), "{OutlineNum} {ItemTitle}")
+    WriteItemTemplates()
     Dim ds = FillMeeting()
     Dim dest = Path.Combine(mFolder, "agenda.docx")
 
     M2Generator.GenerateMinutesOrAgendaOrLetter(mRetriever, dest, TemplateSetDocType.Agenda, 1, New GenerateParams, ds)
 
     Dim text = ReadDocxText(dest)
-    Console.WriteLine("[[" & text & "]]")
     StringAssert.Contains("Agenda of the The City Council", text)
     StringAssert.Contains("Regular Meeting, March 4, 2026", text)
     StringAssert.Contains("Call to Order", text)
     StringAssert.Contains("Budget Report", text)
+  End Sub
+
+  <Test>
+  Public Sub GeneratesMinutesAndWritesBackThePageOfEachItem()
+    WriteTemplate(mRetriever.ItemTemplatePath(40), "{DocType} of the {MeetName}", "{MeetDate:dddd, MMMM d, yyyy}")
+    WriteItemTemplates()
+    Dim ds = FillMeeting()
+    Dim dest = Path.Combine(mFolder, "minutes.pdf")
+
+    M2Generator.GenerateMinutesOrAgendaOrLetter(mRetriever, dest, TemplateSetDocType.Minutes, 1, New GenerateParams, ds)
+
+    Dim text = ReadPdfText(dest)
+    StringAssert.Contains("Minutes of the The City Council", text)
+    StringAssert.Contains("Wednesday, March 4, 2026", text)
+    StringAssert.Contains("2 Budget Report", text)
+    Assert.AreEqual(1, PdfPageCount(dest))
+    Assert.AreEqual(1, ds.MinutesItem.FindByMinutesItemID(22)("PageNum"))
+  End Sub
+
+  <Test>
+  Public Sub GeneratesALetterForItsAddresseeAndFiles()
+    WriteTemplate(mRetriever.ItemTemplatePath(50), "Dear {LetterAddressee},", "{LetterSummary}")
+    WriteTemplate(mRetriever.ItemTemplatePath(TemplateType.InsertLegislativeFile, 1), "File {ResNumFull}: {ResTitle}")
+    Dim ds = FillMeeting()
+    AddRow(ds.LegiFileType, "LegiFileTypeID", 1, "LegiFileTypeName", "Ordinance", "NumPrefix", "ORD")
+    AddRow(ds.Resolution, "ResolutionID", 5, "LegiFileTypeID", 1, "Title", "Street Lighting", "ShortTitle", "Lighting", "MeetingGroupID", 1, "DepartmentID", 1, "ResolutionNumFormatted", "ORD-2026-7")
+    AddRow(ds.MinutesItem, "MinutesItemID", 23, "MinutesID", 1, "ItemNum", 3, "Sort", 3, "Title", "Street Lighting", "MinutesItemTypeID", CInt(MinutesItemType.Resolution), "ResolutionID", 5)
+    AddRow(ds.Letter, "LetterID", 3, "MinutesID", 1, "Addressee", "Ms. Rivera")
+    AddRow(ds.LetterItem, "LetterID", 3, "ItemNum", 1, "ResolutionID", 5)
+    Dim dest = Path.Combine(mFolder, "letter.docx")
+
+    M2Generator.GenerateMinutesOrAgendaOrLetter(mRetriever, dest, TemplateSetDocType.Letter, 3, New GenerateParams, ds)
+
+    Dim text = ReadDocxText(dest)
+    StringAssert.Contains("Dear Ms. Rivera,", text)
+    StringAssert.Contains("Ordinance 5" & vbTab & "No Vote", text)
+    StringAssert.Contains("File (ID # 5): Street Lighting", text)
+  End Sub
+
+  <Test>
+  Public Sub BuildsAPacketFromTheAgendaAndTheAcceptedMinutes()
+    mMaster.Settings.Values("MinutesAcceptanceInclude") = CByte(MinutesAcceptanceInclude.Full)
+    WriteTemplate(mRetriever.ItemTemplatePath(30), "Agenda of {MeetDate:MMMM d, yyyy}")
+    WriteItemTemplates()
+    Dim ds = FillMeeting()
+    AddRow(ds.Meeting, "MeetingID", 2, "MeetingDate", New Date(2026, 2, 4, 18, 30, 0), "MeetingTypeID", 1, "DepartmentID", 1)
+    AddRow(ds.Minutes, "MinutesID", 9, "MeetingID", 2, "OutlineFormatID", 10, "WebUpload", New Date(2026, 2, 10))
+    AddRow(ds.AgendaItem, "AgendaItemID", 13, "AgendaID", 1, "ItemNum", 3, "Sort", 3, "Title", "Minutes of February 4", "MinutesItemTypeID", CInt(MinutesItemType.MinutesAcceptance), "AcceptMinutesID", 9)
+    Dim header = mRetriever.GetPacketHeaderPath(TemplateSetDocType.Agenda, 1)
+    M2Generator.GenerateMinutesOrAgendaOrLetter(mRetriever, header, TemplateSetDocType.Agenda, 1, New GenerateParams, ds)
+    Dim accepted As New Aspose.Words.Document()
+    Dim builder As New Aspose.Words.DocumentBuilder(accepted)
+    builder.Writeln("Approved minutes of February 4")
+    builder.InsertBreak(Aspose.Words.BreakType.PageBreak)
+    builder.Writeln("Adjourned at 9 PM")
+    accepted.Save(mRetriever.GetDataFilePath(M2Common.DataFileType.PublicMinutes, 9, "pdf"), Aspose.Words.SaveFormat.Pdf)
+    Dim dest = Path.Combine(mFolder, "packet.pdf")
+
+    Dim output = M2Generator.GeneratePacket(mRetriever, TemplateSetDocType.Agenda, 1, New GenerateParams, ds)
+    output.SavePacket(dest)
+
+    Assert.AreEqual(3, PdfPageCount(dest))
+    Dim text = ReadPdfText(dest)
+    StringAssert.Contains("Agenda of March 4, 2026", text)
+    StringAssert.Contains("Approved minutes of February 4", text)
+    StringAssert.Contains("Adjourned at 9 PM", text)
   End Sub
 
 End Class
