@@ -131,4 +131,19 @@ Public Class GeneratorTests
     StringAssert.Contains("Adjourned at 9 PM", text)
   End Sub
 
+  <Test>
+  Public Sub GeneratesAResolutionPrintoutFromItsTemplate()
+    WriteTemplate(mRetriever.GetTemplatePath(7), "{ResTypeName} {ResNumFull}", "{ResTitle}", "Meeting: {ResMeeting}")
+    Dim ds = FillMeeting()
+    AddRow(ds.LegiFileType, "LegiFileTypeID", 1, "LegiFileTypeName", "Ordinance", "PrintoutTemplateID", 7)
+    AddRow(ds.Template, "TemplateID", 7, "TemplateName", "Printout", "FileFormat", "doc")
+    Dim res = CType(AddRow(ds.Resolution, "ResolutionID", 5, "LegiFileTypeID", 1, "Title", "Street Lighting", "ShortTitle", "Lighting", "MeetingGroupID", 1, "DepartmentID", 1, "MeetingID", 1), DB_1_0.ResolutionRow)
+
+    Dim printout = M2Generator.GenerateResolutionPrintout(res, mRetriever, GenerateMode.Agenda, ResolutionTemplateSetting.PrintoutTemplate, False, True)
+
+    Dim text = ReadDocxText(printout)
+    StringAssert.Contains("Ordinance (ID # 5)", text)
+    StringAssert.Contains("Street Lighting", text)
+  End Sub
+
 End Class
