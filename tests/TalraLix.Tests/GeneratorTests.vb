@@ -146,4 +146,20 @@ Public Class GeneratorTests
     StringAssert.Contains("Street Lighting", text)
   End Sub
 
+  <Test>
+  Public Sub StampsTheSignatureOfAUserIntoAPrintout()
+    WriteTemplate(mRetriever.GetTemplatePath(7), "{ResTitle}", "{Signature(42)}")
+    Dim ds = FillMeeting()
+    AddRow(ds.UserAccount, "UserID", 42, "UserName", "Ana Rivera", "UserLogin", "arivera", "FirstName", "Ana", "LastName", "Rivera", "Title", "Mayor")
+    AddRow(ds.LegiFileType, "LegiFileTypeID", 1, "LegiFileTypeName", "Ordinance", "PrintoutTemplateID", 7)
+    AddRow(ds.Template, "TemplateID", 7, "TemplateName", "Printout", "FileFormat", "docx")
+    Dim res = CType(AddRow(ds.Resolution, "ResolutionID", 5, "LegiFileTypeID", 1, "Title", "Street Lighting", "ShortTitle", "Lighting", "MeetingGroupID", 1, "DepartmentID", 1, "MeetingID", 1), DB_1_0.ResolutionRow)
+
+    Dim printout = M2Generator.GenerateResolutionPrintout(res, mRetriever, GenerateMode.Agenda, ResolutionTemplateSetting.PrintoutTemplate, False, True)
+
+    Dim doc As New Aspose.Words.Document(printout)
+    StringAssert.DoesNotContain("{Signature", doc.GetText())
+    Assert.AreEqual(1, doc.GetChildNodes(Aspose.Words.NodeType.Shape, True).Count)
+  End Sub
+
 End Class
