@@ -1,0 +1,113 @@
+Imports M2Common
+Imports MinuteTraqMisc
+Imports TalraLix
+
+''' <summary>The rules generation rests on: merge fields and their modifiers, outline numbering, template blocks.</summary>
+<TestFixture>
+Public Class RuleTests
+
+  Private mFolder As String
+  Private mRetriever As TestRetriever
+  Private mMaster As TestMaster
+
+  <SetUp>
+  Public Sub SetUp()
+    mFolder = Path.Combine(Path.GetTempPath(), "TalraLixTests_" & Guid.NewGuid().ToString("N"))
+    Directory.CreateDirectory(mFolder)
+    mRetriever = New TestRetriever(mFolder)
+    Dim cache As New DB
+    mMaster = New TestMaster(cache)
+    Main.Initialize(Function() mMaster)
+  End Sub
+
+  <TearDown>
+  Public Sub TearDown()
+    Try
+      Directory.Delete(mFolder, True)
+    Catch
+    End Try
+  End Sub
+
+  Private Function TokenOf(ParamArray paragraphs() As String) As FileToken
+    Dim filePath = Path.Combine(mFolder, Guid.NewGuid().ToString("N") & ".docx")
+    WriteTemplate(filePath, paragraphs)
+    Dim token As New FileToken With {.Format = "docx"}
+    Using ms As New MemoryStream(File.ReadAllBytes(filePath))
+      token.SetData(ms)
+    End Using
+    Return token
+  End Function
+
+  Private Function TextOf(token As FileToken) As String
+    Using ms As New MemoryStream(token.GetBytesInMemory())
+      Return New Aspose.Words.Document(ms).GetText()
+    End Using
+  End Function
+
+  ''' <summary>An agenda of one meeting whose items the test gives as (id, parent, number, title, type).</summary>
+  Private Function GenerateAgenda(header As String(), ParamArray items()() As Object) As String
+    WriteTemplate(mRetriever.ItemTemplatePath(30), header)
+    WriteTemplate(mRetriever.ItemTemplatePath(TemplateType.InsertSection), "{OutlineNum} {ItemTitle}")
+    WriteTemplate(mRetriever.ItemTemplatePath(TemplateType.InsertStatement), "{OutlineNumFull} {ItemTitle}")
+    Dim ds As New DB
+    AddRow(ds.Agency, "AgencyID", 1, "AgencyName", "Test Agency")
+    AddRow(ds.TemplateSet, "TemplateSetID", 100, "TemplateSetName", "Default", "MeetingGroupID", 1)
+    AddRow(ds.Department, "DepartmentID", 1, "DepartmentName", "City Council", "DepartmentFormalName", "The City Council", "MeetingGroup", True, "TemplateSetID", 100)
+    AddRow(ds.MeetingType, "MeetingTypeID", 1, "MeetingGroupID", 1, "MeetingTypeName", "Regular Meeting", "TemplateSetID", 100, "PublicMeeting", True)
+    AddRow(ds.Meeting, "MeetingID", 1, "MeetingDate", New Date(2026, 3, 4, 18, 30, 0), "MeetingTypeID", 1, "DepartmentID", 1)
+    AddRow(ds.Agenda, "AgendaID", 1, "MeetingID", 1, "OutlineFormatID", 10)
+    For Each item In items
+      AddRow(ds.AgendaItem, "AgendaItemID", item(0), "AgendaID", 1, "ParentItemID", item(1), "ItemNum", item(2), "Sort", item(2), "Title", item(3), "MinutesItemTypeID", CInt(item(4)))
+    Next
+    Dim dest = Path.Combine(mFolder, "agenda.docx")
+    M2Generator.GenerateMinutesOrAgendaOrLetter(mRetriever, dest, TemplateSetDocType.Agenda, 1, New GenerateParams, ds)
+    Return ReadDocxText(dest)
+  End Function
+
+  <Test>
+  Public Sub MergeFieldsOfALoadedTemplateAreReplacedFromTheResolver()
+    Dim token = TokenOf("Dear {EX-Name:Upper},", "Welcome to {EX-Place}.")
+    Dim doc = New Generator(mRetriever).LoadDocument(token, Nothing)
+    Dim resolver As New DictionaryMergeFieldResolver(New Dictionary(Of String, String) From {{"Name", "Ana"}, {"Place", "City Hall"}}, Nothing)
+
+    doc.ReplaceMergeFields(Nothing, New MinuteTraqMisc.MergeFieldReplacer(resolver))
+    doc.SaveChanges(Nothing)
+
+    Dim text = TextOf(token)
+    StringAssert.Contains("Dear ANA,", text)
+    StringAssert.Contains("Welcome to City Hall.", text)
+  End Sub
+
+  <Test>
+  Public Sub ATemplateHoldsItsListAndVariableBlocksByName()
+    Dim token = TokenOf("<Templates>", "<List Name=""votes"">", "{Voter}", "</List>", "<Var Name=""closing"">", "Respectfully", "</Var>", "</Templates>")
+    Dim doc = CType(New Generator(mRetriever).LoadDocument(token, Nothing), AsposeMergeDocument)
+
+    Assert.AreEqual({"votes"}, doc.GetLists().Select(Function(b) b.Name).ToArray())
+    Assert.AreEqual({"closing"}, doc.GetVariables().Select(Function(b) b.Name).ToArray())
+    Assert.IsEmpty(doc.GetTemplates())
+  End Sub
+
+  <Test>
+  Public Sub ItemsAreNumberedWithinTheirSection()
+    Dim text = GenerateAgenda({"Agenda"},
+      {11, Nothing, 1, "Call to Order", MinutesItemType.Section},
+      {12, Nothing, 2, "Reports", MinutesItemType.Section},
+      {13, 12, 1, "Budget Report", MinutesItemType.Statement},
+      {14, 12, 2, "Parks Report", MinutesItemType.Statement})
+
+    StringAssert.Contains("1 Call to Order", text)
+    StringAssert.Contains("2 Reports", text)
+    StringAssert.Contains("2.1 Budget Report", text)
+    StringAssert.Contains("2.2 Parks Report", text)
+  End Sub
+
+  <Test>
+  Public Sub AnEmptyClearLineFieldTakesItsLineAwayAndReplaceRewritesAValue()
+    Dim text = GenerateAgenda({"Before", "{ClerkName:ClearLine}", "After {MeetType:Replace(Regular,Special)}"})
+
+    Dim lines = text.Replace(vbCrLf, vbLf).Replace(vbCr, vbLf).TrimEnd(vbLf(0)).Split(vbLf(0))
+    Assert.AreEqual({"Before", "After Special Meeting"}, lines)
+  End Sub
+
+End Class
