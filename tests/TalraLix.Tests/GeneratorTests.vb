@@ -162,4 +162,17 @@ Public Class GeneratorTests
     Assert.AreEqual(1, doc.GetChildNodes(Aspose.Words.NodeType.Shape, True).Count)
   End Sub
 
+  <Test>
+  Public Sub APrintoutOfAFileWithNoTargetMeetingFails()
+    WriteTemplate(mRetriever.GetTemplatePath(7), "{ResTitle}")
+    Dim ds = FillMeeting()
+    AddRow(ds.LegiFileType, "LegiFileTypeID", 1, "LegiFileTypeName", "Ordinance", "PrintoutTemplateID", 7)
+    AddRow(ds.Template, "TemplateID", 7, "TemplateName", "Printout", "FileFormat", "docx")
+    Dim res = CType(AddRow(ds.Resolution, "ResolutionID", 5, "LegiFileTypeID", 1, "Title", "Street Lighting", "ShortTitle", "Lighting", "MeetingGroupID", 1, "DepartmentID", 1), DB_1_0.ResolutionRow)
+
+    Dim ex = Assert.Throws(Of Exception)(Sub() M2Generator.GenerateResolutionPrintout(res, mRetriever, GenerateMode.Agenda, ResolutionTemplateSetting.PrintoutTemplate, False, True))
+
+    StringAssert.Contains("The Ordinance must have a target meeting", ex.Message)
+  End Sub
+
 End Class
