@@ -213,6 +213,8 @@ Public Enum M2Table As Integer
     MinutesItem = 47
     SpeakerSignupItem = 48
     CategoryWorkItem = 49
+    AgendaCheckoutOptions = 50
+    MinutesCheckoutOptions = 51
 End Enum
 
 ''' <summary>
@@ -297,6 +299,7 @@ Public Enum WorkItemType As Byte
     ResolutionApproval = 90
     CalculateTime = 100
     Other = 200
+    OutboundMail = 100
 End Enum
 
 ''' <summary>
