@@ -1164,7 +1164,7 @@ namespace MinutetraqGPTransferUtility
                             // Children that reference a document are downloaded and attached as
                             // document metadata. Any other kind of child sends the whole child
                             // list through recursion.
-                            if (child.PayloadDetails != null && child.PayloadDetails.PayloadType == M2Common.Model.Abstraction.GPPayloadType.DocumentReference)
+                            if (child.PayloadDetails != null && child.PayloadDetails.PayloadType == M2Common.GPPayloadType.DocumentReference)
                             {
                                 MinuteTraq.MinuteTraqData mtd = new MinuteTraq.MinuteTraqData();
 
