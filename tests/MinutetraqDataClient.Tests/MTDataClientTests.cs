@@ -36,7 +36,7 @@ namespace MinutetraqDataClient.Tests
         [Test]
         public void GetMeetings_AsksForTheDaysOfTheRange()
         {
-            _host.AnswerRest("GET", "/api/Meeting/?Range=2024-03-01~2024-03-03&Group=0", "[{\"ID\":5},{\"ID\":6}]");
+            _host.AnswerRest("GET", "/api/Meeting/?Range=2024-03-01~2024-03-03&Group=0", "[{\"Meeting\":{\"ID\":5}},{\"Meeting\":{\"ID\":6}}]");
 
             var meetings = _client.GetMeetings(new DateTime(2024, 3, 1, 18, 30, 0), new DateTime(2024, 3, 3, 9, 0, 0));
 
