@@ -1,5 +1,5 @@
 Imports MinuteTraq
-Namespace Global.JaltaDex
+Namespace Global.MinuteTraq
 
 
     ''' <summary>

@@ -1,5 +1,5 @@
 Imports MinuteTraq
-Namespace Global.JaltaDex
+Namespace Global.MinuteTraq
 ''' <summary>
 ''' Sends speaker queue commands to the voting server through EBClient. A command issued while the
 ''' client is not running is dropped without notice.

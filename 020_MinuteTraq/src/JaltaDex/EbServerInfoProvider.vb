@@ -4,7 +4,7 @@ Imports System.Net.Sockets
 Imports System.Threading
 Imports M2Common
 
-Namespace Global.JaltaDex
+Namespace Global.MinuteTraq
     ''' <summary>
     ''' Provides a wrapper around supplying a list of voting servers for a class.
     ''' This abstracts the call based on UDP, web service or local file

@@ -17,8 +17,8 @@ Imports Infragistics.Win.UltraWinToolbars
 Imports Infragistics.Win.Misc
 
 
-Namespace Global.JaltaDex
-Partial Public Class JaltaDexApp
+Namespace Global.MinuteTraq
+Partial Public Class MinuteTraqApp
 
 
 #Region " [ Open Routines ] "

@@ -1,5 +1,5 @@
 Imports MinuteTraq
-Namespace Global.JaltaDex
+Namespace Global.MinuteTraq
     Public Class LocalFile
         Implements ILocalFile
 
@@ -11,11 +11,11 @@ Namespace Global.JaltaDex
         ''' the provider's catch handles it.
         ''' </summary>
         Public Function FileExists() As Boolean Implements ILocalFile.FileExists
-            Return IO.File.Exists(JaltaDexApp.PathEBServerConnectionIPsFile)
+            Return IO.File.Exists(MinuteTraqApp.PathEBServerConnectionIPsFile)
         End Function
 
         Public Function GetFileContents() As String() Implements ILocalFile.GetFileContents
-            Return IO.File.ReadAllLines(JaltaDexApp.PathEBServerConnectionIPsFile)
+            Return IO.File.ReadAllLines(MinuteTraqApp.PathEBServerConnectionIPsFile)
 
         End Function
 

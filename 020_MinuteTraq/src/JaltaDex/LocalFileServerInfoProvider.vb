@@ -2,7 +2,7 @@ Imports MinuteTraq
 Imports System.Net
 Imports M2Common
 
-Namespace Global.JaltaDex
+Namespace Global.MinuteTraq
     ''' <summary>
     ''' Provides server info using a local file
     ''' </summary>

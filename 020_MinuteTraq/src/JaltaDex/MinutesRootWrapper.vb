@@ -2,13 +2,13 @@ Option Strict On
 Option Explicit On
 
 Imports MinuteTraq
-Namespace Global.JaltaDex
+Namespace Global.MinuteTraq
 ''' <summary>
 ''' Invisible top node of a minutes outline. It has no row of its own, so ID is 0 and TableType is
 ''' OutlineRoot.
 ''' </summary>
 Public Class MinutesRootWrapper
-    Implements JaltaDexMisc.IOutlineItem
+    Implements MinuteTraqMisc.IOutlineItem
 
     Private mMinutes As M2Common.DB_1_0.MinutesRow
 
@@ -22,15 +22,15 @@ Public Class MinutesRootWrapper
 
 
 #Region "ILinkableM2Object"
-    ReadOnly Property ID() As Long Implements JaltaDexMisc.IOutlineItem.ID
+    ReadOnly Property ID() As Long Implements MinuteTraqMisc.IOutlineItem.ID
         Get
             Return 0
         End Get
     End Property
 
-    ReadOnly Property TableType() As JaltaDexMisc.Enums.M2Table Implements JaltaDexMisc.IOutlineItem.TableType
+    ReadOnly Property TableType() As MinuteTraqMisc.Enums.M2Table Implements MinuteTraqMisc.IOutlineItem.TableType
         Get
-            Return JaltaDexMisc.Enums.M2Table.OutlineRoot
+            Return MinuteTraqMisc.Enums.M2Table.OutlineRoot
 
         End Get
     End Property
@@ -38,21 +38,21 @@ Public Class MinutesRootWrapper
 #End Region
 
 #Region "ITimeStampedItem"
-    Public Property Duration() As System.Nullable(Of Integer) Implements JaltaDexMisc.IOutlineItem.Duration
+    Public Property Duration() As System.Nullable(Of Integer) Implements MinuteTraqMisc.IOutlineItem.Duration
 
-    Public Property MediaPosition() As System.Nullable(Of Decimal) Implements JaltaDexMisc.IOutlineItem.MediaPosition
+    Public Property MediaPosition() As System.Nullable(Of Decimal) Implements MinuteTraqMisc.IOutlineItem.MediaPosition
 
-    Public Property StartTime() As System.Nullable(Of Date) Implements JaltaDexMisc.IOutlineItem.StartTime
+    Public Property StartTime() As System.Nullable(Of Date) Implements MinuteTraqMisc.IOutlineItem.StartTime
 
 #End Region
 
 #Region "INamedItem"
-    Public Property Name() As String Implements JaltaDexMisc.IOutlineItem.Name
+    Public Property Name() As String Implements MinuteTraqMisc.IOutlineItem.Name
 
 #End Region
 
 #Region "IOutlineItem"
-    ReadOnly Property Children() As System.Collections.Generic.IEnumerable(Of JaltaDexMisc.IOutlineItem) Implements JaltaDexMisc.IOutlineItem.Children
+    ReadOnly Property Children() As System.Collections.Generic.IEnumerable(Of MinuteTraqMisc.IOutlineItem) Implements MinuteTraqMisc.IOutlineItem.Children
         Get
             Dim itemRows As M2Common.DB_1_0.MinutesItemRow() = mMinutes.GetMinutesItemRows
             ' Only rows with no parent item are direct children of the root; rows with a
@@ -64,41 +64,41 @@ Public Class MinutesRootWrapper
         End Get
     End Property
 
-    Public Sub AddChild(ByVal child As JaltaDexMisc.IOutlineItem) Implements JaltaDexMisc.IOutlineItem.AddChild
+    Public Sub AddChild(ByVal child As MinuteTraqMisc.IOutlineItem) Implements MinuteTraqMisc.IOutlineItem.AddChild
         Throw New NotImplementedException()
     End Sub
 
-    Public Sub RemoveChild(ByVal child As JaltaDexMisc.IOutlineItem) Implements JaltaDexMisc.IOutlineItem.RemoveChild
+    Public Sub RemoveChild(ByVal child As MinuteTraqMisc.IOutlineItem) Implements MinuteTraqMisc.IOutlineItem.RemoveChild
         Throw New NotImplementedException()
     End Sub
 
-    ReadOnly Property FormatInfo() As JaltaDexMisc.OutlineFormatInfo Implements JaltaDexMisc.IOutlineItem.FormatInfo
+    ReadOnly Property FormatInfo() As MinuteTraqMisc.OutlineFormatInfo Implements MinuteTraqMisc.IOutlineItem.FormatInfo
         Get
-            Dim _Format As JaltaDexMisc.Enums.OutlineFormat
+            Dim _Format As MinuteTraqMisc.Enums.OutlineFormat
             ' A Nothing minutes row yields Default here, and so do a null ID and NotSpecified, so
             ' callers always get a concrete format.
-            If mMinutes Is Nothing OrElse mMinutes.IsOutlineFormatIDNull OrElse mMinutes.OutlineFormatID = JaltaDexMisc.Enums.OutlineFormat.NotSpecified Then
-                _Format = JaltaDexMisc.Enums.OutlineFormat.Default
+            If mMinutes Is Nothing OrElse mMinutes.IsOutlineFormatIDNull OrElse mMinutes.OutlineFormatID = MinuteTraqMisc.Enums.OutlineFormat.NotSpecified Then
+                _Format = MinuteTraqMisc.Enums.OutlineFormat.Default
             Else
                 ' CType does not check that the stored ID is a defined member, so an unknown
                 ' number passes through unchanged.
-                _Format = CType(mMinutes.OutlineFormatID, JaltaDexMisc.Enums.OutlineFormat)
+                _Format = CType(mMinutes.OutlineFormatID, MinuteTraqMisc.Enums.OutlineFormat)
             End If
             ' Only the format is given a value; the two Boolean settings are left without one.
-            Return New JaltaDexMisc.OutlineFormatInfo(New System.Nullable(Of Boolean), New System.Nullable(Of JaltaDexMisc.Enums.OutlineFormat)(_Format), New System.Nullable(Of Boolean))
+            Return New MinuteTraqMisc.OutlineFormatInfo(New System.Nullable(Of Boolean), New System.Nullable(Of MinuteTraqMisc.Enums.OutlineFormat)(_Format), New System.Nullable(Of Boolean))
         End Get
     End Property
-    Public Property GlobalSortOrder() As Short Implements JaltaDexMisc.IOutlineItem.GlobalSortOrder
+    Public Property GlobalSortOrder() As Short Implements MinuteTraqMisc.IOutlineItem.GlobalSortOrder
 
-    Public Property IsSpeakerSignupDefault() As Boolean Implements JaltaDexMisc.IOutlineItem.IsSpeakerSignupDefault
+    Public Property IsSpeakerSignupDefault() As Boolean Implements MinuteTraqMisc.IOutlineItem.IsSpeakerSignupDefault
 
-    ReadOnly Property ItemType() As JaltaDexMisc.Enums.MinutesItemType Implements JaltaDexMisc.IOutlineItem.ItemType
+    ReadOnly Property ItemType() As MinuteTraqMisc.Enums.MinutesItemType Implements MinuteTraqMisc.IOutlineItem.ItemType
         Get
-            Return JaltaDexMisc.Enums.MinutesItemType.Topic
+            Return MinuteTraqMisc.Enums.MinutesItemType.Topic
         End Get
     End Property
 
-    Property OverrideTitle() As String Implements JaltaDexMisc.IOutlineItem.OverrideTitle
+    Property OverrideTitle() As String Implements MinuteTraqMisc.IOutlineItem.OverrideTitle
         Get
             Return Nothing
         End Get
@@ -108,40 +108,40 @@ Public Class MinutesRootWrapper
     End Property
 
 
-    Public Property Parent() As JaltaDexMisc.IOutlineItem Implements JaltaDexMisc.IOutlineItem.Parent
+    Public Property Parent() As MinuteTraqMisc.IOutlineItem Implements MinuteTraqMisc.IOutlineItem.Parent
 
-    Public Property RelativeSortOrder() As Short Implements JaltaDexMisc.IOutlineItem.RelativeSortOrder
+    Public Property RelativeSortOrder() As Short Implements MinuteTraqMisc.IOutlineItem.RelativeSortOrder
 
-    Public Property SpeakerSignupPolicy() As System.Nullable(Of JaltaDexMisc.Enums.SpeakerSignupPolicy) Implements JaltaDexMisc.IOutlineItem.SpeakerSignupPolicy
+    Public Property SpeakerSignupPolicy() As System.Nullable(Of MinuteTraqMisc.Enums.SpeakerSignupPolicy) Implements MinuteTraqMisc.IOutlineItem.SpeakerSignupPolicy
 
-    Public Property Child As JaltaDexMisc.INamedItem Implements JaltaDexMisc.IOutlineItem.Child
+    Public Property Child As MinuteTraqMisc.INamedItem Implements MinuteTraqMisc.IOutlineItem.Child
 
-    ReadOnly Property SupportedTableTypes() As JaltaDexMisc.Enums.M2Table() Implements JaltaDexMisc.IOutlineItem.SupportedTableTypes
+    ReadOnly Property SupportedTableTypes() As MinuteTraqMisc.Enums.M2Table() Implements MinuteTraqMisc.IOutlineItem.SupportedTableTypes
         Get
-            Return New JaltaDexMisc.Enums.M2Table() {}
+            Return New MinuteTraqMisc.Enums.M2Table() {}
         End Get
     End Property
 
-    Public Sub Remove() Implements JaltaDexMisc.IOutlineItem.Remove
+    Public Sub Remove() Implements MinuteTraqMisc.IOutlineItem.Remove
     End Sub
 
-    Public ReadOnly Property WasRemoved As Boolean Implements JaltaDexMisc.IOutlineItem.WasRemoved
+    Public ReadOnly Property WasRemoved As Boolean Implements MinuteTraqMisc.IOutlineItem.WasRemoved
         Get
             Return False
         End Get
 
     End Property
 
-    Public Property ClerkComments() As JaltaDexMisc.DataFile Implements JaltaDexMisc.IOutlineItem.ClerkComments
-    Public ReadOnly Property ClerkCommentsDataFileType() As JaltaDexMisc.Enums.DataFileType Implements JaltaDexMisc.IOutlineItem.ClerkCommentsDataFileType
+    Public Property ClerkComments() As MinuteTraqMisc.DataFile Implements MinuteTraqMisc.IOutlineItem.ClerkComments
+    Public ReadOnly Property ClerkCommentsDataFileType() As MinuteTraqMisc.Enums.DataFileType Implements MinuteTraqMisc.IOutlineItem.ClerkCommentsDataFileType
         Get
-            Return JaltaDexMisc.Enums.DataFileType.Unknown
+            Return MinuteTraqMisc.Enums.DataFileType.Unknown
         End Get
     End Property
-    Public Sub SetContinousNumbering(value As Boolean) Implements JaltaDexMisc.IOutlineItem.SetContinousNumbering
+    Public Sub SetContinousNumbering(value As Boolean) Implements MinuteTraqMisc.IOutlineItem.SetContinousNumbering
 
     End Sub
-    Public Sub SetDoNotNumber(value As Boolean) Implements JaltaDexMisc.IOutlineItem.SetDoNotNumber
+    Public Sub SetDoNotNumber(value As Boolean) Implements MinuteTraqMisc.IOutlineItem.SetDoNotNumber
 
     End Sub
 #End Region

@@ -1,7 +1,7 @@
 Imports MinuteTraq
 Imports System.Net
 
-Namespace Global.JaltaDex
+Namespace Global.MinuteTraq
     ''' <summary>
     ''' Provides server info using UDP Broadcast
     ''' </summary>

@@ -2,7 +2,7 @@ Imports MinuteTraq
 Imports System.Net
 Imports System.Net.Sockets
 
-Namespace Global.JaltaDex
+Namespace Global.MinuteTraq
     ''' <summary>
     ''' Sends and receives server info requests over UDP
     ''' </summary>

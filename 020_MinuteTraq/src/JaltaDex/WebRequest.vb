@@ -1,7 +1,7 @@
 Imports MinuteTraq
 Imports M2Common
 
-Namespace Global.JaltaDex
+Namespace Global.MinuteTraq
     Public Class WebRequest
         Implements IWebRequest
 

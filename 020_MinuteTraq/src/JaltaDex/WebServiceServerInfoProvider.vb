@@ -2,7 +2,7 @@ Imports MinuteTraq
 Imports System.Net
 Imports M2Common
 
-Namespace Global.JaltaDex
+Namespace Global.MinuteTraq
     ''' <summary>
     ''' Provides server info using a web service on the MT Server
     ''' </summary>
@@ -53,7 +53,7 @@ Namespace Global.JaltaDex
         End Property
 
         ''' <summary>
-        ''' Calls to a web service on the JaltaDex Server to supply a list of EB Servers for this class
+        ''' Calls to a web service on the MinuteTraq Server to supply a list of EB Servers for this class
         ''' </summary>
         Protected Overrides Function GetIPEndPoints() As IEnumerable(Of IPEndPoint)
             Dim lstEndpoints As New List(Of IPEndPoint)

@@ -7,15 +7,15 @@ Imports Infragistics.Win
 Imports Infragistics.Win.UltraWinGrid
 Imports Windows7.Multitouch
 Imports Windows7.Multitouch.WinForms
-Imports JaltaDex.GarnoDor.Controls
+Imports MinuteTraq.GarnoDor.Controls
 Imports M2Common
-Imports JaltaDex.EBoardroom
-Imports JaltaDex.MTCUtil
-Imports JaltaDex.Win
+Imports MinuteTraq.EBoardroom
+Imports MinuteTraq.MTCUtil
+Imports MinuteTraq.Win
 Imports ElteVia.PresentationModels
 Imports ElteVia.PresentationModels.SpeakerSignupModels
-Imports MessageBox = JaltaDex.GarnoDor.Controls.MessageBox
-Namespace Global.JaltaDex
+Imports MessageBox = MinuteTraq.GarnoDor.Controls.MessageBox
+Namespace Global.MinuteTraq
 Partial Public Class frmEBKiosk
     Inherits GarnoDor.Controls.Form
     Implements IUIElementDrawFilter

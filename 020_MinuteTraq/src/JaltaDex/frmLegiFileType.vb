@@ -1,9 +1,9 @@
 Option Compare Text
 
 Imports MinuteTraq
-Imports JaltaDex.MTCUtil
-Imports JaltaDex.GarnoDor.Controls.Windows
-Imports JaltaDexMisc.LookupModels.Publication
+Imports MinuteTraq.MTCUtil
+Imports MinuteTraq.GarnoDor.Controls.Windows
+Imports MinuteTraqMisc.LookupModels.Publication
 Imports ElteVia.Models.PresentationModels
 Imports M2Common.Util
 Imports M2Common.Model.Abstraction
@@ -12,16 +12,16 @@ Imports M2Common
 Imports M2Common.MeetingDocType
 Imports System.ComponentModel
 Imports System.Windows.Forms
-Imports JaltaDexMisc
-Imports JaltaDexMisc.LookupModels
+Imports MinuteTraqMisc
+Imports MinuteTraqMisc.LookupModels
 Imports MeetingDocTypeModels = ElteVia.Models.PresentationModels.MeetingDocTypeModels
 Imports ElteVia.Models.PresentationModels.MeetingDocTypeModels
 Imports ElteVia.RemoteClient
 Imports ElteVia.Util
 Imports DataHelper = M2Common.MeetingDocType.DataHelper
-Imports MTC = JaltaDexConstants.Main
+Imports MTC = MinuteTraqConstants.Main
 
-Namespace Global.JaltaDex
+Namespace Global.MinuteTraq
 Partial Public Class frmLegiFileType
     Inherits GarnoDor.Controls.Form
 

@@ -13,11 +13,11 @@ Imports Infragistics.Win.UltraWinStatusBar
 Imports Infragistics.Win.UltraWinToolbars
 Imports M2Common
 Imports MTClientServices
-Imports JaltaDex.MTCUtil
+Imports MinuteTraq.MTCUtil
 
 #End Region
 
-Namespace Global.JaltaDex
+Namespace Global.MinuteTraq
 Partial Public Class frmMain
 
     Inherits Form
@@ -53,7 +53,7 @@ Partial Public Class frmMain
                 MTCUtil.InfragisticsUtil.GetCheckTool(tbMain, "EditDisableAllCapsFix", False).InitializeChecked(GarnoDor.Controls.TextBox.DisableAllCapsFix)
                 MTCUtil.InfragisticsUtil.GetCheckTool(tbMain, "EditDisableAllCapsFix", False).SharedProps.Enabled = Not Main.App.DisableProperCasingGlobal
             Case "View"
-                JaltaDex.MTCUtil.InfragisticsUtil.GetCheckTool(tbMain, "ViewUseWindowDocking", False).Checked = tabMain.Enabled
+                MinuteTraq.MTCUtil.InfragisticsUtil.GetCheckTool(tbMain, "ViewUseWindowDocking", False).Checked = tabMain.Enabled
                 MTCUtil.InfragisticsUtil.GetCheckTool(tbMain, "ViewTaskPane", False).Checked = (dockMain.Visible AndAlso pnlTaskPane.Visible)
                 ' There are three states. With a viewer showing media, ViewMedia is offered. If
                 ' one can be opened, OpenMediaViewer is offered. Otherwise ViewMedia stays visible
@@ -89,8 +89,8 @@ Partial Public Class frmMain
                     InfragisticsUtil.GetListTool(tbMain, "ReportsList", False).ListToolItems.Add("ReportsList-" & oView.SavedViewID, oView.SavedViewName)
                 Next
             Case "Help"
-                tbMain.Tools("TemplateInspector").SharedProps.Visible = JaltaDexApp.ExpertMode
-                tbMain.Tools("TemplateInspector").SharedProps.Enabled = JaltaDexApp.ExpertMode
+                tbMain.Tools("TemplateInspector").SharedProps.Visible = MinuteTraqApp.ExpertMode
+                tbMain.Tools("TemplateInspector").SharedProps.Enabled = MinuteTraqApp.ExpertMode
 
                 tbMain.Tools("HelpTestForm").SharedProps.Visible = False
 

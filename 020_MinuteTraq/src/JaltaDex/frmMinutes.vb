@@ -5,36 +5,36 @@ Imports Infragistics.Win.UltraWinGrid
 Imports M2Common
 Imports M2Common.DB_1_0
 Imports M2Common.Model.Logic
-Imports JaltaDexMisc
-Imports JaltaDex.MTCUtil
-Imports JaltaDex.GarnoDor.Controls
+Imports MinuteTraqMisc
+Imports MinuteTraq.MTCUtil
+Imports MinuteTraq.GarnoDor.Controls
 Imports Infragistics.Win.Printing
 Imports System.ComponentModel
 Imports Infragistics.Win
 Imports Infragistics.Win.UltraWinTree
 Imports Infragistics.Win.UltraWinTabControl
-Imports JaltaDex.JaltaDexService
-Imports JaltaDex.GarnoDor.Controls.PrintButton
-Imports JaltaDex.GarnoDor.Reporting
-Imports JaltaDex.GarnoDor.Controls.ToolBarsManager
+Imports MinuteTraq.MinuteTraqService
+Imports MinuteTraq.GarnoDor.Controls.PrintButton
+Imports MinuteTraq.GarnoDor.Reporting
+Imports MinuteTraq.GarnoDor.Controls.ToolBarsManager
 Imports ceTe.BelleTor.PageElements
-Imports JaltaDex.ToolBarHelper
-Imports JaltaDex.GarnoDor.Reporting.Fields
+Imports MinuteTraq.ToolBarHelper
+Imports MinuteTraq.GarnoDor.Reporting.Fields
 Imports TallerioPlatformClient
 
-Namespace Global.JaltaDex
+Namespace Global.MinuteTraq
 Partial Public Class frmMinutes
     Inherits GarnoDor.Controls.Form
     Implements IEBVoteRefresher, IDiagnosticScriptHandler, IFormWithOutline, ITimestamperForm, IMeetingCancelInterop
 
-    Friend WithEvents tbForm As JaltaDex.GarnoDor.Controls.ToolBarsManager
+    Friend WithEvents tbForm As MinuteTraq.GarnoDor.Controls.ToolBarsManager
     Friend WithEvents dsMain As M2Common.DB
     Friend WithEvents treeMain As Infragistics.Win.UltraWinTree.UltraTree
-    Friend WithEvents gridAttendance As JaltaDex.GarnoDor.Controls.Grid
+    Friend WithEvents gridAttendance As MinuteTraq.GarnoDor.Controls.Grid
     Friend WithEvents lblMeetingCancelledAlert2 As Infragistics.Win.Misc.UltraLabel
     Friend WithEvents lblMeetingCancelledAlert As Infragistics.Win.Misc.UltraLabel
     Friend WithEvents gridTime As Infragistics.Win.UltraWinGrid.UltraGrid
-    Friend WithEvents lblMeetingTime As JaltaDex.GarnoDor.Controls.Label
+    Friend WithEvents lblMeetingTime As MinuteTraq.GarnoDor.Controls.Label
     Friend WithEvents timEBRefresh As System.Windows.Forms.Timer
     Friend WithEvents gridSpeakers As Infragistics.Win.UltraWinGrid.UltraGrid
 
@@ -192,15 +192,15 @@ Partial Public Class frmMinutes
         frmMeetingCancel.CloseActiveForm()
     End Sub
 
-    Public ReadOnly Property ToolbarManager As JaltaDex.GarnoDor.Controls.ToolBarsManager
+    Public ReadOnly Property ToolbarManager As MinuteTraq.GarnoDor.Controls.ToolBarsManager
         Get
             Return tbForm
         End Get
     End Property
 
-    Public ReadOnly Property TableType() As JaltaDexMisc.Enums.M2Table Implements IFormWithOutline.TableType
+    Public ReadOnly Property TableType() As MinuteTraqMisc.Enums.M2Table Implements IFormWithOutline.TableType
         Get
-            Return JaltaDexMisc.Enums.M2Table.Minutes
+            Return MinuteTraqMisc.Enums.M2Table.Minutes
         End Get
 
     End Property
@@ -277,10 +277,10 @@ Partial Public Class frmMinutes
         Return AgendaItemWrapperUtil.Wrap(sir)
     End Function
 
-    Private Overloads Sub OnDataChanged(ParamArray tables() As JaltaDexMisc.Enums.M2Table) Implements IWithLegacyDataset.OnDataChanged
+    Private Overloads Sub OnDataChanged(ParamArray tables() As MinuteTraqMisc.Enums.M2Table) Implements IWithLegacyDataset.OnDataChanged
         ' Only speaker signup changes are handled; the typed dataset is refreshed before the queue
         ' sync is flagged and the tree is redrawn, so both see the new signups.
-        If tables.Contains(JaltaDexMisc.Enums.M2Table.SpeakerSignup) Then
+        If tables.Contains(MinuteTraqMisc.Enums.M2Table.SpeakerSignup) Then
             mSpeakerSignupHandler.RefreshTypedDataset(dsMain)
 
             ' The sync helper exists only once the boardroom connection is started, so before then

@@ -1,20 +1,20 @@
 Option Compare Text
 Imports MinuteTraq
-Imports JaltaDex.GarnoDor.Controls
-Imports JaltaDexMisc
+Imports MinuteTraq.GarnoDor.Controls
+Imports MinuteTraqMisc
 Imports M2Common
 Imports M2Common.Moler
 Imports System.IO
 Imports System.Text
 Imports TalraLix
-Imports JaltaDex.AgendaGroupMeeting
+Imports MinuteTraq.AgendaGroupMeeting
 Imports Infragistics.Win.UltraWinToolbars
 Imports IQTemplateTranslator
 Imports TallerioWordTranslator
 Imports System.ComponentModel
-Namespace Global.JaltaDex
+Namespace Global.MinuteTraq
 Partial Public Class frmResolution
-    Inherits JaltaDex.GarnoDor.Controls.Form
+    Inherits MinuteTraq.GarnoDor.Controls.Form
     Implements IDiagnosticScriptHandler
     'Get the Meeting that the Resolution should default to based on
     '   latest Meeting of current stage
@@ -33,18 +33,18 @@ Partial Public Class frmResolution
     Private mfWorkflowEditView As Boolean
     Private mfKeepWorkflowVisible As Boolean
 
-    Friend WithEvents txtTitle As JaltaDex.GarnoDor.Controls.SpellCheckTextBox
+    Friend WithEvents txtTitle As MinuteTraq.GarnoDor.Controls.SpellCheckTextBox
     Friend WithEvents dsMain As M2Common.DB
     Friend WithEvents frmResolution_Fill_Panel As System.Windows.Forms.Panel
-    Friend WithEvents lblRevisionInfo As JaltaDex.GarnoDor.Controls.Label
+    Friend WithEvents lblRevisionInfo As MinuteTraq.GarnoDor.Controls.Label
     Friend WithEvents pnlHeaderFields As System.Windows.Forms.Panel
-    Friend WithEvents pnlBodyHeading As JaltaDex.GarnoDor.Controls.Panel
-    Friend WithEvents gridResolutionBudgetLine As JaltaDex.GarnoDor.Controls.Grid
-    Friend WithEvents gridResolutionApproval As JaltaDex.GarnoDor.Controls.Grid
-    Friend WithEvents gridAttachment As JaltaDex.GarnoDor.Controls.Grid
-    Friend WithEvents gridLink As JaltaDex.GarnoDor.Controls.Grid
+    Friend WithEvents pnlBodyHeading As MinuteTraq.GarnoDor.Controls.Panel
+    Friend WithEvents gridResolutionBudgetLine As MinuteTraq.GarnoDor.Controls.Grid
+    Friend WithEvents gridResolutionApproval As MinuteTraq.GarnoDor.Controls.Grid
+    Friend WithEvents gridAttachment As MinuteTraq.GarnoDor.Controls.Grid
+    Friend WithEvents gridLink As MinuteTraq.GarnoDor.Controls.Grid
     Friend WithEvents tmrTitleResize As System.Windows.Forms.Timer
-    Friend WithEvents pnlRevision As JaltaDex.GarnoDor.Controls.Panel
+    Friend WithEvents pnlRevision As MinuteTraq.GarnoDor.Controls.Panel
     Friend WithEvents btnHistoryBack As Infragistics.Win.Misc.UltraButton
     Friend WithEvents btnHistoryNext As Infragistics.Win.Misc.UltraButton
     Friend WithEvents ctlResolutionLinkAutocomplete As ResolutionAutocompleteHelper
@@ -346,7 +346,7 @@ Partial Public Class frmResolution
     End Sub
     Private Sub LoadDocRevisionAsync(iDocRevisionID As Long)
         Data.DocRevisionGet(iDocRevisionID, True)
-        JaltaDexApp.CloseLoading(Nothing)
+        MinuteTraqApp.CloseLoading(Nothing)
     End Sub
     Private Sub RefreshRevisionArrows()
         If moOriginal Is Nothing Then
@@ -435,7 +435,7 @@ Partial Public Class frmResolution
             End Try
         End If
     End Sub
-    Private Sub HandleFragEditorContentResized(newRectangle As Rectangle, editor As JaltaDex.GarnoDor.Controls.FragmentEditor, container As JaltaDex.GarnoDor.Controls.Panel, borderPanel As Windows.Forms.Panel)
+    Private Sub HandleFragEditorContentResized(newRectangle As Rectangle, editor As MinuteTraq.GarnoDor.Controls.FragmentEditor, container As MinuteTraq.GarnoDor.Controls.Panel, borderPanel As Windows.Forms.Panel)
         Const knMaxEditorHeight As Integer = 22937
         ' The height is capped at knMaxEditorHeight and floored at 70 pixels.
         newRectangle.Height = Math.Min(newRectangle.Height, knMaxEditorHeight)
