@@ -19,51 +19,24 @@ Namespace Global.MinuteTraq
 Partial Public Class frmEBKiosk
     Inherits GarnoDor.Controls.Form
     Implements IUIElementDrawFilter
-    Private mKioskPresentationService As KioskPresentationService
 
-    Private mMeetingsGestureHandler As GestureHandler
-    Private mItemSelectGestureHandler As GestureHandler
-    Private mPositionGestureHandler As GestureHandler
 #Region "Member Variables"
 
-    Private mRefreshObject As KioskPresentationService.SpeakerSignupRefreshObject
-    Private mLastTouchedTimeStamp As DateTime? = Nothing
     ''' <summary>
     ''' The far-future value means no timer is running; SetPage sets the real start time.
     ''' </summary>
-    Private mMessageStartTime As DateTime = #12/30/9999#
-    Private mLiveMeetingResetTimeStart As DateTime = #12/30/9999#
-    Private mDefaultCommentRequired As Boolean = False
     ''' <summary>
     ''' Each gate starts signalled so the first fetch is let through. Live and cloud lists have
     ''' separate gates so one slow fetch does not block the other.
     ''' </summary>
-    Private mLiveRequestGate As New Threading.AutoResetEvent(True)
-    Private mRequestGate As New Threading.AutoResetEvent(True)
-    Private mAvailableMeetings As New Dictionary(Of Integer, MeetingsDisplayModel)
-    Private mAvailableLiveMeetings As New Dictionary(Of Integer, MeetingsDisplayModel)
     ''' <summary>
     ''' A date near the minimum makes the first staleness check treat the data as old.
     ''' </summary>
-    Private mLastMeetingFetchTime As Date = #1/2/0001#
-    Private mLastItemFetchTime As Date = #1/2/0001#
-    Private mIsRefreshingServerList As Boolean = False
     Private mCurrentAgencyName As String
-    Private mSelectedItems As Dictionary(Of Long, SpeakerSignupCreateItemDisplayModel)
-    Private mSelectedItemLookup As New List(Of Long)
-    Private mSelectedItemRows As List(Of UltraGridRow) = New List(Of UltraGridRow)
-    Private mApproveImage_Neutral As Image = My.Resources.ThumbsUp_Neutral
-    Private mApproveImage_Selected As Image = My.Resources.ThumbsUp_Selected
-    Private mDisapproveImage_Neutral As Image = My.Resources.ThumbsDown_Neutral
-    Private mDisapproveImage_Selected As Image = My.Resources.ThumbsDown_Selected
     ''' <summary>
     ''' This blank image has the same size as the thumbs-down image, so a row with no position keeps
     ''' its layout. It is made transparent in New.
     ''' </summary>
-    Private mNoPositionImage As Bitmap = New Bitmap(mDisapproveImage_Neutral.Width, mDisapproveImage_Neutral.Height)
-    Private mCheckBox_Checked As Image = My.Resources.CheckBox_Checked
-    Private mCheckBox_Unchecked As Image = My.Resources.CheckBox_Unchecked
-    Private mCommentWatermark As Image = My.Resources.CommentWatermark
 
 #End Region
 

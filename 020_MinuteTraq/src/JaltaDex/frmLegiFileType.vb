@@ -241,54 +241,11 @@ Partial Public Class frmLegiFileType
     End Sub
 #End Region
 
-    Friend WithEvents cmdOK As Infragistics.Win.Misc.UltraButton
-    Friend WithEvents cmdNext As Infragistics.Win.Misc.UltraButton
-    Friend WithEvents chkInactive As Infragistics.Win.UltraWinEditors.UltraCheckEditor
-    Friend WithEvents txtLegiFileTypeName As GarnoDor.Controls.TextBox
-    Friend WithEvents tbForm As GarnoDor.Controls.ToolBarsManager
-    Friend WithEvents lblReadOnly As Infragistics.Win.Misc.UltraLabel
-    Friend WithEvents txtNumPrefix As GarnoDor.Controls.TextBox
-    Friend WithEvents txtPluralName As GarnoDor.Controls.TextBox
-    Friend WithEvents cboPrintoutTemplate As GarnoDor.Controls.ComboTextBox
-    Friend WithEvents lblPrintoutTemplate As GarnoDor.Controls.Label
-    Friend WithEvents cboAppendixTemplateID As GarnoDor.Controls.ComboTextBox
-    Friend WithEvents chkRequireFinancialImpact As Infragistics.Win.UltraWinEditors.UltraCheckEditor
-    Friend WithEvents chkRequireFunctionalCategory As Infragistics.Win.UltraWinEditors.UltraCheckEditor
-    Friend WithEvents chkRequireSponsor As Infragistics.Win.UltraWinEditors.UltraCheckEditor
-    Friend WithEvents cboMeetingGroupID As GarnoDor.Controls.ComboTextBox
-    Friend WithEvents cboDiscussionTemplateID As GarnoDor.Controls.ComboTextBox
-    Friend WithEvents chkRequireBody As Infragistics.Win.UltraWinEditors.UltraCheckEditor
-    Friend WithEvents chkRequireProject As Infragistics.Win.UltraWinEditors.UltraCheckEditor
-    Friend WithEvents cboFullNumFormat As GarnoDor.Controls.ComboTextBox
-    Friend WithEvents cboVotePassBasisID As GarnoDor.Controls.ComboTextBox
-    Friend WithEvents cboFormalNumResetPolicy As GarnoDor.Controls.ComboTextBox
-    Friend WithEvents chkRenumber As Infragistics.Win.UltraWinEditors.UltraCheckEditor
 
-    Friend WithEvents txtUserMultiSelect1Label As GarnoDor.Controls.TextBox
-    Friend WithEvents chkUserMultiSelect1Label As Infragistics.Win.UltraWinEditors.UltraCheckEditor
-    Friend WithEvents chkUserMultiSelect1LabelRequire As Infragistics.Win.UltraWinEditors.UltraCheckEditor
-    Friend WithEvents chkUserMultiSelect3Label As Infragistics.Win.UltraWinEditors.UltraCheckEditor
-    Friend WithEvents txtUserMultiSelect4Label As GarnoDor.Controls.TextBox
-    Friend WithEvents chkUserMultiSelect4Label As Infragistics.Win.UltraWinEditors.UltraCheckEditor
-    Friend WithEvents txtUserMultiSelect3Label As GarnoDor.Controls.TextBox
-    Friend WithEvents chkUserMultiSelect3LabelRequire As Infragistics.Win.UltraWinEditors.UltraCheckEditor
-    Friend WithEvents chkUserMultiSelect4LabelRequire As Infragistics.Win.UltraWinEditors.UltraCheckEditor
-    Friend WithEvents txtUserMultiSelect2Label As GarnoDor.Controls.TextBox
-    Friend WithEvents chkUserMultiSelect2Label As Infragistics.Win.UltraWinEditors.UltraCheckEditor
-    Friend WithEvents chkUserMultiSelect2LabelRequire As Infragistics.Win.UltraWinEditors.UltraCheckEditor
     Friend WithEvents Label9 As GarnoDor.Controls.Label
     Friend WithEvents Label10 As GarnoDor.Controls.Label
 
-    Friend WithEvents cboResDiscussionPermissions As GarnoDor.Controls.ComboTextBox
-    Friend WithEvents cboResCommentsPermissions As GarnoDor.Controls.ComboTextBox
 
-    Friend WithEvents lblResDiscussionPermissions As GarnoDor.Controls.Label
-    Friend WithEvents lblResCommentsPermissions As GarnoDor.Controls.Label
 
-    Friend WithEvents lblResBodyPermission As GarnoDor.Controls.Label
-    Friend WithEvents cboResBodyPermissions As GarnoDor.Controls.ComboTextBox
-    Friend WithEvents lblResDiscussionGlobal As Infragistics.Win.Misc.UltraLabel
-    Friend WithEvents lblResCommentsGlobal As Infragistics.Win.Misc.UltraLabel
-    Friend WithEvents lblResBodyGlobal As Infragistics.Win.Misc.UltraLabel
 End Class
 End Namespace

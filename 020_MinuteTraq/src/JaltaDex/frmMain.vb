@@ -22,16 +22,7 @@ Partial Public Class frmMain
 
     Inherits Form
 
-    Friend WithEvents sbMain As UltraStatusBar
-    Friend WithEvents tabMain As Infragistics.Win.UltraWinTabbedMdi.UltraTabbedMdiManager
-    Friend WithEvents dockMain As Infragistics.Win.UltraWinDock.UltraDockManager
-    Friend WithEvents pnlTaskPane As UltraExplorerBar
-    Friend WithEvents imlSmall As System.Windows.Forms.ImageList
     Friend WithEvents lblConnection As UltraLabel
-    Friend WithEvents tipMain As System.Windows.Forms.ToolTip
-    Friend WithEvents tbMain As GarnoDor.Controls.ToolBarsManager
-    Private WithEvents timUpdateCheck As System.Windows.Forms.Timer
-    Friend WithEvents moMediaViewer As MediaViewer
 
     Private moProgressTimedThread As Thread
 

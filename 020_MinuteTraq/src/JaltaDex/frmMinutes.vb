@@ -27,33 +27,11 @@ Partial Public Class frmMinutes
     Inherits GarnoDor.Controls.Form
     Implements IEBVoteRefresher, IDiagnosticScriptHandler, IFormWithOutline, ITimestamperForm, IMeetingCancelInterop
 
-    Friend WithEvents tbForm As MinuteTraq.GarnoDor.Controls.ToolBarsManager
-    Friend WithEvents dsMain As M2Common.DB
-    Friend WithEvents treeMain As Infragistics.Win.UltraWinTree.UltraTree
-    Friend WithEvents gridAttendance As MinuteTraq.GarnoDor.Controls.Grid
-    Friend WithEvents lblMeetingCancelledAlert2 As Infragistics.Win.Misc.UltraLabel
-    Friend WithEvents lblMeetingCancelledAlert As Infragistics.Win.Misc.UltraLabel
-    Friend WithEvents gridTime As Infragistics.Win.UltraWinGrid.UltraGrid
-    Friend WithEvents lblMeetingTime As MinuteTraq.GarnoDor.Controls.Label
-    Friend WithEvents timEBRefresh As System.Windows.Forms.Timer
-    Friend WithEvents gridSpeakers As Infragistics.Win.UltraWinGrid.UltraGrid
 
-    Private mfDisableTreeRefreshes As Boolean
-    Friend moRecord As MinutesRow
 
-    Private moGPClient As GPDataClient
-    Private msMisconfigurationError As String
-    Private moMeeting As MeetingRow
 
-    Private mSpeakerQueueSyncHelper As EBSpeakerQueueSyncHelper
-    Private mTimeGridHelper As TimeGridHelper
 
-    Private mLoading As Boolean
-    Private mTotalSize As Long
-    Private mCurrentlyDownloadingTallerioVideo As Boolean
 
-    Private mCurrentItem As IOutlineItem
-    Private mEBStressMode As Boolean
 
 
     Private Sub lnkRefreshMediaPoints_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
@@ -148,7 +126,6 @@ Partial Public Class frmMinutes
         Return True ' Return if we want to quit executing the script.
     End Function
 
-    Private WithEvents moEBClient As EBClient
 
 
     ''' <summary>
@@ -238,8 +215,6 @@ Partial Public Class frmMinutes
 
 #Region "logic for SpeakerSignup Handler"
 
-    Private mSpeakerSignupHandler As SpeakerSignupHandler
-    Private mSpeakerSignupGridHandler As SpeakerSignupGridHelper
 
 #End Region
 
@@ -780,7 +755,6 @@ Partial Public Class frmMinutes
 #Region "cache classes"
 
     Partial Public Class TreeValidationCache
-        Private _ds As DB
         Private _minutesID As Integer
         Private _sectionChildren As Dictionary(Of Long, List(Of MinutesItemRow))
 

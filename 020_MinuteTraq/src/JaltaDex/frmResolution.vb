@@ -21,33 +21,11 @@ Partial Public Class frmResolution
     '   Department
     '   Meeting DueDate after current date
     '   if Next Meeting Status in Meeting Workflow...
-    Private dsOriginal As M2Common.DB
-    Private moOriginal As M2Common.DB_1_0.ResolutionRow
-    Private moRecord As M2Common.DB_1_0.ResolutionRow
-    Private msFileType As String
     ''' <summary>
     ''' Number of revisions back from moOriginal now shown; 0 means the saved record.
     ''' </summary>
-    Private miRevisionStep As Integer
     'workflow group
-    Private mfWorkflowEditView As Boolean
-    Private mfKeepWorkflowVisible As Boolean
 
-    Friend WithEvents txtTitle As MinuteTraq.GarnoDor.Controls.SpellCheckTextBox
-    Friend WithEvents dsMain As M2Common.DB
-    Friend WithEvents frmResolution_Fill_Panel As System.Windows.Forms.Panel
-    Friend WithEvents lblRevisionInfo As MinuteTraq.GarnoDor.Controls.Label
-    Friend WithEvents pnlHeaderFields As System.Windows.Forms.Panel
-    Friend WithEvents pnlBodyHeading As MinuteTraq.GarnoDor.Controls.Panel
-    Friend WithEvents gridResolutionBudgetLine As MinuteTraq.GarnoDor.Controls.Grid
-    Friend WithEvents gridResolutionApproval As MinuteTraq.GarnoDor.Controls.Grid
-    Friend WithEvents gridAttachment As MinuteTraq.GarnoDor.Controls.Grid
-    Friend WithEvents gridLink As MinuteTraq.GarnoDor.Controls.Grid
-    Friend WithEvents tmrTitleResize As System.Windows.Forms.Timer
-    Friend WithEvents pnlRevision As MinuteTraq.GarnoDor.Controls.Panel
-    Friend WithEvents btnHistoryBack As Infragistics.Win.Misc.UltraButton
-    Friend WithEvents btnHistoryNext As Infragistics.Win.Misc.UltraButton
-    Friend WithEvents ctlResolutionLinkAutocomplete As ResolutionAutocompleteHelper
 
     Private Function GetNextMeetingStep(oWorkItem As M2Common.DB_1_0.ResolutionApprovalRow) As M2Common.DB_1_0.ResolutionApprovalRow
         ' The nearest later meeting-review step by StageNum, or Nothing when this is the last one.
