@@ -510,4 +510,28 @@ Partial Class frmArchiveCD
         Me.ResumeLayout(False)
 
     End Sub
+    Private components As System.ComponentModel.IContainer
+    Friend WithEvents pgeMain As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents lnkViewArchive As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lblDateFrom As MinuteTraq.GarnoDor.Controls.Label
+    Friend WithEvents lblIndexes As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lblDateTo As MinuteTraq.GarnoDor.Controls.Label
+    Friend WithEvents lblArchiveCDTempPath As MinuteTraq.GarnoDor.Controls.Label
+    Friend WithEvents cmdCopyToFolder As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents cmdBuild As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents cmdCancel As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents cmdCopyToCD As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents lin1 As MinuteTraq.GarnoDor.Controls.Label
+    Friend WithEvents lin2 As MinuteTraq.GarnoDor.Controls.Label
+    Friend WithEvents pgeBurn As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents cmdCDBurn As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents gbCD As System.Windows.Forms.GroupBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents pnlHeader As System.Windows.Forms.Panel
+    Friend WithEvents lblTitle As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lblComment As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents pbTile As Infragistics.Win.UltraWinEditors.UltraPictureBox
+    Friend WithEvents Label3 As MinuteTraq.GarnoDor.Controls.Label
+    Friend WithEvents tipMain As System.Windows.Forms.ToolTip
+    Friend WithEvents UltraTabSharedControlsPage1 As Infragistics.Win.UltraWinTabControl.UltraTabSharedControlsPage
 End Class

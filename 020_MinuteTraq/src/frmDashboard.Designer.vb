@@ -1532,4 +1532,22 @@ Partial Class frmDashboard
 
     End Sub
 
+    Private components As System.ComponentModel.IContainer
+    Friend WithEvents cmdRefresh As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents cmdClose As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents pnlHeader As System.Windows.Forms.Panel
+    Friend WithEvents lblTitle As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lblSubTitle As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents pbTile As Infragistics.Win.UltraWinEditors.UltraPictureBox
+    Friend WithEvents tipForm As System.Windows.Forms.ToolTip
+    Friend WithEvents pnlRight As System.Windows.Forms.Panel
+    Friend WithEvents Panel4 As System.Windows.Forms.Panel
+    Friend WithEvents Label1 As MinuteTraq.GarnoDor.Controls.Label
+    Friend WithEvents pnlMain As MinuteTraq.GarnoDor.Controls.Panel
+    Friend WithEvents Label2 As MinuteTraq.GarnoDor.Controls.Label
+    Friend WithEvents _frmResolutionList_Toolbars_Dock_Area_Left As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents _frmResolutionList_Toolbars_Dock_Area_Right As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents _frmResolutionList_Toolbars_Dock_Area_Top As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents _frmResolutionList_Toolbars_Dock_Area_Bottom As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents TextBox1 As MinuteTraq.GarnoDor.Controls.TextBox
 End Class

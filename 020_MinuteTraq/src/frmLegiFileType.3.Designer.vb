@@ -1763,4 +1763,6 @@ Partial Class frmLegiFileType
         Me.ResumeLayout(False)
 
     End Sub
+    Private components As System.ComponentModel.IContainer
+    Friend WithEvents lblLegiFileTypeName As MinuteTraq.GarnoDor.Controls.Label
 End Class

@@ -2127,4 +2127,8 @@ Partial Class frmLetters
 
     End Sub
 
+    Private components As System.ComponentModel.IContainer
+    Friend WithEvents tbForm As GarnoDor.Controls.ToolBarsManager
+    Friend WithEvents frmLetters_Fill_Panel As System.Windows.Forms.Panel
+    Friend WithEvents _frmLetters_Toolbars_Dock_Area_Left As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
 End Class

@@ -1361,4 +1361,21 @@ Partial Class frmMediaEncoder
 
 #End Region
 
+    Private components As System.ComponentModel.IContainer
+    Friend WithEvents dsMain As M2Common.DB
+    Friend WithEvents lblMediaEncoderName As MinuteTraq.GarnoDor.Controls.Label
+    Friend WithEvents cmdOK As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents cmdCancel As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents cmdNext As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents chkInactive As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents lblTitle As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtMediaEncoderName As MinuteTraq.GarnoDor.Controls.TextBox
+    Friend WithEvents cmdClose As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents tbForm As MinuteTraq.GarnoDor.Controls.ToolBarsManager
+    Friend WithEvents frmMediaEncoder_Fill_Panel As System.Windows.Forms.Panel
+    Friend WithEvents lblReadOnly As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents _frmMediaEncoder_Toolbars_Dock_Area_Left As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents _frmMediaEncoder_Toolbars_Dock_Area_Right As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents _frmMediaEncoder_Toolbars_Dock_Area_Top As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents _frmMediaEncoder_Toolbars_Dock_Area_Bottom As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
 End Class

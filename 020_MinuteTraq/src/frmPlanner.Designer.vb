@@ -1722,4 +1722,23 @@ Partial Class frmPlanner
     End Sub
 
 
+    Private components As System.ComponentModel.IContainer
+    Friend WithEvents cmdResolutions As Infragistics.Win.Misc.UltraDropDownButton
+    Friend WithEvents lblLimit As MinuteTraq.GarnoDor.Controls.Label
+    Friend WithEvents Label1 As MinuteTraq.GarnoDor.Controls.Label
+    Friend WithEvents Label3 As MinuteTraq.GarnoDor.Controls.Label
+    Friend WithEvents lblStatus As MinuteTraq.GarnoDor.Controls.Label
+    Friend WithEvents lblMeetingGroup As MinuteTraq.GarnoDor.Controls.Label
+    Friend WithEvents pnlFilters As System.Windows.Forms.Panel
+    Friend WithEvents cmdRefresh As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents pnlHeader As System.Windows.Forms.Panel
+    Friend WithEvents lblSubTitle As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents pbTile As Infragistics.Win.UltraWinEditors.UltraPictureBox
+    Friend WithEvents pnlFooter As System.Windows.Forms.Panel
+    Friend WithEvents cmdClose As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents _frmResolutionList_Toolbars_Dock_Area_Left As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents _frmResolutionList_Toolbars_Dock_Area_Right As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents _frmResolutionList_Toolbars_Dock_Area_Top As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents _frmResolutionList_Toolbars_Dock_Area_Bottom As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents TextBox1 As MinuteTraq.GarnoDor.Controls.TextBox
 End Class

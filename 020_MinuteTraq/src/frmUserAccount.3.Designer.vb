@@ -1852,4 +1852,13 @@ Partial Class frmUserAccount
 
     End Sub
 
+    Friend WithEvents chkNoEmailDashboard As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents chkNoEmailNotices As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents Label7 As MinuteTraq.GarnoDor.Controls.Label
+    Friend WithEvents Label9 As MinuteTraq.GarnoDor.Controls.Label
+    Friend WithEvents cmdOK As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents cmdCancel As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents cmdNext As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents chkInactive As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents chkSecurityLock As Infragistics.Win.UltraWinEditors.UltraCheckEditor
 End Class
