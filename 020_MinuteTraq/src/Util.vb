@@ -5,6 +5,8 @@ Imports System.Text
 Imports System.Text.RegularExpressions
 Imports appLogicLib = IQM2AppSP.App_Code.LogicLib.LogicLib
 
+' The program's own helpers; in their own namespace, so that Util elsewhere in MinuteTraq is M2Common.Util.
+Namespace Client
 Partial Public Class Util
 #Region "constants"
     ''' <summary>
@@ -180,3 +182,4 @@ Partial Public Class Util
 
 #End Region
 End Class
+End Namespace

@@ -16,8 +16,8 @@ Public Class ClientTestHelper
         Minutetraq.SetConnectionString(connectionInfo)
         Minutetraq.SetConnection(connectionInfo)
         LM.Auth.MinuteTraqService.InstanceInit(connectionInfo)
-        ' Makes M2Common's web encoding hook call MinuteTraq.Util.WebEncodeHtml.
-        M2Common.WebEncodePlace.WebEncodeHtml = AddressOf MinuteTraq.Util.WebEncodeHtml  'point to in our web project version
+        ' Makes M2Common's web encoding hook call MinuteTraq.Client.Util.WebEncodeHtml.
+        M2Common.WebEncodePlace.WebEncodeHtml = AddressOf MinuteTraq.Client.Util.WebEncodeHtml  'point to in our web project version
     End Sub
 #End Region
 
