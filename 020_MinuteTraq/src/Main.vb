@@ -70,6 +70,15 @@ Module Main
         End Get
     End Property
 
+    ''' <summary>
+    ''' The master data of M2Common.Main, as the client's ClientMasterData.
+    ''' </summary>
+    Public ReadOnly Property Master() As M2Common.ClientMasterData
+        Get
+            Return ClientMasterData
+        End Get
+    End Property
+
     Private Sub InitializeKeyotiLicense()
         With New Keyoti.RapidSpell.ComClientInteropSupport
             .Key = "YOUR_RAPIDSPELL_LICENSE_KEY"
