@@ -1,4 +1,4 @@
-Imports EBoardroom = EBoardroom
+' Imports EBoardroom = EBoardroom  ' (clashes with the namespace EBoardroom; the namespace itself serves)
 Imports MinuteTraqMisc
 Imports ElteVia.PresentationModels.SpeakerSignupModels
 

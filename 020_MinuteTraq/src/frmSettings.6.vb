@@ -4,9 +4,9 @@ Option Compare Text
 
 Imports ComSolCntrls = MinuteTraq.GarnoDor.Controls
 
-Imports M2Common = M2Common3._5
-Imports MinuteTraqMisc = MinuteTraqMisc35
-Imports ElteVia = PresentationLayer.RemoteClients35
+' Imports M2Common = M2Common3._5  ' (an alias that names no namespace here and clashes with the namespace of the same name)
+' Imports MinuteTraqMisc = MinuteTraqMisc35  ' (an alias that names no namespace here and clashes with the namespace of the same name)
+' Imports ElteVia = PresentationLayer.RemoteClients35  ' (an alias that names no namespace here and clashes with the namespace of the same name)
 
 
 #End Region

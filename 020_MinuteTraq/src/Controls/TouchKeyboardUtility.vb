@@ -1,6 +1,6 @@
 Imports System.Runtime.InteropServices
 
-Namespace Controls
+Namespace GarnoDor.Controls
 
     ''' <summary>
     ''' Opens the touch keyboard only on touch-capable devices, and closes it by posting a close

@@ -1,5 +1,5 @@
 Imports acpdfcreatorlib
-Imports aspose = Aspose.Words
+' Imports aspose = Aspose.Words  ' (unused alias; clashes with the namespace Aspose)
 Imports MinutetraqDataClient
 Imports MinuteTraqServices
 Imports M2Generator
