@@ -32,4 +32,24 @@ Public Enum ApplicationSound
 	Dialog
 
 	TimesUp
+
+	' The sounds the program's forms name (020); the player has no wave file of its own for them.
+	Save
+	Complete
+	Deleted
+	ActionCompleted
+	Asterisk
+	Beep
+	DeleteComplete
+	DeleteConfirmed
+	FinishedPDFJob
+	ImportAgenda
+	ItemLocked
+	ItemUnlocked
+	M2DeleteItem
+	ObjectDeleted
+	PromptOn
+	Success
+	SystemError
+	SystemErrorInvisible
 End Enum

@@ -21,9 +21,9 @@ Partial Public Class MinuteTraqApp
     ''' <summary>
     ''' The version of this build; CheckProgramIntegrity compares it with M2Common's.
     ''' </summary>
-    Public Shared ReadOnly Property ClientVersion() As String
+    Public Shared ReadOnly Property ClientVersion() As Version
         Get
-            Return GetType(MinuteTraqApp).Assembly.GetName().Version.ToString()
+            Return GetType(MinuteTraqApp).Assembly.GetName().Version
         End Get
     End Property
 
