@@ -15,6 +15,64 @@ Partial Public Class MinuteTraqApp
     Public MeetingList As frmMeetingList
     Public OrgGroupType As frmOrgGroupType
     Public VoteResult As frmVoteResults
+    Public AccelaAutomationImport As frmAccelaAutomationImport
+    Public BulkImport As frmBulkImport
+    Public CommunicationType As frmCommunicationType
+    Public CommunicationTypeList As frmCommunicationTypeList
+    Public ContentFileList As frmContentFileList
+    Public ContentFiles As frmContentFile
+    Public Dashboard As frmDashboard
+    Public DepartmentList As frmDepartmentList
+    Public DiagnosticConsole As frmDiagnosticConsole
+    Public DistributionList As frmDistributionList
+    Public DistributionListList As frmDistributionListList
+    Public DocumentImport As frmDocumentImport
+    Public DocumentList As frmDocumentList
+    Public DocumentType As frmDocumentType
+    Public DocumentTypeList As frmDocumentTypeList
+    Public FunctionalCategory As frmFunctionalCategory
+    Public FunctionalCategoryList As frmFunctionalCategoryList
+    Public LegalNoticeList As frmLegalNoticeList
+    Public LegalNoticeType As frmLegalNoticeType
+    Public LegalNoticeTypeList As frmLegalNoticeTypeList
+    Public LegiFileTypeList As frmLegiFileTypeList
+    Public MediaEncoderList As frmMediaEncoderList
+    Public MediaEventList As frmMediaEventList
+    Public MediaEventType As frmMediaEventType
+    Public MediaEventTypeList As frmMediaEventTypeList
+    Public MediaList As frmMediaList
+    Public MediaVaultRouting As frmMediaVaultRouting
+    Public MeetingLocationList As frmMeetingLocationList
+    Public MeetingType As frmMeetingType
+    Public MeetingTypeList As frmMeetingTypeList
+    Public MinutesList As frmMinutesList
+    Public OrgGroupTypeList As frmOrgGroupTypeList
+    Public PDFPrintJobList As frmPDFPrintJobList
+    Public Planner As frmPlanner
+    Public Project As frmProject
+    Public ProjectList As frmProjectList
+    Public PublicHearingList As frmPublicHearingList
+    Public Recipient As frmRecipient
+    Public RecipientList As frmRecipientList
+    Public ResolutionCategory As frmResolutionCategory
+    Public ResolutionCategoryList As frmResolutionCategoryList
+    Public ResolutionSaveReason As frmResolutionSaveReason
+    Public ResolutionSaveReasonList As frmResolutionSaveReasonList
+    Public SavedView As frmSavedView
+    Public SavedViewList As frmSavedViewList
+    Public TagList As frmTagList
+    Public TaidenConfig As frmTaidenConfig
+    Public TaidenConfigList As frmTaidenConfigList
+    Public TaskList As frmTaskList
+    Public TemplateList As frmTemplateList
+    Public TemplateSet As frmTemplateSet
+    Public TemplateSetList As frmTemplateSetList
+    Public TerminologyList As frmTerminology
+    Public UserAccountList As frmUserAccountList
+    Public VotePassBasis As frmVotePassBasis
+    Public VotePassBasisList As frmVotePassBasisList
+    Public VoteTerms As frmVoteList
+    Public WorkflowDesigner As frmWorkflowDesigner
 #End Region
 
 #Region "Program"
