@@ -23,11 +23,11 @@ Public Class AwsS3TransferManager
     ''' <summary>
     ''' The three-argument overload appends file.Extension to the name it is given.
     ''' </summary>
-    Public Function UploadToAmazonS3(file As IO.FileInfo, newFileName As String) As String
+    Public Function UploadToAmazonS3(file As System.IO.FileInfo, newFileName As String) As String
         Return UploadToAmazonS3(file, newFileName, Nothing)
     End Function
 
-    Public Function UploadToAmazonS3(file As IO.FileInfo, uploadProgressAction As EventHandler(Of UploadProgressArgs)) As String
+    Public Function UploadToAmazonS3(file As System.IO.FileInfo, uploadProgressAction As EventHandler(Of UploadProgressArgs)) As String
         Return UploadToAmazonS3(file, file.Name, uploadProgressAction)
     End Function
 
@@ -35,11 +35,11 @@ Public Class AwsS3TransferManager
     ''' Returns Nothing without uploading when the file is missing. The stream stays open until the
     ''' upload and URL signing finish.
     ''' </summary>
-    Public Function UploadToAmazonS3(file As IO.FileInfo, fileName As String, uploadProgressAction As EventHandler(Of UploadProgressArgs)) As String
+    Public Function UploadToAmazonS3(file As System.IO.FileInfo, fileName As String, uploadProgressAction As EventHandler(Of UploadProgressArgs)) As String
         Dim newLocation As String = Nothing
         If file.Exists Then
             Using fileStream = file.OpenRead()
-                newLocation = UploadToAmazonS3(fileStream, fileName & file.Extension, IO.Path.GetFileName(file.FullName), uploadProgressAction)
+                newLocation = UploadToAmazonS3(fileStream, fileName & file.Extension, System.IO.Path.GetFileName(file.FullName), uploadProgressAction)
             End Using
         End If
         Return newLocation
@@ -49,7 +49,7 @@ Public Class AwsS3TransferManager
     ''' Matching ignores case. An unknown extension returns Nothing.
     ''' </summary>
     Private Function GetContentTypeFromExtension(fileName As String) As String
-        Select Case IO.Path.GetExtension(fileName).ToLowerInvariant()
+        Select Case System.IO.Path.GetExtension(fileName).ToLowerInvariant()
             Case ".mp4"
                 Return "video/mp4"
 
@@ -100,7 +100,7 @@ Public Class AwsS3TransferManager
         End Select
     End Function
 
-    Public Function UploadToAmazonS3(fileStream As IO.Stream, fileName As String, origFileName As String, Optional uploadProgressAction As EventHandler(Of UploadProgressArgs) = Nothing) As String
+    Public Function UploadToAmazonS3(fileStream As System.IO.Stream, fileName As String, origFileName As String, Optional uploadProgressAction As EventHandler(Of UploadProgressArgs) = Nothing) As String
         Dim sharedFile As String = Nothing
         Using s3Client = GetClientFromDetails()
             Dim sessionKey As String
@@ -183,11 +183,11 @@ Public Class AwsS3TransferManager
 #Region "UploadWithSessionToken"
 
 
-    Public Function UploadToAmazonS3WithSessionToken(file As IO.FileInfo, fileName As String, accessKey As String, secretKey As String, sessionToken As String, Optional uploadProgressAction As EventHandler(Of UploadProgressArgs) = Nothing) As String
+    Public Function UploadToAmazonS3WithSessionToken(file As System.IO.FileInfo, fileName As String, accessKey As String, secretKey As String, sessionToken As String, Optional uploadProgressAction As EventHandler(Of UploadProgressArgs) = Nothing) As String
         If file Is Nothing OrElse Not file.Exists Then
             ' file?.FullName keeps a Nothing file from raising NullReferenceException before the
             ' intended exception.
-            Throw New IO.FileNotFoundException("The specified file does not exist.", file?.FullName)
+            Throw New System.IO.FileNotFoundException("The specified file does not exist.", file?.FullName)
         End If
         Dim sharedFile As String = Nothing
 
