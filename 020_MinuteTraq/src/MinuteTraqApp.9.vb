@@ -142,7 +142,7 @@ Partial Public Class MinuteTraqApp
         If Main.Data.Connected Then Disconnect()
         If AutoConnect AndAlso ConnectAutoConnect Then
             Try
-                ConnectTo(ConnectSecure, ConnectServer, ConnectAgency, ConnectTimeout, ConnectUserLogin, ConnectPassword)
+                ConnectTo(ConnectSecure, ConnectServer, ConnectAgency, ConnectTimeout, ConnectUserLogin, ConnectPassword, True, True)
                 Return
             Catch ex As Exception
                 M2Common.ExUtil.ExLog(ex)
@@ -152,8 +152,8 @@ Partial Public Class MinuteTraqApp
     End Sub
 
     ''' <summary>
-    ''' Connects with the given values and remembers them (the password only when asked to); a
-    ''' failed connection throws and remembers nothing.
+    ''' Connects with the given values and remembers them (the password, and connecting at start,
+    ''' only when asked to); a failed connection throws and remembers nothing.
     ''' </summary>
     Public Sub ConnectTo(ByVal Secure As Boolean, ByVal Server As String, ByVal Agency As String, ByVal Timeout As Integer, ByVal UserLogin As String, ByVal Password As String, Optional ByVal RememberPassword As Boolean = False, Optional ByVal AutoConnect As Boolean = False)
         Main.Data.Connect(Secure, Server, Agency, Timeout, LM.Auth.Models.UserType.Basic, UserLogin, Password)
@@ -162,12 +162,8 @@ Partial Public Class MinuteTraqApp
         ConnectAgency = Agency
         ConnectTimeout = Timeout
         ConnectUserLogin = UserLogin
-        If RememberPassword Then
-            ConnectPassword = Password
-        ElseIf Not AutoConnect AndAlso Not ConnectAutoConnect Then
-            ConnectPassword = String.Empty
-        End If
-        If AutoConnect Then PutOption("ConnectAutoConnect", True)
+        ConnectPassword = If(RememberPassword, Password, String.Empty)
+        PutOption("ConnectAutoConnect", AutoConnect AndAlso RememberPassword)
         SaveUserOptions()
         If MainForm IsNot Nothing Then MainForm.RefreshControls()
     End Sub
