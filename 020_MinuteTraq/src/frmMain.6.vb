@@ -396,7 +396,7 @@ Partial Public Class frmMain
 #End Region
 
 #Region "encoder methods"
-    Private ReadOnly Property RemoteControlUI As IEncoderRemoteControlUI
+    ' (RemoteControlUI is the property in frmMain.5.vb, which builds the panel's UI; a second, empty declaration stood here.)
     Private Sub tmrEncoderUI_Tick(sender As Object, e As EventArgs) Handles tmrEncoderUI.Tick
         RemoteControlUI.TimerTick()
     End Sub
