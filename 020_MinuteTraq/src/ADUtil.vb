@@ -9,7 +9,7 @@ Public Module ADUtil
 
   Public ReadOnly Property PathAppDataFolder() As String
     Get
-      Dim sPath As String = Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) + "\MIBEVEL ActiveDirectory Sync"
+      Dim sPath As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData), "MIBEVEL ActiveDirectory Sync")
       If Not Directory.Exists(sPath) Then
         Directory.CreateDirectory(sPath)
       End If

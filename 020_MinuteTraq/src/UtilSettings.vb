@@ -9,7 +9,7 @@ Friend Class UtilSettings
   Private moDoc As XmlDocument
 
   Sub New()
-    Dim sPath As String = PathAppDataFolder + "\settings.config"
+    Dim sPath As String = Path.Combine(PathAppDataFolder, "settings.config")
 
     If Not File.Exists(sPath) Then
       moDoc = New XmlDocument
@@ -21,7 +21,7 @@ Friend Class UtilSettings
   End Sub
 
   Public Sub Save()
-    Dim sPath As String = PathAppDataFolder + "\settings.config"
+    Dim sPath As String = Path.Combine(PathAppDataFolder, "settings.config")
     moDoc.Save(sPath)
   End Sub
 

@@ -147,7 +147,11 @@ Public Class frmActiveDirectorySync
             Return True
         Catch ex As Exception
             Log("ERROR: " & ex.Message)
-            ExUtil.ExLog(ex, MTErrorLevel.ErrorQuiet, True)
+            Try
+                ExUtil.ExLog(ex, MTErrorLevel.ErrorQuiet, True)
+            Catch
+                ' Error reporting needs the MinuteTraq connection, which a failed connect lacks.
+            End Try
             ActiveDirectoryHelper.ShowMessageBox("The sync failed: " & ex.Message)
             Return False
         Finally
