@@ -60,15 +60,15 @@ Public Class AsposeMergeDocument
 #End Region
 #Region "Replacing Merge Fields"
 
-    Public Function ReplaceMergeFields(ByVal LocalFileHelper As ILocalFileHelperService, ByVal Replacer As MergeFieldReplacer) As Enums.MergeFieldReplaceResult Implements IWithMergeFields.ReplaceMergeFields
+    Public Function ReplaceMergeFields(ByVal LocalFileHelper As ILocalFileHelperService, ByVal Replacer As MinuteTraqMisc.MergeFieldReplacer) As Enums.MergeFieldReplaceResult Implements IWithMergeFields.ReplaceMergeFields
         ' Each call makes only one kind of change. The image and hyperlink pass runs only when the
         ' text pass replaced nothing.
         Dim result As Enums.MergeFieldReplaceResult = ReplaceTextMergeFields(LocalFileHelper, Replacer)
-        If result = Enums.MergeFieldReplaceResult.None Then result = ReplaceImageAndHyperlinkMergeFields(LocalFileHelper, Replacer)
+        If result = Enums.MergeFieldReplaceResult.NoAction Then result = ReplaceImageAndHyperlinkMergeFields(LocalFileHelper, Replacer)
         Return result
     End Function
 
-    Private Function ReplaceTextMergeFields(ByVal LocalFileHelper As ILocalFileHelperService, ByVal Replacer As MergeFieldReplacer) As Enums.MergeFieldReplaceResult
+    Private Function ReplaceTextMergeFields(ByVal LocalFileHelper As ILocalFileHelperService, ByVal Replacer As MinuteTraqMisc.MergeFieldReplacer) As Enums.MergeFieldReplaceResult
         Try
             Dim callback As New ReplacerCallback(Replacer, Me)
 
@@ -78,14 +78,14 @@ Public Class AsposeMergeDocument
             Me.mDoc.Range.Replace(mergeFieldsRegEx, callback, False)
 
             ' A structure change outranks a text replacement because the scan stopped early.
-            If callback.ChangedDocumentStructure Then Return MinuteTraqMisc.Enums.MergeFieldReplaceResult.DocumentStructure
-            If callback.ReplacedSomething Then Return MinuteTraqMisc.Enums.MergeFieldReplaceResult.Text
+            If callback.ChangedDocumentStructure Then Return MinuteTraqMisc.Enums.MergeFieldReplaceResult.ChangedDocumentStructure
+            If callback.ReplacedSomething Then Return MinuteTraqMisc.Enums.MergeFieldReplaceResult.Replaced
         Catch ex As MinuteTraqMisc.MergeFieldException
             Throw
         Catch ex As Exception
             Throw New MergeFieldException("Error replacing merge fields", ex)
         End Try
-        Return MinuteTraqMisc.Enums.MergeFieldReplaceResult.None
+        Return MinuteTraqMisc.Enums.MergeFieldReplaceResult.NoAction
     End Function
 
     Private Class ReplacerCallback
@@ -93,7 +93,7 @@ Public Class AsposeMergeDocument
 
 #Region "Member Data"       '//////////////////////////////////////////////////////////////////////////////////////////////
 
-        Private mReplacer As MergeFieldReplacer
+        Private mReplacer As MinuteTraqMisc.MergeFieldReplacer
         Private mDoc As IWithTemplateBlocks
 
         Private mReplacedSomething As Boolean
@@ -113,7 +113,7 @@ Public Class AsposeMergeDocument
             End Get
         End Property
 
-        Public Sub New(ByVal replacer As MergeFieldReplacer, ByVal doc As IWithTemplateBlocks)
+        Public Sub New(ByVal replacer As MinuteTraqMisc.MergeFieldReplacer, ByVal doc As IWithTemplateBlocks)
             mReplacer = replacer
             mDoc = doc
         End Sub
@@ -133,8 +133,8 @@ Public Class AsposeMergeDocument
                 ' and Aspose does not substitute the match itself. After a structure change the
                 ' scan stops, because later matches may point at nodes that have changed.
                 Select Case mReplacer.Replace(New AsposeMergeFieldInstance(args, mDoc))
-                    Case MergeFieldReplaceResult.Text : mReplacedSomething = True
-                    Case MergeFieldReplaceResult.DocumentStructure : mChangedDocumentStructure = True : mReplacedSomething = True : Return ReplaceAction.Stop
+                    Case MergeFieldReplaceResult.Replaced : mReplacedSomething = True
+                    Case MergeFieldReplaceResult.ChangedDocumentStructure : mChangedDocumentStructure = True : mReplacedSomething = True : Return ReplaceAction.Stop
                 End Select
                 Return ReplaceAction.Skip
             Catch ex As Exception
@@ -147,7 +147,7 @@ Public Class AsposeMergeDocument
 
     End Class
 
-    Private Function ReplaceImageAndHyperlinkMergeFields(ByVal LocalFileHelper As ILocalFileHelperService, ByVal Replacer As MergeFieldReplacer) As Enums.MergeFieldReplaceResult
+    Private Function ReplaceImageAndHyperlinkMergeFields(ByVal LocalFileHelper As ILocalFileHelperService, ByVal Replacer As MinuteTraqMisc.MergeFieldReplacer) As Enums.MergeFieldReplaceResult
         Return ReplaceImagesAndHyperlinks(mDoc, Replacer)
     End Function
 
@@ -156,7 +156,7 @@ Public Class AsposeMergeDocument
     ''' below never continues over a child list that was just modified. Shapes go to the replacer,
     ''' and their children are not visited.
     ''' </summary>
-    Private Function ReplaceImagesAndHyperlinks(ByVal node As Node, ByVal Replacer As MergeFieldReplacer) As Enums.MergeFieldReplaceResult
+    Private Function ReplaceImagesAndHyperlinks(ByVal node As Node, ByVal Replacer As MinuteTraqMisc.MergeFieldReplacer) As Enums.MergeFieldReplaceResult
         If node.NodeType = NodeType.Shape Then
             Return ReplaceShapeImages(TryCast(node, Aspose.Words.Drawing.Shape), Replacer)
         End If
@@ -169,7 +169,7 @@ Public Class AsposeMergeDocument
                 Dim textRun As Run = TryCast(node, Run)
                 If textRun IsNot Nothing AndAlso textRun.Text.Contains("%7b") Then
                     textRun.Text = textRun.Text.Replace("%7b", "{").Replace("%7d", "}")
-                    Return Enums.MergeFieldReplaceResult.Text
+                    Return Enums.MergeFieldReplaceResult.Replaced
                 End If
             End While
         End If
@@ -178,14 +178,14 @@ Public Class AsposeMergeDocument
         If composite IsNot Nothing Then
             For Each child As Node In composite.ChildNodes
                 Dim childResult As Enums.MergeFieldReplaceResult = ReplaceImagesAndHyperlinks(child, Replacer)
-                If childResult <> Enums.MergeFieldReplaceResult.None Then Return childResult
+                If childResult <> Enums.MergeFieldReplaceResult.NoAction Then Return childResult
             Next
         End If
 
-        Return Enums.MergeFieldReplaceResult.None
+        Return Enums.MergeFieldReplaceResult.NoAction
     End Function
 
-    Private Function ReplaceShapeImages(ByVal shape As Aspose.Words.Drawing.Shape, ByVal Replacer As MergeFieldReplacer) As Enums.MergeFieldReplaceResult
+    Private Function ReplaceShapeImages(ByVal shape As Aspose.Words.Drawing.Shape, ByVal Replacer As MinuteTraqMisc.MergeFieldReplacer) As Enums.MergeFieldReplaceResult
         Dim instance As New AsposeShapeMergeFieldInstance(shape)
         Return Replacer.Replace(instance)
     End Function
@@ -194,7 +194,7 @@ Public Class AsposeMergeDocument
 
     Public Function SaveChanges(ByVal LocalFileHelper As ILocalFileHelperService) As Enums.MergeDocumentSaveResult Implements IWithMergeFields.SaveChanges
         ' A blank document returns EmptyDoc and leaves the token's data unchanged.
-        If AsposeHelper.DocumentIsBlank(Me.mDoc) Then Return Enums.MergeDocumentSaveResult.EmptyDoc
+        If AsposeHelper.DocumentIsBlank(Me.mDoc) Then Return Enums.MergeDocumentSaveResult.DocumentWasBlank
 
         ' Formats not listed here are saved as Doc.
         Dim docSaveFormat As Aspose.Words.SaveFormat = Aspose.Words.SaveFormat.Doc
@@ -222,7 +222,7 @@ Public Class AsposeMergeDocument
             mToken.SetData(strm)
         End Using
 
-        Return Enums.MergeDocumentSaveResult.Complete
+        Return Enums.MergeDocumentSaveResult.Success
     End Function
 #End Region
 
