@@ -203,7 +203,7 @@ Partial Public Class frmMinutes
         linComments.Width = pnlCommentsHeading.Width - linComments.Left - pnlActualStarted.Width
     End Sub
 
-    Private Sub lnkWorkItemAdd_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub lnkWorkItemAdd_Click(sender As System.Object, e As System.EventArgs) Handles lnkEditWorkItems.Click
         WorkItemAdd()
     End Sub
 

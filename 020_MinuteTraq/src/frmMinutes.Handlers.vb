@@ -1,0 +1,101 @@
+Option Compare Text
+
+Imports Infragistics.Win.UltraWinGrid
+Imports M2Common
+Imports M2Common.Model.Logic
+
+Partial Public Class frmMinutes
+
+#Region " Attendance "
+
+    ''' <summary>
+    ''' Vote records and boardroom rights belong to user accounts, so the Voter and Chairperson
+    ''' flags can only be set on a roll-call row that names a user.
+    ''' </summary>
+    Private Sub gridAttendance_BeforeEnterEditMode(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles gridAttendance.BeforeEnterEditMode
+        Dim oCell As UltraGridCell = gridAttendance.ActiveCell
+        If oCell Is Nothing Then Return
+        If oCell.Column.Key = "Voter" OrElse oCell.Column.Key = "Chairperson" Then
+            If M2Common.Util.NzI(oCell.Row.Cells("UserID").Value, 0) <= 0 Then
+                MsgBox("The " & oCell.Column.Key & " option is only valid for users.", MsgBoxStyle.OkOnly + MsgBoxStyle.Exclamation, "Invalid Option")
+                e.Cancel = True
+            End If
+        End If
+    End Sub
+
+#End Region
+
+#Region " e-Boardroom refresh "
+
+    ''' <summary>
+    ''' Set when the roll call changes; the next refresh sends the members their voter and
+    ''' chairperson rights.
+    ''' </summary>
+    Private Property EBUserDataNeedsSync As Boolean
+        Get
+            Return mEBUserDataNeedsSync
+        End Get
+        Set(ByVal value As Boolean)
+            mEBUserDataNeedsSync = value
+        End Set
+    End Property
+
+    ''' <summary>
+    ''' Shows who is connected, passes roll-call changes on to the boardroom (at most once a
+    ''' second), and takes in the messages the clerk's own boardroom client has received.
+    ''' </summary>
+    Private Sub timEBRefresh_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles timEBRefresh.Tick
+        ' The status update pumps messages, so a slow tick must not start another one.
+        If mfInRefresh Then Return
+        mfInRefresh = True
+        Try
+            App.MainForm.EBStatusUpdate(moEBServer)
+            If moEBServer Is Nothing OrElse Not moEBServer.IsRunning Then Return
+
+            If mEBUserDataNeedsSync AndAlso Now >= mLastUserDataSyncTime.AddSeconds(1) Then
+                mEBUserDataNeedsSync = False
+                mLastUserDataSyncTime = Now
+                EBSyncUserData()
+            End If
+
+            If moEBClient IsNot Nothing Then
+                Dim fReceived As Boolean = False
+                For i As Integer = 1 To 50
+                    If moEBClient.CheckClientMessages() Is Nothing Then Exit For
+                    fReceived = True
+                Next
+                ' The client has already applied the messages to its vote, timer and queue state.
+                If fReceived Then
+                    RefreshVotePage()
+                    App.RefreshEBoardroomPanel()
+                End If
+            End If
+        Catch ex As Exception
+            ExUtil.ExLog(ex, MTErrorLevel.Error, True)
+        Finally
+            mfInRefresh = False
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Each connected member gets the voter and chairperson flags of their roll-call row. Votes
+    ''' may be started once every roll-call row has a status.
+    ''' </summary>
+    Private Sub EBSyncUserData()
+        Dim fRollCallCompleted As Boolean =
+            dsMain.Attendance.Select("MeetingID = " & moRecord.MeetingID).Length > 0 AndAlso
+            M2Common.Util.FindRow(dsMain.Attendance, "MeetingID = " & moRecord.MeetingID & " AND AttendanceStatusID IS NULL", Nothing, DataViewRowState.CurrentRows) Is Nothing
+        Dim fOnlyClerksAndChairperson As Boolean = mEBSettings IsNot Nothing AndAlso mEBSettings.OnlyClerksAndChairpersonCanStartVote
+
+        For Each oConnection In moEBServer.ConnectionsValidUsers
+            Dim oAttendance As DB_1_0.AttendanceRow = M2Common.Util.FindRowT(Of DB_1_0.AttendanceRow)(dsMain.Attendance,
+                "MeetingID = " & moRecord.MeetingID & " AND UserID = " & oConnection.Credentials.UserID, Nothing, DataViewRowState.CurrentRows)
+            Dim fIsVoter As Boolean = oAttendance IsNot Nothing AndAlso oAttendance.Voter
+            Dim fIsChairperson As Boolean = oAttendance IsNot Nothing AndAlso UserEBPermissionsViewModule.IsChairperson(oAttendance)
+            moEBServer.UserDataSync(oConnection, fIsVoter, fIsChairperson, fOnlyClerksAndChairperson, fRollCallCompleted)
+        Next
+    End Sub
+
+#End Region
+
+End Class
