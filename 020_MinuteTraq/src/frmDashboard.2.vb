@@ -43,7 +43,7 @@ Partial Public Class frmDashboard
         Me.ResizeGrids()
     End Sub
 	' DE7288
-	Private Sub gridRes_ClickCell(sender As Object, e As Infragistics.Win.UltraWinGrid.ClickCellEventArgs)
+	Private Sub gridRes_ClickCell(sender As Object, e As Infragistics.Win.UltraWinGrid.ClickCellEventArgs) Handles gridRes.ClickCell
 		If e.Cell.Column.Key = "ResolutionSelect" Then
 			If e.Cell.Value Then
 				e.Cell.Value = False
@@ -52,7 +52,7 @@ Partial Public Class frmDashboard
 			End If
 		End If
 	End Sub
-    Private Sub cmdApprove_Click(sender As Object, e As System.EventArgs)
+    Private Sub cmdApprove_Click(sender As Object, e As System.EventArgs) Handles cmdApprove.Click
         Dim liSelectedResolutions As List(Of Long) = GetSelectedResolutionIDs()
 
         Dim liResult As Integer, fFirst As Boolean = True, sComment As String = ""
@@ -213,7 +213,7 @@ Partial Public Class frmDashboard
 			Me.cmdDateFilter.Left = Me.cmdLegiFileFilter.Right + 8
 		End If
 	End Sub
-    Private Sub gridRes_InitializeRow(sender As Object, e As Infragistics.Win.UltraWinGrid.InitializeRowEventArgs)
+    Private Sub gridRes_InitializeRow(sender As Object, e As Infragistics.Win.UltraWinGrid.InitializeRowEventArgs) Handles gridRes.InitializeRow
         ' A missing ResolutionID becomes 0.
         Dim iResID As Long = Util.Nz(e.Row.Cells("ResolutionID").Value, 0)
         Dim drRes As DB_1_0.ResolutionRow = Me.dsMain.Resolution.FindByResolutionID(iResID)
@@ -238,7 +238,7 @@ Partial Public Class frmDashboard
     'END RESOLUTION TAB
     '****************************************************************************************************************************************************************************************************
     '****************************************************************************************************************************************************************************************************
-    Private Sub gridTask_FilterRow(sender As Object, e As Infragistics.Win.UltraWinGrid.FilterRowEventArgs)
+    Private Sub gridTask_FilterRow(sender As Object, e As Infragistics.Win.UltraWinGrid.FilterRowEventArgs) Handles gridTask.FilterRow
         'filter the task row events
         Dim liTaskID As Long = e.Row.Cells("TaskID").Value
         ' Only tasks assigned to the current user stay visible.
@@ -246,7 +246,7 @@ Partial Public Class frmDashboard
     End Sub
     '****************************************************************************************************************************************************************************************************
 
-    Private Sub frmDashboard_FormClosed(sender As Object, e As FormClosedEventArgs)
+    Private Sub frmDashboard_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
         ' The date filter and skipped-items choice are saved on close for the next time the
         ' dashboard opens.
         App.DashboardDateFilter = Me.FilterDateMonths

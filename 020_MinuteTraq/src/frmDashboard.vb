@@ -99,41 +99,41 @@ Partial Public Class frmDashboard
         End Get
     End Property
 
-    Private Sub cmdClose_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub cmdClose_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdClose.Click
         Close()
     End Sub
 
-    Private Sub cmdRefresh_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub cmdRefresh_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdRefresh.Click
         RequeryData()
     End Sub
 
 
-    Private Sub gridRes_AfterRowActivate(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub gridRes_AfterRowActivate(ByVal sender As Object, ByVal e As EventArgs) Handles gridRes.AfterRowActivate
         On Error Resume Next
         Main.App.RefreshTaskPaneDetails()
     End Sub
 
-    Private Sub gridTask_AfterRowActivate(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub gridTask_AfterRowActivate(ByVal sender As Object, ByVal e As EventArgs) Handles gridTask.AfterRowActivate
         On Error Resume Next
         Main.App.RefreshTaskPaneDetails()
     End Sub
 
-    Private Sub gridAttachment_AfterRowActivate(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub gridAttachment_AfterRowActivate(ByVal sender As Object, ByVal e As EventArgs) Handles gridAttachment.AfterRowActivate
         On Error Resume Next
         Main.App.RefreshTaskPaneDetails()
     End Sub
 
-    Private Sub gridRes_GotFocus(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub gridRes_GotFocus(ByVal sender As Object, ByVal e As EventArgs) Handles gridRes.GotFocus
         On Error Resume Next
         Main.App.RefreshTaskPaneDetails()
     End Sub
 
-    Private Sub gridTask_GotFocus(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub gridTask_GotFocus(ByVal sender As Object, ByVal e As EventArgs) Handles gridTask.GotFocus
         On Error Resume Next
         Main.App.RefreshTaskPaneDetails()
     End Sub
 
-    Private Sub gridAttachment_GotFocus(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub gridAttachment_GotFocus(ByVal sender As Object, ByVal e As EventArgs) Handles gridAttachment.GotFocus
         On Error Resume Next
         Main.App.RefreshTaskPaneDetails()
     End Sub
@@ -340,7 +340,7 @@ Partial Public Class frmDashboard
         End If
     End Sub
 
-    Private Sub tbForm_BeforeToolDropdown(ByVal sender As System.Object, ByVal e As Infragistics.Win.UltraWinToolbars.BeforeToolDropdownEventArgs)
+    Private Sub tbForm_BeforeToolDropdown(ByVal sender As System.Object, ByVal e As Infragistics.Win.UltraWinToolbars.BeforeToolDropdownEventArgs) Handles tbForm.BeforeToolDropdown
         Select Case e.Tool.Key
             Case "ResolutionView"
         End Select
@@ -378,7 +378,7 @@ Partial Public Class frmDashboard
         Next
     End Function
 
-    Private Sub tbForm_ToolClick(ByVal sender As System.Object, ByVal e As Infragistics.Win.UltraWinToolbars.ToolClickEventArgs)
+    Private Sub tbForm_ToolClick(ByVal sender As System.Object, ByVal e As Infragistics.Win.UltraWinToolbars.ToolClickEventArgs) Handles tbForm.ToolClick
         Try
             Select Case e.Tool.Key
                 Case "ViewRefresh" : RequeryData()
@@ -395,11 +395,11 @@ Partial Public Class frmDashboard
         End Try
     End Sub
 
-    Private Sub gridRes_DoubleClickRow(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.DoubleClickRowEventArgs)
+    Private Sub gridRes_DoubleClickRow(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.DoubleClickRowEventArgs) Handles gridRes.DoubleClickRow
         OpenCurrentResolution()
     End Sub
 
-    Private Sub gridTask_DoubleClickRow(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.DoubleClickRowEventArgs)
+    Private Sub gridTask_DoubleClickRow(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.DoubleClickRowEventArgs) Handles gridTask.DoubleClickRow
         ' A 0 ID is treated as no selected task.
         If TaskID() = 0 Then Exit Sub
         Try
@@ -412,7 +412,7 @@ Partial Public Class frmDashboard
         End Try
     End Sub
 
-    Private Sub gridAttachment_DoubleClickRow(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.DoubleClickRowEventArgs)
+    Private Sub gridAttachment_DoubleClickRow(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.DoubleClickRowEventArgs) Handles gridAttachment.DoubleClickRow
         If AttachmentID() = 0 Then Exit Sub
         Try
             Cursor = Cursors.WaitCursor
@@ -436,7 +436,7 @@ Partial Public Class frmDashboard
         End Try
     End Sub
 
-    Private Sub gridAttachment_InitializeRow(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.InitializeRowEventArgs)
+    Private Sub gridAttachment_InitializeRow(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.InitializeRowEventArgs) Handles gridAttachment.InitializeRow
         Dim iAttachmentID As Long = Nz(e.Row.Cells("AttachmentID").Value, 0)
         If iAttachmentID = 0 Then Exit Sub
 
@@ -535,7 +535,7 @@ Partial Public Class frmDashboard
     ''' Keeps an attachment only while it has an unresolved review assigned to the current user or
     ''' to one of the departments they approve for.
     ''' </summary>
-    Private Sub gridAttachment_FilterRow(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.FilterRowEventArgs)
+    Private Sub gridAttachment_FilterRow(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.FilterRowEventArgs) Handles gridAttachment.FilterRow
         If mfRequerying Then Exit Sub
         Dim iAttachmentID As Long = MTCUtil.InfragisticsUtil.GridID(e.Row, Nothing)
         Dim oFindRow As DataRow = FindRow(dsMain.AttachmentReview, "AttachmentID=" & iAttachmentID _
@@ -549,7 +549,7 @@ Partial Public Class frmDashboard
     ''' every other view it stays only when it can be approved now. Rows not found in dsMain are
     ''' left unfiltered.
     ''' </summary>
-    Private Sub gridRes_FilterRow(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.FilterRowEventArgs)
+    Private Sub gridRes_FilterRow(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.FilterRowEventArgs) Handles gridRes.FilterRow
         'if viewing active, does user have dept??
         Dim oResRow As DB.ResolutionRow = FindRow(dsMain.Resolution, "ResolutionID=" & MTCUtil.InfragisticsUtil.GridID(e.Row, Nothing), Nothing, DataViewRowState.CurrentRows)
         If oResRow IsNot Nothing Then

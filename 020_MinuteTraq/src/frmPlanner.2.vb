@@ -89,7 +89,7 @@ Partial Public Class frmPlanner
 
     End Sub
 
-    Private Sub tbForm_ToolClick(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinToolbars.ToolClickEventArgs)
+    Private Sub tbForm_ToolClick(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinToolbars.ToolClickEventArgs) Handles tbForm.ToolClick
         Try
             ' Every tool whose key starts with "Search" is routed to the filter sets. No other
             ' command key may use that prefix.
@@ -163,11 +163,11 @@ Partial Public Class frmPlanner
         End Try
     End Sub
 
-    Private Sub chkShowAdvancedFilters_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub chkShowAdvancedFilters_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkShowAdvancedFilters.CheckedChanged
         pnlFiltersAdvanced.Visible = chkShowAdvancedFilters.Checked
     End Sub
 
-    Private Sub gridMain_InitializeRow(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.InitializeRowEventArgs)
+    Private Sub gridMain_InitializeRow(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.InitializeRowEventArgs) Handles gridMain.InitializeRow
         ' The meeting cells are filled after the standard row fill, so their values and colours
         ' are applied last.
         InfragistsDataUtil.UltraGrid_FillResolutionRow(gridMain, dsMain, e.Row, Nothing)
@@ -456,16 +456,16 @@ Partial Public Class frmPlanner
 
     End Sub
 
-    Private Sub gridMain_ClickCellButton(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.CellEventArgs)
+    Private Sub gridMain_ClickCellButton(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.CellEventArgs) Handles gridMain.ClickCellButton
         Planner_ClickCell(e.Cell)
     End Sub
 
-    Private Sub gridMain_BeforeColRegionRemoved(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.BeforeColRegionRemovedEventArgs)
+    Private Sub gridMain_BeforeColRegionRemoved(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.BeforeColRegionRemovedEventArgs) Handles gridMain.BeforeColRegionRemoved
         ' Keeps the user from removing the split, so the frozen columns stay in place.
         e.Cancel = True
     End Sub
 
-    Private Sub gridMain_BeforeColRegionSize(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.BeforeColRegionSizeEventArgs)
+    Private Sub gridMain_BeforeColRegionSize(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.BeforeColRegionSizeEventArgs) Handles gridMain.BeforeColRegionSize
     End Sub
 #End Region
 

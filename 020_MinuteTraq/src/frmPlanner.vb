@@ -119,37 +119,37 @@ Partial Public Class frmPlanner
 
     End Sub
 
-    Private Sub cmdClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdClose.Click
         Me.Close()
 
     End Sub
 
-    Private Sub cmdRefresh_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cmdRefresh_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdRefresh.Click
         RequeryData()
 
     End Sub
 
-    Private Sub gridMain_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub gridMain_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles gridMain.MouseDown
         Grid_MouseDown(gridMain, e, False)
     End Sub
 
-    Private Sub gridMain_AfterSelectChange(ByVal sender As Object, ByVal e As AfterSelectChangeEventArgs)
+    Private Sub gridMain_AfterSelectChange(ByVal sender As Object, ByVal e As AfterSelectChangeEventArgs) Handles gridMain.AfterSelectChange
         Grid_AfterSelectChange(gridMain, e)
         Main.App.RefreshTaskPaneDetails()
 
     End Sub
 
-    Private Sub gridMain_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub gridMain_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles gridMain.DoubleClick
         If IsDataRow(gridMain) Then Main.App.OpenResolution(GetID, 0, True, Nothing)
 
     End Sub
 
-    Private Sub gridMain_InitializePrintPreview(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.CancelablePrintPreviewEventArgs)
+    Private Sub gridMain_InitializePrintPreview(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.CancelablePrintPreviewEventArgs) Handles gridMain.InitializePrintPreview
         Grid_HandlePrintInit(e, "Legislative File Search", False, 1)
 
     End Sub
 
-    Private Sub gridMain_InitializePrint(ByVal sender As System.Object, ByVal e As Infragistics.Win.UltraWinGrid.CancelablePrintEventArgs)
+    Private Sub gridMain_InitializePrint(ByVal sender As System.Object, ByVal e As Infragistics.Win.UltraWinGrid.CancelablePrintEventArgs) Handles gridMain.InitializePrint
         Grid_HandlePrintInit(e, "Legislative File Search", False, 1)
 
     End Sub
@@ -334,7 +334,7 @@ Partial Public Class frmPlanner
     Private Sub cboMeetingGroups_ValidateItem( _
             ByVal sender As GarnoDor.Controls.CSVBox, _
             ByVal e As GarnoDor.Controls.CSVBoxItem _
-            )
+            ) Handles cboMeetingGroups.ValidateItem
 
         Dim dr() As DB.DepartmentRow
         ' Lookup order: exact name first, from any department; then an active meeting group whose
@@ -369,7 +369,7 @@ Partial Public Class frmPlanner
 
     End Sub
 
-    Private Sub tbForm_BeforeToolDropdown(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinToolbars.BeforeToolDropdownEventArgs)
+    Private Sub tbForm_BeforeToolDropdown(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinToolbars.BeforeToolDropdownEventArgs) Handles tbForm.BeforeToolDropdown
         Select Case e.Tool.Key
             Case "Edit", "Resolution", "View"
                 Dim bGridHasData As Boolean = IsDataRow(gridMain)

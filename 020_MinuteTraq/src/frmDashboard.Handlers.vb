@@ -1,0 +1,7 @@
+Partial Public Class frmDashboard
+
+    ' The designer builds these two buttons; their Click handlers need them declared WithEvents.
+    Friend WithEvents cmdClose As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents cmdRefresh As Infragistics.Win.Misc.UltraButton
+
+End Class
