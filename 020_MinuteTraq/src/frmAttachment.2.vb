@@ -159,28 +159,28 @@ Partial Public Class frmAttachment
     End Sub
 
 #Region "Command button..."
-    Private Sub cmdOK_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cmdOK_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdOK.Click
         ' The form closes only when the save was not cancelled. It closes quietly, so OnClosing
         ' does not prompt a second time.
         If SaveRecord(False, False, False, False) <> MsgBoxResult.Cancel Then Close(True)
     End Sub
 #End Region
 
-    Private Sub cmdClose_Click(sender As Object, e As EventArgs)
+    Private Sub cmdClose_Click(sender As Object, e As EventArgs) Handles cmdClose.Click
         ' Closing this way goes through the save prompt in OnClosing.
         Close(False)
     End Sub
 
 
 #Region "Command button 2 ..."
-    Private Sub cmdCancel_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cmdCancel_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdCancel.Click
         ' A quiet close discards unsaved changes without prompting.
         Close(True)
     End Sub
 #End Region
 
 
-    Private Sub tbForm_BeforeToolDropdown(ByVal sender As System.Object, ByVal e As Infragistics.Win.UltraWinToolbars.BeforeToolDropdownEventArgs)
+    Private Sub tbForm_BeforeToolDropdown(ByVal sender As System.Object, ByVal e As Infragistics.Win.UltraWinToolbars.BeforeToolDropdownEventArgs) Handles tbForm.BeforeToolDropdown
         ' Establish the context of appropriate tool commands for the menu being dropped down.
         Select Case e.Tool.Key
             Case "WorkItem"
@@ -228,7 +228,7 @@ Partial Public Class frmAttachment
 
 
     End Sub
-    Private Sub tbForm_ToolClick(ByVal sender As System.Object, ByVal e As Infragistics.Win.UltraWinToolbars.ToolClickEventArgs)
+    Private Sub tbForm_ToolClick(ByVal sender As System.Object, ByVal e As Infragistics.Win.UltraWinToolbars.ToolClickEventArgs) Handles tbForm.ToolClick
         ' Any failure in a command is shown to the user as a message box, and the form stays open.
         Try
             Select Case e.Tool.Key
@@ -266,7 +266,7 @@ Partial Public Class frmAttachment
 #End Region
 
     Private Sub txtPath_EditorButtonClick(ByVal sender As Object,
-                                          ByVal e As Infragistics.Win.UltraWinEditors.EditorButtonEventArgs)
+                                          ByVal e As Infragistics.Win.UltraWinEditors.EditorButtonEventArgs) Handles txtPath.EditorButtonClick
         BrowseForFile()
     End Sub
 
@@ -281,17 +281,17 @@ Partial Public Class frmAttachment
         OpenFile(False)
     End Sub
     Private Sub lnkConvertToNote_LinkClicked(ByVal sender As Object,
-                                             ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+                                             ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lnkConvertToNote.LinkClicked
         ConvertToNote()
     End Sub
 
     Private Sub lnkConvertToPDF_LinkClicked(ByVal sender As System.Object,
-                                            ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+                                            ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lnkConvertToPDF.LinkClicked
         ConvertToPDF()
     End Sub
 
     Private Sub lnkSaveAs_LinkClicked(ByVal sender As Object,
-                                      ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+                                      ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lnkSaveAs.LinkClicked
         SaveAs()
     End Sub
 
@@ -344,14 +344,14 @@ Partial Public Class frmAttachment
         VoidESignatureSubmission()
     End Sub
 
-    Private Sub txtTitle_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtTitle_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtTitle.TextChanged
         RefreshHeadings()
     End Sub
 
     ''' <summary>
     ''' The open buttons and the include options both depend on whether a path is present.
     ''' </summary>
-    Private Sub txtPath_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtPath_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtPath.ValueChanged
         RefreshOpenButtons()
         RefreshIncludeOptions()
     End Sub
@@ -360,19 +360,19 @@ Partial Public Class frmAttachment
     ''' Include options are refreshed and validated before the security options, because the
     ''' security options depend on them.
     ''' </summary>
-    Private Sub optIncludeAgenda_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub optIncludeAgenda_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles optIncludeAgenda.ValueChanged
         RefreshIncludeOptions()
         ValidateIncludeOptions()
         RefreshSecurityOptions()
     End Sub
 
-    Private Sub optIncludeLetter_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub optIncludeLetter_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles optIncludeLetter.ValueChanged
         RefreshIncludeOptions()
         ValidateIncludeOptions()
         RefreshSecurityOptions()
     End Sub
 
-    Private Sub chkIncludeRange_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub chkIncludeRange_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkIncludeRange.CheckedChanged
         ' The range box is editable only while its checkbox is both enabled and checked.
         txtIncludeRange.Enabled = chkIncludeRange.Enabled AndAlso chkIncludeRange.Checked
     End Sub
@@ -381,7 +381,7 @@ Partial Public Class frmAttachment
     ''' Security is validated first, and the include options are then refreshed to follow the new
     ''' security choice.
     ''' </summary>
-    Private Sub optSecurity_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub optSecurity_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles optSecurity.ValueChanged
         RefreshSecurityOptions()
         ValidateSecurityOptions()
         RefreshIncludeOptions()

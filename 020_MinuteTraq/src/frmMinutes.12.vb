@@ -505,17 +505,17 @@ Partial Public Class frmMinutes
 
 #Region "Communications Grid"
 
-    Private Sub gridCommunications_AfterSelectChange(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.AfterSelectChangeEventArgs)
+    Private Sub gridCommunications_AfterSelectChange(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.AfterSelectChangeEventArgs) Handles gridCommunications.AfterSelectChange
         RefreshMainForm()
     End Sub
 
-    Private Sub gridCommunications_DoubleClick(sender As Object, e As EventArgs)
+    Private Sub gridCommunications_DoubleClick(sender As Object, e As EventArgs) Handles gridCommunications.DoubleClick
         ' The tree selection is cleared so the rows are added with no target node, as on a drop.
         treeMain.SelectedNodes.Clear()
         AddGridRowsToTree(gridCommunications.Selected.Rows, Nothing, DropLinePositionEnum.OnNode)
     End Sub
 
-    Private Sub gridCommunications_InitializeRow(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.InitializeRowEventArgs)
+    Private Sub gridCommunications_InitializeRow(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.InitializeRowEventArgs) Handles gridCommunications.InitializeRow
         'gets the minutes item record and returns the appearance row values needed to show the item is being used in the minutes.
         Try
             Dim oRow As M2Common.DB_1_0.CommunicationRow = dsMain.Communication.FindByCommunicationID(NzL(e.Row.Cells("CommunicationID").Value, 0))
@@ -527,11 +527,11 @@ Partial Public Class frmMinutes
         End Try
     End Sub
 
-    Private Sub gridCommunications_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs)
+    Private Sub gridCommunications_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs) Handles gridCommunications.MouseDown
         InfragisticsUtil.Grid_MouseDown(gridCommunications, e, False)
     End Sub
 
-    Private Sub gridCommunications_SelectionDrag(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub gridCommunications_SelectionDrag(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles gridCommunications.SelectionDrag
         'Clear the tree selection
         treeMain.SelectedNodes.Clear()
         'Setting this member variable to false indicates that we are focussed on the tree, not the grid

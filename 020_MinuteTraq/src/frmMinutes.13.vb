@@ -132,25 +132,25 @@ Partial Public Class frmMinutes
     End Function
 
 
-    Private Sub gridPublicHearings_AfterSelectChange(ByVal sender As Object, ByVal e As AfterSelectChangeEventArgs)
+    Private Sub gridPublicHearings_AfterSelectChange(ByVal sender As Object, ByVal e As AfterSelectChangeEventArgs) Handles gridPublicHearings.AfterSelectChange
         RefreshMainForm()
     End Sub
 
-    Private Sub gridPublicHearings_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub gridPublicHearings_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles gridPublicHearings.DoubleClick
         Me.treeMain.SelectedNodes.Clear()
         AddGridRowsToTree(gridPublicHearings.Selected.Rows, Nothing, MTCUtil.DropLinePositionEnum.OnNode)
     End Sub
-    Private Sub gridPublicHearings_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub gridPublicHearings_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles gridPublicHearings.MouseDown
         MTCUtil.InfragisticsUtil.Grid_MouseDown(gridPublicHearings, e, False)
 
     End Sub
-    Private Sub gridPublicHearings_SelectionDrag(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub gridPublicHearings_SelectionDrag(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles gridPublicHearings.SelectionDrag
         Me.treeMain.SelectedNodes.Clear()
         Me.mfSectionSelected = False
 
         gridPublicHearings.DoDragDrop(gridPublicHearings.Selected.Rows, DragDropEffects.Copy)
     End Sub
-    Private Sub gridPublicHearings_InitializeRow(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.InitializeRowEventArgs)
+    Private Sub gridPublicHearings_InitializeRow(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.InitializeRowEventArgs) Handles gridPublicHearings.InitializeRow
         Dim OriginResolutionID As Long = M2Common.Util.NzL(e.Row.Cells("OriginResolutionID").Value, 0)
         ' Only hearings with an origin resolution get the Resolution column and colouring. Rows
         ' with 0 are left as bound.

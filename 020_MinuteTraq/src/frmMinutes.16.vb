@@ -463,7 +463,7 @@ ByVal oState As System.IAsyncResult _
         End If
     End Sub
 
-    Private Sub gridAttendance_ClickCell(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.ClickCellEventArgs)
+    Private Sub gridAttendance_ClickCell(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.ClickCellEventArgs) Handles gridAttendance.ClickCell
 
     End Sub
 

@@ -533,7 +533,7 @@ Partial Class frmMinutes
         End Try
     End Sub
 
-    Private Sub splitTree_SplitterMoved(ByVal sender As Object, ByVal e As System.Windows.Forms.SplitterEventArgs)
+    Private Sub splitTree_SplitterMoved(ByVal sender As Object, ByVal e As System.Windows.Forms.SplitterEventArgs) Handles splitTree.SplitterMoved
         If ViewWrapTitle AndAlso treeMain.Nodes.Count > 0 Then
             RefreshEntireTree()
         End If

@@ -46,10 +46,10 @@ Partial Public Class frmMinutes
     Private WithEvents treeMain_DropFilter As TreeDrop_Filter
 #End Region
 
-    Private Sub treeMain_BeforeSelect(sender As Object, e As BeforeSelectEventArgs)
+    Private Sub treeMain_BeforeSelect(sender As Object, e As BeforeSelectEventArgs) Handles treeMain.BeforeSelect
     End Sub
 
-    Private Sub treeMain_AfterSelect(sender As Object, e As SelectEventArgs)
+    Private Sub treeMain_AfterSelect(sender As Object, e As SelectEventArgs) Handles treeMain.AfterSelect
         ' Selection changes raised while tree items are being moved must not reopen the editor for
         ' each moved node.
         If Not mfMovingTreeItems Then
@@ -59,25 +59,25 @@ Partial Public Class frmMinutes
         End If
     End Sub
 
-    Private Sub treeMain_MouseDown(sender As Object, e As MouseEventArgs)
+    Private Sub treeMain_MouseDown(sender As Object, e As MouseEventArgs) Handles treeMain.MouseDown
         Tree_MouseDown(Me.treeMain, e)
     End Sub
 
 #End Region
 
-    Private Sub cmdPreviousMeeting_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub cmdPreviousMeeting_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdPreviousMeeting.Click
         Navigate(-1)
     End Sub
 
-    Private Sub cmdNextMeeting_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub cmdNextMeeting_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdNextMeeting.Click
         Navigate(1)
     End Sub
 
-    Private Sub lblDetailsSubject_TextChanged(sender As Object, e As EventArgs)
+    Private Sub lblDetailsSubject_TextChanged(sender As Object, e As EventArgs) Handles lblDetailsSubject.TextChanged
         Me.tipMain.SetToolTip(Me.lblDetailsSubject, Me.lblDetailsSubject.Text)
     End Sub
 
-    Private Sub lblDetailsTitle_TextChanged(sender As Object, e As EventArgs)
+    Private Sub lblDetailsTitle_TextChanged(sender As Object, e As EventArgs) Handles lblDetailsTitle.TextChanged
         Me.tipMain.SetToolTip(Me.lblDetailsTitle, Me.lblDetailsTitle.Text)
     End Sub
 
