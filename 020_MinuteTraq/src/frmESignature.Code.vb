@@ -20,6 +20,8 @@ Partial Public Class frmESignature
 
     Private ReadOnly mRecipientPanels As New List(Of ESignatureRecipientInputPanel)
     Private ReadOnly mTagBoxes As New Dictionary(Of ESigAnnotCache, PictureBox)
+    ''' <summary>Tags brought along that could not be shown on the document; they are kept as they were.</summary>
+    Private ReadOnly mKeptTags As New List(Of KeyValuePair(Of ESignatureRecipientInputPanel, Tag))
     Private msDocumentPath As String
     Private mfReadOnly As Boolean
     Private mfSwallowRightButtonUp As Boolean
@@ -459,6 +461,8 @@ Partial Public Class frmESignature
 
         Try
             Me.Cursor = Cursors.WaitCursor
+            ' The page is shown first, so the viewer has its size when the document opens.
+            tabESignature.SelectedTab = pageTagging.Tab
             If mPDFViewer Is Nothing Then
                 mPDFViewer = New FoxitPDFViewer With {.Dock = DockStyle.Fill}
                 pnlPDFViewer.Controls.Add(mPDFViewer)
@@ -469,21 +473,39 @@ Partial Public Class frmESignature
             End If
 
             ' Tags the recipients brought along (a draft opened again) are shown the first time.
+            ' A tag that cannot be placed on the document stays with its recipient as it was.
             If Not mWasTaggingAttempted Then
                 For Each oPanel As ESignatureRecipientInputPanel In FilledRecipients()
                     For Each oTag As Tag In oPanel.Tags
                         Dim oImage As Image = TagImageOf(oTag.Type)
-                        If oImage Is Nothing OrElse oTag.Position Is Nothing Then Continue For
-                        Dim oRect As FoxitViewerTagRect = ESigAnnotCache.FromDocuSignCoordinates(oTag, oImage, mPDFViewer)
-                        _CommittedAnnotCollection.Add(New ESigAnnotCache With {
-                            .PageIndex = CShort(oRect.TopLeft.Item1), .Name = oPanel.RecipientName, .Email = oPanel.Email,
-                            .SigningOrder = oPanel.SigningOrder, .TagType = oTag.Type, .Image = oImage,
-                            .TopLeft = oRect.TopLeft.Item2, .BottomRight = oRect.BottomRight.Item2,
-                            .PageHeight = mPDFViewer.GetPageHeight(CShort(oRect.TopLeft.Item1))})
+                        Dim oAnnot As ESigAnnotCache = Nothing
+                        Try
+                            If oImage IsNot Nothing AndAlso oTag.Position IsNot Nothing Then
+                                Dim oRect As FoxitViewerTagRect = ESigAnnotCache.FromDocuSignCoordinates(oTag, oImage, mPDFViewer)
+                                oAnnot = New ESigAnnotCache With {
+                                    .PageIndex = CShort(oRect.TopLeft.Item1), .Name = oPanel.RecipientName, .Email = oPanel.Email,
+                                    .SigningOrder = oPanel.SigningOrder, .TagType = oTag.Type, .Image = oImage,
+                                    .TopLeft = oRect.TopLeft.Item2, .BottomRight = oRect.BottomRight.Item2,
+                                    .PageHeight = mPDFViewer.GetPageHeight(CShort(oRect.TopLeft.Item1))}
+                            End If
+                        Catch ex As Exception
+                            M2Common.ExUtil.ExLog(ex, M2Common.MTErrorLevel.Error, True)
+                        End Try
+                        If oAnnot IsNot Nothing Then
+                            _CommittedAnnotCollection.Add(oAnnot)
+                        Else
+                            mKeptTags.Add(New KeyValuePair(Of ESignatureRecipientInputPanel, Tag)(oPanel, oTag))
+                        End If
                     Next
                 Next
                 mWasTaggingAttempted = True
             End If
+
+            ' A recipient moved in the signing order keeps the tags placed for it.
+            For Each oAnnot As ESigAnnotCache In _CommittedAnnotCollection
+                Dim oOwner As ESignatureRecipientInputPanel = FilledRecipients().FirstOrDefault(Function(p) p.RecipientName = oAnnot.Name AndAlso p.Email = oAnnot.Email)
+                If oOwner IsNot Nothing Then oAnnot.SigningOrder = oOwner.SigningOrder
+            Next
 
             _WorkingAnnotCollection = New List(Of ESigAnnotCache)(_CommittedAnnotCollection)
             For Each oAnnot As ESigAnnotCache In _WorkingAnnotCollection
@@ -493,9 +515,8 @@ Partial Public Class frmESignature
             cboTagRecipients.DataSource = FilledRecipients().Where(Function(p) p.Role = RecipientRole.Signer).ToList()
             cboTagRecipients.Value = Nothing
             RefreshTagRecipient()
-
-            tabESignature.SelectedTab = pageTagging.Tab
         Catch ex As Exception
+            LeaveTagging()
             M2Common.ExUtil.ExBox(ex, MsgBoxStyle.Exclamation, "Error Opening Document")
         Finally
             Me.Cursor = Cursors.Default
@@ -509,7 +530,9 @@ Partial Public Class frmESignature
         _CommittedAnnotCollection = New List(Of ESigAnnotCache)(_WorkingAnnotCollection)
         For Each oPanel As ESignatureRecipientInputPanel In FilledRecipients()
             Dim oUser As ESignatureUser = oPanel.ToUser()
-            oPanel.Tags = _CommittedAnnotCollection.Where(Function(a) a.DoesUserMatch(oUser)).Select(AddressOf ToTag).ToList()
+            Dim oPanelRef As ESignatureRecipientInputPanel = oPanel
+            oPanel.Tags = _CommittedAnnotCollection.Where(Function(a) a.DoesUserMatch(oUser)).Select(AddressOf ToTag) _
+                .Concat(mKeptTags.Where(Function(k) k.Key Is oPanelRef).Select(Function(k) k.Value)).ToList()
         Next
         LeaveTagging()
     End Sub
