@@ -48,9 +48,10 @@ Partial Public Class frmAgenda
 
     Private Sub tbForm_BeforeToolDropdown(ByVal sender As Object, ByVal e As BeforeToolDropdownEventArgs) Handles tbForm.BeforeToolDropdown
         Try
-            ' The speaker-signup handlers set the state of their own tools first.
+            ' The speaker-signup handlers set the state of their own tools first: the tree handler
+            ' for the tree menu, the grid handler for the speakers grid's menu.
             If mSpeakerSignupTreeHandler.HandleBeforeToolDropdown(e.Tool.Key, GetSelectedItem()) Then Return
-            If mSpeakerSignupGridHandler.HandleBeforeToolDropdown(e.Tool.Key) Then Return
+            If e.Tool.Key = "PublicSpeakers" AndAlso mSpeakerSignupGridHandler.HandleBeforeToolDropdown(e.Tool.Key) Then Return
 
             Select Case e.Tool.Key
                 Case "AgendaMeetings"
