@@ -125,7 +125,7 @@ Partial Public Class frmResolutionList
 
         RefreshDepartmentCombo()
         TableToValueList(cboCategory, Main.Data.Cache.ResolutionCategory, "ResolutionCategoryName", "Inactive=False", Nothing, Nothing, False)
-        TableToValueList(cboVoteResult, Main.Data.Cache.VoteResult, "VoteResultName", Nothing, Nothing, Nothing, False)
+        TableToValueList(cboVoteResult, Main.Data.Cache.VoteResult, "VoteResultName", "Inactive=False", "Sort", Nothing, False)
 
         RefreshUserCombo()
         RefreshOtherCombo()
