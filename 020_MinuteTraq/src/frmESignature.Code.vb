@@ -358,7 +358,9 @@ Partial Public Class frmESignature
             mFolder.WarnDays = numWarnedDays.ValueInt32
             mFolder.Status = Status
 
-            If Not String.IsNullOrEmpty(mFolder.FolderID) Then
+            ' A draft already waiting for its routing step keeps that step.
+            Dim fHadDraft As Boolean = Not String.IsNullOrEmpty(mFolder.FolderID)
+            If fHadDraft Then
                 mESignatureRemoteService.DeleteFolder(New ESignatureServiceFolder With {.Id = mFolder.FolderID})
             End If
 
@@ -376,7 +378,7 @@ Partial Public Class frmESignature
             End If
 
             Dim oFolder As ESignatureFolderModel = mESignaturePresentationService.UpdateESignatureFolder(mFolder.AttachmentID, mFolder.ToFolderModel())
-            If InWorkflow Then
+            If InWorkflow AndAlso Not fHadDraft Then
                 oWorkItem = DirectCast(mESignaturePresentationService, IAttachmentPresentationService).CreateSignatureStep(mFolder.AttachmentID)
             End If
 
