@@ -20,23 +20,32 @@ namespace MinutetraqGPTransferUtility.Tests
         private MTGPTransferUtility _sync;
         private string _tempDir;
 
-        [SetUp]
-        public void SetUp()
+        // One platform client, made before any SOAP proxy: under Mono a test host's own .config
+        // (which names the caption service's endpoint) is no longer read once System.Web.Services
+        // has set up its configuration. The names each test uses are its own.
+        [OneTimeSetUp]
+        public void OneTimeSetUp()
         {
             _host = new FakeMinuteTraqHost();
+            _gp = GPDataClient.CreateAndConnect("http://" + _host.Host + "/", "secret", "Bearer");
             var data = new MinuteTraq.MinuteTraqData();
             var master = new ClientMasterData("MinuteTraq", new Version(1, 0), () => data.Cache, (t, id, f) => data.GetCachedFilePath(t, id, f));
             M2Common.Main.Initialize(() => master);
             data.ConnectSetup(false, _host.Host, "master", 5000, LM.Auth.Models.UserType.Basic, "admin", "admin");
             data.Connected = true;
-            _gp = GPDataClient.CreateAndConnect("http://" + _host.Host + "/", "secret", "Bearer");
             _tempDir = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName());
             Directory.CreateDirectory(_tempDir);
             _sync = new MTGPTransferUtility(new MTDataClient(master, data), _gp, _tempDir);
         }
 
-        [TearDown]
-        public void TearDown()
+        [SetUp]
+        public void SetUp()
+        {
+            lock (_host.Requests) _host.Requests.Clear();
+        }
+
+        [OneTimeTearDown]
+        public void OneTimeTearDown()
         {
             _host.Dispose();
             Directory.Delete(_tempDir, true);
@@ -54,7 +63,7 @@ namespace MinutetraqGPTransferUtility.Tests
             int folderID = _gp.CreateFolder("Planning Board", null);
 
             Assert.AreEqual(folderID, _sync.OneWaySyncDepartmentNameToFolder("Planning Board"));
-            Assert.AreEqual(1, _gp.GetFolders().Length);
+            Assert.AreEqual(1, _gp.GetFolders().Count(f => f.Name == "Planning Board"));
         }
 
         [Test]
@@ -62,9 +71,9 @@ namespace MinutetraqGPTransferUtility.Tests
         {
             AnswerPortalViews(5, 0);
 
-            int folderID = _sync.OneWaySyncDepartmentNameToFolder("City Council");
+            int folderID = _sync.OneWaySyncDepartmentNameToFolder("Zoning Board");
 
-            var folder = _gp.GetFolderByName("City Council");
+            var folder = _gp.GetFolderByName("Zoning Board");
             Assert.AreEqual(folderID, folder.ID);
             CollectionAssert.AreEqual(new[] { 5 }, folder.Views.ToArray());
         }
@@ -93,13 +102,13 @@ namespace MinutetraqGPTransferUtility.Tests
         [Test]
         public void OneWaySyncMeetingToClip_MakesANoVideoClipForTheEvent()
         {
-            _host.AnswerRest("PATCH", "/api/Internal/TallerioIntegration/Meeting/12", "null");
-            _host.AnswerRest("GET", "/api/Internal/TallerioIntegration/Meeting/12", "{\"MeetingID\":12}");
-            int folderID = _gp.CreateFolder("City Council", null);
+            _host.AnswerRest("PATCH", "/api/Internal/TallerioIntegration/Meeting/13", "null");
+            _host.AnswerRest("GET", "/api/Internal/TallerioIntegration/Meeting/13", "{\"MeetingID\":13}");
+            int folderID = _gp.CreateFolder("Parks Commission", null);
             var date = new DateTime(2021, 3, 4, 18, 30, 0);
             int eventID = _gp.CreateEvent(new Tallerio.MediaManager.SDK.EventData { Name = "Council", StartTime = date, MeetingTime = date, FolderID = folderID });
             var ev = _gp.GetEventByID(eventID);
-            var meeting = new MeetingSyncReadModel { MeetingID = 12, MeetingDate = date, EventSyncDetails = new EventSyncDetailsModel { GPRemoteID = eventID } };
+            var meeting = new MeetingSyncReadModel { MeetingID = 13, MeetingDate = date, EventSyncDetails = new EventSyncDetailsModel { GPRemoteID = eventID } };
 
             _sync.OneWaySyncMeetingToClip(meeting, false);
 
