@@ -10,7 +10,8 @@ Partial Public Class frmAttachment
 
     Inherits GarnoDor.Controls.Form
 
-    Private Const eSignatureAdvertisementURL As String = "http://engage.vendor.example/LP-2016-02-ESignatures_learnmore.html"
+    ' (declared in frmAttachment.vb; this repeat is left as a comment)
+    ' Private Const eSignatureAdvertisementURL As String = "http://engage.vendor.example/LP-2016-02-ESignatures_learnmore.html"
 
     Private Sub gridAttachmentReview_Validate(ByVal sender As Object, ByVal e As GarnoDor.Controls.FormValidationEventArgs) Handles gridAttachmentReview.Validate
 

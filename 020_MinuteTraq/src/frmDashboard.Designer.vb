@@ -1533,8 +1533,6 @@ Partial Class frmDashboard
     End Sub
 
     Private components As System.ComponentModel.IContainer
-    Friend WithEvents cmdRefresh As Infragistics.Win.Misc.UltraButton
-    Friend WithEvents cmdClose As Infragistics.Win.Misc.UltraButton
     Friend WithEvents pnlHeader As System.Windows.Forms.Panel
     Friend WithEvents lblTitle As Infragistics.Win.Misc.UltraLabel
     Friend WithEvents lblSubTitle As Infragistics.Win.Misc.UltraLabel

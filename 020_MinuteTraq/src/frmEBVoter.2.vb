@@ -82,7 +82,8 @@ Partial Public Class frmEBVoter
     ''' </summary>
     Private mdLastAutoUpdateCheckTime As Date = New Date(864000000000L)  ' Initialize to an impossible date so we'll always check first time.
 
-    Private Property mDiagnosticLoginIndex As Integer? = Nothing  ' not nothing if we're in a diagnostic and need to verify.
+    ' (declared in frmEBVoter.vb; this repeat is left as a comment)
+    ' Private Property mDiagnosticLoginIndex As Integer? = Nothing  ' not nothing if we're in a diagnostic and need to verify.
     Private Property DiagnosticUpdateTime As Long = 0 ' not nothing if the machine needs to run a full or partial update.
     Private Property DiagnosticDoLogout As Boolean = False ' not nothing if the machine needs to logout.
 

@@ -1730,12 +1730,10 @@ Partial Class frmPlanner
     Friend WithEvents lblStatus As MinuteTraq.GarnoDor.Controls.Label
     Friend WithEvents lblMeetingGroup As MinuteTraq.GarnoDor.Controls.Label
     Friend WithEvents pnlFilters As System.Windows.Forms.Panel
-    Friend WithEvents cmdRefresh As Infragistics.Win.Misc.UltraButton
     Friend WithEvents pnlHeader As System.Windows.Forms.Panel
     Friend WithEvents lblSubTitle As Infragistics.Win.Misc.UltraLabel
     Friend WithEvents pbTile As Infragistics.Win.UltraWinEditors.UltraPictureBox
     Friend WithEvents pnlFooter As System.Windows.Forms.Panel
-    Friend WithEvents cmdClose As Infragistics.Win.Misc.UltraButton
     Friend WithEvents _frmResolutionList_Toolbars_Dock_Area_Left As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
     Friend WithEvents _frmResolutionList_Toolbars_Dock_Area_Right As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
     Friend WithEvents _frmResolutionList_Toolbars_Dock_Area_Top As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea

@@ -45,8 +45,9 @@ Partial Public Class frmResolution
     ''' {0} and {1} both receive Environment.NewLine, which puts a blank line between the two
     ''' sentences of the warning.
     ''' </summary>
-    Private Const ChangeFileType_Warning As String = "Changing the File Type will discard all current changes." + "{0}{1}" + _
-                                                        "Are you sure you want to continue?"
+    ' (ChangeFileType_Warning is declared in frmResolution.vb with the same text; this repeat is left as a comment.)
+    ' Private Const ChangeFileType_Warning As String = "Changing the File Type will discard all current changes." + "{0}{1}" + _
+    '                                                     "Are you sure you want to continue?"
 
 
 #End Region

@@ -1900,46 +1900,4 @@ Partial Class frmResolutionList
         Me.ResumeLayout(False)
 
     End Sub
-    Private components As System.ComponentModel.IContainer
-    Friend WithEvents gridMain As Infragistics.Win.UltraWinGrid.UltraGrid
-    Friend WithEvents dsMain As M2Common.DB
-    Friend WithEvents pnlHeader As System.Windows.Forms.Panel
-    Friend WithEvents lblTitle As Infragistics.Win.Misc.UltraLabel
-    Friend WithEvents pnlFooter As System.Windows.Forms.Panel
-    Friend WithEvents cmdClose As Infragistics.Win.Misc.UltraButton
-    Friend WithEvents cmdResolutions As Infragistics.Win.Misc.UltraDropDownButton
-    Friend WithEvents tbForm As MinuteTraq.GarnoDor.Controls.ToolBarsManager
-    Friend WithEvents chkShowAdvancedFilters As Infragistics.Win.UltraWinEditors.UltraCheckEditor
-    Friend WithEvents lblFound As MinuteTraq.GarnoDor.Controls.Label
-    Friend WithEvents pnlFilters As System.Windows.Forms.Panel
-    Friend WithEvents cboVoteResult As MinuteTraq.GarnoDor.Controls.ComboTextBox
-    Friend WithEvents cmdStatus As Infragistics.Win.Misc.UltraDropDownButton
-    Friend WithEvents txtText As MinuteTraq.GarnoDor.Controls.TextBox
-    Friend WithEvents cmdText As Infragistics.Win.Misc.UltraDropDownButton
-    Friend WithEvents cboStatus As MinuteTraq.GarnoDor.Controls.ComboTextBox
-    Friend WithEvents cmdRefresh As Infragistics.Win.Misc.UltraButton
-    Friend WithEvents txtDateTo As MinuteTraq.GarnoDor.Controls.DateBox
-    Friend WithEvents cmdDate As Infragistics.Win.Misc.UltraDropDownButton
-    Friend WithEvents lblDateTo As MinuteTraq.GarnoDor.Controls.Label
-    Friend WithEvents txtDateFrom As MinuteTraq.GarnoDor.Controls.DateBox
-    Friend WithEvents Label3 As MinuteTraq.GarnoDor.Controls.Label
-    Friend WithEvents cboDepartment As MinuteTraq.GarnoDor.Controls.ComboTextBox
-    Friend WithEvents pnlFiltersAdvanced As System.Windows.Forms.Panel
-    Friend WithEvents cboMeetingGroup As MinuteTraq.GarnoDor.Controls.ComboTextBox
-    Friend WithEvents lblMeetingGroup As MinuteTraq.GarnoDor.Controls.Label
-    Friend WithEvents cmdOther As Infragistics.Win.Misc.UltraDropDownButton
-    Friend WithEvents cboOther As MinuteTraq.GarnoDor.Controls.ComboTextBox
-    Friend WithEvents txtLimit As MinuteTraq.GarnoDor.Controls.NumberBox
-    Friend WithEvents lblLimit As MinuteTraq.GarnoDor.Controls.Label
-    Friend WithEvents cboCategory As MinuteTraq.GarnoDor.Controls.ComboTextBox
-    Friend WithEvents cmdUser As Infragistics.Win.Misc.UltraDropDownButton
-    Friend WithEvents cboUser As MinuteTraq.GarnoDor.Controls.ComboTextBox
-    Friend WithEvents Label1 As MinuteTraq.GarnoDor.Controls.Label
-    Friend WithEvents tipForm As System.Windows.Forms.ToolTip
-    Friend WithEvents expExcel As Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
-    Friend WithEvents _frmResolutionList_Toolbars_Dock_Area_Left As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
-    Friend WithEvents _frmResolutionList_Toolbars_Dock_Area_Right As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
-    Friend WithEvents _frmResolutionList_Toolbars_Dock_Area_Top As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
-    Friend WithEvents _frmResolutionList_Toolbars_Dock_Area_Bottom As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
-    Friend WithEvents TextBox1 As MinuteTraq.GarnoDor.Controls.TextBox
 End Class
