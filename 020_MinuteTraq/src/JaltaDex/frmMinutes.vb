@@ -375,8 +375,8 @@ Partial Public Class frmMinutes
             worker.ReportProgress("Connecting to Tallerio Platform")
             ConnectGPClient()
 
-            Dim dataClient = New JaltadexDataClient.MTDataClient(Main.ClientMasterData, Main.Data)
-            Dim transferUtil As New JaltadexGPTransferUtility.MTGPTransferUtility(dataClient, moGPClient, Main.Data.TempPath)
+            Dim dataClient = New MinutetraqDataClient.MTDataClient(Main.ClientMasterData, Main.Data)
+            Dim transferUtil As New MinutetraqGPTransferUtility.MTGPTransferUtility(dataClient, moGPClient, Main.Data.TempPath)
 
             AddHandler transferUtil.RaiseProgressChangedEvent, Sub(s, e)
                                                                    ' no need for total progress here since WorkerProgress doesn't
@@ -443,7 +443,7 @@ Partial Public Class frmMinutes
             worker.ReportProgress("Connecting to Tallerio Platform")
             ConnectGPClient()
 
-            Dim dataClient = New JaltadexDataClient.MTDataClient(Main.ClientMasterData, Main.Data)
+            Dim dataClient = New MinutetraqDataClient.MTDataClient(Main.ClientMasterData, Main.Data)
             Dim clipToDownload As Tallerio.MediaManager.SDK.ClipData = Nothing
 
             worker.ReportProgress("Checking if event/clip are synced")
