@@ -1,6 +1,6 @@
-Imports QuareTec
-Imports QuareTec.DB_1_0
-Imports QuareTec.Util
+Imports M2Common
+Imports M2Common.DB_1_0
+Imports M2Common.Util
 Imports Infragistics.Win
 Imports Infragistics.Win.UltraWinEditors
 Imports Infragistics.Win.UltraWinGrid
