@@ -107,7 +107,7 @@ Partial Public Class frmMinutes
                 Dim currentTime As Decimal = CType(M2Common.Util.CAgencyTime(DateTime.Now, True).Subtract(CDate(view.MtgEvtStart)).TotalSeconds, Decimal)
 
                 ' Find Current RemoteClipUID
-                Dim oRemoteClipUIDs As RemoteClipUid = moGPIntegration.GetRemoteClipUid(moRecord.MeetingID)
+                Dim oRemoteClipUIDs As ElteVia.Models.PresentationModels.TallerioModels.MeetingSyncUpdateModel = moGPIntegration.GetRemoteClipUid(moRecord.MeetingID)
                 Dim strRemoteClipUid As String = oRemoteClipUIDs.RemoteClipUId
 
                 If strRemoteClipUid IsNot Nothing AndAlso view IsNot Nothing Then
