@@ -1,5 +1,5 @@
 // Stand-in for the Windows Media Player COM library (WMPLib): the members 008 (WMPlayerLibrary) and
-// 020 (frmEBVoter, frmMinutes) call. There is no Windows Media Player here: a media item's attributes
+// 020 (frmEBVoter, frmMinutes, MediaViewer) call. There is no Windows Media Player here: a media item's attributes
 // are the facts of its file (SourceURL, Title, FileSize, FileType), nothing is decoded.
 using System;
 using System.Collections.Generic;
@@ -26,6 +26,14 @@ namespace WMPLib
     {
         void play();
         void stop();
+        void pause();
+        /// <summary>Seconds from the start of the media.</summary>
+        double currentPosition { get; set; }
+    }
+
+    public interface IWMPSettings
+    {
+        double rate { get; set; }
     }
 
     public class WindowsMediaPlayerClass

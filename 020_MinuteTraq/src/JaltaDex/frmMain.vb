@@ -49,7 +49,7 @@ Partial Public Class frmMain
                 ' There are three states. With a viewer showing media, ViewMedia is offered. If
                 ' one can be opened, OpenMediaViewer is offered. Otherwise ViewMedia stays visible
                 ' but disabled.
-                If Not moMediaViewer Is Nothing AndAlso moMediaViewer.ViewMode <> MTMediaViewerMode.ViewerModeNone Then
+                If Not moMediaViewer Is Nothing AndAlso moMediaViewer.ViewMode <> MediaViewerMode.None Then
                     tbMain.Tools("ViewMedia").SharedProps.Enabled = True
                     tbMain.Tools("ViewMedia").SharedProps.Visible = True
                     tbMain.Tools("OpenMediaViewer").SharedProps.Enabled = False

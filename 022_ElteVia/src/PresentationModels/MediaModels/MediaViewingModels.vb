@@ -9,6 +9,7 @@ Namespace PresentationModels.MediaModels
         ''' Scores each URL as Quality times 10, plus 1 for mp4. At Quality 2 an mp4 scores 21 and
         ''' another format 20, so mp4 wins the tie, while Quality 3 scores 30 and beats both.
         ''' </summary>
+        <System.Runtime.CompilerServices.Extension()>
         Public Function BestQuality(ByVal urls As IEnumerable(Of PresentationModels.MediaModels.MediaURL)) As PresentationModels.MediaModels.MediaURL
             ' Callers get Nothing when there are no URLs and must check for it before use.
             If M2Common.Util.IsEmpty(urls) Then Return Nothing
