@@ -197,6 +197,32 @@ Partial Public Class MinuteTraqApp
     End Sub
 #End Region
 
+#Region "PDF"
+    Private moOwnPDFPrintManager As PDFPrintManager
+
+    ''' <summary>
+    ''' The main window's PDF inbox; without a main window (or before it started one), a manager
+    ''' of the program's own in the same folder, for conversions.
+    ''' </summary>
+    Public ReadOnly Property PDFPrintManager() As PDFPrintManager
+        Get
+            If MainForm IsNot Nothing AndAlso MainForm.PDFPrintManager IsNot Nothing Then Return MainForm.PDFPrintManager
+            If moOwnPDFPrintManager Is Nothing Then moOwnPDFPrintManager = New PDFPrintManager(Path.Combine(Main.Data.SavePath, "PDF Printer"))
+            Return moOwnPDFPrintManager
+        End Get
+    End Property
+
+    Public ReadOnly Property CanUsePDFPrinter() As Boolean
+        Get
+            Return PDFPrintManager IsNot Nothing
+        End Get
+    End Property
+
+    Public Function CanSendFormatToPDFPrinter(ByVal sFormat As String) As Boolean
+        Return PDFPrintManager.CanConvert(sFormat)
+    End Function
+#End Region
+
 #Region "Update"
     ''' <summary>
     ''' The folder that holds a downloaded update until it is run.
