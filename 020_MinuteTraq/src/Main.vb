@@ -79,6 +79,27 @@ Module Main
         End Get
     End Property
 
+    ''' <summary>
+    ''' The connected agency's settings, the signed-in user and the connection, from the master data.
+    ''' </summary>
+    Public ReadOnly Property AgencySettings() As M2Common.AgencySettingsHelperBase
+        Get
+            Return Master.AgencySettings
+        End Get
+    End Property
+
+    Public ReadOnly Property CurrentUser() As M2Common.CurrentUser
+        Get
+            Return Master.CurrentUser
+        End Get
+    End Property
+
+    Public ReadOnly Property ConnectionInfo() As LM.Auth.Models.ConnectionInfo
+        Get
+            Return Master.ConnectionInfo
+        End Get
+    End Property
+
     Private Sub InitializeKeyotiLicense()
         With New Keyoti.RapidSpell.ComClientInteropSupport
             .Key = "YOUR_RAPIDSPELL_LICENSE_KEY"
@@ -312,7 +333,7 @@ Module Main
                 If MinuteTraqApp.ExpertMode = False Then
                     ' Brings the oldest running process's window forward, and shows the message
                     ' only if that fails.
-                    If API.RestoreWindow(Util.GetOldestProcess(Nothing).MainWindowHandle.ToInt32) = False Then
+                    If API.RestoreWindow(StandardUtil.GetOldestProcess(Nothing).MainWindowHandle.ToInt32) = False Then
                         MsgBox("There is already another instance of " & ProgramName & " running.", MsgBoxStyle.Information Or MsgBoxStyle.OkOnly, ProgramName & " Already Started")
                     End If
                 End If

@@ -63,21 +63,21 @@ Partial Public Class MinuteTraqApp
         Return bLaunchedSuccess
 
 UsingStoredCredentials:
-        If Not M2Common.Util.Empty(Main.App(True, True)) AndAlso Not M2Common.Util.Empty(Main.App.AutoUpdateRunAsPassword) Then
+        If Not M2Common.Util.Empty(Main.App.AutoUpdateRunAsDomainUser) AndAlso Not M2Common.Util.Empty(Main.App.AutoUpdateRunAsPassword) Then
             'Try Launching using username and password specified in the App Settings.
             'This will succeed if the user has specified an administrator/update user
             'credentials in the app settings, that can start the program without need for
             'typing in a password.
             Try
                 Me.DebugLog("Launching update using stored credentials")
-                Dim sLoginNameArray() As String = Main.App(True, True).Split("\")
+                Dim sLoginNameArray() As String = Main.App.AutoUpdateRunAsDomainUser.Split("\")
                 Dim sDomain As String = ""
                 Dim sName As String = ""
                 If sLoginNameArray.Length = 2 Then
                     sDomain = sLoginNameArray(0)
                     sName = sLoginNameArray(1)
                 Else
-                    sName = Main.App(True, True)
+                    sName = Main.App.AutoUpdateRunAsDomainUser
                 End If
 
                 Process.Start(Me.DownloadedUpdatePath, sName, pwd, sDomain)

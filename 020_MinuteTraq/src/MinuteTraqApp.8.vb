@@ -15,6 +15,11 @@ Partial Public Class MinuteTraqApp
     Public MeetingList As frmMeetingList
     Public OrgGroupType As frmOrgGroupType
     Public VoteResult As frmVoteResults
+    ''' <summary>The media window that Form_Closed forgets (no such window is built).</summary>
+    Public Media As Form
+    Public MediaEncoder As frmMediaEncoder
+    Public MediaEvent As frmMediaEvent
+    Public MeetingLocation As frmMeetingLocation
     Public AccelaAutomationImport As frmAccelaAutomationImport
     Public BulkImport As frmBulkImport
     Public CommunicationType As frmCommunicationType
@@ -160,6 +165,13 @@ Partial Public Class MinuteTraqApp
         Catch ex As Exception
             M2Common.ExUtil.ExLog(ex)
         End Try
+    End Sub
+
+    ''' <summary>
+    ''' Saves the user's options (as SaveUserOptions).
+    ''' </summary>
+    Public Sub SaveOptions()
+        SaveUserOptions()
     End Sub
 
     Public Sub SetUserOption(ByVal Name As String, ByVal Value As Object)

@@ -12,6 +12,7 @@ Partial Public Class MinuteTraqApp
     Public Resolutions As New Hashtable
     Public ResolutionHistories As New Hashtable
     Public ProcessFiles As New Hashtable
+    Public Tasks As New Hashtable
     Public MediaUpload As frmMediaUpload
 
     Public Sub New()

@@ -4,16 +4,18 @@ Imports MinuteTraqMisc
 
 #Region "Region"
 Public Partial Class frmSettings
-    Inherits System.Windows.Forms.Form
+    ' (the base class is the designer's: MinuteTraq.GarnoDor.Controls.Form)
+    ' Inherits System.Windows.Forms.Form
 
-    Public Sub New()
-
-        ' This call is required by the Windows Form Designer.
-        InitializeComponent()
-
-        ' Add any initialization after the InitializeComponent() call.
-
-    End Sub
+    ' (the constructor is the designer's, frmSettings.Designer.vb, which does the same)
+    ' Public Sub New()
+    '
+    '     ' This call is required by the Windows Form Designer.
+    '     InitializeComponent()
+    '
+    '     ' Add any initialization after the InitializeComponent() call.
+    '
+    ' End Sub
 
 #End Region
 
