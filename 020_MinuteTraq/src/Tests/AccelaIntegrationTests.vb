@@ -24,7 +24,7 @@ Public Class AccelaIntegrationTests
     ''' <summary>
     ''' Runs once for the fixture, so every test shares this helper and this service.
     ''' </summary>
-    <TestFixtureSetUp> _
+    <OneTimeSetUp> _
     Public Sub Init()
         ClientTestHelper.InitData(Nothing)
 

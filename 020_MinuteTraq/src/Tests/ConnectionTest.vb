@@ -4,7 +4,7 @@ Namespace Tests
 <TestFixture> _
 Public Class ConnectionTest
 
-    <TestFixtureSetUp> _
+    <OneTimeSetUp> _
     Public Sub Init()
     End Sub
 

@@ -34,13 +34,13 @@ Namespace Tests
         ''' Runs once per fixture. All tests share one server, clerk, voter set and queue, so
         ''' sign-ups left by one test are still present in the next.
         ''' </summary>
-        <TestFixtureSetUp()>
+        <OneTimeSetUp()>
         Public Sub Init()
             ClientTestHelper.InitData(Nothing)
             InitEBoardroom(1678)
         End Sub
 
-        <TestFixtureTearDown()>
+        <OneTimeTearDown()>
         Public Sub TestCleanup()
             ' The server is stopped before the clerk and voters.
             mServer.Stop()

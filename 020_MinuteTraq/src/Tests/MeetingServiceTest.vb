@@ -13,7 +13,7 @@ Public Class MeetingServiceTest
     ''' Runs once per fixture, so all test cases share mConnectionInfo, and each timeout run
     ''' overwrites its Timeout.
     ''' </summary>
-    <TestFixtureSetUp>
+    <OneTimeSetUp>
     Public Sub Init()
         Dim secure As Boolean = False
         Dim server As String = "localhost:8002"

@@ -23,7 +23,7 @@ Namespace Tests
     ''' <summary>
     ''' Runs once before any test in the fixture, so the data set up here is shared by every test.
     ''' </summary>
-    <TestFixtureSetUp()> Public Sub Init()
+    <OneTimeSetUp()> Public Sub Init()
         ClientTestHelper.InitData(Nothing)
     End Sub
 
