@@ -113,7 +113,7 @@ Public Class PDFPrintManager
         Throw New NotSupportedException("The " & CDI.PrinterName & " printer driver is a Windows printer driver; it cannot be installed on this system.")
     End Sub
 
-    Public Sub UninstallPrinter()
+    Public Sub UninstallPrinter(ByVal iTimeout As Integer)
         If Not IsPrinterInstalled Then Return
         Throw New NotSupportedException("The " & CDI.PrinterName & " printer can only be removed with the system's printer settings.")
     End Sub

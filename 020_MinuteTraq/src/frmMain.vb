@@ -61,7 +61,7 @@ Partial Public Class frmMain
 
 #Region "Task Pane"
 
-    Private Sub pnlTaskPane_GroupClick(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinExplorerBar.GroupEventArgs)
+    Private Sub pnlTaskPane_GroupClick(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinExplorerBar.GroupEventArgs) Handles pnlTaskPane.GroupClick
         Try
 
             ' Only the MediaTraqControl group has click handling. Any exception from it is
@@ -79,7 +79,7 @@ Partial Public Class frmMain
     ''' <summary>
     ''' The remote control UI can cancel the collapse through e; other groups always collapse.
     ''' </summary>
-    Private Sub pnlTaskPane_GroupCollapsing(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinExplorerBar.CancelableGroupEventArgs)
+    Private Sub pnlTaskPane_GroupCollapsing(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinExplorerBar.CancelableGroupEventArgs) Handles pnlTaskPane.GroupCollapsing
         Try
             Select Case e.Group.Key
                 Case "MediaTraqControl"
@@ -91,7 +91,7 @@ Partial Public Class frmMain
         End Try
     End Sub
 
-    Private Sub pnlTaskPane_ItemClick(ByVal sender As Object, ByVal e As ItemEventArgs)
+    Private Sub pnlTaskPane_ItemClick(ByVal sender As Object, ByVal e As ItemEventArgs) Handles pnlTaskPane.ItemClick
         Try
             Select Case e.Item.Group.Key
                 Case "RecentDocuments"
