@@ -572,13 +572,14 @@ Partial Public Class frmSettings
 #End Region
 
 #Region "Classes"
-    Private Class LoadDPDataResult
-
-        Public GPViews As ViewData()
-        Public WebPortalHomePageViewID As Long
-        Public WebPortalMeetingListViewID As Long
-
-    End Class
+    ' (LoadDPDataResult is declared in frmSettings.6.vb, with the same fields; this repeat is left as a comment)
+    ' Private Class LoadDPDataResult
+    '
+    '     Public GPViews As ViewData()
+    '     Public WebPortalHomePageViewID As Long
+    '     Public WebPortalMeetingListViewID As Long
+    '
+    ' End Class
 #End Region
 
 End Class
