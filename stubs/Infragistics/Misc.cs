@@ -43,7 +43,7 @@ namespace Infragistics.Win.Misc
         public Appearance HotTrackAppearance { get { return hotTrack ?? (hotTrack = new Appearance()); } set { hotTrack = value; } }
         public Color BackColorInternal { get { return BackColor; } set { BackColor = value; } }
         public bool WrapText { get; set; } = true;
-        public Padding InnerBorderPadding { get; set; }
+        public Size InnerBorderPadding { get; set; }
         public bool UseHotTracking { get; set; }
         public Size ImageSize { get; set; }
         public bool UseAppStyling { get; set; }
