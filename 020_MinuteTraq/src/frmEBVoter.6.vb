@@ -156,7 +156,8 @@ Partial Public Class frmEBVoter
 	End Function
 
 	Private Property DiagnosticUpdateTime As Integer
-	Private Property DiagnosticDoLogout As Boolean
+	' (DiagnosticDoLogout is declared in frmEBVoter.2.vb; this repeat is left as a comment)
+	' Private Property DiagnosticDoLogout As Boolean
 
 
     Private Sub DiagnosticUpdate()

@@ -15,12 +15,13 @@ Partial Public Class frmLetters
         Recipient
     End Enum
 
-    Private Enum NodeDetail
-        [Default]
-        Letter
-        Resolution
-        LegalNotice
-    End Enum
+    ' (NodeDetail is declared in frmLetters.2.vb with the same members; this repeat is left as a comment)
+    ' Private Enum NodeDetail
+    '     [Default]
+    '     Letter
+    '     Resolution
+    '     LegalNotice
+    ' End Enum
 
     Private Enum ProcessBatchCommand
         Generate
