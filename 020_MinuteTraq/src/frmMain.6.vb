@@ -372,7 +372,7 @@ Partial Public Class frmMain
         Dim oVersionNum As XmlAttribute = oAutoUpdateInfo.Attributes("VersionNum")
         ' When the VersionNum attribute is missing, the link is left unchanged.
         If oVersionNum IsNot Nothing Then
-            Dim oNewVer As Version = New Version(oVersionNum.Value)
+            Dim oNewVer As System.Version = New System.Version(oVersionNum.Value)
 
             ' If the running client is below the server's minimum, the update is marked required.
             ' This check runs before the plain newer-version test.

@@ -77,6 +77,8 @@ namespace Infragistics.Win
         object image; HAlign textHAlign; VAlign textVAlign;
         public Appearance() { fontData.Changed += (s, e) => OnChanged(); }
         public Appearance(string key) : this() { Key = key; }
+        /// <summary>The designer-generated form: a key and the hash it was saved with (not used).</summary>
+        public Appearance(string key, int hashCode) : this(key) { }
         protected void OnChanged() { Changed?.Invoke(this, EventArgs.Empty); }
         public string Key { get; set; }
         public Color ForeColor { get { return foreColor; } set { foreColor = value; OnChanged(); } }

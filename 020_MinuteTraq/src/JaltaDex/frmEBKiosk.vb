@@ -159,7 +159,7 @@ Partial Public Class frmEBKiosk
 
         If Environment.OSVersion.Platform = PlatformID.Win32NT Then
             ' Windows 7 is NT version 6.1. On older systems the gesture handlers stay Nothing.
-            If Environment.OSVersion.Version.CompareTo(New Version(6, 1)) >= 0 Then
+            If Environment.OSVersion.Version.CompareTo(New System.Version(6, 1)) >= 0 Then
 
                 mMeetingsGestureHandler = Factory.CreateHandler(Of GestureHandler)(gridUpcomingMeetings)
                 mItemSelectGestureHandler = Factory.CreateHandler(Of GestureHandler)(gridItemSelection)
