@@ -17,7 +17,7 @@ Imports ElteVia.RemoteClient
 ''' polls status on a timer, and tracks start timing and ping latency. Async callbacks replace each
 ''' list wholesale under that list's own lock.
 ''' </summary>
-Public Class EncoderRemoteControlHelper
+Partial Public Class EncoderRemoteControlHelper
     Implements IEncoderRemoteControl
 
     Private mDataLock As New Object
@@ -142,7 +142,7 @@ Public Class EncoderRemoteControlHelper
         End Get
     End Property
 
-    Public Property CurrentMeetingID() As Integer
+    Public Property CurrentMeetingID() As Integer Implements IEncoderRemoteControl.CurrentMeetingID
         Get
             Return CInt(mMeetingOrEvent.IDIfType(M2Table.Meeting))
         End Get
@@ -559,7 +559,7 @@ Public Class EncoderRemoteControlHelper
         End Try
     End Sub
 
-    Public Sub StopMediaEncoder(ByVal trimStart As Date, ByVal trimEnd As Date, ByVal trimStartPosMs As Long?, ByVal trimEndPosMs As Long?) Implements IEncoderRemoteControl.StopMediaEncoder
+    Public Sub StopMediaEncoder(ByVal trimStart As Date, ByVal trimEnd As Date, Optional ByVal trimStartPosMs As Long? = Nothing, Optional ByVal trimEndPosMs As Long? = Nothing) Implements IEncoderRemoteControl.StopMediaEncoder
         Try
             SendRemoteCommand(MediaEncoderRemoteCommand.StopRecording, trimStart, trimEnd, trimStartPosMs, trimEndPosMs)
         Catch ex As Exception

@@ -63,7 +63,7 @@ Public Class GPEncoderRemoteControl
     ''' <summary>
     ''' Not part of IEncoderRemoteControl. It always reads 0 and ignores assignments.
     ''' </summary>
-    Public Property CurrentMeetingID() As Integer
+    Public Property CurrentMeetingID() As Integer Implements IEncoderRemoteControl.CurrentMeetingID
         Get
             Return 0
         End Get
@@ -179,7 +179,7 @@ Public Class GPEncoderRemoteControl
     End Function
     Public Sub StopPinging() Implements IEncoderRemoteControl.StopPinging
     End Sub
-    Public Sub StopMediaEncoder(ByVal trimStart As Date, ByVal trimEnd As Date, ByVal trimStartPosMs As System.Nullable(Of Long), ByVal trimEndPosMs As System.Nullable(Of Long)) Implements IEncoderRemoteControl.StopMediaEncoder
+    Public Sub StopMediaEncoder(ByVal trimStart As Date, ByVal trimEnd As Date, Optional ByVal trimStartPosMs As System.Nullable(Of Long) = Nothing, Optional ByVal trimEndPosMs As System.Nullable(Of Long) = Nothing) Implements IEncoderRemoteControl.StopMediaEncoder
     End Sub
     Public Sub Stop24x7Stream(ByVal EncoderID As Integer) Implements IEncoderRemoteControl.Stop24x7Stream
     End Sub

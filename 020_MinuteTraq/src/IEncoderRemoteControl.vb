@@ -33,6 +33,7 @@ Public Interface IEncoderRemoteControl
     ''' LocalRecordingStartTimeDelta is a signed Integer; the three start times are nullable,
     ''' Nothing meaning not set.
     ''' </summary>
+    Property CurrentMeetingID() As Integer
     Property ServerTimeDelta() As UInteger
     Property ServerRecordingStartTime() As DateTime?
     Property LocalRecordingStartTime() As DateTime?
