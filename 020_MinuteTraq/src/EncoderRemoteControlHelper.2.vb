@@ -1,5 +1,4 @@
 Imports M2Common
-Imports MinuteTraqMisc.FilterModel
 
 ''' <summary>
 ''' The encoder panel follows the data layer: changed encoders, meetings and media (frmMain joins
@@ -12,9 +11,8 @@ Partial Public Class EncoderRemoteControlHelper
     End Sub
 
     Public Sub Main_Data_RefreshMeetings(ByVal Action As MTDataAction, ByVal dsReturn As DB)
-        mMeetingService.GetRecordingSummaryListAsync(New MeetingListFilter(MinuteTraqMisc.Enums.MeetingRangeType.None, 0, 500),
-                                                     AddressOf OnMeetingsLoaded,
-                                                     AddressOf OnAsyncError)
+        ' The meetings are loaded as ReloadData loads them (with the rest of the panel's lists).
+        ReloadData()
     End Sub
 
     Public Sub Main_Data_RefreshMedias(ByVal Action As MTDataAction, ByVal dsReturn As DB)
