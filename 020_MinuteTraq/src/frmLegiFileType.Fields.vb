@@ -1,0 +1,14 @@
+''' <summary>
+''' The fields of frmLegiFileType that its code uses and no piece declares: its records and views,
+''' and the flags of how it was opened.
+''' </summary>
+Partial Public Class frmLegiFileType
+
+    Private mDateFields As New List(Of CustomFieldControls)
+    Private mDepartmentFields As New List(Of CustomFieldControls)
+    Private mLookupFields As New List(Of CustomFieldControls)
+    Private mMultiSelectFields As New List(Of CustomFieldControls)
+    Private mTextFields As New List(Of CustomFieldControls)
+    Private mUserFields As New List(Of CustomFieldControls)
+
+End Class
