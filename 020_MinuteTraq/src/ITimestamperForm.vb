@@ -32,4 +32,6 @@ Friend Interface ITimestamperForm
     ''' IsDisposed lets holders of this interface detect a closed form before calling into it.
     ''' </summary>
     ReadOnly Property IsDisposed() As Boolean
+
+    ReadOnly Property ToolbarManager() As MinuteTraq.GarnoDor.Controls.ToolBarsManager
 End Interface
