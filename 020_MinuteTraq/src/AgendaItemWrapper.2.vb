@@ -378,12 +378,14 @@ Public Module AgendaItemWrapperUtil
         End If
     End Function
 
+    <System.Runtime.CompilerServices.Extension()>
     Public Function AsAgendaItem(ByVal item As MinuteTraqMisc.IOutlineItem) As M2Common.DB_1_0.AgendaItemRow
         Dim wrapper As AgendaItemWrapper = TryCast(item, AgendaItemWrapper)
         If wrapper IsNot Nothing Then Return wrapper.DataRow
         Return Nothing
     End Function
 
+    <System.Runtime.CompilerServices.Extension()>
     Public Function AsMinutesItem(ByVal item As MinuteTraqMisc.IOutlineItem) As M2Common.DB_1_0.MinutesItemRow
         Dim wrapper As MinutesItemWrapper = TryCast(item, MinutesItemWrapper)
         If wrapper IsNot Nothing Then Return wrapper.DataRow

@@ -4,6 +4,7 @@ Namespace CommonUtil
 ' This module contains common functions that can be applied to variables used throughout the application
 Public Module CommonUtilMod
 
+	<System.Runtime.CompilerServices.Extension()>
 	Public Function ToInt(longValue As Long) As Integer
 		Return CInt(longValue)
 	End Function

@@ -121,6 +121,7 @@ Namespace PresentationModels.SpeakerSignupModels
         ''' <summary>
         ''' Returns all items contained in the speakers list
         ''' </summary>
+        <System.Runtime.CompilerServices.Extension()>
         Public Function GetOutlineItems(speakers As IEnumerable(Of SpeakerSignupOutlineView)) As IEnumerable(Of SpeakerSignupItemOutlineView)
 
             ' Flattens every speaker's items into one sequence.
