@@ -6,6 +6,7 @@ Imports M2Common.DBExtensions
 Imports M2Common.Util
 Imports MinuteTraqMisc
 Imports MinuteTraqMisc.Enums
+Imports MinutesItemType = MinuteTraqMisc.Enums.MinutesItemType
 
 ''' <summary>
 ''' Presents an AgendaItemRow as an outline entry. Apart from the cached Child, every value is read

@@ -7,6 +7,8 @@ Imports MinuteTraqMisc.Enums
 Imports ElteVia.PresentationModels.SpeakerSignupModels
 Imports M2Common
 Imports EBoardroom.Communication
+Imports M2Table = M2Common.M2Table
+Imports MinutesItemType = M2Common.MinutesItemType
 
 Public Class EBSpeakerQueueSyncHelper
     Implements IEBMessageHandler

@@ -11,6 +11,9 @@ Imports ElteVia.PresentationModels.MediaEventModels
 Imports ElteVia.PresentationModels.MediaModels
 Imports ElteVia.PresentationModels.MeetingModels
 Imports ElteVia.RemoteClient
+Imports M2Table = M2Common.M2Table
+Imports MediaStatus = M2Common.MediaStatus
+Imports MeetingRangeType = M2Common.MeetingRangeType
 
 ''' <summary>
 ''' This holds client-side state for remote encoder control: it caches server lists, sends commands,

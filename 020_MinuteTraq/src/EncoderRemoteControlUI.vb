@@ -10,6 +10,8 @@ Imports ElteVia.PresentationModels.MediaEventModels
 Imports M2Common
 Imports M2Common.CommonUtil
 Imports Infragistics.Win.Misc
+Imports M2Table = M2Common.M2Table
+Imports MediaStatus = M2Common.MediaStatus
 
 
 Friend Class EncoderRemoteControlUI

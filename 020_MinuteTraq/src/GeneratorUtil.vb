@@ -4,6 +4,7 @@ Imports MinuteTraq.PDFPrinting
 Imports MinuteTraqMisc
 Imports MinuteTraqMisc.Enums
 Imports System.Text
+Imports DataFileType = M2Common.DataFileType
 
 ''' <summary>
 ''' Builds PDF conversion tasks and merges agenda items and their attachments into one bookmarked

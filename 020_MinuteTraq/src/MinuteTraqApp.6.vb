@@ -30,6 +30,9 @@ Imports Infragistics.Win.UltraWinGrid
 Imports M2Common.MTWSClient.Enums
 Imports System.Management
 Imports Microsoft.VisualBasic.Logging
+Imports DataFileType = M2Common.DataFileType
+Imports MinutesItemType = M2Common.MinutesItemType
+Imports TemplateType = M2Common.TemplateType
 Partial Public Class MinuteTraqApp
     Implements IDisposable
 

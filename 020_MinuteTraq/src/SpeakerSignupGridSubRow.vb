@@ -12,6 +12,7 @@ Imports MinuteTraqMisc.LookupModels.LookupExtensions
 Imports ElteVia
 Imports ElteVia.PresentationModels
 Imports ElteVia.PresentationModels.SpeakerSignupModels
+Imports M2Table = M2Common.M2Table
 ''' <summary>
 ''' Grid wrapper over one SpeakerSignupItemOutlineView. Whether it links to an agenda item or a
 ''' minutes item follows the form's TableType, fixed at construction.

@@ -11,6 +11,7 @@ Imports M2Common
 Imports MinuteTraqMisc
 Imports MinuteTraqMisc.Enums
 Imports MinuteTraqMisc.LookupModels
+Imports M2Table = M2Common.M2Table
 
 Public Class SpeakerSignupHandler
 

@@ -17,6 +17,7 @@ Imports ceTe.BelleTor
 
 Imports System.Reflection
 Imports System.Runtime.InteropServices.Marshal
+Imports MinutesItemType = M2Common.MinutesItemType
 
 
 Partial Module WordUtil

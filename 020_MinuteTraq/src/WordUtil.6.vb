@@ -7,6 +7,7 @@ Imports M2Common
 Imports M2Common.DB_1_0
 Imports MinuteTraqMisc.Enums
 Imports System.Drawing.Drawing2D
+Imports TaskStatus = M2Common.TaskStatus
 
 Partial Module WordUtil
 

@@ -7,6 +7,7 @@ Imports MinuteTraqMisc
 Imports System.Text.RegularExpressions
 Imports M2Common.Extensions
 Imports Word = Microsoft.Office.Interop.Word
+Imports VoterRole = M2Common.VoterRole
 
 Partial Friend Module WordUtil
 

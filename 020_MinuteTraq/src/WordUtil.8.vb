@@ -11,6 +11,7 @@ Imports MinuteTraqMisc
 Imports MinuteTraqMisc.Util
 Imports System.Drawing
 Imports System.Collections.Generic
+Imports VoterRole = M2Common.VoterRole
 
 Partial Friend Module WordUtil
     Public Sub Word_MergeMeetingGroupInfo(ByVal oDoc As Microsoft.Office.Interop.Word.Document, ByVal MeetingGroupID As Integer)

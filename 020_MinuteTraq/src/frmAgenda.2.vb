@@ -11,6 +11,8 @@ Imports M2Common.DB_1_0.AgendaItemDataTable
 Imports M2Common.DB_1_0.AttachmentRow
 Imports MinuteTraq.MTCUtil
 Imports MinuteTraqMisc
+Imports RecordType = M2Common.RecordType
+Imports TemplateSetDocType = M2Common.TemplateSetDocType
 
 Partial Public Class frmAgenda
     Inherits GarnoDor.Controls.Form

@@ -19,6 +19,8 @@ Imports M2Common.DB_1_0
 Imports Infragistics.Win.UltraWinGrid
 Imports Infragistics.Shared
 Imports System.Collections.Generic
+Imports DataFileType = M2Common.DataFileType
+Imports MinutesItemType = M2Common.MinutesItemType
 
 Partial Public Class frmAgenda
     Inherits MinuteTraq.GarnoDor.Controls.Form

@@ -18,6 +18,9 @@ Imports M2Common.ImportExport
 Imports MinuteTraqMisc
 Imports MinuteTraqMisc.Enums
 Imports MinuteTraqMisc.IOutlineNodeExtensions
+Imports MinutesItemType = M2Common.MinutesItemType
+Imports RecordType = M2Common.RecordType
+Imports TemplateSetDocType = M2Common.TemplateSetDocType
 
 
 Partial Public Class frmAgenda

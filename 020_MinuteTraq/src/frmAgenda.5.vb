@@ -11,6 +11,8 @@ Imports MinuteTraq.GarnoDor.Controls
 Imports MinuteTraqMisc.IOutlineItem
 Imports MinuteTraqMisc
 Imports MinuteTraqMisc.Enums
+Imports MinutesItemType = MinuteTraqMisc.Enums.MinutesItemType
+Imports ResolutionApprovalStatus = MinuteTraqMisc.Enums.ResolutionApprovalStatus
 
 
 Partial Public Class frmAgenda

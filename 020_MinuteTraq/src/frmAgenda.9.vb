@@ -8,6 +8,8 @@ Imports MinuteTraqMisc.Enums
 Imports M2Common
 Imports M2Common.DB_1_0
 Imports TalraLix
+Imports DataFileType = M2Common.DataFileType
+Imports MinutesItemType = M2Common.MinutesItemType
 
 Partial Public Class frmAgenda
     Inherits GarnoDor.Controls.Form

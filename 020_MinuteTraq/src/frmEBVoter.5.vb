@@ -16,6 +16,7 @@ Imports System.Threading
 Imports System.IO.Path
 Imports System.Xml
 Imports LM.Auth.Models
+Imports UserType = M2Common.UserType
 Partial Public Class frmEBVoter
     Inherits Form
     Implements IDiagnosticScriptHandler

@@ -19,6 +19,7 @@ Imports MinuteTraqMisc
 Imports MinuteTraqMisc.Enums
 Imports ElteVia
 Imports ElteVia.Utility
+Imports M2Table = M2Common.M2Table
 
 Partial Public Class frmMain
   Inherits System.Windows.Forms.Form

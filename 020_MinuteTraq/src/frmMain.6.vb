@@ -22,6 +22,7 @@ Imports ElteVia.PresentationModels.MediaEncoderModels
 Imports MinuteTraqMisc.Enums
 Imports Tallerio.MediaManager.SDK
 Imports MinuteTraq.MinuteTraqService
+Imports Form = System.Windows.Forms.Form
 
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form

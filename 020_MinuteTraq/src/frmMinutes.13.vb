@@ -21,6 +21,7 @@ Imports System.Data
 
 
 Imports M2Common.DB_1_0
+Imports TemplateSetDocType = M2Common.TemplateSetDocType
 
 Partial Public Class frmMinutes
     Inherits GarnoDor.Controls.Form

@@ -16,6 +16,9 @@ Imports Infragistics.Win.UltraWinGrid
 Imports Infragistics.Win
 Imports Infragistics.Win.UltraWinTree
 Imports EBoardroom
+Imports AttendanceStatus = M2Common.AttendanceStatus
+Imports MinutesItemType = M2Common.MinutesItemType
+Imports Vote = MinuteTraqMisc.Enums.Vote
 
 Partial Public Class frmMinutes
     Inherits GarnoDor.Controls.Form

@@ -10,6 +10,9 @@ Imports M2Common.ExUtil
 Imports MinuteTraq.MTCUtil
 Imports MinuteTraqMisc
 Imports MinuteTraqMisc.Enums
+Imports AttendanceStatus = M2Common.AttendanceStatus
+Imports DataFileType = M2Common.DataFileType
+Imports MinutesItemType = M2Common.MinutesItemType
 
 #End Region
 

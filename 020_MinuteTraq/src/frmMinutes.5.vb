@@ -21,6 +21,7 @@ Imports Infragistics.Win.UltraWinToolbars
 Imports Infragistics.Win.UltraWinEditors
 Imports Infragistics.Win.Misc
 Imports Infragistics.Shared.TabOrderTools
+Imports MinutesItemType = M2Common.MinutesItemType
 
 
 Partial Public Class frmMinutes

@@ -38,6 +38,10 @@ Imports TallerioPlatformClient.DTO.MeetingServer
 Imports Infragistics.Win.UltraWinToolbars
 Imports Infragistics.Win.UltraWinGrid
 Imports Infragistics.Win
+Imports MeetingStatus = M2Common.MeetingStatus
+Imports TemplateType = M2Common.TemplateType
+Imports Vote = MinuteTraqMisc.Enums.Vote
+Imports VoterRole = M2Common.VoterRole
 
 
 #End Region

@@ -234,7 +234,7 @@ Partial Public Class frmResolution
          ' An ID of 0 is stored as DBNull, not as a zero DocID.
          e.Row.Cells("DocID").Value = IIf(ResolutionID = 0, DBNull.Value, ResolutionID)
          e.Row.Cells(AttachmentGridColumns.Title.ToString).Value = Data.Cache.Util.GetResolutionNumShortTitle(ResolutionID, False)
-         If Empty(e.Row.Cells(AttachmentGridColumns.Title.ToString).Text) Then
+         If Util.Empty(e.Row.Cells(AttachmentGridColumns.Title.ToString).Text) Then
             ' The title is looked up from the cache first, then the column's value list, then a
             ' synchronous lookup. A failing value-list lookup leaves the title empty for the next
             ' fallback.
@@ -247,7 +247,7 @@ Partial Public Class frmResolution
 
          ' The synchronous lookup is only tried for a real ID.
          If ResolutionID > 0 Then
-            If Empty(e.Row.Cells(AttachmentGridColumns.Title.ToString).Text) Then
+            If Util.Empty(e.Row.Cells(AttachmentGridColumns.Title.ToString).Text) Then
                e.Row.Cells(AttachmentGridColumns.Title.ToString).Value = ctlResolutionLinkAutocomplete.LookupTitleSync(ResolutionID)
             End If
          End If

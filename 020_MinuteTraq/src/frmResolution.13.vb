@@ -14,6 +14,8 @@ Imports MinuteTraq.Main.Data.Cache
 Imports ElteVia.Models.PresentationModels.ESignatureModels
 Imports ElteVia.Models.PresentationModels.AttachmentModels
 Imports M2Common
+Imports ResolutionApprovalStatus = M2Common.ResolutionApprovalStatus
+Imports WorkItemType = M2Common.WorkItemType
 Partial Public Class frmResolution
     Inherits MinuteTraq.GarnoDor.Controls.Form
 

@@ -10,6 +10,8 @@ Imports MinuteTraq.MTCUtil.StandardUtil
 Imports M2Common.DB_1_0
 Imports M2Common
 Imports MinuteTraq.Main.App
+Imports ResolutionApprovalStatus = M2Common.ResolutionApprovalStatus
+Imports WorkItemType = M2Common.WorkItemType
 
 Partial Public Class frmResolution
     Inherits MinuteTraq.GarnoDor.Controls.Form

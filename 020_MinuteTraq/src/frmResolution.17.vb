@@ -27,6 +27,7 @@ Imports Accela.Web.SDK.Api.Accela.Records
 Imports System.Runtime.CompilerServices
 Imports MinuteTraq.Win.GenericControls
 Imports LM.Auth.Models
+Imports M2Table = M2Common.M2Table
 
 Partial Public Class frmResolution
 	Inherits MinuteTraq.GarnoDor.Controls.Form

@@ -8,6 +8,8 @@ Imports MinuteTraq.MTCUtil.InfragisticsUtil
 Imports Infragistics.Win.UltraWinGrid
 Imports Infragistics.Win
 Imports Infragistics.Win.UltraWinToolbars
+Imports ResolutionApprovalStatus = M2Common.ResolutionApprovalStatus
+Imports UserType = M2Common.UserType
 
 Partial Public Class frmResolution
     Inherits MinuteTraq.GarnoDor.Controls.Form

@@ -15,6 +15,7 @@ Imports M2Common.Main
 Imports MinuteTraq.MTCUtil
 
 Imports MinutetraqData
+Imports UserType = M2Common.UserType
 
 Partial Public Class frmUserAccount
     Inherits MinuteTraq.GarnoDor.Controls.Form

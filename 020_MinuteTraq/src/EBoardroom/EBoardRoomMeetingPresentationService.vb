@@ -13,6 +13,7 @@ Imports ElteVia.PresentationModels.OutlineModels
 Imports ElteVia.PresentationModels.SpeakerSignupModels
 Imports ElteVia.Services.Interfaces.PresentationServiceInterfaces
 Imports System.IO
+Imports AgendaOrMinutesItem = ElteVia.PresentationModels.OutlineModels.AgendaOrMinutesItem
 
 Namespace EBoardroom
 Public Class EBoardRoomMeetingPresentationServiceCollection
