@@ -6,4 +6,12 @@ Public Enum AttachmentReviewStatus As Byte
   Final = 100
   Rejected = 110
   Completed = 120
+    Approved = 1
+    Complete = 2
+    None = 3
+    Reject = 4
+    Reset = 5
+    Returned = 6
+    Skipped = 7
+    Stopped = 8
 End Enum

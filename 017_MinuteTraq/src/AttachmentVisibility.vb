@@ -7,4 +7,6 @@ Public Enum AttachmentVisibility As Byte
   Confidential = 50
   Internal = 60
   [Public] = 80
+    DepartmentOnly = 1
+    InternalOnly = 2
 End Enum

@@ -4,4 +4,6 @@
 Public Enum BigFileTransferDirection
   Upload
   Download
+    DownloadFromServer = 2
+    UploadToServer = 3
 End Enum

@@ -5,4 +5,7 @@ Public Enum BigFileTransferProgressStyle
   Simple
   Detail
   Automatic
+    Concurrent = 3
+    Dialog = 4
+    ProgressBar = 5
 End Enum

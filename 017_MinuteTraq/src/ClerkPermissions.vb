@@ -10,4 +10,12 @@ Public Enum ClerkPermissions
   BoardTraq = 8
 
   Full = 255
+    CanCreateDepartmental = 256
+    CanTakeAgenda = 512
+    ClerkAgenda = 1
+    ClerkBoardsAndCommissions = 8
+    ClerkLetterFactory = 4
+    ClerkMinutes = 2
+    EditMinutes = 1024
+    Media_CreateViewer = 2048
 End Enum

@@ -8,4 +8,10 @@ Public Enum FlagStatus As Byte
   White = 40
   Yellow = 50
   Complete = 100
+    Caution = 1
+    Failure = 2
+    Info = 3
+    None = 4
+    Success = 5
+    Warning = 6
 End Enum

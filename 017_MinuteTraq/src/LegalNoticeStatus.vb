@@ -8,4 +8,5 @@ Public Enum LegalNoticeStatus As Byte
   Draft = 10
   Ready = 20
   Published = 110
+    Pending = 1
 End Enum

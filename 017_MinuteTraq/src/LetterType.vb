@@ -13,4 +13,5 @@ Public Enum LetterType
   ''' the small pool of legal notice recipients.
   ''' </summary>
   LegalNoticeLetter = 20
+    Official = 1
 End Enum

@@ -270,6 +270,13 @@ Public Enum MTDataAction
   ''' QuickFind is last; a member appended after it leaves every existing value unchanged.
   ''' </summary>
   QuickFind
+    DataModified = 189
+    Delete = 190
+    DeleteAttachment = 191
+    Edited = 192
+    GetByPage = 193
+    None = 194
+    Save = 195
 End Enum
 
 ''' <summary>

@@ -4,6 +4,20 @@ Public Enum AttachmentType As Byte
 	Note = 30
 	WebLink = 40
 
+    Agenda = 1
+    Document = 2
+    Editor = 3
+    ExternalFile = 4
+    FileBased = 5
+    FileCopy = 6
+    FileLinkSafeReadOnly = 7
+    Link = 8
+    Main = 9
+    PDF = 11
+    Photo = 12
+    Transcript = 13
+    Unknown = 14
+    UplinkFile = 15
 End Enum
 
 ''' <summary>
@@ -30,6 +44,10 @@ Public Enum AttachmentNumberingFormat As Byte
 	''' a
 	''' </summary>
 	SequentialLetters = 12
+    Letter = 1
+    Number = 2
+    NumberSeq = 3
+    Number_Full = 5
 End Enum
 
 ''' <summary>
@@ -53,6 +71,16 @@ Public Enum AttachmentIncludeOption As Byte
 	''' then combine the pages with a PDF editor, possibly even using command-line tools to 
 	''' perform the task</remarks>
 	Include = 30
+    Always = 1
+    AsAppended = 2
+    CheckAllDocument = 3
+    DeadLink = 4
+    IncludeInAgenda = 5
+    IncludeLink = 6
+    LargeFile = 7
+    Never = 8
+    [Private] = 9
+    Unmapped = 11
 End Enum
 
 Public Enum AttachmentIncludeOptionX As Byte
@@ -86,4 +114,12 @@ Public Enum AttachmentReviewStatus As Byte
 	''' </summary>
 	Completed = 120
 
+    Approved = 1
+    Complete = 2
+    None = 3
+    Reject = 4
+    Reset = 5
+    Returned = 6
+    Skipped = 7
+    Stopped = 8
 End Enum

@@ -7,4 +7,6 @@ Public Enum AttendanceStatus As Byte
   Absent = 30
   Excused = 40
   Remote = 50
+    IneligibleToVote = 1
+    PresentNotVoting = 2
 End Enum

@@ -3,4 +3,7 @@ Public Enum DefaultTemplateSets
   ''' Default is bracketed because it is a Visual Basic keyword.
   ''' </summary>
   [Default] = 100
+    Minutes = 1
+    PublicAgenda = 2
+    tsCommitteeResLetter = 3
 End Enum

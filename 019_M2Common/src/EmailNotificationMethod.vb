@@ -7,4 +7,8 @@ Public Enum EmailNotificationMethod As Byte
   ExternalClient = 10
 
   AutoSend = 50
+    Automatic = 1
+    MTC = 2
+    Manual = 3
+    NoEmail = 4
 End Enum

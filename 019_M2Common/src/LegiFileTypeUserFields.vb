@@ -21,4 +21,16 @@ Public Enum LegiFileTypeUserFields
 
   Dept1
   Dept2
+    UserDate1 = 16
+    UserDate2 = 32
+    UserDept1 = 64
+    UserDept2 = 128
+    UserLookup1 = 256
+    UserLookup2 = 512
+    UserLookup3 = 1024
+    UserLookup4 = 2048
+    UserText1 = 4096
+    UserText2 = 8192
+    UserUser1 = 16384
+    UserUser2 = 32768
 End Enum

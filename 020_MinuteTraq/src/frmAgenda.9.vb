@@ -6,6 +6,8 @@ Imports Infragistics.Win.UltraWinGrid
 Imports Infragistics.Win.UltraWinTabControl
 Imports MinuteTraqMisc.Enums
 Imports M2Common
+Imports M2Table = M2Common.M2Table
+Imports TemplateSetDocType = M2Common.TemplateSetDocType
 Imports M2Common.DB_1_0
 Imports TalraLix
 Imports DataFileType = M2Common.DataFileType

@@ -121,6 +121,59 @@ Public Enum DataFileType As Byte
 
     Unknown = 255
     Undefined = 255
+    AgendaAppendix = 33
+    AgendaContent = 34
+    AgendaCover = 35
+    AgendaFull = 36
+    AgendaHdr = 37
+    AgendaHdrBoard = 38
+    AgendaHdrPublic = 39
+    AgendaHdrStaff = 48
+    AgendaHeaderFooter = 49
+    AgendaItemClerkCommentsFile = 58
+    AgendaPrint = 59
+    AgendaPrintBoard = 63
+    AgendaPrintPublic = 64
+    AgendaPrintStaff = 65
+    AgendaSummary = 66
+    AgendaTOC = 67
+    AgendaTableFinancial = 68
+    AttachmentData = 69
+    BoardAgendaHeaderFooter = 72
+    BoardMinutesHeaderFooter = 73
+    CommunicationContent = 74
+    DotNetRTF = 75
+    Encoder = 76
+    FullMinutes = 77
+    FullMinutesHeader = 78
+    ItemLegiFile = 79
+    LegislativeFilePrintout = 81
+    MiniPacket = 82
+    MinutesAppendix = 83
+    MinutesContent = 84
+    MinutesCover = 85
+    MinutesFull = 86
+    MinutesHeaderFooter = 87
+    MinutesItemClerkApproval = 88
+    MinutesItemClerkCommentsFile = 89
+    MinutesPrint = 90
+    MinutesPrintPublic = 91
+    MinutesProposedRevision = 92
+    MinutesSessionContent = 93
+    MinutesSummary = 94
+    MinutesSupporting = 95
+    MinutesTOC = 96
+    None = 97
+    PublicAgendaHeaderFooter = 98
+    PublicMinutesHeader = 99
+    PublicMinutesHeaderFooter = 100
+    ResolutionDoc = 101
+    ResolutionPrint = 102
+    SessionContent = 103
+    SnapshotPrint = 104
+    SpeakerSignupPacket = 105
+    StaffAgendaHeaderFooter = 106
+    StaffMinutesHeaderFooter = 107
 End Enum
 
 ''' <summary>
@@ -146,6 +199,56 @@ Public Enum MinutesItemType
     SpeakerSignupItem = 120
     Monthly = 130
     OtherReports = 140
+    AdHoc = 1
+    AdjournMeeting = 2
+    Administrative = 3
+    Agenda = 4
+    Agenda_Legacy = 5
+    AllPresent = 6
+    Approval = 7
+    Attendance = 8
+    BlankMotion = 9
+    BlankStatement = 11
+    Business = 12
+    Calendar = 13
+    Convene = 14
+    CustomSection = 15
+    Departmental_Report = 16
+    Discussion = 17
+    Heading = 18
+    Item = 19
+    LegiFileType = 21
+    LegislativeFile = 22
+    MajorSection = 23
+    Meeting = 24
+    Minutes = 25
+    MinutesTitlePage = 26
+    NewBusiness = 27
+    NoActionNeeded = 28
+    NoItemsReported = 29
+    OldBusiness = 31
+    Ordinance = 32
+    Ordinance_Draft = 33
+    Other = 34
+    PlaceHolder = 35
+    Procedure = 36
+    PublicComment = 37
+    PublicSpeaker = 38
+    Public_Hearing_ = 39
+    ResolutionAdoption = 41
+    ResolutionMotion = 42
+    Resolution_ = 43
+    Speaker = 44
+    SpeakerAddendumRequest = 45
+    SpeakerRequest = 46
+    SpeakerSignupItemResponse = 47
+    Speaker_Committee = 48
+    Special_Order = 49
+    SubSection = 51
+    Topic = 52
+    mi_Header = 53
+    mi_Section = 54
+    mi_SpkSgnItem = 55
 End Enum
 
 ''' <summary>
@@ -215,6 +318,27 @@ Public Enum M2Table As Integer
     CategoryWorkItem = 49
     AgendaCheckoutOptions = 50
     MinutesCheckoutOptions = 51
+    AcceptMinutes = 52
+    AgendaHeader = 53
+    AgendaMinutes = 54
+    AgendaOutline = 55
+    Agendas = 56
+    App_Attachment = 57
+    App_Resolution = 58
+    GPSpeakerDetails = 59
+    GPSpeakerItemDetails = 60
+    ITEM_SPEAKER = 61
+    LookupCustomField = 62
+    M2_Contact = 63
+    MinutesHeader = 64
+    MinutesItems = 65
+    MinutesOutline = 66
+    OutlineRoot = 67
+    SECTION_SPEAKER = 68
+    SpeakerSignupItemHeader = 69
+    User = 70
+    tblAgendaFormatI = 71
+    tblAgendaItems = 72
 End Enum
 
 ''' <summary>
@@ -251,6 +375,13 @@ Public Enum ResolutionStatus As Byte
     Amended = 200
     Replaced = 210
     Rescinded = 220
+    Committee = 1
+    Hold = 2
+    InformationOnly = 3
+    MeetingTargeted = 4
+    PreApproved = 5
+    QC = 6
+    Routing = 7
 End Enum
 
 ''' <summary>
@@ -266,6 +397,16 @@ Public Enum ResolutionApprovalStatus
     Skipped = 130
     Signed = 140
     SignatureSkipped = 150
+    AddedByReceiptOrMeeting = 1
+    Approved = 2
+    None = 3
+    NotStarted = 4
+    Passed = 5
+    Removed = 6
+    ResponseNeeded = 7
+    Underway = 8
+    Waiting = 9
+    WaitingForApproval = 11
 End Enum
 
 ''' <summary>
@@ -281,6 +422,10 @@ Public Enum UserType As Byte
     <Description("System")> SystemUser = 30
     <Description("Administrator")> Admin = 30
     <Description("Encoder")> ServiceUser = 40
+    Normal = 1
+    Sponsor = 2
+    User = 3
+    Viewer = 4
 End Enum
 
 ''' <summary>
@@ -300,6 +445,12 @@ Public Enum WorkItemType As Byte
     CalculateTime = 100
     Other = 200
     OutboundMail = 100
+    Attachment = 1
+    MeetingApproval = 2
+    OrdinanceApproval = 3
+    ReferralToCommittee = 4
+    ReviewComment = 5
+    ReviewDocument = 6
 End Enum
 
 ''' <summary>
@@ -326,6 +477,10 @@ Public Enum ClerkPermissions As Byte
     <Description("BoardTraq")> BoardTraq = 8
     All = 255
     <Description("Full")> Full = 255
+    ClerkAgenda = 1
+    ClerkBoardsAndCommissions = 8
+    ClerkLetterFactory = 4
+    ClerkMinutes = 2
 End Enum
 
 ''' <summary>
@@ -343,6 +498,9 @@ Public Enum ClerkInRoutingEditPermissions
     CanNotEdit = 10
     CanAlwaysEdit = 20
     CanEditIfNotLockedByOther = 30
+    Always = 1
+    IfNotLockedByOther = 2
+    Never = 3
 End Enum
 
 Public Enum OutlineFormat
@@ -353,6 +511,8 @@ Public Enum OutlineFormat
     LetterUpper = 40
     LetterLower = 45
     Number = 60
+    [Default] = 1
+    NotSpecified = 2
 End Enum
 
 ''' <summary>
@@ -375,6 +535,13 @@ Public Enum MediaStatus As Byte
     Complete = 100
     Archived = 200
     [Stopped] = 220
+    Archiving = 1
+    InstantVideo = 2
+    LiveStrmOK = 3
+    NoMedia = 4
+    PublishMsg = 5
+    Ready = 6
+    Recorded = 7
 End Enum
 
 ''' <summary>
@@ -391,6 +558,7 @@ Public Enum MeetingRangeType
     HistoryDefault = 5
     Scheduled = 6
     CurrentMonth = 7
+    None = 8
 End Enum
 
 Public Enum TranscriptLineType As Byte
@@ -399,12 +567,17 @@ Public Enum TranscriptLineType As Byte
     Time = 30
     Pause = 40
     Unrecognized = 100
+    PausedForAccommodation = 1
 End Enum
 
 Public Enum VoterRole
     Mover = 10
     Seconder = 20
     Voter = 30
+    Clerk = 1
+    Maker = 2
+    President = 3
+    Secretary = 4
 End Enum
 
 Public Enum MeetingStatus
@@ -412,6 +585,10 @@ Public Enum MeetingStatus
     NeedsResolution = 20
     Cancelled = 110
     Closed = 120
+    Active = 1
+    Complete = 2
+    Minutes = 3
+    RecapMinutes = 4
 End Enum
 
 Public Enum RecordType As Byte
@@ -443,6 +620,10 @@ Public Enum RecordType As Byte
     MediaEvent = 220
     GPEvent = 230
     GPClip = 231
+    AgendaGen = 1
+    AgendaRecord = 2
+    CDROM = 3
+    MinutesGen = 4
 End Enum
 
 Public Enum ClientType
@@ -471,6 +652,7 @@ Public Enum LegalNoticeStatus As Byte
     Draft = 10
     Ready = 20
     Published = 110
+    Pending = 1
 End Enum
 
 ''' <summary>

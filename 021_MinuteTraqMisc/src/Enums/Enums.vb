@@ -31,6 +31,10 @@ Namespace Enums
         Day = 30
         OperatingYear = 40
         Never = 50
+        Annually = 1
+        Daily = 2
+        Monthly = 3
+        Operational = 4
     End Enum
 
     ''' <summary>
@@ -101,6 +105,9 @@ Namespace Enums
         CanNotEdit = 10
         CanAlwaysEdit = 20
         CanEditIfNotLockedByOther = 30
+        Always = 1
+        IfNotLockedByOther = 2
+        Never = 3
     End Enum
 
     ''' <summary>
@@ -122,6 +129,10 @@ Namespace Enums
         ''' bits that have no name yet.
         ''' </summary>
         <Description("Full")> Full = 255
+        ClerkAgenda = 1
+        ClerkBoardsAndCommissions = 8
+        ClerkLetterFactory = 4
+        ClerkMinutes = 2
     End Enum
 
 
@@ -135,6 +146,7 @@ Namespace Enums
         Upcoming = 2
         [Past] = 3
         Specific = 4
+        None = 8
     End Enum
 
     Public Enum EditorTypes As Byte
@@ -265,12 +277,36 @@ Namespace Enums
         FileLink = 20
         Note = 30
         WebLink = 40
+        Agenda = 1
+        Document = 2
+        Editor = 3
+        ExternalFile = 4
+        FileBased = 5
+        FileCopy = 6
+        FileLinkSafeReadOnly = 7
+        Link = 8
+        Main = 9
+        PDF = 11
+        Photo = 12
+        Transcript = 13
+        Unknown = 14
+        UplinkFile = 15
     End Enum
 
     Public Enum AttachmentIncludeOption As Byte
         None = 10
         ReferenceOnly = 20
         Include = 30
+        Always = 1
+        AsAppended = 2
+        CheckAllDocument = 3
+        DeadLink = 4
+        IncludeInAgenda = 5
+        IncludeLink = 6
+        LargeFile = 7
+        Never = 8
+        [Private] = 9
+        Unmapped = 11
     End Enum
 
     Public Enum AttachmentVisibility As Byte
@@ -279,6 +315,8 @@ Namespace Enums
         Confidential = 50
         Internal = 60
         [Public] = 80
+        DepartmentOnly = 1
+        InternalOnly = 2
     End Enum
 
     Public Enum DepartmentManagementActionType As Byte
@@ -324,6 +362,13 @@ Namespace Enums
         Live = 35
         LiveChannel = 46
         OnDemandProcessingComplete = 90
+        Archiving = 1
+        InstantVideo = 2
+        LiveStrmOK = 3
+        NoMedia = 4
+        PublishMsg = 5
+        Ready = 6
+        Recorded = 7
     End Enum
 
     Public Enum MediaVaultStatus As Byte
@@ -338,6 +383,8 @@ Namespace Enums
         HTTPDownload = 30
         SmoothStreaming = 60
         MpegRsplus = 70
+        BroadcastPC = 1
+        M2 = 2
     End Enum
 
 #End Region
@@ -430,6 +477,59 @@ Namespace Enums
         ''' </summary>
         Undefined = 255
         OtherDocument = 62
+        AgendaAppendix = 33
+        AgendaContent = 34
+        AgendaCover = 35
+        AgendaFull = 36
+        AgendaHdr = 37
+        AgendaHdrBoard = 38
+        AgendaHdrPublic = 39
+        AgendaHdrStaff = 48
+        AgendaHeaderFooter = 49
+        AgendaItemClerkCommentsFile = 58
+        AgendaPrint = 59
+        AgendaPrintBoard = 63
+        AgendaPrintPublic = 64
+        AgendaPrintStaff = 65
+        AgendaSummary = 66
+        AgendaTOC = 67
+        AgendaTableFinancial = 68
+        AttachmentData = 69
+        BoardAgendaHeaderFooter = 72
+        BoardMinutesHeaderFooter = 73
+        CommunicationContent = 74
+        DotNetRTF = 75
+        Encoder = 76
+        FullMinutes = 77
+        FullMinutesHeader = 78
+        ItemLegiFile = 79
+        LegislativeFilePrintout = 81
+        MiniPacket = 82
+        MinutesAppendix = 83
+        MinutesContent = 84
+        MinutesCover = 85
+        MinutesFull = 86
+        MinutesHeaderFooter = 87
+        MinutesItemClerkApproval = 88
+        MinutesItemClerkCommentsFile = 89
+        MinutesPrint = 90
+        MinutesPrintPublic = 91
+        MinutesProposedRevision = 92
+        MinutesSessionContent = 93
+        MinutesSummary = 94
+        MinutesSupporting = 95
+        MinutesTOC = 96
+        None = 97
+        PublicAgendaHeaderFooter = 98
+        PublicMinutesHeader = 99
+        PublicMinutesHeaderFooter = 100
+        ResolutionDoc = 101
+        ResolutionPrint = 102
+        SessionContent = 103
+        SnapshotPrint = 104
+        SpeakerSignupPacket = 105
+        StaffAgendaHeaderFooter = 106
+        StaffMinutesHeaderFooter = 107
     End Enum
 #End Region
 
@@ -490,6 +590,27 @@ Namespace Enums
         MinutesItem = 47
         SpeakerSignupItem = 48
         CategoryWorkItem = 49
+        AcceptMinutes = 52
+        AgendaHeader = 53
+        AgendaMinutes = 54
+        AgendaOutline = 55
+        Agendas = 56
+        App_Attachment = 57
+        App_Resolution = 58
+        GPSpeakerDetails = 59
+        GPSpeakerItemDetails = 60
+        ITEM_SPEAKER = 61
+        LookupCustomField = 62
+        M2_Contact = 63
+        MinutesHeader = 64
+        MinutesItems = 65
+        MinutesOutline = 66
+        OutlineRoot = 67
+        SECTION_SPEAKER = 68
+        SpeakerSignupItemHeader = 69
+        User = 70
+        tblAgendaFormatI = 71
+        tblAgendaItems = 72
     End Enum
 #End Region
 
@@ -537,6 +658,9 @@ Namespace Enums
         AudioOnly = 30
         <Description("RTMP Live Stream")>
         RTMP = 40
+        Compact = 1
+        Description = 2
+        High = 3
     End Enum
 
 #End Region
@@ -556,6 +680,21 @@ Namespace Enums
         [Live24x7] = 90
         StartingFinal = 25
         Live = 45
+        Active24x7 = 1
+        AutoPaused = 2
+        ClientDisconnected = 3
+        ConnectedInactive = 4
+        ConnectedRecording = 5
+        ConnectingToInternet = 6
+        ContinuingLive = 7
+        Disconnected_MustWaitForEncoderToRestart = 8
+        ErrorWarning = 9
+        LiveStarting = 11
+        NotConnected = 12
+        Offline = 13
+        PauseIntent = 14
+        Ready = 15
+        Transitioning = 16
     End Enum
 #End Region
 
@@ -566,6 +705,8 @@ Namespace Enums
     Public Enum GPSettingName
         WebPortalHomePageViewID
         WebPortalMeetingListViewID
+        HomePageView = 2
+        MeetingListView = 3
     End Enum
 
     Public Enum MediaURLType
@@ -585,6 +726,7 @@ Namespace Enums
         Draft = 10
         Ready = 20
         Published = 110
+        Pending = 1
     End Enum
 
     ''' <summary>
@@ -594,6 +736,10 @@ Namespace Enums
         Scheduled = 10
         Cancelled = 110
         Closed = 120
+        Active = 1
+        Complete = 2
+        Minutes = 3
+        RecapMinutes = 4
     End Enum
 
 #Region "Document"
@@ -610,6 +756,8 @@ Namespace Enums
         ''' starts with.
         ''' </summary>
         Empty = 100
+        File = 1
+        LastBigFileUpload = 2
     End Enum
 
 #End Region
@@ -636,6 +784,12 @@ Namespace Enums
         Signed = 2
         Void = 3
         Purged = 4
+        Complete = 5
+        Completed = 6
+        Declined = 7
+        Expired = 8
+        InProgress = 9
+        Sent = 10
     End Enum
 
     ''' <summary>

@@ -10,5 +10,7 @@ Namespace Enums
         LetterUpper = 40
         LetterLower = 45
         Number = 60
+        [Default] = 1
+        NotSpecified = 2
     End Enum
 End Namespace

@@ -7,5 +7,9 @@ Namespace Enums
         Normal = 10
         Start = 20
         ExecutiveSession = 30
+        Pause = 1
+        Paused = 2
+        Standard = 3
+        Unknown = 4
     End Enum
 End Namespace

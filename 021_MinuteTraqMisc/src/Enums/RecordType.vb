@@ -33,5 +33,9 @@ Namespace Enums
         MediaEvent = 220
         GPEvent = 230
         GPClip = 231
+        AgendaGen = 1
+        AgendaRecord = 2
+        CDROM = 3
+        MinutesGen = 4
     End Enum
 End Namespace

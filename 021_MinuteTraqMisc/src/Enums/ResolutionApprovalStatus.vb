@@ -7,5 +7,15 @@ Namespace Enums
         Rejected = 110
         Completed = 120
         Skipped = 130
+        AddedByReceiptOrMeeting = 1
+        Approved = 2
+        None = 3
+        NotStarted = 4
+        Passed = 5
+        Removed = 6
+        ResponseNeeded = 7
+        Underway = 8
+        Waiting = 9
+        WaitingForApproval = 11
     End Enum
 End Namespace

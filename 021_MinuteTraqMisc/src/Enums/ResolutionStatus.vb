@@ -20,5 +20,12 @@ Namespace Enums
         Amended = 200
         Replaced = 210
         Rescinded = 220
+        Committee = 1
+        Hold = 2
+        InformationOnly = 3
+        MeetingTargeted = 4
+        PreApproved = 5
+        QC = 6
+        Routing = 7
     End Enum
 End Namespace

@@ -6,5 +6,10 @@ Namespace Enums
         DisallowSignup = 0
         AllowSignupOnSectionOnly = 10
         AllowSignupOnItemsInSection = 20
+        AllowBySection = 1
+        AllowSpeaker = 2
+        [Default] = 3
+        DenyAll = 4
+        SingleWordMotionControlsAutoPopulation = 5
     End Enum
 End Namespace

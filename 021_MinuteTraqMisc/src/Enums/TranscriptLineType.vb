@@ -8,5 +8,6 @@ Namespace Enums
         Time = 30
         Pause = 40
         Unrecognized = 100
+        PausedForAccommodation = 1
     End Enum
 End Namespace

@@ -11,5 +11,6 @@ Namespace Enums
         Signed = 5
         Declined = 6
         Faxpending = 7
+        ESigned = 8
     End Enum
 End Namespace

@@ -9,5 +9,9 @@ Namespace Enums
         <ComponentModel.Description("eCitizen")> WebUser = 20
         <ComponentModel.Description("System")> SystemUser = 30
         <ComponentModel.Description("Encoder")> ServiceUser = 40
+        Normal = 1
+        Sponsor = 2
+        User = 3
+        Viewer = 4
     End Enum
 End Namespace

@@ -10,5 +10,8 @@ Namespace Enums
         Away = 50
         Excused = 60
         Recused = 70
+        Aye = 1
+        Blank = 2
+        Required = 3
     End Enum
 End Namespace

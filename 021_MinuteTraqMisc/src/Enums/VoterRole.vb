@@ -6,5 +6,9 @@ Namespace Enums
         Mover = 10
         Seconder = 20
         Voter = 30
+        Clerk = 1
+        Maker = 2
+        President = 3
+        Secretary = 4
     End Enum
 End Namespace

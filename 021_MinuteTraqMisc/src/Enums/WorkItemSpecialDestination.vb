@@ -13,5 +13,13 @@ Namespace Enums
         Dept2 = 7
         OriginatingDepartment = 8
         NextPendingItemWithSameIntendedApprover = 9
+        ActionInitiator = 10
+        CustomFieldCommittee = 11
+        CustomFieldLookup1 = 12
+        CustomFieldLookup2 = 13
+        CustomFieldLookup3 = 14
+        CustomFieldLookup4 = 15
+        CustomFieldMultiselect1 = 16
+        CustomFieldMultiselect2 = 17
     End Enum
 End Namespace

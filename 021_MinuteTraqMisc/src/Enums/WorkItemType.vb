@@ -10,5 +10,11 @@ Namespace Enums
         AttachSign = 50
         eSignature = 60
         Other = 200
+        Attachment = 1
+        MeetingApproval = 2
+        OrdinanceApproval = 3
+        ReferralToCommittee = 4
+        ReviewComment = 5
+        ReviewDocument = 6
     End Enum
 End Namespace

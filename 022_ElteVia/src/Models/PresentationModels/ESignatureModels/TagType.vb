@@ -8,5 +8,6 @@ Public Enum TagType As Integer
     Title = 3
     Initials = 4
     DateSigned = 6
+    Initial = 5
 End Enum
 End Namespace
