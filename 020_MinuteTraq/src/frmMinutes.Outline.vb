@@ -1,0 +1,99 @@
+Imports Infragistics.Win.UltraWinTree
+Imports M2Common.DB_1_0
+Imports MinuteTraqMisc
+
+' The outline tree's lookups, which the other pieces of frmMinutes call and none declares: nodes
+' are keyed by the MinutesItemID as text (UpdateTreeItemEx), so an item is found from its node by
+' that key and a node from its item by the same key.
+Partial Class frmMinutes
+
+    ' Indexes into imlTree for the images the tree code adds; they follow the speaker images.
+    Private Const TreeIconAttachment As Integer = 9
+    Private Const TreeIconAttachmentExclude As Integer = 10
+    Private Const TreeIconAttachmentToBig As Integer = 11
+    Private Const TreeIconSpeaker As Integer = 8
+
+    ''' <summary>Set from the AgendaViewWrapTitle and AgendaViewFullTitle tools.</summary>
+    Friend ViewWrapTitle As Boolean
+    Friend ViewFullTitle As Boolean
+
+    Private Function GetMinutesItem(ByVal node As UltraTreeNode) As IOutlineItem
+        If node Is Nothing OrElse dsMain Is Nothing Then Return Nothing
+        Dim id As Long
+        If Not Long.TryParse(node.Key, id) Then Return Nothing
+        Dim row As MinutesItemRow = dsMain.MinutesItem.FindByMinutesItemID(id)
+        If row Is Nothing OrElse row.RowState = DataRowState.Deleted Then Return Nothing
+        Return AgendaItemWrapperUtil.Wrap(row)
+    End Function
+
+    ''' <summary>The first selected node's item, or the active node's when none is selected.</summary>
+    Private Function GetSelectedItem() As IOutlineItem
+        If treeMain.SelectedNodes.Count > 0 Then Return GetMinutesItem(treeMain.SelectedNodes(0))
+        Return GetMinutesItem(treeMain.ActiveNode)
+    End Function
+
+    ''' <summary>The selected items' rows in tree order; with IncludeChildren, each one's descendants follow it.</summary>
+    Private Function GetSelectedItems(ByVal IncludeChildren As Boolean) As MinutesItemRow()
+        Dim result As New List(Of MinutesItemRow)
+        Dim add As Action(Of UltraTreeNode) = Nothing
+        add = Sub(n As UltraTreeNode)
+                  Dim row As MinutesItemRow = AgendaItemWrapperUtil.AsMinutesItem(GetMinutesItem(n))
+                  If row IsNot Nothing AndAlso Not result.Contains(row) Then result.Add(row)
+                  If IncludeChildren Then
+                      For Each c As UltraTreeNode In n.Nodes
+                          add(c)
+                      Next
+                  End If
+              End Sub
+        For Each n As UltraTreeNode In treeMain.SelectedNodes
+            add(n)
+        Next
+        If result.Count = 0 AndAlso treeMain.ActiveNode IsNot Nothing Then add(treeMain.ActiveNode)
+        Return result.ToArray
+    End Function
+
+    ''' <summary>The node of an item given as a row, an outline item, a grid row with a MinutesItemID cell, or an ID.</summary>
+    Private Function GetNode(ByVal item As Object) As UltraTreeNode
+        Dim key As String = Nothing
+        If item Is Nothing Then
+            Return Nothing
+        ElseIf TypeOf item Is MinutesItemRow Then
+            Dim row = DirectCast(item, MinutesItemRow)
+            If row.RowState = DataRowState.Deleted OrElse row.RowState = DataRowState.Detached Then Return Nothing
+            key = row.MinutesItemID.ToString
+        ElseIf TypeOf item Is IOutlineItem Then
+            key = DirectCast(item, IOutlineItem).ID.ToString
+        ElseIf TypeOf item Is Infragistics.Win.UltraWinGrid.UltraGridRow Then
+            Dim gr = DirectCast(item, Infragistics.Win.UltraWinGrid.UltraGridRow)
+            If gr.Band.Columns.Exists("MinutesItemID") Then key = CStr(gr.Cells("MinutesItemID").Value)
+        ElseIf TypeOf item Is DataRow Then
+            Dim dr = DirectCast(item, DataRow)
+            If dr.Table.Columns.Contains("MinutesItemID") AndAlso dr.RowState <> DataRowState.Deleted Then key = CStr(dr("MinutesItemID"))
+        Else
+            key = CStr(item)
+        End If
+        If String.IsNullOrEmpty(key) Then Return Nothing
+        Return treeMain.GetNodeByKey(key)
+    End Function
+
+    ''' <summary>True while an e-Boardroom vote runs for this meeting.</summary>
+    Private Function IsEVoting() As Boolean
+        Return moEBServer IsNot Nothing AndAlso IsCurrentlyVoting
+    End Function
+
+    Private mIsCurrentlyVoting As Boolean
+
+    Public ReadOnly Property IsCurrentlyVoting As Boolean Implements IEBVoteRefresher.IsCurrentlyVoting
+        Get
+            Return mIsCurrentlyVoting
+        End Get
+    End Property
+
+    ''' <summary>Redraws the vote grid of the current item from the dataset.</summary>
+    Public Sub RefreshVotePage() Implements IEBVoteRefresher.RefreshVotePage
+        MTCUtil.StandardUtil.InvokeIfNeeded(Me, Sub()
+                                            If gridMinutesItemVote IsNot Nothing Then gridMinutesItemVote.Refresh()
+                                        End Sub)
+    End Sub
+
+End Class
