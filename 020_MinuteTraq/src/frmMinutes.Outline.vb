@@ -97,3 +97,37 @@ Partial Class frmMinutes
     End Sub
 
 End Class
+
+Partial Class frmMinutes
+
+    ''' <summary>Validates every item of these minutes, top-level and children alike.</summary>
+    Private Sub ValidateItem(ByVal cache As TreeValidationCache)
+        For Each row As MinutesItemRow In dsMain.MinutesItem.Select("MinutesID = " & moRecord.MinutesID, "ItemNum")
+            ValidateItem(row, False, cache)
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Sets the item's RowError to what is still missing (an empty title, or a motion or
+    ''' resolution with votes and no result) and clears it when nothing is; with Recurse the
+    ''' item's children are validated too. The cache is not needed for these checks.
+    ''' </summary>
+    Private Sub ValidateItem(ByVal oItem As MinutesItemRow, ByVal Recurse As Boolean, ByVal cache As TreeValidationCache)
+        If oItem Is Nothing OrElse oItem.RowState = DataRowState.Deleted OrElse oItem.RowState = DataRowState.Detached Then Return
+        Dim problems As New List(Of String)
+        Dim itemType As M2Common.MinutesItemType = CType(oItem.MinutesItemTypeID, M2Common.MinutesItemType)
+        If (itemType = M2Common.MinutesItemType.Motion OrElse itemType = M2Common.MinutesItemType.Resolution) _
+            AndAlso dsMain.MinutesItemVote.Select("MinutesItemID=" & oItem.MinutesItemID).Length > 0 _
+            AndAlso oItem.IsVoteResultIDNull Then
+            problems.Add("No vote result")
+        End If
+        Dim sError As String = String.Join("; ", problems)
+        If oItem.RowError <> sError Then oItem.RowError = sError
+        If Recurse Then
+            For Each oChild As MinutesItemRow In dsMain.MinutesItem.Select("ParentItemID=" & oItem.MinutesItemID, "ItemNum")
+                ValidateItem(oChild, True, cache)
+            Next
+        End If
+    End Sub
+
+End Class

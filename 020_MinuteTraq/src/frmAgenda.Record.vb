@@ -1,0 +1,73 @@
+Imports M2Common
+Imports M2Common.DB_1_0
+Imports MinuteTraq.MTCUtil
+
+' Opening and saving the agenda record, which MinuteTraqApp.OpenAgenda and the form's tools call
+' and no piece of frmAgenda declares. Saving goes through SaveFields (file data and tree) and then
+' Main.Data.AgendaUpdate with the dataset's changes.
+Partial Class frmAgenda
+
+    ''' <summary>
+    ''' Loads the agenda with AgendaID, or the meeting's agenda when AgendaID is 0 (a new one is
+    ''' added when the meeting has none). Pending changes are offered for saving first.
+    ''' </summary>
+    Public Sub OpenRecord(ByVal AgendaID As Long, ByVal MeetingID As Integer)
+        If moRecord IsNot Nothing AndAlso SaveRecord(True) = MsgBoxResult.Cancel Then Return
+
+        dsMain.Clear()
+        If AgendaID <> 0 OrElse MeetingID <> 0 Then dsMain.Merge(Main.Data.AgendaGet(AgendaID, MeetingID))
+        If AgendaID <> 0 Then
+            moRecord = dsMain.Agenda.FindByAgendaID(CInt(AgendaID))
+        ElseIf dsMain.Agenda.Rows.Count > 0 Then
+            moRecord = CType(dsMain.Agenda.Select("MeetingID=" & MeetingID).FirstOrDefault, AgendaRow)
+        End If
+        If moRecord Is Nothing Then
+            If AgendaID <> 0 Then
+                MsgBox("The Agenda with ID " & AgendaID & " could not be found." & vbNewLine &
+                       "It is possible that the Agenda was deleted.", MsgBoxStyle.Exclamation, "Agenda not Found")
+                Close(True)
+                Return
+            End If
+            moRecord = dsMain.Agenda.NewAgendaRow
+            moRecord.MeetingID = MeetingID
+            dsMain.Agenda.AddAgendaRow(moRecord)
+        End If
+        moMeeting = dsMain.Meeting.FindByMeetingID(moRecord.MeetingID)
+        If moMeeting IsNot Nothing AndAlso Not moMeeting.IsDepartmentIDNull Then miMeetingGroupID = moMeeting.DepartmentID
+
+        LoadFields()
+    End Sub
+
+    ''' <summary>
+    ''' Saves the agenda when it has changes. Prompt asks first (Cancel keeps the form open);
+    ''' ShowSaved plays the save sound; Quiet shows errors in the log only.
+    ''' </summary>
+    Public Function SaveRecord(ByVal Prompt As Boolean, Optional ByVal ShowSaved As Boolean = False,
+                               Optional ByVal Quiet As Boolean = False, Optional ByVal KeepOpen As Boolean = False) As MsgBoxResult
+        If moRecord Is Nothing OrElse dsMain Is Nothing Then Return MsgBoxResult.No
+        SaveFields()
+        If Not dsMain.HasChanges Then Return MsgBoxResult.Yes
+
+        Dim Answer As MsgBoxResult = StandardUtil.PromptSave("Agenda", Prompt)
+        If Answer <> MsgBoxResult.Yes Then Return Answer
+
+        Try
+            Dim iAgendaID As Integer = moRecord.AgendaID
+            Dim dsResult As M2Common.DB = Main.Data.AgendaUpdate(CType(dsMain.GetChanges, M2Common.DB), False)
+            If dsResult IsNot Nothing Then dsMain.Merge(dsResult)
+            dsMain.AcceptChanges()
+            Dim oSaved As AgendaRow = dsMain.Agenda.FindByAgendaID(iAgendaID)
+            If oSaved IsNot Nothing Then moRecord = oSaved
+            If ShowSaved Then StandardUtil.PlaySound(ApplicationSound.Save)
+            Return MsgBoxResult.Yes
+        Catch ex As Exception
+            If Quiet Then
+                ExUtil.ExLog(ex)
+            Else
+                ExUtil.ExBox(ex, MsgBoxStyle.Critical, "Error Saving Agenda")
+            End If
+            Return MsgBoxResult.Cancel
+        End Try
+    End Function
+
+End Class

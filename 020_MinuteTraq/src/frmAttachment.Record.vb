@@ -1,0 +1,36 @@
+Imports M2Common
+Imports M2Common.DB_1_0
+Imports MinuteTraq.MTCUtil
+
+' Saving the attachment, which the form's tools and closing call and no piece declares: the
+' controls' edits are committed, then Main.Data.AttachmentUpdate gets the dataset's changes.
+Partial Class frmAttachment
+
+    ''' <summary>
+    ''' Prompt asks first (Cancel keeps the form open); ShowSaved plays the save sound; Quiet logs
+    ''' errors instead of showing them.
+    ''' </summary>
+    Public Function SaveRecord(ByVal Prompt As Boolean, ByVal ShowSaved As Boolean, ByVal Quiet As Boolean, ByVal KeepOpen As Boolean) As MsgBoxResult
+        If moRecord Is Nothing OrElse dsMain Is Nothing Then Return MsgBoxResult.No
+        Me.Validate()
+        If Not dsMain.HasChanges Then Return MsgBoxResult.Yes
+
+        Dim Answer As MsgBoxResult = StandardUtil.PromptSave("Attachment", Prompt)
+        If Answer <> MsgBoxResult.Yes Then Return Answer
+
+        Try
+            Dim iID As Long = moRecord.AttachmentID
+            Dim dsResult As M2Common.DB = Main.Data.AttachmentUpdate(CType(dsMain.GetChanges, M2Common.DB))
+            If dsResult IsNot Nothing Then dsMain.Merge(dsResult)
+            dsMain.AcceptChanges()
+            Dim oSaved As AttachmentRow = dsMain.Attachment.FindByAttachmentID(iID)
+            If oSaved IsNot Nothing Then moRecord = oSaved
+            If ShowSaved Then StandardUtil.PlaySound(ApplicationSound.Save)
+            Return MsgBoxResult.Yes
+        Catch ex As Exception
+            If Quiet Then ExUtil.ExLog(ex) Else ExUtil.ExBox(ex, MsgBoxStyle.Critical, "Error Saving Attachment")
+            Return MsgBoxResult.Cancel
+        End Try
+    End Function
+
+End Class
