@@ -106,3 +106,51 @@ Partial Class frmAgenda
     End Sub
 
 End Class
+
+' GetAgendaItem for a source record or an item type: the first of this agenda' items that refers to the record
+' (or has the type), in ItemNum order, or Nothing.
+Partial Class frmAgenda
+
+    Private Function GetAgendaItem(ByVal source As M2Common.DB_1_0.ResolutionRow) As M2Common.DB_1_0.AgendaItemRow
+        If source Is Nothing OrElse source.RowState = DataRowState.Deleted Then Return Nothing
+        Return FindAgendaItem("ResolutionID = " & source.ResolutionID)
+    End Function
+
+    Private Function GetAgendaItem(ByVal source As M2Common.DB_1_0.CommunicationRow) As M2Common.DB_1_0.AgendaItemRow
+        If source Is Nothing OrElse source.RowState = DataRowState.Deleted Then Return Nothing
+        Return FindAgendaItem("CommunicationID = " & source.CommunicationID)
+    End Function
+
+    Private Function GetAgendaItem(ByVal source As M2Common.DB_1_0.PublicHearingRow) As M2Common.DB_1_0.AgendaItemRow
+        If source Is Nothing OrElse source.RowState = DataRowState.Deleted Then Return Nothing
+        Return FindAgendaItem("PublicHearingID = " & source.PublicHearingID)
+    End Function
+
+    Private Function GetAgendaItem(ByVal source As M2Common.DB_1_0.MinutesRow) As M2Common.DB_1_0.AgendaItemRow
+        If source Is Nothing OrElse source.RowState = DataRowState.Deleted Then Return Nothing
+        Return FindAgendaItem("AcceptMinutesID = " & source.MinutesID)
+    End Function
+
+    Private Function GetAgendaItem(ByVal source As M2Common.DB_1_0.AttachmentRow) As M2Common.DB_1_0.AgendaItemRow
+        If source Is Nothing OrElse source.RowState = DataRowState.Deleted Then Return Nothing
+        Return FindAgendaItem("AttachmentID = " & source.AttachmentID)
+    End Function
+
+    Private Function GetAgendaItem(ByVal source As M2Common.DB_1_0.SpeakerSignupRow) As M2Common.DB_1_0.AgendaItemRow
+        If source Is Nothing OrElse source.RowState = DataRowState.Deleted Then Return Nothing
+        Return FindAgendaItem("SpeakerSignupID = " & source.SpeakerSignupID)
+    End Function
+
+    Private Function GetAgendaItem(ByVal itemType As M2Common.MinutesItemType) As M2Common.DB_1_0.AgendaItemRow
+        Return FindAgendaItem("MinutesItemTypeID = " & CInt(itemType))
+    End Function
+
+    Private Function FindAgendaItem(ByVal criteria As String) As M2Common.DB_1_0.AgendaItemRow
+        If moRecord Is Nothing OrElse dsMain Is Nothing Then Return Nothing
+        If Not dsMain.AgendaItem.Columns.Contains(criteria.Split(" "c)(0)) Then Return Nothing
+        Dim rows = dsMain.AgendaItem.Select("AgendaID = " & moRecord.AgendaID & " AND " & criteria, "ItemNum", DataViewRowState.CurrentRows)
+        If rows.Length = 0 Then Return Nothing
+        Return DirectCast(rows(0), M2Common.DB_1_0.AgendaItemRow)
+    End Function
+
+End Class

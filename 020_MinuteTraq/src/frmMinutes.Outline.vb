@@ -131,3 +131,51 @@ Partial Class frmMinutes
     End Sub
 
 End Class
+
+' GetMinutesItem for a source record or an item type: the first of this minutes' items that refers to the record
+' (or has the type), in ItemNum order, or Nothing.
+Partial Class frmMinutes
+
+    Private Function GetMinutesItem(ByVal source As M2Common.DB_1_0.ResolutionRow) As M2Common.DB_1_0.MinutesItemRow
+        If source Is Nothing OrElse source.RowState = DataRowState.Deleted Then Return Nothing
+        Return FindMinutesItem("ResolutionID = " & source.ResolutionID)
+    End Function
+
+    Private Function GetMinutesItem(ByVal source As M2Common.DB_1_0.CommunicationRow) As M2Common.DB_1_0.MinutesItemRow
+        If source Is Nothing OrElse source.RowState = DataRowState.Deleted Then Return Nothing
+        Return FindMinutesItem("CommunicationID = " & source.CommunicationID)
+    End Function
+
+    Private Function GetMinutesItem(ByVal source As M2Common.DB_1_0.PublicHearingRow) As M2Common.DB_1_0.MinutesItemRow
+        If source Is Nothing OrElse source.RowState = DataRowState.Deleted Then Return Nothing
+        Return FindMinutesItem("PublicHearingID = " & source.PublicHearingID)
+    End Function
+
+    Private Function GetMinutesItem(ByVal source As M2Common.DB_1_0.MinutesRow) As M2Common.DB_1_0.MinutesItemRow
+        If source Is Nothing OrElse source.RowState = DataRowState.Deleted Then Return Nothing
+        Return FindMinutesItem("AcceptMinutesID = " & source.MinutesID)
+    End Function
+
+    Private Function GetMinutesItem(ByVal source As M2Common.DB_1_0.AttachmentRow) As M2Common.DB_1_0.MinutesItemRow
+        If source Is Nothing OrElse source.RowState = DataRowState.Deleted Then Return Nothing
+        Return FindMinutesItem("AttachmentID = " & source.AttachmentID)
+    End Function
+
+    Private Function GetMinutesItem(ByVal source As M2Common.DB_1_0.SpeakerSignupRow) As M2Common.DB_1_0.MinutesItemRow
+        If source Is Nothing OrElse source.RowState = DataRowState.Deleted Then Return Nothing
+        Return FindMinutesItem("SpeakerSignupID = " & source.SpeakerSignupID)
+    End Function
+
+    Private Function GetMinutesItem(ByVal itemType As M2Common.MinutesItemType) As M2Common.DB_1_0.MinutesItemRow
+        Return FindMinutesItem("MinutesItemTypeID = " & CInt(itemType))
+    End Function
+
+    Private Function FindMinutesItem(ByVal criteria As String) As M2Common.DB_1_0.MinutesItemRow
+        If moRecord Is Nothing OrElse dsMain Is Nothing Then Return Nothing
+        If Not dsMain.MinutesItem.Columns.Contains(criteria.Split(" "c)(0)) Then Return Nothing
+        Dim rows = dsMain.MinutesItem.Select("MinutesID = " & moRecord.MinutesID & " AND " & criteria, "ItemNum", DataViewRowState.CurrentRows)
+        If rows.Length = 0 Then Return Nothing
+        Return DirectCast(rows(0), M2Common.DB_1_0.MinutesItemRow)
+    End Function
+
+End Class
