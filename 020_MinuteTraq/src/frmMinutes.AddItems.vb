@@ -1,0 +1,99 @@
+
+' Adding items to the outline, which the tools, AutoFill and the agenda-to-minutes copy call and no
+' piece declares. ItemNum 0 or less appends after the parent's last child; a positive ItemNum
+' takes that place and moves the later siblings down by one. Each new row is added to the dataset
+' and its node to the tree.
+Partial Class frmMinutes
+
+    Private Function NewOutlineRow(ByVal title As String, ByVal parent As M2Common.DB_1_0.MinutesItemRow, ByVal itemType As M2Common.MinutesItemType, ByVal itemNum As Integer) As M2Common.DB_1_0.MinutesItemRow
+        Dim row As M2Common.DB_1_0.MinutesItemRow = dsMain.MinutesItem.NewMinutesItemRow
+        row.MinutesID = moRecord.MinutesID
+        row.MinutesItemTypeID = CByte(itemType)
+        row.Title = If(title, "")
+        Dim siblingsFilter As String = "MinutesID = " & moRecord.MinutesID & If(parent Is Nothing, " AND ParentItemID Is Null", " AND ParentItemID = " & parent.MinutesItemID)
+        Dim siblings = dsMain.MinutesItem.Select(siblingsFilter, "ItemNum", DataViewRowState.CurrentRows).Cast(Of M2Common.DB_1_0.MinutesItemRow)().ToList
+        If parent IsNot Nothing Then row.ParentItemID = parent.MinutesItemID
+        If itemNum <= 0 Then
+            row.ItemNum = CShort(If(siblings.Count = 0, 1, siblings.Max(Function(s) If(s.IsNull("ItemNum"), 0, CInt(s.ItemNum))) + 1))
+        Else
+            For Each s In siblings
+                If Not s.IsNull("ItemNum") AndAlso s.ItemNum >= itemNum Then s.ItemNum = CShort(s.ItemNum + 1)
+            Next
+            row.ItemNum = CShort(itemNum)
+        End If
+        dsMain.MinutesItem.AddMinutesItemRow(row)
+        UpdateTreeItem(row, True)
+        Return row
+    End Function
+
+    Private Sub BeginEditNode(ByVal row As M2Common.DB_1_0.MinutesItemRow)
+        Dim node = GetNode(row)
+        If node IsNot Nothing Then node.BeginEdit()
+    End Sub
+
+    Private Function AddStatement(ByVal title As String, ByVal parent As M2Common.DB_1_0.MinutesItemRow, ByVal itemNum As Integer, Optional ByVal enterEdit As Boolean = True) As M2Common.DB_1_0.MinutesItemRow
+        Dim row = NewOutlineRow(title, parent, M2Common.MinutesItemType.Statement, itemNum)
+        If enterEdit Then BeginEditNode(row)
+        Return row
+    End Function
+
+    Private Function AddMotion(ByVal title As String, ByVal parent As M2Common.DB_1_0.MinutesItemRow, ByVal itemNum As Integer, Optional ByVal enterEdit As Boolean = True) As M2Common.DB_1_0.MinutesItemRow
+        Dim row = NewOutlineRow(title, parent, M2Common.MinutesItemType.Motion, itemNum)
+        If enterEdit Then BeginEditNode(row)
+        Return row
+    End Function
+
+    ''' <summary>A section; itemType 0 (or Nothing) gives a plain Section, else the given type (such as ConsentAgenda).</summary>
+    Private Function AddSection(ByVal title As String, ByVal parent As M2Common.DB_1_0.MinutesItemRow, ByVal itemType As Integer, ByVal itemNum As Integer) As M2Common.DB_1_0.MinutesItemRow
+        Return NewOutlineRow(title, parent, If(itemType = 0, M2Common.MinutesItemType.Section, CType(itemType, M2Common.MinutesItemType)), itemNum)
+    End Function
+
+    Private Function AddConsentAgenda(ByVal title As String, ByVal parent As M2Common.DB_1_0.MinutesItemRow, ByVal itemType As Integer, ByVal itemNum As Integer) As M2Common.DB_1_0.MinutesItemRow
+        Return NewOutlineRow(title, parent, M2Common.MinutesItemType.ConsentAgenda, itemNum)
+    End Function
+
+    Private Function AddRollCall(ByVal title As String, ByVal parent As M2Common.DB_1_0.MinutesItemRow, ByVal itemNum As Integer) As M2Common.DB_1_0.MinutesItemRow
+        Return NewOutlineRow(title, parent, M2Common.MinutesItemType.RollCall, itemNum)
+    End Function
+
+    Private Function AddResolution(ByVal source As M2Common.DB_1_0.ResolutionRow, ByVal parent As M2Common.DB_1_0.MinutesItemRow, ByVal itemNum As Integer) As M2Common.DB_1_0.MinutesItemRow
+        If source Is Nothing Then Return Nothing
+        Dim row = NewOutlineRow(Nothing, parent, M2Common.MinutesItemType.Resolution, itemNum)
+        If row.Table.Columns.Contains("ResolutionID") Then row("ResolutionID") = source.ResolutionID
+        UpdateTreeItem(row, False)
+        Return row
+    End Function
+
+    Private Function AddPublicHearing(ByVal source As M2Common.DB_1_0.PublicHearingRow, ByVal parent As M2Common.DB_1_0.MinutesItemRow, ByVal itemNum As Integer) As M2Common.DB_1_0.MinutesItemRow
+        If source Is Nothing Then Return Nothing
+        Dim row = NewOutlineRow(Nothing, parent, M2Common.MinutesItemType.PublicHearing, itemNum)
+        If row.Table.Columns.Contains("PublicHearingID") Then row("PublicHearingID") = source.PublicHearingID
+        UpdateTreeItem(row, False)
+        Return row
+    End Function
+
+    Private Function AddMinutes(ByVal source As M2Common.DB_1_0.MinutesRow, ByVal parent As M2Common.DB_1_0.MinutesItemRow, ByVal itemNum As Integer) As M2Common.DB_1_0.MinutesItemRow
+        If source Is Nothing Then Return Nothing
+        Dim row = NewOutlineRow(Nothing, parent, M2Common.MinutesItemType.MinutesAcceptance, itemNum)
+        If row.Table.Columns.Contains("AcceptMinutesID") Then row("AcceptMinutesID") = source.MinutesID
+        UpdateTreeItem(row, False)
+        Return row
+    End Function
+
+    Private Function AddCommunication(ByVal source As M2Common.DB_1_0.CommunicationRow, ByVal parent As M2Common.DB_1_0.MinutesItemRow, ByVal itemNum As Integer) As M2Common.DB_1_0.MinutesItemRow
+        If source Is Nothing Then Return Nothing
+        Dim row = NewOutlineRow(Nothing, parent, M2Common.MinutesItemType.Communication, itemNum)
+        If row.Table.Columns.Contains("CommunicationID") Then row("CommunicationID") = source.CommunicationID
+        UpdateTreeItem(row, False)
+        Return row
+    End Function
+
+    Private Function AddAttachment(ByVal source As M2Common.DB_1_0.AttachmentRow, ByVal parent As M2Common.DB_1_0.MinutesItemRow, ByVal itemNum As Integer) As M2Common.DB_1_0.MinutesItemRow
+        If source Is Nothing Then Return Nothing
+        Dim row = NewOutlineRow(Nothing, parent, M2Common.MinutesItemType.Attachment, itemNum)
+        If row.Table.Columns.Contains("AttachmentID") Then row("AttachmentID") = source.AttachmentID
+        UpdateTreeItem(row, False)
+        Return row
+    End Function
+
+End Class
