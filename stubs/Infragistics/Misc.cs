@@ -44,6 +44,8 @@ namespace Infragistics.Win.Misc
         public Color BackColorInternal { get { return BackColor; } set { BackColor = value; } }
         public bool WrapText { get; set; } = true;
         public Size InnerBorderPadding { get; set; }
+        /// <summary>Space between the border and the content, as Infragistics gives it: Width on the left and right, Height on the top and bottom.</summary>
+        public new Size Padding { get { return new Size(base.Padding.Left, base.Padding.Top); } set { base.Padding = new Padding(value.Width, value.Height, value.Width, value.Height); } }
         public bool UseHotTracking { get; set; }
         public Size ImageSize { get; set; }
         public bool UseAppStyling { get; set; }
@@ -72,6 +74,8 @@ namespace Infragistics.Win.Misc
                 ImageAlign = Appearance.Align(appearance.ImageHAlign, appearance.ImageVAlign, ImageAlign);
             if (img != null && !string.IsNullOrEmpty(Text)) TextImageRelation = TextImageRelation.ImageBeforeText;
         }
+        /// <summary>Space between the border and the content, as Infragistics gives it: Width on the left and right, Height on the top and bottom.</summary>
+        public new Size Padding { get { return new Size(base.Padding.Left, base.Padding.Top); } set { base.Padding = new Padding(value.Width, value.Height, value.Width, value.Height); } }
         public Appearance HotTrackAppearance { get { return hotTrack ?? (hotTrack = new Appearance()); } set { hotTrack = value; } }
         public AppearancesCollection Appearances { get; } = new AppearancesCollection();
         UIElementButtonStyle style;
