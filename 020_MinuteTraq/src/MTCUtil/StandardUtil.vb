@@ -11,6 +11,7 @@ Namespace MTCUtil
         ''' <summary>
         ''' Invokes a delegate, on the form's UI thread when the form requires it.
         ''' </summary>
+        <System.Runtime.CompilerServices.Extension()>
         Public Sub InvokeIfNeeded(form As Form, action As Action)
             ' Either argument being Nothing makes this a silent no-op.
             If form Is Nothing OrElse action Is Nothing Then
@@ -26,6 +27,7 @@ Namespace MTCUtil
         ''' <summary>
         ''' Invokes a delegate, on the form's UI thread when the form requires it.
         ''' </summary>
+        <System.Runtime.CompilerServices.Extension()>
         Public Sub InvokeIfNeeded(Of T)(form As Form, action As Action(Of T), arg As T)
             ' Unlike the overload above, this one has no Nothing checks, so form and action are
             ' required.
