@@ -325,12 +325,17 @@ Public Class MinutesItemWrapper : Implements MinuteTraqMisc.IOutlineItem
         Return returnValue & " (" & Me.RelativeSortOrder & ")"
     End Function
 
-    Public Sub SetContinousNumbering(value As Boolean)
+    Public Sub SetContinousNumbering(value As Boolean) Implements MinuteTraqMisc.IOutlineItem.SetContinousNumbering
         Me.DataRow.ContinuousNumbering = value
     End Sub
 
-    Public Sub SetDoNotNumber(value As Boolean)
+    Public Sub SetDoNotNumber(value As Boolean) Implements MinuteTraqMisc.IOutlineItem.SetDoNotNumber
         mDataRow.DoNotNumber = value
+    End Sub
+
+    ''' <summary>Default leaves the row's own format unset, so the meeting's format applies.</summary>
+    Public Sub SetOutlineFormat(value As MinuteTraqMisc.Enums.OutlineFormat) Implements MinuteTraqMisc.IOutlineItem.SetOutlineFormat
+        If value = MinuteTraqMisc.Enums.OutlineFormat.Default OrElse value = MinuteTraqMisc.Enums.OutlineFormat.NotSpecified Then mDataRow.SetOutlineFormatIDNull() Else mDataRow.OutlineFormatID = CByte(value)
     End Sub
 
 End Class

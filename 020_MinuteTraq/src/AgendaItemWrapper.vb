@@ -7,6 +7,7 @@ Imports M2Common.Util
 Imports MinuteTraqMisc
 Imports MinuteTraqMisc.Enums
 Imports MinutesItemType = MinuteTraqMisc.Enums.MinutesItemType
+Imports OutlineFormat = MinuteTraqMisc.Enums.OutlineFormat
 
 ''' <summary>
 ''' Presents an AgendaItemRow as an outline entry. Apart from the cached Child, every value is read
@@ -25,7 +26,7 @@ Public Class AgendaItemWrapper
     Public Sub New(ByVal item As AgendaItemRow)
         mDataRow = item
     End Sub
-    Public ReadOnly Property ID() As Long Implements IEntity.ID, IOutlineItem.ID
+    Public ReadOnly Property ID() As Long Implements IOutlineItem.ID
         Get
             Return mDataRow.FieldValueSafe(Of Long)("AgendaItemID")
         End Get
@@ -52,7 +53,7 @@ Public Class AgendaItemWrapper
         End Set
     End Property
     Private mChild As INamedItem
-    Public Property Child() As INamedItem
+    Public Property Child() As INamedItem Implements IOutlineItem.Child
         Get
             ' The first result found is cached, so later edits to the row's link columns are not
             ' seen. When no link is set, Nothing is not cached and the lookup runs again next
@@ -99,7 +100,7 @@ Public Class AgendaItemWrapper
         End Get
     End Property
 #Region "Misc Props"
-    Public Property SpeakerSignupPolicy() As SpeakerSignupPolicy?
+    Public Property SpeakerSignupPolicy() As SpeakerSignupPolicy? Implements IOutlineItem.SpeakerSignupPolicy
         Get
             Return FieldsWithoutSchema.GetSpeakerSignupPolicy(mDataRow)
         End Get
@@ -107,7 +108,7 @@ Public Class AgendaItemWrapper
             FieldsWithoutSchema.SetSpeakerSignupPolicy(mDataRow, value)
         End Set
     End Property
-    Public Property IsSpeakerSignupDefault() As Boolean
+    Public Property IsSpeakerSignupDefault() As Boolean Implements IOutlineItem.IsSpeakerSignupDefault
         Get
             Return FieldsWithoutSchema.GetIsSpeakerSignupDefault(mDataRow)
         End Get
@@ -236,8 +237,8 @@ Public Class AgendaItemWrapper
         Dim children = Me.Children.Ne.ToArray
         ' Skipping an already deleted row lets Remove run more than once.
         If mDataRow.RowState <> DataRowState.Deleted Then mDataRow.Delete()
-        For Each child In children
-            child.Remove()
+        For Each oChild As IOutlineItem In children
+            oChild.Remove()
         Next
     End Sub
     Public ReadOnly Property WasRemoved() As Boolean Implements IOutlineItem.WasRemoved
@@ -247,7 +248,7 @@ Public Class AgendaItemWrapper
                                 mDataRow.RowState = DataRowState.Deleted
         End Get
     End Property
-    Public Property ClerkComments() As DataFile
+    Public Property ClerkComments() As DataFile Implements IOutlineItem.ClerkComments
         Get
             ' The getter never returns Nothing; null columns leave the matching fields at their
             ' defaults.
@@ -281,6 +282,10 @@ Public Class AgendaItemWrapper
     End Sub
     Public Sub SetDoNotNumber(ByVal value As Boolean) Implements IOutlineItem.SetDoNotNumber
         mDataRow.DoNotNumber = value
+    End Sub
+    ''' <summary>Default leaves the row's own format unset, so the meeting's format applies.</summary>
+    Public Sub SetOutlineFormat(ByVal value As OutlineFormat) Implements IOutlineItem.SetOutlineFormat
+        If value = OutlineFormat.Default OrElse value = OutlineFormat.NotSpecified Then mDataRow.SetOutlineFormatIDNull() Else mDataRow.OutlineFormatID = CByte(value)
     End Sub
 #End Region
 

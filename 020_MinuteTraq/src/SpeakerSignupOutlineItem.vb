@@ -42,7 +42,7 @@ Public Class SpeakerSignupOutlineItem
         Me.Parent.AddChild(Me)
     End Sub
 
-    Public ReadOnly Property ID As Long Implements INamedID.ID
+    Public ReadOnly Property ID As Long Implements IOutlineItem.ID
         Get
             ' This reads Details.ID, while Child and UpdateOutlineItemReference use
             ' mOutlineInfo.ID.
@@ -50,7 +50,7 @@ Public Class SpeakerSignupOutlineItem
         End Get
     End Property
 
-    Public ReadOnly Property TableType As Enums.M2Table Implements INamedID.TableType
+    Public ReadOnly Property TableType As Enums.M2Table Implements IOutlineItem.TableType
         Get
             Return Enums.M2Table.SpeakerSignupItemHeader
         End Get
@@ -69,7 +69,7 @@ Public Class SpeakerSignupOutlineItem
         End Set
     End Property
 
-    Public Property IsSpeakerSignupDefault As Boolean Implements IMinutesItem.IsSpeakerSignupDefault
+    Public Property IsSpeakerSignupDefault As Boolean Implements IOutlineItem.IsSpeakerSignupDefault
         Get
             Return False
         End Get
@@ -78,13 +78,13 @@ Public Class SpeakerSignupOutlineItem
         End Set
     End Property
 
-    Public ReadOnly Property ItemType As Enums.MinutesItemType Implements IMinutesItem.ItemType
+    Public ReadOnly Property ItemType As Enums.MinutesItemType Implements IOutlineItem.ItemType
         Get
             Return Enums.MinutesItemType.SpeakerSignup
         End Get
     End Property
 
-    Public Property OverrideTitle As String Implements IMinutesItem.OverrideTitle
+    Public Property OverrideTitle As String Implements IOutlineItem.OverrideTitle
         Get
             Return Name
         End Get
@@ -93,7 +93,7 @@ Public Class SpeakerSignupOutlineItem
         End Set
     End Property
 
-    Public Property SpeakerSignupPolicy As Enums.SpeakerSignupPolicy? Implements IAgendaItem.SpeakerSignupPolicy
+    Public Property SpeakerSignupPolicy As Enums.SpeakerSignupPolicy? Implements IOutlineItem.SpeakerSignupPolicy
         Get
             Return Nothing
         End Get
@@ -150,13 +150,13 @@ Public Class SpeakerSignupOutlineItem
             End If
         End Set
     End Property
-    Public Overrides Function ToString() As String Implements IOutlineItem.ToString
+    Public Overrides Function ToString() As String
         ' For example, name "A. Speaker" with sort 3 gives "A. Speaker (3)". A Nothing name gives
         ' " (3)".
         Return Name & " (" & RelativeSortOrder & ")"
     End Function
 
-    Public Property Duration As Integer? Implements IAgendaItem.Duration, IMinutesItem.Duration
+    Public Property Duration As Integer? Implements IOutlineItem.Duration
         Get
             Return mOutlineInfo.Duration
         End Get
@@ -165,7 +165,7 @@ Public Class SpeakerSignupOutlineItem
         End Set
     End Property
 
-    Public Property StartTime As Date? Implements IAgendaItem.StartTime, IMinutesItem.StartTime
+    Public Property StartTime As Date? Implements IOutlineItem.StartTime
         Get
             Return mOutlineInfo.StartTime
         End Get
@@ -174,7 +174,7 @@ Public Class SpeakerSignupOutlineItem
         End Set
     End Property
 
-    Public Property MediaPosition As Decimal? Implements IMinutesItem.MediaPosition
+    Public Property MediaPosition As Decimal? Implements IOutlineItem.MediaPosition
         Get
             Return mOutlineInfo.MediaPosition
         End Get
@@ -189,7 +189,7 @@ Public Class SpeakerSignupOutlineItem
     ''' </summary>
     Dim mFormatInfo As New OutlineFormatInfo(Nothing, Nothing, Nothing)
 
-    Public ReadOnly Property FormatInfo As OutlineFormatInfo Implements IMinutesItem.FormatInfo
+    Public ReadOnly Property FormatInfo As OutlineFormatInfo Implements IOutlineItem.FormatInfo
         Get
             Return mFormatInfo
         End Get
@@ -257,7 +257,7 @@ Public Class SpeakerSignupOutlineItem
         End Set
     End Property
 
-    Public Property ClerkComments As DataFile Implements IAgendaItem.ClerkComments, IMinutesItem.ClerkComments
+    Public Property ClerkComments As DataFile Implements IOutlineItem.ClerkComments
         Get
             If ClerkCommentsFile Is Nothing Then
                 Return Nothing
@@ -276,7 +276,7 @@ Public Class SpeakerSignupOutlineItem
         End Set
     End Property
 
-    Public ReadOnly Property ClerkCommentsDataFileType As Enums.DataFileType Implements IAgendaItem.ClerkCommentsDataFileType, IMinutesItem.ClerkCommentsDataFileType
+    Public ReadOnly Property ClerkCommentsDataFileType As Enums.DataFileType Implements IOutlineItem.ClerkCommentsDataFileType
         Get
             Select Case mAgendaOrMinutes
                 Case Enums.M2Table.AgendaHeader, Enums.M2Table.AgendaOutline
@@ -305,15 +305,15 @@ Public Class SpeakerSignupOutlineItem
     ''' <summary>
     ''' Speaker entries take no numbering or format options.
     ''' </summary>
-    Public Sub SetContinousNumbering(ByVal value As Boolean)
+    Public Sub SetContinousNumbering(ByVal value As Boolean) Implements IOutlineItem.SetContinousNumbering
         ' Do Nothing
     End Sub
 
-    Public Sub SetDoNotNumber(ByVal value As Boolean)
+    Public Sub SetDoNotNumber(ByVal value As Boolean) Implements IOutlineItem.SetDoNotNumber
         ' Do Nothing
     End Sub
 
-    Public Sub SetOutlineFormat(ByVal value As Enums.OutlineFormat)
+    Public Sub SetOutlineFormat(ByVal value As Enums.OutlineFormat) Implements IOutlineItem.SetOutlineFormat
         ' Do Nothing
     End Sub
 End Class

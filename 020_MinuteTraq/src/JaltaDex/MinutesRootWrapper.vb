@@ -146,5 +146,9 @@ Public Class MinutesRootWrapper
     End Sub
 #End Region
 
+    ''' <summary>The root has no format of its own to set.</summary>
+    Public Sub SetOutlineFormat(value As MinuteTraqMisc.Enums.OutlineFormat) Implements MinuteTraqMisc.IOutlineItem.SetOutlineFormat
+    End Sub
+
 End Class
 End Namespace
