@@ -206,7 +206,7 @@ Public Class EBoardRoomMeetingPresentationService
         End Set
     End Property
 
-    Public ReadOnly Property Connection As Global.EBoardroom.Communication.IConnection
+    Public ReadOnly Property Connection As Global.EBoardroom.Communication.IConnection Implements IEBoardroomPresentationService.Connection
         Get
             Return mClient.Connection
         End Get
@@ -218,13 +218,13 @@ Public Class EBoardRoomMeetingPresentationService
         End Get
     End Property
 
-    Public ReadOnly Property IsErrored As Boolean
+    Public ReadOnly Property IsErrored As Boolean Implements IEBoardroomPresentationService.IsErrored
         Get
             Return mClient.ConnectionLastError IsNot Nothing
         End Get
     End Property
 
-    Public ReadOnly Property ConnectionLastErrorMessage As String
+    Public ReadOnly Property ConnectionLastErrorMessage As String Implements IEBoardroomPresentationService.ConnectionLastErrorMessage
         Get
             Return mClient.ConnectionLastError.Message
         End Get
@@ -249,13 +249,13 @@ Public Class EBoardRoomMeetingPresentationService
         End Get
     End Property
 
-    Public ReadOnly Property SpeakerSignupCommentRequired As Boolean
+    Public ReadOnly Property SpeakerSignupCommentRequired As Boolean Implements IEBoardroomPresentationService.SpeakerSignupCommentRequired
         Get
             Return mClient.MeetingInfo.SpeakerSignupCommentRequired
         End Get
     End Property
 
-    Public ReadOnly Property IsOffline As Boolean
+    Public ReadOnly Property IsOffline As Boolean Implements IEBoardroomPresentationService.IsOffline
         Get
             Return mClient.IsOffline
         End Get
@@ -498,6 +498,46 @@ Public Class EBoardRoomMeetingPresentationService
     End Sub
 #End Region
 
+
+    ''' <summary>Not offered by this service; e-Boardroom serves the meeting it runs, not the meeting lists or recordings.</summary>
+    Public Function IMeetingPresentationService_GetList(MeetingListFilter As MeetingListFilter) As List(Of MeetingListItemModel) Implements IMeetingPresentationService.GetList
+        Throw New NotSupportedException("EBoardRoomMeetingPresentationService.GetList")
+    End Function
+
+    ''' <summary>Not offered by this service; e-Boardroom serves the meeting it runs, not the meeting lists or recordings.</summary>
+    Public Function IMeetingPresentationService_GetListWithMeetingType(MeetingListFilter As MeetingListFilter) As List(Of MeetingListItemModelWithMeetingType) Implements IMeetingPresentationService.GetListWithMeetingType
+        Throw New NotSupportedException("EBoardRoomMeetingPresentationService.GetListWithMeetingType")
+    End Function
+
+    ''' <summary>Not offered by this service; e-Boardroom serves the meeting it runs, not the meeting lists or recordings.</summary>
+    Public Function IMeetingPresentationService_GetRecordingSummaryList(Filter As MeetingListFilter) As List(Of MeetingRecordingSummary) Implements IMeetingPresentationService.GetRecordingSummaryList
+        Throw New NotSupportedException("EBoardRoomMeetingPresentationService.GetRecordingSummaryList")
+    End Function
+
+    ''' <summary>Not offered by this service; e-Boardroom serves the meeting it runs, not the meeting lists or recordings.</summary>
+    Public Function IMeetingPresentationService_GetRecordingSummaryEnhanced(id As Integer) As MeetingRecordingSummary Implements IMeetingPresentationService.GetRecordingSummaryEnhanced
+        Throw New NotSupportedException("EBoardRoomMeetingPresentationService.GetRecordingSummaryEnhanced")
+    End Function
+
+    ''' <summary>Not offered by this service; e-Boardroom serves the meeting it runs, not the meeting lists or recordings.</summary>
+    Public Function IMeetingPresentationService_GetDropdownList(Filter As MeetingListFilter) As List(Of MeetingSummary) Implements IMeetingPresentationService.GetDropdownList
+        Throw New NotSupportedException("EBoardRoomMeetingPresentationService.GetDropdownList")
+    End Function
+
+    ''' <summary>Not offered by this service; e-Boardroom serves the meeting it runs, not the meeting lists or recordings.</summary>
+    Public Function IMeetingPresentationService_UpdateRecordingTimestampStart(meetingID As Integer, startTime As Date, startTimeDelta As UInteger) As Boolean Implements IMeetingPresentationService.UpdateRecordingTimestampStart
+        Throw New NotSupportedException("EBoardRoomMeetingPresentationService.UpdateRecordingTimestampStart")
+    End Function
+
+    ''' <summary>Not offered by this service; e-Boardroom serves the meeting it runs, not the meeting lists or recordings.</summary>
+    Public Function ISpeakerSignupPresentationService_GetSpeakers(MeetingID As Integer) As SpeakerSignupOutlineView() Implements ISpeakerSignupPresentationService.GetSpeakers
+        Throw New NotSupportedException("EBoardRoomMeetingPresentationService.GetSpeakers")
+    End Function
+
+    ''' <summary>Not offered by this service; e-Boardroom serves the meeting it runs, not the meeting lists or recordings.</summary>
+    Public Function ISpeakerSignupPresentationService_GetSpeakersForItem(item As TypedLookup) As SpeakerSignupOutlineView() Implements ISpeakerSignupPresentationService.GetSpeakersForItem
+        Throw New NotSupportedException("EBoardRoomMeetingPresentationService.GetSpeakersForItem")
+    End Function
 End Class
 
 Friend Class MockMeetingService
@@ -505,6 +545,36 @@ Friend Class MockMeetingService
 
     Private mRandom As New Random
 
+
+    ''' <summary>Not offered by this service; e-Boardroom serves the meeting it runs, not the meeting lists or recordings.</summary>
+    Public Function IMeetingPresentationService_GetList(MeetingListFilter As MeetingListFilter) As List(Of MeetingListItemModel) Implements IMeetingPresentationService.GetList
+        Throw New NotSupportedException("MockMeetingService.GetList")
+    End Function
+
+    ''' <summary>Not offered by this service; e-Boardroom serves the meeting it runs, not the meeting lists or recordings.</summary>
+    Public Function IMeetingPresentationService_GetListWithMeetingType(MeetingListFilter As MeetingListFilter) As List(Of MeetingListItemModelWithMeetingType) Implements IMeetingPresentationService.GetListWithMeetingType
+        Throw New NotSupportedException("MockMeetingService.GetListWithMeetingType")
+    End Function
+
+    ''' <summary>Not offered by this service; e-Boardroom serves the meeting it runs, not the meeting lists or recordings.</summary>
+    Public Function IMeetingPresentationService_GetRecordingSummaryList(Filter As MeetingListFilter) As List(Of MeetingRecordingSummary) Implements IMeetingPresentationService.GetRecordingSummaryList
+        Throw New NotSupportedException("MockMeetingService.GetRecordingSummaryList")
+    End Function
+
+    ''' <summary>Not offered by this service; e-Boardroom serves the meeting it runs, not the meeting lists or recordings.</summary>
+    Public Function IMeetingPresentationService_GetRecordingSummaryEnhanced(id As Integer) As MeetingRecordingSummary Implements IMeetingPresentationService.GetRecordingSummaryEnhanced
+        Throw New NotSupportedException("MockMeetingService.GetRecordingSummaryEnhanced")
+    End Function
+
+    ''' <summary>Not offered by this service; e-Boardroom serves the meeting it runs, not the meeting lists or recordings.</summary>
+    Public Function IMeetingPresentationService_GetDropdownList(Filter As MeetingListFilter) As List(Of MeetingSummary) Implements IMeetingPresentationService.GetDropdownList
+        Throw New NotSupportedException("MockMeetingService.GetDropdownList")
+    End Function
+
+    ''' <summary>Not offered by this service; e-Boardroom serves the meeting it runs, not the meeting lists or recordings.</summary>
+    Public Function IMeetingPresentationService_UpdateRecordingTimestampStart(meetingID As Integer, startTime As Date, startTimeDelta As UInteger) As Boolean Implements IMeetingPresentationService.UpdateRecordingTimestampStart
+        Throw New NotSupportedException("MockMeetingService.UpdateRecordingTimestampStart")
+    End Function
 End Class
 
 Friend Class MockSpeakerService
@@ -580,6 +650,16 @@ Friend Class MockSpeakerService
 
     Public Function DownloadClerkMinutesCommentsFile(id As Integer) As MinuteTraqMisc.DownloadStreamDataModel Implements ISpeakerSignupPresentationService.DownloadClerkMinutesCommentsFile
         Throw New NotSupportedException
+    End Function
+
+    ''' <summary>Not offered by this service; e-Boardroom serves the meeting it runs, not the meeting lists or recordings.</summary>
+    Public Function ISpeakerSignupPresentationService_SignupToSpeak(Speaker As SpeakerSignupCreateModel) As SpeakerSignupResponse Implements ISpeakerSignupPresentationService.SignupToSpeak
+        Throw New NotSupportedException("MockSpeakerService.SignupToSpeak")
+    End Function
+
+    ''' <summary>Not offered by this service; e-Boardroom serves the meeting it runs, not the meeting lists or recordings.</summary>
+    Public Function ISpeakerSignupPresentationService_UpdateSpeakers(Speakers As SpeakerSignupOutlineView()) As SpeakerSignupOutlineView() Implements ISpeakerSignupPresentationService.UpdateSpeakers
+        Throw New NotSupportedException("MockSpeakerService.UpdateSpeakers")
     End Function
 End Class
 

@@ -16,5 +16,11 @@ Public Interface IEBoardroomPresentationService
     ''' </summary>
     Function TryGetLogo(ByRef logo As Bitmap) As Boolean
     Function TryGetMeetingInfo(ByRef value As MeetingsDisplayModel) As Boolean
+    ''' <summary>The connection state the kiosk and the speaker pages read before using the service.</summary>
+    ReadOnly Property Connection As Global.EBoardroom.Communication.IConnection
+    ReadOnly Property IsOffline As Boolean
+    ReadOnly Property IsErrored As Boolean
+    ReadOnly Property ConnectionLastErrorMessage As String
+    ReadOnly Property SpeakerSignupCommentRequired As Boolean
 End Interface
 End Namespace
