@@ -84,7 +84,7 @@ Partial Public Class frmAgenda
 				Case "AgendaTreeOpen"
 					OpenSelectedItem()
 				Case "AgendaTreeEdit"
-					OpenEditor(Nothing)
+					OpenEditor()
 				Case "AgendaTreeNewSection"
 					AddNewItem(MinutesItemType.MajorSection, True)
 				Case "AgendaTreeConsentAgenda"
@@ -208,7 +208,7 @@ Partial Public Class frmAgenda
 					If IsEditorOpen = True Then
 						CloseEditor(True)
 					Else
-						OpenEditor(Nothing)
+						OpenEditor()
 					End If
 				Case "AgendaTimeMode"
 					If IsTimeDimensionsOpen = True Then

@@ -155,7 +155,8 @@ Partial Public Class frmEBVoter
 		Return False
 	End Function
 
-	Private Property DiagnosticUpdateTime As Integer
+	' (DiagnosticUpdateTime is declared in frmEBVoter.2.vb; this repeat is left as a comment)
+	' Private Property DiagnosticUpdateTime As Integer
 	' (DiagnosticDoLogout is declared in frmEBVoter.2.vb; this repeat is left as a comment)
 	' Private Property DiagnosticDoLogout As Boolean
 

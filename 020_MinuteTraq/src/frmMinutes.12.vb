@@ -156,7 +156,7 @@ Partial Public Class frmMinutes
     ''' number.
     ''' </summary>
     Private Sub moNumberingHelper_AfterAssignToAll() Handles moNumberingHelper.AfterAssignToAll
-        RefreshEntireTree(Nothing)
+        RefreshEntireTree()
         App.RefreshTaskPaneDetails()
     End Sub
 

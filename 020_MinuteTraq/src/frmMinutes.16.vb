@@ -489,7 +489,7 @@ ByVal oState As System.IAsyncResult _
             dsMain.Merge(Main.Data.ResolutionClerkUnlock(sCSV, False))
         End If
 
-        RefreshEntireTree(Nothing)
+        RefreshEntireTree()
 
     End Sub
 
@@ -504,7 +504,7 @@ ByVal oState As System.IAsyncResult _
             dsMain.Merge(Main.Data.ResolutionClerkUnlock(iResolutionID.ToString, False))
         End If
 
-        RefreshEntireTree(Nothing)
+        RefreshEntireTree()
     End Sub
 
 #End Region

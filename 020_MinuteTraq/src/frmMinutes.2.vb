@@ -425,7 +425,7 @@ Partial Public Class frmMinutes
             mfSuppressRefreshTree = False
         End Try
 
-        RefreshEntireTree(Nothing)
+        RefreshEntireTree()
     End Sub
 
 #End Region

@@ -543,7 +543,7 @@ Partial Public Class frmMinutes
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "Error Synchronizing Attachments")
         Finally
             mfSuppressRefreshTree = False
-            RefreshEntireTree(Nothing)
+            RefreshEntireTree()
         End Try
     End Sub
 

@@ -108,7 +108,7 @@ Partial Public Class frmMinutes
         ' the rebuilt tree.
         AddRollCall("Roll Call", Nothing, 0)
         AttendanceFill()
-        RefreshEntireTree(Nothing)
+        RefreshEntireTree()
       End If
 
     Catch ex As Exception

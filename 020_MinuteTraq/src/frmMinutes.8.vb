@@ -416,7 +416,7 @@ Partial Public Class frmMinutes
         mTotalSize = 0
 
         treeMain.Nodes.Clear()
-        RefreshEntireTree(Nothing)
+        RefreshEntireTree()
 
         If selectedKey IsNot Nothing Then
             Dim node As UltraTreeNode = treeMain.GetNodeByKey(selectedKey)
