@@ -106,9 +106,9 @@ Public Class DiagnosticScriptManager
                         ' Under Option Compare Text this match, and the "async" check below,
                         ' ignore case.
                         Case "SetThreshold"
-                            EBoardroom.EBStatistics.SetSnapshotThreshold(M2Common.Util.TryParseInteger(sArgs(1), 0))
+                            Global.EBoardroom.EBStatistics.SetSnapshotThreshold(M2Common.Util.TryParseInteger(sArgs(1), 0))
                         Case "Output"
-                            frmDiagnosticConsole.AddLine(EBoardroom.EBStatistics.Output(M2Common.Util.TryParseInteger(sArgs(1), 0)))
+                            frmDiagnosticConsole.AddLine(Global.EBoardroom.EBStatistics.Output(M2Common.Util.TryParseInteger(sArgs(1), 0)))
                     End Select
                 Case DiagnosticScriptCommand.TestRestAPI
                     TestEncoderStatus(M2Common.Util.TryParseInteger(sArgs(0), 0), sArgs(1) = "async")

@@ -4,7 +4,7 @@ Imports ElteVia.PresentationModels.SpeakerSignupModels
 
 Public Module EBDataConversion
 #Region "SpeakerSignup"
-    Public Function ToOutlineView(ByVal request As EBoardroom.Messages.SpeakerSignupRequestMessage, ByVal speakerHandler As SpeakerSignupHandler) As SpeakerSignupOutlineView
+    Public Function ToOutlineView(ByVal request As Global.EBoardroom.Messages.SpeakerSignupRequestMessage, ByVal speakerHandler As SpeakerSignupHandler) As SpeakerSignupOutlineView
         Dim speaker As New SpeakerSignupOutlineView
         ' The ID comes from the local speaker collection, not from the request.
         speaker.ID = speakerHandler.SpeakerCollection.NextNewID
@@ -22,7 +22,7 @@ Public Module EBDataConversion
         Return speaker
     End Function
 
-    Public Function ToOutlineView(ByVal item As EBoardroom.Messages.SpeakerSignupItem, ByVal speaker As SpeakerSignupOutlineView, ByVal speakerHandler As SpeakerSignupHandler) As SpeakerSignupItemOutlineView
+    Public Function ToOutlineView(ByVal item As Global.EBoardroom.Messages.SpeakerSignupItem, ByVal speaker As SpeakerSignupOutlineView, ByVal speakerHandler As SpeakerSignupHandler) As SpeakerSignupItemOutlineView
         Dim speakerItem As New SpeakerSignupItemOutlineView
         speakerHandler.AssignNextNewOutlineItemID(speakerItem)
 
@@ -36,7 +36,7 @@ Public Module EBDataConversion
         Return speakerItem
     End Function
 
-    Public Function ToPresentationModel(ByVal message As EBoardroom.Messages.SpeakerSignupItemsMessage) As SpeakerSignupInfoModel
+    Public Function ToPresentationModel(ByVal message As Global.EBoardroom.Messages.SpeakerSignupItemsMessage) As SpeakerSignupInfoModel
         Dim model As New SpeakerSignupInfoModel
         With model
             .Items = M2Common.Util.SelectArray(message.Items, Function(i) ToAgendaMinutesItem(i))
@@ -44,7 +44,7 @@ Public Module EBDataConversion
         Return model
     End Function
 
-    Public Function ToAgendaMinutesItem(ByVal item As EBoardroom.Messages.ItemForSpeakerSignup) As ElteVia.PresentationModels.OutlineModels.AgendaOrMinutesItem
+    Public Function ToAgendaMinutesItem(ByVal item As Global.EBoardroom.Messages.ItemForSpeakerSignup) As ElteVia.PresentationModels.OutlineModels.AgendaOrMinutesItem
         ' Every received item is typed as an AgendaMinutes table entry.
         Return New ElteVia.PresentationModels.OutlineModels.AgendaOrMinutesItem With
                {.Item = New MinuteTraqMisc.LookupModels.TypedLookup(item.MinutesItemID, MinuteTraqMisc.Enums.M2Table.AgendaMinutes),
@@ -52,8 +52,8 @@ Public Module EBDataConversion
                 .ItemType = item.ItemType}
     End Function
 
-    Public Function ToMessageWrapper(ByVal speaker As SpeakerSignupCreateModel) As EBoardroom.Messages.MessageWrapper
-        Dim message As New EBoardroom.Messages.SpeakerSignupRequestMessage
+    Public Function ToMessageWrapper(ByVal speaker As SpeakerSignupCreateModel) As Global.EBoardroom.Messages.MessageWrapper
+        Dim message As New Global.EBoardroom.Messages.SpeakerSignupRequestMessage
         With message
             .Name = speaker.ContactInfo.Name
             .Address = speaker.ContactInfo.Address
@@ -62,13 +62,13 @@ Public Module EBDataConversion
             ' Stamped with the local time of packaging, not the time the sign-up was entered.
             .Created = Date.Now
 
-            .Items = M2Common.Util.SelectArray(speaker.Items, Function(i) New EBoardroom.Messages.SpeakerSignupItem With
+            .Items = M2Common.Util.SelectArray(speaker.Items, Function(i) New Global.EBoardroom.Messages.SpeakerSignupItem With
                                           {.Comment = i.Comments,
                                            .SpeakerApproves = i.SpeakerApproves,
                                            .MinutesItemID = i.MinutesItem.ID
                                            })
         End With
-        Return New EBoardroom.Messages.MessageWrapper(EBoardroom.EBMessageType.SpeakerSignupRequest, message)
+        Return New Global.EBoardroom.Messages.MessageWrapper(Global.EBoardroom.EBMessageType.SpeakerSignupRequest, message)
     End Function
 
     ''' <summary>

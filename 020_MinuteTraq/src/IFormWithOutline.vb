@@ -29,4 +29,6 @@ Public Interface IFormWithOutline
     ReadOnly Property TreeIconSpeaker() As Integer
     ReadOnly Property TreeIconSpeakerDisapproves() As Integer
     ReadOnly Property TreeIconSpeakerApproves() As Integer
+    ''' <summary>The form's toolbar manager; the speaker grid shows and hides its tools there.</summary>
+    ReadOnly Property ToolbarManager As MinuteTraq.GarnoDor.Controls.ToolBarsManager
 End Interface

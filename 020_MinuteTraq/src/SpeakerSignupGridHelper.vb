@@ -860,9 +860,9 @@ Class SpeakerSignupGridHelper
         End If
     End Sub
 
-    Private Sub MessageHandler(message As EBoardroom.Messages.MessageWrapper) Implements EBoardroom.IEBMessageHandler.HandleMessage
+    Private Sub MessageHandler(message As Global.EBoardroom.Messages.MessageWrapper) Implements Global.EBoardroom.IEBMessageHandler.HandleMessage
         ' Only TreeChanged messages are acted on, and all others are ignored.
-        If message.MessageType = EBoardroom.EBMessageType.TreeChanged Then
+        If message.MessageType = Global.EBoardroom.EBMessageType.TreeChanged Then
             'Refresh the grid
             ReloadGrid()
         End If

@@ -66,7 +66,7 @@ Partial Public Class frmAgenda
         End Get
     End Property
 
-    Private ReadOnly Property ToolbarManager As GarnoDor.Controls.ToolBarsManager
+    Private ReadOnly Property ToolbarManager As GarnoDor.Controls.ToolBarsManager Implements IFormWithOutline.ToolbarManager
         Get
             Return tbForm
         End Get

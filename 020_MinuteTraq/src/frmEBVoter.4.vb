@@ -29,9 +29,9 @@ Partial Public Class frmEBVoter
         moClient.RequestFileList()
     End Sub
 
-    Public Sub RefreshFileTransfer(ByVal oMessage As EBoardroom.Messages.MessageWrapper)
+    Public Sub RefreshFileTransfer(ByVal oMessage As Global.EBoardroom.Messages.MessageWrapper)
         If msRequestedFile IsNot Nothing AndAlso moClient.IsFileResourceReady(msRequestedFile) Then
-            Dim resource As EBoardroom.Logic.EBFileResource = moClient.GetFileResource(msRequestedFile)
+            Dim resource As Global.EBoardroom.Logic.EBFileResource = moClient.GetFileResource(msRequestedFile)
 
             If resource.IsLocal And resource.ResourcePath.StartsWith("UserPortrait_") Then
                 RefreshSpeakerQueue()
@@ -54,7 +54,7 @@ Partial Public Class frmEBVoter
         ' The agenda bar is shown only for requested files under "Agenda\". While a transfer is
         ' reported, the viewer stays hidden until OpenFile shows it again.
         If msRequestedFile IsNot Nothing AndAlso msRequestedFile.StartsWith("Agenda\") Then
-            Dim agendaProgress As EBoardroom.Messages.FileTransfer = moClient.GetFileTransfer(msRequestedFile)
+            Dim agendaProgress As Global.EBoardroom.Messages.FileTransfer = moClient.GetFileTransfer(msRequestedFile)
             If agendaProgress IsNot Nothing Then
                 pbAgenda.Maximum = agendaProgress.FinalSize
                 pbAgenda.Value = agendaProgress.Received
@@ -541,10 +541,10 @@ Partial Public Class frmEBVoter
             mfCommentsNeedSave = False
             If M2Common.Util.Empty(txtNotes.Tag) Then
             Else
-                Dim oEntry As EBoardroom.Messages.UserNoteEntry = moClient.UserNotes.GetItemByTag(TryCast(txtNotes.Tag, Logic.UserNoteTag))
+                Dim oEntry As Global.EBoardroom.Messages.UserNoteEntry = moClient.UserNotes.GetItemByTag(TryCast(txtNotes.Tag, Logic.UserNoteTag))
                 oEntry.Comment = txtNotes.Text
-                Dim oMsg As EBoardroom.Messages.UserNoteUpdateMessage = _
-                        New EBoardroom.Messages.UserNoteUpdateMessage() With { _
+                Dim oMsg As Global.EBoardroom.Messages.UserNoteUpdateMessage = _
+                        New Global.EBoardroom.Messages.UserNoteUpdateMessage() With { _
                             .Item = oEntry, _
                             .UserID = moClient.Credentials.UserID _
                         }
@@ -567,7 +567,7 @@ Partial Public Class frmEBVoter
                         End SyncLock
                     End If
                 Else
-                    moClient.SendMessage(EBoardroom.EBMessageType.UserNoteUpdate, oMsg)
+                    moClient.SendMessage(Global.EBoardroom.EBMessageType.UserNoteUpdate, oMsg)
                     frmDiagnosticConsole.AddLine("Sending note: " & oMsg.Item.ItemID & " " & oMsg.Item.Comment)
                 End If
                 ' The local note text is updated whether the message was sent, queued or neither.
@@ -588,7 +588,7 @@ Partial Public Class frmEBVoter
                 If moClient.IsOffline Then
                     mUnsentStickyNotes.Add(oMsg)
                 Else
-                    moClient.SendMessage(EBoardroom.EBMessageType.UserNoteUpdate, oMsg)
+                    moClient.SendMessage(Global.EBoardroom.EBMessageType.UserNoteUpdate, oMsg)
                     frmDiagnosticConsole.AddLine("Sending unsaved note: " & oMsg.Item.ItemID & " " & oMsg.Item.Comment)
                 End If
                 ' The local note text is updated for every queued note, whether it was sent or

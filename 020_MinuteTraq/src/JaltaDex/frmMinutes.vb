@@ -169,7 +169,7 @@ Partial Public Class frmMinutes
         frmMeetingCancel.CloseActiveForm()
     End Sub
 
-    Public ReadOnly Property ToolbarManager As MinuteTraq.GarnoDor.Controls.ToolBarsManager Implements ITimestamperForm.ToolbarManager
+    Public ReadOnly Property ToolbarManager As MinuteTraq.GarnoDor.Controls.ToolBarsManager Implements ITimestamperForm.ToolbarManager, IFormWithOutline.ToolbarManager
         Get
             Return tbForm
         End Get

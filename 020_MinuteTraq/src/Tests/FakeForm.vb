@@ -155,6 +155,12 @@ Partial Class FakeForm
             Return 0
         End Get
     End Property
+    Public ReadOnly Property ToolbarManager As MinuteTraq.GarnoDor.Controls.ToolBarsManager Implements IFormWithOutline.ToolbarManager
+        Get
+            Return Nothing
+        End Get
+    End Property
+
     Public ReadOnly Property TreeIconSpeakerDisapproves() As Integer Implements IFormWithOutline.TreeIconSpeakerDisapproves
         Get
             Return 0
