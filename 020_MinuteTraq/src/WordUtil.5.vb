@@ -54,7 +54,7 @@ Partial Module WordUtil
                 For Each oRow In oVoters
                     ' The separator goes before every name but the first, giving "A: ____, B:
                     ' ____." With no voters, only the closing "." is written.
-                    oRange.InsertAfter(IIf(bFound, ", ", String.Empty) & GetUserFormalName(oRow.UserID, iGroupID, iMeetingID, "Unknown") & ": ____________")
+                    oRange.InsertAfter(IIf(bFound, ", ", String.Empty) & Main.Data.Cache.Util.GetUserFormalName(oRow.UserID, iGroupID, iMeetingID, "Unknown") & ": ____________")
                     bFound = True
                 Next
                 oRange.InsertAfter(".")
@@ -63,7 +63,7 @@ Partial Module WordUtil
                 For Each oRow In oVoters
                     ' Each voter becomes one line of tab, name, tab, title. No table is built, so
                     ' the range is not extended before the collapse.
-                    oRange.InsertAfter(Chr(9) & GetUserFullName(oRow.UserID, "Unknown") & Chr(9) & Data.Cache.Util.GetUserTitle(oRow.UserID, iGroupID, iMeetingID, Nothing) & vbCrLf)
+                    oRange.InsertAfter(Chr(9) & Main.Data.Cache.Util.GetUserFullName(oRow.UserID, "Unknown") & Chr(9) & Data.Cache.Util.GetUserTitle(oRow.UserID, iGroupID, iMeetingID, Nothing) & vbCrLf)
                 Next
 
             Case RollCallFormat.Default
@@ -80,7 +80,7 @@ Partial Module WordUtil
                 oTable.Cell(iRow, 5).Range.InsertAfter("Arrival")
                 For Each oRow In oVoters
                     iRow += 1
-                    oTable.Cell(iRow, 1).Range.InsertAfter(GetUserFormalName(oRow.UserID, iGroupID, iMeetingID, "Unknown"))
+                    oTable.Cell(iRow, 1).Range.InsertAfter(Main.Data.Cache.Util.GetUserFormalName(oRow.UserID, iGroupID, iMeetingID, "Unknown"))
 
                     Word_GenerateCheckBox(oTable.Cell(iRow, 2).Range, False, 13)
                     Word_GenerateCheckBox(oTable.Cell(iRow, 3).Range, False, 13)
@@ -121,7 +121,7 @@ Partial Module WordUtil
                 oTable.Cell(iRow, 5).Range.InsertAfter("Arrival")
                 For Each oRow In oVoters
                     iRow += 1
-                    oTable.Cell(iRow, 1).Range.InsertAfter(GetUserFullName(oRow.UserID, "Unknown"))
+                    oTable.Cell(iRow, 1).Range.InsertAfter(Main.Data.Cache.Util.GetUserFullName(oRow.UserID, "Unknown"))
                     oTable.Cell(iRow, 2).Range.InsertAfter(Data.AgencySettings.AgencyName)
 
                     ' The title is read only when not null, because a typed row throws when a null
@@ -161,7 +161,7 @@ Partial Module WordUtil
                 oTable.Cell(iRow, 4).Range.InsertAfter("Arrival")
                 For Each oRow In oVoters
                     iRow += 1
-                    oTable.Cell(iRow, 1).Range.InsertAfter(GetUserFullName(oRow.UserID, "Unknown"))
+                    oTable.Cell(iRow, 1).Range.InsertAfter(Main.Data.Cache.Util.GetUserFullName(oRow.UserID, "Unknown"))
                     If oRow.IsTitleNull Then
                         oTable.Cell(iRow, 2).Range.InsertAfter(String.Empty)
                     Else
@@ -465,7 +465,7 @@ Partial Module WordUtil
     Private Sub Word_MergeDepartmentCustomFields(ByVal oRange As Range, ByVal sMergeField As String, ByVal oDept As DepartmentRow)
 
         If Not oDept Is Nothing Then
-            Dim oHelper As New CustomFieldsHelper(oDept, 5, "RefText", GetDepartmentName(oDept.DepartmentID, ""))
+            Dim oHelper As New CustomFieldsHelper(oDept, 5, "RefText", Main.Data.Cache.Util.GetDepartmentName(oDept.DepartmentID, ""))
             ' A duplicate is passed so the caller's range is not moved by the replacement.
             Word_ReplaceFieldEx(oRange.Duplicate, sMergeField, oHelper, False)
         End If

@@ -12,6 +12,7 @@ Imports word = Microsoft.Office.Interop.Word
 Imports M2Common.StringExtensions
 
 Imports MinuteTraq.MTCUtil
+Imports MinuteTraq.MTCUtil.InfragistsDataUtil
 
 Partial Public Class frmAgenda
     Inherits GarnoDor.Controls.Form

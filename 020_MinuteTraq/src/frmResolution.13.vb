@@ -134,7 +134,7 @@ Partial Public Class frmResolution
                 ' The lock cell reuses the column header's image as its icon. The tooltip gives
                 ' the lock holder's contact details and how long ago the lock was taken.
                 e.Row.Cells("Lock").Value = e.Row.Cells("Lock").Column.Header.Appearance.Image
-                e.Row.Cells("Lock").ToolTipText = String.Concat("This attachment is currently locked.", vbCrLf, "Name:  ", GetUserFullName(oAttachment.LockedUserID, My.Resources.Unknown), vbCrLf, "Phone: ", GetUserPhone(oAttachment.LockedUserID, vbNullString), vbCrLf, "Email: ", GetUserEmail(oAttachment.LockedUserID, vbNullString), vbCrLf, "When: ", oAttachment.Locked.ToString("ddd, M/d/yy h:mm tt"), "  (", Duration(oAttachment.Locked, Now, True), ")")
+                e.Row.Cells("Lock").ToolTipText = String.Concat("This attachment is currently locked.", vbCrLf, "Name:  ", Main.Data.Cache.Util.GetUserFullName(oAttachment.LockedUserID, My.Resources.Unknown), vbCrLf, "Phone: ", Main.Data.Cache.Util.GetUserPhone(oAttachment.LockedUserID, vbNullString), vbCrLf, "Email: ", Main.Data.Cache.Util.GetUserEmail(oAttachment.LockedUserID, vbNullString), vbCrLf, "When: ", oAttachment.Locked.ToString("ddd, M/d/yy h:mm tt"), "  (", Duration(oAttachment.Locked, Now, True), ")")
             End If
         End If
     End Sub

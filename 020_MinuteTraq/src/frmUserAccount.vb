@@ -202,10 +202,10 @@ Partial Public Class frmUserAccount
                 chkRecipientAutoUpdate.Checked = moRecord.RecipientAutoUpdate
 
                 'Permissions General
-                chkClerkMinutes.CheckedValue = IsUserClerkFor(moRecord, ClerkPermissions.ClerkMinutes)
-                chkClerkAgenda.CheckedValue = IsUserClerkFor(moRecord, ClerkPermissions.ClerkAgenda)
-                chkClerkLetterFactory.CheckedValue = IsUserClerkFor(moRecord, ClerkPermissions.ClerkLetterFactory)
-                chkClerkBoardsAndCommissions.CheckedValue = IsUserClerkFor(moRecord, ClerkPermissions.ClerkBoardsAndCommissions)
+                chkClerkMinutes.CheckedValue = Main.Data.Cache.Util.IsUserClerkFor(moRecord, ClerkPermissions.ClerkMinutes)
+                chkClerkAgenda.CheckedValue = Main.Data.Cache.Util.IsUserClerkFor(moRecord, ClerkPermissions.ClerkAgenda)
+                chkClerkLetterFactory.CheckedValue = Main.Data.Cache.Util.IsUserClerkFor(moRecord, ClerkPermissions.ClerkLetterFactory)
+                chkClerkBoardsAndCommissions.CheckedValue = Main.Data.Cache.Util.IsUserClerkFor(moRecord, ClerkPermissions.ClerkBoardsAndCommissions)
                 ' The overall Clerk box is checked when any one of the four clerk permissions is
                 ' held.
                 chkClerk.Checked = chkClerkMinutes.Checked OrElse chkClerkAgenda.Checked OrElse chkClerkLetterFactory.Checked OrElse chkClerkBoardsAndCommissions.Checked
