@@ -97,3 +97,33 @@ Partial Class frmAgenda
     End Function
 
 End Class
+
+Partial Class frmAgenda
+
+    ''' <summary>
+    ''' Moves the item under parent (or to the top level) so that it is the position-th of the
+    ''' parent's children (1 for the first); the other children keep their order around it.
+    ''' </summary>
+    Private Sub SetPositionAssigned(ByVal item As M2Common.DB_1_0.AgendaItemRow, ByVal parent As M2Common.DB_1_0.AgendaItemRow, ByVal position As Short)
+        If item Is Nothing Then Return
+        If parent Is Nothing Then item.SetParentItemIDNull() Else item.ParentItemID = parent.AgendaItemID
+        Dim filter As String = "AgendaItemID <> " & item.AgendaItemID & If(parent Is Nothing, " AND ParentItemID Is Null", " AND ParentItemID = " & parent.AgendaItemID)
+        Dim siblings = dsMain.AgendaItem.Select(filter, "ItemNum", DataViewRowState.CurrentRows).Cast(Of M2Common.DB_1_0.AgendaItemRow)().ToList
+        Dim index As Integer = Math.Max(0, Math.Min(siblings.Count, position - 1))
+        siblings.Insert(index, item)
+        For i As Integer = 0 To siblings.Count - 1
+            If siblings(i).IsNull("ItemNum") OrElse siblings(i).ItemNum <> i + 1 Then siblings(i).ItemNum = CShort(i + 1)
+        Next
+        UpdateTreeItem(item, True)
+    End Sub
+
+    ''' <summary>Selects the item's node and makes it the active node.</summary>
+    Private Sub SelectItem(ByVal item As M2Common.DB_1_0.AgendaItemRow)
+        Dim node = GetNode(item)
+        If node Is Nothing Then Return
+        treeMain.SelectedNodes.Clear()
+        node.Selected = True
+        treeMain.ActiveNode = node
+    End Sub
+
+End Class

@@ -97,3 +97,63 @@ Partial Class frmMinutes
     End Function
 
 End Class
+
+Partial Class frmMinutes
+
+    ''' <summary>
+    ''' Moves the item under parent (or to the top level) so that it is the position-th of the
+    ''' parent's children (1 for the first); the other children keep their order around it.
+    ''' </summary>
+    Private Sub SetPositionAssigned(ByVal item As M2Common.DB_1_0.MinutesItemRow, ByVal parent As M2Common.DB_1_0.MinutesItemRow, ByVal position As Short)
+        If item Is Nothing Then Return
+        If parent Is Nothing Then item.SetParentItemIDNull() Else item.ParentItemID = parent.MinutesItemID
+        Dim filter As String = "MinutesItemID <> " & item.MinutesItemID & If(parent Is Nothing, " AND ParentItemID Is Null", " AND ParentItemID = " & parent.MinutesItemID)
+        Dim siblings = dsMain.MinutesItem.Select(filter, "ItemNum", DataViewRowState.CurrentRows).Cast(Of M2Common.DB_1_0.MinutesItemRow)().ToList
+        Dim index As Integer = Math.Max(0, Math.Min(siblings.Count, position - 1))
+        siblings.Insert(index, item)
+        For i As Integer = 0 To siblings.Count - 1
+            If siblings(i).IsNull("ItemNum") OrElse siblings(i).ItemNum <> i + 1 Then siblings(i).ItemNum = CShort(i + 1)
+        Next
+        UpdateTreeItem(item, True)
+    End Sub
+
+    ''' <summary>Selects the item's node and makes it the active node.</summary>
+    Private Sub SelectItem(ByVal item As M2Common.DB_1_0.MinutesItemRow)
+        Dim node = GetNode(item)
+        If node Is Nothing Then Return
+        treeMain.SelectedNodes.Clear()
+        node.Selected = True
+        treeMain.ActiveNode = node
+    End Sub
+
+    ''' <summary>A section or consent agenda copied from an agenda item: its type and number.</summary>
+    Private Function AddSection(ByVal title As String, ByVal parent As M2Common.DB_1_0.MinutesItemRow, ByVal source As M2Common.DB_1_0.AgendaItemRow) As M2Common.DB_1_0.MinutesItemRow
+        Return NewOutlineRow(title, parent, CType(source.MinutesItemTypeID, M2Common.MinutesItemType), source.ItemNum)
+    End Function
+
+    Private Function AddConsentAgenda(ByVal title As String, ByVal parent As M2Common.DB_1_0.MinutesItemRow, ByVal source As M2Common.DB_1_0.AgendaItemRow) As M2Common.DB_1_0.MinutesItemRow
+        Return NewOutlineRow(title, parent, M2Common.MinutesItemType.ConsentAgenda, source.ItemNum)
+    End Function
+
+    Private Function AddPublicSpeaker(ByVal source As M2Common.DB_1_0.SpeakerSignupRow, ByVal parent As M2Common.DB_1_0.MinutesItemRow, ByVal itemNum As Integer) As M2Common.DB_1_0.MinutesItemRow
+        If source Is Nothing Then Return Nothing
+        Dim row = NewOutlineRow(Nothing, parent, M2Common.MinutesItemType.SpeakerSignupItem, itemNum)
+        row.SpeakerSignupID = source.SpeakerSignupID
+        UpdateTreeItem(row, False)
+        Return row
+    End Function
+
+    ''' <summary>
+    ''' The minutes item under parent that matches an agenda item: same type and, with SameTitle,
+    ''' the same title; Nothing when there is none.
+    ''' </summary>
+    Private Function FindMatch(ByVal source As M2Common.DB_1_0.AgendaItemRow, ByVal parent As M2Common.DB_1_0.MinutesItemRow, Optional ByVal SameTitle As Boolean = False) As M2Common.DB_1_0.MinutesItemRow
+        Dim filter As String = "MinutesID = " & moRecord.MinutesID & " AND MinutesItemTypeID = " & source.MinutesItemTypeID &
+            If(parent Is Nothing, " AND ParentItemID Is Null", " AND ParentItemID = " & parent.MinutesItemID)
+        If SameTitle Then filter &= " AND Title = " & M2Common.Util.SQLStr(source.Title)
+        Dim rows = dsMain.MinutesItem.Select(filter, "ItemNum", DataViewRowState.CurrentRows)
+        If rows.Length = 0 Then Return Nothing
+        Return DirectCast(rows(0), M2Common.DB_1_0.MinutesItemRow)
+    End Function
+
+End Class
