@@ -13,6 +13,7 @@ Imports MinuteTraq.MTCUtil
 Imports MinuteTraqMisc
 Imports RecordType = M2Common.RecordType
 Imports TemplateSetDocType = M2Common.TemplateSetDocType
+Imports tri = M2Common.AttachmentIncludeOption
 
 Partial Public Class frmAgenda
     Inherits GarnoDor.Controls.Form

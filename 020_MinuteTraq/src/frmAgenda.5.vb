@@ -13,6 +13,7 @@ Imports MinuteTraqMisc
 Imports MinuteTraqMisc.Enums
 Imports MinutesItemType = MinuteTraqMisc.Enums.MinutesItemType
 Imports ResolutionApprovalStatus = MinuteTraqMisc.Enums.ResolutionApprovalStatus
+Imports AttachmentIncludeAgenda = M2Common.AttachmentIncludeOption
 
 
 Partial Public Class frmAgenda

@@ -9,6 +9,8 @@ Imports MinuteTraq.Args
 Imports MinuteTraq.GarnoDor.Controls
 Imports MinuteTraq.Reports
 Imports MinuteTraqMisc
+Imports AttachmentIncludeOptionEnum = M2Common.AttachmentIncludeOption
+Imports AttachmentVisibilityEnum = MinuteTraq.AttachmentVisibility
 
 
 Partial Public Class frmAttachment

@@ -14,6 +14,7 @@ Imports MinuteTraqMisc
 Imports MinuteTraqMisc.Enums
 Imports MinuteTraqMisc.Constants
 Imports Word = Microsoft.Office.Interop.Word
+Imports IncludeAgency = M2Common.AttachmentIncludeOption
 
 Partial Public Class frmMinutes
     Inherits MinuteTraq.GarnoDor.Controls.Form
