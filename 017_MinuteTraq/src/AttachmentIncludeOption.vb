@@ -18,4 +18,5 @@ Public Enum AttachmentIncludeOption As Byte
     Never = 8
     [Private] = 9
     Unmapped = 11
+    DoNotInclude = 10
 End Enum

@@ -81,6 +81,7 @@ Public Enum AttachmentIncludeOption As Byte
     Never = 8
     [Private] = 9
     Unmapped = 11
+    DoNotInclude = 10
 End Enum
 
 Public Enum AttachmentIncludeOptionX As Byte

@@ -249,6 +249,11 @@ Public Enum MinutesItemType
     mi_Header = 53
     mi_Section = 54
     mi_SpkSgnItem = 55
+    Continuation = 56
+    Generic = 57
+    Header = 58
+    SpeakerSignup_Item = 120
+    SpeakerSignup_Speaker = 110
 End Enum
 
 ''' <summary>
@@ -339,6 +344,7 @@ Public Enum M2Table As Integer
     User = 70
     tblAgendaFormatI = 71
     tblAgendaItems = 72
+    tResolution = 73
 End Enum
 
 ''' <summary>

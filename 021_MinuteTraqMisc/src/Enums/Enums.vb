@@ -307,6 +307,7 @@ Namespace Enums
         Never = 8
         [Private] = 9
         Unmapped = 11
+        DoNotInclude = 10
     End Enum
 
     Public Enum AttachmentVisibility As Byte
@@ -611,6 +612,7 @@ Namespace Enums
         User = 70
         tblAgendaFormatI = 71
         tblAgendaItems = 72
+        tResolution = 73
     End Enum
 #End Region
 

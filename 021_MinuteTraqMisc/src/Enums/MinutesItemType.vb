@@ -68,5 +68,10 @@ Namespace Enums
         mi_Header = 53
         mi_Section = 54
         mi_SpkSgnItem = 55
+        Continuation = 56
+        Generic = 57
+        Header = 58
+        SpeakerSignup_Item = 120
+        SpeakerSignup_Speaker = 110
     End Enum
 End Namespace
