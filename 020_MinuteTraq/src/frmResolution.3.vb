@@ -395,7 +395,7 @@ Partial Public Class frmResolution
         RefreshWarnings()
     End Sub
 
-    Private Sub RefreshDepartments(ByVal Action As MTDataAction, ByVal dsReturn As DB)
+    Private Sub RefreshDepartments(Optional ByVal Action As MTDataAction = MTDataAction.GetByPage, Optional ByVal dsReturn As DB = Nothing)
         Dim nDepartmendID As Long
         If Not moRecord Is Nothing AndAlso Not moRecord.IsNull("DepartmentID") Then nDepartmendID = moRecord.DepartmentID
         ' Lists active departments the user may prepare for, plus the record's own department even
@@ -411,7 +411,7 @@ Partial Public Class frmResolution
         lblDepartmentID.Text = Main.Data.Cache.Util.GetDepartmentGroupTypeName(CInt(cboDepartmentID.SelectedValueLong), "Department") & ":"
     End Sub
 
-    Private Sub RefreshResolutionCategories(ByVal Action As MTDataAction, ByVal dsReturn As DB)
+    Private Sub RefreshResolutionCategories(Optional ByVal Action As MTDataAction = MTDataAction.GetByPage, Optional ByVal dsReturn As DB = Nothing)
         ' With no action and no returned data, the whole cached table is merged. Otherwise only
         ' the returned categories are merged.
         If (Action = MTDataAction.None AndAlso dsReturn Is Nothing) Then

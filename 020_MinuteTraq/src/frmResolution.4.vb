@@ -31,7 +31,7 @@ Partial Public Class frmResolution
   ''' Merge from the cache only when a page is first loaded with no returned data. Otherwise merge
   ''' just the returned table.
   ''' </summary>
-  Private Sub RefreshFunctionalCategories(ByVal Action As MTDataAction, ByVal dsReturn As DB)
+  Private Sub RefreshFunctionalCategories(Optional ByVal Action As MTDataAction = MTDataAction.GetByPage, Optional ByVal dsReturn As DB = Nothing)
     If Action = MTDataAction.GetByPage AndAlso dsReturn Is Nothing Then
       dsMain.Merge(Main.Data.Cache.FunctionalCategory)
     ElseIf Not dsReturn Is Nothing Then
@@ -51,7 +51,7 @@ Partial Public Class frmResolution
     End If
   End Sub
 
-  Private Sub RefreshProjects(ByVal Action As MTDataAction, ByVal dsReturn As DB)
+  Private Sub RefreshProjects(Optional ByVal Action As MTDataAction = MTDataAction.GetByPage, Optional ByVal dsReturn As DB = Nothing)
     If Action = MTDataAction.GetByPage AndAlso dsReturn Is Nothing Then
       dsMain.Merge(Main.Data.Cache.Project)
     ElseIf Not dsReturn Is Nothing Then
@@ -61,7 +61,7 @@ Partial Public Class frmResolution
     Call RefreshProjectList()
   End Sub
 
-  Private Sub RefreshUserAccounts(ByVal Action As MTDataAction, ByVal dsReturn As DB)
+  Private Sub RefreshUserAccounts(Optional ByVal Action As MTDataAction = MTDataAction.GetByPage, Optional ByVal dsReturn As DB = Nothing)
     If Action = MTDataAction.GetByPage AndAlso dsReturn Is Nothing Then
       dsMain.Merge(Main.Data.Cache.UserAccount)
     ElseIf Not dsReturn Is Nothing Then
@@ -152,7 +152,7 @@ Partial Public Class frmResolution
     End If
   End Sub
 
-  Private Sub RefreshMeetings(ByVal Action As MTDataAction, ByVal dsReturn As DB)
+  Private Sub RefreshMeetings(Optional ByVal Action As MTDataAction = MTDataAction.GetByPage, Optional ByVal dsReturn As DB = Nothing)
     If Not dsReturn Is Nothing Then
       dsMain.Merge(dsReturn.Meeting)
     End If
@@ -330,12 +330,12 @@ Partial Public Class frmResolution
   End Sub
 #End Region
 
-  Private Sub RefreshRecipients(ByVal Action As MTDataAction, ByVal dsReturn As DB)
+  Private Sub RefreshRecipients(Optional ByVal Action As MTDataAction = MTDataAction.GetByPage, Optional ByVal dsReturn As DB = Nothing)
     dsMain.Merge(Main.Data.Cache.Recipient)
     MTCUtil.InfragisticsUtil.TableToValueList(gridResolutionRecipient.DisplayLayout.ValueLists("Recipient"), dsMain.Recipient, "RecipientName", Nothing, "RecipientName")
   End Sub
 
-  Private Sub RefreshBudgetSources(ByVal Action As MTDataAction, ByVal dsReturn As DB)
+  Private Sub RefreshBudgetSources(Optional ByVal Action As MTDataAction = MTDataAction.GetByPage, Optional ByVal dsReturn As DB = Nothing)
     ' Budget sources already used on budget lines stay selectable even when inactive.
     Dim sIDCSV As String = M2Common.Util.CSVNe(dsMain.ResolutionBudgetLine, "BudgetSourceID")
     If sIDCSV.Length > 0 Then sIDCSV = " OR (BudgetSourceID IN (" & sIDCSV & "))"
