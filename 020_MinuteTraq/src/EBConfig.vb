@@ -269,7 +269,7 @@ End Class
        End Property
 
        Protected Overrides Function GetWebRequest(ByVal address As System.Uri) As System.Net.WebRequest
-           Dim w As WebRequest = MyBase.GetWebRequest(address)
+           Dim w As System.Net.WebRequest = MyBase.GetWebRequest(address)
            ' Zero leaves the default timeout of the request. The value is applied as each request
            ' is created, so a change affects only later requests.
            If _TimeoutMS <> 0 Then w.Timeout = _TimeoutMS

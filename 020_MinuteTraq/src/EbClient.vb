@@ -1026,10 +1026,10 @@ Public Class EBClient
            mTimerInfo = MessageWrapperMapper.TryGetTimer(message, mTimerInfo)
        End Sub
 
-       Private miClientVersion As Version
+       Private miClientVersion As System.Version
 
-       Public Property ClientVersion As Version
-           Set(value As Version)
+       Public Property ClientVersion As System.Version
+           Set(value As System.Version)
                miClientVersion = value
            End Set
            Get

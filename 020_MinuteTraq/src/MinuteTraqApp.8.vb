@@ -84,7 +84,7 @@ Partial Public Class MinuteTraqApp
     ''' <summary>
     ''' The version of this build; CheckProgramIntegrity compares it with M2Common's.
     ''' </summary>
-    Public Shared ReadOnly Property ClientVersion() As Version
+    Public Shared ReadOnly Property ClientVersion() As System.Version
         Get
             Return GetType(MinuteTraqApp).Assembly.GetName().Version
         End Get

@@ -318,7 +318,7 @@ Partial Public Class frmMain
 
 #Region "Update Checker"
 
-    Private Sub DetectedUpdateLinkSetVisible(ByVal fVisible As Boolean, ByVal fRequired As Boolean, ByVal oVer As Version)
+    Private Sub DetectedUpdateLinkSetVisible(ByVal fVisible As Boolean, ByVal fRequired As Boolean, ByVal oVer As System.Version)
         ' The link is shown only when the agency has auto-update enabled, whatever the server
         ' reports.
         If fVisible AndAlso M2Common.Main.Master.AgencySettings.AutoUpdateEnabled Then
