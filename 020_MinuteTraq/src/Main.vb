@@ -9,7 +9,7 @@ Imports System.Globalization
 Imports M2Common.Util35
 Imports MinuteTraq.MTCUtil
 
-Module Main
+Partial Module Main
     Public Data As MinuteTraqData
     Public App As MinuteTraqApp
     ''' <summary>

@@ -15,6 +15,9 @@ namespace LM.Auth.Models
 
         public string ConnectAgency { get; set; }
         public string ConnectUserLogin { get; set; }
+
+        /// <summary>Display name of the user the session is for (the kiosk names itself here).</summary>
+        public string UserName { get; set; }
         public string ConnectPassword { get; set; }
         public UserType ConnectUserType { get; set; }
 

@@ -250,6 +250,7 @@ Public Module ExUtil
     ''' </summary>
     ''' <param name="ex"></param>
     ''' <remarks>This was designed to return the detailed error handling, not really used in many places</remarks>
+    <System.Runtime.CompilerServices.Extension()>
     Public Function ExLog(ex As Exception, Optional iSeverity As MTErrorLevel = MTErrorLevel.Informational, Optional SaveLocally As Boolean = True) As MTFriendlyException
         ' ExLog returns Nothing when no handler or logger exists. ExBox ignores the return value,
         ' so it still shows the box in that case.
