@@ -68,9 +68,9 @@ Friend Class EncoderRemoteControlUI
         Set(value As Boolean)
             If value Then
                 ' Show and Hide touch form controls, so they are marshalled to the UI thread.
-                mForm.InvokeIfNeeded(AddressOf Show)
+                MTCUtil.StandardUtil.InvokeIfNeeded(mForm, AddressOf Show)
             Else
-                mForm.InvokeIfNeeded(AddressOf Hide)
+                MTCUtil.StandardUtil.InvokeIfNeeded(mForm, AddressOf Hide)
             End If
         End Set
     End Property
@@ -154,11 +154,11 @@ Friend Class EncoderRemoteControlUI
     End Sub
 
     Public Sub RemoteControl_EncoderStatusChanged(Status As MediaEncoderStatus)
-        mForm.InvokeIfNeeded(AddressOf RefreshDisplay)
+        MTCUtil.StandardUtil.InvokeIfNeeded(mForm, AddressOf RefreshDisplay)
     End Sub
 
     Public Sub RemoteControl_MediaRecordLoaded()
-        mForm.InvokeIfNeeded(AddressOf Main.App.RefreshTaskPaneTasks)
+        MTCUtil.StandardUtil.InvokeIfNeeded(mForm, AddressOf Main.App.RefreshTaskPaneTasks)
     End Sub
 
     Public Sub RefreshDisplay() Implements IEncoderRemoteControlUI.RefreshDisplay

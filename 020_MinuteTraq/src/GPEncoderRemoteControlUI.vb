@@ -139,9 +139,9 @@ Public Class GPEncoderRemoteControlUI
         End Get
         Set(value As Boolean)
             If value Then
-                StandardUtil.InvokeIfNeeded(Of System.Windows.Forms.Form)(mForm, AddressOf Show)
+                StandardUtil.InvokeIfNeeded(mForm, AddressOf Show)
             Else
-                StandardUtil.InvokeIfNeeded(Of System.Windows.Forms.Form)(mForm, AddressOf Hide)
+                StandardUtil.InvokeIfNeeded(mForm, AddressOf Hide)
             End If
         End Set
     End Property

@@ -11,7 +11,6 @@ Namespace MTCUtil
         ''' <summary>
         ''' Invokes a delegate, on the form's UI thread when the form requires it.
         ''' </summary>
-        <System.Runtime.CompilerServices.Extension()>
         Public Sub InvokeIfNeeded(form As Form, action As Action)
             ' Either argument being Nothing makes this a silent no-op.
             If form Is Nothing OrElse action Is Nothing Then
@@ -27,7 +26,6 @@ Namespace MTCUtil
         ''' <summary>
         ''' Invokes a delegate, on the form's UI thread when the form requires it.
         ''' </summary>
-        <System.Runtime.CompilerServices.Extension()>
         Public Sub InvokeIfNeeded(Of T)(form As Form, action As Action(Of T), arg As T)
             ' Unlike the overload above, this one has no Nothing checks, so form and action are
             ' required.
