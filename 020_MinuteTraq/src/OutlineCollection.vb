@@ -174,9 +174,9 @@ Public Class OutlineCollection
         If mItemsByMatchedAgendaItemID Is Nothing Then
             mItemsByMatchedAgendaItemID = New Dictionary(Of Long, IOutlineItem)
             For Each item In GetAll()
-                For Each agendaItem In agendaItems
-                    If item.IsMatch(agendaItem) Then
-                        Util.AddOrSet(mItemsByMatchedAgendaItemID, agendaItem.ID, item)
+                For Each oAgendaItem In agendaItems
+                    If item.IsMatch(oAgendaItem) Then
+                        Util.AddOrSet(mItemsByMatchedAgendaItemID, oAgendaItem.ID, item)
                         ' Each outline item is mapped only to the first agenda item it matches.
                         Exit For
                     End If

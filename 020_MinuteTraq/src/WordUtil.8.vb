@@ -12,6 +12,7 @@ Imports MinuteTraqMisc.Util
 Imports System.Drawing
 Imports System.Collections.Generic
 Imports VoterRole = M2Common.VoterRole
+Imports Vote = MinuteTraqMisc.Enums.Vote
 
 Partial Friend Module WordUtil
     Public Sub Word_MergeMeetingGroupInfo(ByVal oDoc As Microsoft.Office.Interop.Word.Document, ByVal MeetingGroupID As Integer)
@@ -125,9 +126,9 @@ Partial Friend Module WordUtil
         'Get the list of values we want to display
         'We remove the Laid On Table votes
         Dim aRow() As M2Common.DB_1_0.VoteRow = Main.Data.Cache.Vote.Select( _
-            "VoteID <> " & CByte(M2Common.DB_1_0.Vote.LaidonTable) & " AND " _
-            & "VoteID <> " & CByte(M2Common.DB_1_0.Vote.LaidonTableWithChanges) & " AND " _
-            & "VoteID <> " & CByte(M2Common.DB_1_0.Vote.LaidonTableWithCorrections), "VoteID")
+            "VoteID <> " & CByte(MinuteTraqMisc.Enums.Vote.LaidonTable) & " AND " _
+            & "VoteID <> " & CByte(MinuteTraqMisc.Enums.Vote.LaidonTableWithChanges) & " AND " _
+            & "VoteID <> " & CByte(MinuteTraqMisc.Enums.Vote.LaidonTableWithCorrections), "VoteID")
 
         ' Working on a duplicate leaves the caller's range where it was while tables are added
         ' here.

@@ -705,12 +705,12 @@ Partial Public Class frmArchiveCD
                 sSpaces = "<img src='' border='0' height='5' width='" & ((MTUtil.GetLevel(oItem) - 1) * ColumnWidthPX) & "'>"
 
 
-                If oItem.MinutesItemTypeID = M2Common.DB_1_0.MinutesItemType.Normal Then
+                If oItem.MinutesItemTypeID = M2Common.MinutesItemType.Normal Then
                     sw.WriteLine(sSpaces & sLinkStart & "<b>" & MTUtil.GetOutlineNum(oItem) & ". " & Main.Data.Cache.Util.GetItemTitle(oItem, False, False, True) & "</b>" & sLinkEnd & "<br><br>")
-                ElseIf oItem.MinutesItemTypeID = M2Common.DB_1_0.MinutesItemType.Resolution Then
+                ElseIf oItem.MinutesItemTypeID = M2Common.MinutesItemType.Resolution Then
                     ' The 'Detail' target must match the frame name written by AddVideoFrameset.
                     sw.WriteLine(sSpaces & "<a target='Detail' " & sOnClick & " Href='Resolution-" & oItem.ResolutionID & ".html'>" & MTUtil.GetOutlineNum(oItem) & ". " & Main.Data.Cache.Util.GetItemTitle(oItem, False, False, True) & "</a><br><br>")
-                ElseIf oItem.MinutesItemTypeID = M2Common.DB_1_0.MinutesItemType.PublicHearing Then
+                ElseIf oItem.MinutesItemTypeID = M2Common.MinutesItemType.PublicHearing Then
                     sw.WriteLine(sSpaces & "<a target='Detail'" & sOnClick & "href='PublicHearing-" & oItem.PublicHearingID & ".html'>" & MTUtil.GetOutlineNum(oItem) & ". " & Main.Data.Cache.Util.GetItemTitle(oItem, False, False, True) & "</a><br><br>")
                 Else
                     sw.WriteLine(sSpaces & sLinkStart & MTUtil.GetOutlineNum(oItem) & ". " & Main.Data.Cache.Util.GetItemTitle(oItem, False, False, True) & sLinkEnd & "<br><br>")

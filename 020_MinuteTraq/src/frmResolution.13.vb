@@ -100,7 +100,7 @@ Partial Public Class frmResolution
             ' GetName returns Nothing.
             If visibility.Length > 7 Then visibility = visibility.Substring(0, 4) & My.Resources.Dot
             e.Row.Cells(AttachmentGridColumns.Visibility.ToString()).Value = visibility
-            e.Row.Cells(AttachmentGridColumns.Visibility.ToString()).ToolTipText = Cache.Util.GetAttachmentVisibilityName(CInt(oAttachment.AttachmentVisibilityID), String.Empty)
+            e.Row.Cells(AttachmentGridColumns.Visibility.ToString()).ToolTipText = Main.Data.Cache.Util.GetAttachmentVisibilityName(CInt(oAttachment.AttachmentVisibilityID), String.Empty)
 
             ' A revision of zero or less shows as blank rather than 0.
             If oAttachment.RevisionNum > 0 Then
@@ -122,7 +122,7 @@ Partial Public Class frmResolution
                 SetAttachmentESignatureStatus(folderModel, e.Row)
             ElseIf reviewStatus > ResolutionApprovalStatus.None Then
                 e.Row.Cells(AttachmentGridColumns.ReviewStatus.ToString()).Appearance.Image = Main.App.GetImage_WorkItemStatus(reviewStatus)
-                e.Row.Cells(AttachmentGridColumns.ReviewStatus.ToString()).Value = String.Format(My.Resources.SpaceDelimitedFormat_2, Cache.Util.GetResolutionApprovalStatusName(CInt(reviewStatus), My.Resources.NotAvailable), If(IsNullOrEmptyOrWhitespace(reviewProgress), String.Empty, String.Format("({0})", reviewProgress)))
+                e.Row.Cells(AttachmentGridColumns.ReviewStatus.ToString()).Value = String.Format(My.Resources.SpaceDelimitedFormat_2, Main.Data.Cache.Util.GetResolutionApprovalStatusName(CInt(reviewStatus), My.Resources.NotAvailable), If(IsNullOrEmptyOrWhitespace(reviewProgress), String.Empty, String.Format("({0})", reviewProgress)))
                 e.Row.Cells(AttachmentGridColumns.ReviewStatus.ToString()).ToolTipText = reviewStatusDetails
                 e.Row.Cells(AttachmentGridColumns.ReviewStatus.ToString()).Appearance.ForeColor = Main.App.ResolutionApprovalStatusColor(reviewStatus)
                 e.Row.Cells(AttachmentGridColumns.Progress.ToString()).Value = reviewProgress

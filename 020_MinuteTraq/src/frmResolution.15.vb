@@ -16,6 +16,7 @@ Imports M2Common.UITypes
 Imports System.Text
 Imports MinuteTraq.Printing
 Imports ElteVia.Models.PresentationModels.IQMSetting
+Imports WorkItemType = M2Common.WorkItemType
 
 
 #End Region

@@ -15,6 +15,8 @@ Imports Infragistics.Win.UltraWinDock
 Imports Infragistics.Win.UltraWinToolbars
 
 Imports Infragistics.Win.Misc
+Imports MeetingStatus = M2Common.MeetingStatus
+Imports TemplateType = M2Common.TemplateType
 
 
 Namespace Global.MinuteTraq
@@ -312,12 +314,12 @@ Partial Public Class MinuteTraqApp
         ' the cache. There is no clerk or department test.
         If MinutesID = 0 AndAlso MeetingID = 0 Then
             MeetingID = MinutesMakerLastMeeting
-            If Data.Cache.Meeting.FindByMeetingID(MeetingID) Is Nothing Then MeetingID = 0
+            If Main.Data.Cache.Meeting.FindByMeetingID(MeetingID) Is Nothing Then MeetingID = 0
         End If
         If MinutesID = 0 AndAlso MeetingID = 0 Then
             ' Select sorts by MeetingDate ascending, so rows(0) is the earliest pending-approval
             ' meeting in any department.
-            Dim rows As MeetingRow() = Data.Cache.Meeting.Select("MeetingStatusID=" & MeetingStatus.PendingApproval, "MeetingDate")
+            Dim rows As MeetingRow() = Main.Data.Cache.Meeting.Select("MeetingStatusID=" & MeetingStatus.PendingApproval, "MeetingDate")
             If Not rows Is Nothing AndAlso rows.Length > 0 Then MeetingID = rows(0).MeetingID
         End If
         Letters.OpenRecord(MinutesID, MeetingID)
@@ -454,7 +456,7 @@ Partial Public Class MinuteTraqApp
     ''' the cache, and that Nothing is passed straight to the form.
     ''' </summary>
     Public Sub OpenUploadTranscript(ByVal iMediaID As Integer)
-        Dim transcriptform As New frmTranscriptUpload(Data.Cache.Media.FindByMediaID(iMediaID))
+        Dim transcriptform As New frmTranscriptUpload(Main.Data.Cache.Media.FindByMediaID(iMediaID))
         transcriptform.ShowDialog()
     End Sub
 
@@ -548,14 +550,14 @@ Partial Public Class MinuteTraqApp
         ' it belongs to a department other than the current meeting group.
         If MinutesID = 0 AndAlso MeetingID = 0 Then
             MeetingID = MinutesMakerLastMeeting
-            Dim oMeeting As MeetingRow = Data.Cache.Meeting.FindByMeetingID(MeetingID)
+            Dim oMeeting As MeetingRow = Main.Data.Cache.Meeting.FindByMeetingID(MeetingID)
             If oMeeting Is Nothing OrElse Not Main.Master.CurrentUserIsClerk(oMeeting.DepartmentID) OrElse oMeeting.DepartmentID <> Main.Master.CurrentMeetingGroupID Then MeetingID = 0 'Make sure we are still a clerk of the last meeting
         End If
         ' Next fallback is a pending-approval meeting in the current meeting group, with
         ' MeetingDate as the sort. DataViewRowState.CurrentRows keeps deleted rows out. If nothing
         ' matches, OpenRecord gets 0 for both IDs.
         If MinutesID = 0 AndAlso MeetingID = 0 Then
-            Dim oMeeting As MeetingRow = FindRow(Data.Cache.Meeting, "DepartmentID=" & Main.Master.CurrentMeetingGroupID & " AND MeetingStatusID=" & MeetingStatus.PendingApproval, "MeetingDate", DataViewRowState.CurrentRows)
+            Dim oMeeting As MeetingRow = FindRow(Main.Data.Cache.Meeting, "DepartmentID=" & Main.Master.CurrentMeetingGroupID & " AND MeetingStatusID=" & MeetingStatus.PendingApproval, "MeetingDate", DataViewRowState.CurrentRows)
             If Not oMeeting Is Nothing Then MeetingID = oMeeting.MeetingID
         End If
         Minutes.OpenRecord(MinutesID, MeetingID)

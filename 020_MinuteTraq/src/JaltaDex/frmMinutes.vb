@@ -626,8 +626,8 @@ Partial Public Class frmMinutes
                 itm.SetVoteResultIDNull()
 
                 Dim voteCollection = itm.GetMinutesItemVoteRows()
-                For Each vote In voteCollection
-                    vote.Delete()
+                For Each oVote In voteCollection
+                    oVote.Delete()
                 Next
             End If
 
