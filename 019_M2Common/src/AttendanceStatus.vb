@@ -9,4 +9,5 @@ Public Enum AttendanceStatus As Byte
   Remote = 50
     IneligibleToVote = 1
     PresentNotVoting = 2
+    Suspended = 3
 End Enum

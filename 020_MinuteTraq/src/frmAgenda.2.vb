@@ -495,7 +495,7 @@ Partial Public Class frmAgenda
         If IsNumeric(s) Then
             Dim oNew As AgendaItemRow
             Dim oTemplate = Data.Cache.Template.FindByTemplateID(Convert.ToInt32(s))
-            If oTemplate.TemplateTypeID = Enums.TemplateType.Statement Then
+            If oTemplate.TemplateTypeID = M2Common.TemplateType.Statement Then
                 oNew = AddStatement(oTemplate.TemplateName, Nothing, -1)
             Else
                 oNew = AddMotion(oTemplate.TemplateName, Nothing, -1)

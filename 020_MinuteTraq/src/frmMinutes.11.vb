@@ -242,7 +242,7 @@ Partial Public Class frmMinutes
                 Dim oSponsor As ResolutionSponsorRow = drSponsor
                 oAttendance = FindRowT(Of AttendanceRow)(dsMain.Attendance, "UserID=" & oSponsor.UserID & " AND MeetingID=" & moRecord.MeetingID)
                 If oAttendance IsNot Nothing AndAlso Not oAttendance.IsAttendanceStatusIDNull Then
-                    If oAttendance.AttendanceStatusID <> Enums.AttendanceStatus.Absent AndAlso oAttendance.AttendanceStatusID <> Enums.AttendanceStatus.Suspended Then
+                    If oAttendance.AttendanceStatusID <> M2Common.AttendanceStatus.Absent AndAlso oAttendance.AttendanceStatusID <> M2Common.AttendanceStatus.Suspended Then
                         If iMaker = 0 Then
                             iMaker = oSponsor.UserID
                         ElseIf iSeconder = 0 Then
@@ -277,8 +277,8 @@ Partial Public Class frmMinutes
                 End Select
                 ' Absent and suspended attendees get a matching vote preset. Everyone else is
                 ' added with no vote.
-                If Not oAttendance.IsAttendanceStatusIDNull AndAlso oAttendance.AttendanceStatusID = Enums.AttendanceStatus.Absent Then oVote.VoteID = Enums.Votes.Absent
-                If Not oAttendance.IsAttendanceStatusIDNull AndAlso oAttendance.AttendanceStatusID = Enums.AttendanceStatus.Suspended Then oVote.VoteID = Enums.Votes.Suspended
+                If Not oAttendance.IsAttendanceStatusIDNull AndAlso oAttendance.AttendanceStatusID = M2Common.AttendanceStatus.Absent Then oVote.VoteID = MinuteTraqMisc.Enums.Vote.Absent
+                If Not oAttendance.IsAttendanceStatusIDNull AndAlso oAttendance.AttendanceStatusID = M2Common.AttendanceStatus.Suspended Then oVote.VoteID = MinuteTraqMisc.Enums.Vote.Suspended
                 dsMain.MinutesItemVote.AddMinutesItemVoteRow(oVote)
             End If
         Next

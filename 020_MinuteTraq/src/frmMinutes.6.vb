@@ -335,7 +335,7 @@ Partial Class frmMinutes
                         ' refreshing existing nodes does not count a file twice.
                         If fNewNode Then
                             oNode.Override.NodeAppearance.ForeColor = Color.Navy
-                            If oItem.AttachmentRow.IncludeAgendaID = MinuteTraqMisc.Enums.IncludeAgenda.NotIncluded Then
+                            If oItem.AttachmentRow.IncludeAgendaID = M2Common.AttachmentIncludeOption.None Then
                                 nLeft = TreeIconAttachmentExclude
                             Else
                                 Dim size As Long = 0
@@ -361,7 +361,7 @@ Partial Class frmMinutes
                             End If
                         Else
                             oNode.Override.NodeAppearance.ForeColor = Color.Navy
-                            If oItem.AttachmentRow.IncludeAgendaID = MinuteTraqMisc.Enums.IncludeAgenda.NotIncluded Then
+                            If oItem.AttachmentRow.IncludeAgendaID = M2Common.AttachmentIncludeOption.None Then
                                 nLeft = TreeIconAttachmentExclude
                             Else
                                 Dim size As Long = 0

@@ -254,6 +254,7 @@ Public Enum MinutesItemType
     Header = 58
     SpeakerSignup_Item = 120
     SpeakerSignup_Speaker = 110
+    Normal = 59
 End Enum
 
 ''' <summary>
@@ -457,6 +458,8 @@ Public Enum WorkItemType As Byte
     ReferralToCommittee = 4
     ReviewComment = 5
     ReviewDocument = 6
+    ITM_SUBST = 7
+    ITM_VOTE = 8
 End Enum
 
 ''' <summary>
@@ -595,6 +598,7 @@ Public Enum MeetingStatus
     Complete = 2
     Minutes = 3
     RecapMinutes = 4
+    PendingApproval = 5
 End Enum
 
 Public Enum RecordType As Byte

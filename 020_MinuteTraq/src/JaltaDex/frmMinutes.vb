@@ -639,7 +639,7 @@ Partial Public Class frmMinutes
                 If (voteResult IsNot Nothing) Then
                     itm.VoteResultID = voteResult.VoteResultID
                     ' The next meeting is set unless the result's routing is NoReconsideration.
-                    If (voteResult.VoteResultRoutingID <> Enums.VoteResultRouting.NoReconsideration) Then
+                    If (voteResult.VoteResultRoutingID <> M2Common.VoteResultRouting.NoReconsideration) Then
                         itm.NextMeetingID = request.NextMeetingID
                     End If
                 End If

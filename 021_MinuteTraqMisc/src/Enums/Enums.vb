@@ -742,6 +742,7 @@ Namespace Enums
         Complete = 2
         Minutes = 3
         RecapMinutes = 4
+        PendingApproval = 5
     End Enum
 
 #Region "Document"

@@ -73,5 +73,6 @@ Namespace Enums
         Header = 58
         SpeakerSignup_Item = 120
         SpeakerSignup_Speaker = 110
+        Normal = 59
     End Enum
 End Namespace

@@ -13,5 +13,10 @@ Namespace Enums
         Aye = 1
         Blank = 2
         Required = 3
+        LaidonTable = 4
+        LaidonTableWithChanges = 5
+        LaidonTableWithCorrections = 6
+        RemovedfromTable = 7
+        Suspended = 8
     End Enum
 End Namespace

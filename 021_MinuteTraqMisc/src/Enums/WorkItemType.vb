@@ -16,5 +16,7 @@ Namespace Enums
         ReferralToCommittee = 4
         ReviewComment = 5
         ReviewDocument = 6
+        ITM_SUBST = 7
+        ITM_VOTE = 8
     End Enum
 End Namespace
