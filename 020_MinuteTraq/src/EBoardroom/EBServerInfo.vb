@@ -62,19 +62,19 @@ Namespace EBoardroom
             ' Do nothing
         End Sub
 
-        Public ReadOnly Property IsOffline As Boolean Implements ISpeakerSignupPresentationService.IsOffline
+        Public ReadOnly Property IsOffline As Boolean Implements IEBoardroomPresentationService.IsOffline
             Get
                 Return True
             End Get
         End Property
 
-        Public ReadOnly Property IsRunning As Boolean Implements ISpeakerSignupPresentationService.IsRunning
+        Public ReadOnly Property IsRunning As Boolean Implements IEBoardroomPresentationService.IsRunning
             Get
                 Return False
             End Get
         End Property
 
-        Public ReadOnly Property SpeakerSignupCommentRequired As Boolean Implements ISpeakerSignupPresentationService.SpeakerSignupCommentRequired
+        Public ReadOnly Property SpeakerSignupCommentRequired As Boolean Implements IEBoardroomPresentationService.SpeakerSignupCommentRequired
             Get
                 Return False
             End Get
@@ -88,7 +88,7 @@ Namespace EBoardroom
             Return False
         End Function
 
-        Public ReadOnly Property IsErrored As Boolean Implements ISpeakerSignupPresentationService.IsErrored
+        Public ReadOnly Property IsErrored As Boolean Implements IEBoardroomPresentationService.IsErrored
             Get
                 Return False
             End Get
@@ -110,13 +110,13 @@ Namespace EBoardroom
         ''' The factory is called on every read, so callers get an empty connection rather than
         ''' Nothing.
         ''' </summary>
-        ReadOnly Property Connection As IConnection Implements ISpeakerSignupPresentationService.Connection
+        ReadOnly Property Connection As IConnection Implements IEBoardroomPresentationService.Connection
             Get
                 Return ConnectionFactory.CreateEmptyConnection()
             End Get
         End Property
 
-        ReadOnly Property ConnectionLastErrorMessage As String Implements ISpeakerSignupPresentationService.ConnectionLastErrorMessage
+        ReadOnly Property ConnectionLastErrorMessage As String Implements IEBoardroomPresentationService.ConnectionLastErrorMessage
             Get
                 ' This is an empty string rather than Nothing, so callers can show or compare it
                 ' without a null check.

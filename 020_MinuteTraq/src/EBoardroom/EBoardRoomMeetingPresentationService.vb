@@ -243,7 +243,7 @@ Public Class EBoardRoomMeetingPresentationService
         Return True
     End Function
 
-    Public ReadOnly Property IsRunning As Boolean
+    Public ReadOnly Property IsRunning As Boolean Implements IEBoardroomPresentationService.IsRunning
         Get
             Return mClient.IsRunning
         End Get

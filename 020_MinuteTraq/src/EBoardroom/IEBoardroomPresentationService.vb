@@ -19,6 +19,7 @@ Public Interface IEBoardroomPresentationService
     ''' <summary>The connection state the kiosk and the speaker pages read before using the service.</summary>
     ReadOnly Property Connection As Global.EBoardroom.Communication.IConnection
     ReadOnly Property IsOffline As Boolean
+    ReadOnly Property IsRunning As Boolean
     ReadOnly Property IsErrored As Boolean
     ReadOnly Property ConnectionLastErrorMessage As String
     ReadOnly Property SpeakerSignupCommentRequired As Boolean
