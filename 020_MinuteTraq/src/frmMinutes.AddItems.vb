@@ -157,3 +157,42 @@ Partial Class frmMinutes
     End Function
 
 End Class
+
+Partial Class frmMinutes
+
+    ''' <summary>
+    ''' Adds the records of grid rows (documents, hearings, communications, minutes) to the outline:
+    ''' on a node they go under it, above or below a node they go beside it, with no node at the
+    ''' top level. Records already in the outline are skipped.
+    ''' </summary>
+    Private Sub AddGridRowsToTree(ByVal rows As IEnumerable, ByVal dropNode As Infragistics.Win.UltraWinTree.UltraTreeNode, ByVal position As MTCUtil.DropLinePositionEnum)
+        Dim dropItem As M2Common.DB_1_0.MinutesItemRow = AgendaItemWrapperUtil.AsMinutesItem(GetMinutesItem(dropNode))
+        Dim parent As M2Common.DB_1_0.MinutesItemRow = Nothing
+        Dim itemNum As Integer = 0
+        If dropItem IsNot Nothing Then
+            If position = MTCUtil.DropLinePositionEnum.OnNode Then
+                parent = dropItem
+            Else
+                If Not dropItem.IsParentItemIDNull Then parent = AgendaItemWrapperUtil.AsMinutesItem(GetMinutesItem(dropNode.Parent))
+                itemNum = dropItem.ItemNum + If(position = MTCUtil.DropLinePositionEnum.BelowNode, 1, 0)
+            End If
+        End If
+        For Each gridRow As Infragistics.Win.UltraWinGrid.UltraGridRow In rows
+            Dim view = TryCast(gridRow.ListObject, DataRowView)
+            If view Is Nothing Then Continue For
+            Dim added As M2Common.DB_1_0.MinutesItemRow = Nothing
+            Select Case True
+                Case TypeOf view.Row Is M2Common.DB_1_0.ResolutionRow
+                    If GetMinutesItem(DirectCast(view.Row, M2Common.DB_1_0.ResolutionRow)) Is Nothing Then added = AddResolution(DirectCast(view.Row, M2Common.DB_1_0.ResolutionRow), parent, itemNum)
+                Case TypeOf view.Row Is M2Common.DB_1_0.PublicHearingRow
+                    If GetMinutesItem(DirectCast(view.Row, M2Common.DB_1_0.PublicHearingRow)) Is Nothing Then added = AddPublicHearing(DirectCast(view.Row, M2Common.DB_1_0.PublicHearingRow), parent, itemNum)
+                Case TypeOf view.Row Is M2Common.DB_1_0.CommunicationRow
+                    If GetMinutesItem(DirectCast(view.Row, M2Common.DB_1_0.CommunicationRow)) Is Nothing Then added = AddCommunication(DirectCast(view.Row, M2Common.DB_1_0.CommunicationRow), parent, itemNum)
+                Case TypeOf view.Row Is M2Common.DB_1_0.MinutesRow
+                    If GetMinutesItem(DirectCast(view.Row, M2Common.DB_1_0.MinutesRow)) Is Nothing Then added = AddMinutes(DirectCast(view.Row, M2Common.DB_1_0.MinutesRow), parent, itemNum)
+            End Select
+            If added IsNot Nothing AndAlso itemNum > 0 Then itemNum += 1
+        Next
+    End Sub
+
+End Class
