@@ -19,4 +19,5 @@ Public Enum AttachmentIncludeOption As Byte
     [Private] = 9
     Unmapped = 11
     DoNotInclude = 10
+    Minutes_AppendixPDF = 12
 End Enum

@@ -14,4 +14,5 @@ Public Enum AttachmentReviewStatus As Byte
     Returned = 6
     Skipped = 7
     Stopped = 8
+    Resolved = 9
 End Enum

@@ -82,6 +82,7 @@ Public Enum AttachmentIncludeOption As Byte
     [Private] = 9
     Unmapped = 11
     DoNotInclude = 10
+    Minutes_AppendixPDF = 12
 End Enum
 
 Public Enum AttachmentIncludeOptionX As Byte
@@ -123,4 +124,5 @@ Public Enum AttachmentReviewStatus As Byte
     Returned = 6
     Skipped = 7
     Stopped = 8
+    Resolved = 9
 End Enum

@@ -10,6 +10,7 @@ Imports System.Drawing
 Imports System.Text
 Imports ceTe.BelleTor.Xfdf
 Imports System.ComponentModel
+Imports Severity = M2Common.MTErrorLevel
 
 
 Partial Public Class MinuteTraqApp : Implements IDisposable

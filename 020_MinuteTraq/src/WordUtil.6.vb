@@ -8,6 +8,8 @@ Imports M2Common.DB_1_0
 Imports MinuteTraqMisc.Enums
 Imports System.Drawing.Drawing2D
 Imports TaskStatus = M2Common.TaskStatus
+Imports MinutesItemTypes = M2Common.MinutesItemType
+Imports TaskType = M2Common.WorkItemType
 
 Partial Module WordUtil
 

@@ -11,6 +11,7 @@ Imports MinuteTraq.Reports
 Imports MinuteTraqMisc
 Imports AttachmentIncludeOptionEnum = M2Common.AttachmentIncludeOption
 Imports AttachmentVisibilityEnum = MinuteTraq.AttachmentVisibility
+Imports AttachmentTypeEnum = M2Common.AttachmentType
 
 
 Partial Public Class frmAttachment

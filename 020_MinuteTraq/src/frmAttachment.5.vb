@@ -5,6 +5,7 @@ Imports MinuteTraq.GarnoDor.Controls
 Imports MinuteTraq.MTCUtil
 Imports M2Common
 Imports M2Common.DB_1_0
+Imports FileType = M2Common.AttachmentType
 
 Partial Public Class frmAttachment
 

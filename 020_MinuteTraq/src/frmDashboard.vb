@@ -8,6 +8,7 @@ Imports System.Threading
 Imports MinuteTraq.GarnoDor.Controls
 Imports M2Common
 Imports MinuteTraq.MTCUtil.InfragisticsUtil
+Imports AttachmentReviewStatusGroup = M2Common.AttachmentReviewStatus
 
 Partial Public Class frmDashboard
     Inherits System.Windows.Forms.Form

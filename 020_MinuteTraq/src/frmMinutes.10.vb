@@ -16,6 +16,8 @@ Imports ElteVia
 
 Imports Infragistics.Win
 Imports Infragistics.Win.UltraWinToolbars
+Imports VoteResultRoutings = M2Common.VoteResultRouting
+Imports EncoderStatus = MinuteTraqMisc.Enums.MediaEncoderStatus
 
 Partial Public Class frmMinutes
   Inherits GarnoDor.Controls.Form

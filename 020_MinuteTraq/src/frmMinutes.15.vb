@@ -2,6 +2,7 @@ Imports MinuteTraq.AccessControl
 Imports M2Common
 Imports M2Common.TemplateSetDocType
 Imports MinuteTraq.PDFPrinting
+Imports WorkFileType = M2Common.AttachmentIncludeOption
 Partial Public Class frmMinutes
     Inherits GarnoDor.Controls.Form
     Implements IEBVoteRefresher, IDiagnosticScriptHandler, IFormWithOutline, ITimestamperForm, IMeetingCancelInterop

@@ -21,6 +21,7 @@ Imports MinutetraqGPTransferUtility
 Imports Infragistics.Win.UltraWinTree
 Imports M2Common.Server
 Imports MinuteTraq.ConstructIntegration
+Imports MeetingStatusType = M2Common.MeetingStatus
 
 #End Region
 

@@ -6,6 +6,7 @@ Imports MinuteTraq.LMUtil
 Imports System.IO
 Imports MinuteTraq.Main
 Imports M2Common.DB_1_0
+Imports RowItemType = M2Common.UserType
 
 Partial Public Class frmMinutes
 	Inherits GarnoDor.Controls.Form

@@ -5,6 +5,7 @@ Imports M2Common
 Imports MinuteTraq.GarnoDor.Controls
 Imports MinuteTraq.My.Resources
 Imports MinuteTraq.MTCUtil
+Imports UserTypeID = M2Common.UserType
 
 Partial Public Class frmResolution
    Inherits MinuteTraq.GarnoDor.Controls.Form

@@ -23,6 +23,7 @@ Imports ElteVia.Models.PresentationModels.AttachmentModels
 Imports ElteVia.Services.Interfaces.PresentationServiceInterfaces
 Imports IQMedia.WebExtensionPresentation.Models
 Imports LM.Approve.Interfaces
+Imports WorkItemTypes = M2Common.WorkItemType
 
 #End Region
 

@@ -14,6 +14,7 @@ Imports Tallerio.MediaManager.SDK
 Imports MTO = MinuteTraq.Objects
 Imports M2Common.Model.Abstraction
 Imports M2Common.Util
+Imports AttachmentVis = MinuteTraq.AttachmentVisibility
 
 Partial Public Class frmSettings
     Inherits GarnoDor.Controls.Form

@@ -433,6 +433,8 @@ Public Enum UserType As Byte
     Sponsor = 2
     User = 3
     Viewer = 4
+    Boards = 5
+    PublicUser = 6
 End Enum
 
 ''' <summary>
@@ -1051,6 +1053,8 @@ Public Enum VoteResultRouting As Byte
     NoReconsideration = 10
     PassToMeeting = 20
     PassToWorkItem = 30
+    MeetingNumber = 1
+    NoRerouting = 2
 End Enum
 
 ''' <summary>

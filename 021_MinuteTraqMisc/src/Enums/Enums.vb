@@ -308,6 +308,7 @@ Namespace Enums
         [Private] = 9
         Unmapped = 11
         DoNotInclude = 10
+        Minutes_AppendixPDF = 12
     End Enum
 
     Public Enum AttachmentVisibility As Byte
@@ -697,6 +698,8 @@ Namespace Enums
         PauseIntent = 14
         Ready = 15
         Transitioning = 16
+        StoppedPending = 17
+        StreamingServerNotReady = 18
     End Enum
 #End Region
 

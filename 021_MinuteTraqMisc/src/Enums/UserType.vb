@@ -13,5 +13,7 @@ Namespace Enums
         Sponsor = 2
         User = 3
         Viewer = 4
+        Boards = 5
+        PublicUser = 6
     End Enum
 End Namespace
