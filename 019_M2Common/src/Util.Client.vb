@@ -129,4 +129,101 @@ Partial Public Module Util
 		End Try
 	End Function
 
+	''' <summary>The item with the smallest key, or Nothing when there is none.</summary>
+	<System.Runtime.CompilerServices.Extension()>
+	Public Function MinElement(Of T, K As IComparable)(ByVal Items As IEnumerable(Of T), ByVal KeySelector As Func(Of T, K)) As T
+		Dim oBest As T = Nothing
+		Dim oBestKey As K = Nothing
+		Dim fFound As Boolean = False
+		For Each oItem As T In Ne(Items)
+			Dim oKey As K = KeySelector(oItem)
+			If Not fFound OrElse (oKey IsNot Nothing AndAlso oKey.CompareTo(oBestKey) < 0) Then
+				oBest = oItem
+				oBestKey = oKey
+				fFound = True
+			End If
+		Next
+		Return oBest
+	End Function
+
+	''' <summary>Adds the item to the list and returns the list, so the call can be chained.</summary>
+	<System.Runtime.CompilerServices.Extension()>
+	Public Function AddItem(Of T)(ByVal Items As List(Of T), ByVal Item As T) As List(Of T)
+		Items.Add(Item)
+		Return Items
+	End Function
+
+	''' <summary>A dictionary of the items by key in which a repeated key keeps the first item instead of throwing.</summary>
+	<System.Runtime.CompilerServices.Extension()>
+	Public Function ToDictionarySafe(Of T, K, V)(ByVal Items As IEnumerable(Of T), ByVal KeySelector As Func(Of T, K), ByVal ValueSelector As Func(Of T, V)) As Dictionary(Of K, V)
+		Dim d As New Dictionary(Of K, V)
+		For Each oItem As T In Ne(Items)
+			Dim oKey As K = KeySelector(oItem)
+			If oKey IsNot Nothing AndAlso Not d.ContainsKey(oKey) Then d.Add(oKey, ValueSelector(oItem))
+		Next
+		Return d
+	End Function
+
+	''' <summary>Makes each column's current value in the row the column's default for new rows (null values are skipped).</summary>
+	Public Sub CopyRowValuesToDefaults(ByVal Row As DataRow)
+		If Row Is Nothing Then Return
+		For Each oColumn As DataColumn In Row.Table.Columns
+			If oColumn.AutoIncrement OrElse oColumn.ReadOnly Then Continue For
+			If Not Row.IsNull(oColumn) Then oColumn.DefaultValue = Row(oColumn)
+		Next
+	End Sub
+
+	''' <summary>The kind of drive the path is on (CD-ROM, fixed, network ...); Unknown when it cannot be told.</summary>
+	Public Function GetDriveType(ByVal Path As String) As DriveType
+		Try
+			Return New DriveInfo(System.IO.Path.GetPathRoot(System.IO.Path.GetFullPath(Path))).DriveType
+		Catch
+			Return DriveType.Unknown
+		End Try
+	End Function
+
+	''' <summary>The body of a GET of the URL as text; the timeout is in milliseconds.</summary>
+	Public Function GetWebRequestString(ByVal URL As String, ByVal TimeoutMS As Integer) As String
+		Dim oRequest As System.Net.WebRequest = System.Net.WebRequest.Create(URL)
+		oRequest.Timeout = TimeoutMS
+		Using oResponse = oRequest.GetResponse(), oReader As New StreamReader(oResponse.GetResponseStream())
+			Return oReader.ReadToEnd()
+		End Using
+	End Function
+
+	''' <summary>The color of a hue (0 to 1), saturation and brightness (0 to 1) with the given alpha.</summary>
+	Public Function HSBToRGB(ByVal Alpha As Integer, ByVal Hue As Double, ByVal Saturation As Double, ByVal Brightness As Double) As System.Drawing.Color
+		Dim r, g, b As Double
+		If Saturation = 0 Then
+			r = Brightness : g = Brightness : b = Brightness
+		Else
+			Dim h As Double = (Hue - Math.Floor(Hue)) * 6
+			Dim f As Double = h - Math.Floor(h)
+			Dim p As Double = Brightness * (1 - Saturation)
+			Dim q As Double = Brightness * (1 - Saturation * f)
+			Dim t As Double = Brightness * (1 - Saturation * (1 - f))
+			Select Case CInt(Math.Floor(h))
+				Case 0 : r = Brightness : g = t : b = p
+				Case 1 : r = q : g = Brightness : b = p
+				Case 2 : r = p : g = Brightness : b = t
+				Case 3 : r = p : g = q : b = Brightness
+				Case 4 : r = t : g = p : b = Brightness
+				Case Else : r = Brightness : g = p : b = q
+			End Select
+		End If
+		Return System.Drawing.Color.FromArgb(Alpha, CInt(r * 255), CInt(g * 255), CInt(b * 255))
+	End Function
+
+	''' <summary>True when some row has one of the comma-separated fields empty (the fields are required).</summary>
+	Public Function ValidateRequiredFields(ByVal Rows As DataRow(), ByVal Fields As String) As Boolean
+		Dim asFields As String() = Fields.Split(","c).Select(Function(f) f.Trim).Where(Function(f) f <> "").ToArray
+		For Each oRow As DataRow In Ne(Rows)
+			If oRow.RowState = DataRowState.Deleted OrElse oRow.RowState = DataRowState.Detached Then Continue For
+			For Each sField As String In asFields
+				If oRow.IsNull(sField) OrElse String.IsNullOrWhiteSpace(oRow(sField).ToString) Then Return True
+			Next
+		Next
+		Return False
+	End Function
+
 End Module

@@ -7,7 +7,7 @@ Imports Infragistics.Win.UltraWinEditors
 ''' and row column msFieldPrefix &amp; i. Field names and required flags are stored per table name
 ''' in AgencySettings.
 ''' </summary>
-Public Class CustomFieldsHelper
+Partial Public Class CustomFieldsHelper
     Private miNumFields As Integer
     Private msFieldPrefix As String
     Private msLabelPrefix As String

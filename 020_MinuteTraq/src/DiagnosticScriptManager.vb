@@ -128,7 +128,7 @@ Public Class DiagnosticScriptManager
                     ' The first open form whose handler returns True takes the command. That
                     ' Return also skips the pause below. If no form takes it, the command does
                     ' nothing.
-                    For Each oCurrentForm As Form In Application.OpenForms
+                    For Each oCurrentForm As Form In System.Windows.Forms.Application.OpenForms
                         Dim oHandler As IDiagnosticScriptHandler = TryCast(oCurrentForm, IDiagnosticScriptHandler)
                         If oHandler IsNot Nothing Then
                             If oHandler.ExecuteCommand(iCommand, sArgs) Then

@@ -149,7 +149,7 @@ UsingRunAs:
         If M2Common.Util.IsInRole(WindowsBuiltInRole.Administrator) Then
             ''Running as Administrator on Vista and UAC is enabled on the system
             Return True
-        ElseIf M2Common.Util.HasWritePermissions(Application.ExecutablePath) Then
+        ElseIf M2Common.Util.HasWritePermissions(System.Windows.Forms.Application.ExecutablePath) Then
             ''If the user has Write permissions in the main EXE folder, then we 
             ''just have to run the process using the user's credentials.
             Return True

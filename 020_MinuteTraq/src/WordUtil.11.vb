@@ -17,3 +17,29 @@ Partial Module WordUtil
     End Sub
 
 End Module
+
+Partial Module WordUtil
+
+    ''' <summary>
+    ''' Sets what a document the program opens for editing needs: it is shown in print layout.
+    ''' FileFormat (the file's extension) and NewFile do not change this.
+    ''' </summary>
+    Public Sub Word_CheckDocumentDefaults(ByVal oDoc As Word.Document, ByVal FileFormat As String, ByVal NewFile As Boolean)
+        If oDoc Is Nothing Then Return
+        Try
+            If oDoc.ActiveWindow IsNot Nothing Then oDoc.ActiveWindow.View.Type = Word.WdViewType.wdPrintView
+        Catch ex As Exception
+            M2Common.ExUtil.ExLog(ex)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Gives a section or consent agenda heading just inserted at the range the heading style of
+    ''' its outline level ("Heading 1" for the top level, "Heading 2" below it ...).
+    ''' </summary>
+    Public Sub Word_MergeSection(ByVal oDoc As Word.Document, ByVal oRange As Word.Range, ByVal oItem As M2Common.DB_1_0.MinutesItemRow, ByVal Level As Integer)
+        If oRange Is Nothing OrElse oItem Is Nothing Then Return
+        Word_AssignStyle(oRange, "Heading " & Math.Max(1, Math.Min(9, Level + 1)))
+    End Sub
+
+End Module

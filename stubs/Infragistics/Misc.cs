@@ -76,6 +76,7 @@ namespace Infragistics.Win.Misc
         }
         /// <summary>Space between the border and the content, as Infragistics gives it: Width on the left and right, Height on the top and bottom.</summary>
         public new Size Padding { get { return new Size(base.Padding.Left, base.Padding.Top); } set { base.Padding = new Padding(value.Width, value.Height, value.Width, value.Height); } }
+        public Color BackColorInternal { get { return BackColor; } set { BackColor = value; } }
         public Appearance HotTrackAppearance { get { return hotTrack ?? (hotTrack = new Appearance()); } set { hotTrack = value; } }
         public AppearancesCollection Appearances { get; } = new AppearancesCollection();
         UIElementButtonStyle style;

@@ -284,6 +284,8 @@ namespace Infragistics.Win.UltraWinToolbars
         public ListToolItemsCollection ListToolItemsInternal { get { return items; } }
         public bool DisplayCheckmark { get; set; }
         public string MoreItemsText { get; set; }
+        /// <summary>Items shown before the list scrolls; 0 shows them all.</summary>
+        public int MaxItemsToDisplay { get; set; }
         public int SelectedItemIndex { get { var s = SelectedItem; return s == null ? -1 : ListToolItems.IndexOf(s); } set { SelectedItem = value >= 0 && value < ListToolItems.Count ? ListToolItems[value] : null; } }
         ListToolItem selected;
         public ListToolItem SelectedItem
