@@ -10,12 +10,12 @@ Public Enum ClerkPermissions
   BoardTraq = 8
 
   Full = 255
-    CanCreateDepartmental = 256
-    CanTakeAgenda = 512
+    CanCreateDepartmental = 16
+    CanTakeAgenda = 32
     ClerkAgenda = 1
     ClerkBoardsAndCommissions = 8
     ClerkLetterFactory = 4
     ClerkMinutes = 2
-    EditMinutes = 1024
-    Media_CreateViewer = 2048
+    EditMinutes = 64
+    Media_CreateViewer = 128
 End Enum

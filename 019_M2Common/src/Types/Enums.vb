@@ -492,6 +492,10 @@ Public Enum ClerkPermissions As Byte
     ClerkBoardsAndCommissions = 8
     ClerkLetterFactory = 4
     ClerkMinutes = 2
+    CanCreateDepartmental = 16
+    CanTakeAgenda = 32
+    EditMinutes = 64
+    Media_CreateViewer = 128
 End Enum
 
 ''' <summary>

@@ -133,6 +133,10 @@ Namespace Enums
         ClerkBoardsAndCommissions = 8
         ClerkLetterFactory = 4
         ClerkMinutes = 2
+        CanCreateDepartmental = 16
+        CanTakeAgenda = 32
+        EditMinutes = 64
+        Media_CreateViewer = 128
     End Enum
 
 
