@@ -97,7 +97,7 @@ Namespace GarnoDor.Controls
 
 #Region " IsValid - Error Provider "
 
-        Private moErrorProvider As ErrorProvider
+        Private moErrorProvider As System.Windows.Forms.ErrorProvider
         <System.ComponentModel.Browsable(False), _
          System.ComponentModel.Bindable(False), _
          System.ComponentModel.Description("The Error Provider used during the Required Field and Control related validation during the Validate event or ReValidate method.")> _

@@ -224,7 +224,7 @@ Public Class ComboTextBox
     Private moErrorProvider As ErrorProvider
     <System.ComponentModel.Description("The Error Provider used during the Required Field and Control related validation during the Validate event or ReValidate method."), _
     System.ComponentModel.Browsable(False), System.ComponentModel.Bindable(False)> _
-    Public Property ErrorProvider() As ErrorProvider Implements FormValidator.ErrorProvider
+    Public Property ErrorProvider() As System.Windows.Forms.ErrorProvider Implements FormValidator.ErrorProvider
         Get
             ' The provider is resolved lazily and cached. The parent's provider is used if one
             ' exists, otherwise a new one is created.

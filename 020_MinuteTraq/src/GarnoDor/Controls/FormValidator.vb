@@ -22,7 +22,7 @@ Public Interface FormValidator
     Function ReValidate() As Boolean
     Function ReValidate(ByVal Stage As FormValidationStage) As Boolean
 
-    Property ErrorProvider() As ErrorProvider
+    Property ErrorProvider() As System.Windows.Forms.ErrorProvider
 End Interface
 
 End Namespace

@@ -1289,7 +1289,7 @@ Partial Public Class FragmentEditor
     <Description("The Error Provider used during the Required Field and Control related validation during the Validate event or ReValidate method.")> _
     <Browsable(False)> _
     <Bindable(False)> _
-    Public Property ErrorProvider() As ErrorProvider Implements FormValidator.ErrorProvider
+    Public Property ErrorProvider() As System.Windows.Forms.ErrorProvider Implements FormValidator.ErrorProvider
         Get
             ' Taken from a parent the first time, or else a new provider is made; the result is
             ' cached.

@@ -89,7 +89,7 @@ Namespace GarnoDor.Controls
 		''' </summary>
 		''' -----------------------------------------------------------------------------
 		<Browsable(False), Bindable(False), Description("The Error Provider used during the Required Field and Control related validation during the Validate event or ReValidate method.")> _
-		Public Property ErrorProvider() As ErrorProvider Implements FormValidator.ErrorProvider
+		Public Property ErrorProvider() As System.Windows.Forms.ErrorProvider Implements FormValidator.ErrorProvider
 			Get
 				' The provider is looked up on first read: the parent's provider through
 				' GetParentErrorProvider, otherwise a new standalone one. Either is kept in the
