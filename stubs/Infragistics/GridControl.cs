@@ -636,7 +636,7 @@ namespace Infragistics.Win.UltraWinGrid
         public DefaultableBoolean UseFlatMode { get; set; }
         public bool UseAppStyling { get; set; }
         public Infragistics.Win.AutoCompleteMode AutoCompleteMode { get; set; }
-        public object SelectedRow { get { return combo.SelectedItem; } }
+        public object SelectedRow { get { return combo.SelectedItem; } set { if (value == null) combo.SelectedIndex = -1; else combo.SelectedItem = value; } }
         public bool ReadOnly { get { return !combo.Enabled; } set { combo.Enabled = !value; } }
         public event EventHandler ValueChanged;
         protected virtual void OnValueChanged(EventArgs e) { ValueChanged?.Invoke(this, e); }

@@ -174,7 +174,7 @@ namespace Infragistics.Win.UltraWinToolbars
         public StateButtonTool(string key) : base(key) { }
         public StateButtonTool(string key, string optionSetKey) : base(key) { OptionSetKey = string.IsNullOrEmpty(optionSetKey) ? null : optionSetKey; }
         public string OptionSetKey { get; set; }
-        public OptionSet OptionSet { get { return OptionSetKey == null || Manager == null ? null : Manager.OptionSets[OptionSetKey]; } }
+        public OptionSet OptionSet { get { return OptionSetKey == null || Manager == null ? null : Manager.OptionSets[OptionSetKey]; } set { OptionSetKey = value?.Key; } }
         public StateButtonMenuDisplayStyle MenuDisplayStyle { get; set; }
         public string ToolTipTextResolved { get { return SharedProps.ToolTipText; } }
         /// <summary>Checked state (shared by all instances of the key); raises ToolClick when set by code.</summary>
@@ -431,6 +431,7 @@ namespace Infragistics.Win.UltraWinToolbars
         public StateButtonTool SelectedTool
         {
             get { return Manager?.Tools.OfType<StateButtonTool>().FirstOrDefault(t => t.OptionSetKey == Key && t.Checked); }
+            set { foreach (var t in Tools) if (t != value && t.Checked) t.Checked = false; if (value != null && !value.Checked) value.Checked = true; }
         }
         public StateButtonTool[] Tools { get { return Manager?.Tools.OfType<StateButtonTool>().Where(t => t.OptionSetKey == Key).ToArray() ?? new StateButtonTool[0]; } }
     }

@@ -244,7 +244,7 @@ namespace Infragistics.Win.UltraWinTree
         public virtual void EndInit() { }
         public new TreeNodesCollection Nodes { get { return new TreeNodesCollection(base.Nodes, null); } }
         public SelectedNodesCollection SelectedNodes { get { return selected; } }
-        public Override Override { get; } = new Override();
+        public Override Override { get; set; } = new Override();
         public AppearancesCollection Appearances { get; } = new AppearancesCollection();
         public Appearance Appearance { get; set; } = new Appearance();
         public UltraTreeColumnSettings ColumnSettings { get; } = new UltraTreeColumnSettings();
