@@ -122,8 +122,8 @@ Partial Public Class frmEBKiosk
 
         RefreshAgencyLogo()
         RefreshAgencyInfo()
-        FetchSignupItemsAsync(AddressOf FetchLiveSignupMeetingSync, AddressOf OnLiveMeetingsListReceived, mLiveRequestGate)
-        FetchSignupItemsAsync(AddressOf FetchSignupItemsSync, AddressOf OnMeetingsListReceived, mRequestGate)
+        FetchSignupItemsAsync(Of Integer, List(Of MinuteTraq.EBoardroom.MeetingsDisplayModel))(AddressOf FetchLiveSignupMeetingSync, AddressOf OnLiveMeetingsListReceived, mLiveRequestGate)
+        FetchSignupItemsAsync(Of Integer, SpeakerSignupInfoModel())(AddressOf FetchSignupItemsSync, AddressOf OnMeetingsListReceived, mRequestGate)
         SetPage(KioskPage.MeetingsSelection)
     End Sub
     Private Sub frmEBKiosk_FormClosing(sender As System.Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
@@ -240,8 +240,8 @@ Partial Public Class frmEBKiosk
                         SetPage(KioskPage.Signup)
                     End If
 
-                    FetchSignupItemsAsync(AddressOf FetchLiveSignupMeetingSync, AddressOf OnLiveMeetingsListReceived, mLiveRequestGate)
-                    FetchSignupItemsAsync(AddressOf FetchSignupItemsSync, AddressOf OnMeetingsListReceived, mRequestGate)
+                    FetchSignupItemsAsync(Of Integer, List(Of MinuteTraq.EBoardroom.MeetingsDisplayModel))(AddressOf FetchLiveSignupMeetingSync, AddressOf OnLiveMeetingsListReceived, mLiveRequestGate)
+                    FetchSignupItemsAsync(Of Integer, SpeakerSignupInfoModel())(AddressOf FetchSignupItemsSync, AddressOf OnMeetingsListReceived, mRequestGate)
                 Case EBMessageType.DeAuthenticate
 
                     ' The page is left only when the user is on the live meeting that was
@@ -250,8 +250,8 @@ Partial Public Class frmEBKiosk
                         SetPage(KioskPage.MeetingsSelection)
                     End If
 
-                    FetchSignupItemsAsync(AddressOf FetchLiveSignupMeetingSync, AddressOf OnLiveMeetingsListReceived, mLiveRequestGate)
-                    FetchSignupItemsAsync(AddressOf FetchSignupItemsSync, AddressOf OnMeetingsListReceived, mRequestGate)
+                    FetchSignupItemsAsync(Of Integer, List(Of MinuteTraq.EBoardroom.MeetingsDisplayModel))(AddressOf FetchLiveSignupMeetingSync, AddressOf OnLiveMeetingsListReceived, mLiveRequestGate)
+                    FetchSignupItemsAsync(Of Integer, SpeakerSignupInfoModel())(AddressOf FetchSignupItemsSync, AddressOf OnMeetingsListReceived, mRequestGate)
 
                 Case EBMessageType.UpdateLogo
                     ShowAgencyLogo()
