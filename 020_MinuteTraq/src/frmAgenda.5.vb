@@ -8,7 +8,7 @@ Imports M2Common.DB_1_0.InflatorHelper
 
 Imports M2Util = M2Common.Util
 Imports MinuteTraq.GarnoDor.Controls
-Imports MinuteTraqMisc.IOutlineItem
+' (Imports MinuteTraqMisc.IOutlineItem: an interface cannot be imported; left as a comment)
 Imports MinuteTraqMisc
 Imports MinuteTraqMisc.Enums
 Imports MinutesItemType = MinuteTraqMisc.Enums.MinutesItemType

@@ -336,7 +336,7 @@ Partial Public Class frmMinutes
                 ' the timestamps are synced.
                 If CurrentItemAsMinutesItem.ID < 0 Then
                     'Get Recent Item(Last created Item)
-                    Dim dsChanges As DB = Data.MinutesUpdate(CType(GetChanges(dsMain, {moRecord}), DB))
+                    Dim dsChanges As DB = Data.MinutesUpdate(CType(M2Common.Util.GetChanges(dsMain, {moRecord}), DB))
                     ' This assumes the last MinutesItem row in the returned change set is the item
                     ' just created. The parent is then looked up in dsMain by that row's
                     ' ParentItemID.

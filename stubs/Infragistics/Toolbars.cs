@@ -65,13 +65,16 @@ namespace Infragistics.Win.UltraWinToolbars
     public delegate void TaskPaneToolResizeEventHandler(object sender, TaskPaneToolResizeEventArgs e);
 
     // ---------- tool properties ----------
-    /// <summary>Properties shared by every instance of a tool key.</summary>
-    public class SharedProps
+    /// <summary>Properties shared by every instance of a tool key (SharedProps is the kind the tools hold).</summary>
+    public class SharedProps : ToolPropsBase { }
+
+    /// <summary>The tool properties: caption, enabled and visible state, tip, shortcut, images.</summary>
+    public class ToolPropsBase
     {
         internal event EventHandler Changed;
         string caption; bool enabled = true, visible = true; string tip; Shortcut shortcut;
         readonly AppearanceHolder small = new AppearanceHolder(), large = new AppearanceHolder();
-        public SharedProps() { small.Changed += (s, e) => Raise(); }
+        public ToolPropsBase() { small.Changed += (s, e) => Raise(); }
         void Raise() { Changed?.Invoke(this, EventArgs.Empty); }
         public string Caption { get { return caption; } set { caption = value; Raise(); } }
         public bool Enabled { get { return enabled; } set { enabled = value; Raise(); } }

@@ -10,6 +10,7 @@ Imports M2Common.Model.Abstraction
 Imports M2Common.Main
 Imports M2Common
 Imports M2Common.MeetingDocType
+Imports Lookup = MinuteTraqMisc.LookupModels.Lookup
 Imports System.ComponentModel
 Imports System.Windows.Forms
 Imports MinuteTraqMisc
