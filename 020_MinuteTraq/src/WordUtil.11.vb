@@ -43,3 +43,16 @@ Partial Module WordUtil
     End Sub
 
 End Module
+
+Partial Module WordUtil
+
+    ''' <summary>
+    ''' Pastes what was just copied from oContent into oRange with its own formatting, so the copied
+    ''' document's styles come with it.
+    ''' </summary>
+    Public Sub Word_PasteAndFormat(ByVal oContent As Word.Range, ByVal oRange As Word.Range)
+        If oRange Is Nothing Then Return
+        oRange.PasteAndFormat(Word.WdRecoveryType.wdFormatOriginalFormatting)
+    End Sub
+
+End Module

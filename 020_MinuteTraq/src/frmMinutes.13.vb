@@ -22,6 +22,7 @@ Imports System.Data
 
 Imports M2Common.DB_1_0
 Imports TemplateSetDocType = M2Common.TemplateSetDocType
+Imports BuildSteps = TalraLix.GenerateBuildSteps
 
 Partial Public Class frmMinutes
     Inherits GarnoDor.Controls.Form
@@ -339,7 +340,7 @@ Partial Public Class frmMinutes
                         moRecord.Generated = Now
                     End If
 
-                    If (moGenerateParameters.BuildSteps And BuildSteps.PDF) = BuildSteps.PDF Then
+                    If (moGenerateParameters.BuildSteps And BuildSteps.PDFBuild) = BuildSteps.PDFBuild Then
                         GeneratePDFMinutes()
 
                         moRecord.Generated = Now
