@@ -52,7 +52,7 @@ Partial Module WordUtil
     ''' </summary>
     Public Sub Word_PasteAndFormat(ByVal oContent As Word.Range, ByVal oRange As Word.Range)
         If oRange Is Nothing Then Return
-        oRange.PasteAndFormat(Word.WdRecoveryType.wdFormatOriginalFormatting)
+        oRange.PasteAndFormat(16) ' wdFormatOriginalFormatting
     End Sub
 
 End Module

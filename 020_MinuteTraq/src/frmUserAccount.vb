@@ -557,7 +557,7 @@ Partial Public Class frmUserAccount
     End Sub
 #End Region
 
-    Public Sub RefreshDelegates(ByVal Action As LMClassicServiceClient.MTDataAction, ByVal dsReturn As M2Common.DB)
+    Public Sub RefreshDelegates(ByVal Action As MTDataAction, ByVal dsReturn As M2Common.DB)
         Try
             txtUserDelegate.BeginUpdate()
             txtUserDelegate.ListBox.Items.Clear()
