@@ -179,6 +179,25 @@ Partial Public Class MinuteTraqApp
         SaveUserOptions()
     End Sub
 
+    ''' <summary>
+    ''' A user option by name, read as the type of DefaultValue; DefaultValue when the user never
+    ''' stored the option (or it does not read as that type).
+    ''' </summary>
+    Public Function GetUserSetting(ByVal Name As String, ByVal DefaultValue As Object) As Object
+        Dim s As String = Nothing
+        If Not moUserOptions.TryGetValue(Name, s) OrElse DefaultValue Is Nothing Then Return If(s, DefaultValue)
+        Try
+            Return Convert.ChangeType(s, DefaultValue.GetType, Globalization.CultureInfo.InvariantCulture)
+        Catch ex As FormatException
+            Return DefaultValue
+        End Try
+    End Function
+
+    ''' <summary>Stores a user option by name (as SetUserOption).</summary>
+    Public Sub SetUserSetting(ByVal Name As String, ByVal Value As Object)
+        SetUserOption(Name, Value)
+    End Sub
+
     Private Function GetOption(ByVal Name As String, ByVal DefaultValue As String) As String
         Dim s As String = Nothing
         If moUserOptions.TryGetValue(Name, s) Then Return s

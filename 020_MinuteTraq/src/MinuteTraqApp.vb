@@ -461,7 +461,7 @@ Partial Public Class MinuteTraqApp
             Case EmailNotificationMethod.Manual
                 LaunchMailTo(Recipients, RecipientsCC, Subject, Body)
             Case EmailNotificationMethod.MTC
-                Main.Data.EmailSend(Nothing, Recipients, RecipientsCC, Nothing, Subject, Body, Nothing, Nothing)
+                Main.Data.EmailSend(Nothing, Recipients, RecipientsCC, Nothing, Subject, Body, Nothing, Nothing, False)
         End Select
     End Sub
     Public Sub SendEmailIfNecessary(ByVal ds As M2Common.DB, _

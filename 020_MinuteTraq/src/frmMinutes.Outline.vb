@@ -179,3 +179,13 @@ Partial Class frmMinutes
     End Function
 
 End Class
+
+Partial Class frmMinutes
+
+    ''' <summary>Closes the form; QuietClose True closes it without asking to save (as the other record forms do).</summary>
+    Public Overloads Sub Close(ByVal QuietClose As Boolean)
+        mfQuietClose = QuietClose
+        MyBase.Close()
+    End Sub
+
+End Class
