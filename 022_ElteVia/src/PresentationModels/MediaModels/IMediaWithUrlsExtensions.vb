@@ -30,6 +30,7 @@ Public Module IMediaWithUrlsExtensions
     ''' <summary>
     ''' The largest file by size is treated as the best quality.
     ''' </summary>
+    <System.Runtime.CompilerServices.Extension()>
     Public Function BestQualityDownloadFile(ByVal media As IMediaWithUrls) As ElteVia.PresentationModels.DocumentModels.DataFileModel
         Return M2Common.Util.MaxElement(media.DownloadFiles, Function(m) m.FileSize)
     End Function
