@@ -56,3 +56,17 @@ Partial Module WordUtil
     End Sub
 
 End Module
+
+Partial Module WordUtil
+
+    ''' <summary>
+    ''' Inserts the document file at the range (as the two-argument form, which cleans a copy of
+    ''' it first); with UseStyle the inserted text then takes DefaultStyle. Word tells the file's
+    ''' format itself, so FileFormat is not needed to open it.
+    ''' </summary>
+    Public Sub Word_CleanAndInsertDocument(ByVal oRange As Word.Range, ByVal sPath As String, ByVal sFileFormat As String, ByVal UseStyle As Boolean, ByVal DefaultStyle As String)
+        Word_CleanAndInsertDocument(oRange, sPath)
+        If UseStyle AndAlso Not String.IsNullOrEmpty(DefaultStyle) Then Word_AssignStyle(oRange, DefaultStyle)
+    End Sub
+
+End Module

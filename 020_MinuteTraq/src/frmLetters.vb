@@ -397,7 +397,7 @@ Partial Public Class frmLetters
                 Try
                     ' If the server call throws, the dataset is left as it was and Cancel
                     ' stops any close or navigation that asked for the save.
-                    oData = Main.Data.LetterUpdate(dsMain.GetChanges)
+                    oData = Main.Data.LetterUpdate(CType(dsMain.GetChanges, M2Common.DB))
                     PlaySound(ApplicationSound.PromptOn)
                 Catch ex As Exception
                     ExUtil.ExBox(ex, MsgBoxStyle.Critical, "Error Saving Letters")
