@@ -210,7 +210,7 @@ Partial Module WordUtil
         Select Case Master.AgencySettings.MinutesRollCallFormat
             Case RollCallFormat.NamesOnly
                 For Each oAttendee In oAttendees
-                    sText = GetAttendeeFormalName(oAttendee) & ": " & oAttendee.AttendanceStatusRow.AttendanceStatusName
+                    sText = Main.Data.Cache.Util.GetAttendeeFormalName(oAttendee) & ": " & oAttendee.AttendanceStatusRow.AttendanceStatusName
                     If Not oAttendee.IsArrivedNull Then
                         ' Arrival is written as hour, minutes and AM/PM, for example "7:05 PM". A
                         ' null time adds nothing.
