@@ -1,5 +1,5 @@
 
-' Moving through the minutes outline from the toolbar and the keyboard, and the tree's colours.
+' Moving to the previous or next meeting's minutes and through the outline, and the tree's colours.
 Partial Class frmMinutes
 
     ''' <summary>The tree's nodes in display order, children after their parent.</summary>
@@ -23,17 +23,35 @@ Partial Class frmMinutes
         treeMain.ActiveNode = node
     End Sub
 
-    ''' <summary>Moves the selection Offset nodes down the tree (up when negative), stopping at either end.</summary>
-    Private Sub Navigate(ByVal Offset As Integer)
+    ''' <summary>
+    ''' A negative direction opens the minutes of the latest meeting before this one; any other
+    ''' value those of the earliest meeting after it (as the agenda form does). Beeps when there is
+    ''' no such meeting or this meeting is not in the cache.
+    ''' </summary>
+    Private Sub Navigate(ByVal iDirection As Integer)
+        Dim meeting = Main.Data.Cache.Meeting.FindByMeetingID(moRecord.MeetingID)
+        If meeting IsNot Nothing Then
+            Dim aMeetings As M2Common.DB_1_0.MeetingRow()
+            If iDirection < 0 Then
+                aMeetings = Main.Data.Cache.Meeting.Select("MeetingDate < " & M2Common.Util.SQLDateTime(meeting.MeetingDate), "MeetingDate DESC").Cast(Of M2Common.DB_1_0.MeetingRow).ToArray
+            Else
+                aMeetings = Main.Data.Cache.Meeting.Select("MeetingDate > " & M2Common.Util.SQLDateTime(meeting.MeetingDate), "MeetingDate ASC").Cast(Of M2Common.DB_1_0.MeetingRow).ToArray
+            End If
+            If aMeetings.Length > 0 Then
+                OpenRecord(0, aMeetings(0).MeetingID)
+                Exit Sub
+            End If
+        End If
+        MTCUtil.StandardUtil.PlaySound(M2Common.ApplicationSound.Beep)
+    End Sub
+
+    ''' <summary>Moves the selection Offset nodes down the outline (up when negative), stopping at either end.</summary>
+    Private Sub NavigateItem(ByVal Offset As Integer)
         Dim nodes = VisibleTreeNodes()
         If nodes.Count = 0 Then Return
         Dim current = If(treeMain.SelectedNodes.Count > 0, treeMain.SelectedNodes(0), treeMain.ActiveNode)
         Dim index As Integer = If(current Is Nothing, -1, nodes.IndexOf(current))
         ActivateNode(nodes(Math.Max(0, Math.Min(nodes.Count - 1, index + Offset))))
-    End Sub
-
-    Private Sub NavigateItem(ByVal Offset As Integer)
-        Navigate(Offset)
     End Sub
 
     ''' <summary>Selects the first item of the outline.</summary>
