@@ -109,7 +109,7 @@ Public Class OutlineCollection
 
     End Function
 
-    Public Function FindByID(id As Long, isVirtualItem As Boolean) As IOutlineItem
+    Public Function FindByID(id As Long, Optional isVirtualItem As Boolean = False) As IOutlineItem
         If isVirtualItem Then
             If mVirtualItemsByID Is Nothing Then
                 mVirtualItemsByID = GetVirtualItems.ToDictionarySafe(Function(x) x.ID, Function(x) x)

@@ -381,7 +381,7 @@ Partial Public Class frmMinutes
         If oPublicHearing Is Nothing Then Return False
         ' Status IDs are compared by order: anything before Noticed can still be edited or
         ' deleted.
-        Return oPublicHearing.PublicHearingStatusID < Config.PublicHearingStatus.Noticed
+        Return oPublicHearing.PublicHearingStatusID < M2Common.PublicHearingStatus.Noticed
     End Function
 
 #Region "LegalNotice"
@@ -409,7 +409,7 @@ Partial Public Class frmMinutes
     'see also SetItemsToMinutesItem
     Private Sub txtLegalNoticePublish_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtLegalNoticePublish.ValueChanged
         For Each oItem As MinutesItemRow In mCurrentItems
-            If oItem.MinutesItemTypeID = config.MinutesItemTypes.Resolution Then
+            If oItem.MinutesItemTypeID = M2Common.MinutesItemType.Resolution Then
                 Dim oLegalNotice As LegalNoticeRow = GetCreatedLegalNotice(oItem.ResolutionID)
                 If Not txtLegalNoticePublish.IsEmpty Then
                     If oLegalNotice Is Nothing Then
@@ -499,7 +499,7 @@ Partial Public Class frmMinutes
     Private Function CanEditLegalNotice(ByVal oLegalNotice As LegalNoticeRow) As Boolean
         If oLegalNotice Is Nothing Then Return False
         ' Status IDs are compared by order: only notices not yet Published can be deleted.
-        Return oLegalNotice.LegalNoticeStatusID < Config.LegalNoticeStatus.Published
+        Return oLegalNotice.LegalNoticeStatusID < M2Common.LegalNoticeStatus.Published
     End Function
 
     Private Sub OpenLegalNotice(ByVal oLegalNotice As LegalNoticeRow)
