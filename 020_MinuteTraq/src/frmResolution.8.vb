@@ -97,7 +97,7 @@ Partial Public Class frmResolution
             If Not oAtt.IsFileDataNull Then
                 ' Only Big file data gets a work file. Other data types stay in FileData as
                 ' copied.
-                If MinuteTraqData.GetFileDataType(oAtt.FileData) = MinuteTraqData.FileDataType.Big Then
+                If MinuteTraqData.GetFileDataType(oAtt.FileData) = MinuteTraqData.FileDataType.BigFile Then
                     Main.Data.CreateWorkFileFromCachedBigFile(oAtt.FileData, oAtt.AttachmentID, oAtt.FileFormat, M2Common.DataFileType.Attachment)
                 End If
             End If

@@ -324,6 +324,17 @@ namespace Infragistics.Win.UltraWinGrid
     /// <summary>Summary of a column (shown only as a setting).</summary>
     public class SummarySettings
     {
+        public SummarySettings() { }
+        /// <summary>The designer's form: the source and position columns are named by key (and index) within the band.</summary>
+        public SummarySettings(string key, SummaryType summaryType, object customSummaryCalculator, string sourceColumnKey, int sourceColumnIndex, bool sourceColumnIsInBand,
+                               string bandKey, int bandIndex, SummaryPosition summaryPosition, string summaryPositionColumnKey, int summaryPositionColumnIndex, bool summaryPositionColumnIsInBand)
+        {
+            Key = key; SummaryType = summaryType; SourceColumnKey = sourceColumnKey; BandKey = bandKey;
+            SummaryPosition = summaryPosition; SummaryPositionColumnKey = summaryPositionColumnKey;
+        }
+        public string SourceColumnKey { get; set; }
+        public string SummaryPositionColumnKey { get; set; }
+        public string BandKey { get; set; }
         public string Key { get; set; }
         public SummaryType SummaryType { get; set; }
         public UltraGridColumn SourceColumn { get; set; }
