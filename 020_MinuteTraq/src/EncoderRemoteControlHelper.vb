@@ -13,7 +13,7 @@ Imports ElteVia.PresentationModels.MeetingModels
 Imports ElteVia.RemoteClient
 Imports M2Table = M2Common.M2Table
 Imports MediaStatus = M2Common.MediaStatus
-Imports MeetingRangeType = M2Common.MeetingRangeType
+Imports MeetingRangeType = MinuteTraqMisc.Enums.MeetingRangeType
 
 ''' <summary>
 ''' This holds client-side state for remote encoder control: it caches server lists, sends commands,

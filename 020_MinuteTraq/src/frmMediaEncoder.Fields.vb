@@ -11,4 +11,9 @@ Partial Public Class frmMediaEncoder
     Private mfOnTheFly As Boolean
     Private mfQuietClose As Boolean
 
+    ''' <summary>The designer's controls; the other constructors start here.</summary>
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+
 End Class

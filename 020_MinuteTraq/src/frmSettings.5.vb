@@ -135,7 +135,7 @@ Partial Public Class frmSettings
 		If Not IsNumeric(cboSize.Text) Then Exit Sub
 		' CDec parses the size text before it is narrowed to Single; "10.5" gives a 10.5-point
 		' preview.
-		lblPreview.Font = New Font(cboName.SelectedItem.DisplayText, CSng(CDec(cboSize.Text)), GraphicsUnit.Point)
+		lblPreview.Font = New Font(CStr(cboName.SelectedItem.DisplayText), CSng(CDec(cboSize.Text)), GraphicsUnit.Point)
 
 	End Sub
 
