@@ -11,4 +11,9 @@ Partial Public Class frmLegiFileType
     Private mTextFields As New List(Of CustomFieldControls)
     Private mUserFields As New List(Of CustomFieldControls)
 
+    ''' <summary>The designer's controls; the constructor for a type added on the fly starts here.</summary>
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+
 End Class

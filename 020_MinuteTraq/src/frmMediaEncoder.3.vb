@@ -343,7 +343,7 @@ Partial Public Class frmMediaEncoder
 #End Region
 
     Private Sub RefreshG3DDevicesButton_Click(sender As Object, e As EventArgs) Handles RefreshG3DDevicesButton.Click
-        EncoderRemoteControl.RefreshEncoderDevices(mRecord.Value.ID)
+        Main.App.EncoderRemoteControl.RefreshEncoderDevices(mRecord.Value.ID)
     End Sub
 
 End Class

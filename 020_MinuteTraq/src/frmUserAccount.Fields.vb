@@ -12,4 +12,7 @@ Partial Public Class frmUserAccount
     Private moPortrait As M2Common.DB_1_0.ContentFileRow
     Private moSignature As M2Common.DB_1_0.ContentFileRow
 
+    ''' <summary>The components the designer's tool managers register with.</summary>
+    Private components As System.ComponentModel.IContainer
+
 End Class
