@@ -36,6 +36,7 @@ Partial Class frmAgenda
         If moMeeting IsNot Nothing AndAlso Not moMeeting.IsDepartmentIDNull Then miMeetingGroupID = moMeeting.DepartmentID
 
         LoadFields()
+        InitDatasetListeners()
     End Sub
 
     ''' <summary>
