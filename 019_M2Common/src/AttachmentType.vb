@@ -3,6 +3,8 @@ Public Enum AttachmentType As Byte
 	FileLink = 20
 	Note = 30
 	WebLink = 40
+	Pdf = 50
+	Legislative = 60
 
 End Enum
 

@@ -3,4 +3,5 @@ Public Enum DefaultTemplateSets
   ''' Default is bracketed because it is a Visual Basic keyword.
   ''' </summary>
   [Default] = 100
+  Letters = 101
 End Enum

@@ -114,6 +114,9 @@ Public Enum DataFileType As Byte
 
     ApplicationAttachment = 60
 
+    MinutesDraftPDF = 63
+    MinutesFinalPDF = 64
+
     SpeakerSignupItemAgendaComments = 70
     SpeakerSignupItemMinutesComments = 71
 
@@ -146,6 +149,9 @@ Public Enum MinutesItemType
     SpeakerSignupItem = 120
     Monthly = 130
     OtherReports = 140
+    SectionRange = 150
+    Uncodified = 160
+    MotionNoAction = 170
 End Enum
 
 ''' <summary>
@@ -292,6 +298,7 @@ Public Enum WorkItemType As Byte
     Meeting = 20
     Attach = 30
     Sign = 40
+    DocSign = 45
     AttachSign = 50
     eSignature = 60
     MeetingGroup = 70

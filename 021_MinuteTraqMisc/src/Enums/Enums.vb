@@ -639,15 +639,17 @@ Namespace Enums
     End Enum
 
     ''' <summary>
-    ''' Implicit values 0 and 1 by position; Success is the value of an unset result.
+    ''' Implicit values 0 to 3 by position; Success is the value of an unset result.
     ''' </summary>
     Public Enum MergeDocumentSaveResult
         Success
         DocumentWasBlank
+        InternalFailure  'one or more of an item's documents was not saved
+        NoChanges  'nothing to save: the merge fields were replaced in place
     End Enum
 
     ''' <summary>
-    ''' Implicit values 0 to 3 by position; NoAction is the value of an unset result, and reordering
+    ''' Implicit values 0 to 4 by position; NoAction is the value of an unset result, and reordering
     ''' members changes their numbers.
     ''' </summary>
     Public Enum MergeFieldReplaceResult
@@ -655,6 +657,7 @@ Namespace Enums
         Replaced  'Document was changed (old-old behavior, expects SaveChanges)
         ChangedDocumentStructure
         NotAMergeField
+        Replaced_Yes_FirstInstance  'the first field of a text was replaced; the caller looks for the next one
     End Enum
 
     ''' <summary>
