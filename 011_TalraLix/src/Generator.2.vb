@@ -387,7 +387,7 @@ Public Class Generator
         Get
             ' Always looks up the template set for Letters, whatever document is being
             ' generated.
-            Return DataCacheUtil.GetTemplateSetID(Me.MeetingRow, DefaultTemplateSets.[Default])
+            Return DataCacheUtil.GetTemplateSetID(Me.MeetingRow, DefaultTemplateSets.Letters)
         End Get
     End Property
 

@@ -38,7 +38,7 @@ Public Class ItemWithDataFileProperties
     Next
 
     If hasUnsaved Then
-      Return Enums.MergeDocumentSaveResult.DocumentWasBlank
+      Return Enums.MergeDocumentSaveResult.InternalFailure
     Else
       Return Enums.MergeDocumentSaveResult.Success
     End If

@@ -17,7 +17,7 @@ Public Class ItemWithMergeProperties
     End Sub
 
     Public Function SaveChanges(LocalFileHelper As ILocalFileHelperService) As Enums.MergeDocumentSaveResult Implements IWithMergeFields.SaveChanges
-        Return Enums.MergeDocumentSaveResult.Success
+        Return Enums.MergeDocumentSaveResult.NoChanges
     End Function
 
     Public Function ReplaceMergeFields(LocalFileHelper As ILocalFileHelperService, Replacer As MinuteTraqMisc.MergeFieldReplacer) As Enums.MergeFieldReplaceResult Implements IWithMergeFields.ReplaceMergeFields
@@ -36,7 +36,7 @@ Public Class ItemWithMergeProperties
 
             If __replResult = Enums.MergeFieldReplaceResult.Replaced Then
                 OverallReplaceResult = Enums.MergeFieldReplaceResult.Replaced
-            ElseIf __replResult = Enums.MergeFieldReplaceResult.ChangedDocumentStructure Then
+            ElseIf __replResult = Enums.MergeFieldReplaceResult.Replaced_Yes_FirstInstance Then
                 ' Searches the value read before the first replacement, starting just past the
                 ' first match. At most one further field per property is tried.
                 __mFind = __regFind.Match(__sPropertyValue, __mFind.Index + __mFind.Length)

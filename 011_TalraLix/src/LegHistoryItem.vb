@@ -52,7 +52,7 @@ Friend Class LegHistoryItem
         SubType = LegHistorySubType.AttachmentReview
       Case WorkItemType.AttachSign
         SubType = LegHistorySubType.AttachmentSign
-      Case WorkItemType.Sign
+      Case WorkItemType.DocSign
         SubType = LegHistorySubType.Sign
       Case WorkItemType.Meeting
         SubType = LegHistorySubType.Meeting

@@ -72,7 +72,7 @@ Partial Friend Class MergeFieldReplacer
                 Dim sMeetingDescription As String = Me.moGenerator.DataCacheUtil.GetMeetingDescription(oAcceptMinutesRow.MeetingID, "{MeetingGroupName} - {MeetingTypeName} - {MeetingDate:MMM d, yyyy h:mm tt}", Nothing)
                 Return FormatValue(sMeetingDescription, oModifiers)
             ' Sections and section ranges ignore any stored Title.
-            Case MinutesItemType.Section, MinutesItemType.SectionHeader
+            Case MinutesItemType.Section, MinutesItemType.SectionRange
                 Return FillSectTitle(oNode, oModifiers)
             Case Else
                 Return FormatValue(sTitle, oModifiers)

@@ -398,7 +398,7 @@ Partial Class MergeFieldReplacer
         ' The motion name is given only for Motion, Resolution and Uncodified items.
         If moGenerator.CurrentItem.ItemType <> M2Common.MinutesItemType.Motion AndAlso
            moGenerator.CurrentItem.ItemType <> M2Common.MinutesItemType.Resolution AndAlso
-           moGenerator.CurrentItem.ItemType <> M2Common.MinutesItemType.Motion Then Return FormatValue(String.Empty, oModifiers)
+           moGenerator.CurrentItem.ItemType <> M2Common.MinutesItemType.Uncodified Then Return FormatValue(String.Empty, oModifiers)
 
         Dim oVoteResult As VoteResultRow = moGenerator.CurrentItem.VoteResult
         If oVoteResult Is Nothing Then Return FormatValue(String.Empty, oModifiers)
@@ -414,8 +414,8 @@ Partial Class MergeFieldReplacer
         ' Unlike MotionName, MotionNoAction items also get a result name.
         If moGenerator.CurrentItem.ItemType <> M2Common.MinutesItemType.Motion AndAlso
            moGenerator.CurrentItem.ItemType <> M2Common.MinutesItemType.Resolution AndAlso
-           moGenerator.CurrentItem.ItemType <> M2Common.MinutesItemType.Motion AndAlso
-           moGenerator.CurrentItem.ItemType <> M2Common.MinutesItemType.Motion Then Return FormatValue(String.Empty, oModifiers)
+           moGenerator.CurrentItem.ItemType <> M2Common.MinutesItemType.Uncodified AndAlso
+           moGenerator.CurrentItem.ItemType <> M2Common.MinutesItemType.MotionNoAction Then Return FormatValue(String.Empty, oModifiers)
 
         Dim fShowAlways As Boolean = oModifiers.Contains("ShowAlways")
         ' ShowAlways is passed on to VoteResult, so it can change which result, if any, is

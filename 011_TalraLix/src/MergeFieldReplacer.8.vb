@@ -361,7 +361,7 @@ Partial Friend Class MergeFieldReplacer
             ' Only hyperlink and PDF attachments that have a path become links. The False
             ' argument makes Aspose treat the path as a URL rather than a bookmark name. All
             ' other attachments get the plain title.
-            If eType = M2Common.AttachmentType.WebLink OrElse eType = M2Common.AttachmentType.FileLink Then
+            If eType = M2Common.AttachmentType.WebLink OrElse eType = M2Common.AttachmentType.Pdf Then
                 If Not oAttach.IsPathNull Then
                     bldr.InsertHyperlink(oAttach.Title, oAttach.Path, False)
                 Else

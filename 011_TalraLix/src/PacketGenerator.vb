@@ -497,7 +497,7 @@ Public Class PacketGenerator
 					'Skip the pre-published designation if this setting is turned on.
 					'But if the current version should contain the minutes, continue.
 					If Not Main.Master.AgencySettings.MinutesConfidentialUntilPublished OrElse moGenerator.Version = TemplateSetDocType.BoardAgenda OrElse moGenerator.Version = TemplateSetDocType.BoardMinutes OrElse Not oMinRow.IsWebUploadNull Then
-						Dim eFileKind As M2Common.DataFileType = IIf(Main.Master.AgencySettings.MinutesAcceptanceInclude = MinutesAcceptanceInclude.Draft, M2Common.DataFileType.Minutes, M2Common.DataFileType.PublicMinutes)
+						Dim eFileKind As M2Common.DataFileType = IIf(Main.Master.AgencySettings.MinutesAcceptanceInclude = MinutesAcceptanceInclude.Draft, M2Common.DataFileType.MinutesDraftPDF, M2Common.DataFileType.MinutesFinalPDF)
 						sConvertedPath = moGenerator.FileRetriever.GetDataFilePath(eFileKind, oMinRow.MinutesID, "pdf")  'could be changed later to doc or docx
 
 						If Not IO.File.Exists(sConvertedPath) Then
@@ -702,7 +702,7 @@ Public Class PacketGenerator
            Dim sLink As String = Nothing
 		If oItem.ItemType = M2Common.MinutesItemType.Attachment Then
 			Dim oAtt As DB_1_0.AttachmentRow = oItem.GetAttachment
-			If oAtt.AttachmentTypeID = M2Common.AttachmentType.File OrElse oAtt.IncludeAgendaID = 20 Then
+			If oAtt.AttachmentTypeID = M2Common.AttachmentType.Legislative OrElse oAtt.IncludeAgendaID = 20 Then
                    sLink = Main.Master.WebURL & "Citizens/FileOpen.aspx?Type=" & M2Common.DataFileType.Attachment & "&ID=" & oAtt.AttachmentID
 			End If
 		End If

@@ -118,7 +118,7 @@ Public Class GeneratorTests
     builder.Writeln("Approved minutes of February 4")
     builder.InsertBreak(Aspose.Words.BreakType.PageBreak)
     builder.Writeln("Adjourned at 9 PM")
-    accepted.Save(mRetriever.GetDataFilePath(M2Common.DataFileType.PublicMinutes, 9, "pdf"), Aspose.Words.SaveFormat.Pdf)
+    accepted.Save(mRetriever.GetDataFilePath(M2Common.DataFileType.MinutesFinalPDF, 9, "pdf"), Aspose.Words.SaveFormat.Pdf)
     Dim dest = Path.Combine(mFolder, "packet.pdf")
 
     Dim output = M2Generator.GeneratePacket(mRetriever, TemplateSetDocType.Agenda, 1, New GenerateParams, ds)
