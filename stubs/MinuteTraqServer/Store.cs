@@ -278,16 +278,19 @@ namespace MinuteTraqServer
             if (ds == null) return result;
             lock (Lock)
             {
-                // 1. keys for the added rows
+                // 1. keys for the added rows (tables whose key is numbered by the server, and rows
+                //    of tables with a numeric key the client numbers that carry a negative one)
                 foreach (DataTable t in ds.Tables)
                 {
                     DataTable st = Db.Tables[t.TableName];
-                    if (st == null || st.PrimaryKey.Length != 1 || !st.PrimaryKey[0].AutoIncrement) continue;
+                    if (st == null || st.PrimaryKey.Length != 1 || !IsWholeNumber(st.PrimaryKey[0].DataType)) continue;
+                    bool fServerKey = st.PrimaryKey[0].AutoIncrement;
                     string sKey = st.PrimaryKey[0].ColumnName;
                     if (!t.Columns.Contains(sKey)) continue;
                     foreach (DataRow r in t.Rows.Cast<DataRow>().Where(x => x.RowState == DataRowState.Added).ToList())
                     {
                         object oOld = r[sKey];
+                        if (!fServerKey && (oOld == DBNull.Value || Convert.ToInt64(oOld) >= 0)) continue;
                         bool fTaken = oOld != DBNull.Value && st.Rows.Find(ToColumnType(st.PrimaryKey[0], oOld)) != null;
                         if (oOld != DBNull.Value && Convert.ToInt64(oOld) > 0 && !fTaken) continue;
                         long iNew = NextId(st, st.PrimaryKey[0]);
@@ -350,6 +353,11 @@ namespace MinuteTraqServer
             }
             result.AcceptChanges();
             return result;
+        }
+
+        private static bool IsWholeNumber(Type t)
+        {
+            return t == typeof(byte) || t == typeof(short) || t == typeof(int) || t == typeof(long);
         }
 
         /// <summary>
