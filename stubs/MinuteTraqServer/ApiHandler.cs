@@ -1,6 +1,6 @@
 // Stand-in for the MinuteTraq server: the REST routes /api/{controller}/{action} that the program
-// calls on its start path and the minutes form's speaker list (022 ElteVia remote clients), over
-// the same data as the SOAP service.
+// calls on its start path, the minutes form's speaker list, the kiosk's agency logo and address,
+// and the Tallerio sync logs (022 ElteVia remote clients), over the same data as the SOAP service.
 // JSON in and out (Newtonsoft, property names as the models write them). Callers are checked with
 // the same Authorization header; errors answer {"Model": {"Message": ...}}. Routes not listed
 // answer 404.
@@ -53,7 +53,8 @@ namespace MinuteTraqServer
                 try
                 {
                     c = Caller.Authenticate(context);
-                    c.RequireConnection();
+                    // the kiosk's system accounts (EBSync) call the REST routes without connecting
+                    if (c.UserTypeID != (byte)LM.Auth.Models.UserType.EBSync) c.RequireConnection();
                 }
                 catch (SoapException ex)
                 {
@@ -77,8 +78,22 @@ namespace MinuteTraqServer
                 result = new { Model = new { Message = ex.Message } };
             }
             context.Response.StatusCode = iStatus;
+            var file = result as ApiFile;
+            if (file != null)
+            {
+                context.Response.ContentType = file.ContentType;
+                context.Response.BinaryWrite(file.Data);
+                return;
+            }
             context.Response.ContentType = "application/json";
             context.Response.Write(JsonConvert.SerializeObject(result));
+        }
+
+        /// <summary>An answer that is a file rather than JSON.</summary>
+        private class ApiFile
+        {
+            public byte[] Data;
+            public string ContentType;
         }
 
         private static object Route(HttpContext context, Caller c, string verb, List<string> route)
@@ -91,6 +106,8 @@ namespace MinuteTraqServer
                 switch (sAction.ToLowerInvariant())
                 {
                     case "startupdata": return StartupData(context, db);
+                    case "logo": return Logo(db);
+                    case "agencyinfo": return AgencyInfo(db);
                     case "globalsettings": return new { AllSettings = Settings(db) };
                     case "":
                         string sText = context.Request.QueryString["Text"] ?? "";
@@ -111,6 +128,9 @@ namespace MinuteTraqServer
                                                   .Select(d => new { ID = Convert.ToInt64(d["DepartmentID"]), Name = (string)d["DepartmentName"], NeedsToBeResolved = false }).ToList();
                 }
             }
+            if (verb == "GET" && sController == "internal" && sAction.Equals("TallerioIntegration", StringComparison.OrdinalIgnoreCase) &&
+                route.Count == 3 && route[2].Equals("SyncHistory", StringComparison.OrdinalIgnoreCase))
+                return SyncHistory(context, db);
             if (verb == "GET" && sController == "meeting" && sAction == "")
                 return MeetingList(context, db);
             if (verb == "GET" && sController == "meeting" && route.Count == 3 && route[2].Equals("Speakers", StringComparison.OrdinalIgnoreCase))
@@ -147,6 +167,96 @@ namespace MinuteTraqServer
         private static object DepartmentLookup(DataRow d)
         {
             return new { ID = Convert.ToInt64(d["DepartmentID"]), Name = (string)d["DepartmentName"], NeedsToBeResolved = false, IsMeetingGroup = (bool)d["MeetingGroup"] };
+        }
+
+        private static string Setting(DB_1_0 db, string name)
+        {
+            DataRow r = db.AgencySetting.Rows.Find(name);
+            return r == null || r.RowState == DataRowState.Deleted ? null : r["SettingValue"] as string;
+        }
+
+        /// <summary>
+        /// The agency's logo: the content file of the agency logo (ContentFile.AgencyLogo, 10), else the
+        /// first active content file of type Logo; 404 when there is none.
+        /// </summary>
+        private static object Logo(DB_1_0 db)
+        {
+            DataRow cf = db.ContentFile.Rows.Find((int)ContentFile.AgencyLogo);
+            if (cf == null || cf.RowState == DataRowState.Deleted || cf["FileData"] == DBNull.Value)
+                cf = Rows(db.ContentFile).FirstOrDefault(r => r["ContentFileTypeID"] != DBNull.Value && Convert.ToInt32(r["ContentFileTypeID"]) == (int)ContentFileType.Logo &&
+                                                              !(r["Inactive"] is bool && (bool)r["Inactive"]) && r["FileData"] != DBNull.Value);
+            if (cf == null) throw new ApiException(404, "The agency has no logo.");
+            string sFormat = ((cf["FileFormat"] as string) ?? "").Trim().TrimStart('.').ToLowerInvariant();
+            return new ApiFile { Data = (byte[])cf["FileData"], ContentType = sFormat == "jpg" || sFormat == "jpeg" ? "image/jpeg" : sFormat.Length > 0 ? "image/" + sFormat : "application/octet-stream" };
+        }
+
+        /// <summary>The agency's address and sign-up setting (the agency settings of the same names; 020's AgencySettingInfoModel).</summary>
+        private static object AgencyInfo(DB_1_0 db)
+        {
+            DataRow agency = Rows(db.Agency).FirstOrDefault();
+            bool fCommentRequired;
+            bool.TryParse(Setting(db, "DefaultSpeakerSignupCommentRequired"), out fCommentRequired);
+            return new
+            {
+                AgencyName = Setting(db, "AgencyName") ?? (agency == null ? null : (agency["FormalName"] as string) ?? (agency["AgencyName"] as string)),
+                AddressLine1 = Setting(db, "AgencyAddress1"),
+                AddressLine2 = Setting(db, "AgencyAddress2"),
+                City = Setting(db, "AgencyAddressCity"),
+                State = Setting(db, "AgencyAddressState"),
+                Zip = Setting(db, "AgencyAddressPostal"),
+                Phone = Setting(db, "AgencyPhone"),
+                WebSite = Setting(db, "AgencyWebsite") ?? (agency == null ? null : agency["WebURL"] as string),
+                DefaultSpeakerSignupCommentRequired = fCommentRequired,
+            };
+        }
+
+        /// <summary>
+        /// The Tallerio sync log (History rows of the record types GPEvent and GPClip, or of RecordType),
+        /// newest first, created between DateFrom and DateTo, from StartingHistoryID down, 500 at a time;
+        /// NextHistoryID names the next page.
+        /// </summary>
+        private static object SyncHistory(HttpContext context, DB_1_0 db)
+        {
+            var q = context.Request.QueryString;
+            DateTime dFrom = string.IsNullOrEmpty(q["DateFrom"]) ? DateTime.MinValue : ParseQueryDate(q["DateFrom"]);
+            DateTime dTo = string.IsNullOrEmpty(q["DateTo"]) ? DateTime.MaxValue : ParseQueryDate(q["DateTo"]);
+            if (!string.IsNullOrEmpty(q["DateTo"]) && q["DateTo"].Count(ch => ch == '-') <= 2) dTo = dTo.AddDays(1).AddTicks(-1);
+            long iStart = string.IsNullOrEmpty(q["StartingHistoryID"]) ? long.MaxValue : long.Parse(q["StartingHistoryID"], CultureInfo.InvariantCulture);
+            int iLimit = string.IsNullOrEmpty(q["Limit"]) ? 500 : int.Parse(q["Limit"], CultureInfo.InvariantCulture);
+            var types = new HashSet<int>();
+            if (string.IsNullOrEmpty(q["RecordType"]))
+            {
+                types.Add((int)MinuteTraqMisc.Enums.RecordType.GPEvent);
+                types.Add((int)MinuteTraqMisc.Enums.RecordType.GPClip);
+            }
+            else
+            {
+                MinuteTraqMisc.Enums.RecordType type;
+                if (!Enum.TryParse(q["RecordType"], true, out type)) throw new ApiException(400, "RecordType '" + q["RecordType"] + "' is not understood.");
+                types.Add((int)type);
+            }
+            var rows = Rows(db.History).Where(h => h["RecordTypeID"] != DBNull.Value && types.Contains(Convert.ToInt32(h["RecordTypeID"])) &&
+                                                   Convert.ToInt64(h["HistoryID"]) <= iStart && h["Created"] != DBNull.Value &&
+                                                   (DateTime)h["Created"] >= dFrom && (DateTime)h["Created"] <= dTo)
+                                       .OrderByDescending(h => Convert.ToInt64(h["HistoryID"])).Take(iLimit + 1).ToList();
+            return new
+            {
+                Logs = rows.Take(iLimit).Select(h =>
+                {
+                    DataRow u = h["CreatedUserID"] == DBNull.Value ? null : db.UserAccount.Rows.Find(h["CreatedUserID"]);
+                    object entity = new[] { "AgendaID", "MinutesID", "TemplateID", "MediaEncoderID" }.Select(c => h[c]).FirstOrDefault(v => v != DBNull.Value);
+                    return new
+                    {
+                        HistoryID = Convert.ToInt64(h["HistoryID"]),
+                        EntityID = entity == null ? 0L : Convert.ToInt64(entity),
+                        Description = ((MinuteTraqMisc.Enums.RecordType)Convert.ToByte(h["RecordTypeID"])).ToString(),
+                        Log = h["Comment"] as string,
+                        Created = (DateTime)h["Created"],
+                        User = u == null ? null : new { ID = Convert.ToInt64(u["UserID"]), Name = (string)u["UserName"], NeedsToBeResolved = false },
+                    };
+                }).ToList(),
+                NextHistoryID = rows.Count > iLimit ? (long?)Convert.ToInt64(rows[iLimit]["HistoryID"]) : null,
+            };
         }
 
         /// <summary>The agency, its meeting groups and ranges, and the licence: nothing is licensed.</summary>

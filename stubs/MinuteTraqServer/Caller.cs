@@ -1,5 +1,5 @@
 // Stand-in for the MinuteTraq server: who is calling. Reads the Authorization header the client
-// sends ("<Basic|Web|Service>:<login@agency>:<password>:<connection id hex>:<source address>:
+// sends ("<Basic|Web|Service|Unknown>:<login@agency>:<password>:<connection id hex>:<source address>:
 // MinuteTraq:<version>:<.NET info>", ":" inside a field written "|~|"), checks the login against
 // the agency's UserAccount rows, and finds the caller's UserConnection row.
 using System;
@@ -40,6 +40,8 @@ namespace MinuteTraqServer
                 case "Basic": s.UserTypeID = (byte)LM.Auth.Models.UserType.Basic; break;
                 case "Web": s.UserTypeID = (byte)LM.Auth.Models.UserType.Web; break;
                 case "Service": s.UserTypeID = (byte)LM.Auth.Models.UserType.Service; break;
+                // the boardroom kiosk's system accounts (EBSync), which the client's header names "Unknown"
+                case "Unknown": s.UserTypeID = (byte)LM.Auth.Models.UserType.EBSync; break;
                 default: throw Fault("Unknown account type '" + f[0] + "'.", true);
             }
             int iAt = f[1].LastIndexOf('@');

@@ -1,6 +1,6 @@
 // Stand-in for the MinuteTraq server: the operations on legislative files (resolutions), their
-// attachments, the agenda and minutes wizards, the searches the forms use, and e-mail (written
-// as .eml files under <data folder>/Mail, never sent).
+// attachments and approval steps, the agenda and minutes wizards, the searches the forms use,
+// templates, and e-mail (written as .eml files under <data folder>/Mail, never sent).
 using System;
 using System.Collections.Generic;
 using System.Data;
@@ -473,6 +473,111 @@ namespace MinuteTraqServer
                 });
                 return ResolutionResult(s, copy);
             }
+        }
+
+        private static void ResetApproval(DataRow step, DateTime now)
+        {
+            step["ResolutionApprovalStatusID"] = (byte)ResolutionApprovalStatus.Pending;
+            step["StatusUpdated"] = DBNull.Value;
+            step["StatusUpdatedUserID"] = DBNull.Value;
+            step["StatusUpdatedConnectionID"] = DBNull.Value;
+            step["Updated"] = now;
+        }
+
+        /// <summary>
+        /// Records a decision on an approval step (refused when the step changed since OriginalUpdated).
+        /// A rejection sends the file back to the step ToApprovalID (it and the later steps wait again)
+        /// or, without one, marks the file rejected, the other steps starting over when ClearApprovals
+        /// asks it (ClearApprovals then comes back True). When no step is left waiting, a file in
+        /// routing becomes approved. Returns the file (without documents) and its approval steps.
+        /// </summary>
+        [WebMethod]
+        [SoapDocumentMethod(Ns + "/ResolutionApprovalUpdate", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 ResolutionApprovalUpdate(long ResolutionApprovalID, int ResolutionApprovalStatusID, string Comment, DateTime OriginalUpdated, long ToApprovalID, ref bool ClearApprovals)
+        {
+            Caller s = Begin();
+            var result = Store.NewSet();
+            lock (s.Store.Lock)
+            {
+                DB_1_0 db = s.Store.Db;
+                DataRow a = db.ResolutionApproval.Rows.Find(ResolutionApprovalID);
+                if (a == null) throw Caller.Fault("No approval step " + ResolutionApprovalID + ".", true);
+                if (!Enum.IsDefined(typeof(ResolutionApprovalStatus), ResolutionApprovalStatusID)) throw Caller.Fault("Unknown approval status " + ResolutionApprovalStatusID + ".", true);
+                if (OriginalUpdated != DateTime.MinValue && a["Updated"] != DBNull.Value && Math.Abs(((DateTime)a["Updated"] - OriginalUpdated).TotalSeconds) >= 1)
+                    throw Caller.Fault("The approval step was changed by someone else since it was read.", true);
+                long iResolution = Convert.ToInt64(a["ResolutionID"]);
+                DataRow res = FindResolution(s, iResolution);
+                var steps = Live(db.ResolutionApproval).Where(x => Convert.ToInt64(x["ResolutionID"]) == iResolution).ToList();
+                DataRow to = ToApprovalID == 0 ? null : steps.FirstOrDefault(x => Convert.ToInt64(x["ResolutionApprovalID"]) == ToApprovalID);
+                if (ToApprovalID != 0 && to == null) throw Caller.Fault("Approval step " + ToApprovalID + " is not a step of this legislative file.", true);
+
+                DateTime dNow = DateTime.Now;
+                var status = (ResolutionApprovalStatus)ResolutionApprovalStatusID;
+                a["ResolutionApprovalStatusID"] = (byte)status;
+                a["Comment"] = string.IsNullOrEmpty(Comment) ? (object)DBNull.Value : Comment;
+                a["StatusUpdated"] = dNow;
+                a["StatusUpdatedUserID"] = s.UserID;
+                a["StatusUpdatedConnectionID"] = s.ConnectionID;
+                a["Updated"] = dNow;
+                a["UpdatedUserID"] = s.UserID;
+                bool fCleared = false;
+                if (status == ResolutionApprovalStatus.Rejected && to != null)
+                {
+                    foreach (DataRow x in steps.Where(x => ToInt(x["StageNum"]) >= ToInt(to["StageNum"]))) ResetApproval(x, dNow);
+                    res["ResolutionStatusID"] = (byte)ResolutionStatus.Routed_for_Approval;
+                }
+                else if (status == ResolutionApprovalStatus.Rejected)
+                {
+                    res["ResolutionStatusID"] = (byte)ResolutionStatus.Rejected;
+                    if (ClearApprovals)
+                    {
+                        foreach (DataRow x in steps.Where(x => x != a)) ResetApproval(x, dNow);
+                        fCleared = true;
+                    }
+                }
+                else if (!steps.Any(x => Convert.ToInt32(x["ResolutionApprovalStatusID"]) == (int)ResolutionApprovalStatus.Pending))
+                {
+                    var current = (ResolutionStatus)Convert.ToByte(res["ResolutionStatusID"]);
+                    if (current == ResolutionStatus.Submitted || current == ResolutionStatus.Routed_for_Approval) res["ResolutionStatusID"] = (byte)ResolutionStatus.Approved;
+                }
+                res["Updated"] = dNow;
+                res["UpdatedUserID"] = s.UserID;
+                ClearApprovals = fCleared;
+                s.Store.Save();
+                CopyResolutionHeaders(result, new[] { res });
+                Store.CopyRows(result, steps);
+            }
+            result.AcceptChanges();
+            return result;
+        }
+
+        /// <summary>Templates by key and by type (TemplateTypes: IDs or names, comma-separated; empty: all).</summary>
+        [WebMethod]
+        [SoapDocumentMethod(Ns + "/TemplateGet", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 TemplateGet(int TemplateID, string TemplateTypes, DateTime GetFileDataIfNewerThan)
+        {
+            Caller s = Begin();
+            var result = Store.NewSet();
+            lock (s.Store.Lock)
+            {
+                HashSet<string> types = Csv(TemplateTypes);
+                s.Store.CopyWithOwnChildren(result, "Template", Live(s.Store.Db.Template).Where(r =>
+                    (TemplateID == 0 || ToInt(r["TemplateID"]) == TemplateID) && InList(types, r, "TemplateTypeID", "TemplateType", "TemplateTypeName")).ToList());
+            }
+            result.AcceptChanges();
+            return result;
+        }
+
+        /// <summary>Template sets by key (0: all) with their items and settings; the items' documents only when GetFileData.</summary>
+        [WebMethod]
+        [SoapDocumentMethod(Ns + "/TemplateSetGet", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 TemplateSetGet(int TemplateSetID, bool GetFileData)
+        {
+            DB_1_0 result = Begin().Store.Get("TemplateSet", "TemplateSetID", TemplateSetID);
+            if (!GetFileData)
+                foreach (DataRow r in result.TemplateSetItem.Rows) r["FileData"] = DBNull.Value;
+            result.AcceptChanges();
+            return result;
         }
     }
 }

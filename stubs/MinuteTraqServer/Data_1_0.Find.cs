@@ -1,5 +1,5 @@
-// Stand-in for the MinuteTraq server: the searches over legislative files, legal notices and
-// tasks. Lists are comma-separated IDs (or names); text is matched as a part of the fields, without
+// Stand-in for the MinuteTraq server: the searches over legislative files, legal notices, tasks,
+// minutes and documents, and the minutes index. Lists are comma-separated IDs (or names); text is matched as a part of the fields, without
 // the full-text index the real server has (documents' contents are not searched).
 using System;
 using System.Collections.Generic;
@@ -174,6 +174,118 @@ namespace MinuteTraqServer
                 Store.CopyRows(result, rows);
                 Store.CopyRows(result, rows.SelectMany(r => Live(db.TaskAssignment).Where(a => ToInt(a["TaskID"]) == ToInt(r["TaskID"]))));
                 foreach (DataRow r in result.Task.Rows) r["FileData"] = DBNull.Value;
+            }
+            result.AcceptChanges();
+            return result;
+        }
+
+        /// <summary>True when the caller limits a search by date (Date.MinValue and Date.MaxValue are open ends).</summary>
+        private static bool Dated(DateTime from, DateTime to)
+        {
+            return from > DateTime.MinValue || (to > DateTime.MinValue && to < DateTime.MaxValue.AddDays(-1));
+        }
+
+        /// <summary>Copies rows for lists: their documents (file columns) left out.</summary>
+        private static void CopyWithoutFiles(DB_1_0 result, IEnumerable<DataRow> rows)
+        {
+            var list = rows.ToList();
+            Store.CopyRows(result, list);
+            if (list.Count == 0) return;
+            DataTable t = result.Tables[list[0].Table.TableName];
+            foreach (DataRow r in t.Rows)
+                foreach (DataColumn c in t.Columns)
+                    if (c.DataType == typeof(byte[]) && c.AllowDBNull) r[c] = DBNull.Value;
+        }
+
+        /// <summary>
+        /// Minutes (without their documents, with their meetings) by text (the titles of their items or
+        /// the meeting type), status, date (meeting, finalized, updated), user (opened or updated by),
+        /// meetings and meeting status; IDs or names, comma-separated.
+        /// </summary>
+        [WebMethod]
+        [SoapDocumentMethod(Ns + "/MinutesFind", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 MinutesFind(MinutesFindTextFields TextFields, string Text, string Status, MinutesFindDateFields DateFields, DateTime DateFrom, DateTime DateTo, MinutesFindUserFields UserFields, string User, MinutesFindOtherFields OtherFields, string Other, string Meetings, string MeetingStatus, int Limit)
+        {
+            Caller s = Begin();
+            var result = Store.NewSet();
+            lock (s.Store.Lock)
+            {
+                DB_1_0 db = s.Store.Db;
+                var texts = new[] { (Text ?? "").Trim(), (Other ?? "").Trim() }.Where(x => x.Length > 0).ToList();
+                HashSet<string> statuses = Csv(Status), users = Csv(User), meetings = Csv(Meetings), meetingStatuses = Csv(MeetingStatus);
+                bool fDates = Dated(DateFrom, DateTo);
+                IEnumerable<DataRow> rows = Live(db.Minutes).Where(r =>
+                {
+                    int id = ToInt(r["MinutesID"]);
+                    DataRow meeting = db.Meeting.Rows.Find(r["MeetingID"]);
+                    if (!InList(statuses, r, "MinutesStatusID", "MinutesStatus", "MinutesStatusName") || !IdIn(meetings, r["MeetingID"])) return false;
+                    if (meetingStatuses.Count > 0 && (meeting == null || !InList(meetingStatuses, meeting, "MeetingStatusID", "MeetingStatus", "MeetingStatusName"))) return false;
+                    if (users.Count > 0 && !InList(users, r, "OpenedUserID", "UserAccount", "UserName") && !InList(users, r, "UpdatedUserID", "UserAccount", "UserName")) return false;
+                    if (fDates && !AnyDateIn(r, DateFrom, DateTo, new[] { meeting == null ? (object)DBNull.Value : meeting["MeetingDate"], r["Finalized"], r["Updated"] })) return false;
+                    DataRow type = meeting == null ? null : db.MeetingType.Rows.Find(meeting["MeetingTypeID"]);
+                    return texts.All(t => (type != null && Contains(type, t, "MeetingTypeName")) ||
+                                          Live(db.MinutesItem).Any(i => ToInt(i["MinutesID"]) == id && Contains(i, t, "Title")));
+                });
+                if (Limit > 0) rows = rows.Take(Limit);
+                var found = rows.ToList();
+                CopyWithoutFiles(result, found);
+                Store.CopyRows(result, found.Select(r => db.Meeting.Rows.Find(r["MeetingID"])).Where(m => m != null));
+            }
+            result.AcceptChanges();
+            return result;
+        }
+
+        /// <summary>
+        /// Documents (without their files) of a type by text (title, reference texts and memos), date
+        /// (reference dates, created, updated), lookup (IDs or names) and number range.
+        /// </summary>
+        [WebMethod]
+        [SoapDocumentMethod(Ns + "/DocumentFind", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 DocumentFind(int DocumentType, DocumentFindTextFields TextFields, string Text, DocumentFindDateFields DateFields, DateTime DateFrom, DateTime DateTo, DocumentFindLookupFields LookupFields, string Lookup, DocumentFindNumberFields NumberFields, long NumberFrom, long NumberTo, int Limit)
+        {
+            Caller s = Begin();
+            var result = Store.NewSet();
+            lock (s.Store.Lock)
+            {
+                DB_1_0 db = s.Store.Db;
+                string sText = (Text ?? "").Trim();
+                HashSet<string> lookups = Csv(Lookup);
+                bool fDates = Dated(DateFrom, DateTo), fNumbers = NumberFrom != 0 || NumberTo != 0;
+                IEnumerable<DataRow> rows = Live(db.Document).Where(r =>
+                    (DocumentType == 0 || ToInt(r["DocumentTypeID"]) == DocumentType) &&
+                    (sText.Length == 0 || Contains(r, sText, "Title", "RefText1", "RefText2", "RefText3", "RefMemo1", "RefMemo2")) &&
+                    (!fDates || AnyDateIn(r, DateFrom, DateTo, new[] { r["RefDate1"], r["RefDate2"], r["Created"], r["Updated"] })) &&
+                    (lookups.Count == 0 || InList(lookups, r, "RefLookup1", "DocumentLookup", "DocumentLookupName") || InList(lookups, r, "RefLookup2", "DocumentLookup", "DocumentLookupName")) &&
+                    (!fNumbers || new[] { r["RefNum1"], r["RefNum2"] }.Any(n => n != DBNull.Value &&
+                        (NumberFrom == 0 || Convert.ToDecimal(n) >= NumberFrom) && (NumberTo == 0 || Convert.ToDecimal(n) <= NumberTo))));
+                if (Limit > 0) rows = rows.Take(Limit);
+                CopyWithoutFiles(result, rows);
+            }
+            result.AcceptChanges();
+            return result;
+        }
+
+        /// <summary>
+        /// What the minutes index is built from: the minutes of the meetings between two dates (of a
+        /// meeting group, 0 for all), with their items and meetings, without documents.
+        /// </summary>
+        [WebMethod]
+        [SoapDocumentMethod(Ns + "/MinutesIndexArchive", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 MinutesIndexArchive(DateTime StartDate, DateTime EndDate, long MeetingGroupID)
+        {
+            Caller s = Begin();
+            var result = Store.NewSet();
+            lock (s.Store.Lock)
+            {
+                DB_1_0 db = s.Store.Db;
+                var meetings = Live(db.Meeting).Where(m => InRange(m["MeetingDate"], StartDate, EndDate) &&
+                    (MeetingGroupID == 0 || MeetingGroupOf(db, ToInt(m["MeetingID"])) == MeetingGroupID)).ToList();
+                var ids = new HashSet<int>(meetings.Select(m => ToInt(m["MeetingID"])));
+                var minutes = Live(db.Minutes).Where(r => ids.Contains(ToInt(r["MeetingID"]))).ToList();
+                var minutesIds = new HashSet<int>(minutes.Select(r => ToInt(r["MinutesID"])));
+                Store.CopyRows(result, meetings.Where(m => minutes.Any(r => ToInt(r["MeetingID"]) == ToInt(m["MeetingID"]))));
+                CopyWithoutFiles(result, minutes);
+                CopyWithoutFiles(result, Live(db.MinutesItem).Where(i => minutesIds.Contains(ToInt(i["MinutesID"]))));
             }
             result.AcceptChanges();
             return result;

@@ -374,13 +374,6 @@ namespace MinuteTraqServer
         }
 
         [WebMethod]
-        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/DocumentFind", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
-        public DB_1_0 DocumentFind(int DocumentType, DocumentFindTextFields TextFields, string Text, DocumentFindDateFields DateFields, DateTime DateFrom, DateTime DateTo, DocumentFindLookupFields LookupFields, string Lookup, DocumentFindNumberFields NumberFields, long NumberFrom, long NumberTo, int Limit)
-        {
-            throw NotSupported("DocumentFind");
-        }
-
-        [WebMethod]
         [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/DocumentGet", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
         public DB_1_0 DocumentGet(int DocumentID, DateTime GetFileDataIfNewerThan)
         {
@@ -654,13 +647,6 @@ namespace MinuteTraqServer
         }
 
         [WebMethod]
-        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/MediaGet", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
-        public DB_1_0 MediaGet(int MediaID, int MeetingID, int MediaEventID, bool fRetrieveTranscript)
-        {
-            return Begin().Store.Get("Media", "MediaID", MediaID, "MeetingID", MeetingID, "MediaEventID", MediaEventID, "fRetrieveTranscript", fRetrieveTranscript);
-        }
-
-        [WebMethod]
         [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/MediaGetStatusList", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
         public DataTable MediaGetStatusList(int iEncoderID)
         {
@@ -780,13 +766,6 @@ namespace MinuteTraqServer
         }
 
         [WebMethod]
-        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/MinutesFind", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
-        public DB_1_0 MinutesFind(MinutesFindTextFields TextFields, string Text, string Status, MinutesFindDateFields DateFields, DateTime DateFrom, DateTime DateTo, MinutesFindUserFields UserFields, string User, MinutesFindOtherFields OtherFields, string Other, string Meetings, string MeetingStatus, int Limit)
-        {
-            throw NotSupported("MinutesFind");
-        }
-
-        [WebMethod]
         [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/MinutesGet", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
         public DB_1_0 MinutesGet(int MinutesID, int MeetingID, DateTime GetFileDataIfNewerThan, DateTime GetPublicFileDataIfNewerThan)
         {
@@ -819,13 +798,6 @@ namespace MinuteTraqServer
         public DB_1_0 MinutesImport([XmlElement(DataType = "base64Binary")] byte[] aWordDoc, long MeetingID, bool SaveImmediately, ImportingHint[] ImportingHints)
         {
             throw NotSupported("MinutesImport");
-        }
-
-        [WebMethod]
-        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/MinutesIndexArchive", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
-        public DB_1_0 MinutesIndexArchive(DateTime StartDate, DateTime EndDate, long MeetingGroupID)
-        {
-            throw NotSupported("MinutesIndexArchive");
         }
 
         [WebMethod]
@@ -952,13 +924,6 @@ namespace MinuteTraqServer
         public DB_1_0 RecipientUpdate(DB_1_0 ds)
         {
             return Save(ds);
-        }
-
-        [WebMethod]
-        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/ResolutionApprovalUpdate", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
-        public DB_1_0 ResolutionApprovalUpdate(long ResolutionApprovalID, int ResolutionApprovalStatusID, string Comment, DateTime OriginalUpdated, long ToApprovalID, ref bool ClearApprovals)
-        {
-            throw NotSupported("ResolutionApprovalUpdate");
         }
 
         [WebMethod]
@@ -1186,13 +1151,6 @@ namespace MinuteTraqServer
         }
 
         [WebMethod]
-        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/TemplateGet", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
-        public DB_1_0 TemplateGet(int TemplateID, string TemplateTypes, DateTime GetFileDataIfNewerThan)
-        {
-            return Begin().Store.Get("Template", "TemplateID", TemplateID, "TemplateTypes", TemplateTypes, "GetFileDataIfNewerThan", GetFileDataIfNewerThan);
-        }
-
-        [WebMethod]
         [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/TemplateGet_FromIDList", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
         public DB_1_0 TemplateGet_FromIDList(string TemplateIDs)
         {
@@ -1204,13 +1162,6 @@ namespace MinuteTraqServer
         public void TemplateSetDelete(int TemplateSetID)
         {
             Remove("TemplateSet", TemplateSetID);
-        }
-
-        [WebMethod]
-        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/TemplateSetGet", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
-        public DB_1_0 TemplateSetGet(int TemplateSetID, bool GetFileData)
-        {
-            return Begin().Store.Get("TemplateSet", "TemplateSetID", TemplateSetID, "GetFileData", GetFileData);
         }
 
         [WebMethod]
@@ -1260,13 +1211,6 @@ namespace MinuteTraqServer
         public DB_1_0 TranscriptGet(int TranscriptID, int MeetingID)
         {
             return Begin().Store.Get("Transcript", "TranscriptID", TranscriptID, "MeetingID", MeetingID);
-        }
-
-        [WebMethod]
-        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/TranscriptImport", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
-        public DB_1_0 TranscriptImport(int MeetingID, int MediaEventID, DateTime Published, [XmlElement(DataType = "base64Binary")] byte[] FileData, string FileFormat)
-        {
-            throw NotSupported("TranscriptImport");
         }
 
         [WebMethod]
@@ -1385,7 +1329,7 @@ namespace MinuteTraqServer
         [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/VoteTermUpdate", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
         public DB_1_0 VoteTermUpdate(DB_1_0 ds)
         {
-            throw NotSupported("VoteTermUpdate");
+            return Save(ds);
         }
 
         [WebMethod]

@@ -1,6 +1,7 @@
 // Stand-in for the MinuteTraq server: the first data of the agency "master" (the agency itself,
-// the user admin/admin, lookup tables from M2Common's enums, a few departments, a meeting
-// location, meeting types and meetings).
+// the user admin/admin, the accounts the boardroom kiosk and voter sign in with, lookup tables
+// from M2Common's (else MinuteTraqMisc's) enums, a few departments, a meeting location, meeting
+// types and meetings).
 using System;
 using System.Data;
 using M2Common;
@@ -12,14 +13,27 @@ namespace MinuteTraqServer
         public const byte ConnectionOpen = 1;
         public const byte ConnectionClosed = 2;
 
-        public static void Fill(Store s)
+        /// <summary>
+        /// Lookup tables named like an enum of M2Common (MeetingStatus, UserType, ResolutionStatus...)
+        /// or, where M2Common has none, of MinuteTraqMisc (Vote, MediaServerType...): the enum's
+        /// members that the table lacks. Tables keyed by the server (ContentFileType) count when they
+        /// are a plain list of names. Run on every start, so older data files get new lookups too.
+        /// </summary>
+        public static void Lookups(Store s)
         {
-            // lookup tables that M2Common names as enums (MeetingStatus, UserType, ResolutionStatus...)
             foreach (DataTable t in s.Db.Tables)
             {
+                if (t.PrimaryKey.Length != 1) continue;
                 Type e = typeof(DB_1_0).Assembly.GetType("M2Common." + t.TableName);
-                if (e != null && e.IsEnum && t.PrimaryKey.Length == 1 && !t.PrimaryKey[0].AutoIncrement) s.FillLookup(t.TableName, e);
+                if (e == null || !e.IsEnum) e = typeof(MinuteTraqMisc.Enums.Vote).Assembly.GetType("MinuteTraqMisc.Enums." + t.TableName);
+                if (e == null || !e.IsEnum) continue;
+                if (!t.PrimaryKey[0].AutoIncrement || (t.Columns.Count > 1 && t.Columns[1].ColumnName == t.TableName + "Name")) s.FillLookup(t.TableName, e);
             }
+        }
+
+        public static void Fill(Store s)
+        {
+            Lookups(s);
             s.AddRow("UserConnectionStatus", r => { r["UserConnectionStatusID"] = ConnectionOpen; r["UserConnectionStatusName"] = "Connected"; r["Sort"] = 1; r["Final"] = false; });
             s.AddRow("UserConnectionStatus", r => { r["UserConnectionStatusID"] = ConnectionClosed; r["UserConnectionStatusName"] = "Disconnected"; r["Sort"] = 2; r["Final"] = true; });
 
@@ -45,6 +59,16 @@ namespace MinuteTraqServer
                 r["Clerk"] = true; r["Admin"] = true; r["Manager"] = true; r["MediaManager"] = true; r["Sponsor"] = false;
                 r["ClerkPermissions"] = (byte)255; r["Updated"] = DateTime.Now;
             });
+            // the boardroom kiosk's accounts (020 EBoardRoomMeetingPresentationService, KioskPresentationService:
+            // type EBSync, sent as "Unknown") and the voter's anonymous viewer (frmEBVoter: type Viewer, no password)
+            AddSystemUser(s, "display_station", "<password>", "Display", "Station");
+            AddSystemUser(s, "MIBEVEL_EBKiosk", "<kiosk-password>", "e-Boardroom", "Kiosk");
+            s.AddRow("UserAccount", r =>
+            {
+                r["UserTypeID"] = (byte)LM.Auth.Models.UserType.Viewer;
+                r["UserName"] = "Anonymous"; r["UserLogin"] = "Anonymous"; r["Password"] = "";
+                r["FirstName"] = "Anonymous"; r["LastName"] = "Viewer"; r["Updated"] = DateTime.Now;
+            });
             s.AddRow("UserDepartment", r => { r["UserID"] = admin["UserID"]; r["DepartmentID"] = clerk["DepartmentID"]; r["Prime"] = true; r["Initiator"] = true; r["Preparer"] = true; r["Approver"] = true; });
             council["OrganizerUserID"] = admin["UserID"];
 
@@ -58,6 +82,16 @@ namespace MinuteTraqServer
             AddMeeting(s, today.AddDays(7).AddHours(18), regular, chambers, council, MeetingStatus.Scheduled);
             AddMeeting(s, today.AddDays(10).AddHours(17), special, chambers, council, MeetingStatus.Scheduled);
             AddMeeting(s, today.AddDays(14).AddHours(19), pc, chambers, planning, MeetingStatus.Scheduled);
+        }
+
+        private static void AddSystemUser(Store s, string login, string password, string firstName, string lastName)
+        {
+            s.AddRow("UserAccount", r =>
+            {
+                r["UserTypeID"] = (byte)LM.Auth.Models.UserType.EBSync;
+                r["UserName"] = login; r["UserLogin"] = login; r["Password"] = password;
+                r["FirstName"] = firstName; r["LastName"] = lastName; r["Updated"] = DateTime.Now;
+            });
         }
 
         private static void AddMeeting(Store s, DateTime when, DataRow type, DataRow location, DataRow department, MeetingStatus status)

@@ -59,6 +59,8 @@ namespace MinuteTraqServer
                     db.ReadXml(sPath, XmlReadMode.IgnoreSchema);
                     db.AcceptChanges();
                     oStore = new Store(agency, sPath, db);
+                    Seed.Lookups(oStore);
+                    if (db.HasChanges()) oStore.Save();
                 }
                 else if (string.Equals(agency, "master", StringComparison.OrdinalIgnoreCase))
                 {
