@@ -1249,13 +1249,6 @@ namespace MinuteTraqServer
         }
 
         [WebMethod]
-        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/UserAccountGet", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
-        public DB_1_0 UserAccountGet(int UserID)
-        {
-            return Begin().Store.Get("UserAccount", "UserID", UserID);
-        }
-
-        [WebMethod]
         [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/UserAccountUpdate", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
         public DB_1_0 UserAccountUpdate(DB_1_0 ds)
         {

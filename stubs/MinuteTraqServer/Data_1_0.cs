@@ -300,6 +300,29 @@ namespace MinuteTraqServer
             return result;
         }
 
+        /// <summary>User accounts by key (0: all) with their departments and delegates (passwords left blank).</summary>
+        [WebMethod]
+        [SoapDocumentMethod(Ns + "/UserAccountGet", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 UserAccountGet(int UserID)
+        {
+            Caller s = Begin();
+            var result = Store.NewSet();
+            lock (s.Store.Lock)
+            {
+                DB_1_0 db = s.Store.Db;
+                Func<DataRow, bool> of = r => UserID == 0 || (r["UserID"] != DBNull.Value && Convert.ToInt32(r["UserID"]) == UserID);
+                var users = db.UserAccount.Rows.Cast<DataRow>().Where(r => r.RowState != DataRowState.Deleted && of(r)).ToList();
+                Store.CopyRows(result, users);
+                if (users.Count > 0)
+                {
+                    Store.CopyRows(result, db.UserDepartment.Rows.Cast<DataRow>().Where(r => r.RowState != DataRowState.Deleted && of(r)));
+                    Store.CopyRows(result, db.UserDelegate.Rows.Cast<DataRow>().Where(r => r.RowState != DataRowState.Deleted && of(r)));
+                }
+            }
+            result.AcceptChanges();
+            return result;
+        }
+
         [WebMethod]
         [SoapDocumentMethod(Ns + "/UserAccountSetPassword", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
         public DB_1_0 UserAccountSetPassword(long UserID, string OldPassword, string NewPassword)
