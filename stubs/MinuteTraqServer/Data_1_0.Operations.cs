@@ -1186,6 +1186,13 @@ namespace MinuteTraqServer
         }
 
         [WebMethod]
+        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/TranscodeCallbackUpdate", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 TranscodeCallbackUpdate(DB_1_0 ds)
+        {
+            return Save(ds);
+        }
+
+        [WebMethod]
         [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/Transcode_CheckStatus", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
         public void Transcode_CheckStatus()
         {
