@@ -31,7 +31,7 @@ namespace MinuteTraqServer
             "ResolutionSaveReason", "Template", "TemplateSet", "TemplateSetItem", "TemplateSetSetting", "Terminology",
             "UserAccount", "UserDepartment", "UserDelegate", "VoteResult", "VotePassBasis", "Tag", "OrgGroupType",
             "MediaEventType", "ContentFileType", "AttachmentCategory", "FullNumResetPolicy", "CategoryVisibility",
-            "FunctionVisibility", "CategoryWorkItem", "SecurityLockOut"
+            "FunctionVisibility", "CategoryWorkItem", "SecurityLockOut", "SavedView"
         };
 
         private Caller mCaller;
