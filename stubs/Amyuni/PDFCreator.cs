@@ -124,7 +124,7 @@ namespace Amyuni.PDFCreator
 
         public bool Open(Stream stream, string password)
         {
-            Fonts.Ensure();
+            PdfFonts.Fonts.Ensure();
             var ms = new MemoryStream();
             stream.CopyTo(ms);
             ms.Position = 0;
@@ -181,59 +181,5 @@ namespace Amyuni.PDFCreator
             source?.Dispose();
             source = null;
         }
-    }
-
-    internal static class Fonts
-    {
-        private static bool done;
-        private static readonly object gate = new object();
-
-        public static void Ensure()
-        {
-            lock (gate)
-            {
-                if (done) return;
-                done = true;
-                try
-                {
-                    if (Environment.OSVersion.Platform == PlatformID.Win32NT) GlobalFontSettings.UseWindowsFontsUnderWindows = true;
-                    else if (GlobalFontSettings.FontResolver == null) GlobalFontSettings.FontResolver = new FileFontResolver();
-                }
-                catch (InvalidOperationException) { }
-            }
-        }
-    }
-
-    /// <summary>TrueType files from the usual font folders for PDFsharp.</summary>
-    internal class FileFontResolver : IFontResolver
-    {
-        private readonly Dictionary<string, string> files = new Dictionary<string, string>(StringComparer.OrdinalIgnoreCase);
-
-        public FileFontResolver()
-        {
-            foreach (var d in new[] { "/usr/share/fonts", "/usr/local/share/fonts", "/Library/Fonts" })
-            {
-                if (!Directory.Exists(d)) continue;
-                foreach (var f in Directory.EnumerateFiles(d, "*.ttf", SearchOption.AllDirectories))
-                {
-                    var key = Path.GetFileNameWithoutExtension(f);
-                    if (!files.ContainsKey(key)) files[key] = f;
-                }
-            }
-        }
-
-        public FontResolverInfo ResolveTypeface(string familyName, bool isBold, bool isItalic)
-        {
-            foreach (var b in new[] { "LiberationSans", "DejaVuSans" })
-            {
-                var dv = b.StartsWith("DejaVu");
-                var suffix = isBold && isItalic ? (dv ? "-BoldOblique" : "-BoldItalic") : isBold ? "-Bold" : isItalic ? (dv ? "-Oblique" : "-Italic") : (dv ? "" : "-Regular");
-                if (files.ContainsKey(b + suffix)) return new FontResolverInfo(b + suffix);
-            }
-            var any = files.Keys.FirstOrDefault();
-            return any == null ? null : new FontResolverInfo(any, isBold, isItalic);
-        }
-
-        public byte[] GetFont(string faceName) => files.TryGetValue(faceName, out var f) ? File.ReadAllBytes(f) : null;
     }
 }

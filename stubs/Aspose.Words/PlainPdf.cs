@@ -51,7 +51,7 @@ namespace Aspose.Words
 
         internal static void Save(Document doc, Stream output)
         {
-            FontSetup.Ensure();
+            PdfFonts.Fonts.Ensure();
             var lay = Build(doc, true);
             var pdf = new PdfDocument();
             pdf.Info.Title = doc.BuiltInDocumentProperties.Title ?? "";
@@ -127,14 +127,14 @@ namespace Aspose.Words
 
         internal static int CountPages(Document doc)
         {
-            FontSetup.Ensure();
+            PdfFonts.Fonts.Ensure();
             return Math.Max(1, Build(doc, false).Pages.Count);
         }
 
         /// <summary>The 1-based page on which the node's paragraph starts.</summary>
         internal static int PageOf(Document doc, Node node)
         {
-            FontSetup.Ensure();
+            PdfFonts.Fonts.Ensure();
             var lay = Build(doc, false);
             var p = node as Paragraph ?? node.GetAncestor(NodeType.Paragraph);
             return p != null && lay.ParaPage.TryGetValue(p, out var n) ? n : 1;
@@ -360,76 +360,6 @@ namespace Aspose.Words
             if (result.Count == 1 && result[0].Length == 0 && text.Length == 0) return new List<string> { "" };
             return result;
         }
-    }
-
-    /// <summary>Fonts for PDFsharp: the system's fonts under Windows, else TrueType files from the usual font folders.</summary>
-    internal static class FontSetup
-    {
-        private static bool done;
-        private static readonly object gate = new object();
-
-        public static void Ensure()
-        {
-            lock (gate)
-            {
-                if (done) return;
-                done = true;
-                try
-                {
-                    if (Environment.OSVersion.Platform == PlatformID.Win32NT) GlobalFontSettings.UseWindowsFontsUnderWindows = true;
-                    else if (GlobalFontSettings.FontResolver == null) GlobalFontSettings.FontResolver = new FileFontResolver();
-                }
-                catch (InvalidOperationException) { }
-            }
-        }
-    }
-
-    internal class FileFontResolver : IFontResolver
-    {
-        private readonly Dictionary<string, string> files = new Dictionary<string, string>(StringComparer.OrdinalIgnoreCase);
-
-        public FileFontResolver()
-        {
-            var dirs = new[] { "/usr/share/fonts", "/usr/local/share/fonts", "/Library/Fonts", "/System/Library/Fonts",
-                Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), ".fonts") };
-            foreach (var d in dirs)
-            {
-                if (!Directory.Exists(d)) continue;
-                foreach (var f in Directory.EnumerateFiles(d, "*.ttf", SearchOption.AllDirectories))
-                {
-                    var key = Path.GetFileNameWithoutExtension(f);
-                    if (!files.ContainsKey(key)) files[key] = f;
-                }
-            }
-        }
-
-        private static readonly string[][] families =
-        {
-            new[] { "LiberationSerif", "DejaVuSerif", "LiberationSans", "DejaVuSans" },
-            new[] { "LiberationSans", "DejaVuSans", "LiberationSerif", "DejaVuSerif" },
-            new[] { "LiberationMono", "DejaVuSansMono", "LiberationSans", "DejaVuSans" },
-        };
-
-        public FontResolverInfo ResolveTypeface(string familyName, bool isBold, bool isItalic)
-        {
-            var fam = (familyName ?? "").ToLowerInvariant();
-            var order = fam.Contains("courier") || fam.Contains("mono") || fam.Contains("consol") ? families[2]
-                : fam.Contains("times") || fam.Contains("serif") && !fam.Contains("sans") || fam.Contains("georgia") || fam.Contains("garamond") || fam.Contains("cambria") ? families[0]
-                : families[1];
-            foreach (var baseName in order)
-            {
-                var dejavu = baseName.StartsWith("DejaVu");
-                string suffix = isBold && isItalic ? (dejavu ? "-BoldOblique" : "-BoldItalic")
-                    : isBold ? "-Bold" : isItalic ? (dejavu ? "-Oblique" : "-Italic") : (dejavu ? "" : "-Regular");
-                if (files.ContainsKey(baseName + suffix)) return new FontResolverInfo(baseName + suffix);
-                var plain = dejavu ? baseName : baseName + "-Regular";
-                if (files.ContainsKey(plain)) return new FontResolverInfo(plain, isBold, isItalic);
-            }
-            var any = files.Keys.FirstOrDefault();
-            return any == null ? null : new FontResolverInfo(any, isBold, isItalic);
-        }
-
-        public byte[] GetFont(string faceName) => files.TryGetValue(faceName, out var f) ? File.ReadAllBytes(f) : null;
     }
 
     /// <summary>Plain text, RTF and HTML in and out (text only).</summary>

@@ -52,7 +52,7 @@ namespace ceTe.BelleTor
 
         public byte[] Draw()
         {
-            Fonts.Ensure();
+            PdfFonts.Fonts.Ensure();
             var output = new SPdf();
             output.Info.Title = Title ?? "";
             output.Info.Author = Author ?? "";

@@ -79,67 +79,6 @@ namespace ceTe.BelleTor
         public IEnumerator<PageElement> GetEnumerator() => list.GetEnumerator();
         IEnumerator IEnumerable.GetEnumerator() => GetEnumerator();
     }
-
-    internal static class Fonts
-    {
-        private static bool done;
-        private static readonly object gate = new object();
-
-        public static void Ensure()
-        {
-            lock (gate)
-            {
-                if (done) return;
-                done = true;
-                try
-                {
-                    if (Environment.OSVersion.Platform == PlatformID.Win32NT) GlobalFontSettings.UseWindowsFontsUnderWindows = true;
-                    else if (GlobalFontSettings.FontResolver == null) GlobalFontSettings.FontResolver = new FileFontResolver();
-                }
-                catch (InvalidOperationException) { }
-            }
-        }
-    }
-
-    /// <summary>TrueType files from the usual font folders for PDFsharp (sans, serif and mono families).</summary>
-    internal class FileFontResolver : IFontResolver
-    {
-        private readonly Dictionary<string, string> files = new Dictionary<string, string>(StringComparer.OrdinalIgnoreCase);
-
-        public FileFontResolver()
-        {
-            foreach (var d in new[] { "/usr/share/fonts", "/usr/local/share/fonts", "/Library/Fonts",
-                Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), ".fonts") })
-            {
-                if (!Directory.Exists(d)) continue;
-                foreach (var f in Directory.EnumerateFiles(d, "*.ttf", SearchOption.AllDirectories))
-                {
-                    var key = Path.GetFileNameWithoutExtension(f);
-                    if (!files.ContainsKey(key)) files[key] = f;
-                }
-            }
-        }
-
-        public FontResolverInfo ResolveTypeface(string familyName, bool isBold, bool isItalic)
-        {
-            var fam = (familyName ?? "").ToLowerInvariant();
-            var order = fam.Contains("courier") || fam.Contains("mono") ? new[] { "LiberationMono", "DejaVuSansMono", "LiberationSans", "DejaVuSans" }
-                : fam.Contains("times") || fam.Contains("serif") && !fam.Contains("sans") ? new[] { "LiberationSerif", "DejaVuSerif", "LiberationSans", "DejaVuSans" }
-                : new[] { "LiberationSans", "DejaVuSans", "LiberationSerif", "DejaVuSerif" };
-            foreach (var b in order)
-            {
-                var dv = b.StartsWith("DejaVu");
-                var suffix = isBold && isItalic ? (dv ? "-BoldOblique" : "-BoldItalic") : isBold ? "-Bold" : isItalic ? (dv ? "-Oblique" : "-Italic") : (dv ? "" : "-Regular");
-                if (files.ContainsKey(b + suffix)) return new FontResolverInfo(b + suffix);
-                var plain = dv ? b : b + "-Regular";
-                if (files.ContainsKey(plain)) return new FontResolverInfo(plain, isBold, isItalic);
-            }
-            var any = files.Keys.FirstOrDefault();
-            return any == null ? null : new FontResolverInfo(any, isBold, isItalic);
-        }
-
-        public byte[] GetFont(string faceName) => files.TryGetValue(faceName, out var f) ? File.ReadAllBytes(f) : null;
-    }
 }
 
 namespace ceTe.BelleTor.PageElements
@@ -351,7 +290,7 @@ namespace ceTe.BelleTor.Imaging
         /// <summary>A page the size of the picture (at its resolution), holding it.</summary>
         public Page GetPage()
         {
-            Fonts.Ensure();
+            PdfFonts.Fonts.Ensure();
             double w, h;
             using (var img = XImage.FromStream(new MemoryStream(Data))) { w = img.PointWidth; h = img.PointHeight; }
             var page = new Page((float)w, (float)h, 0);
