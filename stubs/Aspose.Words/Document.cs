@@ -34,7 +34,6 @@ namespace Aspose.Words
     {
         internal FileFormatInfo(LoadFormat f) { LoadFormat = f; }
         public LoadFormat LoadFormat { get; }
-        public bool IsEncrypted => false;
     }
 
     public static class FileFormatUtil
@@ -169,13 +168,6 @@ namespace Aspose.Words
 
         public void UpdatePageLayout() { }
         public void UpdateFields() { }
-        public void AcceptAllRevisions() { }
-
-        public void AppendDocument(Document srcDoc, ImportFormatMode importFormatMode)
-        {
-            var importer = new NodeImporter(srcDoc, this, importFormatMode);
-            foreach (var s in srcDoc.Sections.ToArray()) AppendChild(importer.ImportNode(s, true));
-        }
 
         public override bool Accept(DocumentVisitor visitor)
         {

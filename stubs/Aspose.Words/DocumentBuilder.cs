@@ -34,7 +34,6 @@ namespace Aspose.Words
 
         public Document Document => doc;
         public Paragraph CurrentParagraph => para;
-        public Node CurrentNode => before;
         public Section CurrentSection => (Section)para?.GetAncestor(NodeType.Section) ?? doc.LastSection;
 
         public Font Font => new Font(create => font, () => para?.ParagraphFormat.Style?.Font ?? doc.Styles?.DefaultFont);
@@ -84,14 +83,6 @@ namespace Aspose.Words
             s.EnsureMinimum();
             var p = s.Body.LastParagraph;
             At(p, p, null);
-        }
-
-        public void MoveToDocumentStart()
-        {
-            var s = doc.FirstSection;
-            s.EnsureMinimum();
-            var p = s.Body.FirstParagraph;
-            At(p, p, p.FirstChild);
         }
 
         public bool MoveToBookmark(string bookmarkName) => MoveToBookmark(bookmarkName, true, true);

@@ -244,7 +244,6 @@ namespace Aspose.Words.Drawing
             get => shape.imageBytes ?? shape.rawImages?.Values.FirstOrDefault()?.Bytes;
             set { shape.imageBytes = value; shape.rawXml = null; shape.rawImages = null; }
         }
-        public void SetImage(string fileName) => ImageBytes = System.IO.File.ReadAllBytes(fileName);
     }
 }
 

@@ -357,7 +357,6 @@ namespace Aspose.Words
         public override NodeType NodeType => NodeType.HeaderFooter;
         public HeaderFooterType HeaderFooterType { get; }
         public bool IsHeader => HeaderFooterType == HeaderFooterType.HeaderPrimary || HeaderFooterType == HeaderFooterType.HeaderFirst || HeaderFooterType == HeaderFooterType.HeaderEven;
-        public Section ParentSection => parent as Section;
         internal override Node CloneSelf() => new HeaderFooter(doc, HeaderFooterType);
         // Header and footer text is not part of the section's body text.
         public override string GetText() => base.GetText();
@@ -390,14 +389,6 @@ namespace Aspose.Words
             foreach (var n in sourceSection.Body.children.ToList()) Body.AppendChild(n.Clone(true));
         }
 
-        public void PrependContent(Section sourceSection)
-        {
-            EnsureMinimum();
-            var first = Body.FirstChild;
-            foreach (var n in sourceSection.Body.children.ToList()) Body.InsertBefore(n.Clone(true), first);
-        }
-
-        public void ClearContent() { Body?.RemoveAllChildren(); EnsureMinimum(); }
 
         public override string GetText() => Body?.GetText() ?? "";
 
@@ -421,7 +412,6 @@ namespace Aspose.Words
 
         public bool IsEndOfSection => parent is Body && parent.LastChild == this && parent.parent is Section;
         public bool IsEndOfCell => parent is Tables.Cell && parent.LastChild == this;
-        public bool IsInCell => parent is Tables.Cell;
 
         internal override Node CloneSelf() => new Paragraph(doc) { pPr = (W.ParagraphProperties)pPr?.CloneNode(true) };
 

@@ -51,7 +51,6 @@ namespace Aspose.Words
         /// <summary>Fields keep their last result; PAGE and NUMPAGES are filled in when the document is laid out.</summary>
         public void UpdateFields() { }
 
-        public void NormalizeFieldTypes() { }
 
         public int Replace(string pattern, string replacement, bool isMatchCase, bool isMatchWholeWord)
         {

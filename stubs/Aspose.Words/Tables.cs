@@ -169,8 +169,6 @@ namespace Aspose.Words.Tables
         public Cell FirstCell => (Cell)GetChild(NodeType.Cell, 0, false);
         public Cell LastCell => (Cell)GetChild(NodeType.Cell, -1, false);
         public Table ParentTable => parent as Table;
-        public bool IsFirstRow => parent != null && parent.FirstChild == this;
-        public bool IsLastRow => parent != null && parent.LastChild == this;
         internal override Node CloneSelf() => new Row(doc)
         {
             trPr = (W.TableRowProperties)trPr?.CloneNode(true), tblPrEx = (W.TablePropertyExceptions)tblPrEx?.CloneNode(true)
@@ -190,7 +188,6 @@ namespace Aspose.Words.Tables
         public Paragraph LastParagraph => (Paragraph)GetChild(NodeType.Paragraph, -1, false);
         public Row ParentRow => parent as Row;
         public bool IsFirstCell => parent != null && parent.FirstChild == this;
-        public bool IsLastCell => parent != null && parent.LastChild == this;
         public CellFormat CellFormat => new CellFormat(create => create ? (tcPr ?? (tcPr = new W.TableCellProperties())) : tcPr);
         internal override Node CloneSelf() => new Cell(doc) { tcPr = (W.TableCellProperties)tcPr?.CloneNode(true) };
 

@@ -393,7 +393,6 @@ namespace Infragistics.Win.UltraWinGrid
         public UltraGridColumn Column { get; }
         public FilterConditionsCollection FilterConditions { get; } = new FilterConditionsCollection();
         public FilterLogicalOperator LogicalOperator { get; set; }
-        public void ClearFilterConditions() { FilterConditions.Clear(); }
         internal bool Passes(UltraGridRow row)
         {
             if (FilterConditions.Count == 0) return true;
@@ -444,7 +443,6 @@ namespace Infragistics.Win.UltraWinGrid
         public bool Fixed { get; set; }
         public object ExclusiveColScrollRegion { get; set; }
         public UltraGridColumn Column { get; internal set; }
-        public void SetVisiblePosition(int position, bool moveInGroup) { VisiblePosition = position; }
     }
     public class BandHeader : HeaderBase { }
 
@@ -526,7 +524,6 @@ namespace Infragistics.Win.UltraWinGrid
             }
             set { valueList = value; Raise(); }
         }
-        public void PerformAutoResize() { }
         public override string ToString() { return Key; }
     }
     public enum Nullable { Automatic = 0, Null, Nothing }
@@ -578,7 +575,6 @@ namespace Infragistics.Win.UltraWinGrid
         public void Remove(UltraGridColumn c) { list.Remove(c); band.ColumnsChanged(); }
         public void Remove(string key) { var c = Find(key); if (c != null) Remove(c); }
         public void Clear() { list.Clear(); band.ColumnsChanged(); }
-        public void ClearUnbound() { list.RemoveAll(c => c.IsUnbound); band.ColumnsChanged(); }
         public ColumnEnumerator GetEnumerator() { return new ColumnEnumerator(list); }
         IEnumerator<UltraGridColumn> IEnumerable<UltraGridColumn>.GetEnumerator() { return list.GetEnumerator(); }
         IEnumerator IEnumerable.GetEnumerator() { return GetEnumerator(); }
@@ -889,7 +885,6 @@ namespace Infragistics.Win.UltraWinGrid
             return pd.GetValue(ListObject);
         }
         public object GetCellValue(string key) { return GetCellValue(Band.Columns[key]); }
-        public string GetCellText(UltraGridColumn column) { return Cells[column].Text; }
         internal void SetCellValue(UltraGridColumn column, object value)
         {
             var pd = Band.Fields?.Find(column.Key, true);
@@ -1014,10 +1009,6 @@ namespace Infragistics.Win.UltraWinGrid
         public ColumnFiltersCollection ColumnFilters { get { return Band.ColumnFilters; } }
         public void Refresh(RefreshRow action) { foreach (var r in rows.ToList()) r.Refresh(action); }
         public void Refresh(RefreshRow action, bool recursive) { Refresh(action); }
-        public UltraGridRow GetRowWithListIndex(int index) { return index >= 0 && index < rows.Count ? rows[index] : null; }
-        public UltraGridRow[] GetFilteredInNonGroupByRows() { return rows.Where(r => !r.IsFilteredOut).ToArray(); }
-        public UltraGridRow[] GetFilteredOutNonGroupByRows() { return rows.Where(r => r.IsFilteredOut).ToArray(); }
-        public UltraGridRow[] GetAllNonGroupByRows() { return rows.ToArray(); }
         public GridRowEnumerable GetRowEnumerator(GridRowType type, UltraGridBand lowest, UltraGridBand highest) { return new GridRowEnumerable(All()); }
         public GridRowEnumerable GetRowEnumerator(GridRowType type) { return new GridRowEnumerable(All()); }
         List<UltraGridRow> All()

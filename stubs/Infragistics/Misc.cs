@@ -373,8 +373,6 @@ namespace Infragistics.Win.UltraWinToolTip
             if (!infos.TryGetValue(c, out i)) { i = new UltraToolTipInfo(); infos[c] = i; }
             return i;
         }
-        public void ShowToolTip(Control c) { if (infos.ContainsKey(c)) Show(infos[c].ToolTipText ?? "", c); }
-        public void HideToolTip() { }
     }
 }
 

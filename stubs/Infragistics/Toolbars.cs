@@ -223,7 +223,6 @@ namespace Infragistics.Win.UltraWinToolbars
         public void ShowPopup() { ShowPopup(Cursor.Position); }
         public void ShowPopup(Point screenPoint) { Manager?.BuildPopup(Key)?.Show(screenPoint); }
         public void ShowPopup(Point screenPoint, Control owner) { ShowPopup(screenPoint); }
-        public void ClosePopup() { }
         internal override ToolStripItem CreateItem(bool inMenu)
         {
             return inMenu ? new ToolStripMenuItem() : (ToolStripItem)new ToolStripDropDownButton();
@@ -379,11 +378,9 @@ namespace Infragistics.Win.UltraWinToolbars
             list.Add(Place(t)); m?.Rebuild();
             return t;
         }
-        public void AddToolRange(string[] keys) { foreach (var k in keys) AddTool(k); }
         public ToolBase Add(ToolBase t) { list.Add(Place(t)); Manager?.Rebuild(); return t; }
         public void AddRange(ToolBase[] tools) { foreach (var t in tools) list.Add(Place(t)); Manager?.Rebuild(); }
         public void Insert(int index, ToolBase t) { list.Insert(index, Place(t)); Manager?.Rebuild(); }
-        public void InsertTool(int index, string key) { var t = AddTool(key); list.Remove(t); list.Insert(Math.Min(index, list.Count), t); Manager?.Rebuild(); }
         public void Remove(ToolBase t) { list.Remove(t); Manager?.Rebuild(); }
         public void RemoveAt(int index) { list.RemoveAt(index); Manager?.Rebuild(); }
         public void Clear() { list.Clear(); Manager?.Rebuild(); }
@@ -614,7 +611,6 @@ namespace Infragistics.Win.UltraWinToolbars
             };
             c.ContextMenuStrip = cms;
         }
-        public string GetContextMenuUltra(Control c) { string k; return contextMenus.TryGetValue(c, out k) ? k : null; }
 
         /// <summary>A context menu holding the tools of the popup menu tool of this key.</summary>
         internal ContextMenuStrip BuildPopup(string key) { return BuildPopup(key, null); }

@@ -196,7 +196,6 @@ namespace Microsoft.Office.Interop.Word
         public PageSetup PageSetup => new PageSetup(Inner.FirstSection);
         public Window ActiveWindow => window;
         public Windows Windows => new Windows(window);
-        public int ComputeStatisticsPages => Inner.PageCount;
 
         public void Activate() { app.active = this; }
 
@@ -316,9 +315,6 @@ namespace Microsoft.Office.Interop.Word
         public int Start { get => Range?.Start ?? 0; set { if (Range != null) Range.Start = value; } }
         public int End { get => Range?.End ?? 0; set { if (Range != null) Range.End = value; } }
         public void Collapse(object Direction = null) => Range?.Collapse(Direction);
-        public void HomeKey(object Unit = null, object Extend = null) { if (doc != null) doc.selection = doc.Range(0, 0); }
-        public void EndKey(object Unit = null, object Extend = null) { if (doc != null) doc.selection = doc.Range(doc.main.Length, doc.main.Length); }
-        public void TypeText(string Text) { var r = Range; if (r != null) { r.Text = Text; r.Collapse(WdCollapseDirection.wdCollapseEnd); } }
     }
 
     // ---- sections, headers and footers, page setup ------------------------------------------

@@ -44,9 +44,6 @@ namespace Microsoft.Office.Interop.Word
     public enum WdOrientation { wdOrientPortrait = 0, wdOrientLandscape = 1 }
     public enum WdPaperSize { wdPaperLetter = 2, wdPaperLegal = 4, wdPaperA4 = 7, wdPaperCustom = 41 }
     public enum WdPaperTray { wdPrinterDefaultBin = 0 }
-    public enum WdGutterStyle { wdGutterPosLeft = 0, wdGutterPosTop = 1, wdGutterPosRight = 2 }
-    public enum WdGutterStyleOld { wdGutterStyleLatin = -10, wdGutterStyleBidi = 2 }
-    public enum WdStoryType { wdMainTextStory = 1, wdPrimaryHeaderStory = 7, wdPrimaryFooterStory = 9 }
     public enum WdInlineShapeType { wdInlineShapePicture = 3 }
 }
 

@@ -66,8 +66,6 @@ namespace Microsoft.Office.Interop.Word
         public Document Document => story.Owner;
         public object Parent => story.Owner;
         public Application Application => story.Owner.Application;
-        public int StoryType => story.Root is AW.HeaderFooter ? (int)WdStoryType.wdPrimaryHeaderStory : (int)WdStoryType.wdMainTextStory;
-        public int StoryLength => story.Length;
 
         public string Text
         {
@@ -110,7 +108,6 @@ namespace Microsoft.Office.Interop.Word
         }
 
         public void InsertParagraphAfter() => InsertAfter("\r");
-        public void InsertParagraphBefore() => InsertBefore("\r");
         public void InsertParagraph() => Text = "\r";
 
         public void InsertBreak(object Type = null)
@@ -220,14 +217,6 @@ namespace Microsoft.Office.Interop.Word
             Start = p; return n;
         }
 
-        public int MoveEndWhile(object Cset, object Count = null)
-        {
-            var set = Arg.Get(Cset, ""); var t = story.Text; int p = end, n = 0;
-            if (Backward(Count)) { while (p > 0 && set.IndexOf(t[p - 1]) >= 0) { p--; n--; } }
-            else { while (p < t.Length && set.IndexOf(t[p]) >= 0) { p++; n++; } }
-            End = p; return n;
-        }
-
         public void WholeStory() { start = 0; end = story.Length; }
 
         public void Select() { story.Owner.selection = Duplicate; }
@@ -314,7 +303,6 @@ namespace Microsoft.Office.Interop.Word
             start = s; end = s + n;
         }
 
-        public void PasteAndFormat(object Type) => Paste();
 
         public Range FormattedText
         {

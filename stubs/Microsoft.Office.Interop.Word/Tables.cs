@@ -567,7 +567,6 @@ namespace Microsoft.Office.Interop.Word
             get { var seg = story.Segs.FirstOrDefault(x => x.Node == inner); return seg == null ? new Range(story, 0, 0) : new Range(story, seg.Start, seg.End); }
         }
         public void Delete() { inner.Remove(); story.Invalidate(); }
-        public Shape ConvertToShape() { inner.WrapType = AW.Drawing.WrapType.None; story.Invalidate(); return new Shape(story.Owner, inner); }
     }
 
     public class Shapes : IEnumerable
@@ -591,16 +590,6 @@ namespace Microsoft.Office.Interop.Word
                 AW.Drawing.RelativeVerticalPosition.Paragraph, Arg.Get(Top, 0.0), Arg.Get(Width, -1.0), Arg.Get(Height, -1.0), AW.Drawing.WrapType.None);
             story.Invalidate();
             return new Shape(doc, shape);
-        }
-
-        public Shape AddTextEffect(object PresetTextEffect, string Text, string FontName, float FontSize, object FontBold, object FontItalic, float Left, float Top, object Anchor = null)
-        {
-            // A plain picture-less shape carrying the text in its alternative text.
-            var anchor = Anchor as Range ?? doc.Range(0, 0);
-            var sh = new AW.Drawing.Shape(doc.Inner, AW.Drawing.ShapeType.TextBox) { AlternativeText = Text, Left = Left, Top = Top, WrapType = AW.Drawing.WrapType.None };
-            anchor.story.ParagraphAt(anchor.start).AppendChild(sh);
-            anchor.story.Invalidate();
-            return new Shape(doc, sh);
         }
 
         public IEnumerator GetEnumerator() => List().Select(s => new Shape(doc, s)).ToList().GetEnumerator();

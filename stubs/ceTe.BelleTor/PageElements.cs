@@ -50,9 +50,6 @@ namespace ceTe.BelleTor
         public string Name => Family + (Bold ? "-Bold" : "") + (Italic ? "-Oblique" : "");
         public static Font Helvetica => new Font("Helvetica", false, false);
         public static Font HelveticaBold => new Font("Helvetica", true, false);
-        public static Font HelveticaOblique => new Font("Helvetica", false, true);
-        public static Font TimesRoman => new Font("Times New Roman", false, false);
-        public static Font TimesBold => new Font("Times New Roman", true, false);
         public static Font Courier => new Font("Courier New", false, false);
         internal XFont ToX(double size) =>
             new XFont(Family, size <= 0 ? 10 : size, (Bold ? XFontStyleEx.Bold : XFontStyleEx.Regular) | (Italic ? XFontStyleEx.Italic : XFontStyleEx.Regular));
