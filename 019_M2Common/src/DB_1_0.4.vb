@@ -716,27 +716,18 @@ Partial Public Class DB_1_0
 
     ''' <summary>
     ''' Clears the link columns and sets the one that matches the child's table. The item type is
-    ''' left as it is.
+    ''' left as it is. bMeeting adds the MeetingID link (a user comment's).
     ''' </summary>
-    Private Shared Sub SetItemChild(ByVal oRow As DataRow, ByVal value As IDataRow)
-        For Each sColumn As String In New String() {"ResolutionID", "AttachmentID", "CommunicationID", "AcceptMinutesID", "PublicHearingID"}
+    Private Shared Sub SetItemChild(ByVal oRow As DataRow, ByVal value As IDataRow, Optional ByVal bMeeting As Boolean = False)
+        Dim oColumns As New Dictionary(Of M2Table, String) From {{M2Table.Resolution, "ResolutionID"}, {M2Table.Attachment, "AttachmentID"},
+            {M2Table.Communication, "CommunicationID"}, {M2Table.Minutes, "AcceptMinutesID"}, {M2Table.PublicHearing, "PublicHearingID"}}
+        If bMeeting Then oColumns.Add(M2Table.Meeting, "MeetingID")
+        For Each sColumn As String In oColumns.Values
             oRow(sColumn) = Global.System.Convert.DBNull
         Next
         If value Is Nothing Then Return
-        Select Case value.TableType
-            Case M2Table.Resolution
-                oRow("ResolutionID") = value.ID
-            Case M2Table.Attachment
-                oRow("AttachmentID") = value.ID
-            Case M2Table.Communication
-                oRow("CommunicationID") = value.ID
-            Case M2Table.Minutes
-                oRow("AcceptMinutesID") = value.ID
-            Case M2Table.PublicHearing
-                oRow("PublicHearingID") = value.ID
-            Case Else
-                Throw New Exception("Unsupported child " & value.TableType.ToString())
-        End Select
+        If Not oColumns.ContainsKey(value.TableType) Then Throw New Exception("Unsupported child " & value.TableType.ToString())
+        oRow(oColumns(value.TableType)) = value.ID
     End Sub
 
     Partial Public Class UserCommentRow
@@ -769,29 +760,7 @@ Partial Public Class DB_1_0
                 Return Nothing
             End Get
             Set(ByVal value As IDataRow)
-                SetResolutionIDNull()
-                SetAttachmentIDNull()
-                SetCommunicationIDNull()
-                SetPublicHearingIDNull()
-                SetAcceptMinutesIDNull()
-                SetMeetingIDNull()
-                If value Is Nothing Then Return
-                Select Case value.TableType
-                    Case M2Table.Resolution
-                        ResolutionID = value.ID
-                    Case M2Table.Attachment
-                        AttachmentID = value.ID
-                    Case M2Table.Communication
-                        CommunicationID = value.ID
-                    Case M2Table.PublicHearing
-                        PublicHearingID = value.ID
-                    Case M2Table.Minutes
-                        AcceptMinutesID = value.ID
-                    Case M2Table.Meeting
-                        MeetingID = value.ID
-                    Case Else
-                        Throw New Exception("Unsupported child " & value.TableType.ToString())
-                End Select
+                SetItemChild(Me, value, True)
             End Set
         End Property
 
