@@ -1032,33 +1032,10 @@ Public Enum MeetingGroupSpecial
 End Enum
 
 ''' <summary>
-''' The predefined templates, with the values of MinuteTraqMisc.Enums.DefaultTemplates.
+''' The predefined templates M2Common names, with the values of MinuteTraqMisc.Enums.DefaultTemplates.
 ''' </summary>
 Public Enum DefaultTemplates
-    ResolutionPrintoutSimple = 15
-    ResolutionPrintoutDetailed = 16
-    ResolutionPrintoutExecutive = 17
-    ResolutionInsertLong = 20
-    ResolutionInsertSimple = 21
-    ResolutionInsertFullPage = 22
-    ResolutionInsertExecutive = 23
-    AgendaHeader = 30
-    MinutesHeader = 40
-    HeaderLetter = 50
-    SignOffSheet = 55
     MinutesIndex = 60
-    LegalNoticeHeading = 75
-    CommunicationHeading = 90
-    PublicHearingHeadingDetailed = 95
-    PublicHearingHeadingSimple = 96
-    SectionHeading = 100
-    MinutesAcceptanceHeading = 105
-    StatementHeading = 110
-    MotionHeading = 115
-    RollCallHeading = 120
-    RollCallWithIntro = 121
-    ConsentAgenda = 130
-    CallToOrder = 500
 End Enum
 
 ''' <summary>
