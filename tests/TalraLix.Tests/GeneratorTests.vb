@@ -3,29 +3,7 @@ Imports TalraLix
 
 <TestFixture>
 Public Class GeneratorTests
-
-  Private mFolder As String
-  Private mRetriever As TestRetriever
-  Private mCache As DB
-  Private mMaster As TestMaster
-
-  <SetUp>
-  Public Sub SetUp()
-    mFolder = Path.Combine(Path.GetTempPath(), "TalraLixTests_" & Guid.NewGuid().ToString("N"))
-    Directory.CreateDirectory(mFolder)
-    mRetriever = New TestRetriever(mFolder)
-    mCache = New DB
-    mMaster = New TestMaster(mCache)
-    Main.Initialize(Function() mMaster)
-  End Sub
-
-  <TearDown>
-  Public Sub TearDown()
-    Try
-      Directory.Delete(mFolder, True)
-    Catch
-    End Try
-  End Sub
+  Inherits TemplateFolderFixture
 
   ''' <summary>One meeting (1) with its agenda (1) and minutes (1), two items each, in one template set.</summary>
   Private Function FillMeeting() As DB

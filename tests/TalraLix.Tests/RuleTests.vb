@@ -5,28 +5,7 @@ Imports TalraLix
 ''' <summary>The rules generation rests on: merge fields and their modifiers, outline numbering, template blocks.</summary>
 <TestFixture>
 Public Class RuleTests
-
-  Private mFolder As String
-  Private mRetriever As TestRetriever
-  Private mMaster As TestMaster
-
-  <SetUp>
-  Public Sub SetUp()
-    mFolder = Path.Combine(Path.GetTempPath(), "TalraLixTests_" & Guid.NewGuid().ToString("N"))
-    Directory.CreateDirectory(mFolder)
-    mRetriever = New TestRetriever(mFolder)
-    Dim cache As New DB
-    mMaster = New TestMaster(cache)
-    Main.Initialize(Function() mMaster)
-  End Sub
-
-  <TearDown>
-  Public Sub TearDown()
-    Try
-      Directory.Delete(mFolder, True)
-    Catch
-    End Try
-  End Sub
+  Inherits TemplateFolderFixture
 
   Private Function TokenOf(ParamArray paragraphs() As String) As FileToken
     Dim filePath = Path.Combine(mFolder, Guid.NewGuid().ToString("N") & ".docx")

@@ -207,3 +207,31 @@ Friend Module TestSupport
   End Function
 
 End Module
+
+''' <summary>
+''' A fresh temporary template folder, retriever and master for each test, deleted afterwards.
+''' </summary>
+Public MustInherit Class TemplateFolderFixture
+
+  Friend mFolder As String
+  Friend mRetriever As TestRetriever
+  Friend mMaster As TestMaster
+
+  <SetUp>
+  Public Sub SetUp()
+    mFolder = Path.Combine(Path.GetTempPath(), "TalraLixTests_" & Guid.NewGuid().ToString("N"))
+    Directory.CreateDirectory(mFolder)
+    mRetriever = New TestRetriever(mFolder)
+    mMaster = New TestMaster(New DB)
+    Main.Initialize(Function() mMaster)
+  End Sub
+
+  <TearDown>
+  Public Sub TearDown()
+    Try
+      Directory.Delete(mFolder, True)
+    Catch
+    End Try
+  End Sub
+
+End Class
