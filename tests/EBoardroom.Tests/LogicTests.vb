@@ -12,16 +12,6 @@ Imports EBoardroom.Messages
 <TestFixture>
 Public Class LogicTests
 
-    Private Class CurrentItem
-        Implements IEBCurrentItemProvider
-        Public ID As Long
-        Public ReadOnly Property CurrentMinutesItemID As Long Implements IEBCurrentItemProvider.CurrentMinutesItemID
-            Get
-                Return ID
-            End Get
-        End Property
-    End Class
-
     <Test>
     Public Sub FirstYesMovesAndTheNextOtherYesSeconds()
         Dim vote As New EBVoteInfo(5L)
@@ -214,4 +204,15 @@ Public Class LogicTests
         Return New FileTransferChunkMessage With {.FileTransferID = start.FileTransferID, .ChunkOrder = order, .FileChunk = bytes}
     End Function
 
+End Class
+
+''' <summary>The current agenda item a speaker queue is filtered to.</summary>
+Friend Class CurrentItem
+    Implements IEBCurrentItemProvider
+    Public ID As Long
+    Public ReadOnly Property CurrentMinutesItemID As Long Implements IEBCurrentItemProvider.CurrentMinutesItemID
+        Get
+            Return ID
+        End Get
+    End Property
 End Class

@@ -14,16 +14,6 @@ Imports EBoardroom.Messages
 <TestFixture>
 Public Class MessageExchangeTests
 
-    Private Class CurrentItem
-        Implements IEBCurrentItemProvider
-        Public ID As Long
-        Public ReadOnly Property CurrentMinutesItemID As Long Implements IEBCurrentItemProvider.CurrentMinutesItemID
-            Get
-                Return ID
-            End Get
-        End Property
-    End Class
-
     <Test>
     Public Sub LoginGoesToTheServerAndTheCredentialsComeBack()
         Using oPair As New Loopback()
