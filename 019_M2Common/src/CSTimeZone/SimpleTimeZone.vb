@@ -20,30 +20,6 @@ Namespace CSTimeZone
             _timeOfDay = timeOfDay
         End Sub
 
-        Public ReadOnly Property Month As Integer
-            Get
-                Return _month
-            End Get
-        End Property
-
-        Public ReadOnly Property DayOfWeek As DayOfWeek
-            Get
-                Return _dayOfWeek
-            End Get
-        End Property
-
-        Public ReadOnly Property DayOfWeekIndex As Integer
-            Get
-                Return _dayOfWeekIndex
-            End Get
-        End Property
-
-        Public ReadOnly Property TimeOfDay As TimeSpan
-            Get
-                Return _timeOfDay
-            End Get
-        End Property
-
         ''' <summary>
         ''' The local date and time of the change in the given year. Index 4 is the last such weekday
         ''' of the month, even in a month that has only four of them.
@@ -68,11 +44,9 @@ Namespace CSTimeZone
 
         Private _standardOffset As TimeSpan
         Private _standardName As String
-        Private _standardAbbreviation As String
         Private _hasDaylightTime As Boolean
         Private _daylightDelta As TimeSpan
         Private _daylightName As String
-        Private _daylightAbbreviation As String
         Private _daylightTimeChangeStart As DaylightTimeChange
         Private _daylightTimeChangeEnd As DaylightTimeChange
 
@@ -82,9 +56,7 @@ Namespace CSTimeZone
         Public Sub New(ByVal standardOffset As TimeSpan, ByVal standardName As String, ByVal standardAbbreviation As String)
             _standardOffset = standardOffset
             _standardName = standardName
-            _standardAbbreviation = standardAbbreviation
             _daylightName = standardName
-            _daylightAbbreviation = standardAbbreviation
         End Sub
 
         ''' <summary>
@@ -97,7 +69,6 @@ Namespace CSTimeZone
             _hasDaylightTime = True
             _daylightDelta = daylightDelta
             _daylightName = daylightName
-            _daylightAbbreviation = daylightAbbreviation
             _daylightTimeChangeStart = daylightTimeChangeStart
             _daylightTimeChangeEnd = daylightTimeChangeEnd
         End Sub
@@ -111,30 +82,6 @@ Namespace CSTimeZone
         Public Overrides ReadOnly Property DaylightName As String
             Get
                 Return _daylightName
-            End Get
-        End Property
-
-        Public ReadOnly Property StandardAbbreviation As String
-            Get
-                Return _standardAbbreviation
-            End Get
-        End Property
-
-        Public ReadOnly Property DaylightAbbreviation As String
-            Get
-                Return _daylightAbbreviation
-            End Get
-        End Property
-
-        Public ReadOnly Property StandardOffset As TimeSpan
-            Get
-                Return _standardOffset
-            End Get
-        End Property
-
-        Public ReadOnly Property HasDaylightTime As Boolean
-            Get
-                Return _hasDaylightTime
             End Get
         End Property
 
