@@ -790,7 +790,6 @@ namespace Infragistics.Win.UltraWinGrid
         internal bool HasAppearance { get { return appearance != null; } }
         public bool Activate() { return Row.Grid?.ActivateCell(this) ?? false; }
         public void Refresh() { Row.Refresh(); }
-        public void CancelUpdate() { }
         public bool SetValue(object value, bool storeInUndo) { Value = value; return true; }
         public override string ToString() { return Text; }
     }
@@ -919,7 +918,6 @@ namespace Infragistics.Win.UltraWinGrid
             return true;
         }
         public bool Update() { if (ListObject is IEditableObject e) e.EndEdit(); return true; }
-        public void CancelUpdate() { if (ListObject is IEditableObject e) e.CancelEdit(); }
         public bool DataChanged { get { return ListObject is DataRowView v && v.Row.RowState != DataRowState.Unchanged; } }
         public void ExpandAll() { Expanded = true; }
         public void CollapseAll() { Expanded = false; }

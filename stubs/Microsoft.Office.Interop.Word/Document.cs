@@ -22,7 +22,6 @@ namespace Microsoft.Office.Interop.Word
         WdWindowState WindowState { get; set; }
         Options Options { get; }
         Window ActiveWindow { get; }
-        Document ActiveDocument { get; }
         Selection Selection { get; }
         Template NormalTemplate { get; }
         string Version { get; }
@@ -46,7 +45,6 @@ namespace Microsoft.Office.Interop.Word
         public WdWindowState WindowState { get; set; } = WdWindowState.wdWindowStateNormal;
         public Options Options { get; } = new Options();
         public Window ActiveWindow => (active ?? documents.Items.LastOrDefault())?.ActiveWindow ?? new Window(null);
-        public Document ActiveDocument => active ?? documents.Items.LastOrDefault();
         public Selection Selection => ActiveWindow.Selection;
         public Template NormalTemplate { get; } = new Template();
         public string Version => "16.0";
