@@ -13,8 +13,7 @@ Namespace Utilities
         ''' come back unchanged.
         ''' </summary>
         Public Shared Function CutText(text As String, maxLength As Integer, suffix As String) As String
-            If text Is Nothing OrElse text.Length <= maxLength Then Return text
-            Return text.Substring(0, Math.Max(0, maxLength)) & suffix
+            Return M2Common.Util.TrimLongString(text, Math.Max(0, maxLength), suffix)
         End Function
 
         ''' <summary>
