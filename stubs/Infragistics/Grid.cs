@@ -404,7 +404,6 @@ namespace Infragistics.Win.UltraWinGrid
         public UltraGridColumn Column { get; }
         public FilterConditionsCollection FilterConditions { get; } = new FilterConditionsCollection();
         public FilterLogicalOperator LogicalOperator { get; set; }
-        public void ClearFilterConditions() { FilterConditions.Clear(); }
         internal bool Passes(UltraGridRow row)
         {
             if (FilterConditions.Count == 0) return true;
@@ -455,7 +454,6 @@ namespace Infragistics.Win.UltraWinGrid
         public bool Fixed { get; set; }
         public object ExclusiveColScrollRegion { get; set; }
         public UltraGridColumn Column { get; internal set; }
-        public void SetVisiblePosition(int position, bool moveInGroup) { VisiblePosition = position; }
     }
     public class BandHeader : HeaderBase { }
 
@@ -537,7 +535,6 @@ namespace Infragistics.Win.UltraWinGrid
             }
             set { valueList = value; Raise(); }
         }
-        public void PerformAutoResize() { }
         public override string ToString() { return Key; }
     }
     public enum Nullable { Automatic = 0, Null, Nothing }
@@ -589,7 +586,6 @@ namespace Infragistics.Win.UltraWinGrid
         public void Remove(UltraGridColumn c) { list.Remove(c); band.ColumnsChanged(); }
         public void Remove(string key) { var c = Find(key); if (c != null) Remove(c); }
         public void Clear() { list.Clear(); band.ColumnsChanged(); }
-        public void ClearUnbound() { list.RemoveAll(c => c.IsUnbound); band.ColumnsChanged(); }
         public ColumnEnumerator GetEnumerator() { return new ColumnEnumerator(list); }
         IEnumerator<UltraGridColumn> IEnumerable<UltraGridColumn>.GetEnumerator() { return list.GetEnumerator(); }
         IEnumerator IEnumerable.GetEnumerator() { return GetEnumerator(); }
@@ -805,7 +801,6 @@ namespace Infragistics.Win.UltraWinGrid
         internal bool HasAppearance { get { return appearance != null; } }
         public bool Activate() { return Row.Grid?.ActivateCell(this) ?? false; }
         public void Refresh() { Row.Refresh(); }
-        public void CancelUpdate() { }
         public bool SetValue(object value, bool storeInUndo) { Value = value; return true; }
         public override string ToString() { return Text; }
     }
@@ -900,7 +895,6 @@ namespace Infragistics.Win.UltraWinGrid
             return pd.GetValue(ListObject);
         }
         public object GetCellValue(string key) { return GetCellValue(Band.Columns[key]); }
-        public string GetCellText(UltraGridColumn column) { return Cells[column].Text; }
         internal void SetCellValue(UltraGridColumn column, object value)
         {
             var pd = Band.Fields?.Find(column.Key, true);
@@ -935,7 +929,6 @@ namespace Infragistics.Win.UltraWinGrid
             return true;
         }
         public bool Update() { if (ListObject is IEditableObject e) e.EndEdit(); return true; }
-        public void CancelUpdate() { if (ListObject is IEditableObject e) e.CancelEdit(); }
         public bool DataChanged { get { return ListObject is DataRowView v && v.Row.RowState != DataRowState.Unchanged; } }
         public void ExpandAll() { Expanded = true; }
         public void CollapseAll() { Expanded = false; }
@@ -1025,10 +1018,6 @@ namespace Infragistics.Win.UltraWinGrid
         public ColumnFiltersCollection ColumnFilters { get { return Band.ColumnFilters; } }
         public void Refresh(RefreshRow action) { foreach (var r in rows.ToList()) r.Refresh(action); }
         public void Refresh(RefreshRow action, bool recursive) { Refresh(action); }
-        public UltraGridRow GetRowWithListIndex(int index) { return index >= 0 && index < rows.Count ? rows[index] : null; }
-        public UltraGridRow[] GetFilteredInNonGroupByRows() { return rows.Where(r => !r.IsFilteredOut).ToArray(); }
-        public UltraGridRow[] GetFilteredOutNonGroupByRows() { return rows.Where(r => r.IsFilteredOut).ToArray(); }
-        public UltraGridRow[] GetAllNonGroupByRows() { return rows.ToArray(); }
         public GridRowEnumerable GetRowEnumerator(GridRowType type, UltraGridBand lowest, UltraGridBand highest) { return new GridRowEnumerable(All()); }
         public GridRowEnumerable GetRowEnumerator(GridRowType type) { return new GridRowEnumerable(All()); }
         List<UltraGridRow> All()

@@ -59,6 +59,8 @@ namespace MinuteTraqServer
                     db.ReadXml(sPath, XmlReadMode.IgnoreSchema);
                     db.AcceptChanges();
                     oStore = new Store(agency, sPath, db);
+                    Seed.Lookups(oStore);
+                    if (db.HasChanges()) oStore.Save();
                 }
                 else if (string.Equals(agency, "master", StringComparison.OrdinalIgnoreCase))
                 {
@@ -278,16 +280,19 @@ namespace MinuteTraqServer
             if (ds == null) return result;
             lock (Lock)
             {
-                // 1. keys for the added rows
+                // 1. keys for the added rows (tables whose key is numbered by the server, and rows
+                //    of tables with a numeric key the client numbers that carry a negative one)
                 foreach (DataTable t in ds.Tables)
                 {
                     DataTable st = Db.Tables[t.TableName];
-                    if (st == null || st.PrimaryKey.Length != 1 || !st.PrimaryKey[0].AutoIncrement) continue;
+                    if (st == null || st.PrimaryKey.Length != 1 || !IsWholeNumber(st.PrimaryKey[0].DataType)) continue;
+                    bool fServerKey = st.PrimaryKey[0].AutoIncrement;
                     string sKey = st.PrimaryKey[0].ColumnName;
                     if (!t.Columns.Contains(sKey)) continue;
                     foreach (DataRow r in t.Rows.Cast<DataRow>().Where(x => x.RowState == DataRowState.Added).ToList())
                     {
                         object oOld = r[sKey];
+                        if (!fServerKey && (oOld == DBNull.Value || Convert.ToInt64(oOld) >= 0)) continue;
                         bool fTaken = oOld != DBNull.Value && st.Rows.Find(ToColumnType(st.PrimaryKey[0], oOld)) != null;
                         if (oOld != DBNull.Value && Convert.ToInt64(oOld) > 0 && !fTaken) continue;
                         long iNew = NextId(st, st.PrimaryKey[0]);
@@ -340,6 +345,8 @@ namespace MinuteTraqServer
                         }
                         if (st.Columns.Contains("Updated")) target["Updated"] = dNow;
                         if (st.Columns.Contains("UpdatedUserID") && userId > 0) target["UpdatedUserID"] = userId;
+                        if (fNew && st.Columns.Contains("Created") && target["Created"] == DBNull.Value) target["Created"] = dNow;
+                        if (fNew && st.Columns.Contains("CreatedUserID") && userId > 0 && target["CreatedUserID"] == DBNull.Value) target["CreatedUserID"] = userId;
                         FillRequired(target);
                         if (fNew) st.Rows.Add(target);
                         saved.Add(target);
@@ -350,6 +357,11 @@ namespace MinuteTraqServer
             }
             result.AcceptChanges();
             return result;
+        }
+
+        private static bool IsWholeNumber(Type t)
+        {
+            return t == typeof(byte) || t == typeof(short) || t == typeof(int) || t == typeof(long);
         }
 
         /// <summary>

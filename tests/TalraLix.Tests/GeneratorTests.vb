@@ -3,29 +3,7 @@ Imports TalraLix
 
 <TestFixture>
 Public Class GeneratorTests
-
-  Private mFolder As String
-  Private mRetriever As TestRetriever
-  Private mCache As DB
-  Private mMaster As TestMaster
-
-  <SetUp>
-  Public Sub SetUp()
-    mFolder = Path.Combine(Path.GetTempPath(), "TalraLixTests_" & Guid.NewGuid().ToString("N"))
-    Directory.CreateDirectory(mFolder)
-    mRetriever = New TestRetriever(mFolder)
-    mCache = New DB
-    mMaster = New TestMaster(mCache)
-    Main.Initialize(Function() mMaster)
-  End Sub
-
-  <TearDown>
-  Public Sub TearDown()
-    Try
-      Directory.Delete(mFolder, True)
-    Catch
-    End Try
-  End Sub
+  Inherits TemplateFolderFixture
 
   ''' <summary>One meeting (1) with its agenda (1) and minutes (1), two items each, in one template set.</summary>
   Private Function FillMeeting() As DB
@@ -118,7 +96,7 @@ Public Class GeneratorTests
     builder.Writeln("Approved minutes of February 4")
     builder.InsertBreak(Aspose.Words.BreakType.PageBreak)
     builder.Writeln("Adjourned at 9 PM")
-    accepted.Save(mRetriever.GetDataFilePath(M2Common.DataFileType.PublicMinutes, 9, "pdf"), Aspose.Words.SaveFormat.Pdf)
+    accepted.Save(mRetriever.GetDataFilePath(M2Common.DataFileType.MinutesFinalPDF, 9, "pdf"), Aspose.Words.SaveFormat.Pdf)
     Dim dest = Path.Combine(mFolder, "packet.pdf")
 
     Dim output = M2Generator.GeneratePacket(mRetriever, TemplateSetDocType.Agenda, 1, New GenerateParams, ds)

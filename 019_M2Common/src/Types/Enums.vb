@@ -114,6 +114,9 @@ Public Enum DataFileType As Byte
 
     ApplicationAttachment = 60
 
+    MinutesDraftPDF = 63
+    MinutesFinalPDF = 64
+
     SpeakerSignupItemAgendaComments = 70
     SpeakerSignupItemMinutesComments = 71
 
@@ -199,6 +202,9 @@ Public Enum MinutesItemType
     SpeakerSignupItem = 120
     Monthly = 130
     OtherReports = 140
+    SectionRange = 150
+    Uncodified = 160
+    MotionNoAction = 170
     AdHoc = 1
     AdjournMeeting = 2
     Administrative = 3
@@ -446,6 +452,7 @@ Public Enum WorkItemType As Byte
     Meeting = 20
     Attach = 30
     Sign = 40
+    DocSign = 45
     AttachSign = 50
     eSignature = 60
     MeetingGroup = 70
@@ -1225,33 +1232,10 @@ Public Enum MeetingGroupSpecial
 End Enum
 
 ''' <summary>
-''' The predefined templates, with the values of MinuteTraqMisc.Enums.DefaultTemplates.
+''' The predefined templates M2Common names, with the values of MinuteTraqMisc.Enums.DefaultTemplates.
 ''' </summary>
 Public Enum DefaultTemplates
-    ResolutionPrintoutSimple = 15
-    ResolutionPrintoutDetailed = 16
-    ResolutionPrintoutExecutive = 17
-    ResolutionInsertLong = 20
-    ResolutionInsertSimple = 21
-    ResolutionInsertFullPage = 22
-    ResolutionInsertExecutive = 23
-    AgendaHeader = 30
-    MinutesHeader = 40
-    HeaderLetter = 50
-    SignOffSheet = 55
     MinutesIndex = 60
-    LegalNoticeHeading = 75
-    CommunicationHeading = 90
-    PublicHearingHeadingDetailed = 95
-    PublicHearingHeadingSimple = 96
-    SectionHeading = 100
-    MinutesAcceptanceHeading = 105
-    StatementHeading = 110
-    MotionHeading = 115
-    RollCallHeading = 120
-    RollCallWithIntro = 121
-    ConsentAgenda = 130
-    CallToOrder = 500
 End Enum
 
 ''' <summary>
