@@ -15,7 +15,6 @@ Public Enum AttachmentType As Byte
     FileLinkSafeReadOnly = 7
     Link = 8
     Main = 9
-    PDF = 11
     Photo = 12
     Transcript = 13
     Unknown = 14
