@@ -578,5 +578,6 @@ namespace Infragistics.Win.UltraWinDock
         public void EndInit() { }
         public bool Visible { get { return visible; } set { visible = value; foreach (var p in panes.Values) if (p.Control != null) p.Control.Visible = value && !p.Closed; } }
         public DockableControlPane PaneFromKey(string key) { DockableControlPane p; if (!panes.TryGetValue(key, out p)) panes[key] = p = new DockableControlPane(key); return p; }
+        public void AddPane(string key, Control c) { PaneFromKey(key).Control = c; }
     }
 }

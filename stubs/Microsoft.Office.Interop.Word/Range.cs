@@ -293,6 +293,8 @@ namespace Microsoft.Office.Interop.Word
 
         public void Cut() { Copy(); Delete(); }
 
+        public void PasteAndFormat(object Type) => Paste();
+
         public void Paste()
         {
             if (Clipboard == null) return;
