@@ -311,7 +311,7 @@ Partial Public Class frmPlanner
 
         ' Only accounts of the User type get entries. IDs of other account types have no display
         ' name in the grid.
-        TableToValueList(gridMain.DisplayLayout.ValueLists("User"), Main.Data.Cache.UserAccount, "UserName", "UserTypeID=" & CInt(MTDataTypes.eUserAccountType.User), Nothing)
+        TableToValueList(gridMain.DisplayLayout.ValueLists("User"), Main.Data.Cache.UserAccount, "UserName", "UserTypeID=" & CInt(M2Common.UserType.User), Nothing)
         TableToValueList(gridMain.DisplayLayout.ValueLists("LegiLookup"), Main.Data.Cache.LegiLookup, "LegiLookupName", Nothing, Nothing)
 
     End Sub
@@ -382,7 +382,7 @@ Partial Public Class frmPlanner
                 ' AndAlso keeps ResolutionRow from being read unless exactly one row is selected.
                 ' With no data row, GetID returns 0 and the lookup finds nothing. Delete also
                 ' needs a status ordered below Canceled in the status enum.
-                tbForm.Tools("ResolutionDelete").SharedProps.Enabled = bGridOneRow AndAlso ResolutionRow.ResolutionStatusID < MTDataTypes.eResolutionStatus.Canceled
+                tbForm.Tools("ResolutionDelete").SharedProps.Enabled = bGridOneRow AndAlso ResolutionRow.ResolutionStatusID < M2Common.ResolutionStatus.Abandoned
 
                 tbForm.Tools("ResolutionHistory").SharedProps.Enabled = bGridOneRow
                 tbForm.Tools("ResolutionPrintPreview").SharedProps.Enabled = bGridOneRow

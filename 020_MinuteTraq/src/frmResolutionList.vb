@@ -394,7 +394,7 @@ Partial Public Class frmResolutionList
         TableToValueList(gridMain.DisplayLayout.ValueLists("ResolutionCategory"), Main.Data.Cache.ResolutionCategory, "ResolutionCategoryName", Nothing, Nothing)
         TableToValueList(gridMain.DisplayLayout.ValueLists("Meeting"), Main.Data.Cache.Meeting, "MeetingDate", Nothing, Nothing)
         TableToValueList(gridMain.DisplayLayout.ValueLists("LegiFileType"), Main.Data.Cache.LegiFileType, "LegiFileTypeName", Nothing, Nothing)
-        TableToValueList(gridMain.DisplayLayout.ValueLists("User"), Main.Data.Cache.UserAccount, "UserName", "UserTypeID=" & CInt(MTDataTypes.eUserAccountType.User), Nothing)
+        TableToValueList(gridMain.DisplayLayout.ValueLists("User"), Main.Data.Cache.UserAccount, "UserName", "UserTypeID=" & CInt(M2Common.UserType.User), Nothing)
         TableToValueList(gridMain.DisplayLayout.ValueLists("LegiLookup"), Main.Data.Cache.LegiLookup, "LegiLookupName", Nothing, Nothing)
     End Sub
 
@@ -503,7 +503,7 @@ Partial Public Class frmResolutionList
                 tbForm.Tools("ResolutionEdit").SharedProps.Enabled = bGridOneRow
                 tbForm.Tools("ResolutionDuplicate").SharedProps.Enabled = bGridOneRow
                 ' Delete also needs a status ordered below Canceled.
-                tbForm.Tools("ResolutionDelete").SharedProps.Enabled = bGridOneRow AndAlso ResolutionRow IsNot Nothing AndAlso ResolutionRow.ResolutionStatusID < MTDataTypes.eResolutionStatus.Canceled
+                tbForm.Tools("ResolutionDelete").SharedProps.Enabled = bGridOneRow AndAlso ResolutionRow IsNot Nothing AndAlso ResolutionRow.ResolutionStatusID < M2Common.ResolutionStatus.Abandoned
                 tbForm.Tools("ResolutionHistory").SharedProps.Enabled = bGridOneRow
                 tbForm.Tools("ResolutionPrintPreview").SharedProps.Enabled = bGridOneRow
                 tbForm.Tools("ResolutionMiniPacket").SharedProps.Enabled = bGridHasData

@@ -435,12 +435,12 @@ Public Enum UserType As Byte
     <Description("System")> SystemUser = 30
     <Description("Administrator")> Admin = 30
     <Description("Encoder")> ServiceUser = 40
-    Normal = 1
+    Normal = 10
     Sponsor = 2
-    User = 3
+    User = 10
     Viewer = 4
     Boards = 5
-    PublicUser = 6
+    PublicUser = 20
 End Enum
 
 ''' <summary>

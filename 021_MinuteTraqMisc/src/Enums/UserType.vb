@@ -9,11 +9,11 @@ Namespace Enums
         <ComponentModel.Description("eCitizen")> WebUser = 20
         <ComponentModel.Description("System")> SystemUser = 30
         <ComponentModel.Description("Encoder")> ServiceUser = 40
-        Normal = 1
+        Normal = 10
         Sponsor = 2
-        User = 3
+        User = 10
         Viewer = 4
         Boards = 5
-        PublicUser = 6
+        PublicUser = 20
     End Enum
 End Namespace
