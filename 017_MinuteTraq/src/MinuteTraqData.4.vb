@@ -197,7 +197,7 @@ Partial Public Class MinuteTraqData
 
 #Region " Temp File Management "
 
-    Public Function GetTempWorkFilePath(ByVal Name As String) As String
+    Public Function GetTempWorkFilePath(Optional ByVal Name As String = "") As String
         ' This Temp folder sits under WorkPath, not TempPath, and the name is not made unique. A
         ' file with the same name is truncated by File.Create.
         Return VerifyDir(WorkPath & "Temp\", True) & Name

@@ -68,6 +68,27 @@ Partial Module AsposeUtil
     Public Sub InsertDocument(ByVal oDestinationNode As Aspose.Words.Node, ByVal sPathToInsert As String, Optional ByVal StyleName As String = Nothing)
         InsertDocument(oDestinationNode, OpenDocument(sPathToInsert), StyleName)
     End Sub
+    ''' <summary>
+    ''' Puts the body content of every section of oDocToInsert after oDestinationNode, in order and
+    ''' keeping its formatting; with a StyleName, the inserted paragraphs take that style.
+    ''' </summary>
+    Public Sub InsertDocument(ByVal oDestinationNode As Aspose.Words.Node, ByVal oDocToInsert As Aspose.Words.Document, Optional ByVal StyleName As String = Nothing)
+        Dim destinationParent As Aspose.Words.CompositeNode = oDestinationNode.ParentNode
+        Dim nodeImporter As New Aspose.Words.NodeImporter(oDocToInsert, oDestinationNode.Document, Aspose.Words.ImportFormatMode.KeepSourceFormatting)
+
+        For Each section As Aspose.Words.Section In oDocToInsert.Sections
+            For Each sourceNode As Aspose.Words.Node In section.Body
+                ' The empty paragraph that closes a section is left out, as in ConvertToRTF.
+                If sourceNode.NodeType.Equals(Aspose.Words.NodeType.Paragraph) AndAlso DirectCast(sourceNode, Aspose.Words.Paragraph).IsEndOfSection AndAlso (Not sourceNode.HasChildNodes) Then Continue For
+                Dim newNode As Aspose.Words.Node = nodeImporter.ImportNode(sourceNode, True)
+                If Not Util.Empty(StyleName) AndAlso newNode.NodeType.Equals(Aspose.Words.NodeType.Paragraph) Then
+                    DirectCast(newNode, Aspose.Words.Paragraph).ParagraphFormat.StyleName = StyleName
+                End If
+                destinationParent.InsertAfter(newNode, oDestinationNode)
+                oDestinationNode = newNode
+            Next
+        Next
+    End Sub
 
     Public Function CanAsposeConvertToPDF(ByVal SourcePath As String) As Boolean
         Dim ext As String = M2Common.Util.GetFileFormat(SourcePath).ToLower

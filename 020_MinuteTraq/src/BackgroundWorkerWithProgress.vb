@@ -30,6 +30,32 @@ Public Class BackgroundWorkerWithProgress
     Public Sub ReportProgress(ByVal message As String)
         Me.ReportProgress(New WorkerProgress With {.ProgressMessage = message})
     End Sub
+    ''' <summary>
+    ''' Reports a message with the progress of step iStep of iStepCount, where progress of total
+    ''' is done within that step; with no total the percentage is 0, with no step count the
+    ''' percentage is that of the step alone.
+    ''' </summary>
+    Public Sub ReportProgress(ByVal message As String, ByVal userState As Object, ByVal iStep As Integer, ByVal iStepCount As Integer, ByVal progress As Long, Optional ByVal total As Long = 0)
+        Dim iPercent As Integer = 0
+        If total > 0 Then
+            Dim dFraction As Double = progress / total
+            If iStepCount > 0 Then
+                iPercent = CInt((iStep + dFraction) * 100 / iStepCount)
+            Else
+                iPercent = CInt(dFraction * 100)
+            End If
+        End If
+        Me.ReportProgress(New WorkerProgress With {.ProgressMessage = message, .ProgressPercentage = iPercent})
+    End Sub
+    ''' <summary>
+    ''' Handler for the GP transfer utility's progress events: hands on the message, and the
+    ''' percentage when the event has one.
+    ''' </summary>
+    Public Sub HandleProgressUpdate(ByVal sender As Object, ByVal e As MinutetraqGPTransferUtility.ProgressChangedEventArgs)
+        Dim oProgress As New WorkerProgress With {.ProgressMessage = e.Message}
+        If e.ProgressPercentage.HasValue Then oProgress.ProgressPercentage = e.ProgressPercentage.Value
+        Me.ReportProgress(oProgress)
+    End Sub
 
     Public Event DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs)
     Private Sub RaiseDoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs)

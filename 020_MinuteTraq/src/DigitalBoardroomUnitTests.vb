@@ -17,7 +17,7 @@ Public Class DigitalBoardroomUnitTests
         ' minutes ID.
         ds.Merge(Main.Data.MinutesGet(0, minutesId))
         Dim handler As New SpeakerSignupHandler(Nothing)
-        Dim minutes = ds.Minutes.FindTableRow("MeetingID=" & minutesId, "", DataViewRowState.CurrentRows)
+        Dim minutes = ds.Minutes.FindTableRow(Of MinutesRow)("MeetingID=" & minutesId, "", DataViewRowState.CurrentRows)
         AddSpeakersToRandomItems(handler, minutes, 100, 5)
     End Sub
 
@@ -51,7 +51,7 @@ Public Class DigitalBoardroomUnitTests
 
 
             'assign items
-            Dim minutesItems As List(Of MinutesItemRow) = CType(minutes.DS, DB_1_0).MinutesItem.FindTableRows("MinutesID=" & minutes.ID & " AND MinutesItemTypeID=" & ItemType.Report, "", DataViewRowState.None).ToList
+            Dim minutesItems As List(Of MinutesItemRow) = CType(minutes.DS, DB_1_0).MinutesItem.FindTableRows("MinutesID=" & minutes.ID & " AND MinutesItemTypeID=" & M2Common.MinutesItemType.OtherReports, "", DataViewRowState.None).ToList
             For x As Integer = 0 To itemsPerSpeaker
                 ' Once the pool is empty, the remaining passes do nothing, so a speaker can get
                 ' fewer items than requested.

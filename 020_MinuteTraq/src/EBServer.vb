@@ -1132,7 +1132,7 @@ Partial Public Class EBServer
 			If mCurrentItems Is Nothing Then
 				Return 0
 			Else
-				Return mCurrentItems.Items().FirstOrDefault()
+				Return mCurrentItems.Items.FirstOrDefault()
 			End If
 		End Get
 	End Property

@@ -58,7 +58,7 @@ Public Class EBClient
            End Get
        End Property
 
-       Public ReadOnly Property Credentials As CredentialsMessage
+       Public ReadOnly Property Credentials As CredentialsMessage Implements Logic.IVoteManager.Credentials
            Get
                Return If(Connection Is Nothing, New CredentialsMessage("{no user}"), Connection.Credentials)
            End Get
@@ -741,7 +741,7 @@ Public Class EBClient
            Dim oTrans = GetFileTransfer(ResourcePath)
            If oTrans IsNot Nothing Then
                Return "Downloading " & CInt(oTrans.Received / oTrans.FinalSize * 100) & " %"
-           ElseIf oResource.Permission = EBFileResourcePermission.ClerkOnly AndAlso Not Credentials.IsClerk AndAlso Not Credentials.IsVoter Then
+           ElseIf oResource.Permission = EBFileResourcePermission.Confidential AndAlso Not Credentials.IsClerk AndAlso Not Credentials.IsVoter Then
                Return "Unavailable"
            ElseIf Util.Empty(oResource.LocalPath) Then
                Return "Available"
@@ -915,7 +915,7 @@ Public Class EBClient
        Public Sub RequestFileList()
            SendMessage(EBMessageType.FileListRequest, Nothing)
        End Sub
-		Public Function GetVoteInfoFromHistory(MinutesItemID As Int64) As EBVoteInfo
+		Public Function GetVoteInfoFromHistory(MinutesItemID As Int64) As EBVoteInfo Implements Logic.IVoteManager.GetVoteInfoFromHistory
 			If (IsVoting) AndAlso (VoteInfo IsNot Nothing) AndAlso (VoteInfo.VoteItemID = MinutesItemID) Then
 				Return VoteInfo
 			ElseIf MinutesItemID = 0 Then

@@ -5,6 +5,7 @@ Imports MinuteTraqMisc
 Imports MinuteTraqMisc.Enums
 Imports System.Text
 Imports DataFileType = M2Common.DataFileType
+Imports M2Table = MinuteTraqMisc.Enums.M2Table
 
 ''' <summary>
 ''' Builds PDF conversion tasks and merges agenda items and their attachments into one bookmarked

@@ -7,6 +7,10 @@ Public Enum InactiveItemFoundResult As Integer
     ''' </summary>
     UseOnce = 5
     MakeActive = 4
+    ''' <summary>
+    ''' DialogResult.Abort; frmInactiveItemFound offers no button for it (not supported yet).
+    ''' </summary>
+    UseNewSaveOld = 3
     Cancel = 2
 End Enum
 

@@ -94,6 +94,12 @@ Partial Module Main
         End Get
     End Property
 
+    Public ReadOnly Property CurrentUserDepartmentsCSV() As String
+        Get
+            Return Master.CurrentUserDepartmentsCSV
+        End Get
+    End Property
+
     Public ReadOnly Property ConnectionInfo() As LM.Auth.Models.ConnectionInfo
         Get
             Return Master.ConnectionInfo

@@ -47,7 +47,7 @@ Public Class NayVoteTests
         ' line.
         mDS.Merge(Main.Data.MinutesGet_Wizard(0, mMeetingID, Nothing, CType(0, MinuteTraqService.MeetingFilter)))
         ' Throws if the merged data has no minutes row for this meeting.
-        mMinutesID = mDS.Minutes.FindTableRow("MeetingID=" & mMeetingID, "", DataViewRowState.CurrentRows).MinutesID
+        mMinutesID = mDS.Minutes.FindTableRow(Of MinutesRow)("MeetingID=" & mMeetingID, "", DataViewRowState.CurrentRows).MinutesID
     End Sub
 
 
@@ -82,7 +82,7 @@ Public Class NayVoteTests
         Dim generator As New TalraLix.Generator(amClientGeneratorInterop, "")
         Dim params As New GenerateParams
         ' Uses mMinutesID, so it depends on the minutes lookup in the setup.
-        Dim wDoc = generator.GenerateDocument(TemplateSetDocType.Minutes, params, mMinutesID, mDS).GeneratedDocument
+        Dim wDoc = generator.GenerateDocument(M2Common.TemplateSetDocType.Minutes, params, mMinutesID, mDS).GeneratedDocument
         Try
             wDoc.Save("C:\test\out.doc")
         Catch ex As Exception

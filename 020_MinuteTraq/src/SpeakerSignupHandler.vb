@@ -210,14 +210,14 @@ Public Class SpeakerSignupHandler
                 If item.Details.AgendaItem IsNot Nothing Then
                     ' Only deleted rows are searched. A link to an agenda item deleted in this
                     ' dataset is cleared so the save does not refer to it.
-                    Dim agendaRow = ds.AgendaItem.FindTableRow("AgendaItemID=" & item.Details.AgendaItem.ID, "", DataViewRowState.Deleted)
+                    Dim agendaRow = ds.AgendaItem.FindTableRow(Of DataRow)("AgendaItemID=" & item.Details.AgendaItem.ID, "", DataViewRowState.Deleted)
                     If agendaRow IsNot Nothing AndAlso agendaRow.RowState = DataRowState.Deleted Then
                         item.Details.AgendaItem = Nothing
                     End If
                 End If
 
                 If item.Details.MinutesItem IsNot Nothing Then
-                    Dim minutesRow = ds.MinutesItem.FindTableRow("MinutesItemID=" & item.Details.MinutesItem.ID, "", DataViewRowState.Deleted)
+                    Dim minutesRow = ds.MinutesItem.FindTableRow(Of DataRow)("MinutesItemID=" & item.Details.MinutesItem.ID, "", DataViewRowState.Deleted)
                     If minutesRow IsNot Nothing AndAlso minutesRow.RowState = DataRowState.Deleted Then
                         item.Details.MinutesItem = Nothing
                     End If
@@ -301,7 +301,7 @@ Public Class SpeakerSignupHandler
             ' The filler is chosen once, on first use. A later change to the agency setting has no
             ' effect on this handler.
             If mSpeakerAutoFiller Is Nothing Then
-                If M2Common.Main.Master.AgencySettings.SpeakerSignupAutoFillDefault = AutoFillSetting.Sections Then
+                If M2Common.Main.Master.AgencySettings.SpeakerSignupAutoFillDefault = Enums.SpeakerSignupAutofillDefault.ByDefaultSection Then
                     mSpeakerAutoFiller = New DefaultSectionSpeakerAutoFiller(Me, mForm)
                 Else
                     mSpeakerAutoFiller = New ItemOrSectionSpeakerAutoFiller(Me, mForm)
@@ -507,7 +507,7 @@ Public Class SpeakerSignupHandler
         Dim requestMessage = MessageWrapperMapper.TryMap(Of SpeakerSignupRequestMessage)(message, Nothing, True)
 
         If requestMessage IsNot Nothing Then
-            AddSpeaker(requestMessage.ToOutlineView(Me))
+            AddSpeaker(EBDataConversion.ToOutlineView(requestMessage, Me))
             ' Tells the form the speaker tables changed so the newly added speaker appears.
             RefreshTypedDataset()
         End If
@@ -521,7 +521,7 @@ Public Class SpeakerSignupHandler
         For Each spk In SpeakerCollection
             ' Each speaker's row is created if needed and then accepted, so it does not appear as
             ' a pending insert or edit.
-            spk.GetOrCreateDataRow(ds).AcceptChanges()
+            EBDataConversion.GetOrCreateDataRow(spk, ds).AcceptChanges()
         Next
 
     End Sub

@@ -42,7 +42,7 @@ Public Class TestLegHistory
         ' Loads the meeting's agenda so the agenda ID can be found by meeting ID on the next line.
         mDS.Merge(Main.Data.AgendaGet_Wizard(0, mMeetingID, Nothing, CType(0, MinuteTraqService.MeetingFilter)))
         ' Throws if the merged data has no agenda row for this meeting.
-        mAgendaID = mDS.Agenda.FindTableRow("MeetingID=" & mMeetingID, "", Data.DataViewRowState.CurrentRows).AgendaID
+        mAgendaID = mDS.Agenda.FindTableRow(Of AgendaRow)("MeetingID=" & mMeetingID, "", DataViewRowState.CurrentRows).AgendaID
     End Sub
 
     ''' <summary>
@@ -97,7 +97,7 @@ Public Class TestLegHistory
         Dim generator As New TalraLix.Generator(amClientGeneratorInterop, "")
         Dim params As New GenerateParams
         ' Depends on mAgendaID from SetupFromDevelop.
-        Dim wDoc = generator.GenerateDocument(TemplateSetDocType.Agenda, params, mAgendaID, mDS).GeneratedDocument
+        Dim wDoc = generator.GenerateDocument(M2Common.TemplateSetDocType.Agenda, params, mAgendaID, mDS).GeneratedDocument
         Try
             wDoc.Save("C:\test\out.doc")
         Catch ex As Exception

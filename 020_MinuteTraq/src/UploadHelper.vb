@@ -13,7 +13,7 @@ Public Class UploadHelper
         'simply return the 'write' token the client already has for this record and file...
         If ClientLocalFileHelper.Instance.IsLocalFileUpToDate(token, recordID) Then Return token
         'Otherwise, transfer the file to the server...
-        TransferFileWithProgress(BigFileTransferDirection.Upload, token.DataFileType, recordID, localPath, BigFileTransferProgressStyle.ProgressBar, Main.App.MainForm, 2000)
+        MinuteTraqApp.TransferFileWithProgress(BigFileTransferDirection.Upload, CType(token.DataFileType, M2Common.DataFileType), recordID, localPath, BigFileTransferProgressStyle.ProgressBar, Main.App.MainForm, 2000)
         'And then return a locally-made marker token
         'This will cause MinuteTraqVSS ClientM2Util.AssignServerPath to make this file appear up-to-date,
         'which prevents TranslateToEditWindowData from trying to request it from the current item's file token info!

@@ -179,7 +179,7 @@ Partial Module WordUtil
     ''' <param name="oAttributes"></param>
     ''' <returns></returns>
     ''' <remarks></remarks>
-    Public Function Word_FindHTMLWithAttributes(ByVal oRange As Range, ByVal Field As String, ByRef oAttributes As Dictionary(Of String, String)) As Boolean
+    Public Function Word_FindHTMLWithAttributes(ByVal oRange As Range, ByVal Field As String, Optional ByRef oAttributes As Dictionary(Of String, String) = Nothing) As Boolean
         Dim sAttributes As String = ""
 
         ' Just return the whole range that contains this value

@@ -167,7 +167,7 @@ Partial Public Class frmAgenda
                 Dim oldData As M2Common.DB = New M2Common.DB()
                 oldData.Merge(DirectCast(Main.Data, MinuteTraqService.Data_1_0).AgendaImport(System.IO.File.ReadAllBytes(oAgendImport.ParsePath), moRecord.MeetingID, False, oAgendImport.ImportingHints.Cast(Of MinuteTraq.MinuteTraqService.ImportingHint).ToArray()))
                 ' Parsed items are re-pointed to this agenda's ID before being merged in.
-                Util.UpdateField(oldData.AgendaItem, "AgendaID", moRecord.AgendaID)
+                Util.UpdateField(oldData.AgendaItem, "AgendaID", moRecord.AgendaID, Nothing)
                 Dim newAgendaRow As M2Common.DB_1_0.AgendaRow = oldData.Agenda.Item(0)
                 If newAgendaRow IsNot Nothing Then
                     ' A null outline format on the parsed agenda is copied as null.

@@ -367,7 +367,7 @@ Partial Public Class frmAgenda
             End If
 
             ' Immediately load Roll Call if it was not in the preset outline and configured for Roll Call to be autofilled at the top of agendas.
-            If M2Common.Main.Master.AgencySettings.AgendaTemplateCallToOrder <> 0 AndAlso GetAgendaItem(MinutesItemType.Speaker_Committee) Is Nothing Then
+            If M2Common.Main.Master.AgencySettings.AgendaTemplateCallToOrder <> 0 AndAlso GetAgendaItem(M2Common.MinutesItemType.Speaker_Committee) Is Nothing Then
                 AddRollCall("Roll Call", Nothing, 0)
             End If
 

@@ -431,7 +431,7 @@ Partial Public Class frmAgenda
 					Dim ltTime As DateTime = CDate(e.Cell.Value)
 					' The entered value is combined with the meeting date through
 					' DateTimeMerge before it is stored.
-					ltTime = Util.DateTimeMerge(moRecord.MeetingRow.MeetingDate, ltTime, True)
+					ltTime = Util.DateTimeMerge(moRecord.MeetingRow.MeetingDate, ltTime)
 					If loRow.IsStartNull OrElse loRow.Start <> ltTime Then
 						loRow.Start = ltTime
 					End If

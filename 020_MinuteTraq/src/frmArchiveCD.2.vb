@@ -372,7 +372,7 @@ Partial Public Class frmArchiveCD
                     SetUpdateStatus(sStatuBarPecentage, sStatus)
 
                     Dim sMinutesIDs As String = M2Common.Util.ToCSV(lMinutesIDs_ToGet.ToArray)
-                    Main.Data.MinutesGet_FromIDList(sMinutesIDs, Nothing)
+                    Main.Data.MinutesGet_FromIDList(sMinutesIDs)
 
                     lMinutesIDs_ToGet.Clear()
                 End If

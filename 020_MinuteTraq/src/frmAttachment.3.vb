@@ -241,7 +241,7 @@ Partial Public Class frmAttachment
                 lnkConvertToPDF.Visible = True
                 lnkSaveAs.Visible = True
                 If Me.HasESignature Then
-                    tabMain.Tabs("eSignature").Visible = Main.Master.StartupData.LicenseInfo.HasESignatures
+                    tabMain.Tabs("eSignature").Visible = mAgencyService.StartupData().LicenseInfo.HasESignatures
                 End If
             Case AttachmentType.Link
                 pgeEditor.Tab.Visible = False
@@ -437,7 +437,7 @@ Partial Public Class frmAttachment
     Private Sub RefreshHeadings()
         Dim typeName As String
         If Not moRecord Is Nothing Then
-            typeName = CType(Main.Data.Cache, DB_1_0).Util.GetAttachmentTypeName(CType(moRecord.AttachmentTypeID, AttachmentTypeX))
+            typeName = Main.Data.Cache.Util.GetAttachmentTypeName(CType(moRecord.AttachmentTypeID, AttachmentTypeX))
         Else
             typeName = "Attachment"
         End If
@@ -482,7 +482,7 @@ Partial Public Class frmAttachment
             vUserHeading.Appearance.FontData.Bold = DefaultableBoolean.True
             vUserHeading.Appearance.ForeColor = Color.RoyalBlue
             ' Only active standard users are offered, plus any user already named in a review.
-            dRows = CType(Main.Data.Cache, DB_1_0).UserAccount.Select("(UserTypeID=" & CInt(UserAccountLogic.UserType.User) & " AND Inactive=False) OR " & Util.SQLIn("UserID", dsMain.AttachmentReview), "UserName")
+            dRows = CType(Main.Data.Cache, DB_1_0).UserAccount.Select("(UserTypeID=" & CInt(M2Common.UserType.User) & " AND Inactive=False) OR " & Util.SQLIn("UserID", dsMain.AttachmentReview), "UserName")
             For Each urow As DB_1_0.UserAccountRow In dRows
                 vItems.Add("U" & urow.UserID, urow.UserName)
             Next

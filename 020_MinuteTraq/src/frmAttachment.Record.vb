@@ -3,7 +3,8 @@ Imports M2Common.DB_1_0
 Imports MinuteTraq.MTCUtil
 
 ' Saving the attachment, which the form's tools and closing call and no piece declares: the
-' controls' edits are committed, then Main.Data.AttachmentUpdate gets the dataset's changes.
+' controls' edits are copied into the record, then Main.Data.AttachmentUpdate gets the dataset's
+' changes.
 Partial Class frmAttachment
 
     ''' <summary>
@@ -12,8 +13,8 @@ Partial Class frmAttachment
     ''' </summary>
     Public Function SaveRecord(ByVal Prompt As Boolean, ByVal ShowSaved As Boolean, ByVal Quiet As Boolean, ByVal KeepOpen As Boolean) As MsgBoxResult
         If moRecord Is Nothing OrElse dsMain Is Nothing Then Return MsgBoxResult.No
-        Me.Validate()
-        If Not dsMain.HasChanges Then Return MsgBoxResult.Yes
+        ' HasChanges first copies the controls' values into the record.
+        If Not HasChanges Then Return MsgBoxResult.Yes
 
         Dim Answer As MsgBoxResult = StandardUtil.PromptSave("Attachment", Prompt)
         If Answer <> MsgBoxResult.Yes Then Return Answer

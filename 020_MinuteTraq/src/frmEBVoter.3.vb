@@ -151,7 +151,7 @@ Partial Public Class frmEBVoter
     End Function
     ReadOnly Property IsVotingOnSelectedItem(Optional ByVal fReturnTrueIfReviewing As Boolean = False) As Boolean
         Get
-            Return moClient.IsVotingOnItem(SelectedMinutesItemID, fReturnTrueIfReviewing)
+            Return moClient.IsVotingOn(SelectedMinutesItemID, fReturnTrueIfReviewing)
         End Get
     End Property
 

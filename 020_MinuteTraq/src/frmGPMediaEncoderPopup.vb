@@ -168,7 +168,7 @@ Public Class frmGPMediaEncoderPopup
                   ' both cases the live event stream URL is stored as the archive link until the
                   ' stop step replaces it.
                   If med Is Nothing Then
-                     Dim result = moGPMedia.CreateMedia(New PresentationModels.MediaModels.MediaCreateView() With {
+                     Dim result = moGPMedia.CreateMedia(New ElteVia.PresentationModels.MediaModels.MediaCreateView() With {
                                                         .MeetingOrEvent = New MinuteTraqMisc.LookupModels.TypedLookup(TallerioSync.MeetingID, M2Table.Meeting),
                                                         .PublishDate = Date.Now})
 

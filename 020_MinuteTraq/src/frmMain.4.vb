@@ -9,7 +9,7 @@ Imports MTCDC = MinuteTraq.GarnoDor.Controls.DockingManager.DockableControls
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
-    Private mThreadChecker As ThreadChecker
+    Private mThreadChecker As New ThreadChecker("Main Window")
     Private mEncoderUI As IEncoderRemoteControlUI
 
     Friend WithEvents dockMain As Infragistics.Win.UltraWinDock.UltraDockManager

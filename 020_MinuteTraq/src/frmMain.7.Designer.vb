@@ -44,6 +44,8 @@ Partial Public Class frmMain
         Me.components = New System.ComponentModel.Container()
         Dim UltraToolbar1 As Infragistics.Win.UltraWinToolbars.UltraToolbar = New Infragistics.Win.UltraWinToolbars.UltraToolbar("MainMenu")
         Dim UltraToolbar2 As Infragistics.Win.UltraWinToolbars.UltraToolbar = New Infragistics.Win.UltraWinToolbars.UltraToolbar("Standard")
+        Dim UltraToolbar3 As Infragistics.Win.UltraWinToolbars.UltraToolbar = New Infragistics.Win.UltraWinToolbars.UltraToolbar("Formatting")
+        Dim UltraToolbar4 As Infragistics.Win.UltraWinToolbars.UltraToolbar = New Infragistics.Win.UltraWinToolbars.UltraToolbar("ResolutionTools")
         Dim PopupMenuTool1 As Infragistics.Win.UltraWinToolbars.PopupMenuTool = New Infragistics.Win.UltraWinToolbars.PopupMenuTool("File")
         Dim PopupMenuTool2 As Infragistics.Win.UltraWinToolbars.PopupMenuTool = New Infragistics.Win.UltraWinToolbars.PopupMenuTool("Edit")
         Dim PopupMenuTool3 As Infragistics.Win.UltraWinToolbars.PopupMenuTool = New Infragistics.Win.UltraWinToolbars.PopupMenuTool("View")
@@ -303,6 +305,7 @@ Partial Public Class frmMain
         Dim ButtonTool257 As Infragistics.Win.UltraWinToolbars.ButtonTool = New Infragistics.Win.UltraWinToolbars.ButtonTool("ToolsSettings")
         Dim StateButtonTool258 As Infragistics.Win.UltraWinToolbars.StateButtonTool = New Infragistics.Win.UltraWinToolbars.StateButtonTool("TemplateInspector")
         Dim ButtonTool259 As Infragistics.Win.UltraWinToolbars.ButtonTool = New Infragistics.Win.UltraWinToolbars.ButtonTool("ToolsPDFPrintInbox")
+        Dim ButtonTool317 As Infragistics.Win.UltraWinToolbars.ButtonTool = New Infragistics.Win.UltraWinToolbars.ButtonTool("PDFPrintInbox")
         Dim ButtonTool260 As Infragistics.Win.UltraWinToolbars.ButtonTool = New Infragistics.Win.UltraWinToolbars.ButtonTool("PDFPrintInstall")
         Dim ButtonTool261 As Infragistics.Win.UltraWinToolbars.ButtonTool = New Infragistics.Win.UltraWinToolbars.ButtonTool("PDFPrintRemove")
         Dim StateButtonTool262 As Infragistics.Win.UltraWinToolbars.StateButtonTool = New Infragistics.Win.UltraWinToolbars.StateButtonTool("PDFPrintEnabled")
@@ -479,7 +482,11 @@ Partial Public Class frmMain
         UltraToolbar2.DockedRow = 1
         UltraToolbar2.NonInheritedTools.AddRange(New Infragistics.Win.UltraWinToolbars.ToolBase() {PopupMenuTool9, ButtonTool10, PopupMenuTool11, ComboBoxTool12, ButtonTool13, ButtonTool14, ButtonTool15, ButtonTool16, ButtonTool17, ButtonTool18})
         UltraToolbar2.Text = "Standard"
-        Me.tbMain.Toolbars.AddRange(New Infragistics.Win.UltraWinToolbars.UltraToolbar() {UltraToolbar1, UltraToolbar2})
+        UltraToolbar3.Text = "Formatting"
+        UltraToolbar3.Visible = False
+        UltraToolbar4.Text = "Legislative File"
+        UltraToolbar4.Visible = False
+        Me.tbMain.Toolbars.AddRange(New Infragistics.Win.UltraWinToolbars.UltraToolbar() {UltraToolbar1, UltraToolbar2, UltraToolbar3, UltraToolbar4})
         PopupMenuTool19.SharedPropsInternal.Caption = "&File"
         PopupMenuTool19.Tools.AddRange(New Infragistics.Win.UltraWinToolbars.ToolBase() {ButtonTool20, ButtonTool21, PopupMenuTool22, ButtonTool23, ButtonTool24, ButtonTool25, ButtonTool26, ButtonTool27})
         ButtonTool28.SharedPropsInternal.Caption = "&Connect..."
@@ -623,6 +630,7 @@ Partial Public Class frmMain
         StateButtonTool258.SharedPropsInternal.Caption = "Template Inspector"
         StateButtonTool258.MenuDisplayStyle = Infragistics.Win.UltraWinToolbars.StateButtonMenuDisplayStyle.DisplayCheckmark
         ButtonTool259.SharedPropsInternal.Caption = "PDF Inbox"
+        ButtonTool317.SharedPropsInternal.Caption = "PDF Inbox"
         ButtonTool260.SharedPropsInternal.Caption = "Install Printer"
         ButtonTool261.SharedPropsInternal.Caption = "Remove Printer"
         StateButtonTool262.SharedPropsInternal.Caption = "Enabled"
@@ -664,7 +672,7 @@ Partial Public Class frmMain
         PopupMenuTool313.Tools.AddRange(New Infragistics.Win.UltraWinToolbars.ToolBase() {ListTool314})
         ListTool315.SharedPropsInternal.Caption = "Pause Graphics"
         ComboBoxTool316.SharedPropsInternal.Caption = "Quick Find"
-        Me.tbMain.Tools.AddRange(New Infragistics.Win.UltraWinToolbars.ToolBase() {PopupMenuTool19, ButtonTool28, ButtonTool29, PopupMenuTool30, ButtonTool42, ButtonTool43, ButtonTool44, ButtonTool45, ButtonTool46, ButtonTool47, ButtonTool48, ButtonTool49, ButtonTool50, ListTool51, ButtonTool52, ButtonTool53, ButtonTool54, PopupMenuTool55, PopupMenuTool60, PopupMenuTool77, ListTool81, ButtonTool82, ButtonTool83, ButtonTool84, ButtonTool85, ButtonTool86, ButtonTool87, ButtonTool88, ButtonTool89, ButtonTool90, ButtonTool91, ButtonTool92, ButtonTool93, ButtonTool94, ButtonTool95, ButtonTool96, ButtonTool97, ButtonTool98, ButtonTool99, ButtonTool100, ButtonTool101, ButtonTool102, ButtonTool103, PopupMenuTool104, ButtonTool110, ButtonTool111, ButtonTool112, StateButtonTool113, StateButtonTool114, PopupMenuTool115, StateButtonTool122, StateButtonTool123, ButtonTool124, ButtonTool125, PopupMenuTool126, ButtonTool134, StateButtonTool135, StateButtonTool136, StateButtonTool137, StateButtonTool138, StateButtonTool139, StateButtonTool140, ButtonTool141, PopupMenuTool142, ButtonTool175, ButtonTool176, ButtonTool177, ButtonTool178, ButtonTool179, ButtonTool180, ButtonTool181, ButtonTool182, ButtonTool183, ButtonTool184, ButtonTool185, ButtonTool186, ButtonTool187, ButtonTool188, ButtonTool189, ButtonTool190, ButtonTool191, ButtonTool192, ButtonTool193, ButtonTool194, ButtonTool195, ButtonTool196, ButtonTool197, ButtonTool198, ButtonTool199, ButtonTool200, ButtonTool201, ButtonTool202, ButtonTool203, ButtonTool204, ButtonTool205, ButtonTool206, PopupMenuTool207, ButtonTool230, ButtonTool231, ButtonTool232, ButtonTool233, ButtonTool234, ButtonTool235, ButtonTool236, ButtonTool237, ButtonTool238, ButtonTool239, ButtonTool240, ButtonTool241, ButtonTool242, ButtonTool243, PopupMenuTool244, PopupMenuTool250, ButtonTool253, ButtonTool254, ButtonTool255, ButtonTool256, ButtonTool257, StateButtonTool258, ButtonTool259, ButtonTool260, ButtonTool261, StateButtonTool262, StateButtonTool263, ListTool264, ButtonTool265, PopupMenuTool266, ButtonTool272, ButtonTool273, ButtonTool274, ListTool275, ListTool276, PopupMenuTool277, ButtonTool284, ButtonTool285, ButtonTool286, ButtonTool287, ButtonTool288, ListTool289, PopupMenuTool290, ButtonTool302, ButtonTool303, ButtonTool304, ButtonTool305, ButtonTool306, ButtonTool307, ButtonTool308, ButtonTool309, StateButtonTool310, ButtonTool311, ButtonTool312, PopupMenuTool313, ListTool315, ComboBoxTool316})
+        Me.tbMain.Tools.AddRange(New Infragistics.Win.UltraWinToolbars.ToolBase() {PopupMenuTool19, ButtonTool28, ButtonTool29, PopupMenuTool30, ButtonTool42, ButtonTool43, ButtonTool44, ButtonTool45, ButtonTool46, ButtonTool47, ButtonTool48, ButtonTool49, ButtonTool50, ListTool51, ButtonTool52, ButtonTool53, ButtonTool54, PopupMenuTool55, PopupMenuTool60, PopupMenuTool77, ListTool81, ButtonTool82, ButtonTool83, ButtonTool84, ButtonTool85, ButtonTool86, ButtonTool87, ButtonTool88, ButtonTool89, ButtonTool90, ButtonTool91, ButtonTool92, ButtonTool93, ButtonTool94, ButtonTool95, ButtonTool96, ButtonTool97, ButtonTool98, ButtonTool99, ButtonTool100, ButtonTool101, ButtonTool102, ButtonTool103, PopupMenuTool104, ButtonTool110, ButtonTool111, ButtonTool112, StateButtonTool113, StateButtonTool114, PopupMenuTool115, StateButtonTool122, StateButtonTool123, ButtonTool124, ButtonTool125, PopupMenuTool126, ButtonTool134, StateButtonTool135, StateButtonTool136, StateButtonTool137, StateButtonTool138, StateButtonTool139, StateButtonTool140, ButtonTool141, PopupMenuTool142, ButtonTool175, ButtonTool176, ButtonTool177, ButtonTool178, ButtonTool179, ButtonTool180, ButtonTool181, ButtonTool182, ButtonTool183, ButtonTool184, ButtonTool185, ButtonTool186, ButtonTool187, ButtonTool188, ButtonTool189, ButtonTool190, ButtonTool191, ButtonTool192, ButtonTool193, ButtonTool194, ButtonTool195, ButtonTool196, ButtonTool197, ButtonTool198, ButtonTool199, ButtonTool200, ButtonTool201, ButtonTool202, ButtonTool203, ButtonTool204, ButtonTool205, ButtonTool206, PopupMenuTool207, ButtonTool230, ButtonTool231, ButtonTool232, ButtonTool233, ButtonTool234, ButtonTool235, ButtonTool236, ButtonTool237, ButtonTool238, ButtonTool239, ButtonTool240, ButtonTool241, ButtonTool242, ButtonTool243, PopupMenuTool244, PopupMenuTool250, ButtonTool253, ButtonTool254, ButtonTool255, ButtonTool256, ButtonTool257, StateButtonTool258, ButtonTool259, ButtonTool260, ButtonTool261, StateButtonTool262, StateButtonTool263, ListTool264, ButtonTool265, PopupMenuTool266, ButtonTool272, ButtonTool273, ButtonTool274, ListTool275, ListTool276, PopupMenuTool277, ButtonTool284, ButtonTool285, ButtonTool286, ButtonTool287, ButtonTool288, ListTool289, PopupMenuTool290, ButtonTool302, ButtonTool303, ButtonTool304, ButtonTool305, ButtonTool306, ButtonTool307, ButtonTool308, ButtonTool309, StateButtonTool310, ButtonTool311, ButtonTool312, PopupMenuTool313, ListTool315, ComboBoxTool316, ButtonTool317})
         '
         '_frmMain_Toolbars_Dock_Area_Left
         '

@@ -16,6 +16,11 @@ Partial Class frmMeetingList
     Friend WithEvents gridMain As Infragistics.Win.UltraWinGrid.UltraGrid
     Friend WithEvents dsMain As M2Common.DB
     Friend WithEvents lblTitle As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents pnlFilter As System.Windows.Forms.Panel
+    Friend WithEvents lblDateFrom As MinuteTraq.GarnoDor.Controls.Label
+    Friend WithEvents txtDateFrom As MinuteTraq.GarnoDor.Controls.DateBox
+    Friend WithEvents lblDateTo As MinuteTraq.GarnoDor.Controls.Label
+    Friend WithEvents txtDateTo As MinuteTraq.GarnoDor.Controls.DateBox
     Friend WithEvents tbForm As Infragistics.Win.UltraWinToolbars.UltraToolbarsManager
     Friend WithEvents _frmMeetingList_Toolbars_Dock_Area_Left As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
     Friend WithEvents _frmMeetingList_Toolbars_Dock_Area_Right As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
@@ -58,6 +63,11 @@ Partial Class frmMeetingList
         Me.gridMain = New Infragistics.Win.UltraWinGrid.UltraGrid()
         Me.dsMain = New M2Common.DB()
         Me.lblTitle = New Infragistics.Win.Misc.UltraLabel()
+        Me.pnlFilter = New System.Windows.Forms.Panel()
+        Me.lblDateFrom = New MinuteTraq.GarnoDor.Controls.Label()
+        Me.txtDateFrom = New MinuteTraq.GarnoDor.Controls.DateBox()
+        Me.lblDateTo = New MinuteTraq.GarnoDor.Controls.Label()
+        Me.txtDateTo = New MinuteTraq.GarnoDor.Controls.DateBox()
         Me.tbForm = New Infragistics.Win.UltraWinToolbars.UltraToolbarsManager(Me.components)
         Me._frmMeetingList_Toolbars_Dock_Area_Left = New Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea()
         Me._frmMeetingList_Toolbars_Dock_Area_Right = New Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea()
@@ -66,6 +76,9 @@ Partial Class frmMeetingList
         CType(Me.gridMain, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.dsMain, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.tbForm, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtDateFrom, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtDateTo, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.pnlFilter.SuspendLayout()
         Me.SuspendLayout()
         '
         'gridMain
@@ -144,6 +157,50 @@ Partial Class frmMeetingList
         Me.lblTitle.TabIndex = 0
         Me.lblTitle.Text = " Meetings"
         '
+        'pnlFilter
+        '
+        Me.pnlFilter.Controls.Add(Me.txtDateTo)
+        Me.pnlFilter.Controls.Add(Me.lblDateTo)
+        Me.pnlFilter.Controls.Add(Me.txtDateFrom)
+        Me.pnlFilter.Controls.Add(Me.lblDateFrom)
+        Me.pnlFilter.Dock = System.Windows.Forms.DockStyle.Top
+        Me.pnlFilter.Location = New System.Drawing.Point(0, 68)
+        Me.pnlFilter.Name = "pnlFilter"
+        Me.pnlFilter.Size = New System.Drawing.Size(600, 32)
+        Me.pnlFilter.TabIndex = 2
+        '
+        'lblDateFrom
+        '
+        Me.lblDateFrom.BackColorInternal = System.Drawing.Color.Transparent
+        Me.lblDateFrom.Location = New System.Drawing.Point(12, 9)
+        Me.lblDateFrom.Name = "lblDateFrom"
+        Me.lblDateFrom.Size = New System.Drawing.Size(40, 16)
+        Me.lblDateFrom.TabIndex = 0
+        Me.lblDateFrom.Text = "From"
+        '
+        'txtDateFrom
+        '
+        Me.txtDateFrom.Location = New System.Drawing.Point(56, 5)
+        Me.txtDateFrom.Name = "txtDateFrom"
+        Me.txtDateFrom.Size = New System.Drawing.Size(110, 21)
+        Me.txtDateFrom.TabIndex = 1
+        '
+        'lblDateTo
+        '
+        Me.lblDateTo.BackColorInternal = System.Drawing.Color.Transparent
+        Me.lblDateTo.Location = New System.Drawing.Point(180, 9)
+        Me.lblDateTo.Name = "lblDateTo"
+        Me.lblDateTo.Size = New System.Drawing.Size(24, 16)
+        Me.lblDateTo.TabIndex = 2
+        Me.lblDateTo.Text = "To"
+        '
+        'txtDateTo
+        '
+        Me.txtDateTo.Location = New System.Drawing.Point(208, 5)
+        Me.txtDateTo.Name = "txtDateTo"
+        Me.txtDateTo.Size = New System.Drawing.Size(110, 21)
+        Me.txtDateTo.TabIndex = 3
+        '
         'tbForm
         '
         Me.tbForm.DesignerFlags = 1
@@ -219,6 +276,7 @@ Partial Class frmMeetingList
         Me.BackColor = System.Drawing.Color.White
         Me.ClientSize = New System.Drawing.Size(600, 420)
         Me.Controls.Add(Me.gridMain)
+        Me.Controls.Add(Me.pnlFilter)
         Me.Controls.Add(Me.lblTitle)
         Me.Controls.Add(Me._frmMeetingList_Toolbars_Dock_Area_Left)
         Me.Controls.Add(Me._frmMeetingList_Toolbars_Dock_Area_Right)
@@ -229,6 +287,9 @@ Partial Class frmMeetingList
         CType(Me.gridMain, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.dsMain, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.tbForm, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtDateFrom, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtDateTo, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.pnlFilter.ResumeLayout(False)
         Me.ResumeLayout(False)
 
     End Sub

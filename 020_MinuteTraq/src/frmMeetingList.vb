@@ -45,6 +45,18 @@ Public Class frmMeetingList
         InfragisticsUtil.TableToValueList(gridMain.DisplayLayout.ValueLists("MeetingStatus"), Main.Data.Cache.MeetingStatus, "MeetingStatusName")
         dsMain.Meeting.Clear()
         dsMain.Merge(Main.Data.Cache.Meeting)
+        ' With a date in either box, only meetings from the first date through the second day are
+        ' listed; a box with no valid date sets no bound.
+        Dim dFrom As Date = txtDateFrom.GetDateTime(Date.MinValue).Date
+        Dim dTo As Date = txtDateTo.GetDateTime(Date.MaxValue)
+        If dFrom <> Date.MinValue OrElse dTo <> Date.MaxValue Then
+            For Each oMeeting As MeetingRow In dsMain.Meeting.ToArray()
+                If oMeeting.IsMeetingDateNull OrElse oMeeting.MeetingDate < dFrom OrElse _
+                    (dTo <> Date.MaxValue AndAlso oMeeting.MeetingDate >= dTo.Date.AddDays(1)) Then
+                    dsMain.Meeting.RemoveMeetingRow(oMeeting)
+                End If
+            Next
+        End If
         dsMain.Meeting.AcceptChanges()
         If iSelectedID <> 0 Then
             Dim oRow As Infragistics.Win.UltraWinGrid.UltraGridRow = InfragisticsUtil.Grid_FindRow(gridMain, "MeetingID", CStr(iSelectedID))
@@ -106,6 +118,10 @@ Public Class frmMeetingList
             Case "MeetingRefresh"
                 RefreshList()
         End Select
+    End Sub
+
+    Private Sub txtDate_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtDateFrom.TextChanged, txtDateTo.TextChanged
+        ShowList()
     End Sub
 
     Private Sub gridMain_DoubleClickRow(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.DoubleClickRowEventArgs) Handles gridMain.DoubleClickRow

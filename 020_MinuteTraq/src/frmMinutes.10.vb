@@ -279,7 +279,7 @@ Partial Public Class frmMinutes
                 fSpeakerRefresh = True
               End If
               If Not oSpeakerSignupRow Is Nothing Then oSpeakerSignupRow.Name = sTitle
-              Dim oSpeakerOutline As ElteVia.PresentationModels.SpeakerSignupModels.SpeakerSignupOutlineView = mSpeakerSignupHandler.SpeakerCollection.FindByID(Of ElteVia.PresentationModels.SpeakerSignupModels.SpeakerSignupOutlineView)(ToInt(mCurrentItem.Child.ID))
+              Dim oSpeakerOutline As ElteVia.PresentationModels.SpeakerSignupModels.SpeakerSignupOutlineView = mSpeakerSignupHandler.SpeakerCollection.FindByID(ToInt(mCurrentItem.Child.ID))
               If Not oSpeakerOutline Is Nothing Then
                 If Not oSpeakerOutline.ContactInfo.Name = sTitle Then
                   fSpeakerRefresh = True

@@ -207,7 +207,7 @@ Partial Public Class frmMinutes
                     ' "-safe" in their source path, so ordinary conversions are left alone.
                     If IO.File.Exists(task.OriginalPath) AndAlso IO.File.Exists(task.DestinationPath) AndAlso task.OriginalPath.Contains(SafePDFTag) Then
                         Dim appendResult = TalraLix.BelleTorUtilPublic.CanAppendPDFToMergeDocument(task.DestinationPath)
-                        If appendResult = TalraLix.BelleTorUtilPublic.PDFAppendResult.Allowed Then
+                        If appendResult = TalraLix.BelleTorUtilPublic.PDFAppendResult.Success Then
                             ' The mergeable output is copied onto the safe path, where it is newer
                             ' than the original. The next build then reuses it at the cached-copy
                             ' check instead of converting again.
@@ -238,7 +238,7 @@ Partial Public Class frmMinutes
 
         If bAlwaysUseSafePDFs AndAlso M2Common.Util.IsPDF(sOrigin) Then
             Dim xResult = TalraLix.BelleTorUtilPublic.CanAppendPDFToMergeDocument(sOrigin)
-            If xResult = TalraLix.BelleTorUtilPublic.PDFAppendResult.Allowed Then
+            If xResult = TalraLix.BelleTorUtilPublic.PDFAppendResult.Success Then
                 Return sOrigin
             End If
             ' Lowercasing at the top lets this Replace match ".PDF" as well, e.g. "c:\work\a.pdf"

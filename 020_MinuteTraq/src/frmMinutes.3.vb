@@ -239,7 +239,7 @@ Partial Public Class frmMinutes
             ' publish.
             If SaveRecord(True) = MsgBoxResult.Cancel Then Exit Sub
 
-            f = New frmPublish(RecordType.Minutes, moRecord.MinutesID)
+            f = New frmPublish(M2Common.RecordType.Minutes, moRecord.MinutesID)
             If f.ShowDialog(Me) <> Windows.Forms.DialogResult.OK Then Exit Sub
 
             ' Records whether the row had pending changes before the dialog's values are applied.

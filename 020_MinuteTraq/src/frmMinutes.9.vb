@@ -336,7 +336,7 @@ Partial Public Class frmMinutes
                 ' the timestamps are synced.
                 If CurrentItemAsMinutesItem.ID < 0 Then
                     'Get Recent Item(Last created Item)
-                    Dim dsChanges As DB = Data.MinutesUpdate(CType(M2Common.Util.GetChanges(dsMain, {moRecord}), DB))
+                    Dim dsChanges As DB = Data.MinutesUpdate(CType(M2Common.Util.GetChanges(dsMain, moRecord), DB))
                     ' This assumes the last MinutesItem row in the returned change set is the item
                     ' just created. The parent is then looked up in dsMain by that row's
                     ' ParentItemID.
@@ -352,7 +352,7 @@ Partial Public Class frmMinutes
                         'Then Sync GP Time stamps
                         GPTimestampSyn(miParentItem, aiNewAgendaItem, aiParentItem)
                     Else
-                        MsgBox("A Live Meeting Recording must be started prior to selecting 'Live Meeting Mode'.", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "Operational Information")
+                        MsgBox("A Live Meeting Recording must be started prior to selecting 'Live Meeting Mode'.", MsgBoxStyle.Information Or MsgBoxStyle.OkOnly, "Operational Information")
                         txtStart.Value = String.Empty
                         txtDuration.Text = String.Empty
                     End If
@@ -361,7 +361,7 @@ Partial Public Class frmMinutes
                     If GPstatus.EncoderStatus = GPEncoderStatus.EncoderState.IsRunning Then
                         GPTimestampSyn(CurrentItemAsMinutesItem, Nothing, Nothing)
                     Else
-                        MsgBox("A Live Meeting Recording must be started prior to selecting 'Live Meeting Mode'.", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "Operational Information")
+                        MsgBox("A Live Meeting Recording must be started prior to selecting 'Live Meeting Mode'.", MsgBoxStyle.Information Or MsgBoxStyle.OkOnly, "Operational Information")
                         txtStart.Value = String.Empty
                         txtDuration.Text = String.Empty
                     End If
@@ -459,7 +459,7 @@ Partial Public Class frmMinutes
                     Dim drHearing As PublicHearingRow = dsMain.PublicHearing.FindByPublicHearingID(mCurrentItem.AsMinutesItem.PublicHearingID)
                     SetupTab("MinutesItem", "Public Hearing.png", "Public Hearing", drHearing.Title)
                 Case MinuteTraqMisc.Enums.MinutesItemType.Communication
-                    Dim drCommunication As CommunicationRow = dsMain.Communication.FindByCommunicationID(CLng(mCurrentItem.AsMinutesItem.CommunicationID))
+                    Dim drCommunication As CommunicationRow = dsMain.Communication.FindByCommunicationID(CInt(mCurrentItem.AsMinutesItem.CommunicationID))
                     SetupTab("MinutesItem", "Communication.png", "Communication", drCommunication.Subject)
                 Case MinuteTraqMisc.Enums.MinutesItemType.AcceptMinutes
                     Dim drMinutes As MinutesRow = dsMain.Minutes.FindByMinutesID(mCurrentItem.AsMinutesItem.AcceptMinutesID)

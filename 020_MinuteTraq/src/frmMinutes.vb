@@ -133,7 +133,7 @@ Partial Public Class frmMinutes
     Dim mfViewFullTitle As Boolean
     Dim mfViewWrapTitle As Boolean
     Dim mfUserGridNeedsRefresh As Boolean
-    Dim moAddedReferralItems As M2Common.DB_1_0.ResolutionApprovalDataTable
+    Dim moAddedReferralItems As New M2Common.DB_1_0.ResolutionApprovalDataTable
     Dim mfSuppressRefreshTree As Boolean
     Dim mLastGenerateError As String
 

@@ -188,7 +188,7 @@ Partial Public Class frmPlanner
                                                "", _
                                                txtLimit.ValueInt32, _
                                                Nz(IIf(cmdOther.Tag = "LegiFileTypeID", cboOther.Value, Nothing)), _
-                                               Ne(cboMeetingGroups.ValueCSV, "").ToString.Replace(";", ","), ""
+                                               Ne(cboMeetingGroups.ValueCSV, "").ToString.Replace(";", ","), "", ""
                                                )
 
             Planner_RefreshColumns()

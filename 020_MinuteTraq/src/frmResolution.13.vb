@@ -208,7 +208,7 @@ Partial Public Class frmResolution
             ' finishing statuses sorting after Approved in the enum.
             If oRow.AttachmentReviewStatusID >= AttachmentReviewStatus.Approved Then AttachmentCompleted += 1
             If Details.Length > 0 Then Details &= vbCrLf
-            Details &= GetAttachmentReviewName(oRow) & " (" & GetAttachmentReviewStatusName(oRow) & ")"
+            Details &= Main.Data.Cache.Util.GetAttachmentReviewName(oRow) & " (" & Main.Data.Cache.Util.GetAttachmentReviewStatusName(oRow) & ")"
         Next
         If Details.Length = 0 Then
             Details = Nothing

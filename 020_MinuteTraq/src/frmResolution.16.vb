@@ -436,7 +436,7 @@ Partial Public Class frmResolution
         ' Only active lookup values are listed. An item is checked when the saved values contain
         ' the same ObjectID, so saved inactive values get no entry.
         For Each lookup As LookupModels.LookupWithInactive In LookupUtil.ActiveValues(control.Field.LookupValues)
-            csvBox.ListBox.Items.Add(lookup.Name.Trim(), Util.Ne(values).Any(Function(l) l.ObjectID = lookup.ObjectID))
+            csvBox.ListBox.Items.Add(lookup.Name.Trim(), Util.Ne(values).Any(Function(l) l.ID = lookup.ID))
         Next
     End Sub
 
@@ -454,7 +454,7 @@ Partial Public Class frmResolution
         Dim ctl As MultiselectCustomFieldControl = GetMultiSelectControl(sender)
         ' Option Compare Text makes this name match case-insensitive. The first lookup with that
         ' name wins, and names not in the lookup list are rejected.
-        Dim newValue As LookupWithInactive = ctl.Field.LookupValues.FirstOrDefault(Function(l) l.Name = e.Text)
+        Dim newValue As LookupWithInactive = ctl.Field.LookupValues.FirstOrDefault(Function(l) l.Name = e.DisplayText)
         If newValue Is Nothing Then
             e.Valid = False
             Return
@@ -472,7 +472,7 @@ Partial Public Class frmResolution
         Dim ctl As MultiselectCustomFieldControl = GetMultiSelectControl(sender)
         ' Matches by name as in ValidateItem. Text with no matching lookup changes nothing and
         ' leaves routing alone.
-        Dim existing As LookupWithInactive = ctl.Field.LookupValues.FirstOrDefault(Function(r) r.Name = e.Text)
+        Dim existing As LookupWithInactive = ctl.Field.LookupValues.FirstOrDefault(Function(r) r.Name = e.DisplayText)
         If Not existing Is Nothing Then
             ctl.RemoveItem(existing)
             SynchRoutingAuto(False)

@@ -359,7 +359,7 @@ Partial Public Class frmResolution
     ' A record with no row, or one not yet saved, cannot be printed, previewed, emailed, attached
     ' to or given history.
     Dim bRecordNew As Boolean = moRecord Is Nothing OrElse moRecord.RowState = DataRowState.Added
-    Dim drd As DB_1_0.DepartmentRow = M2Common.Main.Master.CurrentUserDepartment(CInt(cboDepartmentID.SelectedValueLong))
+    Dim drd As DB_1_0.UserDepartmentRow = M2Common.Main.Master.CurrentUserDepartment(CInt(cboDepartmentID.SelectedValueLong))
 
     ' With LoadDefaults off, only enabled states are refreshed. Areas and check states the user
     ' toggled are left alone.

@@ -554,7 +554,7 @@ Partial Public Class frmResolution
             If template.FileFormat <> "xml" Then Exit Sub
 
             ' This is called before the cached template path is read below.
-            Main.Data.TemplateGet(TemplateID)
+            Main.Data.TemplateGet(TemplateID, String.Empty)
             Dim ds As New DB
             ds.ReadXml(Main.Data.GetCachedTemplatePath(TemplateID), XmlReadMode.InferSchema)
 

@@ -306,7 +306,7 @@ Partial Public Class frmResolution
                 Case "AttachEDMSLink"
                     ' An EDMS link is a WebLink attachment that starts from the agency's
                     ' EDMSLinkURL.
-                    AddAttachment(AttachmentType.WebLink, Me.Main.Data.AgencySettings.EDMSLinkURL)
+                    AddAttachment(AttachmentType.WebLink, Main.Data.AgencySettings.EDMSLinkURL)
 
                 Case "AttachDelete"
                     DeleteSelectedAttachment()

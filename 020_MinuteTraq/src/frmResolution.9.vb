@@ -155,7 +155,7 @@ Partial Public Class frmResolution
   End Sub
 
 	Private Sub fragBody_ContentsResized(ByVal sender As Object, ByVal e As System.Windows.Forms.ContentsResizedEventArgs) Handles fragBody.ContentsResized
-		MyBase.HandleFragEditorContentResized(e.NewRectangle, Me.fragBody, Me.pnlBody, Me.pnlBodyBorder)
+		Me.HandleFragEditorContentResized(e.NewRectangle, Me.fragBody, Me.pnlBody, Me.pnlBodyBorder)
 	End Sub
 
 	'Scrolling in chrome on the border of the editor would not scroll the form.
@@ -483,7 +483,7 @@ Partial Public Class frmResolution
       ' email method is `NoEmail`.
       If M2Common.Main.Master.AgencySettings.WorkflowEmailMethod <> EmailNotificationMethod.NoEmail AndAlso MsgBox("The " & msFileType & " has been reset and users outside of your department will no longer be able to open it." & vbCrLf & _
                          "Do you want to send them an email notice?", MsgBoxStyle.Question Or MsgBoxStyle.YesNo, "Send Email Notice?") = MsgBoxResult.Yes Then
-        Dim sSubj As String = msFileType & " Reset - " & Main.Data.Cache.Util.GetResolutionNumShortTitle(moRecord)
+        Dim sSubj As String = msFileType & " Reset - " & Main.Data.Cache.Util.GetResolutionNumShortTitle(moRecord, False)
         ' A non-empty agency prefix is joined to the subject with a single space.
         If M2Common.Main.Master.AgencySettings.WorkflowEmailPrefix.Length > 0 Then sSubj = M2Common.Main.Master.AgencySettings.WorkflowEmailPrefix & " " & sSubj
 

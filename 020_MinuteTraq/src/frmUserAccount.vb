@@ -265,7 +265,7 @@ Partial Public Class frmUserAccount
             ' New department and delegate rows get this user's ID by default.
             SetDefault(dsMain.UserDepartment, "UserID", moRecord.UserID)
             SetDefault(dsMain.UserDelegate, "UserID", moRecord.UserID)
-            [ReadOnly] = IsUserProtected(moRecord, moRecord.UserID = M2Common.Main.Master.CurrentUser.UserID)
+            [ReadOnly] = DBUtil.IsUserProtected(moRecord, moRecord.UserID = M2Common.Main.Master.CurrentUser.UserID)
             AdminMode = M2Common.Main.Master.CurrentUser.Admin <> ActiveState.InActive
 
             ' Next is shown only for a new record that was not opened on the fly.

@@ -48,6 +48,18 @@ Public Class FileToken
         Me.DataFileType = fileType
     End Sub
 
+    ''' <summary>
+    ''' A token with every part given; data is kept as the in-memory bytes (Nothing for none).
+    ''' </summary>
+    Public Sub New(tokenType As FileTokenType, fileType As DataFileType, value As String, updated As DateTime?, format As String, data As Byte())
+        Me.TokenType = tokenType
+        Me.DataFileType = fileType
+        Me.Value = value
+        Me.Updated = updated
+        Me.Format = format
+        mBytesInMemory = data
+    End Sub
+
     Public Sub New(datafile As DataFileLookup)
         Me.DataFileType = datafile.DataFileType
         Me.Value = datafile.ID

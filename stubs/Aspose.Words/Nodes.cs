@@ -28,6 +28,8 @@ namespace Aspose.Words
         public abstract NodeType NodeType { get; }
         public virtual DocumentBase Document => doc;
         public CompositeNode ParentNode => parent;
+        /// <summary>Whether the node holds child nodes (only a composite node can).</summary>
+        public bool HasChildNodes => this is CompositeNode c && c.children.Count > 0;
 
         public Node NextSibling
         {
@@ -123,7 +125,7 @@ namespace Aspose.Words
         public NodeCollection ChildNodes => new NodeCollection(this, NodeType.Any, false);
         public Node FirstChild => children.Count > 0 ? children[0] : null;
         public Node LastChild => children.Count > 0 ? children[children.Count - 1] : null;
-        public bool HasChildNodes => children.Count > 0;
+        // HasChildNodes: on Node (a leaf node has none).
         public int Count => children.Count;
 
         internal virtual bool CanHold(Node n) => true;

@@ -565,6 +565,7 @@ namespace Infragistics.Win.UltraWinGrid
         internal UltraGridColumn Find(string key) { return list.Find(c => string.Equals(c.Key, key, StringComparison.OrdinalIgnoreCase)); }
         public bool Exists(string key) { return Find(key) != null; }
         public bool Contains(UltraGridColumn c) { return list.Contains(c); }
+        public bool Contains(string key) { return Exists(key); }
         public int IndexOf(UltraGridColumn c) { return list.IndexOf(c); }
         public int IndexOf(string key) { return list.FindIndex(c => string.Equals(c.Key, key, StringComparison.OrdinalIgnoreCase)); }
         internal UltraGridColumn Attach(UltraGridColumn c) { c.Band = band; c.Changed += (s, e) => band.ColumnChanged(c); list.Add(c); return c; }

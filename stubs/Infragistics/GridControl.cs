@@ -57,6 +57,13 @@ namespace Infragistics.Win.UltraWinGrid
 
         /// <summary>The rows of band 0 of the bound data.</summary>
         public RowsCollection Rows { get { return rows ?? (rows = new RowsCollection(this, layout.Bands[0], null, null)); } }
+        /// <summary>The first or last row of band 0 (Nothing when there are no rows).</summary>
+        public UltraGridRow GetRow(ChildRow which)
+        {
+            var r = Rows;
+            if (r.Count == 0) return null;
+            return which == ChildRow.Last ? r[r.Count - 1] : r[0];
+        }
 
         public object DataSource { get { return dataSource; } set { dataSource = value; if (!initializing) Bind(); } }
         public string DataMember { get { return dataMember; } set { dataMember = value ?? ""; if (!initializing && dataSource != null) Bind(); } }
@@ -636,7 +643,27 @@ namespace Infragistics.Win.UltraWinGrid
         public DefaultableBoolean UseFlatMode { get; set; }
         public bool UseAppStyling { get; set; }
         public Infragistics.Win.AutoCompleteMode AutoCompleteMode { get; set; }
-        public object SelectedRow { get { return combo.SelectedItem; } set { if (value == null) combo.SelectedIndex = -1; else combo.SelectedItem = value; } }
+        RowsCollection rows;
+        /// <summary>The rows of the bound list, one per combo item, in the combo's order.</summary>
+        public RowsCollection Rows
+        {
+            get
+            {
+                IList list = combo.DataSource as IList;
+                if (rows == null || !ReferenceEquals(rows.List, list))
+                {
+                    var band = DisplayLayout.Bands[0];
+                    band.Fields = UltraGridBase.ItemProperties(list);
+                    rows = new RowsCollection(null, band, list, null);
+                }
+                return rows;
+            }
+        }
+        public UltraGridRow SelectedRow
+        {
+            get { int i = combo.SelectedIndex; return i >= 0 && i < Rows.Count ? Rows[i] : null; }
+            set { combo.SelectedIndex = value == null ? -1 : value.Index; }
+        }
         public bool ReadOnly { get { return !combo.Enabled; } set { combo.Enabled = !value; } }
         public event EventHandler ValueChanged;
         protected virtual void OnValueChanged(EventArgs e) { ValueChanged?.Invoke(this, e); }

@@ -538,7 +538,31 @@ namespace Infragistics.Win.UltraWinToolbars
         readonly Dictionary<Control, string> contextMenus = new Dictionary<Control, string>();
         bool initializing; int updating; Control container;
 
-        public UltraToolbarsManager() { tools = new RootToolsCollection(this); toolbars = new ToolbarsCollection(this); optionSets = new OptionSetsCollection(this); }
+        static readonly List<WeakReference<UltraToolbarsManager>> managers = new List<WeakReference<UltraToolbarsManager>>();
+        public UltraToolbarsManager()
+        {
+            tools = new RootToolsCollection(this); toolbars = new ToolbarsCollection(this); optionSets = new OptionSetsCollection(this);
+            lock (managers) { managers.RemoveAll(w => !w.TryGetTarget(out _)); managers.Add(new WeakReference<UltraToolbarsManager>(this)); }
+        }
+        /// <summary>The manager docked within the active MDI child of the MDI parent form this manager docks within (Nothing when none).</summary>
+        public UltraToolbarsManager ActiveMdiChildManager
+        {
+            get
+            {
+                var form = container as Form ?? container?.FindForm();
+                var child = form != null && form.IsMdiContainer ? form.ActiveMdiChild : null;
+                if (child == null) return null;
+                lock (managers)
+                {
+                    foreach (var w in managers)
+                    {
+                        UltraToolbarsManager m;
+                        if (w.TryGetTarget(out m) && m != this && m.container != null && (m.container == child || m.container.FindForm() == child)) return m;
+                    }
+                }
+                return null;
+            }
+        }
         public UltraToolbarsManager(IContainer container) : this() { container?.Add(this); }
 
         public void BeginInit() { initializing = true; }

@@ -210,6 +210,8 @@ namespace Infragistics.Win
         public void RemoveAt(int index) { items.RemoveAt(index); Changed(); }
         public void Clear() { items.Clear(); Changed(); }
         public bool Contains(ValueListItem item) { return items.Contains(item); }
+        /// <summary>True when an item is the object or has it as its DataValue.</summary>
+        public bool Contains(object dataValue) { return items.Exists(i => ReferenceEquals(i, dataValue) || Equals(i.DataValue, dataValue)); }
         public int IndexOf(ValueListItem item) { return items.IndexOf(item); }
         public ValueListItem[] All { get { return items.ToArray(); } }
         public IEnumerator GetEnumerator() { return items.GetEnumerator(); }

@@ -383,11 +383,13 @@ namespace Microsoft.Office.Interop.Word
         public bool MatchWildcards { get; set; }
         public WdFindWrap Wrap { get; set; } = WdFindWrap.wdFindStop;
         public bool Format { get; set; }
+        /// <summary>The style a formatting search looks for (a Style or its name).</summary>
+        public object Style { get; set; }
         public Replacement Replacement { get; } = new Replacement();
         public bool Found { get; private set; }
         private int lastStart = -1, lastEnd = -1;
 
-        public void ClearFormatting() { }
+        public void ClearFormatting() { Style = null; }
 
         public bool Execute(object FindText = null, object MatchCase = null, object MatchWholeWord = null, object MatchWildcards = null,
                             object MatchSoundsLike = null, object MatchAllWordForms = null, object Forward = null, object Wrap = null,
@@ -405,6 +407,19 @@ namespace Microsoft.Office.Interop.Word
             if (Arg.Given(Replace))
                 mode = Replace is bool b ? (b ? WdReplace.wdReplaceOne : WdReplace.wdReplaceNone) : (WdReplace)Convert.ToInt32(Replace);
 
+            if (this.Format && Style != null && string.IsNullOrEmpty(Text) && mode == WdReplace.wdReplaceNone)
+            {
+                // A search for formatting only: the next paragraph of the style (styles live on paragraphs here).
+                string name = Style is Style ws ? ws.NameLocal : Convert.ToString(Style);
+                int sFrom = range.start, sTo = range.end;
+                if (sFrom == sTo) sTo = range.story.Length;
+                else if (sFrom == lastStart && sTo == lastEnd) { sFrom = range.end; sTo = range.story.Length; }
+                var hit = range.story.ParagraphsIn(sFrom, sTo).FirstOrDefault(p => (p.ParagraphFormat.Style?.Name ?? "Normal") == name
+                    && range.story.ParagraphStart(p) >= sFrom);
+                Found = hit != null;
+                if (Found) { range.start = range.story.ParagraphStart(hit); range.end = range.story.ParagraphEnd(hit); lastStart = range.start; lastEnd = range.end; }
+                return Found;
+            }
             var pattern = this.MatchWildcards ? Story.WildcardToRegex(Text ?? "") : Story.PlainToRegex(Text ?? "", this.MatchWholeWord);
             var opts = this.MatchCase || this.MatchWildcards ? RegexOptions.None : RegexOptions.IgnoreCase;
             var rx = new Regex(pattern, opts | RegexOptions.Singleline);

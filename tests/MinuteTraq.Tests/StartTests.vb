@@ -3,7 +3,8 @@ Imports NUnit.Framework
 ''' <summary>
 ''' The program's start (Main's default path) against the stand-in server on 127.0.0.1:8002: the
 ''' main window opens, the program connects as admin of agency master, and the main window's tools
-''' follow the connection. Needs a display (Xvfb) and the stand-in server, as CI gives.
+''' follow the connection and File > Disconnect. Needs a display (Xvfb) and the stand-in server, as CI
+''' gives.
 ''' </summary>
 <TestFixture>
 Public Class StartTests
@@ -17,16 +18,22 @@ Public Class StartTests
         Try
             Main.App.Load()
             Main.App.OpenMainForm()
-            Assert.IsFalse(Main.App.MainForm.tbMain.Tools("FileNewAgenda").SharedProps.Enabled, "Without a connection there is nothing to make.")
-
-            Main.App.ConnectTo(False, "127.0.0.1:8002", "master", 100000, "admin", "admin")
+            Assert.IsFalse(Main.App.MainForm.tbMain.Tools("FileDisconnect").SharedProps.Enabled, "Not connected yet, there is nothing to disconnect.")
+            ' MINUTETRAQ_SERVER points the test at another stand-in (host:port), as in MinuteTraqServer.Tests.
+            Main.App.ConnectTo(False, Util.Ne(Environment.GetEnvironmentVariable("MINUTETRAQ_SERVER"), "127.0.0.1:8002"), "master", 100000, "admin", "admin")
 
             Assert.IsTrue(Main.Data.Connected)
             Assert.AreEqual("admin", M2Common.Main.Master.CurrentUserAccount.UserLogin)
             Assert.IsTrue(Main.App.MainForm.Visible)
-            Assert.IsTrue(Main.App.MainForm.tbMain.Tools("FileNewAgenda").SharedProps.Enabled, "Connected as admin, File > New > Agenda is offered.")
-        Finally
+            Assert.IsFalse(Main.App.MainForm.tbMain.Tools("FileConnect").SharedProps.Enabled, "Connected, File > Connect is no longer offered.")
+            Assert.IsTrue(Main.App.MainForm.tbMain.Tools("FileDisconnect").SharedProps.Enabled, "Connected, File > Disconnect is offered.")
+            Assert.IsTrue(Main.App.MainForm.tbMain.Tools("FileNew").SharedProps.Enabled, "Connected, File > New is offered.")
+
             Main.App.Disconnect()
+            Assert.IsFalse(Main.Data.Connected)
+            Assert.IsTrue(Main.App.MainForm.tbMain.Tools("FileConnect").SharedProps.Enabled, "Disconnected, File > Connect is offered again.")
+        Finally
+            If Main.Data.Connected Then Main.Data.Disconnect()
             If Main.App.MainForm IsNot Nothing Then Main.App.MainForm.Close()
         End Try
     End Sub

@@ -29,6 +29,22 @@ Public Class DataFileTypeUtil
         DataFileTypeDict = dict
     End Sub
 
+    ''' <summary>
+    ''' The agenda and minutes file types of a meeting (every version) with the header of each.
+    ''' </summary>
+    Shared ReadOnly Property DataFileTypesForAgendaMinutesIncludingHeaders As DataFileType()
+        Get
+            Return DataFileTypeDict(M2Common.Enums.EntityTypes.Meeting).Concat({DataFileType.AgendaHeader, _
+                                                                                DataFileType.AgendaPublicHeader, _
+                                                                                DataFileType.AgendaStaffHeader, _
+                                                                                DataFileType.AgendaBoardHeader, _
+                                                                                DataFileType.MinutesHeader, _
+                                                                                DataFileType.MinutesPublicHeader, _
+                                                                                DataFileType.MinutesStaffHeader, _
+                                                                                DataFileType.MinutesBoardHeader}).ToArray()
+        End Get
+    End Property
+
     Shared Function GetSupportedDataFileTypes(EntityType As M2Common.Enums.EntityTypes) As DataFileType()
 
         ' Entity types with no entry return Nothing, not an empty array, so callers must check for

@@ -1189,6 +1189,14 @@ Public Enum TaskStatus As Byte
 End Enum
 
 ''' <summary>
+''' TaskStatusID values that the task lists filter on; a task that is not started yet
+''' (TaskStatus.NotStarted) is pending.
+''' </summary>
+Public Enum TaskStatusID As Byte
+    Pending = 10
+End Enum
+
+''' <summary>
 ''' Rows of the VotePassBasis table; NA is the basis of an item without a vote.
 ''' </summary>
 Public Enum VotePassBasisType As Byte

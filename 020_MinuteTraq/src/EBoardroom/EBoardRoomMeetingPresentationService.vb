@@ -499,44 +499,47 @@ Public Class EBoardRoomMeetingPresentationService
 #End Region
 
 
-    ''' <summary>Not offered by this service; e-Boardroom serves the meeting it runs, not the meeting lists or recordings.</summary>
+    ''' <summary>The meeting the boardroom runs (none while it has not received one).</summary>
     Public Function IMeetingPresentationService_GetList(MeetingListFilter As MeetingListFilter) As List(Of MeetingListItemModel) Implements IMeetingPresentationService.GetList
-        Throw New NotSupportedException("EBoardRoomMeetingPresentationService.GetList")
+        If mClient.MeetingInfo Is Nothing OrElse mClient.MeetingInfo.MeetingID = 0 Then Return New List(Of MeetingListItemModel)
+        Return New List(Of MeetingListItemModel) From {New MeetingListItemModel With {.Meeting = New MeetingDetailModel With {.ID = mClient.MeetingInfo.MeetingID, .Date = mClient.MeetingInfo.MeetingDate}}}
     End Function
 
-    ''' <summary>Not offered by this service; e-Boardroom serves the meeting it runs, not the meeting lists or recordings.</summary>
+    ''' <summary>The meeting the boardroom runs (none while it has not received one).</summary>
     Public Function IMeetingPresentationService_GetListWithMeetingType(MeetingListFilter As MeetingListFilter) As List(Of MeetingListItemModelWithMeetingType) Implements IMeetingPresentationService.GetListWithMeetingType
-        Throw New NotSupportedException("EBoardRoomMeetingPresentationService.GetListWithMeetingType")
+        If mClient.MeetingInfo Is Nothing OrElse mClient.MeetingInfo.MeetingID = 0 Then Return New List(Of MeetingListItemModelWithMeetingType)
+        Return New List(Of MeetingListItemModelWithMeetingType) From {New MeetingListItemModelWithMeetingType With {.Meeting = New MeetingDetailModelWithMeetingType With {.ID = mClient.MeetingInfo.MeetingID, .Date = mClient.MeetingInfo.MeetingDate}}}
     End Function
 
-    ''' <summary>Not offered by this service; e-Boardroom serves the meeting it runs, not the meeting lists or recordings.</summary>
+    ''' <summary>The boardroom keeps no recordings: the list is empty.</summary>
     Public Function IMeetingPresentationService_GetRecordingSummaryList(Filter As MeetingListFilter) As List(Of MeetingRecordingSummary) Implements IMeetingPresentationService.GetRecordingSummaryList
-        Throw New NotSupportedException("EBoardRoomMeetingPresentationService.GetRecordingSummaryList")
+        Return New List(Of MeetingRecordingSummary)
     End Function
 
-    ''' <summary>Not offered by this service; e-Boardroom serves the meeting it runs, not the meeting lists or recordings.</summary>
+    ''' <summary>The boardroom keeps no recordings: there is none to give.</summary>
     Public Function IMeetingPresentationService_GetRecordingSummaryEnhanced(id As Integer) As MeetingRecordingSummary Implements IMeetingPresentationService.GetRecordingSummaryEnhanced
-        Throw New NotSupportedException("EBoardRoomMeetingPresentationService.GetRecordingSummaryEnhanced")
+        Return Nothing
     End Function
 
-    ''' <summary>Not offered by this service; e-Boardroom serves the meeting it runs, not the meeting lists or recordings.</summary>
+    ''' <summary>The meeting the boardroom runs (none while it has not received one).</summary>
     Public Function IMeetingPresentationService_GetDropdownList(Filter As MeetingListFilter) As List(Of MeetingSummary) Implements IMeetingPresentationService.GetDropdownList
-        Throw New NotSupportedException("EBoardRoomMeetingPresentationService.GetDropdownList")
+        If mClient.MeetingInfo Is Nothing OrElse mClient.MeetingInfo.MeetingID = 0 Then Return New List(Of MeetingSummary)
+        Return New List(Of MeetingSummary) From {New MeetingSummary With {.ID = mClient.MeetingInfo.MeetingID, .Date = mClient.MeetingInfo.MeetingDate}}
     End Function
 
-    ''' <summary>Not offered by this service; e-Boardroom serves the meeting it runs, not the meeting lists or recordings.</summary>
+    ''' <summary>The boardroom keeps no recordings: nothing is updated.</summary>
     Public Function IMeetingPresentationService_UpdateRecordingTimestampStart(meetingID As Integer, startTime As Date, startTimeDelta As UInteger) As Boolean Implements IMeetingPresentationService.UpdateRecordingTimestampStart
-        Throw New NotSupportedException("EBoardRoomMeetingPresentationService.UpdateRecordingTimestampStart")
+        Return False
     End Function
 
-    ''' <summary>Not offered by this service; e-Boardroom serves the meeting it runs, not the meeting lists or recordings.</summary>
+    ''' <summary>The boardroom sends no speaker lists to its clients: Nothing, as the mock speaker service gives.</summary>
     Public Function ISpeakerSignupPresentationService_GetSpeakers(MeetingID As Integer) As SpeakerSignupOutlineView() Implements ISpeakerSignupPresentationService.GetSpeakers
-        Throw New NotSupportedException("EBoardRoomMeetingPresentationService.GetSpeakers")
+        Return Nothing
     End Function
 
-    ''' <summary>Not offered by this service; e-Boardroom serves the meeting it runs, not the meeting lists or recordings.</summary>
+    ''' <summary>The boardroom sends no speaker lists to its clients: Nothing, as the mock speaker service gives.</summary>
     Public Function ISpeakerSignupPresentationService_GetSpeakersForItem(item As TypedLookup) As SpeakerSignupOutlineView() Implements ISpeakerSignupPresentationService.GetSpeakersForItem
-        Throw New NotSupportedException("EBoardRoomMeetingPresentationService.GetSpeakersForItem")
+        Return Nothing
     End Function
 End Class
 
@@ -546,34 +549,35 @@ Friend Class MockMeetingService
     Private mRandom As New Random
 
 
-    ''' <summary>Not offered by this service; e-Boardroom serves the meeting it runs, not the meeting lists or recordings.</summary>
+    ''' <summary>One mock meeting, as GetDropdownList gives.</summary>
     Public Function IMeetingPresentationService_GetList(MeetingListFilter As MeetingListFilter) As List(Of MeetingListItemModel) Implements IMeetingPresentationService.GetList
-        Throw New NotSupportedException("MockMeetingService.GetList")
+        Return New List(Of MeetingListItemModel) From {New MeetingListItemModel With {.Meeting = New MeetingDetailModel With {.ID = mRandom.Next(9999), .Date = Date.Now}}}
     End Function
 
-    ''' <summary>Not offered by this service; e-Boardroom serves the meeting it runs, not the meeting lists or recordings.</summary>
+    ''' <summary>One mock meeting, as GetDropdownList gives.</summary>
     Public Function IMeetingPresentationService_GetListWithMeetingType(MeetingListFilter As MeetingListFilter) As List(Of MeetingListItemModelWithMeetingType) Implements IMeetingPresentationService.GetListWithMeetingType
-        Throw New NotSupportedException("MockMeetingService.GetListWithMeetingType")
+        Return New List(Of MeetingListItemModelWithMeetingType) From {New MeetingListItemModelWithMeetingType With {.Meeting = New MeetingDetailModelWithMeetingType With {.ID = mRandom.Next(9999), .Date = Date.Now}}}
     End Function
 
-    ''' <summary>Not offered by this service; e-Boardroom serves the meeting it runs, not the meeting lists or recordings.</summary>
+    ''' <summary>The boardroom keeps no recordings: the list is empty.</summary>
     Public Function IMeetingPresentationService_GetRecordingSummaryList(Filter As MeetingListFilter) As List(Of MeetingRecordingSummary) Implements IMeetingPresentationService.GetRecordingSummaryList
-        Throw New NotSupportedException("MockMeetingService.GetRecordingSummaryList")
+        Return New List(Of MeetingRecordingSummary)
     End Function
 
-    ''' <summary>Not offered by this service; e-Boardroom serves the meeting it runs, not the meeting lists or recordings.</summary>
+    ''' <summary>The boardroom keeps no recordings: there is none to give.</summary>
     Public Function IMeetingPresentationService_GetRecordingSummaryEnhanced(id As Integer) As MeetingRecordingSummary Implements IMeetingPresentationService.GetRecordingSummaryEnhanced
-        Throw New NotSupportedException("MockMeetingService.GetRecordingSummaryEnhanced")
+        Return Nothing
     End Function
 
-    ''' <summary>Not offered by this service; e-Boardroom serves the meeting it runs, not the meeting lists or recordings.</summary>
+    ''' <summary>One mock meeting.</summary>
     Public Function IMeetingPresentationService_GetDropdownList(Filter As MeetingListFilter) As List(Of MeetingSummary) Implements IMeetingPresentationService.GetDropdownList
-        Throw New NotSupportedException("MockMeetingService.GetDropdownList")
+        ' A mock meeting, as GetSpeakerSignupInfo gives.
+        Return New List(Of MeetingSummary) From {New MeetingSummary With {.ID = mRandom.Next(9999), .Date = Date.Now}}
     End Function
 
-    ''' <summary>Not offered by this service; e-Boardroom serves the meeting it runs, not the meeting lists or recordings.</summary>
+    ''' <summary>The boardroom keeps no recordings: nothing is updated.</summary>
     Public Function IMeetingPresentationService_UpdateRecordingTimestampStart(meetingID As Integer, startTime As Date, startTimeDelta As UInteger) As Boolean Implements IMeetingPresentationService.UpdateRecordingTimestampStart
-        Throw New NotSupportedException("MockMeetingService.UpdateRecordingTimestampStart")
+        Return False
     End Function
 End Class
 
@@ -652,14 +656,14 @@ Friend Class MockSpeakerService
         Throw New NotSupportedException
     End Function
 
-    ''' <summary>Not offered by this service; e-Boardroom serves the meeting it runs, not the meeting lists or recordings.</summary>
+    ''' <summary>The mock takes every sign-up, with the boardroom service's thanks.</summary>
     Public Function ISpeakerSignupPresentationService_SignupToSpeak(Speaker As SpeakerSignupCreateModel) As SpeakerSignupResponse Implements ISpeakerSignupPresentationService.SignupToSpeak
-        Throw New NotSupportedException("MockSpeakerService.SignupToSpeak")
+        Return New SpeakerSignupResponse With {.Success = True, .Message = "Thank you for signing up to speak at this meeting."}
     End Function
 
-    ''' <summary>Not offered by this service; e-Boardroom serves the meeting it runs, not the meeting lists or recordings.</summary>
+    ''' <summary>The mock keeps no speakers: the speakers come back as given.</summary>
     Public Function ISpeakerSignupPresentationService_UpdateSpeakers(Speakers As SpeakerSignupOutlineView()) As SpeakerSignupOutlineView() Implements ISpeakerSignupPresentationService.UpdateSpeakers
-        Throw New NotSupportedException("MockSpeakerService.UpdateSpeakers")
+        Return Speakers
     End Function
 End Class
 

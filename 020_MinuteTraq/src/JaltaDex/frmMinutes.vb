@@ -54,7 +54,7 @@ Partial Public Class frmMinutes
                     Dim mir As MinutesItemRow = dsMain.MinutesItem.FindByMinutesItemID(miid)
                     ' Only rows with no pending local edits take the server position, so unsaved
                     ' edits are not overwritten; IDs not found locally are skipped.
-                    If mir IsNot Nothing AndAlso Not mir.HasChanges Then
+                    If mir IsNot Nothing AndAlso Not Util.HasChanges(mir) Then
                         mir.MediaPosition = CLng(drMinuteItem("MediaPosition"))
                     End If
                 End If
@@ -206,7 +206,7 @@ Partial Public Class frmMinutes
         If items IsNot Nothing AndAlso items.Any Then
             ' Items without a parent are left out; repeated parent IDs are harmless in the IN
             ' list.
-            Dim parent_ids = String.Join(",", (From x In items Where x.Parent IsNot Nothing Select x.Parent.ID.ToString))
+            Dim parent_ids = String.Join(",", (From x In items Where x.Parent IsNot Nothing Select ParentID = x.Parent.ID.ToString))
             Dim filter As String = String.Format("ParentItemID in ({0})", parent_ids)
 
             RefreshEntireTree(filter)

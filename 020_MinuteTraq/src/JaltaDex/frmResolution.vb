@@ -116,7 +116,7 @@ Partial Public Class frmResolution
 
         ' Both comparisons are strict. Meetings must belong to the work item's department, still
         ' accept resolutions (ResolutionDueDate after now) and not be canceled.
-        resultString.AppendFormat(" AND DepartmentID={0} AND ResolutionDueDate > {1} AND MeetingStatusID <> {2}", workItem.DepartmentID, Util.Quote(Now.ToString), CInt(detMeetingStatusID.Canceled))
+        resultString.AppendFormat(" AND DepartmentID={0} AND ResolutionDueDate > {1} AND MeetingStatusID <> {2}", workItem.DepartmentID, Util.Quote(Now.ToString), CInt(M2Common.MeetingStatus.Cancelled))
 
         Return resultString.ToString
     End Function

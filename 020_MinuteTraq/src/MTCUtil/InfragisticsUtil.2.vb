@@ -84,7 +84,7 @@ Public Class InfragistsDataUtil
             Next
             oRow.Cells("AttachmentCount").ToolTipText &= sToolTip
         Else
-            InfragisticsUtil.UltraGrid_SetCellValue(oRow, "AttachmentCount", Nothing, False)
+            InfragisticsUtil.UltraGrid_SetCellValue(Of Object)(oRow, "AttachmentCount", Nothing, False)
             If (oRow.Cells.Exists("AttachmentCount")) Then
                 oRow.Cells("AttachmentCount").ToolTipText = ""
             End If

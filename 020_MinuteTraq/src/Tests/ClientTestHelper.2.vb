@@ -4,8 +4,10 @@ Namespace Tests
 ''' <summary>
 ''' Establishes the data that would be expected in a connection to Gentamicin.
 ''' </summary>
-Public Class ClientTestHelper
+Partial Public Class ClientTestHelper
 
+' The web project's InitData; the client's own, of the same signature, is in ClientTestHelper.vb.
+#If False Then
 #Region "Init Test Data"
     ''' <summary>
     ''' Call this before any data access. The connection string, the connection and the service
@@ -16,10 +18,11 @@ Public Class ClientTestHelper
         Minutetraq.SetConnectionString(connectionInfo)
         Minutetraq.SetConnection(connectionInfo)
         LM.Auth.MinuteTraqService.InstanceInit(connectionInfo)
-        ' Makes M2Common's web encoding hook call MinuteTraq.Client.Util.WebEncodeHtml.
-        M2Common.WebEncodePlace.WebEncodeHtml = AddressOf MinuteTraq.Client.Util.WebEncodeHtml  'point to in our web project version
+        ' Makes M2Common's web encoding hook call MinuteTraq.Util.WebEncodeHtml.
+        M2Common.WebEncodePlace.WebEncodeHtml = AddressOf MinuteTraq.Util.WebEncodeHtml  'point to in our web project version
     End Sub
 #End Region
+#End If
 
 #Region "Create e-mails file"
 

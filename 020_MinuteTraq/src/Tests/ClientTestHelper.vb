@@ -9,7 +9,7 @@ Imports Microsoft.VisualStudio.TestTools.UnitTesting
 
 Namespace Tests
 <TestClass>
-Public Class ClientTestHelper
+Partial Public Class ClientTestHelper
 
     <TestInitialize>
     Public Shared Sub InitDataAsAdmin()
@@ -24,7 +24,7 @@ Public Class ClientTestHelper
         Dim masterData As New M2Common.ClientMasterData("MinuteTraq", M2Common.Util.M2CommonVersion, AddressOf GetCurrentDataCache, AddressOf GetLocalPath)
         M2Common.Main.Initialize(Function() masterData)
         Main.Data = New MinuteTraqData
-        Main.Data.Connect(True, Util.Ne(connectionInfo.ConnectServer, "devserver.example"), Util.Ne(connectionInfo.ConnectAgency, "Developer"), 5000, MinuteTraqMisc.Enums.UserType.OrdinaryUser, Util.Ne(connectionInfo.ConnectUserLogin, "testadmin"), Util.Ne(connectionInfo.ConnectPassword, "<password>"), 100000)
+        Main.Data.Connect(True, Util.Ne(connectionInfo.ConnectServer, "devserver.example"), Util.Ne(connectionInfo.ConnectAgency, "Developer"), 5000, MinuteTraqMisc.Enums.UserType.NormalUser, Util.Ne(connectionInfo.ConnectUserLogin, "testadmin"), Util.Ne(connectionInfo.ConnectPassword, "<password>"), 100000)
         Main.Data.StartupDataGet()
         Main.App = New MinuteTraqApp
         TestHelper.LocalFileService = ClientLocalFileHelper.Instance

@@ -8,7 +8,7 @@ Public Class ConnectionTest
     Public Sub Init()
     End Sub
 
-    <TestCase(True, "devtest.vendor.example", "devtestagency", 100, Enums.UserType.Full, "testadmin", "<password>", "1", False), TestCase(True, "county.vendor.example", "countyagency", 100, Enums.UserType.Full, "testadmin", "<password>", "203.0.113.10", False), TestCase(True, "county.vendor.example", "countyagency", 1, Enums.UserType.Full, "testadmin", "<password>", "203.0.113.10", False)> _
+    <TestCase(True, "devtest.vendor.example", "devtestagency", 100, Enums.UserType.NormalUser, "testadmin", "<password>", "1", False), TestCase(True, "county.vendor.example", "countyagency", 100, Enums.UserType.NormalUser, "testadmin", "<password>", "203.0.113.10", False), TestCase(True, "county.vendor.example", "countyagency", 1, Enums.UserType.NormalUser, "testadmin", "<password>", "203.0.113.10", False)> _
     Public Sub TestConnect(ByVal secured As Boolean, ByVal server As String, ByVal agency As String, ByVal timeoutSeconds As Integer, ByVal userType As Enums.UserType, ByVal userLogin As String, ByVal password As String, ByVal sourceAddress As String, ByVal expectedTimeout As Boolean)
 
         Dim watch = Stopwatch.StartNew

@@ -13,7 +13,7 @@ Namespace Tests
 Class EBMessageWaiter
     Implements IEBMessageHandler
 
-    Private mLastReceivedTimes As New Dictionary(Of EBoardroom.EBMessageType, Date)
+    Private mLastReceivedTimes As New Dictionary(Of Global.EBoardroom.EBMessageType, Date)
 
     Public Sub SendMessageAndWait(client As EBClient, sendMessageType As EBMessageType, message As IEBoardroomMessage)
         SendMessageAndWait(client, sendMessageType, sendMessageType, message)
@@ -32,7 +32,7 @@ Class EBMessageWaiter
         Loop Until TryGet(mLastReceivedTimes, waitMessageType, sendMessageTime) > sendMessageTime
     End Sub
 
-    Public Sub HandleMessage(message As EBoardroom.Messages.MessageWrapper) Implements EBoardroom.IEBMessageHandler.HandleMessage
+    Public Sub HandleMessage(message As Global.EBoardroom.Messages.MessageWrapper) Implements Global.EBoardroom.IEBMessageHandler.HandleMessage
         If message Is Nothing Then Return
         ' Every non-null message is stamped, whatever its type and whether or not it is mapped
         ' below.

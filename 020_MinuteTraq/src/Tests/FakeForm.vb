@@ -63,7 +63,7 @@ Partial Class FakeForm
         Dim aoItems() As M2Common.DB_1_0.MinutesItemRow = GetMinutesItems()
         ' Sections are HeadingText items. The type ID is stored as a Byte, so the enum is cast
         ' before comparing.
-        Dim aoNitems() As M2Common.DB_1_0.MinutesItemRow = Array.FindAll(Of M2Common.DB_1_0.MinutesItemRow)(aoItems, Function(s As M2Common.DB_1_0.MinutesItemRow) s.MinutesItemTypeID = CType(Enums.MinutesItemType.HeadingText, Byte))
+        Dim aoNitems() As M2Common.DB_1_0.MinutesItemRow = Array.FindAll(Of M2Common.DB_1_0.MinutesItemRow)(aoItems, Function(s As M2Common.DB_1_0.MinutesItemRow) s.MinutesItemTypeID = CType(Enums.MinutesItemType.Section, Byte))
         Return aoNitems
     End Function
 
@@ -91,7 +91,7 @@ Partial Class FakeForm
         Dim iItemNum As Short = originItem.ItemNum
         Dim oItem As M2Common.DB_1_0.MinutesItemRow
         oItem = DS.MinutesItem.NewMinutesItemRow
-        oItem.MinutesItemTypeID = Util.Cast(Of Byte)(Enums.MinutesItemType.HeadingText)
+        oItem.MinutesItemTypeID = Util.Cast(Of Byte)(Enums.MinutesItemType.Section)
         oItem.Title = sTitle
         oItem.GUIExpanded = True
         Dim newItem = AddMinutesItem(oItem, oParentItem, iItemNum)
@@ -117,7 +117,7 @@ Partial Class FakeForm
         Dim iItemNum As Short = originItem.ItemNum
         Dim oItem As M2Common.DB_1_0.MinutesItemRow
         oItem = DS.MinutesItem.NewMinutesItemRow
-        oItem.MinutesItemTypeID = Util.Cast(Of Byte)(Enums.MinutesItemType.HeadingText)
+        oItem.MinutesItemTypeID = Util.Cast(Of Byte)(Enums.MinutesItemType.Section)
         oItem.Title = sTitle
         oItem.GUIExpanded = True
         Dim newItem = AddMinutesItem(oItem, oParentItem, iItemNum)
@@ -155,12 +155,6 @@ Partial Class FakeForm
             Return 0
         End Get
     End Property
-    Public ReadOnly Property ToolbarManager As MinuteTraq.GarnoDor.Controls.ToolBarsManager Implements IFormWithOutline.ToolbarManager
-        Get
-            Return Nothing
-        End Get
-    End Property
-
     Public ReadOnly Property TreeIconSpeakerDisapproves() As Integer Implements IFormWithOutline.TreeIconSpeakerDisapproves
         Get
             Return 0

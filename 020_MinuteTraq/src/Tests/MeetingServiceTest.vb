@@ -19,7 +19,7 @@ Public Class MeetingServiceTest
         Dim server As String = "localhost:8002"
         Dim agency As String = "melbefen"
         Dim timeoutSeconds As Integer = 100
-        Dim userType As MinuteTraqMisc.Enums.UserType = MinuteTraqMisc.Enums.UserType.OrdinaryUser
+        Dim userType As MinuteTraqMisc.Enums.UserType = MinuteTraqMisc.Enums.UserType.NormalUser
         Dim userLogin As String = "testadmin"
         Dim password As String = "<password>"
         Dim sourceAddress As String = "1"

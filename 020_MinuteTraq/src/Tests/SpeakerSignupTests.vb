@@ -124,7 +124,7 @@ Namespace Tests
     <TestCase()> Public Sub TestResTitles()
         Dim form As FakeForm = New FakeForm(2231)
         Dim items As OutlineCollection = form.TreeOutlineItems
-        Dim resolutionItem As IOutlineItem = items.FirstOrDefault(Function(o) o.ChildType = M2Table.RES AndAlso o.ChildID = 2355)
+        Dim resolutionItem As IOutlineItem = items.FirstOrDefault(Function(o) o.ChildType = MinuteTraqMisc.Enums.M2Table.Resolution AndAlso o.ChildID = 2355)
 
         Assert.IsNotNull(resolutionItem, "Could not find outline item.")
         Assert.IsFalse(Util.IsNullOrEmpty(resolutionItem.Child.Name), "Could not load item name")
@@ -185,13 +185,13 @@ Namespace Tests
         ' This setting is global, so it is restored in Finally even when an assertion fails.
         Dim previousSetting As Byte = M2Common.Main.Master.AgencySettings.SpeakerSignupAutoFillDefault
         Try
-            M2Common.Main.Master.AgencySettings.SpeakerSignupAutoFillDefault = Enums.SpeakerSignupAutoFillDefaultEnum.PublicSpeakers
+            M2Common.Main.Master.AgencySettings.SpeakerSignupAutoFillDefault = Enums.SpeakerSignupAutofillDefault.ByDefaultSection
             Dim form As New FakeForm(2231)
             Dim handler As New SpeakerSignupHandler(form)
 
             handler.ReloadData(True)
 
-            For Each input In form.GetSpeakers()
+            For Each input As M2Common.DB_1_0.MinutesItemRow In form.GetSpeakers()
                 input.Delete()
             Next
             ' Option Compare Text makes the title comparison case-insensitive.
@@ -206,7 +206,7 @@ Namespace Tests
             speakingSection = form.GetSection("Public Speakers")
             Assert.IsNotNull(speakingSection, "Could not create Public Speakers section")
             Assert.IsTrue(speakingSection.MinutesItemID < 0, "Expected that Public Speakers section would be a new item")
-            Assert.IsFalse(Util.IsEmpty(form.GetMinutesItems.Where(Function(m) m.MinutesItemTypeID = MinutesItemType.SPK_SUR AndAlso Not m.IsParentItemIDNull AndAlso m.ParentItemID = speakingSection.MinutesItemID)), "Could not add public speakers")
+            Assert.IsFalse(Util.IsEmpty(form.GetMinutesItems.Where(Function(m) m.MinutesItemTypeID = M2Common.MinutesItemType.SpeakerSignupItem AndAlso Not m.IsParentItemIDNull AndAlso m.ParentItemID = speakingSection.MinutesItemID)), "Could not add public speakers")
 
             ' A fresh form starts from the stored meeting, not from the deletions made above.
             form = New FakeForm(2231)
@@ -215,7 +215,7 @@ Namespace Tests
             speakingSection = form.GetSections.FirstOrDefault(Function(s) FieldsWithoutSchema.GetIsSpeakerSignupDefault(s))
             Assert.IsNotNull(speakingSection, "Meeting should have a default public speaking section for this test")
             handler.AutoFiller.FillAll()
-            Assert.IsFalse(Util.IsEmpty(form.GetMinutesItems.Where(Function(m) m.MinutesItemTypeID = MinutesItemType.SPK_SUR AndAlso Not m.IsParentItemIDNull AndAlso m.ParentItemID = speakingSection.MinutesItemID)), "Could not add public speakers")
+            Assert.IsFalse(Util.IsEmpty(form.GetMinutesItems.Where(Function(m) m.MinutesItemTypeID = M2Common.MinutesItemType.SpeakerSignupItem AndAlso Not m.IsParentItemIDNull AndAlso m.ParentItemID = speakingSection.MinutesItemID)), "Could not add public speakers")
 
             ' A second FillAll must not add duplicates: the form should hold exactly one entry per
             ' speaker.

@@ -236,7 +236,7 @@ Public Class ComboTextBox
             End If
             Return moErrorProvider
         End Get
-        Set(ByVal Value As ErrorProvider)
+        Set(ByVal Value As System.Windows.Forms.ErrorProvider)
             moErrorProvider = Value
         End Set
     End Property

@@ -833,6 +833,13 @@ Partial Public Class FragmentEditor
         LoadFile(sPath, FileFormat, NewFile)
     End Sub
 
+    ''' <summary>
+    ''' Empties the file at Path, so loading it afterwards gives a blank document.
+    ''' </summary>
+    Private Sub ClearFile(ByVal Path As String)
+        IO.File.WriteAllBytes(Path, New Byte() {})
+    End Sub
+
     Public Sub LoadFile(ByVal Path As String, ByVal FileFormat As String, ByVal NewFile As Boolean)
         Try
             FileFormat = FileFormat.ToLower
@@ -1297,7 +1304,7 @@ Partial Public Class FragmentEditor
             If moErrorProvider Is Nothing Then moErrorProvider = New ErrorProvider
             Return moErrorProvider
         End Get
-        Set(ByVal Value As ErrorProvider)
+        Set(ByVal Value As System.Windows.Forms.ErrorProvider)
             moErrorProvider = Value
         End Set
     End Property

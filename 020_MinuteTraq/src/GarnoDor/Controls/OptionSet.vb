@@ -100,7 +100,7 @@ Namespace GarnoDor.Controls
 
 				Return moErrorProvider
 			End Get
-			Set(ByVal Value As ErrorProvider)
+			Set(ByVal Value As System.Windows.Forms.ErrorProvider)
 				moErrorProvider = Value
 			End Set
 		End Property
