@@ -141,12 +141,13 @@ namespace MinuteTraqServer
             return r;
         }
 
-        /// <summary>Gives columns that may not be null and have no value the empty value of their type.</summary>
+        /// <summary>Gives columns that may not be null and have no value the empty value of their type; flags
+        /// (Boolean columns) are never null in the server's data, so they start False.</summary>
         public static void FillRequired(DataRow r)
         {
             foreach (DataColumn c in r.Table.Columns)
             {
-                if (c.AllowDBNull || r[c] != DBNull.Value) continue;
+                if ((c.AllowDBNull && c.DataType != typeof(bool)) || r[c] != DBNull.Value) continue;
                 if (c.DataType == typeof(string)) r[c] = "";
                 else if (c.DataType == typeof(DateTime)) r[c] = DateTime.Now;
                 else if (c.DataType == typeof(byte[])) r[c] = new byte[0];
