@@ -115,7 +115,9 @@ namespace Infragistics.Win.UltraWinToolbars
         protected ToolBase(string key) { Key = key; }
         public string Key { get; set; }
         public object Tag { get { return SharedProps.Tag; } set { SharedProps.Tag = value; } }
-        internal UltraToolbarsManager Manager { get; set; }
+        UltraToolbarsManager manager;
+        /// <summary>The manager; a tool placed in a menu before that menu joined a manager finds it through its menu.</summary>
+        internal UltraToolbarsManager Manager { get { return manager ?? OwningMenu?.Manager ?? OwningToolbar?.Manager; } set { manager = value; } }
         internal bool IsRoot { get; set; }
         /// <summary>The root tool of this key (itself for a root tool).</summary>
         internal ToolBase Root { get { if (IsRoot || Manager == null) return this; var r = Manager.Tools.Find(Key); return r ?? this; } }

@@ -32,6 +32,7 @@ Public Class StartTests
             Main.App.Disconnect()
             Assert.IsFalse(Main.Data.Connected)
             Assert.IsTrue(Main.App.MainForm.tbMain.Tools("FileConnect").SharedProps.Enabled, "Disconnected, File > Connect is offered again.")
+            Assert.IsFalse(Main.App.MainForm.tbMain.Tools("FileNew").SharedProps.Enabled, "Disconnected, none of File > New's commands is offered, so neither is File > New.")
         Finally
             If Main.Data.Connected Then Main.Data.Disconnect()
             If Main.App.MainForm IsNot Nothing Then Main.App.MainForm.Close()
