@@ -541,15 +541,38 @@ namespace Infragistics.Win.UltraWinTabbedMdi
     }
     public delegate void MdiTabEventHandler(object sender, MdiTabEventArgs e);
 
-    /// <summary>Tabbed MDI: a setting only (the MDI children stay plain MDI windows).</summary>
+    /// <summary>Tabbed MDI: a strip over the MDI area with a tab per MDI child of the parent form; a click activates that child.</summary>
     public class UltraTabbedMdiManager : Component, ISupportInitialize
     {
+        Form parent;
+        readonly ToolStrip strip = new ToolStrip { Dock = DockStyle.Top, GripStyle = ToolStripGripStyle.Hidden, Visible = false };
         public UltraTabbedMdiManager() { }
         public UltraTabbedMdiManager(IContainer c) { c?.Add(this); }
         public void BeginInit() { }
         public void EndInit() { }
         public bool Enabled { get; set; } = true;
-        public Form MdiParent { get; set; }
+        public Form MdiParent
+        {
+            get { return parent; }
+            set
+            {
+                if (parent != null) { parent.MdiChildActivate -= RefreshTabs; parent.Controls.Remove(strip); }
+                parent = value;
+                if (parent != null) { parent.Controls.Add(strip); parent.Controls.SetChildIndex(strip, 0); parent.MdiChildActivate += RefreshTabs; }
+            }
+        }
+        void RefreshTabs(object sender, EventArgs e)
+        {
+            strip.Items.Clear();
+            var children = parent.MdiChildren.Where(f => !f.IsDisposed && f.Visible).ToArray();
+            foreach (var child in children)
+            {
+                var tab = new ToolStripButton(child.Text) { Checked = child == parent.ActiveMdiChild };
+                tab.Click += (o, a) => child.Activate();
+                strip.Items.Add(tab);
+            }
+            strip.Visible = Enabled && children.Length > 0;
+        }
         public Appearance Appearance { get; set; } = new Appearance();
         public object ViewStyle { get; set; }
     }
