@@ -14,11 +14,12 @@ namespace CydeVio.GeneralUtils
                                       String subKey,
                                       String valueKey)
         {
-            // open the base key of the given hive and the key passed
+            // open the base key of the given hive on this machine and the key passed
+            // (OpenRemoteBaseKey with no machine name is not implemented on Mono)
             using (RegistryKey regKey =
-                        RegistryKey.OpenRemoteBaseKey(
+                        RegistryKey.OpenBaseKey(
                                   hive,
-                                  String.Empty).OpenSubKey(key))
+                                  RegistryView.Default).OpenSubKey(key))
             {
                 // Stays empty whenever the key or sub-key is absent, so callers only ever check
                 // for empty.
