@@ -2,20 +2,20 @@ Imports NUnit.Framework
 
 ''' <summary>
 ''' The reference data lists and editors (departments, budget sources, functional categories, tags,
-''' projects) opened from the main window's Lists commands, against the stand-in server
+''' projects) opened as the main window's commands open them, against the stand-in server
 ''' (ClientSession): New on a list opens the editor, OK saves through the data layer, and a fresh
-''' request to the server reads the record back; a list shows the saved rows and deletes them; the
+''' request to the server reads the record back; a list shows a record, opens it and deletes it; the
 ''' editors refuse an empty or duplicate name. Needs a display (Xvfb) and the stand-in server.
 ''' </summary>
 <TestFixture>
 Public Class ReferenceDataFormsTests
 
+    Private moMessages As List(Of String)
+
     <OneTimeSetUp>
     Public Sub ConnectToServer()
         ClientSession.Connect()
     End Sub
-
-    Private moMessages As List(Of String)
 
     <SetUp>
     Public Sub AnswerMessages()
@@ -33,7 +33,7 @@ Public Class ReferenceDataFormsTests
         Dim frmList = FormSteps.OpenForm(Of frmDepartmentList)()
         FormSteps.ClickTool(frmList, frmList.tbForm, "DepartmentNew")
         Dim frm = FormSteps.OpenForm(Of frmDepartment)()
-        Dim sName = "Department " & Guid.NewGuid.ToString("N")
+        Dim sName = FormSteps.UniqueName("Department")
         frm.txtDepartmentName.Text = sName
         frm.txtDepartmentFormalName.Text = "The " & sName
         frm.chkMeetingGroup.Checked = True
@@ -49,17 +49,59 @@ Public Class ReferenceDataFormsTests
         Assert.IsTrue(oSaved.MeetingGroup)
     End Sub
 
+    <Test>
+    Public Sub DepartmentListOpensAndDeletesADepartment()
+        Dim ds As New M2Common.DB
+        Dim sName = FormSteps.UniqueName("Department")
+        Dim oNew = ds.Department.NewDepartmentRow
+        oNew.DepartmentName = sName
+        oNew.DepartmentFormalName = sName
+        ds.Department.AddDepartmentRow(oNew)
+        Dim oRecord = Main.Data.DepartmentUpdate(ds).Department(0)
+        Main.App.OpenDepartmentList()
+        Dim frmList = FormSteps.OpenForm(Of frmDepartmentList)()
+
+        FormSteps.SelectRow(frmList.gridMain, "DepartmentID", oRecord.DepartmentID)
+        FormSteps.ClickTool(frmList, frmList.tbForm, "DepartmentEdit")
+        Assert.AreEqual(sName, FormSteps.OpenForm(Of frmDepartment)().txtDepartmentName.Text, "Edit opens the selected department.")
+        FormSteps.SelectRow(frmList.gridMain, "DepartmentID", oRecord.DepartmentID)
+        FormSteps.ClickTool(frmList, frmList.tbForm, "DepartmentDelete")
+
+        CollectionAssert.AreEqual({"Confirm Deletion"}, moMessages)
+        Assert.AreEqual(0, frmList.dsMain.Department.Select("DepartmentID = " & oRecord.DepartmentID).Length, "The list drops the deleted department.")
+        Assert.AreEqual(0, Main.Data.DepartmentGet(oRecord.DepartmentID).Department.Count, "The server no longer has it.")
+    End Sub
+
+    <Test>
+    Public Sub DepartmentEditorRefusesAnEmptyOrDuplicateName()
+        Main.App.OpenDepartment(0)
+        Dim frm = FormSteps.OpenForm(Of frmDepartment)()
+        frm.txtDepartmentFormalName.Text = "Formal Name"
+        frm.cmdOK.PerformClick()
+        FormSteps.AssertRefused(frm, frm.txtDepartmentName, "Required Field")
+
+        frm.txtDepartmentName.Text = Main.Data.Cache.Department(0).DepartmentName
+        frm.cmdOK.PerformClick()
+        FormSteps.AssertRefused(frm, frm.txtDepartmentName, "A Department with this name already exists.")
+    End Sub
+
 End Class
 
 ''' <summary>
 ''' Steps of the list and editor tests: the MDI window a command opened, a click on a toolbar button as
-''' the user makes it, message boxes answered from a timer, and the windows closed after each test.
+''' the user makes it, a grid row selected, message boxes answered from a timer, and the windows closed
+''' after each test.
 ''' </summary>
 Friend Module FormSteps
 
     Private WithEvents moTimer As Timer
     Private miAnswer As DialogResult
     Private moCaptions As List(Of String)
+
+    ''' <summary>A name no other test uses.</summary>
+    Public Function UniqueName(sPrefix As String) As String
+        Return sPrefix & " " & Guid.NewGuid.ToString("N").Substring(0, 12)
+    End Function
 
     ''' <summary>The open MDI window of type T (the one the last command opened).</summary>
     Public Function OpenForm(Of T As Form)() As T
@@ -80,6 +122,21 @@ Friend Module FormSteps
     Private Function Strips(oParent As Control) As IEnumerable(Of ToolStrip)
         Return oParent.Controls.OfType(Of ToolStrip)().Concat(oParent.Controls.Cast(Of Control)().SelectMany(Function(c) Strips(c)))
     End Function
+
+    ''' <summary>Makes the grid row of the record the active one, as a click on it does.</summary>
+    Public Sub SelectRow(oGrid As Infragistics.Win.UltraWinGrid.UltraGrid, sKeyColumn As String, iID As Integer)
+        ClientSession.DoEvents()
+        Dim oRow = MTCUtil.InfragisticsUtil.Grid_FindRow(oGrid, sKeyColumn, CStr(iID))
+        Assert.IsNotNull(oRow, "The list shows the record " & iID & ".")
+        oGrid.ActiveRow = oRow
+    End Sub
+
+    ''' <summary>The editor stayed open after OK, with the error shown at the control.</summary>
+    Public Sub AssertRefused(oForm As GarnoDor.Controls.Form, oControl As Control, sError As String)
+        ClientSession.DoEvents()
+        Assert.IsFalse(oForm.IsDisposed, "The editor stays open.")
+        Assert.AreEqual(sError, oForm.ErrorProvider.GetError(oControl))
+    End Sub
 
     ''' <summary>
     ''' From now on answers every message box (a modal window) with the result; the captions of those
