@@ -464,7 +464,7 @@ Partial Public Class MinuteTraqData
 
         ProjectUpdate = New DB
         Try
-            CType(ProjectUpdate, System.Data.DataSet).Merge(CType(CType(MyBase.ProjectUpdate(ds), DB), System.Data.DataSet))
+            CType(ProjectUpdate, System.Data.DataSet).Merge(CType(MyBase.ProjectUpdate(ds), System.Data.DataSet))
             ' The submitted ds is passed along with the reply, as in the other Update methods.
             CacheMerge(ds, ProjectUpdate)
             RaiseEvent RefreshProjects(MTDataAction.ProjectUpdate, ProjectUpdate)
@@ -483,7 +483,7 @@ Partial Public Class MinuteTraqData
             ' An ID of 0 reloads every project. The cached table is cleared before the call,
             ' so a failure leaves it empty.
             If ProjectID = 0 Then moDataCache.Project.Clear()
-            CType(ProjectGet, System.Data.DataSet).Merge(CType(CType(MyBase.ProjectGet(ProjectID), DB), System.Data.DataSet))
+            CType(ProjectGet, System.Data.DataSet).Merge(CType(MyBase.ProjectGet(ProjectID), System.Data.DataSet))
             CacheMerge(Nothing, ProjectGet)
             RaiseEvent RefreshProjects(MTDataAction.ProjectGet, ProjectGet)
         Catch ex As Exception
