@@ -82,7 +82,7 @@ Partial Public Class MinuteTraqData
         Try
             ' The result is cast to DataSet so the base DataSet.Merge overload is used for the
             ' whole service reply.
-            CType(MinutesGet_FromIDList, System.Data.DataSet).Merge(CType(CType(MyBase.MinutesGet_FromIDList(MinutesIDs), DB), System.Data.DataSet))
+            CType(MinutesGet_FromIDList, System.Data.DataSet).Merge(CType(MyBase.MinutesGet_FromIDList(MinutesIDs), System.Data.DataSet))
             ' Filter is passed only for the full and public file sets. Board and staff files
             ' are always saved with Nothing.
             Me.SaveCachedFiles(M2Common.DataFileType.Minutes, MinutesGet_FromIDList, "Minutes", "FileData", "FileUpdated", Nothing, Filter)
@@ -112,7 +112,7 @@ Partial Public Class MinuteTraqData
             ' One service call returns minutes, resolutions, public hearings and
             ' communications together. That is why four refresh events are raised from the
             ' same DB.
-            CType(MinutesGet_Wizard, System.Data.DataSet).Merge(CType(CType(MyBase.MinutesGet_Wizard(MinutesID, MeetingID, ResStatus, MeetingFilter), DB), System.Data.DataSet))
+            CType(MinutesGet_Wizard, System.Data.DataSet).Merge(CType(MyBase.MinutesGet_Wizard(MinutesID, MeetingID, ResStatus, MeetingFilter), System.Data.DataSet))
             CacheMerge(Nothing, MinutesGet_Wizard)
             RaiseEvent RefreshMinutes(MTDataAction.MinutesGet, MinutesGet_Wizard)
             RaiseEvent RefreshResolutions(MTDataAction.ResolutionFind, MinutesGet_Wizard)
@@ -132,7 +132,7 @@ Partial Public Class MinuteTraqData
             ' With constraints off, merging rows that break DB keys or relations does not
             ' throw here. The synchronous MinutesGet_Wizard does not set this.
             EndMinutesGet_Wizard.EnforceConstraints = False
-            CType(EndMinutesGet_Wizard, System.Data.DataSet).Merge(CType(CType(MyBase.EndMinutesGet_Wizard(ar), DB), System.Data.DataSet))
+            CType(EndMinutesGet_Wizard, System.Data.DataSet).Merge(CType(MyBase.EndMinutesGet_Wizard(ar), System.Data.DataSet))
             CacheMerge(Nothing, EndMinutesGet_Wizard)
             RaiseEvent RefreshMinutes(MTDataAction.MinutesGet, EndMinutesGet_Wizard)
             RaiseEvent RefreshResolutions(MTDataAction.ResolutionFind, EndMinutesGet_Wizard)
@@ -174,7 +174,7 @@ Partial Public Class MinuteTraqData
 
         MinutesGetItemHistory = New DB
         Try
-            CType(MinutesGetItemHistory, System.Data.DataSet).Merge(CType(CType(MyBase.MinutesGetItemHistory(iType, ID), DB), System.Data.DataSet))
+            CType(MinutesGetItemHistory, System.Data.DataSet).Merge(CType(MyBase.MinutesGetItemHistory(iType, ID), System.Data.DataSet))
             CacheMerge(Nothing, MinutesGetItemHistory)
             ' History rows are merged into the cache like any other fetch, so later cache
             ' reads include them.
@@ -194,7 +194,7 @@ Partial Public Class MinuteTraqData
         Try
             ' Unaccepted minutes are announced with MinutesGet, not a separate action, so
             ' handlers treat them as an ordinary load.
-            CType(MinutesGetUnaccepted, System.Data.DataSet).Merge(CType(CType(MyBase.MinutesGetUnaccepted(), DB), System.Data.DataSet))
+            CType(MinutesGetUnaccepted, System.Data.DataSet).Merge(CType(MyBase.MinutesGetUnaccepted(), System.Data.DataSet))
             CacheMerge(Nothing, MinutesGetUnaccepted)
             RaiseEvent RefreshMinutes(MTDataAction.MinutesGet, MinutesGetUnaccepted)
         Catch ex As Exception
@@ -209,7 +209,7 @@ Partial Public Class MinuteTraqData
 
         MinutesFind = New DB
         Try
-            CType(MinutesFind, System.Data.DataSet).Merge(CType(CType(MyBase.MinutesFind(TextFields, Text, Status, DateFields, DateFrom, DateTo, UserFields, User, OtherFields, Other, Meetings, MeetingStatus, Limit), DB), System.Data.DataSet))
+            CType(MinutesFind, System.Data.DataSet).Merge(CType(MyBase.MinutesFind(TextFields, Text, Status, DateFields, DateFrom, DateTo, UserFields, User, OtherFields, Other, Meetings, MeetingStatus, Limit), System.Data.DataSet))
             ' The search result is merged into the cache before screens are told, so handlers
             ' can read it from either place.
             CacheMerge(Nothing, MinutesFind)
@@ -227,7 +227,7 @@ Partial Public Class MinuteTraqData
 
         MinutesItemFind = New DB
         Try
-            CType(MinutesItemFind, System.Data.DataSet).Merge(CType(CType(MyBase.MinutesItemFind(Text, SearchFullText, DateFrom, DateTo, VideoOnly), DB), System.Data.DataSet))
+            CType(MinutesItemFind, System.Data.DataSet).Merge(CType(MyBase.MinutesItemFind(Text, SearchFullText, DateFrom, DateTo, VideoOnly), System.Data.DataSet))
             ' Found items go to the cache first. Only the MinutesItem refresh is raised.
             CacheMerge(Nothing, MinutesItemFind)
             RaiseEvent RefreshMinutesItem(MTDataAction.MinutesItemFind, MinutesItemFind)
@@ -316,7 +316,7 @@ Partial Public Class MinuteTraqData
 
         Try
 
-            CType(MinutesIndexArchive, System.Data.DataSet).Merge(CType(CType(MyBase.MinutesIndexArchive(StartDate, EndDate, MeetingGroupID), DB), System.Data.DataSet))
+            CType(MinutesIndexArchive, System.Data.DataSet).Merge(CType(MyBase.MinutesIndexArchive(StartDate, EndDate, MeetingGroupID), System.Data.DataSet))
 
         Catch ex As Exception
             ExRethrow(ex)
@@ -330,7 +330,7 @@ Partial Public Class MinuteTraqData
 
         MinutesArchive = New DB
         Try
-            CType(MinutesArchive, System.Data.DataSet).Merge(CType(CType(MyBase.MinutesArchive(StartDate, EndDate, IncludeUnfinalized, MeetingGroupID), DB), System.Data.DataSet))
+            CType(MinutesArchive, System.Data.DataSet).Merge(CType(MyBase.MinutesArchive(StartDate, EndDate, IncludeUnfinalized, MeetingGroupID), System.Data.DataSet))
 
             ' One filter built from the meetings in this result is applied to all four file
             ' saves below, so files are cached only for meetings the archive returned.
@@ -410,7 +410,7 @@ Partial Public Class MinuteTraqData
 
         OrgGroupTypeUpdate = New DB
         Try
-            CType(OrgGroupTypeUpdate, System.Data.DataSet).Merge(CType(CType(MyBase.OrgGroupTypeUpdate(ds), DB), System.Data.DataSet))
+            CType(OrgGroupTypeUpdate, System.Data.DataSet).Merge(CType(MyBase.OrgGroupTypeUpdate(ds), System.Data.DataSet))
             ' The submitted ds is passed to CacheMerge together with the server reply, unlike
             ' the Get methods, which pass Nothing as the first argument.
             CacheMerge(ds, OrgGroupTypeUpdate)
@@ -431,7 +431,7 @@ Partial Public Class MinuteTraqData
             ' deleted on the server disappear locally. The clear happens before the call, so a
             ' failing call leaves this table empty in the cache.
             If OrgGroupTypeID = 0 Then moDataCache.OrgGroupType.Clear()
-            CType(OrgGroupTypeGet, System.Data.DataSet).Merge(CType(CType(MyBase.OrgGroupTypeGet(OrgGroupTypeID), DB), System.Data.DataSet))
+            CType(OrgGroupTypeGet, System.Data.DataSet).Merge(CType(MyBase.OrgGroupTypeGet(OrgGroupTypeID), System.Data.DataSet))
             CacheMerge(Nothing, OrgGroupTypeGet)
             RaiseEvent RefreshOrgGroupTypes(MTDataAction.OrgGroupTypeGet, OrgGroupTypeGet)
         Catch ex As Exception
@@ -516,7 +516,7 @@ Partial Public Class MinuteTraqData
 
         PublicHearingUpdate = New DB
         Try
-            CType(PublicHearingUpdate, System.Data.DataSet).Merge(CType(CType(MyBase.PublicHearingUpdate(ds), DB), System.Data.DataSet))
+            CType(PublicHearingUpdate, System.Data.DataSet).Merge(CType(MyBase.PublicHearingUpdate(ds), System.Data.DataSet))
             ' The submitted ds is passed along with the reply, as in the other Update methods.
             CacheMerge(ds, PublicHearingUpdate)
             RaiseEvent RefreshPublicHearings(MTDataAction.PublicHearingUpdate, PublicHearingUpdate)
@@ -535,7 +535,7 @@ Partial Public Class MinuteTraqData
             ' or MeetingID narrow the reply. After a filtered call the cache holds only the
             ' matching hearings.
             If PublicHearingID = 0 Then moDataCache.PublicHearing.Clear()
-            CType(PublicHearingGet, System.Data.DataSet).Merge(CType(CType(MyBase.PublicHearingGet(PublicHearingID, DateFrom, DateTo, PublicHearingStatus, MeetingID), DB), System.Data.DataSet))
+            CType(PublicHearingGet, System.Data.DataSet).Merge(CType(MyBase.PublicHearingGet(PublicHearingID, DateFrom, DateTo, PublicHearingStatus, MeetingID), System.Data.DataSet))
             CacheMerge(Nothing, PublicHearingGet)
             RaiseEvent RefreshPublicHearings(MTDataAction.PublicHearingGet, PublicHearingGet)
             ' A hearing fetch can also carry meeting and resolution rows, so those screens are
@@ -572,7 +572,7 @@ Partial Public Class MinuteTraqData
 
         RecipientUpdate = New DB
         Try
-            CType(RecipientUpdate, System.Data.DataSet).Merge(CType(CType(MyBase.RecipientUpdate(ds), DB), System.Data.DataSet))
+            CType(RecipientUpdate, System.Data.DataSet).Merge(CType(MyBase.RecipientUpdate(ds), System.Data.DataSet))
             ' The submitted ds is passed along with the reply, as in the other Update methods.
             CacheMerge(ds, RecipientUpdate)
             RaiseEvent RefreshRecipients(MTDataAction.RecipientUpdate, RecipientUpdate)
@@ -591,7 +591,7 @@ Partial Public Class MinuteTraqData
             ' An ID of 0 reloads every recipient. The cached table is cleared before the call,
             ' so a failure leaves it empty.
             If RecipientID = 0 Then moDataCache.Recipient.Clear()
-            CType(RecipientGet, System.Data.DataSet).Merge(CType(CType(MyBase.RecipientGet(RecipientID), DB), System.Data.DataSet))
+            CType(RecipientGet, System.Data.DataSet).Merge(CType(MyBase.RecipientGet(RecipientID), System.Data.DataSet))
             CacheMerge(Nothing, RecipientGet)
             RaiseEvent RefreshRecipients(MTDataAction.RecipientGet, RecipientGet)
         Catch ex As Exception
@@ -609,7 +609,7 @@ Partial Public Class MinuteTraqData
             ' The arguments go in a different order from this method's own parameters, with
             ' DistributionList before ShowInactive. Keep that order if either signature
             ' changes.
-            CType(RecipientFind, System.Data.DataSet).Merge(CType(CType(RecipientFind(Text, Department, DistributionList, ShowInactive), DB), System.Data.DataSet))
+            CType(RecipientFind, System.Data.DataSet).Merge(CType(RecipientFind(Text, Department, DistributionList, ShowInactive), System.Data.DataSet))
             CacheMerge(Nothing, RecipientFind)
             RaiseEvent RefreshRecipients(MTDataAction.RecipientFind, RecipientFind)
         Catch ex As Exception
@@ -681,7 +681,7 @@ Partial Public Class MinuteTraqData
         Try
             ' Link history rows are merged into the cache and announced as a resolution
             ' refresh.
-            CType(ResolutionGetLinkHistory, System.Data.DataSet).Merge(CType(CType(MyBase.ResolutionGetLinkHistory(ResolutionID), DB), System.Data.DataSet))
+            CType(ResolutionGetLinkHistory, System.Data.DataSet).Merge(CType(MyBase.ResolutionGetLinkHistory(ResolutionID), System.Data.DataSet))
             CacheMerge(Nothing, ResolutionGetLinkHistory)
             RaiseEvent RefreshResolutions(MTDataAction.ResolutionGetLinkHistory, ResolutionGetLinkHistory)
         Catch ex As Exception
