@@ -23,13 +23,13 @@ Public Module ClientSession
     End Sub
 
     ''' <summary>
-    ''' Runs the action on the first visible form of type T that opens (a dialog or message box that the code
+    ''' Runs the action on the first modal form of type T that opens (a dialog or message box that the code
     ''' under test shows modally), from a timer of this thread, which the dialog's own message loop runs.
     ''' </summary>
     Public Sub OnShown(Of T As Form)(action As Action(Of T))
         Dim oTimer As New Timer With {.Interval = 100}
         AddHandler oTimer.Tick, Sub()
-                                    Dim oForm = Application.OpenForms.OfType(Of T).FirstOrDefault(Function(f) f.Visible AndAlso f IsNot Main.App.MainForm)
+                                    Dim oForm = Application.OpenForms.OfType(Of T).FirstOrDefault(Function(f) f.Visible AndAlso f.Modal)
                                     If oForm Is Nothing Then Exit Sub
                                     oTimer.Stop()
                                     oTimer.Dispose()
