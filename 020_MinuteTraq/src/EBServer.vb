@@ -313,7 +313,7 @@ Partial Public Class EBServer
 
 			For Each unicastAddress As UnicastIPAddressInformation In properties.UnicastAddresses
 				If unicastAddress.Address.AddressFamily = AddressFamily.InterNetwork AndAlso Not IPAddress.IsLoopback(unicastAddress.Address) Then
-
+					Try
 					If Not unicastAddress.IsDnsEligible AndAlso currentUseableAddress Is Nothing Then
 						currentUseableAddress = unicastAddress
 					Else
@@ -325,6 +325,10 @@ Partial Public Class EBServer
 							Return unicastAddress.Address.ToString()
 						End If
 					End If
+					Catch ex As NotImplementedException
+						' Mono knows no DNS eligibility or prefix origin: the first such address serves.
+						Return unicastAddress.Address.ToString()
+					End Try
 				End If
 			Next
 		Next

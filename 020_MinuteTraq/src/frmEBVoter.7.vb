@@ -13,6 +13,17 @@ Partial Public Class frmEBVoter
     Inherits System.Windows.Forms.Form
     Implements IDiagnosticScriptHandler
 
+    ''' <summary>
+    ''' The designer's components (the timers) go with the form.
+    ''' </summary>
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then components.Dispose()
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
 #Region " Vote State "
 
     Private mfShowVoteBar As Boolean = False

@@ -170,8 +170,8 @@ namespace Infragistics.Win.UltraWinToolbars
         internal override ToolStripItem CreateItem(bool inMenu) { return new ToolStripLabel(); }
     }
 
-    /// <summary>Button with a checked state, optionally one of an option set.</summary>
-    public class StateButtonTool : ToolBase
+    /// <summary>Button with a checked state, optionally one of an option set (a ButtonTool: callers get it as one).</summary>
+    public class StateButtonTool : ButtonTool
     {
         bool isChecked;
         public StateButtonTool(string key) : base(key) { }

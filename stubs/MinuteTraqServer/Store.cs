@@ -182,7 +182,18 @@ namespace MinuteTraqServer
             return Equals(a, b);
         }
 
-        /// <summary>Copies rows into a result set (Password values of user accounts are left blank).</summary>
+        /// <summary>
+        /// A user's password as the program's data holds it: its MD5 hash (M2Common HashMD5BinHex), as the
+        /// boardroom server checks its members' logins against it; empty when there is none. The stored text
+        /// never leaves the server.
+        /// </summary>
+        public static string PasswordHash(string password)
+        {
+            if (string.IsNullOrEmpty(password)) return "";
+            return M2Common.Util.IsMD5BinHex(password) ? password : M2Common.Util.HashMD5BinHex(password);
+        }
+
+        /// <summary>Copies rows into a result set (Password values of user accounts go out as their hash).</summary>
         public static void CopyRows(DB_1_0 result, IEnumerable<DataRow> rows)
         {
             foreach (DataRow r in rows)
@@ -191,7 +202,7 @@ namespace MinuteTraqServer
                 DataTable t = result.Tables[r.Table.TableName];
                 DataRow n = t.NewRow();
                 foreach (DataColumn c in r.Table.Columns) n[c.ColumnName] = r[c];
-                if (t.TableName == "UserAccount") n["Password"] = "";
+                if (t.TableName == "UserAccount") n["Password"] = PasswordHash(r["Password"] as string);
                 DataColumn[] pk = t.PrimaryKey;
                 if (pk.Length > 0 && t.Rows.Find(pk.Select(c => n[c]).ToArray()) != null) continue;
                 t.Rows.Add(n);
@@ -341,7 +352,7 @@ namespace MinuteTraqServer
                         {
                             DataColumn sc = st.Columns[c.ColumnName];
                             if (sc == null || (!fNew && sc.ReadOnly)) continue;
-                            if (st.TableName == "UserAccount" && sc.ColumnName == "Password" && !fNew && string.IsNullOrEmpty(r[c] as string)) continue;
+                            if (st.TableName == "UserAccount" && sc.ColumnName == "Password" && !fNew && (string.IsNullOrEmpty(r[c] as string) || (string)r[c] == PasswordHash(target[sc] as string))) continue;
                             target[sc] = r[c] == DBNull.Value ? DBNull.Value : ToColumnType(sc, r[c]);
                         }
                         if (st.Columns.Contains("Updated")) target["Updated"] = dNow;
