@@ -160,7 +160,7 @@ Partial Public Class EBServer
 	Public ReadOnly Property ConnectionsValidUsers() As IConnection()
 		Get
 			SyncLock moConnections
-				Return moConnections.FindAll(Function(oItem As IConnection) oItem.Credentials.IsValidUser AndAlso oItem.Status = EBConnectionStatus.Connected).ToArray()
+				Return moConnections.FindAll(Function(oItem As IConnection) oItem.Credentials.IsValidUser AndAlso oItem.Status = EBConnectionStatus.Authenticated).ToArray()
 			End SyncLock
 		End Get
 	End Property
@@ -732,7 +732,7 @@ Partial Public Class EBServer
 	Public Function SendMessageToMinutesMakerClerk(ByVal message As MessageWrapper, Optional ByVal RetryIfClerkNotConnected As Boolean = True) As Boolean
 
 		For Each oConnection In Me.Connections
-			If oConnection.Status = EBConnectionStatus.Connected AndAlso oConnection.Credentials.UserID = M2Common.Main.Master.CurrentUser.UserID Then
+			If oConnection.Status = EBConnectionStatus.Authenticated AndAlso oConnection.Credentials.UserID = M2Common.Main.Master.CurrentUser.UserID Then
 				oConnection.EnqueueMessage(message)
 				Return True
 			End If

@@ -238,7 +238,11 @@ Partial Public Class frmEBVoter
             If miVoteWaiting <> EBVote.NoVote AndAlso iMyVote = miVoteWaiting Then miVoteWaiting = EBVote.NoVote
             lblVoteSending.Visible = miVoteWaiting <> EBVote.NoVote
 
+            ' The designer hides the vote buttons: a voter gets them during a vote.
             Dim fCanVote As Boolean = CanVoteOnCurrentItem
+            cmdVoteYes.Visible = moClient.Credentials.IsVoter
+            cmdVoteNo.Visible = moClient.Credentials.IsVoter
+            cmdVoteAbstain.Visible = moClient.Credentials.IsVoter
             cmdVoteYes.Enabled = fCanVote
             cmdVoteNo.Enabled = fCanVote
             cmdVoteAbstain.Enabled = fCanVote
