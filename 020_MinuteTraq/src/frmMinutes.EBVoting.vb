@@ -251,7 +251,8 @@ Partial Public Class frmMinutes
             dsRights.Merge(dsMain.Attendance)
             moEBServer.RefreshCredentials(dsRights)
             moEBServer.Start()
-            moEBServer.AddFileResource("AgencyLogo", App.AgencyLogoPath, "Agency Logo", EBFileResourcePermission.Public)
+            ' The agency logo goes out when one is set (frmSettings); a resource needs its file.
+            If IO.File.Exists(App.AgencyLogoPath) Then moEBServer.AddFileResource("AgencyLogo", App.AgencyLogoPath, "Agency Logo", EBFileResourcePermission.Public)
 
             moEBClient = New EBClient
             moEBClient.Start("localhost", M2Common.Main.Master.CurrentUser.UserLogin, M2Common.Main.Master.CurrentUserAccount.Password)
