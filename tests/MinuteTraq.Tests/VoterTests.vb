@@ -24,6 +24,7 @@ Public Class VoterTests
     Private msPassword As String
     Private miVoterID As Integer
     Private mfUseFoxit As Boolean
+    Private mfNoFullScreenMode As Boolean
 
     <SetUp>
     Public Sub StartBoardroom()
@@ -31,6 +32,7 @@ Public Class VoterTests
         ' -ENABLEANNOTATIONS: the Foxit viewer (the ceTe one is ActiveX, which Mono cannot host).
         mfUseFoxit = PDFViewerRegistration.UseFoxit
         SetUseFoxit(True)
+        mfNoFullScreenMode = Main.NoFullScreenMode
         Main.NoFullScreenMode = True
 
         ' A board member of the meeting, with a password, on the MinuteTraq server.
@@ -97,6 +99,7 @@ Public Class VoterTests
         If moClerk IsNot Nothing Then moClerk.Stop()
         If moServer IsNot Nothing Then moServer.Stop()
         SetUseFoxit(mfUseFoxit)
+        Main.NoFullScreenMode = mfNoFullScreenMode
         ClientSession.DoEvents()
     End Sub
 
@@ -110,7 +113,7 @@ Public Class VoterTests
 
         moClerk.VoteStart(New Long() {ItemID})
         WaitUntil(Function() moVoter.cmdVoteYes.Enabled, "The vote reaches the voter.")
-        moVoter.cmdVoteYes.PerformClick()
+        PressKey(Keys.Alt Or Keys.Y)
 
         WaitUntil(Function() moServer.VoteInfo.GetUserVote(miVoterID) = EBVote.Yes, "The server counts the voter's Yes.")
         Assert.AreEqual(1, moServer.VoteInfo.VoteSummary.Yes)
@@ -121,7 +124,7 @@ Public Class VoterTests
     Public Sub VoteOutsideAVoteIsNotCounted()
         SignIn()
         Assert.IsFalse(moVoter.cmdVoteYes.Enabled, "No vote is in progress: the voter has no Yes to give.")
-        moVoter.cmdVoteYes.PerformClick()
+        PressKey(Keys.Alt Or Keys.Y)
 
         ' A member's own client that sends a Yes anyway is refused by the server.
         Dim oMember As New EBClient
@@ -158,6 +161,11 @@ Public Class VoterTests
         moVoter.txtPassword.Text = msPassword
         moVoter.cmdLogin.PerformClick()
         WaitUntil(Function() moVoter.pgeMainUI.Tab.Selected, "The voter signs in.")
+    End Sub
+
+    ''' <summary>A key released on the voter's window (the form previews the keys of its controls).</summary>
+    Private Sub PressKey(ByVal iKeys As Keys)
+        GetType(Control).GetMethod("OnKeyUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(moVoter, New Object() {New KeyEventArgs(iKeys)})
     End Sub
 
     ''' <summary>Main's -ENABLEANNOTATIONS switch, which PDFViewerRegistration reads once from the command line.</summary>
