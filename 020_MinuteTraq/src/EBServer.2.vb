@@ -9,8 +9,9 @@ Partial Public Class EBServer
 	''' <summary>
 	''' What a connection gets once its login is accepted: the meeting, the files it may request,
 	''' the agenda outline and current items, attendance, the timer, the vote state (any vote in
-	''' progress) and the votes so far, the speaker queue and the video address; then every connection gets the new
-	''' list of users online. The version info comes last, as it asks the MinuteTraq server.
+	''' progress) and the votes so far, the speaker queue and the video address; then every
+	''' connection gets the new list of users online. The version info comes last, as it asks the
+	''' MinuteTraq server.
 	''' </summary>
 	Private Sub SendStartupData(ByVal oConnection As IConnection)
 		SendMeetingInfo(oConnection)
