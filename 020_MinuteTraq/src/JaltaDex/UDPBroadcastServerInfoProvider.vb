@@ -28,7 +28,9 @@ Namespace Global.MinuteTraq
 
         Protected Overrides Function GetIPEndPoints() As IEnumerable(Of IPEndPoint)
             logger.Debug("UDPBroadcastServerInfoProvider broadcast to endpoints at port 8100")
-            Dim oEndPoint As New IPEndPoint(IPAddress.Broadcast, 8100)
+            ' The network's broadcast address, unless the program's settings name the address to ask (EBLocatorAddress).
+            Dim sAddress As String = System.Configuration.ConfigurationManager.AppSettings("EBLocatorAddress")
+            Dim oEndPoint As New IPEndPoint(If(String.IsNullOrEmpty(sAddress), IPAddress.Broadcast, IPAddress.Parse(sAddress)), 8100)
             Return {oEndPoint}
         End Function
 
