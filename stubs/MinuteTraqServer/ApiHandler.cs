@@ -33,7 +33,7 @@ namespace MinuteTraqServer
         public void Dispose() { }
     }
 
-    public class ApiHandler : IHttpHandler
+    public partial class ApiHandler : IHttpHandler
     {
         public bool IsReusable { get { return true; } }
 
@@ -137,6 +137,8 @@ namespace MinuteTraqServer
                 return Speakers(db, int.Parse(sAction, CultureInfo.InvariantCulture));
             if (verb == "POST" && sController == "meeting" && sAction.Equals("Speakers", StringComparison.OrdinalIgnoreCase))
                 return SaveSpeakers(context, c, db);
+            object more = RouteImports(context, c, verb, route) ?? RouteKiosk(context, c, verb, route);
+            if (more != null) return more;
             throw new ApiException(404, verb + " " + context.Request.Path + " is not supported by the stand-in MinuteTraq server.");
         }
 
