@@ -152,7 +152,7 @@ Partial Public Class frmEBKiosk
                     ' Throttled by SpeakerItemRefrehThreshold seconds, measured from when the
                     ' request was started.
                     If Now > mLastItemFetchTime.AddSeconds(SpeakerItemRefrehThreshold) Then
-                        FetchSignupItemsAsync(Of Integer, SpeakerSignupInfoModel())(AddressOf FetchSignupItemsSync, AddressOf OnSignupItemsReceived, mRequestGate, mKioskPresentationService.CurrentMeeting.Id)
+                        FetchSignupItemsAsync(Of Integer?, SpeakerSignupInfoModel())(AddressOf FetchSignupItemsSync, AddressOf OnSignupItemsReceived, mRequestGate, mKioskPresentationService.CurrentMeeting.Id)
                         mLastItemFetchTime = Now
                     End If
                 End If
@@ -164,8 +164,8 @@ Partial Public Class frmEBKiosk
             End If
             ' Both meeting lists are refetched every 30 seconds regardless of the page shown.
             If Now > mLastMeetingFetchTime.AddSeconds(30) Then
-                FetchSignupItemsAsync(Of Integer, List(Of MinuteTraq.EBoardroom.MeetingsDisplayModel))(AddressOf FetchLiveSignupMeetingSync, AddressOf OnLiveMeetingsListReceived, mLiveRequestGate)
-                FetchSignupItemsAsync(Of Integer, SpeakerSignupInfoModel())(AddressOf FetchSignupItemsSync, AddressOf OnMeetingsListReceived, mRequestGate)
+                FetchSignupItemsAsync(Of Integer?, List(Of MinuteTraq.EBoardroom.MeetingsDisplayModel))(AddressOf FetchLiveSignupMeetingSync, AddressOf OnLiveMeetingsListReceived, mLiveRequestGate)
+                FetchSignupItemsAsync(Of Integer?, SpeakerSignupInfoModel())(AddressOf FetchSignupItemsSync, AddressOf OnMeetingsListReceived, mRequestGate)
                 mLastMeetingFetchTime = Now
             End If
 
@@ -228,8 +228,8 @@ Partial Public Class frmEBKiosk
                         mAvailableMeetings.Clear()
                         mKioskPresentationService.CurrentAgency = agency
                         mKioskPresentationService.CurrentMeeting = Nothing
-                        FetchSignupItemsAsync(Of Integer, List(Of MinuteTraq.EBoardroom.MeetingsDisplayModel))(AddressOf FetchLiveSignupMeetingSync, AddressOf OnLiveMeetingsListReceived, mLiveRequestGate)
-                        FetchSignupItemsAsync(Of Integer, SpeakerSignupInfoModel())(AddressOf FetchSignupItemsSync, AddressOf OnMeetingsListReceived, mRequestGate)
+                        FetchSignupItemsAsync(Of Integer?, List(Of MinuteTraq.EBoardroom.MeetingsDisplayModel))(AddressOf FetchLiveSignupMeetingSync, AddressOf OnLiveMeetingsListReceived, mLiveRequestGate)
+                        FetchSignupItemsAsync(Of Integer?, SpeakerSignupInfoModel())(AddressOf FetchSignupItemsSync, AddressOf OnMeetingsListReceived, mRequestGate)
                         RefreshAgencyLogo()
                         RefreshAgencyInfo()
                         SetPage(KioskPage.MeetingsSelection)

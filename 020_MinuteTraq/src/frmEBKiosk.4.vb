@@ -103,7 +103,7 @@ Partial Public Class frmEBKiosk
 
         Dim sci As New SpeakerContactInfo
         sci.Name = Me.txtName.Text
-        sci.Email = Me.txtPhone.Text
+        sci.Email = Me.txtEmail.Text
         sci.Phone = Me.txtPhone.Text
         sci.Address = Me.txtAddress.Text
 
@@ -208,7 +208,7 @@ Partial Public Class frmEBKiosk
             Me.cmdNext_Signup.Enabled = False
             Me.cmdSignup_NoItems.Enabled = False
 
-            Me.FetchSignupItemsAsync(Of Integer, SpeakerSignupInfoModel())(AddressOf FetchSignupItemsSync, AddressOf OnSignupItemsReceived, mRequestGate, mKioskPresentationService.CurrentMeeting.Id, True)
+            Me.FetchSignupItemsAsync(Of Integer?, SpeakerSignupInfoModel())(AddressOf FetchSignupItemsSync, AddressOf OnSignupItemsReceived, mRequestGate, mKioskPresentationService.CurrentMeeting.Id, True)
 
         End If
 

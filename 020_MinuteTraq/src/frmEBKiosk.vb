@@ -73,28 +73,27 @@ Partial Public Class frmEBKiosk
     ' These variables will be used to manage the delay between subsequent touches
     Private mLastTouchedTimeStamp As DateTime?
     ''' <summary>
-    ''' A DateTime field starts as DateTime.MinValue, so before it is assigned, an elapsed-time
-    ''' check against it exceeds any threshold, including the five seconds of mMessageSeconds.
+    ''' The far-future value means no timer is running; SetPage sets the real start time.
     ''' </summary>
-    Private mMessageStartTime As DateTime
-    Private mLiveMeetingResetTimeStart As DateTime
+    Private mMessageStartTime As DateTime = #12/30/9999#
+    Private mLiveMeetingResetTimeStart As DateTime = #12/30/9999#
     ''' <summary>
-    ''' Stays Nothing until assigned. Any call through it before then throws NullReferenceException.
+    ''' Made in InitForm (New).
     ''' </summary>
     Private mKioskPresentationService As KioskPresentationService
 
     ''' <summary>
-    ''' ReadOnly fields can be assigned only here or in a constructor. With no initializer, each
-    ''' bitmap stays Nothing unless a constructor of this class sets it.
+    ''' The no-position image is blank, of the size of the thumbs-down image, so a row with no
+    ''' position keeps its layout. It is made transparent in New.
     ''' </summary>
-    Private ReadOnly mNoPositionImage As Bitmap
-    Private ReadOnly mApproveImage_Selected As Bitmap
-    Private ReadOnly mApproveImage_Neutral As Bitmap
-    Private ReadOnly mDisapproveImage_Selected As Bitmap
-    Private ReadOnly mDisapproveImage_Neutral As Bitmap
-    Private ReadOnly mCheckBox_Checked As Bitmap
-    Private ReadOnly mCheckBox_Unchecked As Bitmap
-    Private ReadOnly mCommentWatermark As Bitmap
+    Private ReadOnly mNoPositionImage As Bitmap = New Bitmap(My.Resources.ThumbsDown_Neutral.Width, My.Resources.ThumbsDown_Neutral.Height)
+    Private ReadOnly mApproveImage_Selected As Bitmap = My.Resources.ThumbsUp_Selected
+    Private ReadOnly mApproveImage_Neutral As Bitmap = My.Resources.ThumbsUp_Neutral
+    Private ReadOnly mDisapproveImage_Selected As Bitmap = My.Resources.ThumbsDown_Selected
+    Private ReadOnly mDisapproveImage_Neutral As Bitmap = My.Resources.ThumbsDown_Neutral
+    Private ReadOnly mCheckBox_Checked As Bitmap = My.Resources.CheckBox_Checked
+    Private ReadOnly mCheckBox_Unchecked As Bitmap = My.Resources.CheckBox_Unchecked
+    Private ReadOnly mCommentWatermark As Bitmap = My.Resources.CommentWatermark
     Private mRefreshObject As KioskPresentationService.SpeakerSignupRefreshObject
 #End Region 'Class Level Variables/Handlers
 
@@ -129,25 +128,24 @@ Partial Public Class frmEBKiosk
 
     ' This is the semapore object used to manage calls to the service layer object to fetch for new
     ' meetings
-    Private mLiveRequestGate As Threading.AutoResetEvent
+    Private mLiveRequestGate As New Threading.AutoResetEvent(True)
 
     ' This is the semaphorce object used to manage individual calls to the service layer object
     ' to fetch for updated meeting data
-    Private mRequestGate As Threading.AutoResetEvent
+    Private mRequestGate As New Threading.AutoResetEvent(True)
 
     ''' <summary>
     ''' Dictionary.Add throws ArgumentException on a key that is already present, while the indexer
     ''' replaces the existing entry. Live and upcoming meetings are kept in separate dictionaries,
     ''' so the same key can appear in both.
     ''' </summary>
-    Private mAvailableMeetings As Dictionary(Of Integer, MinuteTraq.EBoardroom.MeetingsDisplayModel)
-    Private mAvailableLiveMeetings As Dictionary(Of Integer, MinuteTraq.EBoardroom.MeetingsDisplayModel)
+    Private mAvailableMeetings As New Dictionary(Of Integer, MinuteTraq.EBoardroom.MeetingsDisplayModel)
+    Private mAvailableLiveMeetings As New Dictionary(Of Integer, MinuteTraq.EBoardroom.MeetingsDisplayModel)
     ''' <summary>
-    ''' Both fetch times start as DateTime.MinValue, so the first time-based comparison sees an
-    ''' elapsed time far past any refresh threshold.
+    ''' A date near the minimum makes the first staleness check treat the data as old.
     ''' </summary>
-    Private mLastMeetingFetchTime As DateTime
-    Private mLastItemFetchTime As DateTime
+    Private mLastMeetingFetchTime As DateTime = #1/2/0001#
+    Private mLastItemFetchTime As DateTime = #1/2/0001#
     Private mIsRefreshingServerList As Boolean
     ''' <summary>
     ''' The same duplicate-key rule applies. Adding an item id that is already selected through Add
@@ -158,8 +156,8 @@ Partial Public Class frmEBKiosk
     ''' Declared as IList, so the cost of Contains depends on the list assigned here. For a List(Of
     ''' Long) it scans every entry.
     ''' </summary>
-    Private mSelectedItemLookup As IList(Of Long)
-    Private mSelectedItemRows As List(Of Infragistics.Win.UltraWinGrid.UltraGridRow)
+    Private mSelectedItemLookup As IList(Of Long) = New List(Of Long)
+    Private mSelectedItemRows As List(Of Infragistics.Win.UltraWinGrid.UltraGridRow) = New List(Of Infragistics.Win.UltraWinGrid.UltraGridRow)
     Private mScrollBegin As Integer
     Private mMaxScrollPosition As Integer
 

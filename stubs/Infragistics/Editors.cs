@@ -198,7 +198,8 @@ namespace Infragistics.Win.UltraWinEditors
             if (InnerControl is TextBox t) t.TextAlign = appearance.TextHAlign == HAlign.Right ? HorizontalAlignment.Right : appearance.TextHAlign == HAlign.Center ? HorizontalAlignment.Center : HorizontalAlignment.Left;
         }
         public Appearance NullTextAppearance { get { return nullTextAppearance ?? (nullTextAppearance = new Appearance()); } set { nullTextAppearance = value; } }
-        public override Color BackColor { get { return base.BackColor; } set { base.BackColor = value; if (InnerControl != null) InnerControl.BackColor = value; } }
+        // WinForms' text and combo boxes can't be transparent: a see-through colour leaves the inner control as it is
+        public override Color BackColor { get { return base.BackColor; } set { base.BackColor = value; if (InnerControl != null && value.A == 255) InnerControl.BackColor = value; } }
         public override Color ForeColor { get { return base.ForeColor; } set { base.ForeColor = value; if (InnerControl != null) InnerControl.ForeColor = value; } }
         public string NullText { get; set; }
         public bool Nullable { get; set; } = true;

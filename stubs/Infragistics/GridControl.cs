@@ -106,7 +106,8 @@ namespace Infragistics.Win.UltraWinGrid
             }
             cache.Clear();
             BuildRows();
-            OnInitializeLayout(new InitializeLayoutEventArgs(layout));
+            // raised when data is bound, not when the data source is cleared (a form's handler lays out its columns)
+            if (list != null) OnInitializeLayout(new InitializeLayoutEventArgs(layout));
             ConfigureView();
             foreach (var r in rows.Items) FireInitializeRow(r, false);
             RefreshFilters();

@@ -41,11 +41,13 @@ Public Class KioskConfigurationSettings : Inherits M2Common.Config.Configuration
     ''' </summary>
     Public ReadOnly Property Server() As String
         Get
+            ' A server (host[:port]) stored in the settings file wins, e.g. one on this machine.
+            Dim sServer As String = CStr(GetValue("Server", String.Empty, False))
+            If sServer <> String.Empty Then Return sServer
             ' With no agency set there is no server, so callers get an empty string instead of
             ' ".agenda.example".
             If Agency <> String.Empty Then
-                ' Derived on each read, e.g. agency "cityx" gives "cityx.agenda.example"; no
-                ' server value is stored.
+                ' Otherwise derived on each read, e.g. agency "cityx" gives "cityx.agenda.example".
                 Return String.Format("{0}.agenda.example", Agency)
             End If
             Return String.Empty
@@ -57,8 +59,8 @@ Public Class KioskConfigurationSettings : Inherits M2Common.Config.Configuration
     ''' </summary>
     Public ReadOnly Property IsSecure() As Boolean
         Get
-            ' Fixed; never read from the configuration file.
-            Return True
+            ' https unless the settings file says Secure=False (a server on this machine).
+            Return CBool(GetValue("Secure", True, False))
         End Get
     End Property
 

@@ -122,8 +122,8 @@ Partial Public Class frmEBKiosk
 
         RefreshAgencyLogo()
         RefreshAgencyInfo()
-        FetchSignupItemsAsync(Of Integer, List(Of MinuteTraq.EBoardroom.MeetingsDisplayModel))(AddressOf FetchLiveSignupMeetingSync, AddressOf OnLiveMeetingsListReceived, mLiveRequestGate)
-        FetchSignupItemsAsync(Of Integer, SpeakerSignupInfoModel())(AddressOf FetchSignupItemsSync, AddressOf OnMeetingsListReceived, mRequestGate)
+        FetchSignupItemsAsync(Of Integer?, List(Of MinuteTraq.EBoardroom.MeetingsDisplayModel))(AddressOf FetchLiveSignupMeetingSync, AddressOf OnLiveMeetingsListReceived, mLiveRequestGate)
+        FetchSignupItemsAsync(Of Integer?, SpeakerSignupInfoModel())(AddressOf FetchSignupItemsSync, AddressOf OnMeetingsListReceived, mRequestGate)
         SetPage(KioskPage.MeetingsSelection)
     End Sub
     Private Sub frmEBKiosk_FormClosing(sender As System.Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
@@ -240,8 +240,8 @@ Partial Public Class frmEBKiosk
                         SetPage(KioskPage.Signup)
                     End If
 
-                    FetchSignupItemsAsync(Of Integer, List(Of MinuteTraq.EBoardroom.MeetingsDisplayModel))(AddressOf FetchLiveSignupMeetingSync, AddressOf OnLiveMeetingsListReceived, mLiveRequestGate)
-                    FetchSignupItemsAsync(Of Integer, SpeakerSignupInfoModel())(AddressOf FetchSignupItemsSync, AddressOf OnMeetingsListReceived, mRequestGate)
+                    FetchSignupItemsAsync(Of Integer?, List(Of MinuteTraq.EBoardroom.MeetingsDisplayModel))(AddressOf FetchLiveSignupMeetingSync, AddressOf OnLiveMeetingsListReceived, mLiveRequestGate)
+                    FetchSignupItemsAsync(Of Integer?, SpeakerSignupInfoModel())(AddressOf FetchSignupItemsSync, AddressOf OnMeetingsListReceived, mRequestGate)
                 Case EBMessageType.DeAuthenticate
 
                     ' The page is left only when the user is on the live meeting that was
@@ -250,8 +250,8 @@ Partial Public Class frmEBKiosk
                         SetPage(KioskPage.MeetingsSelection)
                     End If
 
-                    FetchSignupItemsAsync(Of Integer, List(Of MinuteTraq.EBoardroom.MeetingsDisplayModel))(AddressOf FetchLiveSignupMeetingSync, AddressOf OnLiveMeetingsListReceived, mLiveRequestGate)
-                    FetchSignupItemsAsync(Of Integer, SpeakerSignupInfoModel())(AddressOf FetchSignupItemsSync, AddressOf OnMeetingsListReceived, mRequestGate)
+                    FetchSignupItemsAsync(Of Integer?, List(Of MinuteTraq.EBoardroom.MeetingsDisplayModel))(AddressOf FetchLiveSignupMeetingSync, AddressOf OnLiveMeetingsListReceived, mLiveRequestGate)
+                    FetchSignupItemsAsync(Of Integer?, SpeakerSignupInfoModel())(AddressOf FetchSignupItemsSync, AddressOf OnMeetingsListReceived, mRequestGate)
 
                 Case EBMessageType.UpdateLogo
                     ShowAgencyLogo()
@@ -315,7 +315,7 @@ Partial Public Class frmEBKiosk
 
         If mKioskPresentationService.CurrentMeeting IsNot Nothing Then
             ' The type arguments are given explicitly because a meeting Id is passed as TInput.
-            FetchSignupItemsAsync(Of Integer, SpeakerSignupInfoModel())(AddressOf FetchSignupItemsSync, AddressOf OnSignupItemsReceived, mRequestGate, mKioskPresentationService.CurrentMeeting.Id)
+            FetchSignupItemsAsync(Of Integer?, SpeakerSignupInfoModel())(AddressOf FetchSignupItemsSync, AddressOf OnSignupItemsReceived, mRequestGate, mKioskPresentationService.CurrentMeeting.Id)
             lblSignupMeetingTitle.Text = mKioskPresentationService.CurrentMeeting.Title
         Else
             gridItemSelection.DataSource = Nothing

@@ -1,0 +1,149 @@
+Imports System.Net
+Imports System.Net.Sockets
+Imports NUnit.Framework
+
+''' <summary>
+''' The speaker sign-up kiosk as `MinuteTraq.exe -Kiosk` starts it (Main.StartEBoardroomKiosk: frmEBKiosk
+''' in its own message loop), signed in as the kiosk's account of agency master on the stand-in server
+''' (ClientSession's server), reached through a relay on this machine that the kiosk's settings file
+''' names, so that a test can take the server away. Needs a display (Xvfb) and the stand-in server.
+''' </summary>
+<TestFixture>
+Public Class KioskTests
+
+    Private moRelay As Relay
+
+    <OneTimeSetUp>
+    Public Sub PointTheKioskAtTheServer()
+        ClientSession.Connect()
+        moRelay = New Relay(ClientSession.Server)
+        Dim oSettings As New EBoardroom.KioskConfigurationSettings
+        oSettings.Agency = "master"
+        oSettings.SetValue("Server", "127.0.0.1:" & moRelay.Port, False)
+        oSettings.SetValue("Secure", False, False)
+    End Sub
+
+    <OneTimeTearDown>
+    Public Sub StopRelay()
+        moRelay.Stop()
+    End Sub
+
+    ''' <summary>
+    ''' Runs the kiosk as Main's -Kiosk switch does; each step runs from a timer of the kiosk's message loop
+    ''' until it gives True, then the next; the kiosk closes after the last step or after 30 seconds.
+    ''' </summary>
+    Private Function RunKiosk(ParamArray steps As Func(Of frmEBKiosk, Boolean)()) As Integer
+        ' The kiosk is a program of its own: the test's connection (Main.Data and the connection the server
+        ' named, which every answer to the kiosk's data layer sets again) is put back after it.
+        Dim oData = Main.Data
+        Dim iConnection = M2Common.Main.Master.ConnectionInfo.ConnectionID
+        Dim iStep As Integer = 0
+        Dim dStart = Date.Now
+        Dim oTimer As New Timer With {.Interval = 200}
+        AddHandler oTimer.Tick, Sub()
+                                    Dim frm = Application.OpenForms.OfType(Of frmEBKiosk)().FirstOrDefault()
+                                    If frm Is Nothing Then Exit Sub
+                                    If iStep < steps.Length AndAlso steps(iStep)(frm) Then iStep += 1
+                                    If iStep >= steps.Length OrElse Date.Now > dStart.AddSeconds(30) Then
+                                        oTimer.Stop()
+                                        frm.Close()
+                                    End If
+                                End Sub
+        oTimer.Start()
+        Try
+            Main.StartEBoardroomKiosk()
+        Finally
+            oTimer.Dispose()
+            Main.Data = oData
+            M2Common.Main.Master.ConnectionInfo.ConnectionID = iConnection
+        End Try
+        Return iStep
+    End Function
+
+    ''' <summary>Clicks a cell of the grid's first column as the user does (the grid's DataGridView raises CellClick).</summary>
+    Private Sub ClickRow(oGrid As Control, iRow As Integer)
+        Dim oView = oGrid.Controls.OfType(Of DataGridView)().First()
+        GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(oView, {New DataGridViewCellEventArgs(0, iRow)})
+    End Sub
+
+    <Test>
+    Public Sub SpeakerSignsUpAtTheKioskAndTheServerStoresIt()
+        Dim sName = "Speaker " & Guid.NewGuid.ToString("N")
+        Dim oMeeting As EBoardroom.MeetingsDisplayModel = Nothing
+        Dim sMessage As String = Nothing
+        Dim iDone = RunKiosk(
+            Function(frm) frm.gridUpcomingMeetings.Rows.Count > 0,
+            Function(frm)
+                oMeeting = CType(frm.gridUpcomingMeetings.Rows(0).ListObject, EBoardroom.MeetingsDisplayModel)
+                ClickRow(frm.gridUpcomingMeetings, 0)
+                Return True
+            End Function,
+            Function(frm) frm.cmdSignup_NoItems.Enabled AndAlso frm.cmdSignup_NoItems.Visible,
+            Function(frm)
+                frm.txtName.Text = sName
+                frm.txtEmail.Text = "speaker@mail.example"
+                frm.txtPhone.Text = "555-0100"
+                frm.txtAddress.Text = "1 Main Street"
+                frm.txtComments.Text = "On the budget"
+                frm.cmdSignup_NoItems.PerformClick()
+                sMessage = frm.lblSignupMessage.Text
+                Return True
+            End Function)
+
+        Assert.AreEqual(4, iDone, "The kiosk went through every step.")
+        StringAssert.Contains(sName, sMessage, "The kiosk shows the server's answer.")
+        Dim oSpeaker = Main.Data.SpeakerSignupGet(oMeeting.Id).SpeakerSignup.Single(Function(s) s.Name = sName)
+        Assert.AreEqual("On the budget", oSpeaker.Comment)
+        Assert.AreEqual("555-0100", oSpeaker.Phone)
+    End Sub
+
+    ''' <summary>A relay of TCP connections to the server, which can be stopped: the server is then gone.</summary>
+    Private Class Relay
+        Private ReadOnly moListener As TcpListener
+        Private ReadOnly msServer As String
+        Private ReadOnly moOpen As New List(Of TcpClient)
+
+        Public Sub New(sServer As String)
+            msServer = sServer
+            moListener = New TcpListener(IPAddress.Loopback, 0)
+            moListener.Start()
+            moListener.BeginAcceptTcpClient(AddressOf Accepted, Nothing)
+        End Sub
+
+        Public ReadOnly Property Port As Integer
+            Get
+                Return CType(moListener.LocalEndpoint, IPEndPoint).Port
+            End Get
+        End Property
+
+        Private Sub Accepted(ar As IAsyncResult)
+            Dim oClient As TcpClient
+            Try
+                oClient = moListener.EndAcceptTcpClient(ar)
+            Catch
+                Exit Sub
+            End Try
+            moListener.BeginAcceptTcpClient(AddressOf Accepted, Nothing)
+            Dim sParts = msServer.Split(":"c)
+            Dim oServer As New TcpClient(sParts(0), CInt(sParts(1)))
+            SyncLock moOpen
+                moOpen.Add(oClient)
+                moOpen.Add(oServer)
+            End SyncLock
+            oClient.GetStream().CopyToAsync(oServer.GetStream()).ContinueWith(Sub(t) oServer.Close())
+            oServer.GetStream().CopyToAsync(oClient.GetStream()).ContinueWith(Sub(t) oClient.Close())
+        End Sub
+
+        ''' <summary>Refuses new connections and drops the open ones.</summary>
+        Public Sub [Stop]()
+            moListener.Stop()
+            SyncLock moOpen
+                For Each c In moOpen
+                    c.Close()
+                Next
+                moOpen.Clear()
+            End SyncLock
+        End Sub
+    End Class
+
+End Class
