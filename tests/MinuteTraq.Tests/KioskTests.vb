@@ -97,11 +97,31 @@ Public Class KioskTests
         Assert.AreEqual("555-0100", oSpeaker.Phone)
     End Sub
 
-    ''' <summary>A relay of TCP connections to the server, which can be stopped: the server is then gone.</summary>
+    <Test>
+    Public Sub KioskWithoutItsServerShowsItIsNotConnectedAndOffersNoMeeting()
+        moRelay.Gone = True
+        Try
+            Dim iMeetings As Integer = -1
+            Dim iDone = RunKiosk(
+                Function(frm) frm.lblConnected.Text = "Not connected",
+                Function(frm)
+                    iMeetings = frm.gridUpcomingMeetings.Rows.Count
+                    Return True
+                End Function)
+
+            Assert.AreEqual(2, iDone, "The kiosk says it is not connected.")
+            Assert.AreEqual(0, iMeetings)
+        Finally
+            moRelay.Gone = False
+        End Try
+    End Sub
+
+    ''' <summary>A relay of TCP connections to the server; while the server is gone, it drops every connection.</summary>
     Private Class Relay
         Private ReadOnly moListener As TcpListener
         Private ReadOnly msServer As String
         Private ReadOnly moOpen As New List(Of TcpClient)
+        Private mfGone As Boolean
 
         Public Sub New(sServer As String)
             msServer = sServer
@@ -116,6 +136,14 @@ Public Class KioskTests
             End Get
         End Property
 
+        ''' <summary>The server is gone (True: the open connections are dropped, new ones closed at once) or back.</summary>
+        Public WriteOnly Property Gone As Boolean
+            Set(value As Boolean)
+                mfGone = value
+                If value Then DropAll()
+            End Set
+        End Property
+
         Private Sub Accepted(ar As IAsyncResult)
             Dim oClient As TcpClient
             Try
@@ -124,6 +152,10 @@ Public Class KioskTests
                 Exit Sub
             End Try
             moListener.BeginAcceptTcpClient(AddressOf Accepted, Nothing)
+            If mfGone Then
+                oClient.Close()
+                Exit Sub
+            End If
             Dim sParts = msServer.Split(":"c)
             Dim oServer As New TcpClient(sParts(0), CInt(sParts(1)))
             SyncLock moOpen
@@ -134,15 +166,18 @@ Public Class KioskTests
             oServer.GetStream().CopyToAsync(oClient.GetStream()).ContinueWith(Sub(t) oClient.Close())
         End Sub
 
-        ''' <summary>Refuses new connections and drops the open ones.</summary>
-        Public Sub [Stop]()
-            moListener.Stop()
+        Private Sub DropAll()
             SyncLock moOpen
                 For Each c In moOpen
                     c.Close()
                 Next
                 moOpen.Clear()
             End SyncLock
+        End Sub
+
+        Public Sub [Stop]()
+            moListener.Stop()
+            DropAll()
         End Sub
     End Class
 
