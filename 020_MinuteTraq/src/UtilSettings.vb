@@ -148,7 +148,8 @@ Friend Class UtilSettings
 
   Public Property ConnectSecure() As Boolean
     Get
-      Return Convert.ToBoolean(ReadProperty("ConnectSecure"))
+      ' Not saved yet (a new settings file): not secure.
+      Return Not M2Common.Util.Empty(ReadProperty("ConnectSecure")) AndAlso Convert.ToBoolean(ReadProperty("ConnectSecure"))
     End Get
     Set(ByVal value As Boolean)
       WriteProperty("ConnectSecure", value.ToString())
