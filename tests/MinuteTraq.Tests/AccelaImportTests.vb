@@ -13,6 +13,7 @@ Public Class AccelaImportTests
 
     Private msStore As String
     Private msOldStore As String
+    Private msOverride As String
 
     <OneTimeSetUp>
     Public Sub ConnectToServer()
@@ -30,13 +31,30 @@ Public Class AccelaImportTests
         Main.AgencySettings.AccelaIntegrationUserName = "clerk"
         Main.AgencySettings.AccelaIntegrationPassword = "clerk-password"
         Main.AgencySettings.AccelaIntegrationAgency = "LOCALCITY"
-        Main.App.ResetIntegrationHelper()
+        ' The token endpoint on a free port of this machine (AccelaIntegration.config in the user's settings
+        ' folder overrides the built-in 127.0.0.1:8004), read when the helper is made.
+        Dim oFree As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        oFree.Start()
+        Dim sTokenUrl = "http://127.0.0.1:" & CType(oFree.LocalEndpoint, Net.IPEndPoint).Port & "/oauth2/token"
+        oFree.Stop()
+        Dim sOldConfigHome = Environment.GetEnvironmentVariable("XDG_CONFIG_HOME")
+        Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", IO.Path.Combine(IO.Path.GetTempPath(), "accela-config-" & Guid.NewGuid.ToString("N")))
+        Try
+            Dim oOverride As New ConstructSDKIntegration.ConfigOverride
+            msOverride = oOverride.Path
+            oOverride.SetValue(ConstructSDKIntegration.ConfigKey.token_url.ToString(), sTokenUrl, False)
+            oOverride.SetValue(ConstructSDKIntegration.ConfigKey.token_request_url.ToString(), sTokenUrl, False)
+            Main.App.ResetIntegrationHelper()
+        Finally
+            Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", sOldConfigHome)
+        End Try
     End Sub
 
     <OneTimeTearDown>
     Public Sub RemoveStore()
         Environment.SetEnvironmentVariable("ACCELA_LOCAL_STORE", msOldStore)
         IO.File.Delete(msStore)
+        IO.File.Delete(msOverride)
     End Sub
 
     <TearDown>
