@@ -157,6 +157,26 @@ Public Class DirectorySyncTests
     End Sub
 
     <Test>
+    Public Sub RunWithTheSwitchSyncsWithTheSavedSettingsAndCloses()
+        Dim sBox As String = Nothing
+        RunSync("127.0.0.1:" & miPort, sBox)
+        ' The account is changed on the server; the next run of `MinuteTraq.exe -ActiveDirectorySync` (a
+        ' scheduled task) syncs with the settings the window saved, puts the directory's title back and closes.
+        Dim ds As New M2Common.DB
+        ds.Merge(Main.Data.UserAccountGet(0))
+        ds.UserAccount.Single(Function(u) u.UserLogin.EndsWith(Login("b"))).Title = "Changed"
+        Main.Data.UserAccountUpdate(CType(ds.GetChanges(), M2Common.DB))
+
+        Dim oStart As New ProcessStartInfo("mono", """" & IO.Path.Combine(TestContext.CurrentContext.TestDirectory, "MinuteTraq.exe") & """ -ActiveDirectorySync") With {.UseShellExecute = False}
+        Using p = Process.Start(oStart)
+            Dim fClosed = p.WaitForExit(60000)
+            If Not fClosed Then p.Kill()
+            Assert.IsTrue(fClosed, "The run closes by itself after the sync.")
+        End Using
+        Assert.AreEqual("Planner b", AccountsOnServer().Single(Function(u) u.UserLogin.EndsWith(Login("b"))).Title)
+    End Sub
+
+    <Test>
     Public Sub DirectoryThatDoesNotAnswerIsReportedAndNoAccountChanges()
         Dim oFree As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
         oFree.Start()
