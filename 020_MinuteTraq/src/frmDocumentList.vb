@@ -28,6 +28,8 @@ Public Class frmDocumentList
         ' The title and the reference columns take the names the document type gives them.
         Dim oType As DocumentTypeRow = Main.Data.Cache.DocumentType.FindByDocumentTypeID(CShort(miDocumentTypeID))
         If oType IsNot Nothing Then
+            ' The rows' summary in the task pane names their type.
+            dsMain.DocumentType.ImportRow(oType)
             Text = oType.PluralName
             lblTitle.Text = " " & oType.PluralName
             With gridMain.DisplayLayout.Bands(0)

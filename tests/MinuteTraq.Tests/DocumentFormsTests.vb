@@ -1,0 +1,289 @@
+Imports NUnit.Framework
+Imports Infragistics.Win.UltraWinToolbars
+
+''' <summary>
+''' The document forms as the main window opens them (communications and their types, documents and
+''' their types, minutes search and index, saved views), against the stand-in server: a record made in
+''' the form is read back from the server, a search finds it; then the rules the editors check.
+''' Needs a display (Xvfb) and the stand-in server (MINUTETRAQ_SERVER, else 127.0.0.1:8002).
+''' </summary>
+<TestFixture>
+Public Class DocumentFormsTests
+
+    <SetUp>
+    Public Sub ConnectToTheServer()
+        ClientSession.Connect()
+    End Sub
+
+    <TearDown>
+    Public Sub CloseTheForms()
+        FormCommands.CloseChildren()
+    End Sub
+
+    <Test>
+    Public Sub CommunicationTypeListNewSavesTheType()
+        Dim sName As String = "Type " & Guid.NewGuid.ToString("N")
+        FormCommands.ClickMainTool("ListsCommunicationTypes")
+        Dim oList = FormCommands.Open(Of frmCommunicationTypeList)()
+        FormCommands.ClickTool(oList.tbForm, "CommunicationTypeNew")
+        Dim oEditor = FormCommands.Open(Of frmCommunicationType)()
+        oEditor.txtCommunicationTypeName.Text = sName
+        oEditor.cmdOK.PerformClick()
+        ClientSession.DoEvents()
+
+        Assert.IsTrue(oEditor.IsDisposed, "Saved, the editor closes.")
+        Dim oSaved = Main.Data.CommunicationTypeGet().CommunicationType.Single(Function(r) r.CommunicationTypeName = sName)
+        Assert.IsTrue(oList.dsMain.CommunicationType.Any(Function(r) r.CommunicationTypeID = oSaved.CommunicationTypeID), "The list shows the new type.")
+    End Sub
+
+    <Test>
+    Public Sub CommunicationTypeNeedsAUniqueName()
+        Dim sName As String = "Type " & Guid.NewGuid.ToString("N")
+        FormCommands.ClickMainTool("FileNewCommunicationType")
+        Dim oEditor = FormCommands.Open(Of frmCommunicationType)()
+        oEditor.txtCommunicationTypeName.Text = sName
+        oEditor.cmdOK.PerformClick()
+        ClientSession.DoEvents()
+
+        FormCommands.ClickMainTool("FileNewCommunicationType")
+        oEditor = FormCommands.Open(Of frmCommunicationType)()
+        oEditor.txtCommunicationTypeName.Text = sName
+        oEditor.cmdOK.PerformClick()
+        ClientSession.DoEvents()
+
+        Assert.IsFalse(oEditor.IsDisposed, "A second type of the same name is not saved.")
+        Assert.AreEqual(1, Main.Data.CommunicationTypeGet().CommunicationType.Where(Function(r) r.CommunicationTypeName = sName).Count)
+    End Sub
+
+    <Test>
+    Public Sub CommunicationSearchFindsTheSavedCommunication()
+        Dim sSubject As String = "Letter " & Guid.NewGuid.ToString("N")
+        Dim iTypeID As Integer = NewCommunicationType()
+        FormCommands.ClickMainTool("SearchCommunications")
+        Dim oList = FormCommands.Open(Of frmCommunicationList)()
+        FormCommands.ClickTool(oList.tbForm, "CommunicationNew")
+        Dim oEditor = FormCommands.Open(Of frmCommunication)()
+        oEditor.txtSubject.Text = sSubject
+        oEditor.cboCommunicationTypeID.SelectedValue = iTypeID
+        oEditor.txtDetails.Text = "Received at the counter."
+        oEditor.cmdOK.PerformClick()
+        ClientSession.DoEvents()
+
+        Assert.IsTrue(oEditor.IsDisposed, "Saved, the editor closes.")
+        Dim oFound = Main.Data.CommunicationFind(Date.MinValue, Date.MaxValue, 0, sSubject, False, 0, 10, 0).Communication
+        Assert.AreEqual(1, oFound.Count)
+        Assert.AreEqual("Received at the counter.", oFound(0).Details)
+        oList.txtFind.Text = sSubject
+        oList.cmdFind.PerformClick()
+        ClientSession.DoEvents()
+        Assert.AreEqual(1, oList.dsMain.Communication.Count, "The search finds the communication.")
+    End Sub
+
+    <Test>
+    Public Sub CommunicationNeedsATypeAndACalendarThatEndsAfterItStarts()
+        Dim sSubject As String = "Letter " & Guid.NewGuid.ToString("N")
+        Dim iTypeID As Integer = NewCommunicationType()
+        FormCommands.ClickMainTool("FileNewCommunication")
+        Dim oEditor = FormCommands.Open(Of frmCommunication)()
+        oEditor.txtSubject.Text = sSubject
+        oEditor.cmdOK.PerformClick()
+        ClientSession.DoEvents()
+        Assert.IsFalse(oEditor.IsDisposed, "A communication without a type is not saved.")
+
+        oEditor.cboCommunicationTypeID.SelectedValue = iTypeID
+        oEditor.txtCalendarStart.ValueDateTime = New Date(2026, 3, 2)
+        oEditor.txtCalendarEnd.ValueDateTime = New Date(2026, 3, 1)
+        oEditor.cmdOK.PerformClick()
+        ClientSession.DoEvents()
+        Assert.IsFalse(oEditor.IsDisposed, "A calendar that ends before it starts is not saved.")
+        Assert.AreEqual(0, Main.Data.CommunicationFind(Date.MinValue, Date.MaxValue, 0, sSubject, False, 0, 10, 0).Communication.Count)
+
+        oEditor.txtCalendarEnd.ValueDateTime = New Date(2026, 3, 3)
+        oEditor.cmdOK.PerformClick()
+        ClientSession.DoEvents()
+        Assert.IsTrue(oEditor.IsDisposed, "Mended, the communication is saved.")
+        Assert.AreEqual(New Date(2026, 3, 3), Main.Data.CommunicationFind(Date.MinValue, Date.MaxValue, 0, sSubject, False, 0, 10, 0).Communication(0).CalendarEnd)
+    End Sub
+
+    <Test>
+    Public Sub DocumentTypeListNewSavesTheType()
+        Dim sName As String = "Contract " & Guid.NewGuid.ToString("N")
+        FormCommands.ClickMainTool("ListsDocumentTypes")
+        Dim oList = FormCommands.Open(Of frmDocumentTypeList)()
+        FormCommands.ClickTool(oList.tbForm, "DocumentTypeNew")
+        Dim oEditor = FormCommands.Open(Of frmDocumentType)()
+        oEditor.txtDocumentTypeName.Text = sName
+        oEditor.txtPluralName.Text = sName & "s"
+        oEditor.chkRefText1Use.Checked = True
+        oEditor.txtRefText1Name.Text = "Vendor"
+        oEditor.cmdOK.PerformClick()
+        ClientSession.DoEvents()
+
+        Assert.IsTrue(oEditor.IsDisposed, "Saved, the editor closes.")
+        Dim oSaved = Main.Data.DocumentTypeGet().DocumentType.Single(Function(r) r.DocumentTypeName = sName)
+        Assert.AreEqual("Vendor", oSaved.RefText1Name)
+        Assert.IsTrue(oSaved.RefText1Use)
+        Assert.IsTrue(oList.dsMain.DocumentType.Any(Function(r) r.DocumentTypeID = oSaved.DocumentTypeID), "The list shows the new type.")
+    End Sub
+
+    <Test>
+    Public Sub DocumentTypeFieldInUseNeedsAName()
+        Dim sName As String = "Contract " & Guid.NewGuid.ToString("N")
+        FormCommands.ClickMainTool("FileNewDocumentType")
+        Dim oEditor = FormCommands.Open(Of frmDocumentType)()
+        oEditor.txtDocumentTypeName.Text = sName
+        oEditor.txtPluralName.Text = sName & "s"
+        oEditor.chkRefDate1Use.Checked = True
+        oEditor.txtRefDate1Name.Text = String.Empty
+        oEditor.cmdOK.PerformClick()
+        ClientSession.DoEvents()
+
+        Assert.IsFalse(oEditor.IsDisposed, "A date field in use without a name is not saved.")
+        Assert.AreEqual(0, Main.Data.DocumentTypeGet().DocumentType.Where(Function(r) r.DocumentTypeName = sName).Count)
+    End Sub
+
+    <Test>
+    Public Sub DocumentSearchFindsTheSavedDocument()
+        Dim iTypeID As Integer = NewDocumentType()
+        Dim sTitle As String = "Lease " & Guid.NewGuid.ToString("N")
+        FormCommands.ClickMainTool("SearchDocuments", CStr(iTypeID))
+        Dim oList = FormCommands.Open(Of frmDocumentList)()
+        FormCommands.ClickTool(oList.tbForm, "DocumentNew")
+        Dim oEditor = FormCommands.Open(Of frmDocument)()
+        oEditor.txtTitle.Text = sTitle
+        oEditor.txtRefText1.Text = "Acme"
+        oEditor.cmdOK.PerformClick()
+        ClientSession.DoEvents()
+
+        Assert.IsTrue(oEditor.IsDisposed, "Saved, the editor closes.")
+        Dim oFound = Main.Data.DocumentFind(iTypeID, MinuteTraqService.DocumentFindTextFields.dftAll, sTitle, MinuteTraqService.DocumentFindDateFields.dfdtAll, Date.MinValue, Date.MaxValue, MinuteTraqService.DocumentFindLookupFields.dflAll, String.Empty, MinuteTraqService.DocumentFindNumberFields.dfnAll, 0, 0, 10).Document
+        Assert.AreEqual(1, oFound.Count)
+        Assert.AreEqual("Acme", oFound(0).RefText1)
+        oList.txtFind.Text = sTitle
+        oList.cmdFind.PerformClick()
+        ClientSession.DoEvents()
+        Assert.AreEqual(1, oList.dsMain.Document.Count, "The search finds the document.")
+    End Sub
+
+    <Test>
+    Public Sub MinutesSearchFindsTheMinutesOfAMeeting()
+        Dim sTitle As String = "Minutes " & Guid.NewGuid.ToString("N")
+        Dim ds As New M2Common.DB
+        Dim oMinutes = ds.Minutes.NewMinutesRow
+        oMinutes.MeetingID = Main.Data.Cache.Meeting(0).MeetingID
+        ds.Minutes.AddMinutesRow(oMinutes)
+        Dim oItem = ds.MinutesItem.NewMinutesItemRow
+        oItem.MinutesID = oMinutes.MinutesID
+        oItem.Title = sTitle
+        ds.MinutesItem.AddMinutesItemRow(oItem)
+        Dim iMinutesID As Integer = Main.Data.MinutesUpdate(ds).Minutes(0).MinutesID
+
+        FormCommands.ClickMainTool("SearchMinutes")
+        Dim oList = FormCommands.Open(Of frmMinutesList)()
+        oList.txtFind.Text = sTitle
+        oList.cmdFind.PerformClick()
+        ClientSession.DoEvents()
+
+        Assert.AreEqual(1, oList.dsMain.Minutes.Count, "The search finds the minutes.")
+        Assert.AreEqual(iMinutesID, oList.dsMain.Minutes(0).MinutesID)
+    End Sub
+
+    <Test>
+    Public Sub MinutesIndexWithoutMinutesSaysSo()
+        Dim sMessage As String = Nothing
+        ClientSession.OnShown(Of frmMinutesIndex)(Sub(f)
+                                                     f.txtDateFrom.ValueDateTime = New Date(1901, 1, 1)
+                                                     f.txtDateTo.ValueDateTime = New Date(1901, 12, 31)
+                                                     ClientSession.OnShown(Of Form)(Sub(m)
+                                                                                        sMessage = m.Controls.OfType(Of Control).Select(Function(c) c.Text).FirstOrDefault(Function(t) t.Contains("minutes"))
+                                                                                        m.Close()
+                                                                                        f.Close()
+                                                                                    End Sub)
+                                                     f.cmdOK.PerformClick()
+                                                 End Sub)
+        FormCommands.ClickMainTool("ToolsMinutesIndex")
+
+        Assert.AreEqual("No minutes were found between these dates.", sMessage)
+    End Sub
+
+    <Test>
+    Public Sub SavedViewsListTheSavedSearchAndRename()
+        Dim sName As String = "View " & Guid.NewGuid.ToString("N")
+        FormCommands.ClickMainTool("SearchResolutions")
+        ClientSession.OnShown(Of Form)(Sub(f)
+                                           f.Controls.OfType(Of TextBox).First.Text = sName
+                                           f.AcceptButton.PerformClick()
+                                       End Sub)
+        FormCommands.ClickMainTool("ReportsSaveAs")
+        Dim oSaved = Main.Data.Cache.SavedView.Single(Function(r) r.SavedViewName = sName)
+
+        FormCommands.ClickMainTool("ReportsSavedViews")
+        Dim oList = FormCommands.Open(Of frmSavedViewList)()
+        oList.gridMain.ActiveRow = MTCUtil.InfragisticsUtil.Grid_FindRow(oList.gridMain, "SavedViewID", CStr(oSaved.SavedViewID))
+        FormCommands.ClickTool(oList.tbForm, "SavedViewEdit")
+        Dim oEditor = FormCommands.Open(Of frmSavedView)()
+        oEditor.txtSavedViewName.Text = sName & " renamed"
+        oEditor.cmdOK.PerformClick()
+        ClientSession.DoEvents()
+
+        Assert.IsTrue(oEditor.IsDisposed, "Saved, the editor closes.")
+        Assert.AreEqual(sName & " renamed", Main.Data.SavedViewGet(oSaved.SavedViewID).SavedView(0).SavedViewName)
+    End Sub
+
+    ''' <summary>A communication type, saved through the data layer.</summary>
+    Private Function NewCommunicationType() As Integer
+        Dim ds As New M2Common.DB
+        Dim oType = ds.CommunicationType.NewCommunicationTypeRow
+        oType.CommunicationTypeName = "Type " & Guid.NewGuid.ToString("N")
+        ds.CommunicationType.AddCommunicationTypeRow(oType)
+        Return Main.Data.CommunicationTypeUpdate(ds).CommunicationType(0).CommunicationTypeID
+    End Function
+
+    ''' <summary>A document type with its first text field in use, saved through the data layer.</summary>
+    Private Function NewDocumentType() As Integer
+        Dim ds As New M2Common.DB
+        Dim oType = ds.DocumentType.NewDocumentTypeRow
+        oType.DocumentTypeName = "Contract " & Guid.NewGuid.ToString("N")
+        oType.PluralName = oType.DocumentTypeName & "s"
+        oType.RefText1Use = True
+        oType.RefText1Name = "Vendor"
+        ds.DocumentType.AddDocumentTypeRow(oType)
+        Return Main.Data.DocumentTypeUpdate(ds).DocumentType(0).DocumentTypeID
+    End Function
+End Class
+
+''' <summary>
+''' The clicks the form tests make: a tool of the main window or of a form's toolbar (its ToolClick
+''' handlers run as for a click), and the open forms.
+''' </summary>
+Public Module FormCommands
+
+    ''' <summary>Clicks a tool of the main window's toolbar (ListItemKey: the item of a list tool).</summary>
+    Public Sub ClickMainTool(ByVal Key As String, Optional ByVal ListItemKey As String = Nothing)
+        ClickTool(Main.App.MainForm.tbMain, Key, ListItemKey)
+    End Sub
+
+    Public Sub ClickTool(ByVal oManager As UltraToolbarsManager, ByVal Key As String, Optional ByVal ListItemKey As String = Nothing)
+        Dim oField = GetType(UltraToolbarsManager).GetField("ToolClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Dim oHandlers = CType(oField.GetValue(oManager), [Delegate])
+        Dim oItem As ListToolItem = If(ListItemKey Is Nothing, Nothing, New ListToolItem(ListItemKey))
+        oHandlers.DynamicInvoke(oManager, New ToolClickEventArgs(oManager.Tools(Key), oItem))
+        ClientSession.DoEvents()
+    End Sub
+
+    ''' <summary>The open form of type T (the last opened).</summary>
+    Public Function Open(Of T As Form)() As T
+        Dim oForm As T = Application.OpenForms.OfType(Of T).LastOrDefault
+        Assert.IsNotNull(oForm, GetType(T).Name & " is open.")
+        Return oForm
+    End Function
+
+    ''' <summary>Closes the main window's child windows without their save prompts.</summary>
+    Public Sub CloseChildren()
+        For Each oForm As Form In Main.App.MainForm.MdiChildren
+            Dim oClose = oForm.GetType.GetMethod("Close", New Type() {GetType(Boolean)})
+            If oClose IsNot Nothing Then oClose.Invoke(oForm, New Object() {True}) Else oForm.Close()
+        Next
+        ClientSession.DoEvents()
+    End Sub
+End Module
