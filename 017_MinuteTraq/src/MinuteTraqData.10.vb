@@ -209,7 +209,7 @@ Partial Public Class MinuteTraqData
 
         MinutesFind = New DB
         Try
-            CType(MinutesFind, System.Data.DataSet).Merge(CType(CType(MyBase.MinutesFind(TextFields, Text, Status, DateFields, DateFrom, DateTo, UserFields, User, OtherFields, Other, Meetings, MeetingStatus, Limit), DB), System.Data.DataSet))
+            CType(MinutesFind, System.Data.DataSet).Merge(CType(MyBase.MinutesFind(TextFields, Text, Status, DateFields, DateFrom, DateTo, UserFields, User, OtherFields, Other, Meetings, MeetingStatus, Limit), System.Data.DataSet))
             ' The search result is merged into the cache before screens are told, so handlers
             ' can read it from either place.
             CacheMerge(Nothing, MinutesFind)
@@ -316,7 +316,7 @@ Partial Public Class MinuteTraqData
 
         Try
 
-            CType(MinutesIndexArchive, System.Data.DataSet).Merge(CType(CType(MyBase.MinutesIndexArchive(StartDate, EndDate, MeetingGroupID), DB), System.Data.DataSet))
+            CType(MinutesIndexArchive, System.Data.DataSet).Merge(CType(MyBase.MinutesIndexArchive(StartDate, EndDate, MeetingGroupID), System.Data.DataSet))
 
         Catch ex As Exception
             ExRethrow(ex)
@@ -572,7 +572,7 @@ Partial Public Class MinuteTraqData
 
         RecipientUpdate = New DB
         Try
-            CType(RecipientUpdate, System.Data.DataSet).Merge(CType(CType(MyBase.RecipientUpdate(ds), DB), System.Data.DataSet))
+            CType(RecipientUpdate, System.Data.DataSet).Merge(CType(MyBase.RecipientUpdate(ds), System.Data.DataSet))
             ' The submitted ds is passed along with the reply, as in the other Update methods.
             CacheMerge(ds, RecipientUpdate)
             RaiseEvent RefreshRecipients(MTDataAction.RecipientUpdate, RecipientUpdate)
@@ -591,7 +591,7 @@ Partial Public Class MinuteTraqData
             ' An ID of 0 reloads every recipient. The cached table is cleared before the call,
             ' so a failure leaves it empty.
             If RecipientID = 0 Then moDataCache.Recipient.Clear()
-            CType(RecipientGet, System.Data.DataSet).Merge(CType(CType(MyBase.RecipientGet(RecipientID), DB), System.Data.DataSet))
+            CType(RecipientGet, System.Data.DataSet).Merge(CType(MyBase.RecipientGet(RecipientID), System.Data.DataSet))
             CacheMerge(Nothing, RecipientGet)
             RaiseEvent RefreshRecipients(MTDataAction.RecipientGet, RecipientGet)
         Catch ex As Exception

@@ -135,7 +135,6 @@ Partial Class frmSavedView
         Me.cboVisibilityID.Location = New System.Drawing.Point(136, 88)
         Me.cboVisibilityID.MaxDropDownItems = 20
         Me.cboVisibilityID.Name = "cboVisibilityID"
-        Me.cboVisibilityID.RequiredField = True
         Me.cboVisibilityID.Size = New System.Drawing.Size(264, 21)
         Me.cboVisibilityID.SortStyle = Infragistics.Win.ValueListSortStyle.Ascending
         Me.cboVisibilityID.TabIndex = 6

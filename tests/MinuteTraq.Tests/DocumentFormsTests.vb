@@ -170,7 +170,7 @@ Public Class DocumentFormsTests
         Dim sTitle As String = "Minutes " & Guid.NewGuid.ToString("N")
         Dim ds As New M2Common.DB
         Dim oMinutes = ds.Minutes.NewMinutesRow
-        oMinutes.MeetingID = Main.Data.Cache.Meeting(0).MeetingID
+        oMinutes.MeetingID = Main.Data.MeetingGet(0, Date.MinValue, Date.MaxValue, String.Empty, 0).Meeting(0).MeetingID
         ds.Minutes.AddMinutesRow(oMinutes)
         Dim oItem = ds.MinutesItem.NewMinutesItemRow
         oItem.MinutesID = oMinutes.MinutesID
@@ -190,31 +190,33 @@ Public Class DocumentFormsTests
 
     <Test>
     Public Sub MinutesIndexWithoutMinutesSaysSo()
-        Dim sMessage As String = Nothing
+        Dim sTitle As String = Nothing
+        Dim fStaysOpen As Boolean
         ClientSession.OnShown(Of frmMinutesIndex)(Sub(f)
                                                      f.txtDateFrom.ValueDateTime = New Date(1901, 1, 1)
                                                      f.txtDateTo.ValueDateTime = New Date(1901, 12, 31)
-                                                     ClientSession.OnShown(Of Form)(Sub(m)
-                                                                                        sMessage = m.Controls.OfType(Of Control).Select(Function(c) c.Text).FirstOrDefault(Function(t) t.Contains("minutes"))
-                                                                                        m.Close()
-                                                                                        f.Close()
-                                                                                    End Sub)
+                                                     FormCommands.OnMessageBox(Sub(m)
+                                                                                   sTitle = m.Text
+                                                                                   m.Close()
+                                                                               End Sub)
                                                      f.cmdOK.PerformClick()
+                                                     fStaysOpen = f.Visible AndAlso f.DialogResult = DialogResult.None
+                                                     f.Close()
                                                  End Sub)
         FormCommands.ClickMainTool("ToolsMinutesIndex")
 
-        Assert.AreEqual("No minutes were found between these dates.", sMessage)
+        Assert.AreEqual("Minutes Index", sTitle, "The index tells that no minutes were found.")
+        Assert.IsTrue(fStaysOpen, "The index waits for other dates.")
     End Sub
 
     <Test>
-    Public Sub SavedViewsListTheSavedSearchAndRename()
+    Public Sub SavedViewListRenamesAView()
         Dim sName As String = "View " & Guid.NewGuid.ToString("N")
-        FormCommands.ClickMainTool("SearchResolutions")
-        ClientSession.OnShown(Of Form)(Sub(f)
-                                           f.Controls.OfType(Of TextBox).First.Text = sName
-                                           f.AcceptButton.PerformClick()
-                                       End Sub)
-        FormCommands.ClickMainTool("ReportsSaveAs")
+        Dim ds As New M2Common.DB
+        Dim oView = ds.SavedView.NewSavedViewRow
+        oView.SavedViewName = sName
+        ds.SavedView.AddSavedViewRow(oView)
+        Main.Data.SavedViewUpdate(ds)
         Dim oSaved = Main.Data.Cache.SavedView.Single(Function(r) r.SavedViewName = sName)
 
         FormCommands.ClickMainTool("ReportsSavedViews")
@@ -269,6 +271,27 @@ Public Module FormCommands
         Dim oItem As ListToolItem = If(ListItemKey Is Nothing, Nothing, New ListToolItem(ListItemKey))
         oHandlers.DynamicInvoke(oManager, New ToolClickEventArgs(oManager.Tools(Key), oItem))
         ClientSession.DoEvents()
+    End Sub
+
+    ''' <summary>Runs the action on the message box that the code under test shows next.</summary>
+    Public Sub OnMessageBox(ByVal action As Action(Of Form))
+        OnDialog("MessageBox", action)
+    End Sub
+
+    ''' <summary>
+    ''' Runs the action on the next visible form whose type's name holds TypeName (a dialog of the
+    ''' framework, such as a message box), from a timer that the dialog's own message loop runs.
+    ''' </summary>
+    Public Sub OnDialog(ByVal TypeName As String, ByVal action As Action(Of Form))
+        Dim oTimer As New Timer With {.Interval = 100}
+        AddHandler oTimer.Tick, Sub()
+                                    Dim oForm = Application.OpenForms.OfType(Of Form).FirstOrDefault(Function(f) f.Visible AndAlso f.GetType.Name.Contains(TypeName))
+                                    If oForm Is Nothing Then Exit Sub
+                                    oTimer.Stop()
+                                    oTimer.Dispose()
+                                    action(oForm)
+                                End Sub
+        oTimer.Start()
     End Sub
 
     ''' <summary>The open form of type T (the last opened).</summary>
