@@ -24,6 +24,25 @@ namespace MinuteTraqServer
 
         public int UserID { get { return Convert.ToInt32(User["UserID"]); } }
 
+        /// <summary>
+        /// A password matches the stored one as it is, or as the client's hash of it (MD5, upper-case hex
+        /// of its ASCII bytes): the client sends the password itself with each request and hashes of the
+        /// old and new ones to UserAccountSetPassword, which stores the new hash.
+        /// </summary>
+        public static bool PasswordMatches(string stored, string given)
+        {
+            stored = stored ?? ""; given = given ?? "";
+            return string.Equals(stored, given, StringComparison.Ordinal)
+                || string.Equals(stored, HashMD5BinHex(given), StringComparison.OrdinalIgnoreCase)
+                || string.Equals(HashMD5BinHex(stored), given, StringComparison.OrdinalIgnoreCase);
+        }
+
+        static string HashMD5BinHex(string text)
+        {
+            using (var md5 = System.Security.Cryptography.MD5.Create())
+                return string.Concat(md5.ComputeHash(System.Text.Encoding.ASCII.GetBytes(text)).Select(b => b.ToString("X2")));
+        }
+
         public static string[] SplitHeader(string header)
         {
             return (header ?? "").Split(':').Select(x => x.Replace("|~|", ":")).ToArray();
@@ -61,7 +80,7 @@ namespace MinuteTraqServer
                 var users = s.Store.Rows("UserAccount", "UserTypeID", s.UserTypeID, "UserLogin", s.Login).ToList();
                 if (users.Count != 1) throw Fault("Invalid login or password.", true);
                 DataRow u = users[0];
-                if (!string.Equals((string)u["Password"], sPassword, StringComparison.Ordinal))
+                if (!PasswordMatches((string)u["Password"], sPassword))
                 {
                     u["FailedLogins"] = Convert.ToInt32(u["FailedLogins"]) + 1;
                     s.Store.Save();

@@ -335,7 +335,7 @@ namespace MinuteTraqServer
                 if (u == null) throw Caller.Fault("No user account " + UserID + ".", true);
                 bool fOwn = Convert.ToInt32(u["UserID"]) == s.UserID;
                 if (!fOwn && !(bool)s.User["Admin"]) throw Caller.Fault("Only an administrator may set another user's password.", true);
-                if (fOwn && !string.Equals((string)u["Password"], OldPassword ?? "", StringComparison.Ordinal))
+                if (fOwn && !Caller.PasswordMatches((string)u["Password"], OldPassword))
                     throw Caller.Fault("The old password is wrong.", true);
                 if (string.IsNullOrEmpty(NewPassword)) throw Caller.Fault("The new password is empty.", true);
                 u["Password"] = NewPassword;

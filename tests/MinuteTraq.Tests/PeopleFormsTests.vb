@@ -1,0 +1,223 @@
+Imports NUnit.Framework
+
+''' <summary>
+''' The people forms as the main window opens them (recipients, distribution lists and the recipient
+''' picker, the user manager, the user's settings, the password change), against the stand-in server:
+''' a record made in the form is read back from the server; then the rules the forms check.
+''' Needs a display (Xvfb) and the stand-in server (MINUTETRAQ_SERVER, else 127.0.0.1:8002).
+''' </summary>
+<TestFixture>
+Public Class PeopleFormsTests
+
+    <SetUp>
+    Public Sub ConnectToTheServer()
+        ClientSession.Connect()
+    End Sub
+
+    <TearDown>
+    Public Sub CloseTheForms()
+        FormCommands.CloseChildren()
+    End Sub
+
+    <Test>
+    Public Sub RecipientListNewSavesTheRecipient()
+        Dim sName As String = "Resident " & Guid.NewGuid.ToString("N")
+        FormCommands.ClickMainTool("ListsRecipients")
+        Dim oList = FormCommands.Open(Of frmRecipientList)()
+        FormCommands.ClickTool(oList.tbForm, "RecipientNew")
+        Dim oEditor = FormCommands.Open(Of frmRecipient)()
+        oEditor.txtRecipientName.Text = sName
+        oEditor.txtEmail.Text = "resident@example.org"
+        oEditor.cmdOK.PerformClick()
+        ClientSession.DoEvents()
+
+        Assert.IsTrue(oEditor.IsDisposed, "Saved, the editor closes.")
+        Dim oSaved = Main.Data.RecipientGet().Recipient.Single(Function(r) r.RecipientName = sName)
+        Assert.AreEqual("resident@example.org", oSaved.Email)
+        Assert.IsTrue(oList.dsMain.Recipient.Any(Function(r) r.RecipientID = oSaved.RecipientID), "The list shows the new recipient.")
+    End Sub
+
+    <Test>
+    Public Sub RecipientEmailIsAnAddressAndNeededToSendByEmail()
+        Dim sName As String = "Resident " & Guid.NewGuid.ToString("N")
+        FormCommands.ClickMainTool("FileNewRecipient")
+        Dim oEditor = FormCommands.Open(Of frmRecipient)()
+        oEditor.txtRecipientName.Text = sName
+        oEditor.chkSendEmail.Checked = True
+        oEditor.txtEmail.Text = String.Empty
+        oEditor.cmdOK.PerformClick()
+        ClientSession.DoEvents()
+        Assert.IsFalse(oEditor.IsDisposed, "Sending by e-mail without an address is not saved.")
+
+        oEditor.txtEmail.Text = "resident at example.org"
+        oEditor.cmdOK.PerformClick()
+        ClientSession.DoEvents()
+        Assert.IsFalse(oEditor.IsDisposed, "An address without @ is not saved.")
+        Assert.AreEqual(0, Main.Data.RecipientGet().Recipient.Where(Function(r) r.RecipientName = sName).Count)
+    End Sub
+
+    <Test>
+    Public Sub DistributionListSavesTheRecipientsPicked()
+        Dim sName As String = "Neighbors " & Guid.NewGuid.ToString("N")
+        Dim iRecipientID As Integer = NewRecipient()
+        FormCommands.ClickMainTool("ListsDistributionLists")
+        Dim oList = FormCommands.Open(Of frmDistributionListList)()
+        FormCommands.ClickTool(oList.tbForm, "DistributionListNew")
+        Dim oEditor = FormCommands.Open(Of frmDistributionList)()
+        oEditor.txtDistributionListName.Text = sName
+        ClientSession.OnShown(Of frmSelectRecipients)(Sub(f)
+                                                          f.txtFind.Text = Main.Data.Cache.Recipient.FindByRecipientID(iRecipientID).RecipientName
+                                                          f.cmdFind.PerformClick()
+                                                          f.gridMain.Rows(0).Selected = True
+                                                          f.cmdOK.PerformClick()
+                                                      End Sub)
+        oEditor.cmdAddRecipients.PerformClick()
+        oEditor.cmdOK.PerformClick()
+        ClientSession.DoEvents()
+
+        Assert.IsTrue(oEditor.IsDisposed, "Saved, the editor closes.")
+        Dim iListID As Integer = Main.Data.DistributionListGet().DistributionList.Single(Function(r) r.DistributionListName = sName).DistributionListID
+        Dim oSaved = Main.Data.DistributionListGet(iListID)
+        Assert.AreEqual(New Integer() {iRecipientID}, oSaved.DistributionListRecipient.Where(Function(r) r.DistributionListID = iListID).Select(Function(r) r.RecipientID).ToArray)
+        Assert.IsTrue(oList.dsMain.DistributionList.Any(Function(r) r.DistributionListID = iListID), "The list shows the new distribution list.")
+    End Sub
+
+    <Test>
+    Public Sub DistributionListNeedsAUniqueName()
+        Dim sName As String = "Neighbors " & Guid.NewGuid.ToString("N")
+        For i = 1 To 2
+            FormCommands.ClickMainTool("FileNewDistributionList")
+            Dim oEditor = FormCommands.Open(Of frmDistributionList)()
+            oEditor.txtDistributionListName.Text = sName
+            oEditor.cmdOK.PerformClick()
+            ClientSession.DoEvents()
+            Assert.AreEqual(i = 1, oEditor.IsDisposed, If(i = 1, "The first list of the name is saved.", "A second list of the same name is not saved."))
+        Next
+        Assert.AreEqual(1, Main.Data.DistributionListGet().DistributionList.Where(Function(r) r.DistributionListName = sName).Count)
+    End Sub
+
+    <Test>
+    Public Sub UserManagerListsTheAccountsAndOpensOne()
+        Dim sLogin As String = NewUser("Start-" & Guid.NewGuid.ToString("N").Substring(0, 8))
+        FormCommands.ClickMainTool("ToolsUserManager")
+        Dim oList = FormCommands.Open(Of frmUserAccountList)()
+        FormCommands.ClickTool(oList.tbForm, "UserAccountRefresh")
+        Dim oRow = oList.dsMain.UserAccount.Single(Function(r) r.UserLogin = sLogin)
+
+        oList.gridMain.ActiveRow = MTCUtil.InfragisticsUtil.Grid_FindRow(oList.gridMain, "UserID", CStr(oRow.UserID))
+        FormCommands.ClickTool(oList.tbForm, "UserAccountEdit")
+        Assert.AreEqual(sLogin, FormCommands.Open(Of frmUserAccount)().txtUserLogin.Text, "The account opens in its editor.")
+    End Sub
+
+    <Test>
+    Public Sub UserSettingsAreKept()
+        Dim iBefore As Integer = Main.App.MRUMaxCount
+        Try
+            ClientSession.OnShown(Of frmUserSettings)(Sub(f)
+                                                          f.txtMRUMaxCount.ValueInt32 = iBefore + 3
+                                                          f.cmdOK.PerformClick()
+                                                      End Sub)
+            FormCommands.ClickMainTool("ToolsUserSettings")
+            Main.App.LoadOptions()
+
+            Assert.AreEqual(iBefore + 3, Main.App.MRUMaxCount)
+        Finally
+            Main.App.MRUMaxCount = iBefore
+            Main.App.SaveUserOptions()
+        End Try
+    End Sub
+
+    <Test>
+    Public Sub UserSettingsCriticalDaysComeAfterTheWarning()
+        Dim iBefore As Integer = Main.App.PlannerCriticalDays
+        Dim fStaysOpen As Boolean
+        ClientSession.OnShown(Of frmUserSettings)(Sub(f)
+                                                      f.txtPlannerWarningDays.ValueInt32 = 3
+                                                      f.txtPlannerCriticalDays.ValueInt32 = 5
+                                                      f.cmdOK.PerformClick()
+                                                      fStaysOpen = f.Visible AndAlso f.DialogResult = DialogResult.None
+                                                      f.Close()
+                                                  End Sub)
+        FormCommands.ClickMainTool("ToolsUserSettings")
+
+        Assert.IsTrue(fStaysOpen, "More critical days than warning days are not accepted.")
+        Assert.AreEqual(iBefore, Main.App.PlannerCriticalDays)
+    End Sub
+
+    <Test>
+    Public Sub ChangedPasswordLogsIn()
+        Dim sLogin As String = NewUser("Start-1x")
+        Try
+            SignIn(sLogin, "Start-1x")
+            ClientSession.OnShown(Of frmChangePassword)(Sub(f)
+                                                            f.txtOldPassword.Text = "Start-1x"
+                                                            f.txtNewPassword.Text = "Changed-2y"
+                                                            f.txtConfirm.Text = "Changed-2y"
+                                                            f.cmdOK.PerformClick()
+                                                        End Sub)
+            FormCommands.ClickMainTool("ToolsChangePassword")
+            Assert.IsTrue(Main.Data.Connected, "The session goes on with the new password.")
+
+            SignIn(sLogin, "Changed-2y")
+            Assert.IsTrue(Main.Data.Connected)
+            Assert.AreEqual(sLogin, M2Common.Main.Master.CurrentUserAccount.UserLogin)
+        Finally
+            SignIn("admin", "admin")
+        End Try
+    End Sub
+
+    <Test>
+    Public Sub ChangePasswordNeedsTheSameConfirmation()
+        Dim sTitle As String = Nothing
+        Dim fStaysOpen As Boolean
+        ClientSession.OnShown(Of frmChangePassword)(Sub(f)
+                                                        f.txtOldPassword.Text = "admin"
+                                                        f.txtNewPassword.Text = "Changed-2y"
+                                                        f.txtConfirm.Text = "Changed-3z"
+                                                        FormCommands.OnMessageBox(Sub(m)
+                                                                                      sTitle = m.Text
+                                                                                      m.Close()
+                                                                                  End Sub)
+                                                        f.cmdOK.PerformClick()
+                                                        fStaysOpen = f.Visible AndAlso f.DialogResult = DialogResult.None
+                                                        f.Close()
+                                                    End Sub)
+        FormCommands.ClickMainTool("ToolsChangePassword")
+
+        Assert.AreEqual("Change Password", sTitle, "The form says the passwords differ.")
+        Assert.IsTrue(fStaysOpen, "The password is not changed.")
+        Assert.IsTrue(Main.Data.Connected, "The session still signs in with the old password.")
+    End Sub
+
+    ''' <summary>Signs in again as the given user (File > Disconnect, then Connect).</summary>
+    Private Sub SignIn(ByVal Login As String, ByVal Password As String)
+        FormCommands.CloseChildren()
+        Main.App.Disconnect()
+        Main.App.ConnectTo(False, ClientSession.Server, "master", 100000, Login, Password)
+    End Sub
+
+    ''' <summary>A recipient, saved through the data layer.</summary>
+    Private Function NewRecipient() As Integer
+        Dim ds As New M2Common.DB
+        Dim oRecipient = ds.Recipient.NewRecipientRow
+        oRecipient.RecipientName = "Resident " & Guid.NewGuid.ToString("N")
+        ds.Recipient.AddRecipientRow(oRecipient)
+        Return Main.Data.RecipientUpdate(ds).Recipient(0).RecipientID
+    End Function
+
+    ''' <summary>A clerk's account with the given password, saved through the data layer; its login.</summary>
+    Private Function NewUser(ByVal Password As String) As String
+        Dim ds As New M2Common.DB
+        Dim oUser = ds.UserAccount.NewUserAccountRow
+        oUser.UserTypeID = CByte(LM.Auth.Models.UserType.Basic)
+        oUser.UserLogin = "clerk" & Guid.NewGuid.ToString("N").Substring(0, 12)
+        oUser.UserName = oUser.UserLogin
+        oUser.FirstName = "Deputy"
+        oUser.LastName = "Clerk"
+        oUser.Password = Password
+        oUser.Clerk = True
+        ds.UserAccount.AddUserAccountRow(oUser)
+        Main.Data.UserAccountUpdate(ds)
+        Return oUser.UserLogin
+    End Function
+End Class
