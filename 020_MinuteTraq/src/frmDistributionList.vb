@@ -214,7 +214,7 @@ Public Class frmDistributionList
         moRecord.AllowWebSignup = chkAllowWebSignup.Checked
         moRecord.Inactive = chkInactive.Checked
 
-        If Not M2Common.Util.HasChanges(dsMain.DistributionList) OrElse M2Common.Util.HasChanges(dsMain.DistributionListRecipient) Then Return MsgBoxResult.Yes
+        If Not M2Common.Util.HasChanges(dsMain.DistributionList) AndAlso Not M2Common.Util.HasChanges(dsMain.DistributionListRecipient) Then Return MsgBoxResult.Yes
 
         Dim Answer As MsgBoxResult = StandardUtil.PromptSave("Distribution List Record", Prompt)
         If Answer <> MsgBoxResult.Yes Then Return Answer
