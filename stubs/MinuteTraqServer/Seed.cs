@@ -54,7 +54,7 @@ namespace MinuteTraqServer
             {
                 r["UserTypeID"] = (byte)LM.Auth.Models.UserType.Basic;
                 r["UserName"] = "admin"; r["UserLogin"] = "admin"; r["Password"] = "admin";
-                r["FirstName"] = "System"; r["LastName"] = "Administrator"; r["Email"] = "admin@localhost";
+                r["Salutation"] = ""; r["FirstName"] = "System"; r["LastName"] = "Administrator"; r["Email"] = "admin@localhost";
                 r["MeetingGroupID"] = council["DepartmentID"];
                 r["Clerk"] = true; r["Admin"] = true; r["Manager"] = true; r["MediaManager"] = true; r["Sponsor"] = false;
                 r["ClerkPermissions"] = (byte)255; r["Updated"] = DateTime.Now;

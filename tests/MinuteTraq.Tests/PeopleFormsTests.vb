@@ -212,6 +212,7 @@ Public Class PeopleFormsTests
         oUser.UserTypeID = CByte(LM.Auth.Models.UserType.Basic)
         oUser.UserLogin = "clerk" & Guid.NewGuid.ToString("N").Substring(0, 12)
         oUser.UserName = oUser.UserLogin
+        oUser.Salutation = String.Empty
         oUser.FirstName = "Deputy"
         oUser.LastName = "Clerk"
         oUser.Password = Password
