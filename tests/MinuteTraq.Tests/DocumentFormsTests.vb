@@ -17,16 +17,16 @@ Public Class DocumentFormsTests
 
     <TearDown>
     Public Sub CloseTheForms()
-        FormCommands.CloseChildren()
+        MainWindowCommands.CloseChildren()
     End Sub
 
     <Test>
     Public Sub CommunicationTypeListNewSavesTheType()
         Dim sName As String = "Type " & Guid.NewGuid.ToString("N")
-        FormCommands.ClickMainTool("ListsCommunicationTypes")
-        Dim oList = FormCommands.Open(Of frmCommunicationTypeList)()
-        FormCommands.ClickTool(oList.tbForm, "CommunicationTypeNew")
-        Dim oEditor = FormCommands.Open(Of frmCommunicationType)()
+        MainWindowCommands.ClickMainTool("ListsCommunicationTypes")
+        Dim oList = MainWindowCommands.Open(Of frmCommunicationTypeList)()
+        MainWindowCommands.ClickTool(oList.tbForm, "CommunicationTypeNew")
+        Dim oEditor = MainWindowCommands.Open(Of frmCommunicationType)()
         oEditor.txtCommunicationTypeName.Text = sName
         oEditor.cmdOK.PerformClick()
         ClientSession.DoEvents()
@@ -39,14 +39,14 @@ Public Class DocumentFormsTests
     <Test>
     Public Sub CommunicationTypeNeedsAUniqueName()
         Dim sName As String = "Type " & Guid.NewGuid.ToString("N")
-        FormCommands.ClickMainTool("FileNewCommunicationType")
-        Dim oEditor = FormCommands.Open(Of frmCommunicationType)()
+        MainWindowCommands.ClickMainTool("FileNewCommunicationType")
+        Dim oEditor = MainWindowCommands.Open(Of frmCommunicationType)()
         oEditor.txtCommunicationTypeName.Text = sName
         oEditor.cmdOK.PerformClick()
         ClientSession.DoEvents()
 
-        FormCommands.ClickMainTool("FileNewCommunicationType")
-        oEditor = FormCommands.Open(Of frmCommunicationType)()
+        MainWindowCommands.ClickMainTool("FileNewCommunicationType")
+        oEditor = MainWindowCommands.Open(Of frmCommunicationType)()
         oEditor.txtCommunicationTypeName.Text = sName
         oEditor.cmdOK.PerformClick()
         ClientSession.DoEvents()
@@ -59,10 +59,10 @@ Public Class DocumentFormsTests
     Public Sub CommunicationSearchFindsTheSavedCommunication()
         Dim sSubject As String = "Letter " & Guid.NewGuid.ToString("N")
         Dim iTypeID As Integer = NewCommunicationType()
-        FormCommands.ClickMainTool("SearchCommunications")
-        Dim oList = FormCommands.Open(Of frmCommunicationList)()
-        FormCommands.ClickTool(oList.tbForm, "CommunicationNew")
-        Dim oEditor = FormCommands.Open(Of frmCommunication)()
+        MainWindowCommands.ClickMainTool("SearchCommunications")
+        Dim oList = MainWindowCommands.Open(Of frmCommunicationList)()
+        MainWindowCommands.ClickTool(oList.tbForm, "CommunicationNew")
+        Dim oEditor = MainWindowCommands.Open(Of frmCommunication)()
         oEditor.txtSubject.Text = sSubject
         oEditor.cboCommunicationTypeID.SelectedValue = iTypeID
         oEditor.txtDetails.Text = "Received at the counter."
@@ -83,8 +83,8 @@ Public Class DocumentFormsTests
     Public Sub CommunicationNeedsATypeAndACalendarThatEndsAfterItStarts()
         Dim sSubject As String = "Letter " & Guid.NewGuid.ToString("N")
         Dim iTypeID As Integer = NewCommunicationType()
-        FormCommands.ClickMainTool("FileNewCommunication")
-        Dim oEditor = FormCommands.Open(Of frmCommunication)()
+        MainWindowCommands.ClickMainTool("FileNewCommunication")
+        Dim oEditor = MainWindowCommands.Open(Of frmCommunication)()
         oEditor.txtSubject.Text = sSubject
         oEditor.cmdOK.PerformClick()
         ClientSession.DoEvents()
@@ -108,10 +108,10 @@ Public Class DocumentFormsTests
     <Test>
     Public Sub DocumentTypeListNewSavesTheType()
         Dim sName As String = "Contract " & Guid.NewGuid.ToString("N")
-        FormCommands.ClickMainTool("ListsDocumentTypes")
-        Dim oList = FormCommands.Open(Of frmDocumentTypeList)()
-        FormCommands.ClickTool(oList.tbForm, "DocumentTypeNew")
-        Dim oEditor = FormCommands.Open(Of frmDocumentType)()
+        MainWindowCommands.ClickMainTool("ListsDocumentTypes")
+        Dim oList = MainWindowCommands.Open(Of frmDocumentTypeList)()
+        MainWindowCommands.ClickTool(oList.tbForm, "DocumentTypeNew")
+        Dim oEditor = MainWindowCommands.Open(Of frmDocumentType)()
         oEditor.txtDocumentTypeName.Text = sName
         oEditor.txtPluralName.Text = sName & "s"
         oEditor.chkRefText1Use.Checked = True
@@ -129,8 +129,8 @@ Public Class DocumentFormsTests
     <Test>
     Public Sub DocumentTypeFieldInUseNeedsAName()
         Dim sName As String = "Contract " & Guid.NewGuid.ToString("N")
-        FormCommands.ClickMainTool("FileNewDocumentType")
-        Dim oEditor = FormCommands.Open(Of frmDocumentType)()
+        MainWindowCommands.ClickMainTool("FileNewDocumentType")
+        Dim oEditor = MainWindowCommands.Open(Of frmDocumentType)()
         oEditor.txtDocumentTypeName.Text = sName
         oEditor.txtPluralName.Text = sName & "s"
         oEditor.chkRefDate1Use.Checked = True
@@ -146,10 +146,10 @@ Public Class DocumentFormsTests
     Public Sub DocumentSearchFindsTheSavedDocument()
         Dim iTypeID As Integer = NewDocumentType()
         Dim sTitle As String = "Lease " & Guid.NewGuid.ToString("N")
-        FormCommands.ClickMainTool("SearchDocuments", CStr(iTypeID))
-        Dim oList = FormCommands.Open(Of frmDocumentList)()
-        FormCommands.ClickTool(oList.tbForm, "DocumentNew")
-        Dim oEditor = FormCommands.Open(Of frmDocument)()
+        MainWindowCommands.ClickMainTool("SearchDocuments", CStr(iTypeID))
+        Dim oList = MainWindowCommands.Open(Of frmDocumentList)()
+        MainWindowCommands.ClickTool(oList.tbForm, "DocumentNew")
+        Dim oEditor = MainWindowCommands.Open(Of frmDocument)()
         oEditor.txtTitle.Text = sTitle
         oEditor.txtRefText1.Text = "Acme"
         oEditor.cmdOK.PerformClick()
@@ -178,8 +178,8 @@ Public Class DocumentFormsTests
         ds.MinutesItem.AddMinutesItemRow(oItem)
         Dim iMinutesID As Integer = Main.Data.MinutesUpdate(ds).Minutes(0).MinutesID
 
-        FormCommands.ClickMainTool("SearchMinutes")
-        Dim oList = FormCommands.Open(Of frmMinutesList)()
+        MainWindowCommands.ClickMainTool("SearchMinutes")
+        Dim oList = MainWindowCommands.Open(Of frmMinutesList)()
         oList.txtFind.Text = sTitle
         oList.cmdFind.PerformClick()
         ClientSession.DoEvents()
@@ -195,7 +195,7 @@ Public Class DocumentFormsTests
         ClientSession.OnShown(Of frmMinutesIndex)(Sub(f)
                                                      f.txtDateFrom.ValueDateTime = New Date(1901, 1, 1)
                                                      f.txtDateTo.ValueDateTime = New Date(1901, 12, 31)
-                                                     FormCommands.OnMessageBox(Sub(m)
+                                                     MainWindowCommands.OnMessageBox(Sub(m)
                                                                                    sTitle = m.Text
                                                                                    m.Close()
                                                                                End Sub)
@@ -203,7 +203,7 @@ Public Class DocumentFormsTests
                                                      fStaysOpen = f.Visible AndAlso f.DialogResult = DialogResult.None
                                                      f.Close()
                                                  End Sub)
-        FormCommands.ClickMainTool("ToolsMinutesIndex")
+        MainWindowCommands.ClickMainTool("ToolsMinutesIndex")
 
         Assert.AreEqual("Minutes Index", sTitle, "The index tells that no minutes were found.")
         Assert.IsTrue(fStaysOpen, "The index waits for other dates.")
@@ -219,11 +219,11 @@ Public Class DocumentFormsTests
         Main.Data.SavedViewUpdate(ds)
         Dim oSaved = Main.Data.Cache.SavedView.Single(Function(r) r.SavedViewName = sName)
 
-        FormCommands.ClickMainTool("ReportsSavedViews")
-        Dim oList = FormCommands.Open(Of frmSavedViewList)()
+        MainWindowCommands.ClickMainTool("ReportsSavedViews")
+        Dim oList = MainWindowCommands.Open(Of frmSavedViewList)()
         oList.gridMain.ActiveRow = MTCUtil.InfragisticsUtil.Grid_FindRow(oList.gridMain, "SavedViewID", CStr(oSaved.SavedViewID))
-        FormCommands.ClickTool(oList.tbForm, "SavedViewEdit")
-        Dim oEditor = FormCommands.Open(Of frmSavedView)()
+        MainWindowCommands.ClickTool(oList.tbForm, "SavedViewEdit")
+        Dim oEditor = MainWindowCommands.Open(Of frmSavedView)()
         oEditor.txtSavedViewName.Text = sName & " renamed"
         oEditor.cmdOK.PerformClick()
         ClientSession.DoEvents()
@@ -258,7 +258,7 @@ End Class
 ''' The clicks the form tests make: a tool of the main window or of a form's toolbar (its ToolClick
 ''' handlers run as for a click), and the open forms.
 ''' </summary>
-Public Module FormCommands
+Public Module MainWindowCommands
 
     ''' <summary>Clicks a tool of the main window's toolbar (ListItemKey: the item of a list tool).</summary>
     Public Sub ClickMainTool(ByVal Key As String, Optional ByVal ListItemKey As String = Nothing)

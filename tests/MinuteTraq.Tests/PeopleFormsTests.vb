@@ -16,16 +16,16 @@ Public Class PeopleFormsTests
 
     <TearDown>
     Public Sub CloseTheForms()
-        FormCommands.CloseChildren()
+        MainWindowCommands.CloseChildren()
     End Sub
 
     <Test>
     Public Sub RecipientListNewSavesTheRecipient()
         Dim sName As String = "Resident " & Guid.NewGuid.ToString("N")
-        FormCommands.ClickMainTool("ListsRecipients")
-        Dim oList = FormCommands.Open(Of frmRecipientList)()
-        FormCommands.ClickTool(oList.tbForm, "RecipientNew")
-        Dim oEditor = FormCommands.Open(Of frmRecipient)()
+        MainWindowCommands.ClickMainTool("ListsRecipients")
+        Dim oList = MainWindowCommands.Open(Of frmRecipientList)()
+        MainWindowCommands.ClickTool(oList.tbForm, "RecipientNew")
+        Dim oEditor = MainWindowCommands.Open(Of frmRecipient)()
         oEditor.txtRecipientName.Text = sName
         oEditor.txtEmail.Text = "resident@example.org"
         oEditor.cmdOK.PerformClick()
@@ -38,10 +38,24 @@ Public Class PeopleFormsTests
     End Sub
 
     <Test>
+    Public Sub RecipientListDeletesTheRecipient()
+        Dim iRecipientID As Integer = NewRecipient()
+        MainWindowCommands.ClickMainTool("ListsRecipients")
+        Dim oList = MainWindowCommands.Open(Of frmRecipientList)()
+        MainWindowCommands.ClickTool(oList.tbForm, "RecipientRefresh")
+        oList.gridMain.ActiveRow = MTCUtil.InfragisticsUtil.Grid_FindRow(oList.gridMain, "RecipientID", CStr(iRecipientID))
+        MainWindowCommands.OnMessageBox(Sub(m) m.AcceptButton.PerformClick())
+        MainWindowCommands.ClickTool(oList.tbForm, "RecipientDelete")
+
+        Assert.IsFalse(Main.Data.RecipientGet().Recipient.Any(Function(r) r.RecipientID = iRecipientID), "The server no longer has the recipient.")
+        Assert.IsFalse(oList.dsMain.Recipient.Any(Function(r) r.RecipientID = iRecipientID), "The list no longer shows it.")
+    End Sub
+
+    <Test>
     Public Sub RecipientEmailIsAnAddressAndNeededToSendByEmail()
         Dim sName As String = "Resident " & Guid.NewGuid.ToString("N")
-        FormCommands.ClickMainTool("FileNewRecipient")
-        Dim oEditor = FormCommands.Open(Of frmRecipient)()
+        MainWindowCommands.ClickMainTool("FileNewRecipient")
+        Dim oEditor = MainWindowCommands.Open(Of frmRecipient)()
         oEditor.txtRecipientName.Text = sName
         oEditor.chkSendEmail.Checked = True
         oEditor.txtEmail.Text = String.Empty
@@ -60,10 +74,10 @@ Public Class PeopleFormsTests
     Public Sub DistributionListSavesTheRecipientsPicked()
         Dim sName As String = "Neighbors " & Guid.NewGuid.ToString("N")
         Dim iRecipientID As Integer = NewRecipient()
-        FormCommands.ClickMainTool("ListsDistributionLists")
-        Dim oList = FormCommands.Open(Of frmDistributionListList)()
-        FormCommands.ClickTool(oList.tbForm, "DistributionListNew")
-        Dim oEditor = FormCommands.Open(Of frmDistributionList)()
+        MainWindowCommands.ClickMainTool("ListsDistributionLists")
+        Dim oList = MainWindowCommands.Open(Of frmDistributionListList)()
+        MainWindowCommands.ClickTool(oList.tbForm, "DistributionListNew")
+        Dim oEditor = MainWindowCommands.Open(Of frmDistributionList)()
         oEditor.txtDistributionListName.Text = sName
         ClientSession.OnShown(Of frmSelectRecipients)(Sub(f)
                                                           f.txtFind.Text = Main.Data.Cache.Recipient.FindByRecipientID(iRecipientID).RecipientName
@@ -86,8 +100,8 @@ Public Class PeopleFormsTests
     Public Sub DistributionListNeedsAUniqueName()
         Dim sName As String = "Neighbors " & Guid.NewGuid.ToString("N")
         For i = 1 To 2
-            FormCommands.ClickMainTool("FileNewDistributionList")
-            Dim oEditor = FormCommands.Open(Of frmDistributionList)()
+            MainWindowCommands.ClickMainTool("FileNewDistributionList")
+            Dim oEditor = MainWindowCommands.Open(Of frmDistributionList)()
             oEditor.txtDistributionListName.Text = sName
             oEditor.cmdOK.PerformClick()
             ClientSession.DoEvents()
@@ -99,14 +113,14 @@ Public Class PeopleFormsTests
     <Test>
     Public Sub UserManagerListsTheAccountsAndOpensOne()
         Dim sLogin As String = NewUser("Start-" & Guid.NewGuid.ToString("N").Substring(0, 8))
-        FormCommands.ClickMainTool("ToolsUserManager")
-        Dim oList = FormCommands.Open(Of frmUserAccountList)()
-        FormCommands.ClickTool(oList.tbForm, "UserAccountRefresh")
+        MainWindowCommands.ClickMainTool("ToolsUserManager")
+        Dim oList = MainWindowCommands.Open(Of frmUserAccountList)()
+        MainWindowCommands.ClickTool(oList.tbForm, "UserAccountRefresh")
         Dim oRow = oList.dsMain.UserAccount.Single(Function(r) r.UserLogin = sLogin)
 
         oList.gridMain.ActiveRow = MTCUtil.InfragisticsUtil.Grid_FindRow(oList.gridMain, "UserID", CStr(oRow.UserID))
-        FormCommands.ClickTool(oList.tbForm, "UserAccountEdit")
-        Assert.AreEqual(sLogin, FormCommands.Open(Of frmUserAccount)().txtUserLogin.Text, "The account opens in its editor.")
+        MainWindowCommands.ClickTool(oList.tbForm, "UserAccountEdit")
+        Assert.AreEqual(sLogin, MainWindowCommands.Open(Of frmUserAccount)().txtUserLogin.Text, "The account opens in its editor.")
     End Sub
 
     <Test>
@@ -117,7 +131,7 @@ Public Class PeopleFormsTests
                                                           f.txtMRUMaxCount.ValueInt32 = iBefore + 3
                                                           f.cmdOK.PerformClick()
                                                       End Sub)
-            FormCommands.ClickMainTool("ToolsUserSettings")
+            MainWindowCommands.ClickMainTool("ToolsUserSettings")
             Main.App.LoadOptions()
 
             Assert.AreEqual(iBefore + 3, Main.App.MRUMaxCount)
@@ -138,7 +152,7 @@ Public Class PeopleFormsTests
                                                       fStaysOpen = f.Visible AndAlso f.DialogResult = DialogResult.None
                                                       f.Close()
                                                   End Sub)
-        FormCommands.ClickMainTool("ToolsUserSettings")
+        MainWindowCommands.ClickMainTool("ToolsUserSettings")
 
         Assert.IsTrue(fStaysOpen, "More critical days than warning days are not accepted.")
         Assert.AreEqual(iBefore, Main.App.PlannerCriticalDays)
@@ -155,7 +169,7 @@ Public Class PeopleFormsTests
                                                             f.txtConfirm.Text = "Changed-2y"
                                                             f.cmdOK.PerformClick()
                                                         End Sub)
-            FormCommands.ClickMainTool("ToolsChangePassword")
+            MainWindowCommands.ClickMainTool("ToolsChangePassword")
             Assert.IsTrue(Main.Data.Connected, "The session goes on with the new password.")
 
             SignIn(sLogin, "Changed-2y")
@@ -174,7 +188,7 @@ Public Class PeopleFormsTests
                                                         f.txtOldPassword.Text = "admin"
                                                         f.txtNewPassword.Text = "Changed-2y"
                                                         f.txtConfirm.Text = "Changed-3z"
-                                                        FormCommands.OnMessageBox(Sub(m)
+                                                        MainWindowCommands.OnMessageBox(Sub(m)
                                                                                       sTitle = m.Text
                                                                                       m.Close()
                                                                                   End Sub)
@@ -182,7 +196,7 @@ Public Class PeopleFormsTests
                                                         fStaysOpen = f.Visible AndAlso f.DialogResult = DialogResult.None
                                                         f.Close()
                                                     End Sub)
-        FormCommands.ClickMainTool("ToolsChangePassword")
+        MainWindowCommands.ClickMainTool("ToolsChangePassword")
 
         Assert.AreEqual("Change Password", sTitle, "The form says the passwords differ.")
         Assert.IsTrue(fStaysOpen, "The password is not changed.")
@@ -191,7 +205,7 @@ Public Class PeopleFormsTests
 
     ''' <summary>Signs in again as the given user (File > Disconnect, then Connect).</summary>
     Private Sub SignIn(ByVal Login As String, ByVal Password As String)
-        FormCommands.CloseChildren()
+        MainWindowCommands.CloseChildren()
         Main.App.Disconnect()
         Main.App.ConnectTo(False, ClientSession.Server, "master", 100000, Login, Password)
     End Sub
