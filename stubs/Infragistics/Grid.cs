@@ -736,7 +736,9 @@ namespace Infragistics.Win.UltraWinGrid
                     b.Columns.list.Select(c => new System.Xml.Linq.XElement("Column", new System.Xml.Linq.XAttribute("Key", c.Key),
                         new System.Xml.Linq.XAttribute("Width", c.Width), new System.Xml.Linq.XAttribute("Hidden", c.Hidden),
                         new System.Xml.Linq.XAttribute("Position", c.Header.VisiblePosition), new System.Xml.Linq.XAttribute("Caption", c.Header.Caption ?? ""))))));
-            doc.Save(stream);
+            // No byte order mark: callers read the stream's bytes as ASCII text (saved views).
+            using (var w = System.Xml.XmlWriter.Create(stream, new System.Xml.XmlWriterSettings { Encoding = new System.Text.UTF8Encoding(false), CloseOutput = false }))
+                doc.Save(w);
         }
         public void SaveAsXml(string file) { using (var s = System.IO.File.Create(file)) SaveAsXml(s); }
         public void LoadFromXml(System.IO.Stream stream)

@@ -88,7 +88,7 @@ namespace Infragistics.Win.UltraWinToolbars
         public ToolDisplayStyle DisplayStyle { get; set; }
         public string StatusText { get; set; }
         public string CustomizerCaption { get; set; }
-        public string CustomizerDescription { get; set; }
+        public string CustomizerDescription { get; set; } = "";
         public string DescriptionOnMenu { get; set; }
         public bool Spring { get; set; }
         public int Width { get; set; }

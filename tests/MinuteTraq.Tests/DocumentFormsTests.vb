@@ -232,6 +232,28 @@ Public Class DocumentFormsTests
         Assert.AreEqual(sName & " renamed", Main.Data.SavedViewGet(oSaved.SavedViewID).SavedView(0).SavedViewName)
     End Sub
 
+    <Test>
+    Public Sub SavedViewListRunsAViewSavedFromTheSearch()
+        Dim sName As String = "View " & Guid.NewGuid.ToString("N")
+        MainWindowCommands.ClickMainTool("SearchResolutions")
+        Dim oSearch = MainWindowCommands.Open(Of frmResolutionList)()
+        ' Reports > Save As saves the active list (MinuteTraqApp.SaveReport); under Xvfb no window is active.
+        MainWindowCommands.OnDialog("Form", Sub(f)
+                                                f.Controls.OfType(Of TextBox).First.Text = sName
+                                                f.AcceptButton.PerformClick()
+                                            End Sub)
+        oSearch.SaveView(True)
+        Dim iViewID As Integer = Main.Data.SavedViewGet(0).SavedView.Single(Function(r) r.SavedViewName = sName).SavedViewID
+        MainWindowCommands.CloseChildren()
+
+        MainWindowCommands.ClickMainTool("ReportsSavedViews")
+        Dim oList = MainWindowCommands.Open(Of frmSavedViewList)()
+        oList.gridMain.ActiveRow = MTCUtil.InfragisticsUtil.Grid_FindRow(oList.gridMain, "SavedViewID", CStr(iViewID))
+        MainWindowCommands.ClickTool(oList.tbForm, "SavedViewRun")
+
+        Assert.AreEqual(sName, MainWindowCommands.Open(Of frmResolutionList)().lblTitle.Text, "The search opens with the saved view.")
+    End Sub
+
     ''' <summary>A communication type, saved through the data layer.</summary>
     Private Function NewCommunicationType() As Integer
         Dim ds As New M2Common.DB
