@@ -200,6 +200,8 @@ Public Class frmDocument
 
         ' A read-only document type is kept by managers only.
         Dim oType As DocumentTypeRow = Main.Data.Cache.DocumentType.FindByDocumentTypeID(moRecord.DocumentTypeID)
+        ' The record's summary in the task pane names its type.
+        If oType IsNot Nothing AndAlso dsMain.DocumentType.FindByDocumentTypeID(oType.DocumentTypeID) Is Nothing Then dsMain.DocumentType.ImportRow(oType)
         Me.ReadOnly = oType IsNot Nothing AndAlso oType.ReadOnly AndAlso Not M2Common.Main.Master.CurrentUser.IsManager()
         ' The type of a saved document stays as it is.
         cboDocumentTypeID.Enabled = moRecord.RowState = DataRowState.Added

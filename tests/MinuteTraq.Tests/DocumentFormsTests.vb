@@ -163,6 +163,11 @@ Public Class DocumentFormsTests
         oList.cmdFind.PerformClick()
         ClientSession.DoEvents()
         Assert.AreEqual(1, oList.dsMain.Document.Count, "The search finds the document.")
+
+        oList.gridMain.ActiveRow = oList.gridMain.Rows(0)
+        MainWindowCommands.ClickTool(oList.tbForm, "DocumentEdit")
+        Assert.AreEqual(sTitle, MainWindowCommands.Open(Of frmDocument)().txtTitle.Text, "The document opens in its editor.")
+        Main.App.RefreshTaskPaneDetails()
     End Sub
 
     <Test>
