@@ -224,6 +224,8 @@ namespace Infragistics.Win.UltraWinGrid
         }
         void ApplyColumnTo(UltraGridColumn c, DataGridViewColumn dc)
         {
+            // A column made before the data was bound (a designer's column) takes its field once bound.
+            if (c.IsBound && dc.DataPropertyName != c.Key && !(dc is DataGridViewButtonColumn)) dc.DataPropertyName = c.Key;
             dc.HeaderText = c.Header.Caption ?? c.Key;
             dc.Visible = !c.Hidden;
             dc.ToolTipText = c.Header.ToolTipText;
