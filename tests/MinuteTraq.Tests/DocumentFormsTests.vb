@@ -241,13 +241,11 @@ Public Class DocumentFormsTests
     Public Sub SavedViewListRunsAViewSavedFromTheSearch()
         Dim sName As String = "View " & Guid.NewGuid.ToString("N")
         MainWindowCommands.ClickMainTool("SearchResolutions")
-        Dim oSearch = MainWindowCommands.Open(Of frmResolutionList)()
-        ' Reports > Save As saves the active list (MinuteTraqApp.SaveReport); under Xvfb no window is active.
         MainWindowCommands.OnDialog("Form", Sub(f)
                                                 f.Controls.OfType(Of TextBox).First.Text = sName
                                                 f.AcceptButton.PerformClick()
                                             End Sub)
-        oSearch.SaveView(True)
+        MainWindowCommands.ClickMainTool("ReportsSaveAs")
         Dim iViewID As Integer = Main.Data.SavedViewGet(0).SavedView.Single(Function(r) r.SavedViewName = sName).SavedViewID
         MainWindowCommands.CloseChildren()
 
@@ -302,17 +300,17 @@ Public Module MainWindowCommands
 
     ''' <summary>Runs the action on the message box that the code under test shows next.</summary>
     Public Sub OnMessageBox(ByVal action As Action(Of Form))
-        OnDialog("MessageBox", action)
+        OnDialog("MessageBoxForm", action)
     End Sub
 
     ''' <summary>
-    ''' Runs the action on the next visible form whose type's name holds TypeName (a dialog of the
-    ''' framework, such as a message box), from a timer that the dialog's own message loop runs.
+    ''' Runs the action on the next visible form whose type is named TypeName (a dialog of the
+    ''' framework: "Form" for an input box), from a timer that the dialog's own message loop runs.
     ''' </summary>
     Public Sub OnDialog(ByVal TypeName As String, ByVal action As Action(Of Form))
         Dim oTimer As New Timer With {.Interval = 100}
         AddHandler oTimer.Tick, Sub()
-                                    Dim oForm = Application.OpenForms.OfType(Of Form).FirstOrDefault(Function(f) f.Visible AndAlso f.GetType.Name.Contains(TypeName))
+                                    Dim oForm = Application.OpenForms.OfType(Of Form).FirstOrDefault(Function(f) f.Visible AndAlso f.GetType.Name = TypeName)
                                     If oForm Is Nothing Then Exit Sub
                                     oTimer.Stop()
                                     oTimer.Dispose()
