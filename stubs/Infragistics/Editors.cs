@@ -419,7 +419,8 @@ namespace Infragistics.Win.UltraWinEditors
         Appearance appearance; object defaultImage;
         public virtual void BeginInit() { }
         public virtual void EndInit() { if (Image == null && DefaultImage is Image d) Image = d; }
-        public new object Image { get { return base.Image; } set { base.Image = value as Image ?? (DefaultImage as Image); } }
+        /// <summary>The image set; none while the default image shows in its place.</summary>
+        public new object Image { get { return base.Image == defaultImage ? null : base.Image; } set { base.Image = value as Image ?? (DefaultImage as Image); } }
         public object DefaultImage { get { return defaultImage; } set { defaultImage = value; if (base.Image == null) base.Image = value as Image; } }
         public Color BorderShadowColor { get; set; }
         public int BorderShadowDepth { get; set; }
