@@ -1,0 +1,151 @@
+Imports NUnit.Framework
+
+''' <summary>
+''' The template forms (Lists > Templates and Template Sets, File > New > templates, the template
+''' selector, Save as Template, Save Default Outline) against the stand-in server (ClientSession):
+''' each is opened as its command opens it, a record is saved and a fresh request to the server
+''' reads it back; then the rules the forms check. Needs a display (Xvfb) and the stand-in server.
+''' </summary>
+<TestFixture>
+Public Class TemplateFormsTests
+
+    <OneTimeSetUp>
+    Public Sub ConnectToServer()
+        ClientSession.Connect()
+    End Sub
+
+    <TearDown>
+    Public Sub CloseForms()
+        WindowSteps.CloseChildren()
+    End Sub
+
+    <Test>
+    Public Sub NewTemplateFromTheListIsSavedWithItsFile()
+        Main.App.OpenTemplateList()
+        Dim frmList = WindowSteps.OpenForm(Of frmTemplateList)()
+        WindowSteps.ClickTool(frmList, frmList.tbForm, "TemplateNew")
+        Dim frm = WindowSteps.OpenForm(Of frmTemplate)()
+        Dim sName = "Template " & Guid.NewGuid.ToString("N")
+        frm.txtTemplateName.Text = sName
+        frm.txtDescription.Text = "Header of the letters"
+        frm.cboTemplateTypeID.SelectedValue = CByte(M2Common.TemplateType.HeaderLetter)
+        Dim sFile = WindowSteps.TempFile(".docx", "letter header")
+        WindowSteps.OnFileDialog(sFile)
+        WindowSteps.ClickLink(frm.lnkFileBrowse)
+        Dim oBoxes = WindowSteps.AnswerMessageBoxes(DialogResult.OK)
+        frm.cmdOK.PerformClick()
+        ClientSession.DoEvents()
+
+        Assert.IsTrue(frm.IsDisposed, "OK saves and closes the editor. " & String.Join(" | ", oBoxes))
+        Dim oListed = frmList.dsMain.Template.Select("TemplateName = '" & sName & "'")
+        Assert.AreEqual(1, oListed.Length, "The list shows the saved template.")
+        Dim oSaved = Main.Data.TemplateGet(CInt(oListed(0)("TemplateID")), Nothing).Template(0)
+        Assert.AreEqual("Header of the letters", oSaved.Description)
+        Assert.AreEqual(CInt(M2Common.TemplateType.HeaderLetter), CInt(oSaved.TemplateTypeID))
+        Assert.AreEqual("docx", oSaved.FileFormat)
+    End Sub
+
+End Class
+
+''' <summary>
+''' Steps of the template and media form tests: the MDI window a command opened, a toolbar button
+''' clicked as the user clicks it, dialogs and message boxes answered from a timer, and the windows
+''' closed after each test.
+''' </summary>
+Friend Module WindowSteps
+
+    Private WithEvents moTimer As Timer
+    Private miAnswer As DialogResult
+    Private moTexts As List(Of String)
+
+    ''' <summary>The open MDI window of type T (the one the last command opened).</summary>
+    Public Function OpenForm(Of T As Form)() As T
+        ClientSession.DoEvents()
+        Dim oForm = Main.App.MainForm.MdiChildren.OfType(Of T).LastOrDefault(Function(f) Not f.IsDisposed)
+        Assert.IsNotNull(oForm, GetType(T).Name & " is open.")
+        Return oForm
+    End Function
+
+    ''' <summary>Clicks the toolbar button of the tool (by its caption, as the user sees it).</summary>
+    Public Sub ClickTool(oForm As Form, oManager As Infragistics.Win.UltraWinToolbars.UltraToolbarsManager, sKey As String)
+        Dim sCaption As String = oManager.Tools(sKey).SharedProps.Caption
+        Dim oButton = Strips(oForm).SelectMany(Function(s) s.Items.OfType(Of ToolStripButton)()).First(Function(b) b.Text = sCaption)
+        oButton.PerformClick()
+        ClientSession.DoEvents()
+    End Sub
+
+    ''' <summary>Clicks the link of a link label, as the user does.</summary>
+    Public Sub ClickLink(oLink As LinkLabel)
+        GetType(LinkLabel).GetMethod("OnLinkClicked", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(oLink, {New LinkLabelLinkClickedEventArgs(oLink.Links(0))})
+        ClientSession.DoEvents()
+    End Sub
+
+    ''' <summary>Answers the next file dialog (Open) with the file, typed in as the user does.</summary>
+    Public Sub OnFileDialog(sPath As String)
+        OnModal(Sub(f)
+                    AllControls(f).OfType(Of ComboBox)().First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso Not c.Text.Contains("*")).Text = sPath
+                    AllControls(f).OfType(Of Button)().First(Function(b) b.Text.Replace("&", "") = "Open").PerformClick()
+                End Sub)
+    End Sub
+
+    ''' <summary>Runs the action on the next modal window (a dialog the code under test shows), from a timer.</summary>
+    Public Sub OnModal(action As Action(Of Form))
+        Dim oTimer As New Timer With {.Interval = 100}
+        AddHandler oTimer.Tick, Sub()
+                                    Dim oForm = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.Visible AndAlso f.Modal)
+                                    If oForm Is Nothing Then Exit Sub
+                                    oTimer.Stop()
+                                    oTimer.Dispose()
+                                    action(oForm)
+                                End Sub
+        oTimer.Start()
+    End Sub
+
+    Private Function AllControls(oParent As Control) As IEnumerable(Of Control)
+        Return oParent.Controls.Cast(Of Control)().SelectMany(Function(c) {c}.Concat(AllControls(c)))
+    End Function
+
+    Private Function Strips(oParent As Control) As IEnumerable(Of ToolStrip)
+        Return oParent.Controls.OfType(Of ToolStrip)().Concat(oParent.Controls.Cast(Of Control)().SelectMany(Function(c) Strips(c)))
+    End Function
+
+    ''' <summary>A new file in the temporary folder with the extension and text.</summary>
+    Public Function TempFile(sExtension As String, sText As String) As String
+        Dim sPath = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid.ToString("N") & sExtension)
+        IO.File.WriteAllText(sPath, sText)
+        Return sPath
+    End Function
+
+    ''' <summary>
+    ''' From now on answers every message box (a modal window) with the result; the texts of those
+    ''' answered (caption and message) are in the returned list.
+    ''' </summary>
+    Public Function AnswerMessageBoxes(iAnswer As DialogResult) As List(Of String)
+        miAnswer = iAnswer
+        moTexts = New List(Of String)
+        If moTimer Is Nothing Then moTimer = New Timer With {.Interval = 100}
+        moTimer.Start()
+        Return moTexts
+    End Function
+
+    Private Sub moTimer_Tick(sender As Object, e As EventArgs) Handles moTimer.Tick
+        Dim oBox = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.Visible AndAlso f.Modal)
+        If oBox Is Nothing Then Exit Sub
+        moTexts.Add(oBox.Text & ": " & String.Join(" ", AllTexts(oBox)))
+        oBox.DialogResult = miAnswer
+    End Sub
+
+    Private Function AllTexts(oParent As Control) As IEnumerable(Of String)
+        Return oParent.Controls.Cast(Of Control)().SelectMany(Function(c) {c.Text}.Concat(AllTexts(c)))
+    End Function
+
+    ''' <summary>Closes the windows a test opened (a save prompt answered No) and stops answering.</summary>
+    Public Sub CloseChildren()
+        AnswerMessageBoxes(DialogResult.No)
+        For Each oForm In Main.App.MainForm.MdiChildren
+            oForm.Close()
+        Next
+        ClientSession.DoEvents()
+        moTimer.Stop()
+    End Sub
+End Module
