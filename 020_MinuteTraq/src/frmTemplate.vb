@@ -83,7 +83,7 @@ Public Class frmTemplate
         Try
             If msNewFilePath IsNot Nothing Then
                 Process.Start(msNewFilePath)
-            ElseIf moRecord IsNot Nothing AndAlso Not moRecord.IsFileFormatNull Then
+            ElseIf RecordHasFile() Then
                 ' The cached copy is opened through a temporary copy named with the file's format.
                 Process.Start(Main.Data.CreateTempFile(moRecord.FileFormat, Nothing, Main.Data.GetCachedTemplatePath(moRecord.TemplateID)))
             End If
@@ -98,14 +98,21 @@ Public Class frmTemplate
     Private Sub ShowFile()
         If msNewFilePath IsNot Nothing Then
             lblFileName.Text = IO.Path.GetFileName(msNewFilePath)
-        ElseIf moRecord IsNot Nothing AndAlso Not moRecord.IsFileFormatNull Then
+        ElseIf RecordHasFile() Then
             lblFileName.Text = moRecord.FileFormat.ToUpper & " file" & If(moRecord.IsFileUpdatedNull, String.Empty, ", updated " & moRecord.FileUpdated.ToString("g"))
         Else
             lblFileName.Text = "(no file)"
         End If
-        lnkFileOpen.Enabled = msNewFilePath IsNot Nothing OrElse (moRecord IsNot Nothing AndAlso Not moRecord.IsFileFormatNull)
+        lnkFileOpen.Enabled = msNewFilePath IsNot Nothing OrElse RecordHasFile()
         lnkFileBrowse.Enabled = Not Me.ReadOnly
     End Sub
+
+    ''' <summary>
+    ''' True when the record holds a file: a new row's FileFormat is only the DataSet's default ("txt").
+    ''' </summary>
+    Private Function RecordHasFile() As Boolean
+        Return moRecord IsNot Nothing AndAlso Not moRecord.IsFileFormatNull AndAlso Not (moRecord.RowState = DataRowState.Added AndAlso moRecord.IsFileDataNull)
+    End Function
 
 #End Region
 
@@ -182,18 +189,13 @@ Public Class frmTemplate
 #Region "Validation"
 
     Private Sub txtTemplateName_Validate(ByVal sender As Object, ByVal e As FormValidationEventArgs) Handles txtTemplateName.Validate
-        ' Names are unique among the Template rows.
         If moRecord Is Nothing OrElse txtTemplateName.IsEmpty Then Return
+        ' Names are unique among the Template rows.
         Dim sFilter As String = "TemplateName = " & M2Common.Util.Quote(txtTemplateName.Text.Trim) & " AND TemplateID <> " & moRecord.TemplateID
         If Main.Data.Cache.Template.Select(sFilter).Length > 0 Then
             e.SetError("A Template with this name already exists.")
-        End If
-    End Sub
-    ''' <summary>
-    ''' A template is its file, so a new template needs one.
-    ''' </summary>
-    Private Sub txtTemplateName_FileValidate(ByVal sender As Object, ByVal e As FormValidationEventArgs) Handles txtTemplateName.Validate
-        If moRecord IsNot Nothing AndAlso moRecord.IsFileFormatNull AndAlso msNewFilePath Is Nothing AndAlso e.Stage = FormValidationStage.FormValidating Then
+        ElseIf Not RecordHasFile() AndAlso msNewFilePath Is Nothing AndAlso e.Stage = FormValidationStage.FormValidating Then
+            ' A template is its file, so a new template needs one.
             e.SetError("Attach the template's file.")
         End If
     End Sub

@@ -194,7 +194,7 @@ Public Class frmTemplateSet
         Next
         If Not ItemsValid() Then Return MsgBoxResult.Cancel
 
-        If Not M2Common.Util.HasChanges(dsMain.TemplateSet) OrElse M2Common.Util.HasChanges(dsMain.TemplateSetItem) Then Return MsgBoxResult.Yes
+        If Not (M2Common.Util.HasChanges(dsMain.TemplateSet) OrElse M2Common.Util.HasChanges(dsMain.TemplateSetItem)) Then Return MsgBoxResult.Yes
 
         Dim Answer As MsgBoxResult = StandardUtil.PromptSave("Template Set Record", Prompt)
         If Answer <> MsgBoxResult.Yes Then Return Answer

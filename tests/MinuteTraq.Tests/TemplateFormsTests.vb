@@ -21,6 +21,7 @@ Public Class TemplateFormsTests
 
     <Test>
     Public Sub NewTemplateFromTheListIsSavedWithItsFile()
+        Dim oBoxes = WindowSteps.AnswerMessageBoxes(DialogResult.OK)
         Main.App.OpenTemplateList()
         Dim frmList = WindowSteps.OpenForm(Of frmTemplateList)()
         WindowSteps.ClickTool(frmList, frmList.tbForm, "TemplateNew")
@@ -32,11 +33,10 @@ Public Class TemplateFormsTests
         Dim sFile = WindowSteps.TempFile(".docx", "letter header")
         WindowSteps.OnFileDialog(sFile)
         WindowSteps.ClickLink(frm.lnkFileBrowse)
-        Dim oBoxes = WindowSteps.AnswerMessageBoxes(DialogResult.OK)
         frm.cmdOK.PerformClick()
         ClientSession.DoEvents()
 
-        Assert.IsTrue(frm.IsDisposed, "OK saves and closes the editor. " & String.Join(" | ", oBoxes))
+        Assert.IsTrue(frm.IsDisposed, "OK saves and closes the editor. " & String.Join(" | ", oBoxes) & WindowSteps.Errors(frm))
         Dim oListed = frmList.dsMain.Template.Select("TemplateName = '" & sName & "'")
         Assert.AreEqual(1, oListed.Length, "The list shows the saved template.")
         Dim oSaved = Main.Data.TemplateGet(CInt(oListed(0)("TemplateID")), Nothing).Template(0)
@@ -44,6 +44,71 @@ Public Class TemplateFormsTests
         Assert.AreEqual(CInt(M2Common.TemplateType.HeaderLetter), CInt(oSaved.TemplateTypeID))
         Assert.AreEqual("docx", oSaved.FileFormat)
     End Sub
+
+    <Test>
+    Public Sub TemplateEditorRefusesAnEmptyOrDuplicateNameAndATemplateWithoutFile()
+        Dim oBoxes = WindowSteps.AnswerMessageBoxes(DialogResult.OK)
+        Dim sTaken = SavedTemplateName()
+        Main.App.OpenTemplate(M2Common.TemplateKind.GeneratingTemplate, 0, False)
+        Dim frm = WindowSteps.OpenForm(Of frmTemplate)()
+        frm.txtDescription.Text = "No name yet"
+        frm.cmdOK.PerformClick()
+        ClientSession.DoEvents()
+        Assert.IsFalse(frm.IsDisposed, "A template without a name is not saved.")
+
+        frm.txtTemplateName.Text = sTaken
+        frm.cmdOK.PerformClick()
+        ClientSession.DoEvents()
+        Assert.IsFalse(frm.IsDisposed, "A name another template has is refused.")
+        Assert.AreEqual("A Template with this name already exists.", frm.ErrorProvider.GetError(frm.txtTemplateName))
+
+        frm.txtTemplateName.Text = "Template " & Guid.NewGuid.ToString("N")
+        frm.cmdOK.PerformClick()
+        ClientSession.DoEvents()
+        Assert.IsFalse(frm.IsDisposed, "A template without its file is not saved.")
+        Assert.AreEqual("Attach the template's file.", frm.ErrorProvider.GetError(frm.txtTemplateName))
+    End Sub
+
+    <Test>
+    Public Sub NewTemplateSetFromTheListIsSavedWithItsItems()
+        Dim oBoxes = WindowSteps.AnswerMessageBoxes(DialogResult.OK)
+        Dim iTemplateID = Main.Data.Cache.Template.Select("TemplateName = '" & SavedTemplateName() & "'")(0)("TemplateID")
+        Main.App.OpenTemplateSetList()
+        Dim frmList = WindowSteps.OpenForm(Of frmTemplateSetList)()
+        WindowSteps.ClickTool(frmList, frmList.tbForm, "TemplateSetNew")
+        Dim frm = WindowSteps.OpenForm(Of frmTemplateSet)()
+        Dim sName = "Template Set " & Guid.NewGuid.ToString("N")
+        frm.txtTemplateSetName.Text = sName
+        Dim oItem = frm.dsMain.TemplateSetItem.NewTemplateSetItemRow
+        oItem.TemplateSetDocTypeID = CByte(Main.Data.Cache.TemplateSetDocType(0).TemplateSetDocTypeID)
+        oItem.TemplateTypeID = CByte(M2Common.TemplateType.HeaderLetter)
+        oItem.TemplateID = CInt(iTemplateID)
+        frm.dsMain.TemplateSetItem.AddTemplateSetItemRow(oItem)
+        frm.cmdOK.PerformClick()
+        ClientSession.DoEvents()
+
+        Assert.IsTrue(frm.IsDisposed, "OK saves and closes the editor. " & String.Join(" | ", oBoxes) & WindowSteps.Errors(frm))
+        Dim oListed = frmList.dsMain.TemplateSet.Select("TemplateSetName = '" & sName & "'")
+        Assert.AreEqual(1, oListed.Length, "The list shows the saved set.")
+        Dim dsSaved = Main.Data.TemplateSetGet(CInt(oListed(0)("TemplateSetID")), False)
+        Assert.AreEqual(1, dsSaved.TemplateSetItem.Count, "The set's item is saved with it.")
+        Assert.AreEqual(CInt(iTemplateID), dsSaved.TemplateSetItem(0).TemplateID)
+    End Sub
+
+    ''' <summary>The name of a template saved on the server (made here through the data layer).</summary>
+    Private Function SavedTemplateName() As String
+        Dim ds As New M2Common.DB
+        Dim oRow = ds.Template.NewTemplateRow
+        oRow.TemplateName = "Template " & Guid.NewGuid.ToString("N")
+        oRow.TemplateTypeID = CByte(M2Common.TemplateType.HeaderLetter)
+        oRow.FileFormat = "docx"
+        oRow.FileData = New Byte() {1, 2, 3}
+        oRow.Inactive = False
+        oRow.Created = Now
+        ds.Template.AddTemplateRow(oRow)
+        Main.Data.TemplateUpdate(ds)
+        Return oRow.TemplateName
+    End Function
 
 End Class
 
@@ -101,6 +166,11 @@ Friend Module WindowSteps
         oTimer.Start()
     End Sub
 
+    ''' <summary>The errors the form's validation shows beside its fields (name: error).</summary>
+    Public Function Errors(oForm As GarnoDor.Controls.Form) As String
+        Return String.Join(" | ", AllControls(oForm).Where(Function(c) oForm.ErrorProvider.GetError(c) <> "").Select(Function(c) c.Name & ": " & oForm.ErrorProvider.GetError(c)))
+    End Function
+
     Private Function AllControls(oParent As Control) As IEnumerable(Of Control)
         Return oParent.Controls.Cast(Of Control)().SelectMany(Function(c) {c}.Concat(AllControls(c)))
     End Function
@@ -129,7 +199,8 @@ Friend Module WindowSteps
     End Function
 
     Private Sub moTimer_Tick(sender As Object, e As EventArgs) Handles moTimer.Tick
-        Dim oBox = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.Visible AndAlso f.Modal)
+        ' A file dialog is left to OnFileDialog.
+        Dim oBox = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.Visible AndAlso f.Modal AndAlso Not AllControls(f).Any(Function(c) c.GetType().Name = "MWFFileView"))
         If oBox Is Nothing Then Exit Sub
         moTexts.Add(oBox.Text & ": " & String.Join(" ", AllTexts(oBox)))
         oBox.DialogResult = miAnswer

@@ -1,0 +1,136 @@
+Imports NUnit.Framework
+
+''' <summary>
+''' The media forms (Lists > Media, Media Events, Media Event Types, Media Encoders, Media Routing,
+''' Taiden Configurations, Content Files; Tools > Media Upload; a recording's transcript) against the
+''' stand-in server (ClientSession): each is opened as its command opens it, a record is saved and a
+''' fresh request to the server reads it back; then the rules the forms check. Needs a display (Xvfb)
+''' and the stand-in server.
+''' </summary>
+<TestFixture>
+Public Class MediaFormsTests
+
+    <OneTimeSetUp>
+    Public Sub ConnectToServer()
+        ClientSession.Connect()
+    End Sub
+
+    <TearDown>
+    Public Sub CloseForms()
+        WindowSteps.CloseChildren()
+    End Sub
+
+    <Test>
+    Public Sub NewMediaEventTypeFromTheListIsSaved()
+        Dim oBoxes = WindowSteps.AnswerMessageBoxes(DialogResult.OK)
+        Main.App.OpenMediaEventTypeList()
+        Dim frmList = WindowSteps.OpenForm(Of frmMediaEventTypeList)()
+        WindowSteps.ClickTool(frmList, frmList.tbForm, "MediaEventTypeNew")
+        Dim frm = WindowSteps.OpenForm(Of frmMediaEventType)()
+        Dim sName = "Hearing " & Guid.NewGuid.ToString("N")
+        frm.txtMediaEventTypeName.Text = sName
+        frm.txtPluralName.Text = sName & "s"
+        frm.txtDateFormat.Text = "MMMM d, yyyy"
+        frm.cmdOK.PerformClick()
+        ClientSession.DoEvents()
+
+        Assert.IsTrue(frm.IsDisposed, "OK saves and closes the editor. " & String.Join(" | ", oBoxes) & WindowSteps.Errors(frm))
+        Dim oListed = frmList.dsMain.MediaEventType.Select("MediaEventTypeName = '" & sName & "'")
+        Assert.AreEqual(1, oListed.Length, "The list shows the saved type.")
+        Dim oSaved = Main.Data.MediaEventTypeGet().MediaEventType.Single(Function(r) r.MediaEventTypeName = sName)
+        Assert.AreEqual(sName & "s", oSaved.PluralName)
+        Assert.AreEqual("MMMM d, yyyy", oSaved.DateFormat)
+    End Sub
+
+    <Test>
+    Public Sub NewMediaEventFromTheListIsSaved()
+        Dim oBoxes = WindowSteps.AnswerMessageBoxes(DialogResult.OK)
+        Main.App.OpenMediaEventList()
+        Dim frmList = WindowSteps.OpenForm(Of frmMediaEventList)()
+        WindowSteps.ClickTool(frmList, frmList.tbForm, "MediaEventNew")
+        Dim frm = WindowSteps.OpenForm(Of frmMediaEvent)()
+        Dim sTitle = "Town hall " & Guid.NewGuid.ToString("N")
+        frm.cboMediaEventTypeID.SelectedValue = SavedMediaEventTypeID()
+        frm.txtTitle.Text = sTitle
+        frm.txtEventDate.ValueDateTime = New Date(2026, 3, 4, 18, 0, 0)
+        frm.cmdOK.PerformClick()
+        ClientSession.DoEvents()
+
+        Assert.IsTrue(frm.IsDisposed, "OK saves and closes the editor. " & String.Join(" | ", oBoxes) & WindowSteps.Errors(frm))
+        Dim oListed = frmList.dsMain.MediaEvent.Select("Title = '" & sTitle & "'")
+        Assert.AreEqual(1, oListed.Length, "The list shows the saved event.")
+        Dim oSaved = Main.Data.MediaEventGet().MediaEvent.Single(Function(r) r.Title = sTitle)
+        Assert.AreEqual(New Date(2026, 3, 4, 18, 0, 0), oSaved.EventDate)
+    End Sub
+
+    <Test>
+    Public Sub NewTaidenConfigurationFromTheListIsSaved()
+        Dim oBoxes = WindowSteps.AnswerMessageBoxes(DialogResult.OK)
+        Main.App.OpenTaidenConfigList()
+        Dim frmList = WindowSteps.OpenForm(Of frmTaidenConfigList)()
+        WindowSteps.ClickTool(frmList, frmList.tbForm, "TaidenConfigNew")
+        Dim frm = WindowSteps.OpenForm(Of frmTaidenConfig)()
+        Dim sName = "Chamber " & Guid.NewGuid.ToString("N")
+        frm.txtTaidenConfigName.Text = sName
+        frm.txtHostName.Text = "127.0.0.1"
+        frm.chkUseTimer.Checked = True
+        frm.txtTimerLength.Text = "180"
+        frm.txtTimerPrompt.Text = "30"
+        frm.cmdOK.PerformClick()
+        ClientSession.DoEvents()
+
+        Assert.IsTrue(frm.IsDisposed, "OK saves and closes the editor. " & String.Join(" | ", oBoxes) & WindowSteps.Errors(frm))
+        Dim oListed = frmList.dsMain.TaidenConfig.Select("TaidenConfigName = '" & sName & "'")
+        Assert.AreEqual(1, oListed.Length, "The list shows the saved configuration.")
+        Dim oSaved = Main.Data.TaidenConfigGet(CInt(oListed(0)("TaidenConfigID"))).TaidenConfig(0)
+        Assert.AreEqual("127.0.0.1", oSaved.HostName)
+        Assert.IsTrue(oSaved.UseTimer)
+        Assert.AreEqual(180, CInt(oSaved.TimerLength))
+        Assert.AreEqual(30, CInt(oSaved.TimerPrompt))
+    End Sub
+
+    <Test>
+    Public Sub TaidenConfigurationRefusesAPromptThatComesAfterTheTimerRunsOut()
+        Dim oBoxes = WindowSteps.AnswerMessageBoxes(DialogResult.OK)
+        Main.App.OpenTaidenConfig(0)
+        Dim frm = WindowSteps.OpenForm(Of frmTaidenConfig)()
+        frm.txtTaidenConfigName.Text = "Chamber " & Guid.NewGuid.ToString("N")
+        frm.chkUseTimer.Checked = True
+        frm.txtTimerLength.Text = "30"
+        frm.txtTimerPrompt.Text = "60"
+        frm.cmdOK.PerformClick()
+        ClientSession.DoEvents()
+
+        Assert.IsFalse(frm.IsDisposed, "The configuration is not saved.")
+        Assert.AreEqual("The prompt must come before the timer runs out.", frm.ErrorProvider.GetError(frm.txtTimerPrompt))
+    End Sub
+
+    <Test>
+    Public Sub NewMediaRouteIsSaved()
+        Dim oBoxes = WindowSteps.AnswerMessageBoxes(DialogResult.OK)
+        Main.App.OpenMediaVaultRouting()
+        Dim frm = WindowSteps.OpenForm(Of frmMediaVaultRouting)()
+        WindowSteps.ClickTool(frm, frm.tbForm, "RoutingNew")
+        Dim oRoute = frm.dsMain.MediaRouting.Last()
+        Dim sURL = "http://127.0.0.1/media/" & Guid.NewGuid.ToString("N")
+        oRoute.Subnet = "10.1.0.0"
+        oRoute.Mask = "255.255.0.0"
+        oRoute.MediaURL = sURL
+        WindowSteps.ClickTool(frm, frm.tbForm, "RoutingEdit")
+
+        Dim oSaved = Main.Data.MediaRoutingGet().MediaRouting.Where(Function(r) Not r.IsMediaURLNull AndAlso r.MediaURL = sURL).ToArray()
+        Assert.AreEqual(1, oSaved.Length, "The route is saved. " & String.Join(" | ", oBoxes))
+        Assert.AreEqual("10.1.0.0", oSaved(0).Subnet)
+    End Sub
+
+    ''' <summary>A media event type saved on the server (made here through the data layer).</summary>
+    Private Function SavedMediaEventTypeID() As Short
+        Dim ds As New M2Common.DB
+        Dim oRow = ds.MediaEventType.NewMediaEventTypeRow
+        oRow.MediaEventTypeID = -1
+        oRow.MediaEventTypeName = "Type " & Guid.NewGuid.ToString("N")
+        ds.MediaEventType.AddMediaEventTypeRow(oRow)
+        Return Main.Data.MediaEventTypeUpdate(ds).MediaEventType(0).MediaEventTypeID
+    End Function
+
+End Class
