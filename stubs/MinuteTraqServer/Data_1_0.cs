@@ -94,7 +94,11 @@ namespace MinuteTraqServer
                 Store.CopyTable(result, db.Agency);
                 Store.CopyTable(result, db.AgencySetting);
                 foreach (DataTable t in db.Tables) if (IsLookupTable(t)) Store.CopyTable(result, t);
+                // the start-up data comes with the connection (the client's Connect reads it, and the
+                // program asks for StartupDataGet only on Lists > Refresh)
+                foreach (string sTable in StartupTables) Store.CopyTable(result, db.Tables[sTable]);
             }
+            foreach (DataRow r in result.Template.Rows) r["FileData"] = DBNull.Value;
             result.AcceptChanges();
             return result;
         }

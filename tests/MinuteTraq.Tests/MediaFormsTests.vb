@@ -13,6 +13,7 @@ Public Class MediaFormsTests
     <OneTimeSetUp>
     Public Sub ConnectToServer()
         ClientSession.Connect()
+        WindowSteps.WaitForStartupData()
     End Sub
 
     <TearDown>
@@ -45,12 +46,13 @@ Public Class MediaFormsTests
     <Test>
     Public Sub NewMediaEventFromTheListIsSaved()
         Dim oBoxes = WindowSteps.AnswerMessageBoxes(DialogResult.OK)
+        Dim iTypeID = SavedMediaEventTypeID()
         Main.App.OpenMediaEventList()
         Dim frmList = WindowSteps.OpenForm(Of frmMediaEventList)()
         WindowSteps.ClickTool(frmList, frmList.tbForm, "MediaEventNew")
         Dim frm = WindowSteps.OpenForm(Of frmMediaEvent)()
         Dim sTitle = "Town hall " & Guid.NewGuid.ToString("N")
-        frm.cboMediaEventTypeID.SelectedValue = SavedMediaEventTypeID()
+        frm.cboMediaEventTypeID.SelectedValue = iTypeID
         frm.txtTitle.Text = sTitle
         frm.txtEventDate.ValueDateTime = New Date(2026, 3, 4, 18, 0, 0)
         frm.cmdOK.PerformClick()
@@ -121,6 +123,72 @@ Public Class MediaFormsTests
         Dim oSaved = Main.Data.MediaRoutingGet().MediaRouting.Where(Function(r) Not r.IsMediaURLNull AndAlso r.MediaURL = sURL).ToArray()
         Assert.AreEqual(1, oSaved.Length, "The route is saved. " & String.Join(" | ", oBoxes))
         Assert.AreEqual("10.1.0.0", oSaved(0).Subnet)
+    End Sub
+
+    <Test>
+    Public Sub NewContentFileFromTheListIsSavedWithItsFile()
+        Dim oBoxes = WindowSteps.AnswerMessageBoxes(DialogResult.OK)
+        Main.App.OpenContentFileList()
+        Dim frmList = WindowSteps.OpenForm(Of frmContentFileList)()
+        WindowSteps.ClickTool(frmList, frmList.tbForm, "ContentFileNew")
+        Dim frm = WindowSteps.OpenForm(Of frmContentFile)()
+        Dim sTitle = "Board logo " & Guid.NewGuid.ToString("N")
+        frm.txtContentFileTitle.Text = sTitle
+        frm.cboContentFileType.SelectedValue = Main.Data.Cache.ContentFileType(0).ContentFileTypeID
+        WindowSteps.OnFileDialog(WindowSteps.TempPicture())
+        WindowSteps.ClickLink(frm.lnkBoardLogoBrowse)
+        frm.cmdOK.PerformClick()
+        ClientSession.DoEvents()
+
+        Assert.IsTrue(frm.IsDisposed, "OK saves and closes the editor. " & String.Join(" | ", oBoxes) & WindowSteps.Errors(frm))
+        Dim oListed = frmList.dsMain.ContentFile.Select("ContentFileTitle = '" & sTitle & "'")
+        Assert.AreEqual(1, oListed.Length, "The list shows the saved file.")
+        Dim oSaved = Main.Data.ContentFileGet(CInt(oListed(0)("ContentFileID"))).ContentFile(0)
+        Assert.AreEqual("png", oSaved.FileFormat)
+    End Sub
+
+    <Test>
+    Public Sub MediaEncoderListShowsTheEncodersAndOpensTheEditorForANewOne()
+        Dim oBoxes = WindowSteps.AnswerMessageBoxes(DialogResult.OK)
+        Dim ds As New M2Common.DB
+        Dim oEncoder = ds.MediaEncoder.NewMediaEncoderRow
+        oEncoder.MediaEncoderName = "Encoder " & Guid.NewGuid.ToString("N")
+        ds.MediaEncoder.AddMediaEncoderRow(oEncoder)
+        Main.Data.MediaEncoderUpdate(ds)
+
+        Main.App.OpenMediaEncoderList()
+        Dim frmList = WindowSteps.OpenForm(Of frmMediaEncoderList)()
+        Assert.AreEqual(1, frmList.dsMain.MediaEncoder.Select("MediaEncoderName = '" & oEncoder.MediaEncoderName & "'").Length, "The list shows the saved encoder.")
+        WindowSteps.ClickTool(frmList, frmList.tbForm, "MediaEncoderNew")
+        WindowSteps.OpenForm(Of frmMediaEncoder)()
+    End Sub
+
+    <Test>
+    Public Sub TranscriptUploadedForARecordingIsImported()
+        Dim oBoxes = WindowSteps.AnswerMessageBoxes(DialogResult.OK)
+        Dim ds As New M2Common.DB
+        Dim oMedia = ds.Media.NewMediaRow
+        oMedia.MeetingID = Main.Data.Cache.Meeting(0).MeetingID
+        oMedia.MediaStatusID = CByte(M2Common.MediaStatus.Uploaded)
+        oMedia.Started = Now
+        oMedia.Created = Now
+        ds.Media.AddMediaRow(oMedia)
+        Main.Data.MediaUpdate(ds)
+
+        Main.App.OpenMediaList()
+        Dim frmList = WindowSteps.OpenForm(Of frmMediaList)()
+        Dim iMediaID = CInt(frmList.dsMain.Media.Compute("MAX(MediaID)", Nothing))
+        frmList.gridMain.ActiveRow = MTCUtil.InfragisticsUtil.Grid_FindRow(frmList.gridMain, "MediaID", CStr(iMediaID))
+        Dim sLine = "Call to order " & Guid.NewGuid.ToString("N")
+        WindowSteps.OnModal(Sub(f)
+                                Dim frm = DirectCast(f, frmTranscriptUpload)
+                                frm.txtFile.Text = WindowSteps.TempFile(".txt", sLine)
+                                frm.cmdOK.PerformClick()
+                            End Sub)
+        WindowSteps.ClickTool(frmList, frmList.tbForm, "MediaEdit")
+
+        Dim dsSaved = Main.Data.MediaGet(iMediaID, 0, 0, True)
+        Assert.IsTrue(dsSaved.TranscriptLine.Any(Function(r) Not r.IsTextNull AndAlso r.Text.Contains(sLine)), "The transcript's line is saved. " & String.Join(" | ", oBoxes))
     End Sub
 
     ''' <summary>A media event type saved on the server (made here through the data layer).</summary>

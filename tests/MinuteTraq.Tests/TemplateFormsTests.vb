@@ -12,6 +12,7 @@ Public Class TemplateFormsTests
     <OneTimeSetUp>
     Public Sub ConnectToServer()
         ClientSession.Connect()
+        WindowSteps.WaitForStartupData()
     End Sub
 
     <TearDown>
@@ -131,6 +132,18 @@ Friend Module WindowSteps
         Return oForm
     End Function
 
+    ''' <summary>
+    ''' Lets the start-up data the connection asked for arrive (the data layer merges it from its
+    ''' callback, through the message loop), so the look-up lists are in the cache.
+    ''' </summary>
+    Public Sub WaitForStartupData()
+        Dim dtUntil = Now.AddSeconds(20)
+        Do While Main.Data.Cache.ContentFileType.Count = 0 AndAlso Now < dtUntil
+            ClientSession.DoEvents()
+            Threading.Thread.Sleep(50)
+        Loop
+    End Sub
+
     ''' <summary>Clicks the toolbar button of the tool (by its caption, as the user sees it).</summary>
     Public Sub ClickTool(oForm As Form, oManager As Infragistics.Win.UltraWinToolbars.UltraToolbarsManager, sKey As String)
         Dim sCaption As String = oManager.Tools(sKey).SharedProps.Caption
@@ -179,6 +192,15 @@ Friend Module WindowSteps
         Return oParent.Controls.OfType(Of ToolStrip)().Concat(oParent.Controls.Cast(Of Control)().SelectMany(Function(c) Strips(c)))
     End Function
 
+    ''' <summary>A new picture (PNG) in the temporary folder.</summary>
+    Public Function TempPicture() As String
+        Dim sPath = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid.ToString("N") & ".png")
+        Using oBitmap As New Drawing.Bitmap(16, 16)
+            oBitmap.Save(sPath, Drawing.Imaging.ImageFormat.Png)
+        End Using
+        Return sPath
+    End Function
+
     ''' <summary>A new file in the temporary folder with the extension and text.</summary>
     Public Function TempFile(sExtension As String, sText As String) As String
         Dim sPath = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid.ToString("N") & sExtension)
@@ -199,8 +221,8 @@ Friend Module WindowSteps
     End Function
 
     Private Sub moTimer_Tick(sender As Object, e As EventArgs) Handles moTimer.Tick
-        ' A file dialog is left to OnFileDialog.
-        Dim oBox = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.Visible AndAlso f.Modal AndAlso Not AllControls(f).Any(Function(c) c.GetType().Name = "MWFFileView"))
+        ' The program's own dialogs (frm...) and file dialogs are left to OnModal and OnFileDialog.
+        Dim oBox = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.Visible AndAlso f.Modal AndAlso Not f.GetType().Name.StartsWith("frm") AndAlso Not AllControls(f).Any(Function(c) c.GetType().Name = "MWFFileView"))
         If oBox Is Nothing Then Exit Sub
         moTexts.Add(oBox.Text & ": " & String.Join(" ", AllTexts(oBox)))
         oBox.DialogResult = miAnswer
