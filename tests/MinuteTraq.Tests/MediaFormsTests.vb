@@ -148,19 +148,22 @@ Public Class MediaFormsTests
     End Sub
 
     <Test>
-    Public Sub MediaEncoderListShowsTheEncodersAndOpensTheEditorForANewOne()
+    Public Sub MediaEncoderListShowsTheEncodersAndDeletesOne()
         Dim oBoxes = WindowSteps.AnswerMessageBoxes(DialogResult.OK)
         Dim ds As New M2Common.DB
         Dim oEncoder = ds.MediaEncoder.NewMediaEncoderRow
         oEncoder.MediaEncoderName = "Encoder " & Guid.NewGuid.ToString("N")
         ds.MediaEncoder.AddMediaEncoderRow(oEncoder)
-        Main.Data.MediaEncoderUpdate(ds)
+        Dim iEncoderID = Main.Data.MediaEncoderUpdate(ds).MediaEncoder(0).MediaEncoderID
 
         Main.App.OpenMediaEncoderList()
         Dim frmList = WindowSteps.OpenForm(Of frmMediaEncoderList)()
-        Assert.AreEqual(1, frmList.dsMain.MediaEncoder.Select("MediaEncoderName = '" & oEncoder.MediaEncoderName & "'").Length, "The list shows the saved encoder.")
-        WindowSteps.ClickTool(frmList, frmList.tbForm, "MediaEncoderNew")
-        WindowSteps.OpenForm(Of frmMediaEncoder)()
+        frmList.gridMain.ActiveRow = MTCUtil.InfragisticsUtil.Grid_FindRow(frmList.gridMain, "MediaEncoderID", CStr(iEncoderID))
+        Assert.IsNotNull(frmList.gridMain.ActiveRow, "The list shows the saved encoder.")
+        WindowSteps.ClickTool(frmList, frmList.tbForm, "MediaEncoderDelete")
+
+        Assert.IsFalse(Main.Data.MediaEncoderGet().MediaEncoder.Any(Function(r) r.MediaEncoderID = iEncoderID), "The encoder is deleted on the server. " & String.Join(" | ", oBoxes))
+        Assert.AreEqual(0, frmList.dsMain.MediaEncoder.Select("MediaEncoderID = " & iEncoderID).Length, "The list no longer shows it.")
     End Sub
 
     <Test>
