@@ -65,7 +65,7 @@ Partial Public Class MinuteTraqApp
     End Sub
     Public Sub OpenTemplate(ByVal Kind As M2Common.TemplateKind, Optional ByVal TemplateID As Integer = 0, Optional ByVal allowLegacyTemplates As Boolean = False)
 
-        If TemplateID > 0 AndAlso Main.Data.Cache.Template.FindByTemplateID(TemplateID).TemplateTypeID = 10 Then
+        If TemplateID > 0 AndAlso Main.Data.Cache.Template.FindByTemplateID(TemplateID).TemplateTypeID = M2Common.TemplateType.Resolution Then
             Dim t = Main.Data.Cache.Template.FindByTemplateID(TemplateID)
             If t IsNot Nothing AndAlso t.FileFormat.ToLower() = "xml" AndAlso t.IsLegiFileTypeIDNull() = False Then
                 OpenResolutionTemplate(t.TemplateID, t.LegiFileTypeID, "After modifying this template you may save your changes by choosing Edit >> Save as Template")

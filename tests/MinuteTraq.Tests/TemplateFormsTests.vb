@@ -96,6 +96,59 @@ Public Class TemplateFormsTests
         Assert.AreEqual(CInt(iTemplateID), dsSaved.TemplateSetItem(0).TemplateID)
     End Sub
 
+    <Test>
+    Public Sub LegislativeFileSavedAsTemplateIsOfferedForANewFile()
+        Dim oBoxes = WindowSteps.AnswerMessageBoxes(DialogResult.OK)
+        Dim ds As New M2Common.DB
+        Dim oFile = ds.Resolution.NewResolutionRow
+        oFile.Title = "Zoning change " & Guid.NewGuid.ToString("N")
+        Dim dsType As New M2Common.DB
+        Dim oType = dsType.LegiFileType.NewLegiFileTypeRow
+        oType.LegiFileTypeID = -1
+        oType.LegiFileTypeName = "Ordinance " & Guid.NewGuid.ToString("N")
+        dsType.LegiFileType.AddLegiFileTypeRow(oType)
+        oFile.LegiFileTypeID = Main.Data.LegiFileTypeUpdate(dsType, False).LegiFileType(0).LegiFileTypeID
+        ds.Resolution.AddResolutionRow(oFile)
+        WindowSteps.OnModal(Sub(f) DirectCast(f, frmSaveAsTemplate).cmdOK.PerformClick())
+        Dim frmSave As New frmSaveAsTemplate(0, oFile)
+        frmSave.ShowDialog(Main.App.MainForm)
+
+        Dim oSaved = Main.Data.TemplateGet(0, Nothing).Template.Single(Function(t) Not t.IsTemplateNameNull AndAlso t.TemplateName = oFile.Title)
+        Assert.AreEqual("xml", oSaved.FileFormat)
+        Assert.AreEqual(CInt(M2Common.TemplateType.Resolution), CInt(oSaved.TemplateTypeID))
+        Main.Data.TemplateGet(oSaved.TemplateID, String.Empty)
+        Dim dsTemplate As New M2Common.DB
+        dsTemplate.ReadXml(New IO.MemoryStream(IO.File.ReadAllBytes(Main.Data.GetCachedTemplatePath(oSaved.TemplateID))), XmlReadMode.InferSchema)
+        Assert.AreEqual(oFile.Title, dsTemplate.Resolution(0).Title, "The template's file is the legislative file.")
+
+        WindowSteps.OnModal(Sub(f)
+                                Dim frm = DirectCast(f, frmTemplateSelect)
+                                frm.gridMain.ActiveRow = MTCUtil.InfragisticsUtil.Grid_FindRow(frm.gridMain, "TemplateID", CStr(oSaved.TemplateID))
+                                frm.cmdOK.PerformClick()
+                            End Sub)
+        Dim oResult = frmTemplateSelect.ShowSelector(M2Common.TemplateType.Resolution, oFile.LegiFileTypeID)
+        Assert.IsFalse(oResult.Cancelled)
+        Assert.AreEqual(oSaved.TemplateID, oResult.TemplateID, "The new file's selector offers the template.")
+        Assert.AreEqual(CInt(oFile.LegiFileTypeID), oResult.LegiFileTypeID)
+    End Sub
+
+    <Test>
+    Public Sub AgendaOutlineIsSavedAsTheDefaultOutlineOfItsMeetingType()
+        Dim oBoxes = WindowSteps.AnswerMessageBoxes(DialogResult.OK)
+        Dim oType = Main.Data.Cache.MeetingType(0)
+        Dim ds As New M2Common.DB
+        Dim oItem = ds.AgendaItem.NewAgendaItemRow
+        oItem.Title = "Public comment " & Guid.NewGuid.ToString("N")
+        ds.AgendaItem.AddAgendaItemRow(oItem)
+        WindowSteps.OnModal(Sub(f) DirectCast(f, frmSaveDefaultOutline).cmdOK.PerformClick())
+        Call New frmSaveDefaultOutline().ShowForm(ds, oType.MeetingTypeID)
+
+        Dim oSaved = Main.Data.MeetingTypeGet(oType.MeetingTypeID).MeetingType(0)
+        Dim dsOutline As New M2Common.DB
+        dsOutline.ReadXml(New IO.MemoryStream(oSaved.DefaultOutline), XmlReadMode.InferSchema)
+        Assert.AreEqual(oItem.Title, dsOutline.AgendaItem(0).Title, "The meeting type holds the outline. " & String.Join(" | ", oBoxes))
+    End Sub
+
     ''' <summary>The name of a template saved on the server (made here through the data layer).</summary>
     Private Function SavedTemplateName() As String
         Dim ds As New M2Common.DB
