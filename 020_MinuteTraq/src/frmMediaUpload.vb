@@ -120,8 +120,10 @@ Public Class frmMediaUpload
         Dim sAccessKey As String = Configuration.ConfigurationManager.AppSettings("MediaUploadAccessKey")
         Dim sSecretKey As String = Configuration.ConfigurationManager.AppSettings("MediaUploadSecretKey")
 
-        ' Path-style addresses keep every request on the service's own host.
-        Dim oConfig As New AmazonS3Config With {.ServiceURL = sServiceURL, .ForcePathStyle = True}
+        ' Path-style addresses keep every request on the service's own host. Checksums go only where
+        ' the service asks for them: a trailing checksum (aws-chunked body) outgrows the length Mono's
+        ' web request was given.
+        Dim oConfig As New AmazonS3Config With {.ServiceURL = sServiceURL, .ForcePathStyle = True, .RequestChecksumCalculation = Amazon.Runtime.RequestChecksumCalculation.WHEN_REQUIRED}
         Dim oCredentials As Amazon.Runtime.AWSCredentials
         If String.IsNullOrEmpty(sAccessKey) Then
             oCredentials = New Amazon.Runtime.AnonymousAWSCredentials()

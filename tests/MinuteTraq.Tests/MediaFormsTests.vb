@@ -194,6 +194,40 @@ Public Class MediaFormsTests
         Assert.IsTrue(dsSaved.TranscriptLine.Any(Function(r) Not r.IsTextNull AndAlso r.Text.Contains(sLine)), "The transcript's line is saved. " & String.Join(" | ", oBoxes))
     End Sub
 
+    <Test>
+    Public Sub RecordingUploadedFromToolsMediaUploadIsStoredAndSaved()
+        Dim oBoxes = WindowSteps.AnswerMessageBoxes(DialogResult.OK)
+        UseLocalMediaStorage()
+        Dim iMeetingID = Main.Data.Cache.Meeting(0).MeetingID
+        Dim sText = "recording " & Guid.NewGuid.ToString("N")
+        Dim sFile = WindowSteps.TempFile(".mp4", sText)
+        WindowSteps.OnModal(Sub(f)
+                                Dim frm = DirectCast(f, frmMediaUpload)
+                                frm.txtFile.Text = sFile
+                                frm.cboMeetingID.SelectedValue = iMeetingID
+                                frm.cmdOK.PerformClick()
+                            End Sub)
+        Main.App.OpenMediaUpload()
+
+        Dim oSaved = Main.Data.MediaGet(0, iMeetingID, 0, False).Media.Where(Function(r) Not r.IsMediaURLNull AndAlso r.MediaURL.EndsWith("/" & IO.Path.GetFileName(sFile))).ToArray()
+        Assert.AreEqual(1, oSaved.Length, "The recording is saved for the meeting. " & String.Join(" | ", oBoxes))
+        Assert.AreEqual("mp4", oSaved(0).FileFormat)
+        Using oClient As New Net.WebClient
+            Assert.AreEqual(sText, oClient.DownloadString(oSaved(0).MediaURL), "The file is in the storage.")
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' Points the program's media upload settings at the stand-in server's storage (its /s3/ route),
+    ''' as the program's configuration file would.
+    ''' </summary>
+    Private Sub UseLocalMediaStorage()
+        Dim oSettings = Configuration.ConfigurationManager.AppSettings
+        GetType(Collections.Specialized.NameObjectCollectionBase).GetProperty("IsReadOnly", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).SetValue(oSettings, False)
+        oSettings.Set("MediaUploadServiceURL", "http://" & ClientSession.Server & "/s3")
+        oSettings.Set("MediaUploadBucket", "media")
+    End Sub
+
     ''' <summary>A media event type saved on the server (made here through the data layer).</summary>
     Private Function SavedMediaEventTypeID() As Short
         Dim ds As New M2Common.DB
