@@ -13,7 +13,6 @@ Public Class MediaFormsTests
     <OneTimeSetUp>
     Public Sub ConnectToServer()
         ClientSession.Connect()
-        WindowSteps.WaitForStartupData()
     End Sub
 
     <TearDown>

@@ -12,7 +12,6 @@ Public Class TemplateFormsTests
     <OneTimeSetUp>
     Public Sub ConnectToServer()
         ClientSession.Connect()
-        WindowSteps.WaitForStartupData()
     End Sub
 
     <TearDown>
@@ -184,18 +183,6 @@ Friend Module WindowSteps
         Assert.IsNotNull(oForm, GetType(T).Name & " is open.")
         Return oForm
     End Function
-
-    ''' <summary>
-    ''' Lets the start-up data the connection asked for arrive (the data layer merges it from its
-    ''' callback, through the message loop), so the look-up lists are in the cache.
-    ''' </summary>
-    Public Sub WaitForStartupData()
-        Dim dtUntil = Now.AddSeconds(20)
-        Do While Main.Data.Cache.ContentFileType.Count = 0 AndAlso Now < dtUntil
-            ClientSession.DoEvents()
-            Threading.Thread.Sleep(50)
-        Loop
-    End Sub
 
     ''' <summary>Clicks the toolbar button of the tool (by its caption, as the user sees it).</summary>
     Public Sub ClickTool(oForm As Form, oManager As Infragistics.Win.UltraWinToolbars.UltraToolbarsManager, sKey As String)
