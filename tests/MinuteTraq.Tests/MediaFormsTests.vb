@@ -107,6 +107,36 @@ Public Class MediaFormsTests
     End Sub
 
     <Test>
+    Public Sub MediaEventTypeRefusesADuplicateNameAndABadDateFormat()
+        Dim oBoxes = WindowSteps.AnswerMessageBoxes(DialogResult.OK)
+        Dim sTaken = Main.Data.Cache.MediaEventType.FindByMediaEventTypeID(SavedMediaEventTypeID()).MediaEventTypeName
+        Main.App.OpenMediaEventType(0)
+        Dim frm = WindowSteps.OpenForm(Of frmMediaEventType)()
+        frm.txtMediaEventTypeName.Text = sTaken
+        frm.txtDateFormat.Text = "%"
+        frm.cmdOK.PerformClick()
+        ClientSession.DoEvents()
+
+        Assert.IsFalse(frm.IsDisposed, "The type is not saved.")
+        Assert.AreEqual("A Media Event Type with this name already exists.", frm.ErrorProvider.GetError(frm.txtMediaEventTypeName))
+        Assert.AreEqual("The date format is not valid.", frm.ErrorProvider.GetError(frm.txtDateFormat))
+    End Sub
+
+    <Test>
+    Public Sub MediaRouteWithoutSubnetIsRefused()
+        Dim oBoxes = WindowSteps.AnswerMessageBoxes(DialogResult.OK)
+        Main.App.OpenMediaVaultRouting()
+        Dim frm = WindowSteps.OpenForm(Of frmMediaVaultRouting)()
+        WindowSteps.ClickTool(frm, frm.tbForm, "RoutingNew")
+        Dim sURL = "http://127.0.0.1/media/" & Guid.NewGuid.ToString("N")
+        frm.dsMain.MediaRouting.Last().MediaURL = sURL
+        WindowSteps.ClickTool(frm, frm.tbForm, "RoutingEdit")
+
+        Assert.IsTrue(oBoxes.Any(Function(s) s.StartsWith("Media Routing")), "The route's problem is shown. " & String.Join(" | ", oBoxes))
+        Assert.IsFalse(Main.Data.MediaRoutingGet().MediaRouting.Any(Function(r) Not r.IsMediaURLNull AndAlso r.MediaURL = sURL), "The route is not saved.")
+    End Sub
+
+    <Test>
     Public Sub NewMediaRouteIsSaved()
         Dim oBoxes = WindowSteps.AnswerMessageBoxes(DialogResult.OK)
         Main.App.OpenMediaVaultRouting()
