@@ -1,0 +1,266 @@
+Imports NUnit.Framework
+Imports DocumentFormat.OpenXml
+Imports DocumentFormat.OpenXml.Packaging
+Imports DocumentFormat.OpenXml.Spreadsheet
+
+''' <summary>
+''' The main window's tools (Tools and Help commands, the PDF inbox, the clock diagnostic), opened as
+''' the main window's commands open them (MinuteTraqApp.Open*), against the stand-in server. Imports
+''' read small files made in a temporary folder; what they save is read back from the server.
+''' </summary>
+<TestFixture>
+Public Class ToolFormsTests
+
+    Private msFolder As String
+
+    Private moWatch As Timer
+    Private moUnexpected As New List(Of String)
+
+    <SetUp>
+    Public Sub MakeFolder()
+        ClientSession.Connect()
+        moUnexpected.Clear()
+        moWatch = New Timer With {.Interval = 3000}
+        AddHandler moWatch.Tick, Sub()
+                                     For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray
+                                         If f.GetType.Name.Contains("MessageBox") AndAlso f.Visible Then
+                                             Dim sText As String = MessageText(f)
+                                             moUnexpected.Add(sText)
+                                             Console.WriteLine("UNEXPECTED MESSAGE: " & sText)
+                                             f.Close()
+                                         End If
+                                     Next
+                                 End Sub
+        moWatch.Start()
+        msFolder = IO.Path.Combine(IO.Path.GetTempPath(), "ToolFormsTests" & Guid.NewGuid.ToString("N"))
+        IO.Directory.CreateDirectory(msFolder)
+    End Sub
+
+    <TearDown>
+    Public Sub CloseFormsAndFolder()
+        For Each oForm As Form In Application.OpenForms.Cast(Of Form).ToArray
+            If oForm IsNot Main.App.MainForm Then oForm.Close()
+        Next
+        ClientSession.DoEvents()
+        moWatch.Stop()
+        moWatch.Dispose()
+        IO.Directory.Delete(msFolder, True)
+        Assert.AreEqual("", String.Join(vbNewLine, moUnexpected), "No message the test did not expect.")
+    End Sub
+
+    ''' <summary>The text of a message box (Mono's form draws it and keeps it in a field).</summary>
+    Private Shared Function MessageText(ByVal oBox As Form) As String
+        Return String.Join(" ", oBox.GetType.GetFields(Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Where(Function(x) x.FieldType Is GetType(String)).Select(Function(x) CStr(x.GetValue(oBox))).ToArray)
+    End Function
+
+    ''' <summary>Closes the next message box the program shows, keeping its text in the list given.</summary>
+    Private Shared Sub AnswerMessage(ByVal oTexts As List(Of String))
+        Dim oTimer As New Timer With {.Interval = 100}
+        AddHandler oTimer.Tick, Sub()
+                                    Dim oBox = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Visible AndAlso f.GetType.Name.Contains("MessageBox"))
+                                    If oBox Is Nothing Then Exit Sub
+                                    oTimer.Stop()
+                                    oTimer.Dispose()
+                                    oTexts.Add(MessageText(oBox))
+                                    oBox.Close()
+                                End Sub
+        oTimer.Start()
+    End Sub
+
+    Private Function MakeFile(ByVal sName As String, ByVal sText As String) As String
+        Dim sPath As String = IO.Path.Combine(msFolder, sName)
+        IO.File.WriteAllText(sPath, sText)
+        Return sPath
+    End Function
+
+    ''' <summary>A document type of the stand-in server, with the file format given ("" for any).</summary>
+    Private Function NewDocumentType(ByVal sFileFormat As String, Optional ByVal fRequireRefText1 As Boolean = False) As Short
+        Dim ds As New M2Common.DB
+        Dim oRow = ds.DocumentType.NewDocumentTypeRow
+        oRow.DocumentTypeName = "Imported " & Guid.NewGuid.ToString("N")
+        If sFileFormat.Length > 0 Then oRow.FileFormat = sFileFormat
+        oRow("RefText1Use") = fRequireRefText1
+        oRow("RefText1Require") = fRequireRefText1
+        oRow("RefText1Name") = "Case Number"
+        ds.DocumentType.AddDocumentTypeRow(oRow)
+        Dim dsSaved = Main.Data.DocumentTypeUpdate(ds)
+        Return dsSaved.DocumentType(0).DocumentTypeID
+    End Function
+
+    Private Function DocumentsOfType(ByVal iDocumentTypeID As Short) As M2Common.DB_1_0.DocumentRow()
+        Dim ds As M2Common.DB = Main.Data.DocumentFind(iDocumentTypeID, Nothing, "", Nothing, Date.MinValue, Date.MinValue, Nothing, "", Nothing, 0, 0, 0)
+        Return ds.Document.Where(Function(r) r.DocumentTypeID = iDocumentTypeID).ToArray
+    End Function
+
+    <Test>
+    Public Sub DocumentImportMakesADocumentOfEachFile()
+        Dim iType As Short = NewDocumentType("")
+        Main.App.OpenDocumentImport()
+        Dim oForm As frmDocumentImport = Main.App.DocumentImport
+        oForm.cboDocumentTypeID.SelectedValue = iType
+        oForm.lstFiles.Items.Add(MakeFile("Council Memo.txt", "To the council."))
+        oForm.lstFiles.Items.Add(MakeFile("Budget Note.txt", "The budget."))
+
+        oForm.cmdImport.PerformClick()
+
+        Dim oTitles = DocumentsOfType(iType).Select(Function(r) r.Title).OrderBy(Function(s) s).ToArray
+        CollectionAssert.AreEqual(New String() {"Budget Note", "Council Memo"}, oTitles)
+        Assert.AreEqual(0, oForm.lstFiles.Items.Count, "Imported files leave the list.")
+    End Sub
+
+    <Test>
+    Public Sub DocumentImportRefusesFilesOfAnotherFormatAndTypesWithRequiredFields()
+        Dim iPdfType As Short = NewDocumentType("pdf")
+        Dim iRequiredType As Short = NewDocumentType("", True)
+        Main.App.OpenDocumentImport()
+        Dim oForm As frmDocumentImport = Main.App.DocumentImport
+        oForm.cboDocumentTypeID.SelectedValue = iPdfType
+        Dim sText As String = MakeFile("Not a PDF.txt", "text")
+        oForm.lstFiles.Items.Add(sText)
+        Dim oMessages As New List(Of String)
+        AnswerMessage(oMessages)
+        oForm.cmdImport.PerformClick()
+        StringAssert.Contains("Documents of this type must be .pdf files.", oMessages.Single)
+        Assert.AreEqual(0, DocumentsOfType(iPdfType).Length, "A .txt file is no document of a PDF type.")
+        Assert.IsTrue(oForm.lstFiles.Items.Contains(sText), "The file refused stays in the list.")
+
+        oForm.cboDocumentTypeID.SelectedValue = iRequiredType
+        AnswerMessage(oMessages)
+        oForm.cmdImport.PerformClick()
+        StringAssert.Contains("require Case Number", oMessages(1))
+        Assert.AreEqual(0, DocumentsOfType(iRequiredType).Length, "A type whose Case Number is required takes its documents one by one.")
+    End Sub
+
+    <Test>
+    Public Sub BidTraqImportSavesItsConnectionInTheAgencySettings()
+        Main.App.OpenBidTraqImport()
+        Dim oForm As frmBidTraqImport = Main.App.BidTraqImport
+        Dim sServer As String = "bids" & Guid.NewGuid.ToString("N").Substring(0, 8)
+        oForm.txtServer.Text = sServer
+        oForm.txtDatabase.Text = "BidTraq"
+        oForm.cboLoginType.SelectedValue = "SQL"
+        oForm.txtUserName.Text = "<BIDTRAQ_USER>"
+        oForm.txtPassword.Text = "<BIDTRAQ_PASSWORD>"
+
+        oForm.cmdSave.PerformClick()
+
+        Dim ds As M2Common.DB = Main.Data.AgencySettingGet()
+        Assert.AreEqual(sServer, ds.AgencySetting.FindBySettingName("BidTraqServer").SettingValue)
+        Assert.AreEqual("BidTraq", ds.AgencySetting.FindBySettingName("BidTraqDatabase").SettingValue)
+        Assert.AreEqual("<BIDTRAQ_USER>", Main.App.BidTraqUserName)
+        Assert.AreNotEqual("<BIDTRAQ_USER>", ds.AgencySetting.FindBySettingName("BidTraqUserName").SettingValue, "The user name is kept encrypted.")
+    End Sub
+
+    <Test>
+    Public Sub BidTraqImportWithAWindowsLoginKeepsNoUserName()
+        Main.App.OpenBidTraqImport()
+        Dim oForm As frmBidTraqImport = Main.App.BidTraqImport
+        oForm.txtServer.Text = "bids"
+        oForm.txtDatabase.Text = "BidTraq"
+        oForm.cboLoginType.SelectedValue = "Windows"
+        Assert.IsFalse(oForm.txtUserName.Enabled, "A Windows login takes no user name.")
+        oForm.cmdSave.PerformClick()
+        Main.Data.AgencySettingGet()
+        Assert.AreEqual("Windows", Main.Data.AgencySettings.BidTraqLoginType)
+        Assert.AreEqual("", Main.App.BidTraqUserName)
+    End Sub
+
+    ''' <summary>A workbook whose Sheet1 holds the rows given, the first naming the columns.</summary>
+    Private Function MakeWorkbook(ByVal sName As String, ByVal ParamArray oRows As String()()) As String
+        Dim sPath As String = IO.Path.Combine(msFolder, sName)
+        Using oDocument = SpreadsheetDocument.Create(sPath, SpreadsheetDocumentType.Workbook)
+            Dim oWorkbook = oDocument.AddWorkbookPart()
+            oWorkbook.Workbook = New Workbook()
+            Dim oSheetPart = oWorkbook.AddNewPart(Of WorksheetPart)()
+            Dim oData As New SheetData()
+            For Each sValues As String() In oRows
+                Dim oRow As New Row()
+                For i = 0 To sValues.Length - 1
+                    oRow.Append(New Cell() With {.CellReference = ChrW(AscW("A"c) + i) & (oData.ChildElements.Count + 1), .DataType = CellValues.InlineString, .InlineString = New InlineString(New Text(sValues(i)))})
+                Next
+                oData.Append(oRow)
+            Next
+            oSheetPart.Worksheet = New Worksheet(oData)
+            Dim oSheets = oWorkbook.Workbook.AppendChild(New Sheets())
+            oSheets.Append(New Sheet() With {.Id = oWorkbook.GetIdOfPart(oSheetPart), .SheetId = 1, .Name = "Sheet1"})
+        End Using
+        Return sPath
+    End Function
+
+    <Test>
+    Public Sub BulkImportUpdatesDepartmentsFromAWorkbook()
+        Dim sName As String = "Parks " & Guid.NewGuid.ToString("N").Substring(0, 8)
+        Dim dsNew As New M2Common.DB
+        Dim oNew = dsNew.Department.NewDepartmentRow
+        oNew.DepartmentName = sName
+        dsNew.Department.AddDepartmentRow(oNew)
+        Main.Data.DepartmentUpdate(dsNew)
+
+        Main.App.OpenBulkImporter()
+        Dim oForm As frmBulkImport = Main.App.BulkImport
+        oForm.cboImportType.SelectedValue = "Departments"
+        ' Departments are matched by name, in any case; a name of no department is left out.
+        oForm.txtPath.Text = MakeWorkbook("Departments.xlsx", {"DepartmentName", "Phone"}, {sName.ToUpper, "555-0100"}, {"No such department", "555-0199"})
+        oForm.cmdImport.PerformClick()
+
+        Dim ds As M2Common.DB = Main.Data.DepartmentGet()
+        Dim oRows = ds.Department.Select("DepartmentName = '" & sName & "'")
+        Assert.AreEqual(1, oRows.Length)
+        Assert.AreEqual("555-0100", oRows(0)("Phone"))
+        Assert.AreEqual(0, ds.Department.Select("DepartmentName = 'No such department'").Length)
+        StringAssert.Contains("Imported 1 row", oForm.lblStatus.Text)
+    End Sub
+
+    <Test>
+    Public Sub BulkImportRefusesAWorkbookThatIsNotThere()
+        Main.App.OpenBulkImporter()
+        Dim oForm As frmBulkImport = Main.App.BulkImport
+        oForm.txtPath.Text = IO.Path.Combine(msFolder, "Missing.xlsx")
+        Dim oMessages As New List(Of String)
+        AnswerMessage(oMessages)
+        oForm.cmdImport.PerformClick()
+        StringAssert.Contains("Missing.xlsx was not found", oMessages.Single)
+    End Sub
+
+    <Test>
+    Public Sub DiagnosticConsoleShowsTheLinesTheProgramAdds()
+        ' Help > Debug Mode opens the console only in expert mode (-ExpertMode), which the test host is not.
+        Main.App.OpenDiagnosticConsole()
+        Assert.IsNull(Main.App.DiagnosticConsole)
+
+        frmDiagnosticConsole.AddLine("before", "the console")
+        Dim oConsole As New frmDiagnosticConsole
+        oConsole.Show()
+        ClientSession.DoEvents()
+        StringAssert.Contains("before" & vbTab & "the console", oConsole.txtOutput.Text, "Lines added before it opened are shown.")
+        frmDiagnosticConsole.AddLine("gridResolutionBudgetLine_Validate")
+        ClientSession.DoEvents()
+        StringAssert.Contains("gridResolutionBudgetLine_Validate", oConsole.txtOutput.Text)
+        oConsole.cmdClear.PerformClick()
+        Assert.AreEqual("", oConsole.txtOutput.Text)
+    End Sub
+
+    <Test>
+    Public Sub ClockDiagnosticShowsTheSynchronizedClock()
+        Dim oForm As New frmTimeSync
+        oForm.Show()
+        ClientSession.DoEvents()
+        Assert.AreNotEqual("", oForm.lblSyncTime.Text)
+        StringAssert.EndsWith("seconds", oForm.lblOffset.Text)
+        Assert.AreNotEqual("", oForm.lblDiagnostic.Text)
+    End Sub
+
+    <Test>
+    Public Sub PDFInboxOpensAReceivedDocument()
+        Main.App.OpenPDFPrintJobList()
+        Assert.IsNotNull(Main.App.PDFPrintJobList)
+        Dim sPath As String = MakeFile("Received.pdf", "%PDF-1.4")
+        Main.App.OpenProcessFile(sPath, "Council Letter")
+        Dim oForm As frmProcessFile = Application.OpenForms.OfType(Of frmProcessFile).Single
+        Assert.AreEqual("Council Letter", oForm.lblTitle.Text)
+        Assert.IsTrue(oForm.cmdSaveAs.Enabled)
+        Main.App.OpenProcessFile(sPath, "Other")
+        Assert.AreEqual(1, Application.OpenForms.OfType(Of frmProcessFile).Count, "One window per file.")
+    End Sub
+
+End Class
