@@ -1,0 +1,147 @@
+Imports NUnit.Framework
+
+''' <summary>
+''' The legislative file's dialogs (change log, history, change of preparer and of file type) as the
+''' legislative file editor and the lists open them, against the stand-in server: the dialog is
+''' given what its caller gives it, is answered as a user would, and what the caller then reads back
+''' from it is saved and read back from the server.
+''' </summary>
+<TestFixture>
+Public Class DialogFormsTests
+
+    <SetUp>
+    Public Sub ConnectToServer()
+        ClientSession.Connect()
+    End Sub
+
+    <TearDown>
+    Public Sub CloseForms()
+        For Each oForm As Form In Application.OpenForms.Cast(Of Form).ToArray
+            If oForm IsNot Main.App.MainForm Then oForm.Close()
+        Next
+        ClientSession.DoEvents()
+    End Sub
+
+    ''' <summary>A file type of the stand-in server.</summary>
+    Private Function NewLegiFileType() As Short
+        Dim ds As New M2Common.DB
+        Dim oRow = ds.LegiFileType.NewLegiFileTypeRow
+        oRow.LegiFileTypeID = -1 ' numbered by the server
+        oRow.LegiFileTypeName = "Ordinance " & Guid.NewGuid.ToString("N").Substring(0, 8)
+        ds.LegiFileType.AddLegiFileTypeRow(oRow)
+        Return Main.Data.LegiFileTypeUpdate(ds, False).LegiFileType(0).LegiFileTypeID
+    End Function
+
+    ''' <summary>A legislative file of the stand-in server prepared by admin, as the editor loads it.</summary>
+    Private Function NewResolution() As M2Common.DB_1_0.ResolutionRow
+        Dim ds As New M2Common.DB
+        Dim oRow = ds.Resolution.NewResolutionRow
+        oRow.LegiFileTypeID = NewLegiFileType()
+        oRow.Title = "Parks budget " & Guid.NewGuid.ToString("N").Substring(0, 8)
+        oRow.PreparerUserID = M2Common.Main.Master.CurrentUser.UserID
+        ds.Resolution.AddResolutionRow(oRow)
+        Dim iID As Long = Main.Data.ResolutionUpdate(ds).Resolution(0).ResolutionID
+        Dim dsEditor As M2Common.DB = Main.Data.ResolutionGet(iID)
+        Return dsEditor.Resolution.FindByResolutionID(iID)
+    End Function
+
+    <Test>
+    Public Sub ChangeLogAddsTheReasonOfTheChangeToTheFile()
+        ' frmResolution.SaveRecord with track changes: OpenLogEntry(ForceRevision), then the record is saved.
+        Dim oRecord = NewResolution()
+        ClientSession.OnShown(Of frmResLog)(Sub(f)
+                                                 f.txtComment.Text = "Amended by the council"
+                                                 f.cmdOK.PerformClick()
+                                             End Sub)
+        Assert.AreEqual(DialogResult.OK, New frmResLog(oRecord, True, False).ShowDialog(Main.App.MainForm))
+        Main.Data.ResolutionUpdate(CType(oRecord.Table.DataSet.GetChanges, M2Common.DB))
+
+        Dim dsHistory As M2Common.DB = Main.Data.ResolutionGetHistory(oRecord.ResolutionID)
+        Assert.AreEqual("Amended by the council", dsHistory.ResLog.Single.Comment)
+        Assert.AreEqual(1, Main.Data.ResolutionGet(oRecord.ResolutionID).Resolution.FindByResolutionID(oRecord.ResolutionID).RevisionNum, "A forced revision counts up.")
+    End Sub
+
+    <Test>
+    Public Sub ChangeLogAsksForAReasonOrAComment()
+        Dim oRecord = NewResolution()
+        Dim fStayedOpen As Boolean
+        ClientSession.OnShown(Of frmResLog)(Sub(f)
+                                                 ClientSession.OnShown(Of Form)(Sub(m) m.Close())
+                                                 f.cmdOK.PerformClick()
+                                                 fStayedOpen = f.Visible
+                                                 f.cmdCancel.PerformClick()
+                                             End Sub)
+        Assert.AreEqual(DialogResult.Cancel, New frmResLog(oRecord, False, False).ShowDialog(Main.App.MainForm))
+        Assert.IsTrue(fStayedOpen, "OK without a reason or a comment keeps the dialog open.")
+        Assert.AreEqual(0, oRecord.Table.DataSet.Tables("ResLog").Rows.Count)
+    End Sub
+
+    <Test>
+    Public Sub ResolutionHistoryListsTheChangesOfTheFile()
+        Dim oRecord = NewResolution()
+        Dim ds As New M2Common.DB
+        Dim oLog = ds.ResLog.NewResLogRow
+        oLog.ResolutionID = oRecord.ResolutionID
+        oLog.Created = Now
+        oLog.UserID = M2Common.Main.Master.CurrentUser.UserID
+        oLog.Comment = "Sent to committee"
+        ds.ResLog.AddResLogRow(oLog)
+        Main.Data.ResolutionUpdate(ds)
+
+        Main.App.OpenResolutionHistory(oRecord.ResolutionID)
+        Dim oForm = Application.OpenForms.OfType(Of frmResolutionHistory).Single
+        Assert.AreEqual("Sent to committee", oForm.dsMain.ResLog.Single.Comment)
+        Main.App.OpenResolutionHistory(oRecord.ResolutionID)
+        Assert.AreEqual(1, Application.OpenForms.OfType(Of frmResolutionHistory).Count, "One history window per file.")
+    End Sub
+
+    <Test>
+    Public Sub ChangePreparerGivesTheFileToAnotherUser()
+        ' frmResolution.ChangePreparer: the dialog picks the user, the editor makes the change on the server.
+        Dim oRecord = NewResolution()
+        Main.Data.UserAccountGet()
+        Dim oOther = Main.Data.Cache.UserAccount.First(Function(u) u.UserID <> oRecord.PreparerUserID AndAlso Not u.Inactive AndAlso Not u.Disabled)
+        Dim dlg As New frmResChangePreparer(oRecord)
+        ClientSession.OnShown(Of frmResChangePreparer)(Sub(f)
+                                                            f.cboNewPreparerID.SelectedValue = oOther.UserID
+                                                            f.cmdOK.PerformClick()
+                                                        End Sub)
+        Assert.AreEqual(DialogResult.OK, dlg.ShowDialog)
+        Main.Data.ResolutionChangePreparer(oRecord.ResolutionID, dlg.NewPreparer.UserID, oRecord.InitiatorUserID, oRecord.DepartmentID)
+
+        Assert.AreEqual(oOther.UserID, Main.Data.ResolutionGet(oRecord.ResolutionID).Resolution.FindByResolutionID(oRecord.ResolutionID).PreparerUserID)
+        Assert.AreEqual(M2Common.Main.Master.CurrentUser.UserID, dlg.OldPreparer.UserID)
+    End Sub
+
+    <Test>
+    Public Sub ChangeFileTypeOffersTheOtherFileTypes()
+        ' frmResolution.ChangeFileType: the editor reads the type and category picked.
+        Dim oRecord = NewResolution()
+        Dim iOtherType As Short = NewLegiFileType()
+        Main.Data.LegiFileTypeGet()
+        Dim dsCategory As New M2Common.DB
+        Dim oCategory = dsCategory.ResolutionCategory.NewResolutionCategoryRow
+        oCategory.ResolutionCategoryName = "Parks " & Guid.NewGuid.ToString("N").Substring(0, 8)
+        oCategory.VisibleAllFileTypes = True
+        oCategory.VisibleAllDepartments = True
+        dsCategory.ResolutionCategory.AddResolutionCategoryRow(oCategory)
+        Dim iCategoryID As Integer = Main.Data.ResolutionCategoryUpdate(dsCategory).ResolutionCategory(0).ResolutionCategoryID
+        Dim dlg As New frmResChangeFileType(oRecord)
+        Dim oOffered As New List(Of Object)
+        Dim fCategoryRequired As Boolean
+        ClientSession.OnShown(Of frmResChangeFileType)(Sub(f)
+                                                            oOffered.AddRange(f.cboFileTypeID.Items.Cast(Of Infragistics.Win.ValueListItem).Select(Function(i) i.DataValue))
+                                                            f.cboFileTypeID.SelectedValue = iOtherType
+                                                            f.cmdOK.PerformClick()
+                                                            fCategoryRequired = f.Visible
+                                                            f.cboCategoryID.SelectedValue = iCategoryID
+                                                            f.cmdOK.PerformClick()
+                                                        End Sub)
+        Assert.AreEqual(DialogResult.OK, dlg.ShowDialog)
+        Assert.IsTrue(fCategoryRequired, "The new type takes a category.")
+        Assert.AreEqual(iOtherType, dlg.cboFileTypeID.SelectedValueLong)
+        Assert.AreEqual(iCategoryID, dlg.cboCategoryID.SelectedValueLong)
+        CollectionAssert.DoesNotContain(oOffered.Select(Function(v) CLng(v)), CLng(oRecord.LegiFileTypeID), "The file's own type is not offered.")
+    End Sub
+
+End Class
