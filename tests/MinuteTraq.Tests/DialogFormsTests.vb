@@ -144,4 +144,57 @@ Public Class DialogFormsTests
         CollectionAssert.DoesNotContain(oOffered.Select(Function(v) CLng(v)), CLng(oRecord.LegiFileTypeID), "The file's own type is not offered.")
     End Sub
 
+    <Test>
+    Public Sub ApprovalRecordsTheDecisionAndCommentOnTheServer()
+        ' frmResolution's Approve: the dialog is given the user's work step and the status chosen.
+        Dim oRecord = NewResolution()
+        Dim ds As New M2Common.DB
+        Dim oStep = ds.ResolutionApproval.NewResolutionApprovalRow
+        oStep.ResolutionID = oRecord.ResolutionID
+        oStep.StageNum = 1
+        oStep.Description = "Finance review"
+        oStep.UserID = M2Common.Main.Master.CurrentUser.UserID
+        oStep.ResolutionApprovalStatusID = M2Common.ResolutionApprovalStatus.Pending
+        ds.ResolutionApproval.AddResolutionApprovalRow(oStep)
+        Dim dsEditor As M2Common.DB = Main.Data.ResolutionUpdate(ds)
+        Dim oSaved = dsEditor.ResolutionApproval.Single
+
+        Dim fShowsStep As Boolean
+        ClientSession.OnShown(Of frmResolutionApproval)(Sub(f)
+                                                             fShowsStep = f.lblStep.Text.Contains("Finance review")
+                                                             f.txtComment.Text = "Funds are available"
+                                                             f.cmdOK.PerformClick()
+                                                         End Sub)
+        Dim oDialog As New frmResolutionApproval(oRecord.ResolutionID, oSaved, M2Common.ResolutionApprovalStatus.Approved, dsEditor, False, Nothing)
+        Assert.AreEqual(DialogResult.OK, oDialog.ShowDialog(Main.App.MainForm))
+        Assert.IsTrue(fShowsStep)
+
+        Dim oOnServer = Main.Data.ResolutionGet(oRecord.ResolutionID).ResolutionApproval.FindByResolutionApprovalID(oSaved.ResolutionApprovalID)
+        Assert.AreEqual(M2Common.ResolutionApprovalStatus.Approved, CType(oOnServer.ResolutionApprovalStatusID, M2Common.ResolutionApprovalStatus))
+        Assert.AreEqual("Funds are available", oOnServer.Comment)
+        Assert.AreEqual(M2Common.ResolutionApprovalStatus.Approved, CType(dsEditor.ResolutionApproval.FindByResolutionApprovalID(oSaved.ResolutionApprovalID).ResolutionApprovalStatusID, M2Common.ResolutionApprovalStatus), "The editor's data set takes the server's reply.")
+    End Sub
+
+    <Test>
+    Public Sub ApprovalOfAStepChangedMeanwhileIsRefused()
+        Dim oRecord = NewResolution()
+        Dim ds As New M2Common.DB
+        Dim oStep = ds.ResolutionApproval.NewResolutionApprovalRow
+        oStep.ResolutionID = oRecord.ResolutionID
+        oStep.StageNum = 1
+        oStep.UserID = M2Common.Main.Master.CurrentUser.UserID
+        oStep.ResolutionApprovalStatusID = M2Common.ResolutionApprovalStatus.Pending
+        ds.ResolutionApproval.AddResolutionApprovalRow(oStep)
+        Dim dsEditor As M2Common.DB = Main.Data.ResolutionUpdate(ds)
+        Dim oSaved = dsEditor.ResolutionApproval.Single
+        oSaved.Updated = oSaved.Updated.AddMinutes(-5)
+        oSaved.AcceptChanges()
+
+        ' The dashboard approves without the dialog showing (ApproveSilently); a stale step fails.
+        Dim oDialog As New frmResolutionApproval(oRecord.ResolutionID, oSaved, M2Common.ResolutionApprovalStatus.Approved, dsEditor, False, Nothing)
+        Assert.IsFalse(oDialog.ApproveSilently("Late"))
+        Dim oOnServer = Main.Data.ResolutionGet(oRecord.ResolutionID).ResolutionApproval.FindByResolutionApprovalID(oSaved.ResolutionApprovalID)
+        Assert.AreEqual(M2Common.ResolutionApprovalStatus.Pending, CType(oOnServer.ResolutionApprovalStatusID, M2Common.ResolutionApprovalStatus))
+    End Sub
+
 End Class
