@@ -64,15 +64,17 @@ Public Class DialogFormsTests
     <Test>
     Public Sub ChangeLogAsksForAReasonOrAComment()
         Dim oRecord = NewResolution()
-        Dim fStayedOpen As Boolean
+        Dim oMessages As New List(Of String)
+        Dim iResult As DialogResult
         ClientSession.OnShown(Of frmResLog)(Sub(f)
-                                                 ClientSession.OnShown(Of Form)(Sub(m) m.Close())
+                                                 ToolFormsTests.AnswerMessage(oMessages)
                                                  f.cmdOK.PerformClick()
-                                                 fStayedOpen = f.Visible
+                                                 iResult = f.DialogResult
                                                  f.cmdCancel.PerformClick()
                                              End Sub)
         Assert.AreEqual(DialogResult.Cancel, New frmResLog(oRecord, False, False).ShowDialog(Main.App.MainForm))
-        Assert.IsTrue(fStayedOpen, "OK without a reason or a comment keeps the dialog open.")
+        StringAssert.Contains("Select a reason or enter a comment", oMessages.Single)
+        Assert.AreEqual(DialogResult.None, iResult, "OK without a reason or a comment keeps the dialog open.")
         Assert.AreEqual(0, oRecord.Table.DataSet.Tables("ResLog").Rows.Count)
     End Sub
 
@@ -133,7 +135,7 @@ Public Class DialogFormsTests
                                                             oOffered.AddRange(f.cboFileTypeID.Items.Cast(Of Infragistics.Win.ValueListItem).Select(Function(i) i.DataValue))
                                                             f.cboFileTypeID.SelectedValue = iOtherType
                                                             f.cmdOK.PerformClick()
-                                                            fCategoryRequired = f.Visible
+                                                            fCategoryRequired = f.DialogResult = DialogResult.None
                                                             f.cboCategoryID.SelectedValue = iCategoryID
                                                             f.cmdOK.PerformClick()
                                                         End Sub)
@@ -195,6 +197,54 @@ Public Class DialogFormsTests
         Assert.IsFalse(oDialog.ApproveSilently("Late"))
         Dim oOnServer = Main.Data.ResolutionGet(oRecord.ResolutionID).ResolutionApproval.FindByResolutionApprovalID(oSaved.ResolutionApprovalID)
         Assert.AreEqual(M2Common.ResolutionApprovalStatus.Pending, CType(oOnServer.ResolutionApprovalStatusID, M2Common.ResolutionApprovalStatus))
+    End Sub
+
+    ''' <summary>An agenda of the stand-in server, published on the date given (Nothing: never).</summary>
+    Private Function NewAgenda(ByVal dPublished As Date?, ByVal iVersions As M2Common.WebUploadVersions) As Long
+        Dim ds As New M2Common.DB With {.EnforceConstraints = False}
+        Dim oRow = ds.Agenda.NewAgendaRow
+        oRow.Generated = Now
+        If dPublished.HasValue Then oRow.WebUpload = dPublished.Value
+        oRow.WebUploadVersions = iVersions
+        ds.Agenda.AddAgendaRow(oRow)
+        Return Main.Data.AgendaUpdate(ds, False).Agenda(0).AgendaID
+    End Function
+
+    <Test>
+    Public Sub PublishOffersTheAgendasPublishSettings()
+        ' frmAgenda's Publish: the dialog opens on the agenda's settings; the editor reads them back on OK.
+        Dim dPublished As Date = Today.AddDays(-3)
+        Dim oForm As New frmPublish(M2Common.RecordType.Agenda, NewAgenda(dPublished, M2Common.WebUploadVersions.Full))
+        ClientSession.OnShown(Of frmPublish)(Sub(f) f.cmdOK.PerformClick())
+        Assert.AreEqual(DialogResult.OK, oForm.ShowDialog(Main.App.MainForm))
+        Assert.IsTrue(oForm.chkPublish.Checked)
+        Assert.AreEqual(dPublished, oForm.txtPublish.ValueDateTime)
+        Assert.AreEqual(CLng(M2Common.WebUploadVersions.Full), oForm.cboWebUploadVersions.SelectedValueLong)
+
+        oForm = New frmPublish(M2Common.RecordType.Agenda, NewAgenda(Nothing, 0))
+        ClientSession.OnShown(Of frmPublish)(Sub(f) f.cmdOK.PerformClick())
+        Assert.AreEqual(DialogResult.OK, oForm.ShowDialog(Main.App.MainForm))
+        Assert.AreEqual(Today, oForm.txtPublish.ValueDateTime, "An agenda never published is offered for today.")
+        Assert.AreEqual(CLng(M2Common.WebUploadVersions.Both), oForm.cboWebUploadVersions.SelectedValueLong, "in both versions.")
+    End Sub
+
+    <Test>
+    Public Sub PublishAsksForTheDateUnlessUnpublishing()
+        Dim oForm As New frmPublish(M2Common.RecordType.Agenda, NewAgenda(Nothing, 0))
+        Dim oMessages As New List(Of String)
+        Dim iResult As DialogResult
+        ClientSession.OnShown(Of frmPublish)(Sub(f)
+                                                  f.txtPublish.Value = Nothing
+                                                  ToolFormsTests.AnswerMessage(oMessages)
+                                                  f.cmdOK.PerformClick()
+                                                  iResult = f.DialogResult
+                                                  f.chkPublish.Checked = False
+                                                  f.cmdOK.PerformClick()
+                                              End Sub)
+        Assert.AreEqual(DialogResult.OK, oForm.ShowDialog(Main.App.MainForm))
+        StringAssert.Contains("Enter the publish date", oMessages.Single)
+        Assert.AreEqual(DialogResult.None, iResult, "Publishing takes a date.")
+        Assert.IsFalse(oForm.chkPublish.Checked, "Unchecked, the editor clears the agenda's publish date.")
     End Sub
 
 End Class

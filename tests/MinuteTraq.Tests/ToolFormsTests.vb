@@ -49,12 +49,12 @@ Public Class ToolFormsTests
     End Sub
 
     ''' <summary>The text of a message box (Mono's form draws it and keeps it in a field).</summary>
-    Private Shared Function MessageText(ByVal oBox As Form) As String
+    Friend Shared Function MessageText(ByVal oBox As Form) As String
         Return String.Join(" ", oBox.GetType.GetFields(Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Where(Function(x) x.FieldType Is GetType(String)).Select(Function(x) CStr(x.GetValue(oBox))).ToArray)
     End Function
 
     ''' <summary>Closes the next message box the program shows, keeping its text in the list given.</summary>
-    Private Shared Sub AnswerMessage(ByVal oTexts As List(Of String))
+    Friend Shared Sub AnswerMessage(ByVal oTexts As List(Of String))
         Dim oTimer As New Timer With {.Interval = 100}
         AddHandler oTimer.Tick, Sub()
                                     Dim oBox = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Visible AndAlso f.GetType.Name.Contains("MessageBox"))
