@@ -21,8 +21,12 @@ Public Class frmAgendaImport
     End Sub
 
     ''' <param name="ShowParse">True offers reading the items from the document.</param>
+    ' Whether parsing is offered (the check box's Visible is False once the dialog has closed).
+    Private mfShowParse As Boolean
+
     Public Sub New(ByVal ShowParse As Boolean)
         Me.New()
+        mfShowParse = ShowParse
         chkParse.Visible = ShowParse
         chkParse.Checked = ShowParse
         RefreshControls()
@@ -33,7 +37,7 @@ Public Class frmAgendaImport
     ''' </summary>
     Public ReadOnly Property Parse() As Boolean
         Get
-            Return chkParse.Visible AndAlso chkParse.Checked
+            Return mfShowParse AndAlso chkParse.Checked
         End Get
     End Property
 
