@@ -27,6 +27,8 @@ Public Class DialogFormsTests
         Dim ds As New M2Common.DB
         Dim oRow = ds.LegiFileType.NewLegiFileTypeRow
         oRow.LegiFileTypeID = -1 ' numbered by the server
+        oRow.FullNumResetPolicyID = M2Common.FormalNumberResetPolicyX.Yearly
+        oRow.FullNumFormat = "{YEAR}-{NUM}"
         oRow.LegiFileTypeName = "Ordinance " & Guid.NewGuid.ToString("N").Substring(0, 8)
         ds.LegiFileType.AddLegiFileTypeRow(oRow)
         Return Main.Data.LegiFileTypeUpdate(ds, False).LegiFileType(0).LegiFileTypeID
@@ -284,6 +286,55 @@ Public Class DialogFormsTests
         Finally
             IO.Directory.Delete(sFolder, True)
         End Try
+    End Sub
+
+    <Test>
+    Public Sub NumberResolutionsNumbersTheFilesOfTheTypesChecked()
+        ' The agenda's Number Legislative Files: the helper asks which types to number, then numbers them.
+        Dim iOrdinance As Short = NewLegiFileType()
+        Dim iMotion As Short = NewLegiFileType()
+        Dim ds As New M2Common.DB With {.EnforceConstraints = False}
+        Dim oMeeting = ds.Meeting.NewMeetingRow
+        oMeeting.MeetingDate = Today
+        ds.Meeting.AddMeetingRow(oMeeting)
+        Dim oAgenda = ds.Agenda.NewAgendaRow
+        oAgenda.MeetingID = oMeeting.MeetingID
+        ds.Agenda.AddAgendaRow(oAgenda)
+        Dim oFiles As New List(Of M2Common.DB_1_0.ResolutionRow)
+        For Each iType As Short In {iOrdinance, iMotion}
+            Dim oFile = ds.Resolution.NewResolutionRow
+            oFile.LegiFileTypeID = iType
+            oFile.ResolutionStatusID = M2Common.ResolutionStatus.Submitted
+            oFile.DepartmentID = 0
+            ds.Resolution.AddResolutionRow(oFile)
+            oFiles.Add(oFile)
+            Dim oItem = ds.AgendaItem.NewAgendaItemRow
+            oItem.AgendaID = oAgenda.AgendaID
+            oItem.MinutesItemTypeID = M2Common.MinutesItemType.Resolution
+            oItem.ResolutionID = oFile.ResolutionID
+            oItem.ItemNum = oFiles.Count
+            ds.AgendaItem.AddAgendaItemRow(oItem)
+        Next
+        ' The numbers in use, as the agenda's data carries them.
+        Dim oNumbers = ds.Tables.Add("ResolutionNumbers")
+        oNumbers.Columns.Add("ResolutionID", GetType(Long))
+        oNumbers.Columns.Add("ResolutionNum", GetType(Long))
+        oNumbers.Columns.Add("LegiFileTypeID", GetType(Integer))
+        oNumbers.Rows.Add(0L, Today.Year * 1000000000000000L + 5L, CInt(iOrdinance))
+
+        Dim oHelper As New FormalNumberingHelper(ds, oAgenda, Nothing, Today.Year)
+        Dim oOffered As New List(Of String)
+        ClientSession.OnShown(Of frmNumberResolutions)(Sub(f)
+                                                            oOffered.AddRange(f.lstLegiFileTypes.Items.Cast(Of String))
+                                                            f.lstLegiFileTypes.SetItemChecked(1, False)
+                                                            f.cmdOK.PerformClick()
+                                                        End Sub)
+        oHelper.AssignToAll()
+
+        Assert.AreEqual(2, oOffered.Count, "Each type on the agenda is offered.")
+        Assert.IsFalse(oFiles(0).IsResolutionNumNull, "The ordinance is numbered.")
+        Assert.AreEqual(6, oFiles(0).ResolutionNum Mod 100000000000L, "after the highest number in use.")
+        Assert.IsTrue(oFiles(1).IsResolutionNumNull, "The motion's type was not checked.")
     End Sub
 
 End Class
