@@ -69,7 +69,10 @@ namespace MinuteTraqServer
         [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/AgendaGet", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
         public DB_1_0 AgendaGet(int AgendaID, int MeetingID, DateTime GetFileDataIfNewerThan, DateTime GetPublicFileDataIfNewerThan)
         {
-            return Begin().Store.Get("Agenda", "AgendaID", AgendaID, "MeetingID", MeetingID, "GetFileDataIfNewerThan", GetFileDataIfNewerThan, "GetPublicFileDataIfNewerThan", GetPublicFileDataIfNewerThan);
+            Caller s = Begin();
+            DB_1_0 result = s.Store.Get("Agenda", "AgendaID", AgendaID, "MeetingID", MeetingID, "GetFileDataIfNewerThan", GetFileDataIfNewerThan, "GetPublicFileDataIfNewerThan", GetPublicFileDataIfNewerThan);
+            AddAgendaHistory(s, result);
+            return result;
         }
 
         [WebMethod]

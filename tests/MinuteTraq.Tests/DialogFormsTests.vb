@@ -337,4 +337,26 @@ Public Class DialogFormsTests
         Assert.IsTrue(oFiles(1).IsResolutionNumNull, "The motion's type was not checked.")
     End Sub
 
+    <Test>
+    Public Sub HistoryShowsTheChangesOfTheAgenda()
+        ' The agenda's History command: App.OpenHistory(AgendaRecord, AgendaID).
+        Dim iAgendaID As Long = NewAgenda(Nothing, 0)
+        Dim ds As New M2Common.DB With {.EnforceConstraints = False}
+        For Each sComment As String In {"Agenda generated", "Agenda published"}
+            Dim oRow = ds.History.NewHistoryRow
+            oRow.AgendaID = CInt(iAgendaID)
+            oRow.RecordTypeID = M2Common.RecordType.AgendaRecord
+            oRow.Comment = sComment
+            oRow.Created = Now
+            oRow.CreatedUserID = M2Common.Main.Master.CurrentUser.UserID
+            ds.History.AddHistoryRow(oRow)
+        Next
+        Main.Data.AgendaUpdate(ds, False)
+
+        Main.App.OpenHistory(M2Common.RecordType.AgendaRecord, iAgendaID)
+        Dim oForm As frmHistory = Main.App.History
+        CollectionAssert.AreEquivalent({"Agenda generated", "Agenda published"}, oForm.dsMain.History.Select(Function(r) r.Comment).ToArray)
+        Assert.AreEqual("History of the Agenda", oForm.Text)
+    End Sub
+
 End Class
