@@ -252,15 +252,31 @@ Public Class ToolFormsTests
 
     <Test>
     Public Sub PDFInboxOpensAReceivedDocument()
-        Main.App.OpenPDFPrintJobList()
-        Assert.IsNotNull(Main.App.PDFPrintJobList)
+        ' A document printed to the PDF printer, as the print manager records it.
         Dim sPath As String = MakeFile("Received.pdf", "%PDF-1.4")
-        Main.App.OpenProcessFile(sPath, "Council Letter")
-        Dim oForm As frmProcessFile = Application.OpenForms.OfType(Of frmProcessFile).Single
-        Assert.AreEqual("Council Letter", oForm.lblTitle.Text)
-        Assert.IsTrue(oForm.cmdSaveAs.Enabled)
-        Main.App.OpenProcessFile(sPath, "Other")
-        Assert.AreEqual(1, Application.OpenForms.OfType(Of frmProcessFile).Count, "One window per file.")
+        Dim oJobs = Main.App.PDFPrintManager.PrintJobs
+        Dim oJob = oJobs.NewPrintJobRow
+        oJob("JobGUID") = Guid.NewGuid.ToString
+        oJob("Created") = Now.AddYears(1) ' the newest, first in the list
+        oJob("Finished") = Now
+        oJob("Successful") = True
+        oJob("Title") = "Council Letter"
+        oJob("Path") = sPath
+        oJobs.Rows.Add(oJob)
+        Try
+            Main.App.OpenPDFPrintJobList()
+            Dim oList As frmPDFPrintJobList = Main.App.PDFPrintJobList
+            oList.gridMain.ActiveRow = oList.gridMain.Rows(0)
+            oList.cmdOpen.PerformClick()
+
+            Dim oForm As frmProcessFile = Application.OpenForms.OfType(Of frmProcessFile).Single
+            Assert.AreEqual("Council Letter", oForm.lblTitle.Text)
+            Assert.IsTrue(oForm.cmdSaveAs.Enabled)
+            Main.App.OpenProcessFile(sPath, "Other")
+            Assert.AreEqual(1, Application.OpenForms.OfType(Of frmProcessFile).Count, "One window per file.")
+        Finally
+            oJobs.Rows.Remove(oJob)
+        End Try
     End Sub
 
 End Class
