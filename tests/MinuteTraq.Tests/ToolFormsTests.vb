@@ -212,6 +212,20 @@ Public Class ToolFormsTests
     End Sub
 
     <Test>
+    Public Sub BulkImportAddsUsersFromAWorkbook()
+        Dim sLogin As String = "clerk" & Guid.NewGuid.ToString("N").Substring(0, 8)
+        Main.App.OpenBulkImporter()
+        Dim oForm As frmBulkImport = Main.App.BulkImport
+        ' Users is the import the window starts with.
+        oForm.txtPath.Text = MakeWorkbook("Users.xlsx", {"UserLogin", "FirstName", "LastName"}, {sLogin, "Dana", "Reyes"})
+        oForm.cmdImport.PerformClick()
+
+        Dim oUser = Main.Data.UserAccountGet().UserAccount.Single(Function(u) u.UserLogin = sLogin)
+        Assert.AreEqual("Reyes", oUser.LastName)
+        Assert.IsFalse(oUser.Inactive)
+    End Sub
+
+    <Test>
     Public Sub BulkImportRefusesAWorkbookThatIsNotThere()
         Main.App.OpenBulkImporter()
         Dim oForm As frmBulkImport = Main.App.BulkImport
