@@ -71,7 +71,7 @@ namespace MinuteTraqServer
         {
             Caller s = Begin();
             DB_1_0 result = s.Store.Get("Agenda", "AgendaID", AgendaID, "MeetingID", MeetingID, "GetFileDataIfNewerThan", GetFileDataIfNewerThan, "GetPublicFileDataIfNewerThan", GetPublicFileDataIfNewerThan);
-            AddAgendaHistory(s, result);
+            AddAgendaData(s, result);
             return result;
         }
 

@@ -315,12 +315,14 @@ Public Class DialogFormsTests
             oItem.ItemNum = oFiles.Count
             ds.AgendaItem.AddAgendaItemRow(oItem)
         Next
-        ' The numbers in use, as the agenda's data carries them.
-        Dim oNumbers = ds.Tables.Add("ResolutionNumbers")
-        oNumbers.Columns.Add("ResolutionID", GetType(Long))
-        oNumbers.Columns.Add("ResolutionNum", GetType(Long))
-        oNumbers.Columns.Add("LegiFileTypeID", GetType(Integer))
-        oNumbers.Rows.Add(0L, Today.Year * 1000000000000000L + 5L, CInt(iOrdinance))
+        ' An ordinance numbered before; the numbers in use come with the agenda's data from the server.
+        Dim dsNumbered As New M2Common.DB
+        Dim oNumbered = dsNumbered.Resolution.NewResolutionRow
+        oNumbered.LegiFileTypeID = iOrdinance
+        oNumbered.ResolutionNum = Today.Year * 1000000000000000L + 5L
+        dsNumbered.Resolution.AddResolutionRow(oNumbered)
+        Main.Data.ResolutionUpdate(dsNumbered)
+        ds.Merge(Main.Data.AgendaGet(NewAgenda(Nothing, 0), 0, #12/29/9999#, #12/29/9999#, #12/29/9999#, #12/29/9999#).Tables("ResolutionNumbers"))
 
         Dim oHelper As New FormalNumberingHelper(ds, oAgenda, Nothing, Today.Year)
         Dim oOffered As New List(Of String)

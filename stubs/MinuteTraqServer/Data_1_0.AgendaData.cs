@@ -1,0 +1,64 @@
+// Stand-in for the MinuteTraq server: what comes with an agenda besides its own rows, the agenda's
+// history (History, for the History window) and the numbers of the legislative files in use
+// (ResolutionNumbers, for numbering the files of the agenda).
+using System;
+using System.Collections.Generic;
+using System.Data;
+using System.Linq;
+using M2Common;
+
+namespace MinuteTraqServer
+{
+    public partial class Data_1_0
+    {
+        /// <summary>Adds to the result the history rows of the agendas in it, and the file numbers in use.</summary>
+        private static void AddAgendaData(Caller s, DB_1_0 result)
+        {
+            lock (s.Store.Lock)
+            {
+                DB_1_0 db = s.Store.Db;
+                var ids = new HashSet<int>(result.Agenda.Rows.Cast<DataRow>().Select(r => Convert.ToInt32(r["AgendaID"])));
+                Store.CopyRows(result, Live(db.History).Where(h => h["AgendaID"] != DBNull.Value && ids.Contains(Convert.ToInt32(h["AgendaID"]))));
+                if (ids.Count > 0) result.Tables.Add(ResolutionNumbers(db));
+            }
+            result.AcceptChanges();
+        }
+
+        /// <summary>
+        /// Each legislative file with its number (null when it has none), its type, and the number of
+        /// meetings whose agenda or minutes hold it.
+        /// </summary>
+        private static DataTable ResolutionNumbers(DB_1_0 db)
+        {
+            var meetings = new Dictionary<long, HashSet<int>>();
+            Action<object, object> add = (resolutionID, meetingID) =>
+            {
+                if (resolutionID == DBNull.Value || meetingID == null || meetingID == DBNull.Value) return;
+                long id = Convert.ToInt64(resolutionID);
+                if (!meetings.ContainsKey(id)) meetings[id] = new HashSet<int>();
+                meetings[id].Add(Convert.ToInt32(meetingID));
+            };
+            foreach (DataRow item in Live(db.AgendaItem))
+            {
+                DataRow agenda = item["AgendaID"] == DBNull.Value ? null : db.Agenda.Rows.Find(item["AgendaID"]);
+                add(item["ResolutionID"], agenda == null ? null : agenda["MeetingID"]);
+            }
+            foreach (DataRow item in Live(db.MinutesItem))
+            {
+                DataRow minutes = item["MinutesID"] == DBNull.Value ? null : db.Minutes.Rows.Find(item["MinutesID"]);
+                add(item["ResolutionID"], minutes == null ? null : minutes["MeetingID"]);
+            }
+            var t = new DataTable("ResolutionNumbers");
+            t.Columns.Add("ResolutionID", typeof(long));
+            t.Columns.Add("ResolutionNum", typeof(long));
+            t.Columns.Add("LegiFileTypeID", typeof(int));
+            t.Columns.Add("MeetingCount", typeof(int));
+            foreach (DataRow r in Live(db.Resolution))
+            {
+                long id = Convert.ToInt64(r["ResolutionID"]);
+                t.Rows.Add(id, r["ResolutionNum"], r["LegiFileTypeID"] == DBNull.Value ? (object)DBNull.Value : Convert.ToInt32(r["LegiFileTypeID"]), meetings.ContainsKey(id) ? meetings[id].Count : 0);
+            }
+            return t;
+        }
+    }
+}
