@@ -1,6 +1,6 @@
-// Stand-in for the MinuteTraq server: what comes with an agenda besides its own rows, the agenda's
-// history (History, for the History window) and the numbers of the legislative files in use
-// (ResolutionNumbers, for numbering the files of the agenda).
+// Stand-in for the MinuteTraq server: what comes with an agenda or minutes besides their own rows,
+// the agenda's history (History, for the History window) and the numbers of the legislative files
+// in use (ResolutionNumbers, for numbering the files of the agenda or minutes).
 using System;
 using System.Collections.Generic;
 using System.Data;
@@ -20,6 +20,17 @@ namespace MinuteTraqServer
                 var ids = new HashSet<int>(result.Agenda.Rows.Cast<DataRow>().Select(r => Convert.ToInt32(r["AgendaID"])));
                 Store.CopyRows(result, Live(db.History).Where(h => h["AgendaID"] != DBNull.Value && ids.Contains(Convert.ToInt32(h["AgendaID"]))));
                 if (ids.Count > 0) result.Tables.Add(ResolutionNumbers(db));
+            }
+            result.AcceptChanges();
+        }
+
+        /// <summary>Adds to the result the file numbers in use, when it holds minutes.</summary>
+        private static void AddMinutesData(Caller s, DB_1_0 result)
+        {
+            if (result.Minutes.Rows.Count == 0) return;
+            lock (s.Store.Lock)
+            {
+                result.Tables.Add(ResolutionNumbers(s.Store.Db));
             }
             result.AcceptChanges();
         }

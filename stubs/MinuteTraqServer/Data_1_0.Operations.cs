@@ -772,7 +772,10 @@ namespace MinuteTraqServer
         [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/MinutesGet", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
         public DB_1_0 MinutesGet(int MinutesID, int MeetingID, DateTime GetFileDataIfNewerThan, DateTime GetPublicFileDataIfNewerThan)
         {
-            return Begin().Store.Get("Minutes", "MinutesID", MinutesID, "MeetingID", MeetingID, "GetFileDataIfNewerThan", GetFileDataIfNewerThan, "GetPublicFileDataIfNewerThan", GetPublicFileDataIfNewerThan);
+            Caller s = Begin();
+            DB_1_0 result = s.Store.Get("Minutes", "MinutesID", MinutesID, "MeetingID", MeetingID, "GetFileDataIfNewerThan", GetFileDataIfNewerThan, "GetPublicFileDataIfNewerThan", GetPublicFileDataIfNewerThan);
+            AddMinutesData(s, result);
+            return result;
         }
 
         [WebMethod]

@@ -213,7 +213,7 @@ Public Class DialogFormsTests
     End Function
 
     <Test>
-    Public Sub PublishOffersTheAgendasPublishSettings()
+    Public Sub PublishOffersTheRecordsPublishSettings()
         ' frmAgenda's Publish: the dialog opens on the agenda's settings; the editor reads them back on OK.
         Dim dPublished As Date = Today.AddDays(-3)
         Dim oForm As New frmPublish(M2Common.RecordType.Agenda, NewAgenda(dPublished, M2Common.WebUploadVersions.Full))
@@ -228,6 +228,19 @@ Public Class DialogFormsTests
         Assert.AreEqual(DialogResult.OK, oForm.ShowDialog(Main.App.MainForm))
         Assert.AreEqual(Today, oForm.txtPublish.ValueDateTime, "An agenda never published is offered for today.")
         Assert.AreEqual(CLng(M2Common.WebUploadVersions.Both), oForm.cboWebUploadVersions.SelectedValueLong, "in both versions.")
+
+        ' frmMinutes' Publish: the same for minutes.
+        Dim dsMinutes As New M2Common.DB With {.EnforceConstraints = False}
+        Dim oMinutes = dsMinutes.Minutes.NewMinutesRow
+        oMinutes.Generated = Now
+        oMinutes.WebUpload = dPublished
+        oMinutes.WebUploadVersions = M2Common.WebUploadVersions.Public
+        dsMinutes.Minutes.AddMinutesRow(oMinutes)
+        oForm = New frmPublish(M2Common.RecordType.Minutes, Main.Data.MinutesUpdate(dsMinutes).Minutes(0).MinutesID)
+        ClientSession.OnShown(Of frmPublish)(Sub(f) f.cmdOK.PerformClick())
+        Assert.AreEqual(DialogResult.OK, oForm.ShowDialog(Main.App.MainForm))
+        Assert.AreEqual(dPublished, oForm.txtPublish.ValueDateTime)
+        Assert.AreEqual(CLng(M2Common.WebUploadVersions.Public), oForm.cboWebUploadVersions.SelectedValueLong)
     End Sub
 
     <Test>
