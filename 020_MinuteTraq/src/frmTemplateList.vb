@@ -144,7 +144,7 @@ Public Class frmTemplateList
         If gridMain.Selected.Rows.Count > 1 Then
             Info = gridMain.Selected.Rows.Count & " Templates Selected."
         ElseIf SelectedID() <> 0 Then
-            Main.App.SummarizeTemplate(dsMain.Template.FindByTemplateID(SelectedID()), Title, Info)
+            Main.App.SummarizeTemplate(Main.Data.Cache.Template.FindByTemplateID(SelectedID()), Title, Info) ' the cache row: its department and file type rows stand beside it
         Else
             Info = gridMain.Rows.Count & " Templates Found."
         End If
