@@ -221,7 +221,7 @@ Public Class ComboTextBox
         End Set
     End Property
 
-    Private moErrorProvider As ErrorProvider
+    Private moErrorProvider As System.Windows.Forms.ErrorProvider
     <System.ComponentModel.Description("The Error Provider used during the Required Field and Control related validation during the Validate event or ReValidate method."), _
     System.ComponentModel.Browsable(False), System.ComponentModel.Bindable(False)> _
     Public Property ErrorProvider() As System.Windows.Forms.ErrorProvider Implements FormValidator.ErrorProvider

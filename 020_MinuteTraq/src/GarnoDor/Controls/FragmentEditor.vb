@@ -1292,7 +1292,7 @@ Partial Public Class FragmentEditor
         End Set
     End Property
 
-    Private moErrorProvider As ErrorProvider
+    Private moErrorProvider As System.Windows.Forms.ErrorProvider
     <Description("The Error Provider used during the Required Field and Control related validation during the Validate event or ReValidate method.")> _
     <Browsable(False)> _
     <Bindable(False)> _

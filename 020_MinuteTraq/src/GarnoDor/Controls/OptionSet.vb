@@ -81,7 +81,7 @@ Namespace GarnoDor.Controls
 			End Set
 		End Property
 
-		Private moErrorProvider As ErrorProvider
+		Private moErrorProvider As System.Windows.Forms.ErrorProvider
 
 		''' -----------------------------------------------------------------------------
 		''' <summary>
