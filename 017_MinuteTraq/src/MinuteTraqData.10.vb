@@ -410,7 +410,7 @@ Partial Public Class MinuteTraqData
 
         OrgGroupTypeUpdate = New DB
         Try
-            CType(OrgGroupTypeUpdate, System.Data.DataSet).Merge(CType(CType(MyBase.OrgGroupTypeUpdate(ds), DB), System.Data.DataSet))
+            CType(OrgGroupTypeUpdate, System.Data.DataSet).Merge(CType(MyBase.OrgGroupTypeUpdate(ds), System.Data.DataSet))
             ' The submitted ds is passed to CacheMerge together with the server reply, unlike
             ' the Get methods, which pass Nothing as the first argument.
             CacheMerge(ds, OrgGroupTypeUpdate)
@@ -431,7 +431,7 @@ Partial Public Class MinuteTraqData
             ' deleted on the server disappear locally. The clear happens before the call, so a
             ' failing call leaves this table empty in the cache.
             If OrgGroupTypeID = 0 Then moDataCache.OrgGroupType.Clear()
-            CType(OrgGroupTypeGet, System.Data.DataSet).Merge(CType(CType(MyBase.OrgGroupTypeGet(OrgGroupTypeID), DB), System.Data.DataSet))
+            CType(OrgGroupTypeGet, System.Data.DataSet).Merge(CType(MyBase.OrgGroupTypeGet(OrgGroupTypeID), System.Data.DataSet))
             CacheMerge(Nothing, OrgGroupTypeGet)
             RaiseEvent RefreshOrgGroupTypes(MTDataAction.OrgGroupTypeGet, OrgGroupTypeGet)
         Catch ex As Exception
@@ -516,7 +516,7 @@ Partial Public Class MinuteTraqData
 
         PublicHearingUpdate = New DB
         Try
-            CType(PublicHearingUpdate, System.Data.DataSet).Merge(CType(CType(MyBase.PublicHearingUpdate(ds), DB), System.Data.DataSet))
+            CType(PublicHearingUpdate, System.Data.DataSet).Merge(CType(MyBase.PublicHearingUpdate(ds), System.Data.DataSet))
             ' The submitted ds is passed along with the reply, as in the other Update methods.
             CacheMerge(ds, PublicHearingUpdate)
             RaiseEvent RefreshPublicHearings(MTDataAction.PublicHearingUpdate, PublicHearingUpdate)
@@ -535,7 +535,7 @@ Partial Public Class MinuteTraqData
             ' or MeetingID narrow the reply. After a filtered call the cache holds only the
             ' matching hearings.
             If PublicHearingID = 0 Then moDataCache.PublicHearing.Clear()
-            CType(PublicHearingGet, System.Data.DataSet).Merge(CType(CType(MyBase.PublicHearingGet(PublicHearingID, DateFrom, DateTo, PublicHearingStatus, MeetingID), DB), System.Data.DataSet))
+            CType(PublicHearingGet, System.Data.DataSet).Merge(CType(MyBase.PublicHearingGet(PublicHearingID, DateFrom, DateTo, PublicHearingStatus, MeetingID), System.Data.DataSet))
             CacheMerge(Nothing, PublicHearingGet)
             RaiseEvent RefreshPublicHearings(MTDataAction.PublicHearingGet, PublicHearingGet)
             ' A hearing fetch can also carry meeting and resolution rows, so those screens are

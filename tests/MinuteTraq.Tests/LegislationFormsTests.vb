@@ -1,0 +1,280 @@
+Imports NUnit.Framework
+
+''' <summary>
+''' The legislation lists and editors (categories, save reasons, file types, organization group types, vote
+''' pass bases, vote terms and results, terms, public hearings, legal notices and their types) opened from
+''' the main window's commands, against the stand-in server (ClientSession): New on a list opens the editor,
+''' OK saves through the data layer, and a fresh request to the server reads the record back; then the rules
+''' the editors check. Needs a display (Xvfb) and the stand-in server.
+''' </summary>
+<TestFixture>
+Public Class LegislationFormsTests
+
+    <OneTimeSetUp>
+    Public Sub ConnectToServer()
+        ClientSession.Connect()
+    End Sub
+
+    <SetUp>
+    Public Sub WatchForMessages()
+        StartMessageWatch()
+    End Sub
+
+    <TearDown>
+    Public Sub CloseForms()
+        CloseOpenForms()
+    End Sub
+
+    <Test>
+    Public Sub NewCategoryFromTheListIsSavedOnTheServer()
+        Main.App.OpenResolutionCategoryList()
+        Dim frmList = OpenedForm(Of frmResolutionCategoryList)()
+        ClickTool(frmList, frmList.tbForm, "ResolutionCategoryNew")
+        Dim frm = OpenedForm(Of frmResolutionCategory)()
+        Dim sName = "Category " & Guid.NewGuid.ToString("N")
+        frm.txtResolutionCategoryName.Text = sName
+        frm.chkCreatePublicHearing.Checked = True
+        frm.cmdOK.PerformClick()
+        ClientSession.DoEvents()
+
+        Assert.IsTrue(frm.IsDisposed, "OK saves and closes the editor.")
+        Dim oListed = frmList.dsMain.ResolutionCategory.Select("ResolutionCategoryName = " & M2Common.Util.Quote(sName))
+        Assert.AreEqual(1, oListed.Length, "The list shows the saved category.")
+        Dim oSaved = Main.Data.ResolutionCategoryGet(CInt(oListed(0)("ResolutionCategoryID"))).ResolutionCategory(0)
+        Assert.AreEqual(sName, oSaved.ResolutionCategoryName)
+        Assert.IsTrue(oSaved.CreatePublicHearing)
+    End Sub
+
+    <Test>
+    Public Sub NewSaveReasonFromTheListIsSavedOnTheServer()
+        Main.App.OpenResolutionSaveReasonList()
+        Dim frmList = OpenedForm(Of frmResolutionSaveReasonList)()
+        ClickTool(frmList, frmList.tbForm, "ResolutionSaveReasonNew")
+        Dim frm = OpenedForm(Of frmResolutionSaveReason)()
+        Dim sName = "Reason " & Guid.NewGuid.ToString("N")
+        frm.txtResolutionSaveReasonName.Text = sName
+        frm.txtDefaultText.Text = "Changed as asked"
+        frm.chkResetApprovals.Checked = True
+        frm.cmdOK.PerformClick()
+        ClientSession.DoEvents()
+
+        Assert.IsTrue(frm.IsDisposed, "OK saves and closes the editor.")
+        Dim oListed = frmList.dsMain.ResolutionSaveReason.Select("ResolutionSaveReasonName = " & M2Common.Util.Quote(sName))
+        Assert.AreEqual(1, oListed.Length, "The list shows the saved reason.")
+        Dim oSaved = Main.Data.ResolutionSaveReasonGet(CInt(oListed(0)("ResolutionSaveReasonID"))).ResolutionSaveReason(0)
+        Assert.AreEqual("Changed as asked", oSaved.DefaultText)
+        Assert.IsTrue(oSaved.ResetApprovals)
+    End Sub
+
+    <Test>
+    Public Sub NewFileTypeFromTheListIsSavedOnTheServer()
+        Main.App.OpenLegiFileTypeList()
+        Dim frmList = OpenedForm(Of frmLegiFileTypeList)()
+        ClickTool(frmList, frmList.tbForm, "LegiFileTypeNew")
+        Dim frm = OpenedForm(Of frmLegiFileType)()
+        Dim sName = "File type " & Guid.NewGuid.ToString("N")
+        frm.txtLegiFileTypeName.Text = sName
+        frm.txtPluralName.Text = sName & "s"
+        frm.cmdOK.PerformClick()
+        ClientSession.DoEvents()
+
+        Assert.IsTrue(frm.IsDisposed, "OK saves and closes the editor.")
+        Dim oListed = frmList.dsMain.LegiFileType.Select("LegiFileTypeName = " & M2Common.Util.Quote(sName))
+        Assert.AreEqual(1, oListed.Length, "The list shows the saved file type.")
+        Dim oSaved = Main.Data.LegiFileTypeGet(CInt(oListed(0)("LegiFileTypeID"))).LegiFileType.FindByLegiFileTypeID(CInt(oListed(0)("LegiFileTypeID")))
+        Assert.AreEqual(sName & "s", oSaved.PluralName)
+    End Sub
+
+    <Test>
+    Public Sub NewOrganizationGroupTypeFromTheListIsSavedOnTheServer()
+        Main.App.OpenOrgGroupTypeList()
+        Dim frmList = OpenedForm(Of frmOrgGroupTypeList)()
+        ClickTool(frmList, frmList.tbForm, "OrgGroupTypeNew")
+        Dim frm = OpenedForm(Of frmOrgGroupType)()
+        Dim sName = "Group type " & Guid.NewGuid.ToString("N")
+        frm.txtOrgGroupTypeName.Text = sName
+        frm.cmdOK.PerformClick()
+        ClientSession.DoEvents()
+
+        Assert.IsTrue(frm.IsDisposed, "OK saves and closes the editor.")
+        Dim oListed = frmList.dsMain.OrgGroupType.Select("OrgGroupTypeName = " & M2Common.Util.Quote(sName))
+        Assert.AreEqual(1, oListed.Length, "The list shows the saved type.")
+        Assert.AreEqual(1, Main.Data.OrgGroupTypeGet().OrgGroupType.Select("OrgGroupTypeName = " & M2Common.Util.Quote(sName)).Length)
+    End Sub
+
+    <Test>
+    Public Sub NewVotePassBasisFromTheListIsSavedOnTheServer()
+        Main.App.OpenVotePassBasisList()
+        Dim frmList = OpenedForm(Of frmVotePassBasisList)()
+        ClickTool(frmList, frmList.tbForm, "VotePassBasisNew")
+        Dim frm = OpenedForm(Of frmVotePassBasis)()
+        Dim sName = "Two thirds " & Guid.NewGuid.ToString("N")
+        frm.txtName.Text = sName
+        frm.txtPassPercent.Value = 66
+        frm.cboCountMembers.SelectedIndex = 0
+        frm.cmdOK.PerformClick()
+        ClientSession.DoEvents()
+
+        Assert.IsTrue(frm.IsDisposed, "OK saves and closes the editor.")
+        Dim oListed = frmList.dsMain.VotePassBasis.Select("Name = " & M2Common.Util.Quote(sName))
+        Assert.AreEqual(1, oListed.Length, "The list shows the saved basis.")
+        Dim iID = CInt(oListed(0)("VotePassBasisID"))
+        Assert.AreEqual(66, CInt(Main.Data.VotePassBasisGet(iID).VotePassBasis.FindByVotePassBasisID(iID).PassPercent))
+    End Sub
+
+    <Test>
+    Public Sub NewLegalNoticeTypeFromTheListIsSavedOnTheServer()
+        Main.App.OpenLegalNoticeTypeList()
+        Dim frmList = OpenedForm(Of frmLegalNoticeTypeList)()
+        ClickTool(frmList, frmList.tbForm, "LegalNoticeTypeNew")
+        Dim frm = OpenedForm(Of frmLegalNoticeType)()
+        Dim sName = "Notice type " & Guid.NewGuid.ToString("N")
+        frm.txtLegalNoticeTypeName.Text = sName
+        frm.cmdOK.PerformClick()
+        ClientSession.DoEvents()
+
+        Assert.IsTrue(frm.IsDisposed, "OK saves and closes the editor.")
+        Dim oListed = frmList.dsMain.LegalNoticeType.Select("LegalNoticeTypeName = " & M2Common.Util.Quote(sName))
+        Assert.AreEqual(1, oListed.Length, "The list shows the saved type.")
+        Dim iID = CInt(oListed(0)("LegalNoticeTypeID"))
+        Assert.AreEqual(sName, Main.Data.LegalNoticeTypeGet(iID).LegalNoticeType.FindByLegalNoticeTypeID(iID).LegalNoticeTypeName)
+    End Sub
+
+    <Test>
+    Public Sub NewLegalNoticeFromTheListIsSavedOnTheServer()
+        Dim iTypeID = NewLegalNoticeType()
+        Main.App.OpenLegalNoticeList()
+        Dim frmList = OpenedForm(Of frmLegalNoticeList)()
+        ClickTool(frmList, frmList.tbForm, "LegalNoticeNew")
+        Dim frm = OpenedForm(Of frmLegalNotice)()
+        Dim sTitle = "Notice " & Guid.NewGuid.ToString("N")
+        frm.txtShortTitle.Text = sTitle
+        frm.cboLegalNoticeTypeID.SelectedValue = iTypeID
+        frm.cboLegalNoticeStatusID.SelectedIndex = 0
+        frm.txtPublish.Value = Today.AddDays(7)
+        frm.cmdOK.PerformClick()
+        ClientSession.DoEvents()
+
+        Assert.IsTrue(frm.IsDisposed, "OK saves and closes the editor.")
+        Dim oListed = frmList.dsMain.LegalNotice.Select("ShortTitle = " & M2Common.Util.Quote(sTitle))
+        Assert.AreEqual(1, oListed.Length, "The list shows the saved notice.")
+        Dim iID = CInt(oListed(0)("LegalNoticeID"))
+        Dim oSaved = Main.Data.LegalNoticeGet(CLng(iID)).LegalNotice.FindByLegalNoticeID(iID)
+        Assert.AreEqual(iTypeID, oSaved.LegalNoticeTypeID)
+        Assert.AreEqual(Today.AddDays(7), oSaved.Publish.Date)
+    End Sub
+
+    <Test>
+    Public Sub NewPublicHearingFromTheListIsSavedOnTheServer()
+        Main.App.OpenPublicHearingList()
+        Dim frmList = OpenedForm(Of frmPublicHearingList)()
+        ClickTool(frmList, frmList.tbForm, "PublicHearingNew")
+        Dim frm = OpenedForm(Of frmPublicHearing)()
+        Dim sTitle = "Hearing " & Guid.NewGuid.ToString("N")
+        frm.txtShortTitle.Text = sTitle
+        frm.txtTitle.Text = "On the " & sTitle
+        frm.cboMeetingID.SelectedIndex = 0
+        frm.cboPublicHearingStatusID.SelectedIndex = 0
+        frm.cmdOK.PerformClick()
+        ClientSession.DoEvents()
+
+        Assert.IsTrue(frm.IsDisposed, "OK saves and closes the editor.")
+        Dim oListed = frmList.dsMain.PublicHearing.Select("ShortTitle = " & M2Common.Util.Quote(sTitle))
+        Assert.AreEqual(1, oListed.Length, "The list shows the saved hearing.")
+        Dim iID = CInt(oListed(0)("PublicHearingID"))
+        Dim oSaved = Main.Data.PublicHearingGet(iID, Nothing, Nothing, Nothing, 0).PublicHearing.FindByPublicHearingID(iID)
+        Assert.AreEqual("On the " & sTitle, oSaved.Title)
+        Assert.IsFalse(oSaved.IsMeetingIDNull, "The hearing is held at the chosen meeting.")
+    End Sub
+
+    <Test>
+    Public Sub CategoryNeedsAUniqueName()
+        Dim sName = "Category " & Guid.NewGuid.ToString("N")
+        Main.App.OpenResolutionCategory(0)
+        Dim frm = OpenedForm(Of frmResolutionCategory)()
+        frm.txtResolutionCategoryName.Text = sName
+        Assert.AreEqual(MsgBoxResult.Yes, frm.SaveRecord(False))
+
+        frm.OpenRecord(0)
+        Assert.AreEqual(MsgBoxResult.Cancel, frm.SaveRecord(False), "A name is required.")
+        frm.txtResolutionCategoryName.Text = sName
+        Assert.AreEqual(MsgBoxResult.Cancel, frm.SaveRecord(False), "The name is taken.")
+        Assert.AreEqual(1, Main.Data.ResolutionCategoryGet().ResolutionCategory.Select("ResolutionCategoryName = " & M2Common.Util.Quote(sName)).Length)
+    End Sub
+
+#Region "Helpers"
+
+    ''' <summary>A legal notice type saved on the server through the data layer (a notice needs one).</summary>
+    Private Shared Function NewLegalNoticeType() As Integer
+        Dim ds As New M2Common.DB
+        Dim oType = ds.LegalNoticeType.NewLegalNoticeTypeRow
+        oType.LegalNoticeTypeName = "Notice type " & Guid.NewGuid.ToString("N")
+        oType.Inactive = False
+        ds.LegalNoticeType.AddLegalNoticeTypeRow(oType)
+        Return Main.Data.LegalNoticeTypeUpdate(ds).LegalNoticeType(0).LegalNoticeTypeID
+    End Function
+
+    ''' <summary>The last open form of type T (after the pending messages).</summary>
+    Friend Shared Function OpenedForm(Of T As Form)() As T
+        ClientSession.DoEvents()
+        Dim oForm = Application.OpenForms.OfType(Of T)().LastOrDefault(Function(f) Not f.IsDisposed)
+        Assert.IsNotNull(oForm, GetType(T).Name & " is open.")
+        Return oForm
+    End Function
+
+    ''' <summary>Clicks the toolbar button the tool of this key shows on the form.</summary>
+    Friend Shared Sub ClickTool(oForm As Form, oManager As Infragistics.Win.UltraWinToolbars.UltraToolbarsManager, sKey As String)
+        Dim sCaption = If(oManager.Tools(sKey).SharedProps.Caption, sKey)
+        Dim oItem = ToolStripsOf(oForm).SelectMany(Function(s) s.Items.OfType(Of ToolStripItem)()).FirstOrDefault(Function(i) i.Text = sCaption)
+        Assert.IsNotNull(oItem, "The toolbar shows " & sKey & ".")
+        oItem.PerformClick()
+        ClientSession.DoEvents()
+    End Sub
+
+    Private Shared Iterator Function ToolStripsOf(oControl As Control) As IEnumerable(Of ToolStrip)
+        For Each oChild As Control In oControl.Controls
+            If TypeOf oChild Is ToolStrip Then Yield DirectCast(oChild, ToolStrip)
+            For Each oStrip In ToolStripsOf(oChild)
+                Yield oStrip
+            Next
+        Next
+    End Function
+
+    ''' <summary>Closes the forms a test opened, without save prompts, leaving the main window.</summary>
+    Friend Shared Sub CloseOpenForms()
+        If moWatch IsNot Nothing Then moWatch.Dispose()
+        moWatch = Nothing
+        For Each oForm In Application.OpenForms.OfType(Of Form)().Where(Function(f) f IsNot Main.App.MainForm).ToList()
+            Dim oQuiet = oForm.GetType().GetMethod("Close", New Type() {GetType(Boolean)})
+            If oQuiet IsNot Nothing Then oQuiet.Invoke(oForm, New Object() {True}) Else oForm.Close()
+        Next
+        ClientSession.DoEvents()
+        If moUnanswered.Count > 0 Then Assert.Fail("Unexpected message: " & String.Join(" | ", moUnanswered))
+    End Sub
+
+    Private Shared moWatch As Timer
+    Private Shared moUnanswered As New List(Of String)
+
+    ''' <summary>
+    ''' A message box nobody answers within two seconds is closed and noted, and the test fails with its text
+    ''' (a test never hangs on an unexpected box).
+    ''' </summary>
+    Friend Shared Sub StartMessageWatch()
+        moUnanswered.Clear()
+        Dim oSeen As New Dictionary(Of Form, Date)
+        moWatch = New Timer With {.Interval = 250}
+        AddHandler moWatch.Tick, Sub()
+                                     For Each oBox In Application.OpenForms.OfType(Of Form)().Where(Function(f) f.Visible AndAlso f.GetType().FullName.StartsWith("System.Windows.Forms.MessageBox")).ToList()
+                                         If Not oSeen.ContainsKey(oBox) Then oSeen(oBox) = Now
+                                         If Now.Subtract(oSeen(oBox)).TotalSeconds < 2 Then Continue For
+                                         Dim oText = oBox.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                                         moUnanswered.Add(oBox.Text & ": " & If(oText Is Nothing, "", CStr(oText.GetValue(oBox))))
+                                         oBox.Close()
+                                     Next
+                                 End Sub
+        moWatch.Start()
+    End Sub
+
+#End Region
+
+End Class
