@@ -33,7 +33,7 @@ namespace MinuteTraqServer
         public void Dispose() { }
     }
 
-    public class ApiHandler : IHttpHandler
+    public partial class ApiHandler : IHttpHandler
     {
         public bool IsReusable { get { return true; } }
 
@@ -128,6 +128,7 @@ namespace MinuteTraqServer
                                                   .Select(d => new { ID = Convert.ToInt64(d["DepartmentID"]), Name = (string)d["DepartmentName"], NeedsToBeResolved = false }).ToList();
                 }
             }
+            if (sController == "meetingdoctype") return MeetingDocType(context, c, db, verb, sAction);
             if (verb == "GET" && sController == "internal" && sAction.Equals("TallerioIntegration", StringComparison.OrdinalIgnoreCase) &&
                 route.Count == 3 && route[2].Equals("SyncHistory", StringComparison.OrdinalIgnoreCase))
                 return SyncHistory(context, db);

@@ -188,6 +188,80 @@ Public Class LegislationFormsTests
     End Sub
 
     <Test>
+    Public Sub RenamedVoteTermIsSavedOnTheServer()
+        Main.App.OpenVoteTerms()
+        Dim frm = OpenedForm(Of frmVoteList)()
+        Dim iVoteID = frm.dsMain.Vote(0).VoteID
+        Dim sOldName = frm.dsMain.Vote(0).VoteName
+        Dim sName = "Term " & Guid.NewGuid.ToString("N")
+        Try
+            frm.dsMain.Vote(0).VoteName = sName
+            ClickTool(frm, frm.tbForm, "FileSave")
+
+            Assert.AreEqual(sName, Main.Data.StartupDataGet().Vote.FindByVoteID(iVoteID).VoteName)
+        Finally
+            ' The terms are the program's own words for the votes: the old one goes back.
+            Dim ds As New M2Common.DB
+            ds.Merge(Main.Data.Cache.Vote)
+            ds.Vote.FindByVoteID(iVoteID).VoteName = sOldName
+            Main.Data.VoteTermUpdate(CType(ds.GetChanges, M2Common.DB))
+        End Try
+    End Sub
+
+    <Test>
+    Public Sub VoteTermsMayNotRepeatAName()
+        Main.App.OpenVoteTerms()
+        Dim frm = OpenedForm(Of frmVoteList)()
+        Dim sMessage As String = Nothing
+        OnMessage(Sub(f)
+                      sMessage = f.Text
+                      f.Close()
+                  End Sub)
+        frm.dsMain.Vote(1).VoteName = frm.dsMain.Vote(0).VoteName
+
+        Assert.AreEqual(MsgBoxResult.Cancel, frm.SaveRecord(False))
+        Assert.AreEqual("Vote Terms", sMessage, "The repeated name is named in a message.")
+        Assert.AreNotEqual(Main.Data.StartupDataGet().Vote.FindByVoteID(frm.dsMain.Vote(1).VoteID).VoteName, frm.dsMain.Vote(0).VoteName)
+    End Sub
+
+    <Test>
+    Public Sub AddedVoteResultIsSavedOnTheServer()
+        Main.App.OpenVoteResult()
+        Dim frm = OpenedForm(Of frmVoteResults)()
+        ClickTool(frm, frm.tbForm, "VoteResultAdd")
+        Dim oAdded = frm.dsMain.VoteResult.Select(Nothing, Nothing, DataViewRowState.Added)
+        Assert.AreEqual(1, oAdded.Length, "Add puts a new row in the list.")
+        Dim sName = "Carried " & Guid.NewGuid.ToString("N")
+        oAdded(0)("VoteResultName") = sName
+        oAdded(0)("Successful") = True
+        ClickTool(frm, frm.tbForm, "FileSave")
+
+        Dim oSaved = Main.Data.VoteResultGet().VoteResult.Select("VoteResultName = " & M2Common.Util.Quote(sName))
+        Assert.AreEqual(1, oSaved.Length)
+        Assert.IsTrue(CBool(oSaved(0)("Successful")))
+        Assert.AreEqual(CInt(M2Common.MinutesItemType.Resolution), CInt(oSaved(0)("MinutesItemTypeID")), "The result is one of the item type chosen above the list.")
+    End Sub
+
+    <Test>
+    Public Sub ChangedTermIsSavedOnTheServer()
+        ' A fresh server holds no terms: one is put there first.
+        Dim ds As New M2Common.DB
+        Dim oNew = ds.Terminology.NewTerminologyRow
+        oNew.TerminologyName = "Term " & Guid.NewGuid.ToString("N")
+        oNew.Value = "Ordinance"
+        ds.Terminology.AddTerminologyRow(oNew)
+        Main.Data.TerminologyUpdate(ds)
+        Dim iID = Main.Data.Cache.Terminology.Select("TerminologyName = " & M2Common.Util.Quote(oNew.TerminologyName))(0)("TerminologyID")
+
+        Main.App.OpenTerminologyList()
+        Dim frm = OpenedForm(Of frmTerminology)()
+        frm.dsMain.Terminology.FindByTerminologyID(CInt(iID)).Value = "Bylaw"
+        ClickTool(frm, frm.tbForm, "FileSave")
+
+        Assert.AreEqual("Bylaw", Main.Data.StartupDataGet().Terminology.FindByTerminologyID(CInt(iID)).Value)
+    End Sub
+
+    <Test>
     Public Sub CategoryNeedsAUniqueName()
         Dim sName = "Category " & Guid.NewGuid.ToString("N")
         Main.App.OpenResolutionCategory(0)
@@ -221,6 +295,21 @@ Public Class LegislationFormsTests
         Assert.IsNotNull(oForm, GetType(T).Name & " is open.")
         Return oForm
     End Function
+
+    ''' <summary>
+    ''' Runs the action on the next message box that opens (ClientSession.OnShown for a message box, which leaves
+    ''' the open windows alone).
+    ''' </summary>
+    Friend Shared Sub OnMessage(action As Action(Of Form))
+        Dim oTimer As New Timer With {.Interval = 100}
+        AddHandler oTimer.Tick, Sub()
+                                    Dim oBox = Application.OpenForms.OfType(Of Form)().FirstOrDefault(Function(f) f.Visible AndAlso f.GetType().FullName.StartsWith("System.Windows.Forms.MessageBox"))
+                                    If oBox Is Nothing Then Exit Sub
+                                    oTimer.Dispose()
+                                    action(oBox)
+                                End Sub
+        oTimer.Start()
+    End Sub
 
     ''' <summary>Clicks the toolbar button the tool of this key shows on the form.</summary>
     Friend Shared Sub ClickTool(oForm As Form, oManager As Infragistics.Win.UltraWinToolbars.UltraToolbarsManager, sKey As String)

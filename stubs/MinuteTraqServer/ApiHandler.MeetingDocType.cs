@@ -1,0 +1,129 @@
+// Stand-in for the MinuteTraq server: the REST routes of the legislative file types (022's
+// MeetingDocTypePresentationServiceRemote, which frmLegiFileType calls): GET /api/MeetingDocType/New (a blank
+// type), GET /api/MeetingDocType/{id} and POST /api/MeetingDocType (adds the type without an ID, else changes
+// it), over the LegiFileType rows. The custom field labels stay as they are (the model's CustomFields are not
+// carried).
+using System;
+using System.Data;
+using System.Linq;
+using System.Web;
+using M2Common;
+using Newtonsoft.Json.Linq;
+
+namespace MinuteTraqServer
+{
+    public partial class ApiHandler
+    {
+        private static object MeetingDocType(HttpContext context, Caller c, DB_1_0 db, string verb, string action)
+        {
+            if (verb == "GET" && action.Equals("New", StringComparison.OrdinalIgnoreCase))
+                return MeetingDocTypeView(db, null);
+            int iId;
+            if (verb == "GET" && int.TryParse(action, out iId))
+            {
+                DataRow r = db.LegiFileType.Rows.Find(iId);
+                if (r == null || r.RowState == DataRowState.Deleted) throw new ApiException(404, "There is no legislative file type " + iId + ".");
+                return MeetingDocTypeView(db, r);
+            }
+            if (verb == "POST" && action == "")
+                return SaveMeetingDocType(context, c, db);
+            throw new ApiException(404, verb + " " + context.Request.Path + " is not supported by the stand-in MinuteTraq server.");
+        }
+
+        private static object LookupOf(DB_1_0 db, DataRow r, string column, DataTable table, string nameColumn)
+        {
+            if (r == null || r[column] == DBNull.Value) return null;
+            DataRow target = table.Rows.Find(r[column]);
+            return new { ID = Convert.ToInt64(r[column]), Name = target == null ? null : target[nameColumn] as string, NeedsToBeResolved = target == null };
+        }
+
+        private static object MeetingDocTypeView(DB_1_0 db, DataRow r)
+        {
+            Func<string, bool> flag = col => r != null && r[col] is bool && (bool)r[col];
+            return new
+            {
+                ID = r == null ? 0 : Convert.ToInt32(r["LegiFileTypeID"]),
+                Name = r == null ? null : r["LegiFileTypeName"] as string,
+                PluralName = r == null ? null : r["PluralName"] as string,
+                MeetingGroup = LookupOf(db, r, "MeetingGroupID", db.Department, "DepartmentName"),
+                Inactive = flag("Inactive"),
+                DiscussionTemplate = LookupOf(db, r, "DiscussionTemplateID", db.Template, "TemplateName"),
+                PrintoutTemplate = LookupOf(db, r, "PrintoutTemplateID", db.Template, "TemplateName"),
+                AppendixTemplate = LookupOf(db, r, "AppendixTemplateID", db.Template, "TemplateName"),
+                VotePassBasis = LookupOf(db, r, "VotePassBasisID", db.VotePassBasis, "Name"),
+                NumberFormatInfo = new
+                {
+                    Prefix = r == null ? null : r["NumPrefix"] as string,
+                    Format = r == null ? null : r["FullNumFormat"] as string,
+                    ResetPolicy = r == null || r["FullNumResetPolicyID"] == DBNull.Value ? 0 : Convert.ToInt32(r["FullNumResetPolicyID"]),
+                },
+                Requirements = new
+                {
+                    Body = flag("RequireBody"),
+                    Sponsor = flag("RequireSponsor"),
+                    Project = flag("RequireProject"),
+                    FunctionalCategory = flag("RequireFunctionalCategory"),
+                    FinancialImpact = flag("RequireFinancialImpact"),
+                },
+            };
+        }
+
+        private static object SaveMeetingDocType(HttpContext context, Caller c, DB_1_0 db)
+        {
+            string sBody;
+            using (var reader = new System.IO.StreamReader(context.Request.InputStream)) sBody = reader.ReadToEnd();
+            JObject m = JObject.Parse(sBody);
+            string sName = ((string)m["Name"] ?? "").Trim();
+            if (sName.Length == 0) throw new ApiException(400, "A legislative file type needs a name.");
+            int iId = (int?)m["ID"] ?? 0;
+            if (Rows(db.LegiFileType).Any(t => string.Equals(((string)t["LegiFileTypeName"] ?? "").Trim(), sName, StringComparison.OrdinalIgnoreCase) && Convert.ToInt32(t["LegiFileTypeID"]) != iId))
+                throw new ApiException(400, "A legislative file type named " + sName + " already exists.");
+
+            var ds = Store.NewSet();
+            DataRow r;
+            if (iId > 0)
+            {
+                DataRow old = db.LegiFileType.Rows.Find(iId);
+                if (old == null || old.RowState == DataRowState.Deleted) throw new ApiException(404, "There is no legislative file type " + iId + ".");
+                ds.LegiFileType.ImportRow(old);
+                ds.AcceptChanges();
+                r = ds.LegiFileType.Rows[0];
+            }
+            else
+            {
+                r = ds.LegiFileType.NewRow();
+                foreach (DataColumn col in ds.LegiFileType.Columns) if (col.DataType == typeof(bool)) r[col] = false;
+                r["LegiFileTypeID"] = -1; // the server's key replaces it
+            }
+            Func<JToken, object> id = t => t == null || t.Type == JTokenType.Null || t["ID"] == null || t["ID"].Type == JTokenType.Null ? (object)DBNull.Value : (object)(int)t["ID"];
+            Func<JToken, object> text = t => t == null || t.Type == JTokenType.Null || ((string)t).Length == 0 ? (object)DBNull.Value : (string)t;
+            r["LegiFileTypeName"] = sName;
+            r["PluralName"] = text(m["PluralName"]);
+            r["MeetingGroupID"] = id(m["MeetingGroup"]);
+            r["Inactive"] = (bool?)m["Inactive"] ?? false;
+            r["DiscussionTemplateID"] = id(m["DiscussionTemplate"]);
+            r["PrintoutTemplateID"] = id(m["PrintoutTemplate"]);
+            r["AppendixTemplateID"] = id(m["AppendixTemplate"]);
+            r["VotePassBasisID"] = id(m["VotePassBasis"]);
+            JToken num = m["NumberFormatInfo"];
+            if (num != null && num.Type == JTokenType.Object)
+            {
+                r["NumPrefix"] = text(num["Prefix"]);
+                r["FullNumFormat"] = text(num["Format"]);
+                r["FullNumResetPolicyID"] = num["ResetPolicy"] == null || num["ResetPolicy"].Type == JTokenType.Null ? (object)DBNull.Value : (int)num["ResetPolicy"];
+            }
+            JToken req = m["Requirements"];
+            if (req != null && req.Type == JTokenType.Object)
+            {
+                r["RequireBody"] = (bool?)req["Body"] ?? false;
+                r["RequireSponsor"] = (bool?)req["Sponsor"] ?? false;
+                r["RequireProject"] = (bool?)req["Project"] ?? false;
+                r["RequireFunctionalCategory"] = (bool?)req["FunctionalCategory"] ?? false;
+                r["RequireFinancialImpact"] = (bool?)req["FinancialImpact"] ?? false;
+            }
+            if (r.RowState == DataRowState.Detached) ds.LegiFileType.Rows.Add(r);
+            DB_1_0 saved = c.Store.Update(ds, c.UserID);
+            return MeetingDocTypeView(db, db.LegiFileType.Rows.Find(saved.LegiFileType.Rows[0]["LegiFileTypeID"]));
+        }
+    }
+}

@@ -1,0 +1,105 @@
+Imports NUnit.Framework
+
+''' <summary>
+''' Tasks and the workflow designer opened from the main window's commands, against the stand-in server
+''' (ClientSession): New on the task list opens the task, OK saves it, and a fresh request to the server reads it
+''' back; the workflow designer saves a category's work items; then the rules they check. Needs a display (Xvfb)
+''' and the stand-in server.
+''' </summary>
+<TestFixture>
+Public Class TaskFormsTests
+
+    <OneTimeSetUp>
+    Public Sub ConnectToServer()
+        ClientSession.Connect()
+    End Sub
+
+    <SetUp>
+    Public Sub WatchForMessages()
+        LegislationFormsTests.StartMessageWatch()
+    End Sub
+
+    <TearDown>
+    Public Sub CloseForms()
+        LegislationFormsTests.CloseOpenForms()
+    End Sub
+
+    <Test>
+    Public Sub NewTaskFromTheListIsSavedOnTheServer()
+        Main.App.OpenTaskList()
+        Dim frmList = LegislationFormsTests.OpenedForm(Of frmTaskList)()
+        LegislationFormsTests.ClickTool(frmList, frmList.tbForm, "TaskNew")
+        Dim frm = LegislationFormsTests.OpenedForm(Of frmTask)()
+        Dim sSubject = "Task " & Guid.NewGuid.ToString("N")
+        frm.txtSubject.Text = sSubject
+        frm.cboTaskStatusID.SelectedIndex = 0
+        frm.cboTaskPriorityID.SelectedIndex = 0
+        frm.txtDueDate.Value = Today.AddDays(3)
+        frm.cmdOK.PerformClick()
+        ClientSession.DoEvents()
+
+        Assert.IsTrue(frm.IsDisposed, "OK saves and closes the task.")
+        Dim oListed = frmList.dsMain.Task.Select("Subject = " & M2Common.Util.Quote(sSubject))
+        Assert.AreEqual(1, oListed.Length, "The list shows the saved task.")
+        Dim iID = CInt(oListed(0)("TaskID"))
+        Assert.AreEqual(Today.AddDays(3), Main.Data.TaskGet(iID).Task.FindByTaskID(iID).DueDate.Date)
+    End Sub
+
+    <Test>
+    Public Sub TaskMayNotBeDueBeforeItStarts()
+        Main.App.OpenTask(0, 0)
+        Dim frm = LegislationFormsTests.OpenedForm(Of frmTask)()
+        Dim sSubject = "Task " & Guid.NewGuid.ToString("N")
+        frm.txtSubject.Text = sSubject
+        frm.cboTaskStatusID.SelectedIndex = 0
+        frm.cboTaskPriorityID.SelectedIndex = 0
+        frm.txtStartDate.Value = Today
+        frm.txtDueDate.Value = Today.AddDays(-1)
+
+        Assert.AreEqual(MsgBoxResult.Cancel, frm.SaveRecord(False))
+        Assert.AreEqual(0, Main.Data.TaskFind(sSubject, Nothing, Nothing, "", "", "", 0).Task.Count)
+    End Sub
+
+    <Test>
+    Public Sub WorkItemAddedToACategoryIsSavedOnTheServer()
+        Dim iCategoryID = NewCategory()
+        Main.App.OpenWorkflowDesigner()
+        Dim frm = LegislationFormsTests.OpenedForm(Of frmWorkflowDesigner)()
+        frm.cboResolutionCategoryID.SelectedValue = iCategoryID
+        LegislationFormsTests.ClickTool(frm, frm.tbForm, "WorkItemAdd")
+        Dim oAdded = frm.dsMain.CategoryWorkItem.Select(Nothing, Nothing, DataViewRowState.Added)
+        Assert.AreEqual(1, oAdded.Length, "Add puts a new work item in the list.")
+        Dim iDepartmentID = Main.Data.Cache.Department(0).DepartmentID
+        oAdded(0)("DepartmentID") = iDepartmentID
+        LegislationFormsTests.ClickTool(frm, frm.tbForm, "FileSave")
+
+        Dim oSaved = Main.Data.CategoryWorkItemGet().CategoryWorkItem.Select("ResolutionCategoryID = " & iCategoryID)
+        Assert.AreEqual(1, oSaved.Length)
+        Assert.AreEqual(iDepartmentID, CInt(oSaved(0)("DepartmentID")))
+        Assert.AreEqual(1, CInt(oSaved(0)("StageNum")), "The first work item of a category is its first stage.")
+    End Sub
+
+    <Test>
+    Public Sub WorkItemGoesToADepartmentOrAUser()
+        Dim iCategoryID = NewCategory()
+        Main.App.OpenWorkflowDesigner()
+        Dim frm = LegislationFormsTests.OpenedForm(Of frmWorkflowDesigner)()
+        frm.cboResolutionCategoryID.SelectedValue = iCategoryID
+        LegislationFormsTests.ClickTool(frm, frm.tbForm, "WorkItemAdd")
+        LegislationFormsTests.OnMessage(Sub(f) f.Close())
+
+        Assert.AreEqual(MsgBoxResult.Cancel, frm.SaveRecord(False))
+        Assert.AreEqual(0, Main.Data.CategoryWorkItemGet().CategoryWorkItem.Select("ResolutionCategoryID = " & iCategoryID).Length)
+    End Sub
+
+    ''' <summary>A category saved on the server through the data layer (work items belong to one).</summary>
+    Private Shared Function NewCategory() As Integer
+        Dim ds As New M2Common.DB
+        Dim oCategory = ds.ResolutionCategory.NewResolutionCategoryRow
+        oCategory.ResolutionCategoryName = "Category " & Guid.NewGuid.ToString("N")
+        oCategory.Inactive = False
+        ds.ResolutionCategory.AddResolutionCategoryRow(oCategory)
+        Return Main.Data.ResolutionCategoryUpdate(ds).ResolutionCategory(0).ResolutionCategoryID
+    End Function
+
+End Class
