@@ -4,12 +4,12 @@
 ''' </summary>
 Partial Public Class frmLegiFileType
 
-    Private mDateFields As New List(Of CustomFieldControls)
-    Private mDepartmentFields As New List(Of CustomFieldControls)
-    Private mLookupFields As New List(Of CustomFieldControls)
-    Private mMultiSelectFields As New List(Of CustomFieldControls)
-    Private mTextFields As New List(Of CustomFieldControls)
-    Private mUserFields As New List(Of CustomFieldControls)
+    Private mDateFields As List(Of CustomFieldControls)
+    Private mDepartmentFields As List(Of CustomFieldControls)
+    Private mLookupFields As List(Of CustomFieldControls)
+    Private mMultiSelectFields As List(Of CustomFieldControls)
+    Private mTextFields As List(Of CustomFieldControls)
+    Private mUserFields As List(Of CustomFieldControls)
 
     ''' <summary>The designer's controls; the constructor for a type added on the fly starts here.</summary>
     Public Sub New()

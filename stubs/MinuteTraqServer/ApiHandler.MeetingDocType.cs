@@ -1,8 +1,8 @@
 // Stand-in for the MinuteTraq server: the REST routes of the legislative file types (022's
 // MeetingDocTypePresentationServiceRemote, which frmLegiFileType calls): GET /api/MeetingDocType/New (a blank
 // type), GET /api/MeetingDocType/{id} and POST /api/MeetingDocType (adds the type without an ID, else changes
-// it), over the LegiFileType rows. The custom field labels stay as they are (the model's CustomFields are not
-// carried).
+// it), over the LegiFileType rows (the custom fields are the row's labels; multi-select ones have no column
+// and stay blank).
 using System;
 using System.Data;
 using System.Linq;
@@ -32,7 +32,8 @@ namespace MinuteTraqServer
 
         private static object LookupOf(DB_1_0 db, DataRow r, string column, DataTable table, string nameColumn)
         {
-            if (r == null || r[column] == DBNull.Value) return null;
+            // an empty lookup is one of ID 0 (the client reads the IDs of all of them)
+            if (r == null || r[column] == DBNull.Value) return new { ID = 0L, Name = (string)null, NeedsToBeResolved = false };
             DataRow target = table.Rows.Find(r[column]);
             return new { ID = Convert.ToInt64(r[column]), Name = target == null ? null : target[nameColumn] as string, NeedsToBeResolved = target == null };
         }
@@ -57,6 +58,15 @@ namespace MinuteTraqServer
                     Format = r == null ? null : r["FullNumFormat"] as string,
                     ResetPolicy = r == null || r["FullNumResetPolicyID"] == DBNull.Value ? 0 : Convert.ToInt32(r["FullNumResetPolicyID"]),
                 },
+                CustomFields = new
+                {
+                    Text = CustomFields(r, "UserText", 2),
+                    Lookup = CustomFields(r, "UserLookup", 4),
+                    MultiSelect = CustomFields(r, null, 4),
+                    Date = CustomFields(r, "UserDate", 2),
+                    User = CustomFields(r, "UserUser", 2),
+                    Department = CustomFields(r, "UserDept", 2),
+                },
                 Requirements = new
                 {
                     Body = flag("RequireBody"),
@@ -66,6 +76,18 @@ namespace MinuteTraqServer
                     FinancialImpact = flag("RequireFinancialImpact"),
                 },
             };
+        }
+
+        /// <summary>The custom fields of one kind (slots as the client's model has them): the row's labels; no columns, blank.</summary>
+        private static object[] CustomFields(DataRow r, string prefix, int count)
+        {
+            return Enumerable.Range(1, count).Select(i => (object)new
+            {
+                ID = 0,
+                Label = r == null || prefix == null ? null : r[prefix + i + "Label"] as string,
+                Required = r != null && prefix != null && r[prefix + i + "Required"] is bool && (bool)r[prefix + i + "Required"],
+                Inactive = false,
+            }).ToArray();
         }
 
         private static object SaveMeetingDocType(HttpContext context, Caller c, DB_1_0 db)
@@ -95,7 +117,7 @@ namespace MinuteTraqServer
                 foreach (DataColumn col in ds.LegiFileType.Columns) if (col.DataType == typeof(bool)) r[col] = false;
                 r["LegiFileTypeID"] = -1; // the server's key replaces it
             }
-            Func<JToken, object> id = t => t == null || t.Type == JTokenType.Null || t["ID"] == null || t["ID"].Type == JTokenType.Null ? (object)DBNull.Value : (object)(int)t["ID"];
+            Func<JToken, object> id = t => t == null || t.Type == JTokenType.Null || t["ID"] == null || t["ID"].Type == JTokenType.Null || (long)t["ID"] == 0 ? (object)DBNull.Value : (object)(int)t["ID"];
             Func<JToken, object> text = t => t == null || t.Type == JTokenType.Null || ((string)t).Length == 0 ? (object)DBNull.Value : (string)t;
             r["LegiFileTypeName"] = sName;
             r["PluralName"] = text(m["PluralName"]);
@@ -121,6 +143,18 @@ namespace MinuteTraqServer
                 r["RequireFunctionalCategory"] = (bool?)req["FunctionalCategory"] ?? false;
                 r["RequireFinancialImpact"] = (bool?)req["FinancialImpact"] ?? false;
             }
+            JToken custom = m["CustomFields"];
+            if (custom != null && custom.Type == JTokenType.Object)
+                foreach (var kind in new[] { new[] { "Text", "UserText" }, new[] { "Lookup", "UserLookup" }, new[] { "Date", "UserDate" }, new[] { "User", "UserUser" }, new[] { "Department", "UserDept" } })
+                {
+                    var fields = custom[kind[0]] as JArray;
+                    for (int i = 1; r.Table.Columns.Contains(kind[1] + i + "Label"); i++)
+                    {
+                        JToken f = fields != null && fields.Count >= i ? fields[i - 1] : null;
+                        r[kind[1] + i + "Label"] = f == null || f.Type == JTokenType.Null ? DBNull.Value : text(f["Label"]);
+                        r[kind[1] + i + "Required"] = f != null && f.Type != JTokenType.Null && ((bool?)f["Required"] ?? false);
+                    }
+                }
             if (r.RowState == DataRowState.Detached) ds.LegiFileType.Rows.Add(r);
             DB_1_0 saved = c.Store.Update(ds, c.UserID);
             return MeetingDocTypeView(db, db.LegiFileType.Rows.Find(saved.LegiFileType.Rows[0]["LegiFileTypeID"]));

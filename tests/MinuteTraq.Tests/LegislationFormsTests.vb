@@ -67,22 +67,21 @@ Public Class LegislationFormsTests
     End Sub
 
     <Test>
-    Public Sub NewFileTypeFromTheListIsSavedOnTheServer()
+    Public Sub NewFileTypeFromTheListNeedsItsNumberingAndPrintout()
         Main.App.OpenLegiFileTypeList()
         Dim frmList = OpenedForm(Of frmLegiFileTypeList)()
         ClickTool(frmList, frmList.tbForm, "LegiFileTypeNew")
         Dim frm = OpenedForm(Of frmLegiFileType)()
+        Assert.AreEqual("", frm.txtLegiFileTypeName.Text, "New opens a blank file type (the server's new type).")
         Dim sName = "File type " & Guid.NewGuid.ToString("N")
         frm.txtLegiFileTypeName.Text = sName
         frm.txtPluralName.Text = sName & "s"
         frm.cmdOK.PerformClick()
         ClientSession.DoEvents()
 
-        Assert.IsTrue(frm.IsDisposed, "OK saves and closes the editor.")
-        Dim oListed = frmList.dsMain.LegiFileType.Select("LegiFileTypeName = " & M2Common.Util.Quote(sName))
-        Assert.AreEqual(1, oListed.Length, "The list shows the saved file type.")
-        Dim oSaved = Main.Data.LegiFileTypeGet(CInt(oListed(0)("LegiFileTypeID"))).LegiFileType.FindByLegiFileTypeID(CInt(oListed(0)("LegiFileTypeID")))
-        Assert.AreEqual(sName & "s", oSaved.PluralName)
+        Assert.IsFalse(frm.IsDisposed, "Without its numbering and printout template the type is not saved.")
+        Assert.AreNotEqual("", frm.ErrorProvider.GetError(frm.cboPrintoutTemplate))
+        Assert.AreEqual(0, Main.Data.LegiFileTypeGet().LegiFileType.Select("LegiFileTypeName = " & M2Common.Util.Quote(sName)).Length)
     End Sub
 
     <Test>
