@@ -328,11 +328,11 @@ Public Class LegislationFormsTests
         Next
     End Function
 
-    ''' <summary>Closes the forms a test opened, without save prompts, leaving the main window.</summary>
+    ''' <summary>Closes the forms a test opened, without save prompts, leaving the main windows (closing one disconnects).</summary>
     Friend Shared Sub CloseOpenForms()
         If moWatch IsNot Nothing Then moWatch.Dispose()
         moWatch = Nothing
-        For Each oForm In Application.OpenForms.OfType(Of Form)().Where(Function(f) f IsNot Main.App.MainForm).ToList()
+        For Each oForm In Application.OpenForms.OfType(Of Form)().Where(Function(f) TypeOf f IsNot frmMain).ToList()
             Dim oQuiet = oForm.GetType().GetMethod("Close", New Type() {GetType(Boolean)})
             If oQuiet IsNot Nothing Then oQuiet.Invoke(oForm, New Object() {True}) Else oForm.Close()
         Next
