@@ -1,9 +1,9 @@
 Imports NUnit.Framework
 
 ''' <summary>
-''' Tasks and the workflow designer opened from the main window's commands, against the stand-in server
+''' Tasks, work items and the workflow designer opened from the main window's commands, against the stand-in server
 ''' (ClientSession): New on the task list opens the task, OK saves it, and a fresh request to the server reads it
-''' back; the workflow designer saves a category's work items; then the rules they check. Needs a display (Xvfb)
+''' back; a work item from the work planner's meeting cell is saved with its file; the workflow designer saves a category's work items; then the rules they check. Needs a display (Xvfb)
 ''' and the stand-in server.
 ''' </summary>
 <TestFixture>
@@ -91,6 +91,77 @@ Public Class TaskFormsTests
         Assert.AreEqual(MsgBoxResult.Cancel, frm.SaveRecord(False))
         Assert.AreEqual(0, Main.Data.CategoryWorkItemGet().CategoryWorkItem.Select("ResolutionCategoryID = " & iCategoryID).Length)
     End Sub
+
+    <Test>
+    Public Sub MeetingWorkItemFromThePlannerIsSavedOnTheServer()
+        Dim iResolutionID = NewLegislativeItem()
+        Dim oMeeting = Main.Data.Cache.Meeting(0)
+        ' The work planner's meeting cell opens the work item of the file for that meeting.
+        Dim frm As New frmWorkItem(iResolutionID, oMeeting.MeetingID)
+        frm.Show()
+        ClientSession.DoEvents()
+        Assert.AreEqual(CInt(M2Common.WorkItemType.Meeting), CInt(frm.cboWorkItemTypeID.SelectedValueLong), "A new work item from a meeting cell takes the file to that meeting.")
+        frm.txtInstructions.Text = "Bring it to the vote"
+        frm.cmdOK.PerformClick()
+        ClientSession.DoEvents()
+
+        Assert.IsTrue(frm.IsDisposed, "OK saves and closes the work item.")
+        Dim oSaved = Main.Data.ResolutionGet(iResolutionID).ResolutionApproval.Select("ResolutionID = " & iResolutionID & " AND MeetingID = " & oMeeting.MeetingID)
+        Assert.AreEqual(1, oSaved.Length)
+        Assert.AreEqual("Bring it to the vote", oSaved(0)("Instructions"))
+    End Sub
+
+    <Test>
+    Public Sub MeetingWorkItemNeedsItsMeeting()
+        Dim iResolutionID = NewLegislativeItem()
+        ' A cell of no meeting: the new meeting work item has no meeting yet.
+        Dim frm As New frmWorkItem(iResolutionID, 0)
+        frm.Show()
+        ClientSession.DoEvents()
+        frm.cmdOK.PerformClick()
+        ClientSession.DoEvents()
+
+        Assert.IsFalse(frm.IsDisposed, "The work item is not saved.")
+        Assert.AreEqual("A meeting work item needs its meeting.", frm.ErrorProvider.GetError(frm.cboMeetingID))
+        Assert.AreEqual(0, Main.Data.ResolutionGet(iResolutionID).ResolutionApproval.Select("ResolutionID = " & iResolutionID).Length)
+    End Sub
+
+    ''' <summary>
+    ''' A legislative file saved on the server through the data layer, of a new file type and category, in the
+    ''' first department (a work item belongs to one).
+    ''' </summary>
+    Private Shared Function NewLegislativeItem() As Integer
+        Dim dsType As New M2Common.DB
+        Dim oType = dsType.LegiFileType.NewLegiFileTypeRow
+        For Each oColumn As DataColumn In dsType.LegiFileType.Columns
+            If oColumn.DataType Is GetType(Boolean) Then oType(oColumn) = False
+        Next
+        oType.LegiFileTypeID = -1
+        oType.LegiFileTypeName = "File type " & Guid.NewGuid.ToString("N")
+        dsType.LegiFileType.AddLegiFileTypeRow(oType)
+        Dim iTypeID = Main.Data.LegiFileTypeUpdate(dsType, False).LegiFileType(0).LegiFileTypeID
+
+        Dim ds As New M2Common.DB
+        Dim oItem = ds.Resolution.NewResolutionRow
+        For Each oColumn As DataColumn In ds.Resolution.Columns
+            If oColumn.DataType Is GetType(Boolean) Then oItem(oColumn) = False
+        Next
+        Dim iUserID = M2Common.Main.Master.CurrentUserAccount.UserID
+        oItem.LegiFileTypeID = iTypeID
+        oItem.Title = "File " & Guid.NewGuid.ToString("N")
+        oItem.ShortTitle = oItem.Title
+        oItem.MeetingGroupID = Main.Data.Cache.Department(0).DepartmentID
+        oItem.DepartmentID = Main.Data.Cache.Department(0).DepartmentID
+        oItem.ResolutionCategoryID = NewCategory()
+        oItem.InitiatorUserID = iUserID
+        oItem.PreparerUserID = iUserID
+        oItem.UpdatedUserID = iUserID
+        oItem.RevisionNum = 0
+        oItem.ResolutionStatusID = M2Common.ResolutionStatus.Draft
+        oItem.Created = Now
+        ds.Resolution.AddResolutionRow(oItem)
+        Return CInt(Main.Data.ResolutionUpdate(ds).Resolution(0).ResolutionID)
+    End Function
 
     ''' <summary>A category saved on the server through the data layer (work items belong to one).</summary>
     Private Shared Function NewCategory() As Integer
