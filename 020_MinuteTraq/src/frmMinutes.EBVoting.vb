@@ -253,6 +253,7 @@ Partial Public Class frmMinutes
             moEBServer.Start()
             ' The agency logo goes out when one is set (frmSettings); a resource needs its file.
             If IO.File.Exists(App.AgencyLogoPath) Then moEBServer.AddFileResource("AgencyLogo", App.AgencyLogoPath, "Agency Logo", EBFileResourcePermission.Public)
+            EBAddMeetingFiles(iMeetingID, dsMembers)
 
             moEBClient = New EBClient
             moEBClient.Start("localhost", M2Common.Main.Master.CurrentUser.UserLogin, M2Common.Main.Master.CurrentUserAccount.Password)
@@ -274,6 +275,30 @@ Partial Public Class frmMinutes
             StopEBoardroom(False)
         End Try
         RefreshEBToolbarButton()
+    End Sub
+
+    ''' <summary>
+    ''' Hands the meeting's documents to the boardroom under the names the voters ask for
+    ''' (EBStandardFiles): each agenda version that the server holds as a PDF (Main.Data caches
+    ''' it), the public one for everyone and the others for voters and clerks only; and the
+    ''' portrait of each member who attends and has one.
+    ''' </summary>
+    Private Sub EBAddMeetingFiles(ByVal iMeetingID As Integer, ByVal dsMembers As DB)
+        Dim oAgenda As AgendaRow = CType(Main.Data.AgendaGet(0, iMeetingID).Agenda.Select("MeetingID=" & iMeetingID).FirstOrDefault(), AgendaRow)
+        For Each sResource As String In EBStandardFiles.MostDesirableAgenda
+            If oAgenda Is Nothing Then Exit For
+            Dim iVersion As AgendaMinutesType = EBStandardFiles.ToAgendaMinutesType(sResource)
+            Dim sPath As String = Main.Data.GetCachedFilePath(iVersion.ToAgendaDataFileType(), oAgenda.AgendaID)
+            If oAgenda.GetFileFormat(iVersion.ToAgendaDataFileType()) = "pdf" AndAlso IO.File.Exists(sPath) Then
+                moEBServer.AddFileResource(sResource, sPath, iVersion.ToString() & " Agenda", If(iVersion = AgendaMinutesType.Public, EBFileResourcePermission.Public, EBFileResourcePermission.Confidential))
+            End If
+        Next
+        For Each oUser As UserAccountRow In dsMembers.UserAccount.Select("PortraitCFID > 0")
+            If dsMembers.Attendance.Select("UserID=" & oUser.UserID).Length = 0 Then Continue For
+            Main.Data.ContentFileGet(oUser.PortraitCFID)
+            Dim sPortrait As String = Main.Data.GetCachedContentFilePath(oUser.PortraitCFID)
+            If IO.File.Exists(sPortrait) Then moEBServer.AddFileResource(EBStandardFiles.UserPortraitPrefix & oUser.UserID, sPortrait, oUser.UserName, EBFileResourcePermission.Public)
+        Next
     End Sub
 
     ''' <summary>
