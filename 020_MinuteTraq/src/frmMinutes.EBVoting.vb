@@ -253,7 +253,7 @@ Partial Public Class frmMinutes
             moEBServer.Start()
             ' The agency logo goes out when one is set (frmSettings); a resource needs its file.
             If IO.File.Exists(App.AgencyLogoPath) Then moEBServer.AddFileResource("AgencyLogo", App.AgencyLogoPath, "Agency Logo", EBFileResourcePermission.Public)
-            EBAddMeetingFiles(iMeetingID, dsMembers)
+            EBAddMeetingFiles(moEBServer, iMeetingID, dsMembers)
 
             moEBClient = New EBClient
             moEBClient.Start("localhost", M2Common.Main.Master.CurrentUser.UserLogin, M2Common.Main.Master.CurrentUserAccount.Password)
@@ -283,21 +283,21 @@ Partial Public Class frmMinutes
     ''' it), the public one for everyone and the others for voters and clerks only; and the
     ''' portrait of each member who attends and has one.
     ''' </summary>
-    Private Sub EBAddMeetingFiles(ByVal iMeetingID As Integer, ByVal dsMembers As DB)
+    Friend Shared Sub EBAddMeetingFiles(ByVal oServer As EBServer, ByVal iMeetingID As Integer, ByVal dsMembers As DB)
         Dim oAgenda As AgendaRow = CType(Main.Data.AgendaGet(0, iMeetingID).Agenda.Select("MeetingID=" & iMeetingID).FirstOrDefault(), AgendaRow)
         For Each sResource As String In EBStandardFiles.MostDesirableAgenda
             If oAgenda Is Nothing Then Exit For
             Dim iVersion As AgendaMinutesType = EBStandardFiles.ToAgendaMinutesType(sResource)
             Dim sPath As String = Main.Data.GetCachedFilePath(iVersion.ToAgendaDataFileType(), oAgenda.AgendaID)
             If oAgenda.GetFileFormat(iVersion.ToAgendaDataFileType()) = "pdf" AndAlso IO.File.Exists(sPath) Then
-                moEBServer.AddFileResource(sResource, sPath, iVersion.ToString() & " Agenda", If(iVersion = AgendaMinutesType.Public, EBFileResourcePermission.Public, EBFileResourcePermission.Confidential))
+                oServer.AddFileResource(sResource, sPath, iVersion.ToString() & " Agenda", If(iVersion = AgendaMinutesType.Public, EBFileResourcePermission.Public, EBFileResourcePermission.Confidential))
             End If
         Next
         For Each oUser As UserAccountRow In dsMembers.UserAccount.Select("PortraitCFID > 0")
             If dsMembers.Attendance.Select("UserID=" & oUser.UserID).Length = 0 Then Continue For
             Main.Data.ContentFileGet(oUser.PortraitCFID)
             Dim sPortrait As String = Main.Data.GetCachedContentFilePath(oUser.PortraitCFID)
-            If IO.File.Exists(sPortrait) Then moEBServer.AddFileResource(EBStandardFiles.UserPortraitPrefix & oUser.UserID, sPortrait, oUser.UserName, EBFileResourcePermission.Public)
+            If IO.File.Exists(sPortrait) Then oServer.AddFileResource(EBStandardFiles.UserPortraitPrefix & oUser.UserID, sPortrait, oUser.UserName, EBFileResourcePermission.Public)
         Next
     End Sub
 

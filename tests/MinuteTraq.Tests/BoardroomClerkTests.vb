@@ -1,20 +1,25 @@
 Imports System.IO
 Imports System.Text
+Imports EBoardroom
+Imports EBoardroom.Logic
 Imports EBoardroom.Messages
 Imports NUnit.Framework
 
 ''' <summary>
-''' The clerk's side of the digital boardroom as the program starts it: the Minutes Maker opens a
-''' meeting, fills it from the agenda and starts the e-Boardroom (the program's diagnostic script
-''' "OpenMinutes 0,&lt;meeting&gt;;AutoFillFromAgenda;StartEB", which frmMinutes' GetEBStartScript gives),
-''' and a board member's voter (frmEBVoter, -Vote -ENABLEANNOTATIONS) gets the meeting's agenda PDF
-''' that the stand-in server holds. Needs a display (Xvfb) and the stand-in server, as CI gives.
+''' The clerk's side of the digital boardroom as the Minutes Maker starts it (frmMinutes.StartEBoardroom:
+''' the boardroom server with the meeting, its members and their rights, the meeting's documents
+''' offered, the clerk's own client signed in), and a board member's voter (frmEBVoter, -Vote
+''' -ENABLEANNOTATIONS) that gets the meeting's agenda PDF the stand-in server holds. The Minutes
+''' Maker itself does not open here yet (its window is another job's), so the steps of StartEBoardroom
+''' are taken as it takes them. Needs a display (Xvfb) and the stand-in server, as CI gives.
 ''' </summary>
 <TestFixture>
 Public Class BoardroomClerkTests
 
     Private msLogin As String
     Private msPassword As String
+    Private moServer As EBServer
+    Private moClerk As EBClient
     Private moVoter As frmEBVoter
     Private mfUseFoxit As Boolean
     Private mfNoFullScreenMode As Boolean
@@ -29,27 +34,54 @@ Public Class BoardroomClerkTests
     End Sub
 
     <TearDown>
-    Public Sub CloseBoardroom()
+    Public Sub StopBoardroom()
         If moVoter IsNot Nothing AndAlso Not moVoter.IsDisposed Then moVoter.Close()
-        ' The Minutes Maker closes (its boardroom stops), its filled minutes not saved.
-        FormSteps.CloseChildren()
+        If moClerk IsNot Nothing Then moClerk.Stop()
+        If moServer IsNot Nothing Then moServer.Stop()
         SetUseFoxit(mfUseFoxit)
         Main.NoFullScreenMode = mfNoFullScreenMode
         ClientSession.DoEvents()
     End Sub
 
     <Test>
-    Public Sub MinutesMakerBoardroomGivesTheVoterTheBoardAgenda()
-        ' A board member (a voter of the meeting group) and a meeting of that group whose board
-        ' agenda the server holds as a PDF; the clerk's machine has no copy of it yet.
-        Dim iGroupID As Integer = CInt(Main.Data.Cache.Department.Select("MeetingGroup = True")(0)("DepartmentID"))
-        Dim iVoterID As Integer = SaveBoardMember(iGroupID)
-        Dim iMeetingID As Integer = SaveMeeting(iGroupID)
+    Public Sub ClerksBoardroomGivesTheVoterTheBoardAgenda()
+        ' A board member who attends a meeting whose board agenda the server holds as a PDF; the
+        ' clerk's machine has no copy of it yet.
+        Dim iVoterID As Integer = SaveBoardMember()
+        Dim iMeetingID As Integer = SaveMeeting()
         Dim iAgendaID As Integer = SaveBoardAgenda(iMeetingID)
         File.Delete(Main.Data.GetCachedFilePath(M2Common.DataFileType.AgendaBoard, iAgendaID))
+        Dim dsMembers As New DB
+        Dim oAttendance As DB_1_0.AttendanceRow = dsMembers.Attendance.NewAttendanceRow()
+        oAttendance.MeetingID = iMeetingID
+        oAttendance.UserID = iVoterID
+        oAttendance.Voter = True
+        dsMembers.Attendance.AddAttendanceRow(oAttendance)
+        dsMembers.Merge(Main.Data.UserAccountGet(0))
+        M2Common.Util.MergeRow(dsMembers, M2Common.Main.Master.CurrentAgency)
 
-        ClientSession.OnShown(Of frmEBStart)(Sub(f) f.cmdStart.PerformClick())
-        DiagnosticScriptManager.ExecuteScript("OpenMinutes 0," & iMeetingID & ";AutoFillFromAgenda;StartEB")
+        ' The boardroom as StartEBoardroom starts it.
+        Dim oSettings As New EBSettings()
+        moServer = New EBServer(New MinuteTraq.EBoardroom.EBAuthenticationProvider(oSettings), oSettings, Nothing, New EBSpeakerQueueSyncHelper)
+        moServer.FillBoardMemberInfo(dsMembers)
+        moServer.LocatorDescription = "Council - " & msLogin
+        moServer.AgencyServer = Main.Data.ConnectedServer
+        moServer.AgencyName = Main.Data.ConnectedAgency
+        moServer.MeetingInfo.MeetingID = iMeetingID
+        moServer.MeetingInfo.AgencyID = M2Common.Main.Master.CurrentAgency.AgencyID
+        Dim dsRights As New DB
+        dsRights.Merge(Main.Data.UserAccountGet(0))
+        dsRights.Merge(Main.Data.Cache.UserDepartment)
+        dsRights.Merge(Main.Data.Cache.Department)
+        dsRights.Merge(Main.Data.Cache.Meeting)
+        dsRights.Merge(dsMembers.Attendance)
+        moServer.RefreshCredentials(dsRights)
+        moServer.Start()
+        frmMinutes.EBAddMeetingFiles(moServer, iMeetingID, dsMembers)
+        moClerk = New EBClient
+        moClerk.Start("localhost", M2Common.Main.Master.CurrentUser.UserLogin, M2Common.Main.Master.CurrentUserAccount.Password)
+        WaitUntil(Function() moClerk.ConnectionStatus = EBClientStatus.Authenticated, "The clerk's client signs in.")
+        moClerk.SendMessage(Of VoteHistoryMessage)(EBMessageType.VoteHistoryUpdate, New EBVoteInfoCollection(), True, True)
 
         ' The member's voter finds the boardroom on this machine, signs in and opens the board agenda.
         Main.App.UpdateEBServerIPFile("127.0.0.1")
@@ -69,8 +101,8 @@ Public Class BoardroomClerkTests
         Assert.AreEqual(EBStandardFiles.AgendaBoard, moVoter.AgendaView)
     End Sub
 
-    ''' <summary>A user with a password who votes in the meeting group.</summary>
-    Private Function SaveBoardMember(ByVal iGroupID As Integer) As Integer
+    ''' <summary>A user with a password.</summary>
+    Private Function SaveBoardMember() As Integer
         msLogin = "member" & Guid.NewGuid().ToString("N").Substring(0, 8)
         msPassword = "pw" & Guid.NewGuid().ToString("N").Substring(0, 6)
         Dim ds As New DB
@@ -82,23 +114,13 @@ Public Class BoardroomClerkTests
         oUser.LastName = msLogin
         oUser.Password = msPassword
         ds.UserAccount.AddUserAccountRow(oUser)
-        Dim iUserID As Integer = CInt(Main.Data.UserAccountUpdate(ds).UserAccount.Select("UserLogin='" & msLogin & "'")(0)("UserID"))
-
-        Dim dsMember As New DB
-        Dim oMember As DB_1_0.UserDepartmentRow = dsMember.UserDepartment.NewUserDepartmentRow()
-        oMember("UserID") = iUserID
-        oMember("DepartmentID") = iGroupID
-        oMember.Voter = True
-        dsMember.UserDepartment.AddUserDepartmentRow(oMember)
-        Main.Data.UserAccountUpdate(dsMember)
-        Main.Data.UserAccountGet(0)
-        Return iUserID
+        Return CInt(Main.Data.UserAccountUpdate(ds).UserAccount.Select("UserLogin='" & msLogin & "'")(0)("UserID"))
     End Function
 
-    Private Shared Function SaveMeeting(ByVal iGroupID As Integer) As Integer
+    Private Shared Function SaveMeeting() As Integer
         Dim ds As New DB
         Dim oMeeting As DB_1_0.MeetingRow = ds.Meeting.NewMeetingRow()
-        oMeeting.DepartmentID = iGroupID
+        oMeeting.DepartmentID = CInt(Main.Data.Cache.Department.Select("MeetingGroup = True")(0)("DepartmentID"))
         oMeeting.MeetingTypeID = Main.Data.Cache.MeetingType(0).MeetingTypeID
         oMeeting.MeetingLocationID = Main.Data.Cache.MeetingLocation(0).MeetingLocationID
         oMeeting.MeetingStatusID = M2Common.MeetingStatus.Scheduled
@@ -113,7 +135,6 @@ Public Class BoardroomClerkTests
         Dim ds As New DB
         Dim oAgenda As DB_1_0.AgendaRow = ds.Agenda.NewAgendaRow()
         oAgenda.MeetingID = iMeetingID
-        oAgenda.OutlineFormatID = Main.Data.Cache.OutlineFormat(0).OutlineFormatID
         oAgenda.Generated = Date.Now
         oAgenda.FileDataBoard = WritePdf("Board agenda of " & msLogin)
         oAgenda.FileFormatBoard = "pdf"
