@@ -511,14 +511,19 @@ Public Class EBoardRoomMeetingPresentationService
         Return New List(Of MeetingListItemModelWithMeetingType) From {New MeetingListItemModelWithMeetingType With {.Meeting = New MeetingDetailModelWithMeetingType With {.ID = mClient.MeetingInfo.MeetingID, .Date = mClient.MeetingInfo.MeetingDate}}}
     End Function
 
-    ''' <summary>The boardroom keeps no recordings: the list is empty.</summary>
+    ''' <summary>
+    ''' The meeting the boardroom runs, as a recording summary (none while it has not received one):
+    ''' its meeting info gives the ID and date only (no meeting group, type, recording flag or media),
+    ''' so it is not marked to be recorded.
+    ''' </summary>
     Public Function IMeetingPresentationService_GetRecordingSummaryList(Filter As MeetingListFilter) As List(Of MeetingRecordingSummary) Implements IMeetingPresentationService.GetRecordingSummaryList
-        Return New List(Of MeetingRecordingSummary)
+        If mClient.MeetingInfo Is Nothing OrElse mClient.MeetingInfo.MeetingID = 0 Then Return New List(Of MeetingRecordingSummary)
+        Return New List(Of MeetingRecordingSummary) From {New MeetingRecordingSummary With {.ID = mClient.MeetingInfo.MeetingID, .Date = mClient.MeetingInfo.MeetingDate}}
     End Function
 
-    ''' <summary>The boardroom keeps no recordings: there is none to give.</summary>
+    ''' <summary>The summary of the boardroom's meeting when it is the one asked for; else none.</summary>
     Public Function IMeetingPresentationService_GetRecordingSummaryEnhanced(id As Integer) As MeetingRecordingSummary Implements IMeetingPresentationService.GetRecordingSummaryEnhanced
-        Return Nothing
+        Return IMeetingPresentationService_GetRecordingSummaryList(Nothing).FirstOrDefault(Function(oMeeting) oMeeting.ID = id)
     End Function
 
     ''' <summary>The meeting the boardroom runs (none while it has not received one).</summary>
@@ -527,7 +532,10 @@ Public Class EBoardRoomMeetingPresentationService
         Return New List(Of MeetingSummary) From {New MeetingSummary With {.ID = mClient.MeetingInfo.MeetingID, .Date = mClient.MeetingInfo.MeetingDate}}
     End Function
 
-    ''' <summary>The boardroom keeps no recordings: nothing is updated.</summary>
+    ''' <summary>
+    ''' The boardroom has no message that sets a recording's start (the media are the MinuteTraq
+    ''' server's, 022 MeetingPresentationServiceRemote): nothing is updated.
+    ''' </summary>
     Public Function IMeetingPresentationService_UpdateRecordingTimestampStart(meetingID As Integer, startTime As Date, startTimeDelta As UInteger) As Boolean Implements IMeetingPresentationService.UpdateRecordingTimestampStart
         Return False
     End Function
