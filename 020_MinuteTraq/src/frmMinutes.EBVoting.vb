@@ -221,12 +221,20 @@ Partial Public Class frmMinutes
 
         Dim iMeetingID As Integer = moRecord.MeetingID
         Try
-            moEBServer = New EBServer(New MinuteTraq.EBoardroom.EBAuthenticationProvider(mEBSettings), mEBSettings, mSpeakerSignupHandler, mSpeakerQueueSyncHelper)
-
             Dim dsMembers As New DB
             dsMembers.Merge(dsMain.Attendance)
             dsMembers.Merge(Main.Data.UserAccountGet(0))
             M2Common.Util.MergeRow(dsMembers, M2Common.Main.Master.CurrentAgency)
+            Dim dsRights As New DB
+            dsRights.Merge(Main.Data.UserAccountGet(0))
+            dsRights.Merge(Main.Data.Cache.UserDepartment)
+            dsRights.Merge(Main.Data.Cache.Department)
+            dsRights.Merge(Main.Data.Cache.Meeting)
+            dsRights.Merge(dsMain.Attendance)
+
+            ' The server comes after the accounts are fetched: a fetch hands them to the form's
+            ' server (RefreshUserAccounts), which needs its meeting by then.
+            moEBServer = New EBServer(New MinuteTraq.EBoardroom.EBAuthenticationProvider(mEBSettings), mEBSettings, mSpeakerSignupHandler, mSpeakerQueueSyncHelper)
             moEBServer.FillBoardMemberInfo(dsMembers)
 
             moEBServer.LocatorDescription = Main.Data.Cache.Util.GetMeetingDescription(iMeetingID, "{MeetingGroupName} - {MeetingTypeName} - {MeetingDate:MMM d, yyyy h:mm tt}", Nothing)
@@ -243,12 +251,6 @@ Partial Public Class frmMinutes
                 .AgencyName = M2Common.Main.Master.CurrentAgency.AgencyName
             End With
 
-            Dim dsRights As New DB
-            dsRights.Merge(Main.Data.UserAccountGet(0))
-            dsRights.Merge(Main.Data.Cache.UserDepartment)
-            dsRights.Merge(Main.Data.Cache.Department)
-            dsRights.Merge(Main.Data.Cache.Meeting)
-            dsRights.Merge(dsMain.Attendance)
             moEBServer.RefreshCredentials(dsRights)
             moEBServer.Start()
             ' The agency logo goes out when one is set (frmSettings); a resource needs its file.

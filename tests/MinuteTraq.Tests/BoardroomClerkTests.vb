@@ -61,6 +61,12 @@ Public Class BoardroomClerkTests
         M2Common.Util.MergeRow(dsMembers, M2Common.Main.Master.CurrentAgency)
 
         ' The boardroom as StartEBoardroom starts it.
+        Dim dsRights As New DB
+        dsRights.Merge(Main.Data.UserAccountGet(0))
+        dsRights.Merge(Main.Data.Cache.UserDepartment)
+        dsRights.Merge(Main.Data.Cache.Department)
+        dsRights.Merge(Main.Data.Cache.Meeting)
+        dsRights.Merge(dsMembers.Attendance)
         Dim oSettings As New EBSettings()
         moServer = New EBServer(New MinuteTraq.EBoardroom.EBAuthenticationProvider(oSettings), oSettings, Nothing, New EBSpeakerQueueSyncHelper)
         moServer.FillBoardMemberInfo(dsMembers)
@@ -69,12 +75,6 @@ Public Class BoardroomClerkTests
         moServer.AgencyName = Main.Data.ConnectedAgency
         moServer.MeetingInfo.MeetingID = iMeetingID
         moServer.MeetingInfo.AgencyID = M2Common.Main.Master.CurrentAgency.AgencyID
-        Dim dsRights As New DB
-        dsRights.Merge(Main.Data.UserAccountGet(0))
-        dsRights.Merge(Main.Data.Cache.UserDepartment)
-        dsRights.Merge(Main.Data.Cache.Department)
-        dsRights.Merge(Main.Data.Cache.Meeting)
-        dsRights.Merge(dsMembers.Attendance)
         moServer.RefreshCredentials(dsRights)
         moServer.Start()
         frmMinutes.EBAddMeetingFiles(moServer, iMeetingID, dsMembers)
