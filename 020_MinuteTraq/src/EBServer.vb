@@ -211,6 +211,8 @@ Partial Public Class EBServer
 	Public Sub Start()
 		mVoteInfo.Reset()
 		moListener = New TcpListener(New IPEndPoint(0, miPortNum))
+		' The port is free again as soon as a stopped server's connections close (their TIME_WAIT holds it on Linux).
+		moListener.Server.SetSocketOption(SocketOptionLevel.Socket, SocketOptionName.ReuseAddress, True)
 		moListener.Start()
 
 		StartLocator()
