@@ -221,12 +221,20 @@ Partial Public Class frmMinutes
 
         Dim iMeetingID As Integer = moRecord.MeetingID
         Try
-            moEBServer = New EBServer(New MinuteTraq.EBoardroom.EBAuthenticationProvider(mEBSettings), mEBSettings, mSpeakerSignupHandler, mSpeakerQueueSyncHelper)
-
             Dim dsMembers As New DB
             dsMembers.Merge(dsMain.Attendance)
             dsMembers.Merge(Main.Data.UserAccountGet(0))
             M2Common.Util.MergeRow(dsMembers, M2Common.Main.Master.CurrentAgency)
+            Dim dsRights As New DB
+            dsRights.Merge(Main.Data.UserAccountGet(0))
+            dsRights.Merge(Main.Data.Cache.UserDepartment)
+            dsRights.Merge(Main.Data.Cache.Department)
+            dsRights.Merge(Main.Data.Cache.Meeting)
+            dsRights.Merge(dsMain.Attendance)
+
+            ' The server comes after the accounts are fetched: a fetch hands them to the form's
+            ' server (RefreshUserAccounts), which needs its meeting by then.
+            moEBServer = New EBServer(New MinuteTraq.EBoardroom.EBAuthenticationProvider(mEBSettings), mEBSettings, mSpeakerSignupHandler, mSpeakerQueueSyncHelper)
             moEBServer.FillBoardMemberInfo(dsMembers)
 
             moEBServer.LocatorDescription = Main.Data.Cache.Util.GetMeetingDescription(iMeetingID, "{MeetingGroupName} - {MeetingTypeName} - {MeetingDate:MMM d, yyyy h:mm tt}", Nothing)
@@ -243,16 +251,11 @@ Partial Public Class frmMinutes
                 .AgencyName = M2Common.Main.Master.CurrentAgency.AgencyName
             End With
 
-            Dim dsRights As New DB
-            dsRights.Merge(Main.Data.UserAccountGet(0))
-            dsRights.Merge(Main.Data.Cache.UserDepartment)
-            dsRights.Merge(Main.Data.Cache.Department)
-            dsRights.Merge(Main.Data.Cache.Meeting)
-            dsRights.Merge(dsMain.Attendance)
             moEBServer.RefreshCredentials(dsRights)
             moEBServer.Start()
             ' The agency logo goes out when one is set (frmSettings); a resource needs its file.
             If IO.File.Exists(App.AgencyLogoPath) Then moEBServer.AddFileResource("AgencyLogo", App.AgencyLogoPath, "Agency Logo", EBFileResourcePermission.Public)
+            EBAddMeetingFiles(moEBServer, iMeetingID, dsMembers)
 
             moEBClient = New EBClient
             moEBClient.Start("localhost", M2Common.Main.Master.CurrentUser.UserLogin, M2Common.Main.Master.CurrentUserAccount.Password)
@@ -274,6 +277,30 @@ Partial Public Class frmMinutes
             StopEBoardroom(False)
         End Try
         RefreshEBToolbarButton()
+    End Sub
+
+    ''' <summary>
+    ''' Hands the meeting's documents to the boardroom under the names the voters ask for
+    ''' (EBStandardFiles): each agenda version that the server holds as a PDF (Main.Data caches
+    ''' it), the public one for everyone and the others for voters and clerks only; and the
+    ''' portrait of each member who attends and has one.
+    ''' </summary>
+    Friend Shared Sub EBAddMeetingFiles(ByVal oServer As EBServer, ByVal iMeetingID As Integer, ByVal dsMembers As DB)
+        Dim oAgenda As AgendaRow = CType(Main.Data.AgendaGet(0, iMeetingID).Agenda.Select("MeetingID=" & iMeetingID).FirstOrDefault(), AgendaRow)
+        For Each sResource As String In EBStandardFiles.MostDesirableAgenda
+            If oAgenda Is Nothing Then Exit For
+            Dim iVersion As AgendaMinutesType = EBStandardFiles.ToAgendaMinutesType(sResource)
+            Dim sPath As String = Main.Data.GetCachedFilePath(iVersion.ToAgendaDataFileType(), oAgenda.AgendaID)
+            If oAgenda.GetFileFormat(iVersion.ToAgendaDataFileType()) = "pdf" AndAlso IO.File.Exists(sPath) Then
+                oServer.AddFileResource(sResource, sPath, iVersion.ToString() & " Agenda", If(iVersion = AgendaMinutesType.Public, EBFileResourcePermission.Public, EBFileResourcePermission.Confidential))
+            End If
+        Next
+        For Each oUser As UserAccountRow In dsMembers.UserAccount.Select("PortraitCFID > 0")
+            If dsMembers.Attendance.Select("UserID=" & oUser.UserID).Length = 0 Then Continue For
+            Main.Data.ContentFileGet(oUser.PortraitCFID)
+            Dim sPortrait As String = Main.Data.GetCachedContentFilePath(oUser.PortraitCFID)
+            If IO.File.Exists(sPortrait) Then oServer.AddFileResource(EBStandardFiles.UserPortraitPrefix & oUser.UserID, sPortrait, oUser.UserName, EBFileResourcePermission.Public)
+        Next
     End Sub
 
     ''' <summary>

@@ -1,0 +1,183 @@
+Imports System.IO
+Imports System.Text
+Imports EBoardroom
+Imports EBoardroom.Logic
+Imports EBoardroom.Messages
+Imports NUnit.Framework
+
+''' <summary>
+''' The clerk's side of the digital boardroom as the Minutes Maker starts it (frmMinutes.StartEBoardroom:
+''' the boardroom server with the meeting, its members and their rights, the meeting's documents
+''' offered, the clerk's own client signed in), and a board member's voter (frmEBVoter, -Vote
+''' -ENABLEANNOTATIONS) that gets the meeting's agenda PDF the stand-in server holds. The Minutes
+''' Maker itself does not open here yet (its window is another job's), so the steps of StartEBoardroom
+''' are taken as it takes them. Needs a display (Xvfb) and the stand-in server, as CI gives.
+''' </summary>
+<TestFixture>
+Public Class BoardroomClerkTests
+
+    Private msLogin As String
+    Private msPassword As String
+    Private moServer As EBServer
+    Private moClerk As EBClient
+    Private moVoter As frmEBVoter
+    Private mfUseFoxit As Boolean
+    Private mfNoFullScreenMode As Boolean
+
+    <SetUp>
+    Public Sub Connect()
+        ClientSession.Connect()
+        mfUseFoxit = PDFViewerRegistration.UseFoxit
+        SetUseFoxit(True)
+        mfNoFullScreenMode = Main.NoFullScreenMode
+        Main.NoFullScreenMode = True
+    End Sub
+
+    <TearDown>
+    Public Sub StopBoardroom()
+        If moVoter IsNot Nothing AndAlso Not moVoter.IsDisposed Then moVoter.Close()
+        If moClerk IsNot Nothing Then moClerk.Stop()
+        If moServer IsNot Nothing Then moServer.Stop()
+        SetUseFoxit(mfUseFoxit)
+        Main.NoFullScreenMode = mfNoFullScreenMode
+        ClientSession.DoEvents()
+    End Sub
+
+    <Test>
+    Public Sub ClerksBoardroomGivesTheVoterTheBoardAgenda()
+        ' A board member who attends a meeting whose board agenda the server holds as a PDF; the
+        ' clerk's machine has no copy of it yet.
+        Dim iVoterID As Integer = SaveBoardMember()
+        Dim iMeetingID As Integer = SaveMeeting()
+        Dim iAgendaID As Integer = SaveBoardAgenda(iMeetingID)
+        File.Delete(Main.Data.GetCachedFilePath(M2Common.DataFileType.AgendaBoard, iAgendaID))
+        Dim dsMembers As New DB
+        Dim oAttendance As DB_1_0.AttendanceRow = dsMembers.Attendance.NewAttendanceRow()
+        oAttendance.MeetingID = iMeetingID
+        oAttendance.UserID = iVoterID
+        oAttendance.Voter = True
+        dsMembers.Attendance.AddAttendanceRow(oAttendance)
+        dsMembers.Merge(Main.Data.UserAccountGet(0))
+        M2Common.Util.MergeRow(dsMembers, M2Common.Main.Master.CurrentAgency)
+
+        ' The boardroom as StartEBoardroom starts it.
+        Dim dsRights As New DB
+        dsRights.Merge(Main.Data.UserAccountGet(0))
+        dsRights.Merge(Main.Data.Cache.UserDepartment)
+        dsRights.Merge(Main.Data.Cache.Department)
+        dsRights.Merge(Main.Data.Cache.Meeting)
+        dsRights.Merge(dsMembers.Attendance)
+        Dim oSettings As New EBSettings()
+        moServer = New EBServer(New MinuteTraq.EBoardroom.EBAuthenticationProvider(oSettings), oSettings, Nothing, New EBSpeakerQueueSyncHelper)
+        moServer.FillBoardMemberInfo(dsMembers)
+        moServer.LocatorDescription = "Council - " & msLogin
+        moServer.AgencyServer = Main.Data.ConnectedServer
+        moServer.AgencyName = Main.Data.ConnectedAgency
+        moServer.MeetingInfo.MeetingID = iMeetingID
+        moServer.MeetingInfo.AgencyID = M2Common.Main.Master.CurrentAgency.AgencyID
+        moServer.RefreshCredentials(dsRights)
+        moServer.Start()
+        frmMinutes.EBAddMeetingFiles(moServer, iMeetingID, dsMembers)
+        moClerk = New EBClient
+        moClerk.Start("localhost", M2Common.Main.Master.CurrentUser.UserLogin, M2Common.Main.Master.CurrentUserAccount.Password)
+        WaitUntil(Function() moClerk.ConnectionStatus = EBClientStatus.Authenticated, "The clerk's client signs in.")
+        moClerk.SendMessage(Of VoteHistoryMessage)(EBMessageType.VoteHistoryUpdate, New EBVoteInfoCollection(), True, True)
+
+        ' The member's voter finds the boardroom on this machine, signs in and opens the board agenda.
+        Main.App.UpdateEBServerIPFile("127.0.0.1")
+        EBClient.ServerInfoProviders.Start()
+        moVoter = New frmEBVoter
+        moVoter.Show()
+        WaitUntil(Function() moVoter.cboServer.Items.Cast(Of Infragistics.Win.ValueListItem)().Any(Function(i) "127.0.0.1".Equals(i.DataValue)), "The voter finds the boardroom.", 30)
+        moVoter.cboServer.Value = "127.0.0.1"
+        moVoter.cboUserName.Text = msLogin
+        moVoter.txtPassword.Text = msPassword
+        moVoter.cmdLogin.PerformClick()
+        WaitUntil(Function() moVoter.pgeMainUI.Tab.Selected, "The voter signs in.")
+
+        Dim oViewer As FoxitPDFViewer = moVoter.pgeAgenda.Controls.OfType(Of FoxitPDFViewer)().Single()
+        WaitUntil(Function() oViewer.Visible AndAlso oViewer.PageCount = 1, "The board agenda opens in the voter's viewer.")
+        StringAssert.Contains("Board agenda of " & msLogin, oViewer.GetPageText(0))
+        Assert.AreEqual(EBStandardFiles.AgendaBoard, moVoter.AgendaView)
+    End Sub
+
+    ''' <summary>A user with a password.</summary>
+    Private Function SaveBoardMember() As Integer
+        msLogin = "member" & Guid.NewGuid().ToString("N").Substring(0, 8)
+        msPassword = "pw" & Guid.NewGuid().ToString("N").Substring(0, 6)
+        Dim ds As New DB
+        Dim oUser As DB_1_0.UserAccountRow = ds.UserAccount.NewUserAccountRow()
+        oUser.UserTypeID = CByte(UserType.NormalUser)
+        oUser.UserLogin = msLogin
+        oUser.UserName = msLogin
+        oUser.FirstName = "Board"
+        oUser.LastName = msLogin
+        oUser.Password = msPassword
+        ds.UserAccount.AddUserAccountRow(oUser)
+        Return CInt(Main.Data.UserAccountUpdate(ds).UserAccount.Select("UserLogin='" & msLogin & "'")(0)("UserID"))
+    End Function
+
+    Private Shared Function SaveMeeting() As Integer
+        Dim ds As New DB
+        Dim oMeeting As DB_1_0.MeetingRow = ds.Meeting.NewMeetingRow()
+        oMeeting.DepartmentID = CInt(Main.Data.Cache.Department.Select("MeetingGroup = True")(0)("DepartmentID"))
+        oMeeting.MeetingTypeID = Main.Data.Cache.MeetingType(0).MeetingTypeID
+        oMeeting.MeetingLocationID = Main.Data.Cache.MeetingLocation(0).MeetingLocationID
+        oMeeting.MeetingStatusID = M2Common.MeetingStatus.Scheduled
+        oMeeting.MeetingDate = Date.Today.AddYears(2).AddMinutes((Guid.NewGuid.GetHashCode() And &H7FFFFFFF) Mod 500000)
+        oMeeting.ResolutionDueDate = oMeeting.MeetingDate.AddDays(-7)
+        ds.Meeting.AddMeetingRow(oMeeting)
+        Return Main.Data.MeetingUpdate(ds).Meeting(0).MeetingID
+    End Function
+
+    ''' <summary>The meeting's agenda, generated, with its board version as a one-page PDF.</summary>
+    Private Function SaveBoardAgenda(ByVal iMeetingID As Integer) As Integer
+        Dim ds As New DB
+        Dim oAgenda As DB_1_0.AgendaRow = ds.Agenda.NewAgendaRow()
+        oAgenda.MeetingID = iMeetingID
+        oAgenda.Generated = Date.Now
+        oAgenda.FileDataBoard = WritePdf("Board agenda of " & msLogin)
+        oAgenda.FileFormatBoard = "pdf"
+        oAgenda.FileUpdatedBoard = Date.Now
+        ds.Agenda.AddAgendaRow(oAgenda)
+        Return Main.Data.AgendaUpdate(ds, False).Agenda(0).AgendaID
+    End Function
+
+    ''' <summary>A one-page PDF with the given line of text.</summary>
+    Private Shared Function WritePdf(ByVal sLine As String) As Byte()
+        Dim sText As String = "BT /F1 24 Tf 72 700 Td (" & sLine & ") Tj ET"
+        Dim aObjects As String() = {
+            "<< /Type /Catalog /Pages 2 0 R >>",
+            "<< /Type /Pages /Kids [3 0 R] /Count 1 >>",
+            "<< /Type /Page /Parent 2 0 R /MediaBox [0 0 612 792] /Contents 4 0 R /Resources << /Font << /F1 5 0 R >> >> >>",
+            "<< /Length " & sText.Length & " >>" & vbLf & "stream" & vbLf & sText & vbLf & "endstream",
+            "<< /Type /Font /Subtype /Type1 /BaseFont /Helvetica >>"}
+        Dim sb As New StringBuilder("%PDF-1.4" & vbLf)
+        Dim aOffsets As New List(Of Integer)
+        For i = 0 To aObjects.Length - 1
+            aOffsets.Add(sb.Length)
+            sb.Append(i + 1).Append(" 0 obj" & vbLf).Append(aObjects(i)).Append(vbLf & "endobj" & vbLf)
+        Next
+        Dim iXref As Integer = sb.Length
+        sb.Append("xref" & vbLf & "0 " & (aObjects.Length + 1) & vbLf & "0000000000 65535 f " & vbLf)
+        For Each iOffset In aOffsets
+            sb.Append(iOffset.ToString("0000000000")).Append(" 00000 n " & vbLf)
+        Next
+        sb.Append("trailer" & vbLf & "<< /Size " & (aObjects.Length + 1) & " /Root 1 0 R >>" & vbLf & "startxref" & vbLf & iXref & vbLf & "%%EOF")
+        Return Encoding.ASCII.GetBytes(sb.ToString())
+    End Function
+
+    ''' <summary>Main's -ENABLEANNOTATIONS switch, which PDFViewerRegistration reads once from the command line.</summary>
+    Private Shared Sub SetUseFoxit(ByVal fValue As Boolean)
+        GetType(frmEBVoter).Assembly.GetType("MinuteTraq.PDFViewerRegistration").GetField("mUseFoxit", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).SetValue(Nothing, CType(fValue, Boolean?))
+    End Sub
+
+    Private Shared Sub WaitUntil(ByVal condition As Func(Of Boolean), ByVal sWhat As String, Optional ByVal iSeconds As Integer = 15)
+        Dim dEnd As Date = Date.Now.AddSeconds(iSeconds)
+        Do Until condition()
+            If Date.Now > dEnd Then Assert.Fail("Timed out: " & sWhat)
+            ClientSession.DoEvents()
+            Threading.Thread.Sleep(50)
+        Loop
+    End Sub
+End Class
