@@ -125,11 +125,11 @@ Partial Public Class MinuteTraqData
                         ByVal ListName As String, _
                         ByVal Name As String) As M2Common.DB
         Dim oDS As New M2Common.DB
-        Dim oTempDS As M2Common.DB
+        Dim oTempDS As System.Data.DataSet
 
         Try
             ' ----- Base function does all of the database manipulation.
-            oTempDS = CType(MyBase.VerifyMissing(ListName, Name), M2Common.DB)
+            oTempDS = MyBase.VerifyMissing(ListName, Name)
             ' Nothing from the base means no record was created, so neither the cache nor any
             ' listener is touched.
             If oTempDS Is Nothing Then

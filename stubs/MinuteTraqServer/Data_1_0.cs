@@ -443,8 +443,9 @@ namespace MinuteTraqServer
         }
 
         /// <summary>
-        /// The row of a list whose name (column ListName + "Name") is Name, made active again when it was
-        /// inactive; Nothing when the list has no such row.
+        /// The row of a list whose name (column ListName + "Name") is Name, as it stands (an inactive row stays
+        /// inactive: the client asks whether to use it once or make it active, MakeActive); Nothing when the
+        /// list has no such row.
         /// </summary>
         [WebMethod]
         [SoapDocumentMethod(Ns + "/VerifyMissing", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
@@ -460,11 +461,6 @@ namespace MinuteTraqServer
                 DataRow r = t.Rows.Cast<DataRow>().FirstOrDefault(x => x.RowState != DataRowState.Deleted &&
                     string.Equals(((x[name] as string) ?? "").Trim(), sName, StringComparison.OrdinalIgnoreCase));
                 if (r == null) return null;
-                if (t.Columns.Contains("Inactive") && r["Inactive"] is bool && (bool)r["Inactive"])
-                {
-                    r["Inactive"] = false;
-                    s.Store.Save();
-                }
                 var result = Store.NewSet();
                 Store.CopyRows(result, new[] { r });
                 result.AcceptChanges();
