@@ -636,7 +636,7 @@ Partial Public Class MinuteTraqApp
       ' Option Compare Text makes this match ignore case, but otherwise the path must equal Word's
       ' own full name. A relative path or one with other separators is not found, and the file is
       ' opened again. A never-saved document has an empty Path, so it cannot match.
-      If oDoc.Path & "\" & oDoc.Name = sPath Then
+      If IO.Path.Combine(oDoc.Path, oDoc.Name) = sPath Then
         Return oDoc
       End If
     Next

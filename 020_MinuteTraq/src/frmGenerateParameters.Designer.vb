@@ -249,7 +249,6 @@ Partial Class frmGenerateParameters
         'cmdOK
         '
         Me.cmdOK.Location = New System.Drawing.Point(256, 436)
-        Me.cmdOK.DialogResult = System.Windows.Forms.DialogResult.OK
         Me.cmdOK.Name = "cmdOK"
         Me.cmdOK.Size = New System.Drawing.Size(92, 23)
         Me.cmdOK.TabIndex = 20

@@ -10,6 +10,9 @@ Imports MinuteTraq.GarnoDor.Controls
 Public Class frmGenerateParameters
 
     Private mfQuickPreviewMode As Boolean
+    ' Whether Board and Staff versions are offered (the check boxes' Visible reads False once the
+    ' dialog is closed, when the caller reads GenerateParameters).
+    Private mfOfferBoardAndStaff As Boolean
 
     Public Sub New()
         MyBase.New()
@@ -50,6 +53,7 @@ Public Class frmGenerateParameters
         chkBuildWord.Enabled = PrintToWordPossible
         chkBuildWord.Checked = PrintToWordPossible
         chkBuildPDF.Checked = True
+        mfOfferBoardAndStaff = OfferBoardAndStaff
         chkBuildBoard.Visible = OfferBoardAndStaff
         chkBuildStaff.Visible = OfferBoardAndStaff
         ' Items added since the last build are only placed by a full rebuild.
@@ -83,13 +87,15 @@ Public Class frmGenerateParameters
         RefreshControls()
     End Sub
 
+    ' Generate closes the dialog only once its choices hold (the button has no DialogResult of its
+    ' own: a message box shown while the dialog is already closing ends at once under Mono).
     Private Sub cmdOK_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdOK.Click
         If Not chkBuildWord.Checked AndAlso Not chkBuildPDF.Checked Then
             MsgBox("Choose the Word document, the PDF document, or both.", MsgBoxStyle.Exclamation, Me.Text)
-            Me.DialogResult = System.Windows.Forms.DialogResult.None
         ElseIf chkWebUpload.Checked AndAlso txtWebUploadDate.ValueDateTimeNullable Is Nothing Then
             MsgBox("Enter the date to publish on.", MsgBoxStyle.Exclamation, Me.Text)
-            Me.DialogResult = System.Windows.Forms.DialogResult.None
+        Else
+            Me.DialogResult = System.Windows.Forms.DialogResult.OK
         End If
     End Sub
 
@@ -103,8 +109,8 @@ Public Class frmGenerateParameters
             oParams.BuildSteps = 0
             If chkBuildWord.Checked Then oParams.BuildSteps = oParams.BuildSteps Or TalraLix.GenerateBuildSteps.Word
             If chkBuildPDF.Checked Then oParams.BuildSteps = oParams.BuildSteps Or TalraLix.GenerateBuildSteps.PDFBuild
-            oParams.BuildBoard = chkBuildBoard.Visible AndAlso chkBuildBoard.Checked
-            oParams.BuildStaff = chkBuildStaff.Visible AndAlso chkBuildStaff.Checked
+            oParams.BuildBoard = mfOfferBoardAndStaff AndAlso chkBuildBoard.Checked
+            oParams.BuildStaff = mfOfferBoardAndStaff AndAlso chkBuildStaff.Checked
             oParams.BuildAppendix = chkBuildAppendix.Checked
             oParams.LegiFilesInAppendix = chkBuildAppendix.Checked AndAlso chkLegiFilesInAppendix.Checked
             oParams.BuildAppendixPublic = chkBuildAppendixPublic.Checked

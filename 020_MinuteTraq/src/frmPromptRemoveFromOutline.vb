@@ -9,6 +9,9 @@ Imports M2Common.DB_1_0
 ''' </summary>
 Public Class frmPromptRemoveFromOutline
 
+    ' Whether unlocking is offered (the check box's Visible reads False once the dialog is closed).
+    Private mfUnlockOffered As Boolean
+
     Public Sub New()
         MyBase.New()
 
@@ -39,7 +42,8 @@ Public Class frmPromptRemoveFromOutline
         Me.Text = "Remove from " & If(IsAgenda, "Agenda", "Minutes")
         lblMessage.Text = "Remove the " & If(ItemIDs.Length = 1, "selected item", ItemIDs.Length & " selected items") & _
             " from the " & If(IsAgenda, "agenda", "minutes") & "?"
-        chkUnlockItem.Visible = iLocked > 0
+        mfUnlockOffered = iLocked > 0
+        chkUnlockItem.Visible = mfUnlockOffered
         chkUnlockItem.Checked = iLocked > 0
     End Sub
 
@@ -48,7 +52,7 @@ Public Class frmPromptRemoveFromOutline
     ''' </summary>
     Public ReadOnly Property UnlockItem() As Boolean
         Get
-            Return chkUnlockItem.Visible AndAlso chkUnlockItem.Checked
+            Return mfUnlockOffered AndAlso chkUnlockItem.Checked
         End Get
     End Property
 

@@ -98,20 +98,31 @@ Public Class EditorDialogsTests
     End Sub
 
     ''' <summary>
-    ''' Answers OK to the next message boxes (modal forms other than the dialog under test), recording
-    ''' their text, and runs the action when two have been answered.
+    ''' Answers the next message boxes (modal forms other than the dialogs under test) with OK or the
+    ''' answer given, recording their text, and runs the action (if any) when iCount have been answered.
     ''' </summary>
-    Private Shared Sub AnswerMessageBoxes(oMessages As List(Of String), fnDone As Action)
+    Private Shared Sub AnswerMessageBoxes(oMessages As List(Of String), fnDone As Action, Optional iCount As Integer = 2, Optional iAnswer As DialogResult = DialogResult.OK)
         Dim oTimer As New Timer With {.Interval = 100}
         AddHandler oTimer.Tick, Sub()
                                     Dim oBox = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Visible AndAlso f.Modal)
                                     If oBox Is Nothing OrElse oBox.GetType().Namespace = GetType(EditorDialogsTests).Namespace Then Exit Sub
                                     oMessages.Add(oBox.Controls.Cast(Of Control)().Select(Function(c) c.Text).FirstOrDefault(Function(t) t.Length > 20))
-                                    oBox.DialogResult = DialogResult.OK
-                                    If oMessages.Count = 2 Then
+                                    oBox.DialogResult = iAnswer
+                                    If oMessages.Count = iCount Then
                                         oTimer.Stop()
-                                        fnDone()
+                                        ' The action runs once the box's caller has gone on (from a later tick).
+                                        If fnDone IsNot Nothing Then RunLater(fnDone)
                                     End If
+                                End Sub
+        oTimer.Start()
+    End Sub
+
+    Private Shared Sub RunLater(fnAction As Action)
+        Dim oTimer As New Timer With {.Interval = 200}
+        AddHandler oTimer.Tick, Sub()
+                                    oTimer.Stop()
+                                    oTimer.Dispose()
+                                    fnAction()
                                 End Sub
         oTimer.Start()
     End Sub
@@ -149,5 +160,190 @@ Public Class EditorDialogsTests
 
         Assert.AreEqual(0, iRows, "The new agency has no sync history.")
         Assert.IsFalse(fMore, "There is no next page.")
+    End Sub
+
+    <Test>
+    Public Sub PromptRemoveFromOutlineOffersToUnlockClerkLockedItems()
+        ' The agenda tree's Delete: the prompt is given the outline's data set and the selected
+        ' agenda items; Yes removes them, and UnlockItem says whether their clerk locks go.
+        Dim ds As New M2Common.DB With {.EnforceConstraints = False}
+        Dim oLocked = ds.Resolution.NewResolutionRow
+        oLocked.ClerkLocked = Now
+        ds.Resolution.AddResolutionRow(oLocked)
+        Dim oLockedItem = ds.AgendaItem.NewAgendaItemRow
+        oLockedItem.ResolutionID = oLocked.ResolutionID
+        ds.AgendaItem.AddAgendaItemRow(oLockedItem)
+        Dim oPlainItem = ds.AgendaItem.NewAgendaItemRow
+        oPlainItem.Title = "Call to order"
+        ds.AgendaItem.AddAgendaItemRow(oPlainItem)
+
+        Dim fOffered As Boolean
+        ClientSession.OnShown(Of frmPromptRemoveFromOutline)(Sub(f)
+                                                                 fOffered = f.chkUnlockItem.Visible
+                                                                 f.cmdYes.PerformClick()
+                                                             End Sub)
+        Dim oPrompt As New frmPromptRemoveFromOutline(True, ds, {oLockedItem.AgendaItemID, oPlainItem.AgendaItemID})
+        Assert.AreEqual(DialogResult.Yes, oPrompt.ShowDialog)
+        Assert.IsTrue(fOffered, "Unlocking is offered for a clerk-locked legislative file.")
+        Assert.IsTrue(oPrompt.UnlockItem, "Unlocking is the default.")
+
+        ClientSession.OnShown(Of frmPromptRemoveFromOutline)(Sub(f)
+                                                                 fOffered = f.chkUnlockItem.Visible
+                                                                 f.cmdYes.PerformClick()
+                                                             End Sub)
+        oPrompt = New frmPromptRemoveFromOutline(True, ds, {oPlainItem.AgendaItemID})
+        Assert.AreEqual(DialogResult.Yes, oPrompt.ShowDialog)
+        Assert.IsFalse(fOffered, "Nothing to unlock on an item without a legislative file.")
+        Assert.IsFalse(oPrompt.UnlockItem)
+
+        ClientSession.OnShown(Of frmPromptRemoveFromOutline)(Sub(f) f.cmdNo.PerformClick())
+        Assert.AreEqual(DialogResult.No, New frmPromptRemoveFromOutline(False, ds, {1L}).ShowDialog, "No keeps the items (the minutes tree).")
+    End Sub
+
+    ''' <summary>A minutes item of the minutes, under the parent given (none when 0).</summary>
+    Private Shared Function AddMinutesItem(ds As M2Common.DB, iMinutesID As Integer, iType As M2Common.MinutesItemType, sTitle As String, iItemNum As Short, iParentID As Long) As M2Common.DB_1_0.MinutesItemRow
+        Dim oItem = ds.MinutesItem.NewMinutesItemRow
+        oItem.MinutesID = iMinutesID
+        oItem.MinutesItemTypeID = iType
+        oItem.Title = sTitle
+        oItem.ItemNum = iItemNum
+        If iParentID <> 0 Then oItem.ParentItemID = iParentID
+        ds.MinutesItem.AddMinutesItemRow(oItem)
+        Return oItem
+    End Function
+
+    <Test>
+    Public Sub MinutesMakerMoveItemPicksTheSectionAndThePlaceholder()
+        ' The minutes tree's Move: the dialog gets the minutes' data set and the first selected
+        ' item; the minutes editor reads the section and builds each item's placeholder.
+        Dim ds As New M2Common.DB With {.EnforceConstraints = False}
+        Dim oOld = AddMinutesItem(ds, 1, M2Common.MinutesItemType.Section, "New Business", 1, 0)
+        Dim oNew = AddMinutesItem(ds, 1, M2Common.MinutesItemType.Consent, "Consent Agenda", 2, 0)
+        Dim oItem = AddMinutesItem(ds, 1, M2Common.MinutesItemType.Statement, "Budget hearing", 3, oOld.MinutesItemID)
+
+        Dim iOffered As Integer
+        Dim fRefused As Boolean
+        Dim oFrm As New frmMinutesMakerMoveItem()
+        ClientSession.OnShown(Of frmMinutesMakerMoveItem)(Sub(f)
+                                                              iOffered = f.cboSectionID.Items.Count
+                                                              f.cmdOK.PerformClick()
+                                                              fRefused = f.Visible
+                                                              f.cboSectionID.SelectedValue = CLng(oNew.MinutesItemID)
+                                                              f.txtPlaceholderText.Text = "[Title] ([ItemNum]) moved to [Section]"
+                                                              f.cmdOK.PerformClick()
+                                                          End Sub)
+        Assert.AreEqual(DialogResult.OK, oFrm.ShowForm(ds, oItem))
+        Assert.AreEqual(1, iOffered, "Only the other section is offered.")
+        Assert.IsTrue(fRefused, "Move needs a section.")
+        Assert.AreEqual(oNew.MinutesItemID, oFrm.SectionID)
+        Assert.AreEqual("Budget hearing (3) moved to Consent Agenda", oFrm.ResolvePlaceholderText(oItem, False))
+
+        ' Minutes with a single section: there is nowhere to move to.
+        Dim oMessages As New List(Of String)
+        AnswerMessageBoxes(oMessages, Nothing, 1)
+        Dim oOnly = AddMinutesItem(ds, 2, M2Common.MinutesItemType.Section, "Only section", 1, 0)
+        Dim oLone = AddMinutesItem(ds, 2, M2Common.MinutesItemType.Statement, "Roll call", 1, oOnly.MinutesItemID)
+        Assert.AreEqual(DialogResult.Cancel, New frmMinutesMakerMoveItem().ShowForm(ds, oLone))
+        Assert.AreEqual(1, oMessages.Count, "Told there is no other section.")
+    End Sub
+
+    <Test>
+    Public Sub GenerateParametersHandsTheChoicesToTheGenerator()
+        ' The agenda editor's Generate: a Word agenda with new items and two large attachments.
+        Dim oParams As New frmGenerateParameters("Agenda", True, True, False, Nothing, 0, True, 20000000, 2, 30000000, False)
+        Dim oMessages As New List(Of String)
+        Dim fLargeShown As Boolean
+        Dim fRefused As Boolean
+        ClientSession.OnShown(Of frmGenerateParameters)(
+            Sub(f)
+                fLargeShown = f.cmdShowLargeItems.Visible
+                f.chkBuildWord.Checked = False
+                f.chkBuildPDF.Checked = False
+                AnswerMessageBoxes(oMessages, Sub()
+                                                  fRefused = f.Visible
+                                                  f.chkBuildPDF.Checked = True
+                                                  f.chkBuildBoard.Checked = True
+                                                  f.chkWebUpload.Checked = True
+                                                  f.cmdOK.PerformClick()
+                                              End Sub, 1)
+                f.cmdOK.PerformClick()
+            End Sub)
+        Assert.AreEqual(DialogResult.OK, oParams.ShowDialog())
+        Assert.AreEqual(1, oMessages.Count, "Told to choose Word or PDF.")
+        Assert.IsTrue(fRefused, "Generate needs Word or PDF.")
+        Assert.IsTrue(fLargeShown, "The large attachments can be reviewed.")
+        Dim oResult = oParams.GenerateParameters
+        Assert.AreEqual(TalraLix.GenerateBuildSteps.PDFBuild, oResult.BuildSteps)
+        Assert.IsTrue(oResult.BuildBoard)
+        Assert.IsFalse(oResult.BuildStaff)
+        Assert.IsTrue(oResult.FullRebuild, "New items need a full rebuild.")
+        Assert.IsTrue(oResult.WebUpload)
+        Assert.AreEqual(Today, oResult.WebUploadDate)
+        Assert.AreEqual(M2Common.WebUploadVersions.Both, oResult.WebUploadVersions)
+
+        ClientSession.OnShown(Of frmGenerateParameters)(Sub(f) f.cmdShowLargeItems.PerformClick())
+        Assert.AreEqual(DialogResult.Abort, New frmGenerateParameters("Minutes", False, False, False, Nothing, 0, False, 20000000, 2, 30000000, False).ShowDialog(), "Show Large Items answers Abort.")
+    End Sub
+
+    <Test>
+    Public Sub EditWordDocumentSavesTheDocumentThroughTheCaller()
+        ' The agenda editor's Edit Document: MinuteTraqApp.OpenEditDocument with the editor's
+        ' SavingDoc, which reads the document before it is saved.
+        Dim sPath = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid.ToString("N") & ".docx")
+        Dim oNewDoc = Main.App.WordApp.Documents.Add()
+        oNewDoc.Content.Text = "Agenda"
+        oNewDoc.SaveAs(sPath)
+        Main.App.WordCloseDocument(oNewDoc)
+
+        Dim sSavedText As String = Nothing
+        Dim oSaving As New frmEditWordDocument.SavingDoc(Sub(oDoc) sSavedText = oDoc.Content.Text)
+        Dim oMessages As New List(Of String)
+        ClientSession.OnShown(Of frmEditWordDocument)(
+            Sub(f)
+                Dim oDoc = Main.App.WordFindDocument(sPath)
+                oDoc.Content.Text = "Agenda of the council"
+                oDoc.Saved = False
+                AnswerMessageBoxes(oMessages, Nothing, 1, DialogResult.Yes)
+                f.cmdOK.PerformClick()
+            End Sub)
+        Dim iResult = Main.App.OpenEditDocument(sPath, Nothing, "Agenda", False, False, CheckDocDefaultsEnum.NoCheck, oSaving)
+
+        Assert.AreEqual(DialogResult.OK, iResult)
+        Assert.AreEqual(1, oMessages.Count, "Asked to save the changes.")
+        StringAssert.StartsWith("Agenda of the council", sSavedText, "The caller read the document before it was saved.")
+        Assert.IsNull(Main.App.WordFindDocument(sPath), "Done closes the document in Word.")
+        Dim oReopened = Main.App.WordApp.Documents.Open(sPath)
+        StringAssert.StartsWith("Agenda of the council", oReopened.Content.Text, "The file holds the change.")
+        Main.App.WordCloseDocument(oReopened)
+    End Sub
+
+    <Test>
+    Public Sub GPProgressRunsTheJobAndKeepsItsError()
+        ' The agenda editor's publish to the Tallerio Platform: the dialog runs the caller's worker,
+        ' closes when the job is done, and stays open with the message when it failed.
+        Dim oWorker As New BackgroundWorkerWithProgress(Nothing)
+        AddHandler oWorker.DoWork, Sub(sender, e) CType(sender, BackgroundWorkerWithProgress).ReportProgress("Connecting to Tallerio Platform")
+        Dim oProgress As New frmGPProgress("Publishing Agenda to Tallerio Platform ...", oWorker, 2, 10)
+        oProgress.ShowDialog()
+        StringAssert.Contains("Connecting to Tallerio Platform", oProgress.txtMessages.Text, "The job's messages are listed.")
+        Assert.AreEqual(oProgress.barProgress.Maximum, oProgress.barProgress.Value, "The job is done.")
+
+        Dim oFailing As New BackgroundWorkerWithProgress(Nothing)
+        AddHandler oFailing.DoWork, Sub(sender, e)
+                                        Dim ex As New Exception("The platform refused the agenda.")
+                                        CType(sender, BackgroundWorkerWithProgress).ReportProgress(New BackgroundWorkerWithProgress.WorkerProgress With {.ProgressMessage = "An error occurred: " & ex.Message, .RunException = ex})
+                                    End Sub
+        Dim sShown As String = Nothing
+        Dim oFailed As New frmGPProgress("Publishing Agenda to Tallerio Platform ...", oFailing, 2, 10)
+        Dim oPoll As New Timer With {.Interval = 100}
+        AddHandler oPoll.Tick, Sub()
+                                   If Not oFailed.cmdClose.Enabled Then Exit Sub
+                                   oPoll.Stop()
+                                   sShown = oFailed.txtMessages.Text
+                                   oFailed.cmdClose.PerformClick()
+                               End Sub
+        oPoll.Start()
+        oFailed.ShowDialog()
+        StringAssert.Contains("The platform refused the agenda.", sShown, "The error stays shown until the user closes the window.")
     End Sub
 End Class
