@@ -99,14 +99,14 @@ Public Class EditorDialogsTests
 
     ''' <summary>
     ''' Answers the next message boxes (modal forms other than the dialogs under test) with OK or the
-    ''' answer given, recording their text, and runs the action (if any) when iCount have been answered.
+    ''' answer given, recording their captions, and runs the action (if any) when iCount have been answered.
     ''' </summary>
     Private Shared Sub AnswerMessageBoxes(oMessages As List(Of String), fnDone As Action, Optional iCount As Integer = 2, Optional iAnswer As DialogResult = DialogResult.OK)
         Dim oTimer As New Timer With {.Interval = 100}
         AddHandler oTimer.Tick, Sub()
                                     Dim oBox = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Visible AndAlso f.Modal)
                                     If oBox Is Nothing OrElse oBox.GetType().Namespace = GetType(EditorDialogsTests).Namespace Then Exit Sub
-                                    oMessages.Add(oBox.Controls.Cast(Of Control)().Select(Function(c) c.Text).FirstOrDefault(Function(t) t.Length > 20))
+                                    oMessages.Add(oBox.Text)
                                     oBox.DialogResult = iAnswer
                                     If oMessages.Count = iCount Then
                                         oTimer.Stop()
@@ -345,5 +345,26 @@ Public Class EditorDialogsTests
         oPoll.Start()
         oFailed.ShowDialog()
         StringAssert.Contains("The platform refused the agenda.", sShown, "The error stays shown until the user closes the window.")
+    End Sub
+
+    <Test>
+    Public Sub BigFileProgressAsksWhetherToRetryAFailedUpload()
+        ' An upload (MinuteTraqApp.TransferFileWithProgress, as UploadHelper calls it) that the
+        ' server refuses (no such record): the progress window shows, asks whether to retry, and
+        ' No ends the transfer as failed.
+        Dim sPath = IO.Path.GetTempFileName()
+        IO.File.WriteAllBytes(sPath, New Byte(2047) {})
+        Dim fShown As Boolean
+        ClientSession.OnShown(Of frmBigFileProgress)(Sub(f) fShown = True)
+        Dim oMessages As New List(Of String)
+        AnswerMessageBoxes(oMessages, Nothing, 1, DialogResult.No)
+
+        Dim fResult = MinuteTraqApp.TransferFileWithProgress(BigFileTransferDirection.Upload, M2Common.DataFileType.Attachment, Integer.MaxValue, sPath, BigFileTransferProgressStyle.ProgressBar, Main.App.MainForm, 0)
+
+        Assert.IsFalse(fResult, "The upload failed.")
+        Assert.IsTrue(fShown, "The progress window was shown.")
+        Assert.AreEqual(1, oMessages.Count, "Asked whether to retry.")
+        Assert.AreEqual("Retry File Upload ?", oMessages(0))
+        Assert.IsFalse(Application.OpenForms.OfType(Of frmBigFileProgress).Any(), "The progress window closed.")
     End Sub
 End Class
