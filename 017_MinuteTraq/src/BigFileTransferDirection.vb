@@ -4,6 +4,6 @@
 Public Enum BigFileTransferDirection
   Upload
   Download
-    DownloadFromServer = 2
-    UploadToServer = 3
+    DownloadFromServer = Download
+    UploadToServer = Upload
 End Enum

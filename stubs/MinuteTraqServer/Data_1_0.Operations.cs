@@ -157,20 +157,6 @@ namespace MinuteTraqServer
         }
 
         [WebMethod]
-        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/BigFileAppend", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
-        public DB_1_0 BigFileAppend(DB_1_0 ds)
-        {
-            throw NotSupported("BigFileAppend");
-        }
-
-        [WebMethod]
-        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/BigFileDelete", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
-        public void BigFileDelete(int FileType, long ID)
-        {
-            throw NotSupported("BigFileDelete");
-        }
-
-        [WebMethod]
         [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/BigFileDownload", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
         public DB_1_0 BigFileDownload(DB_1_0 ds, long Offset, long Length)
         {
@@ -189,13 +175,6 @@ namespace MinuteTraqServer
         public DB_1_0 BigFileGetDownloadInfoFromIDList(int FileType, string IDs)
         {
             throw NotSupported("BigFileGetDownloadInfoFromIDList");
-        }
-
-        [WebMethod]
-        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/BigFileGetUploadInfo", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
-        public DB_1_0 BigFileGetUploadInfo(int FileType, long ID)
-        {
-            throw NotSupported("BigFileGetUploadInfo");
         }
 
         [WebMethod]

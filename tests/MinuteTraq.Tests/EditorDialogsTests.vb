@@ -367,4 +367,30 @@ Public Class EditorDialogsTests
         Assert.AreEqual("Retry File Upload ?", oMessages(0))
         Assert.IsFalse(Application.OpenForms.OfType(Of frmBigFileProgress).Any(), "The progress window closed.")
     End Sub
+
+    <Test>
+    Public Sub BigFileProgressShowsAnUploadUntilItIsDone()
+        ' A file of a communication uploaded in chunks (MinuteTraqApp.TransferFileWithProgress, as the
+        ' main window's BigFileUpload calls it, here with no wait before the window shows): the
+        ' progress window closes by itself when done, and the server holds the whole file.
+        Dim ds As New M2Common.DB
+        Dim oNew = ds.Communication.NewCommunicationRow
+        ds.Communication.AddCommunicationRow(oNew)
+        Dim iID = Main.Data.CommunicationUpdate(ds).Communication(0).CommunicationID
+        Dim sPath = IO.Path.GetTempFileName()
+        Dim oBytes(1199999) As Byte
+        Call New Random(15).NextBytes(oBytes)
+        IO.File.WriteAllBytes(sPath, oBytes)
+        Dim fShown As Boolean
+        ClientSession.OnShown(Of frmBigFileProgress)(Sub(f) fShown = True)
+
+        Dim fResult = MinuteTraqApp.TransferFileWithProgress(BigFileTransferDirection.UploadToServer, M2Common.DataFileType.Communication, iID, sPath, BigFileTransferProgressStyle.Concurrent, Main.App.MainForm, 0)
+
+        Assert.IsTrue(fResult, "The upload succeeded.")
+        Assert.IsTrue(fShown, "The progress window was shown.")
+        Assert.IsFalse(Application.OpenForms.OfType(Of frmBigFileProgress).Any(), "The progress window closed when done.")
+        ' The server's own reply (the data layer keeps a fetched file on disk, not in the row).
+        Dim oReply = CType(Main.Data, MinuteTraqService.Data_1_0).CommunicationGet(iID, Date.MinValue)
+        CollectionAssert.AreEqual(oBytes, oReply.Communication(0).FileData, "The server holds the file.")
+    End Sub
 End Class
