@@ -10,9 +10,21 @@ Imports NUnit.Framework
 <TestFixture>
 Public Class EditorDialogsTests
 
+    ' The message box answerers of the running test (stopped after it, answered or not).
+    Private Shared moAnswerers As New List(Of Timer)
+
     <OneTimeSetUp>
     Public Sub ConnectToServer()
         ClientSession.Connect()
+    End Sub
+
+    <TearDown>
+    Public Sub StopAnswering()
+        For Each oTimer In moAnswerers
+            oTimer.Stop()
+            oTimer.Dispose()
+        Next
+        moAnswerers.Clear()
     End Sub
 
     ''' <summary>A budget source saved on the server, inactive when asked.</summary>
@@ -103,6 +115,7 @@ Public Class EditorDialogsTests
     ''' </summary>
     Private Shared Sub AnswerMessageBoxes(oMessages As List(Of String), fnDone As Action, Optional iCount As Integer = 2, Optional iAnswer As DialogResult = DialogResult.OK)
         Dim oTimer As New Timer With {.Interval = 100}
+        moAnswerers.Add(oTimer)
         AddHandler oTimer.Tick, Sub()
                                     Dim oBox = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Visible AndAlso f.Modal)
                                     If oBox Is Nothing OrElse oBox.GetType().Namespace = GetType(EditorDialogsTests).Namespace Then Exit Sub
@@ -154,9 +167,13 @@ Public Class EditorDialogsTests
                 fMore = frm.cmdMore.Enabled
                 frm.cmdClose.PerformClick()
             End Sub)
+        Dim oMessages As New List(Of String)
+        AnswerMessageBoxes(oMessages, Nothing, 1)
         Using gpLogForm As New frmGPActionLogs
             gpLogForm.ShowDialog()
         End Using
+
+        CollectionAssert.IsEmpty(oMessages, "The server answered the request.")
 
         Assert.AreEqual(0, iRows, "The new agency has no sync history.")
         Assert.IsFalse(fMore, "There is no next page.")
