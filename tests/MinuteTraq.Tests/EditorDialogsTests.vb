@@ -303,7 +303,7 @@ Public Class EditorDialogsTests
     End Sub
 
     <Test>
-    Public Sub EditWordDocumentSavesTheDocumentThroughTheCaller()
+    Public Sub EditWordDocumentSavesTheDocumentThroughTheCallerOrCancels()
         ' The agenda editor's Edit Document: MinuteTraqApp.OpenEditDocument with the editor's
         ' SavingDoc, which reads the document before it is saved.
         Dim sPath = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid.ToString("N") & ".docx")
@@ -331,6 +331,18 @@ Public Class EditorDialogsTests
         Assert.IsNull(Main.App.WordFindDocument(sPath), "Done closes the document in Word.")
         Dim oReopened = Main.App.WordApp.Documents.Open(sPath)
         StringAssert.StartsWith("Agenda of the council", oReopened.Content.Text, "The file holds the change.")
+        Main.App.WordCloseDocument(oReopened)
+
+        ' Cancel closes the document without saving it.
+        ClientSession.OnShown(Of frmEditWordDocument)(
+            Sub(f)
+                Main.App.WordFindDocument(sPath).Content.Text = "Draft"
+                f.cmdCancel.PerformClick()
+            End Sub)
+        Assert.AreEqual(DialogResult.Cancel, Main.App.OpenEditDocument(sPath, Nothing, "Agenda", False, False, CheckDocDefaultsEnum.NoCheck, oSaving))
+        Assert.IsNull(Main.App.WordFindDocument(sPath), "Cancel closes the document in Word.")
+        oReopened = Main.App.WordApp.Documents.Open(sPath)
+        StringAssert.StartsWith("Agenda of the council", oReopened.Content.Text, "The file keeps the saved text.")
         Main.App.WordCloseDocument(oReopened)
     End Sub
 
