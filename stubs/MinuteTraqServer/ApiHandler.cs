@@ -16,7 +16,7 @@ using Newtonsoft.Json;
 
 namespace MinuteTraqServer
 {
-    /// <summary>Hands the requests under /api/ to the ApiHandler.</summary>
+    /// <summary>Hands the requests under /api/ to the ApiHandler (and a file download, /Citizens/FileOpen.aspx, to Data_1_0.FileOpen).</summary>
     public class ApiModule : IHttpModule
     {
         public void Init(HttpApplication app)
@@ -24,6 +24,12 @@ namespace MinuteTraqServer
             app.BeginRequest += (sender, e) =>
             {
                 var a = (HttpApplication)sender;
+                if (a.Context.Request.Path.Equals("/Citizens/FileOpen.aspx", StringComparison.OrdinalIgnoreCase))
+                {
+                    Data_1_0.FileOpen(a.Context);
+                    a.CompleteRequest();
+                    return;
+                }
                 if (!a.Context.Request.Path.StartsWith("/api/", StringComparison.OrdinalIgnoreCase)) return;
                 new ApiHandler().ProcessRequest(a.Context);
                 a.CompleteRequest();

@@ -1,11 +1,15 @@
-// Stand-in for the MinuteTraq server: uploads of big files in chunks (017 BigFileTransfer). The client
+// Stand-in for the MinuteTraq server: uploads and downloads of big files (017 BigFileTransfer). The client
 // asks how much of a record's file the server holds (BigFileGetUploadInfo), sends the rest in chunks
 // (BigFileAppend, a BigFile row with the record's ID and the chunk), or drops what was sent
 // (BigFileDelete). The chunks are kept in memory per agency and record; after each chunk the record's
-// file (FileData, FileUpdated, FileSize where the table has them) holds all received so far.
+// file (FileData, FileUpdated, FileSize where the table has them) holds all received so far. A download
+// asks for the files' sizes (BigFileGetDownloadInfo[FromIDList]) and fetches each file over http
+// (/Citizens/FileOpen.aspx?Type=&ID=, with the caller's Authorization header).
 using System;
 using System.Collections.Generic;
 using System.Data;
+using System.Linq;
+using System.Web;
 using System.IO;
 using System.Web.Services;
 using System.Web.Services.Description;
@@ -112,6 +116,71 @@ namespace MinuteTraqServer
             {
                 BigFileRecord(s, FileType, ID);
                 mBigFileUploads[System.Tuple.Create(s.Store, ID)] = new BigFileUpload { FileType = FileType };
+            }
+        }
+
+        /// <summary>The BigFile rows (size and date) of the records' files; a record without a file has none.</summary>
+        [WebMethod]
+        [SoapDocumentMethod(Ns + "/BigFileGetDownloadInfoFromIDList", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 BigFileGetDownloadInfoFromIDList(int FileType, string IDs)
+        {
+            Caller s = Begin();
+            lock (s.Store.Lock)
+            {
+                var result = Store.NewSet();
+                DataTable t = s.Store.Table(BigFileTable(FileType));
+                foreach (string sID in (IDs ?? "").Split(new[] { ',' }, StringSplitOptions.RemoveEmptyEntries))
+                {
+                    long ID = long.Parse(sID.Trim(), System.Globalization.CultureInfo.InvariantCulture);
+                    DataRow record = t.Rows.Find(Store.ToColumnType(t.PrimaryKey[0], ID));
+                    if (record == null || record["FileData"] == DBNull.Value) continue;
+                    var row = result.BigFile.NewBigFileRow();
+                    row.ID = ID;
+                    row.FileSize = ((byte[])record["FileData"]).LongLength;
+                    if (t.Columns.Contains("FileUpdated") && record["FileUpdated"] != DBNull.Value) row.FileUpdated = (DateTime)record["FileUpdated"];
+                    result.BigFile.AddBigFileRow(row);
+                }
+                result.AcceptChanges();
+                return result;
+            }
+        }
+
+        [WebMethod]
+        [SoapDocumentMethod(Ns + "/BigFileGetDownloadInfo", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 BigFileGetDownloadInfo(int FileType, long ID)
+        {
+            return BigFileGetDownloadInfoFromIDList(FileType, ID.ToString(System.Globalization.CultureInfo.InvariantCulture));
+        }
+
+        /// <summary>/Citizens/FileOpen.aspx?Type=&amp;ID=: the record's file, for a connected caller.</summary>
+        public static void FileOpen(HttpContext context)
+        {
+            try
+            {
+                Caller c = Caller.Authenticate(context);
+                c.RequireConnection();
+                context.Items[ConnectionHeaderModule.ItemKey] = c.ConnectionID;
+                int iType = int.Parse(context.Request.QueryString["Type"] ?? "", System.Globalization.CultureInfo.InvariantCulture);
+                long ID = long.Parse(context.Request.QueryString["ID"] ?? "", System.Globalization.CultureInfo.InvariantCulture);
+                byte[] data;
+                lock (c.Store.Lock)
+                {
+                    DataRow record = BigFileRecord(c, iType, ID);
+                    data = record["FileData"] as byte[];
+                }
+                if (data == null)
+                {
+                    context.Response.StatusCode = 404;
+                    return;
+                }
+                context.Response.ContentType = "application/octet-stream";
+                context.Response.BinaryWrite(data);
+            }
+            catch (Exception ex)
+            {
+                context.Response.StatusCode = ex is SoapException ? 403 : 400;
+                context.Response.ContentType = "text/plain";
+                context.Response.Write(ex.Message);
             }
         }
     }

@@ -164,20 +164,6 @@ namespace MinuteTraqServer
         }
 
         [WebMethod]
-        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/BigFileGetDownloadInfo", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
-        public DB_1_0 BigFileGetDownloadInfo(int FileType, long ID)
-        {
-            throw NotSupported("BigFileGetDownloadInfo");
-        }
-
-        [WebMethod]
-        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/BigFileGetDownloadInfoFromIDList", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
-        public DB_1_0 BigFileGetDownloadInfoFromIDList(int FileType, string IDs)
-        {
-            throw NotSupported("BigFileGetDownloadInfoFromIDList");
-        }
-
-        [WebMethod]
         [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/BudgetSourceDelete", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
         public void BudgetSourceDelete(int BudgetSourceID)
         {

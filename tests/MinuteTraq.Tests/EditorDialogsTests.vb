@@ -398,10 +398,11 @@ Public Class EditorDialogsTests
     End Sub
 
     <Test>
-    Public Sub BigFileProgressShowsAnUploadUntilItIsDone()
+    Public Sub BigFileProgressShowsAnUploadOrDownloadUntilItIsDone()
         ' A file of a communication uploaded in chunks (MinuteTraqApp.TransferFileWithProgress, as the
         ' main window's BigFileUpload calls it, here with no wait before the window shows): the
-        ' progress window closes by itself when done, and the server holds the whole file.
+        ' progress window closes by itself when done, and the server holds the whole file; then the
+        ' download of it.
         Dim ds As New M2Common.DB
         Dim oNew = ds.Communication.NewCommunicationRow
         ds.Communication.AddCommunicationRow(oNew)
@@ -421,5 +422,14 @@ Public Class EditorDialogsTests
         ' The server's own reply (the data layer keeps a fetched file on disk, not in the row).
         Dim oReply = CType(Main.Data, MinuteTraqService.Data_1_0).CommunicationGet(iID, Date.MinValue)
         CollectionAssert.AreEqual(oBytes, oReply.Communication(0).FileData, "The server holds the file.")
+
+        ' The main window's BigFileNeeded fetches it back the same way.
+        Dim sCopy = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid.ToString("N"))
+        fShown = False
+        ClientSession.OnShown(Of frmBigFileProgress)(Sub(f) fShown = True)
+        fResult = MinuteTraqApp.TransferFileWithProgress(BigFileTransferDirection.DownloadFromServer, M2Common.DataFileType.Communication, iID, sCopy, BigFileTransferProgressStyle.Concurrent, Main.App.MainForm, 0)
+        Assert.IsTrue(fResult, "The download succeeded.")
+        Assert.IsTrue(fShown, "The progress window was shown for the download.")
+        CollectionAssert.AreEqual(oBytes, IO.File.ReadAllBytes(sCopy), "The file came back whole.")
     End Sub
 End Class
