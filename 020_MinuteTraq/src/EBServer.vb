@@ -160,7 +160,7 @@ Partial Public Class EBServer
 	Public ReadOnly Property ConnectionsValidUsers() As IConnection()
 		Get
 			SyncLock moConnections
-				Return moConnections.FindAll(Function(oItem As IConnection) oItem.Credentials.IsValidUser AndAlso oItem.Status = EBConnectionStatus.Connected).ToArray()
+				Return moConnections.FindAll(Function(oItem As IConnection) oItem.Credentials.IsValidUser AndAlso oItem.Status = EBConnectionStatus.Authenticated).ToArray()
 			End SyncLock
 		End Get
 	End Property
@@ -313,7 +313,7 @@ Partial Public Class EBServer
 
 			For Each unicastAddress As UnicastIPAddressInformation In properties.UnicastAddresses
 				If unicastAddress.Address.AddressFamily = AddressFamily.InterNetwork AndAlso Not IPAddress.IsLoopback(unicastAddress.Address) Then
-
+					Try
 					If Not unicastAddress.IsDnsEligible AndAlso currentUseableAddress Is Nothing Then
 						currentUseableAddress = unicastAddress
 					Else
@@ -325,6 +325,10 @@ Partial Public Class EBServer
 							Return unicastAddress.Address.ToString()
 						End If
 					End If
+					Catch ex As NotImplementedException
+						' Mono knows no DNS eligibility or prefix origin: the first such address serves.
+						Return unicastAddress.Address.ToString()
+					End Try
 				End If
 			Next
 		Next
@@ -728,7 +732,7 @@ Partial Public Class EBServer
 	Public Function SendMessageToMinutesMakerClerk(ByVal message As MessageWrapper, Optional ByVal RetryIfClerkNotConnected As Boolean = True) As Boolean
 
 		For Each oConnection In Me.Connections
-			If oConnection.Status = EBConnectionStatus.Connected AndAlso oConnection.Credentials.UserID = M2Common.Main.Master.CurrentUser.UserID Then
+			If oConnection.Status = EBConnectionStatus.Authenticated AndAlso oConnection.Credentials.UserID = M2Common.Main.Master.CurrentUser.UserID Then
 				oConnection.EnqueueMessage(message)
 				Return True
 			End If

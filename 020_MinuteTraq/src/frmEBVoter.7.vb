@@ -13,6 +13,17 @@ Partial Public Class frmEBVoter
     Inherits System.Windows.Forms.Form
     Implements IDiagnosticScriptHandler
 
+    ''' <summary>
+    ''' The designer's components (the timers) go with the form.
+    ''' </summary>
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then components.Dispose()
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
 #Region " Vote State "
 
     Private mfShowVoteBar As Boolean = False
@@ -227,7 +238,11 @@ Partial Public Class frmEBVoter
             If miVoteWaiting <> EBVote.NoVote AndAlso iMyVote = miVoteWaiting Then miVoteWaiting = EBVote.NoVote
             lblVoteSending.Visible = miVoteWaiting <> EBVote.NoVote
 
+            ' The designer hides the vote buttons: a voter gets them during a vote.
             Dim fCanVote As Boolean = CanVoteOnCurrentItem
+            cmdVoteYes.Visible = moClient.Credentials.IsVoter
+            cmdVoteNo.Visible = moClient.Credentials.IsVoter
+            cmdVoteAbstain.Visible = moClient.Credentials.IsVoter
             cmdVoteYes.Enabled = fCanVote
             cmdVoteNo.Enabled = fCanVote
             cmdVoteAbstain.Enabled = fCanVote

@@ -94,7 +94,11 @@ namespace MinuteTraqServer
                 Store.CopyTable(result, db.Agency);
                 Store.CopyTable(result, db.AgencySetting);
                 foreach (DataTable t in db.Tables) if (IsLookupTable(t)) Store.CopyTable(result, t);
+                // the start-up data comes with the connection (the client's Connect reads it, and the
+                // program asks for StartupDataGet only on Lists > Refresh)
+                foreach (string sTable in StartupTables) Store.CopyTable(result, db.Tables[sTable]);
             }
+            foreach (DataRow r in result.Template.Rows) r["FileData"] = DBNull.Value;
             result.AcceptChanges();
             return result;
         }
@@ -335,7 +339,7 @@ namespace MinuteTraqServer
                 if (u == null) throw Caller.Fault("No user account " + UserID + ".", true);
                 bool fOwn = Convert.ToInt32(u["UserID"]) == s.UserID;
                 if (!fOwn && !(bool)s.User["Admin"]) throw Caller.Fault("Only an administrator may set another user's password.", true);
-                if (fOwn && !string.Equals((string)u["Password"], OldPassword ?? "", StringComparison.Ordinal))
+                if (fOwn && !Caller.PasswordMatches((string)u["Password"], OldPassword))
                     throw Caller.Fault("The old password is wrong.", true);
                 if (string.IsNullOrEmpty(NewPassword)) throw Caller.Fault("The new password is empty.", true);
                 u["Password"] = NewPassword;

@@ -1,0 +1,377 @@
+Imports NUnit.Framework
+
+''' <summary>
+''' The legislative file's dialogs (change log, history, change of preparer and of file type) as the
+''' legislative file editor and the lists open them, against the stand-in server: the dialog is
+''' given what its caller gives it, is answered as a user would, and what the caller then reads back
+''' from it is saved and read back from the server.
+''' </summary>
+<TestFixture>
+Public Class DialogFormsTests
+
+    <SetUp>
+    Public Sub ConnectToServer()
+        ClientSession.Connect()
+    End Sub
+
+    <TearDown>
+    Public Sub CloseForms()
+        For Each oForm As Form In Application.OpenForms.Cast(Of Form).ToArray
+            If oForm IsNot Main.App.MainForm Then oForm.Close()
+        Next
+        ClientSession.DoEvents()
+    End Sub
+
+    ''' <summary>A file type of the stand-in server.</summary>
+    Private Function NewLegiFileType() As Short
+        Dim ds As New M2Common.DB
+        Dim oRow = ds.LegiFileType.NewLegiFileTypeRow
+        oRow.LegiFileTypeID = -1 ' numbered by the server
+        oRow.FullNumResetPolicyID = M2Common.FormalNumberResetPolicyX.Yearly
+        oRow.FullNumFormat = "{YEAR}-{NUM}"
+        oRow.LegiFileTypeName = "Ordinance " & Guid.NewGuid.ToString("N").Substring(0, 8)
+        ds.LegiFileType.AddLegiFileTypeRow(oRow)
+        Return Main.Data.LegiFileTypeUpdate(ds, False).LegiFileType(0).LegiFileTypeID
+    End Function
+
+    ''' <summary>A legislative file of the stand-in server prepared by admin, as the editor loads it.</summary>
+    Private Function NewResolution() As M2Common.DB_1_0.ResolutionRow
+        Dim ds As New M2Common.DB
+        Dim oRow = ds.Resolution.NewResolutionRow
+        oRow.LegiFileTypeID = NewLegiFileType()
+        oRow.Title = "Parks budget " & Guid.NewGuid.ToString("N").Substring(0, 8)
+        oRow.PreparerUserID = M2Common.Main.Master.CurrentUser.UserID
+        ds.Resolution.AddResolutionRow(oRow)
+        Dim iID As Long = Main.Data.ResolutionUpdate(ds).Resolution(0).ResolutionID
+        Dim dsEditor As M2Common.DB = Main.Data.ResolutionGet(iID)
+        Return dsEditor.Resolution.FindByResolutionID(iID)
+    End Function
+
+    <Test>
+    Public Sub ChangeLogAddsTheReasonOfTheChangeToTheFile()
+        ' frmResolution.SaveRecord with track changes: OpenLogEntry(ForceRevision), then the record is saved.
+        Dim oRecord = NewResolution()
+        ClientSession.OnShown(Of frmResLog)(Sub(f)
+                                                 f.txtComment.Text = "Amended by the council"
+                                                 f.cmdOK.PerformClick()
+                                             End Sub)
+        Assert.AreEqual(DialogResult.OK, New frmResLog(oRecord, True, False).ShowDialog(Main.App.MainForm))
+        Main.Data.ResolutionUpdate(CType(oRecord.Table.DataSet.GetChanges, M2Common.DB))
+
+        Dim dsHistory As M2Common.DB = Main.Data.ResolutionGetHistory(oRecord.ResolutionID)
+        Assert.AreEqual("Amended by the council", dsHistory.ResLog.Single.Comment)
+        Assert.AreEqual(1, Main.Data.ResolutionGet(oRecord.ResolutionID).Resolution.FindByResolutionID(oRecord.ResolutionID).RevisionNum, "A forced revision counts up.")
+    End Sub
+
+    <Test>
+    Public Sub ChangeLogAsksForAReasonOrAComment()
+        Dim oRecord = NewResolution()
+        Dim oMessages As New List(Of String)
+        Dim iResult As DialogResult
+        ClientSession.OnShown(Of frmResLog)(Sub(f)
+                                                 ToolFormsTests.AnswerMessage(oMessages)
+                                                 f.cmdOK.PerformClick()
+                                                 iResult = f.DialogResult
+                                                 f.cmdCancel.PerformClick()
+                                             End Sub)
+        Assert.AreEqual(DialogResult.Cancel, New frmResLog(oRecord, False, False).ShowDialog(Main.App.MainForm))
+        StringAssert.Contains("Select a reason or enter a comment", oMessages.Single)
+        Assert.AreEqual(DialogResult.None, iResult, "OK without a reason or a comment keeps the dialog open.")
+        Assert.AreEqual(0, oRecord.Table.DataSet.Tables("ResLog").Rows.Count)
+    End Sub
+
+    <Test>
+    Public Sub ResolutionHistoryListsTheChangesOfTheFile()
+        Dim oRecord = NewResolution()
+        Dim ds As New M2Common.DB
+        Dim oLog = ds.ResLog.NewResLogRow
+        oLog.ResolutionID = oRecord.ResolutionID
+        oLog.Created = Now
+        oLog.UserID = M2Common.Main.Master.CurrentUser.UserID
+        oLog.Comment = "Sent to committee"
+        ds.ResLog.AddResLogRow(oLog)
+        Main.Data.ResolutionUpdate(ds)
+
+        Main.App.OpenResolutionHistory(oRecord.ResolutionID)
+        Dim oForm = Application.OpenForms.OfType(Of frmResolutionHistory).Single
+        Assert.AreEqual("Sent to committee", oForm.dsMain.ResLog.Single.Comment)
+        Main.App.OpenResolutionHistory(oRecord.ResolutionID)
+        Assert.AreEqual(1, Application.OpenForms.OfType(Of frmResolutionHistory).Count, "One history window per file.")
+    End Sub
+
+    <Test>
+    Public Sub ChangePreparerGivesTheFileToAnotherUser()
+        ' frmResolution.ChangePreparer: the dialog picks the user, the editor makes the change on the server.
+        Dim oRecord = NewResolution()
+        Main.Data.UserAccountGet()
+        Dim oOther = Main.Data.Cache.UserAccount.First(Function(u) u.UserID <> oRecord.PreparerUserID AndAlso Not u.Inactive AndAlso Not u.Disabled)
+        Dim dlg As New frmResChangePreparer(oRecord)
+        ClientSession.OnShown(Of frmResChangePreparer)(Sub(f)
+                                                            f.cboNewPreparerID.SelectedValue = oOther.UserID
+                                                            f.cmdOK.PerformClick()
+                                                        End Sub)
+        Assert.AreEqual(DialogResult.OK, dlg.ShowDialog)
+        Main.Data.ResolutionChangePreparer(oRecord.ResolutionID, dlg.NewPreparer.UserID, oRecord.InitiatorUserID, oRecord.DepartmentID)
+
+        Assert.AreEqual(oOther.UserID, Main.Data.ResolutionGet(oRecord.ResolutionID).Resolution.FindByResolutionID(oRecord.ResolutionID).PreparerUserID)
+        Assert.AreEqual(M2Common.Main.Master.CurrentUser.UserID, dlg.OldPreparer.UserID)
+    End Sub
+
+    <Test>
+    Public Sub ChangeFileTypeOffersTheOtherFileTypes()
+        ' frmResolution.ChangeFileType: the editor reads the type and category picked.
+        Dim oRecord = NewResolution()
+        Dim iOtherType As Short = NewLegiFileType()
+        Main.Data.LegiFileTypeGet()
+        Dim dsCategory As New M2Common.DB
+        Dim oCategory = dsCategory.ResolutionCategory.NewResolutionCategoryRow
+        oCategory.ResolutionCategoryName = "Parks " & Guid.NewGuid.ToString("N").Substring(0, 8)
+        oCategory.VisibleAllFileTypes = True
+        oCategory.VisibleAllDepartments = True
+        dsCategory.ResolutionCategory.AddResolutionCategoryRow(oCategory)
+        Dim iCategoryID As Integer = Main.Data.ResolutionCategoryUpdate(dsCategory).ResolutionCategory(0).ResolutionCategoryID
+        Dim dlg As New frmResChangeFileType(oRecord)
+        Dim oOffered As New List(Of Object)
+        Dim fCategoryRequired As Boolean
+        ClientSession.OnShown(Of frmResChangeFileType)(Sub(f)
+                                                            oOffered.AddRange(f.cboFileTypeID.Items.Cast(Of Infragistics.Win.ValueListItem).Select(Function(i) i.DataValue))
+                                                            f.cboFileTypeID.SelectedValue = iOtherType
+                                                            f.cmdOK.PerformClick()
+                                                            fCategoryRequired = f.DialogResult = DialogResult.None
+                                                            f.cboCategoryID.SelectedValue = iCategoryID
+                                                            f.cmdOK.PerformClick()
+                                                        End Sub)
+        Assert.AreEqual(DialogResult.OK, dlg.ShowDialog)
+        Assert.IsTrue(fCategoryRequired, "The new type takes a category.")
+        Assert.AreEqual(iOtherType, dlg.cboFileTypeID.SelectedValueLong)
+        Assert.AreEqual(iCategoryID, dlg.cboCategoryID.SelectedValueLong)
+        CollectionAssert.DoesNotContain(oOffered.Select(Function(v) CLng(v)), CLng(oRecord.LegiFileTypeID), "The file's own type is not offered.")
+    End Sub
+
+    <Test>
+    Public Sub ApprovalRecordsTheDecisionAndCommentOnTheServer()
+        ' frmResolution's Approve: the dialog is given the user's work step and the status chosen.
+        Dim oRecord = NewResolution()
+        Dim ds As New M2Common.DB
+        Dim oStep = ds.ResolutionApproval.NewResolutionApprovalRow
+        oStep.ResolutionID = oRecord.ResolutionID
+        oStep.StageNum = 1
+        oStep.Description = "Finance review"
+        oStep.UserID = M2Common.Main.Master.CurrentUser.UserID
+        oStep.ResolutionApprovalStatusID = M2Common.ResolutionApprovalStatus.Pending
+        ds.ResolutionApproval.AddResolutionApprovalRow(oStep)
+        Dim dsEditor As M2Common.DB = Main.Data.ResolutionUpdate(ds)
+        Dim oSaved = dsEditor.ResolutionApproval.Single
+
+        Dim fShowsStep As Boolean
+        ClientSession.OnShown(Of frmResolutionApproval)(Sub(f)
+                                                             fShowsStep = f.lblStep.Text.Contains("Finance review")
+                                                             f.txtComment.Text = "Funds are available"
+                                                             f.cmdOK.PerformClick()
+                                                         End Sub)
+        Dim oDialog As New frmResolutionApproval(oRecord.ResolutionID, oSaved, M2Common.ResolutionApprovalStatus.Approved, dsEditor, False, Nothing)
+        Assert.AreEqual(DialogResult.OK, oDialog.ShowDialog(Main.App.MainForm))
+        Assert.IsTrue(fShowsStep)
+
+        Dim oOnServer = Main.Data.ResolutionGet(oRecord.ResolutionID).ResolutionApproval.FindByResolutionApprovalID(oSaved.ResolutionApprovalID)
+        Assert.AreEqual(M2Common.ResolutionApprovalStatus.Approved, CType(oOnServer.ResolutionApprovalStatusID, M2Common.ResolutionApprovalStatus))
+        Assert.AreEqual("Funds are available", oOnServer.Comment)
+        Assert.AreEqual(M2Common.ResolutionApprovalStatus.Approved, CType(dsEditor.ResolutionApproval.FindByResolutionApprovalID(oSaved.ResolutionApprovalID).ResolutionApprovalStatusID, M2Common.ResolutionApprovalStatus), "The editor's data set takes the server's reply.")
+    End Sub
+
+    <Test>
+    Public Sub ApprovalOfAStepChangedMeanwhileIsRefused()
+        Dim oRecord = NewResolution()
+        Dim ds As New M2Common.DB
+        Dim oStep = ds.ResolutionApproval.NewResolutionApprovalRow
+        oStep.ResolutionID = oRecord.ResolutionID
+        oStep.StageNum = 1
+        oStep.UserID = M2Common.Main.Master.CurrentUser.UserID
+        oStep.ResolutionApprovalStatusID = M2Common.ResolutionApprovalStatus.Pending
+        ds.ResolutionApproval.AddResolutionApprovalRow(oStep)
+        Dim dsEditor As M2Common.DB = Main.Data.ResolutionUpdate(ds)
+        Dim oSaved = dsEditor.ResolutionApproval.Single
+        oSaved.Updated = oSaved.Updated.AddMinutes(-5)
+        oSaved.AcceptChanges()
+
+        ' The dashboard approves without the dialog showing (ApproveSilently); a stale step fails.
+        Dim oDialog As New frmResolutionApproval(oRecord.ResolutionID, oSaved, M2Common.ResolutionApprovalStatus.Approved, dsEditor, False, Nothing)
+        Assert.IsFalse(oDialog.ApproveSilently("Late"))
+        Dim oOnServer = Main.Data.ResolutionGet(oRecord.ResolutionID).ResolutionApproval.FindByResolutionApprovalID(oSaved.ResolutionApprovalID)
+        Assert.AreEqual(M2Common.ResolutionApprovalStatus.Pending, CType(oOnServer.ResolutionApprovalStatusID, M2Common.ResolutionApprovalStatus))
+    End Sub
+
+    ''' <summary>An agenda of the stand-in server, published on the date given (Nothing: never).</summary>
+    Private Function NewAgenda(ByVal dPublished As Date?, ByVal iVersions As M2Common.WebUploadVersions) As Long
+        Dim ds As New M2Common.DB With {.EnforceConstraints = False}
+        Dim oRow = ds.Agenda.NewAgendaRow
+        oRow.Generated = Now
+        If dPublished.HasValue Then oRow.WebUpload = dPublished.Value
+        oRow.WebUploadVersions = iVersions
+        ds.Agenda.AddAgendaRow(oRow)
+        Return Main.Data.AgendaUpdate(ds, False).Agenda(0).AgendaID
+    End Function
+
+    <Test>
+    Public Sub PublishOffersTheRecordsPublishSettings()
+        ' frmAgenda's Publish: the dialog opens on the agenda's settings; the editor reads them back on OK.
+        Dim dPublished As Date = Today.AddDays(-3)
+        Dim oForm As New frmPublish(M2Common.RecordType.Agenda, NewAgenda(dPublished, M2Common.WebUploadVersions.Full))
+        ClientSession.OnShown(Of frmPublish)(Sub(f) f.cmdOK.PerformClick())
+        Assert.AreEqual(DialogResult.OK, oForm.ShowDialog(Main.App.MainForm))
+        Assert.IsTrue(oForm.chkPublish.Checked)
+        Assert.AreEqual(dPublished, oForm.txtPublish.ValueDateTime)
+        Assert.AreEqual(CLng(M2Common.WebUploadVersions.Full), oForm.cboWebUploadVersions.SelectedValueLong)
+
+        oForm = New frmPublish(M2Common.RecordType.Agenda, NewAgenda(Nothing, 0))
+        ClientSession.OnShown(Of frmPublish)(Sub(f) f.cmdOK.PerformClick())
+        Assert.AreEqual(DialogResult.OK, oForm.ShowDialog(Main.App.MainForm))
+        Assert.AreEqual(Today, oForm.txtPublish.ValueDateTime, "An agenda never published is offered for today.")
+        Assert.AreEqual(CLng(M2Common.WebUploadVersions.Both), oForm.cboWebUploadVersions.SelectedValueLong, "in both versions.")
+
+        ' frmMinutes' Publish: the same for minutes.
+        Dim dsMinutes As New M2Common.DB With {.EnforceConstraints = False}
+        Dim oMinutes = dsMinutes.Minutes.NewMinutesRow
+        oMinutes.Generated = Now
+        oMinutes.WebUpload = dPublished
+        oMinutes.WebUploadVersions = M2Common.WebUploadVersions.Public
+        dsMinutes.Minutes.AddMinutesRow(oMinutes)
+        oForm = New frmPublish(M2Common.RecordType.Minutes, Main.Data.MinutesUpdate(dsMinutes).Minutes(0).MinutesID)
+        ClientSession.OnShown(Of frmPublish)(Sub(f) f.cmdOK.PerformClick())
+        Assert.AreEqual(DialogResult.OK, oForm.ShowDialog(Main.App.MainForm))
+        Assert.AreEqual(dPublished, oForm.txtPublish.ValueDateTime)
+        Assert.AreEqual(CLng(M2Common.WebUploadVersions.Public), oForm.cboWebUploadVersions.SelectedValueLong)
+    End Sub
+
+    <Test>
+    Public Sub PublishAsksForTheDateUnlessUnpublishing()
+        Dim oForm As New frmPublish(M2Common.RecordType.Agenda, NewAgenda(Nothing, 0))
+        Dim oMessages As New List(Of String)
+        Dim iResult As DialogResult
+        ClientSession.OnShown(Of frmPublish)(Sub(f)
+                                                  f.txtPublish.Value = Nothing
+                                                  ToolFormsTests.AnswerMessage(oMessages)
+                                                  f.cmdOK.PerformClick()
+                                                  iResult = f.DialogResult
+                                                  f.chkPublish.Checked = False
+                                                  f.cmdOK.PerformClick()
+                                              End Sub)
+        Assert.AreEqual(DialogResult.OK, oForm.ShowDialog(Main.App.MainForm))
+        StringAssert.Contains("Enter the publish date", oMessages.Single)
+        Assert.AreEqual(DialogResult.None, iResult, "Publishing takes a date.")
+        Assert.IsFalse(oForm.chkPublish.Checked, "Unchecked, the editor clears the agenda's publish date.")
+    End Sub
+
+    <Test>
+    Public Sub AgendaImportGivesTheEditorTheTwoVersionsToImport()
+        ' frmAgenda/frmMinutes ImportAgenda: the public version is parsed; the editor reads the paths and choices.
+        Dim sFolder As String = IO.Path.Combine(IO.Path.GetTempPath(), "AgendaImport" & Guid.NewGuid.ToString("N"))
+        IO.Directory.CreateDirectory(sFolder)
+        Try
+            Dim sFull As String = IO.Path.Combine(sFolder, "Agenda.rtf")
+            Dim sPublic As String = IO.Path.Combine(sFolder, "Agenda Public.rtf")
+            Dim sPdf As String = IO.Path.Combine(sFolder, "Agenda Public.pdf")
+            IO.File.WriteAllText(sFull, "{\rtf1 Call to order}")
+            IO.File.WriteAllText(sPublic, "{\rtf1 Call to order}")
+            IO.File.WriteAllText(sPdf, "%PDF-1.4")
+            Dim oImport As New frmAgendaImport(True)
+            oImport.cboVersionToParse.SelectedValue = "Public"
+            Dim oMessages As New List(Of String)
+            ClientSession.OnShown(Of frmAgendaImport)(Sub(f)
+                                                           f.txtPathFull.Text = sFull
+                                                           f.txtPathPublic.Text = IO.Path.Combine(sFolder, "Missing.rtf")
+                                                           ToolFormsTests.AnswerMessage(oMessages)
+                                                           f.cmdOK.PerformClick()
+                                                           f.txtPathPublic.Text = sPdf
+                                                           ToolFormsTests.AnswerMessage(oMessages)
+                                                           f.cmdOK.PerformClick()
+                                                           f.txtPathPublic.Text = sPublic
+                                                           f.txtImportingHints.Text = "Section=Consent" & vbCrLf & "no hint here"
+                                                           f.cmdOK.PerformClick()
+                                                       End Sub)
+            Assert.AreEqual(DialogResult.OK, oImport.ShowDialog())
+            StringAssert.Contains("Missing.rtf was not found", oMessages(0))
+            StringAssert.Contains("must be in the same file format", oMessages(1))
+            Assert.IsTrue(oImport.Parse)
+            Assert.AreEqual(sPublic, oImport.ParsePath)
+            Assert.AreEqual("Section", oImport.ImportingHints.Single.Name)
+            Assert.AreEqual("Consent", oImport.ImportingHints.Single.Value)
+        Finally
+            IO.Directory.Delete(sFolder, True)
+        End Try
+    End Sub
+
+    <Test>
+    Public Sub NumberResolutionsNumbersTheFilesOfTheTypesChecked()
+        ' The agenda's Number Legislative Files: the helper asks which types to number, then numbers them.
+        Dim iOrdinance As Short = NewLegiFileType()
+        Dim iMotion As Short = NewLegiFileType()
+        Dim ds As New M2Common.DB With {.EnforceConstraints = False}
+        Dim oMeeting = ds.Meeting.NewMeetingRow
+        oMeeting.MeetingDate = Today
+        ds.Meeting.AddMeetingRow(oMeeting)
+        Dim oAgenda = ds.Agenda.NewAgendaRow
+        oAgenda.MeetingID = oMeeting.MeetingID
+        ds.Agenda.AddAgendaRow(oAgenda)
+        Dim oFiles As New List(Of M2Common.DB_1_0.ResolutionRow)
+        For Each iType As Short In {iOrdinance, iMotion}
+            Dim oFile = ds.Resolution.NewResolutionRow
+            oFile.LegiFileTypeID = iType
+            oFile.ResolutionStatusID = M2Common.ResolutionStatus.Submitted
+            oFile.DepartmentID = 0
+            ds.Resolution.AddResolutionRow(oFile)
+            oFiles.Add(oFile)
+            Dim oItem = ds.AgendaItem.NewAgendaItemRow
+            oItem.AgendaID = oAgenda.AgendaID
+            oItem.MinutesItemTypeID = M2Common.MinutesItemType.Resolution
+            oItem.ResolutionID = oFile.ResolutionID
+            oItem.ItemNum = oFiles.Count
+            ds.AgendaItem.AddAgendaItemRow(oItem)
+        Next
+        ' An ordinance numbered before; the numbers in use come with the agenda's data from the server.
+        Dim dsNumbered As New M2Common.DB
+        Dim oNumbered = dsNumbered.Resolution.NewResolutionRow
+        oNumbered.LegiFileTypeID = iOrdinance
+        oNumbered.ResolutionNum = Today.Year * 1000000000000000L + 5L
+        dsNumbered.Resolution.AddResolutionRow(oNumbered)
+        Main.Data.ResolutionUpdate(dsNumbered)
+        ds.Merge(Main.Data.AgendaGet(NewAgenda(Nothing, 0), 0, #12/29/9999#, #12/29/9999#, #12/29/9999#, #12/29/9999#).Tables("ResolutionNumbers"))
+
+        Dim oHelper As New FormalNumberingHelper(ds, oAgenda, Nothing, Today.Year)
+        Dim oOffered As New List(Of String)
+        ClientSession.OnShown(Of frmNumberResolutions)(Sub(f)
+                                                            oOffered.AddRange(f.lstLegiFileTypes.Items.Cast(Of String))
+                                                            f.lstLegiFileTypes.SetItemChecked(1, False)
+                                                            f.cmdOK.PerformClick()
+                                                        End Sub)
+        oHelper.AssignToAll()
+
+        Assert.AreEqual(2, oOffered.Count, "Each type on the agenda is offered.")
+        Assert.IsFalse(oFiles(0).IsResolutionNumNull, "The ordinance is numbered.")
+        Assert.AreEqual(6, oFiles(0).ResolutionNum Mod 100000000000L, "after the highest number in use.")
+        Assert.IsTrue(oFiles(1).IsResolutionNumNull, "The motion's type was not checked.")
+    End Sub
+
+    <Test>
+    Public Sub HistoryShowsTheChangesOfTheAgenda()
+        ' The agenda's History command: App.OpenHistory(AgendaRecord, AgendaID).
+        Dim iAgendaID As Long = NewAgenda(Nothing, 0)
+        Dim ds As New M2Common.DB With {.EnforceConstraints = False}
+        For Each sComment As String In {"Agenda generated", "Agenda published"}
+            Dim oRow = ds.History.NewHistoryRow
+            oRow.AgendaID = CInt(iAgendaID)
+            oRow.RecordTypeID = M2Common.RecordType.AgendaRecord
+            oRow.Comment = sComment
+            oRow.Created = Now
+            oRow.CreatedUserID = M2Common.Main.Master.CurrentUser.UserID
+            ds.History.AddHistoryRow(oRow)
+        Next
+        Main.Data.AgendaUpdate(ds, False)
+
+        Main.App.OpenHistory(M2Common.RecordType.AgendaRecord, iAgendaID)
+        Dim oForm As frmHistory = Main.App.History
+        CollectionAssert.AreEquivalent({"Agenda generated", "Agenda published"}, oForm.dsMain.History.Select(Function(r) r.Comment).ToArray)
+        Assert.AreEqual("History of the Agenda", oForm.Text)
+    End Sub
+
+End Class
