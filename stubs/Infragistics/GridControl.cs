@@ -28,6 +28,7 @@ namespace Infragistics.Win.UltraWinGrid
         RowsCollection rows; IList list; IBindingList bindingList;
         bool initializing, reloadPending, configuring; int updating, syncSuspended;
         internal DataGridView View { get; private set; }
+        internal bool ClickEdits { get; private set; }
 
         protected UltraGridBase()
         {
@@ -259,7 +260,10 @@ namespace Infragistics.Win.UltraWinGrid
             var del = b != null && b.AllowDelete != DefaultableBoolean.Default ? b.AllowDelete : o.AllowDelete;
             View.AllowUserToDeleteRows = del == DefaultableBoolean.True;
             View.RowHeadersVisible = o.RowSelectors == DefaultableBoolean.True;
-            View.EditMode = click == CellClickAction.Edit || click == CellClickAction.EditAndSelectText ? DataGridViewEditMode.EditOnEnter : DataGridViewEditMode.EditOnKeystrokeOrF2;
+            // A click on a cell edits it (see UltraGrid's CellClick). Not the view's EditOnEnter: Mono's opens an editor on every new current cell,
+            // one the code or a reset list makes too, and commits its unchanged text later, over values set since or into a row gone.
+            ClickEdits = click == CellClickAction.Edit || click == CellClickAction.EditAndSelectText;
+            View.EditMode = DataGridViewEditMode.EditOnKeystrokeOrF2;
         }
 
         // ---- rows, filters, appearance ----
@@ -438,7 +442,7 @@ namespace Infragistics.Win.UltraWinGrid
             v.DragDrop += (s, e) => OnDragDrop(e);
             v.DragEnter += (s, e) => OnDragEnter(e);
             v.AllowDrop = false;
-            v.CellClick += (s, e) => { var c = e.RowIndex >= 0 && e.ColumnIndex >= 0 ? CellFor(v[e.ColumnIndex, e.RowIndex]) : null; if (c != null) ClickCell?.Invoke(this, new ClickCellEventArgs(c)); };
+            v.CellClick += (s, e) => { var c = e.RowIndex >= 0 && e.ColumnIndex >= 0 ? CellFor(v[e.ColumnIndex, e.RowIndex]) : null; if (c != null) ClickCell?.Invoke(this, new ClickCellEventArgs(c)); if (c != null && ClickEdits && !v.IsCurrentCellInEditMode) v.BeginEdit(true); };
             v.CellContentClick += (s, e) => { if (e.RowIndex >= 0 && e.ColumnIndex >= 0 && v.Columns[e.ColumnIndex] is DataGridViewButtonColumn) { var c = CellFor(v[e.ColumnIndex, e.RowIndex]); if (c != null) ClickCellButton?.Invoke(this, new CellEventArgs(c)); } };
             v.CellDoubleClick += (s, e) =>
             {
