@@ -158,6 +158,8 @@ Partial Public Class MinuteTraqApp
     ''' </summary>
     Public Sub ConnectTo(ByVal Secure As Boolean, ByVal Server As String, ByVal Agency As String, ByVal Timeout As Integer, ByVal UserLogin As String, ByVal Password As String, Optional ByVal RememberPassword As Boolean = False, Optional ByVal AutoConnect As Boolean = False)
         Main.Data.Connect(Secure, Server, Agency, Timeout, LM.Auth.Models.UserType.Basic, UserLogin, Password)
+        ' The lists the forms pick from (departments, meetings, users...) come with the startup data.
+        Main.Data.StartupDataGet()
         ConnectSecure = Secure
         ConnectServer = Server
         ConnectAgency = Agency

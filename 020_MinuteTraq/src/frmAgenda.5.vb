@@ -262,7 +262,7 @@ Partial Public Class frmAgenda
 #End Region
 
     Private moRetrievedTemplates As Hashtable = New Hashtable
-    Private mSpeakerSignupTreeHandler As SpeakerSignupTreeHandler = New SpeakerSignupTreeHandler(Me, mSpeakerSignupHandler)
+    Private mSpeakerSignupTreeHandler As SpeakerSignupTreeHandler
 
     ''' <summary>
     ''' Wrapped label widths depend on the tree width, so moving the splitter rebuilds the tree.
@@ -756,6 +756,10 @@ Partial Public Class frmAgenda
 
     Public Sub New()
         InitializeComponent()
+        ' The speaker sign-up handlers: the tree and grid handlers link themselves to the speaker handler.
+        mSpeakerSignupHandler = New SpeakerSignupHandler(Me)
+        mSpeakerSignupTreeHandler = New SpeakerSignupTreeHandler(Me, mSpeakerSignupHandler)
+        mSpeakerSignupGridHandler = New SpeakerSignupGridHelper(Me, mSpeakerSignupHandler, Function() Nothing, Function() Nothing)
     End Sub
 
 

@@ -6,6 +6,16 @@ Imports M2Common.Model.Logic
 
 Partial Public Class frmMinutes
 
+    Public Sub New()
+        InitializeComponent()
+        ' The speaker sign-up handlers: the tree and grid handlers link themselves to the speaker
+        ' handler; the grid hands changes to the boardroom's speaker queue while one runs.
+        mSpeakerSignupHandler = New SpeakerSignupHandler(Me)
+        mSpeakerSignupTreeHandler = New SpeakerSignupTreeHandler(Me, mSpeakerSignupHandler)
+        mSpeakerSignupGridHandler = New SpeakerSignupGridHelper(Me, mSpeakerSignupHandler, Function() mSpeakerQueueSyncHelper, Function() mSpeakerQueueManager)
+        mSpeakerSignupGridHandler.SetupGrid(gridSpeakers)
+    End Sub
+
 #Region " Attendance "
 
     ''' <summary>
