@@ -760,6 +760,12 @@ Partial Public Class frmAgenda
         mSpeakerSignupHandler = New SpeakerSignupHandler(Me)
         mSpeakerSignupTreeHandler = New SpeakerSignupTreeHandler(Me, mSpeakerSignupHandler)
         mSpeakerSignupGridHandler = New SpeakerSignupGridHelper(Me, mSpeakerSignupHandler, Function() Nothing, Function() Nothing)
+        ' The grids show this meeting's rows (and minutes opened before it); Requery sets the values.
+        Dim eEquals = Infragistics.Win.UltraWinGrid.FilterComparisionOperator.Equals
+        gridPublicHearings.DisplayLayout.Bands(0).ColumnFilters("MeetingID").FilterConditions.Add(eEquals, 0)
+        gridCommunications.DisplayLayout.Bands(0).ColumnFilters("MeetingID").FilterConditions.Add(eEquals, 0)
+        gridMinutes.DisplayLayout.Bands(0).ColumnFilters("MeetingID").FilterConditions.Add(eEquals, 0)
+        gridMinutes.DisplayLayout.Bands(0).ColumnFilters("Opened").FilterConditions.Add(Infragistics.Win.UltraWinGrid.FilterComparisionOperator.LessThan, Date.MaxValue)
     End Sub
 
 

@@ -15,6 +15,7 @@ Partial Class frmAgenda
         If moRecord IsNot Nothing AndAlso SaveRecord(True) = MsgBoxResult.Cancel Then Return
 
         dsMain.Clear()
+        moRecord = Nothing
         If AgendaID <> 0 OrElse MeetingID <> 0 Then dsMain.Merge(Main.Data.AgendaGet(AgendaID, MeetingID))
         If AgendaID <> 0 Then
             moRecord = dsMain.Agenda.FindByAgendaID(CInt(AgendaID))

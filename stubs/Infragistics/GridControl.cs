@@ -92,7 +92,7 @@ namespace Infragistics.Win.UltraWinGrid
                 int pos = band.Columns.Count == 0 ? 0 : band.Columns.list.Max(c => c.Header.VisiblePosition) + 1;
                 foreach (PropertyDescriptor pd in band.Fields)
                 {
-                    if (typeof(IList).IsAssignableFrom(pd.PropertyType) && pd.PropertyType != typeof(byte[])) continue;
+                    if (typeof(IList).IsAssignableFrom(pd.PropertyType) && pd.PropertyType != typeof(byte[])) { ListBand(pd, band); continue; }
                     var c = band.Columns.Find(pd.Name);
                     if (c == null)
                     {
@@ -110,6 +110,21 @@ namespace Infragistics.Win.UltraWinGrid
             ConfigureView();
             foreach (var r in rows.Items) FireInitializeRow(r, false);
             RefreshFilters();
+        }
+        /// <summary>A list property of the items is a child band (named after it) with the columns of the list's items.</summary>
+        void ListBand(PropertyDescriptor pd, UltraGridBand parent)
+        {
+            var idx = pd.PropertyType.GetProperty("Item", new[] { typeof(int) });
+            if (idx == null || idx.PropertyType == typeof(object)) return;
+            var band = layout.Bands[pd.Name] ?? layout.Bands.Add(new UltraGridBand(pd.Name, parent.Index));
+            band.Fields = TypeDescriptor.GetProperties(idx.PropertyType);
+            foreach (PropertyDescriptor f in band.Fields)
+            {
+                if (typeof(IList).IsAssignableFrom(f.PropertyType) && f.PropertyType != typeof(byte[])) continue;
+                var c = band.Columns.Find(f.Name) ?? band.Columns.Attach(new UltraGridColumn(f.Name));
+                c.IsUnbound = false;
+                c.DataType = System.Nullable.GetUnderlyingType(f.PropertyType) ?? f.PropertyType;
+            }
         }
         /// <summary>The list a data source (and member) stands for.</summary>
         internal static IList ResolveList(object source, string member)

@@ -14,12 +14,12 @@ Public Class EditorFormsTests
         ClientSession.Connect()
     End Sub
 
-    ''' <summary>Adds a meeting of the current meeting group at the given time, on the server.</summary>
+    ''' <summary>Adds a meeting at the given time, on the server.</summary>
     Private Shared Function AddMeeting(ByVal [When] As Date) As Integer
         Dim ds As New M2Common.DB
         Dim oMeeting = ds.Meeting.NewMeetingRow
-        oMeeting.MeetingDate = [When]
         Dim oType = Main.Data.Cache.MeetingType.Cast(Of M2Common.DB_1_0.MeetingTypeRow).First(Function(t) Not t.Inactive)
+        oMeeting.MeetingDate = [When]
         oMeeting.DepartmentID = oType.MeetingGroupID
         oMeeting.MeetingTypeID = oType.MeetingTypeID
         oMeeting.MeetingStatusID = MeetingStatus.Scheduled
@@ -28,9 +28,36 @@ Public Class EditorFormsTests
         Return dsSaved.Meeting.Cast(Of M2Common.DB_1_0.MeetingRow).Single(Function(m) m.MeetingDate = [When]).MeetingID
     End Function
 
-    ''' <summary>Meeting times of this test run: a day of their own far ahead, so no other test's meeting falls between.</summary>
+    ''' <summary>Meeting times of one test: a day of their own far ahead, so no other test's meeting falls between.</summary>
     Private Shared Function UniqueDay() As Date
-        Return New Date(2200, 1, 1).AddDays(New Random().Next(1, 300000))
+        Return New Date(2200, 1, 1).AddDays(New Random(Guid.NewGuid.GetHashCode).Next(1, 300000))
+    End Function
+
+    ''' <summary>Clicks a control as the user does (also one that its panel keeps out of view).</summary>
+    Private Shared Sub ClickOn(ByVal Target As Control)
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Target, New Object() {EventArgs.Empty})
+        ClientSession.DoEvents()
+    End Sub
+
+    ''' <summary>Answers the next message box with the button of the given text.</summary>
+    Private Shared Sub AnswerMessageBox(ByVal Button As String)
+        Dim oTimer As New Timer With {.Interval = 100}
+        AddHandler oTimer.Tick, Sub()
+                                    Dim oBox = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Visible AndAlso f.GetType.Name = "MessageBoxForm")
+                                    If oBox Is Nothing Then Exit Sub
+                                    oTimer.Dispose()
+                                    ButtonOf(oBox, Button).PerformClick()
+                                End Sub
+        oTimer.Start()
+    End Sub
+
+    Private Shared Function ButtonOf(ByVal Parent As Control, ByVal Text As String) As Button
+        For Each oControl As Control In Parent.Controls
+            If TypeOf oControl Is Button AndAlso oControl.Text.Replace("&", "") = Text Then Return DirectCast(oControl, Button)
+            Dim oFound = ButtonOf(oControl, Text)
+            If oFound IsNot Nothing Then Return oFound
+        Next
+        Return Nothing
     End Function
 
     <Test>
@@ -41,20 +68,21 @@ Public Class EditorFormsTests
 
         Main.App.OpenAgenda(0, iFirst)
         Dim oAgenda = Main.App.Agenda
-        Try
-            ClientSession.DoEvents()
-            Assert.AreEqual(iFirst, oAgenda.moRecord.MeetingID)
+        ClientSession.DoEvents()
+        Assert.AreEqual(iFirst, oAgenda.moRecord.MeetingID)
 
-            oAgenda.cmdNextMeeting.PerformClick()
-            ClientSession.DoEvents()
-            Assert.AreEqual(iSecond, oAgenda.moRecord.MeetingID, "Next opens the agenda of the meeting after this one.")
+        ' The meeting had no agenda: the new one is saved on the way to the next meeting.
+        AnswerMessageBox("Yes")
+        ClickOn(oAgenda.cmdNextMeeting)
+        ClientSession.DoEvents()
+        Assert.AreEqual(iSecond, oAgenda.moRecord.MeetingID, "Next opens the agenda of the meeting after this one.")
+        Assert.AreEqual(1, Main.Data.AgendaGet(0, iFirst).Agenda.Select("MeetingID=" & iFirst).Length, "The first meeting's agenda was saved.")
 
-            oAgenda.cmdPreviousMeeting.PerformClick()
-            ClientSession.DoEvents()
-            Assert.AreEqual(iFirst, oAgenda.moRecord.MeetingID, "Previous goes back to the meeting before.")
-        Finally
-            oAgenda.Close()
-        End Try
+        ' The second meeting's new agenda is not kept.
+        AnswerMessageBox("No")
+        ClickOn(oAgenda.cmdPreviousMeeting)
+        ClientSession.DoEvents()
+        Assert.AreEqual(iFirst, oAgenda.moRecord.MeetingID, "Previous goes back to the meeting before.")
     End Sub
 
 End Class
