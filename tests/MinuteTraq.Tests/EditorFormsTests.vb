@@ -39,6 +39,43 @@ Public Class EditorFormsTests
         ClientSession.DoEvents()
     End Sub
 
+    ''' <summary>Clicks a tool of a form's toolbar, as its menu item or button does.</summary>
+    Private Shared Sub ClickTool(ByVal Toolbar As Infragistics.Win.UltraWinToolbars.UltraToolbarsManager, ByVal Key As String)
+        Toolbar.GetType.GetMethod("RaiseToolClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Toolbar, New Object() {Toolbar.Tools(Key), Nothing})
+        ClientSession.DoEvents()
+    End Sub
+
+    ''' <summary>Types the text into the next input box (InputBox) and presses OK.</summary>
+    Private Shared Sub AnswerInputBox(ByVal Text As String)
+        Dim oTimer As New Timer With {.Interval = 100}
+        AddHandler oTimer.Tick, Sub()
+                                    Dim oBox = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Visible AndAlso f.Modal)
+                                    If oBox Is Nothing Then Exit Sub
+                                    oTimer.Dispose()
+                                    TextBoxOf(oBox).Text = Text
+                                    ButtonOf(oBox, "OK").PerformClick()
+                                End Sub
+        oTimer.Start()
+    End Sub
+
+    Private Shared Function TextBoxOf(ByVal Parent As Control) As TextBox
+        For Each oControl As Control In Parent.Controls
+            If TypeOf oControl Is TextBox Then Return DirectCast(oControl, TextBox)
+            Dim oFound = TextBoxOf(oControl)
+            If oFound IsNot Nothing Then Return oFound
+        Next
+        Return Nothing
+    End Function
+
+    ''' <summary>Adds a legislative file with the given title, on the server.</summary>
+    Private Shared Function AddResolution(ByVal Title As String) As Long
+        Dim ds As New M2Common.DB
+        Dim oResolution = ds.Resolution.NewResolutionRow
+        oResolution.Title = Title
+        ds.Resolution.AddResolutionRow(oResolution)
+        Return Main.Data.ResolutionUpdate(ds).Resolution.Cast(Of M2Common.DB_1_0.ResolutionRow).Single(Function(r) r.Title = Title).ResolutionID
+    End Function
+
     ''' <summary>Answers the next message box with the button of the given text.</summary>
     Private Shared Sub AnswerMessageBox(ByVal Button As String)
         Dim oTimer As New Timer With {.Interval = 100}
@@ -83,6 +120,55 @@ Public Class EditorFormsTests
         ClickOn(oAgenda.cmdPreviousMeeting)
         ClientSession.DoEvents()
         Assert.AreEqual(iFirst, oAgenda.moRecord.MeetingID, "Previous goes back to the meeting before.")
+    End Sub
+
+    <Test>
+    Public Sub MinutesMakerFillsTheAttendanceAndSavesIt()
+        Dim iMeeting = AddMeeting(UniqueDay().AddHours(18))
+
+        Main.App.OpenMinutes(0, iMeeting)
+        Dim oMinutes As frmMinutes = Main.App.Minutes
+        ClientSession.DoEvents()
+        ClickTool(oMinutes.tbForm, "MinutesFillAttendance")
+        Assert.Greater(oMinutes.dsMain.Attendance.Select("MeetingID=" & iMeeting).Length, 0, "The meeting group's members are on the roll call.")
+
+        ClickTool(oMinutes.tbForm, "FileSave")
+        Assert.Greater(Main.Data.MinutesGet(0, iMeeting).Attendance.Select("MeetingID=" & iMeeting).Length, 0, "The roll call was saved.")
+    End Sub
+
+    <Test>
+    Public Sub ResolutionSearchFindsTheFileByItsTitle()
+        Dim sTitle = "Search " & Guid.NewGuid.ToString
+        Dim iResolution = AddResolution(sTitle)
+
+        Main.App.OpenResolutionList(0)
+        Main.App.ResolutionList.RunQuery(String.Empty, sTitle, String.Empty, String.Empty, String.Empty, String.Empty, Nothing, False)
+        ClientSession.DoEvents()
+
+        Assert.AreEqual(1, Main.App.ResolutionList.gridMain.Rows.Count)
+        Assert.AreEqual(iResolution, CLng(Main.App.ResolutionList.gridMain.Rows(0).Cells("ResolutionID").Value))
+    End Sub
+
+    <Test>
+    Public Sub AttachmentTakesACommentThatIsSavedWithIt()
+        Dim iResolution = AddResolution("Commented " & Guid.NewGuid.ToString)
+        Dim ds As New M2Common.DB
+        Dim oAttachment = ds.Attachment.NewAttachmentRow
+        oAttachment.ResolutionID = iResolution
+        oAttachment.Title = "Attachment " & Guid.NewGuid.ToString
+        ds.Attachment.AddAttachmentRow(oAttachment)
+        Dim iAttachment = Main.Data.AttachmentUpdate(ds).Attachment.Cast(Of M2Common.DB_1_0.AttachmentRow).Single(Function(a) a.Title = oAttachment.Title).AttachmentID
+
+        Main.App.OpenAttachment(iAttachment)
+        Dim oForm As frmAttachment = DirectCast(Main.App.Attachments(iAttachment), frmAttachment)
+        ClientSession.DoEvents()
+        Dim sComment = "Comment " & Guid.NewGuid.ToString
+        AnswerInputBox(sComment)
+        GetType(LinkLabel).GetMethod("OnLinkClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(oForm.lnkAddComment, New Object() {New LinkLabelLinkClickedEventArgs(Nothing)})
+        ClientSession.DoEvents()
+        ClickTool(oForm.tbForm, "FileSave")
+
+        Assert.AreEqual(1, Main.Data.AttachmentGet(iAttachment).ResLog.Select("Comment=" & M2Common.Util.SQLStr(sComment)).Length, "The comment was saved with the attachment.")
     End Sub
 
 End Class

@@ -1,0 +1,208 @@
+Option Compare Text
+
+Imports Infragistics.Win.UltraWinToolbars
+Imports M2Common
+Imports MinuteTraq.MTCUtil
+
+' The Minutes Maker's toolbar and menus (tbForm), in the manner of frmAgenda's: the speaker sign-up
+' handlers first, then each tool key the designer declares to the form's own method.
+Partial Public Class frmMinutes
+
+    Private Sub tbForm_ToolClick(ByVal Sender As Object, ByVal e As ToolClickEventArgs) Handles tbForm.ToolClick
+        Try
+            If mSpeakerSignupTreeHandler.HandleToolClick(e.Tool.Key, GetSelectedItem()) Then Return
+            If mSpeakerSignupGridHandler.HandleToolClick(e.Tool.Key) Then Return
+
+            ' Statement and motion templates come as "AddStatement_<TemplateID>" / "AddMotion_<TemplateID>".
+            If e.Tool.Key.Contains("_") AndAlso (e.Tool.Key.StartsWith("AddStatement") OrElse e.Tool.Key.StartsWith("AddMotion")) Then
+                HandleAddStatementMotion(e.Tool.Key)
+                Return
+            End If
+
+            ' "MinutesOpen" opens the first version that is offered.
+            Dim sKey As String = e.Tool.Key
+            If sKey = "MinutesOpen" Then
+                For Each sVersion As String In New String() {"Full", "Public", "Staff", "Board"}
+                    If tbForm.Tools("MinutesOpen" & sVersion).SharedProps.Enabled Then
+                        sKey &= sVersion
+                        Exit For
+                    End If
+                Next
+            End If
+
+            Select Case sKey
+                Case "FileSave"
+                    SaveRecord(False)
+                Case "MinutesSaveClose"
+                    If SaveRecord(False) <> MsgBoxResult.Cancel Then Me.Close(True)
+                Case "FilePrint", "FilePrintPreview", "MinutesOpenFull"
+                    OpenMinutes(TemplateSetDocType.FullMinutes)
+                Case "MinutesOpenPublic"
+                    OpenMinutes(TemplateSetDocType.PublicMinutes)
+                Case "MinutesOpenBoard"
+                    OpenMinutes(TemplateSetDocType.BoardMinutes)
+                Case "MinutesOpenStaff"
+                    OpenMinutes(TemplateSetDocType.StaffMinutes)
+                Case "MinutesRefresh"
+                    LoadTree()
+                Case "MinutesSettings"
+                    App.OpenSettings(SettingsMode.Minutes)
+                Case "MinutesEditTemplateSet"
+                    App.OpenTemplateSet(Data.Cache.Util.GetTemplateSetID(moRecord.MeetingRow, DefaultTemplateSets.Minutes))
+                Case "MinutesAutoFill"
+                    AutoFill()
+                Case "MinutesAutoFillAgenda", "MinutesImportAgenda"
+                    If sKey = "MinutesImportAgenda" Then ImportAgenda() Else AutoFillFromAgenda()
+                Case "MinutesFinalize", "MinutesStatusFinal"
+                    FinalizeMinutes()
+                Case "MinutesUnFinalize", "MinutesStatusDraft"
+                    UnFinalizeMinutes()
+                Case "MinutesPublish"
+                    PublishMinutes()
+                Case "MinutesGenerate", "MinutesGenerate2"
+                    Generate()
+                Case "MinutesGenerateWord"
+                    GenerateWordMinutes()
+                Case "MinutesGeneratePDF"
+                    GeneratePDFMinutes()
+                Case "MinutesSynchronizeAttachments"
+                    SynchronizeAttachments()
+                Case "MinutesSaveBackup"
+                    SaveBackup()
+                Case "MinutesOpenBackup"
+                    OpenBackup()
+                Case "MinutesSaveDefaultOutline"
+                    SaveDefaultOutline()
+                Case "MinutesClearDefaultOutline"
+                    ClearDefaultOutline()
+                Case "MinutesNewTask"
+                    NewTask()
+                Case "MinutesTranscribing", "MinutesTranscriptionMode"
+                    If CType(e.Tool, StateButtonTool).Checked Then StartTranscription() Else StopTranscription()
+                Case "MinutesTimeMode", "TimeDimShowDates"
+                    OpenTimeDimensions()
+
+                    ' Navigation
+                Case "MinutesNextItem"
+                    NavigateItem(1)
+                Case "MinutesPreviousItem"
+                    NavigateItem(-1)
+                Case "MinutesHome"
+                    NavigateHome()
+                Case "MinutesRollCall"
+                    NavigateRollCall()
+
+                    ' Adding items
+                Case "MinutesTreeNewSection"
+                    AddNewItem(MinutesItemType.Section)
+                Case "MinutesAddConsentAgenda"
+                    AddNewItem(MinutesItemType.Consent)
+                Case "MinutesAddMotion", "MinutesAddMotionBlank"
+                    AddNewItem(MinutesItemType.Motion)
+                Case "MinutesAddStatement", "MinutesAddStatementBlank"
+                    AddNewItem(MinutesItemType.Statement)
+                Case "MinutesAddRollCall"
+                    AddRollCall("Roll Call", Nothing, -1)
+                    SaveTree()
+                Case "MinutesAddResolution"
+                    Dim oResolution As DB_1_0.ResolutionRow = GetSelectedResolutionFromGrid()
+                    If oResolution IsNot Nothing Then AddResolution(oResolution, Nothing, -1) : SaveTree()
+                Case "MinutesAddCommunication"
+                    Dim oCommunication As DB_1_0.CommunicationRow = GetSelectedCommunicationFromGrid()
+                    If oCommunication IsNot Nothing Then AddCommunication(oCommunication, Nothing, -1) : SaveTree()
+                Case "MinutesAddPublicHearing"
+                    Dim oHearing As DB_1_0.PublicHearingRow = GetSelectedPublicHearingFromGrid()
+                    If oHearing IsNot Nothing Then AddPublicHearing(oHearing, Nothing, -1) : SaveTree()
+                Case "MinutesAddMinutes"
+                    Dim oMinutes As DB_1_0.MinutesRow = GetSelectedMinutesFromGrid()
+                    If oMinutes IsNot Nothing Then AddMinutes(oMinutes, Nothing, -1) : SaveTree()
+
+                    ' The outline
+                Case "MinutesTreeOpen", "ResolutionOpen"
+                    OpenSelectedItem()
+                Case "MinutesTreeRename"
+                    Dim oItem As DB_1_0.MinutesItemRow = AgendaItemWrapperUtil.AsMinutesItem(GetSelectedItem())
+                    If oItem IsNot Nothing Then BeginEditNode(oItem)
+                Case "MinutesTreeDelete"
+                    DeleteSelectedNodes(True)
+                Case "MinutesTreeDuplicate"
+                    DuplicateSelectedItem()
+                Case "MinutesTreeMove"
+                    MoveSelectedNodes()
+                Case "MinutesTreeDoNotNumber"
+                    SetDoNotNumberSelection(CType(e.Tool, StateButtonTool).Checked)
+                Case "MinutesTreeContinuousNumbering"
+                    SetContinuousNumberingSelection(CType(e.Tool, StateButtonTool).Checked)
+                Case "OutlineFormatList"
+                    SetOutlineFormatSelection(Byte.Parse(e.ListToolItem.Value.ToString()))
+                Case "MinutesNumberResolutionsClear", "MinutesTreeClearResolutionNum"
+                    ClearResolutionNumbers()
+                Case "MinutesTreeAllPresent"
+                    AllPresent()
+                Case "MinutesTreeMarkRemainingAbsent"
+                    MarkRemainingAbsent()
+                Case "MinutesFillAttendance"
+                    AttendanceFill()
+
+                    ' Legislative files and the side lists
+                Case "ResolutionRefreshList"
+                    RequeryResolutions(True)
+                Case "ResolutionClerkLockAll"
+                    ClerkLockUnlockAll(True)
+                Case "ResolutionClerkUnlockAll"
+                    ClerkLockUnlockAll(False)
+                Case "ResolutionClerkLockToggle"
+                    ClerkLockToggle(AgendaItemWrapperUtil.ResolutionID(GetSelectedItem()))
+                Case "CommunicationsRefreshList"
+                    RequeryCommunications(True)
+                Case "CommunicationOpen"
+                    Dim oCommunication As DB_1_0.CommunicationRow = GetSelectedCommunicationFromGrid()
+                    If oCommunication IsNot Nothing Then App.OpenCommunication(oCommunication.CommunicationID)
+                Case "PublicHearingsRefreshList"
+                    RequeryPublicHearings(True)
+                Case "PublicHearingOpen"
+                    Dim oHearing As DB_1_0.PublicHearingRow = GetSelectedPublicHearingFromGrid()
+                    If oHearing IsNot Nothing Then App.OpenPublicHearing(oHearing.PublicHearingID)
+                Case "MinAcceptRefreshList"
+                    RequeryMinutes(True)
+                Case "MinAcceptOpen"
+                    Dim oMinutes As DB_1_0.MinutesRow = GetSelectedMinutesFromGrid()
+                    If oMinutes IsNot Nothing Then App.OpenMinutes(oMinutes.MinutesID)
+                Case "PublicSpeakersRefreshList"
+                    RequerySpeakers(True)
+                Case "ChangeIndicatorRefresh"
+                    RefreshChangeIndicatorGrid()
+                Case "ChangesOpenItem"
+                    ChangeIndicatorOpenItem()
+                Case "ChangesExportToExcel"
+                    ChangeIndicatorExport()
+                Case "WorkItemAddNew"
+                    WorkItemAdd()
+
+                    ' Flags and tags
+                Case "FlagRed"
+                    SetFlag(FlagStatus.Red)
+                Case "FlagBlue"
+                    SetFlag(FlagStatus.Blue)
+                Case "FlagGreen"
+                    SetFlag(FlagStatus.Green)
+                Case "FlagWhite"
+                    SetFlag(FlagStatus.White)
+                Case "FlagYellow"
+                    SetFlag(FlagStatus.Yellow)
+                Case "FlagComplete"
+                    SetFlag(FlagStatus.Complete)
+                Case "FlagClear"
+                    SetFlag(0)
+                Case "TagList"
+                    Dim li As ListToolItem = CType(e.Tool, ListTool).SelectedItem
+                    TagSelectedItems(If(li Is Nothing, 0S, Short.Parse(li.Key)))
+                Case "TagClear"
+                    TagSelectedItems(0)
+            End Select
+        Catch ex As Exception
+            ExBox(ex, "There was an error in ToolClick" & vbCrLf & ex.Message, MsgBoxStyle.Exclamation, "Error Performing Command")
+        End Try
+    End Sub
+
+End Class
