@@ -166,9 +166,10 @@ Public Class EditorFormsTests
         AnswerInputBox(sComment)
         GetType(LinkLabel).GetMethod("OnLinkClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(oForm.lnkAddComment, New Object() {New LinkLabelLinkClickedEventArgs(Nothing)})
         ClientSession.DoEvents()
+        Assert.AreEqual(1, oForm.dsMain.ResLog.Select("Comment=" & M2Common.Util.SQLStr(sComment)).Length, "The comment stands in the log.")
         ClickTool(oForm.tbForm, "FileSave")
 
-        Assert.AreEqual(1, Main.Data.AttachmentGet(iAttachment).ResLog.Select("Comment=" & M2Common.Util.SQLStr(sComment)).Length, "The comment was saved with the attachment.")
+        Assert.AreEqual(1, Main.Data.ResolutionGet(iResolution).ResLog.Select("AttachmentID=" & iAttachment & " AND Comment=" & M2Common.Util.SQLStr(sComment)).Length, "The comment was saved in the file's log.")
     End Sub
 
 End Class
