@@ -672,6 +672,63 @@ Partial Public Class frmMain
         PopupMenuTool313.Tools.AddRange(New Infragistics.Win.UltraWinToolbars.ToolBase() {ListTool314})
         ListTool315.SharedPropsInternal.Caption = "Pause Graphics"
         ComboBoxTool316.SharedPropsInternal.Caption = "Quick Find"
+        ' The Formatting toolbar: the text editors of the record windows (FragmentEditor) take their
+        ' file format, font, alignment, merge field, template and spelling tools from it.
+        Dim optionSetFileFormat As New Infragistics.Win.UltraWinToolbars.OptionSet("FileFormat", False)
+        Me.tbMain.OptionSets.Add(optionSetFileFormat)
+        Me.tbMain.OptionSets.Add(New Infragistics.Win.UltraWinToolbars.OptionSet("TextAlign", False))
+        Dim fileFormatTool As New Infragistics.Win.UltraWinToolbars.PopupMenuTool("FileFormat")
+        Dim fileFormatTextTool As New Infragistics.Win.UltraWinToolbars.StateButtonTool("FileFormatText")
+        Dim fileFormatRichTextTool As New Infragistics.Win.UltraWinToolbars.StateButtonTool("FileFormatRichText")
+        Dim fileFormatWordTool As New Infragistics.Win.UltraWinToolbars.StateButtonTool("FileFormatWord")
+        Dim formatFontTool As New Infragistics.Win.UltraWinToolbars.FontListTool("FormatFont")
+        Dim formatFontSizeTool As New Infragistics.Win.UltraWinToolbars.ComboBoxTool("FormatFontSize")
+        Dim formatFontColorTool As New Infragistics.Win.UltraWinToolbars.PopupColorPickerTool("FormatFontColor")
+        Dim formatFontBoldTool As New Infragistics.Win.UltraWinToolbars.StateButtonTool("FormatFontBold")
+        Dim formatFontItalicTool As New Infragistics.Win.UltraWinToolbars.StateButtonTool("FormatFontItalic")
+        Dim formatFontUnderlineTool As New Infragistics.Win.UltraWinToolbars.StateButtonTool("FormatFontUnderline")
+        Dim formatFontStrikeTool As New Infragistics.Win.UltraWinToolbars.StateButtonTool("FormatFontStrike")
+        Dim formatAlignLeftTool As New Infragistics.Win.UltraWinToolbars.StateButtonTool("FormatAlignLeft")
+        Dim formatAlignCenterTool As New Infragistics.Win.UltraWinToolbars.StateButtonTool("FormatAlignCenter")
+        Dim formatAlignRightTool As New Infragistics.Win.UltraWinToolbars.StateButtonTool("FormatAlignRight")
+        Dim formatIndentDecreaseTool As New Infragistics.Win.UltraWinToolbars.ButtonTool("FormatIndentDecrease")
+        Dim formatIndentIncreaseTool As New Infragistics.Win.UltraWinToolbars.ButtonTool("FormatIndentIncrease")
+        Dim formatMergeFieldsTool As New Infragistics.Win.UltraWinToolbars.PopupMenuTool("FormatMergeFields")
+        Dim mergeFieldsTool As New Infragistics.Win.UltraWinToolbars.ListTool("MergeFields")
+        Dim useTemplateTool As New Infragistics.Win.UltraWinToolbars.ButtonTool("UseTemplate")
+        Dim spellCheckTool As New Infragistics.Win.UltraWinToolbars.ButtonTool("SpellCheck")
+        Dim editorOpenWordTool As New Infragistics.Win.UltraWinToolbars.ButtonTool("EditorOpenWord")
+        fileFormatTool.SharedPropsInternal.Caption = "Format"
+        fileFormatTextTool.OptionSetKey = "FileFormat"
+        fileFormatTextTool.SharedPropsInternal.Caption = "Plain Text"
+        fileFormatRichTextTool.OptionSetKey = "FileFormat"
+        fileFormatRichTextTool.SharedPropsInternal.Caption = "Rich Text"
+        fileFormatWordTool.OptionSetKey = "FileFormat"
+        fileFormatWordTool.SharedPropsInternal.Caption = "Word Document"
+        formatFontTool.SharedPropsInternal.Caption = "Font"
+        formatFontSizeTool.SharedPropsInternal.Caption = "Font Size"
+        formatFontColorTool.SharedPropsInternal.Caption = "Font Color"
+        formatFontBoldTool.SharedPropsInternal.Caption = "Bold"
+        formatFontItalicTool.SharedPropsInternal.Caption = "Italic"
+        formatFontUnderlineTool.SharedPropsInternal.Caption = "Underline"
+        formatFontStrikeTool.SharedPropsInternal.Caption = "Strikeout"
+        formatAlignLeftTool.OptionSetKey = "TextAlign"
+        formatAlignCenterTool.OptionSetKey = "TextAlign"
+        formatAlignRightTool.OptionSetKey = "TextAlign"
+        formatAlignLeftTool.SharedPropsInternal.Caption = "Align Left"
+        formatAlignCenterTool.SharedPropsInternal.Caption = "Center"
+        formatAlignRightTool.SharedPropsInternal.Caption = "Align Right"
+        formatIndentDecreaseTool.SharedPropsInternal.Caption = "Decrease Indent"
+        formatIndentIncreaseTool.SharedPropsInternal.Caption = "Increase Indent"
+        formatMergeFieldsTool.SharedPropsInternal.Caption = "Merge Fields"
+        mergeFieldsTool.SharedPropsInternal.Caption = "Merge Fields"
+        useTemplateTool.SharedPropsInternal.Caption = "Use Template"
+        spellCheckTool.SharedPropsInternal.Caption = "Spelling"
+        editorOpenWordTool.SharedPropsInternal.Caption = "Open in Word"
+        Me.tbMain.Tools.AddRange(New Infragistics.Win.UltraWinToolbars.ToolBase() {fileFormatTool, fileFormatTextTool, fileFormatRichTextTool, fileFormatWordTool, formatFontTool, formatFontSizeTool, formatFontColorTool, formatFontBoldTool, formatFontItalicTool, formatFontUnderlineTool, formatFontStrikeTool, formatAlignLeftTool, formatAlignCenterTool, formatAlignRightTool, formatIndentDecreaseTool, formatIndentIncreaseTool, formatMergeFieldsTool, mergeFieldsTool, useTemplateTool, spellCheckTool, editorOpenWordTool})
+        fileFormatTool.Tools.AddRange(New Infragistics.Win.UltraWinToolbars.ToolBase() {New Infragistics.Win.UltraWinToolbars.StateButtonTool("FileFormatText"), New Infragistics.Win.UltraWinToolbars.StateButtonTool("FileFormatRichText"), New Infragistics.Win.UltraWinToolbars.StateButtonTool("FileFormatWord")})
+        formatMergeFieldsTool.Tools.AddRange(New Infragistics.Win.UltraWinToolbars.ToolBase() {New Infragistics.Win.UltraWinToolbars.ListTool("MergeFields")})
+        UltraToolbar3.NonInheritedTools.AddRange(New Infragistics.Win.UltraWinToolbars.ToolBase() {New Infragistics.Win.UltraWinToolbars.PopupMenuTool("FileFormat"), New Infragistics.Win.UltraWinToolbars.FontListTool("FormatFont"), New Infragistics.Win.UltraWinToolbars.ComboBoxTool("FormatFontSize"), New Infragistics.Win.UltraWinToolbars.StateButtonTool("FormatFontBold"), New Infragistics.Win.UltraWinToolbars.StateButtonTool("FormatFontItalic"), New Infragistics.Win.UltraWinToolbars.StateButtonTool("FormatFontUnderline"), New Infragistics.Win.UltraWinToolbars.StateButtonTool("FormatFontStrike"), New Infragistics.Win.UltraWinToolbars.PopupColorPickerTool("FormatFontColor"), New Infragistics.Win.UltraWinToolbars.StateButtonTool("FormatAlignLeft"), New Infragistics.Win.UltraWinToolbars.StateButtonTool("FormatAlignCenter"), New Infragistics.Win.UltraWinToolbars.StateButtonTool("FormatAlignRight"), New Infragistics.Win.UltraWinToolbars.ButtonTool("FormatIndentDecrease"), New Infragistics.Win.UltraWinToolbars.ButtonTool("FormatIndentIncrease"), New Infragistics.Win.UltraWinToolbars.PopupMenuTool("FormatMergeFields"), New Infragistics.Win.UltraWinToolbars.ButtonTool("UseTemplate"), New Infragistics.Win.UltraWinToolbars.ButtonTool("SpellCheck"), New Infragistics.Win.UltraWinToolbars.ButtonTool("EditorOpenWord")})
         Me.tbMain.Tools.AddRange(New Infragistics.Win.UltraWinToolbars.ToolBase() {PopupMenuTool19, ButtonTool28, ButtonTool29, PopupMenuTool30, ButtonTool42, ButtonTool43, ButtonTool44, ButtonTool45, ButtonTool46, ButtonTool47, ButtonTool48, ButtonTool49, ButtonTool50, ListTool51, ButtonTool52, ButtonTool53, ButtonTool54, PopupMenuTool55, PopupMenuTool60, PopupMenuTool77, ListTool81, ButtonTool82, ButtonTool83, ButtonTool84, ButtonTool85, ButtonTool86, ButtonTool87, ButtonTool88, ButtonTool89, ButtonTool90, ButtonTool91, ButtonTool92, ButtonTool93, ButtonTool94, ButtonTool95, ButtonTool96, ButtonTool97, ButtonTool98, ButtonTool99, ButtonTool100, ButtonTool101, ButtonTool102, ButtonTool103, PopupMenuTool104, ButtonTool110, ButtonTool111, ButtonTool112, StateButtonTool113, StateButtonTool114, PopupMenuTool115, StateButtonTool122, StateButtonTool123, ButtonTool124, ButtonTool125, PopupMenuTool126, ButtonTool134, StateButtonTool135, StateButtonTool136, StateButtonTool137, StateButtonTool138, StateButtonTool139, StateButtonTool140, ButtonTool141, PopupMenuTool142, ButtonTool175, ButtonTool176, ButtonTool177, ButtonTool178, ButtonTool179, ButtonTool180, ButtonTool181, ButtonTool182, ButtonTool183, ButtonTool184, ButtonTool185, ButtonTool186, ButtonTool187, ButtonTool188, ButtonTool189, ButtonTool190, ButtonTool191, ButtonTool192, ButtonTool193, ButtonTool194, ButtonTool195, ButtonTool196, ButtonTool197, ButtonTool198, ButtonTool199, ButtonTool200, ButtonTool201, ButtonTool202, ButtonTool203, ButtonTool204, ButtonTool205, ButtonTool206, PopupMenuTool207, ButtonTool230, ButtonTool231, ButtonTool232, ButtonTool233, ButtonTool234, ButtonTool235, ButtonTool236, ButtonTool237, ButtonTool238, ButtonTool239, ButtonTool240, ButtonTool241, ButtonTool242, ButtonTool243, PopupMenuTool244, PopupMenuTool250, ButtonTool253, ButtonTool254, ButtonTool255, ButtonTool256, ButtonTool257, StateButtonTool258, ButtonTool259, ButtonTool260, ButtonTool261, StateButtonTool262, StateButtonTool263, ListTool264, ButtonTool265, PopupMenuTool266, ButtonTool272, ButtonTool273, ButtonTool274, ListTool275, ListTool276, PopupMenuTool277, ButtonTool284, ButtonTool285, ButtonTool286, ButtonTool287, ButtonTool288, ListTool289, PopupMenuTool290, ButtonTool302, ButtonTool303, ButtonTool304, ButtonTool305, ButtonTool306, ButtonTool307, ButtonTool308, ButtonTool309, StateButtonTool310, ButtonTool311, ButtonTool312, PopupMenuTool313, ListTool315, ComboBoxTool316, ButtonTool317})
         '
         '_frmMain_Toolbars_Dock_Area_Left
