@@ -132,7 +132,7 @@ Partial Public Class MinuteTraqData
             ' With constraints off, merging rows that break DB keys or relations does not
             ' throw here. The synchronous MinutesGet_Wizard does not set this.
             EndMinutesGet_Wizard.EnforceConstraints = False
-            CType(EndMinutesGet_Wizard, System.Data.DataSet).Merge(CType(CType(MyBase.EndMinutesGet_Wizard(ar), DB), System.Data.DataSet))
+            CType(EndMinutesGet_Wizard, System.Data.DataSet).Merge(CType(MyBase.EndMinutesGet_Wizard(ar), System.Data.DataSet))
             CacheMerge(Nothing, EndMinutesGet_Wizard)
             RaiseEvent RefreshMinutes(MTDataAction.MinutesGet, EndMinutesGet_Wizard)
             RaiseEvent RefreshResolutions(MTDataAction.ResolutionFind, EndMinutesGet_Wizard)

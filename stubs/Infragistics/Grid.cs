@@ -318,6 +318,12 @@ namespace Infragistics.Win.UltraWinGrid
     [Flags] public enum SpecialKeys { None = 0, Shift = 1, Alt = 4, All = 7 }
     public class GridKeyActionMappings : List<GridKeyActionMapping>
     {
+        /// <summary>A grid starts with its default mappings: the arrow keys move to the row below and above.</summary>
+        public GridKeyActionMappings()
+        {
+            Add(new GridKeyActionMapping(Keys.Down, UltraGridAction.BelowCell, UltraGridState.IsDroppedDown, UltraGridState.InEdit, SpecialKeys.Alt, 0));
+            Add(new GridKeyActionMapping(Keys.Up, UltraGridAction.AboveCell, UltraGridState.IsDroppedDown, UltraGridState.InEdit, SpecialKeys.Alt, 0));
+        }
         public GridKeyActionMapping[] GetActionMappings(Keys key, UltraGridState state, SpecialKeys special) { return FindAll(m => m.KeyCode == key).ToArray(); }
     }
 

@@ -131,6 +131,13 @@ namespace MinuteTraqServer
             if (verb == "GET" && sController == "internal" && sAction.Equals("TallerioIntegration", StringComparison.OrdinalIgnoreCase) &&
                 route.Count == 3 && route[2].Equals("SyncHistory", StringComparison.OrdinalIgnoreCase))
                 return SyncHistory(context, db);
+            // A meeting's recording (the Minutes Maker's media view): the stand-in records no
+            // meetings, so there is none (null), as for a meeting nobody recorded.
+            if (verb == "GET" && sController == "media" && sAction.Equals("FromMeeting", StringComparison.OrdinalIgnoreCase) && route.Count == 3)
+                return null;
+            // The encoder best placed to record a meeting: the stand-in has no media encoders (null).
+            if (verb == "GET" && sController == "encoder" && sAction.Equals("BestForMeeting", StringComparison.OrdinalIgnoreCase) && route.Count == 3)
+                return null;
             if (verb == "GET" && sController == "meeting" && sAction == "")
                 return MeetingList(context, db);
             if (verb == "GET" && sController == "meeting" && route.Count == 3 && route[2].Equals("Speakers", StringComparison.OrdinalIgnoreCase))

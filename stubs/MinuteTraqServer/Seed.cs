@@ -1,3 +1,4 @@
+using System.Collections.Generic;
 // Stand-in for the MinuteTraq server: the first data of the agency "master" (the agency itself,
 // the user admin/admin, the accounts the boardroom kiosk and voter sign in with, lookup tables
 // from M2Common's (else MinuteTraqMisc's) enums, a few departments, a meeting location, meeting
@@ -29,6 +30,10 @@ namespace MinuteTraqServer
                 if (e == null || !e.IsEnum) continue;
                 if (!t.PrimaryKey[0].AutoIncrement || (t.Columns.Count > 1 && t.Columns[1].ColumnName == t.TableName + "Name")) s.FillLookup(t.TableName, e);
             }
+            // Outline formats show an example of their numbering in the editors' format lists.
+            var examples = new Dictionary<int, string> { { 0, "(none)" }, { 1, "Default" }, { 2, "Not Specified" }, { 10, "Automatic" }, { 20, "I." }, { 25, "i." }, { 40, "A." }, { 45, "a." }, { 60, "1." } };
+            foreach (DataRow r in s.Db.Tables["OutlineFormat"].Rows)
+                if (r["Example"] == DBNull.Value && examples.ContainsKey(Convert.ToInt32(r["OutlineFormatID"]))) r["Example"] = examples[Convert.ToInt32(r["OutlineFormatID"])];
         }
 
         public static void Fill(Store s)

@@ -340,8 +340,26 @@ Partial Public Class MinuteTraqApp
         Loading.lblText.Text = Text
         Loading.AsyncAction = AsyncAction
         Loading.AsyncArgs = AsyncArgs
+        ' The call the box waits for may have ended before it shows (CloseLoading then finds no
+        ' window to close): it is not shown, or it closes as soon as it shows.
+        Dim oLoading As frmLoading = Loading
+        SyncLock LoadingLock
+            If mfLoadingCallEnded Then mfLoadingCallEnded = False : Return
+        End SyncLock
+        Dim onShown As EventHandler = Sub()
+                                          SyncLock LoadingLock
+                                              If mfLoadingCallEnded Then oLoading.Close()
+                                          End SyncLock
+                                      End Sub
+        AddHandler oLoading.Shown, onShown
         Loading.ShowDialog()
+        RemoveHandler oLoading.Shown, onShown
+        SyncLock LoadingLock
+            mfLoadingCallEnded = False
+        End SyncLock
     End Sub
+    Private Shared ReadOnly LoadingLock As New Object
+    Private Shared mfLoadingCallEnded As Boolean
     ''' <summary>
     ''' The signature matches AsyncCallback, so this can be passed as the completion callback of an
     ''' asynchronous call and may run on a worker thread. In that case the close is marshalled to
@@ -351,7 +369,12 @@ Partial Public Class MinuteTraqApp
         ' Errors are ignored, so a late call after the dialog has already gone returns quietly
         ' instead of raising.
         On Error Resume Next
-        If Main.App.Loading Is Nothing Then Return
+        If ar IsNot Nothing Then
+            SyncLock LoadingLock
+                mfLoadingCallEnded = True
+            End SyncLock
+        End If
+        If Main.App.Loading Is Nothing OrElse Not Main.App.Loading.IsHandleCreated Then Return
         If Main.App.Loading.InvokeRequired Then
             Main.App.Loading.Invoke(New CloseDelegate(AddressOf CloseLoadingInvoke))
         Else
