@@ -465,6 +465,8 @@ Partial Public Class frmMain
         Me.imlSmall.Images.Add(My.Resources.Resources.forbidden)
         Me.imlSmall.Images.Add(My.Resources.Resources.check)
         Me.imlSmall.Images.Add(My.Resources.lock_small)
+        ' The recent documents' icons (RefreshMRU takes them by index, up to 67) have no images here: blank ones keep their places.
+        For iBlank As Integer = Me.imlSmall.Images.Count To 67 : Me.imlSmall.Images.Add(New System.Drawing.Bitmap(16, 16)) : Next
         '
         'tbMain
         '

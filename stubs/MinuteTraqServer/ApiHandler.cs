@@ -128,6 +128,10 @@ namespace MinuteTraqServer
                                                   .Select(d => new { ID = Convert.ToInt64(d["DepartmentID"]), Name = (string)d["DepartmentName"], NeedsToBeResolved = false }).ToList();
                 }
             }
+            // A meeting's Tallerio event (the sync record): the stand-in syncs no meetings (null).
+            if (verb == "GET" && sController == "internal" && sAction.Equals("TallerioIntegration", StringComparison.OrdinalIgnoreCase) &&
+                route.Count == 4 && route[2].Equals("Meeting", StringComparison.OrdinalIgnoreCase))
+                return null;
             if (verb == "GET" && sController == "internal" && sAction.Equals("TallerioIntegration", StringComparison.OrdinalIgnoreCase) &&
                 route.Count == 3 && route[2].Equals("SyncHistory", StringComparison.OrdinalIgnoreCase))
                 return SyncHistory(context, db);
@@ -135,9 +139,10 @@ namespace MinuteTraqServer
             // meetings, so there is none (null), as for a meeting nobody recorded.
             if (verb == "GET" && sController == "media" && sAction.Equals("FromMeeting", StringComparison.OrdinalIgnoreCase) && route.Count == 3)
                 return null;
-            // The encoder best placed to record a meeting: the stand-in has no media encoders (null).
+            // The encoder best placed to record a meeting: the stand-in has no media encoders, so the
+            // summary names none (ID 0).
             if (verb == "GET" && sController == "encoder" && sAction.Equals("BestForMeeting", StringComparison.OrdinalIgnoreCase) && route.Count == 3)
-                return null;
+                return new { ID = 0 };
             if (verb == "GET" && sController == "meeting" && sAction == "")
                 return MeetingList(context, db);
             if (verb == "GET" && sController == "meeting" && route.Count == 3 && route[2].Equals("Speakers", StringComparison.OrdinalIgnoreCase))

@@ -28,6 +28,50 @@ Public Class EditorFormsTests
         Return dsSaved.Meeting.Cast(Of M2Common.DB_1_0.MeetingRow).Single(Function(m) m.MeetingDate = [When]).MeetingID
     End Function
 
+    ''' <summary>
+    ''' Adds a meeting group of its own (so the test's members don't join another test's roll call)
+    ''' with one voting member, and a meeting of it; gives the meeting's ID.
+    ''' </summary>
+    Private Shared Function AddMeetingOfNewGroup() As Integer
+        Dim sName = "Board " & Guid.NewGuid.ToString
+        Dim ds As New M2Common.DB
+        Dim oGroup = ds.Department.NewDepartmentRow
+        oGroup.DepartmentName = sName
+        oGroup.MeetingGroup = True
+        ds.Department.AddDepartmentRow(oGroup)
+        Dim iGroup = Main.Data.DepartmentUpdate(ds).Department.Cast(Of M2Common.DB_1_0.DepartmentRow).Single(Function(d) d.DepartmentName = sName).DepartmentID
+
+        ds = New M2Common.DB
+        Dim oType = ds.MeetingType.NewMeetingTypeRow
+        oType.MeetingTypeName = sName
+        oType.MeetingGroupID = iGroup
+        ds.MeetingType.AddMeetingTypeRow(oType)
+        Dim iType = Main.Data.MeetingTypeUpdate(ds).MeetingType.Cast(Of M2Common.DB_1_0.MeetingTypeRow).Single(Function(t) t.MeetingTypeName = sName).MeetingTypeID
+
+        ds = New M2Common.DB
+        Dim oUser = ds.UserAccount.NewUserAccountRow
+        oUser.UserName = sName
+        oUser.UserLogin = sName
+        oUser.FirstName = "Member"
+        oUser.LastName = sName
+        ds.UserAccount.AddUserAccountRow(oUser)
+        Dim oMember = ds.UserDepartment.NewUserDepartmentRow
+        oMember.UserID = oUser.UserID
+        oMember.DepartmentID = iGroup
+        oMember.Voter = True
+        ds.UserDepartment.AddUserDepartmentRow(oMember)
+        Main.Data.UserAccountUpdate(ds)
+
+        ds = New M2Common.DB
+        Dim oMeeting = ds.Meeting.NewMeetingRow
+        oMeeting.MeetingDate = UniqueDay().AddHours(18)
+        oMeeting.DepartmentID = iGroup
+        oMeeting.MeetingTypeID = iType
+        oMeeting.MeetingStatusID = MeetingStatus.Scheduled
+        ds.Meeting.AddMeetingRow(oMeeting)
+        Return Main.Data.MeetingUpdate(ds).Meeting.Cast(Of M2Common.DB_1_0.MeetingRow).Single(Function(m) m.DepartmentID = iGroup).MeetingID
+    End Function
+
     ''' <summary>Meeting times of one test: a day of their own far ahead, so no other test's meeting falls between.</summary>
     Private Shared Function UniqueDay() As Date
         Return New Date(2200, 1, 1).AddDays(New Random(Guid.NewGuid.GetHashCode).Next(1, 300000))
@@ -124,7 +168,7 @@ Public Class EditorFormsTests
 
     <Test>
     Public Sub MinutesMakerFillsTheAttendanceAndSavesIt()
-        Dim iMeeting = AddMeeting(UniqueDay().AddHours(18))
+        Dim iMeeting = AddMeetingOfNewGroup()
 
         Main.App.OpenMinutes(0, iMeeting)
         Dim oMinutes As frmMinutes = Main.App.Minutes
