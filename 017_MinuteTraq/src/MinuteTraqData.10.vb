@@ -112,7 +112,7 @@ Partial Public Class MinuteTraqData
             ' One service call returns minutes, resolutions, public hearings and
             ' communications together. That is why four refresh events are raised from the
             ' same DB.
-            CType(MinutesGet_Wizard, System.Data.DataSet).Merge(CType(CType(MyBase.MinutesGet_Wizard(MinutesID, MeetingID, ResStatus, MeetingFilter), DB), System.Data.DataSet))
+            CType(MinutesGet_Wizard, System.Data.DataSet).Merge(CType(MyBase.MinutesGet_Wizard(MinutesID, MeetingID, ResStatus, MeetingFilter), System.Data.DataSet))
             CacheMerge(Nothing, MinutesGet_Wizard)
             RaiseEvent RefreshMinutes(MTDataAction.MinutesGet, MinutesGet_Wizard)
             RaiseEvent RefreshResolutions(MTDataAction.ResolutionFind, MinutesGet_Wizard)

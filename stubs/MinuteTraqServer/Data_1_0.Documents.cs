@@ -280,6 +280,8 @@ namespace MinuteTraqServer
                 {
                     DataRow m = db.Meeting.Rows.Find(iMeeting);
                     if (m != null) Store.CopyRows(result, new[] { m });
+                    // the Minutes Maker's roll call: the meeting's attendance
+                    if (table == "Minutes") Store.CopyRows(result, Live(db.Attendance).Where(r => ToInt(r["MeetingID"]) == iMeeting));
                     if (filter == MeetingFilter.All || filter == MeetingFilter.ItemsWithResolutions)
                     {
                         HashSet<string> statuses = Csv(ResStatus);

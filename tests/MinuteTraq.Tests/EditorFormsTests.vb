@@ -177,7 +177,7 @@ Public Class EditorFormsTests
         Assert.Greater(oMinutes.dsMain.Attendance.Select("MeetingID=" & iMeeting).Length, 0, "The meeting group's members are on the roll call.")
 
         ClickTool(oMinutes.tbForm, "FileSave")
-        Assert.Greater(Main.Data.MinutesGet(0, iMeeting).Attendance.Select("MeetingID=" & iMeeting).Length, 0, "The roll call was saved.")
+        Assert.Greater(Main.Data.MinutesGet_Wizard(0, iMeeting, String.Empty, MinuteTraqService.MeetingFilter.ItemsOnly).Attendance.Select("MeetingID=" & iMeeting).Length, 0, "The roll call was saved.")
     End Sub
 
     <Test>
