@@ -36,6 +36,8 @@ Partial Class frmAgenda
         moRecord = Nothing
         moMeeting = Nothing
         If mSpeakerSignupHandler IsNot Nothing Then mSpeakerSignupHandler.UnloadData()
+        ' A second Dispose finds the dataset gone.
+        If dsMain Is Nothing Then Return
         dsMain.Agenda.Clear()
         dsMain.AgendaItem.Clear()
         dsMain.Resolution.Clear()

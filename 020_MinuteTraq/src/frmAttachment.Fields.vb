@@ -160,6 +160,9 @@ Partial Class frmAttachment
             If moRecord Is Nothing Then Return False
             Me.Validate()
             SaveFields()
+            ' SaveFields writes every field back; a record whose values all stand as loaded is unchanged.
+            If moRecord.RowState = DataRowState.Modified AndAlso moRecord.Table.Columns.Cast(Of DataColumn).All(
+                    Function(c) Object.Equals(moRecord(c, DataRowVersion.Original), moRecord(c, DataRowVersion.Current))) Then moRecord.AcceptChanges()
             Return dsMain.HasChanges
         End Get
     End Property

@@ -328,7 +328,9 @@ Partial Public Class frmResolutionList
     ''' description is empty.
     ''' </summary>
     Private Sub SetFilterButton(ByVal button As Infragistics.Win.Misc.UltraDropDownButton, ByVal ToolButton As StateButtonTool, ByVal field As Control)
-        button.Text = IIf(ToolButton.SharedProps.CustomizerDescription.Length = 0, ToolButton.SharedProps.Caption, ToolButton.SharedProps.CustomizerDescription)
+        ' A filter set with no choice checked leaves its button as it is.
+        If ToolButton Is Nothing Then Return
+        button.Text = IIf(String.IsNullOrEmpty(ToolButton.SharedProps.CustomizerDescription), ToolButton.SharedProps.Caption, ToolButton.SharedProps.CustomizerDescription)
         button.Tag = ToolButton.SharedProps.Tag
         tipForm.SetToolTip(button, ToolButton.ToolTipTextResolved)
         tipForm.SetToolTip(field, ToolButton.ToolTipTextResolved)

@@ -85,7 +85,7 @@ Namespace GarnoDor.Controls
             Get
                 ' Created on first use; ContainerControl ties the error icons to this form.
                 If moErrorProvider Is Nothing Then
-                    moErrorProvider = New System.Windows.Forms.ErrorProvider
+                    moErrorProvider = New ErrorProvider ' GarnoDor's, which the editors (FragmentEditor) keep
                     moErrorProvider.ContainerControl = Me
                 End If
 
