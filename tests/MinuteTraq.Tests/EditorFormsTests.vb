@@ -120,13 +120,14 @@ Public Class EditorFormsTests
         Return Main.Data.ResolutionUpdate(ds).Resolution.Cast(Of M2Common.DB_1_0.ResolutionRow).Single(Function(r) r.Title = Title).ResolutionID
     End Function
 
-    ''' <summary>Answers the next message box with the button of the given text.</summary>
-    Private Shared Sub AnswerMessageBox(ByVal Button As String)
+    ''' <summary>Answers the next message box with the button of the given text; Shown gets its title.</summary>
+    Private Shared Sub AnswerMessageBox(ByVal Button As String, Optional ByVal Shown As Action(Of String) = Nothing)
         Dim oTimer As New Timer With {.Interval = 100}
         AddHandler oTimer.Tick, Sub()
                                     Dim oBox = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Visible AndAlso f.GetType.Name = "MessageBoxForm")
                                     If oBox Is Nothing Then Exit Sub
                                     oTimer.Dispose()
+                                    If Shown IsNot Nothing Then Shown(oBox.Text)
                                     ButtonOf(oBox, Button).PerformClick()
                                 End Sub
         oTimer.Start()
@@ -214,6 +215,35 @@ Public Class EditorFormsTests
         ClickTool(oForm.tbForm, "FileSave")
 
         Assert.AreEqual(1, Main.Data.ResolutionGet(iResolution).ResLog.Select("AttachmentID=" & iAttachment & " AND Comment=" & M2Common.Util.SQLStr(sComment)).Length, "The comment was saved in the file's log.")
+    End Sub
+
+    <Test>
+    Public Sub VoterOptionOnTheRollCallIsOnlyForUsers()
+        Dim iMeeting = AddMeetingOfNewGroup()
+        Main.App.OpenMinutes(0, iMeeting)
+        Dim oMinutes As frmMinutes = Main.App.Minutes
+        ClientSession.DoEvents()
+
+        ' A guest on the roll call (no user account) cannot be made a voter; a member can.
+        ClickTool(oMinutes.tbForm, "MinutesFillAttendance")
+        Dim oGuest = oMinutes.dsMain.Attendance.NewAttendanceRow
+        oGuest.MeetingID = iMeeting
+        oGuest.FullName = "Guest " & Guid.NewGuid.ToString
+        oGuest.Sort = 99
+        oMinutes.dsMain.Attendance.AddAttendanceRow(oGuest)
+        ClientSession.DoEvents()
+
+        Dim sMessage As String = Nothing
+        AnswerMessageBox("OK", Sub(sText) sMessage = sText)
+        Dim oGrid = oMinutes.gridAttendance
+        oGrid.ActiveCell = oGrid.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Single(Function(r) Object.Equals(r.Cells("FullName").Value, oGuest.FullName)).Cells("Voter")
+        Assert.IsFalse(oGrid.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.EnterEditMode), "The guest's Voter cell does not open for editing.")
+        ClientSession.DoEvents()
+        Assert.AreEqual("Invalid Option", sMessage, "The user is told why.")
+
+        oGrid.ActiveCell = oGrid.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).First(Function(r) M2Common.Util.NzI(r.Cells("UserID").Value, 0) > 0).Cells("Voter")
+        Assert.IsTrue(oGrid.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.EnterEditMode), "A member's Voter cell opens.")
+        oGrid.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.UndoCell)
     End Sub
 
 End Class
