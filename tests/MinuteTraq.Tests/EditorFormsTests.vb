@@ -168,7 +168,7 @@ Public Class EditorFormsTests
     End Sub
 
     <Test>
-    Public Sub MinutesMakerFillsTheAttendanceAndSavesIt()
+    Public Sub MinutesMakerFillsTheRollCallAndSavesIt()
         Dim iMeeting = AddMeetingOfNewGroup()
 
         Main.App.OpenMinutes(0, iMeeting)
@@ -179,6 +179,27 @@ Public Class EditorFormsTests
 
         ClickTool(oMinutes.tbForm, "FileSave")
         Assert.Greater(Main.Data.MinutesGet_Wizard(0, iMeeting, String.Empty, MinuteTraqService.MeetingFilter.ItemsOnly).Attendance.Select("MeetingID=" & iMeeting).Length, 0, "The roll call was saved.")
+
+        ' A guest on the roll call (no user account) cannot be made a voter; a member can.
+        Dim oGuest = oMinutes.dsMain.Attendance.NewAttendanceRow
+        oGuest.MeetingID = iMeeting
+        oGuest.FullName = "Guest " & Guid.NewGuid.ToString
+        oGuest.Sort = 99
+        oMinutes.dsMain.Attendance.AddAttendanceRow(oGuest)
+        ClientSession.DoEvents()
+
+        Dim sMessage As String = Nothing
+        AnswerMessageBox("OK", Sub(sText) sMessage = sText)
+        Dim oGrid = oMinutes.gridAttendance
+        oGrid.ActiveCell = oGrid.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Single(Function(r) Object.Equals(r.Cells("FullName").Value, oGuest.FullName)).Cells("Voter")
+        Assert.IsFalse(oGrid.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.EnterEditMode), "The guest's Voter cell does not open for editing.")
+        ClientSession.DoEvents()
+        Assert.AreEqual("Invalid Option", sMessage, "The user is told why.")
+
+        oGrid.ActiveCell = oGrid.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).First(Function(r) M2Common.Util.NzI(r.Cells("UserID").Value, 0) > 0).Cells("Voter")
+        Assert.IsTrue(oGrid.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.EnterEditMode), "A member's Voter cell opens.")
+        oGrid.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.UndoCell)
+        oGuest.Delete()
     End Sub
 
     <Test>
@@ -215,35 +236,6 @@ Public Class EditorFormsTests
         ClickTool(oForm.tbForm, "FileSave")
 
         Assert.AreEqual(1, Main.Data.ResolutionGet(iResolution).ResLog.Select("AttachmentID=" & iAttachment & " AND Comment=" & M2Common.Util.SQLStr(sComment)).Length, "The comment was saved in the file's log.")
-    End Sub
-
-    <Test>
-    Public Sub VoterOptionOnTheRollCallIsOnlyForUsers()
-        Dim iMeeting = AddMeetingOfNewGroup()
-        Main.App.OpenMinutes(0, iMeeting)
-        Dim oMinutes As frmMinutes = Main.App.Minutes
-        ClientSession.DoEvents()
-
-        ' A guest on the roll call (no user account) cannot be made a voter; a member can.
-        ClickTool(oMinutes.tbForm, "MinutesFillAttendance")
-        Dim oGuest = oMinutes.dsMain.Attendance.NewAttendanceRow
-        oGuest.MeetingID = iMeeting
-        oGuest.FullName = "Guest " & Guid.NewGuid.ToString
-        oGuest.Sort = 99
-        oMinutes.dsMain.Attendance.AddAttendanceRow(oGuest)
-        ClientSession.DoEvents()
-
-        Dim sMessage As String = Nothing
-        AnswerMessageBox("OK", Sub(sText) sMessage = sText)
-        Dim oGrid = oMinutes.gridAttendance
-        oGrid.ActiveCell = oGrid.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Single(Function(r) Object.Equals(r.Cells("FullName").Value, oGuest.FullName)).Cells("Voter")
-        Assert.IsFalse(oGrid.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.EnterEditMode), "The guest's Voter cell does not open for editing.")
-        ClientSession.DoEvents()
-        Assert.AreEqual("Invalid Option", sMessage, "The user is told why.")
-
-        oGrid.ActiveCell = oGrid.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).First(Function(r) M2Common.Util.NzI(r.Cells("UserID").Value, 0) > 0).Cells("Voter")
-        Assert.IsTrue(oGrid.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.EnterEditMode), "A member's Voter cell opens.")
-        oGrid.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.UndoCell)
     End Sub
 
 End Class
