@@ -114,7 +114,7 @@ namespace MinuteTraqServer
                     case "startupdata": return StartupData(context, db);
                     case "logo": return Logo(db);
                     case "agencyinfo": return AgencyInfo(db);
-                    case "globalsettings": return new { AllSettings = Settings(db) };
+                    case "globalsettings": return new { AllSettings = WithESignatureService(Settings(db), context) };
                     case "":
                         string sText = context.Request.QueryString["Text"] ?? "";
                         return Rows(db.Agency).Where(a => ((a["AgencyName"] as string) ?? "").IndexOf(sText, StringComparison.OrdinalIgnoreCase) >= 0 ||
@@ -135,9 +135,21 @@ namespace MinuteTraqServer
                 }
             }
             if (sController == "meetingdoctype") return MeetingDocType(context, c, db, verb, sAction);
+            // A meeting's Tallerio event (the sync record): the stand-in syncs no meetings (null).
+            if (verb == "GET" && sController == "internal" && sAction.Equals("TallerioIntegration", StringComparison.OrdinalIgnoreCase) &&
+                route.Count == 4 && route[2].Equals("Meeting", StringComparison.OrdinalIgnoreCase))
+                return null;
             if (verb == "GET" && sController == "internal" && sAction.Equals("TallerioIntegration", StringComparison.OrdinalIgnoreCase) &&
                 route.Count == 3 && route[2].Equals("SyncHistory", StringComparison.OrdinalIgnoreCase))
                 return SyncHistory(context, db);
+            // A meeting's recording (the Minutes Maker's media view): the stand-in records no
+            // meetings, so there is none (null), as for a meeting nobody recorded.
+            if (verb == "GET" && sController == "media" && sAction.Equals("FromMeeting", StringComparison.OrdinalIgnoreCase) && route.Count == 3)
+                return null;
+            // The encoder best placed to record a meeting: the stand-in has no media encoders, so the
+            // summary names none (ID 0).
+            if (verb == "GET" && sController == "encoder" && sAction.Equals("BestForMeeting", StringComparison.OrdinalIgnoreCase) && route.Count == 3)
+                return new { ID = 0 };
             if (verb == "GET" && sController == "meeting" && sAction == "")
                 return MeetingList(context, db);
             if (verb == "GET" && sController == "meeting" && route.Count == 3 && route[2].Equals("Speakers", StringComparison.OrdinalIgnoreCase))
@@ -152,6 +164,17 @@ namespace MinuteTraqServer
         private static IEnumerable<DataRow> Rows(DataTable t)
         {
             return t.Rows.Cast<DataRow>().Where(r => r.RowState != DataRowState.Deleted);
+        }
+
+        /// <summary>
+        /// The e-signature service the program signs with: unless the service settings name one,
+        /// this server's own /esignature routes (version 1).
+        /// </summary>
+        private static Dictionary<string, string> WithESignatureService(Dictionary<string, string> settings, HttpContext context)
+        {
+            if (!settings.ContainsKey("eSignatureServiceUri")) settings["eSignatureServiceUri"] = context.Request.Url.Scheme + "://" + context.Request.Url.Authority + "/esignature";
+            if (!settings.ContainsKey("eSignatureServiceVersion")) settings["eSignatureServiceVersion"] = "1";
+            return settings;
         }
 
         private static Dictionary<string, string> Settings(DB_1_0 db)
@@ -281,7 +304,7 @@ namespace MinuteTraqServer
                 MeetingRanges = new[] { "All", "Recent", "Upcoming", "Past", "Specific" }.Select((n, i) => new { ID = (long)i, Name = n, NeedsToBeResolved = false }).ToList(),
                 MeetingGroups = Rows(db.Department).Where(d => (bool)d["MeetingGroup"] && !(bool)d["Inactive"])
                                                    .Select(d => new { ID = Convert.ToInt64(d["DepartmentID"]), Name = (string)d["DepartmentName"], NeedsToBeResolved = false }).ToList(),
-                APIVersion = "1.0",
+                APIVersion = new { Major = 1, Minor = 0, Build = 0, Revision = 0 },
                 MinimumClientVersion = string.IsNullOrEmpty(sMinimum) ? null : sMinimum,
                 Terminology = (object)null,
                 LicenseInfo = new

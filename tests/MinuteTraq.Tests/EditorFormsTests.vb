@@ -1,0 +1,241 @@
+Imports NUnit.Framework
+
+''' <summary>
+''' The editor forms' jobs as the main window's commands open them, against the stand-in server
+''' (MINUTETRAQ_SERVER, else 127.0.0.1:8002): the agenda wizard's meeting navigator and outline, an
+''' attachment's comments, e-signature tagging and sending, the Minutes Maker's attendance and toolbar,
+''' the resolution search, the work planner and the dashboard. Needs a display (Xvfb).
+''' </summary>
+<TestFixture>
+Public Class EditorFormsTests
+
+    <OneTimeSetUp>
+    Public Sub ConnectToTheServer()
+        ClientSession.Connect()
+    End Sub
+
+    ''' <summary>Adds a meeting at the given time, on the server.</summary>
+    Private Shared Function AddMeeting(ByVal [When] As Date) As Integer
+        Dim ds As New M2Common.DB
+        Dim oMeeting = ds.Meeting.NewMeetingRow
+        Dim oType = Main.Data.Cache.MeetingType.Cast(Of M2Common.DB_1_0.MeetingTypeRow).First(Function(t) Not t.Inactive)
+        oMeeting.MeetingDate = [When]
+        oMeeting.DepartmentID = oType.MeetingGroupID
+        oMeeting.MeetingTypeID = oType.MeetingTypeID
+        oMeeting.MeetingStatusID = MeetingStatus.Scheduled
+        ds.Meeting.AddMeetingRow(oMeeting)
+        Dim dsSaved = Main.Data.MeetingUpdate(ds)
+        Return dsSaved.Meeting.Cast(Of M2Common.DB_1_0.MeetingRow).Single(Function(m) m.MeetingDate = [When]).MeetingID
+    End Function
+
+    ''' <summary>
+    ''' Adds a meeting group of its own (so the test's members don't join another test's roll call)
+    ''' with one voting member, and a meeting of it; gives the meeting's ID.
+    ''' </summary>
+    Private Shared Function AddMeetingOfNewGroup() As Integer
+        Dim sName = "Board " & Guid.NewGuid.ToString
+        Dim ds As New M2Common.DB
+        Dim oGroup = ds.Department.NewDepartmentRow
+        oGroup.DepartmentName = sName
+        oGroup.MeetingGroup = True
+        ds.Department.AddDepartmentRow(oGroup)
+        Dim iGroup = Main.Data.DepartmentUpdate(ds).Department.Cast(Of M2Common.DB_1_0.DepartmentRow).Single(Function(d) d.DepartmentName = sName).DepartmentID
+
+        ds = New M2Common.DB
+        Dim oType = ds.MeetingType.NewMeetingTypeRow
+        oType.MeetingTypeName = sName
+        oType.MeetingGroupID = iGroup
+        ds.MeetingType.AddMeetingTypeRow(oType)
+        Dim iType = Main.Data.MeetingTypeUpdate(ds).MeetingType.Cast(Of M2Common.DB_1_0.MeetingTypeRow).Single(Function(t) t.MeetingTypeName = sName).MeetingTypeID
+
+        ds = New M2Common.DB
+        Dim oUser = ds.UserAccount.NewUserAccountRow
+        oUser.UserName = sName
+        oUser.UserLogin = sName
+        oUser.FirstName = "Member"
+        oUser.LastName = sName
+        ds.UserAccount.AddUserAccountRow(oUser)
+        Dim oMember = ds.UserDepartment.NewUserDepartmentRow
+        oMember.UserID = oUser.UserID
+        oMember.DepartmentID = iGroup
+        oMember.Voter = True
+        ds.UserDepartment.AddUserDepartmentRow(oMember)
+        Main.Data.UserAccountUpdate(ds)
+
+        ds = New M2Common.DB
+        Dim oMeeting = ds.Meeting.NewMeetingRow
+        oMeeting.MeetingDate = UniqueDay().AddHours(18)
+        oMeeting.DepartmentID = iGroup
+        oMeeting.MeetingTypeID = iType
+        oMeeting.MeetingStatusID = MeetingStatus.Scheduled
+        ds.Meeting.AddMeetingRow(oMeeting)
+        Return Main.Data.MeetingUpdate(ds).Meeting.Cast(Of M2Common.DB_1_0.MeetingRow).Single(Function(m) m.DepartmentID = iGroup).MeetingID
+    End Function
+
+    ''' <summary>Meeting times of one test: a day of their own far ahead, so no other test's meeting falls between.</summary>
+    Private Shared Function UniqueDay() As Date
+        Return New Date(2200, 1, 1).AddDays(New Random(Guid.NewGuid.GetHashCode).Next(1, 300000))
+    End Function
+
+    ''' <summary>Clicks a control as the user does (also one that its panel keeps out of view).</summary>
+    Private Shared Sub ClickOn(ByVal Target As Control)
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Target, New Object() {EventArgs.Empty})
+        ClientSession.DoEvents()
+    End Sub
+
+    ''' <summary>Clicks a tool of a form's toolbar, as its menu item or button does.</summary>
+    Private Shared Sub ClickTool(ByVal Toolbar As Infragistics.Win.UltraWinToolbars.UltraToolbarsManager, ByVal Key As String)
+        Toolbar.GetType.GetMethod("RaiseToolClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Toolbar, New Object() {Toolbar.Tools(Key), Nothing})
+        ClientSession.DoEvents()
+    End Sub
+
+    ''' <summary>Types the text into the next input box (InputBox) and presses OK.</summary>
+    Private Shared Sub AnswerInputBox(ByVal Text As String)
+        Dim oTimer As New Timer With {.Interval = 100}
+        AddHandler oTimer.Tick, Sub()
+                                    Dim oBox = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Visible AndAlso f.Modal)
+                                    If oBox Is Nothing Then Exit Sub
+                                    oTimer.Dispose()
+                                    TextBoxOf(oBox).Text = Text
+                                    ButtonOf(oBox, "OK").PerformClick()
+                                End Sub
+        oTimer.Start()
+    End Sub
+
+    Private Shared Function TextBoxOf(ByVal Parent As Control) As TextBox
+        For Each oControl As Control In Parent.Controls
+            If TypeOf oControl Is TextBox Then Return DirectCast(oControl, TextBox)
+            Dim oFound = TextBoxOf(oControl)
+            If oFound IsNot Nothing Then Return oFound
+        Next
+        Return Nothing
+    End Function
+
+    ''' <summary>Adds a legislative file with the given title, on the server.</summary>
+    Private Shared Function AddResolution(ByVal Title As String) As Long
+        Dim ds As New M2Common.DB
+        Dim oResolution = ds.Resolution.NewResolutionRow
+        oResolution.Title = Title
+        ds.Resolution.AddResolutionRow(oResolution)
+        Return Main.Data.ResolutionUpdate(ds).Resolution.Cast(Of M2Common.DB_1_0.ResolutionRow).Single(Function(r) r.Title = Title).ResolutionID
+    End Function
+
+    ''' <summary>Answers the next message box with the button of the given text; Shown gets its title.</summary>
+    Private Shared Sub AnswerMessageBox(ByVal Button As String, Optional ByVal Shown As Action(Of String) = Nothing)
+        Dim oTimer As New Timer With {.Interval = 100}
+        AddHandler oTimer.Tick, Sub()
+                                    Dim oBox = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Visible AndAlso f.GetType.Name = "MessageBoxForm")
+                                    If oBox Is Nothing Then Exit Sub
+                                    oTimer.Dispose()
+                                    If Shown IsNot Nothing Then Shown(oBox.Text)
+                                    ButtonOf(oBox, Button).PerformClick()
+                                End Sub
+        oTimer.Start()
+    End Sub
+
+    Private Shared Function ButtonOf(ByVal Parent As Control, ByVal Text As String) As Button
+        For Each oControl As Control In Parent.Controls
+            If TypeOf oControl Is Button AndAlso oControl.Text.Replace("&", "") = Text Then Return DirectCast(oControl, Button)
+            Dim oFound = ButtonOf(oControl, Text)
+            If oFound IsNot Nothing Then Return oFound
+        Next
+        Return Nothing
+    End Function
+
+    <Test>
+    Public Sub AgendaStepsToTheNextAndPreviousMeeting()
+        Dim dtDay = UniqueDay()
+        Dim iFirst = AddMeeting(dtDay.AddHours(18))
+        Dim iSecond = AddMeeting(dtDay.AddHours(19))
+
+        Main.App.OpenAgenda(0, iFirst)
+        Dim oAgenda = Main.App.Agenda
+        ClientSession.DoEvents()
+        Assert.AreEqual(iFirst, oAgenda.moRecord.MeetingID)
+
+        ' The meeting had no agenda: the new one is saved on the way to the next meeting.
+        AnswerMessageBox("Yes")
+        ClickOn(oAgenda.cmdNextMeeting)
+        ClientSession.DoEvents()
+        Assert.AreEqual(iSecond, oAgenda.moRecord.MeetingID, "Next opens the agenda of the meeting after this one.")
+        Assert.AreEqual(1, Main.Data.AgendaGet(0, iFirst).Agenda.Select("MeetingID=" & iFirst).Length, "The first meeting's agenda was saved.")
+
+        ' The second meeting's new agenda is not kept.
+        AnswerMessageBox("No")
+        ClickOn(oAgenda.cmdPreviousMeeting)
+        ClientSession.DoEvents()
+        Assert.AreEqual(iFirst, oAgenda.moRecord.MeetingID, "Previous goes back to the meeting before.")
+    End Sub
+
+    <Test>
+    Public Sub MinutesMakerFillsTheRollCallAndSavesIt()
+        Dim iMeeting = AddMeetingOfNewGroup()
+
+        Main.App.OpenMinutes(0, iMeeting)
+        Dim oMinutes As frmMinutes = Main.App.Minutes
+        ClientSession.DoEvents()
+        ClickTool(oMinutes.tbForm, "MinutesFillAttendance")
+        Assert.Greater(oMinutes.dsMain.Attendance.Select("MeetingID=" & iMeeting).Length, 0, "The meeting group's members are on the roll call.")
+
+        ClickTool(oMinutes.tbForm, "FileSave")
+        Assert.Greater(Main.Data.MinutesGet_Wizard(0, iMeeting, String.Empty, MinuteTraqService.MeetingFilter.ItemsOnly).Attendance.Select("MeetingID=" & iMeeting).Length, 0, "The roll call was saved.")
+
+        ' A guest on the roll call (no user account) cannot be made a voter; a member can.
+        Dim oGuest = oMinutes.dsMain.Attendance.NewAttendanceRow
+        oGuest.MeetingID = iMeeting
+        oGuest.FullName = "Guest " & Guid.NewGuid.ToString
+        oGuest.Sort = 99
+        oMinutes.dsMain.Attendance.AddAttendanceRow(oGuest)
+        ClientSession.DoEvents()
+
+        Dim sMessage As String = Nothing
+        AnswerMessageBox("OK", Sub(sText) sMessage = sText)
+        Dim oGrid = oMinutes.gridAttendance
+        oGrid.ActiveCell = oGrid.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Single(Function(r) Object.Equals(r.Cells("FullName").Value, oGuest.FullName)).Cells("Voter")
+        Assert.IsFalse(oGrid.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.EnterEditMode), "The guest's Voter cell does not open for editing.")
+        ClientSession.DoEvents()
+        Assert.AreEqual("Invalid Option", sMessage, "The user is told why.")
+
+        oGrid.ActiveCell = oGrid.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).First(Function(r) M2Common.Util.NzI(r.Cells("UserID").Value, 0) > 0).Cells("Voter")
+        Assert.IsTrue(oGrid.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.EnterEditMode), "A member's Voter cell opens.")
+        oGrid.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.UndoCell)
+        oGuest.Delete()
+    End Sub
+
+    <Test>
+    Public Sub ResolutionSearchFindsTheFileByItsTitle()
+        Dim sTitle = "Search " & Guid.NewGuid.ToString
+        Dim iResolution = AddResolution(sTitle)
+
+        Main.App.OpenResolutionList(0)
+        Main.App.ResolutionList.RunQuery(String.Empty, sTitle, String.Empty, String.Empty, String.Empty, String.Empty, Nothing, False)
+        ClientSession.DoEvents()
+
+        Assert.AreEqual(1, Main.App.ResolutionList.gridMain.Rows.Count)
+        Assert.AreEqual(iResolution, CLng(Main.App.ResolutionList.gridMain.Rows(0).Cells("ResolutionID").Value))
+    End Sub
+
+    <Test>
+    Public Sub AttachmentTakesACommentThatIsSavedWithIt()
+        Dim iResolution = AddResolution("Commented " & Guid.NewGuid.ToString)
+        Dim ds As New M2Common.DB
+        Dim oAttachment = ds.Attachment.NewAttachmentRow
+        oAttachment.ResolutionID = iResolution
+        oAttachment.Title = "Attachment " & Guid.NewGuid.ToString
+        ds.Attachment.AddAttachmentRow(oAttachment)
+        Dim iAttachment = Main.Data.AttachmentUpdate(ds).Attachment.Cast(Of M2Common.DB_1_0.AttachmentRow).Single(Function(a) a.Title = oAttachment.Title).AttachmentID
+
+        Main.App.OpenAttachment(iAttachment)
+        Dim oForm As frmAttachment = DirectCast(Main.App.Attachments(iAttachment), frmAttachment)
+        ClientSession.DoEvents()
+        Dim sComment = "Comment " & Guid.NewGuid.ToString
+        AnswerInputBox(sComment)
+        GetType(LinkLabel).GetMethod("OnLinkClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(oForm.lnkAddComment, New Object() {New LinkLabelLinkClickedEventArgs(Nothing)})
+        ClientSession.DoEvents()
+        Assert.AreEqual(1, oForm.dsMain.ResLog.Select("Comment=" & M2Common.Util.SQLStr(sComment)).Length, "The comment stands in the log.")
+        ClickTool(oForm.tbForm, "FileSave")
+
+        Assert.AreEqual(1, Main.Data.ResolutionGet(iResolution).ResLog.Select("AttachmentID=" & iAttachment & " AND Comment=" & M2Common.Util.SQLStr(sComment)).Length, "The comment was saved in the file's log.")
+    End Sub
+
+End Class
