@@ -104,7 +104,7 @@ Partial Public Class MinuteTraqData
                 ' Each agency@server connection gets its own folder under the system temp path.
                 ' VerifyPaths runs only on this first build and reads msPathTempRoot directly, so
                 ' the field must be set before it is called.
-                msPathTempRoot = MinuteTraqTempPathRoot & PathClean(ConnectedAgency & "@" & Me.ConnectedServer) & "\"
+                msPathTempRoot = MinuteTraqTempPathRoot & PathClean(ConnectedAgency & "@" & Me.ConnectedServer) & Path.DirectorySeparatorChar
                 If Not Directory.Exists(msPathTempRoot) Then
                     Directory.CreateDirectory(msPathTempRoot)
                 End If
@@ -155,7 +155,7 @@ Partial Public Class MinuteTraqData
 #Region " Temp File Retention Cleanup "
     Public Shared ReadOnly Property MinuteTraqTempPathRoot As String
         Get
-            Return Path.GetTempPath() & "MinuteTraq\"
+            Return Path.Combine(Path.GetTempPath(), "MinuteTraq") & Path.DirectorySeparatorChar
         End Get
     End Property
     Public Sub ClearTempFiles(Optional ByVal ClearNow As Boolean = False)

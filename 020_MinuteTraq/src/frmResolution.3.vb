@@ -412,7 +412,7 @@ Partial Public Class frmResolution
         lblDepartmentID.Text = Main.Data.Cache.Util.GetDepartmentGroupTypeName(CInt(cboDepartmentID.SelectedValueLong), "Department") & ":"
     End Sub
 
-    Private Sub RefreshResolutionCategories(Optional ByVal Action As MTDataAction = MTDataAction.GetByPage, Optional ByVal dsReturn As DB = Nothing)
+    Private Sub RefreshResolutionCategories(Optional ByVal Action As MTDataAction = MTDataAction.None, Optional ByVal dsReturn As DB = Nothing)
         ' With no action and no returned data, the whole cached table is merged. Otherwise only
         ' the returned categories are merged.
         If (Action = MTDataAction.None AndAlso dsReturn Is Nothing) Then

@@ -114,7 +114,7 @@ namespace MinuteTraqServer
                     case "startupdata": return StartupData(context, db);
                     case "logo": return Logo(db);
                     case "agencyinfo": return AgencyInfo(db);
-                    case "globalsettings": return new { AllSettings = Settings(db) };
+                    case "globalsettings": return new { AllSettings = WithESignatureService(Settings(db), context) };
                     case "":
                         string sText = context.Request.QueryString["Text"] ?? "";
                         return Rows(db.Agency).Where(a => ((a["AgencyName"] as string) ?? "").IndexOf(sText, StringComparison.OrdinalIgnoreCase) >= 0 ||
@@ -144,7 +144,7 @@ namespace MinuteTraqServer
                 return Speakers(db, int.Parse(sAction, CultureInfo.InvariantCulture));
             if (verb == "POST" && sController == "meeting" && sAction.Equals("Speakers", StringComparison.OrdinalIgnoreCase))
                 return SaveSpeakers(context, c, db);
-            object more = RouteImports(context, c, verb, route) ?? RouteKiosk(context, c, verb, route);
+            object more = RouteImports(context, c, verb, route) ?? RouteKiosk(context, c, verb, route) ?? RouteLegislativeFile(context, c, verb, route);
             if (more != null) return more;
             throw new ApiException(404, verb + " " + context.Request.Path + " is not supported by the stand-in MinuteTraq server.");
         }
@@ -152,6 +152,17 @@ namespace MinuteTraqServer
         private static IEnumerable<DataRow> Rows(DataTable t)
         {
             return t.Rows.Cast<DataRow>().Where(r => r.RowState != DataRowState.Deleted);
+        }
+
+        /// <summary>
+        /// The e-signature service the program signs with: unless the service settings name one,
+        /// this server's own /esignature routes (version 1).
+        /// </summary>
+        private static Dictionary<string, string> WithESignatureService(Dictionary<string, string> settings, HttpContext context)
+        {
+            if (!settings.ContainsKey("eSignatureServiceUri")) settings["eSignatureServiceUri"] = context.Request.Url.Scheme + "://" + context.Request.Url.Authority + "/esignature";
+            if (!settings.ContainsKey("eSignatureServiceVersion")) settings["eSignatureServiceVersion"] = "1";
+            return settings;
         }
 
         private static Dictionary<string, string> Settings(DB_1_0 db)
@@ -281,7 +292,7 @@ namespace MinuteTraqServer
                 MeetingRanges = new[] { "All", "Recent", "Upcoming", "Past", "Specific" }.Select((n, i) => new { ID = (long)i, Name = n, NeedsToBeResolved = false }).ToList(),
                 MeetingGroups = Rows(db.Department).Where(d => (bool)d["MeetingGroup"] && !(bool)d["Inactive"])
                                                    .Select(d => new { ID = Convert.ToInt64(d["DepartmentID"]), Name = (string)d["DepartmentName"], NeedsToBeResolved = false }).ToList(),
-                APIVersion = "1.0",
+                APIVersion = new { Major = 1, Minor = 0, Build = 0, Revision = 0 },
                 MinimumClientVersion = string.IsNullOrEmpty(sMinimum) ? null : sMinimum,
                 Terminology = (object)null,
                 LicenseInfo = new

@@ -170,7 +170,7 @@ Public Enum DataFileType As Byte
     PublicAgendaHeaderFooter = 98
     PublicMinutesHeader = 99
     PublicMinutesHeaderFooter = 100
-    ResolutionDoc = 101
+    ResolutionDoc = 16
     ResolutionPrint = 102
     SessionContent = 103
     SnapshotPrint = 104

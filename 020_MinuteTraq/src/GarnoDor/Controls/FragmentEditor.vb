@@ -1887,12 +1887,23 @@ Partial Public Class FragmentEditor
 
 
 #Region "Non Flickering"
+    ''' <summary>
+    ''' LockWindowUpdate where Windows has it; elsewhere (user32 without it, as under Mono) screen
+    ''' updates are simply not suppressed.
+    ''' </summary>
+    Private Sub LockUpdates(ByVal hWnd As IntPtr)
+        Try
+            LockWindowUpdate(hWnd)
+        Catch ex As EntryPointNotFoundException
+        Catch ex As DllNotFoundException
+        End Try
+    End Sub
     Public Sub NonFlickeringAction(action As Action(Of FragmentEditor), Optional refreshAfter As Boolean = False)
         ' Only one window can be locked at a time. Passing IntPtr.Zero in the Finally block
         ' unlocks it even if the action throws.
         Try
             ' Begin suppresion of screen updates.
-            LockWindowUpdate(Me.Handle)
+            LockUpdates(Me.Handle)
 
             action.Invoke(Me)
             If refreshAfter = True Then
@@ -1900,7 +1911,7 @@ Partial Public Class FragmentEditor
             End If
         Finally
             ' End suppresion of screen updates.
-            LockWindowUpdate(IntPtr.Zero)
+            LockUpdates(IntPtr.Zero)
         End Try
     End Sub
 #End Region

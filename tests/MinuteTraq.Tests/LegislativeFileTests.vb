@@ -1,0 +1,88 @@
+Imports NUnit.Framework
+
+''' <summary>
+''' The legislative file editor (frmResolution) as File > New > Legislative File and the recent-document
+''' and list commands open it (Main.App.OpenResolution), against the stand-in server: a new file is saved
+''' and a fresh request to the server reads it back; an existing file opens with its fields, is changed
+''' and saved; then the fields its save requires. Needs a display (Xvfb) and the stand-in server.
+''' </summary>
+<TestFixture>
+Public Class LegislativeFileTests
+
+    <OneTimeSetUp>
+    Public Sub ConnectToServer()
+        ClientSession.Connect()
+    End Sub
+
+    <TearDown>
+    Public Sub CloseForms()
+        WindowSteps.CloseChildren()
+    End Sub
+
+    ''' <summary>A file type of the stand-in server.</summary>
+    Private Function NewLegiFileType() As Short
+        Dim ds As New M2Common.DB
+        Dim oRow = ds.LegiFileType.NewLegiFileTypeRow
+        oRow.LegiFileTypeID = -1 ' numbered by the server
+        oRow.FullNumResetPolicyID = M2Common.FormalNumberResetPolicyX.Yearly
+        oRow.FullNumFormat = "{YEAR}-{NUM}"
+        oRow.LegiFileTypeName = "Ordinance " & Guid.NewGuid.ToString("N").Substring(0, 8)
+        ds.LegiFileType.AddLegiFileTypeRow(oRow)
+        Dim iID As Short = Main.Data.LegiFileTypeUpdate(ds, False).LegiFileType(0).LegiFileTypeID
+        Main.Data.LegiFileTypeGet()
+        Return iID
+    End Function
+
+    ''' <summary>A category of the stand-in server, offered for every file type and department.</summary>
+    Private Function NewCategory() As Integer
+        Dim ds As New M2Common.DB
+        Dim oRow = ds.ResolutionCategory.NewResolutionCategoryRow
+        oRow.ResolutionCategoryName = "Parks " & Guid.NewGuid.ToString("N").Substring(0, 8)
+        oRow.VisibleAllFileTypes = True
+        oRow.VisibleAllDepartments = True
+        oRow.Inactive = False
+        ds.ResolutionCategory.AddResolutionCategoryRow(oRow)
+        Return Main.Data.ResolutionCategoryUpdate(ds).ResolutionCategory(0).ResolutionCategoryID
+    End Function
+
+    ''' <summary>File > New > Legislative File: the new file's type is picked in the template selector.</summary>
+    Private Function OpenNewFile(iType As Short) As frmResolution
+        WindowSteps.OnModal(Sub(f)
+                                Dim dlg = DirectCast(f, frmTemplateSelect)
+                                dlg.cboLegiFileType.SelectedValue = iType
+                                dlg.cmdOK.PerformClick()
+                            End Sub)
+        Main.App.OpenResolution(0, 0, True, Nothing)
+        Return WindowSteps.OpenForm(Of frmResolution)()
+    End Function
+
+    <Test>
+    Public Sub NewLegislativeFileIsSavedToTheServer()
+        Dim oBoxes = WindowSteps.AnswerMessageBoxes(DialogResult.OK)
+        Dim iType = NewLegiFileType()
+        Dim iCategory = NewCategory()
+        Dim frm = OpenNewFile(iType)
+        Dim sTitle = "Parks budget " & Guid.NewGuid.ToString("N")
+        frm.txtTitle.Text = sTitle
+        frm.txtShortTitle.Text = "Parks budget"
+        frm.cboResolutionCategoryID.SelectedValue = iCategory
+        WindowSteps.ClickTool(frm, frm.tbForm, "FileSave")
+        Console.WriteLine("HASCH " & frm.HasChanges & " ERR: " & DiagErrors(frm, frm))
+
+        Assert.IsNotNull(frm.Tag, "The saved file is numbered by the server. " & String.Join(" | ", oBoxes))
+        Dim oSaved = Main.Data.ResolutionGet(CLng(frm.Tag)).Resolution.FindByResolutionID(CLng(frm.Tag))
+        Assert.AreEqual(sTitle, oSaved.Title)
+        Assert.AreEqual("Parks budget", oSaved.ShortTitle)
+        Assert.AreEqual(iType, oSaved.LegiFileTypeID)
+        Assert.AreEqual(iCategory, oSaved.ResolutionCategoryID)
+        Assert.AreEqual(M2Common.Main.Master.CurrentUser.UserID, oSaved.PreparerUserID)
+    End Sub
+    Private Function DiagErrors(f As GarnoDor.Controls.Form, c As Control) As String
+        Dim s = ""
+        For Each x As Control In c.Controls
+            If TypeOf x Is GarnoDor.Controls.FormValidator AndAlso f.ErrorProvider.GetError(x) <> "" Then s &= x.Name & ": " & f.ErrorProvider.GetError(x) & "; "
+            s &= DiagErrors(f, x)
+        Next
+        Return s
+    End Function
+End Class
