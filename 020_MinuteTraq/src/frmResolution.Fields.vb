@@ -118,8 +118,8 @@ Partial Public Class frmResolution
 
         moRecord.TrackChanges = GetCheckTool(tbForm, "ResolutionTrackChanges", False).Checked
 
-        'Editors: only an editor with changes is written back
-        If fragBody.HasChanges Then
+        'Editors: only an editor with changes is written back (the body of a new file always, so its saved format and data agree)
+        If fragBody.HasChanges OrElse moRecord.RowState = DataRowState.Added Then
             If fragBody.IsEmpty Then
                 moRecord.SetFileDataNull()
                 moRecord.SetFileFormatNull()

@@ -67,7 +67,6 @@ Public Class LegislativeFileTests
         frm.txtShortTitle.Text = "Parks budget"
         frm.cboResolutionCategoryID.SelectedValue = iCategory
         WindowSteps.ClickTool(frm, frm.tbForm, "FileSave")
-        Console.WriteLine("HASCH " & frm.HasChanges & " ERR: " & DiagErrors(frm, frm))
 
         Assert.IsNotNull(frm.Tag, "The saved file is numbered by the server. " & String.Join(" | ", oBoxes))
         Dim oSaved = Main.Data.ResolutionGet(CLng(frm.Tag)).Resolution.FindByResolutionID(CLng(frm.Tag))
@@ -77,12 +76,47 @@ Public Class LegislativeFileTests
         Assert.AreEqual(iCategory, oSaved.ResolutionCategoryID)
         Assert.AreEqual(M2Common.Main.Master.CurrentUser.UserID, oSaved.PreparerUserID)
     End Sub
-    Private Function DiagErrors(f As GarnoDor.Controls.Form, c As Control) As String
-        Dim s = ""
-        For Each x As Control In c.Controls
-            If TypeOf x Is GarnoDor.Controls.FormValidator AndAlso f.ErrorProvider.GetError(x) <> "" Then s &= x.Name & ": " & f.ErrorProvider.GetError(x) & "; "
-            s &= DiagErrors(f, x)
-        Next
-        Return s
-    End Function
+    <Test>
+    Public Sub ExistingLegislativeFileOpensWithItsFieldsAndSavesAChange()
+        Dim oBoxes = WindowSteps.AnswerMessageBoxes(DialogResult.OK)
+        Dim ds As New M2Common.DB
+        Dim oRow = ds.Resolution.NewResolutionRow
+        oRow.LegiFileTypeID = NewLegiFileType()
+        oRow.ResolutionCategoryID = NewCategory()
+        oRow.Title = "Library hours " & Guid.NewGuid.ToString("N")
+        oRow.ShortTitle = "Library hours"
+        oRow.PreparerUserID = M2Common.Main.Master.CurrentUser.UserID
+        oRow.InitiatorUserID = M2Common.Main.Master.CurrentUser.UserID
+        oRow.DepartmentID = M2Common.Main.Master.CurrentUserPrimeDepartmentID()
+        oRow.FileFormat = "rtf"
+        ds.Resolution.AddResolutionRow(oRow)
+        Dim iID As Long = Main.Data.ResolutionUpdate(ds).Resolution(0).ResolutionID
+
+        Main.App.OpenResolution(iID, 0, True, Nothing)
+        Dim frm = WindowSteps.OpenForm(Of frmResolution)()
+        Assert.AreEqual(oRow.Title, frm.txtTitle.Text, "The editor shows the saved file. " & String.Join(" | ", oBoxes))
+        Assert.AreEqual("Library hours", frm.txtShortTitle.Text)
+        Assert.AreEqual(CLng(oRow.ResolutionCategoryID), frm.cboResolutionCategoryID.SelectedValueLong)
+        frm.txtShortTitle.Text = "Library opening hours"
+        WindowSteps.ClickTool(frm, frm.tbForm, "FileSave")
+
+        Assert.AreEqual("Library opening hours", Main.Data.ResolutionGet(iID).Resolution.FindByResolutionID(iID).ShortTitle, "The change is saved. " & String.Join(" | ", oBoxes))
+    End Sub
+
+    <Test>
+    Public Sub SaveRequiresTheShortTitleAndCategory()
+        Dim oBoxes = WindowSteps.AnswerMessageBoxes(DialogResult.OK)
+        Dim iCategory = NewCategory()
+        Dim frm = OpenNewFile(NewLegiFileType())
+        frm.txtTitle.Text = "Street lights " & Guid.NewGuid.ToString("N")
+        WindowSteps.ClickTool(frm, frm.tbForm, "FileSave")
+        Assert.IsNull(frm.Tag, "A file without short title and category is not saved.")
+        Assert.AreEqual("Required Field", frm.ErrorProvider.GetError(frm.txtShortTitle))
+        Assert.AreEqual("Required Field", frm.ErrorProvider.GetError(frm.cboResolutionCategoryID))
+
+        frm.txtShortTitle.Text = "Street lights"
+        frm.cboResolutionCategoryID.SelectedValue = iCategory
+        WindowSteps.ClickTool(frm, frm.tbForm, "FileSave")
+        Assert.IsNotNull(frm.Tag, "Once both are given the file is saved. " & String.Join(" | ", oBoxes))
+    End Sub
 End Class

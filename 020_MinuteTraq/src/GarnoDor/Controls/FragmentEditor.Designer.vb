@@ -29,7 +29,7 @@ Partial Class FragmentEditor
 
         End If
         tbMain = Nothing
-        MyBase.Rtf = Nothing
+        If disposing Then MyBase.Clear() ' drops the text (Mono takes no Rtf of Nothing, nor any on the finalizer thread)
         If disposing Then
             If Not components Is Nothing Then
                 components.Dispose()
