@@ -119,4 +119,31 @@ Public Class LegislativeFileTests
         WindowSteps.ClickTool(frm, frm.tbForm, "FileSave")
         Assert.IsNotNull(frm.Tag, "Once both are given the file is saved. " & String.Join(" | ", oBoxes))
     End Sub
+    <Test>
+    Public Sub NewLegislativeFileFromATemplateTakesItsTitles()
+        ' The template is the file's XML, which the editor reads back from the template cache.
+        Dim oBoxes = WindowSteps.AnswerMessageBoxes(DialogResult.OK)
+        Dim iType = NewLegiFileType()
+        Dim ds As New M2Common.DB
+        Dim oFile = ds.Resolution.NewResolutionRow
+        oFile.Title = "Tree planting " & Guid.NewGuid.ToString("N")
+        oFile.ShortTitle = "Tree planting"
+        oFile.LegiFileTypeID = iType
+        oFile.FinImpAffectsBudget = False ' as the editor saves every file
+        ds.Resolution.AddResolutionRow(oFile)
+        WindowSteps.OnModal(Sub(f) DirectCast(f, frmSaveAsTemplate).cmdOK.PerformClick())
+        Call New frmSaveAsTemplate(0, oFile).ShowDialog(Main.App.MainForm)
+        Dim iTemplate = Main.Data.TemplateGet(0, Nothing).Template.Single(Function(t) Not t.IsTemplateNameNull AndAlso t.TemplateName = oFile.Title).TemplateID
+
+        WindowSteps.OnModal(Sub(f)
+                                Dim dlg = DirectCast(f, frmTemplateSelect)
+                                dlg.cboLegiFileType.SelectedValue = iType
+                                dlg.gridMain.ActiveRow = MTCUtil.InfragisticsUtil.Grid_FindRow(dlg.gridMain, "TemplateID", CStr(iTemplate))
+                                dlg.cmdOK.PerformClick()
+                            End Sub)
+        Main.App.OpenResolution(0, 0, True, Nothing)
+        Dim frm = WindowSteps.OpenForm(Of frmResolution)()
+        Assert.AreEqual(oFile.Title, frm.txtTitle.Text, "The new file starts from the template. " & String.Join(" | ", oBoxes))
+        Assert.AreEqual("Tree planting", frm.txtShortTitle.Text)
+    End Sub
 End Class
