@@ -20,13 +20,17 @@ Public Class LegislativeFileTests
     End Sub
 
     ''' <summary>A file type of the stand-in server.</summary>
-    Private Function NewLegiFileType() As Short
+    Private Function NewLegiFileType(Optional sRequiredText As String = Nothing) As Short
         Dim ds As New M2Common.DB
         Dim oRow = ds.LegiFileType.NewLegiFileTypeRow
         oRow.LegiFileTypeID = -1 ' numbered by the server
         oRow.FullNumResetPolicyID = M2Common.FormalNumberResetPolicyX.Yearly
         oRow.FullNumFormat = "{YEAR}-{NUM}"
         oRow.LegiFileTypeName = "Ordinance " & Guid.NewGuid.ToString("N").Substring(0, 8)
+        If sRequiredText IsNot Nothing Then
+            oRow.UserText1Label = sRequiredText
+            oRow.UserText1Required = True
+        End If
         ds.LegiFileType.AddLegiFileTypeRow(oRow)
         Dim iID As Short = Main.Data.LegiFileTypeUpdate(ds, False).LegiFileType(0).LegiFileTypeID
         Main.Data.LegiFileTypeGet()
@@ -119,6 +123,25 @@ Public Class LegislativeFileTests
         WindowSteps.ClickTool(frm, frm.tbForm, "FileSave")
         Assert.IsNotNull(frm.Tag, "Once both are given the file is saved. " & String.Join(" | ", oBoxes))
     End Sub
+    <Test>
+    Public Sub SaveRequiresTheCustomFieldsTheFileTypeRequires()
+        Dim oBoxes = WindowSteps.AnswerMessageBoxes(DialogResult.OK)
+        Dim iCategory = NewCategory()
+        Dim frm = OpenNewFile(NewLegiFileType("Ward"))
+        frm.txtTitle.Text = "Crosswalk " & Guid.NewGuid.ToString("N")
+        frm.txtShortTitle.Text = "Crosswalk"
+        frm.cboResolutionCategoryID.SelectedValue = iCategory
+        WindowSteps.ClickTool(frm, frm.tbForm, "FileSave")
+        Assert.IsNull(frm.Tag, "A file without the type's required field is not saved.")
+        Assert.AreEqual("Ward:", frm.lblUserText1.Text)
+        Assert.AreEqual("Required Field", frm.ErrorProvider.GetError(frm.txtUserText1))
+
+        frm.txtUserText1.Text = "Ward 3"
+        WindowSteps.ClickTool(frm, frm.tbForm, "FileSave")
+        Assert.IsNotNull(frm.Tag, "Once given the file is saved. " & String.Join(" | ", oBoxes))
+        Assert.AreEqual("Ward 3", Main.Data.ResolutionGet(CLng(frm.Tag)).Resolution.FindByResolutionID(CLng(frm.Tag)).UserText1)
+    End Sub
+
     <Test>
     Public Sub NewLegislativeFileFromATemplateTakesItsTitles()
         ' The template is the file's XML, which the editor reads back from the template cache.
