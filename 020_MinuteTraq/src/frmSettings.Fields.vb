@@ -347,7 +347,9 @@ Partial Public Class frmSettings
                 txtAccelaIntegrationUserName.Text = Master.AgencySettings.AccelaIntegrationUserName
                 DirectCast(Me.txtAccelaIntegrationPassword, MinuteTraq.GarnoDor.Controls.TextBoxBase).Text = Master.AgencySettings.AccelaIntegrationPassword
                 txtAccelaIntegrationAgency.Text = Master.AgencySettings.AccelaIntegrationAgency
-                Me.cbEnvironment.SelectedItem = Master.AgencySettings.AccelaIntegrationEnvironment
+                ' An environment not in the list (none stored yet) keeps the one selected, as Windows
+                ' Forms does; Mono's ComboBox would clear the selection, which SaveFields reads.
+                If Me.cbEnvironment.Items.Contains(Master.AgencySettings.AccelaIntegrationEnvironment) Then Me.cbEnvironment.SelectedItem = Master.AgencySettings.AccelaIntegrationEnvironment
                 cboAccelaIntegrationDefaultFileType.Value = Master.AgencySettings.AccelaIntegrationDefaultLegiFileTypeID
                 cboAccelaIntegrationDefaultTemplate.Value = Master.AgencySettings.AccelaIntegrationDefaultTemplateID
             End If
