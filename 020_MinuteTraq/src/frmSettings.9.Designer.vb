@@ -221,6 +221,91 @@ Partial Class frmSettings
         Dim ValueListItem165 As Infragistics.Win.ValueListItem = New Infragistics.Win.ValueListItem()
         Dim ValueListItem166 As Infragistics.Win.ValueListItem = New Infragistics.Win.ValueListItem()
         Dim ValueListItem167 As Infragistics.Win.ValueListItem = New Infragistics.Win.ValueListItem()
+        Dim lblCaption1 As System.Windows.Forms.Label = New System.Windows.Forms.Label()
+        Dim lblCaption2 As System.Windows.Forms.Label = New System.Windows.Forms.Label()
+        Dim lblCaption3 As System.Windows.Forms.Label = New System.Windows.Forms.Label()
+        Dim lblCaption4 As System.Windows.Forms.Label = New System.Windows.Forms.Label()
+        Dim lblCaption5 As System.Windows.Forms.Label = New System.Windows.Forms.Label()
+        Dim lblCaption6 As System.Windows.Forms.Label = New System.Windows.Forms.Label()
+        Dim lblCaption7 As System.Windows.Forms.Label = New System.Windows.Forms.Label()
+        Dim lblCaption8 As System.Windows.Forms.Label = New System.Windows.Forms.Label()
+        Dim lblCaption9 As System.Windows.Forms.Label = New System.Windows.Forms.Label()
+        Dim lblCaption10 As System.Windows.Forms.Label = New System.Windows.Forms.Label()
+        Dim lblCaption11 As System.Windows.Forms.Label = New System.Windows.Forms.Label()
+        Dim lblCaption12 As System.Windows.Forms.Label = New System.Windows.Forms.Label()
+        Dim lblCaption13 As System.Windows.Forms.Label = New System.Windows.Forms.Label()
+        Dim lblCaption14 As System.Windows.Forms.Label = New System.Windows.Forms.Label()
+        Dim lblCaption15 As System.Windows.Forms.Label = New System.Windows.Forms.Label()
+        Dim lblCaption16 As System.Windows.Forms.Label = New System.Windows.Forms.Label()
+        Dim lblCaption17 As System.Windows.Forms.Label = New System.Windows.Forms.Label()
+        Dim lblCaption18 As System.Windows.Forms.Label = New System.Windows.Forms.Label()
+        Dim lblCaption19 As System.Windows.Forms.Label = New System.Windows.Forms.Label()
+        Dim lblCaption20 As System.Windows.Forms.Label = New System.Windows.Forms.Label()
+        Dim lblCaption21 As System.Windows.Forms.Label = New System.Windows.Forms.Label()
+        Dim lblCaption22 As System.Windows.Forms.Label = New System.Windows.Forms.Label()
+        Dim lblCaption23 As System.Windows.Forms.Label = New System.Windows.Forms.Label()
+        Dim lblCaption24 As System.Windows.Forms.Label = New System.Windows.Forms.Label()
+        Dim lblCaption25 As System.Windows.Forms.Label = New System.Windows.Forms.Label()
+        Dim lblCaption26 As System.Windows.Forms.Label = New System.Windows.Forms.Label()
+        Dim lblCaption27 As System.Windows.Forms.Label = New System.Windows.Forms.Label()
+        Dim lblCaption28 As System.Windows.Forms.Label = New System.Windows.Forms.Label()
+        Dim lblCaption29 As System.Windows.Forms.Label = New System.Windows.Forms.Label()
+        Dim lblCaption30 As System.Windows.Forms.Label = New System.Windows.Forms.Label()
+        Dim lblCaption31 As System.Windows.Forms.Label = New System.Windows.Forms.Label()
+        Dim lblCaption32 As System.Windows.Forms.Label = New System.Windows.Forms.Label()
+        Dim lblCaption33 As System.Windows.Forms.Label = New System.Windows.Forms.Label()
+        Dim lblCaption34 As System.Windows.Forms.Label = New System.Windows.Forms.Label()
+        Dim lblCaption35 As System.Windows.Forms.Label = New System.Windows.Forms.Label()
+        Dim lblCaption36 As System.Windows.Forms.Label = New System.Windows.Forms.Label()
+        Dim lblCaption37 As System.Windows.Forms.Label = New System.Windows.Forms.Label()
+        Dim lblCaption38 As System.Windows.Forms.Label = New System.Windows.Forms.Label()
+        Dim lblCaption39 As System.Windows.Forms.Label = New System.Windows.Forms.Label()
+        Dim lblCaption40 As System.Windows.Forms.Label = New System.Windows.Forms.Label()
+        Dim lblCaption41 As System.Windows.Forms.Label = New System.Windows.Forms.Label()
+        Dim lblCaption42 As System.Windows.Forms.Label = New System.Windows.Forms.Label()
+        Dim lblCaption43 As System.Windows.Forms.Label = New System.Windows.Forms.Label()
+        Dim lblCaption44 As System.Windows.Forms.Label = New System.Windows.Forms.Label()
+        Dim lblCaption45 As System.Windows.Forms.Label = New System.Windows.Forms.Label()
+        Dim lblCaption46 As System.Windows.Forms.Label = New System.Windows.Forms.Label()
+        Dim lblCaption47 As System.Windows.Forms.Label = New System.Windows.Forms.Label()
+        Dim lblCaption48 As System.Windows.Forms.Label = New System.Windows.Forms.Label()
+        Dim lblCaption49 As System.Windows.Forms.Label = New System.Windows.Forms.Label()
+        Dim lblCaption50 As System.Windows.Forms.Label = New System.Windows.Forms.Label()
+        Dim lblCaption51 As System.Windows.Forms.Label = New System.Windows.Forms.Label()
+        Dim lblCaption52 As System.Windows.Forms.Label = New System.Windows.Forms.Label()
+        Dim lblCaption53 As System.Windows.Forms.Label = New System.Windows.Forms.Label()
+        Dim lblCaption54 As System.Windows.Forms.Label = New System.Windows.Forms.Label()
+        Dim lblCaption55 As System.Windows.Forms.Label = New System.Windows.Forms.Label()
+        Dim lblCaption56 As System.Windows.Forms.Label = New System.Windows.Forms.Label()
+        Dim lblCaption57 As System.Windows.Forms.Label = New System.Windows.Forms.Label()
+        Dim lblCaption58 As System.Windows.Forms.Label = New System.Windows.Forms.Label()
+        Dim lblCaption59 As System.Windows.Forms.Label = New System.Windows.Forms.Label()
+        Dim lblCaption60 As System.Windows.Forms.Label = New System.Windows.Forms.Label()
+        Dim lblCaption61 As System.Windows.Forms.Label = New System.Windows.Forms.Label()
+        Dim lblCaption62 As System.Windows.Forms.Label = New System.Windows.Forms.Label()
+        Dim lblCaption63 As System.Windows.Forms.Label = New System.Windows.Forms.Label()
+        Dim lblCaption64 As System.Windows.Forms.Label = New System.Windows.Forms.Label()
+        Dim lblCaption65 As System.Windows.Forms.Label = New System.Windows.Forms.Label()
+        Dim lblCaption66 As System.Windows.Forms.Label = New System.Windows.Forms.Label()
+        Dim lblCaption67 As System.Windows.Forms.Label = New System.Windows.Forms.Label()
+        Dim lblCaption68 As System.Windows.Forms.Label = New System.Windows.Forms.Label()
+        Dim lblCaption69 As System.Windows.Forms.Label = New System.Windows.Forms.Label()
+        Dim lblCaption70 As System.Windows.Forms.Label = New System.Windows.Forms.Label()
+        Dim lblCaption71 As System.Windows.Forms.Label = New System.Windows.Forms.Label()
+        Dim lblCaption72 As System.Windows.Forms.Label = New System.Windows.Forms.Label()
+        Dim lblCaption73 As System.Windows.Forms.Label = New System.Windows.Forms.Label()
+        Dim lblCaption74 As System.Windows.Forms.Label = New System.Windows.Forms.Label()
+        Dim lblCaption75 As System.Windows.Forms.Label = New System.Windows.Forms.Label()
+        Dim lblCaption76 As System.Windows.Forms.Label = New System.Windows.Forms.Label()
+        Dim lblCaption77 As System.Windows.Forms.Label = New System.Windows.Forms.Label()
+        Dim lblCaption78 As System.Windows.Forms.Label = New System.Windows.Forms.Label()
+        Dim lblCaption79 As System.Windows.Forms.Label = New System.Windows.Forms.Label()
+        Dim lblCaption80 As System.Windows.Forms.Label = New System.Windows.Forms.Label()
+        Dim lblCaption81 As System.Windows.Forms.Label = New System.Windows.Forms.Label()
+        Dim lblCaption82 As System.Windows.Forms.Label = New System.Windows.Forms.Label()
+        Dim lblCaption83 As System.Windows.Forms.Label = New System.Windows.Forms.Label()
+        Dim lblCaption84 As System.Windows.Forms.Label = New System.Windows.Forms.Label()
+        Dim lblCaption85 As System.Windows.Forms.Label = New System.Windows.Forms.Label()
         Me.tabMain = New Infragistics.Win.UltraWinTabControl.UltraTabControl()
         Me.UltraTabSharedControlsPage1 = New Infragistics.Win.UltraWinTabControl.UltraTabSharedControlsPage()
         Me.Panel1 = New System.Windows.Forms.Panel()
@@ -752,7 +837,8 @@ Partial Class frmSettings
         flow1.Controls.Add(Me.txtAgendaIncludableFileFormats)
         Me.cboAgendaAutoFillMinutesAcceptance.Name = "cboAgendaAutoFillMinutesAcceptance"
         Me.cboAgendaAutoFillMinutesAcceptance.Size = New System.Drawing.Size(300, 21)
-        Dim lblCaption1 As New System.Windows.Forms.Label With {.Text = "Agenda Auto Fill Minutes Acceptance", .AutoSize = True}
+        lblCaption1.AutoSize = True
+        lblCaption1.Text = "Agenda Auto Fill Minutes Acceptance"
         flow1.Controls.Add(lblCaption1)
         flow1.Controls.Add(Me.cboAgendaAutoFillMinutesAcceptance)
         Me.chkAgendaAutoFillMinutesAcceptanceSameMeetingType.Name = "chkAgendaAutoFillMinutesAcceptanceSameMeetingType"
@@ -769,12 +855,14 @@ Partial Class frmSettings
         flow1.Controls.Add(Me.chkAgendaMaintainAttachmentOrder)
         Me.cboAgendaStatusForBoardMemberViewing.Name = "cboAgendaStatusForBoardMemberViewing"
         Me.cboAgendaStatusForBoardMemberViewing.Size = New System.Drawing.Size(300, 21)
-        Dim lblCaption2 As New System.Windows.Forms.Label With {.Text = "Agenda Status For Board Member Viewing", .AutoSize = True}
+        lblCaption2.AutoSize = True
+        lblCaption2.Text = "Agenda Status For Board Member Viewing"
         flow1.Controls.Add(lblCaption2)
         flow1.Controls.Add(Me.cboAgendaStatusForBoardMemberViewing)
         Me.cboAgendaStatusForInternalUserViewing.Name = "cboAgendaStatusForInternalUserViewing"
         Me.cboAgendaStatusForInternalUserViewing.Size = New System.Drawing.Size(300, 21)
-        Dim lblCaption3 As New System.Windows.Forms.Label With {.Text = "Agenda Status For Internal User Viewing", .AutoSize = True}
+        lblCaption3.AutoSize = True
+        lblCaption3.Text = "Agenda Status For Internal User Viewing"
         flow1.Controls.Add(lblCaption3)
         flow1.Controls.Add(Me.cboAgendaStatusForInternalUserViewing)
         Me.Label17.Name = "Label17"
@@ -848,7 +936,8 @@ Partial Class frmSettings
         flow2.Controls.Add(Me.cboWebPortalTheme)
         Me.cboWebPortalMeetingGroupPortrait.Name = "cboWebPortalMeetingGroupPortrait"
         Me.cboWebPortalMeetingGroupPortrait.Size = New System.Drawing.Size(300, 21)
-        Dim lblCaption4 As New System.Windows.Forms.Label With {.Text = "Web Portal Meeting Group Portrait", .AutoSize = True}
+        lblCaption4.AutoSize = True
+        lblCaption4.Text = "Web Portal Meeting Group Portrait"
         flow2.Controls.Add(lblCaption4)
         flow2.Controls.Add(Me.cboWebPortalMeetingGroupPortrait)
         Me.lblWebPortalSupportLink.Name = "lblWebPortalSupportLink"
@@ -1029,7 +1118,8 @@ Partial Class frmSettings
         flow4.Controls.Add(Me.cboWorkflowEmailMethod)
         Me.txtWorkFlowEmailPrefix.Name = "txtWorkFlowEmailPrefix"
         Me.txtWorkFlowEmailPrefix.Size = New System.Drawing.Size(300, 21)
-        Dim lblCaption5 As New System.Windows.Forms.Label With {.Text = "Work Flow Email Prefix", .AutoSize = True}
+        lblCaption5.AutoSize = True
+        lblCaption5.Text = "Work Flow Email Prefix"
         flow4.Controls.Add(lblCaption5)
         flow4.Controls.Add(Me.txtWorkFlowEmailPrefix)
         Me.chkWorkflowEnableTrackChangesOnSubmit.Name = "chkWorkflowEnableTrackChangesOnSubmit"
@@ -1038,12 +1128,14 @@ Partial Class frmSettings
         flow4.Controls.Add(Me.chkWorkflowEnableTrackChangesOnSubmit)
         Me.cboSignatureFontName.Name = "cboSignatureFontName"
         Me.cboSignatureFontName.Size = New System.Drawing.Size(300, 21)
-        Dim lblCaption6 As New System.Windows.Forms.Label With {.Text = "Signature Font Name", .AutoSize = True}
+        lblCaption6.AutoSize = True
+        lblCaption6.Text = "Signature Font Name"
         flow4.Controls.Add(lblCaption6)
         flow4.Controls.Add(Me.cboSignatureFontName)
         Me.cboSignatureFontSize.Name = "cboSignatureFontSize"
         Me.cboSignatureFontSize.Size = New System.Drawing.Size(300, 21)
-        Dim lblCaption7 As New System.Windows.Forms.Label With {.Text = "Signature Font Size", .AutoSize = True}
+        lblCaption7.AutoSize = True
+        lblCaption7.Text = "Signature Font Size"
         flow4.Controls.Add(lblCaption7)
         flow4.Controls.Add(Me.cboSignatureFontSize)
         Me.chkLegislativeFileRequirePlacement.Name = "chkLegislativeFileRequirePlacement"
@@ -1138,47 +1230,56 @@ Partial Class frmSettings
         flow5.WrapContents = False
         Me.txtUserAccountEmailPattern.Name = "txtUserAccountEmailPattern"
         Me.txtUserAccountEmailPattern.Size = New System.Drawing.Size(300, 21)
-        Dim lblCaption8 As New System.Windows.Forms.Label With {.Text = "User Account Email Pattern", .AutoSize = True}
+        lblCaption8.AutoSize = True
+        lblCaption8.Text = "User Account Email Pattern"
         flow5.Controls.Add(lblCaption8)
         flow5.Controls.Add(Me.txtUserAccountEmailPattern)
         Me.txtUserAccountLoginNamePattern.Name = "txtUserAccountLoginNamePattern"
         Me.txtUserAccountLoginNamePattern.Size = New System.Drawing.Size(300, 21)
-        Dim lblCaption9 As New System.Windows.Forms.Label With {.Text = "User Account Login Name Pattern", .AutoSize = True}
+        lblCaption9.AutoSize = True
+        lblCaption9.Text = "User Account Login Name Pattern"
         flow5.Controls.Add(lblCaption9)
         flow5.Controls.Add(Me.txtUserAccountLoginNamePattern)
         Me.txtSecurityDisableAfterDays.Name = "txtSecurityDisableAfterDays"
         Me.txtSecurityDisableAfterDays.Size = New System.Drawing.Size(300, 21)
-        Dim lblCaption10 As New System.Windows.Forms.Label With {.Text = "Security Disable After Days", .AutoSize = True}
+        lblCaption10.AutoSize = True
+        lblCaption10.Text = "Security Disable After Days"
         flow5.Controls.Add(lblCaption10)
         flow5.Controls.Add(Me.txtSecurityDisableAfterDays)
         Me.txtSecurityMinPasswordLength.Name = "txtSecurityMinPasswordLength"
         Me.txtSecurityMinPasswordLength.Size = New System.Drawing.Size(300, 21)
-        Dim lblCaption11 As New System.Windows.Forms.Label With {.Text = "Security Min Password Length", .AutoSize = True}
+        lblCaption11.AutoSize = True
+        lblCaption11.Text = "Security Min Password Length"
         flow5.Controls.Add(lblCaption11)
         flow5.Controls.Add(Me.txtSecurityMinPasswordLength)
         Me.txtSecurityPasswordExpiration.Name = "txtSecurityPasswordExpiration"
         Me.txtSecurityPasswordExpiration.Size = New System.Drawing.Size(300, 21)
-        Dim lblCaption12 As New System.Windows.Forms.Label With {.Text = "Security Password Expiration", .AutoSize = True}
+        lblCaption12.AutoSize = True
+        lblCaption12.Text = "Security Password Expiration"
         flow5.Controls.Add(lblCaption12)
         flow5.Controls.Add(Me.txtSecurityPasswordExpiration)
         Me.txtSecurityUserNotification.Name = "txtSecurityUserNotification"
         Me.txtSecurityUserNotification.Size = New System.Drawing.Size(300, 21)
-        Dim lblCaption13 As New System.Windows.Forms.Label With {.Text = "Security User Notification", .AutoSize = True}
+        lblCaption13.AutoSize = True
+        lblCaption13.Text = "Security User Notification"
         flow5.Controls.Add(lblCaption13)
         flow5.Controls.Add(Me.txtSecurityUserNotification)
         Me.txtSecurityFailedLoginAttemptLimit.Name = "txtSecurityFailedLoginAttemptLimit"
         Me.txtSecurityFailedLoginAttemptLimit.Size = New System.Drawing.Size(300, 21)
-        Dim lblCaption14 As New System.Windows.Forms.Label With {.Text = "Security Failed Login Attempt Limit", .AutoSize = True}
+        lblCaption14.AutoSize = True
+        lblCaption14.Text = "Security Failed Login Attempt Limit"
         flow5.Controls.Add(lblCaption14)
         flow5.Controls.Add(Me.txtSecurityFailedLoginAttemptLimit)
         Me.txtSecurityRememberedPasswords.Name = "txtSecurityRememberedPasswords"
         Me.txtSecurityRememberedPasswords.Size = New System.Drawing.Size(300, 21)
-        Dim lblCaption15 As New System.Windows.Forms.Label With {.Text = "Security Remembered Passwords", .AutoSize = True}
+        lblCaption15.AutoSize = True
+        lblCaption15.Text = "Security Remembered Passwords"
         flow5.Controls.Add(lblCaption15)
         flow5.Controls.Add(Me.txtSecurityRememberedPasswords)
         Me.cboSecurityPasswordStrength.Name = "cboSecurityPasswordStrength"
         Me.cboSecurityPasswordStrength.Size = New System.Drawing.Size(300, 21)
-        Dim lblCaption16 As New System.Windows.Forms.Label With {.Text = "Security Password Strength", .AutoSize = True}
+        lblCaption16.AutoSize = True
+        lblCaption16.Text = "Security Password Strength"
         flow5.Controls.Add(lblCaption16)
         flow5.Controls.Add(Me.cboSecurityPasswordStrength)
         Me.userAccountSalutationCheckbox.Name = "userAccountSalutationCheckbox"
@@ -1239,7 +1340,8 @@ Partial Class frmSettings
         flow6.Controls.Add(Me.chkEnableG3AutoUpdates)
         Me.cboEncoderPreset.Name = "cboEncoderPreset"
         Me.cboEncoderPreset.Size = New System.Drawing.Size(300, 21)
-        Dim lblCaption17 As New System.Windows.Forms.Label With {.Text = "Encoder Preset", .AutoSize = True}
+        lblCaption17.AutoSize = True
+        lblCaption17.Text = "Encoder Preset"
         flow6.Controls.Add(lblCaption17)
         flow6.Controls.Add(Me.cboEncoderPreset)
         Me.chkEnableLiveMeetingDVR.Name = "chkEnableLiveMeetingDVR"
@@ -1298,12 +1400,14 @@ Partial Class frmSettings
         flow7.Controls.Add(Me.chkEmailDashboardEnabled)
         Me.cboPDFCompressionLevel.Name = "cboPDFCompressionLevel"
         Me.cboPDFCompressionLevel.Size = New System.Drawing.Size(300, 21)
-        Dim lblCaption18 As New System.Windows.Forms.Label With {.Text = "PDF Compression Level", .AutoSize = True}
+        lblCaption18.AutoSize = True
+        lblCaption18.Text = "PDF Compression Level"
         flow7.Controls.Add(lblCaption18)
         flow7.Controls.Add(Me.cboPDFCompressionLevel)
         Me.dtApplicationLiveDate.Name = "dtApplicationLiveDate"
         Me.dtApplicationLiveDate.Size = New System.Drawing.Size(300, 21)
-        Dim lblCaption19 As New System.Windows.Forms.Label With {.Text = "Application Live Date", .AutoSize = True}
+        lblCaption19.AutoSize = True
+        lblCaption19.Text = "Application Live Date"
         flow7.Controls.Add(lblCaption19)
         flow7.Controls.Add(Me.dtApplicationLiveDate)
         Me.chkCommunicationsEnabledOnlyForClerks.Name = "chkCommunicationsEnabledOnlyForClerks"
@@ -1319,7 +1423,8 @@ Partial Class frmSettings
         flow7.Controls.Add(Me.txtDefaultSearchLimit)
         Me.txtClerkSecurityPassword.Name = "txtClerkSecurityPassword"
         Me.txtClerkSecurityPassword.Size = New System.Drawing.Size(300, 21)
-        Dim lblCaption20 As New System.Windows.Forms.Label With {.Text = "Clerk Security Password", .AutoSize = True}
+        lblCaption20.AutoSize = True
+        lblCaption20.Text = "Clerk Security Password"
         flow7.Controls.Add(lblCaption20)
         flow7.Controls.Add(Me.txtClerkSecurityPassword)
         Me.lblSecurityPasswordConfirm.Name = "lblSecurityPasswordConfirm"
@@ -1328,7 +1433,8 @@ Partial Class frmSettings
         flow7.Controls.Add(Me.lblSecurityPasswordConfirm)
         Me.txtClerkSecurityPasswordConfirm.Name = "txtClerkSecurityPasswordConfirm"
         Me.txtClerkSecurityPasswordConfirm.Size = New System.Drawing.Size(300, 21)
-        Dim lblCaption21 As New System.Windows.Forms.Label With {.Text = "Clerk Security Password Confirm", .AutoSize = True}
+        lblCaption21.AutoSize = True
+        lblCaption21.Text = "Clerk Security Password Confirm"
         flow7.Controls.Add(lblCaption21)
         flow7.Controls.Add(Me.txtClerkSecurityPasswordConfirm)
         Me.Label45.Name = "Label45"
@@ -1436,12 +1542,14 @@ Partial Class frmSettings
         flow9.Controls.Add(Me.txtAgencyMessage)
         Me.txtWebPortalFooter.Name = "txtWebPortalFooter"
         Me.txtWebPortalFooter.Size = New System.Drawing.Size(300, 21)
-        Dim lblCaption22 As New System.Windows.Forms.Label With {.Text = "Web Portal Footer", .AutoSize = True}
+        lblCaption22.AutoSize = True
+        lblCaption22.Text = "Web Portal Footer"
         flow9.Controls.Add(lblCaption22)
         flow9.Controls.Add(Me.txtWebPortalFooter)
         Me.txtAgencyInstructions.Name = "txtAgencyInstructions"
         Me.txtAgencyInstructions.Size = New System.Drawing.Size(300, 21)
-        Dim lblCaption23 As New System.Windows.Forms.Label With {.Text = "Agency Instructions", .AutoSize = True}
+        lblCaption23.AutoSize = True
+        lblCaption23.Text = "Agency Instructions"
         flow9.Controls.Add(lblCaption23)
         flow9.Controls.Add(Me.txtAgencyInstructions)
         Me.chkShowMeetingGroupMessageOnBoardsPlus.Name = "chkShowMeetingGroupMessageOnBoardsPlus"
@@ -1504,17 +1612,20 @@ Partial Class frmSettings
         flow10.Controls.Add(Me.chkWebPortalMeetingOutlineShowVoteResult)
         Me.cboWebPortalVoteHistory.Name = "cboWebPortalVoteHistory"
         Me.cboWebPortalVoteHistory.Size = New System.Drawing.Size(300, 21)
-        Dim lblCaption24 As New System.Windows.Forms.Label With {.Text = "Web Portal Vote History", .AutoSize = True}
+        lblCaption24.AutoSize = True
+        lblCaption24.Text = "Web Portal Vote History"
         flow10.Controls.Add(lblCaption24)
         flow10.Controls.Add(Me.cboWebPortalVoteHistory)
         Me.cboWebPortalDiscussionVisibility.Name = "cboWebPortalDiscussionVisibility"
         Me.cboWebPortalDiscussionVisibility.Size = New System.Drawing.Size(300, 21)
-        Dim lblCaption25 As New System.Windows.Forms.Label With {.Text = "Web Portal Discussion Visibility", .AutoSize = True}
+        lblCaption25.AutoSize = True
+        lblCaption25.Text = "Web Portal Discussion Visibility"
         flow10.Controls.Add(lblCaption25)
         flow10.Controls.Add(Me.cboWebPortalDiscussionVisibility)
         Me.cboWebPortalDiscussionNotification.Name = "cboWebPortalDiscussionNotification"
         Me.cboWebPortalDiscussionNotification.Size = New System.Drawing.Size(300, 21)
-        Dim lblCaption26 As New System.Windows.Forms.Label With {.Text = "Web Portal Discussion Notification", .AutoSize = True}
+        lblCaption26.AutoSize = True
+        lblCaption26.Text = "Web Portal Discussion Notification"
         flow10.Controls.Add(lblCaption26)
         flow10.Controls.Add(Me.cboWebPortalDiscussionNotification)
         Me.chkDisableDiscussionDelete.Name = "chkDisableDiscussionDelete"
@@ -1523,42 +1634,50 @@ Partial Class frmSettings
         flow10.Controls.Add(Me.chkDisableDiscussionDelete)
         Me.cboWebPortalShowMinutesItemCommentsOnLegiFile.Name = "cboWebPortalShowMinutesItemCommentsOnLegiFile"
         Me.cboWebPortalShowMinutesItemCommentsOnLegiFile.Size = New System.Drawing.Size(300, 21)
-        Dim lblCaption27 As New System.Windows.Forms.Label With {.Text = "Web Portal Show Minutes Item Comments On Legi File", .AutoSize = True}
+        lblCaption27.AutoSize = True
+        lblCaption27.Text = "Web Portal Show Minutes Item Comments On Legi File"
         flow10.Controls.Add(lblCaption27)
         flow10.Controls.Add(Me.cboWebPortalShowMinutesItemCommentsOnLegiFile)
         Me.txtWebPortalExcludedAttachmentFormatCSV.Name = "txtWebPortalExcludedAttachmentFormatCSV"
         Me.txtWebPortalExcludedAttachmentFormatCSV.Size = New System.Drawing.Size(300, 21)
-        Dim lblCaption28 As New System.Windows.Forms.Label With {.Text = "Web Portal Excluded Attachment Format CSV", .AutoSize = True}
+        lblCaption28.AutoSize = True
+        lblCaption28.Text = "Web Portal Excluded Attachment Format CSV"
         flow10.Controls.Add(lblCaption28)
         flow10.Controls.Add(Me.txtWebPortalExcludedAttachmentFormatCSV)
         Me.cboWebPortalLegiFileBodyVisibility.Name = "cboWebPortalLegiFileBodyVisibility"
         Me.cboWebPortalLegiFileBodyVisibility.Size = New System.Drawing.Size(300, 21)
-        Dim lblCaption29 As New System.Windows.Forms.Label With {.Text = "Web Portal Legi File Body Visibility", .AutoSize = True}
+        lblCaption29.AutoSize = True
+        lblCaption29.Text = "Web Portal Legi File Body Visibility"
         flow10.Controls.Add(lblCaption29)
         flow10.Controls.Add(Me.cboWebPortalLegiFileBodyVisibility)
         Me.cboWebPortalLegiFileCommentsVisibility.Name = "cboWebPortalLegiFileCommentsVisibility"
         Me.cboWebPortalLegiFileCommentsVisibility.Size = New System.Drawing.Size(300, 21)
-        Dim lblCaption30 As New System.Windows.Forms.Label With {.Text = "Web Portal Legi File Comments Visibility", .AutoSize = True}
+        lblCaption30.AutoSize = True
+        lblCaption30.Text = "Web Portal Legi File Comments Visibility"
         flow10.Controls.Add(lblCaption30)
         flow10.Controls.Add(Me.cboWebPortalLegiFileCommentsVisibility)
         Me.cboWebPortalLegiFileDiscussionVisibility.Name = "cboWebPortalLegiFileDiscussionVisibility"
         Me.cboWebPortalLegiFileDiscussionVisibility.Size = New System.Drawing.Size(300, 21)
-        Dim lblCaption31 As New System.Windows.Forms.Label With {.Text = "Web Portal Legi File Discussion Visibility", .AutoSize = True}
+        lblCaption31.AutoSize = True
+        lblCaption31.Text = "Web Portal Legi File Discussion Visibility"
         flow10.Controls.Add(lblCaption31)
         flow10.Controls.Add(Me.cboWebPortalLegiFileDiscussionVisibility)
         Me.dudWebPortalLegiFileBodySort.Name = "dudWebPortalLegiFileBodySort"
         Me.dudWebPortalLegiFileBodySort.Size = New System.Drawing.Size(300, 21)
-        Dim lblCaption32 As New System.Windows.Forms.Label With {.Text = "Web Portal Legi File Body Sort", .AutoSize = True}
+        lblCaption32.AutoSize = True
+        lblCaption32.Text = "Web Portal Legi File Body Sort"
         flow10.Controls.Add(lblCaption32)
         flow10.Controls.Add(Me.dudWebPortalLegiFileBodySort)
         Me.dudWebPortalLegiFileCommentsSort.Name = "dudWebPortalLegiFileCommentsSort"
         Me.dudWebPortalLegiFileCommentsSort.Size = New System.Drawing.Size(300, 21)
-        Dim lblCaption33 As New System.Windows.Forms.Label With {.Text = "Web Portal Legi File Comments Sort", .AutoSize = True}
+        lblCaption33.AutoSize = True
+        lblCaption33.Text = "Web Portal Legi File Comments Sort"
         flow10.Controls.Add(lblCaption33)
         flow10.Controls.Add(Me.dudWebPortalLegiFileCommentsSort)
         Me.dudWebPortalLegiFileDiscussionSort.Name = "dudWebPortalLegiFileDiscussionSort"
         Me.dudWebPortalLegiFileDiscussionSort.Size = New System.Drawing.Size(300, 21)
-        Dim lblCaption34 As New System.Windows.Forms.Label With {.Text = "Web Portal Legi File Discussion Sort", .AutoSize = True}
+        lblCaption34.AutoSize = True
+        lblCaption34.Text = "Web Portal Legi File Discussion Sort"
         flow10.Controls.Add(lblCaption34)
         flow10.Controls.Add(Me.dudWebPortalLegiFileDiscussionSort)
         Me.cboLegiFileDiscussionVisibility.Name = "cboLegiFileDiscussionVisibility"
@@ -1584,7 +1703,8 @@ Partial Class frmSettings
         flow11.Controls.Add(Me.chkUserRefTextRequired1)
         Me.txtUserRefText1.Name = "txtUserRefText1"
         Me.txtUserRefText1.Size = New System.Drawing.Size(300, 21)
-        Dim lblCaption35 As New System.Windows.Forms.Label With {.Text = "User Ref Text1", .AutoSize = True}
+        lblCaption35.AutoSize = True
+        lblCaption35.Text = "User Ref Text1"
         flow11.Controls.Add(lblCaption35)
         flow11.Controls.Add(Me.txtUserRefText1)
         Me.chkUserRefTextRequired4.Name = "chkUserRefTextRequired4"
@@ -1593,7 +1713,8 @@ Partial Class frmSettings
         flow11.Controls.Add(Me.chkUserRefTextRequired4)
         Me.txtUserRefText4.Name = "txtUserRefText4"
         Me.txtUserRefText4.Size = New System.Drawing.Size(300, 21)
-        Dim lblCaption36 As New System.Windows.Forms.Label With {.Text = "User Ref Text4", .AutoSize = True}
+        lblCaption36.AutoSize = True
+        lblCaption36.Text = "User Ref Text4"
         flow11.Controls.Add(lblCaption36)
         flow11.Controls.Add(Me.txtUserRefText4)
         Me.chkUserRefTextRequired3.Name = "chkUserRefTextRequired3"
@@ -1602,7 +1723,8 @@ Partial Class frmSettings
         flow11.Controls.Add(Me.chkUserRefTextRequired3)
         Me.txtUserRefText3.Name = "txtUserRefText3"
         Me.txtUserRefText3.Size = New System.Drawing.Size(300, 21)
-        Dim lblCaption37 As New System.Windows.Forms.Label With {.Text = "User Ref Text3", .AutoSize = True}
+        lblCaption37.AutoSize = True
+        lblCaption37.Text = "User Ref Text3"
         flow11.Controls.Add(lblCaption37)
         flow11.Controls.Add(Me.txtUserRefText3)
         Me.chkUserRefTextRequired2.Name = "chkUserRefTextRequired2"
@@ -1611,7 +1733,8 @@ Partial Class frmSettings
         flow11.Controls.Add(Me.chkUserRefTextRequired2)
         Me.txtUserRefText2.Name = "txtUserRefText2"
         Me.txtUserRefText2.Size = New System.Drawing.Size(300, 21)
-        Dim lblCaption38 As New System.Windows.Forms.Label With {.Text = "User Ref Text2", .AutoSize = True}
+        lblCaption38.AutoSize = True
+        lblCaption38.Text = "User Ref Text2"
         flow11.Controls.Add(lblCaption38)
         flow11.Controls.Add(Me.txtUserRefText2)
         Me.chkDepartmentRefTextRequired5.Name = "chkDepartmentRefTextRequired5"
@@ -1620,7 +1743,8 @@ Partial Class frmSettings
         flow11.Controls.Add(Me.chkDepartmentRefTextRequired5)
         Me.txtDepartmentRefText5.Name = "txtDepartmentRefText5"
         Me.txtDepartmentRefText5.Size = New System.Drawing.Size(300, 21)
-        Dim lblCaption39 As New System.Windows.Forms.Label With {.Text = "Department Ref Text5", .AutoSize = True}
+        lblCaption39.AutoSize = True
+        lblCaption39.Text = "Department Ref Text5"
         flow11.Controls.Add(lblCaption39)
         flow11.Controls.Add(Me.txtDepartmentRefText5)
         Me.chkDepartmentRefTextRequired4.Name = "chkDepartmentRefTextRequired4"
@@ -1629,7 +1753,8 @@ Partial Class frmSettings
         flow11.Controls.Add(Me.chkDepartmentRefTextRequired4)
         Me.txtDepartmentRefText4.Name = "txtDepartmentRefText4"
         Me.txtDepartmentRefText4.Size = New System.Drawing.Size(300, 21)
-        Dim lblCaption40 As New System.Windows.Forms.Label With {.Text = "Department Ref Text4", .AutoSize = True}
+        lblCaption40.AutoSize = True
+        lblCaption40.Text = "Department Ref Text4"
         flow11.Controls.Add(lblCaption40)
         flow11.Controls.Add(Me.txtDepartmentRefText4)
         Me.chkDepartmentRefTextRequired3.Name = "chkDepartmentRefTextRequired3"
@@ -1638,7 +1763,8 @@ Partial Class frmSettings
         flow11.Controls.Add(Me.chkDepartmentRefTextRequired3)
         Me.txtDepartmentRefText3.Name = "txtDepartmentRefText3"
         Me.txtDepartmentRefText3.Size = New System.Drawing.Size(300, 21)
-        Dim lblCaption41 As New System.Windows.Forms.Label With {.Text = "Department Ref Text3", .AutoSize = True}
+        lblCaption41.AutoSize = True
+        lblCaption41.Text = "Department Ref Text3"
         flow11.Controls.Add(lblCaption41)
         flow11.Controls.Add(Me.txtDepartmentRefText3)
         Me.chkDepartmentRefTextRequired2.Name = "chkDepartmentRefTextRequired2"
@@ -1647,7 +1773,8 @@ Partial Class frmSettings
         flow11.Controls.Add(Me.chkDepartmentRefTextRequired2)
         Me.txtDepartmentRefText2.Name = "txtDepartmentRefText2"
         Me.txtDepartmentRefText2.Size = New System.Drawing.Size(300, 21)
-        Dim lblCaption42 As New System.Windows.Forms.Label With {.Text = "Department Ref Text2", .AutoSize = True}
+        lblCaption42.AutoSize = True
+        lblCaption42.Text = "Department Ref Text2"
         flow11.Controls.Add(lblCaption42)
         flow11.Controls.Add(Me.txtDepartmentRefText2)
         Me.chkDepartmentRefTextRequired1.Name = "chkDepartmentRefTextRequired1"
@@ -1656,7 +1783,8 @@ Partial Class frmSettings
         flow11.Controls.Add(Me.chkDepartmentRefTextRequired1)
         Me.txtDepartmentRefText1.Name = "txtDepartmentRefText1"
         Me.txtDepartmentRefText1.Size = New System.Drawing.Size(300, 21)
-        Dim lblCaption43 As New System.Windows.Forms.Label With {.Text = "Department Ref Text1", .AutoSize = True}
+        lblCaption43.AutoSize = True
+        lblCaption43.Text = "Department Ref Text1"
         flow11.Controls.Add(lblCaption43)
         flow11.Controls.Add(Me.txtDepartmentRefText1)
         Me.chkUserRefTextRequired5.Name = "chkUserRefTextRequired5"
@@ -1665,7 +1793,8 @@ Partial Class frmSettings
         flow11.Controls.Add(Me.chkUserRefTextRequired5)
         Me.txtUserRefText5.Name = "txtUserRefText5"
         Me.txtUserRefText5.Size = New System.Drawing.Size(300, 21)
-        Dim lblCaption44 As New System.Windows.Forms.Label With {.Text = "User Ref Text5", .AutoSize = True}
+        lblCaption44.AutoSize = True
+        lblCaption44.Text = "User Ref Text5"
         flow11.Controls.Add(lblCaption44)
         flow11.Controls.Add(Me.txtUserRefText5)
         Me.pgeCustomFields.Controls.Add(flow11)
@@ -1684,47 +1813,56 @@ Partial Class frmSettings
         flow12.WrapContents = False
         Me.cboWatermarkAlignment.Name = "cboWatermarkAlignment"
         Me.cboWatermarkAlignment.Size = New System.Drawing.Size(300, 21)
-        Dim lblCaption45 As New System.Windows.Forms.Label With {.Text = "Watermark Alignment", .AutoSize = True}
+        lblCaption45.AutoSize = True
+        lblCaption45.Text = "Watermark Alignment"
         flow12.Controls.Add(lblCaption45)
         flow12.Controls.Add(Me.cboWatermarkAlignment)
         Me.txtAttachmentWatermarkStatus.Name = "txtAttachmentWatermarkStatus"
         Me.txtAttachmentWatermarkStatus.Size = New System.Drawing.Size(300, 21)
-        Dim lblCaption46 As New System.Windows.Forms.Label With {.Text = "Attachment Watermark Status", .AutoSize = True}
+        lblCaption46.AutoSize = True
+        lblCaption46.Text = "Attachment Watermark Status"
         flow12.Controls.Add(lblCaption46)
         flow12.Controls.Add(Me.txtAttachmentWatermarkStatus)
         Me.txtAttachmentWatermarkDetailLine1.Name = "txtAttachmentWatermarkDetailLine1"
         Me.txtAttachmentWatermarkDetailLine1.Size = New System.Drawing.Size(300, 21)
-        Dim lblCaption47 As New System.Windows.Forms.Label With {.Text = "Attachment Watermark Detail Line1", .AutoSize = True}
+        lblCaption47.AutoSize = True
+        lblCaption47.Text = "Attachment Watermark Detail Line1"
         flow12.Controls.Add(lblCaption47)
         flow12.Controls.Add(Me.txtAttachmentWatermarkDetailLine1)
         Me.txtAttachmentWatermarkDetailLine2.Name = "txtAttachmentWatermarkDetailLine2"
         Me.txtAttachmentWatermarkDetailLine2.Size = New System.Drawing.Size(300, 21)
-        Dim lblCaption48 As New System.Windows.Forms.Label With {.Text = "Attachment Watermark Detail Line2", .AutoSize = True}
+        lblCaption48.AutoSize = True
+        lblCaption48.Text = "Attachment Watermark Detail Line2"
         flow12.Controls.Add(lblCaption48)
         flow12.Controls.Add(Me.txtAttachmentWatermarkDetailLine2)
         Me.txtAttachmentWatermarkXPos.Name = "txtAttachmentWatermarkXPos"
         Me.txtAttachmentWatermarkXPos.Size = New System.Drawing.Size(300, 21)
-        Dim lblCaption49 As New System.Windows.Forms.Label With {.Text = "Attachment Watermark X Pos", .AutoSize = True}
+        lblCaption49.AutoSize = True
+        lblCaption49.Text = "Attachment Watermark X Pos"
         flow12.Controls.Add(lblCaption49)
         flow12.Controls.Add(Me.txtAttachmentWatermarkXPos)
         Me.txtAttachmentWatermarkYPos.Name = "txtAttachmentWatermarkYPos"
         Me.txtAttachmentWatermarkYPos.Size = New System.Drawing.Size(300, 21)
-        Dim lblCaption50 As New System.Windows.Forms.Label With {.Text = "Attachment Watermark Y Pos", .AutoSize = True}
+        lblCaption50.AutoSize = True
+        lblCaption50.Text = "Attachment Watermark Y Pos"
         flow12.Controls.Add(lblCaption50)
         flow12.Controls.Add(Me.txtAttachmentWatermarkYPos)
         Me.txtAttachmentWatermarkFont.Name = "txtAttachmentWatermarkFont"
         Me.txtAttachmentWatermarkFont.Size = New System.Drawing.Size(300, 21)
-        Dim lblCaption51 As New System.Windows.Forms.Label With {.Text = "Attachment Watermark Font", .AutoSize = True}
+        lblCaption51.AutoSize = True
+        lblCaption51.Text = "Attachment Watermark Font"
         flow12.Controls.Add(lblCaption51)
         flow12.Controls.Add(Me.txtAttachmentWatermarkFont)
         Me.txtAttachmentWatermarkRotation.Name = "txtAttachmentWatermarkRotation"
         Me.txtAttachmentWatermarkRotation.Size = New System.Drawing.Size(300, 21)
-        Dim lblCaption52 As New System.Windows.Forms.Label With {.Text = "Attachment Watermark Rotation", .AutoSize = True}
+        lblCaption52.AutoSize = True
+        lblCaption52.Text = "Attachment Watermark Rotation"
         flow12.Controls.Add(lblCaption52)
         flow12.Controls.Add(Me.txtAttachmentWatermarkRotation)
         Me.txtAttachmentWatermarkColor.Name = "txtAttachmentWatermarkColor"
         Me.txtAttachmentWatermarkColor.Size = New System.Drawing.Size(300, 21)
-        Dim lblCaption53 As New System.Windows.Forms.Label With {.Text = "Attachment Watermark Color", .AutoSize = True}
+        lblCaption53.AutoSize = True
+        lblCaption53.Text = "Attachment Watermark Color"
         flow12.Controls.Add(lblCaption53)
         flow12.Controls.Add(Me.txtAttachmentWatermarkColor)
         Me.chkAttachmentWatermarkShowAbove.Name = "chkAttachmentWatermarkShowAbove"
@@ -2002,32 +2140,38 @@ Partial Class frmSettings
         flow15.WrapContents = False
         Me.txtAccelaIntegrationUserName.Name = "txtAccelaIntegrationUserName"
         Me.txtAccelaIntegrationUserName.Size = New System.Drawing.Size(300, 21)
-        Dim lblCaption54 As New System.Windows.Forms.Label With {.Text = "Accela Integration User Name", .AutoSize = True}
+        lblCaption54.AutoSize = True
+        lblCaption54.Text = "Accela Integration User Name"
         flow15.Controls.Add(lblCaption54)
         flow15.Controls.Add(Me.txtAccelaIntegrationUserName)
         Me.txtAccelaIntegrationPassword.Name = "txtAccelaIntegrationPassword"
         Me.txtAccelaIntegrationPassword.Size = New System.Drawing.Size(300, 21)
-        Dim lblCaption55 As New System.Windows.Forms.Label With {.Text = "Accela Integration Password", .AutoSize = True}
+        lblCaption55.AutoSize = True
+        lblCaption55.Text = "Accela Integration Password"
         flow15.Controls.Add(lblCaption55)
         flow15.Controls.Add(Me.txtAccelaIntegrationPassword)
         Me.txtAccelaIntegrationAgency.Name = "txtAccelaIntegrationAgency"
         Me.txtAccelaIntegrationAgency.Size = New System.Drawing.Size(300, 21)
-        Dim lblCaption56 As New System.Windows.Forms.Label With {.Text = "Accela Integration Agency", .AutoSize = True}
+        lblCaption56.AutoSize = True
+        lblCaption56.Text = "Accela Integration Agency"
         flow15.Controls.Add(lblCaption56)
         flow15.Controls.Add(Me.txtAccelaIntegrationAgency)
         Me.cbEnvironment.Name = "cbEnvironment"
         Me.cbEnvironment.Size = New System.Drawing.Size(300, 21)
-        Dim lblCaption57 As New System.Windows.Forms.Label With {.Text = "Environment", .AutoSize = True}
+        lblCaption57.AutoSize = True
+        lblCaption57.Text = "Environment"
         flow15.Controls.Add(lblCaption57)
         flow15.Controls.Add(Me.cbEnvironment)
         Me.cboAccelaIntegrationDefaultFileType.Name = "cboAccelaIntegrationDefaultFileType"
         Me.cboAccelaIntegrationDefaultFileType.Size = New System.Drawing.Size(300, 21)
-        Dim lblCaption58 As New System.Windows.Forms.Label With {.Text = "Accela Integration Default File Type", .AutoSize = True}
+        lblCaption58.AutoSize = True
+        lblCaption58.Text = "Accela Integration Default File Type"
         flow15.Controls.Add(lblCaption58)
         flow15.Controls.Add(Me.cboAccelaIntegrationDefaultFileType)
         Me.cboAccelaIntegrationDefaultTemplate.Name = "cboAccelaIntegrationDefaultTemplate"
         Me.cboAccelaIntegrationDefaultTemplate.Size = New System.Drawing.Size(300, 21)
-        Dim lblCaption59 As New System.Windows.Forms.Label With {.Text = "Accela Integration Default Template", .AutoSize = True}
+        lblCaption59.AutoSize = True
+        lblCaption59.Text = "Accela Integration Default Template"
         flow15.Controls.Add(lblCaption59)
         flow15.Controls.Add(Me.cboAccelaIntegrationDefaultTemplate)
         Me.Label117.Name = "Label117"
@@ -2143,12 +2287,14 @@ Partial Class frmSettings
         flow16.Controls.Add(Me.chkWebPortalAllowSpeakerSignup)
         Me.txtWebPortalSpeakerSignupDue.Name = "txtWebPortalSpeakerSignupDue"
         Me.txtWebPortalSpeakerSignupDue.Size = New System.Drawing.Size(300, 21)
-        Dim lblCaption60 As New System.Windows.Forms.Label With {.Text = "Web Portal Speaker Signup Due", .AutoSize = True}
+        lblCaption60.AutoSize = True
+        lblCaption60.Text = "Web Portal Speaker Signup Due"
         flow16.Controls.Add(lblCaption60)
         flow16.Controls.Add(Me.txtWebPortalSpeakerSignupDue)
         Me.cboSpeakerSignupAutofillDefault.Name = "cboSpeakerSignupAutofillDefault"
         Me.cboSpeakerSignupAutofillDefault.Size = New System.Drawing.Size(300, 21)
-        Dim lblCaption61 As New System.Windows.Forms.Label With {.Text = "Speaker Signup Autofill Default", .AutoSize = True}
+        lblCaption61.AutoSize = True
+        lblCaption61.Text = "Speaker Signup Autofill Default"
         flow16.Controls.Add(lblCaption61)
         flow16.Controls.Add(Me.cboSpeakerSignupAutofillDefault)
         Me.chkSpeakerSignupShowComments.Name = "chkSpeakerSignupShowComments"
@@ -2183,22 +2329,26 @@ Partial Class frmSettings
         flow17.WrapContents = False
         Me.cbWebPortalBoardsDetail.Name = "cbWebPortalBoardsDetail"
         Me.cbWebPortalBoardsDetail.Size = New System.Drawing.Size(300, 21)
-        Dim lblCaption62 As New System.Windows.Forms.Label With {.Text = "Web Portal Boards Detail", .AutoSize = True}
+        lblCaption62.AutoSize = True
+        lblCaption62.Text = "Web Portal Boards Detail"
         flow17.Controls.Add(lblCaption62)
         flow17.Controls.Add(Me.cbWebPortalBoardsDetail)
         Me.cbWebPortalBoardsBio.Name = "cbWebPortalBoardsBio"
         Me.cbWebPortalBoardsBio.Size = New System.Drawing.Size(300, 21)
-        Dim lblCaption63 As New System.Windows.Forms.Label With {.Text = "Web Portal Boards Bio", .AutoSize = True}
+        lblCaption63.AutoSize = True
+        lblCaption63.Text = "Web Portal Boards Bio"
         flow17.Controls.Add(lblCaption63)
         flow17.Controls.Add(Me.cbWebPortalBoardsBio)
         Me.cbWebPortalBoardsVotes.Name = "cbWebPortalBoardsVotes"
         Me.cbWebPortalBoardsVotes.Size = New System.Drawing.Size(300, 21)
-        Dim lblCaption64 As New System.Windows.Forms.Label With {.Text = "Web Portal Boards Votes", .AutoSize = True}
+        lblCaption64.AutoSize = True
+        lblCaption64.Text = "Web Portal Boards Votes"
         flow17.Controls.Add(lblCaption64)
         flow17.Controls.Add(Me.cbWebPortalBoardsVotes)
         Me.cbWebPortalBoardsAttendance.Name = "cbWebPortalBoardsAttendance"
         Me.cbWebPortalBoardsAttendance.Size = New System.Drawing.Size(300, 21)
-        Dim lblCaption65 As New System.Windows.Forms.Label With {.Text = "Web Portal Boards Attendance", .AutoSize = True}
+        lblCaption65.AutoSize = True
+        lblCaption65.Text = "Web Portal Boards Attendance"
         flow17.Controls.Add(lblCaption65)
         flow17.Controls.Add(Me.cbWebPortalBoardsAttendance)
         Me.Label139.Name = "Label139"
@@ -2284,7 +2434,8 @@ Partial Class frmSettings
         flow18.Controls.Add(Me.chkEnableDocx)
         Me.txtAutoUpdateMinimumOverride.Name = "txtAutoUpdateMinimumOverride"
         Me.txtAutoUpdateMinimumOverride.Size = New System.Drawing.Size(300, 21)
-        Dim lblCaption66 As New System.Windows.Forms.Label With {.Text = "Auto Update Minimum Override", .AutoSize = True}
+        lblCaption66.AutoSize = True
+        lblCaption66.Text = "Auto Update Minimum Override"
         flow18.Controls.Add(lblCaption66)
         flow18.Controls.Add(Me.txtAutoUpdateMinimumOverride)
         Me.lblNoDomain.Name = "lblNoDomain"
@@ -2358,27 +2509,32 @@ Partial Class frmSettings
         flow19.Controls.Add(Me.txtAgencyName)
         Me.txtAgencyAddress1.Name = "txtAgencyAddress1"
         Me.txtAgencyAddress1.Size = New System.Drawing.Size(300, 21)
-        Dim lblCaption67 As New System.Windows.Forms.Label With {.Text = "Agency Address1", .AutoSize = True}
+        lblCaption67.AutoSize = True
+        lblCaption67.Text = "Agency Address1"
         flow19.Controls.Add(lblCaption67)
         flow19.Controls.Add(Me.txtAgencyAddress1)
         Me.txtAgencyAddress2.Name = "txtAgencyAddress2"
         Me.txtAgencyAddress2.Size = New System.Drawing.Size(300, 21)
-        Dim lblCaption68 As New System.Windows.Forms.Label With {.Text = "Agency Address2", .AutoSize = True}
+        lblCaption68.AutoSize = True
+        lblCaption68.Text = "Agency Address2"
         flow19.Controls.Add(lblCaption68)
         flow19.Controls.Add(Me.txtAgencyAddress2)
         Me.txtAgencyAddressCity.Name = "txtAgencyAddressCity"
         Me.txtAgencyAddressCity.Size = New System.Drawing.Size(300, 21)
-        Dim lblCaption69 As New System.Windows.Forms.Label With {.Text = "Agency Address City", .AutoSize = True}
+        lblCaption69.AutoSize = True
+        lblCaption69.Text = "Agency Address City"
         flow19.Controls.Add(lblCaption69)
         flow19.Controls.Add(Me.txtAgencyAddressCity)
         Me.txtAgencyAddressState.Name = "txtAgencyAddressState"
         Me.txtAgencyAddressState.Size = New System.Drawing.Size(300, 21)
-        Dim lblCaption70 As New System.Windows.Forms.Label With {.Text = "Agency Address State", .AutoSize = True}
+        lblCaption70.AutoSize = True
+        lblCaption70.Text = "Agency Address State"
         flow19.Controls.Add(lblCaption70)
         flow19.Controls.Add(Me.txtAgencyAddressState)
         Me.txtAgencyAddressPostal.Name = "txtAgencyAddressPostal"
         Me.txtAgencyAddressPostal.Size = New System.Drawing.Size(300, 21)
-        Dim lblCaption71 As New System.Windows.Forms.Label With {.Text = "Agency Address Postal", .AutoSize = True}
+        lblCaption71.AutoSize = True
+        lblCaption71.Text = "Agency Address Postal"
         flow19.Controls.Add(lblCaption71)
         flow19.Controls.Add(Me.txtAgencyAddressPostal)
         Me.lblAgencyPhone.Name = "lblAgencyPhone"
@@ -2397,7 +2553,8 @@ Partial Class frmSettings
         flow19.Controls.Add(Me.txtAgencyWebsite)
         Me.cboOperatingYearMonth.Name = "cboOperatingYearMonth"
         Me.cboOperatingYearMonth.Size = New System.Drawing.Size(300, 21)
-        Dim lblCaption72 As New System.Windows.Forms.Label With {.Text = "Operating Year Month", .AutoSize = True}
+        lblCaption72.AutoSize = True
+        lblCaption72.Text = "Operating Year Month"
         flow19.Controls.Add(lblCaption72)
         flow19.Controls.Add(Me.cboOperatingYearMonth)
         Me.chkStickyNotPurge.Name = "chkStickyNotPurge"
@@ -2406,7 +2563,8 @@ Partial Class frmSettings
         flow19.Controls.Add(Me.chkStickyNotPurge)
         Me.txtStickyNotePurgeDays.Name = "txtStickyNotePurgeDays"
         Me.txtStickyNotePurgeDays.Size = New System.Drawing.Size(300, 21)
-        Dim lblCaption73 As New System.Windows.Forms.Label With {.Text = "Sticky Note Purge Days", .AutoSize = True}
+        lblCaption73.AutoSize = True
+        lblCaption73.Text = "Sticky Note Purge Days"
         flow19.Controls.Add(lblCaption73)
         flow19.Controls.Add(Me.txtStickyNotePurgeDays)
         Me.chkCloseMeetingsAfterAccepted.Name = "chkCloseMeetingsAfterAccepted"
@@ -2415,7 +2573,8 @@ Partial Class frmSettings
         flow19.Controls.Add(Me.chkCloseMeetingsAfterAccepted)
         Me.txtCloseMeetingAfterMinutesAcceptedDays.Name = "txtCloseMeetingAfterMinutesAcceptedDays"
         Me.txtCloseMeetingAfterMinutesAcceptedDays.Size = New System.Drawing.Size(300, 21)
-        Dim lblCaption74 As New System.Windows.Forms.Label With {.Text = "Close Meeting After Minutes Accepted Days", .AutoSize = True}
+        lblCaption74.AutoSize = True
+        lblCaption74.Text = "Close Meeting After Minutes Accepted Days"
         flow19.Controls.Add(lblCaption74)
         flow19.Controls.Add(Me.txtCloseMeetingAfterMinutesAcceptedDays)
         Me.chkCloseMeetingsAfterFinalized.Name = "chkCloseMeetingsAfterFinalized"
@@ -2424,7 +2583,8 @@ Partial Class frmSettings
         flow19.Controls.Add(Me.chkCloseMeetingsAfterFinalized)
         Me.txtCloseMeetingAfterFinalizedDays.Name = "txtCloseMeetingAfterFinalizedDays"
         Me.txtCloseMeetingAfterFinalizedDays.Size = New System.Drawing.Size(300, 21)
-        Dim lblCaption75 As New System.Windows.Forms.Label With {.Text = "Close Meeting After Finalized Days", .AutoSize = True}
+        lblCaption75.AutoSize = True
+        lblCaption75.Text = "Close Meeting After Finalized Days"
         flow19.Controls.Add(lblCaption75)
         flow19.Controls.Add(Me.txtCloseMeetingAfterFinalizedDays)
         Me.chkRevisionPurge.Name = "chkRevisionPurge"
@@ -2515,7 +2675,8 @@ Partial Class frmSettings
         flow21.WrapContents = False
         Me.cboDefaultFontName.Name = "cboDefaultFontName"
         Me.cboDefaultFontName.Size = New System.Drawing.Size(300, 21)
-        Dim lblCaption76 As New System.Windows.Forms.Label With {.Text = "Default Font Name", .AutoSize = True}
+        lblCaption76.AutoSize = True
+        lblCaption76.Text = "Default Font Name"
         flow21.Controls.Add(lblCaption76)
         flow21.Controls.Add(Me.cboDefaultFontName)
         Me.lblDefaultFontSize.Name = "lblDefaultFontSize"
@@ -2527,22 +2688,26 @@ Partial Class frmSettings
         flow21.Controls.Add(Me.cboDefaultFontSize)
         Me.txtDefaultMargins.Name = "txtDefaultMargins"
         Me.txtDefaultMargins.Size = New System.Drawing.Size(300, 21)
-        Dim lblCaption77 As New System.Windows.Forms.Label With {.Text = "Default Margins", .AutoSize = True}
+        lblCaption77.AutoSize = True
+        lblCaption77.Text = "Default Margins"
         flow21.Controls.Add(lblCaption77)
         flow21.Controls.Add(Me.txtDefaultMargins)
         Me.cboDefaultLineSpacing.Name = "cboDefaultLineSpacing"
         Me.cboDefaultLineSpacing.Size = New System.Drawing.Size(300, 21)
-        Dim lblCaption78 As New System.Windows.Forms.Label With {.Text = "Default Line Spacing", .AutoSize = True}
+        lblCaption78.AutoSize = True
+        lblCaption78.Text = "Default Line Spacing"
         flow21.Controls.Add(lblCaption78)
         flow21.Controls.Add(Me.cboDefaultLineSpacing)
         Me.cboDefaultParagraphSpacingBefore.Name = "cboDefaultParagraphSpacingBefore"
         Me.cboDefaultParagraphSpacingBefore.Size = New System.Drawing.Size(300, 21)
-        Dim lblCaption79 As New System.Windows.Forms.Label With {.Text = "Default Paragraph Spacing Before", .AutoSize = True}
+        lblCaption79.AutoSize = True
+        lblCaption79.Text = "Default Paragraph Spacing Before"
         flow21.Controls.Add(lblCaption79)
         flow21.Controls.Add(Me.cboDefaultParagraphSpacingBefore)
         Me.cboDefaultParagraphSpacingAfter.Name = "cboDefaultParagraphSpacingAfter"
         Me.cboDefaultParagraphSpacingAfter.Size = New System.Drawing.Size(300, 21)
-        Dim lblCaption80 As New System.Windows.Forms.Label With {.Text = "Default Paragraph Spacing After", .AutoSize = True}
+        lblCaption80.AutoSize = True
+        lblCaption80.Text = "Default Paragraph Spacing After"
         flow21.Controls.Add(lblCaption80)
         flow21.Controls.Add(Me.cboDefaultParagraphSpacingAfter)
         Me.chkUseMarginsForDocuments.Name = "chkUseMarginsForDocuments"
@@ -2616,7 +2781,8 @@ Partial Class frmSettings
         flow22.Controls.Add(Me.chkMinutesErrorOnMissingLeaglNotice)
         Me.cboMinutesErrorOnMissingResolutionNumber.Name = "cboMinutesErrorOnMissingResolutionNumber"
         Me.cboMinutesErrorOnMissingResolutionNumber.Size = New System.Drawing.Size(300, 21)
-        Dim lblCaption81 As New System.Windows.Forms.Label With {.Text = "Minutes Error On Missing Resolution Number", .AutoSize = True}
+        lblCaption81.AutoSize = True
+        lblCaption81.Text = "Minutes Error On Missing Resolution Number"
         flow22.Controls.Add(lblCaption81)
         flow22.Controls.Add(Me.cboMinutesErrorOnMissingResolutionNumber)
         Me.lblMinutesAcceptanceInclude.Name = "lblMinutesAcceptanceInclude"
@@ -2650,7 +2816,8 @@ Partial Class frmSettings
         flow22.Controls.Add(Me.cboMinutesStatusForBoardMemberViewing)
         Me.cboMinutesStatusForInternalUserViewing.Name = "cboMinutesStatusForInternalUserViewing"
         Me.cboMinutesStatusForInternalUserViewing.Size = New System.Drawing.Size(300, 21)
-        Dim lblCaption82 As New System.Windows.Forms.Label With {.Text = "Minutes Status For Internal User Viewing", .AutoSize = True}
+        lblCaption82.AutoSize = True
+        lblCaption82.Text = "Minutes Status For Internal User Viewing"
         flow22.Controls.Add(lblCaption82)
         flow22.Controls.Add(Me.cboMinutesStatusForInternalUserViewing)
         Me.chkFootSwitchLeftFooted.Name = "chkFootSwitchLeftFooted"
@@ -2659,7 +2826,8 @@ Partial Class frmSettings
         flow22.Controls.Add(Me.chkFootSwitchLeftFooted)
         Me.txtMinutesExtraBackupFolder.Name = "txtMinutesExtraBackupFolder"
         Me.txtMinutesExtraBackupFolder.Size = New System.Drawing.Size(300, 21)
-        Dim lblCaption83 As New System.Windows.Forms.Label With {.Text = "Minutes Extra Backup Folder", .AutoSize = True}
+        lblCaption83.AutoSize = True
+        lblCaption83.Text = "Minutes Extra Backup Folder"
         flow22.Controls.Add(lblCaption83)
         flow22.Controls.Add(Me.txtMinutesExtraBackupFolder)
         Me.chkMinutesSetInitiatorAndSeconderFromSponsors.Name = "chkMinutesSetInitiatorAndSeconderFromSponsors"
@@ -2690,7 +2858,8 @@ Partial Class frmSettings
         flow23.WrapContents = False
         Me.txtLetterEmailBody.Name = "txtLetterEmailBody"
         Me.txtLetterEmailBody.Size = New System.Drawing.Size(300, 21)
-        Dim lblCaption84 As New System.Windows.Forms.Label With {.Text = "Letter Email Body", .AutoSize = True}
+        lblCaption84.AutoSize = True
+        lblCaption84.Text = "Letter Email Body"
         flow23.Controls.Add(lblCaption84)
         flow23.Controls.Add(Me.txtLetterEmailBody)
         Me.chkLetterReadReceipt.Name = "chkLetterReadReceipt"
@@ -2732,7 +2901,8 @@ Partial Class frmSettings
         flow24.Controls.Add(Me.cboGPMeetingListView)
         Me.cboGPHomePageView.Name = "cboGPHomePageView"
         Me.cboGPHomePageView.Size = New System.Drawing.Size(300, 21)
-        Dim lblCaption85 As New System.Windows.Forms.Label With {.Text = "GP Home Page View", .AutoSize = True}
+        lblCaption85.AutoSize = True
+        lblCaption85.Text = "GP Home Page View"
         flow24.Controls.Add(lblCaption85)
         flow24.Controls.Add(Me.cboGPHomePageView)
         Me.lblGPHomepageView.Name = "lblGPHomepageView"
