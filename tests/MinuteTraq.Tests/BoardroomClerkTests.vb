@@ -83,7 +83,9 @@ Public Class BoardroomClerkTests
         WaitUntil(Function() moClerk.ConnectionStatus = EBClientStatus.Authenticated, "The clerk's client signs in.")
         moClerk.SendMessage(Of VoteHistoryMessage)(EBMessageType.VoteHistoryUpdate, New EBVoteInfoCollection(), True, True)
 
-        ' The member's voter finds the boardroom on this machine, signs in and opens the board agenda.
+        ' The member's voter finds the boardroom on this machine, signs in and opens the board agenda (none
+        ' cached from an earlier run: the client takes a cached file of the same size as the one offered).
+        File.Delete(moClerk.GetCachedFileResourcePath(EBStandardFiles.AgendaBoard))
         Main.App.UpdateEBServerIPFile("127.0.0.1")
         EBClient.ServerInfoProviders.Start()
         moVoter = New frmEBVoter
