@@ -567,6 +567,8 @@ Partial Public Class frmMinutes
             moTemplateSettings = Nothing
             moGenerateParameters = Nothing
             mOutline = Nothing
+            ' Under Mono a closing MDI child can be disposed before its Closed events: the listeners go first.
+            StopDatasetListeners()
             dsMain = Nothing
             moRecord = Nothing
             moMeeting = Nothing

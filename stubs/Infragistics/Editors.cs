@@ -225,7 +225,7 @@ namespace Infragistics.Win.UltraWinEditors
     {
         readonly EditorWithText editor;
         readonly TextBox textBox;
-        object lastValue;
+        object lastValue = ""; // the value of the empty text box it starts with
         public UltraTextEditor()
         {
             editor = CreateEditorWithText() ?? new EditorWithText();

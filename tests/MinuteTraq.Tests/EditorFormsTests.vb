@@ -14,6 +14,18 @@ Public Class EditorFormsTests
         ClientSession.Connect()
     End Sub
 
+    ''' <summary>
+    ''' The windows a test opened go with it (disposed, which lets their data listeners go; closing would
+    ''' first validate them and ask about their changes), so that the next tests start from the main window alone.
+    ''' </summary>
+    <TearDown>
+    Public Sub DisposeOpenForms()
+        For Each oForm In Application.OpenForms.OfType(Of Form)().Where(Function(f) TypeOf f IsNot frmMain).ToList()
+            oForm.Dispose()
+        Next
+        ClientSession.DoEvents()
+    End Sub
+
     ''' <summary>Adds a meeting at the given time, on the server.</summary>
     Private Shared Function AddMeeting(ByVal [When] As Date) As Integer
         Dim ds As New M2Common.DB

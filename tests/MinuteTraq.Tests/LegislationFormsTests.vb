@@ -330,13 +330,14 @@ Public Class LegislationFormsTests
 
     ''' <summary>Closes the forms a test opened, without save prompts, leaving the main windows (closing one disconnects).</summary>
     Friend Shared Sub CloseOpenForms()
-        If moWatch IsNot Nothing Then moWatch.Dispose()
-        moWatch = Nothing
+        ' The watch stays on while the windows close, so that a message box a closing window shows is answered too.
         For Each oForm In Application.OpenForms.OfType(Of Form)().Where(Function(f) TypeOf f IsNot frmMain).ToList()
             Dim oQuiet = oForm.GetType().GetMethod("Close", New Type() {GetType(Boolean)})
             If oQuiet IsNot Nothing Then oQuiet.Invoke(oForm, New Object() {True}) Else oForm.Close()
         Next
         ClientSession.DoEvents()
+        If moWatch IsNot Nothing Then moWatch.Dispose()
+        moWatch = Nothing
         If moUnanswered.Count > 0 Then Assert.Fail("Unexpected message: " & String.Join(" | ", moUnanswered))
     End Sub
 
