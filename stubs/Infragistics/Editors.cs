@@ -397,7 +397,8 @@ namespace Infragistics.Win.UltraWinEditors
         public virtual void BeginInit() { }
         public virtual void EndInit() { }
         public Color BackColorInternal { get { return BackColor; } set { BackColor = value; } }
-        public object CheckedValue { get; set; } = true;
+        /// <summary>The check state as a value (as Value).</summary>
+        public object CheckedValue { get { return Value; } set { Value = value; } }
         /// <summary>Checked as a Boolean, or Nothing when indeterminate.</summary>
         public object Value
         {

@@ -1,7 +1,7 @@
 using System.Collections.Generic;
 // Stand-in for the MinuteTraq server: the first data of the agency "master" (the agency itself,
 // the user admin/admin, the accounts the boardroom kiosk and voter sign in with, lookup tables
-// from M2Common's (else MinuteTraqMisc's) enums, a few departments, a meeting location, meeting
+// from M2Common's (else MinuteTraqMisc's, else DB_1_0's enumX) enums, a few departments, a meeting location, meeting
 // types and meetings).
 using System;
 using System.Data;
@@ -27,6 +27,7 @@ namespace MinuteTraqServer
                 if (t.PrimaryKey.Length != 1) continue;
                 Type e = typeof(DB_1_0).Assembly.GetType("M2Common." + t.TableName);
                 if (e == null || !e.IsEnum) e = typeof(MinuteTraqMisc.Enums.Vote).Assembly.GetType("MinuteTraqMisc.Enums." + t.TableName);
+                if (e == null || !e.IsEnum) e = typeof(DB_1_0).GetNestedType("enum" + t.TableName); // FullNumResetPolicy
                 if (e == null || !e.IsEnum) continue;
                 if (!t.PrimaryKey[0].AutoIncrement || (t.Columns.Count > 1 && t.Columns[1].ColumnName == t.TableName + "Name")) s.FillLookup(t.TableName, e);
             }

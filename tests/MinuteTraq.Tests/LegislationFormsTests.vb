@@ -85,6 +85,37 @@ Public Class LegislationFormsTests
     End Sub
 
     <Test>
+    Public Sub NewFileTypeFromTheListIsSavedOnTheServer()
+        Dim iTemplateID = NewPrintoutTemplate()
+        Main.App.OpenLegiFileTypeList()
+        Dim frmList = OpenedForm(Of frmLegiFileTypeList)()
+        ClickTool(frmList, frmList.tbForm, "LegiFileTypeNew")
+        Dim frm = OpenedForm(Of frmLegiFileType)()
+        Dim sName = "File type " & Guid.NewGuid.ToString("N")
+        frm.txtLegiFileTypeName.Text = sName
+        frm.txtPluralName.Text = sName & "s"
+        frm.txtNumPrefix.Text = "ORD"
+        frm.cboFormalNumResetPolicy.SelectedValue = CInt(M2Common.FormalNumberResetPolicyX.Yearly)
+        frm.cboFullNumFormat.Value = "{PRE}-{DATE}-{NUM}"
+        frm.cboPrintoutTemplate.SelectedValue = iTemplateID
+        frm.chkRequireSponsor.Checked = True
+        frm.cmdOK.PerformClick()
+        ClientSession.DoEvents()
+
+        Assert.IsTrue(frm.IsDisposed, "OK saves and closes the editor.")
+        Dim oListed = frmList.dsMain.LegiFileType.Select("LegiFileTypeName = " & M2Common.Util.Quote(sName))
+        Assert.AreEqual(1, oListed.Length, "The list shows the saved type.")
+        Main.App.OpenLegiFileType(CInt(oListed(0)("LegiFileTypeID")))
+        frm = OpenedForm(Of frmLegiFileType)()
+        Assert.AreEqual(sName & "s", frm.txtPluralName.Text)
+        Assert.AreEqual("ORD", frm.txtNumPrefix.Text)
+        Assert.AreEqual(CInt(M2Common.FormalNumberResetPolicyX.Yearly), CInt(frm.cboFormalNumResetPolicy.SelectedValue))
+        Assert.AreEqual("{PRE}-{DATE}-{NUM}", CStr(frm.cboFullNumFormat.Value))
+        Assert.AreEqual(iTemplateID, CInt(frm.cboPrintoutTemplate.SelectedValue))
+        Assert.IsTrue(frm.chkRequireSponsor.Checked)
+    End Sub
+
+    <Test>
     Public Sub NewOrganizationGroupTypeFromTheListIsSavedOnTheServer()
         Main.App.OpenOrgGroupTypeList()
         Dim frmList = OpenedForm(Of frmOrgGroupTypeList)()
@@ -285,6 +316,21 @@ Public Class LegislationFormsTests
         oType.Inactive = False
         ds.LegalNoticeType.AddLegalNoticeTypeRow(oType)
         Return Main.Data.LegalNoticeTypeUpdate(ds).LegalNoticeType(0).LegalNoticeTypeID
+    End Function
+
+    ''' <summary>A printout template of legislative files saved on the server through the data layer (a file type needs one).</summary>
+    Private Shared Function NewPrintoutTemplate() As Integer
+        Dim ds As New M2Common.DB
+        Dim oRow = ds.Template.NewTemplateRow
+        oRow.TemplateName = "Printout " & Guid.NewGuid.ToString("N")
+        oRow.TemplateTypeID = CByte(M2Common.TemplateType.LegiFile)
+        oRow.FileFormat = "docx"
+        oRow.FileData = New Byte() {1, 2, 3}
+        oRow.Inactive = False
+        oRow.Created = Now
+        ds.Template.AddTemplateRow(oRow)
+        Main.Data.TemplateUpdate(ds)
+        Return CInt(Main.Data.Cache.Template.Select("TemplateName = " & M2Common.Util.Quote(oRow.TemplateName))(0)("TemplateID"))
     End Function
 
     ''' <summary>The last open form of type T (after the pending messages).</summary>
