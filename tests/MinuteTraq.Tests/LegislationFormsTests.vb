@@ -105,6 +105,7 @@ Public Class LegislationFormsTests
         Assert.IsTrue(frm.IsDisposed, "OK saves and closes the editor.")
         Dim oListed = frmList.dsMain.LegiFileType.Select("LegiFileTypeName = " & M2Common.Util.Quote(sName))
         Assert.AreEqual(1, oListed.Length, "The list shows the saved type.")
+        ' Reopened, the editor asks the server for the type afresh (GET /api/MeetingDocType/{id}).
         Main.App.OpenLegiFileType(CInt(oListed(0)("LegiFileTypeID")))
         frm = OpenedForm(Of frmLegiFileType)()
         Assert.AreEqual(sName & "s", frm.txtPluralName.Text)
