@@ -21,6 +21,8 @@ Public Class EditorFormsTests
     <TearDown>
     Public Sub DisposeOpenForms()
         For Each oForm In Application.OpenForms.OfType(Of Form)().Where(Function(f) TypeOf f IsNot frmMain).ToList()
+            ' The Minutes Maker's auto-backup goes, as when it closes.
+            If TypeOf oForm Is frmMinutes Then DirectCast(oForm, frmMinutes).DeleteAutoBackup()
             oForm.Dispose()
         Next
         ClientSession.DoEvents()
@@ -183,6 +185,8 @@ Public Class EditorFormsTests
     Public Sub MinutesMakerFillsTheRollCallAndSavesIt()
         Dim iMeeting = AddMeetingOfNewGroup()
 
+        ' No auto-backup of an earlier run's meeting with this ID (the Minutes Maker would offer to load it).
+        IO.File.Delete(Main.Data.BackupPath & "Minutes Backup " & iMeeting & ".xml")
         Main.App.OpenMinutes(0, iMeeting)
         Dim oMinutes As frmMinutes = Main.App.Minutes
         ClientSession.DoEvents()
