@@ -382,6 +382,8 @@ Friend Class EncoderRemoteControlUI
                 mImages.Add(MediaEncoderStatus.Active24x7, StandardUtil.GetEmbeddedImage("MediaEncoder-Green.png"))
                 mImages.Add(MediaEncoderStatus.LiveStarting, StandardUtil.GetEmbeddedImage("MediaEncoder-Red.png"))
                 mImages.Add(MediaEncoderStatus.Disconnected, StandardUtil.GetEmbeddedImage("MediaEncoder-Disconnected.png"))
+                ' An encoder that has reported no status yet (Unknown) shows as disconnected.
+                mImages.Add(MediaEncoderStatus.Unknown, StandardUtil.GetEmbeddedImage("MediaEncoder-Disconnected.png"))
 
                 'currently used for blinking icon transitions
                 mImagesBlink.Add(MediaEncoderStatus.Transitioning, StandardUtil.GetEmbeddedImage("MediaEncoder-BlueOff.png"))
