@@ -146,10 +146,10 @@ namespace MinuteTraqServer
             // meetings, so there is none (null), as for a meeting nobody recorded.
             if (verb == "GET" && sController == "media" && sAction.Equals("FromMeeting", StringComparison.OrdinalIgnoreCase) && route.Count == 3)
                 return null;
-            // The encoder best placed to record a meeting: the stand-in places no encoder at a meeting, so
-            // there is none (null; a summary with ID 0 made the program select and load encoder 0).
+            // The encoder best placed to record a meeting: the stand-in has no media encoders, so the
+            // summary names none (ID 0).
             if (verb == "GET" && sController == "encoder" && sAction.Equals("BestForMeeting", StringComparison.OrdinalIgnoreCase) && route.Count == 3)
-                return null;
+                return new { ID = 0 };
             if (verb == "GET" && sController == "meeting" && sAction == "")
                 return MeetingList(context, db);
             if (verb == "GET" && sController == "meeting" && route.Count == 3 && route[2].Equals("Speakers", StringComparison.OrdinalIgnoreCase))
