@@ -126,17 +126,12 @@ Partial Public Class frmESignature
     End Sub
 
     ''' <summary>
-    ''' A work copy of the attachment's file: a big file comes from the file cache, other data is
-    ''' written from the record.
+    ''' A work copy of the attachment's file, from the file cache that AttachmentGet keeps (as
+    ''' frmAttachment opens it).
     ''' </summary>
     Private Function GetDocumentFile(ByVal oAttachment As M2Common.DB_1_0.AttachmentRow) As String
-        If oAttachment.IsFileDataNull Then Return Nothing
-        Dim sFormat As String = If(oAttachment.IsFileFormatNull, "pdf", oAttachment.FileFormat)
-        If MinuteTraqData.GetFileDataType(oAttachment.FileData) = MinuteTraqData.FileDataType.BigFile Then
-            Main.Data.GetBigFileIfNeeded(M2Common.DataFileType.Attachment, oAttachment.AttachmentID, oAttachment.FileUpdated, sFormat)
-            Return Main.Data.CreateWorkFile(M2Common.DataFileType.Attachment, oAttachment.AttachmentID, Main.Data.BigFileDataToPath(oAttachment.FileData))
-        End If
-        Return Main.Data.CreateWorkFile(M2Common.DataFileType.Attachment, oAttachment.AttachmentID, sFormat, oAttachment.FileData)
+        If oAttachment.IsFileFormatNull Then Return Nothing
+        Return Main.Data.CreateWorkFileFromCached(Main.Data.GetCachedFilePath(M2Common.DataFileType.Attachment, oAttachment.AttachmentID, Nothing), oAttachment.FileFormat, "")
     End Function
 
     ''' <summary>

@@ -138,6 +138,19 @@ namespace Infragistics.Win.Misc
         public virtual void BeginInit() { }
         public virtual void EndInit() { }
         public Panel ClientArea { get { return this; } }
+        UIElementBorderStyle borderStyle;
+        /// <summary>The panel's border: None and Default none, Inset and Etched sunken, the others a line.</summary>
+        public new UIElementBorderStyle BorderStyle
+        {
+            get { return borderStyle; }
+            set
+            {
+                borderStyle = value;
+                base.BorderStyle = value == UIElementBorderStyle.None || value == UIElementBorderStyle.Default ? System.Windows.Forms.BorderStyle.None
+                                 : value == UIElementBorderStyle.Inset || value == UIElementBorderStyle.Etched ? System.Windows.Forms.BorderStyle.Fixed3D
+                                 : System.Windows.Forms.BorderStyle.FixedSingle;
+            }
+        }
         public Appearance Appearance
         {
             get { if (appearance == null) Appearance = new Appearance(); return appearance; }

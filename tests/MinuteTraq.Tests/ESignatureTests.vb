@@ -1,0 +1,153 @@
+Imports System.IO
+Imports System.Text
+Imports ElteVia.Models.PresentationModels.ESignatureModels
+Imports NUnit.Framework
+
+''' <summary>
+''' The e-signature window (frmESignature) as an attachment's "prepare for e-signature" command opens it,
+''' against the stand-in server (MINUTETRAQ_SERVER, else 127.0.0.1:8002) and its e-signature service:
+''' tagging the document, adding a recipient and sending for signing now. Needs a display (Xvfb).
+''' </summary>
+<TestFixture>
+Public Class ESignatureTests
+
+    <OneTimeSetUp>
+    Public Sub ConnectToTheServer()
+        ClientSession.Connect()
+    End Sub
+
+    ''' <summary>A legislative file with a one-page PDF attachment, on the server; gives the attachment's ID.</summary>
+    Private Shared Function AddPdfAttachment(ByVal Title As String) As Integer
+        Dim ds As New M2Common.DB
+        Dim oResolution = ds.Resolution.NewResolutionRow
+        oResolution.Title = "Signed " & Title
+        ds.Resolution.AddResolutionRow(oResolution)
+        Dim iResolution = Main.Data.ResolutionUpdate(ds).Resolution.Cast(Of M2Common.DB_1_0.ResolutionRow).Single(Function(r) r.Title = oResolution.Title).ResolutionID
+
+        ds = New M2Common.DB
+        Dim oAttachment = ds.Attachment.NewAttachmentRow
+        oAttachment.ResolutionID = iResolution
+        oAttachment.Title = Title
+        oAttachment.AttachmentTypeID = MinuteTraqMisc.Enums.AttachmentType.UplinkFile
+        oAttachment.FileFormat = "pdf"
+        oAttachment.FileData = OnePagePdf()
+        oAttachment.FileUpdated = Now
+        ds.Attachment.AddAttachmentRow(oAttachment)
+        Return Main.Data.AttachmentUpdate(ds).Attachment.Cast(Of M2Common.DB_1_0.AttachmentRow).Single(Function(a) a.Title = Title).AttachmentID
+    End Function
+
+    Private Shared Function OnePagePdf() As Byte()
+        Dim sText As String = "BT /F1 24 Tf 72 700 Td (Please sign) Tj ET"
+        Dim aObjects As String() = {
+            "<< /Type /Catalog /Pages 2 0 R >>",
+            "<< /Type /Pages /Kids [3 0 R] /Count 1 >>",
+            "<< /Type /Page /Parent 2 0 R /MediaBox [0 0 612 792] /Contents 4 0 R /Resources << /Font << /F1 5 0 R >> >> >>",
+            "<< /Length " & sText.Length & " >>" & vbLf & "stream" & vbLf & sText & vbLf & "endstream",
+            "<< /Type /Font /Subtype /Type1 /BaseFont /Helvetica >>"}
+        Dim sb As New StringBuilder("%PDF-1.4" & vbLf)
+        Dim aOffsets As New List(Of Integer)
+        For i = 0 To aObjects.Length - 1
+            aOffsets.Add(sb.Length)
+            sb.Append(i + 1).Append(" 0 obj" & vbLf).Append(aObjects(i)).Append(vbLf & "endobj" & vbLf)
+        Next
+        Dim iXref As Integer = sb.Length
+        sb.Append("xref" & vbLf & "0 " & (aObjects.Length + 1) & vbLf & "0000000000 65535 f " & vbLf)
+        For Each iOffset In aOffsets
+            sb.Append(iOffset.ToString("0000000000")).Append(" 00000 n " & vbLf)
+        Next
+        sb.Append("trailer" & vbLf & "<< /Size " & (aObjects.Length + 1) & " /Root 1 0 R >>" & vbLf & "startxref" & vbLf & iXref & vbLf & "%%EOF")
+        Return Encoding.ASCII.GetBytes(sb.ToString())
+    End Function
+
+    ''' <summary>Opens the e-signature window of the attachment as frmAttachment's PrepareESignatureSubmission does.</summary>
+    Private Shared Function OpenESignature(ByVal AttachmentID As Integer) As frmESignature
+        Dim oSettings = New ElteVia.RemoteClient.GlobalSettingsPresentationServiceRemote(M2Common.Main.Master.ConnectionInfo, Function() Main.Data.Connected).GetGlobalSettings()
+        Dim args As New MinuteTraq.Args.frmEsignatureOpenArgs With {.AttachmentID = AttachmentID, .LockAndEdit = True, .OpenReadOnly = False,
+                                                                    .EncryptedESignatureAccessToken = Nothing, ' the licence (StartupData.LicenseInfo) holds none
+                                                                    .ESignatureServiceURI = oSettings.AllSettings(My.Resources.eSignatureServiceUri),
+                                                                    .ESignatureServiceVersion = oSettings.AllSettings(My.Resources.eSignatureServiceVersion)}
+        Main.App.OpenESignature(args)
+        ClientSession.DoEvents()
+        Dim oForm = DirectCast(Main.App.ESignatureFolders(CLng(AttachmentID)), frmESignature)
+        Assert.IsNotNull(oForm, "The e-signature window opened.")
+        Return oForm
+    End Function
+
+    ''' <summary>The attachment's folder record, asked of the server afresh (Nothing when there is none).</summary>
+    Private Shared Function FolderRecord(ByVal AttachmentID As Integer) As ElteVia.Models.PresentationModels.AttachmentModels.ESignatureFolderModel
+        Return New ElteVia.RemoteClient.AttachmentPresentationServiceRemote(M2Common.Main.Master.ConnectionInfo, Function() True).GetESignatureFolder(AttachmentID)
+    End Function
+
+    Private Shared Sub ClickLink(ByVal Link As LinkLabel)
+        GetType(LinkLabel).GetMethod("OnLinkClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Link, New Object() {New LinkLabelLinkClickedEventArgs(Nothing)})
+        ClientSession.DoEvents()
+    End Sub
+
+    Private Shared Sub Mouse(ByVal Target As Control, ByVal Method As String)
+        GetType(Control).GetMethod(Method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Target, New Object() {New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)})
+    End Sub
+
+    <Test>
+    Public Sub DocumentTaggedForARecipientIsSentForSigningNow()
+        Dim sTitle = "Contract " & Guid.NewGuid.ToString
+        Dim iAttachment = AddPdfAttachment(sTitle)
+        Dim oForm = OpenESignature(iAttachment)
+
+        ' add a recipient
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(oForm.pbAddRecipient, New Object() {EventArgs.Empty})
+        Dim oRecipient = oForm.pnlRecipients.Controls.OfType(Of ESignatureRecipientInputPanel).Last()
+        oRecipient.RecipientName = "Signer " & Guid.NewGuid.ToString
+        oRecipient.Email = "signer@example.org"
+
+        ' tag the document: the Sign picture dropped on the page for the recipient
+        oForm.btnTagDocument.PerformClick()
+        ClientSession.DoEvents()
+        Assert.AreSame(oForm.pageTagging.Tab, oForm.tabESignature.SelectedTab, "The document is shown for tagging.")
+        oForm.cboTagRecipients.Value = oRecipient
+        Dim oViewer = oForm.mPDFViewer
+        Dim oPage As Rectangle = IPDFViewerUtil.CalcClientLocationOfPage(oViewer, 0)
+        Cursor.Position = oViewer.PointToScreen(New Point(oPage.Left + 60 + 5, Math.Min(oPage.Top, oPage.Bottom) + 80 + 5))
+        Mouse(oForm.pbSignHere, "OnMouseDown")
+        Mouse(oForm.pbSignHere, "OnMouseUp")
+        ClientSession.DoEvents()
+        oForm.btnTagOK.PerformClick()
+        Assert.AreEqual(1, oRecipient.Tags.Count, "The tag was placed for the recipient.")
+
+        ClickLink(oForm.lnkSubmitNow)
+        Assert.IsTrue(oForm.IsDisposed, "The window closes once the document is sent.")
+
+        Dim oRecord = FolderRecord(iAttachment)
+        Assert.IsNotNull(oRecord, "The attachment keeps its e-signature folder.")
+        Assert.AreEqual(MinuteTraqMisc.Enums.FolderStatus.Pending, oRecord.FolderStatus)
+        ' the signing request, read back from the e-signature service
+        Using client As New Net.WebClient
+            client.Headers("Authorization") = "Basic " & Convert.ToBase64String(Encoding.UTF8.GetBytes(":" & ":" & M2Common.Main.Master.CurrentUser.UserName))
+            Dim sBase = "http://" & ClientSession.Server & "/esignature/api/1/Folder/" & oRecord.FolderID
+            Dim oFolder = MinuteTraqMisc.JSONHelper.FromJSON(Of ESignatureServiceFolder)(client.DownloadString(sBase))
+            Assert.AreEqual(MinuteTraqMisc.Enums.FolderStatus.Pending, oFolder.Status)
+            Dim oUser = oFolder.Users.Single()
+            Assert.AreEqual(oRecipient.RecipientName, oUser.Name)
+            Assert.AreEqual("signer@example.org", oUser.Email)
+            Dim oTag = oUser.Tags.Single()
+            Assert.AreEqual(TagType.Signature, oTag.Type)
+            Assert.AreEqual(1, oTag.Position.PageNumber)
+            Dim oDocument = oFolder.Documents.Single()
+            CollectionAssert.AreEqual(OnePagePdf(), client.DownloadData(sBase & "/Document/" & oDocument.PropertyId & "/Body"), "The request holds the attachment's document.")
+        End Using
+    End Sub
+
+    <Test>
+    Public Sub SendingWithoutARecipientIsRefused()
+        Dim iAttachment = AddPdfAttachment("Unsigned " & Guid.NewGuid.ToString)
+        Dim oForm = OpenESignature(iAttachment)
+        Try
+            ClickLink(oForm.lnkSubmitNow)
+            Assert.IsFalse(oForm.IsDisposed, "The window stays open.")
+            Assert.AreEqual("At least one recipient has to sign the document.", oForm.epRecipientsRequired.GetError(oForm.pnlRecipients))
+            Assert.IsNull(FolderRecord(iAttachment), "Nothing was sent.")
+        Finally
+            oForm.Close()
+        End Try
+    End Sub
+
+End Class
