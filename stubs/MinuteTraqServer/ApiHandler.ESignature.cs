@@ -14,6 +14,9 @@
 // <data>/ESignature/<id>/ (folder.json and the files). On the MinuteTraq routes (an open connection):
 //   GET|POST|DELETE /api/Attachment/{id}/ESignatureFolder   the attachment's folder record (ESignatureFolderModel,
 //                                                  null when there is none), kept as <data>/ESignature/<agency>-attachment-<id>.json
+//   POST /api/Attachment/{id}/SignatureWorkItem   the signing step of a folder sent after the workflow: an eSignature
+//                                                  step (ResolutionApproval) after the file's last -> ESignatureWorkItemUpdateModel
+// A status update carrying WorkflowCallback/WorkflowSkipCallback headers keeps them with the folder.
 // Errors answer {"Errors": [{"Property", "Message"}], "IsValid": false} (the service) or as the other routes.
 using System;
 using System.Collections.Generic;
@@ -153,7 +156,8 @@ namespace MinuteTraqServer
             var documents = new JArray();
             for (int i = 0; i < files.Count; i++)
             {
-                string sName = Path.GetFileName(files[i].Key);
+                // the client's file name, which may be written with Windows' separators
+                string sName = files[i].Key.Substring(files[i].Key.LastIndexOfAny(new[] { '/', '\\' }) + 1);
                 File.WriteAllBytes(Path.Combine(sPath, (i + 1).ToString(CultureInfo.InvariantCulture) + "-" + sName), files[i].Value);
                 documents.Add(new JObject { ["PropertyId"] = i + 1, ["PropertyName"] = sName, ["PropertyOrderNumber"] = i + 1 });
             }
@@ -221,6 +225,12 @@ namespace MinuteTraqServer
             {
                 JObject folder = ReadSigningFolder(sId);
                 folder["Status"] = iStatus;
+                // a folder that waits for the workflow names the routes to report back to once signed or skipped
+                if (HttpContext.Current.Request.Headers["WorkflowCallback"] != null)
+                {
+                    folder["WorkflowCallback"] = HttpContext.Current.Request.Headers["WorkflowCallback"];
+                    folder["WorkflowSkipCallback"] = HttpContext.Current.Request.Headers["WorkflowSkipCallback"];
+                }
                 File.WriteAllText(Path.Combine(sPath, "folder.json"), folder.ToString());
             }
             return new { Errors = (string)null, IsValid = true, Model = new { Id = sId, Status = iStatus }, Status = ((MinuteTraqMisc.Enums.FolderStatus)iStatus).ToString() };
@@ -238,10 +248,12 @@ namespace MinuteTraqServer
         private static object RouteAttachmentESignature(HttpContext context, Caller c, string verb, List<string> route)
         {
             long iAttachment;
-            if (route.Count != 3 || !route[0].Equals("attachment", StringComparison.OrdinalIgnoreCase) || !route[2].Equals("ESignatureFolder", StringComparison.OrdinalIgnoreCase) ||
+            if (route.Count != 3 || !route[0].Equals("attachment", StringComparison.OrdinalIgnoreCase) ||
+                !(route[2].Equals("ESignatureFolder", StringComparison.OrdinalIgnoreCase) || (verb == "POST" && route[2].Equals("SignatureWorkItem", StringComparison.OrdinalIgnoreCase))) ||
                 !long.TryParse(route[1], NumberStyles.Integer, CultureInfo.InvariantCulture, out iAttachment)) return null;
             DataRow a = c.Store.Db.Attachment.Rows.Find((int)iAttachment);
             if (a == null || a.RowState == DataRowState.Deleted) throw new ApiException(404, "The attachment " + iAttachment + " was not found.");
+            if (route[2].Equals("SignatureWorkItem", StringComparison.OrdinalIgnoreCase)) return CreateSignatureStep(c, a);
             string sPath = Path.Combine(ESignatureFolder, c.Store.Agency.ToLowerInvariant() + "-attachment-" + iAttachment.ToString(CultureInfo.InvariantCulture) + ".json");
             switch (verb)
             {
@@ -258,6 +270,48 @@ namespace MinuteTraqServer
                     return JValue.CreateNull();
             }
             return null;
+        }
+
+        /// <summary>
+        /// The signing step of an attachment sent for signing after the workflow (POST
+        /// /api/Attachment/{id}/SignatureWorkItem): an eSignature step of the attachment's file after its
+        /// last step, waiting (Pending). Returns the step and the stages of the file's steps by their IDs.
+        /// </summary>
+        private static object CreateSignatureStep(Caller c, DataRow attachment)
+        {
+            if (attachment["ResolutionID"] == DBNull.Value) throw new ApiException(400, "The attachment belongs to no legislative file, so it has no workflow.");
+            DB_1_0 db = c.Store.Db;
+            object resolutionId = attachment["ResolutionID"];
+            var steps = Rows(db.ResolutionApproval).Where(r => r["ResolutionID"].Equals(resolutionId)).ToList();
+            byte iStage = (byte)(steps.Count == 0 ? 1 : steps.Max(r => Convert.ToInt32(r["StageNum"])) + 1);
+            DateTime now = DateTime.Now;
+            DataRow step = c.Store.AddRow("ResolutionApproval", r =>
+            {
+                r["ResolutionID"] = resolutionId;
+                r["AttachmentID"] = attachment["AttachmentID"];
+                r["StageNum"] = iStage;
+                r["WorkItemTypeID"] = (byte)WorkItemType.eSignature;
+                r["Description"] = "eSignature";
+                r["ResolutionApprovalStatusID"] = (byte)ResolutionApprovalStatus.Pending;
+                r["Updated"] = now;
+                r["UpdatedUserID"] = c.UserID;
+            });
+            c.Store.Save();
+            steps.Add(step);
+            return new
+            {
+                WorkItem = new
+                {
+                    ID = Convert.ToInt64(step["ResolutionApprovalID"]),
+                    StageNum = iStage,
+                    WorkItemType = (byte)WorkItemType.eSignature,
+                    Attachment = new { ID = Convert.ToInt64(attachment["AttachmentID"]), Name = attachment["Title"] as string, NeedsToBeResolved = false },
+                    Status = (int)ResolutionApprovalStatus.Pending,
+                    StatusUpdated = now,
+                    Description = "eSignature",
+                },
+                StageMappings = steps.ToDictionary(r => Convert.ToInt64(r["ResolutionApprovalID"]).ToString(CultureInfo.InvariantCulture), r => Convert.ToByte(r["StageNum"])),
+            };
         }
     }
 }

@@ -137,6 +137,40 @@ Public Class ESignatureTests
     End Sub
 
     <Test>
+    Public Sub DocumentSentAfterTheWorkflowWaitsAsADraftWithASigningStep()
+        Dim sTitle = "Agreement " & Guid.NewGuid.ToString
+        Dim iAttachment = AddPdfAttachment(sTitle)
+        ' the file's routing: one review step
+        Dim iResolution = Main.Data.AttachmentGet(iAttachment).Attachment.FindByAttachmentID(iAttachment).ResolutionID
+        Dim ds As New M2Common.DB
+        Dim oStep = ds.ResolutionApproval.NewResolutionApprovalRow
+        oStep.ResolutionID = iResolution
+        oStep.StageNum = 1
+        oStep.WorkItemTypeID = M2Common.WorkItemType.Review
+        oStep.ResolutionApprovalStatusID = M2Common.ResolutionApprovalStatus.Pending
+        ds.ResolutionApproval.AddResolutionApprovalRow(oStep)
+        Main.Data.ResolutionUpdate(ds)
+        Main.Data.ResolutionGet(iResolution)
+        Dim oForm = OpenESignature(iAttachment)
+
+        Dim oRecipient = oForm.pnlRecipients.Controls.OfType(Of ESignatureRecipientInputPanel).First()
+        oRecipient.RecipientName = "Mayor " & Guid.NewGuid.ToString
+        oRecipient.Email = "mayor@example.org"
+        Assert.IsTrue(oForm.chkSubmitforSigningAfterWorkflow.Visible, "Signing after the workflow is offered for a file with routing steps.")
+        oForm.chkSubmitforSigningAfterWorkflow.Checked = True
+        oForm.btnOk_ToWorkFlow.PerformClick()
+        ClientSession.DoEvents()
+        Assert.IsTrue(oForm.IsDisposed, "The window closes once the folder is kept.")
+
+        Dim oRecord = FolderRecord(iAttachment)
+        Assert.AreEqual(MinuteTraqMisc.Enums.FolderStatus.Draft, oRecord.FolderStatus, "The folder waits as a draft.")
+        Dim oSteps = Main.Data.ResolutionGet(iResolution).ResolutionApproval.Cast(Of M2Common.DB_1_0.ResolutionApprovalRow).OrderBy(Function(r) r.StageNum).ToList()
+        Assert.AreEqual(2, oSteps.Count)
+        Assert.AreEqual(M2Common.WorkItemType.eSignature, CType(oSteps(1).WorkItemTypeID, M2Common.WorkItemType), "The signing step follows the review.")
+        Assert.AreEqual(iAttachment, oSteps(1).AttachmentID)
+    End Sub
+
+    <Test>
     Public Sub SendingWithoutARecipientIsRefused()
         Dim iAttachment = AddPdfAttachment("Unsigned " & Guid.NewGuid.ToString)
         Dim oForm = OpenESignature(iAttachment)
