@@ -16,7 +16,14 @@ Partial Class frmAgenda
 
         dsMain.Clear()
         moRecord = Nothing
-        If AgendaID <> 0 OrElse MeetingID <> 0 Then dsMain.Merge(Main.Data.AgendaGet(AgendaID, MeetingID))
+        If AgendaID <> 0 OrElse MeetingID <> 0 Then
+            Dim dsAgenda As M2Common.DB = Main.Data.AgendaGet(AgendaID, MeetingID)
+            ' The grids' row filters read moRecord while the merge fills them: the fetched row
+            ' stands in until dsMain's own row is found below.
+            moRecord = If(AgendaID <> 0, dsAgenda.Agenda.FindByAgendaID(CInt(AgendaID)), CType(dsAgenda.Agenda.Select("MeetingID=" & MeetingID).FirstOrDefault, AgendaRow))
+            dsMain.Merge(dsAgenda)
+            moRecord = Nothing
+        End If
         If AgendaID <> 0 Then
             moRecord = dsMain.Agenda.FindByAgendaID(CInt(AgendaID))
         ElseIf dsMain.Agenda.Rows.Count > 0 Then

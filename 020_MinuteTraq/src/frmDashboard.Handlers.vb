@@ -4,4 +4,10 @@ Partial Public Class frmDashboard
     Friend WithEvents cmdClose As Infragistics.Win.Misc.UltraButton
     Friend WithEvents cmdRefresh As Infragistics.Win.Misc.UltraButton
 
+    Public Sub New()
+        MyBase.New()
+        ' The designer file builds the controls; nothing else calls it.
+        InitializeComponent()
+    End Sub
+
 End Class

@@ -724,7 +724,8 @@ namespace Infragistics.Win.UltraWinGrid
         public int MaxColScrollRegions { get; set; }
         public int MaxRowScrollRegions { get; set; }
         public UIElementBorderStyle BorderStyle { get; set; }
-        public ColScrollRegionsCollection ColScrollRegions { get; } = new ColScrollRegionsCollection();
+        /// <summary>A grid always has its first column region (the whole width); Split makes another.</summary>
+        public ColScrollRegionsCollection ColScrollRegions { get; } = new ColScrollRegionsCollection { new ColScrollRegion() };
         public RowConnectorStyle RowConnectorStyle { get; set; }
         public bool ColumnChooserEnabled { get; set; }
         public Scrollbars Scrollbars { get; set; }

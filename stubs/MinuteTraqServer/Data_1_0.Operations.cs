@@ -282,7 +282,7 @@ namespace MinuteTraqServer
         [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/DashboardGet", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
         public DB_1_0 DashboardGet(DateTime oStartDate, bool fIncludeSkippedSteps)
         {
-            throw NotSupported("DashboardGet");
+            return Dashboard(oStartDate, fIncludeSkippedSteps);
         }
 
         [WebMethod]

@@ -1,0 +1,172 @@
+Imports NUnit.Framework
+
+''' <summary>
+''' The work planner and the dashboard opened from the main window's commands (Main.App.OpenPlanner,
+''' Main.App.OpenDashboard), and the agenda wizard's tree, against the stand-in server (ClientSession):
+''' a file's meeting cell in the planner opens its work item, which is saved; the dashboard lists a file
+''' waiting for the user's approval and approves it; selecting an agenda item in the tree opens it in the
+''' editor. Needs a display (Xvfb).
+''' </summary>
+<TestFixture>
+Public Class PlannerTests
+
+    <OneTimeSetUp>
+    Public Sub ConnectToTheServer()
+        ClientSession.Connect()
+    End Sub
+
+    ''' <summary>A legislative file of the given title, on the server.</summary>
+    Private Shared Function AddResolution(ByVal Title As String) As Long
+        Dim ds As New M2Common.DB
+        Dim oResolution = ds.Resolution.NewResolutionRow
+        oResolution.Title = Title
+        oResolution.PreparerUserID = M2Common.Main.Master.CurrentUser.UserID
+        oResolution.ResolutionStatusID = M2Common.ResolutionStatus.Submitted
+        oResolution.Created = Now
+        ds.Resolution.AddResolutionRow(oResolution)
+        Return Main.Data.ResolutionUpdate(ds).Resolution.Cast(Of M2Common.DB_1_0.ResolutionRow).Single(Function(r) r.Title = Title).ResolutionID
+    End Function
+
+    ''' <summary>A meeting at the given time, on the server.</summary>
+    Private Shared Function AddMeeting(ByVal [When] As Date) As Integer
+        Dim ds As New M2Common.DB
+        Dim oMeeting = ds.Meeting.NewMeetingRow
+        Dim oType = Main.Data.Cache.MeetingType.Cast(Of M2Common.DB_1_0.MeetingTypeRow).First(Function(t) Not t.Inactive)
+        oMeeting.MeetingDate = [When]
+        oMeeting.DepartmentID = oType.MeetingGroupID
+        oMeeting.MeetingTypeID = oType.MeetingTypeID
+        oMeeting.MeetingStatusID = MeetingStatus.Scheduled
+        ds.Meeting.AddMeetingRow(oMeeting)
+        Return Main.Data.MeetingUpdate(ds).Meeting.Cast(Of M2Common.DB_1_0.MeetingRow).Single(Function(m) m.MeetingDate = [When]).MeetingID
+    End Function
+
+    ''' <summary>Clicks a control as the user does.</summary>
+    Private Shared Sub ClickOn(ByVal Target As Control)
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Target, New Object() {EventArgs.Empty})
+        ClientSession.DoEvents()
+    End Sub
+
+    ''' <summary>Raises an event of the grid as the grid itself does (ClickCellButton: a click on a cell's button).</summary>
+    Private Shared Sub RaiseEvent_(ByVal Target As Object, ByVal EventName As String, ByVal e As EventArgs)
+        Dim oField = Target.GetType.GetField(EventName, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        DirectCast(oField.GetValue(Target), [Delegate]).DynamicInvoke(Target, e)
+        ClientSession.DoEvents()
+    End Sub
+
+    ''' <summary>Presses the button of the given text on the next message box.</summary>
+    Private Shared Sub AnswerMessageBox(ByVal Button As String)
+        Dim oTimer As New Timer With {.Interval = 100}
+        AddHandler oTimer.Tick, Sub()
+                                    Dim oBox = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Visible AndAlso f.GetType.Name = "MessageBoxForm")
+                                    If oBox Is Nothing Then Exit Sub
+                                    oTimer.Dispose()
+                                    ButtonOf(oBox, Button).PerformClick()
+                                End Sub
+        oTimer.Start()
+    End Sub
+
+    Private Shared Function ButtonOf(ByVal Parent As Control, ByVal Text As String) As Button
+        For Each oControl As Control In Parent.Controls
+            If TypeOf oControl Is Button AndAlso oControl.Text.Replace("&", "") = Text Then Return DirectCast(oControl, Button)
+            Dim oFound = ButtonOf(oControl, Text)
+            If oFound IsNot Nothing Then Return oFound
+        Next
+        Return Nothing
+    End Function
+
+    <Test>
+    Public Sub PlannerMeetingCellOpensTheFilesWorkItemWhichIsSaved()
+        Dim sTitle = "Planned " & Guid.NewGuid.ToString
+        Dim iResolution = AddResolution(sTitle)
+        Dim iMeeting = AddMeeting(Today.AddDays(10).AddMinutes(New Random(Guid.NewGuid.GetHashCode).Next(1, 1400)))
+
+        Main.App.OpenPlanner(0)
+        Dim frm As frmPlanner = Main.App.Planner
+        ClientSession.DoEvents()
+        ' Every meeting group's files and meetings.
+        frm.cboMeetingGroups.Value = Nothing
+        frm.txtText.Text = sTitle
+        ClickOn(frm.cmdRefresh)
+        Console.WriteLine("DEBUG " & CStr(frm.cmdText.Tag) & " " & CStr(frm.cmdDate.Tag) & " " & frm.txtDateFrom.Text & " " & frm.txtDateTo.Text & " " & frm.lblFound.Text & " " & frm.dsMain.Resolution.Count & " limit " & frm.txtLimit.Text & "|" & frm.cboStatus.SelectedValueString & "|" & CStr(frm.cboDepartment.Value) & "|" & CStr(frm.cboMeetingGroups.ValueCSV) & "|" & CStr(frm.cboCategory.Value) & "|" & CStr(frm.cmdOther.Tag) & "|" & CStr(frm.cboOther.Value) & "|" & CStr(frm.cmdUser.Tag) & "|" & CStr(frm.cboUser.Value))
+        Assert.AreEqual(1, frm.gridMain.Rows.Count, "The planner lists the file found.")
+        Dim oCell = frm.gridMain.Rows(0).Cells("MeetingID-" & iMeeting)
+
+        Dim fMeeting As Boolean
+        ClientSession.OnShown(Of frmWorkItem)(Sub(f)
+                                                  fMeeting = CLng(f.cboMeetingID.SelectedValueLong) = iMeeting
+                                                  f.txtDescription.Text = "Council vote"
+                                                  f.cmdOK.PerformClick()
+                                              End Sub)
+        RaiseEvent_(frm.gridMain, "ClickCellButton", New Infragistics.Win.UltraWinGrid.CellEventArgs(oCell))
+
+        Assert.IsTrue(fMeeting, "The work item takes the file to the cell's meeting.")
+        Dim oSaved = Main.Data.ResolutionGet(iResolution).ResolutionApproval.Select("MeetingID=" & iMeeting)
+        Assert.AreEqual(1, oSaved.Length)
+        Assert.AreEqual("Council vote", oSaved(0)("Description"))
+        frm.Close()
+    End Sub
+
+    <Test>
+    Public Sub DashboardListsTheFileWaitingForApprovalAndApprovesIt()
+        Dim iResolution = AddResolution("Waiting " & Guid.NewGuid.ToString)
+        Dim ds As New M2Common.DB
+        Dim oStep = ds.ResolutionApproval.NewResolutionApprovalRow
+        oStep.ResolutionID = iResolution
+        oStep.StageNum = 1
+        oStep.Description = "Legal review"
+        oStep.WorkItemTypeID = M2Common.WorkItemType.Review
+        oStep.UserID = M2Common.Main.Master.CurrentUser.UserID
+        oStep.ResolutionApprovalStatusID = M2Common.ResolutionApprovalStatus.Pending
+        ds.ResolutionApproval.AddResolutionApprovalRow(oStep)
+        Dim iStep = Main.Data.ResolutionUpdate(ds).ResolutionApproval.Single.ResolutionApprovalID
+
+        Main.App.OpenDashboard()
+        Dim frm As frmDashboard = Main.App.Dashboard
+        ClientSession.DoEvents()
+        Dim oRow = frm.gridRes.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Single(Function(r) CLng(r.Cells("ResolutionID").Value) = iResolution)
+        oRow.Cells("ResolutionSelect").Value = True
+
+        ClientSession.OnShown(Of frmTextEntry)(Sub(f) f.DialogResult = DialogResult.OK)
+        AnswerMessageBox("OK")
+        ClickOn(frm.cmdApprove)
+
+        Dim oOnServer = Main.Data.ResolutionGet(iResolution).ResolutionApproval.FindByResolutionApprovalID(iStep)
+        Assert.AreEqual(M2Common.ResolutionApprovalStatus.Approved, CType(oOnServer.ResolutionApprovalStatusID, M2Common.ResolutionApprovalStatus))
+        frm.Close()
+    End Sub
+
+    <Test>
+    Public Sub SelectingAnAgendaItemInTheTreeOpensItInTheEditor()
+        Dim ds As New M2Common.DB With {.EnforceConstraints = False}
+        Dim oAgenda = ds.Agenda.NewAgendaRow
+        oAgenda.MeetingID = AddMeeting(Today.AddYears(150).AddMinutes(New Random(Guid.NewGuid.GetHashCode).Next(1, 500000)))
+        oAgenda.OutlineFormatID = Main.Data.Cache.OutlineFormat(0).OutlineFormatID
+        ds.Agenda.AddAgendaRow(oAgenda)
+        For Each sTitle In {"Call to order", "Public comment"}
+            Dim oItem = ds.AgendaItem.NewAgendaItemRow
+            oItem.AgendaID = oAgenda.AgendaID
+            oItem.MinutesItemTypeID = M2Common.MinutesItemType.Section
+            oItem.Title = sTitle
+            oItem.ItemNum = ds.AgendaItem.Count + 1
+            ds.AgendaItem.AddAgendaItemRow(oItem)
+        Next
+        Dim dsSaved = Main.Data.AgendaUpdate(ds, False)
+
+        Main.App.OpenAgenda(CInt(dsSaved.Agenda(0).AgendaID), 0)
+        Dim frm As frmAgenda = Main.App.Agenda
+        ClientSession.DoEvents()
+        Dim oSecond = dsSaved.AgendaItem.Cast(Of M2Common.DB_1_0.AgendaItemRow).Single(Function(i) i.Title = "Public comment")
+
+        ' A right click on an item selects it; the main window's task pane then shows that item.
+        frm.ActiveControl = frm.treeMain
+        Dim oNode = frm.treeMain.GetNodeByKey(CStr(oSecond.AgendaItemID))
+        Dim oAt = oNode.Bounds.Location + New Size(2, 2)
+        GetType(Control).GetMethod("OnMouseDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm.treeMain, New Object() {New MouseEventArgs(MouseButtons.Right, 1, oAt.X, oAt.Y, 0)})
+        ClientSession.DoEvents()
+        Assert.IsTrue(oNode.Selected, "The item right-clicked is selected.")
+        Dim oMain As frmMain = Main.App.MainForm
+        StringAssert.Contains("Public comment", oMain.lblDetailTitle.Text & " " & oMain.lblDetailInfo.Text, "The task pane shows the selected item.")
+        frm.Close()
+    End Sub
+
+End Class
