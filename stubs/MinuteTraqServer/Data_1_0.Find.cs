@@ -43,6 +43,8 @@ namespace MinuteTraqServer
                 HashSet<string> statuses = Csv(Status), departments = Csv(Department), users = Csv(User), categories = Csv(Category),
                     projects = Csv(Project), functions = Csv(FunctionalCategory), meetings = Csv(Meetings), meetingStatuses = Csv(MeetingStatus),
                     docTypes = Csv(DocType), groups = Csv(MeetingGroup), tags = Csv(Tags), voteResults = Csv(VoteResult);
+                // The work planner sends 0 for a project, function or type not chosen (none has ID 0).
+                projects.Remove("0"); functions.Remove("0"); docTypes.Remove("0");
                 Func<DataTable, string, long, IEnumerable<DataRow>> linked = (t, col, id) =>
                     Live(t).Where(x => x[col] != DBNull.Value && Convert.ToInt64(x[col]) == id);
                 bool fDates = DateFrom != DateTime.MinValue || DateTo != DateTime.MinValue;

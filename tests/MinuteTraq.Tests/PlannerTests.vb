@@ -87,7 +87,6 @@ Public Class PlannerTests
         frm.cboMeetingGroups.Value = Nothing
         frm.txtText.Text = sTitle
         ClickOn(frm.cmdRefresh)
-        Console.WriteLine("DEBUG " & CStr(frm.cmdText.Tag) & " " & CStr(frm.cmdDate.Tag) & " " & frm.txtDateFrom.Text & " " & frm.txtDateTo.Text & " " & frm.lblFound.Text & " " & frm.dsMain.Resolution.Count & " limit " & frm.txtLimit.Text & "|" & frm.cboStatus.SelectedValueString & "|" & CStr(frm.cboDepartment.Value) & "|" & CStr(frm.cboMeetingGroups.ValueCSV) & "|" & CStr(frm.cboCategory.Value) & "|" & CStr(frm.cmdOther.Tag) & "|" & CStr(frm.cboOther.Value) & "|" & CStr(frm.cmdUser.Tag) & "|" & CStr(frm.cboUser.Value))
         Assert.AreEqual(1, frm.gridMain.Rows.Count, "The planner lists the file found.")
         Dim oCell = frm.gridMain.Rows(0).Cells("MeetingID-" & iMeeting)
 
