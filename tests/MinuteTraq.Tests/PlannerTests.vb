@@ -4,8 +4,8 @@ Imports NUnit.Framework
 ''' The work planner and the dashboard opened from the main window's commands (Main.App.OpenPlanner,
 ''' Main.App.OpenDashboard), and the agenda wizard's tree, against the stand-in server (ClientSession):
 ''' a file's meeting cell in the planner opens its work item, which is saved; the dashboard lists a file
-''' waiting for the user's approval and approves it; selecting an agenda item in the tree opens it in the
-''' editor. Needs a display (Xvfb).
+''' waiting for the user's approval and approves it; a right click on an agenda item in the tree selects it and the
+''' task pane shows it. Needs a display (Xvfb).
 ''' </summary>
 <TestFixture>
 Public Class PlannerTests
@@ -135,7 +135,7 @@ Public Class PlannerTests
     End Sub
 
     <Test>
-    Public Sub SelectingAnAgendaItemInTheTreeOpensItInTheEditor()
+    Public Sub RightClickOnAnAgendaItemSelectsItAndTheTaskPaneShowsIt()
         Dim ds As New M2Common.DB With {.EnforceConstraints = False}
         Dim oAgenda = ds.Agenda.NewAgendaRow
         oAgenda.MeetingID = AddMeeting(Today.AddYears(150).AddMinutes(New Random(Guid.NewGuid.GetHashCode).Next(1, 500000)))
