@@ -23,6 +23,8 @@ Public Class EditorFormsTests
         For Each oForm In Application.OpenForms.OfType(Of Form)().Where(Function(f) TypeOf f IsNot frmMain).ToList()
             ' The Minutes Maker's auto-backup goes, as when it closes.
             If TypeOf oForm Is frmMinutes Then DirectCast(oForm, frmMinutes).DeleteAutoBackup()
+            ' The main window's commands let it go, as when it closes (the next test opens a new one).
+            GetType(MinuteTraqApp).GetMethod("Form_Closed", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Main.App, New Object() {oForm, EventArgs.Empty})
             oForm.Dispose()
         Next
         ClientSession.DoEvents()
