@@ -110,20 +110,6 @@ Public Class AccelaImportTests
         Return Main.Data.ResolutionGet(oFile.ResolutionID)
     End Function
 
-    ''' <summary>Closes the next message box (a visible modal window) from a timer, after the action has seen it.</summary>
-    Private Sub AnswerMessageBox(ByVal fnSeen As Action(Of Form))
-        Dim oTimer As New Timer With {.Interval = 100}
-        AddHandler oTimer.Tick, Sub()
-                                    Dim oBox = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.Visible AndAlso f.Modal)
-                                    If oBox Is Nothing Then Exit Sub
-                                    oTimer.Stop()
-                                    oTimer.Dispose()
-                                    fnSeen(oBox)
-                                    oBox.DialogResult = DialogResult.OK
-                                End Sub
-        oTimer.Start()
-    End Sub
-
     <Test>
     Public Sub RecordAndItsDocumentAreImportedAsLegislativeFileAndAttachment()
         Dim sCustomID As String = Nothing
@@ -180,7 +166,10 @@ Public Class AccelaImportTests
         ' The record is removed from Accela between the search and the import.
         ChangeStore(Sub(s) Enumerable.First(CType(s("records"), JArray), Function(r) CStr(r("customId")) = sCustomID).Remove())
         Dim sCaption As String = Nothing
-        AnswerMessageBox(Sub(f) sCaption = f.Text)
+        ClientSession.OnShown(Of Form)(Sub(f)
+                                           sCaption = f.Text
+                                           f.DialogResult = DialogResult.OK
+                                       End Sub)
 
         frm.cmdImport.PerformClick()
         ClientSession.DoEvents()

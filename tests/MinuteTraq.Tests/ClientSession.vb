@@ -1,9 +1,20 @@
+Imports NUnit.Framework
+Imports Infragistics.Win.UltraWinToolbars
+
 ''' <summary>
 ''' Test helper: the program as Main's default path runs it (the main window, connected to the stand-in server
 ''' as admin of agency master; MINUTETRAQ_SERVER gives another host:port than 127.0.0.1:8002), for the tests
 ''' that open forms from the main window's commands. Connects once and stays connected until a test disconnects.
+''' Also the steps the form tests share: the window a command opened, a click on a tool, a link or a grid row as
+''' the user makes it, dialogs and message boxes answered from a timer, and the windows closed after each test.
 ''' </summary>
 Public Module ClientSession
+
+    Private WithEvents moAnswerer As Timer
+    Private miAnswer As DialogResult
+    Private moTexts As List(Of String)
+    Private moWatch As Timer
+    Private ReadOnly moUnanswered As New List(Of String)
 
     Public ReadOnly Property Server As String
         Get
@@ -27,9 +38,14 @@ Public Module ClientSession
     ''' under test shows modally), from a timer of this thread, which the dialog's own message loop runs.
     ''' </summary>
     Public Sub OnShown(Of T As Form)(action As Action(Of T))
+        OnFirst(Function(f) TypeOf f Is T AndAlso f.Visible AndAlso f.Modal, Sub(f) action(DirectCast(f, T)))
+    End Sub
+
+    ''' <summary>Runs the action on the first open form that fits, from a timer that the dialog's own message loop runs.</summary>
+    Private Sub OnFirst(fnFits As Func(Of Form, Boolean), action As Action(Of Form))
         Dim oTimer As New Timer With {.Interval = 100}
         AddHandler oTimer.Tick, Sub()
-                                    Dim oForm = Application.OpenForms.OfType(Of T).FirstOrDefault(Function(f) f.Visible AndAlso f.Modal)
+                                    Dim oForm = Application.OpenForms.OfType(Of Form).FirstOrDefault(fnFits)
                                     If oForm Is Nothing Then Exit Sub
                                     oTimer.Stop()
                                     oTimer.Dispose()
@@ -44,4 +60,267 @@ Public Module ClientSession
             Application.DoEvents()
         Next
     End Sub
+
+    ''' <summary>A name no other test uses.</summary>
+    Public Function UniqueName(sPrefix As String) As String
+        Return sPrefix & " " & Guid.NewGuid.ToString("N").Substring(0, 12)
+    End Function
+
+    ''' <summary>The last open form of type T (after the pending messages): the one the last command opened.</summary>
+    Public Function OpenedForm(Of T As Form)() As T
+        DoEvents()
+        Dim oForm = Application.OpenForms.OfType(Of T)().LastOrDefault(Function(f) Not f.IsDisposed)
+        Assert.IsNotNull(oForm, GetType(T).Name & " is open.")
+        Return oForm
+    End Function
+
+    ''' <summary>Clicks the toolbar button the tool of this key shows on the form (by its caption, as the user sees it).</summary>
+    Public Sub ClickTool(oForm As Form, oManager As UltraToolbarsManager, sKey As String)
+        Dim sCaption = If(oManager.Tools(sKey).SharedProps.Caption, sKey)
+        Dim oItem = ToolStripsOf(oForm).SelectMany(Function(s) s.Items.OfType(Of ToolStripItem)()).FirstOrDefault(Function(i) i.Text = sCaption)
+        Assert.IsNotNull(oItem, "The toolbar shows " & sKey & ".")
+        oItem.PerformClick()
+        DoEvents()
+    End Sub
+
+    Private Iterator Function ToolStripsOf(oControl As Control) As IEnumerable(Of ToolStrip)
+        For Each oChild As Control In oControl.Controls
+            If TypeOf oChild Is ToolStrip Then Yield DirectCast(oChild, ToolStrip)
+            For Each oStrip In ToolStripsOf(oChild)
+                Yield oStrip
+            Next
+        Next
+    End Function
+
+    ''' <summary>
+    ''' Clicks a tool of the main window's toolbar (ListItemKey: the item of a list tool); its ToolClick handlers
+    ''' run as for a click.
+    ''' </summary>
+    Public Sub ClickMainTool(ByVal Key As String, Optional ByVal ListItemKey As String = Nothing)
+        Dim oManager As UltraToolbarsManager = Main.App.MainForm.tbMain
+        Dim oField = GetType(UltraToolbarsManager).GetField("ToolClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Dim oHandlers = CType(oField.GetValue(oManager), [Delegate])
+        Dim oItem As ListToolItem = If(ListItemKey Is Nothing, Nothing, New ListToolItem(ListItemKey))
+        oHandlers.DynamicInvoke(oManager, New ToolClickEventArgs(oManager.Tools(Key), oItem))
+        DoEvents()
+    End Sub
+
+    ''' <summary>Clicks the link of a link label, as the user does.</summary>
+    Public Sub ClickLink(oLink As LinkLabel)
+        GetType(LinkLabel).GetMethod("OnLinkClicked", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(oLink, {New LinkLabelLinkClickedEventArgs(oLink.Links(0))})
+        DoEvents()
+    End Sub
+
+    ''' <summary>Makes the grid row of the record the active one, as a click on it does.</summary>
+    Public Sub SelectRow(oGrid As Infragistics.Win.UltraWinGrid.UltraGrid, sKeyColumn As String, iID As Integer)
+        DoEvents()
+        Dim oRow = MTCUtil.InfragisticsUtil.Grid_FindRow(oGrid, sKeyColumn, CStr(iID))
+        Assert.IsNotNull(oRow, "The list shows the record " & iID & ".")
+        oGrid.ActiveRow = oRow
+    End Sub
+
+    ''' <summary>The editor stayed open after OK, with the error shown at the control.</summary>
+    Public Sub AssertRefused(oForm As GarnoDor.Controls.Form, oControl As Control, sError As String)
+        DoEvents()
+        Assert.IsFalse(oForm.IsDisposed, "The editor stays open.")
+        Assert.AreEqual(sError, oForm.ErrorProvider.GetError(oControl))
+    End Sub
+
+    ''' <summary>The errors the form's validation shows beside its fields (name: error).</summary>
+    Public Function Errors(oForm As GarnoDor.Controls.Form) As String
+        Return String.Join(" | ", AllControls(oForm).Where(Function(c) oForm.ErrorProvider.GetError(c) <> "").Select(Function(c) c.Name & ": " & oForm.ErrorProvider.GetError(c)))
+    End Function
+
+    Private Function AllControls(oParent As Control) As IEnumerable(Of Control)
+        Return oParent.Controls.Cast(Of Control)().SelectMany(Function(c) {c}.Concat(AllControls(c)))
+    End Function
+
+    ''' <summary>A new picture (PNG) in the temporary folder.</summary>
+    Public Function TempPicture() As String
+        Dim sPath = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid.ToString("N") & ".png")
+        Using oBitmap As New Drawing.Bitmap(16, 16)
+            oBitmap.Save(sPath, Drawing.Imaging.ImageFormat.Png)
+        End Using
+        Return sPath
+    End Function
+
+    ''' <summary>A new file in the temporary folder with the extension and text.</summary>
+    Public Function TempFile(sExtension As String, sText As String) As String
+        Dim sPath = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid.ToString("N") & sExtension)
+        IO.File.WriteAllText(sPath, sText)
+        Return sPath
+    End Function
+
+    ''' <summary>Answers the next file dialog (Open) with the file, typed in as the user does.</summary>
+    Public Sub OnFileDialog(sPath As String)
+        OnShown(Of Form)(Sub(f)
+                             AllControls(f).OfType(Of ComboBox)().First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso Not c.Text.Contains("*")).Text = sPath
+                             AllControls(f).OfType(Of Button)().First(Function(b) b.Text.Replace("&", "") = "Open").PerformClick()
+                         End Sub)
+    End Sub
+
+    ''' <summary>Runs the action on the message box that the code under test shows next.</summary>
+    Public Sub OnMessageBox(ByVal action As Action(Of Form))
+        OnDialog("MessageBoxForm", action)
+    End Sub
+
+    ''' <summary>
+    ''' Runs the action on the next visible form whose type is named TypeName (a dialog of the
+    ''' framework: "Form" for an input box).
+    ''' </summary>
+    Public Sub OnDialog(ByVal TypeName As String, ByVal action As Action(Of Form))
+        OnFirst(Function(f) f.Visible AndAlso f.GetType.Name = TypeName, action)
+    End Sub
+
+    ''' <summary>Closes the next message box the program shows, keeping its text in the list given.</summary>
+    Public Sub AnswerMessage(ByVal oTexts As List(Of String))
+        OnMessageBox(Sub(m)
+                         oTexts.Add(MessageText(m))
+                         m.Close()
+                     End Sub)
+    End Sub
+
+    ''' <summary>The text of a message box (Mono's form draws it and keeps it in a field).</summary>
+    Public Function MessageText(ByVal oBox As Form) As String
+        Return String.Join(" ", oBox.GetType.GetFields(Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Where(Function(x) x.FieldType Is GetType(String)).Select(Function(x) CStr(x.GetValue(oBox))).ToArray)
+    End Function
+
+    ''' <summary>
+    ''' From now on answers every message box (a modal window) with the result; the texts of those
+    ''' answered (caption: message) are in the returned list.
+    ''' </summary>
+    Public Function AnswerMessageBoxes(iAnswer As DialogResult) As List(Of String)
+        miAnswer = iAnswer
+        moTexts = New List(Of String)
+        If moAnswerer Is Nothing Then moAnswerer = New Timer With {.Interval = 100}
+        moAnswerer.Start()
+        Return moTexts
+    End Function
+
+    Private Sub moAnswerer_Tick(sender As Object, e As EventArgs) Handles moAnswerer.Tick
+        ' The program's own dialogs (frm...) and file dialogs are left to OnShown and OnFileDialog.
+        Dim oBox = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.Visible AndAlso f.Modal AndAlso Not f.GetType().Name.StartsWith("frm") AndAlso Not AllControls(f).Any(Function(c) c.GetType().Name = "MWFFileView"))
+        If oBox Is Nothing Then Exit Sub
+        moTexts.Add(oBox.Text & ": " & MessageText(oBox))
+        oBox.DialogResult = miAnswer
+    End Sub
+
+    ''' <summary>
+    ''' A message box nobody answers within two seconds is closed and noted, and the test fails with its text
+    ''' in CloseOpenForms (a test never hangs on an unexpected box).
+    ''' </summary>
+    Public Sub StartMessageWatch()
+        moUnanswered.Clear()
+        Dim oSeen As New Dictionary(Of Form, Date)
+        moWatch = New Timer With {.Interval = 250}
+        AddHandler moWatch.Tick, Sub()
+                                     For Each oBox In Application.OpenForms.OfType(Of Form)().Where(Function(f) f.Visible AndAlso f.GetType().Name = "MessageBoxForm").ToList()
+                                         If Not oSeen.ContainsKey(oBox) Then oSeen(oBox) = Now
+                                         If Now.Subtract(oSeen(oBox)).TotalSeconds < 2 Then Continue For
+                                         moUnanswered.Add(oBox.Text & ": " & MessageText(oBox))
+                                         oBox.Close()
+                                     Next
+                                 End Sub
+        moWatch.Start()
+    End Sub
+
+    ''' <summary>
+    ''' Closes the forms a test opened, without save prompts (one a closing window asks is answered No), leaving the
+    ''' main windows (closing one disconnects); then stops answering and watching message boxes.
+    ''' </summary>
+    Public Sub CloseOpenForms()
+        AnswerMessageBoxes(DialogResult.No)
+        For Each oForm In Application.OpenForms.OfType(Of Form)().Where(Function(f) TypeOf f IsNot frmMain).ToList()
+            Dim oQuiet = oForm.GetType().GetMethod("Close", New Type() {GetType(Boolean)})
+            If oQuiet IsNot Nothing Then oQuiet.Invoke(oForm, New Object() {True}) Else oForm.Close()
+        Next
+        DoEvents()
+        moAnswerer.Stop()
+        If moWatch IsNot Nothing Then moWatch.Dispose()
+        moWatch = Nothing
+        Dim sUnanswered = String.Join(" | ", moUnanswered)
+        moUnanswered.Clear()
+        If sUnanswered <> "" Then Assert.Fail("Unexpected message: " & sUnanswered)
+    End Sub
+
+    ''' <summary>A meeting group (board, council or commission) of the agency.</summary>
+    Public Function MeetingGroupID() As Integer
+        Return CInt(Main.Data.Cache.Department.Select("MeetingGroup = True")(0)("DepartmentID"))
+    End Function
+
+    ''' <summary>A meeting on the server at the time given.</summary>
+    Public Function SaveMeeting(dMeeting As Date) As M2Common.DB_1_0.MeetingRow
+        Dim ds As New M2Common.DB
+        Dim oNew = ds.Meeting.NewMeetingRow
+        oNew.DepartmentID = MeetingGroupID()
+        oNew.MeetingTypeID = Main.Data.Cache.MeetingType(0).MeetingTypeID
+        oNew.MeetingLocationID = Main.Data.Cache.MeetingLocation(0).MeetingLocationID
+        oNew.MeetingStatusID = M2Common.MeetingStatus.Scheduled
+        oNew.MeetingDate = dMeeting
+        oNew.ResolutionDueDate = dMeeting.AddDays(-7)
+        ds.Meeting.AddMeetingRow(oNew)
+        Return Main.Data.MeetingUpdate(ds).Meeting(0)
+    End Function
+
+    ''' <summary>A file type of the stand-in server (sRequiredText: the label of its first text field, then required).</summary>
+    Public Function NewLegiFileType(Optional sRequiredText As String = Nothing) As Short
+        Dim ds As New M2Common.DB
+        Dim oRow = ds.LegiFileType.NewLegiFileTypeRow
+        oRow.LegiFileTypeID = -1 ' numbered by the server
+        oRow.FullNumResetPolicyID = M2Common.FormalNumberResetPolicyX.Yearly
+        oRow.FullNumFormat = "{YEAR}-{NUM}"
+        oRow.LegiFileTypeName = "Ordinance " & Guid.NewGuid.ToString("N").Substring(0, 8)
+        If sRequiredText IsNot Nothing Then
+            oRow.UserText1Label = sRequiredText
+            oRow.UserText1Required = True
+        End If
+        ds.LegiFileType.AddLegiFileTypeRow(oRow)
+        Dim iID As Short = Main.Data.LegiFileTypeUpdate(ds, False).LegiFileType(0).LegiFileTypeID
+        Main.Data.LegiFileTypeGet()
+        Return iID
+    End Function
+
+    ''' <summary>A category of the stand-in server, offered for every file type and department.</summary>
+    Public Function NewCategory() As Integer
+        Dim ds As New M2Common.DB
+        Dim oRow = ds.ResolutionCategory.NewResolutionCategoryRow
+        oRow.ResolutionCategoryName = "Parks " & Guid.NewGuid.ToString("N").Substring(0, 8)
+        oRow.VisibleAllFileTypes = True
+        oRow.VisibleAllDepartments = True
+        oRow.Inactive = False
+        ds.ResolutionCategory.AddResolutionCategoryRow(oRow)
+        Return Main.Data.ResolutionCategoryUpdate(ds).ResolutionCategory(0).ResolutionCategoryID
+    End Function
+
+    ''' <summary>The name of a template of the type given, saved on the server (made here through the data layer).</summary>
+    Public Function SavedTemplateName(iType As M2Common.TemplateType) As String
+        Dim ds As New M2Common.DB
+        Dim oRow = ds.Template.NewTemplateRow
+        oRow.TemplateName = "Template " & Guid.NewGuid.ToString("N")
+        oRow.TemplateTypeID = CByte(iType)
+        oRow.FileFormat = "docx"
+        oRow.FileData = New Byte() {1, 2, 3}
+        oRow.Inactive = False
+        oRow.Created = Now
+        ds.Template.AddTemplateRow(oRow)
+        Main.Data.TemplateUpdate(ds)
+        Return oRow.TemplateName
+    End Function
 End Module
+
+''' <summary>
+''' A fixture of the form tests: connected as Main's path connects (ClientSession.Connect) before each test, and
+''' the forms the test opened closed after it (ClientSession.CloseOpenForms).
+''' </summary>
+Public MustInherit Class ClientSessionFixture
+
+    <SetUp>
+    Public Sub ConnectToServer()
+        ClientSession.Connect()
+    End Sub
+
+    <TearDown>
+    Public Sub CloseForms()
+        ClientSession.CloseOpenForms()
+    End Sub
+End Class

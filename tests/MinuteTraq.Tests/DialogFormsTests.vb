@@ -8,31 +8,7 @@ Imports NUnit.Framework
 ''' </summary>
 <TestFixture>
 Public Class DialogFormsTests
-
-    <SetUp>
-    Public Sub ConnectToServer()
-        ClientSession.Connect()
-    End Sub
-
-    <TearDown>
-    Public Sub CloseForms()
-        For Each oForm As Form In Application.OpenForms.Cast(Of Form).ToArray
-            If oForm IsNot Main.App.MainForm Then oForm.Close()
-        Next
-        ClientSession.DoEvents()
-    End Sub
-
-    ''' <summary>A file type of the stand-in server.</summary>
-    Private Function NewLegiFileType() As Short
-        Dim ds As New M2Common.DB
-        Dim oRow = ds.LegiFileType.NewLegiFileTypeRow
-        oRow.LegiFileTypeID = -1 ' numbered by the server
-        oRow.FullNumResetPolicyID = M2Common.FormalNumberResetPolicyX.Yearly
-        oRow.FullNumFormat = "{YEAR}-{NUM}"
-        oRow.LegiFileTypeName = "Ordinance " & Guid.NewGuid.ToString("N").Substring(0, 8)
-        ds.LegiFileType.AddLegiFileTypeRow(oRow)
-        Return Main.Data.LegiFileTypeUpdate(ds, False).LegiFileType(0).LegiFileTypeID
-    End Function
+    Inherits ClientSessionFixture
 
     ''' <summary>A legislative file of the stand-in server prepared by admin, as the editor loads it.</summary>
     Private Function NewResolution() As M2Common.DB_1_0.ResolutionRow
@@ -69,7 +45,7 @@ Public Class DialogFormsTests
         Dim oMessages As New List(Of String)
         Dim iResult As DialogResult
         ClientSession.OnShown(Of frmResLog)(Sub(f)
-                                                 ToolFormsTests.AnswerMessage(oMessages)
+                                                 ClientSession.AnswerMessage(oMessages)
                                                  f.cmdOK.PerformClick()
                                                  iResult = f.DialogResult
                                                  f.cmdCancel.PerformClick()
@@ -250,7 +226,7 @@ Public Class DialogFormsTests
         Dim iResult As DialogResult
         ClientSession.OnShown(Of frmPublish)(Sub(f)
                                                   f.txtPublish.Value = Nothing
-                                                  ToolFormsTests.AnswerMessage(oMessages)
+                                                  ClientSession.AnswerMessage(oMessages)
                                                   f.cmdOK.PerformClick()
                                                   iResult = f.DialogResult
                                                   f.chkPublish.Checked = False
@@ -280,10 +256,10 @@ Public Class DialogFormsTests
             ClientSession.OnShown(Of frmAgendaImport)(Sub(f)
                                                            f.txtPathFull.Text = sFull
                                                            f.txtPathPublic.Text = IO.Path.Combine(sFolder, "Missing.rtf")
-                                                           ToolFormsTests.AnswerMessage(oMessages)
+                                                           ClientSession.AnswerMessage(oMessages)
                                                            f.cmdOK.PerformClick()
                                                            f.txtPathPublic.Text = sPdf
-                                                           ToolFormsTests.AnswerMessage(oMessages)
+                                                           ClientSession.AnswerMessage(oMessages)
                                                            f.cmdOK.PerformClick()
                                                            f.txtPathPublic.Text = sPublic
                                                            f.txtImportingHints.Text = "Section=Consent" & vbCrLf & "no hint here"

@@ -9,24 +9,15 @@ Imports Infragistics.Win.UltraWinToolbars
 ''' </summary>
 <TestFixture>
 Public Class DocumentFormsTests
-
-    <SetUp>
-    Public Sub ConnectToTheServer()
-        ClientSession.Connect()
-    End Sub
-
-    <TearDown>
-    Public Sub CloseTheForms()
-        MainWindowCommands.CloseChildren()
-    End Sub
+    Inherits ClientSessionFixture
 
     <Test>
     Public Sub CommunicationTypeListNewSavesTheType()
         Dim sName As String = "Type " & Guid.NewGuid.ToString("N")
-        MainWindowCommands.ClickMainTool("ListsCommunicationTypes")
-        Dim oList = MainWindowCommands.Open(Of frmCommunicationTypeList)()
-        MainWindowCommands.ClickTool(oList.tbForm, "CommunicationTypeNew")
-        Dim oEditor = MainWindowCommands.Open(Of frmCommunicationType)()
+        ClientSession.ClickMainTool("ListsCommunicationTypes")
+        Dim oList = ClientSession.OpenedForm(Of frmCommunicationTypeList)()
+        ClientSession.ClickTool(oList, oList.tbForm, "CommunicationTypeNew")
+        Dim oEditor = ClientSession.OpenedForm(Of frmCommunicationType)()
         oEditor.txtCommunicationTypeName.Text = sName
         oEditor.cmdOK.PerformClick()
         ClientSession.DoEvents()
@@ -39,14 +30,14 @@ Public Class DocumentFormsTests
     <Test>
     Public Sub CommunicationTypeNeedsAUniqueName()
         Dim sName As String = "Type " & Guid.NewGuid.ToString("N")
-        MainWindowCommands.ClickMainTool("FileNewCommunicationType")
-        Dim oEditor = MainWindowCommands.Open(Of frmCommunicationType)()
+        ClientSession.ClickMainTool("FileNewCommunicationType")
+        Dim oEditor = ClientSession.OpenedForm(Of frmCommunicationType)()
         oEditor.txtCommunicationTypeName.Text = sName
         oEditor.cmdOK.PerformClick()
         ClientSession.DoEvents()
 
-        MainWindowCommands.ClickMainTool("FileNewCommunicationType")
-        oEditor = MainWindowCommands.Open(Of frmCommunicationType)()
+        ClientSession.ClickMainTool("FileNewCommunicationType")
+        oEditor = ClientSession.OpenedForm(Of frmCommunicationType)()
         oEditor.txtCommunicationTypeName.Text = sName
         oEditor.cmdOK.PerformClick()
         ClientSession.DoEvents()
@@ -59,10 +50,10 @@ Public Class DocumentFormsTests
     Public Sub CommunicationSearchFindsTheSavedCommunication()
         Dim sSubject As String = "Letter " & Guid.NewGuid.ToString("N")
         Dim iTypeID As Integer = NewCommunicationType()
-        MainWindowCommands.ClickMainTool("SearchCommunications")
-        Dim oList = MainWindowCommands.Open(Of frmCommunicationList)()
-        MainWindowCommands.ClickTool(oList.tbForm, "CommunicationNew")
-        Dim oEditor = MainWindowCommands.Open(Of frmCommunication)()
+        ClientSession.ClickMainTool("SearchCommunications")
+        Dim oList = ClientSession.OpenedForm(Of frmCommunicationList)()
+        ClientSession.ClickTool(oList, oList.tbForm, "CommunicationNew")
+        Dim oEditor = ClientSession.OpenedForm(Of frmCommunication)()
         oEditor.txtSubject.Text = sSubject
         oEditor.cboCommunicationTypeID.SelectedValue = iTypeID
         oEditor.txtDetails.Text = "Received at the counter."
@@ -83,8 +74,8 @@ Public Class DocumentFormsTests
     Public Sub CommunicationNeedsATypeAndACalendarThatEndsAfterItStarts()
         Dim sSubject As String = "Letter " & Guid.NewGuid.ToString("N")
         Dim iTypeID As Integer = NewCommunicationType()
-        MainWindowCommands.ClickMainTool("FileNewCommunication")
-        Dim oEditor = MainWindowCommands.Open(Of frmCommunication)()
+        ClientSession.ClickMainTool("FileNewCommunication")
+        Dim oEditor = ClientSession.OpenedForm(Of frmCommunication)()
         oEditor.txtSubject.Text = sSubject
         oEditor.cmdOK.PerformClick()
         ClientSession.DoEvents()
@@ -108,10 +99,10 @@ Public Class DocumentFormsTests
     <Test>
     Public Sub DocumentTypeListNewSavesTheType()
         Dim sName As String = "Contract " & Guid.NewGuid.ToString("N")
-        MainWindowCommands.ClickMainTool("ListsDocumentTypes")
-        Dim oList = MainWindowCommands.Open(Of frmDocumentTypeList)()
-        MainWindowCommands.ClickTool(oList.tbForm, "DocumentTypeNew")
-        Dim oEditor = MainWindowCommands.Open(Of frmDocumentType)()
+        ClientSession.ClickMainTool("ListsDocumentTypes")
+        Dim oList = ClientSession.OpenedForm(Of frmDocumentTypeList)()
+        ClientSession.ClickTool(oList, oList.tbForm, "DocumentTypeNew")
+        Dim oEditor = ClientSession.OpenedForm(Of frmDocumentType)()
         oEditor.txtDocumentTypeName.Text = sName
         oEditor.txtPluralName.Text = sName & "s"
         oEditor.chkRefText1Use.Checked = True
@@ -129,8 +120,8 @@ Public Class DocumentFormsTests
     <Test>
     Public Sub DocumentTypeFieldInUseNeedsAName()
         Dim sName As String = "Contract " & Guid.NewGuid.ToString("N")
-        MainWindowCommands.ClickMainTool("FileNewDocumentType")
-        Dim oEditor = MainWindowCommands.Open(Of frmDocumentType)()
+        ClientSession.ClickMainTool("FileNewDocumentType")
+        Dim oEditor = ClientSession.OpenedForm(Of frmDocumentType)()
         oEditor.txtDocumentTypeName.Text = sName
         oEditor.txtPluralName.Text = sName & "s"
         oEditor.chkRefDate1Use.Checked = True
@@ -146,10 +137,10 @@ Public Class DocumentFormsTests
     Public Sub DocumentSearchFindsTheSavedDocument()
         Dim iTypeID As Integer = NewDocumentType()
         Dim sTitle As String = "Lease " & Guid.NewGuid.ToString("N")
-        MainWindowCommands.ClickMainTool("SearchDocuments", CStr(iTypeID))
-        Dim oList = MainWindowCommands.Open(Of frmDocumentList)()
-        MainWindowCommands.ClickTool(oList.tbForm, "DocumentNew")
-        Dim oEditor = MainWindowCommands.Open(Of frmDocument)()
+        ClientSession.ClickMainTool("SearchDocuments", CStr(iTypeID))
+        Dim oList = ClientSession.OpenedForm(Of frmDocumentList)()
+        ClientSession.ClickTool(oList, oList.tbForm, "DocumentNew")
+        Dim oEditor = ClientSession.OpenedForm(Of frmDocument)()
         oEditor.txtTitle.Text = sTitle
         oEditor.txtRefText1.Text = "Acme"
         oEditor.cmdOK.PerformClick()
@@ -165,8 +156,8 @@ Public Class DocumentFormsTests
         Assert.AreEqual(1, oList.dsMain.Document.Count, "The search finds the document.")
 
         oList.gridMain.ActiveRow = oList.gridMain.Rows(0)
-        MainWindowCommands.ClickTool(oList.tbForm, "DocumentEdit")
-        Assert.AreEqual(sTitle, MainWindowCommands.Open(Of frmDocument)().txtTitle.Text, "The document opens in its editor.")
+        ClientSession.ClickTool(oList, oList.tbForm, "DocumentEdit")
+        Assert.AreEqual(sTitle, ClientSession.OpenedForm(Of frmDocument)().txtTitle.Text, "The document opens in its editor.")
         Main.App.RefreshTaskPaneDetails()
     End Sub
 
@@ -183,8 +174,8 @@ Public Class DocumentFormsTests
         ds.MinutesItem.AddMinutesItemRow(oItem)
         Dim iMinutesID As Integer = Main.Data.MinutesUpdate(ds).Minutes(0).MinutesID
 
-        MainWindowCommands.ClickMainTool("SearchMinutes")
-        Dim oList = MainWindowCommands.Open(Of frmMinutesList)()
+        ClientSession.ClickMainTool("SearchMinutes")
+        Dim oList = ClientSession.OpenedForm(Of frmMinutesList)()
         oList.txtFind.Text = sTitle
         oList.cmdFind.PerformClick()
         ClientSession.DoEvents()
@@ -200,15 +191,15 @@ Public Class DocumentFormsTests
         ClientSession.OnShown(Of frmMinutesIndex)(Sub(f)
                                                      f.txtDateFrom.ValueDateTime = New Date(1901, 1, 1)
                                                      f.txtDateTo.ValueDateTime = New Date(1901, 12, 31)
-                                                     MainWindowCommands.OnMessageBox(Sub(m)
-                                                                                   sTitle = m.Text
-                                                                                   m.Close()
-                                                                               End Sub)
+                                                     ClientSession.OnMessageBox(Sub(m)
+                                                                              sTitle = m.Text
+                                                                              m.Close()
+                                                                          End Sub)
                                                      f.cmdOK.PerformClick()
                                                      fStaysOpen = f.Visible AndAlso f.DialogResult = DialogResult.None
                                                      f.Close()
                                                  End Sub)
-        MainWindowCommands.ClickMainTool("ToolsMinutesIndex")
+        ClientSession.ClickMainTool("ToolsMinutesIndex")
 
         Assert.AreEqual("Minutes Index", sTitle, "The index tells that no minutes were found.")
         Assert.IsTrue(fStaysOpen, "The index waits for other dates.")
@@ -224,11 +215,11 @@ Public Class DocumentFormsTests
         Main.Data.SavedViewUpdate(ds)
         Dim oSaved = Main.Data.Cache.SavedView.Single(Function(r) r.SavedViewName = sName)
 
-        MainWindowCommands.ClickMainTool("ReportsSavedViews")
-        Dim oList = MainWindowCommands.Open(Of frmSavedViewList)()
+        ClientSession.ClickMainTool("ReportsSavedViews")
+        Dim oList = ClientSession.OpenedForm(Of frmSavedViewList)()
         oList.gridMain.ActiveRow = MTCUtil.InfragisticsUtil.Grid_FindRow(oList.gridMain, "SavedViewID", CStr(oSaved.SavedViewID))
-        MainWindowCommands.ClickTool(oList.tbForm, "SavedViewEdit")
-        Dim oEditor = MainWindowCommands.Open(Of frmSavedView)()
+        ClientSession.ClickTool(oList, oList.tbForm, "SavedViewEdit")
+        Dim oEditor = ClientSession.OpenedForm(Of frmSavedView)()
         oEditor.txtSavedViewName.Text = sName & " renamed"
         oEditor.cmdOK.PerformClick()
         ClientSession.DoEvents()
@@ -240,21 +231,21 @@ Public Class DocumentFormsTests
     <Test>
     Public Sub SavedViewListRunsAViewSavedFromTheSearch()
         Dim sName As String = "View " & Guid.NewGuid.ToString("N")
-        MainWindowCommands.ClickMainTool("SearchResolutions")
-        MainWindowCommands.OnDialog("Form", Sub(f)
-                                                f.Controls.OfType(Of TextBox).First.Text = sName
-                                                f.AcceptButton.PerformClick()
-                                            End Sub)
-        MainWindowCommands.ClickMainTool("ReportsSaveAs")
+        ClientSession.ClickMainTool("SearchResolutions")
+        ClientSession.OnDialog("Form", Sub(f)
+                                           f.Controls.OfType(Of TextBox).First.Text = sName
+                                           f.AcceptButton.PerformClick()
+                                       End Sub)
+        ClientSession.ClickMainTool("ReportsSaveAs")
         Dim iViewID As Integer = Main.Data.SavedViewGet(0).SavedView.Single(Function(r) r.SavedViewName = sName).SavedViewID
-        MainWindowCommands.CloseChildren()
+        ClientSession.CloseOpenForms()
 
-        MainWindowCommands.ClickMainTool("ReportsSavedViews")
-        Dim oList = MainWindowCommands.Open(Of frmSavedViewList)()
+        ClientSession.ClickMainTool("ReportsSavedViews")
+        Dim oList = ClientSession.OpenedForm(Of frmSavedViewList)()
         oList.gridMain.ActiveRow = MTCUtil.InfragisticsUtil.Grid_FindRow(oList.gridMain, "SavedViewID", CStr(iViewID))
-        MainWindowCommands.ClickTool(oList.tbForm, "SavedViewRun")
+        ClientSession.ClickTool(oList, oList.tbForm, "SavedViewRun")
 
-        Assert.AreEqual(sName, MainWindowCommands.Open(Of frmResolutionList)().lblTitle.Text, "The search opens with the saved view.")
+        Assert.AreEqual(sName, ClientSession.OpenedForm(Of frmResolutionList)().lblTitle.Text, "The search opens with the saved view.")
     End Sub
 
     ''' <summary>A communication type, saved through the data layer.</summary>
@@ -278,60 +269,3 @@ Public Class DocumentFormsTests
         Return Main.Data.DocumentTypeUpdate(ds).DocumentType(0).DocumentTypeID
     End Function
 End Class
-
-''' <summary>
-''' The clicks the form tests make: a tool of the main window or of a form's toolbar (its ToolClick
-''' handlers run as for a click), and the open forms.
-''' </summary>
-Public Module MainWindowCommands
-
-    ''' <summary>Clicks a tool of the main window's toolbar (ListItemKey: the item of a list tool).</summary>
-    Public Sub ClickMainTool(ByVal Key As String, Optional ByVal ListItemKey As String = Nothing)
-        ClickTool(Main.App.MainForm.tbMain, Key, ListItemKey)
-    End Sub
-
-    Public Sub ClickTool(ByVal oManager As UltraToolbarsManager, ByVal Key As String, Optional ByVal ListItemKey As String = Nothing)
-        Dim oField = GetType(UltraToolbarsManager).GetField("ToolClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-        Dim oHandlers = CType(oField.GetValue(oManager), [Delegate])
-        Dim oItem As ListToolItem = If(ListItemKey Is Nothing, Nothing, New ListToolItem(ListItemKey))
-        oHandlers.DynamicInvoke(oManager, New ToolClickEventArgs(oManager.Tools(Key), oItem))
-        ClientSession.DoEvents()
-    End Sub
-
-    ''' <summary>Runs the action on the message box that the code under test shows next.</summary>
-    Public Sub OnMessageBox(ByVal action As Action(Of Form))
-        OnDialog("MessageBoxForm", action)
-    End Sub
-
-    ''' <summary>
-    ''' Runs the action on the next visible form whose type is named TypeName (a dialog of the
-    ''' framework: "Form" for an input box), from a timer that the dialog's own message loop runs.
-    ''' </summary>
-    Public Sub OnDialog(ByVal TypeName As String, ByVal action As Action(Of Form))
-        Dim oTimer As New Timer With {.Interval = 100}
-        AddHandler oTimer.Tick, Sub()
-                                    Dim oForm = Application.OpenForms.OfType(Of Form).FirstOrDefault(Function(f) f.Visible AndAlso f.GetType.Name = TypeName)
-                                    If oForm Is Nothing Then Exit Sub
-                                    oTimer.Stop()
-                                    oTimer.Dispose()
-                                    action(oForm)
-                                End Sub
-        oTimer.Start()
-    End Sub
-
-    ''' <summary>The open form of type T (the last opened).</summary>
-    Public Function Open(Of T As Form)() As T
-        Dim oForm As T = Application.OpenForms.OfType(Of T).LastOrDefault
-        Assert.IsNotNull(oForm, GetType(T).Name & " is open.")
-        Return oForm
-    End Function
-
-    ''' <summary>Closes the main window's child windows without their save prompts.</summary>
-    Public Sub CloseChildren()
-        For Each oForm As Form In Main.App.MainForm.MdiChildren
-            Dim oClose = oForm.GetType.GetMethod("Close", New Type() {GetType(Boolean)})
-            If oClose IsNot Nothing Then oClose.Invoke(oForm, New Object() {True}) Else oForm.Close()
-        Next
-        ClientSession.DoEvents()
-    End Sub
-End Module

@@ -42,7 +42,7 @@ Public Class EditorDialogsTests
     Public Sub ListItemNotFoundAnswersSetUpOrTryAgain()
         ' The resolution editor's budget line: text that no budget source has is not found by the
         ' server, and the dialog asks whether to set it up.
-        Dim sName = FormSteps.UniqueName("Budget Source")
+        Dim sName = ClientSession.UniqueName("Budget Source")
         Assert.IsNull(Main.Data.VerifyMissing("BudgetSource", sName), "The server has no such budget source.")
 
         Dim sMessage As String = Nothing
@@ -61,7 +61,7 @@ Public Class EditorDialogsTests
     Public Sub InactiveItemFoundMakesTheItemActiveOnTheServer()
         ' The resolution editor's budget line: text of an inactive budget source is found by the
         ' server; Make Active makes it active there, Use Once leaves it inactive.
-        Dim oRecord = SaveBudgetSource(FormSteps.UniqueName("Budget Source"), True)
+        Dim oRecord = SaveBudgetSource(ClientSession.UniqueName("Budget Source"), True)
         Dim dsFound = Main.Data.VerifyMissing("BudgetSource", oRecord.BudgetSourceName)
         Assert.IsNotNull(dsFound, "The server finds the inactive budget source.")
         Dim oFound = CType(dsFound, M2Common.DB_1_0).BudgetSource(0)
@@ -139,20 +139,6 @@ Public Class EditorDialogsTests
                                 End Sub
         oTimer.Start()
     End Sub
-
-    ''' <summary>A meeting on the server at the time given.</summary>
-    Private Shared Function SaveMeeting(dMeeting As Date) As M2Common.DB_1_0.MeetingRow
-        Dim ds As New M2Common.DB
-        Dim oNew = ds.Meeting.NewMeetingRow
-        oNew.DepartmentID = CInt(Main.Data.Cache.Department.Select("MeetingGroup = True")(0)("DepartmentID"))
-        oNew.MeetingTypeID = Main.Data.Cache.MeetingType(0).MeetingTypeID
-        oNew.MeetingLocationID = Main.Data.Cache.MeetingLocation(0).MeetingLocationID
-        oNew.MeetingStatusID = M2Common.MeetingStatus.Scheduled
-        oNew.MeetingDate = dMeeting
-        oNew.ResolutionDueDate = dMeeting.AddDays(-7)
-        ds.Meeting.AddMeetingRow(oNew)
-        Return Main.Data.MeetingUpdate(ds).Meeting(0)
-    End Function
 
     <Test>
     Public Sub GPActionLogsListsTheSyncHistory()

@@ -9,20 +9,11 @@ Imports NUnit.Framework
 ''' </summary>
 <TestFixture>
 Public Class LegislationFormsTests
-
-    <OneTimeSetUp>
-    Public Sub ConnectToServer()
-        ClientSession.Connect()
-    End Sub
+    Inherits ClientSessionFixture
 
     <SetUp>
     Public Sub WatchForMessages()
         StartMessageWatch()
-    End Sub
-
-    <TearDown>
-    Public Sub CloseForms()
-        CloseOpenForms()
     End Sub
 
     <Test>
@@ -86,7 +77,7 @@ Public Class LegislationFormsTests
 
     <Test>
     Public Sub NewFileTypeFromTheListIsSavedOnTheServer()
-        Dim iTemplateID = NewPrintoutTemplate()
+        Dim iTemplateID = CInt(Main.Data.Cache.Template.Select("TemplateName = '" & SavedTemplateName(M2Common.TemplateType.LegiFile) & "'")(0)("TemplateID"))
         Main.App.OpenLegiFileTypeList()
         Dim frmList = OpenedForm(Of frmLegiFileTypeList)()
         ClickTool(frmList, frmList.tbForm, "LegiFileTypeNew")
@@ -244,10 +235,10 @@ Public Class LegislationFormsTests
         Main.App.OpenVoteTerms()
         Dim frm = OpenedForm(Of frmVoteList)()
         Dim sMessage As String = Nothing
-        OnMessage(Sub(f)
-                      sMessage = f.Text
-                      f.Close()
-                  End Sub)
+        OnMessageBox(Sub(f)
+                         sMessage = f.Text
+                         f.Close()
+                     End Sub)
         frm.dsMain.Vote(1).VoteName = frm.dsMain.Vote(0).VoteName
 
         Assert.AreEqual(MsgBoxResult.Cancel, frm.SaveRecord(False))
@@ -318,98 +309,6 @@ Public Class LegislationFormsTests
         ds.LegalNoticeType.AddLegalNoticeTypeRow(oType)
         Return Main.Data.LegalNoticeTypeUpdate(ds).LegalNoticeType(0).LegalNoticeTypeID
     End Function
-
-    ''' <summary>A printout template of legislative files saved on the server through the data layer (a file type needs one).</summary>
-    Private Shared Function NewPrintoutTemplate() As Integer
-        Dim ds As New M2Common.DB
-        Dim oRow = ds.Template.NewTemplateRow
-        oRow.TemplateName = "Printout " & Guid.NewGuid.ToString("N")
-        oRow.TemplateTypeID = CByte(M2Common.TemplateType.LegiFile)
-        oRow.FileFormat = "docx"
-        oRow.FileData = New Byte() {1, 2, 3}
-        oRow.Inactive = False
-        oRow.Created = Now
-        ds.Template.AddTemplateRow(oRow)
-        Main.Data.TemplateUpdate(ds)
-        Return CInt(Main.Data.Cache.Template.Select("TemplateName = " & M2Common.Util.Quote(oRow.TemplateName))(0)("TemplateID"))
-    End Function
-
-    ''' <summary>The last open form of type T (after the pending messages).</summary>
-    Friend Shared Function OpenedForm(Of T As Form)() As T
-        ClientSession.DoEvents()
-        Dim oForm = Application.OpenForms.OfType(Of T)().LastOrDefault(Function(f) Not f.IsDisposed)
-        Assert.IsNotNull(oForm, GetType(T).Name & " is open.")
-        Return oForm
-    End Function
-
-    ''' <summary>
-    ''' Runs the action on the next message box that opens (ClientSession.OnShown for a message box, which leaves
-    ''' the open windows alone).
-    ''' </summary>
-    Friend Shared Sub OnMessage(action As Action(Of Form))
-        Dim oTimer As New Timer With {.Interval = 100}
-        AddHandler oTimer.Tick, Sub()
-                                    Dim oBox = Application.OpenForms.OfType(Of Form)().FirstOrDefault(Function(f) f.Visible AndAlso f.GetType().FullName.StartsWith("System.Windows.Forms.MessageBox"))
-                                    If oBox Is Nothing Then Exit Sub
-                                    oTimer.Dispose()
-                                    action(oBox)
-                                End Sub
-        oTimer.Start()
-    End Sub
-
-    ''' <summary>Clicks the toolbar button the tool of this key shows on the form.</summary>
-    Friend Shared Sub ClickTool(oForm As Form, oManager As Infragistics.Win.UltraWinToolbars.UltraToolbarsManager, sKey As String)
-        Dim sCaption = If(oManager.Tools(sKey).SharedProps.Caption, sKey)
-        Dim oItem = ToolStripsOf(oForm).SelectMany(Function(s) s.Items.OfType(Of ToolStripItem)()).FirstOrDefault(Function(i) i.Text = sCaption)
-        Assert.IsNotNull(oItem, "The toolbar shows " & sKey & ".")
-        oItem.PerformClick()
-        ClientSession.DoEvents()
-    End Sub
-
-    Private Shared Iterator Function ToolStripsOf(oControl As Control) As IEnumerable(Of ToolStrip)
-        For Each oChild As Control In oControl.Controls
-            If TypeOf oChild Is ToolStrip Then Yield DirectCast(oChild, ToolStrip)
-            For Each oStrip In ToolStripsOf(oChild)
-                Yield oStrip
-            Next
-        Next
-    End Function
-
-    ''' <summary>Closes the forms a test opened, without save prompts, leaving the main windows (closing one disconnects).</summary>
-    Friend Shared Sub CloseOpenForms()
-        ' The watch stays on while the windows close, so that a message box a closing window shows is answered too.
-        For Each oForm In Application.OpenForms.OfType(Of Form)().Where(Function(f) TypeOf f IsNot frmMain).ToList()
-            Dim oQuiet = oForm.GetType().GetMethod("Close", New Type() {GetType(Boolean)})
-            If oQuiet IsNot Nothing Then oQuiet.Invoke(oForm, New Object() {True}) Else oForm.Close()
-        Next
-        ClientSession.DoEvents()
-        If moWatch IsNot Nothing Then moWatch.Dispose()
-        moWatch = Nothing
-        If moUnanswered.Count > 0 Then Assert.Fail("Unexpected message: " & String.Join(" | ", moUnanswered))
-    End Sub
-
-    Private Shared moWatch As Timer
-    Private Shared moUnanswered As New List(Of String)
-
-    ''' <summary>
-    ''' A message box nobody answers within two seconds is closed and noted, and the test fails with its text
-    ''' (a test never hangs on an unexpected box).
-    ''' </summary>
-    Friend Shared Sub StartMessageWatch()
-        moUnanswered.Clear()
-        Dim oSeen As New Dictionary(Of Form, Date)
-        moWatch = New Timer With {.Interval = 250}
-        AddHandler moWatch.Tick, Sub()
-                                     For Each oBox In Application.OpenForms.OfType(Of Form)().Where(Function(f) f.Visible AndAlso f.GetType().FullName.StartsWith("System.Windows.Forms.MessageBox")).ToList()
-                                         If Not oSeen.ContainsKey(oBox) Then oSeen(oBox) = Now
-                                         If Now.Subtract(oSeen(oBox)).TotalSeconds < 2 Then Continue For
-                                         Dim oText = oBox.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-                                         moUnanswered.Add(oBox.Text & ": " & If(oText Is Nothing, "", CStr(oText.GetValue(oBox))))
-                                         oBox.Close()
-                                     Next
-                                 End Sub
-        moWatch.Start()
-    End Sub
 
 #End Region
 

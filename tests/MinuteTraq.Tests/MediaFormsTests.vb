@@ -9,24 +9,15 @@ Imports NUnit.Framework
 ''' </summary>
 <TestFixture>
 Public Class MediaFormsTests
-
-    <OneTimeSetUp>
-    Public Sub ConnectToServer()
-        ClientSession.Connect()
-    End Sub
-
-    <TearDown>
-    Public Sub CloseForms()
-        WindowSteps.CloseChildren()
-    End Sub
+    Inherits ClientSessionFixture
 
     <Test>
     Public Sub NewMediaEventTypeFromTheListIsSaved()
-        Dim oBoxes = WindowSteps.AnswerMessageBoxes(DialogResult.OK)
+        Dim oBoxes = ClientSession.AnswerMessageBoxes(DialogResult.OK)
         Main.App.OpenMediaEventTypeList()
-        Dim frmList = WindowSteps.OpenForm(Of frmMediaEventTypeList)()
-        WindowSteps.ClickTool(frmList, frmList.tbForm, "MediaEventTypeNew")
-        Dim frm = WindowSteps.OpenForm(Of frmMediaEventType)()
+        Dim frmList = ClientSession.OpenedForm(Of frmMediaEventTypeList)()
+        ClientSession.ClickTool(frmList, frmList.tbForm, "MediaEventTypeNew")
+        Dim frm = ClientSession.OpenedForm(Of frmMediaEventType)()
         Dim sName = "Hearing " & Guid.NewGuid.ToString("N")
         frm.txtMediaEventTypeName.Text = sName
         frm.txtPluralName.Text = sName & "s"
@@ -34,7 +25,7 @@ Public Class MediaFormsTests
         frm.cmdOK.PerformClick()
         ClientSession.DoEvents()
 
-        Assert.IsTrue(frm.IsDisposed, "OK saves and closes the editor. " & String.Join(" | ", oBoxes) & WindowSteps.Errors(frm))
+        Assert.IsTrue(frm.IsDisposed, "OK saves and closes the editor. " & String.Join(" | ", oBoxes) & ClientSession.Errors(frm))
         Dim oListed = frmList.dsMain.MediaEventType.Select("MediaEventTypeName = '" & sName & "'")
         Assert.AreEqual(1, oListed.Length, "The list shows the saved type.")
         Dim oSaved = Main.Data.MediaEventTypeGet().MediaEventType.Single(Function(r) r.MediaEventTypeName = sName)
@@ -44,12 +35,12 @@ Public Class MediaFormsTests
 
     <Test>
     Public Sub NewMediaEventFromTheListIsSaved()
-        Dim oBoxes = WindowSteps.AnswerMessageBoxes(DialogResult.OK)
+        Dim oBoxes = ClientSession.AnswerMessageBoxes(DialogResult.OK)
         Dim iTypeID = SavedMediaEventTypeID()
         Main.App.OpenMediaEventList()
-        Dim frmList = WindowSteps.OpenForm(Of frmMediaEventList)()
-        WindowSteps.ClickTool(frmList, frmList.tbForm, "MediaEventNew")
-        Dim frm = WindowSteps.OpenForm(Of frmMediaEvent)()
+        Dim frmList = ClientSession.OpenedForm(Of frmMediaEventList)()
+        ClientSession.ClickTool(frmList, frmList.tbForm, "MediaEventNew")
+        Dim frm = ClientSession.OpenedForm(Of frmMediaEvent)()
         Dim sTitle = "Town hall " & Guid.NewGuid.ToString("N")
         frm.cboMediaEventTypeID.SelectedValue = iTypeID
         frm.txtTitle.Text = sTitle
@@ -57,7 +48,7 @@ Public Class MediaFormsTests
         frm.cmdOK.PerformClick()
         ClientSession.DoEvents()
 
-        Assert.IsTrue(frm.IsDisposed, "OK saves and closes the editor. " & String.Join(" | ", oBoxes) & WindowSteps.Errors(frm))
+        Assert.IsTrue(frm.IsDisposed, "OK saves and closes the editor. " & String.Join(" | ", oBoxes) & ClientSession.Errors(frm))
         Dim oListed = frmList.dsMain.MediaEvent.Select("Title = '" & sTitle & "'")
         Assert.AreEqual(1, oListed.Length, "The list shows the saved event.")
         Dim oSaved = Main.Data.MediaEventGet().MediaEvent.Single(Function(r) r.Title = sTitle)
@@ -66,11 +57,11 @@ Public Class MediaFormsTests
 
     <Test>
     Public Sub NewTaidenConfigurationFromTheListIsSaved()
-        Dim oBoxes = WindowSteps.AnswerMessageBoxes(DialogResult.OK)
+        Dim oBoxes = ClientSession.AnswerMessageBoxes(DialogResult.OK)
         Main.App.OpenTaidenConfigList()
-        Dim frmList = WindowSteps.OpenForm(Of frmTaidenConfigList)()
-        WindowSteps.ClickTool(frmList, frmList.tbForm, "TaidenConfigNew")
-        Dim frm = WindowSteps.OpenForm(Of frmTaidenConfig)()
+        Dim frmList = ClientSession.OpenedForm(Of frmTaidenConfigList)()
+        ClientSession.ClickTool(frmList, frmList.tbForm, "TaidenConfigNew")
+        Dim frm = ClientSession.OpenedForm(Of frmTaidenConfig)()
         Dim sName = "Chamber " & Guid.NewGuid.ToString("N")
         frm.txtTaidenConfigName.Text = sName
         frm.txtHostName.Text = "127.0.0.1"
@@ -80,7 +71,7 @@ Public Class MediaFormsTests
         frm.cmdOK.PerformClick()
         ClientSession.DoEvents()
 
-        Assert.IsTrue(frm.IsDisposed, "OK saves and closes the editor. " & String.Join(" | ", oBoxes) & WindowSteps.Errors(frm))
+        Assert.IsTrue(frm.IsDisposed, "OK saves and closes the editor. " & String.Join(" | ", oBoxes) & ClientSession.Errors(frm))
         Dim oListed = frmList.dsMain.TaidenConfig.Select("TaidenConfigName = '" & sName & "'")
         Assert.AreEqual(1, oListed.Length, "The list shows the saved configuration.")
         Dim oSaved = Main.Data.TaidenConfigGet(CInt(oListed(0)("TaidenConfigID"))).TaidenConfig(0)
@@ -92,9 +83,9 @@ Public Class MediaFormsTests
 
     <Test>
     Public Sub TaidenConfigurationRefusesAPromptThatComesAfterTheTimerRunsOut()
-        Dim oBoxes = WindowSteps.AnswerMessageBoxes(DialogResult.OK)
+        Dim oBoxes = ClientSession.AnswerMessageBoxes(DialogResult.OK)
         Main.App.OpenTaidenConfig(0)
-        Dim frm = WindowSteps.OpenForm(Of frmTaidenConfig)()
+        Dim frm = ClientSession.OpenedForm(Of frmTaidenConfig)()
         frm.txtTaidenConfigName.Text = "Chamber " & Guid.NewGuid.ToString("N")
         frm.chkUseTimer.Checked = True
         frm.txtTimerLength.Text = "30"
@@ -108,10 +99,10 @@ Public Class MediaFormsTests
 
     <Test>
     Public Sub MediaEventTypeRefusesADuplicateNameAndABadDateFormat()
-        Dim oBoxes = WindowSteps.AnswerMessageBoxes(DialogResult.OK)
+        Dim oBoxes = ClientSession.AnswerMessageBoxes(DialogResult.OK)
         Dim sTaken = Main.Data.Cache.MediaEventType.FindByMediaEventTypeID(SavedMediaEventTypeID()).MediaEventTypeName
         Main.App.OpenMediaEventType(0)
-        Dim frm = WindowSteps.OpenForm(Of frmMediaEventType)()
+        Dim frm = ClientSession.OpenedForm(Of frmMediaEventType)()
         frm.txtMediaEventTypeName.Text = sTaken
         frm.txtDateFormat.Text = "%"
         frm.cmdOK.PerformClick()
@@ -124,13 +115,13 @@ Public Class MediaFormsTests
 
     <Test>
     Public Sub MediaRouteWithoutSubnetIsRefused()
-        Dim oBoxes = WindowSteps.AnswerMessageBoxes(DialogResult.OK)
+        Dim oBoxes = ClientSession.AnswerMessageBoxes(DialogResult.OK)
         Main.App.OpenMediaVaultRouting()
-        Dim frm = WindowSteps.OpenForm(Of frmMediaVaultRouting)()
-        WindowSteps.ClickTool(frm, frm.tbForm, "RoutingNew")
+        Dim frm = ClientSession.OpenedForm(Of frmMediaVaultRouting)()
+        ClientSession.ClickTool(frm, frm.tbForm, "RoutingNew")
         Dim sURL = "http://127.0.0.1/media/" & Guid.NewGuid.ToString("N")
         frm.dsMain.MediaRouting.Last().MediaURL = sURL
-        WindowSteps.ClickTool(frm, frm.tbForm, "RoutingEdit")
+        ClientSession.ClickTool(frm, frm.tbForm, "RoutingEdit")
 
         Assert.IsTrue(oBoxes.Any(Function(s) s.StartsWith("Media Routing")), "The route's problem is shown. " & String.Join(" | ", oBoxes))
         Assert.IsFalse(Main.Data.MediaRoutingGet().MediaRouting.Any(Function(r) Not r.IsMediaURLNull AndAlso r.MediaURL = sURL), "The route is not saved.")
@@ -138,16 +129,16 @@ Public Class MediaFormsTests
 
     <Test>
     Public Sub NewMediaRouteIsSaved()
-        Dim oBoxes = WindowSteps.AnswerMessageBoxes(DialogResult.OK)
+        Dim oBoxes = ClientSession.AnswerMessageBoxes(DialogResult.OK)
         Main.App.OpenMediaVaultRouting()
-        Dim frm = WindowSteps.OpenForm(Of frmMediaVaultRouting)()
-        WindowSteps.ClickTool(frm, frm.tbForm, "RoutingNew")
+        Dim frm = ClientSession.OpenedForm(Of frmMediaVaultRouting)()
+        ClientSession.ClickTool(frm, frm.tbForm, "RoutingNew")
         Dim oRoute = frm.dsMain.MediaRouting.Last()
         Dim sURL = "http://127.0.0.1/media/" & Guid.NewGuid.ToString("N")
         oRoute.Subnet = "10.1.0.0"
         oRoute.Mask = "255.255.0.0"
         oRoute.MediaURL = sURL
-        WindowSteps.ClickTool(frm, frm.tbForm, "RoutingEdit")
+        ClientSession.ClickTool(frm, frm.tbForm, "RoutingEdit")
 
         Dim oSaved = Main.Data.MediaRoutingGet().MediaRouting.Where(Function(r) Not r.IsMediaURLNull AndAlso r.MediaURL = sURL).ToArray()
         Assert.AreEqual(1, oSaved.Length, "The route is saved. " & String.Join(" | ", oBoxes))
@@ -156,20 +147,20 @@ Public Class MediaFormsTests
 
     <Test>
     Public Sub NewContentFileFromTheListIsSavedWithItsFile()
-        Dim oBoxes = WindowSteps.AnswerMessageBoxes(DialogResult.OK)
+        Dim oBoxes = ClientSession.AnswerMessageBoxes(DialogResult.OK)
         Main.App.OpenContentFileList()
-        Dim frmList = WindowSteps.OpenForm(Of frmContentFileList)()
-        WindowSteps.ClickTool(frmList, frmList.tbForm, "ContentFileNew")
-        Dim frm = WindowSteps.OpenForm(Of frmContentFile)()
+        Dim frmList = ClientSession.OpenedForm(Of frmContentFileList)()
+        ClientSession.ClickTool(frmList, frmList.tbForm, "ContentFileNew")
+        Dim frm = ClientSession.OpenedForm(Of frmContentFile)()
         Dim sTitle = "Board logo " & Guid.NewGuid.ToString("N")
         frm.txtContentFileTitle.Text = sTitle
         frm.cboContentFileType.SelectedValue = Main.Data.Cache.ContentFileType(0).ContentFileTypeID
-        WindowSteps.OnFileDialog(WindowSteps.TempPicture())
-        WindowSteps.ClickLink(frm.lnkBoardLogoBrowse)
+        ClientSession.OnFileDialog(ClientSession.TempPicture())
+        ClientSession.ClickLink(frm.lnkBoardLogoBrowse)
         frm.cmdOK.PerformClick()
         ClientSession.DoEvents()
 
-        Assert.IsTrue(frm.IsDisposed, "OK saves and closes the editor. " & String.Join(" | ", oBoxes) & WindowSteps.Errors(frm))
+        Assert.IsTrue(frm.IsDisposed, "OK saves and closes the editor. " & String.Join(" | ", oBoxes) & ClientSession.Errors(frm))
         Dim oListed = frmList.dsMain.ContentFile.Select("ContentFileTitle = '" & sTitle & "'")
         Assert.AreEqual(1, oListed.Length, "The list shows the saved file.")
         Dim oSaved = Main.Data.ContentFileGet(CInt(oListed(0)("ContentFileID"))).ContentFile(0)
@@ -178,7 +169,7 @@ Public Class MediaFormsTests
 
     <Test>
     Public Sub MediaEncoderListShowsTheEncodersAndDeletesOne()
-        Dim oBoxes = WindowSteps.AnswerMessageBoxes(DialogResult.OK)
+        Dim oBoxes = ClientSession.AnswerMessageBoxes(DialogResult.OK)
         Dim ds As New M2Common.DB
         Dim oEncoder = ds.MediaEncoder.NewMediaEncoderRow
         oEncoder.MediaEncoderName = "Encoder " & Guid.NewGuid.ToString("N")
@@ -186,10 +177,10 @@ Public Class MediaFormsTests
         Dim iEncoderID = Main.Data.MediaEncoderUpdate(ds).MediaEncoder(0).MediaEncoderID
 
         Main.App.OpenMediaEncoderList()
-        Dim frmList = WindowSteps.OpenForm(Of frmMediaEncoderList)()
+        Dim frmList = ClientSession.OpenedForm(Of frmMediaEncoderList)()
         frmList.gridMain.ActiveRow = MTCUtil.InfragisticsUtil.Grid_FindRow(frmList.gridMain, "MediaEncoderID", CStr(iEncoderID))
         Assert.IsNotNull(frmList.gridMain.ActiveRow, "The list shows the saved encoder.")
-        WindowSteps.ClickTool(frmList, frmList.tbForm, "MediaEncoderDelete")
+        ClientSession.ClickTool(frmList, frmList.tbForm, "MediaEncoderDelete")
 
         Assert.IsFalse(Main.Data.MediaEncoderGet().MediaEncoder.Any(Function(r) r.MediaEncoderID = iEncoderID), "The encoder is deleted on the server. " & String.Join(" | ", oBoxes))
         Assert.AreEqual(0, frmList.dsMain.MediaEncoder.Select("MediaEncoderID = " & iEncoderID).Length, "The list no longer shows it.")
@@ -197,7 +188,7 @@ Public Class MediaFormsTests
 
     <Test>
     Public Sub TranscriptUploadedForARecordingIsImported()
-        Dim oBoxes = WindowSteps.AnswerMessageBoxes(DialogResult.OK)
+        Dim oBoxes = ClientSession.AnswerMessageBoxes(DialogResult.OK)
         Dim ds As New M2Common.DB
         Dim oMedia = ds.Media.NewMediaRow
         oMedia.MeetingID = Main.Data.Cache.Meeting(0).MeetingID
@@ -208,16 +199,15 @@ Public Class MediaFormsTests
         Main.Data.MediaUpdate(ds)
 
         Main.App.OpenMediaList()
-        Dim frmList = WindowSteps.OpenForm(Of frmMediaList)()
+        Dim frmList = ClientSession.OpenedForm(Of frmMediaList)()
         Dim iMediaID = CInt(frmList.dsMain.Media.Compute("MAX(MediaID)", Nothing))
         frmList.gridMain.ActiveRow = MTCUtil.InfragisticsUtil.Grid_FindRow(frmList.gridMain, "MediaID", CStr(iMediaID))
         Dim sLine = "Call to order " & Guid.NewGuid.ToString("N")
-        WindowSteps.OnModal(Sub(f)
-                                Dim frm = DirectCast(f, frmTranscriptUpload)
-                                frm.txtFile.Text = WindowSteps.TempFile(".txt", sLine)
-                                frm.cmdOK.PerformClick()
-                            End Sub)
-        WindowSteps.ClickTool(frmList, frmList.tbForm, "MediaEdit")
+        ClientSession.OnShown(Of frmTranscriptUpload)(Sub(frm)
+                                                          frm.txtFile.Text = ClientSession.TempFile(".txt", sLine)
+                                                          frm.cmdOK.PerformClick()
+                                                      End Sub)
+        ClientSession.ClickTool(frmList, frmList.tbForm, "MediaEdit")
 
         Dim dsSaved = Main.Data.MediaGet(iMediaID, 0, 0, True)
         Assert.IsTrue(dsSaved.TranscriptLine.Any(Function(r) Not r.IsTextNull AndAlso r.Text.Contains(sLine)), "The transcript's line is saved. " & String.Join(" | ", oBoxes))
@@ -225,17 +215,16 @@ Public Class MediaFormsTests
 
     <Test>
     Public Sub RecordingUploadedFromToolsMediaUploadIsStoredAndSaved()
-        Dim oBoxes = WindowSteps.AnswerMessageBoxes(DialogResult.OK)
+        Dim oBoxes = ClientSession.AnswerMessageBoxes(DialogResult.OK)
         UseLocalMediaStorage()
         Dim iMeetingID = Main.Data.Cache.Meeting(0).MeetingID
         Dim sText = "recording " & Guid.NewGuid.ToString("N")
-        Dim sFile = WindowSteps.TempFile(".mp4", sText)
-        WindowSteps.OnModal(Sub(f)
-                                Dim frm = DirectCast(f, frmMediaUpload)
-                                frm.txtFile.Text = sFile
-                                frm.cboMeetingID.SelectedValue = iMeetingID
-                                frm.cmdOK.PerformClick()
-                            End Sub)
+        Dim sFile = ClientSession.TempFile(".mp4", sText)
+        ClientSession.OnShown(Of frmMediaUpload)(Sub(frm)
+                                                     frm.txtFile.Text = sFile
+                                                     frm.cboMeetingID.SelectedValue = iMeetingID
+                                                     frm.cmdOK.PerformClick()
+                                                 End Sub)
         Main.App.OpenMediaUpload()
 
         Dim oSaved = Main.Data.MediaGet(0, iMeetingID, 0, False).Media.Where(Function(r) Not r.IsMediaURLNull AndAlso r.MediaURL.EndsWith("/" & IO.Path.GetFileName(sFile))).ToArray()

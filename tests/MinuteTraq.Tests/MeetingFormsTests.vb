@@ -9,42 +9,14 @@ Imports NUnit.Framework
 ''' </summary>
 <TestFixture>
 Public Class MeetingFormsTests
+    Inherits ClientSessionFixture
 
     Private moMessages As List(Of String)
 
-    <OneTimeSetUp>
-    Public Sub ConnectToServer()
-        ClientSession.Connect()
-    End Sub
-
     <SetUp>
     Public Sub AnswerMessages()
-        moMessages = FormSteps.AnswerMessageBoxes(DialogResult.OK)
+        moMessages = ClientSession.AnswerMessageBoxes(DialogResult.OK)
     End Sub
-
-    <TearDown>
-    Public Sub CloseForms()
-        FormSteps.CloseChildren()
-    End Sub
-
-    ''' <summary>A meeting group (board, council or commission) of the agency.</summary>
-    Private Shared Function MeetingGroupID() As Integer
-        Return CInt(Main.Data.Cache.Department.Select("MeetingGroup = True")(0)("DepartmentID"))
-    End Function
-
-    ''' <summary>A meeting on the server, at a time no other test uses.</summary>
-    Private Shared Function SaveMeeting(dMeeting As Date) As M2Common.DB_1_0.MeetingRow
-        Dim ds As New M2Common.DB
-        Dim oNew = ds.Meeting.NewMeetingRow
-        oNew.DepartmentID = MeetingGroupID()
-        oNew.MeetingTypeID = Main.Data.Cache.MeetingType(0).MeetingTypeID
-        oNew.MeetingLocationID = Main.Data.Cache.MeetingLocation(0).MeetingLocationID
-        oNew.MeetingStatusID = M2Common.MeetingStatus.Scheduled
-        oNew.MeetingDate = dMeeting
-        oNew.ResolutionDueDate = dMeeting.AddDays(-7)
-        ds.Meeting.AddMeetingRow(oNew)
-        Return Main.Data.MeetingUpdate(ds).Meeting(0)
-    End Function
 
     ''' <summary>A meeting time a year or more ahead, on the minute, that no other test picks.</summary>
     Private Shared Function UniqueMeetingDate() As Date
@@ -54,9 +26,9 @@ Public Class MeetingFormsTests
     <Test>
     Public Sub NewMeetingFromTheListIsSavedOnTheServer()
         Main.App.OpenMeetingList()
-        Dim frmList = FormSteps.OpenForm(Of frmMeetingList)()
-        FormSteps.ClickTool(frmList, frmList.tbForm, "MeetingNew")
-        Dim frm = FormSteps.OpenForm(Of frmMeeting)()
+        Dim frmList = ClientSession.OpenedForm(Of frmMeetingList)()
+        ClientSession.ClickTool(frmList, frmList.tbForm, "MeetingNew")
+        Dim frm = ClientSession.OpenedForm(Of frmMeeting)()
         Dim dMeeting = UniqueMeetingDate()
         Dim iTypeID = Main.Data.Cache.MeetingType(0).MeetingTypeID
         frm.cboDepartmentID.SelectedValue = MeetingGroupID()
@@ -82,15 +54,15 @@ Public Class MeetingFormsTests
     Public Sub MeetingListOpensAndDeletesAMeeting()
         Dim oRecord = SaveMeeting(UniqueMeetingDate())
         Main.App.OpenMeetingList()
-        Dim frmList = FormSteps.OpenForm(Of frmMeetingList)()
+        Dim frmList = ClientSession.OpenedForm(Of frmMeetingList)()
 
-        FormSteps.SelectRow(frmList.gridMain, "MeetingID", oRecord.MeetingID)
-        FormSteps.ClickTool(frmList, frmList.tbForm, "MeetingEdit")
-        Assert.AreEqual(oRecord.MeetingDate, FormSteps.OpenForm(Of frmMeeting)().txtMeetingDate.ValueDateTime, "Edit opens the selected meeting.")
-        FormSteps.SelectRow(frmList.gridMain, "MeetingID", oRecord.MeetingID)
-        FormSteps.ClickTool(frmList, frmList.tbForm, "MeetingDelete")
+        ClientSession.SelectRow(frmList.gridMain, "MeetingID", oRecord.MeetingID)
+        ClientSession.ClickTool(frmList, frmList.tbForm, "MeetingEdit")
+        Assert.AreEqual(oRecord.MeetingDate, ClientSession.OpenedForm(Of frmMeeting)().txtMeetingDate.ValueDateTime, "Edit opens the selected meeting.")
+        ClientSession.SelectRow(frmList.gridMain, "MeetingID", oRecord.MeetingID)
+        ClientSession.ClickTool(frmList, frmList.tbForm, "MeetingDelete")
 
-        CollectionAssert.AreEqual({"Confirm Deletion"}, moMessages)
+        StringAssert.StartsWith("Confirm Deletion: ", moMessages.Single)
         Assert.AreEqual(0, frmList.dsMain.Meeting.Select("MeetingID = " & oRecord.MeetingID).Length, "The list drops the deleted meeting.")
         Assert.AreEqual(0, Main.Data.MeetingGet(oRecord.MeetingID, Nothing, Nothing, Nothing, 0).Meeting.Count, "The server no longer has it.")
     End Sub
@@ -99,7 +71,7 @@ Public Class MeetingFormsTests
     Public Sub MeetingListShowsOnlyTheMeetingsOfTheDatesAskedFor()
         Dim oRecord = SaveMeeting(UniqueMeetingDate())
         Main.App.OpenMeetingList()
-        Dim frmList = FormSteps.OpenForm(Of frmMeetingList)()
+        Dim frmList = ClientSession.OpenedForm(Of frmMeetingList)()
 
         frmList.txtDateFrom.ValueDateTime = oRecord.MeetingDate.Date.AddDays(1)
         Assert.AreEqual(0, frmList.dsMain.Meeting.Select("MeetingID = " & oRecord.MeetingID).Length, "A meeting before the first date is left out.")
@@ -112,24 +84,24 @@ Public Class MeetingFormsTests
     <Test>
     Public Sub MeetingEditorRefusesAMissingDateOrItemsDueAfterTheMeeting()
         Main.App.OpenMeeting(0)
-        Dim frm = FormSteps.OpenForm(Of frmMeeting)()
+        Dim frm = ClientSession.OpenedForm(Of frmMeeting)()
         frm.cmdOK.PerformClick()
-        FormSteps.AssertRefused(frm, frm.txtMeetingDate, "Required Field")
+        ClientSession.AssertRefused(frm, frm.txtMeetingDate, "Required Field")
 
         Dim dMeeting = UniqueMeetingDate()
         frm.txtMeetingDate.ValueDateTime = dMeeting
         frm.txtResolutionDueDate.ValueDateTime = dMeeting.AddDays(1)
         frm.cmdOK.PerformClick()
-        FormSteps.AssertRefused(frm, frm.txtResolutionDueDate, "The items due date must not be after the meeting date.")
+        ClientSession.AssertRefused(frm, frm.txtResolutionDueDate, "The items due date must not be after the meeting date.")
     End Sub
 
     <Test>
     Public Sub NewMeetingLocationFromTheListIsSavedOnTheServer()
         Main.App.OpenMeetingLocationList()
-        Dim frmList = FormSteps.OpenForm(Of frmMeetingLocationList)()
-        FormSteps.ClickTool(frmList, frmList.tbForm, "MeetingLocationNew")
-        Dim frm = FormSteps.OpenForm(Of frmMeetingLocation)()
-        Dim sName = FormSteps.UniqueName("Meeting Location")
+        Dim frmList = ClientSession.OpenedForm(Of frmMeetingLocationList)()
+        ClientSession.ClickTool(frmList, frmList.tbForm, "MeetingLocationNew")
+        Dim frm = ClientSession.OpenedForm(Of frmMeetingLocation)()
+        Dim sName = ClientSession.UniqueName("Meeting Location")
         frm.txtMeetingLocationName.Text = sName
         frm.txtAddress1.Text = "1 Main Street"
         frm.txtAddressCity.Text = "Springfield"
@@ -148,50 +120,50 @@ Public Class MeetingFormsTests
     <Test>
     Public Sub MeetingLocationListOpensAndDeletesAMeetingLocation()
         Dim ds As New M2Common.DB
-        Dim sName = FormSteps.UniqueName("Meeting Location")
+        Dim sName = ClientSession.UniqueName("Meeting Location")
         Dim oNew = ds.MeetingLocation.NewMeetingLocationRow
         oNew.MeetingLocationName = sName
         ds.MeetingLocation.AddMeetingLocationRow(oNew)
         Dim oRecord = Main.Data.MeetingLocationUpdate(ds).MeetingLocation(0)
         Main.App.OpenMeetingLocationList()
-        Dim frmList = FormSteps.OpenForm(Of frmMeetingLocationList)()
+        Dim frmList = ClientSession.OpenedForm(Of frmMeetingLocationList)()
 
-        FormSteps.SelectRow(frmList.gridMain, "MeetingLocationID", oRecord.MeetingLocationID)
-        FormSteps.ClickTool(frmList, frmList.tbForm, "MeetingLocationEdit")
-        Assert.AreEqual(sName, FormSteps.OpenForm(Of frmMeetingLocation)().txtMeetingLocationName.Text, "Edit opens the selected meeting location.")
-        FormSteps.SelectRow(frmList.gridMain, "MeetingLocationID", oRecord.MeetingLocationID)
-        FormSteps.ClickTool(frmList, frmList.tbForm, "MeetingLocationDelete")
+        ClientSession.SelectRow(frmList.gridMain, "MeetingLocationID", oRecord.MeetingLocationID)
+        ClientSession.ClickTool(frmList, frmList.tbForm, "MeetingLocationEdit")
+        Assert.AreEqual(sName, ClientSession.OpenedForm(Of frmMeetingLocation)().txtMeetingLocationName.Text, "Edit opens the selected meeting location.")
+        ClientSession.SelectRow(frmList.gridMain, "MeetingLocationID", oRecord.MeetingLocationID)
+        ClientSession.ClickTool(frmList, frmList.tbForm, "MeetingLocationDelete")
 
-        CollectionAssert.AreEqual({"Confirm Deletion"}, moMessages)
+        StringAssert.StartsWith("Confirm Deletion: ", moMessages.Single)
         Assert.AreEqual(0, frmList.dsMain.MeetingLocation.Select("MeetingLocationID = " & oRecord.MeetingLocationID).Length, "The list drops the deleted meeting location.")
         Assert.AreEqual(0, Main.Data.MeetingLocationGet(oRecord.MeetingLocationID).MeetingLocation.Count, "The server no longer has it.")
     End Sub
 
     <Test>
     Public Sub MeetingLocationEditorRefusesAnEmptyOrDuplicateName()
-        Dim sExisting = FormSteps.UniqueName("Meeting Location")
+        Dim sExisting = ClientSession.UniqueName("Meeting Location")
         Dim ds As New M2Common.DB
         Dim oNew = ds.MeetingLocation.NewMeetingLocationRow
         oNew.MeetingLocationName = sExisting
         ds.MeetingLocation.AddMeetingLocationRow(oNew)
         Main.Data.MeetingLocationUpdate(ds)
         Main.App.OpenMeetingLocation(0)
-        Dim frm = FormSteps.OpenForm(Of frmMeetingLocation)()
+        Dim frm = ClientSession.OpenedForm(Of frmMeetingLocation)()
         frm.cmdOK.PerformClick()
-        FormSteps.AssertRefused(frm, frm.txtMeetingLocationName, "Required Field")
+        ClientSession.AssertRefused(frm, frm.txtMeetingLocationName, "Required Field")
 
         frm.txtMeetingLocationName.Text = sExisting
         frm.cmdOK.PerformClick()
-        FormSteps.AssertRefused(frm, frm.txtMeetingLocationName, "A Meeting Location with this name already exists.")
+        ClientSession.AssertRefused(frm, frm.txtMeetingLocationName, "A Meeting Location with this name already exists.")
     End Sub
 
     <Test>
     Public Sub NewMeetingTypeFromTheListIsSavedOnTheServer()
         Main.App.OpenMeetingTypeList()
-        Dim frmList = FormSteps.OpenForm(Of frmMeetingTypeList)()
-        FormSteps.ClickTool(frmList, frmList.tbForm, "MeetingTypeNew")
-        Dim frm = FormSteps.OpenForm(Of frmMeetingType)()
-        Dim sName = FormSteps.UniqueName("Meeting Type")
+        Dim frmList = ClientSession.OpenedForm(Of frmMeetingTypeList)()
+        ClientSession.ClickTool(frmList, frmList.tbForm, "MeetingTypeNew")
+        Dim frm = ClientSession.OpenedForm(Of frmMeetingType)()
+        Dim sName = ClientSession.UniqueName("Meeting Type")
         frm.txtMeetingTypeName.Text = sName
         frm.cboMeetingGroupID.SelectedValue = MeetingGroupID()
         frm.chkPublicMeeting.Checked = True
@@ -210,29 +182,29 @@ Public Class MeetingFormsTests
     <Test>
     Public Sub MeetingTypeListOpensAndDeletesAMeetingType()
         Dim ds As New M2Common.DB
-        Dim sName = FormSteps.UniqueName("Meeting Type")
+        Dim sName = ClientSession.UniqueName("Meeting Type")
         Dim oNew = ds.MeetingType.NewMeetingTypeRow
         oNew.MeetingTypeName = sName
         oNew.MeetingGroupID = MeetingGroupID()
         ds.MeetingType.AddMeetingTypeRow(oNew)
         Dim oRecord = Main.Data.MeetingTypeUpdate(ds).MeetingType(0)
         Main.App.OpenMeetingTypeList()
-        Dim frmList = FormSteps.OpenForm(Of frmMeetingTypeList)()
+        Dim frmList = ClientSession.OpenedForm(Of frmMeetingTypeList)()
 
-        FormSteps.SelectRow(frmList.gridMain, "MeetingTypeID", oRecord.MeetingTypeID)
-        FormSteps.ClickTool(frmList, frmList.tbForm, "MeetingTypeEdit")
-        Assert.AreEqual(sName, FormSteps.OpenForm(Of frmMeetingType)().txtMeetingTypeName.Text, "Edit opens the selected meeting type.")
-        FormSteps.SelectRow(frmList.gridMain, "MeetingTypeID", oRecord.MeetingTypeID)
-        FormSteps.ClickTool(frmList, frmList.tbForm, "MeetingTypeDelete")
+        ClientSession.SelectRow(frmList.gridMain, "MeetingTypeID", oRecord.MeetingTypeID)
+        ClientSession.ClickTool(frmList, frmList.tbForm, "MeetingTypeEdit")
+        Assert.AreEqual(sName, ClientSession.OpenedForm(Of frmMeetingType)().txtMeetingTypeName.Text, "Edit opens the selected meeting type.")
+        ClientSession.SelectRow(frmList.gridMain, "MeetingTypeID", oRecord.MeetingTypeID)
+        ClientSession.ClickTool(frmList, frmList.tbForm, "MeetingTypeDelete")
 
-        CollectionAssert.AreEqual({"Confirm Deletion"}, moMessages)
+        StringAssert.StartsWith("Confirm Deletion: ", moMessages.Single)
         Assert.AreEqual(0, frmList.dsMain.MeetingType.Select("MeetingTypeID = " & oRecord.MeetingTypeID).Length, "The list drops the deleted meeting type.")
         Assert.AreEqual(0, Main.Data.MeetingTypeGet(oRecord.MeetingTypeID).MeetingType.Count, "The server no longer has it.")
     End Sub
 
     <Test>
     Public Sub MeetingTypeEditorRefusesAnEmptyOrDuplicateName()
-        Dim sExisting = FormSteps.UniqueName("Meeting Type")
+        Dim sExisting = ClientSession.UniqueName("Meeting Type")
         Dim ds As New M2Common.DB
         Dim oNew = ds.MeetingType.NewMeetingTypeRow
         oNew.MeetingTypeName = sExisting
@@ -240,14 +212,14 @@ Public Class MeetingFormsTests
         ds.MeetingType.AddMeetingTypeRow(oNew)
         Main.Data.MeetingTypeUpdate(ds)
         Main.App.OpenMeetingType(0)
-        Dim frm = FormSteps.OpenForm(Of frmMeetingType)()
+        Dim frm = ClientSession.OpenedForm(Of frmMeetingType)()
         frm.cboMeetingGroupID.SelectedValue = MeetingGroupID()
         frm.cmdOK.PerformClick()
-        FormSteps.AssertRefused(frm, frm.txtMeetingTypeName, "Required Field")
+        ClientSession.AssertRefused(frm, frm.txtMeetingTypeName, "Required Field")
 
         frm.txtMeetingTypeName.Text = sExisting
         frm.cmdOK.PerformClick()
-        FormSteps.AssertRefused(frm, frm.txtMeetingTypeName, "A Meeting Type with this name already exists.")
+        ClientSession.AssertRefused(frm, frm.txtMeetingTypeName, "A Meeting Type with this name already exists.")
     End Sub
 
 End Class

@@ -8,24 +8,15 @@ Imports NUnit.Framework
 ''' </summary>
 <TestFixture>
 Public Class PeopleFormsTests
-
-    <SetUp>
-    Public Sub ConnectToTheServer()
-        ClientSession.Connect()
-    End Sub
-
-    <TearDown>
-    Public Sub CloseTheForms()
-        MainWindowCommands.CloseChildren()
-    End Sub
+    Inherits ClientSessionFixture
 
     <Test>
     Public Sub RecipientListNewSavesTheRecipient()
         Dim sName As String = "Resident " & Guid.NewGuid.ToString("N")
-        MainWindowCommands.ClickMainTool("ListsRecipients")
-        Dim oList = MainWindowCommands.Open(Of frmRecipientList)()
-        MainWindowCommands.ClickTool(oList.tbForm, "RecipientNew")
-        Dim oEditor = MainWindowCommands.Open(Of frmRecipient)()
+        ClientSession.ClickMainTool("ListsRecipients")
+        Dim oList = ClientSession.OpenedForm(Of frmRecipientList)()
+        ClientSession.ClickTool(oList, oList.tbForm, "RecipientNew")
+        Dim oEditor = ClientSession.OpenedForm(Of frmRecipient)()
         oEditor.txtRecipientName.Text = sName
         oEditor.txtEmail.Text = "resident@example.org"
         oEditor.cmdOK.PerformClick()
@@ -40,12 +31,12 @@ Public Class PeopleFormsTests
     <Test>
     Public Sub RecipientListDeletesTheRecipient()
         Dim iRecipientID As Integer = NewRecipient()
-        MainWindowCommands.ClickMainTool("ListsRecipients")
-        Dim oList = MainWindowCommands.Open(Of frmRecipientList)()
-        MainWindowCommands.ClickTool(oList.tbForm, "RecipientRefresh")
+        ClientSession.ClickMainTool("ListsRecipients")
+        Dim oList = ClientSession.OpenedForm(Of frmRecipientList)()
+        ClientSession.ClickTool(oList, oList.tbForm, "RecipientRefresh")
         oList.gridMain.ActiveRow = MTCUtil.InfragisticsUtil.Grid_FindRow(oList.gridMain, "RecipientID", CStr(iRecipientID))
-        MainWindowCommands.OnMessageBox(Sub(m) m.AcceptButton.PerformClick())
-        MainWindowCommands.ClickTool(oList.tbForm, "RecipientDelete")
+        ClientSession.OnMessageBox(Sub(m) m.AcceptButton.PerformClick())
+        ClientSession.ClickTool(oList, oList.tbForm, "RecipientDelete")
 
         Assert.IsFalse(Main.Data.RecipientGet().Recipient.Any(Function(r) r.RecipientID = iRecipientID), "The server no longer has the recipient.")
         Assert.IsFalse(oList.dsMain.Recipient.Any(Function(r) r.RecipientID = iRecipientID), "The list no longer shows it.")
@@ -54,8 +45,8 @@ Public Class PeopleFormsTests
     <Test>
     Public Sub RecipientEmailIsAnAddressAndNeededToSendByEmail()
         Dim sName As String = "Resident " & Guid.NewGuid.ToString("N")
-        MainWindowCommands.ClickMainTool("FileNewRecipient")
-        Dim oEditor = MainWindowCommands.Open(Of frmRecipient)()
+        ClientSession.ClickMainTool("FileNewRecipient")
+        Dim oEditor = ClientSession.OpenedForm(Of frmRecipient)()
         oEditor.txtRecipientName.Text = sName
         oEditor.chkSendEmail.Checked = True
         oEditor.txtEmail.Text = String.Empty
@@ -74,10 +65,10 @@ Public Class PeopleFormsTests
     Public Sub DistributionListSavesTheRecipientsPicked()
         Dim sName As String = "Neighbors " & Guid.NewGuid.ToString("N")
         Dim iRecipientID As Integer = NewRecipient()
-        MainWindowCommands.ClickMainTool("ListsDistributionLists")
-        Dim oList = MainWindowCommands.Open(Of frmDistributionListList)()
-        MainWindowCommands.ClickTool(oList.tbForm, "DistributionListNew")
-        Dim oEditor = MainWindowCommands.Open(Of frmDistributionList)()
+        ClientSession.ClickMainTool("ListsDistributionLists")
+        Dim oList = ClientSession.OpenedForm(Of frmDistributionListList)()
+        ClientSession.ClickTool(oList, oList.tbForm, "DistributionListNew")
+        Dim oEditor = ClientSession.OpenedForm(Of frmDistributionList)()
         oEditor.txtDistributionListName.Text = sName
         ClientSession.OnShown(Of frmSelectRecipients)(Sub(f)
                                                           f.txtFind.Text = Main.Data.Cache.Recipient.FindByRecipientID(iRecipientID).RecipientName
@@ -100,8 +91,8 @@ Public Class PeopleFormsTests
     Public Sub DistributionListNeedsAUniqueName()
         Dim sName As String = "Neighbors " & Guid.NewGuid.ToString("N")
         For i = 1 To 2
-            MainWindowCommands.ClickMainTool("FileNewDistributionList")
-            Dim oEditor = MainWindowCommands.Open(Of frmDistributionList)()
+            ClientSession.ClickMainTool("FileNewDistributionList")
+            Dim oEditor = ClientSession.OpenedForm(Of frmDistributionList)()
             oEditor.txtDistributionListName.Text = sName
             oEditor.cmdOK.PerformClick()
             ClientSession.DoEvents()
@@ -113,14 +104,14 @@ Public Class PeopleFormsTests
     <Test>
     Public Sub UserManagerListsTheAccountsAndOpensOne()
         Dim sLogin As String = NewUser("Start-" & Guid.NewGuid.ToString("N").Substring(0, 8))
-        MainWindowCommands.ClickMainTool("ToolsUserManager")
-        Dim oList = MainWindowCommands.Open(Of frmUserAccountList)()
-        MainWindowCommands.ClickTool(oList.tbForm, "UserAccountRefresh")
+        ClientSession.ClickMainTool("ToolsUserManager")
+        Dim oList = ClientSession.OpenedForm(Of frmUserAccountList)()
+        ClientSession.ClickTool(oList, oList.tbForm, "UserAccountRefresh")
         Dim oRow = oList.dsMain.UserAccount.Single(Function(r) r.UserLogin = sLogin)
 
         oList.gridMain.ActiveRow = MTCUtil.InfragisticsUtil.Grid_FindRow(oList.gridMain, "UserID", CStr(oRow.UserID))
-        MainWindowCommands.ClickTool(oList.tbForm, "UserAccountEdit")
-        Assert.AreEqual(sLogin, MainWindowCommands.Open(Of frmUserAccount)().txtUserLogin.Text, "The account opens in its editor.")
+        ClientSession.ClickTool(oList, oList.tbForm, "UserAccountEdit")
+        Assert.AreEqual(sLogin, ClientSession.OpenedForm(Of frmUserAccount)().txtUserLogin.Text, "The account opens in its editor.")
     End Sub
 
     <Test>
@@ -131,7 +122,7 @@ Public Class PeopleFormsTests
                                                           f.txtMRUMaxCount.ValueInt32 = iBefore + 3
                                                           f.cmdOK.PerformClick()
                                                       End Sub)
-            MainWindowCommands.ClickMainTool("ToolsUserSettings")
+            ClientSession.ClickMainTool("ToolsUserSettings")
             Main.App.LoadOptions()
 
             Assert.AreEqual(iBefore + 3, Main.App.MRUMaxCount)
@@ -152,7 +143,7 @@ Public Class PeopleFormsTests
                                                       fStaysOpen = f.Visible AndAlso f.DialogResult = DialogResult.None
                                                       f.Close()
                                                   End Sub)
-        MainWindowCommands.ClickMainTool("ToolsUserSettings")
+        ClientSession.ClickMainTool("ToolsUserSettings")
 
         Assert.IsTrue(fStaysOpen, "More critical days than warning days are not accepted.")
         Assert.AreEqual(iBefore, Main.App.PlannerCriticalDays)
@@ -169,7 +160,7 @@ Public Class PeopleFormsTests
                                                             f.txtConfirm.Text = "Changed-2y"
                                                             f.cmdOK.PerformClick()
                                                         End Sub)
-            MainWindowCommands.ClickMainTool("ToolsChangePassword")
+            ClientSession.ClickMainTool("ToolsChangePassword")
             Assert.IsTrue(Main.Data.Connected, "The session goes on with the new password.")
 
             SignIn(sLogin, "Changed-2y")
@@ -188,15 +179,15 @@ Public Class PeopleFormsTests
                                                         f.txtOldPassword.Text = "admin"
                                                         f.txtNewPassword.Text = "Changed-2y"
                                                         f.txtConfirm.Text = "Changed-3z"
-                                                        MainWindowCommands.OnMessageBox(Sub(m)
-                                                                                      sTitle = m.Text
-                                                                                      m.Close()
-                                                                                  End Sub)
+                                                        ClientSession.OnMessageBox(Sub(m)
+                                                                                 sTitle = m.Text
+                                                                                 m.Close()
+                                                                             End Sub)
                                                         f.cmdOK.PerformClick()
                                                         fStaysOpen = f.Visible AndAlso f.DialogResult = DialogResult.None
                                                         f.Close()
                                                     End Sub)
-        MainWindowCommands.ClickMainTool("ToolsChangePassword")
+        ClientSession.ClickMainTool("ToolsChangePassword")
 
         Assert.AreEqual("Change Password", sTitle, "The form says the passwords differ.")
         Assert.IsTrue(fStaysOpen, "The password is not changed.")
@@ -205,7 +196,7 @@ Public Class PeopleFormsTests
 
     ''' <summary>Signs in again as the given user (File > Disconnect, then Connect).</summary>
     Private Sub SignIn(ByVal Login As String, ByVal Password As String)
-        MainWindowCommands.CloseChildren()
+        ClientSession.CloseOpenForms()
         Main.App.Disconnect()
         Main.App.ConnectTo(False, ClientSession.Server, "master", 100000, Login, Password)
     End Sub

@@ -7,19 +7,7 @@ Imports NUnit.Framework
 ''' </summary>
 <TestFixture>
 Public Class SettingsFormTests
-
-    <SetUp>
-    Public Sub ConnectToServer()
-        ClientSession.Connect()
-    End Sub
-
-    <TearDown>
-    Public Sub CloseForms()
-        For Each oForm As Form In Application.OpenForms.Cast(Of Form).ToArray
-            If oForm IsNot Main.App.MainForm Then oForm.Close()
-        Next
-        ClientSession.DoEvents()
-    End Sub
+    Inherits ClientSessionFixture
 
     ''' <summary>The value of an agency setting as the server holds it now (a fresh request).</summary>
     Private Function ServerSetting(ByVal sName As String) As String
@@ -111,8 +99,7 @@ Public Class SettingsFormTests
                                                                                                            fError = MessageBoxOpen()
                                                                                                            oDelete.Close()
                                                                                                        End Sub)
-                                                  ' a click on the link (LinkLabel has no PerformClick)
-                                                  GetType(LinkLabel).GetMethod("OnLinkClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.lnkDeletePriorToLive, {New LinkLabelLinkClickedEventArgs(f.lnkDeletePriorToLive.Links(0))})
+                                                  ClientSession.ClickLink(f.lnkDeletePriorToLive)
                                                   f.cmdCancel.PerformClick()
                                               End Sub)
 

@@ -8,28 +8,19 @@ Imports NUnit.Framework
 ''' </summary>
 <TestFixture>
 Public Class TaskFormsTests
-
-    <OneTimeSetUp>
-    Public Sub ConnectToServer()
-        ClientSession.Connect()
-    End Sub
+    Inherits ClientSessionFixture
 
     <SetUp>
     Public Sub WatchForMessages()
-        LegislationFormsTests.StartMessageWatch()
-    End Sub
-
-    <TearDown>
-    Public Sub CloseForms()
-        LegislationFormsTests.CloseOpenForms()
+        ClientSession.StartMessageWatch()
     End Sub
 
     <Test>
     Public Sub NewTaskFromTheListIsSavedOnTheServer()
         Main.App.OpenTaskList()
-        Dim frmList = LegislationFormsTests.OpenedForm(Of frmTaskList)()
-        LegislationFormsTests.ClickTool(frmList, frmList.tbForm, "TaskNew")
-        Dim frm = LegislationFormsTests.OpenedForm(Of frmTask)()
+        Dim frmList = ClientSession.OpenedForm(Of frmTaskList)()
+        ClientSession.ClickTool(frmList, frmList.tbForm, "TaskNew")
+        Dim frm = ClientSession.OpenedForm(Of frmTask)()
         Dim sSubject = "Task " & Guid.NewGuid.ToString("N")
         frm.txtSubject.Text = sSubject
         frm.cboTaskStatusID.SelectedIndex = 0
@@ -48,7 +39,7 @@ Public Class TaskFormsTests
     <Test>
     Public Sub TaskMayNotBeDueBeforeItStarts()
         Main.App.OpenTask(0, 0)
-        Dim frm = LegislationFormsTests.OpenedForm(Of frmTask)()
+        Dim frm = ClientSession.OpenedForm(Of frmTask)()
         Dim sSubject = "Task " & Guid.NewGuid.ToString("N")
         frm.txtSubject.Text = sSubject
         frm.cboTaskStatusID.SelectedIndex = 0
@@ -64,14 +55,14 @@ Public Class TaskFormsTests
     Public Sub WorkItemAddedToACategoryIsSavedOnTheServer()
         Dim iCategoryID = NewCategory()
         Main.App.OpenWorkflowDesigner()
-        Dim frm = LegislationFormsTests.OpenedForm(Of frmWorkflowDesigner)()
+        Dim frm = ClientSession.OpenedForm(Of frmWorkflowDesigner)()
         frm.cboResolutionCategoryID.SelectedValue = iCategoryID
-        LegislationFormsTests.ClickTool(frm, frm.tbForm, "WorkItemAdd")
+        ClientSession.ClickTool(frm, frm.tbForm, "WorkItemAdd")
         Dim oAdded = frm.dsMain.CategoryWorkItem.Select(Nothing, Nothing, DataViewRowState.Added)
         Assert.AreEqual(1, oAdded.Length, "Add puts a new work item in the list.")
         Dim iDepartmentID = Main.Data.Cache.Department(0).DepartmentID
         oAdded(0)("DepartmentID") = iDepartmentID
-        LegislationFormsTests.ClickTool(frm, frm.tbForm, "FileSave")
+        ClientSession.ClickTool(frm, frm.tbForm, "FileSave")
 
         Dim oSaved = Main.Data.CategoryWorkItemGet().CategoryWorkItem.Select("ResolutionCategoryID = " & iCategoryID)
         Assert.AreEqual(1, oSaved.Length)
@@ -83,10 +74,10 @@ Public Class TaskFormsTests
     Public Sub WorkItemGoesToADepartmentOrAUser()
         Dim iCategoryID = NewCategory()
         Main.App.OpenWorkflowDesigner()
-        Dim frm = LegislationFormsTests.OpenedForm(Of frmWorkflowDesigner)()
+        Dim frm = ClientSession.OpenedForm(Of frmWorkflowDesigner)()
         frm.cboResolutionCategoryID.SelectedValue = iCategoryID
-        LegislationFormsTests.ClickTool(frm, frm.tbForm, "WorkItemAdd")
-        LegislationFormsTests.OnMessage(Sub(f) f.Close())
+        ClientSession.ClickTool(frm, frm.tbForm, "WorkItemAdd")
+        ClientSession.OnMessageBox(Sub(f) f.Close())
 
         Assert.AreEqual(MsgBoxResult.Cancel, frm.SaveRecord(False))
         Assert.AreEqual(0, Main.Data.CategoryWorkItemGet().CategoryWorkItem.Select("ResolutionCategoryID = " & iCategoryID).Length)
@@ -161,16 +152,6 @@ Public Class TaskFormsTests
         oItem.Created = Now
         ds.Resolution.AddResolutionRow(oItem)
         Return CInt(Main.Data.ResolutionUpdate(ds).Resolution(0).ResolutionID)
-    End Function
-
-    ''' <summary>A category saved on the server through the data layer (work items belong to one).</summary>
-    Private Shared Function NewCategory() As Integer
-        Dim ds As New M2Common.DB
-        Dim oCategory = ds.ResolutionCategory.NewResolutionCategoryRow
-        oCategory.ResolutionCategoryName = "Category " & Guid.NewGuid.ToString("N")
-        oCategory.Inactive = False
-        ds.ResolutionCategory.AddResolutionCategoryRow(oCategory)
-        Return Main.Data.ResolutionCategoryUpdate(ds).ResolutionCategory(0).ResolutionCategoryID
     End Function
 
 End Class

@@ -13,58 +13,21 @@ Public Class ToolFormsTests
 
     Private msFolder As String
 
-    Private moWatch As Timer
-    Private moUnexpected As New List(Of String)
-
     <SetUp>
     Public Sub MakeFolder()
         ClientSession.Connect()
-        moUnexpected.Clear()
-        moWatch = New Timer With {.Interval = 3000}
-        AddHandler moWatch.Tick, Sub()
-                                     For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray
-                                         If f.GetType.Name.Contains("MessageBox") AndAlso f.Visible Then
-                                             Dim sText As String = MessageText(f)
-                                             moUnexpected.Add(sText)
-                                             Console.WriteLine("UNEXPECTED MESSAGE: " & sText)
-                                             f.Close()
-                                         End If
-                                     Next
-                                 End Sub
-        moWatch.Start()
+        ClientSession.StartMessageWatch()
         msFolder = IO.Path.Combine(IO.Path.GetTempPath(), "ToolFormsTests" & Guid.NewGuid.ToString("N"))
         IO.Directory.CreateDirectory(msFolder)
     End Sub
 
     <TearDown>
     Public Sub CloseFormsAndFolder()
-        For Each oForm As Form In Application.OpenForms.Cast(Of Form).ToArray
-            If oForm IsNot Main.App.MainForm Then oForm.Close()
-        Next
-        ClientSession.DoEvents()
-        moWatch.Stop()
-        moWatch.Dispose()
-        IO.Directory.Delete(msFolder, True)
-        Assert.AreEqual("", String.Join(vbNewLine, moUnexpected), "No message the test did not expect.")
-    End Sub
-
-    ''' <summary>The text of a message box (Mono's form draws it and keeps it in a field).</summary>
-    Friend Shared Function MessageText(ByVal oBox As Form) As String
-        Return String.Join(" ", oBox.GetType.GetFields(Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Where(Function(x) x.FieldType Is GetType(String)).Select(Function(x) CStr(x.GetValue(oBox))).ToArray)
-    End Function
-
-    ''' <summary>Closes the next message box the program shows, keeping its text in the list given.</summary>
-    Friend Shared Sub AnswerMessage(ByVal oTexts As List(Of String))
-        Dim oTimer As New Timer With {.Interval = 100}
-        AddHandler oTimer.Tick, Sub()
-                                    Dim oBox = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Visible AndAlso f.GetType.Name.Contains("MessageBox"))
-                                    If oBox Is Nothing Then Exit Sub
-                                    oTimer.Stop()
-                                    oTimer.Dispose()
-                                    oTexts.Add(MessageText(oBox))
-                                    oBox.Close()
-                                End Sub
-        oTimer.Start()
+        Try
+            ClientSession.CloseOpenForms()
+        Finally
+            IO.Directory.Delete(msFolder, True)
+        End Try
     End Sub
 
     Private Function MakeFile(ByVal sName As String, ByVal sText As String) As String
