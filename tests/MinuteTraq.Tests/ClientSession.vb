@@ -92,12 +92,13 @@ Public Module ClientSession
         Next
     End Function
 
-    ''' <summary>
-    ''' Clicks a tool of the main window's toolbar (ListItemKey: the item of a list tool); its ToolClick handlers
-    ''' run as for a click.
-    ''' </summary>
+    ''' <summary>Clicks a tool of the main window's toolbar (ListItemKey: the item of a list tool).</summary>
     Public Sub ClickMainTool(ByVal Key As String, Optional ByVal ListItemKey As String = Nothing)
-        Dim oManager As UltraToolbarsManager = Main.App.MainForm.tbMain
+        ClickTool(Main.App.MainForm.tbMain, Key, ListItemKey)
+    End Sub
+
+    ''' <summary>Clicks a tool of a toolbar (ListItemKey: the item of a list tool): its ToolClick handlers run as for a click.</summary>
+    Public Sub ClickTool(ByVal oManager As UltraToolbarsManager, ByVal Key As String, Optional ByVal ListItemKey As String = Nothing)
         Dim oField = GetType(UltraToolbarsManager).GetField("ToolClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
         Dim oHandlers = CType(oField.GetValue(oManager), [Delegate])
         Dim oItem As ListToolItem = If(ListItemKey Is Nothing, Nothing, New ListToolItem(ListItemKey))
@@ -126,9 +127,13 @@ Public Module ClientSession
         Assert.AreEqual(sError, oForm.ErrorProvider.GetError(oControl))
     End Sub
 
-    ''' <summary>The errors the form's validation shows beside its fields (name: error).</summary>
+    ''' <summary>
+    ''' The errors the form's validation shows beside its fields (name: error). The controls are listed
+    ''' first: Mono's ErrorProvider adds its icon window beside each control it is asked about (which a
+    ''' tab control, holding only its pages, refuses).
+    ''' </summary>
     Public Function Errors(oForm As GarnoDor.Controls.Form) As String
-        Return String.Join(" | ", AllControls(oForm).Where(Function(c) oForm.ErrorProvider.GetError(c) <> "").Select(Function(c) c.Name & ": " & oForm.ErrorProvider.GetError(c)))
+        Return String.Join(" | ", AllControls(oForm).ToList().Where(Function(c) Not TypeOf c.Parent Is TabControl AndAlso oForm.ErrorProvider.GetError(c) <> "").Select(Function(c) c.Name & ": " & oForm.ErrorProvider.GetError(c)))
     End Function
 
     Private Function AllControls(oParent As Control) As IEnumerable(Of Control)

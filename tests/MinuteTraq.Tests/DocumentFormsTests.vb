@@ -16,7 +16,7 @@ Public Class DocumentFormsTests
         Dim sName As String = "Type " & Guid.NewGuid.ToString("N")
         ClientSession.ClickMainTool("ListsCommunicationTypes")
         Dim oList = ClientSession.OpenedForm(Of frmCommunicationTypeList)()
-        ClientSession.ClickTool(oList, oList.tbForm, "CommunicationTypeNew")
+        ClientSession.ClickTool(oList.tbForm, "CommunicationTypeNew")
         Dim oEditor = ClientSession.OpenedForm(Of frmCommunicationType)()
         oEditor.txtCommunicationTypeName.Text = sName
         oEditor.cmdOK.PerformClick()
@@ -52,7 +52,7 @@ Public Class DocumentFormsTests
         Dim iTypeID As Integer = NewCommunicationType()
         ClientSession.ClickMainTool("SearchCommunications")
         Dim oList = ClientSession.OpenedForm(Of frmCommunicationList)()
-        ClientSession.ClickTool(oList, oList.tbForm, "CommunicationNew")
+        ClientSession.ClickTool(oList.tbForm, "CommunicationNew")
         Dim oEditor = ClientSession.OpenedForm(Of frmCommunication)()
         oEditor.txtSubject.Text = sSubject
         oEditor.cboCommunicationTypeID.SelectedValue = iTypeID
@@ -101,7 +101,7 @@ Public Class DocumentFormsTests
         Dim sName As String = "Contract " & Guid.NewGuid.ToString("N")
         ClientSession.ClickMainTool("ListsDocumentTypes")
         Dim oList = ClientSession.OpenedForm(Of frmDocumentTypeList)()
-        ClientSession.ClickTool(oList, oList.tbForm, "DocumentTypeNew")
+        ClientSession.ClickTool(oList.tbForm, "DocumentTypeNew")
         Dim oEditor = ClientSession.OpenedForm(Of frmDocumentType)()
         oEditor.txtDocumentTypeName.Text = sName
         oEditor.txtPluralName.Text = sName & "s"
@@ -139,7 +139,7 @@ Public Class DocumentFormsTests
         Dim sTitle As String = "Lease " & Guid.NewGuid.ToString("N")
         ClientSession.ClickMainTool("SearchDocuments", CStr(iTypeID))
         Dim oList = ClientSession.OpenedForm(Of frmDocumentList)()
-        ClientSession.ClickTool(oList, oList.tbForm, "DocumentNew")
+        ClientSession.ClickTool(oList.tbForm, "DocumentNew")
         Dim oEditor = ClientSession.OpenedForm(Of frmDocument)()
         oEditor.txtTitle.Text = sTitle
         oEditor.txtRefText1.Text = "Acme"
@@ -156,7 +156,7 @@ Public Class DocumentFormsTests
         Assert.AreEqual(1, oList.dsMain.Document.Count, "The search finds the document.")
 
         oList.gridMain.ActiveRow = oList.gridMain.Rows(0)
-        ClientSession.ClickTool(oList, oList.tbForm, "DocumentEdit")
+        ClientSession.ClickTool(oList.tbForm, "DocumentEdit")
         Assert.AreEqual(sTitle, ClientSession.OpenedForm(Of frmDocument)().txtTitle.Text, "The document opens in its editor.")
         Main.App.RefreshTaskPaneDetails()
     End Sub
@@ -218,7 +218,7 @@ Public Class DocumentFormsTests
         ClientSession.ClickMainTool("ReportsSavedViews")
         Dim oList = ClientSession.OpenedForm(Of frmSavedViewList)()
         oList.gridMain.ActiveRow = MTCUtil.InfragisticsUtil.Grid_FindRow(oList.gridMain, "SavedViewID", CStr(oSaved.SavedViewID))
-        ClientSession.ClickTool(oList, oList.tbForm, "SavedViewEdit")
+        ClientSession.ClickTool(oList.tbForm, "SavedViewEdit")
         Dim oEditor = ClientSession.OpenedForm(Of frmSavedView)()
         oEditor.txtSavedViewName.Text = sName & " renamed"
         oEditor.cmdOK.PerformClick()
@@ -243,7 +243,7 @@ Public Class DocumentFormsTests
         ClientSession.ClickMainTool("ReportsSavedViews")
         Dim oList = ClientSession.OpenedForm(Of frmSavedViewList)()
         oList.gridMain.ActiveRow = MTCUtil.InfragisticsUtil.Grid_FindRow(oList.gridMain, "SavedViewID", CStr(iViewID))
-        ClientSession.ClickTool(oList, oList.tbForm, "SavedViewRun")
+        ClientSession.ClickTool(oList.tbForm, "SavedViewRun")
 
         Assert.AreEqual(sName, ClientSession.OpenedForm(Of frmResolutionList)().lblTitle.Text, "The search opens with the saved view.")
     End Sub

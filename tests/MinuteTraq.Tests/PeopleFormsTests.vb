@@ -15,7 +15,7 @@ Public Class PeopleFormsTests
         Dim sName As String = "Resident " & Guid.NewGuid.ToString("N")
         ClientSession.ClickMainTool("ListsRecipients")
         Dim oList = ClientSession.OpenedForm(Of frmRecipientList)()
-        ClientSession.ClickTool(oList, oList.tbForm, "RecipientNew")
+        ClientSession.ClickTool(oList.tbForm, "RecipientNew")
         Dim oEditor = ClientSession.OpenedForm(Of frmRecipient)()
         oEditor.txtRecipientName.Text = sName
         oEditor.txtEmail.Text = "resident@example.org"
@@ -33,10 +33,10 @@ Public Class PeopleFormsTests
         Dim iRecipientID As Integer = NewRecipient()
         ClientSession.ClickMainTool("ListsRecipients")
         Dim oList = ClientSession.OpenedForm(Of frmRecipientList)()
-        ClientSession.ClickTool(oList, oList.tbForm, "RecipientRefresh")
+        ClientSession.ClickTool(oList.tbForm, "RecipientRefresh")
         oList.gridMain.ActiveRow = MTCUtil.InfragisticsUtil.Grid_FindRow(oList.gridMain, "RecipientID", CStr(iRecipientID))
         ClientSession.OnMessageBox(Sub(m) m.AcceptButton.PerformClick())
-        ClientSession.ClickTool(oList, oList.tbForm, "RecipientDelete")
+        ClientSession.ClickTool(oList.tbForm, "RecipientDelete")
 
         Assert.IsFalse(Main.Data.RecipientGet().Recipient.Any(Function(r) r.RecipientID = iRecipientID), "The server no longer has the recipient.")
         Assert.IsFalse(oList.dsMain.Recipient.Any(Function(r) r.RecipientID = iRecipientID), "The list no longer shows it.")
@@ -67,7 +67,7 @@ Public Class PeopleFormsTests
         Dim iRecipientID As Integer = NewRecipient()
         ClientSession.ClickMainTool("ListsDistributionLists")
         Dim oList = ClientSession.OpenedForm(Of frmDistributionListList)()
-        ClientSession.ClickTool(oList, oList.tbForm, "DistributionListNew")
+        ClientSession.ClickTool(oList.tbForm, "DistributionListNew")
         Dim oEditor = ClientSession.OpenedForm(Of frmDistributionList)()
         oEditor.txtDistributionListName.Text = sName
         ClientSession.OnShown(Of frmSelectRecipients)(Sub(f)
@@ -106,11 +106,11 @@ Public Class PeopleFormsTests
         Dim sLogin As String = NewUser("Start-" & Guid.NewGuid.ToString("N").Substring(0, 8))
         ClientSession.ClickMainTool("ToolsUserManager")
         Dim oList = ClientSession.OpenedForm(Of frmUserAccountList)()
-        ClientSession.ClickTool(oList, oList.tbForm, "UserAccountRefresh")
+        ClientSession.ClickTool(oList.tbForm, "UserAccountRefresh")
         Dim oRow = oList.dsMain.UserAccount.Single(Function(r) r.UserLogin = sLogin)
 
         oList.gridMain.ActiveRow = MTCUtil.InfragisticsUtil.Grid_FindRow(oList.gridMain, "UserID", CStr(oRow.UserID))
-        ClientSession.ClickTool(oList, oList.tbForm, "UserAccountEdit")
+        ClientSession.ClickTool(oList.tbForm, "UserAccountEdit")
         Assert.AreEqual(sLogin, ClientSession.OpenedForm(Of frmUserAccount)().txtUserLogin.Text, "The account opens in its editor.")
     End Sub
 
