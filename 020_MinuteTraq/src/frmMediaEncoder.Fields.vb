@@ -17,9 +17,18 @@ Partial Public Class frmMediaEncoder
     ''' </summary>
     Private Shared ReadOnly CMinG3Version As New Version(9, 0, 0, 0)
 
-    ''' <summary>The designer's controls; the other constructors start here.</summary>
+    ''' <summary>
+    ''' The designer's controls; the other constructors start here. The buttons, the toolbar and Load
+    ''' are joined to the form's handlers, which name no event of their own.
+    ''' </summary>
     Public Sub New()
         InitializeComponent()
+        AddHandler cmdOK.Click, AddressOf cmdOK_Click
+        AddHandler cmdClose.Click, AddressOf cmdClose_Click
+        AddHandler cmdCancel.Click, AddressOf cmdCancel_Click
+        AddHandler cmdNext.Click, AddressOf cmdNext_Click
+        AddHandler tbForm.ToolClick, AddressOf tbForm_ToolClick
+        AddHandler Load, AddressOf frmMediaEncoder_Load
     End Sub
 
 End Class

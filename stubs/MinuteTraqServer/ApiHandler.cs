@@ -137,7 +137,7 @@ namespace MinuteTraqServer
                 return Speakers(db, int.Parse(sAction, CultureInfo.InvariantCulture));
             if (verb == "POST" && sController == "meeting" && sAction.Equals("Speakers", StringComparison.OrdinalIgnoreCase))
                 return SaveSpeakers(context, c, db);
-            object more = RouteImports(context, c, verb, route) ?? RouteKiosk(context, c, verb, route);
+            object more = RouteImports(context, c, verb, route) ?? RouteKiosk(context, c, verb, route) ?? RouteEncoders(context, c, verb, route);
             if (more != null) return more;
             throw new ApiException(404, verb + " " + context.Request.Path + " is not supported by the stand-in MinuteTraq server.");
         }
@@ -274,8 +274,8 @@ namespace MinuteTraqServer
                 MeetingRanges = new[] { "All", "Recent", "Upcoming", "Past", "Specific" }.Select((n, i) => new { ID = (long)i, Name = n, NeedsToBeResolved = false }).ToList(),
                 MeetingGroups = Rows(db.Department).Where(d => (bool)d["MeetingGroup"] && !(bool)d["Inactive"])
                                                    .Select(d => new { ID = Convert.ToInt64(d["DepartmentID"]), Name = (string)d["DepartmentName"], NeedsToBeResolved = false }).ToList(),
-                APIVersion = "1.0",
-                MinimumClientVersion = string.IsNullOrEmpty(sMinimum) ? null : sMinimum,
+                APIVersion = VersionModel(new Version(1, 0, 0, 0)),
+                MinimumClientVersion = string.IsNullOrEmpty(sMinimum) ? null : VersionModel(new Version(sMinimum)),
                 Terminology = (object)null,
                 LicenseInfo = new
                 {

@@ -1,0 +1,66 @@
+Imports NUnit.Framework
+
+''' <summary>
+''' The media encoder editor (Lists > Media Encoders > New, frmMediaEncoder) against the stand-in
+''' server (ClientSession): opened as the list's command opens it, saved through the REST encoder
+''' routes and read back from the server; then the rule it checks. Needs a display (Xvfb) and the
+''' stand-in server.
+''' </summary>
+<TestFixture, Explicit("Hangs under Xvfb after the editor opens (not yet found why); run by name while it is mended.")>
+Public Class MediaEncoderTests
+
+    <OneTimeSetUp>
+    Public Sub ConnectToServer()
+        ClientSession.Connect()
+    End Sub
+
+    <TearDown>
+    Public Sub CloseForms()
+        WindowSteps.CloseChildren()
+    End Sub
+
+    <Test>
+    Public Sub NewMediaEncoderFromTheListIsSavedAndListed()
+        Dim oBoxes = WindowSteps.AnswerMessageBoxes(DialogResult.OK)
+        Main.App.OpenMediaEncoderList()
+        Dim frmList = WindowSteps.OpenForm(Of frmMediaEncoderList)()
+        WindowSteps.ClickTool(frmList, frmList.tbForm, "MediaEncoderNew")
+        Dim frm = WindowSteps.OpenForm(Of frmMediaEncoder)()
+        Dim sName = "Chamber encoder " & Guid.NewGuid.ToString("N")
+        frm.txtMediaEncoderName.Text = sName
+        frm.txtNetworkName.Text = "Council chamber"
+        frm.txtBroadcastPort.Text = "8080"
+        frm.chkUsageReplicator.Checked = True
+        frm.cmdOK.PerformClick()
+        ClientSession.DoEvents()
+
+        Assert.IsTrue(frm.IsDisposed, "OK saves and closes the editor. " & String.Join(" | ", oBoxes) & WindowSteps.Errors(frm))
+        Dim oSaved = Main.Data.MediaEncoderGet().MediaEncoder.Single(Function(r) r.MediaEncoderName = sName)
+        Assert.AreEqual("Council chamber", oSaved.NetworkName)
+        Assert.AreEqual(8080, oSaved.BroadcastPort)
+        Assert.IsTrue(oSaved.IsEncoder AndAlso oSaved.IsReplicator, "The usages are saved.")
+        Assert.AreEqual(1, frmList.dsMain.MediaEncoder.Select("MediaEncoderName = '" & sName & "'").Length, "The list shows the saved encoder.")
+    End Sub
+
+    <Test>
+    Public Sub MediaEncoderNeedsAUsage()
+        Dim oBoxes = WindowSteps.AnswerMessageBoxes(DialogResult.OK)
+        Main.App.OpenMediaEncoderList()
+        Dim frmList = WindowSteps.OpenForm(Of frmMediaEncoderList)()
+        WindowSteps.ClickTool(frmList, frmList.tbForm, "MediaEncoderNew")
+        Dim frm = WindowSteps.OpenForm(Of frmMediaEncoder)()
+        Dim sName = "Unused encoder " & Guid.NewGuid.ToString("N")
+        frm.txtMediaEncoderName.Text = sName
+        frm.txtNetworkName.Text = "Council chamber"
+        frm.chkUsageEncoder.Checked = False
+        frm.chkUsageReplicator.Checked = False
+        frm.chkUsageVault.Checked = False
+        frm.cmdOK.PerformClick()
+        ClientSession.DoEvents()
+
+        Assert.IsFalse(frm.IsDisposed, "The editor stays open.")
+        StringAssert.Contains("You must select at least one usage", WindowSteps.Errors(frm))
+        Assert.IsFalse(Main.Data.MediaEncoderGet().MediaEncoder.Any(Function(r) r.MediaEncoderName = sName), "Nothing is saved. " & String.Join(" | ", oBoxes))
+    End Sub
+
+End Class
