@@ -28,6 +28,7 @@ namespace Infragistics.Win.UltraWinGrid
         RowsCollection rows; IList list; IBindingList bindingList;
         bool initializing, reloadPending, configuring; int updating, syncSuspended;
         internal DataGridView View { get; private set; }
+        internal bool ClickEdits { get; private set; }
 
         protected UltraGridBase()
         {
@@ -92,7 +93,7 @@ namespace Infragistics.Win.UltraWinGrid
                 int pos = band.Columns.Count == 0 ? 0 : band.Columns.list.Max(c => c.Header.VisiblePosition) + 1;
                 foreach (PropertyDescriptor pd in band.Fields)
                 {
-                    if (typeof(IList).IsAssignableFrom(pd.PropertyType) && pd.PropertyType != typeof(byte[])) continue;
+                    if (typeof(IList).IsAssignableFrom(pd.PropertyType) && pd.PropertyType != typeof(byte[])) { ListBand(pd, band); continue; }
                     var c = band.Columns.Find(pd.Name);
                     if (c == null)
                     {
@@ -111,6 +112,21 @@ namespace Infragistics.Win.UltraWinGrid
             ConfigureView();
             foreach (var r in rows.Items) FireInitializeRow(r, false);
             RefreshFilters();
+        }
+        /// <summary>A list property of the items is a child band (named after it) with the columns of the list's items.</summary>
+        void ListBand(PropertyDescriptor pd, UltraGridBand parent)
+        {
+            var idx = pd.PropertyType.GetProperty("Item", new[] { typeof(int) });
+            if (idx == null || idx.PropertyType == typeof(object)) return;
+            var band = layout.Bands[pd.Name] ?? layout.Bands.Add(new UltraGridBand(pd.Name, parent.Index));
+            band.Fields = TypeDescriptor.GetProperties(idx.PropertyType);
+            foreach (PropertyDescriptor f in band.Fields)
+            {
+                if (typeof(IList).IsAssignableFrom(f.PropertyType) && f.PropertyType != typeof(byte[])) continue;
+                var c = band.Columns.Find(f.Name) ?? band.Columns.Attach(new UltraGridColumn(f.Name));
+                c.IsUnbound = false;
+                c.DataType = System.Nullable.GetUnderlyingType(f.PropertyType) ?? f.PropertyType;
+            }
         }
         /// <summary>The list a data source (and member) stands for.</summary>
         internal static IList ResolveList(object source, string member)
@@ -259,7 +275,10 @@ namespace Infragistics.Win.UltraWinGrid
             var del = b != null && b.AllowDelete != DefaultableBoolean.Default ? b.AllowDelete : o.AllowDelete;
             View.AllowUserToDeleteRows = del == DefaultableBoolean.True;
             View.RowHeadersVisible = o.RowSelectors == DefaultableBoolean.True;
-            View.EditMode = click == CellClickAction.Edit || click == CellClickAction.EditAndSelectText ? DataGridViewEditMode.EditOnEnter : DataGridViewEditMode.EditOnKeystrokeOrF2;
+            // A click on a cell edits it (see UltraGrid's CellClick). Not the view's EditOnEnter: Mono's opens an editor on every new current cell,
+            // one the code or a reset list makes too, and commits its unchanged text later, over values set since or into a row gone.
+            ClickEdits = click == CellClickAction.Edit || click == CellClickAction.EditAndSelectText;
+            View.EditMode = DataGridViewEditMode.EditOnKeystrokeOrF2;
         }
 
         // ---- rows, filters, appearance ----
@@ -438,7 +457,7 @@ namespace Infragistics.Win.UltraWinGrid
             v.DragDrop += (s, e) => OnDragDrop(e);
             v.DragEnter += (s, e) => OnDragEnter(e);
             v.AllowDrop = false;
-            v.CellClick += (s, e) => { var c = e.RowIndex >= 0 && e.ColumnIndex >= 0 ? CellFor(v[e.ColumnIndex, e.RowIndex]) : null; if (c != null) ClickCell?.Invoke(this, new ClickCellEventArgs(c)); };
+            v.CellClick += (s, e) => { var c = e.RowIndex >= 0 && e.ColumnIndex >= 0 ? CellFor(v[e.ColumnIndex, e.RowIndex]) : null; if (c != null) ClickCell?.Invoke(this, new ClickCellEventArgs(c)); if (c != null && ClickEdits && !v.IsCurrentCellInEditMode) v.BeginEdit(true); };
             v.CellContentClick += (s, e) => { if (e.RowIndex >= 0 && e.ColumnIndex >= 0 && v.Columns[e.ColumnIndex] is DataGridViewButtonColumn) { var c = CellFor(v[e.ColumnIndex, e.RowIndex]); if (c != null) ClickCellButton?.Invoke(this, new CellEventArgs(c)); } };
             v.CellDoubleClick += (s, e) =>
             {

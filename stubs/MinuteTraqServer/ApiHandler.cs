@@ -16,7 +16,7 @@ using Newtonsoft.Json;
 
 namespace MinuteTraqServer
 {
-    /// <summary>Hands the requests under /api/ to the ApiHandler.</summary>
+    /// <summary>Hands the requests under /api/ to the ApiHandler (and a file download, /Citizens/FileOpen.aspx, to Data_1_0.FileOpen).</summary>
     public class ApiModule : IHttpModule
     {
         public void Init(HttpApplication app)
@@ -24,6 +24,13 @@ namespace MinuteTraqServer
             app.BeginRequest += (sender, e) =>
             {
                 var a = (HttpApplication)sender;
+                if (a.Context.Request.Path.Equals("/Citizens/FileOpen.aspx", StringComparison.OrdinalIgnoreCase))
+                {
+                    Data_1_0.FileOpen(a.Context);
+                    a.CompleteRequest();
+                    return;
+                }
+                if (ApiHandler.ESignatureService(a.Context)) { a.CompleteRequest(); return; }
                 if (!a.Context.Request.Path.StartsWith("/api/", StringComparison.OrdinalIgnoreCase)) return;
                 new ApiHandler().ProcessRequest(a.Context);
                 a.CompleteRequest();
@@ -108,7 +115,7 @@ namespace MinuteTraqServer
                     case "startupdata": return StartupData(context, db);
                     case "logo": return Logo(db);
                     case "agencyinfo": return AgencyInfo(db);
-                    case "globalsettings": return new { AllSettings = Settings(db) };
+                    case "globalsettings": return new { AllSettings = WithESignatureService(Settings(db), context) };
                     case "":
                         string sText = context.Request.QueryString["Text"] ?? "";
                         return Rows(db.Agency).Where(a => ((a["AgencyName"] as string) ?? "").IndexOf(sText, StringComparison.OrdinalIgnoreCase) >= 0 ||
@@ -128,16 +135,29 @@ namespace MinuteTraqServer
                                                   .Select(d => new { ID = Convert.ToInt64(d["DepartmentID"]), Name = (string)d["DepartmentName"], NeedsToBeResolved = false }).ToList();
                 }
             }
+            if (sController == "meetingdoctype") return MeetingDocType(context, c, db, verb, sAction);
+            // A meeting's Tallerio event (the sync record): the stand-in syncs no meetings (null).
+            if (verb == "GET" && sController == "internal" && sAction.Equals("TallerioIntegration", StringComparison.OrdinalIgnoreCase) &&
+                route.Count == 4 && route[2].Equals("Meeting", StringComparison.OrdinalIgnoreCase))
+                return null;
             if (verb == "GET" && sController == "internal" && sAction.Equals("TallerioIntegration", StringComparison.OrdinalIgnoreCase) &&
                 route.Count == 3 && route[2].Equals("SyncHistory", StringComparison.OrdinalIgnoreCase))
                 return SyncHistory(context, db);
+            // A meeting's recording (the Minutes Maker's media view): the stand-in records no
+            // meetings, so there is none (null), as for a meeting nobody recorded.
+            if (verb == "GET" && sController == "media" && sAction.Equals("FromMeeting", StringComparison.OrdinalIgnoreCase) && route.Count == 3)
+                return null;
+            // The encoder best placed to record a meeting: the stand-in has no media encoders, so the
+            // summary names none (ID 0).
+            if (verb == "GET" && sController == "encoder" && sAction.Equals("BestForMeeting", StringComparison.OrdinalIgnoreCase) && route.Count == 3)
+                return new { ID = 0 };
             if (verb == "GET" && sController == "meeting" && sAction == "")
                 return MeetingList(context, db);
             if (verb == "GET" && sController == "meeting" && route.Count == 3 && route[2].Equals("Speakers", StringComparison.OrdinalIgnoreCase))
                 return Speakers(db, int.Parse(sAction, CultureInfo.InvariantCulture));
             if (verb == "POST" && sController == "meeting" && sAction.Equals("Speakers", StringComparison.OrdinalIgnoreCase))
                 return SaveSpeakers(context, c, db);
-            object more = RouteImports(context, c, verb, route) ?? RouteKiosk(context, c, verb, route) ?? RouteEncoders(context, c, verb, route);
+            object more = RouteImports(context, c, verb, route) ?? RouteKiosk(context, c, verb, route) ?? RouteLegislativeFile(context, c, verb, route) ?? RouteAttachmentESignature(context, c, verb, route) ?? RouteEncoders(context, c, verb, route);
             if (more != null) return more;
             throw new ApiException(404, verb + " " + context.Request.Path + " is not supported by the stand-in MinuteTraq server.");
         }
@@ -145,6 +165,17 @@ namespace MinuteTraqServer
         private static IEnumerable<DataRow> Rows(DataTable t)
         {
             return t.Rows.Cast<DataRow>().Where(r => r.RowState != DataRowState.Deleted);
+        }
+
+        /// <summary>
+        /// The e-signature service the program signs with: unless the service settings name one,
+        /// this server's own /esignature routes (version 1).
+        /// </summary>
+        private static Dictionary<string, string> WithESignatureService(Dictionary<string, string> settings, HttpContext context)
+        {
+            if (!settings.ContainsKey("eSignatureServiceUri")) settings["eSignatureServiceUri"] = context.Request.Url.Scheme + "://" + context.Request.Url.Authority + "/esignature";
+            if (!settings.ContainsKey("eSignatureServiceVersion")) settings["eSignatureServiceVersion"] = "1";
+            return settings;
         }
 
         private static Dictionary<string, string> Settings(DB_1_0 db)
@@ -274,8 +305,8 @@ namespace MinuteTraqServer
                 MeetingRanges = new[] { "All", "Recent", "Upcoming", "Past", "Specific" }.Select((n, i) => new { ID = (long)i, Name = n, NeedsToBeResolved = false }).ToList(),
                 MeetingGroups = Rows(db.Department).Where(d => (bool)d["MeetingGroup"] && !(bool)d["Inactive"])
                                                    .Select(d => new { ID = Convert.ToInt64(d["DepartmentID"]), Name = (string)d["DepartmentName"], NeedsToBeResolved = false }).ToList(),
-                APIVersion = VersionModel(new Version(1, 0, 0, 0)),
-                MinimumClientVersion = string.IsNullOrEmpty(sMinimum) ? null : VersionModel(new Version(sMinimum)),
+                APIVersion = new { Major = 1, Minor = 0, Build = 0, Revision = 0 },
+                MinimumClientVersion = string.IsNullOrEmpty(sMinimum) ? null : sMinimum,
                 Terminology = (object)null,
                 LicenseInfo = new
                 {
