@@ -1,12 +1,12 @@
 Imports NUnit.Framework
 
 ''' <summary>
-''' The media encoder editor (Lists > Media Encoders > New, frmMediaEncoder) against the stand-in
+''' The media encoder editor (Lists > Media Encoders > New or Edit, frmMediaEncoder) against the stand-in
 ''' server (ClientSession): opened as the list's command opens it, saved through the REST encoder
 ''' routes and read back from the server; then the rule it checks. Needs a display (Xvfb) and the
 ''' stand-in server.
 ''' </summary>
-<TestFixture, Explicit("Hangs under Xvfb after the editor opens (not yet found why); run by name while it is mended.")>
+<TestFixture>
 Public Class MediaEncoderTests
 
     <OneTimeSetUp>
@@ -43,6 +43,32 @@ Public Class MediaEncoderTests
     End Sub
 
     <Test>
+    Public Sub MediaEncoderEditedFromTheListIsSaved()
+        Dim oBoxes = WindowSteps.AnswerMessageBoxes(DialogResult.OK)
+        Dim ds As New M2Common.DB
+        Dim oEncoder = ds.MediaEncoder.NewMediaEncoderRow
+        oEncoder.MediaEncoderName = "Lobby encoder " & Guid.NewGuid.ToString("N")
+        ds.MediaEncoder.AddMediaEncoderRow(oEncoder)
+        Dim iEncoderID = Main.Data.MediaEncoderUpdate(ds).MediaEncoder(0).MediaEncoderID
+        Main.App.OpenMediaEncoderList()
+        Dim frmList = WindowSteps.OpenForm(Of frmMediaEncoderList)()
+        frmList.gridMain.ActiveRow = MTCUtil.InfragisticsUtil.Grid_FindRow(frmList.gridMain, "MediaEncoderID", CStr(iEncoderID))
+        WindowSteps.ClickTool(frmList, frmList.tbForm, "MediaEncoderEdit")
+        Dim frm = WindowSteps.OpenForm(Of frmMediaEncoder)()
+        frm.txtNetworkName.Text = "Lobby"
+        frm.txtBroadcastPort.Text = "9090"
+        frm.chkUsageVault.Checked = True
+        frm.cmdOK.PerformClick()
+        ClientSession.DoEvents()
+
+        Assert.IsTrue(frm.IsDisposed, "OK saves and closes the editor. " & String.Join(" | ", oBoxes) & WindowSteps.Errors(frm))
+        Dim oSaved = Main.Data.MediaEncoderGet().MediaEncoder.Single(Function(r) r.MediaEncoderID = iEncoderID)
+        Assert.AreEqual("Lobby", oSaved.NetworkName)
+        Assert.AreEqual(9090, oSaved.BroadcastPort)
+        Assert.IsTrue(oSaved.IsVault, "The usage is saved.")
+    End Sub
+
+    <Test>
     Public Sub MediaEncoderNeedsAUsage()
         Dim oBoxes = WindowSteps.AnswerMessageBoxes(DialogResult.OK)
         Main.App.OpenMediaEncoderList()
@@ -57,9 +83,12 @@ Public Class MediaEncoderTests
         frm.chkUsageVault.Checked = False
         frm.cmdOK.PerformClick()
         ClientSession.DoEvents()
+        Dim fOpen = Not frm.IsDisposed
+        Dim sErrors = If(fOpen, WindowSteps.Errors(frm), "")
+        If fOpen Then frm.cmdCancel.PerformClick()
 
-        Assert.IsFalse(frm.IsDisposed, "The editor stays open.")
-        StringAssert.Contains("You must select at least one usage", WindowSteps.Errors(frm))
+        Assert.IsTrue(fOpen, "The editor stays open.")
+        StringAssert.Contains("You must select at least one usage", sErrors)
         Assert.IsFalse(Main.Data.MediaEncoderGet().MediaEncoder.Any(Function(r) r.MediaEncoderName = sName), "Nothing is saved. " & String.Join(" | ", oBoxes))
     End Sub
 

@@ -219,9 +219,13 @@ Friend Module WindowSteps
         oTimer.Start()
     End Sub
 
-    ''' <summary>The errors the form's validation shows beside its fields (name: error).</summary>
+    ''' <summary>
+    ''' The errors the form's validation shows beside its fields (name: error). The controls are listed
+    ''' first: Mono's ErrorProvider adds its icon window beside each control it is asked about (which a
+    ''' tab control, holding only its pages, refuses).
+    ''' </summary>
     Public Function Errors(oForm As GarnoDor.Controls.Form) As String
-        Return String.Join(" | ", AllControls(oForm).Where(Function(c) oForm.ErrorProvider.GetError(c) <> "").Select(Function(c) c.Name & ": " & oForm.ErrorProvider.GetError(c)))
+        Return String.Join(" | ", AllControls(oForm).ToList().Where(Function(c) Not TypeOf c.Parent Is TabControl AndAlso oForm.ErrorProvider.GetError(c) <> "").Select(Function(c) c.Name & ": " & oForm.ErrorProvider.GetError(c)))
     End Function
 
     Private Function AllControls(oParent As Control) As IEnumerable(Of Control)
