@@ -687,7 +687,7 @@ Namespace Enums
         [Live24x7] = 90
         StartingFinal = 25
         Live = 45
-        Active24x7 = 1
+        Active24x7 = 90
         AutoPaused = 2
         ClientDisconnected = 3
         ConnectedInactive = 4
