@@ -1,0 +1,86 @@
+Imports NUnit.Framework
+
+''' <summary>
+''' The media encoder editor (Lists > Media Encoders > New or Edit, frmMediaEncoder) against the stand-in
+''' server (ClientSession): opened as the list's command opens it, saved through the REST encoder
+''' routes and read back from the server; then the rule it checks. Needs a display (Xvfb) and the
+''' stand-in server.
+''' </summary>
+<TestFixture>
+Public Class MediaEncoderTests
+    Inherits ClientSessionFixture
+
+    <Test>
+    Public Sub NewMediaEncoderFromTheListIsSavedAndListed()
+        Dim oBoxes = ClientSession.AnswerMessageBoxes(DialogResult.OK)
+        Main.App.OpenMediaEncoderList()
+        Dim frmList = ClientSession.OpenedForm(Of frmMediaEncoderList)()
+        ClientSession.ClickTool(frmList, frmList.tbForm, "MediaEncoderNew")
+        Dim frm = ClientSession.OpenedForm(Of frmMediaEncoder)()
+        Dim sName = "Chamber encoder " & Guid.NewGuid.ToString("N")
+        frm.txtMediaEncoderName.Text = sName
+        frm.txtNetworkName.Text = "Council chamber"
+        frm.txtBroadcastPort.Text = "8080"
+        frm.chkUsageReplicator.Checked = True
+        frm.cmdOK.PerformClick()
+        ClientSession.DoEvents()
+
+        Assert.IsTrue(frm.IsDisposed, "OK saves and closes the editor. " & String.Join(" | ", oBoxes) & ClientSession.Errors(frm))
+        Dim oSaved = Main.Data.MediaEncoderGet().MediaEncoder.Single(Function(r) r.MediaEncoderName = sName)
+        Assert.AreEqual("Council chamber", oSaved.NetworkName)
+        Assert.AreEqual(8080, oSaved.BroadcastPort)
+        Assert.IsTrue(oSaved.IsEncoder AndAlso oSaved.IsReplicator, "The usages are saved.")
+        Assert.AreEqual(1, frmList.dsMain.MediaEncoder.Select("MediaEncoderName = '" & sName & "'").Length, "The list shows the saved encoder.")
+    End Sub
+
+    <Test>
+    Public Sub MediaEncoderEditedFromTheListIsSaved()
+        Dim oBoxes = ClientSession.AnswerMessageBoxes(DialogResult.OK)
+        Dim ds As New M2Common.DB
+        Dim oEncoder = ds.MediaEncoder.NewMediaEncoderRow
+        oEncoder.MediaEncoderName = "Lobby encoder " & Guid.NewGuid.ToString("N")
+        ds.MediaEncoder.AddMediaEncoderRow(oEncoder)
+        Dim iEncoderID = Main.Data.MediaEncoderUpdate(ds).MediaEncoder(0).MediaEncoderID
+        Main.App.OpenMediaEncoderList()
+        Dim frmList = ClientSession.OpenedForm(Of frmMediaEncoderList)()
+        frmList.gridMain.ActiveRow = MTCUtil.InfragisticsUtil.Grid_FindRow(frmList.gridMain, "MediaEncoderID", CStr(iEncoderID))
+        ClientSession.ClickTool(frmList, frmList.tbForm, "MediaEncoderEdit")
+        Dim frm = ClientSession.OpenedForm(Of frmMediaEncoder)()
+        frm.txtNetworkName.Text = "Lobby"
+        frm.txtBroadcastPort.Text = "9090"
+        frm.chkUsageVault.Checked = True
+        frm.cmdOK.PerformClick()
+        ClientSession.DoEvents()
+
+        Assert.IsTrue(frm.IsDisposed, "OK saves and closes the editor. " & String.Join(" | ", oBoxes) & ClientSession.Errors(frm))
+        Dim oSaved = Main.Data.MediaEncoderGet().MediaEncoder.Single(Function(r) r.MediaEncoderID = iEncoderID)
+        Assert.AreEqual("Lobby", oSaved.NetworkName)
+        Assert.AreEqual(9090, oSaved.BroadcastPort)
+        Assert.IsTrue(oSaved.IsVault, "The usage is saved.")
+    End Sub
+
+    <Test>
+    Public Sub MediaEncoderNeedsAUsage()
+        Dim oBoxes = ClientSession.AnswerMessageBoxes(DialogResult.OK)
+        Main.App.OpenMediaEncoderList()
+        Dim frmList = ClientSession.OpenedForm(Of frmMediaEncoderList)()
+        ClientSession.ClickTool(frmList, frmList.tbForm, "MediaEncoderNew")
+        Dim frm = ClientSession.OpenedForm(Of frmMediaEncoder)()
+        Dim sName = "Unused encoder " & Guid.NewGuid.ToString("N")
+        frm.txtMediaEncoderName.Text = sName
+        frm.txtNetworkName.Text = "Council chamber"
+        frm.chkUsageEncoder.Checked = False
+        frm.chkUsageReplicator.Checked = False
+        frm.chkUsageVault.Checked = False
+        frm.cmdOK.PerformClick()
+        ClientSession.DoEvents()
+        Dim fOpen = Not frm.IsDisposed
+        Dim sErrors = If(fOpen, ClientSession.Errors(frm), "")
+        If fOpen Then frm.cmdCancel.PerformClick()
+
+        Assert.IsTrue(fOpen, "The editor stays open.")
+        StringAssert.Contains("You must select at least one usage", sErrors)
+        Assert.IsFalse(Main.Data.MediaEncoderGet().MediaEncoder.Any(Function(r) r.MediaEncoderName = sName), "Nothing is saved. " & String.Join(" | ", oBoxes))
+    End Sub
+
+End Class
