@@ -12,11 +12,7 @@ Partial Class frmAgenda
     End Sub
 
     Private Function AddPublicSpeaker(ByVal source As M2Common.DB_1_0.SpeakerSignupRow, ByVal parent As M2Common.DB_1_0.AgendaItemRow, ByVal itemNum As Integer) As M2Common.DB_1_0.AgendaItemRow
-        If source Is Nothing Then Return Nothing
-        Dim row = NewOutlineRow(Nothing, parent, M2Common.MinutesItemType.SpeakerSignupItem, itemNum)
-        row.SpeakerSignupID = source.SpeakerSignupID
-        UpdateTreeItem(row, False)
-        Return row
+        Return OutlineItems.AddRecord(source, parent, itemNum)
     End Function
 
 End Class
