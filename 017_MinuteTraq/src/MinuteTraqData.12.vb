@@ -587,7 +587,7 @@ Partial Public Class MinuteTraqData
     End Function
     
     Function GetCachedTemplatePath(ByVal TemplateID As Integer) As String
-        Return Util.VerifyDir(Path.Combine(Me.TempPathRoot, "Cache", "Templates") & Path.DirectorySeparatorChar, True) & TemplateID
+        Return Util.VerifyDir(Me.TempPathRoot & "Cache\Templates\", True) & TemplateID
     End Function
     
     Function GetCachedTemplateDate(ByVal TemplateID As Integer) As DateTime

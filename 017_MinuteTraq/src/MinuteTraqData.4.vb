@@ -129,7 +129,7 @@ Partial Public Class MinuteTraqData
             If Not Directory.Exists(sWorkPath) Then
                 Directory.CreateDirectory(sWorkPath)
             End If
-            Return sWorkPath
+            Return VerifyDir(sWorkPath, True)
         End Get
     End Property
 
@@ -252,7 +252,7 @@ Partial Public Class MinuteTraqData
             ' creates only the Work root, not its subfolders.
             Case Else : Throw New Exception("Invalid Document Type passed to GetWorkFilePath.")
         End Select
-        Return FilePath
+        Return FilePath.Replace("\"c, Path.DirectorySeparatorChar)
     End Function
 
     Public Function CreateNewWorkFile(ByVal FileType As DataFileType, ByVal ID As Long, ByVal FileFormat As String) As String
