@@ -43,12 +43,16 @@ Friend Class OutlineInserter(Of TRow As DataRow)
         Return mTable.Select(filter, "ItemNum", DataViewRowState.CurrentRows).Cast(Of TRow)().ToList
     End Function
 
-    ''' <summary>A new item; with enterEdit its node's title is opened for editing.</summary>
-    Friend Function NewRow(ByVal title As String, ByVal parent As TRow, ByVal itemType As M2Common.MinutesItemType, ByVal itemNum As Integer, Optional ByVal enterEdit As Boolean = False) As TRow
+    ''' <summary>
+    ''' A new item; with enterEdit its node's title is opened for editing. An item that stands for a
+    ''' record (source) refers to it before its node is made, which shows the record's title.
+    ''' </summary>
+    Friend Function NewRow(ByVal title As String, ByVal parent As TRow, ByVal itemType As M2Common.MinutesItemType, ByVal itemNum As Integer, Optional ByVal enterEdit As Boolean = False, Optional ByVal source As DataRow = Nothing) As TRow
         Dim row As TRow = DirectCast(mTable.NewRow, TRow)
         row(mOwnerColumn) = mOwnerID
         row("MinutesItemTypeID") = CByte(itemType)
         row("Title") = If(title, "")
+        If source IsNot Nothing Then row(LinkOf(source).Item3) = source(LinkOf(source).Item4)
         Dim siblings = Children(mOwnerColumn & " = " & mOwnerID, parent)
         If parent IsNot Nothing Then row("ParentItemID") = parent(mKeyColumn)
         If itemNum <= 0 Then
@@ -68,11 +72,11 @@ Friend Class OutlineInserter(Of TRow As DataRow)
     ''' <summary>A new item that stands for the record (a resolution, hearing, minutes...); Nothing without one.</summary>
     Friend Function AddRecord(ByVal source As DataRow, ByVal parent As TRow, ByVal itemNum As Integer) As TRow
         If source Is Nothing Then Return Nothing
-        Dim link = Links.First(Function(l) l.Item1.IsInstanceOfType(source))
-        Dim row = NewRow(Nothing, parent, link.Item2, itemNum)
-        If mTable.Columns.Contains(link.Item3) Then row(link.Item3) = source(link.Item4)
-        mUpdateTreeItem(row, False)
-        Return row
+        Return NewRow(Nothing, parent, LinkOf(source).Item2, itemNum, False, source)
+    End Function
+
+    Private Shared Function LinkOf(ByVal source As DataRow) As Tuple(Of Type, M2Common.MinutesItemType, String, String)
+        Return Links.First(Function(l) l.Item1.IsInstanceOfType(source))
     End Function
 
     Friend Sub BeginEdit(ByVal row As TRow)
@@ -132,7 +136,7 @@ Friend Class OutlineInserter(Of TRow As DataRow)
     ''' <summary>The first item (in ItemNum order) that stands for the record, or Nothing.</summary>
     Private Function FindRecord(ByVal source As DataRow) As TRow
         If source.RowState = DataRowState.Deleted Then Return Nothing
-        Dim link = Links.First(Function(l) l.Item1.IsInstanceOfType(source))
+        Dim link = LinkOf(source)
         Dim rows = mTable.Select(mOwnerColumn & " = " & mOwnerID & " AND " & link.Item3 & " = " & CStr(source(link.Item4)), "ItemNum", DataViewRowState.CurrentRows)
         If rows.Length = 0 Then Return Nothing
         Return DirectCast(rows(0), TRow)

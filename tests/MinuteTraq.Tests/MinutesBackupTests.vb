@@ -11,6 +11,8 @@ Public Class MinutesBackupTests
     <OneTimeSetUp>
     Public Sub ConnectToTheServer()
         ClientSession.Connect()
+        ' A Minutes Maker that an earlier test disposed (rather than closed) is gone.
+        If Main.App.Minutes IsNot Nothing AndAlso Main.App.Minutes.IsDisposed Then Main.App.Minutes = Nothing
     End Sub
 
     ''' <summary>Adds a meeting on a day of its own, on the server.</summary>
@@ -44,6 +46,8 @@ Public Class MinutesBackupTests
     <Test>
     Public Sub MinutesMakerLoadsTheAutoBackupOfMinutesThatWentWithoutClosing()
         Dim iMeeting = AddMeeting()
+        ' No auto-backup of an earlier run's meeting with this ID (the Minutes Maker would offer to load it).
+        IO.File.Delete(Main.Data.BackupPath & "Minutes Backup " & iMeeting & ".xml")
         Main.App.OpenMinutes(0, iMeeting)
         Dim oMinutes As frmMinutes = Main.App.Minutes
         ClientSession.DoEvents()
@@ -75,6 +79,7 @@ Public Class MinutesBackupTests
         Finally
             oMinutes.DeleteAutoBackup()
             oMinutes.Dispose()
+            Main.App.Minutes = Nothing
         End Try
     End Sub
 
