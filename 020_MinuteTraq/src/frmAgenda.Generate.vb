@@ -54,6 +54,12 @@ Partial Class frmAgenda
     ''' </summary>
     Private Sub ReloadFormFromDataSet(ByVal ds As M2Common.DB)
         Dim iAgendaID As Integer = moRecord.AgendaID
+        ' A new agenda comes back under the key the server gave it; the row under its temporary key makes way.
+        Dim oNew As AgendaRow = If(ds Is Nothing OrElse moRecord.RowState <> DataRowState.Added, Nothing, Util.FindRowT(Of AgendaRow)(ds.Agenda, "MeetingID=" & moRecord.MeetingID))
+        If oNew IsNot Nothing Then
+            iAgendaID = oNew.AgendaID
+            dsMain.Agenda.RemoveAgendaRow(moRecord)
+        End If
         If ds IsNot Nothing Then dsMain.Merge(ds)
         dsMain.AcceptChanges()
         Dim oSaved As AgendaRow = dsMain.Agenda.FindByAgendaID(iAgendaID)

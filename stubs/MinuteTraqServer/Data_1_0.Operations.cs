@@ -86,7 +86,7 @@ namespace MinuteTraqServer
         [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/AgendaImport", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
         public DB_1_0 AgendaImport([XmlElement(DataType = "base64Binary")] byte[] aWordDoc, long MeetingID, bool SaveImmediately, ImportingHint[] ImportingHints)
         {
-            throw NotSupported("AgendaImport");
+            return Import("Agenda", aWordDoc, MeetingID, SaveImmediately);
         }
 
         [WebMethod]
@@ -768,7 +768,7 @@ namespace MinuteTraqServer
         [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/MinutesImport", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
         public DB_1_0 MinutesImport([XmlElement(DataType = "base64Binary")] byte[] aWordDoc, long MeetingID, bool SaveImmediately, ImportingHint[] ImportingHints)
         {
-            throw NotSupported("MinutesImport");
+            return Import("Minutes", aWordDoc, MeetingID, SaveImmediately);
         }
 
         [WebMethod]

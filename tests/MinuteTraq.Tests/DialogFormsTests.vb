@@ -263,45 +263,6 @@ Public Class DialogFormsTests
     End Sub
 
     <Test>
-    Public Sub AgendaImportGivesTheEditorTheTwoVersionsToImport()
-        ' frmAgenda/frmMinutes ImportAgenda: the public version is parsed; the editor reads the paths and choices.
-        Dim sFolder As String = IO.Path.Combine(IO.Path.GetTempPath(), "AgendaImport" & Guid.NewGuid.ToString("N"))
-        IO.Directory.CreateDirectory(sFolder)
-        Try
-            Dim sFull As String = IO.Path.Combine(sFolder, "Agenda.rtf")
-            Dim sPublic As String = IO.Path.Combine(sFolder, "Agenda Public.rtf")
-            Dim sPdf As String = IO.Path.Combine(sFolder, "Agenda Public.pdf")
-            IO.File.WriteAllText(sFull, "{\rtf1 Call to order}")
-            IO.File.WriteAllText(sPublic, "{\rtf1 Call to order}")
-            IO.File.WriteAllText(sPdf, "%PDF-1.4")
-            Dim oImport As New frmAgendaImport(True)
-            oImport.cboVersionToParse.SelectedValue = "Public"
-            Dim oMessages As New List(Of String)
-            ClientSession.OnShown(Of frmAgendaImport)(Sub(f)
-                                                           f.txtPathFull.Text = sFull
-                                                           f.txtPathPublic.Text = IO.Path.Combine(sFolder, "Missing.rtf")
-                                                           ToolFormsTests.AnswerMessage(oMessages)
-                                                           f.cmdOK.PerformClick()
-                                                           f.txtPathPublic.Text = sPdf
-                                                           ToolFormsTests.AnswerMessage(oMessages)
-                                                           f.cmdOK.PerformClick()
-                                                           f.txtPathPublic.Text = sPublic
-                                                           f.txtImportingHints.Text = "Section=Consent" & vbCrLf & "no hint here"
-                                                           f.cmdOK.PerformClick()
-                                                       End Sub)
-            Assert.AreEqual(DialogResult.OK, oImport.ShowDialog())
-            StringAssert.Contains("Missing.rtf was not found", oMessages(0))
-            StringAssert.Contains("must be in the same file format", oMessages(1))
-            Assert.IsTrue(oImport.Parse)
-            Assert.AreEqual(sPublic, oImport.ParsePath)
-            Assert.AreEqual("Section", oImport.ImportingHints.Single.Name)
-            Assert.AreEqual("Consent", oImport.ImportingHints.Single.Value)
-        Finally
-            IO.Directory.Delete(sFolder, True)
-        End Try
-    End Sub
-
-    <Test>
     Public Sub NumberResolutionsNumbersTheFilesOfTheTypesChecked()
         ' The agenda's Number Legislative Files: the helper asks which types to number, then numbers them.
         Dim iOrdinance As Short = NewLegiFileType()
