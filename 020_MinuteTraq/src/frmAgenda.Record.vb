@@ -61,11 +61,20 @@ Partial Class frmAgenda
         If Answer <> MsgBoxResult.Yes Then Return Answer
 
         Try
-            Dim iAgendaID As Integer = moRecord.AgendaID
+            Dim iMeetingID As Integer = moRecord.MeetingID
             Dim dsResult As M2Common.DB = Main.Data.AgendaUpdate(CType(dsMain.GetChanges, M2Common.DB), False)
-            If dsResult IsNot Nothing Then dsMain.Merge(dsResult)
+            If dsResult IsNot Nothing Then
+                ' Added rows come back under the keys the server gave them: the rows under temporary keys make way.
+                For Each oTable As DataTable In dsResult.Tables
+                    If oTable.Rows.Count = 0 OrElse Not dsMain.Tables.Contains(oTable.TableName) Then Continue For
+                    For Each oRow As DataRow In dsMain.Tables(oTable.TableName).Select("", "", DataViewRowState.Added)
+                        If oRow.RowState = DataRowState.Added Then oRow.Table.Rows.Remove(oRow)
+                    Next
+                Next
+                dsMain.Merge(dsResult)
+            End If
             dsMain.AcceptChanges()
-            Dim oSaved As AgendaRow = dsMain.Agenda.FindByAgendaID(iAgendaID)
+            Dim oSaved As AgendaRow = CType(dsMain.Agenda.Select("MeetingID=" & iMeetingID).FirstOrDefault, AgendaRow)
             If oSaved IsNot Nothing Then moRecord = oSaved
             If ShowSaved Then StandardUtil.PlaySound(ApplicationSound.Save)
             Return MsgBoxResult.Yes

@@ -15,12 +15,10 @@ Public Class AgendaImportTests
         ClientSession.Connect()
     End Sub
 
-    ''' <summary>The windows a test opened go with it (disposed, so no save prompt stops the next test).</summary>
+    ''' <summary>The agenda wizard a test opened closes with it, without asking about its changes.</summary>
     <TearDown>
-    Public Sub DisposeOpenForms()
-        For Each oForm In Application.OpenForms.OfType(Of Form)().Where(Function(f) TypeOf f IsNot frmMain).ToList()
-            oForm.Dispose()
-        Next
+    Public Sub CloseTheAgenda()
+        If Main.App.Agenda IsNot Nothing Then Main.App.Agenda.Close(True)
         ClientSession.DoEvents()
     End Sub
 
@@ -84,6 +82,7 @@ Public Class AgendaImportTests
             Assert.AreEqual(2, oMessages.Count, String.Join(" | ", oMessages))
             StringAssert.Contains("Missing.docx was not found", oMessages(0))
             StringAssert.Contains("must be in the same file format", oMessages(1))
+            Assert.AreEqual(3, frm.dsMain.AgendaItem.Count, "The wizard holds the saved items once.")
             Dim dsSaved = Main.Data.AgendaGet(0, iMeeting)
             Assert.AreEqual("docx", dsSaved.Agenda.Single.FileFormat)
             CollectionAssert.AreEqual({"Call to order", "Public comment", "Adjournment"},
