@@ -197,6 +197,9 @@ Partial Public Class frmDashboard
             Validate()
             Dim oDB As DB = Data.DashboardGet(FilterDate, IncludeSkippedItems)
             dsMain.Merge(oDB)
+            ' Approval answers cached while the files came in, before their steps did, or by the
+            ' last load are dropped, as RefreshApprovals drops them.
+            If dsMain.Tables.Contains("CanUpdateResoStatus") Then dsMain.Tables("CanUpdateResoStatus").Clear()
         Catch ex As Exception
             ExBox(ex, MsgBoxStyle.Critical, "Error Refreshing List")
         Finally
@@ -290,7 +293,7 @@ Partial Public Class frmDashboard
     ''' visible rows at the 20 px default that is 105. The first row's height is used only when
     ''' there are at least two rows.
     ''' </summary>
-    Private Sub ResizeGrid(ByVal oGrid As UltraGrid, ByVal oPanel As Panel, Optional ByVal fAlwaysShowPanel As Boolean = False)
+    Private Sub ResizeGrid(ByVal oGrid As UltraGrid, ByVal oPanel As System.Windows.Forms.Panel, Optional ByVal fAlwaysShowPanel As Boolean = False)
         If oGrid Is Nothing OrElse oGrid.Rows Is Nothing Then Exit Sub
 
         'get calculation of grid

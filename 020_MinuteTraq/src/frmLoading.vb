@@ -1,6 +1,8 @@
 ''' <summary>
 ''' The wait dialog of MinuteTraqApp.OpenLoading: shows its text and, once shown, runs the given
-''' action on a worker thread; the action ends it through MinuteTraqApp.CloseLoading.
+''' action from its own message loop (on the UI thread: under Mono a window opened in the main window
+''' has no thread of its own while its OnLoad runs, so InvokeRequired was False on a worker and the
+''' callers' controls were changed from it); the action ends it through MinuteTraqApp.CloseLoading.
 ''' </summary>
 Public Class frmLoading
     Public AsyncAction As System.Threading.WaitCallback
@@ -11,6 +13,6 @@ Public Class frmLoading
     End Sub
 
     Private Sub frmLoading_Shown(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Shown
-        If AsyncAction IsNot Nothing Then System.Threading.ThreadPool.QueueUserWorkItem(AsyncAction, AsyncArgs)
+        If AsyncAction IsNot Nothing Then BeginInvoke(AsyncAction, New Object() {AsyncArgs})
     End Sub
 End Class

@@ -19,6 +19,20 @@ namespace Infragistics.Win.UltraWinGrid
         public bool AllEventsEnabled { get; set; } = true;
     }
 
+    /// <summary>
+    /// The grid's view. A list of data rows (a table's Select) keeps rows that a later refill removed from
+    /// their table until the code binds the grid again; painting stops at them instead of throwing out of
+    /// the paint (Mono's answer to that closes every window, the main window too).
+    /// </summary>
+    class RowsView : DataGridView
+    {
+        protected override void OnPaint(PaintEventArgs e)
+        {
+            try { base.OnPaint(e); }
+            catch (System.Reflection.TargetInvocationException x) when (x.InnerException is RowNotInTableException) { }
+        }
+    }
+
     /// <summary>Base of the grid controls: data binding, layout, rows and selection over a DataGridView.</summary>
     public abstract class UltraGridBase : UserControl, ISupportInitialize
     {
@@ -33,7 +47,7 @@ namespace Infragistics.Win.UltraWinGrid
         protected UltraGridBase()
         {
             layout.Grid = this;
-            View = new DataGridView
+            View = new RowsView
             {
                 Dock = DockStyle.Fill, AutoGenerateColumns = false, AllowUserToAddRows = false, AllowUserToDeleteRows = false,
                 RowHeadersVisible = false, BackgroundColor = SystemColors.Window, BorderStyle = BorderStyle.FixedSingle,

@@ -53,27 +53,6 @@ Public Class PlannerTests
         ClientSession.DoEvents()
     End Sub
 
-    ''' <summary>Presses the button of the given text on the next message box.</summary>
-    Private Shared Sub AnswerMessageBox(ByVal Button As String)
-        Dim oTimer As New Timer With {.Interval = 100}
-        AddHandler oTimer.Tick, Sub()
-                                    Dim oBox = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Visible AndAlso f.GetType.Name = "MessageBoxForm")
-                                    If oBox Is Nothing Then Exit Sub
-                                    oTimer.Dispose()
-                                    ButtonOf(oBox, Button).PerformClick()
-                                End Sub
-        oTimer.Start()
-    End Sub
-
-    Private Shared Function ButtonOf(ByVal Parent As Control, ByVal Text As String) As Button
-        For Each oControl As Control In Parent.Controls
-            If TypeOf oControl Is Button AndAlso oControl.Text.Replace("&", "") = Text Then Return DirectCast(oControl, Button)
-            Dim oFound = ButtonOf(oControl, Text)
-            If oFound IsNot Nothing Then Return oFound
-        Next
-        Return Nothing
-    End Function
-
     <Test>
     Public Sub PlannerMeetingCellOpensTheFilesWorkItemWhichIsSaved()
         Dim sTitle = "Planned " & Guid.NewGuid.ToString
@@ -105,7 +84,7 @@ Public Class PlannerTests
         frm.Close()
     End Sub
 
-    <Test, Explicit("Passes on its own; under Mono, after it the next form opened in the main window fails (""Form cannot be added to the Controls collection that has a valid MDI parent""), so it stays out of the shared run until that is found.")>
+    <Test>
     Public Sub DashboardListsTheFileWaitingForApprovalAndApprovesIt()
         Dim iResolution = AddResolution("Waiting " & Guid.NewGuid.ToString)
         Dim ds As New M2Common.DB
@@ -123,10 +102,14 @@ Public Class PlannerTests
         Dim frm As frmDashboard = Main.App.Dashboard
         ClientSession.DoEvents()
         Dim oRow = frm.gridRes.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Single(Function(r) CLng(r.Cells("ResolutionID").Value) = iResolution)
+        Assert.IsFalse(oRow.HiddenResolved, "The dashboard shows the file as waiting for the user's approval.")
         oRow.Cells("ResolutionSelect").Value = True
 
-        ClientSession.OnShown(Of frmTextEntry)(Sub(f) f.DialogResult = DialogResult.OK)
-        AnswerMessageBox("OK")
+        ' The comment is left empty; the message that tells how many were approved follows.
+        ClientSession.OnShown(Of frmTextEntry)(Sub(f)
+                                                   ClientSession.OnShown(Of Form)(Sub(oBox) oBox.DialogResult = DialogResult.OK)
+                                                   f.DialogResult = DialogResult.OK
+                                               End Sub)
         ClickOn(frm.cmdApprove)
 
         Dim oOnServer = Main.Data.ResolutionGet(iResolution).ResolutionApproval.FindByResolutionApprovalID(iStep)
@@ -165,6 +148,8 @@ Public Class PlannerTests
         Assert.IsTrue(oNode.Selected, "The item right-clicked is selected.")
         Dim oMain As frmMain = Main.App.MainForm
         StringAssert.Contains("Public comment", oMain.lblDetailTitle.Text & " " & oMain.lblDetailInfo.Text, "The task pane shows the selected item.")
+        ' Closing asks whether to save the agenda (its tree writes the items back); nothing is saved.
+        ClientSession.OnShown(Of Form)(Sub(f) f.DialogResult = DialogResult.No)
         frm.Close()
     End Sub
 
