@@ -48,14 +48,15 @@ Partial Class frmAgenda
     End Sub
 
     ''' <summary>
-    ''' Saves the agenda when it has changes. Prompt asks first (Cancel keeps the form open);
-    ''' ShowSaved plays the save sound; Quiet shows errors in the log only.
+    ''' Saves the agenda when a value differs from the one loaded (SaveTree writes the items' parents
+    ''' back unchanged). Prompt asks first (Cancel keeps the form open); ShowSaved plays the save
+    ''' sound; Quiet shows errors in the log only.
     ''' </summary>
     Public Function SaveRecord(ByVal Prompt As Boolean, Optional ByVal ShowSaved As Boolean = False,
                                Optional ByVal Quiet As Boolean = False, Optional ByVal KeepOpen As Boolean = False) As MsgBoxResult
         If moRecord Is Nothing OrElse dsMain Is Nothing Then Return MsgBoxResult.No
         SaveFields()
-        If Not dsMain.HasChanges Then Return MsgBoxResult.Yes
+        If Not dsMain.Tables.Cast(Of DataTable).Any(Function(t) M2Common.Util.HasChanges(t)) Then Return MsgBoxResult.Yes
 
         Dim Answer As MsgBoxResult = StandardUtil.PromptSave("Agenda", Prompt)
         If Answer <> MsgBoxResult.Yes Then Return Answer

@@ -130,6 +130,7 @@ Public Class PlannerTests
             oItem.MinutesItemTypeID = M2Common.MinutesItemType.Section
             oItem.Title = sTitle
             oItem.ItemNum = ds.AgendaItem.Count + 1
+            oItem.Sort = oItem.ItemNum
             ds.AgendaItem.AddAgendaItemRow(oItem)
         Next
         Dim dsSaved = Main.Data.AgendaUpdate(ds, False)
@@ -148,9 +149,11 @@ Public Class PlannerTests
         Assert.IsTrue(oNode.Selected, "The item right-clicked is selected.")
         Dim oMain As frmMain = Main.App.MainForm
         StringAssert.Contains("Public comment", oMain.lblDetailTitle.Text & " " & oMain.lblDetailInfo.Text, "The task pane shows the selected item.")
-        ' Closing asks whether to save the agenda (its tree writes the items back); nothing is saved.
-        ClientSession.OnShown(Of Form)(Sub(f) f.DialogResult = DialogResult.No)
+        ' Closing the agenda, which the user did not change, asks nothing.
+        ClientSession.StartMessageWatch()
         frm.Close()
+        ClientSession.CloseOpenForms()
+        Assert.IsTrue(frm.IsDisposed, "The unchanged agenda closes.")
     End Sub
 
 End Class
