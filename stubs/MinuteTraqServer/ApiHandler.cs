@@ -147,8 +147,8 @@ namespace MinuteTraqServer
             // meetings, so there is none (null), as for a meeting nobody recorded.
             if (verb == "GET" && sController == "media" && sAction.Equals("FromMeeting", StringComparison.OrdinalIgnoreCase) && route.Count == 3)
                 return null;
-            // The encoder best placed to record a meeting: the stand-in has no media encoders, so the
-            // summary names none (ID 0).
+            // The encoder best placed to record a meeting: the stand-in assigns no encoder to a meeting,
+            // so the summary names none (ID 0).
             if (verb == "GET" && sController == "encoder" && sAction.Equals("BestForMeeting", StringComparison.OrdinalIgnoreCase) && route.Count == 3)
                 return new { ID = 0 };
             if (verb == "GET" && sController == "meeting" && sAction == "")

@@ -78,11 +78,6 @@ Public Class ESignatureTests
         Return New ElteVia.RemoteClient.AttachmentPresentationServiceRemote(M2Common.Main.Master.ConnectionInfo, Function() True).GetESignatureFolder(AttachmentID)
     End Function
 
-    Private Shared Sub ClickLink(ByVal Link As LinkLabel)
-        GetType(LinkLabel).GetMethod("OnLinkClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Link, New Object() {New LinkLabelLinkClickedEventArgs(Nothing)})
-        ClientSession.DoEvents()
-    End Sub
-
     Private Shared Sub Mouse(ByVal Target As Control, ByVal Method As String)
         GetType(Control).GetMethod(Method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Target, New Object() {New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)})
     End Sub
@@ -113,7 +108,7 @@ Public Class ESignatureTests
         oForm.btnTagOK.PerformClick()
         Assert.AreEqual(1, oRecipient.Tags.Count, "The tag was placed for the recipient.")
 
-        ClickLink(oForm.lnkSubmitNow)
+        ClientSession.ClickLink(oForm.lnkSubmitNow)
         Assert.IsTrue(oForm.IsDisposed, "The window closes once the document is sent.")
 
         Dim oRecord = FolderRecord(iAttachment)
@@ -175,7 +170,7 @@ Public Class ESignatureTests
         Dim iAttachment = AddPdfAttachment("Unsigned " & Guid.NewGuid.ToString)
         Dim oForm = OpenESignature(iAttachment)
         Try
-            ClickLink(oForm.lnkSubmitNow)
+            ClientSession.ClickLink(oForm.lnkSubmitNow)
             Assert.IsFalse(oForm.IsDisposed, "The window stays open.")
             Assert.AreEqual("At least one recipient has to sign the document.", oForm.epRecipientsRequired.GetError(oForm.pnlRecipients))
             Assert.IsNull(FolderRecord(iAttachment), "Nothing was sent.")
