@@ -33,6 +33,13 @@ Friend Class SpeakerSignupGridRow
         End Set
     End Property
 
+    ''' <summary>The speaker's ID under the name the grid's rows are found by (GetSpeakerFromRow, Grid_RefreshRow).</summary>
+    Public ReadOnly Property SpeakerID As Integer
+        Get
+            Return mSpeaker.ID
+        End Get
+    End Property
+
     Public Property Name As String
         Get
             Return mSpeaker.ContactInfo.Name

@@ -40,9 +40,10 @@ Partial Class frmAgenda
             moRecord.MeetingID = MeetingID
             dsMain.Agenda.AddAgendaRow(moRecord)
         End If
-        moMeeting = dsMain.Meeting.FindByMeetingID(moRecord.MeetingID)
+        moMeeting = Main.Data.Cache.Meeting.FindByMeetingID(moRecord.MeetingID)
         If moMeeting IsNot Nothing AndAlso Not moMeeting.IsDepartmentIDNull Then miMeetingGroupID = moMeeting.DepartmentID
 
+        mSpeakerSignupHandler.ReloadData(True)
         LoadFields()
         InitDatasetListeners()
     End Sub

@@ -5,7 +5,7 @@ Imports NUnit.Framework
 ''' Main.App.OpenDashboard), and the agenda wizard's tree, against the stand-in server (ClientSession):
 ''' a file's meeting cell in the planner opens its work item, which is saved; the dashboard lists a file
 ''' waiting for the user's approval and approves it; a right click on an agenda item in the tree selects it and the
-''' task pane shows it. Needs a display (Xvfb).
+''' task pane shows it; the agenda shows the speakers signed up for its meeting. Needs a display (Xvfb).
 ''' </summary>
 <TestFixture>
 Public Class PlannerTests
@@ -154,6 +154,29 @@ Public Class PlannerTests
         frm.Close()
         ClientSession.CloseOpenForms()
         Assert.IsTrue(frm.IsDisposed, "The unchanged agenda closes.")
+    End Sub
+
+    <Test>
+    Public Sub AgendaShowsTheSpeakersSignedUpForItsMeeting()
+        Dim ds As New M2Common.DB With {.EnforceConstraints = False}
+        Dim oAgenda = ds.Agenda.NewAgendaRow
+        oAgenda.MeetingID = AddMeeting(Today.AddYears(150).AddMinutes(New Random(Guid.NewGuid.GetHashCode).Next(1, 500000)))
+        oAgenda.OutlineFormatID = Main.Data.Cache.OutlineFormat(0).OutlineFormatID
+        ds.Agenda.AddAgendaRow(oAgenda)
+        Dim dsSaved = Main.Data.AgendaUpdate(ds, False)
+        Dim dsSpeaker As New M2Common.DB With {.EnforceConstraints = False}
+        Dim oSpeaker = dsSpeaker.SpeakerSignup.NewSpeakerSignupRow
+        oSpeaker.MeetingID = oAgenda.MeetingID
+        oSpeaker.Name = "Speaker " & Guid.NewGuid.ToString("N")
+        oSpeaker.Created = Now
+        dsSpeaker.SpeakerSignup.AddSpeakerSignupRow(oSpeaker)
+        Main.Data.SpeakerSignupUpdate(dsSpeaker)
+
+        Main.App.OpenAgenda(CInt(dsSaved.Agenda(0).AgendaID), 0)
+        Dim frm As frmAgenda = Main.App.Agenda
+        ClientSession.DoEvents()
+        Assert.AreEqual({oSpeaker.Name}, frm.gridSpeakers.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Select(Function(r) CStr(r.Cells("Name").Value)).ToArray(), "The speakers grid lists the meeting's speaker.")
+        ClientSession.CloseOpenForms()
     End Sub
 
 End Class
