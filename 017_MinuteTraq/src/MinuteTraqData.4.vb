@@ -248,6 +248,12 @@ Partial Public Class MinuteTraqData
             Case DataFileType.ResolutionPrintout : FilePath = WorkPath & "Resolution Printouts\" & ID & "." & FileFormat
             Case DataFileType.SpeakerSignupItemAgendaComments : FilePath = WorkPath & "SpeakerSignupItemAgendaComments\" & ID & "." & FileFormat
             Case DataFileType.SpeakerSignupItemMinutesComments : FilePath = WorkPath & "SpeakerSignupItemMinutesComments\" & ID & "." & FileFormat
+            ' An agenda or minutes item's clerk comments share the item's work folder and differ by
+            ' suffix, as a resolution's do; a speaker sign-up item's go to its comments folder.
+            Case DataFileType.DotNetRTF : FilePath = WorkPath & "Agenda Item\" & ID & " Comments." & FileFormat
+            Case DataFileType.MinutesItemClerkApproval : FilePath = WorkPath & "Minutes Item\" & ID & " Comments." & FileFormat
+            Case DataFileType.AgendaItemClerkCommentsFile : FilePath = WorkPath & "SpeakerSignupItemAgendaComments\" & ID & "." & FileFormat
+            Case DataFileType.MinutesItemClerkCommentsFile : FilePath = WorkPath & "SpeakerSignupItemMinutesComments\" & ID & "." & FileFormat
             ' A new DataFileType needs a case here and a matching folder in VerifyPaths. WorkPath
             ' creates only the Work root, not its subfolders.
             Case Else : Throw New Exception("Invalid Document Type passed to GetWorkFilePath.")

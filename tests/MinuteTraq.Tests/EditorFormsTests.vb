@@ -254,4 +254,42 @@ Public Class EditorFormsTests
         Assert.AreEqual(1, Main.Data.ResolutionGet(iResolution).ResLog.Select("AttachmentID=" & iAttachment & " AND Comment=" & M2Common.Util.SQLStr(sComment)).Length, "The comment was saved in the file's log.")
     End Sub
 
+    <Test>
+    Public Sub AgendaItemEditedInTheEditorIsSavedWithTheAgenda()
+        Dim ds As New M2Common.DB With {.EnforceConstraints = False}
+        Dim oAgenda = ds.Agenda.NewAgendaRow
+        oAgenda.MeetingID = AddMeeting(UniqueDay().AddHours(18))
+        oAgenda.OutlineFormatID = Main.Data.Cache.OutlineFormat(0).OutlineFormatID
+        ds.Agenda.AddAgendaRow(oAgenda)
+        Dim oItem = ds.AgendaItem.NewAgendaItemRow
+        oItem.AgendaID = oAgenda.AgendaID
+        oItem.MinutesItemTypeID = M2Common.MinutesItemType.Section
+        oItem.Title = "Call to order"
+        oItem.ItemNum = 1
+        ds.AgendaItem.AddAgendaItemRow(oItem)
+        Dim dsSaved = Main.Data.AgendaUpdate(ds, False)
+        Dim iAgenda = dsSaved.Agenda(0).AgendaID
+        Dim iItem = dsSaved.AgendaItem(0).AgendaItemID
+
+        Main.App.OpenAgenda(CInt(iAgenda), 0)
+        Dim frm As frmAgenda = Main.App.Agenda
+        ClientSession.DoEvents()
+        frm.treeMain.GetNodeByKey(CStr(iItem)).Selected = True
+        ClickTool(frm.tbForm, "AgendaTreeEdit")
+        Dim sTitle = "Opening " & Guid.NewGuid.ToString
+        Dim sComments = "Comments " & Guid.NewGuid.ToString
+        frm.txtTitle.Text = sTitle
+        frm.txtDuration.Text = "5"
+        frm.fragComments.Text = sComments
+
+        ' The editor is left (its pending edits go into the item), then the agenda is saved.
+        ClickTool(frm.tbForm, "AgendaEditMode")
+        ClickTool(frm.tbForm, "FileSave")
+
+        Dim oSaved = Main.Data.AgendaGet(iAgenda, 0).AgendaItem.Cast(Of M2Common.DB_1_0.AgendaItemRow).Single(Function(i) i.AgendaItemID = iItem)
+        Assert.AreEqual(sTitle, oSaved.Title)
+        Assert.AreEqual(300, oSaved.Duration, "The duration in minutes is kept in seconds.")
+        StringAssert.Contains(sComments, System.Text.Encoding.ASCII.GetString(oSaved.FileData), "The clerk's comments are kept.")
+    End Sub
+
 End Class
