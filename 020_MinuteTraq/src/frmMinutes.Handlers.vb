@@ -14,6 +14,9 @@ Partial Public Class frmMinutes
         mSpeakerSignupTreeHandler = New SpeakerSignupTreeHandler(Me, mSpeakerSignupHandler)
         mSpeakerSignupGridHandler = New SpeakerSignupGridHelper(Me, mSpeakerSignupHandler, Function() mSpeakerQueueSyncHelper, Function() mSpeakerQueueManager)
         mSpeakerSignupGridHandler.SetupGrid(gridSpeakers)
+        ' The time grid's helper (as frmMinutes_Load attaches it) keeps the items' media positions.
+        mTimeGridHelper = New TimeGridHelper
+        mTimeGridHelper.AttachEvents(gridTime, Me)
     End Sub
 
 #Region " Attendance "

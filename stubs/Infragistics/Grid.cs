@@ -865,10 +865,11 @@ namespace Infragistics.Win.UltraWinGrid
         public bool IsDataRow { get { return true; } }
         public bool IsAddRow { get { return ListObject is DataRowView v && v.IsNew; } }
         public bool IsGroupByRow { get { return false; } }
-        public bool IsFilteredOut { get; internal set; }
+        bool filteredOut;
+        public bool IsFilteredOut { get { Grid?.FilterPending(); return filteredOut; } internal set { filteredOut = value; } }
         bool hidden;
         public bool Hidden { get { return hidden; } set { hidden = value; Grid?.ApplyRowVisibility(this); } }
-        public bool HiddenResolved { get { return hidden || IsFilteredOut; } }
+        public bool HiddenResolved { get { return hidden || filteredOut; } }
         public bool Expanded { get; set; }
         public bool IsExpanded { get { return Expanded; } }
         public string ToolTipText { get; set; }

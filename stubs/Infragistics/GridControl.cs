@@ -40,7 +40,7 @@ namespace Infragistics.Win.UltraWinGrid
         readonly Dictionary<object, UltraGridRow> cache = new Dictionary<object, UltraGridRow>();
         object dataSource; string dataMember = "";
         RowsCollection rows; IList list; IBindingList bindingList;
-        bool initializing, reloadPending, configuring; int updating, syncSuspended;
+        bool initializing, reloadPending, configuring, filtersPending; int updating, syncSuspended;
         internal DataGridView View { get; private set; }
         internal bool ClickEdits { get; private set; }
 
@@ -71,7 +71,7 @@ namespace Infragistics.Win.UltraWinGrid
         public IUIElementDrawFilter DrawFilter { get; set; }
 
         /// <summary>The rows of band 0 of the bound data.</summary>
-        public RowsCollection Rows { get { return rows ?? (rows = new RowsCollection(this, layout.Bands[0], null, null)); } }
+        public RowsCollection Rows { get { FilterPending(); return rows ?? (rows = new RowsCollection(this, layout.Bands[0], null, null)); } }
         /// <summary>The first or last row of band 0 (Nothing when there are no rows).</summary>
         public UltraGridRow GetRow(ChildRow which)
         {
@@ -165,6 +165,7 @@ namespace Infragistics.Win.UltraWinGrid
             if (list == null) return null;
             if (list is ITypedList tl) return tl.GetItemProperties(null);
             var t = list.GetType();
+            if (t.IsArray) return TypeDescriptor.GetProperties(t.GetElementType());
             var idx = t.GetProperty("Item", new[] { typeof(int) });
             if (idx != null && idx.PropertyType != typeof(object)) return TypeDescriptor.GetProperties(idx.PropertyType);
             return list.Count > 0 && list[0] != null ? TypeDescriptor.GetProperties(list[0]) : new PropertyDescriptorCollection(new PropertyDescriptor[0]);
@@ -202,7 +203,7 @@ namespace Infragistics.Win.UltraWinGrid
             if (e.ListChangedType == ListChangedType.ItemChanged && e.NewIndex >= 0 && rows != null && e.NewIndex < rows.Count && !(updating > 0 || syncSuspended > 0))
             {
                 var r = rows[e.NewIndex];
-                if (r.ListObject == list[e.NewIndex]) { FireInitializeRow(r, true); ApplyFilter(r); View.InvalidateRow(e.NewIndex); return; }
+                if (r.ListObject == list[e.NewIndex]) { FireInitializeRow(r, true); FilterLater(); View.InvalidateRow(e.NewIndex); return; }
             }
             if (updating > 0 || syncSuspended > 0) { reloadPending = true; return; }
             Reload(e.ListChangedType == ListChangedType.ItemAdded || e.ListChangedType == ListChangedType.Reset);
@@ -213,7 +214,7 @@ namespace Infragistics.Win.UltraWinGrid
             var known = new HashSet<UltraGridRow>(rows?.Items ?? new List<UltraGridRow>());
             BuildRows();
             foreach (var r in rows.Items) if (!known.Contains(r) || !fireNew) FireInitializeRow(r, known.Contains(r));
-            RefreshFilters();
+            FilterLater();
             View.Invalidate();
         }
         internal void FireInitializeRow(UltraGridRow r, bool reInit) { if (EventManager.AllEventsEnabled) OnInitializeRow(new InitializeRowEventArgs(r, reInit)); }
@@ -260,8 +261,8 @@ namespace Infragistics.Win.UltraWinGrid
             dc.HeaderText = c.Header.Caption ?? c.Key;
             dc.Visible = !c.Hidden;
             dc.ToolTipText = c.Header.ToolTipText;
-            if (c.Width > 0) dc.Width = c.Width;
-            if (c.MinWidth > 2) dc.MinimumWidth = c.MinWidth;
+            if (c.MinWidth > 2) dc.MinimumWidth = Math.Min(c.MinWidth, c.Width > 0 ? c.Width : c.MinWidth);
+            if (c.Width > 0) dc.Width = Math.Max(c.Width, dc.MinimumWidth);
             dc.ReadOnly = c.CellActivation != Activation.AllowEdit || !c.IsBound && c.Style == ColumnStyle.Button;
             dc.DefaultCellStyle.Format = c.Format;
             dc.SortMode = DataGridViewColumnSortMode.Automatic;
@@ -326,7 +327,10 @@ namespace Infragistics.Win.UltraWinGrid
             OnFilterRow(e);
             if (r.IsFilteredOut != e.RowFilteredOut) { r.IsFilteredOut = e.RowFilteredOut; ApplyRowVisibility(r); }
         }
-        internal void RefreshFilters() { if (rows == null) return; foreach (var r in rows.Items) ApplyFilter(r); }
+        /// <summary>Like the real grid, rows are filtered once the code that changed the data returns (or reads the rows first), not amid the change.</summary>
+        void FilterLater() { if (!filtersPending && IsHandleCreated) BeginInvoke((Action)(() => { if (!IsDisposed) FilterPending(); })); filtersPending = true; }
+        internal void FilterPending() { if (filtersPending) RefreshFilters(); }
+        internal void RefreshFilters() { filtersPending = false; if (rows == null) return; foreach (var r in rows.Items) ApplyFilter(r); }
         internal void ApplyFilterTo(UltraGridRow r) { ApplyFilter(r); }
         internal void ApplySort(UltraGridBand band)
         {

@@ -294,4 +294,37 @@ Public Class EditorFormsTests
         StringAssert.Contains(sComments, System.Text.Encoding.ASCII.GetString(oSaved.FileData), "The clerk's comments are kept.")
     End Sub
 
+    <Test>
+    Public Sub MinutesItemCommentsWrittenInTheEditorAreSavedWithTheMinutes()
+        ' The minutes are made and saved once by the Minutes Maker, then opened again (their grids filter
+        ' the rows once the minutes are loaded, no error message).
+        Dim iMeeting = AddMeeting(UniqueDay().AddHours(18))
+        ClientSession.StartMessageWatch()
+        Main.App.OpenMinutes(0, iMeeting)
+        ClientSession.DoEvents()
+        ClickTool(Main.App.Minutes.tbForm, "MinutesAddStatement")
+        ClickTool(Main.App.Minutes.tbForm, "FileSave")
+        DisposeOpenForms()
+        Main.App.OpenMinutes(0, iMeeting)
+        Dim frm As frmMinutes = Main.App.Minutes
+        ClientSession.DoEvents()
+
+        Dim iItem = frm.dsMain.MinutesItem.Cast(Of M2Common.DB_1_0.MinutesItemRow).Single(Function(i) i.MinutesItemTypeID = M2Common.MinutesItemType.Statement).MinutesItemID
+        frm.treeMain.GetNodeByKey(CStr(iItem)).Selected = True
+        ClientSession.DoEvents()
+        Dim sComments = "Comments " & Guid.NewGuid.ToString
+        frm.fragComments.Focus()
+        frm.fragComments.Text = sComments
+        ' Leaving the editor (focus moves to the outline) puts the comments into the item.
+        frm.treeMain.Focus()
+        ClientSession.DoEvents()
+        ClickTool(frm.tbForm, "FileSave")
+        DisposeOpenForms()
+        ' No message box came up meanwhile (one the watch closed fails the test here).
+        ClientSession.CloseOpenForms()
+
+        Dim oSaved = Main.Data.MinutesGet(0, iMeeting).MinutesItem.Cast(Of M2Common.DB_1_0.MinutesItemRow).Single(Function(i) i.MinutesItemID = iItem)
+        StringAssert.Contains(sComments, System.Text.Encoding.ASCII.GetString(oSaved.FileData), "The clerk's comments are kept.")
+    End Sub
+
 End Class
