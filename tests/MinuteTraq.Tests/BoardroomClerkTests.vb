@@ -138,35 +138,11 @@ Public Class BoardroomClerkTests
         Dim oAgenda As DB_1_0.AgendaRow = ds.Agenda.NewAgendaRow()
         oAgenda.MeetingID = iMeetingID
         oAgenda.Generated = Date.Now
-        oAgenda.FileDataBoard = WritePdf("Board agenda of " & msLogin)
+        oAgenda.FileDataBoard = ClientSession.WritePdf("Board agenda of " & msLogin)
         oAgenda.FileFormatBoard = "pdf"
         oAgenda.FileUpdatedBoard = Date.Now
         ds.Agenda.AddAgendaRow(oAgenda)
         Return Main.Data.AgendaUpdate(ds, False).Agenda(0).AgendaID
-    End Function
-
-    ''' <summary>A one-page PDF with the given line of text.</summary>
-    Private Shared Function WritePdf(ByVal sLine As String) As Byte()
-        Dim sText As String = "BT /F1 24 Tf 72 700 Td (" & sLine & ") Tj ET"
-        Dim aObjects As String() = {
-            "<< /Type /Catalog /Pages 2 0 R >>",
-            "<< /Type /Pages /Kids [3 0 R] /Count 1 >>",
-            "<< /Type /Page /Parent 2 0 R /MediaBox [0 0 612 792] /Contents 4 0 R /Resources << /Font << /F1 5 0 R >> >> >>",
-            "<< /Length " & sText.Length & " >>" & vbLf & "stream" & vbLf & sText & vbLf & "endstream",
-            "<< /Type /Font /Subtype /Type1 /BaseFont /Helvetica >>"}
-        Dim sb As New StringBuilder("%PDF-1.4" & vbLf)
-        Dim aOffsets As New List(Of Integer)
-        For i = 0 To aObjects.Length - 1
-            aOffsets.Add(sb.Length)
-            sb.Append(i + 1).Append(" 0 obj" & vbLf).Append(aObjects(i)).Append(vbLf & "endobj" & vbLf)
-        Next
-        Dim iXref As Integer = sb.Length
-        sb.Append("xref" & vbLf & "0 " & (aObjects.Length + 1) & vbLf & "0000000000 65535 f " & vbLf)
-        For Each iOffset In aOffsets
-            sb.Append(iOffset.ToString("0000000000")).Append(" 00000 n " & vbLf)
-        Next
-        sb.Append("trailer" & vbLf & "<< /Size " & (aObjects.Length + 1) & " /Root 1 0 R >>" & vbLf & "startxref" & vbLf & iXref & vbLf & "%%EOF")
-        Return Encoding.ASCII.GetBytes(sb.ToString())
     End Function
 
     ''' <summary>Main's -ENABLEANNOTATIONS switch, which PDFViewerRegistration reads once from the command line.</summary>

@@ -311,6 +311,44 @@ Public Module ClientSession
         Main.Data.TemplateUpdate(ds)
         Return oRow.TemplateName
     End Function
+
+    ''' <summary>A meeting at the given time, of the first active meeting type's group, on the server; gives its ID.</summary>
+    Public Function AddMeeting(ByVal [When] As Date) As Integer
+        Dim ds As New M2Common.DB
+        Dim oMeeting = ds.Meeting.NewMeetingRow
+        Dim oType = Main.Data.Cache.MeetingType.Cast(Of M2Common.DB_1_0.MeetingTypeRow).First(Function(t) Not t.Inactive)
+        oMeeting.MeetingDate = [When]
+        oMeeting.DepartmentID = oType.MeetingGroupID
+        oMeeting.MeetingTypeID = oType.MeetingTypeID
+        oMeeting.MeetingStatusID = MeetingStatus.Scheduled
+        ds.Meeting.AddMeetingRow(oMeeting)
+        Dim dsSaved = Main.Data.MeetingUpdate(ds)
+        Return dsSaved.Meeting.Cast(Of M2Common.DB_1_0.MeetingRow).Single(Function(m) m.MeetingDate = [When]).MeetingID
+    End Function
+
+    ''' <summary>A one-page PDF with the given line of text.</summary>
+    Public Function WritePdf(ByVal sLine As String) As Byte()
+        Dim sText As String = "BT /F1 24 Tf 72 700 Td (" & sLine & ") Tj ET"
+        Dim aObjects As String() = {
+            "<< /Type /Catalog /Pages 2 0 R >>",
+            "<< /Type /Pages /Kids [3 0 R] /Count 1 >>",
+            "<< /Type /Page /Parent 2 0 R /MediaBox [0 0 612 792] /Contents 4 0 R /Resources << /Font << /F1 5 0 R >> >> >>",
+            "<< /Length " & sText.Length & " >>" & vbLf & "stream" & vbLf & sText & vbLf & "endstream",
+            "<< /Type /Font /Subtype /Type1 /BaseFont /Helvetica >>"}
+        Dim sb As New Text.StringBuilder("%PDF-1.4" & vbLf)
+        Dim aOffsets As New List(Of Integer)
+        For i = 0 To aObjects.Length - 1
+            aOffsets.Add(sb.Length)
+            sb.Append(i + 1).Append(" 0 obj" & vbLf).Append(aObjects(i)).Append(vbLf & "endobj" & vbLf)
+        Next
+        Dim iXref As Integer = sb.Length
+        sb.Append("xref" & vbLf & "0 " & (aObjects.Length + 1) & vbLf & "0000000000 65535 f " & vbLf)
+        For Each iOffset In aOffsets
+            sb.Append(iOffset.ToString("0000000000")).Append(" 00000 n " & vbLf)
+        Next
+        sb.Append("trailer" & vbLf & "<< /Size " & (aObjects.Length + 1) & " /Root 1 0 R >>" & vbLf & "startxref" & vbLf & iXref & vbLf & "%%EOF")
+        Return Text.Encoding.ASCII.GetBytes(sb.ToString())
+    End Function
 End Module
 
 ''' <summary>

@@ -30,33 +30,10 @@ Public Class ESignatureTests
         oAttachment.Title = Title
         oAttachment.AttachmentTypeID = MinuteTraqMisc.Enums.AttachmentType.UplinkFile
         oAttachment.FileFormat = "pdf"
-        oAttachment.FileData = OnePagePdf()
+        oAttachment.FileData = ClientSession.WritePdf("Please sign")
         oAttachment.FileUpdated = Now
         ds.Attachment.AddAttachmentRow(oAttachment)
         Return Main.Data.AttachmentUpdate(ds).Attachment.Cast(Of M2Common.DB_1_0.AttachmentRow).Single(Function(a) a.Title = Title).AttachmentID
-    End Function
-
-    Private Shared Function OnePagePdf() As Byte()
-        Dim sText As String = "BT /F1 24 Tf 72 700 Td (Please sign) Tj ET"
-        Dim aObjects As String() = {
-            "<< /Type /Catalog /Pages 2 0 R >>",
-            "<< /Type /Pages /Kids [3 0 R] /Count 1 >>",
-            "<< /Type /Page /Parent 2 0 R /MediaBox [0 0 612 792] /Contents 4 0 R /Resources << /Font << /F1 5 0 R >> >> >>",
-            "<< /Length " & sText.Length & " >>" & vbLf & "stream" & vbLf & sText & vbLf & "endstream",
-            "<< /Type /Font /Subtype /Type1 /BaseFont /Helvetica >>"}
-        Dim sb As New StringBuilder("%PDF-1.4" & vbLf)
-        Dim aOffsets As New List(Of Integer)
-        For i = 0 To aObjects.Length - 1
-            aOffsets.Add(sb.Length)
-            sb.Append(i + 1).Append(" 0 obj" & vbLf).Append(aObjects(i)).Append(vbLf & "endobj" & vbLf)
-        Next
-        Dim iXref As Integer = sb.Length
-        sb.Append("xref" & vbLf & "0 " & (aObjects.Length + 1) & vbLf & "0000000000 65535 f " & vbLf)
-        For Each iOffset In aOffsets
-            sb.Append(iOffset.ToString("0000000000")).Append(" 00000 n " & vbLf)
-        Next
-        sb.Append("trailer" & vbLf & "<< /Size " & (aObjects.Length + 1) & " /Root 1 0 R >>" & vbLf & "startxref" & vbLf & iXref & vbLf & "%%EOF")
-        Return Encoding.ASCII.GetBytes(sb.ToString())
     End Function
 
     ''' <summary>Opens the e-signature window of the attachment as frmAttachment's PrepareESignatureSubmission does.</summary>
@@ -127,7 +104,7 @@ Public Class ESignatureTests
             Assert.AreEqual(TagType.Signature, oTag.Type)
             Assert.AreEqual(1, oTag.Position.PageNumber)
             Dim oDocument = oFolder.Documents.Single()
-            CollectionAssert.AreEqual(OnePagePdf(), client.DownloadData(sBase & "/Document/" & oDocument.PropertyId & "/Body"), "The request holds the attachment's document.")
+            CollectionAssert.AreEqual(ClientSession.WritePdf("Please sign"), client.DownloadData(sBase & "/Document/" & oDocument.PropertyId & "/Body"), "The request holds the attachment's document.")
         End Using
     End Sub
 

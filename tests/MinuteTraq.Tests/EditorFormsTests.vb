@@ -30,20 +30,6 @@ Public Class EditorFormsTests
         ClientSession.DoEvents()
     End Sub
 
-    ''' <summary>Adds a meeting at the given time, on the server.</summary>
-    Private Shared Function AddMeeting(ByVal [When] As Date) As Integer
-        Dim ds As New M2Common.DB
-        Dim oMeeting = ds.Meeting.NewMeetingRow
-        Dim oType = Main.Data.Cache.MeetingType.Cast(Of M2Common.DB_1_0.MeetingTypeRow).First(Function(t) Not t.Inactive)
-        oMeeting.MeetingDate = [When]
-        oMeeting.DepartmentID = oType.MeetingGroupID
-        oMeeting.MeetingTypeID = oType.MeetingTypeID
-        oMeeting.MeetingStatusID = MeetingStatus.Scheduled
-        ds.Meeting.AddMeetingRow(oMeeting)
-        Dim dsSaved = Main.Data.MeetingUpdate(ds)
-        Return dsSaved.Meeting.Cast(Of M2Common.DB_1_0.MeetingRow).Single(Function(m) m.MeetingDate = [When]).MeetingID
-    End Function
-
     ''' <summary>
     ''' Adds a meeting group of its own (so the test's members don't join another test's roll call)
     ''' with one voting member, and a meeting of it; gives the meeting's ID.
@@ -161,8 +147,8 @@ Public Class EditorFormsTests
     <Test>
     Public Sub AgendaStepsToTheNextAndPreviousMeeting()
         Dim dtDay = UniqueDay()
-        Dim iFirst = AddMeeting(dtDay.AddHours(18))
-        Dim iSecond = AddMeeting(dtDay.AddHours(19))
+        Dim iFirst = ClientSession.AddMeeting(dtDay.AddHours(18))
+        Dim iSecond = ClientSession.AddMeeting(dtDay.AddHours(19))
 
         Main.App.OpenAgenda(0, iFirst)
         Dim oAgenda = Main.App.Agenda
@@ -260,7 +246,7 @@ Public Class EditorFormsTests
     Public Sub AgendaItemEditedInTheEditorIsSavedWithTheAgenda()
         Dim ds As New M2Common.DB With {.EnforceConstraints = False}
         Dim oAgenda = ds.Agenda.NewAgendaRow
-        oAgenda.MeetingID = AddMeeting(UniqueDay().AddHours(18))
+        oAgenda.MeetingID = ClientSession.AddMeeting(UniqueDay().AddHours(18))
         oAgenda.OutlineFormatID = Main.Data.Cache.OutlineFormat(0).OutlineFormatID
         ds.Agenda.AddAgendaRow(oAgenda)
         Dim oItem = ds.AgendaItem.NewAgendaItemRow
@@ -298,7 +284,7 @@ Public Class EditorFormsTests
     Public Sub MinutesItemCommentsWrittenInTheEditorAreSavedWithTheMinutes()
         ' The minutes are made and saved once by the Minutes Maker, then opened again (their grids filter
         ' the rows once the minutes are loaded, no error message).
-        Dim iMeeting = AddMeeting(UniqueDay().AddHours(18))
+        Dim iMeeting = ClientSession.AddMeeting(UniqueDay().AddHours(18))
         ClientSession.StartMessageWatch()
         Main.App.OpenMinutes(0, iMeeting)
         ClientSession.DoEvents()

@@ -27,19 +27,6 @@ Public Class PlannerTests
         Return Main.Data.ResolutionUpdate(ds).Resolution.Cast(Of M2Common.DB_1_0.ResolutionRow).Single(Function(r) r.Title = Title).ResolutionID
     End Function
 
-    ''' <summary>A meeting at the given time, on the server.</summary>
-    Private Shared Function AddMeeting(ByVal [When] As Date) As Integer
-        Dim ds As New M2Common.DB
-        Dim oMeeting = ds.Meeting.NewMeetingRow
-        Dim oType = Main.Data.Cache.MeetingType.Cast(Of M2Common.DB_1_0.MeetingTypeRow).First(Function(t) Not t.Inactive)
-        oMeeting.MeetingDate = [When]
-        oMeeting.DepartmentID = oType.MeetingGroupID
-        oMeeting.MeetingTypeID = oType.MeetingTypeID
-        oMeeting.MeetingStatusID = MeetingStatus.Scheduled
-        ds.Meeting.AddMeetingRow(oMeeting)
-        Return Main.Data.MeetingUpdate(ds).Meeting.Cast(Of M2Common.DB_1_0.MeetingRow).Single(Function(m) m.MeetingDate = [When]).MeetingID
-    End Function
-
     ''' <summary>Clicks a control as the user does.</summary>
     Private Shared Sub ClickOn(ByVal Target As Control)
         GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Target, New Object() {EventArgs.Empty})
@@ -57,7 +44,7 @@ Public Class PlannerTests
     Public Sub PlannerMeetingCellOpensTheFilesWorkItemWhichIsSaved()
         Dim sTitle = "Planned " & Guid.NewGuid.ToString
         Dim iResolution = AddResolution(sTitle)
-        Dim iMeeting = AddMeeting(Today.AddDays(10).AddMinutes(New Random(Guid.NewGuid.GetHashCode).Next(1, 1400)))
+        Dim iMeeting = ClientSession.AddMeeting(Today.AddDays(10).AddMinutes(New Random(Guid.NewGuid.GetHashCode).Next(1, 1400)))
 
         Main.App.OpenPlanner(0)
         Dim frm As frmPlanner = Main.App.Planner
@@ -121,7 +108,7 @@ Public Class PlannerTests
     Public Sub RightClickOnAnAgendaItemSelectsItAndTheTaskPaneShowsIt()
         Dim ds As New M2Common.DB With {.EnforceConstraints = False}
         Dim oAgenda = ds.Agenda.NewAgendaRow
-        oAgenda.MeetingID = AddMeeting(Today.AddYears(150).AddMinutes(New Random(Guid.NewGuid.GetHashCode).Next(1, 500000)))
+        oAgenda.MeetingID = ClientSession.AddMeeting(Today.AddYears(150).AddMinutes(New Random(Guid.NewGuid.GetHashCode).Next(1, 500000)))
         oAgenda.OutlineFormatID = Main.Data.Cache.OutlineFormat(0).OutlineFormatID
         ds.Agenda.AddAgendaRow(oAgenda)
         For Each sTitle In {"Call to order", "Public comment"}
@@ -160,7 +147,7 @@ Public Class PlannerTests
     Public Sub AgendaShowsTheSpeakersSignedUpForItsMeeting()
         Dim ds As New M2Common.DB With {.EnforceConstraints = False}
         Dim oAgenda = ds.Agenda.NewAgendaRow
-        oAgenda.MeetingID = AddMeeting(Today.AddYears(150).AddMinutes(New Random(Guid.NewGuid.GetHashCode).Next(1, 500000)))
+        oAgenda.MeetingID = ClientSession.AddMeeting(Today.AddYears(150).AddMinutes(New Random(Guid.NewGuid.GetHashCode).Next(1, 500000)))
         oAgenda.OutlineFormatID = Main.Data.Cache.OutlineFormat(0).OutlineFormatID
         ds.Agenda.AddAgendaRow(oAgenda)
         Dim dsSaved = Main.Data.AgendaUpdate(ds, False)

@@ -175,27 +175,8 @@ Public Class VoterTests
 
     ''' <summary>A one-page PDF whose text names this test's agenda.</summary>
     Private Function WriteAgendaPdf() As String
-        Dim sText As String = "BT /F1 24 Tf 72 700 Td (Agenda of " & msLogin & ") Tj ET"
-        Dim aObjects As String() = {
-            "<< /Type /Catalog /Pages 2 0 R >>",
-            "<< /Type /Pages /Kids [3 0 R] /Count 1 >>",
-            "<< /Type /Page /Parent 2 0 R /MediaBox [0 0 612 792] /Contents 4 0 R /Resources << /Font << /F1 5 0 R >> >> >>",
-            "<< /Length " & sText.Length & " >>" & vbLf & "stream" & vbLf & sText & vbLf & "endstream",
-            "<< /Type /Font /Subtype /Type1 /BaseFont /Helvetica >>"}
-        Dim sb As New StringBuilder("%PDF-1.4" & vbLf)
-        Dim aOffsets As New List(Of Integer)
-        For i = 0 To aObjects.Length - 1
-            aOffsets.Add(sb.Length)
-            sb.Append(i + 1).Append(" 0 obj" & vbLf).Append(aObjects(i)).Append(vbLf & "endobj" & vbLf)
-        Next
-        Dim iXref As Integer = sb.Length
-        sb.Append("xref" & vbLf & "0 " & (aObjects.Length + 1) & vbLf & "0000000000 65535 f " & vbLf)
-        For Each iOffset In aOffsets
-            sb.Append(iOffset.ToString("0000000000")).Append(" 00000 n " & vbLf)
-        Next
-        sb.Append("trailer" & vbLf & "<< /Size " & (aObjects.Length + 1) & " /Root 1 0 R >>" & vbLf & "startxref" & vbLf & iXref & vbLf & "%%EOF")
         Dim sPath As String = Path.Combine(Path.GetTempPath(), "agenda-" & msLogin & ".pdf")
-        File.WriteAllText(sPath, sb.ToString(), Encoding.ASCII)
+        File.WriteAllBytes(sPath, ClientSession.WritePdf("Agenda of " & msLogin))
         Return sPath
     End Function
 
