@@ -210,7 +210,10 @@ Partial Public Class MinuteTraqApp
     Public ReadOnly Property PDFPrintManager() As PDFPrintManager
         Get
             If MainForm IsNot Nothing AndAlso MainForm.PDFPrintManager IsNot Nothing Then Return MainForm.PDFPrintManager
-            If moOwnPDFPrintManager Is Nothing Then moOwnPDFPrintManager = New PDFPrintManager(Path.Combine(Main.Data.SavePath, "PDF Printer"))
+            If moOwnPDFPrintManager Is Nothing Then
+                moOwnPDFPrintManager = New PDFPrintManager(Path.Combine(Main.Data.SavePath, "PDF Printer"))
+                moOwnPDFPrintManager.LoadJobData()
+            End If
             Return moOwnPDFPrintManager
         End Get
     End Property

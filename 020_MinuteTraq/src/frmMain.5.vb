@@ -252,6 +252,9 @@ Partial Public Class frmMain
 
     Dim bEnabled As Boolean = Main.Data.Connected
 
+    ' The inbox is started once, on the first connection, and kept until the window closes.
+    If bEnabled AndAlso moPDFPrintManager Is Nothing Then StartPDFPrintManager()
+
     Me.cmdPDFPrintManager.Enabled = bEnabled
     Me.tbMain.Tools("PDFPrintInbox").SharedProps.Enabled = bEnabled
     Me.tbMain.Tools("ToolsPDFPrintInbox").SharedProps.Enabled = bEnabled
@@ -289,8 +292,8 @@ Partial Public Class frmMain
 
     Try
 
-      ' The folder name is appended directly, so SavePath must already end with a path separator.
-      moPDFPrintManager = New PDFPrintManager(Main.Data.SavePath & "PDF Printer\")
+      ' The same folder as the program's own manager (MinuteTraqApp.PDFPrintManager) uses.
+      moPDFPrintManager = New PDFPrintManager(Path.Combine(Main.Data.SavePath, "PDF Printer"))
       ' CDI HOOK-UP
 
       Dim oDLL As CDI = Me.PDFPrintManager.CDI

@@ -120,6 +120,8 @@ Partial Public Class frmMediaEncoder
             End If
         End If
 
+        ' The network name is asked for on the older encoders' page only, which a newer one does not show.
+        txtNetworkName.RequiredField = Me.IsOldEncoder
         If Me.IsOldEncoder Then
             Me.pgeG1Settings.Tab.Selected = True
             Me.pnlSecurityPublish.Visible = False
@@ -358,6 +360,8 @@ Partial Public Class frmMediaEncoder
                 Main.App.EncoderRemoteControl.Start24x7Stream(Record.ID)
             End If
             Main.App.EncoderRemoteControl.ReloadData()
+            ' The lists show the data cache's encoders, which the service call leaves as they were.
+            Main.Data.MediaEncoderGet(Record.ID)
 
         Catch ex As Exception
             ExUtil.ExBox(ex, MsgBoxStyle.Critical, "Error Saving Media Encoder")

@@ -1,5 +1,6 @@
 // Stand-in for the MinuteTraq server: the searches over legislative files, legal notices, tasks,
-// minutes and documents, and the minutes index. Lists are comma-separated IDs (or names); text is matched as a part of the fields, without
+// minutes and documents, and the minutes index. Lists are comma-separated IDs (or names) and ID ranges
+// ("1-99"); a file's status "MyApproval" asks for the files waiting for the caller's approval. Text is matched as a part of the fields, without
 // the full-text index the real server has (documents' contents are not searched).
 using System;
 using System.Collections.Generic;
@@ -30,6 +31,21 @@ namespace MinuteTraqServer
             return dates.Any(d => d != DBNull.Value && d != null && InRange(d, from, to));
         }
 
+        /// <summary>
+        /// True when an open work item (not a packet approval) of the file's current stage (the first
+        /// with a step not completed) is the user's or one of the departments the user approves for.
+        /// </summary>
+        private static bool WaitsForApproval(List<DataRow> steps, int userId, HashSet<int> departments)
+        {
+            Func<DataRow, int> stage = a => ToInt(a["StageNum"]), status = a => ToInt(a["ResolutionApprovalStatusID"]);
+            var notDone = steps.Where(a => status(a) < (int)ResolutionApprovalStatus.Completed).ToList();
+            if (notDone.Count == 0) return false;
+            int current = notDone.Min(stage);
+            return notDone.Any(a => status(a) < (int)ResolutionApprovalStatus.Final && stage(a) <= current &&
+                ToInt(a["WorkItemTypeID"]) != (int)WorkItemType.PackageApproval &&
+                ((a["UserID"] != DBNull.Value && ToInt(a["UserID"]) == userId) || (a["DepartmentID"] != DBNull.Value && departments.Contains(ToInt(a["DepartmentID"])))));
+        }
+
         [WebMethod]
         [SoapDocumentMethod(Ns + "/ResolutionFind", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
         public DB_1_0 ResolutionFind(ResolutionFindTextFields TextFields, string Text, string Status, ResolutionFindDateFields DateFields, DateTime DateFrom, DateTime DateTo, string Department, ResolutionFindUserFields UserFields, string User, string Category, string Project, string FunctionalCategory, string Meetings, string MeetingStatus, int Limit, string DocType, string MeetingGroup, string Tags, string VoteResult)
@@ -45,6 +61,8 @@ namespace MinuteTraqServer
                     docTypes = Csv(DocType), groups = Csv(MeetingGroup), tags = Csv(Tags), voteResults = Csv(VoteResult);
                 // The work planner sends 0 for a project, function or type not chosen (none has ID 0).
                 projects.Remove("0"); functions.Remove("0"); docTypes.Remove("0");
+                bool fMyApproval = statuses.Remove("MyApproval");
+                var approving = new HashSet<int>(Live(db.UserDepartment).Where(u => ToInt(u["UserID"]) == s.UserID && true.Equals(u["Approver"])).Select(u => ToInt(u["DepartmentID"])));
                 Func<DataTable, string, long, IEnumerable<DataRow>> linked = (t, col, id) =>
                     Live(t).Where(x => x[col] != DBNull.Value && Convert.ToInt64(x[col]) == id);
                 bool fDates = DateFrom != DateTime.MinValue || DateTo != DateTime.MinValue;
@@ -72,6 +90,7 @@ namespace MinuteTraqServer
                         if (!fFound) return false;
                     }
                     if (!InList(statuses, r, "ResolutionStatusID", "ResolutionStatus", "ResolutionStatusName")) return false;
+                    if (fMyApproval && !WaitsForApproval(linked(db.ResolutionApproval, "ResolutionID", id).ToList(), s.UserID, approving)) return false;
                     if (!InList(departments, r, "DepartmentID", "Department", "DepartmentName")) return false;
                     if (!InList(categories, r, "ResolutionCategoryID", "ResolutionCategory", "ResolutionCategoryName")) return false;
                     if (!IdIn(docTypes, r["LegiFileTypeID"]) || !IdIn(groups, r["MeetingGroupID"]) || !IdIn(meetings, r["MeetingID"])) return false;

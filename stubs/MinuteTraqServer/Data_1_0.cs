@@ -31,7 +31,7 @@ namespace MinuteTraqServer
             "ResolutionSaveReason", "Template", "TemplateSet", "TemplateSetItem", "TemplateSetSetting", "Terminology",
             "UserAccount", "UserDepartment", "UserDelegate", "VoteResult", "VotePassBasis", "Tag", "OrgGroupType",
             "MediaEventType", "ContentFileType", "AttachmentCategory", "FullNumResetPolicy", "CategoryVisibility",
-            "FunctionVisibility", "CategoryWorkItem", "SecurityLockOut", "SavedView"
+            "FunctionVisibility", "CategoryWorkItem", "SecurityLockOut", "SavedView", "MediaEncoder"
         };
 
         private Caller mCaller;
@@ -374,6 +374,10 @@ namespace MinuteTraqServer
             object id = r[idColumn];
             if (id == DBNull.Value) return false;
             if (list.Contains(Convert.ToString(id, CultureInfo.InvariantCulture))) return true;
+            // a range of IDs, "1-99"
+            if (decimal.TryParse(Convert.ToString(id, CultureInfo.InvariantCulture), NumberStyles.Number, CultureInfo.InvariantCulture, out decimal value))
+                foreach (string[] range in list.Select(x => x.Split('-')).Where(x => x.Length == 2))
+                    if (decimal.TryParse(range[0], NumberStyles.Number, CultureInfo.InvariantCulture, out decimal low) && decimal.TryParse(range[1], NumberStyles.Number, CultureInfo.InvariantCulture, out decimal high) && value >= low && value <= high) return true;
             DataRow named = r.Table.DataSet.Tables[nameTable].Rows.Find(id);
             return named != null && list.Contains(Convert.ToString(named[nameColumn]));
         }

@@ -92,6 +92,23 @@ Public Module ClientSession
         Next
     End Function
 
+    ''' <summary>Clicks a menu command by its captions, as the user does (each menu opened in turn: "Tools", "PDF Printer", "PDF Inbox").</summary>
+    Public Sub ClickMenu(oForm As Form, ParamArray aCaptions As String())
+        Dim oItems As List(Of ToolStripItem) = ToolStripsOf(oForm).SelectMany(Function(s) s.Items.OfType(Of ToolStripItem)()).ToList()
+        Dim oItem As ToolStripItem = Nothing
+        For i = 0 To aCaptions.Length - 1
+            Dim sCaption = aCaptions(i)
+            oItem = oItems.FirstOrDefault(Function(t) t.Text.Replace("&", "") = sCaption)
+            Assert.IsNotNull(oItem, "The menu shows " & sCaption & ".")
+            If i < aCaptions.Length - 1 Then
+                DirectCast(oItem, ToolStripDropDownItem).ShowDropDown()
+                oItems = DirectCast(oItem, ToolStripDropDownItem).DropDownItems.OfType(Of ToolStripItem)().ToList()
+            End If
+        Next
+        oItem.PerformClick()
+        DoEvents()
+    End Sub
+
     ''' <summary>Clicks a tool of the main window's toolbar (ListItemKey: the item of a list tool).</summary>
     Public Sub ClickMainTool(ByVal Key As String, Optional ByVal ListItemKey As String = Nothing)
         ClickTool(Main.App.MainForm.tbMain, Key, ListItemKey)

@@ -18,19 +18,17 @@ Public Class MediaEncoderTests
         ClientSession.ClickTool(frmList, frmList.tbForm, "MediaEncoderNew")
         Dim frm = ClientSession.OpenedForm(Of frmMediaEncoder)()
         Dim sName = "Chamber encoder " & Guid.NewGuid.ToString("N")
+        ' What the new encoder's page asks for (the older encoders' network name is not on it).
         frm.txtMediaEncoderName.Text = sName
-        frm.txtNetworkName.Text = "Council chamber"
-        frm.txtBroadcastPort.Text = "8080"
         frm.chkUsageReplicator.Checked = True
         frm.cmdOK.PerformClick()
         ClientSession.DoEvents()
 
         Assert.IsTrue(frm.IsDisposed, "OK saves and closes the editor. " & String.Join(" | ", oBoxes) & ClientSession.Errors(frm))
+        Assert.AreEqual(1, frmList.dsMain.MediaEncoder.Select("MediaEncoderName = '" & sName & "'").Length, "The list shows the saved encoder at once.")
+        Assert.IsTrue(Main.Data.StartupDataGet().MediaEncoder.Any(Function(r) r.MediaEncoderName = sName), "A new session's start-up data hold it.")
         Dim oSaved = Main.Data.MediaEncoderGet().MediaEncoder.Single(Function(r) r.MediaEncoderName = sName)
-        Assert.AreEqual("Council chamber", oSaved.NetworkName)
-        Assert.AreEqual(8080, oSaved.BroadcastPort)
         Assert.IsTrue(oSaved.IsEncoder AndAlso oSaved.IsReplicator, "The usages are saved.")
-        Assert.AreEqual(1, frmList.dsMain.MediaEncoder.Select("MediaEncoderName = '" & sName & "'").Length, "The list shows the saved encoder.")
     End Sub
 
     <Test>
@@ -46,6 +44,8 @@ Public Class MediaEncoderTests
         frmList.gridMain.ActiveRow = MTCUtil.InfragisticsUtil.Grid_FindRow(frmList.gridMain, "MediaEncoderID", CStr(iEncoderID))
         ClientSession.ClickTool(frmList, frmList.tbForm, "MediaEncoderEdit")
         Dim frm = ClientSession.OpenedForm(Of frmMediaEncoder)()
+        Dim sName = "Lobby encoder " & Guid.NewGuid.ToString("N")
+        frm.txtMediaEncoderName.Text = sName
         frm.txtNetworkName.Text = "Lobby"
         frm.txtBroadcastPort.Text = "9090"
         frm.chkUsageVault.Checked = True
@@ -53,6 +53,7 @@ Public Class MediaEncoderTests
         ClientSession.DoEvents()
 
         Assert.IsTrue(frm.IsDisposed, "OK saves and closes the editor. " & String.Join(" | ", oBoxes) & ClientSession.Errors(frm))
+        Assert.AreEqual(sName, frmList.dsMain.MediaEncoder.FindByMediaEncoderID(iEncoderID).MediaEncoderName, "The list shows the change at once.")
         Dim oSaved = Main.Data.MediaEncoderGet().MediaEncoder.Single(Function(r) r.MediaEncoderID = iEncoderID)
         Assert.AreEqual("Lobby", oSaved.NetworkName)
         Assert.AreEqual(9090, oSaved.BroadcastPort)

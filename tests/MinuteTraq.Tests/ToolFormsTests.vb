@@ -256,4 +256,42 @@ Public Class ToolFormsTests
         End Try
     End Sub
 
+    <Test>
+    Public Sub PDFInboxListsTheJobsSavedInItsFolderWhenTheProgramStarts()
+        ' A former session's inbox (the session's folder, kept by agency and server): a received PDF and the saved jobs beside it.
+        Dim sFolder As String = IO.Path.Combine(Main.Data.SavePath, "PDF Printer")
+        Main.App.MainForm.Close()
+        Dim sPdf As String = IO.Path.Combine(sFolder, Guid.NewGuid.ToString("N") & ".pdf")
+        IO.File.WriteAllBytes(sPdf, ClientSession.WritePdf("Council letter"))
+        Dim sTitle As String = ClientSession.UniqueName("Received letter")
+        Dim oFormer As New PDFPrintManager(sFolder)
+        oFormer.LoadJobData()
+        Dim oJob = oFormer.PrintJobs.NewPrintJobRow
+        oJob("JobGUID") = Guid.NewGuid.ToString
+        oJob("Created") = Now
+        oJob("Finished") = Now
+        oJob("Successful") = True
+        oJob("Title") = sTitle
+        oJob("Path") = sPdf
+        oFormer.PrintJobs.AddPrintJobRow(oJob)
+        oFormer.SaveJobData()
+
+        ClientSession.Connect()
+        ClientSession.ClickMenu(Main.App.MainForm, "Tools", "PDF Printer", "PDF Inbox")
+        Dim oList = ClientSession.OpenedForm(Of frmPDFPrintJobList)()
+        oList.gridMain.ActiveRow = oList.gridMain.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).SingleOrDefault(Function(r) CStr(r.Cells("Title").Value) = sTitle)
+        Assert.IsNotNull(oList.gridMain.ActiveRow, "The inbox lists the saved job.")
+        oList.cmdOpen.PerformClick()
+        Assert.AreEqual(sTitle, ClientSession.OpenedForm(Of frmProcessFile)().lblTitle.Text, "Open shows the received PDF.")
+    End Sub
+
+    <Test>
+    Public Sub InstallPrinterSaysThePrinterCannotBeInstalledHere()
+        Dim oBoxes = ClientSession.AnswerMessageBoxes(DialogResult.OK)
+        ClientSession.ClickMenu(Main.App.MainForm, "Tools", "PDF Printer", "Install Printer")
+        Assert.AreEqual(2, oBoxes.Count, String.Join(" | ", oBoxes))
+        StringAssert.StartsWith("Install Printer?", oBoxes(0))
+        StringAssert.StartsWith("Error Installing PDF Printer: An error occurred while installing the PDF Printer.", oBoxes(1))
+    End Sub
+
 End Class

@@ -1,0 +1,77 @@
+Imports NUnit.Framework
+
+''' <summary>
+''' The main window's task pane and View menu against the stand-in server (ClientSession): each quick link
+''' lists the legislative files it names (the search sends its filters as ranges and "My..." forms); View >
+''' My Shortcuts and View > Resolution Explorer hide and show their panes. Needs a display (Xvfb).
+''' </summary>
+<TestFixture>
+Public Class MainWindowTests
+    Inherits ClientSessionFixture
+
+    ''' <summary>A legislative file of the user's prime department in the status given, on the server.</summary>
+    Private Shared Function AddFile(ByVal Status As M2Common.ResolutionStatus) As Long
+        Dim ds As New M2Common.DB
+        Dim oRow = ds.Resolution.NewResolutionRow
+        oRow.Title = ClientSession.UniqueName("Quick link file")
+        oRow.PreparerUserID = M2Common.Main.Master.CurrentUser.UserID
+        oRow.DepartmentID = M2Common.Main.Master.CurrentUserPrimeDepartmentID()
+        oRow.ResolutionStatusID = Status
+        oRow.Created = Now
+        ds.Resolution.AddResolutionRow(oRow)
+        Return Main.Data.ResolutionUpdate(ds).Resolution.Single(Function(r) r.Title = oRow.Title).ResolutionID
+    End Function
+
+    ''' <summary>A review work item of the file for the user, in the status given.</summary>
+    Private Shared Sub AddWorkItem(ByVal iFile As Long, ByVal Status As M2Common.ResolutionApprovalStatus)
+        Dim ds As New M2Common.DB
+        Dim oStep = ds.ResolutionApproval.NewResolutionApprovalRow
+        oStep.ResolutionID = iFile
+        oStep.StageNum = 1
+        oStep.Description = "Legal review"
+        oStep.WorkItemTypeID = M2Common.WorkItemType.Review
+        oStep.UserID = M2Common.Main.Master.CurrentUser.UserID
+        oStep.ResolutionApprovalStatusID = Status
+        ds.ResolutionApproval.AddResolutionApprovalRow(oStep)
+        Main.Data.ResolutionUpdate(ds)
+    End Sub
+
+    ''' <summary>Clicks the task pane's quick link; gives the files the legislative file list then holds.</summary>
+    Private Shared Function QuickLinkFiles(ByVal sLink As String) As Long()
+        Dim oMain As frmMain = Main.App.MainForm
+        ClientSession.ClickLink(oMain.pnlTaskPane.Controls.OfType(Of LinkLabel).Single(Function(l) l.Text = sLink))
+        Return ClientSession.OpenedForm(Of frmResolutionList)().dsMain.Resolution.Select(Function(r) r.ResolutionID).ToArray
+    End Function
+
+    <Test>
+    Public Sub MyActiveFilesListsTheUsersDepartmentsFilesThatAreNotFinal()
+        Dim iDraft = AddFile(M2Common.ResolutionStatus.Draft)
+        Dim iAdopted = AddFile(M2Common.ResolutionStatus.Adopted)
+        Dim aFound = QuickLinkFiles("My Active Files")
+        CollectionAssert.Contains(aFound, iDraft, "The draft file is active.")
+        CollectionAssert.DoesNotContain(aFound, iAdopted, "The adopted file is final.")
+    End Sub
+
+    <Test>
+    Public Sub WaitingForMyApprovalListsTheFilesWithTheUsersOpenWorkItem()
+        Dim iWaiting = AddFile(M2Common.ResolutionStatus.Submitted)
+        AddWorkItem(iWaiting, M2Common.ResolutionApprovalStatus.Pending)
+        Dim iDone = AddFile(M2Common.ResolutionStatus.Submitted)
+        AddWorkItem(iDone, M2Common.ResolutionApprovalStatus.Completed)
+        Dim aFound = QuickLinkFiles("Waiting for My Approval")
+        CollectionAssert.Contains(aFound, iWaiting)
+        CollectionAssert.DoesNotContain(aFound, iDone, "Its work item is completed.")
+    End Sub
+
+    <Test>
+    Public Sub ViewMenuHidesAndShowsMyShortcutsAndTheResolutionExplorer()
+        ClientSession.StartMessageWatch()
+        Dim oMain As frmMain = Main.App.MainForm
+        For Each aPane In {({"My Shortcuts", "Shortcuts"}), ({"Resolution Explorer", "Explorer"})}
+            ClientSession.ClickMenu(oMain, "View", aPane(0))
+            Assert.IsTrue(oMain.dockMain.PaneFromKey(aPane(1)).Closed, aPane(0) & " hides its pane.")
+            ClientSession.ClickMenu(oMain, "View", aPane(0))
+            Assert.IsFalse(oMain.dockMain.PaneFromKey(aPane(1)).Closed, aPane(0) & " shows it again.")
+        Next
+    End Sub
+End Class
