@@ -267,7 +267,8 @@ Public Class ToolFormsTests
         Dim oFormer As New PDFPrintManager(sFolder)
         oFormer.LoadJobData()
         Dim oJob = oFormer.PrintJobs.NewPrintJobRow
-        oJob("JobGUID") = Guid.NewGuid.ToString
+        Dim sGUID As String = Guid.NewGuid.ToString
+        oJob("JobGUID") = sGUID
         oJob("Created") = Now
         oJob("Finished") = Now
         oJob("Successful") = True
@@ -277,12 +278,17 @@ Public Class ToolFormsTests
         oFormer.SaveJobData()
 
         ClientSession.Connect()
-        ClientSession.ClickMenu(Main.App.MainForm, "Tools", "PDF Printer", "PDF Inbox")
-        Dim oList = ClientSession.OpenedForm(Of frmPDFPrintJobList)()
-        oList.gridMain.ActiveRow = oList.gridMain.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).SingleOrDefault(Function(r) CStr(r.Cells("Title").Value) = sTitle)
-        Assert.IsNotNull(oList.gridMain.ActiveRow, "The inbox lists the saved job.")
-        oList.cmdOpen.PerformClick()
-        Assert.AreEqual(sTitle, ClientSession.OpenedForm(Of frmProcessFile)().lblTitle.Text, "Open shows the received PDF.")
+        Try
+            ClientSession.ClickMenu(Main.App.MainForm, "Tools", "PDF Printer", "PDF Inbox")
+            Dim oList = ClientSession.OpenedForm(Of frmPDFPrintJobList)()
+            oList.gridMain.ActiveRow = oList.gridMain.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).SingleOrDefault(Function(r) CStr(r.Cells("Title").Value) = sTitle)
+            Assert.IsNotNull(oList.gridMain.ActiveRow, "The inbox lists the saved job.")
+            oList.cmdOpen.PerformClick()
+            Assert.AreEqual(sTitle, ClientSession.OpenedForm(Of frmProcessFile)().lblTitle.Text, "Open shows the received PDF.")
+        Finally
+            Dim oListed = Main.App.PDFPrintManager.PrintJobs.FindByJobGUID(sGUID)
+            If oListed IsNot Nothing Then Main.App.PDFPrintManager.PrintJobs.Rows.Remove(oListed)
+        End Try
     End Sub
 
     <Test>
