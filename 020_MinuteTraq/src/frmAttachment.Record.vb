@@ -3,7 +3,7 @@ Imports M2Common.DB_1_0
 Imports MinuteTraq.MTCUtil
 
 ' Saving the attachment, which the form's tools and closing call and no piece declares: the
-' controls' edits are copied into the record, then Main.Data.AttachmentUpdate gets the dataset's
+' controls' edits are copied into the record and checked, then Main.Data.AttachmentUpdate gets the dataset's
 ' changes.
 Partial Class frmAttachment
 
@@ -18,6 +18,7 @@ Partial Class frmAttachment
 
         Dim Answer As MsgBoxResult = StandardUtil.PromptSave("Attachment", Prompt)
         If Answer <> MsgBoxResult.Yes Then Return Answer
+        If Not ValidateAll(True) Then Return MsgBoxResult.Cancel
 
         Try
             Dim iID As Long = moRecord.AttachmentID

@@ -1294,7 +1294,7 @@ Partial Class frmLegiFileType
         Me.cboFormalNumResetPolicy.AutoCompleteMode = Infragistics.Win.AutoCompleteMode.Append
         Me.cboFormalNumResetPolicy.Location = New System.Drawing.Point(130, 129)
         Me.cboFormalNumResetPolicy.Name = "cboFormalNumResetPolicy"
-        Me.cboFormalNumResetPolicy.NotInListMessage = "[Text] is not in the Template Set list."
+        Me.cboFormalNumResetPolicy.NotInListMessage = "[Text] is not in the Reset Policy list."
         Me.cboFormalNumResetPolicy.Nullable = False
         Me.cboFormalNumResetPolicy.NullText = "Default"
         Appearance27.ForeColor = System.Drawing.Color.DarkSlateGray
@@ -1324,7 +1324,7 @@ Partial Class frmLegiFileType
         Me.cboVotePassBasisID.AutoCompleteMode = Infragistics.Win.AutoCompleteMode.Append
         Me.cboVotePassBasisID.Location = New System.Drawing.Point(141, 556)
         Me.cboVotePassBasisID.Name = "cboVotePassBasisID"
-        Me.cboVotePassBasisID.NotInListMessage = "[Text] is not in the Template Set list."
+        Me.cboVotePassBasisID.NotInListMessage = "[Text] is not in the Vote Pass Basis list."
         Me.cboVotePassBasisID.NullText = "Default"
         Appearance33.ForeColor = System.Drawing.Color.DarkSlateGray
         Me.cboVotePassBasisID.NullTextAppearance = Appearance33

@@ -226,6 +226,7 @@ Partial Class frmWorkItem
         Me.txtDescription.Location = New System.Drawing.Point(136, 200)
         Me.txtDescription.MaxLength = 255
         Me.txtDescription.Name = "txtDescription"
+        Me.txtDescription.RequiredField = True
         Me.txtDescription.Size = New System.Drawing.Size(264, 21)
         Me.txtDescription.TabIndex = 14
         '
@@ -249,7 +250,6 @@ Partial Class frmWorkItem
         '
         'cmdOK
         '
-        Me.cmdOK.DialogResult = System.Windows.Forms.DialogResult.OK
         Me.cmdOK.Location = New System.Drawing.Point(428, 32)
         Me.cmdOK.Name = "cmdOK"
         Me.cmdOK.Size = New System.Drawing.Size(92, 23)

@@ -14,7 +14,6 @@ Public Class frmWorkItem
 
     Private moDS As M2Common.DB
     Private moRecord As ResolutionApprovalRow
-    Private mfNewRow As Boolean
     Private mfStandalone As Boolean
 
 #Region "Form Level"
@@ -76,18 +75,15 @@ Public Class frmWorkItem
         oRow.WorkItemTypeID = CByte(M2Common.WorkItemType.Review)
         oRow.OriginTargetMeeting = False
         oRow.ResolutionApprovalStatusID = CByte(M2Common.ResolutionApprovalStatus.Pending)
-        moDS.ResolutionApproval.AddResolutionApprovalRow(oRow)
-        mfNewRow = True
+        ' The new item joins the work items on OK (SaveRecord): until then the window's grid does not show a half-made item.
         Return oRow
     End Function
 
     Private Sub cmdOK_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdOK.Click
+        ' The button's own DialogResult stays None: setting it ends a modal dialog at once, refused or not.
         If SaveRecord() Then
             Me.DialogResult = System.Windows.Forms.DialogResult.OK
             Me.Close()
-        Else
-            ' The button sets DialogResult OK, which would end the dialog.
-            Me.DialogResult = System.Windows.Forms.DialogResult.None
         End If
     End Sub
 
@@ -96,14 +92,6 @@ Public Class frmWorkItem
             Case "FileSave"
                 cmdOK_Click(cmdOK, EventArgs.Empty)
         End Select
-    End Sub
-
-    Protected Overrides Sub OnClosed(ByVal e As System.EventArgs)
-        ' A new item that was not kept leaves the legislative item's data again.
-        If Me.DialogResult <> System.Windows.Forms.DialogResult.OK AndAlso mfNewRow AndAlso moRecord IsNot Nothing AndAlso moRecord.RowState = DataRowState.Added Then
-            moRecord.Delete()
-        End If
-        MyBase.OnClosed(e)
     End Sub
 
 #End Region
@@ -210,12 +198,12 @@ Public Class frmWorkItem
             moRecord.Instructions = txtInstructions.Text.Trim
         End If
 
+        If moRecord.RowState = DataRowState.Detached Then moDS.ResolutionApproval.AddResolutionApprovalRow(moRecord)
         If Not mfStandalone OrElse Not M2Common.Util.HasChanges(moDS.ResolutionApproval) Then Return True
 
         Try
             Main.Data.ResolutionUpdate(CType(moDS.GetChanges, M2Common.DB))
             moDS.AcceptChanges()
-            mfNewRow = False
             StandardUtil.PlaySound(ApplicationSound.Save)
             Return True
         Catch ex As Exception

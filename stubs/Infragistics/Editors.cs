@@ -300,11 +300,11 @@ namespace Infragistics.Win.UltraWinEditors
             syncing = true;
             try
             {
-                var sel = combo.SelectedIndex;
+                var sel = combo.SelectedItem;
                 combo.BeginUpdate();
                 combo.Items.Clear();
                 foreach (ValueListItem i in list.ValueListItems) combo.Items.Add(i);
-                if (sel >= 0 && sel < combo.Items.Count) combo.SelectedIndex = sel;
+                if (sel != null) combo.SelectedIndex = combo.Items.IndexOf(sel);
                 combo.EndUpdate();
             }
             finally { syncing = false; }
@@ -331,7 +331,7 @@ namespace Infragistics.Win.UltraWinEditors
                 try
                 {
                     var item = value == null || value is DBNull ? null : list.FindByDataValue(value);
-                    if (item != null) combo.SelectedIndex = list.ValueListItems.IndexOf(item);
+                    if (item != null) combo.SelectedIndex = combo.Items.IndexOf(item); // a sorted combo holds its items in another order than the list
                     else
                     {
                         combo.SelectedIndex = -1;
@@ -347,8 +347,8 @@ namespace Infragistics.Win.UltraWinEditors
         public ValueList ValueList { get { return list; } }
         public ValueListItem SelectedItem
         {
-            get { return combo.SelectedIndex >= 0 && combo.SelectedIndex < list.ValueListItems.Count ? list.ValueListItems[combo.SelectedIndex] : null; }
-            set { combo.SelectedIndex = value == null ? -1 : list.ValueListItems.IndexOf(value); }
+            get { return combo.SelectedItem as ValueListItem; }
+            set { combo.SelectedIndex = value == null ? -1 : combo.Items.IndexOf(value); }
         }
         public int SelectedIndex { get { return combo.SelectedIndex; } set { combo.SelectedIndex = value < combo.Items.Count ? value : -1; } }
         public int MaxDropDownItems { get { return combo.MaxDropDownItems; } set { combo.MaxDropDownItems = Math.Max(1, Math.Min(100, value)); } }
@@ -373,8 +373,10 @@ namespace Infragistics.Win.UltraWinEditors
         }
         public override bool ReadOnly { get { return !combo.Enabled; } set { combo.Enabled = !value; } }
         public bool DroppedDown { get { return combo.DroppedDown; } set { combo.DroppedDown = value; } }
-        public int FindStringExact(string text) { return list.FindStringExact(text); }
-        public int FindString(string text) { return list.FindString(text); }
+        // indexes of the combo (as SelectedIndex), whose order a sort may change
+        public int FindStringExact(string text) { return ComboIndex(list.FindStringExact(text)); }
+        public int FindString(string text) { return ComboIndex(list.FindString(text)); }
+        int ComboIndex(int i) { return i < 0 ? -1 : combo.Items.IndexOf(list.ValueListItems[i]); }
         public void Clear() { list.ValueListItems.Clear(); Value = null; }
         public void SelectAll() { if (combo.DropDownStyle != ComboBoxStyle.DropDownList) combo.SelectAll(); }
         public int SelectionStart { get { return combo.SelectionStart; } set { combo.SelectionStart = value; } }

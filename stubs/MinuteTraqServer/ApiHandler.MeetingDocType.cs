@@ -56,7 +56,9 @@ namespace MinuteTraqServer
                 {
                     Prefix = r == null ? null : r["NumPrefix"] as string,
                     Format = r == null ? null : r["FullNumFormat"] as string,
-                    ResetPolicy = r == null || r["FullNumResetPolicyID"] == DBNull.Value ? 0 : Convert.ToInt32(r["FullNumResetPolicyID"]),
+                    // a new type starts on the first policy of the list
+                    ResetPolicy = r == null ? db.FullNumResetPolicy.Rows.Cast<DataRow>().Select(p => Convert.ToInt32(p["FullNumResetPolicyID"])).DefaultIfEmpty(0).Min()
+                        : r["FullNumResetPolicyID"] == DBNull.Value ? 0 : Convert.ToInt32(r["FullNumResetPolicyID"]),
                 },
                 CustomFields = new
                 {

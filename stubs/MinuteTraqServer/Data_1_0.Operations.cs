@@ -5,6 +5,7 @@
 // (017 MinuteTraqService.Data_1_0).
 using System;
 using System.Data;
+using System.Linq;
 using System.Web.Services;
 using System.Web.Services.Description;
 using System.Web.Services.Protocols;
@@ -128,7 +129,15 @@ namespace MinuteTraqServer
         [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/AttachmentGet", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
         public DB_1_0 AttachmentGet(long AttachmentID, DateTime GetFileDataIfNewerThan)
         {
-            return Begin().Store.Get("Attachment", "AttachmentID", AttachmentID, "GetFileDataIfNewerThan", GetFileDataIfNewerThan);
+            Caller s = Begin();
+            DB_1_0 result = s.Store.Get("Attachment", "AttachmentID", AttachmentID, "GetFileDataIfNewerThan", GetFileDataIfNewerThan);
+            lock (s.Store.Lock)
+            {
+                // the attachment's history (its comments and log), which the attachment window shows
+                Store.CopyRows(result, Live(s.Store.Db.ResLog).Where(r => r["AttachmentID"] != DBNull.Value && Convert.ToInt64(r["AttachmentID"]) == AttachmentID));
+            }
+            result.AcceptChanges();
+            return result;
         }
 
         [WebMethod]

@@ -226,6 +226,7 @@ Public Class EditorFormsTests
         Dim oAttachment = ds.Attachment.NewAttachmentRow
         oAttachment.ResolutionID = iResolution
         oAttachment.Title = "Attachment " & Guid.NewGuid.ToString
+        oAttachment.DepartmentID = M2Common.Main.Master.CurrentUserPrimeDepartmentID() ' the editor requires one
         ds.Attachment.AddAttachmentRow(oAttachment)
         Dim iAttachment = Main.Data.AttachmentUpdate(ds).Attachment.Cast(Of M2Common.DB_1_0.AttachmentRow).Single(Function(a) a.Title = oAttachment.Title).AttachmentID
 

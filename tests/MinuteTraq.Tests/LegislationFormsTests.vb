@@ -76,6 +76,20 @@ Public Class LegislationFormsTests
     End Sub
 
     <Test>
+    Public Sub NewFileTypeStartsOnAResetPolicyOfTheList()
+        Main.App.OpenLegiFileTypeList()
+        Dim frmList = OpenedForm(Of frmLegiFileTypeList)()
+        ClickTool(frmList, frmList.tbForm, "LegiFileTypeNew")
+        Dim frm = OpenedForm(Of frmLegiFileType)()
+        Assert.IsNotNull(frm.cboFormalNumResetPolicy.SelectedItem, "The new type's numbering resets on a policy of the list.")
+
+        ' A policy not in the list (a type saved without one reads 0) is named in the refusal.
+        frm.cboFormalNumResetPolicy.Value = 0
+        frm.cmdOK.PerformClick()
+        ClientSession.AssertRefused(frm, frm.cboFormalNumResetPolicy, "0 is not in the Reset Policy list.")
+    End Sub
+
+    <Test>
     Public Sub NewFileTypeFromTheListIsSavedOnTheServer()
         Dim iTemplateID = CInt(Main.Data.Cache.Template.Select("TemplateName = '" & SavedTemplateName(M2Common.TemplateType.LegiFile) & "'")(0)("TemplateID"))
         Main.App.OpenLegiFileTypeList()

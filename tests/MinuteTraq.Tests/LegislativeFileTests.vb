@@ -1,10 +1,13 @@
 Imports NUnit.Framework
+Imports DocumentFormat.OpenXml.Packaging
+Imports DocumentFormat.OpenXml.Wordprocessing
 
 ''' <summary>
 ''' The legislative file editor (frmResolution) as File > New > Legislative File and the recent-document
 ''' and list commands open it (Main.App.OpenResolution), against the stand-in server: a new file is saved
 ''' and a fresh request to the server reads it back; an existing file opens with its fields, is changed
-''' and saved; then the fields its save requires. Needs a display (Xvfb) and the stand-in server.
+''' and saved; then the fields its save requires; the body typed in, attachments, their comments and
+''' work items are kept with the file. Needs a display (Xvfb) and the stand-in server.
 ''' </summary>
 <TestFixture>
 Public Class LegislativeFileTests
@@ -18,6 +21,18 @@ Public Class LegislativeFileTests
                                                     End Sub)
         Main.App.OpenResolution(0, 0, True, Nothing)
         Return ClientSession.OpenedForm(Of frmResolution)()
+    End Function
+
+    ''' <summary>A new file, titled and saved with the editor's Save tool.</summary>
+    Private Function SavedNewFile() As frmResolution
+        Dim iCategory = NewCategory()
+        Dim frm = OpenNewFile(NewLegiFileType())
+        frm.txtTitle.Text = "Parks budget " & Guid.NewGuid.ToString("N")
+        frm.txtShortTitle.Text = "Parks budget"
+        frm.cboResolutionCategoryID.SelectedValue = iCategory
+        ClientSession.ClickTool(frm, frm.tbForm, "FileSave")
+        Assert.IsNotNull(frm.Tag, "The file is saved.")
+        Return frm
     End Function
 
     <Test>
@@ -127,5 +142,119 @@ Public Class LegislativeFileTests
         Dim frm = ClientSession.OpenedForm(Of frmResolution)()
         Assert.AreEqual(oFile.Title, frm.txtTitle.Text, "The new file starts from the template. " & String.Join(" | ", oBoxes))
         Assert.AreEqual("Tree planting", frm.txtShortTitle.Text)
+    End Sub
+
+    <Test>
+    Public Sub BodyAndDiscussionTypedInTheEditorAreSavedWithTheFile()
+        ' The new file starts from a Word (docx) template of the file body, as the template selector offers it.
+        Dim oBoxes = ClientSession.AnswerMessageBoxes(DialogResult.OK)
+        Dim sPath = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid.ToString("N") & ".docx")
+        Using oDoc = WordprocessingDocument.Create(sPath, DocumentFormat.OpenXml.WordprocessingDocumentType.Document)
+            oDoc.AddMainDocumentPart().Document = New Document(New Body(New Paragraph(New Run(New Text("Be it resolved")))))
+        End Using
+        Dim ds As New M2Common.DB
+        Dim oTemplate = ds.Template.NewTemplateRow
+        oTemplate.TemplateName = "Body " & Guid.NewGuid.ToString("N")
+        oTemplate.TemplateTypeID = CByte(M2Common.TemplateType.Resolution_Body)
+        oTemplate.FileFormat = "docx"
+        oTemplate.FileData = IO.File.ReadAllBytes(sPath)
+        oTemplate.Inactive = False
+        ds.Template.AddTemplateRow(oTemplate)
+        Main.Data.TemplateUpdate(ds)
+        Dim iTemplate = Main.Data.TemplateGet(0, Nothing).Template.Single(Function(t) Not t.IsTemplateNameNull AndAlso t.TemplateName = oTemplate.TemplateName).TemplateID
+        Dim iType = NewLegiFileType()
+        Dim iCategory = NewCategory()
+        ClientSession.OnShown(Of frmTemplateSelect)(Sub(dlg)
+                                                        dlg.cboLegiFileType.SelectedValue = iType
+                                                        dlg.gridMain.ActiveRow = MTCUtil.InfragisticsUtil.Grid_FindRow(dlg.gridMain, "TemplateID", CStr(iTemplate))
+                                                        dlg.cmdOK.PerformClick()
+                                                    End Sub)
+        Main.App.OpenResolution(0, 0, True, Nothing)
+        Dim frm = ClientSession.OpenedForm(Of frmResolution)()
+        StringAssert.StartsWith("Be it resolved", frm.fragBody.Text, "The body starts from the template.")
+        frm.txtTitle.Text = "Parks budget " & Guid.NewGuid.ToString("N")
+        frm.txtShortTitle.Text = "Parks budget"
+        frm.cboResolutionCategoryID.SelectedValue = iCategory
+        frm.fragBody.Text = "Be it resolved that the parks stay open"
+        frm.fragDiscussion.Text = "Discussed at the workshop"
+        ClientSession.ClickTool(frm, frm.tbForm, "FileSave")
+        Dim iID = CLng(frm.Tag)
+        frm.Close(True)
+
+        Main.App.OpenResolution(iID, 0, True, Nothing)
+        frm = ClientSession.OpenedForm(Of frmResolution)()
+        StringAssert.StartsWith("Be it resolved that the parks stay open", frm.fragBody.Text, "The body is kept. " & String.Join(" | ", oBoxes))
+        StringAssert.StartsWith("Discussed at the workshop", frm.fragDiscussion.Text)
+        CollectionAssert.IsEmpty(oBoxes)
+    End Sub
+
+    <Test>
+    Public Sub AttachFileNeedsATitle()
+        Dim oBoxes = ClientSession.AnswerMessageBoxes(DialogResult.OK)
+        Dim frm = SavedNewFile()
+        ClientSession.ClickTool(frm.tbForm, "AttachFile")
+        Dim frmAttach = ClientSession.OpenedForm(Of frmAttachment)()
+        frmAttach.cmdOK.PerformClick()
+        ClientSession.AssertRefused(frmAttach, frmAttach.txtTitle, "Required Field")
+        Assert.AreEqual(0, Main.Data.ResolutionGet(CLng(frm.Tag)).Attachment.Count, "Nothing is attached. " & String.Join(" | ", oBoxes))
+    End Sub
+
+    <Test>
+    Public Sub AttachmentCommentShowsInItsHistoryWhenReopened()
+        ' The comment's input box is a modal window: it is answered here, not by AnswerMessageBoxes.
+        ClientSession.StartMessageWatch()
+        Dim frm = SavedNewFile()
+        ClientSession.ClickTool(frm.tbForm, "AttachFile")
+        Dim frmAttach = ClientSession.OpenedForm(Of frmAttachment)()
+        frmAttach.txtTitle.Text = "Site plan"
+        ClientSession.OnDialog("Form", Sub(f)
+                                           f.Controls.OfType(Of TextBox).First.Text = "Checked with the planners"
+                                           f.AcceptButton.PerformClick()
+                                       End Sub)
+        ClientSession.ClickLink(frmAttach.lnkAddComment)
+        frmAttach.cmdOK.PerformClick()
+        ClientSession.DoEvents()
+        Dim iAttachment = Main.Data.ResolutionGet(CLng(frm.Tag)).Attachment.Single.AttachmentID
+
+        Main.App.OpenAttachment(iAttachment)
+        frmAttach = ClientSession.OpenedForm(Of frmAttachment)()
+        Dim oShown = frmAttach.gridHistory.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Where(Function(r) Not r.HiddenResolved).Select(Function(r) CStr(r.Cells("Comment").Value))
+        CollectionAssert.Contains(oShown.ToList, "Checked with the planners")
+    End Sub
+
+    <Test>
+    Public Sub WorkItemNeedsADescriptionAndIsSavedWithTheFile()
+        Dim oBoxes = ClientSession.AnswerMessageBoxes(DialogResult.OK)
+        Dim frm = SavedNewFile()
+        Dim sRefused As String = Nothing
+        ClientSession.OnShown(Of frmWorkItem)(Sub(f)
+                                                  f.cboWorkItemTypeID.SelectedValue = CByte(M2Common.WorkItemType.ResolutionApproval)
+                                                  f.cboUserID.SelectedValue = M2Common.Main.Master.CurrentUser.UserID
+                                                  f.cmdOK.PerformClick()
+                                                  sRefused = If(f.IsDisposed, "closed", f.ErrorProvider.GetError(f.txtDescription))
+                                                  f.txtDescription.Text = "Approve the budget"
+                                                  f.cmdOK.PerformClick()
+                                              End Sub)
+        ClientSession.ClickTool(frm.tbForm, "WorkItemNew")
+        Assert.AreEqual("Required Field", sRefused, "OK without a description is refused.")
+        ClientSession.ClickTool(frm, frm.tbForm, "FileSave")
+
+        Dim oSaved = Main.Data.ResolutionGet(CLng(frm.Tag)).ResolutionApproval.Single
+        Assert.AreEqual("Approve the budget", oSaved.Description, String.Join(" | ", oBoxes))
+        Assert.AreEqual(M2Common.WorkItemType.ResolutionApproval, CType(oSaved.WorkItemTypeID, M2Common.WorkItemType))
+        Assert.AreEqual(M2Common.Main.Master.CurrentUser.UserID, oSaved.UserID)
+        Assert.AreEqual(1, frm.gridResolutionApproval.Rows.Count, "The file's approvals show the work item.")
+        CollectionAssert.IsEmpty(oBoxes)
+
+        ' The work planner finds the file for the user.
+        Main.App.OpenPlanner(0)
+        Dim frmPlan As frmPlanner = Main.App.Planner
+        ClientSession.DoEvents()
+        frmPlan.cboMeetingGroups.Value = Nothing
+        frmPlan.txtText.Text = frm.txtTitle.Text
+        frmPlan.cboUser.Value = M2Common.Main.Master.CurrentUser.UserID
+        frmPlan.cmdRefresh.PerformClick()
+        ClientSession.DoEvents()
+        Assert.AreEqual({CLng(frm.Tag)}, frmPlan.gridMain.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Select(Function(r) CLng(r.Cells("ResolutionID").Value)).ToArray())
     End Sub
 End Class

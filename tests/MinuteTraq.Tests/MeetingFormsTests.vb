@@ -82,6 +82,27 @@ Public Class MeetingFormsTests
     End Sub
 
     <Test>
+    Public Sub MeetingEditorShowsAndKeepsTheMeetingsStatus()
+        ' The status list is sorted by name, in another order than the statuses' value list.
+        Dim ds As New M2Common.DB
+        Dim oNew = ds.Meeting.NewMeetingRow
+        oNew.DepartmentID = MeetingGroupID()
+        oNew.MeetingTypeID = Main.Data.Cache.MeetingType(0).MeetingTypeID
+        oNew.MeetingStatusID = M2Common.MeetingStatus.NeedsResolution
+        oNew.MeetingDate = UniqueMeetingDate()
+        ds.Meeting.AddMeetingRow(oNew)
+        Dim iID = Main.Data.MeetingUpdate(ds).Meeting(0).MeetingID
+
+        Main.App.OpenMeeting(iID)
+        Dim frm = ClientSession.OpenedForm(Of frmMeeting)()
+        Assert.AreEqual(Main.Data.Cache.MeetingStatus.FindByMeetingStatusID(M2Common.MeetingStatus.NeedsResolution).MeetingStatusName, frm.cboMeetingStatusID.Text)
+        frm.txtResolutionDueDate.ValueDateTime = oNew.MeetingDate.AddDays(-3)
+        frm.cmdOK.PerformClick()
+        ClientSession.DoEvents()
+        Assert.AreEqual(M2Common.MeetingStatus.NeedsResolution, CType(Main.Data.MeetingGet(iID, Nothing, Nothing, Nothing, 0).Meeting(0).MeetingStatusID, M2Common.MeetingStatus), String.Join(" | ", moMessages))
+    End Sub
+
+    <Test>
     Public Sub MeetingEditorRefusesAMissingDateOrItemsDueAfterTheMeeting()
         Main.App.OpenMeeting(0)
         Dim frm = ClientSession.OpenedForm(Of frmMeeting)()

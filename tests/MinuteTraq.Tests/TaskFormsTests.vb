@@ -92,6 +92,7 @@ Public Class TaskFormsTests
         frm.Show()
         ClientSession.DoEvents()
         Assert.AreEqual(CInt(M2Common.WorkItemType.Meeting), CInt(frm.cboWorkItemTypeID.SelectedValueLong), "A new work item from a meeting cell takes the file to that meeting.")
+        frm.txtDescription.Text = "Council vote"
         frm.txtInstructions.Text = "Bring it to the vote"
         frm.cmdOK.PerformClick()
         ClientSession.DoEvents()

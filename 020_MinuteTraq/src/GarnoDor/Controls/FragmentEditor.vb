@@ -229,11 +229,19 @@ Partial Public Class FragmentEditor
             If oTemplateRow.FileFormat = "xml" Then Exit Sub
 
             Dim sWorkPath As String = Main.Data.CreateWorkFileFromCached(Main.Data.GetCachedTemplatePath(oTemplateRow.TemplateID), oTemplateRow.FileFormat, "")
+            Dim sFileFormat As String = oTemplateRow.FileFormat
+            If sFileFormat = "docx" Then
+                ' docx is no editor format (txt, rtf, doc): a Word template is edited as rich text.
+                Dim sRtfPath As String = IO.Path.ChangeExtension(sWorkPath, "rtf")
+                AsposeUtil.ConvertToRTF(sWorkPath, sRtfPath)
+                sWorkPath = sRtfPath
+                sFileFormat = "rtf"
+            End If
 
             If Overwrite Then
                 ' Overwrite replaces the content, the format and the work path with the
                 ' template's. Otherwise the template is inserted at the selection.
-                LoadFile(sWorkPath, oTemplateRow.FileFormat, False)
+                LoadFile(sWorkPath, sFileFormat, False)
             Else
                 InsertFile(sWorkPath, RemoveTrailingLineFeed)
             End If
