@@ -83,8 +83,9 @@ namespace MinuteTraqServer
                     if (meetingStatuses.Count > 0 && (meeting == null || !InList(meetingStatuses, meeting, "MeetingStatusID", "MeetingStatus", "MeetingStatusName"))) return false;
                     if (users.Count > 0)
                     {
-                        bool fInitiator = IdIn(users, r["InitiatorUserID"]), fPreparer = IdIn(users, r["PreparerUserID"]);
-                        bool fSponsor = linked(db.ResolutionSponsor, "ResolutionID", id).Any(x => IdIn(users, x["UserID"]));
+                        // users by ID or by name (the work planner's user list holds names)
+                        bool fInitiator = InList(users, r, "InitiatorUserID", "UserAccount", "UserName"), fPreparer = InList(users, r, "PreparerUserID", "UserAccount", "UserName");
+                        bool fSponsor = linked(db.ResolutionSponsor, "ResolutionID", id).Any(x => InList(users, x, "UserID", "UserAccount", "UserName"));
                         bool fUser = UserFields == ResolutionFindUserFields.rfuInitiator ? fInitiator
                                    : UserFields == ResolutionFindUserFields.rfuPreparer ? fPreparer
                                    : UserFields == ResolutionFindUserFields.rfuSponsor ? fSponsor

@@ -252,7 +252,7 @@ Public Class LegislativeFileTests
         ClientSession.DoEvents()
         frmPlan.cboMeetingGroups.Value = Nothing
         frmPlan.txtText.Text = frm.txtTitle.Text
-        frmPlan.cboUser.Value = M2Common.Main.Master.CurrentUser.UserID
+        frmPlan.cboUser.Value = M2Common.Main.Master.CurrentUser.UserName ' the user list holds names
         frmPlan.cmdRefresh.PerformClick()
         ClientSession.DoEvents()
         Assert.AreEqual({CLng(frm.Tag)}, frmPlan.gridMain.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Select(Function(r) CLng(r.Cells("ResolutionID").Value)).ToArray())
