@@ -313,4 +313,45 @@ Public Class EditorFormsTests
         StringAssert.Contains(sComments, System.Text.Encoding.ASCII.GetString(oSaved.FileData), "The clerk's comments are kept.")
     End Sub
 
+    <Test>
+    Public Sub AgendaWizardsNewSectionBlankStatementAndBlankMotionAddTheirItems()
+        ' An agenda the server has (with its outline format).
+        Dim ds As New M2Common.DB With {.EnforceConstraints = False}
+        Dim oAgenda = ds.Agenda.NewAgendaRow
+        oAgenda.MeetingID = ClientSession.AddMeeting(UniqueDay().AddHours(18))
+        oAgenda.OutlineFormatID = Main.Data.Cache.OutlineFormat(0).OutlineFormatID
+        ds.Agenda.AddAgendaRow(oAgenda)
+        Dim iAgenda = Main.Data.AgendaUpdate(ds, False).Agenda(0).AgendaID
+
+        Main.App.OpenAgenda(CInt(iAgenda), 0)
+        Dim frm As frmAgenda = Main.App.Agenda
+        ClientSession.DoEvents()
+        ClickTool(frm.tbForm, "AgendaTreeNewSection")
+        ClickTool(frm.tbForm, "AgendaAddStatementBlank")
+        ClickTool(frm.tbForm, "AgendaAddMotionBlank")
+        Assert.AreEqual(3, frm.treeMain.Nodes.Count, "The outline shows the three items.")
+        ClickTool(frm.tbForm, "FileSave")
+
+        Dim oTypes = Main.Data.AgendaGet(iAgenda, 0).AgendaItem.Cast(Of M2Common.DB_1_0.AgendaItemRow).Select(Function(i) CType(i.MinutesItemTypeID, M2Common.MinutesItemType))
+        CollectionAssert.AreEquivalent({M2Common.MinutesItemType.Section, M2Common.MinutesItemType.Statement, M2Common.MinutesItemType.Motion}, oTypes, "A section, a statement and a motion were saved.")
+    End Sub
+
+    <Test>
+    Public Sub MinutesMakersRollCallItemOpensTheAttendanceGrid()
+        Dim iMeeting = ClientSession.AddMeeting(UniqueDay().AddHours(18))
+        ClientSession.StartMessageWatch()
+        Main.App.OpenMinutes(0, iMeeting)
+        Dim frm As frmMinutes = Main.App.Minutes
+        ClientSession.DoEvents()
+        ClickTool(frm.tbForm, "MinutesAddRollCall")
+        ClickTool(frm.tbForm, "MinutesRollCall")
+        Dim sTitle = frm.lblDetailsTitle.Text
+        Dim fGrid = frm.tabItemDetails.Visible AndAlso frm.pgeAttendance.Tab.Selected
+        DisposeOpenForms()
+        ' No message box came up (an invalid item type would say so).
+        ClientSession.CloseOpenForms()
+        Assert.AreEqual("Roll Call", sTitle, "The editor shows the roll call item.")
+        Assert.IsTrue(fGrid, "The roll call item shows the attendance grid.")
+    End Sub
+
 End Class

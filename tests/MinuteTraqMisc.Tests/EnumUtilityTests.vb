@@ -13,6 +13,9 @@ Public Class EnumUtilityTests
         Assert.AreEqual("Mrs.", EnumUtility.GetEnumDescription(Salutations.Mrs))
         Assert.AreEqual("Public hearing", EnumUtility.GetEnumDescription(MinutesItemType.PublicHearing))
         Assert.AreEqual("Section", EnumUtility.GetEnumDescriptionLateBound(MinutesItemType.Section))
+        ' An alias shows the stored type's own name, in both copies of the enum.
+        Assert.AreEqual("Roll call", EnumUtility.GetEnumDescription(MinutesItemType.Attendance))
+        Assert.AreEqual("Resolution", M2Common.MinutesItemType.Resolution_.ToString())
     End Sub
 
     <Test>

@@ -182,52 +182,76 @@ End Enum
 ''' <summary>
 ''' Values step by ten; AcceptMinutes, Consent and SectionHeader are older names of
 ''' MinutesAcceptance, ConsentAgenda and Section. Integer-based, so -1 can stand for no type.
+''' The further names up to 120 are as in MinuteTraqMisc.Enums.MinutesItemType: aliases of the
+''' stored type their callers stand for, and the names below 60 with values of their own stand
+''' for no stored type. Monthly to MotionNoAction (130-170) are M2Common's own kinds, which no
+''' tool makes.
 ''' </summary>
 Public Enum MinutesItemType
     Unknown = 0
+    Business = 10
+    LegiFileType = 10
+    LegislativeFile = 10
+    Resolution_ = 10
     Resolution = 10
+    ResolutionAdoption = 10
+    ResolutionMotion = 10
     PublicHearing = 20
-    MinutesAcceptance = 30
+    Public_Hearing_ = 20
     AcceptMinutes = 30
+    Discussion = 30
+    Minutes = 30
+    MinutesAcceptance = 30
+    Other = 30
     Communication = 40
+    BlankStatement = 50
+    Header = 50
     Statement = 50
+    mi_Header = 50
     Motion = 60
+    BlankMotion = 60
+    Generic = 60
+    Heading = 70
     Section = 70
+    MajorSection = 70
+    mi_Section = 70
+    Normal = 70
     SectionHeader = 70
+    AllPresent = 80
     RollCall = 80
+    Attendance = 80
+    Continuation = 80
+    Speaker_Committee = 80
     Attachment = 90
     Consent = 100
     ConsentAgenda = 100
+    Agenda = 110
+    mi_SpkSgnItem = 110
+    Speaker = 110
+    SpeakerRequest = 110
+    SpeakerSignup_Speaker = 110
+    SpeakerSignupItemResponse = 110
     SpeakerSignup = 110
+    AdHoc = 120
+    PublicComment = 120
+    PublicSpeaker = 120
     SpeakerSignupItem = 120
+    SpeakerAddendumRequest = 120
+    SpeakerSignup_Item = 120
     Monthly = 130
     OtherReports = 140
     SectionRange = 150
     Uncodified = 160
     MotionNoAction = 170
-    AdHoc = 1
     AdjournMeeting = 2
     Administrative = 3
-    Agenda = 4
     Agenda_Legacy = 5
-    AllPresent = 6
     Approval = 7
-    Attendance = 8
-    BlankMotion = 9
-    BlankStatement = 11
-    Business = 12
     Calendar = 13
     Convene = 14
     CustomSection = 15
     Departmental_Report = 16
-    Discussion = 17
-    Heading = 18
     Item = 19
-    LegiFileType = 21
-    LegislativeFile = 22
-    MajorSection = 23
-    Meeting = 24
-    Minutes = 25
     MinutesTitlePage = 26
     NewBusiness = 27
     NoActionNeeded = 28
@@ -235,32 +259,12 @@ Public Enum MinutesItemType
     OldBusiness = 31
     Ordinance = 32
     Ordinance_Draft = 33
-    Other = 34
     PlaceHolder = 35
     Procedure = 36
-    PublicComment = 37
-    PublicSpeaker = 38
-    Public_Hearing_ = 39
-    ResolutionAdoption = 41
-    ResolutionMotion = 42
-    Resolution_ = 43
-    Speaker = 44
-    SpeakerAddendumRequest = 45
-    SpeakerRequest = 46
-    SpeakerSignupItemResponse = 47
-    Speaker_Committee = 48
     Special_Order = 49
     SubSection = 51
+    Meeting = 52
     Topic = 52
-    mi_Header = 53
-    mi_Section = 54
-    mi_SpkSgnItem = 55
-    Continuation = 56
-    Generic = 57
-    Header = 58
-    SpeakerSignup_Item = 120
-    SpeakerSignup_Speaker = 110
-    Normal = 59
 End Enum
 
 ''' <summary>

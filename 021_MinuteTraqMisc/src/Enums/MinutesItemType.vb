@@ -1,46 +1,74 @@
 Namespace Enums
     ''' <summary>
     ''' Values step by ten inside the Byte range of 0 to 255, and Unknown is the zero default.
+    ''' The further names that the agenda and minutes code reads are aliases of the stored type
+    ''' that its callers show them to stand for (e.g. MajorSection, BlankStatement, BlankMotion
+    ''' are what the Agenda Wizard's tools add: Section, Statement, Motion; Attendance is the
+    ''' Roll Call item). The names below 60 that keep values of their own stand for no stored
+    ''' type (the outline root, Topic or Meeting, and older kinds the progress and title code
+    ''' lists); M2Common.MinutesItemType has the same names and values. Within each value the
+    ''' names are ordered so that ToString gives the main name (Resolution rather than
+    ''' Resolution_, Section rather than MajorSection); check again after adding a name.
     ''' </summary>
     Public Enum MinutesItemType As Byte
         Unknown = 0
+        Business = 10
+        LegiFileType = 10
+        LegislativeFile = 10
+        Resolution_ = 10
         Resolution = 10
+        ResolutionAdoption = 10
+        ResolutionMotion = 10
+        Public_Hearing_ = 20
         PublicHearing = 20
+        AcceptMinutes = 30
+        Discussion = 30
+        Minutes = 30
+        Other = 30
         MinutesAcceptance = 30
         Communication = 40
+        BlankStatement = 50
+        Header = 50
+        mi_Header = 50
         Statement = 50
+        BlankMotion = 60
+        Generic = 60
         Motion = 60
+        Heading = 70
+        MajorSection = 70
+        mi_Section = 70
         Section = 70
+        Normal = 70
+        AllPresent = 80
+        Attendance = 80
+        Continuation = 80
         RollCall = 80
+        Speaker_Committee = 80
         Attachment = 90
         ConsentAgenda = 100
+        Consent = 100
+        Agenda = 110
+        mi_SpkSgnItem = 110
+        Speaker = 110
+        SpeakerRequest = 110
+        SpeakerSignup_Speaker = 110
+        SpeakerSignupItemResponse = 110
         SpeakerSignup = 110
+        AdHoc = 120
+        PublicComment = 120
+        PublicSpeaker = 120
+        SpeakerAddendumRequest = 120
         SpeakerSignupItem = 120
-        AcceptMinutes = 30
-        AdHoc = 1
+        SpeakerSignup_Item = 120
         AdjournMeeting = 2
         Administrative = 3
-        Agenda = 4
         Agenda_Legacy = 5
-        AllPresent = 6
         Approval = 7
-        Attendance = 8
-        BlankMotion = 9
-        BlankStatement = 11
-        Business = 12
         Calendar = 13
-        Consent = 100
         Convene = 14
         CustomSection = 15
         Departmental_Report = 16
-        Discussion = 17
-        Heading = 18
         Item = 19
-        LegiFileType = 21
-        LegislativeFile = 22
-        MajorSection = 23
-        Meeting = 24
-        Minutes = 25
         MinutesTitlePage = 26
         NewBusiness = 27
         NoActionNeeded = 28
@@ -48,31 +76,11 @@ Namespace Enums
         OldBusiness = 31
         Ordinance = 32
         Ordinance_Draft = 33
-        Other = 34
         PlaceHolder = 35
         Procedure = 36
-        PublicComment = 37
-        PublicSpeaker = 38
-        Public_Hearing_ = 39
-        ResolutionAdoption = 41
-        ResolutionMotion = 42
-        Resolution_ = 43
-        Speaker = 44
-        SpeakerAddendumRequest = 45
-        SpeakerRequest = 46
-        SpeakerSignupItemResponse = 47
-        Speaker_Committee = 48
         Special_Order = 49
         SubSection = 51
         Topic = 52
-        mi_Header = 53
-        mi_Section = 54
-        mi_SpkSgnItem = 55
-        Continuation = 56
-        Generic = 57
-        Header = 58
-        SpeakerSignup_Item = 120
-        SpeakerSignup_Speaker = 110
-        Normal = 59
+        Meeting = 52
     End Enum
 End Namespace
