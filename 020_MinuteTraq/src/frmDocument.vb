@@ -60,7 +60,8 @@ Public Class frmDocument
 
     Private Sub cmdNext_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdNext.Click
         If SaveRecord(False) = MsgBoxResult.Yes Then
-            OpenRecord(0)
+            ' The next document is of the type of the one just saved.
+            OpenRecord(0, moRecord.DocumentTypeID)
         End If
     End Sub
 

@@ -162,6 +162,26 @@ Public Class DocumentFormsTests
     End Sub
 
     <Test>
+    Public Sub DocumentSaveAndNewKeepsTheTypeForTheNextDocument()
+        Dim iTypeID As Integer = NewDocumentType()
+        Dim sFirst As String = "Lease " & Guid.NewGuid.ToString("N")
+        Dim sNext As String = "Lease " & Guid.NewGuid.ToString("N")
+        ClientSession.ClickMainTool("FileNewDocument", CStr(iTypeID))
+        Dim oEditor = ClientSession.OpenedForm(Of frmDocument)()
+        oEditor.txtTitle.Text = sFirst
+        oEditor.cmdNext.PerformClick()
+        ClientSession.DoEvents()
+        Assert.AreEqual(iTypeID, CInt(oEditor.cboDocumentTypeID.SelectedValue), "The next document is of the same type.")
+        oEditor.txtTitle.Text = sNext
+        oEditor.cmdOK.PerformClick()
+        ClientSession.DoEvents()
+
+        For Each sTitle As String In {sFirst, sNext}
+            Assert.AreEqual(1, Main.Data.DocumentFind(iTypeID, MinuteTraqService.DocumentFindTextFields.dftAll, sTitle, MinuteTraqService.DocumentFindDateFields.dfdtAll, Date.MinValue, Date.MaxValue, MinuteTraqService.DocumentFindLookupFields.dflAll, String.Empty, MinuteTraqService.DocumentFindNumberFields.dfnAll, 0, 0, 10).Document.Count, sTitle & " is saved under its type.")
+        Next
+    End Sub
+
+    <Test>
     Public Sub MinutesSearchFindsTheMinutesOfAMeeting()
         Dim sTitle As String = "Minutes " & Guid.NewGuid.ToString("N")
         Dim ds As New M2Common.DB
