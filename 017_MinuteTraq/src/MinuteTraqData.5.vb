@@ -118,9 +118,10 @@ Partial Public Class MinuteTraqData
             If dRow.IsNull(FileDataColumn) = False Then
                 ' The file is written to the cache and FileData is cleared, so the dataset no
                 ' longer carries the bytes.
-                SaveCachedFile(FileType, dRow(IDColumn), DirectCast(dRow(FileDataColumn), Byte()), dRow(FileUpdatedColumn))
+                ' A table without an update stamp (FileUpdatedColumn Nothing) keeps the time of writing.
+                SaveCachedFile(FileType, dRow(IDColumn), DirectCast(dRow(FileDataColumn), Byte()), If(FileUpdatedColumn Is Nothing, Now, dRow(FileUpdatedColumn)))
                 dRow(FileDataColumn) = System.DBNull.Value
-            ElseIf dRow.IsNull(FileUpdatedColumn) = False Then
+            ElseIf FileUpdatedColumn IsNot Nothing AndAlso dRow.IsNull(FileUpdatedColumn) = False Then
                 aMultiRows.Add(dRow)
             End If
         Next

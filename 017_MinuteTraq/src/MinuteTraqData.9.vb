@@ -177,7 +177,8 @@ Partial Public Class MinuteTraqData
       ' Files are saved only for a single-record fetch. A full reload with ID 0 brings rows
       ' without writing any files.
       If MediaEventID <> 0 Then
-        Call SaveCachedFiles(DataFileType.MediaEventDoc, dsCache, "MediaEvent", "FileData", "FileUpdated", Nothing, Nothing)
+        ' A MediaEvent row carries no update stamp (no FileUpdated column).
+        Call SaveCachedFiles(DataFileType.MediaEventDoc, dsCache, "MediaEvent", "FileData", Nothing, Nothing, Nothing)
       End If
       CacheMerge(Nothing, dsCache)
       RaiseEvent RefreshMediaEvents(MTDataAction.MediaEventGet, dsCache)

@@ -56,6 +56,25 @@ Public Class MediaFormsTests
     End Sub
 
     <Test>
+    Public Sub SavedMediaEventOpensFromTheList()
+        Dim oBoxes = ClientSession.AnswerMessageBoxes(DialogResult.OK)
+        Dim ds As New M2Common.DB
+        Dim oEvent = ds.MediaEvent.NewMediaEventRow
+        oEvent.MediaEventTypeID = SavedMediaEventTypeID()
+        oEvent.Title = "Town hall " & Guid.NewGuid.ToString("N")
+        oEvent.EventDate = New Date(2026, 3, 4, 18, 0, 0)
+        ds.MediaEvent.AddMediaEventRow(oEvent)
+        Dim iEventID = Main.Data.MediaEventUpdate(ds).MediaEvent(0).MediaEventID
+
+        ClientSession.ClickMainTool("ListsMediaEvents")
+        Dim frmList = ClientSession.OpenedForm(Of frmMediaEventList)()
+        ClientSession.SelectRow(frmList.gridMain, "MediaEventID", iEventID)
+        ClientSession.ClickTool(frmList, frmList.tbForm, "MediaEventEdit")
+
+        Assert.AreEqual(oEvent.Title, ClientSession.OpenedForm(Of frmMediaEvent)().txtTitle.Text, "The event opens in its editor. " & String.Join(" | ", oBoxes))
+    End Sub
+
+    <Test>
     Public Sub NewTaidenConfigurationFromTheListIsSaved()
         Dim oBoxes = ClientSession.AnswerMessageBoxes(DialogResult.OK)
         Main.App.OpenTaidenConfigList()
