@@ -28,6 +28,8 @@ Partial Public Class MinuteTraqApp
     ''' </summary>
     Public Sub Load()
         LoadOptions()
+        ' The agency's terms, with the startup data and after each save, are the ones the program shows.
+        AddHandler Main.Data.RefreshTerms, Sub(Action, dsReturn) Terminology.RefreshData(Main.Data.Cache.Terminology)
     End Sub
 
     ''' <summary>

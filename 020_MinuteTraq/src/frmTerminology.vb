@@ -65,12 +65,14 @@ Public Class frmTerminology
 #Region "Fetch"
 
     ''' <summary>
-    ''' Copies the cached rows into the grid's data set.
+    ''' Copies the cached rows into the grid's data set, with a new row (its default value, saved
+    ''' with the list) for each of the program's terms the agency has not saved yet.
     ''' </summary>
     Private Sub ShowList()
         dsMain.Terminology.Clear()
         dsMain.Merge(Main.Data.Cache.Terminology)
         dsMain.Terminology.AcceptChanges()
+        Main.App.Terminology.CreateMissingRows(dsMain)
     End Sub
 
     Private Sub TermsRefresh()

@@ -265,22 +265,16 @@ Public Class LegislationFormsTests
     End Sub
 
     <Test>
-    Public Sub ChangedTermIsSavedOnTheServer()
-        ' A fresh server holds no terms: one is put there first.
-        Dim ds As New M2Common.DB
-        Dim oNew = ds.Terminology.NewTerminologyRow
-        oNew.TerminologyName = "Term " & Guid.NewGuid.ToString("N")
-        oNew.Value = "Ordinance"
-        ds.Terminology.AddTerminologyRow(oNew)
-        Main.Data.TerminologyUpdate(ds)
-        Dim iID = Main.Data.Cache.Terminology.Select("TerminologyName = " & M2Common.Util.Quote(oNew.TerminologyName))(0)("TerminologyID")
-
-        Main.App.OpenTerminologyList()
+    Public Sub ChangedTermIsSavedOnTheServerAndUsedByTheProgram()
+        ' Lists > Terms lists each of the program's terms (with its default until the agency saves its own).
+        ClientSession.ClickMainTool("ListsTerms")
         Dim frm = OpenedForm(Of frmTerminology)()
-        frm.dsMain.Terminology.FindByTerminologyID(CInt(iID)).Value = "Bylaw"
+        Dim sValue = "Watch " & Guid.NewGuid.ToString("N").Substring(0, 8)
+        frm.dsMain.Terminology.Single(Function(r) r.TerminologyName = "Web Portal Video Link").Value = sValue
         ClickTool(frm, frm.tbForm, "FileSave")
 
-        Assert.AreEqual("Bylaw", Main.Data.StartupDataGet().Terminology.FindByTerminologyID(CInt(iID)).Value)
+        Assert.AreEqual(sValue, Main.App.Terminology.WebPortalVideoLink, "The program uses the agency's term.")
+        Assert.AreEqual(sValue, Main.Data.StartupDataGet().Terminology.Single(Function(r) r.TerminologyName = "Web Portal Video Link").Value)
     End Sub
 
     <Test>
