@@ -86,10 +86,7 @@ Public Class frmChangePassword
     End Sub
 
     Private Sub cmdOK_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdOK.Click
-        If Not SavePassword() Then
-            ' The button sets DialogResult OK, which would end the dialog.
-            Me.DialogResult = System.Windows.Forms.DialogResult.None
-        End If
+        If SavePassword() Then Me.DialogResult = System.Windows.Forms.DialogResult.OK
     End Sub
 
 #End Region

@@ -48,10 +48,9 @@ Public Class frmCommunication
 
     Private Sub cmdOK_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdOK.Click
         If SaveRecord(False) <> MsgBoxResult.Cancel Then
+            ' Saved: shown as a dialog, it ends with OK (the button carries none, so a refusal keeps it open).
+            Me.DialogResult = System.Windows.Forms.DialogResult.OK
             Close(True)
-        Else
-            ' The button sets DialogResult OK, which would end a modal form.
-            Me.DialogResult = System.Windows.Forms.DialogResult.None
         End If
     End Sub
 

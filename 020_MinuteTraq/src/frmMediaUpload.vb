@@ -53,10 +53,7 @@ Public Class frmMediaUpload
     End Sub
 
     Private Sub cmdOK_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdOK.Click
-        If Not UploadMedia() Then
-            ' The button sets DialogResult OK, which would end the dialog.
-            Me.DialogResult = System.Windows.Forms.DialogResult.None
-        End If
+        If UploadMedia() Then Me.DialogResult = System.Windows.Forms.DialogResult.OK
     End Sub
 
     ''' <summary>

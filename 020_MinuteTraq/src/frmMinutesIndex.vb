@@ -34,10 +34,7 @@ Public Class frmMinutesIndex
     End Sub
 
     Private Sub cmdOK_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdOK.Click
-        If Not ValidateAll(True) OrElse Not BuildIndex() Then
-            ' The button sets DialogResult OK, which would end the dialog.
-            Me.DialogResult = System.Windows.Forms.DialogResult.None
-        End If
+        If ValidateAll(True) AndAlso BuildIndex() Then Me.DialogResult = System.Windows.Forms.DialogResult.OK
     End Sub
 
     Private Function BuildIndex() As Boolean

@@ -43,7 +43,8 @@ Public Class frmNumberResolutions
     Private Sub cmdOK_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdOK.Click
         If lstLegiFileTypes.CheckedItems.Count = 0 Then
             MsgBox("Check at least one file type to number.", MsgBoxStyle.Exclamation, Me.Text)
-            Me.DialogResult = System.Windows.Forms.DialogResult.None
+        Else
+            Me.DialogResult = System.Windows.Forms.DialogResult.OK
         End If
     End Sub
 

@@ -82,7 +82,6 @@ Partial Class frmPublish
         'cmdOK
         '
         Me.cmdOK.Location = New System.Drawing.Point(196, 112)
-        Me.cmdOK.DialogResult = System.Windows.Forms.DialogResult.OK
         Me.cmdOK.Name = "cmdOK"
         Me.cmdOK.Size = New System.Drawing.Size(92, 23)
         Me.cmdOK.TabIndex = 5

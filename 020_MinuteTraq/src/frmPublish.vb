@@ -55,7 +55,8 @@ Public Class frmPublish
     Private Sub cmdOK_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdOK.Click
         If chkPublish.Checked AndAlso (txtPublish.ValueDateTimeNullable Is Nothing OrElse cboWebUploadVersions.SelectedValue Is Nothing) Then
             MsgBox("Enter the publish date and the versions to publish.", MsgBoxStyle.Exclamation, Me.Text)
-            Me.DialogResult = System.Windows.Forms.DialogResult.None
+        Else
+            Me.DialogResult = System.Windows.Forms.DialogResult.OK
         End If
     End Sub
 

@@ -85,7 +85,6 @@ Partial Class frmResChangeFileType
         'cmdOK
         '
         Me.cmdOK.Location = New System.Drawing.Point(216, 132)
-        Me.cmdOK.DialogResult = System.Windows.Forms.DialogResult.OK
         Me.cmdOK.Name = "cmdOK"
         Me.cmdOK.Size = New System.Drawing.Size(92, 23)
         Me.cmdOK.TabIndex = 5

@@ -50,9 +50,7 @@ Public Class frmResChangePreparer
     End Property
 
     Private Sub cmdOK_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdOK.Click
-        If Not ValidateAll(True) OrElse NewPreparer Is Nothing Then
-            Me.DialogResult = System.Windows.Forms.DialogResult.None
-        End If
+        If ValidateAll(True) AndAlso NewPreparer IsNot Nothing Then Me.DialogResult = System.Windows.Forms.DialogResult.OK
     End Sub
 
 End Class

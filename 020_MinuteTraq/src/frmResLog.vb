@@ -70,11 +70,9 @@ Public Class frmResLog
     Private Sub cmdOK_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdOK.Click
         If SaveReason Is Nothing AndAlso txtComment.IsEmpty Then
             MsgBox("Select a reason or enter a comment for this change.", MsgBoxStyle.Exclamation, Me.Text)
-            Me.DialogResult = System.Windows.Forms.DialogResult.None
             Return
         End If
         If Not ValidateAll(True) Then
-            Me.DialogResult = System.Windows.Forms.DialogResult.None
             Return
         End If
 
@@ -95,6 +93,7 @@ Public Class frmResLog
         If moResolution IsNot Nothing AndAlso chkIncrementRevision.Checked Then
             moResolution.RevisionNum = CShort(If(moResolution.IsRevisionNumNull, 0, moResolution.RevisionNum) + 1)
         End If
+        Me.DialogResult = System.Windows.Forms.DialogResult.OK
     End Sub
 
 End Class

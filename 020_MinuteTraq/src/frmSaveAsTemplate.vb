@@ -74,10 +74,7 @@ Public Class frmSaveAsTemplate
     End Sub
 
     Private Sub cmdOK_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdOK.Click
-        If Not ValidateAll(True) OrElse Not SaveTemplate() Then
-            ' The button sets DialogResult OK, which would end the dialog.
-            Me.DialogResult = System.Windows.Forms.DialogResult.None
-        End If
+        If ValidateAll(True) AndAlso SaveTemplate() Then Me.DialogResult = System.Windows.Forms.DialogResult.OK
     End Sub
 
     Private Function SaveTemplate() As Boolean

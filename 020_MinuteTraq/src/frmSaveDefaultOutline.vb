@@ -52,7 +52,6 @@ Public Class frmSaveDefaultOutline
     Private Sub cmdOK_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdOK.Click
         If lstMeetingTypes.CheckedItems.Count = 0 Then
             MsgBox("Check the meeting types that get this outline.", MsgBoxStyle.Exclamation, Me.Text)
-            Me.DialogResult = System.Windows.Forms.DialogResult.None
             Return
         End If
 
@@ -72,9 +71,9 @@ Public Class frmSaveDefaultOutline
             Next
             Main.Data.MeetingTypeUpdate(dsTypes)
             MsgBox("The default outline has been saved for: " & String.Join(", ", lstNames) & ".", MsgBoxStyle.Information, "Default Outline Saved")
+            Me.DialogResult = System.Windows.Forms.DialogResult.OK
         Catch ex As Exception
             ExUtil.ExBox(ex, MsgBoxStyle.Critical, "Error Saving Default Outline")
-            Me.DialogResult = System.Windows.Forms.DialogResult.None
         End Try
     End Sub
 

@@ -112,8 +112,8 @@ Public Class frmTemplateSelect
         End If
         If sProblem IsNot Nothing Then
             MsgBox(sProblem, MsgBoxStyle.Exclamation, Me.Text)
-            ' The button sets DialogResult OK, which would end the dialog.
-            Me.DialogResult = System.Windows.Forms.DialogResult.None
+        Else
+            Me.DialogResult = System.Windows.Forms.DialogResult.OK
         End If
     End Sub
 

@@ -48,10 +48,7 @@ Public Class frmTranscriptUpload
     End Sub
 
     Private Sub cmdOK_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdOK.Click
-        If Not UploadTranscript() Then
-            ' The button sets DialogResult OK, which would end the dialog.
-            Me.DialogResult = System.Windows.Forms.DialogResult.None
-        End If
+        If UploadTranscript() Then Me.DialogResult = System.Windows.Forms.DialogResult.OK
     End Sub
 
     Private Function UploadTranscript() As Boolean

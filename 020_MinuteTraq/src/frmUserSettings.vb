@@ -30,9 +30,15 @@ Public Class frmUserSettings
         chkPDFPrintingAlwaysProcessPDFs.Checked = Main.App.PDFPrintingAlwaysProcessPDFs
     End Sub
 
+    Private Sub txtCount_Validate(ByVal sender As Object, ByVal e As FormValidationEventArgs) Handles txtMRUMaxCount.Validate, txtWorkFileRetention.Validate, txtPlannerWarningDays.Validate, txtPlannerCriticalDays.Validate
+        ' Typed text the box has not yet checked on leaving it (a sign alone, "-") is no count.
+        Dim oBox As NumberBox = DirectCast(sender, NumberBox)
+        If Not oBox.IsEmpty AndAlso Not IsNumeric(oBox.Text) Then e.SetError("This value is not a number.")
+    End Sub
+
     Private Sub txtPlannerCriticalDays_Validate(ByVal sender As Object, ByVal e As FormValidationEventArgs) Handles txtPlannerCriticalDays.Validate
         ' The planner warns first and turns critical later, closer to the due date.
-        If txtPlannerCriticalDays.IsEmpty OrElse txtPlannerWarningDays.IsEmpty Then Return
+        If Not IsNumeric(txtPlannerCriticalDays.Text) OrElse Not IsNumeric(txtPlannerWarningDays.Text) Then Return
         If txtPlannerCriticalDays.ValueInt32 > txtPlannerWarningDays.ValueInt32 Then
             e.SetError("The critical days must not be more than the warning days.")
         End If
@@ -40,8 +46,6 @@ Public Class frmUserSettings
 
     Private Sub cmdOK_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdOK.Click
         If Not ValidateAll(True) Then
-            ' The button sets DialogResult OK, which would end the dialog.
-            Me.DialogResult = System.Windows.Forms.DialogResult.None
             Return
         End If
 
@@ -56,6 +60,7 @@ Public Class frmUserSettings
         Main.App.PDFPrintingAlwaysProcessPDFs = chkPDFPrintingAlwaysProcessPDFs.Checked
         Main.App.SaveUserOptions()
         MinuteTraq.GarnoDor.Controls.TextBox.DisableProperCase = Main.App.DisableProperCasingGlobal OrElse Main.App.EditOptionDisableProperCasing
+        Me.DialogResult = System.Windows.Forms.DialogResult.OK
     End Sub
 
 End Class

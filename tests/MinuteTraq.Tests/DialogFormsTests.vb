@@ -311,4 +311,71 @@ Public Class DialogFormsTests
         Assert.AreEqual("History of the Agenda", oForm.Text)
     End Sub
 
+    ''' <summary>
+    ''' Shows dialog T through its command; in it, Refuse makes an entry that OK refuses and clicks OK. Once the
+    ''' dialog's own loop has run on, what Read finds in it is returned and the dialog is closed (Nothing when
+    ''' the refusal ended the dialog), as Cancel closes it.
+    ''' </summary>
+    Private Function AfterRefusal(Of T As Form)(ByVal Refuse As Action(Of T), ByVal Read As Func(Of T, String), ByVal Command As Action) As String
+        Dim sShown As String = Nothing
+        ClientSession.OnShown(Of T)(Sub(f)
+                                        Refuse(f)
+                                        ClientSession.OnShown(Of T)(Sub(g)
+                                                                         sShown = Read(g)
+                                                                         g.DialogResult = DialogResult.Cancel
+                                                                     End Sub)
+                                    End Sub)
+        Command()
+        Return sShown
+    End Function
+
+    <Test>
+    Public Sub RefusedEntriesStayInTheirOpenDialogs()
+        Dim oMessages = ClientSession.AnswerMessageBoxes(DialogResult.OK)
+        Dim iMeetingID As Integer = Main.Data.Cache.Meeting(0).MeetingID
+
+        Assert.AreEqual("Changed-2y", AfterRefusal(Of frmChangePassword)(Sub(f)
+                                                                              f.txtOldPassword.Text = "admin"
+                                                                              f.txtNewPassword.Text = "Changed-2y"
+                                                                              f.txtConfirm.Text = "Changed-3z"
+                                                                              f.cmdOK.PerformClick()
+                                                                          End Sub, Function(f) f.txtNewPassword.Text, Sub() ClientSession.ClickMainTool("ToolsChangePassword")), "Change Password: a confirmation that differs.")
+        Assert.AreEqual(CStr(iMeetingID), AfterRefusal(Of frmMediaUpload)(Sub(f)
+                                                                               f.cboMeetingID.SelectedValue = iMeetingID
+                                                                               f.cmdOK.PerformClick()
+                                                                           End Sub, Function(f) CStr(f.cboMeetingID.SelectedValue), Sub() ClientSession.ClickMainTool("ToolsMediaUpload")), "Media Upload: no file.")
+        Assert.AreEqual("12/31/2025", AfterRefusal(Of frmMinutesIndex)(Sub(f)
+                                                                            f.txtDateFrom.Text = String.Empty
+                                                                            f.txtDateTo.ValueDateTime = New Date(2025, 12, 31)
+                                                                            f.cmdOK.PerformClick()
+                                                                        End Sub, Function(f) f.txtDateTo.ValueDateTime.ToString("M/d/yyyy", Globalization.CultureInfo.InvariantCulture), Sub() ClientSession.ClickMainTool("ToolsMinutesIndex")), "Minutes Index: no start date.")
+        Assert.AreEqual("open", AfterRefusal(Of frmTemplateSelect)(Sub(f)
+                                                                        f.cboLegiFileType.SelectedValue = Nothing
+                                                                        f.cmdOK.PerformClick()
+                                                                    End Sub, Function(f) "open", Sub() Main.App.OpenResolution(0, 0, True, Nothing)), "New legislative file: no type.")
+        StringAssert.Contains("do not match", String.Join(" | ", oMessages))
+    End Sub
+
+    <Test>
+    Public Sub UserSettingsRefuseACountThatIsNoNumber()
+        ClientSession.AnswerMessageBoxes(DialogResult.OK)
+        Dim iBefore As Integer = Main.App.MRUMaxCount
+        Dim oThrown As Exception = Nothing
+        Dim sError As String = Nothing
+        Dim sShown = AfterRefusal(Of frmUserSettings)(Sub(f)
+                                                          f.txtMRUMaxCount.Text = "-"
+                                                          Try
+                                                              f.cmdOK.PerformClick()
+                                                          Catch ex As Exception
+                                                              oThrown = ex
+                                                          End Try
+                                                          sError = f.ErrorProvider.GetError(f.txtMRUMaxCount)
+                                                      End Sub, Function(f) f.txtMRUMaxCount.Text, Sub() ClientSession.ClickMainTool("ToolsUserSettings"))
+
+        Assert.IsNull(oThrown)
+        Assert.AreEqual("This value is not a number.", sError)
+        Assert.AreEqual("-", sShown, "The dialog stays open with the entry.")
+        Assert.AreEqual(iBefore, Main.App.MRUMaxCount)
+    End Sub
+
 End Class
