@@ -731,7 +731,7 @@ Public Class frmUpdate
 
         Dim sDefaultInstallDir As String = ""
         'CHECK 32 and 64-BIT PROGRAM FILES - seems as though 64-bit 'ProgramFiles' returns the 32-bit program files.
-        If Environment.GetEnvironmentVariable("PROCESSOR_ARCHITECTURE").Contains("64") Then
+        If InStr(Environment.GetEnvironmentVariable("PROCESSOR_ARCHITECTURE"), "64") > 0 Then
             sProgramFiles = Environment.GetEnvironmentVariable("ProgramFiles(x86)")
             sDefaultInstallDir = FileFindFirst(Path.Combine(sProgramFiles, "GarnoDor\MinuteTraq\"), sProgram)
             If (sDefaultInstallDir IsNot Nothing) Then Return sDefaultInstallDir

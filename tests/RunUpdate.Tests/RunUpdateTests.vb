@@ -245,4 +245,17 @@ Public Class RunUpdateTests
         Assert.IsFalse(moRunUpdate.HasExited, "RunUpdate ended without showing its error")
     End Sub
 
+    <Test>
+    Public Sub CommandLine_ProgramThatIsNowhere_IsSaidNotToBeFound()
+        Dim sProgram As String = Path.GetFileName(msProgramPath)
+        StartRunUpdate(Path.Combine(msFolder, "gone", sProgram), "verbosemode")
+
+        ' After the settings and the running update, Program Files is searched (PROCESSOR_ARCHITECTURE is unset
+        ' here); found nowhere, RunUpdate shows "Unable to locate the program directory to update."
+        WaitForLog("Looking for " & sProgram & " in path: ")
+        Thread.Sleep(3000)
+        StringAssert.DoesNotContain("Waiting for program to exit", ReadLog())
+        Assert.IsFalse(moRunUpdate.HasExited, "RunUpdate ended without showing its error")
+    End Sub
+
 End Class
