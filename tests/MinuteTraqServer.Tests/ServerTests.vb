@@ -93,7 +93,7 @@ Public Class ServerTests
     Public Sub Connect_WithAWrongPassword_IsRefused()
         Dim ex As Exception = Assert.Catch(Sub() Connect("wrong"))
 
-        StringAssert.Contains("Invalid login or password", ex.Message)
+        Assert.AreEqual("Invalid login or password.", ex.Message, "The fault carries the message only (no server stack trace).")
         Assert.IsFalse(moData.Connected)
         Assert.IsNull(Main.Master.ConnectionInfo.ConnectServer)
     End Sub
