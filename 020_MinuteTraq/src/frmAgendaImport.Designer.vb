@@ -172,7 +172,6 @@ Partial Class frmAgendaImport
         'cmdOK
         '
         Me.cmdOK.Location = New System.Drawing.Point(276, 296)
-        Me.cmdOK.DialogResult = System.Windows.Forms.DialogResult.OK
         Me.cmdOK.Name = "cmdOK"
         Me.cmdOK.Size = New System.Drawing.Size(92, 23)
         Me.cmdOK.TabIndex = 13

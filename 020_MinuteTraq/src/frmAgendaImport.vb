@@ -98,7 +98,6 @@ Public Class frmAgendaImport
     Private Sub cmdOK_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdOK.Click
         Dim sError As String = Nothing
         If Not ValidateAll(True) Then
-            Me.DialogResult = System.Windows.Forms.DialogResult.None
             Return
         ElseIf Not IO.File.Exists(txtPathFull.Text.Trim) Then
             sError = "The Full version " & txtPathFull.Text & " was not found."
@@ -109,7 +108,8 @@ Public Class frmAgendaImport
         End If
         If sError IsNot Nothing Then
             MsgBox(sError, MsgBoxStyle.Exclamation, Me.Text)
-            Me.DialogResult = System.Windows.Forms.DialogResult.None
+        Else
+            Me.DialogResult = System.Windows.Forms.DialogResult.OK
         End If
     End Sub
 

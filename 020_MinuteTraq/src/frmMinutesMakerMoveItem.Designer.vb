@@ -95,7 +95,6 @@ Partial Class frmMinutesMakerMoveItem
         'cmdOK
         '
         Me.cmdOK.Location = New System.Drawing.Point(256, 176)
-        Me.cmdOK.DialogResult = System.Windows.Forms.DialogResult.OK
         Me.cmdOK.Name = "cmdOK"
         Me.cmdOK.Size = New System.Drawing.Size(92, 23)
         Me.cmdOK.TabIndex = 6

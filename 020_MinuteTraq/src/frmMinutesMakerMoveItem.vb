@@ -88,7 +88,7 @@ Public Class frmMinutesMakerMoveItem
     End Sub
 
     Private Sub cmdOK_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdOK.Click
-        If Not ValidateAll(True) Then Me.DialogResult = System.Windows.Forms.DialogResult.None
+        If ValidateAll(True) Then Me.DialogResult = System.Windows.Forms.DialogResult.OK
     End Sub
 
 End Class

@@ -73,7 +73,6 @@ Partial Class frmResolutionApproval
         'cmdOK
         '
         Me.cmdOK.Location = New System.Drawing.Point(236, 216)
-        Me.cmdOK.DialogResult = System.Windows.Forms.DialogResult.OK
         Me.cmdOK.Name = "cmdOK"
         Me.cmdOK.Size = New System.Drawing.Size(92, 23)
         Me.cmdOK.TabIndex = 4

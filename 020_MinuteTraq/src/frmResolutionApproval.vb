@@ -69,9 +69,9 @@ Public Class frmResolutionApproval
     Private Sub cmdOK_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdOK.Click
         Try
             Update(txtComment.Text.Trim)
+            Me.DialogResult = System.Windows.Forms.DialogResult.OK
         Catch ex As Exception
             ExUtil.ExBox(ex, MsgBoxStyle.Exclamation, "Error Updating Approval")
-            Me.DialogResult = System.Windows.Forms.DialogResult.None
         End Try
     End Sub
 
