@@ -20,9 +20,12 @@ Partial Public Class MinuteTraqData
     If oTSI Is Nothing Then
       '  Using supplied Default template
       sTemplatePath = GetCachedTemplatePath(CInt(DefaultTemplateFromType(TemplateType)))
+      ' Fetched from the server when not cached yet (as the forms do before they read a template's file).
+      If Not IO.File.Exists(sTemplatePath) Then TemplateGet(CInt(DefaultTemplateFromType(TemplateType)), String.Empty)
     ElseIf Not oTSI.IsTemplateIDNull Then
       '  Using Standard Outline
       sTemplatePath = GetCachedTemplatePath(oTSI.TemplateID)
+      If Not IO.File.Exists(sTemplatePath) Then TemplateGet(oTSI.TemplateID, String.Empty)
     ElseIf Not oTSI.IsFileFormatNull Then
       '  Using Custom Outline 
       '  Get file from cache

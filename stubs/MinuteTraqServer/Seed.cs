@@ -2,8 +2,11 @@ using System.Collections.Generic;
 // Stand-in for the MinuteTraq server: the first data of the agency "master" (the agency itself,
 // the user admin/admin, the accounts the boardroom kiosk and voter sign in with, lookup tables
 // from M2Common's (else MinuteTraqMisc's, else DB_1_0's enumX) enums, a few departments, a meeting location, meeting
-// types and meetings).
+// types and meetings), and the supplied default templates and template set.
 using System;
+using System.IO;
+using DocumentFormat.OpenXml.Packaging;
+using W = DocumentFormat.OpenXml.Wordprocessing;
 using System.Data;
 using M2Common;
 
@@ -35,6 +38,65 @@ namespace MinuteTraqServer
             var examples = new Dictionary<int, string> { { 0, "(none)" }, { 1, "Default" }, { 2, "Not Specified" }, { 10, "Automatic" }, { 20, "I." }, { 25, "i." }, { 40, "A." }, { 45, "a." }, { 60, "1." } };
             foreach (DataRow r in s.Db.Tables["OutlineFormat"].Rows)
                 if (r["Example"] == DBNull.Value && examples.ContainsKey(Convert.ToInt32(r["OutlineFormatID"]))) r["Example"] = examples[Convert.ToInt32(r["OutlineFormatID"])];
+            DefaultTemplates(s);
+        }
+
+        /// <summary>
+        /// The templates the server supplies, which 017 GetTemplateSetItemTemplatePath falls back to when the
+        /// template set has no item of a type (DefaultTemplateFromType: the template whose ID is the type, or the
+        /// named default for the printout), under the IDs the generators and forms ask for: 011's headers and item
+        /// inserts (Generator: agenda 30, minutes 40, legal notice 75, DBUtil.MinutesItemTypeToInsertTemplateType
+        /// 50-58), the Minutes Maker's document and items (frmMinutes.14), the letters' (frmLetters) and the
+        /// legislative file printout (type LegiFile, offered by the file type editor). Each is a small .docx of the
+        /// merge fields ({Field}) that 011 and WordUtil fill. Also the default template set (DefaultTemplateSets.Default),
+        /// which a meeting whose type and group name none generates with. Added where missing, on every start.
+        /// </summary>
+        public static void DefaultTemplates(Store s)
+        {
+            string[] header = { "{AgencyName}", "{MeetName}", "{MeetDate}" }, item = { "{OutlineNum} {ItemTitle}" };
+            AddTemplate(s, 10, TemplateType.Minutes, "Minutes", header);
+            AddTemplate(s, 16, TemplateType.MinutesAcceptance, "Minutes Acceptance", item);
+            AddTemplate(s, 17, TemplateType.LegiFile, "Legislative File Printout", "{ResTypeName} {ResNumFull}", "{ResTitle}");
+            AddTemplate(s, 22, TemplateType.ConsentAgenda, "Consent Agenda", item);
+            AddTemplate(s, 30, TemplateType.HeaderAgenda, "Agenda", header);
+            AddTemplate(s, 40, TemplateType.HeaderMinutes, "Minutes Header", header);
+            AddTemplate(s, 42, TemplateType.Legal, "Legal Notice", "{ResNumFull} {ResTitle}");
+            AddTemplate(s, 43, TemplateType.Form_SignOff, "Sign-Off Sheet", "{ResNumFull} {ResTitle}");
+            AddTemplate(s, 50, TemplateType.InsertLegislativeFile, "Legislative File Insert", "{OutlineNum} {ResNumFull} {ItemTitle}");
+            AddTemplate(s, 51, TemplateType.InsertPublicHearing, "Public Hearing Insert", item);
+            AddTemplate(s, 52, TemplateType.InsertMinutesAcceptance, "Minutes Acceptance Insert", item);
+            AddTemplate(s, 53, TemplateType.InsertCommunication, "Communication Insert", item);
+            AddTemplate(s, 54, TemplateType.InsertStatement, "Statement Insert", item);
+            AddTemplate(s, 55, TemplateType.InsertMotion, "Motion Insert", item);
+            AddTemplate(s, 56, TemplateType.InsertSection, "Section Insert", item);
+            AddTemplate(s, 57, TemplateType.InsertRollCall, "Roll Call Insert", item);
+            AddTemplate(s, 58, TemplateType.InsertConsentAgenda, "Consent Agenda Insert", item);
+            AddTemplate(s, 60, TemplateType.PublicHearing, "Public Hearing", item);
+            AddTemplate(s, 62, TemplateType.Communication, "Communication", item);
+            AddTemplate(s, 63, TemplateType.Statement, "Statement", item);
+            AddTemplate(s, 65, TemplateType.Motion, "Motion", item);
+            AddTemplate(s, 67, TemplateType.Section, "Section", item);
+            AddTemplate(s, 68, TemplateType.RollCall, "Roll Call", item);
+            AddTemplate(s, 75, TemplateType.InsertLegalNotice, "Legal Notice Insert", "{ResNumFull} {ResTitle}");
+            if (s.Db.TemplateSet.Rows.Find((int)DefaultTemplateSets.Default) != null) return;
+            DataRow set = s.Db.TemplateSet.NewRow();
+            set["TemplateSetID"] = (int)DefaultTemplateSets.Default; set["TemplateSetName"] = "Default"; set["Predefined"] = true;
+            Store.FillRequired(set);
+            s.Db.TemplateSet.Rows.Add(set);
+        }
+
+        private static void AddTemplate(Store s, int id, TemplateType type, string name, params string[] paragraphs)
+        {
+            if (s.Db.Template.Rows.Find(id) != null) return;
+            var doc = new MemoryStream();
+            using (var w = WordprocessingDocument.Create(doc, DocumentFormat.OpenXml.WordprocessingDocumentType.Document))
+                w.AddMainDocumentPart().Document = new W.Document(new W.Body(Array.ConvertAll(paragraphs, p => new W.Paragraph(new W.Run(new W.Text(p))))));
+            DataRow r = s.Db.Template.NewRow();
+            r["TemplateID"] = id; r["TemplateTypeID"] = (byte)type; r["TemplateName"] = name; r["FileFormat"] = "docx";
+            r["Description"] = "Supplied default"; r["PredefinedTemplate"] = true; r["FileData"] = doc.ToArray();
+            r["Created"] = r["Updated"] = r["FileUpdated"] = new DateTime(2000, 1, 1);
+            Store.FillRequired(r);
+            s.Db.Template.Rows.Add(r);
         }
 
         public static void Fill(Store s)
@@ -78,7 +140,7 @@ namespace MinuteTraqServer
             s.AddRow("UserDepartment", r => { r["UserID"] = admin["UserID"]; r["DepartmentID"] = clerk["DepartmentID"]; r["Prime"] = true; r["Initiator"] = true; r["Preparer"] = true; r["Approver"] = true; });
             council["OrganizerUserID"] = admin["UserID"];
 
-            DataRow chambers = s.AddRow("MeetingLocation", r => { r["MeetingLocationName"] = "Council Chambers"; r["Address1"] = "1 City Hall Plaza"; });
+            DataRow chambers = s.AddRow("MeetingLocation", r => { r["MeetingLocationName"] = "Council Chambers"; r["Address1"] = "1 City Hall Plaza"; r["AddressCity"] = r["AddressState"] = r["AddressPostal"] = ""; });
             DataRow regular = s.AddRow("MeetingType", r => { r["MeetingGroupID"] = council["DepartmentID"]; r["MeetingTypeName"] = "Regular Council Meeting"; r["PublicMeeting"] = true; r["RecordedMeeting"] = true; r["Inactive"] = false; });
             DataRow special = s.AddRow("MeetingType", r => { r["MeetingGroupID"] = council["DepartmentID"]; r["MeetingTypeName"] = "Special Council Meeting"; r["PublicMeeting"] = true; r["Inactive"] = false; });
             DataRow pc = s.AddRow("MeetingType", r => { r["MeetingGroupID"] = planning["DepartmentID"]; r["MeetingTypeName"] = "Planning Commission Meeting"; r["PublicMeeting"] = true; r["Inactive"] = false; });
