@@ -3561,6 +3561,8 @@ Partial Public Class DB_1_0
             Me.columnAgendaID.AllowDBNull = false
             Me.columnAgendaID.Unique = true
             Me.columnAutoLockAddedDocuments.DefaultValue = CType(false,Boolean)
+            Me.columnOutlineFormatID.DefaultValue = CType(10,Byte)
+            Me.columnWebUploadVersions.DefaultValue = CType(30,Byte)
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _

@@ -116,9 +116,9 @@ Partial Public Class frmAgenda
             Dim aMeetings As MeetingRow()
             With Data.Cache
                 If iDirection < 0 Then
-                    aMeetings = .Meeting.Select("MeetingDate < " & Util.SQLDateTime(meeting.MeetingDate), "MeetingDate DESC").Cast(Of MeetingRow).ToArray
+                    aMeetings = .Meeting.Select("DepartmentID = " & miMeetingGroupID & " AND MeetingDate < " & Util.SQLDateTime(meeting.MeetingDate), "MeetingDate DESC").Cast(Of MeetingRow).ToArray
                 Else
-                    aMeetings = .Meeting.Select("MeetingDate > " & Util.SQLDateTime(meeting.MeetingDate), "MeetingDate ASC").Cast(Of MeetingRow).ToArray
+                    aMeetings = .Meeting.Select("DepartmentID = " & miMeetingGroupID & " AND MeetingDate > " & Util.SQLDateTime(meeting.MeetingDate), "MeetingDate ASC").Cast(Of MeetingRow).ToArray
                 End If
             End With
             If Not (aMeetings Is Nothing Or aMeetings.Length = 0) Then

@@ -75,9 +75,10 @@ Partial Class frmAgenda
                 Next
                 dsMain.Merge(dsResult)
             End If
-            dsMain.AcceptChanges()
+            ' The record is found again before AcceptChanges, whose row events the outline listeners compare with it.
             Dim oSaved As AgendaRow = CType(dsMain.Agenda.Select("MeetingID=" & iMeetingID).FirstOrDefault, AgendaRow)
             If oSaved IsNot Nothing Then moRecord = oSaved
+            dsMain.AcceptChanges()
             If ShowSaved Then StandardUtil.PlaySound(ApplicationSound.Save)
             Return MsgBoxResult.Yes
         Catch ex As Exception

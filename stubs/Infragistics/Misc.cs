@@ -97,7 +97,8 @@ namespace Infragistics.Win.Misc
         public bool UseHotTracking { get; set; }
         public bool ShowOutline { get; set; } = true;
         public bool UseAppStyling { get; set; }
-        public bool AcceptsFocus { get { return GetStyle(ControlStyles.Selectable); } set { SetStyle(ControlStyles.Selectable, value); } }
+        /// <summary>False keeps the button out of the tab order; it still clicks (a WinForms button that can't be selected takes no click).</summary>
+        public bool AcceptsFocus { get { return TabStop; } set { TabStop = value; } }
         public bool WrapText { get; set; } = true;
     }
 

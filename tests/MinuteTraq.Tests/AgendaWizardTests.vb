@@ -1,0 +1,80 @@
+Imports NUnit.Framework
+
+''' <summary>
+''' The agenda wizard of a new meeting (Main.App.OpenAgenda(0, MeetingID), as its command opens it) and its own tools,
+''' against the stand-in server (ClientSession): the Consent Agenda and Roll Call tools add their items, which Save keeps
+''' through closing and reopening; Next/Previous Meeting open the neighbouring meetings of the group. Needs a display (Xvfb).
+''' </summary>
+<TestFixture>
+Public Class AgendaWizardTests
+    Inherits ClientSessionFixture
+
+    ''' <summary>A day no other test's meetings use.</summary>
+    Private Shared Function UniqueDay() As Date
+        Return Today.AddYears(300).AddDays(New Random(Guid.NewGuid.GetHashCode).Next(1, 300000)).AddHours(18)
+    End Function
+
+    ''' <summary>
+    ''' The new meeting's agenda in the wizard, with a consent agenda and a roll call added by their tools (a message box
+    ''' that nobody answers fails the test in CloseOpenForms).
+    ''' </summary>
+    Private Shared Function NewAgendaWithItems(iMeeting As Integer) As frmAgenda
+        ClientSession.StartMessageWatch()
+        Main.App.OpenAgenda(0, iMeeting)
+        Dim frm As frmAgenda = Main.App.Agenda
+        ClientSession.DoEvents()
+        ClientSession.ClickTool(frm.tbForm, "AgendaAddConsentAgenda")
+        ClientSession.ClickTool(frm.tbForm, "AgendaAddRollCall")
+        Return frm
+    End Function
+
+    <Test>
+    Public Sub NewAgendaKeepsItsItemsThroughSaveCloseAndReopen()
+        Dim iMeeting = ClientSession.AddMeeting(UniqueDay())
+        Dim frm = NewAgendaWithItems(iMeeting)
+        Assert.AreEqual(2, frm.treeMain.Nodes.Count, "The tree shows the consent agenda and the roll call.")
+        ClientSession.ClickTool(frm.tbForm, "FileSave")
+        frm.Close()
+        ClientSession.DoEvents()
+        Assert.IsTrue(frm.IsDisposed, "The saved agenda closes.")
+
+        Main.App.OpenAgenda(0, iMeeting)
+        ClientSession.DoEvents()
+        CollectionAssert.AreEqual({"I. Consent Agenda", "II. Roll Call"}, Main.App.Agenda.treeMain.Nodes.Cast(Of Infragistics.Win.UltraWinTree.UltraTreeNode).Select(Function(n) n.Text).ToArray())
+        ' No message box came up (one the watch closed fails the test here).
+        ClientSession.CloseOpenForms()
+        Assert.AreEqual(2, Main.Data.AgendaGet(0, iMeeting).AgendaItem.Count, "The server holds each item once.")
+    End Sub
+
+    <Test>
+    Public Sub NextAndPreviousMeetingOpenTheNeighbouringMeetingsOfTheGroup()
+        Dim dDay = UniqueDay()
+        Dim iBefore = ClientSession.AddMeeting(dDay), iMeeting = ClientSession.AddMeeting(dDay.AddDays(2)), iAfter = ClientSession.AddMeeting(dDay.AddDays(4))
+        ' A meeting of another group between them is passed over.
+        Dim iGroup = Main.Data.Cache.Meeting.FindByMeetingID(iMeeting).DepartmentID
+        Dim ds As New M2Common.DB
+        Dim oOther = ds.Meeting.NewMeetingRow
+        oOther.DepartmentID = CInt(Main.Data.Cache.Department.Select("MeetingGroup = True AND DepartmentID <> " & iGroup)(0)("DepartmentID"))
+        oOther.MeetingTypeID = Main.Data.Cache.MeetingType(0).MeetingTypeID
+        oOther.MeetingStatusID = M2Common.MeetingStatus.Scheduled
+        oOther.MeetingDate = dDay.AddDays(3)
+        ds.Meeting.AddMeetingRow(oOther)
+        Main.Data.MeetingUpdate(ds)
+
+        ClientSession.StartMessageWatch()
+        Main.App.OpenAgenda(0, iMeeting)
+        Dim frm As frmAgenda = Main.App.Agenda
+        ClientSession.DoEvents()
+        Dim oMessages = ClientSession.AnswerMessageBoxes(DialogResult.No) ' the unsaved new agendas are not kept
+        Dim fnTitle = Function(iID As Integer) Main.Data.Cache.Util.GetMeetingDate(iID, "Unknown", "M/d/yyyy h:mm tt") & " Agenda"
+        frm.cmdNextMeeting.PerformClick()
+        ClientSession.DoEvents()
+        Assert.AreEqual(fnTitle(iAfter), frm.Text, "Next Meeting opens the group's next meeting.")
+        frm.cmdPreviousMeeting.PerformClick()
+        frm.cmdPreviousMeeting.PerformClick()
+        ClientSession.DoEvents()
+        Assert.AreEqual(fnTitle(iBefore), frm.Text, "Previous Meeting opens the group's meeting before.")
+        Assert.IsTrue(oMessages.All(Function(m) m.StartsWith("Save Changes?")), String.Join(" | ", oMessages))
+    End Sub
+
+End Class
