@@ -1,9 +1,11 @@
 Imports NUnit.Framework
+Imports DocumentFormat.OpenXml.Packaging
 
 ''' <summary>
 ''' The agenda wizard of a new meeting (Main.App.OpenAgenda(0, MeetingID), as its command opens it) and its own tools,
 ''' against the stand-in server (ClientSession): the Consent Agenda and Roll Call tools add their items, which Save keeps
-''' through closing and reopening; Next/Previous Meeting open the neighbouring meetings of the group. Needs a display (Xvfb).
+''' through closing and reopening; Next/Previous Meeting open the neighbouring meetings of the group; Generate builds the
+''' agenda document (011, from the supplied default templates) holding the items, and Publish runs. Needs a display (Xvfb).
 ''' </summary>
 <TestFixture>
 Public Class AgendaWizardTests
@@ -75,6 +77,32 @@ Public Class AgendaWizardTests
         ClientSession.DoEvents()
         Assert.AreEqual(fnTitle(iBefore), frm.Text, "Previous Meeting opens the group's meeting before.")
         Assert.IsTrue(oMessages.All(Function(m) m.StartsWith("Save Changes?")), String.Join(" | ", oMessages))
+    End Sub
+
+    <Test>
+    Public Sub GenerateBuildsTheAgendaDocumentHoldingItsItemsAndPublishRuns()
+        Dim iMeeting = ClientSession.AddMeeting(UniqueDay())
+        Dim frm = NewAgendaWithItems(iMeeting)
+        ClientSession.ClickTool(frm.tbForm, "FileSave")
+        ' As for a new user, no template is cached yet: the supplied ones come from the server.
+        IO.Directory.Delete(IO.Path.GetDirectoryName(Main.Data.GetCachedTemplatePath(0)), True)
+        Dim oMessages = ClientSession.AnswerMessageBoxes(DialogResult.OK)
+        ClientSession.OnShown(Of frmGenerateParameters)(Sub(f) f.cmdOK.PerformClick())
+        ClientSession.ClickTool(frm.tbForm, "AgendaGenerate")
+        ClientSession.ClickTool(frm.tbForm, "FileSave")
+        ClientSession.OnShown(Of frmPublish)(Sub(f) f.cmdOK.PerformClick())
+        ClientSession.ClickTool(frm.tbForm, "AgendaPublish")
+        Assert.AreEqual(1, oMessages.Count, String.Join(" | ", oMessages))
+        StringAssert.StartsWith("Agenda Generated", oMessages(0))
+
+        ' The document the server keeps for the agenda holds the items.
+        Dim iAgenda = Main.Data.AgendaGet(0, iMeeting).Agenda(0).AgendaID
+        Main.Data.AgendaGet(iAgenda, 0, #1/2/0001#, #12/29/9999#, #12/29/9999#, #12/29/9999#)
+        Using oDoc = WordprocessingDocument.Open(Main.Data.GetCachedFilePath(M2Common.DataFileType.Agenda, iAgenda, Nothing), False)
+            Dim sText = String.Join(" | ", oDoc.MainDocumentPart.Document.Body.Elements(Of DocumentFormat.OpenXml.Wordprocessing.Paragraph).Select(Function(p) p.InnerText))
+            StringAssert.Contains("Consent Agenda", sText)
+            StringAssert.Contains("Roll Call", sText)
+        End Using
     End Sub
 
 End Class

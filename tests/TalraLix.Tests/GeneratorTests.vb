@@ -99,7 +99,7 @@ Public Class GeneratorTests
     accepted.Save(mRetriever.GetDataFilePath(M2Common.DataFileType.MinutesFinalPDF, 9, "pdf"), Aspose.Words.SaveFormat.Pdf)
     Dim dest = Path.Combine(mFolder, "packet.pdf")
 
-    Dim output = M2Generator.GeneratePacket(mRetriever, TemplateSetDocType.Agenda, 1, New GenerateParams, ds)
+    Dim output = M2Generator.GeneratePacket(mRetriever, TemplateSetDocType.Agenda, 1, New GenerateParams With {.BuildAppendix = True}, ds)
     output.SavePacket(dest)
 
     Assert.AreEqual(3, PdfPageCount(dest))

@@ -681,7 +681,9 @@ End Enum
 ''' <summary>
 ''' Which version of an agenda or minutes a template set item (header, packet, page numbering)
 ''' belongs to. The names of the form FullAgenda, PublicAgenda... are older names of AgendaFull,
-''' AgendaPublic...; Agenda and Minutes are the full versions.
+''' AgendaPublic...; Agenda and Minutes are the full versions. The packets of a version (AgendaPackets...) are
+''' that version, which 011 generates (GeneratingAgenda, GetPageNumColName); Auto is the board's version (it
+''' keeps the confidential files, as the board's does) and GA (general audience) the public one.
 ''' </summary>
 Public Enum TemplateSetDocType
     FullAgenda = 10
@@ -693,9 +695,9 @@ Public Enum TemplateSetDocType
     AgendaBoard = 12
     AgendaStaff = 13
     StaffAgenda = 13
-    AgendaAuto = 14
+    AgendaAuto = 12
     AgendaCC = 15
-    AgendaGA = 16
+    AgendaGA = 11
     FullAgendaPortrait = 17
     PublicAgendaPortrait = 18
     BoardsAgenda = 19
@@ -708,9 +710,9 @@ Public Enum TemplateSetDocType
     BoardMinutes = 22
     MinutesStaff = 23
     StaffMinutes = 23
-    MinutesAuto = 24
+    MinutesAuto = 22
     MinutesCC = 25
-    MinutesGA = 26
+    MinutesGA = 21
     Full = 30
     [Public] = 31
     Board = 32
@@ -718,22 +720,22 @@ Public Enum TemplateSetDocType
     Appendix = 34
     PublicAppendix = 35
     StaffAppendix = 36
-    AgendaPackets = 40
-    AgendaPacketFull = 40
-    PublicAgendaPackets = 41
-    AgendaPacketPublic = 41
-    AgendaPacketBoardMember = 42
-    BoardAgendaPackets = 42
-    StaffAgendaPackets = 43
-    AgendaPacketStaff = 43
-    MinutesPackets = 44
-    MinutesPacketFull = 44
-    PublicMinutesPackets = 45
-    MinutesPacketPublic = 45
-    MinutesPacketBoardMember = 46
-    BoardMinutesPackets = 46
-    MinutesPacketStaff = 47
-    StaffMinutesPackets = 47
+    AgendaPackets = 10
+    AgendaPacketFull = 10
+    PublicAgendaPackets = 11
+    AgendaPacketPublic = 11
+    AgendaPacketBoardMember = 12
+    BoardAgendaPackets = 12
+    StaffAgendaPackets = 13
+    AgendaPacketStaff = 13
+    MinutesPackets = 20
+    MinutesPacketFull = 20
+    PublicMinutesPackets = 21
+    MinutesPacketPublic = 21
+    MinutesPacketBoardMember = 22
+    BoardMinutesPackets = 22
+    MinutesPacketStaff = 23
+    StaffMinutesPackets = 23
     PublicMeetingPacket = 48
     BoardMeetingPacket = 49
     StaffMeetingPacket = 50
