@@ -18,6 +18,8 @@ Partial Class frmAgenda
         moRecord = Nothing
         If AgendaID <> 0 OrElse MeetingID <> 0 Then
             Dim dsAgenda As M2Common.DB = Main.Data.AgendaGet(AgendaID, MeetingID)
+            ' The server's rows hold no changes: the documents the data layer moved to its cache (their FileData cleared) are none.
+            dsAgenda.AcceptChanges()
             ' The grids' row filters read moRecord while the merge fills them: the fetched row
             ' stands in until dsMain's own row is found below.
             moRecord = If(AgendaID <> 0, dsAgenda.Agenda.FindByAgendaID(CInt(AgendaID)), CType(dsAgenda.Agenda.Select("MeetingID=" & MeetingID).FirstOrDefault, AgendaRow))

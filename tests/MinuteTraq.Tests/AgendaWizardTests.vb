@@ -5,7 +5,8 @@ Imports DocumentFormat.OpenXml.Packaging
 ''' The agenda wizard of a new meeting (Main.App.OpenAgenda(0, MeetingID), as its command opens it) and its own tools,
 ''' against the stand-in server (ClientSession): the Consent Agenda and Roll Call tools add their items, which Save keeps
 ''' through closing and reopening; Next/Previous Meeting open the neighbouring meetings of the group; Generate builds the
-''' agenda document (011, from the supplied default templates) holding the items, and Publish runs. Needs a display (Xvfb).
+''' agenda document (011, from the supplied default templates) holding the items, Publish runs, and the agenda reopened
+''' with its documents closes without asking. Needs a display (Xvfb).
 ''' </summary>
 <TestFixture>
 Public Class AgendaWizardTests
@@ -92,6 +93,12 @@ Public Class AgendaWizardTests
         ClientSession.ClickTool(frm.tbForm, "FileSave")
         ClientSession.OnShown(Of frmPublish)(Sub(f) f.cmdOK.PerformClick())
         ClientSession.ClickTool(frm.tbForm, "AgendaPublish")
+        ' Reopened with its documents, the unchanged agenda closes without asking.
+        frm.Close()
+        Main.App.OpenAgenda(0, iMeeting)
+        ClientSession.DoEvents()
+        Main.App.Agenda.Close()
+        ClientSession.DoEvents()
         Assert.AreEqual(1, oMessages.Count, String.Join(" | ", oMessages))
         StringAssert.StartsWith("Agenda Generated", oMessages(0))
 
