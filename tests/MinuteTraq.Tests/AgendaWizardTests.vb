@@ -3,7 +3,7 @@ Imports DocumentFormat.OpenXml.Packaging
 
 ''' <summary>
 ''' The agenda wizard of a new meeting (Main.App.OpenAgenda(0, MeetingID), as its command opens it) and its own tools,
-''' against the stand-in server (ClientSession): the Consent Agenda and Roll Call tools add their items, which Save keeps
+''' against the stand-in server (ClientSession): the tools add two sections and an item of each kind, which Save keeps
 ''' through closing and reopening; Next/Previous Meeting open the neighbouring meetings of the group; Generate builds the
 ''' agenda document (011, from the supplied default templates) holding the items, Publish runs, and the agenda reopened
 ''' with its documents closes without asking. Needs a display (Xvfb).
@@ -18,16 +18,17 @@ Public Class AgendaWizardTests
     End Function
 
     ''' <summary>
-    ''' The new meeting's agenda in the wizard, with a consent agenda and a roll call added by their tools (a message box
-    ''' that nobody answers fails the test in CloseOpenForms).
+    ''' The new meeting's agenda in the wizard, with a consent agenda, a roll call, two sections, a statement and a motion
+    ''' added by their tools (a message box that nobody answers fails the test in CloseOpenForms).
     ''' </summary>
     Private Shared Function NewAgendaWithItems(iMeeting As Integer) As frmAgenda
         ClientSession.StartMessageWatch()
         Main.App.OpenAgenda(0, iMeeting)
         Dim frm As frmAgenda = Main.App.Agenda
         ClientSession.DoEvents()
-        ClientSession.ClickTool(frm.tbForm, "AgendaAddConsentAgenda")
-        ClientSession.ClickTool(frm.tbForm, "AgendaAddRollCall")
+        For Each sTool In {"AgendaAddConsentAgenda", "AgendaAddRollCall", "AgendaTreeNewSection", "AgendaTreeNewSection", "AgendaAddStatementBlank", "AgendaAddMotionBlank"}
+            ClientSession.ClickTool(frm.tbForm, sTool)
+        Next
         Return frm
     End Function
 
@@ -35,7 +36,7 @@ Public Class AgendaWizardTests
     Public Sub NewAgendaKeepsItsItemsThroughSaveCloseAndReopen()
         Dim iMeeting = ClientSession.AddMeeting(UniqueDay())
         Dim frm = NewAgendaWithItems(iMeeting)
-        Assert.AreEqual(2, frm.treeMain.Nodes.Count, "The tree shows the consent agenda and the roll call.")
+        Assert.AreEqual(6, frm.treeMain.Nodes.Count, "The tree shows an item of each kind.")
         ClientSession.ClickTool(frm.tbForm, "FileSave")
         frm.Close()
         ClientSession.DoEvents()
@@ -43,10 +44,10 @@ Public Class AgendaWizardTests
 
         Main.App.OpenAgenda(0, iMeeting)
         ClientSession.DoEvents()
-        CollectionAssert.AreEqual({"I. Consent Agenda", "II. Roll Call"}, Main.App.Agenda.treeMain.Nodes.Cast(Of Infragistics.Win.UltraWinTree.UltraTreeNode).Select(Function(n) n.Text).ToArray())
+        CollectionAssert.AreEqual({"I. Consent Agenda", "II. Roll Call", "III. New Section", "IV. New Section", "V. Statement", "VI. Motion"}, Main.App.Agenda.treeMain.Nodes.Cast(Of Infragistics.Win.UltraWinTree.UltraTreeNode).Select(Function(n) n.Text).ToArray())
         ' No message box came up (one the watch closed fails the test here).
         ClientSession.CloseOpenForms()
-        Assert.AreEqual(2, Main.Data.AgendaGet(0, iMeeting).AgendaItem.Count, "The server holds each item once.")
+        Assert.AreEqual(6, Main.Data.AgendaGet(0, iMeeting).AgendaItem.Count, "The server holds each item once.")
     End Sub
 
     <Test>
@@ -107,8 +108,9 @@ Public Class AgendaWizardTests
         Main.Data.AgendaGet(iAgenda, 0, #1/2/0001#, #12/29/9999#, #12/29/9999#, #12/29/9999#)
         Using oDoc = WordprocessingDocument.Open(Main.Data.GetCachedFilePath(M2Common.DataFileType.Agenda, iAgenda, Nothing), False)
             Dim sText = String.Join(" | ", oDoc.MainDocumentPart.Document.Body.Elements(Of DocumentFormat.OpenXml.Wordprocessing.Paragraph).Select(Function(p) p.InnerText))
-            StringAssert.Contains("Consent Agenda", sText)
-            StringAssert.Contains("Roll Call", sText)
+            For Each sTitle In {"Consent Agenda", "Roll Call", "New Section", "Statement", "Motion"}
+                StringAssert.Contains(sTitle, sText)
+            Next
         End Using
     End Sub
 
