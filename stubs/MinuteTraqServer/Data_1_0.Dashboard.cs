@@ -1,7 +1,7 @@
 // Stand-in for the MinuteTraq server: the dashboard's data (DashboardGet). The legislative files that
 // have a work item still open (pending, or skipped when asked), updated or created since the start
-// date, with all their work items; the open tasks; the attachments with an open review, with their
-// reviews. The client narrows these down to the caller's own items.
+// date, with all their work items; the open tasks with their assignments; the attachments with an
+// open review, with their reviews. The client narrows these down to the caller's own items.
 using System;
 using System.Collections.Generic;
 using System.Data;
@@ -34,7 +34,10 @@ namespace MinuteTraqServer
                 CopyResolutionHeaders(result, files);
                 Store.CopyRows(result, Live(db.ResolutionApproval).Where(a => kept.Contains(Convert.ToInt64(a["ResolutionID"]))));
 
-                Store.CopyRows(result, Live(db.Task).Where(t => ToInt(t["TaskStatusID"]) != (int)TaskStatus.Completed));
+                List<DataRow> tasks = Live(db.Task).Where(t => ToInt(t["TaskStatusID"]) != (int)TaskStatus.Completed).ToList();
+                HashSet<long> taskIds = new HashSet<long>(tasks.Select(t => Convert.ToInt64(t["TaskID"])));
+                Store.CopyRows(result, tasks);
+                Store.CopyRows(result, Live(db.TaskAssignment).Where(a => a["TaskID"] != DBNull.Value && taskIds.Contains(Convert.ToInt64(a["TaskID"]))));
 
                 List<DataRow> reviews = Live(db.AttachmentReview).Where(v => ToInt(v["AttachmentReviewStatusID"]) < (int)AttachmentReviewStatus.Final).ToList();
                 HashSet<long> attachments = new HashSet<long>(reviews.Select(v => Convert.ToInt64(v["AttachmentID"])));

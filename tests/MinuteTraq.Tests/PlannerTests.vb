@@ -105,6 +105,28 @@ Public Class PlannerTests
     End Sub
 
     <Test>
+    Public Sub DashboardShowsTheTaskAssignedToTheUser()
+        Dim ds As New M2Common.DB With {.EnforceConstraints = False}
+        Dim oTask = ds.Task.NewTaskRow
+        oTask.Subject = "Task " & Guid.NewGuid.ToString("N")
+        oTask.TaskStatusID = M2Common.TaskStatusID.Pending
+        oTask.DueDate = Today.AddDays(3)
+        ds.Task.AddTaskRow(oTask)
+        Dim oAssignment = ds.TaskAssignment.NewTaskAssignmentRow
+        oAssignment.TaskID = oTask.TaskID
+        oAssignment.UserID = M2Common.Main.Master.CurrentUser.UserID
+        ds.TaskAssignment.AddTaskAssignmentRow(oAssignment)
+        Main.Data.TaskUpdate(ds)
+
+        Main.App.OpenDashboard()
+        Dim frm As frmDashboard = Main.App.Dashboard
+        ClientSession.DoEvents()
+        Assert.IsTrue(frm.gridTask.Visible AndAlso frm.pnlTask.Visible, "The task list shows.")
+        Assert.IsTrue(frm.gridTask.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Any(Function(r) CStr(r.Cells("Subject").Value) = oTask.Subject AndAlso Not r.HiddenResolved), "The user's task is listed.")
+        frm.Close()
+    End Sub
+
+    <Test>
     Public Sub RightClickOnAnAgendaItemSelectsItAndTheTaskPaneShowsIt()
         Dim ds As New M2Common.DB With {.EnforceConstraints = False}
         Dim oAgenda = ds.Agenda.NewAgendaRow
