@@ -264,6 +264,8 @@ Public Class frmActiveDirectorySync
                 oRow.Password = Settings.DefaultUserPassword
                 oRow.ChangePW = True
                 oRow.RecipientAutoUpdate = True
+                ' The account editor reads the salutation as the bulk import writes it (no null).
+                oRow.Salutation = String.Empty
                 CopyDirectoryUser(oUser, oRow)
                 ds.UserAccount.AddUserAccountRow(oRow)
                 iAdded += 1

@@ -64,7 +64,7 @@ Partial Public Class frmUserAccount
         MyBase.Close()
     End Sub
 
-    Private Sub cmdOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdOK.Click
         ' Close(True) skips OnClosing's prompt, since the record was just saved.
         If SaveRecord(False) <> MsgBoxResult.Cancel Then Close(True)
     End Sub
@@ -74,11 +74,11 @@ Partial Public Class frmUserAccount
         Close(mfOnTheFly)
     End Sub
 
-    Private Sub cmdCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCancel.Click
         Close(True)
     End Sub
 
-    Private Sub cmdNext_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdNext_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdNext.Click
         ' Only a Yes result moves on to a fresh record; No and Cancel stay here.
         If SaveRecord(False) = MsgBoxResult.Yes Then
             OpenRecord(0)

@@ -105,8 +105,12 @@ namespace MinuteTraqServer
 
         private string IdentityPath { get { return Path.ChangeExtension(mPath, ".identity"); } }
 
-        /// <summary>Next free value of an auto-increment key (numbered from 1 up, never reused).</summary>
-        public long NextId(DataTable table, DataColumn column)
+        /// <summary>
+        /// Next free value of an auto-increment key (numbered from 1 up, or above floor, never reused). The
+        /// accounts that callers add are numbered from 1000 up: the client protects IDs under 1000 as the
+        /// system's own accounts (M2Common DBUtil.IsUserProtected), as the seeded ones are.
+        /// </summary>
+        public long NextId(DataTable table, DataColumn column, long floor = 0)
         {
             if (mIdentity == null)
             {
@@ -125,6 +129,7 @@ namespace MinuteTraqServer
                 if (r.RowState == DataRowState.Deleted || r[column] == DBNull.Value) continue;
                 iMax = Math.Max(iMax, Convert.ToInt64(r[column]));
             }
+            iMax = Math.Max(iMax, floor);
             mIdentity[table.TableName] = iMax + 1;
             return iMax + 1;
         }
@@ -307,7 +312,7 @@ namespace MinuteTraqServer
                         if (!fServerKey && (oOld == DBNull.Value || Convert.ToInt64(oOld) >= 0)) continue;
                         bool fTaken = oOld != DBNull.Value && st.Rows.Find(ToColumnType(st.PrimaryKey[0], oOld)) != null;
                         if (oOld != DBNull.Value && Convert.ToInt64(oOld) > 0 && !fTaken) continue;
-                        long iNew = NextId(st, st.PrimaryKey[0]);
+                        long iNew = NextId(st, st.PrimaryKey[0], st.TableName == "UserAccount" ? 999 : 0);
                         bool fWasReadOnly = t.Columns[sKey].ReadOnly;
                         t.Columns[sKey].ReadOnly = false;
                         r[sKey] = Convert.ChangeType(iNew, t.Columns[sKey].DataType);

@@ -154,6 +154,15 @@ Public Class DirectorySyncTests
         Assert.AreEqual(Login("b") & "@mail.example", oOld.Email)
         Assert.AreEqual("Planner b", oOld.Title)
         Assert.IsFalse(oAccounts.Any(Function(u) u.UserLogin.EndsWith(Login("c"))), "Someone outside the group gets no account.")
+
+        ' The new account opens in Tools > User Manager > Edit.
+        ClientSession.ClickMainTool("ToolsUserManager")
+        Dim oList = ClientSession.OpenedForm(Of frmUserAccountList)()
+        ClientSession.ClickTool(oList.tbForm, "UserAccountRefresh")
+        ClientSession.SelectRow(oList.gridMain, "UserID", oNew.UserID)
+        ClientSession.ClickTool(oList.tbForm, "UserAccountEdit")
+        Assert.AreEqual("Person A", ClientSession.OpenedForm(Of frmUserAccount)().txtUserName.Text, "The synced account opens in its editor.")
+        ClientSession.CloseOpenForms()
     End Sub
 
     <Test>

@@ -115,6 +115,70 @@ Public Class PeopleFormsTests
     End Sub
 
     <Test>
+    Public Sub NewUserAccountLogsInWithItsPasswordAndAnEditIsKept()
+        Dim sLogin As String = "clerk" & Guid.NewGuid.ToString("N").Substring(0, 12)
+        ClientSession.ClickMainTool("FileNewUserAccount")
+        Dim oEditor = ClientSession.OpenedForm(Of frmUserAccount)()
+        oEditor.txtUserName.Text = "Dana Reyes"
+        oEditor.txtFirstName.Text = "Dana"
+        oEditor.txtLastName.Text = "Reyes"
+        oEditor.txtUserLogin.Text = sLogin
+        oEditor.txtEmail.Text = sLogin & "@mail.example"
+        oEditor.txtPassword.Text = "Start-9q"
+        oEditor.txtPasswordConfirm.Text = "Start-9q"
+        ' The meeting group picked from the list ("None": the editor shows its value, not its name).
+        oEditor.cboMeetingGroupID.SelectedValue = 0
+        oEditor.cmdOK.PerformClick()
+        ClientSession.DoEvents()
+        Assert.IsTrue(oEditor.IsDisposed, "Saved, the editor closes. " & If(oEditor.IsDisposed, "", ClientSession.Errors(oEditor)))
+        Dim oSaved = Main.Data.UserAccountGet(0).UserAccount.Single(Function(u) u.UserLogin = sLogin)
+        Assert.AreEqual(sLogin & "@mail.example", oSaved.Email)
+
+        ' Tools > User Manager > Edit: a change made there is kept.
+        ClientSession.ClickMainTool("ToolsUserManager")
+        Dim oList = ClientSession.OpenedForm(Of frmUserAccountList)()
+        ClientSession.ClickTool(oList.tbForm, "UserAccountRefresh")
+        ClientSession.SelectRow(oList.gridMain, "UserID", oSaved.UserID)
+        ClientSession.ClickTool(oList.tbForm, "UserAccountEdit")
+        oEditor = ClientSession.OpenedForm(Of frmUserAccount)()
+        oEditor.txtPhone.Text = "555-0142"
+        oEditor.cboMeetingGroupID.SelectedValue = 0
+        oEditor.cmdOK.PerformClick()
+        ClientSession.DoEvents()
+        Assert.IsTrue(oEditor.IsDisposed, "Saved, the editor closes. " & If(oEditor.IsDisposed, "", ClientSession.Errors(oEditor)))
+        Assert.AreEqual("555-0142", Main.Data.UserAccountGet(oSaved.UserID).UserAccount.FindByUserID(oSaved.UserID).Phone)
+
+        Try
+            SignIn(sLogin, "Start-9q")
+            Assert.IsTrue(Main.Data.Connected)
+            Assert.AreEqual(sLogin, M2Common.Main.Master.CurrentUserAccount.UserLogin)
+        Finally
+            SignIn("admin", "admin")
+        End Try
+    End Sub
+
+    <Test>
+    Public Sub NewUserAccountNeedsALoginAndTheSamePasswordConfirmation()
+        Dim sEmail As String = Guid.NewGuid.ToString("N") & "@mail.example"
+        ClientSession.ClickMainTool("FileNewUserAccount")
+        Dim oEditor = ClientSession.OpenedForm(Of frmUserAccount)()
+        oEditor.txtUserName.Text = "Lee Park"
+        oEditor.txtFirstName.Text = "Lee"
+        oEditor.txtLastName.Text = "Park"
+        oEditor.txtEmail.Text = sEmail
+        oEditor.txtPassword.Text = "Start-9q"
+        oEditor.txtPasswordConfirm.Text = "Start-9q"
+        oEditor.cmdOK.PerformClick()
+        Assert.AreNotEqual("", oEditor.ErrorProvider.GetError(oEditor.txtUserLogin), "An empty login is refused.")
+
+        oEditor.txtUserLogin.Text = "clerk" & Guid.NewGuid.ToString("N").Substring(0, 12)
+        oEditor.txtPasswordConfirm.Text = "Start-8x"
+        oEditor.cmdOK.PerformClick()
+        ClientSession.AssertRefused(oEditor, oEditor.txtPasswordConfirm, "Confirmation Password does not match the main password field.")
+        Assert.IsFalse(Main.Data.UserAccountGet(0).UserAccount.Any(Function(u) Not u.IsEmailNull AndAlso u.Email = sEmail), "Nothing is saved.")
+    End Sub
+
+    <Test>
     Public Sub UserSettingsAreKept()
         Dim iBefore As Integer = Main.App.MRUMaxCount
         Try
