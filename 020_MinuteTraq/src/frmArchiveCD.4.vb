@@ -276,30 +276,32 @@ Partial Public Class frmArchiveCD
 #Region "Drive & CD Copy Information"
 
     Private Sub SetVariables()
+        ' The system's separator ("\" on Windows), so the folders are folders here too.
+        Dim sSeparator As String = Path.DirectorySeparatorChar
 
         ' The path is normalised to end in a separator because every folder and file name below is
         ' appended to it by plain concatenation.
         If txtArchiveCDTempPath.Text.EndsWith("/") Or txtArchiveCDTempPath.Text.EndsWith("\") Then
             sArchiveDirectory = txtArchiveCDTempPath.Text
         Else
-            sArchiveDirectory = txtArchiveCDTempPath.Text + "\"
+            sArchiveDirectory = txtArchiveCDTempPath.Text + sSeparator
         End If
-        ' Each subfolder name ends in "\" for the same reason, so they can be chained, e.g.
+        ' Each subfolder name ends in the separator for the same reason, so they can be chained, e.g.
         ' MinutesItemDir & sDocPath.
-        MeetingsDir = "Meetings\"
-        ResolutionsDir = "Resolutions\"
-        MinutesDir = "Minutes\"
-        MinutesItemDir = "MinutesItem\"
-        AgendasDir = "Agendas\"
-        LegalNoticesDir = "LegalNotices\"
-        PublicHearingsDir = "PublicHearings\"
-        CommunicationsDir = "Communications\"
-        AttachmentsDir = "Attachments\"
-        MediaDir = "Media\"
+        MeetingsDir = "Meetings" & sSeparator
+        ResolutionsDir = "Resolutions" & sSeparator
+        MinutesDir = "Minutes" & sSeparator
+        MinutesItemDir = "MinutesItem" & sSeparator
+        AgendasDir = "Agendas" & sSeparator
+        LegalNoticesDir = "LegalNotices" & sSeparator
+        PublicHearingsDir = "PublicHearings" & sSeparator
+        CommunicationsDir = "Communications" & sSeparator
+        AttachmentsDir = "Attachments" & sSeparator
+        MediaDir = "Media" & sSeparator
 
-        sDocPath = "Documents\"
-        sLogoPath = "Images\"
-        sXMLPath = "XML\"
+        sDocPath = "Documents" & sSeparator
+        sLogoPath = "Images" & sSeparator
+        sXMLPath = "XML" & sSeparator
     End Sub
     Private Function canCopyToCD() As Boolean
 

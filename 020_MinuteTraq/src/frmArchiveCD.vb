@@ -38,7 +38,7 @@ Partial Public Class frmArchiveCD
     Friend WithEvents lblMeetingGroup As GarnoDor.Controls.Label
 #End Region 'End of Windows Designer generated code
 
-    Private Shared logger As log4net.ILog
+    Private Shared logger As log4net.ILog = log4net.LogManager.GetLogger(System.Reflection.MethodBase.GetCurrentMethod().DeclaringType)
 
     Private DS As DB
     Private CD As XPBurnCD
@@ -65,6 +65,11 @@ Partial Public Class frmArchiveCD
     Private sStatuBarPecentage As Double
     Private dGeneratedTime As DateTime
     Private oCopyThread As Threading.Thread
+
+    Public Sub New()
+        MyBase.New()
+        InitializeComponent()
+    End Sub
 
     Protected Overrides Sub OnLoad(ByVal e As System.EventArgs)
         MyBase.OnLoad(e)
@@ -109,7 +114,7 @@ Partial Public Class frmArchiveCD
         End If
     End Sub
 
-    Private Sub cmdBuild_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdBuild_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdBuild.Click
         ' Confirmation is asked for only when the folder exists and is not empty. Cancel stops the
         ' build before any thread starts.
         If Directory.Exists(txtArchiveCDTempPath.Text) AndAlso _
@@ -124,13 +129,13 @@ Partial Public Class frmArchiveCD
         oCopyThread.Start()
     End Sub
 
-    Private Sub cmdCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCancel.Click
         AbortThread()
         Me.DialogResult = Windows.Forms.DialogResult.Cancel
         Me.Close()
     End Sub
 
-    Private Sub cmdCopyToFolder_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdCopyToFolder_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCopyToFolder.Click
         bIsBuiltIndex = IsBuilt()
         If bIsBuiltIndex = False Then
             MsgBox("The directory does not have all the necessary files." + ControlChars.NewLine + "Please use the build function and then try this again.", MsgBoxStyle.Exclamation, "Missing Files")
@@ -165,12 +170,12 @@ Partial Public Class frmArchiveCD
         oCopyThread.Start()
     End Sub
 
-    Private Sub cmdCopyToCD_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdCopyToCD_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCopyToCD.Click
         cmdCDBack.Text = "Back"
         TabMain.SelectedTab = TabMain.Tabs("CopyToCD")
     End Sub
 
-    Private Sub txtArchiveCDTempPath_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtArchiveCDTempPath_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtArchiveCDTempPath.Click
         fbdBrowse.SelectedPath = txtArchiveCDTempPath.Text
         If fbdBrowse.ShowDialog(Me) <> Windows.Forms.DialogResult.Cancel Then
             txtArchiveCDTempPath.Text = fbdBrowse.SelectedPath
@@ -183,17 +188,17 @@ Partial Public Class frmArchiveCD
         End If
     End Sub
 
-    Private Sub TabMain_SelectedTabChanged(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinTabControl.SelectedTabChangedEventArgs)
+    Private Sub TabMain_SelectedTabChanged(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinTabControl.SelectedTabChangedEventArgs) Handles TabMain.SelectedTabChanged
         InitializeStatus()
     End Sub
 
-    Private Sub lnkViewArchive_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub lnkViewArchive_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lnkViewArchive.Click
         ' Any failure to open the index page is ignored.
         On Error Resume Next
         System.Diagnostics.Process.Start(sArchiveDirectory & "Index.html")
     End Sub
 
-    Private Sub cmdCDNext_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdCDNext_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCDBurn.Click
         ' Repeats until CheckDriveInfo succeeds or the user picks Cancel, which leaves without
         ' burning.
         Do While CheckDriveInfo() = False
@@ -210,7 +215,7 @@ Partial Public Class frmArchiveCD
         BurnCD()
     End Sub
 
-    Private Sub cmdCDBack_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdCDBack_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCDBack.Click
         AbortThread()
         ' The button caption holds the state. BurnCD sets it to "Cancel" while burning, and "Back"
         ' otherwise returns to the Build tab.
@@ -222,7 +227,7 @@ Partial Public Class frmArchiveCD
         End If
     End Sub
 
-    Private Sub cboDrives_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cboDrives_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboDrives.ValueChanged
         Try
             ' The combo index is used directly as an index into CD.RecorderDrives, so the combo
             ' items must be in the same order.

@@ -1,5 +1,5 @@
 // Stand-in for the MinuteTraq server: the searches over legislative files, legal notices, tasks,
-// minutes and documents, and the minutes index. Lists are comma-separated IDs (or names); text is matched as a part of the fields, without
+// minutes and documents, the minutes index and the minutes archive. Lists are comma-separated IDs (or names); text is matched as a part of the fields, without
 // the full-text index the real server has (documents' contents are not searched).
 using System;
 using System.Collections.Generic;
@@ -288,6 +288,47 @@ namespace MinuteTraqServer
                 Store.CopyRows(result, meetings.Where(m => minutes.Any(r => ToInt(r["MeetingID"]) == ToInt(m["MeetingID"]))));
                 CopyWithoutFiles(result, minutes);
                 CopyWithoutFiles(result, Live(db.MinutesItem).Where(i => minutesIds.Contains(ToInt(i["MinutesID"]))));
+            }
+            result.AcceptChanges();
+            return result;
+        }
+
+        /// <summary>
+        /// The archive of a date range (of a meeting group, or all): the meetings with final minutes (or any,
+        /// IncludeUnfinalized), their minutes and items (with the items' files), agendas, legislative files,
+        /// public hearings, communications and media, the files' legal notices and attachments; other files left out.
+        /// </summary>
+        [WebMethod]
+        [SoapDocumentMethod(Ns + "/MinutesArchive", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
+        public DB_1_0 MinutesArchive(DateTime StartDate, DateTime EndDate, bool IncludeUnfinalized, long MeetingGroupID)
+        {
+            Caller s = Begin();
+            var result = Store.NewSet();
+            lock (s.Store.Lock)
+            {
+                DB_1_0 db = s.Store.Db;
+                var minutes = Live(db.Minutes).Where(r => IncludeUnfinalized || r["Finalized"] != DBNull.Value).ToList();
+                var meetings = Live(db.Meeting).Where(m => InRange(m["MeetingDate"], StartDate, EndDate) &&
+                    (MeetingGroupID == 0 || MeetingGroupOf(db, ToInt(m["MeetingID"])) == MeetingGroupID) &&
+                    minutes.Any(r => ToInt(r["MeetingID"]) == ToInt(m["MeetingID"]))).ToList();
+                var ids = new HashSet<int>(meetings.Select(m => ToInt(m["MeetingID"])));
+                Func<DataRow, bool> ofMeeting = r => ids.Contains(ToInt(r["MeetingID"]));
+                minutes = minutes.Where(ofMeeting).ToList();
+                var minutesIds = new HashSet<int>(minutes.Select(r => ToInt(r["MinutesID"])));
+                var items = Live(db.MinutesItem).Where(i => minutesIds.Contains(ToInt(i["MinutesID"]))).ToList();
+                var itemFiles = new HashSet<int>(items.Select(i => ToInt(i["ResolutionID"])));
+                var files = Live(db.Resolution).Where(r => ofMeeting(r) || itemFiles.Contains(ToInt(r["ResolutionID"]))).ToList();
+                var fileIds = new HashSet<int>(files.Select(r => ToInt(r["ResolutionID"])));
+                Store.CopyRows(result, meetings);
+                CopyWithoutFiles(result, minutes);
+                Store.CopyRows(result, items);
+                CopyWithoutFiles(result, Live(db.Agenda).Where(ofMeeting));
+                CopyWithoutFiles(result, files);
+                Store.CopyRows(result, Live(db.PublicHearing).Where(ofMeeting));
+                CopyWithoutFiles(result, Live(db.Communication).Where(ofMeeting));
+                CopyWithoutFiles(result, Live(db.LegalNotice).Where(r => fileIds.Contains(ToInt(r["OriginResolutionID"]))));
+                CopyWithoutFiles(result, Live(db.Attachment).Where(r => fileIds.Contains(ToInt(r["ResolutionID"]))));
+                CopyWithoutFiles(result, Live(db.Media).Where(ofMeeting));
             }
             result.AcceptChanges();
             return result;

@@ -200,6 +200,56 @@ Public Class ToolFormsTests
     End Sub
 
     <Test>
+    Public Sub ArchiveCDBuildsTheArchiveOfTheDatesAndFindsNoRecorder()
+        ' A meeting with minutes on a day of its own, and the archive's folder (a user option).
+        Dim dMeeting = Today.AddYears(170).AddDays(New Random(Guid.NewGuid.GetHashCode).Next(0, 30000)).AddHours(18)
+        Dim iMeeting = ClientSession.SaveMeeting(dMeeting).MeetingID
+        Dim ds As New M2Common.DB
+        Dim oMinutes = ds.Minutes.NewMinutesRow
+        oMinutes.MeetingID = iMeeting
+        ds.Minutes.AddMinutesRow(oMinutes)
+        Main.Data.MinutesUpdate(ds)
+        Dim sFolder = IO.Path.Combine(msFolder, "Archive")
+        Dim sBefore = Main.App.ArchiveCDDirectory
+        Main.App.ArchiveCDDirectory = sFolder
+
+        Dim sStatus As String = Nothing
+        Dim oCDMessages As List(Of String) = Nothing
+        Dim oBuildMessages = ClientSession.AnswerMessageBoxes(DialogResult.OK)
+        ClientSession.OnShown(Of frmArchiveCD)(Sub(f)
+                                                   f.txtDateFrom.Value = dMeeting.Date
+                                                   f.txtDateTo.Value = dMeeting.Date
+                                                   f.chkIncludeUnfinalizedMinustes.Checked = True
+                                                   f.cmdBuild.PerformClick()
+                                                   ' The build runs on a thread of its own; the copy buttons wait for it.
+                                                   Dim dUntil = Now.AddSeconds(60)
+                                                   Dim oPoll As New Timer With {.Interval = 200}
+                                                   AddHandler oPoll.Tick, Sub()
+                                                                              If Not f.cmdCopyToCD.Enabled AndAlso Now < dUntil Then Exit Sub
+                                                                              oPoll.Dispose()
+                                                                              sStatus = f.lblStatus.Text
+                                                                              oCDMessages = ClientSession.AnswerMessageBoxes(DialogResult.Cancel)
+                                                                              f.cmdCopyToCD.PerformClick()
+                                                                              f.cmdCDBurn.PerformClick()
+                                                                              f.cmdCDBack.PerformClick()
+                                                                              f.cmdCancel.PerformClick()
+                                                                          End Sub
+                                                   oPoll.Start()
+                                               End Sub)
+        Try
+            ClientSession.ClickMainTool("ToolsArchiveCD")
+        Finally
+            Main.App.ArchiveCDDirectory = sBefore
+        End Try
+
+        Assert.AreEqual("Build Completed.", sStatus, String.Join(" | ", oBuildMessages))
+        Assert.IsTrue(IO.File.Exists(IO.Path.Combine(sFolder, "Index.html")))
+        Assert.IsTrue(IO.File.Exists(IO.Path.Combine(sFolder, "Meetings", "Meeting-" & iMeeting & ".html")), "The meeting has its page.")
+        StringAssert.Contains("No CD Writing drives detected.", oCDMessages(0))
+        StringAssert.Contains("Please Insert Blank CD.", oCDMessages(1), "Burn finds no disc to write.")
+    End Sub
+
+    <Test>
     Public Sub DiagnosticConsoleShowsTheLinesTheProgramAdds()
         ' Help > Debug Mode opens the console only in expert mode (-ExpertMode), which the test host is not.
         Main.App.OpenDiagnosticConsole()
