@@ -309,14 +309,17 @@ namespace Infragistics.Win.UltraWinToolbars
         public object SelectedItem { get { return Value == null ? null : ValueList.FindByDataValue(Value); } set { Value = (value as ValueListItem)?.DataValue; } }
         public int SelectedIndex { get; set; } = -1;
         public Appearance EditAppearance { get; set; } = new Appearance();
-        internal override ToolStripItem CreateItem(bool inMenu) { return new ToolStripComboBox { DropDownStyle = ComboBoxStyle.DropDownList }; }
+        /// <summary>Text can be typed in, as in the control's default drop-down style.</summary>
+        internal override ToolStripItem CreateItem(bool inMenu) { return new ToolStripComboBox { DropDownStyle = ComboBoxStyle.DropDown }; }
         internal override void UpdateItem(ToolStripItem item, bool inMenu)
         {
             var c = (ToolStripComboBox)item;
             c.Enabled = SharedProps.Enabled; c.Visible = VisibleResolved;
+            string typed = c.Text;
             c.Items.Clear();
             foreach (ValueListItem i in ValueList.ValueListItems) c.Items.Add(i);
             if (Value != null) c.SelectedItem = ValueList.FindByDataValue(Value);
+            else if (c.Text != typed) c.Text = typed;
         }
     }
 
@@ -699,6 +702,8 @@ namespace Infragistics.Win.UltraWinToolbars
             {
                 var c = (ToolStripComboBox)item;
                 c.SelectedIndexChanged += (s, e) => { var r = (ComboBoxTool)root; r.Value = (c.SelectedItem as ValueListItem)?.DataValue; r.SelectedIndex = c.SelectedIndex; r.Text = c.Text; OnToolValueChanged(new ToolEventArgs(r)); };
+                c.TextChanged += (s, e) => ((ComboBoxTool)root).Text = c.Text;
+                c.KeyDown += (s, e) => ToolKeyDown?.Invoke(this, new ToolKeyEventArgs(root, e.KeyData));
             }
             else if (tool is TextBoxTool tt)
             {

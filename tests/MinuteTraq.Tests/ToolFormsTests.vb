@@ -250,6 +250,31 @@ Public Class ToolFormsTests
     End Sub
 
     <Test>
+    Public Sub QuickFindBoxSearchesTheFilesOnEnter()
+        Dim sWord As String = "Zoning" & Guid.NewGuid.ToString("N").Substring(0, 10)
+        For Each sTitle In {sWord & " east", sWord & " west"}
+            Dim ds As New M2Common.DB
+            Dim oFile = ds.Resolution.NewResolutionRow
+            oFile.Title = sTitle
+            oFile.PreparerUserID = M2Common.Main.Master.CurrentUser.UserID
+            oFile.ResolutionStatusID = M2Common.ResolutionStatus.Submitted
+            oFile.Created = Now
+            ds.Resolution.AddResolutionRow(oFile)
+            Main.Data.ResolutionUpdate(ds)
+        Next
+
+        ' The toolbar's box of the QuickFind tool: the text typed in, then Enter.
+        Dim oItems = CType(GetType(Infragistics.Win.UltraWinToolbars.UltraToolbarsManager).GetField("items", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(Main.App.MainForm.tbMain), IDictionary)
+        Dim oBox = CType(oItems("QuickFind"), IEnumerable).Cast(Of Object).Select(Function(kv) kv.Key).OfType(Of ToolStripComboBox).First(Function(c) c.Visible)
+        oBox.Text = sWord
+        GetType(ToolStripControlHost).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(oBox, {New KeyEventArgs(Keys.Enter)})
+        ClientSession.DoEvents()
+
+        Dim oList = ClientSession.OpenedForm(Of frmResolutionList)()
+        CollectionAssert.AreEquivalent({sWord & " east", sWord & " west"}, oList.dsMain.Resolution.Select(Function(r) r.Title).ToArray, "The list shows the files found.")
+    End Sub
+
+    <Test>
     Public Sub DiagnosticConsoleShowsTheLinesTheProgramAdds()
         ' Help > Debug Mode opens the console only in expert mode (-ExpertMode), which the test host is not.
         Main.App.OpenDiagnosticConsole()
