@@ -10,7 +10,8 @@ Partial Class frmLetters
 
     ''' <summary>
     ''' Adds a letter of the type to these minutes for the recipient, addressed from the recipient
-    ''' record (the columns both tables have: name, company, address, e-mail, how to send it).
+    ''' record (the columns both tables have: name, company, address, e-mail, how to send it), and
+    ''' shows it in the tree.
     ''' </summary>
     Private Function CreateLetter(ByVal oRecipient As RecipientRow, ByVal iLetterType As LetterType) As LetterRow
         Dim oLetter As LetterRow = dsMain.Letter.NewLetterRow
@@ -28,6 +29,8 @@ Partial Class frmLetters
         Next
         If oLetter.IsNull("Addressee") AndAlso Not oRecipient.IsRecipientNameNull Then oLetter.Addressee = oRecipient.RecipientName
         dsMain.Letter.AddLetterRow(oLetter)
+        ' The tree shows the letter under its type; its items are added under it.
+        AddNode(oLetter)
         Return oLetter
     End Function
 

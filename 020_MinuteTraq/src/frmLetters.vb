@@ -14,6 +14,11 @@ Partial Public Class frmLetters
 
     Friend WithEvents lblSentDetails As Infragistics.Win.Misc.UltraLabel
 
+    Public Sub New()
+        MyBase.New()
+        InitializeComponent()
+    End Sub
+
 #Region "Private/Protected Properties/Methods"
 
     Protected Overrides Sub OnClosing(ByVal e As System.ComponentModel.CancelEventArgs)
@@ -52,7 +57,7 @@ Partial Public Class frmLetters
         If Not SaveCurrentPage() Then e.Cancel = True
     End Sub
 
-    Private Sub tbForm_ToolClick(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinToolbars.ToolClickEventArgs)
+    Private Sub tbForm_ToolClick(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinToolbars.ToolClickEventArgs) Handles tbForm.ToolClick
         Dim osTool As String = e.Tool.Key
 
         Select Case osTool
@@ -132,7 +137,7 @@ Partial Public Class frmLetters
         End Select
     End Sub
 
-    Private Sub tbForm_BeforeToolDropdown(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinToolbars.BeforeToolDropdownEventArgs)
+    Private Sub tbForm_BeforeToolDropdown(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinToolbars.BeforeToolDropdownEventArgs) Handles tbForm.BeforeToolDropdown
         If e.Tool.Key = "LetterTree" Then
             Dim oNode As UltraTreeNode = treeMain.ActiveNode
             Dim fOK As Boolean = (oNode IsNot Nothing AndAlso oNode.Selected)
@@ -202,7 +207,7 @@ Partial Public Class frmLetters
         tipMain.SetToolTip(lblDetailsTitle, lblDetailsTitle.Text)
     End Sub
 
-    Private Sub lblUpdated_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub lblUpdated_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblUpdated.TextChanged
         ' Text made only of spaces also hides the label.
         lblUpdated.Visible = lblUpdated.Text.Trim.Length > 0
     End Sub

@@ -482,13 +482,6 @@ namespace MinuteTraqServer
         }
 
         [WebMethod]
-        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/LetterGet", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
-        public DB_1_0 LetterGet(long LetterID, int MinutesID, int MeetingID)
-        {
-            return Begin().Store.Get("Letter", "LetterID", LetterID, "MinutesID", MinutesID, "MeetingID", MeetingID);
-        }
-
-        [WebMethod]
         [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/LetterUpdate", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
         public DB_1_0 LetterUpdate(DB_1_0 ds)
         {

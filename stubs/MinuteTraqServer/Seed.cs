@@ -31,6 +31,11 @@ namespace MinuteTraqServer
                 if (e == null || !e.IsEnum) continue;
                 if (!t.PrimaryKey[0].AutoIncrement || (t.Columns.Count > 1 && t.Columns[1].ColumnName == t.TableName + "Name")) s.FillLookup(t.TableName, e);
             }
+            // Letter types: the members of 017's LetterType (in MinuteTraq.Data, which the server does not
+            // reference), under which the letter factory files its letters.
+            DataTable letterTypes = s.Db.Tables["LetterType"];
+            foreach (var kv in new Dictionary<byte, string> { { 1, "Official" }, { 10, "Resolution Letter" }, { 20, "Legal Notice Letter" } })
+                if (letterTypes.Rows.Find(kv.Key) == null) letterTypes.Rows.Add(kv.Key, kv.Value);
             // Outline formats show an example of their numbering in the editors' format lists.
             var examples = new Dictionary<int, string> { { 0, "(none)" }, { 1, "Default" }, { 2, "Not Specified" }, { 10, "Automatic" }, { 20, "I." }, { 25, "i." }, { 40, "A." }, { 45, "a." }, { 60, "1." } };
             foreach (DataRow r in s.Db.Tables["OutlineFormat"].Rows)

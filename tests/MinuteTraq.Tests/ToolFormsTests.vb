@@ -275,6 +275,65 @@ Public Class ToolFormsTests
     End Sub
 
     <Test>
+    Public Sub LetterFactoryMakesLettersOfALegalNoticeForTwoRecipients()
+        ' Minutes whose item names a legislative file, a legal notice that came from the file, two residents.
+        Dim sKey As String = Guid.NewGuid.ToString("N").Substring(0, 10)
+        Dim dsType As New M2Common.DB
+        Dim oType = dsType.LegalNoticeType.NewLegalNoticeTypeRow
+        oType.LegalNoticeTypeName = "Hearing notice " & sKey
+        dsType.LegalNoticeType.AddLegalNoticeTypeRow(oType)
+        Dim iType = Main.Data.LegalNoticeTypeUpdate(dsType).LegalNoticeType(0).LegalNoticeTypeID
+        Main.Data.LegalNoticeTypeGet()
+        Dim dsFile As New M2Common.DB
+        Dim oFile = dsFile.Resolution.NewResolutionRow
+        oFile.Title = "Rezoning " & sKey
+        oFile.PreparerUserID = M2Common.Main.Master.CurrentUser.UserID
+        oFile.ResolutionStatusID = M2Common.ResolutionStatus.Submitted
+        oFile.Created = Now
+        dsFile.Resolution.AddResolutionRow(oFile)
+        Dim iFile = Main.Data.ResolutionUpdate(dsFile).Resolution.Cast(Of M2Common.DB_1_0.ResolutionRow).Single(Function(r) r.Title = oFile.Title).ResolutionID
+        Dim ds As New M2Common.DB
+        Dim oMinutes = ds.Minutes.NewMinutesRow
+        oMinutes.MeetingID = ClientSession.SaveMeeting(Today.AddYears(160).AddDays(New Random(Guid.NewGuid.GetHashCode).Next(0, 30000)).AddHours(18)).MeetingID
+        ds.Minutes.AddMinutesRow(oMinutes)
+        Dim oItem = ds.MinutesItem.NewMinutesItemRow
+        oItem.MinutesID = oMinutes.MinutesID
+        oItem.Title = oFile.Title
+        oItem.ResolutionID = iFile
+        ds.MinutesItem.AddMinutesItemRow(oItem)
+        Dim iMinutes As Integer = Main.Data.MinutesUpdate(ds).Minutes(0).MinutesID
+        Dim dsNotice As New M2Common.DB
+        Dim oNotice = dsNotice.LegalNotice.NewLegalNoticeRow
+        oNotice.LegalNoticeTypeID = iType
+        oNotice.ShortTitle = "Notice " & sKey
+        oNotice.OriginResolutionID = iFile
+        oNotice.Publish = Today
+        oNotice.LegalNoticeStatusID = M2Common.LegalNoticeStatus.Ready
+        dsNotice.LegalNotice.AddLegalNoticeRow(oNotice)
+        Dim iNotice = Main.Data.LegalNoticeUpdate(dsNotice).LegalNotice(0).LegalNoticeID
+        Dim dsPeople As New M2Common.DB
+        For Each sName In {"Resident " & sKey & " North", "Resident " & sKey & " South"}
+            Dim oRecipient = dsPeople.Recipient.NewRecipientRow
+            oRecipient.RecipientName = sName
+            dsPeople.Recipient.AddRecipientRow(oRecipient)
+        Next
+        Main.Data.RecipientUpdate(dsPeople)
+
+        Main.App.OpenLetters(iMinutes, 0)
+        Dim frm As frmLetters = Main.App.Letters
+        ClientSession.DoEvents()
+        frm.treeMain.GetNodeByKey("N" & iNotice).Selected = True
+        ClientSession.DoEvents()
+        frm.txtLegalNoticeAddRecipient.Text = "Resident " & sKey
+        frm.cmdLegalNoticeAddRecipient.PerformClick()
+        ClientSession.ClickTool(frm, frm.tbForm, "FileSave")
+
+        Dim dsSaved = Main.Data.LetterGet(0, iMinutes, 0)
+        CollectionAssert.AreEquivalent({"Resident " & sKey & " North", "Resident " & sKey & " South"}, dsSaved.Letter.Select(Function(l) l.RecipientRow.RecipientName).ToArray, "A letter for each recipient.")
+        Assert.IsTrue(dsSaved.LetterItem.All(Function(i) Not i.IsLegalNoticeIDNull AndAlso i.LegalNoticeID = iNotice))
+    End Sub
+
+    <Test>
     Public Sub DiagnosticConsoleShowsTheLinesTheProgramAdds()
         ' Help > Debug Mode opens the console only in expert mode (-ExpertMode), which the test host is not.
         Main.App.OpenDiagnosticConsole()
