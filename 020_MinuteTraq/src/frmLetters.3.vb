@@ -31,7 +31,7 @@ Partial Public Class frmLetters
    ''' every further recipient of the same resolution reuses that first answer without being asked
    ''' again.
    ''' </summary>
-   Private moNewResoLetterSelectedChoice As Dictionary(Of Long, MsgBoxResult)
+   Private moNewResoLetterSelectedChoice As New Dictionary(Of Long, MsgBoxResult)
 
    ''' <summary>
    ''' Returns the existing item when this resolution is already on a letter for this recipient.

@@ -10,8 +10,8 @@ Partial Public Class frmLetters
 
     Private moCurrentResolution As ResolutionRow
     Private moCurrentLegalNotice As LegalNoticeRow
-    Private moRetrieved As Hashtable
-    Private moRetrievedNotices As Hashtable
+    Private moRetrieved As New Hashtable
+    Private moRetrievedNotices As New Hashtable
     Private miTemplateSetID As Integer
     Private mdProgress As Decimal
     Private mdProgressTotal As Decimal
