@@ -491,13 +491,6 @@ namespace MinuteTraqServer
         }
 
         [WebMethod]
-        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/LetterGet", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
-        public DB_1_0 LetterGet(long LetterID, int MinutesID, int MeetingID)
-        {
-            return Begin().Store.Get("Letter", "LetterID", LetterID, "MinutesID", MinutesID, "MeetingID", MeetingID);
-        }
-
-        [WebMethod]
         [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/LetterUpdate", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
         public DB_1_0 LetterUpdate(DB_1_0 ds)
         {
@@ -726,13 +719,6 @@ namespace MinuteTraqServer
         public DB_1_0 MiniPacketGet_FromIDList(string ResolutionIDs, bool fIncludeAttachment)
         {
             throw NotSupported("MiniPacketGet_FromIDList");
-        }
-
-        [WebMethod]
-        [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/MinutesArchive", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
-        public DB_1_0 MinutesArchive(DateTime StartDate, DateTime EndDate, bool IncludeUnfinalized, long MeetingGroupID)
-        {
-            throw NotSupported("MinutesArchive");
         }
 
         [WebMethod]

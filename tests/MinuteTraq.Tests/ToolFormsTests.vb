@@ -200,6 +200,140 @@ Public Class ToolFormsTests
     End Sub
 
     <Test>
+    Public Sub ArchiveCDBuildsTheArchiveOfTheDatesAndFindsNoRecorder()
+        ' A meeting with minutes on a day of its own, and the archive's folder (a user option).
+        Dim dMeeting = Today.AddYears(170).AddDays(New Random(Guid.NewGuid.GetHashCode).Next(0, 30000)).AddHours(18)
+        Dim iMeeting = ClientSession.SaveMeeting(dMeeting).MeetingID
+        Dim ds As New M2Common.DB
+        Dim oMinutes = ds.Minutes.NewMinutesRow
+        oMinutes.MeetingID = iMeeting
+        ds.Minutes.AddMinutesRow(oMinutes)
+        Main.Data.MinutesUpdate(ds)
+        Dim sFolder = IO.Path.Combine(msFolder, "Archive")
+        Dim sBefore = Main.App.ArchiveCDDirectory
+        Main.App.ArchiveCDDirectory = sFolder
+
+        Dim sStatus As String = Nothing
+        Dim oCDMessages As List(Of String) = Nothing
+        Dim oBuildMessages = ClientSession.AnswerMessageBoxes(DialogResult.OK)
+        ClientSession.OnShown(Of frmArchiveCD)(Sub(f)
+                                                   f.txtDateFrom.Value = dMeeting.Date
+                                                   f.txtDateTo.Value = dMeeting.Date
+                                                   f.chkIncludeUnfinalizedMinustes.Checked = True
+                                                   f.cmdBuild.PerformClick()
+                                                   ' The build runs on a thread of its own; the copy buttons wait for it.
+                                                   Dim dUntil = Now.AddSeconds(60)
+                                                   Dim oPoll As New Timer With {.Interval = 200}
+                                                   AddHandler oPoll.Tick, Sub()
+                                                                              If Not f.cmdCopyToCD.Enabled AndAlso Now < dUntil Then Exit Sub
+                                                                              oPoll.Dispose()
+                                                                              sStatus = f.lblStatus.Text
+                                                                              oCDMessages = ClientSession.AnswerMessageBoxes(DialogResult.Cancel)
+                                                                              f.cmdCopyToCD.PerformClick()
+                                                                              f.cmdCDBurn.PerformClick()
+                                                                              f.cmdCDBack.PerformClick()
+                                                                              f.cmdCancel.PerformClick()
+                                                                          End Sub
+                                                   oPoll.Start()
+                                               End Sub)
+        Try
+            ClientSession.ClickMainTool("ToolsArchiveCD")
+        Finally
+            Main.App.ArchiveCDDirectory = sBefore
+        End Try
+
+        Assert.AreEqual("Build Completed.", sStatus, String.Join(" | ", oBuildMessages))
+        Assert.IsTrue(IO.File.Exists(IO.Path.Combine(sFolder, "Index.html")))
+        Assert.IsTrue(IO.File.Exists(IO.Path.Combine(sFolder, "Meetings", "Meeting-" & iMeeting & ".html")), "The meeting has its page.")
+        StringAssert.Contains("No CD Writing drives detected.", oCDMessages(0))
+        StringAssert.Contains("Please Insert Blank CD.", oCDMessages(1), "Burn finds no disc to write.")
+    End Sub
+
+    <Test>
+    Public Sub QuickFindBoxSearchesTheFilesOnEnter()
+        Dim sWord As String = "Zoning" & Guid.NewGuid.ToString("N").Substring(0, 10)
+        For Each sTitle In {sWord & " east", sWord & " west"}
+            Dim ds As New M2Common.DB
+            Dim oFile = ds.Resolution.NewResolutionRow
+            oFile.Title = sTitle
+            oFile.PreparerUserID = M2Common.Main.Master.CurrentUser.UserID
+            oFile.ResolutionStatusID = M2Common.ResolutionStatus.Submitted
+            oFile.Created = Now
+            ds.Resolution.AddResolutionRow(oFile)
+            Main.Data.ResolutionUpdate(ds)
+        Next
+
+        ' The toolbar's box of the QuickFind tool: the text typed in, then Enter.
+        Dim oItems = CType(GetType(Infragistics.Win.UltraWinToolbars.UltraToolbarsManager).GetField("items", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(Main.App.MainForm.tbMain), IDictionary)
+        Dim oBox = CType(oItems("QuickFind"), IEnumerable).Cast(Of Object).Select(Function(kv) kv.Key).OfType(Of ToolStripComboBox).First(Function(c) c.Visible)
+        oBox.Text = sWord
+        GetType(ToolStripControlHost).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(oBox, {New KeyEventArgs(Keys.Enter)})
+        ClientSession.DoEvents()
+
+        Dim oList = ClientSession.OpenedForm(Of frmResolutionList)()
+        CollectionAssert.AreEquivalent({sWord & " east", sWord & " west"}, oList.dsMain.Resolution.Select(Function(r) r.Title).ToArray, "The list shows the files found.")
+    End Sub
+
+    <Test>
+    Public Sub LetterFactoryMakesLettersOfALegalNoticeForTwoRecipients()
+        ' Minutes whose item names a legislative file, a legal notice that came from the file, two residents.
+        Dim sKey As String = Guid.NewGuid.ToString("N").Substring(0, 10)
+        Dim dsType As New M2Common.DB
+        Dim oType = dsType.LegalNoticeType.NewLegalNoticeTypeRow
+        oType.LegalNoticeTypeName = "Hearing notice " & sKey
+        dsType.LegalNoticeType.AddLegalNoticeTypeRow(oType)
+        Dim iType = Main.Data.LegalNoticeTypeUpdate(dsType).LegalNoticeType(0).LegalNoticeTypeID
+        Main.Data.LegalNoticeTypeGet()
+        Dim dsFile As New M2Common.DB
+        Dim oFile = dsFile.Resolution.NewResolutionRow
+        oFile.Title = "Rezoning " & sKey
+        oFile.PreparerUserID = M2Common.Main.Master.CurrentUser.UserID
+        oFile.ResolutionStatusID = M2Common.ResolutionStatus.Submitted
+        oFile.Created = Now
+        dsFile.Resolution.AddResolutionRow(oFile)
+        Dim iFile = Main.Data.ResolutionUpdate(dsFile).Resolution.Cast(Of M2Common.DB_1_0.ResolutionRow).Single(Function(r) r.Title = oFile.Title).ResolutionID
+        Dim ds As New M2Common.DB
+        Dim oMinutes = ds.Minutes.NewMinutesRow
+        oMinutes.MeetingID = ClientSession.SaveMeeting(Today.AddYears(160).AddDays(New Random(Guid.NewGuid.GetHashCode).Next(0, 30000)).AddHours(18)).MeetingID
+        ds.Minutes.AddMinutesRow(oMinutes)
+        Dim oItem = ds.MinutesItem.NewMinutesItemRow
+        oItem.MinutesID = oMinutes.MinutesID
+        oItem.Title = oFile.Title
+        oItem.ResolutionID = iFile
+        ds.MinutesItem.AddMinutesItemRow(oItem)
+        Dim iMinutes As Integer = Main.Data.MinutesUpdate(ds).Minutes(0).MinutesID
+        Dim dsNotice As New M2Common.DB
+        Dim oNotice = dsNotice.LegalNotice.NewLegalNoticeRow
+        oNotice.LegalNoticeTypeID = iType
+        oNotice.ShortTitle = "Notice " & sKey
+        oNotice.OriginResolutionID = iFile
+        oNotice.Publish = Today
+        oNotice.LegalNoticeStatusID = M2Common.LegalNoticeStatus.Ready
+        dsNotice.LegalNotice.AddLegalNoticeRow(oNotice)
+        Dim iNotice = Main.Data.LegalNoticeUpdate(dsNotice).LegalNotice(0).LegalNoticeID
+        Dim dsPeople As New M2Common.DB
+        For Each sName In {"Resident " & sKey & " North", "Resident " & sKey & " South"}
+            Dim oRecipient = dsPeople.Recipient.NewRecipientRow
+            oRecipient.RecipientName = sName
+            dsPeople.Recipient.AddRecipientRow(oRecipient)
+        Next
+        Main.Data.RecipientUpdate(dsPeople)
+
+        Main.App.OpenLetters(iMinutes, 0)
+        Dim frm As frmLetters = Main.App.Letters
+        ClientSession.DoEvents()
+        frm.treeMain.GetNodeByKey("N" & iNotice).Selected = True
+        ClientSession.DoEvents()
+        frm.txtLegalNoticeAddRecipient.Text = "Resident " & sKey
+        frm.cmdLegalNoticeAddRecipient.PerformClick()
+        ClientSession.ClickTool(frm, frm.tbForm, "FileSave")
+
+        Dim dsSaved = Main.Data.LetterGet(0, iMinutes, 0)
+        CollectionAssert.AreEquivalent({"Resident " & sKey & " North", "Resident " & sKey & " South"}, dsSaved.Letter.Select(Function(l) l.RecipientRow.RecipientName).ToArray, "A letter for each recipient.")
+        Assert.IsTrue(dsSaved.LetterItem.All(Function(i) Not i.IsLegalNoticeIDNull AndAlso i.LegalNoticeID = iNotice))
+    End Sub
+
+    <Test>
     Public Sub DiagnosticConsoleShowsTheLinesTheProgramAdds()
         ' Help > Debug Mode opens the console only in expert mode (-ExpertMode), which the test host is not.
         Main.App.OpenDiagnosticConsole()
