@@ -1,24 +1,33 @@
+''' <summary>
+''' The AttachmentTypeID of an attachment (the AttachmentType table): File, FileLink, Note, WebLink.
+''' The other names the forms use are aliases of those: FileBased, UplinkFile, FileCopy, Pdf and
+''' Document are File (an uploaded file); Link and FileLinkSafeReadOnly are FileLink; Editor is
+''' Note; Photo and ExternalFile are WebLink (an address). Agenda, Main, Transcript and Unknown
+''' only say where an existing attachment is opened from, and Legislative names no stored type, so
+''' they keep values of their own. The names are ordered so that ToString (the attachment grid's
+''' Type) gives File, FileLink, Note and WebLink.
+''' </summary>
 Public Enum AttachmentType As Byte
+    Unknown = 14
+    Legislative = 60
 	File = 10
 	FileLink = 20
 	Note = 30
 	WebLink = 40
-	Pdf = 50
-	Legislative = 60
 
     Agenda = 1
-    Document = 2
-    Editor = 3
-    ExternalFile = 4
-    FileBased = 5
-    FileCopy = 6
-    FileLinkSafeReadOnly = 7
-    Link = 8
     Main = 9
-    Photo = 12
     Transcript = 13
-    Unknown = 14
-    UplinkFile = 15
+    FileCopy = File
+    ExternalFile = WebLink
+    Editor = Note
+    Pdf = File
+    FileBased = File
+    FileLinkSafeReadOnly = FileLink
+    UplinkFile = File
+    Document = File
+    Link = FileLink
+    Photo = WebLink
 End Enum
 
 ''' <summary>

@@ -159,7 +159,7 @@ Public Module ClientSession
     ''' <summary>Answers the next file dialog (Open) with the file, typed in as the user does.</summary>
     Public Sub OnFileDialog(sPath As String)
         OnShown(Of Form)(Sub(f)
-                             AllControls(f).OfType(Of ComboBox)().First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso Not c.Text.Contains("*")).Text = sPath
+                             AllControls(f).OfType(Of ComboBox)().First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown).Text = sPath ' the file name, not the file types (a list)
                              AllControls(f).OfType(Of Button)().First(Function(b) b.Text.Replace("&", "") = "Open").PerformClick()
                          End Sub)
     End Sub

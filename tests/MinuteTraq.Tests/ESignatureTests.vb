@@ -156,4 +156,64 @@ Public Class ESignatureTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Legislative File > Attach > File with a .pdf and a .txt picked in the file dialog, each saved with OK: the tool
+    ''' makes a File attachment, which the attachment window uploads; each reopens with its contents, and the .pdf
+    ''' is sent for signing from its attachment window.
+    ''' </summary>
+    <Test>
+    Public Sub FilesAttachedToALegislativeFileAreSavedWithTheirContentsAndThePdfIsSentForSigning()
+        Dim oBoxes = ClientSession.AnswerMessageBoxes(DialogResult.OK)
+        Dim ds As New M2Common.DB
+        Dim oFile = ds.Resolution.NewResolutionRow
+        oFile.LegiFileTypeID = ClientSession.NewLegiFileType()
+        oFile.ResolutionCategoryID = ClientSession.NewCategory()
+        oFile.Title = "Attached " & Guid.NewGuid.ToString("N")
+        oFile.ShortTitle = "Attached"
+        oFile.FileFormat = "rtf"
+        ds.Resolution.AddResolutionRow(oFile)
+        Dim iFile As Long = Main.Data.ResolutionUpdate(ds).Resolution(0).ResolutionID
+        Dim sPdf = Path.Combine(Path.GetTempPath(), Guid.NewGuid.ToString("N") & ".pdf")
+        File.WriteAllBytes(sPdf, ClientSession.WritePdf("Please sign"))
+        Dim sTxt = ClientSession.TempFile(".txt", "Budget notes")
+
+        Main.App.OpenResolution(iFile, 0, True, Nothing)
+        Dim frm = ClientSession.OpenedForm(Of frmResolution)()
+        For Each sPath In {sPdf, sTxt}
+            ClientSession.ClickTool(frm.tbForm, "AttachFile")
+            Dim oNew = ClientSession.OpenedForm(Of frmAttachment)()
+            ClientSession.OnFileDialog(sPath)
+            oNew.cmdBrowse.PerformClick()
+            ClientSession.DoEvents()
+            oNew.cmdOK.PerformClick()
+            ClientSession.DoEvents()
+            Assert.IsTrue(oNew.IsDisposed, "The attachment is saved. " & String.Join(" | ", oBoxes))
+        Next
+
+        Dim oAttachments = Main.Data.ResolutionGet(iFile).Attachment
+        Dim oPdfForm As frmAttachment = Nothing
+        For Each sPath In {sPdf, sTxt}
+            Dim iAttachment = oAttachments.Single(Function(a) a.Title = Path.GetFileNameWithoutExtension(sPath)).AttachmentID
+            Main.App.OpenAttachment(iAttachment)
+            Dim oForm = DirectCast(Main.App.Attachments(iAttachment), frmAttachment)
+            Dim sWork = CStr(GetType(frmAttachment).GetProperty("CurrentPath", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(oForm))
+            CollectionAssert.AreEqual(File.ReadAllBytes(sPath), File.ReadAllBytes(sWork), "The attachment reopens with the file's contents.")
+            If sPath = sPdf Then oPdfForm = oForm
+        Next
+
+        ' the e-signature tab's Prepare button, hidden without the licence: clicked behind the check
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(oPdfForm.cmbPrepareOptions, New Object() {EventArgs.Empty})
+        ClientSession.DoEvents()
+        Dim iPdf = CLng(oPdfForm.Tag)
+        Dim oSign = DirectCast(Main.App.ESignatureFolders(iPdf), frmESignature)
+        Assert.IsNotNull(oSign, "The e-signature window opened.")
+        Dim oRecipient = oSign.pnlRecipients.Controls.OfType(Of ESignatureRecipientInputPanel).First()
+        oRecipient.RecipientName = "Clerk " & Guid.NewGuid.ToString
+        oRecipient.Email = "clerk@example.org"
+        oSign.btnOk_ToWorkFlow.PerformClick()
+        ClientSession.DoEvents()
+        Assert.IsTrue(oSign.IsDisposed, "The document was sent. " & String.Join(" | ", oBoxes))
+        Assert.AreEqual(MinuteTraqMisc.Enums.FolderStatus.Pending, FolderRecord(CInt(iPdf)).FolderStatus)
+    End Sub
+
 End Class

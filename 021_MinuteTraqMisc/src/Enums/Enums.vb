@@ -276,25 +276,29 @@ Namespace Enums
         AllDepartments = 2
     End Enum
 
+    ''' <summary>
+    ''' The same values as M2Common's AttachmentType (see there which names are aliases of a stored
+    ''' type, and why in this order).
+    ''' </summary>
     Public Enum AttachmentType As Byte
+        Unknown = 14
         File = 10
         FileLink = 20
         Note = 30
         WebLink = 40
-        Agenda = 1
-        Document = 2
-        Editor = 3
-        ExternalFile = 4
-        FileBased = 5
-        FileCopy = 6
-        FileLinkSafeReadOnly = 7
-        Link = 8
         Main = 9
-        PDF = 11
-        Photo = 12
         Transcript = 13
-        Unknown = 14
-        UplinkFile = 15
+        Agenda = 1
+        FileBased = File
+        PDF = File
+        UplinkFile = File
+        Document = File
+        FileCopy = File
+        Photo = WebLink
+        ExternalFile = WebLink
+        Link = FileLink
+        Editor = Note
+        FileLinkSafeReadOnly = FileLink
     End Enum
 
     Public Enum AttachmentIncludeOption As Byte
