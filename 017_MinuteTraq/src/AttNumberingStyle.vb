@@ -15,8 +15,8 @@ Public Enum AttachmentNumberingFormat As Byte
   Full = 6
   SequentialNumbers = 10
   SequentialLetters = 12
-    Letter = 1
-    Number = 2
-    NumberSeq = 3
-    Number_Full = 5
+    Letter = SequentialLetters
+    Number = Standard
+    NumberSeq = SequentialNumbers
+    Number_Full = Full
 End Enum

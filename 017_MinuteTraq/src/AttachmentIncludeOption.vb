@@ -8,16 +8,16 @@ Public Enum AttachmentIncludeOption As Byte
   None = 10
   ReferenceOnly = 20
   Include = 30
-    Always = 1
-    AsAppended = 2
-    CheckAllDocument = 3
-    DeadLink = 4
-    IncludeInAgenda = 5
-    IncludeLink = 6
-    LargeFile = 7
-    Never = 8
-    [Private] = 9
-    Unmapped = 11
-    DoNotInclude = 10
+    Always = Include
+    AsAppended = Include
+    CheckAllDocument = Include
+    DeadLink = ReferenceOnly
+    IncludeInAgenda = Include
+    IncludeLink = ReferenceOnly
+    LargeFile = Include
+    Never = None
+    [Private] = None
+    Unmapped = None
+    DoNotInclude = None
     Minutes_AppendixPDF = 12
 End Enum

@@ -6,13 +6,13 @@ Public Enum AttachmentReviewStatus As Byte
   Final = 100
   Rejected = 110
   Completed = 120
-    Approved = 1
-    Complete = 2
+    Approved = Final
+    Complete = Completed
     None = 3
-    Reject = 4
-    Reset = 5
-    Returned = 6
+    Reject = Rejected
+    Reset = Pending
+    Returned = Rejected
     Skipped = 7
-    Stopped = 8
+    Stopped = Rejected
     Resolved = 9
 End Enum

@@ -5,7 +5,7 @@ Public Enum ClerkInRoutingEditPermissions
   CanNotEdit = 10
   CanAlwaysEdit = 20
   CanEditIfNotLockedByOther = 30
-    Always = 1
-    IfNotLockedByOther = 2
-    Never = 3
+    Always = CanAlwaysEdit
+    IfNotLockedByOther = CanEditIfNotLockedByOther
+    Never = CanNotEdit
 End Enum

@@ -9,8 +9,8 @@ Public Enum FormalNumberResetPolicy
   OperatingYear = 40
 
   Never = 50
-    Annually = 1
-    Daily = 2
-    Monthly = 3
-    Operational = 4
+    Annually = CalendarYear
+    Daily = Day
+    Monthly = Month
+    Operational = OperatingYear
 End Enum

@@ -54,10 +54,10 @@ Public Enum AttachmentNumberingFormat As Byte
 	''' a
 	''' </summary>
 	SequentialLetters = 12
-    Letter = 1
-    Number = 2
-    NumberSeq = 3
-    Number_Full = 5
+    Letter = SequentialLetters
+    Number = Standard
+    NumberSeq = SequentialNumbers
+    Number_Full = Full
 End Enum
 
 ''' <summary>
@@ -81,17 +81,17 @@ Public Enum AttachmentIncludeOption As Byte
 	''' then combine the pages with a PDF editor, possibly even using command-line tools to 
 	''' perform the task</remarks>
 	Include = 30
-    Always = 1
-    AsAppended = 2
-    CheckAllDocument = 3
-    DeadLink = 4
-    IncludeInAgenda = 5
-    IncludeLink = 6
-    LargeFile = 7
-    Never = 8
-    [Private] = 9
-    Unmapped = 11
-    DoNotInclude = 10
+    Always = Include
+    AsAppended = Include
+    CheckAllDocument = Include
+    DeadLink = ReferenceOnly
+    IncludeInAgenda = Include
+    IncludeLink = ReferenceOnly
+    LargeFile = Include
+    Never = None
+    [Private] = None
+    Unmapped = None
+    DoNotInclude = None
     Minutes_AppendixPDF = 12
 End Enum
 
@@ -126,13 +126,13 @@ Public Enum AttachmentReviewStatus As Byte
 	''' </summary>
 	Completed = 120
 
-    Approved = 1
-    Complete = 2
+    Approved = Final
+    Complete = Completed
     None = 3
-    Reject = 4
-    Reset = 5
-    Returned = 6
+    Reject = Rejected
+    Reset = Pending
+    Returned = Rejected
     Skipped = 7
-    Stopped = 8
+    Stopped = Rejected
     Resolved = 9
 End Enum

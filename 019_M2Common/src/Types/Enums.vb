@@ -520,9 +520,9 @@ Public Enum ClerkInRoutingEditPermissions
     CanNotEdit = 10
     CanAlwaysEdit = 20
     CanEditIfNotLockedByOther = 30
-    Always = 1
-    IfNotLockedByOther = 2
-    Never = 3
+    Always = CanAlwaysEdit
+    IfNotLockedByOther = CanEditIfNotLockedByOther
+    Never = CanNotEdit
 End Enum
 
 Public Enum OutlineFormat

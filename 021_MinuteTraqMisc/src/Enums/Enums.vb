@@ -31,10 +31,10 @@ Namespace Enums
         Day = 30
         OperatingYear = 40
         Never = 50
-        Annually = 1
-        Daily = 2
-        Monthly = 3
-        Operational = 4
+        Annually = CalendarYear
+        Daily = Day
+        Monthly = Month
+        Operational = OperatingYear
     End Enum
 
     ''' <summary>
@@ -105,9 +105,9 @@ Namespace Enums
         CanNotEdit = 10
         CanAlwaysEdit = 20
         CanEditIfNotLockedByOther = 30
-        Always = 1
-        IfNotLockedByOther = 2
-        Never = 3
+        Always = CanAlwaysEdit
+        IfNotLockedByOther = CanEditIfNotLockedByOther
+        Never = CanNotEdit
     End Enum
 
     ''' <summary>
@@ -305,17 +305,17 @@ Namespace Enums
         None = 10
         ReferenceOnly = 20
         Include = 30
-        Always = 1
-        AsAppended = 2
-        CheckAllDocument = 3
-        DeadLink = 4
-        IncludeInAgenda = 5
-        IncludeLink = 6
-        LargeFile = 7
-        Never = 8
-        [Private] = 9
-        Unmapped = 11
-        DoNotInclude = 10
+        Always = Include
+        AsAppended = Include
+        CheckAllDocument = Include
+        DeadLink = ReferenceOnly
+        IncludeInAgenda = Include
+        IncludeLink = ReferenceOnly
+        LargeFile = Include
+        Never = None
+        [Private] = None
+        Unmapped = None
+        DoNotInclude = None
         Minutes_AppendixPDF = 12
     End Enum
 
@@ -325,8 +325,8 @@ Namespace Enums
         Confidential = 50
         Internal = 60
         [Public] = 80
-        DepartmentOnly = 1
-        InternalOnly = 2
+        DepartmentOnly = Departmental
+        InternalOnly = [Private]
     End Enum
 
     Public Enum DepartmentManagementActionType As Byte
