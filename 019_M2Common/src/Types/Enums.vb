@@ -394,13 +394,16 @@ Public Enum ResolutionStatus As Byte
     MeetingTargeted = 4
     PreApproved = 5
     QC = 6
-    Routing = 7
+    Routing = Routed_for_Approval
 End Enum
 
 ''' <summary>
 ''' Pending is the only open state; Final (100) separates it from the closed ones, so "less than
 ''' Final" selects work items still waiting. Signed and SignatureSkipped are the outcomes of a
 ''' signature work item and are sent by name. Integer-based, so a filter can use -1 for "any".
+''' The work item tools' names are aliases: NotStarted, Waiting and WaitingForApproval are Pending,
+''' Approved and Passed are Completed, Underway (Skip) is Skipped; placed so that ToString gives
+''' the first names. AddedByReceiptOrMeeting, Removed, ResponseNeeded and None have no stored status.
 ''' </summary>
 Public Enum ResolutionApprovalStatus
     Pending = 10
@@ -408,18 +411,18 @@ Public Enum ResolutionApprovalStatus
     Rejected = 110
     Completed = 120
     Skipped = 130
+    NotStarted = Pending
     Signed = 140
-    SignatureSkipped = 150
+    Passed = Completed
     AddedByReceiptOrMeeting = 1
-    Approved = 2
-    None = 3
-    NotStarted = 4
-    Passed = 5
     Removed = 6
+    Approved = Completed
+    SignatureSkipped = 150
     ResponseNeeded = 7
-    Underway = 8
-    Waiting = 9
-    WaitingForApproval = 11
+    Waiting = Pending
+    None = 3
+    Underway = Skipped
+    WaitingForApproval = Pending
 End Enum
 
 ''' <summary>
@@ -446,6 +449,8 @@ End Enum
 ''' <summary>
 ''' Work item kinds of the approval workflow. MeetingGroup items route a file to a meeting group,
 ''' PackageApproval items approve a whole meeting packet.
+''' Attachment (an attachment's signing step) is eSignature; MeetingApproval, ITM_VOTE and
+''' ReferralToCommittee (meeting steps) are Meeting.
 ''' </summary>
 Public Enum WorkItemType As Byte
     Review = 10
@@ -461,14 +466,14 @@ Public Enum WorkItemType As Byte
     CalculateTime = 100
     Other = 200
     OutboundMail = 100
-    Attachment = 1
-    MeetingApproval = 2
-    OrdinanceApproval = 3
-    ReferralToCommittee = 4
-    ReviewComment = 5
     ReviewDocument = 6
+    ITM_VOTE = Meeting
+    Attachment = eSignature
+    ReviewComment = 5
     ITM_SUBST = 7
-    ITM_VOTE = 8
+    MeetingApproval = Meeting
+    ReferralToCommittee = Meeting
+    OrdinanceApproval = 3
 End Enum
 
 ''' <summary>

@@ -8,14 +8,14 @@ Namespace Enums
         Completed = 120
         Skipped = 130
         AddedByReceiptOrMeeting = 1
-        Approved = 2
+        Approved = Completed
         None = 3
-        NotStarted = 4
-        Passed = 5
+        NotStarted = Pending
+        Passed = Completed
         Removed = 6
         ResponseNeeded = 7
-        Underway = 8
-        Waiting = 9
-        WaitingForApproval = 11
+        Underway = Skipped
+        Waiting = Pending
+        WaitingForApproval = Pending
     End Enum
 End Namespace

@@ -26,6 +26,6 @@ Namespace Enums
         MeetingTargeted = 4
         PreApproved = 5
         QC = 6
-        Routing = 7
+        Routing = 25 ' M2Common's Routed_for_Approval
     End Enum
 End Namespace

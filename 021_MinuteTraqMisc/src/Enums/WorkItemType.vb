@@ -10,13 +10,13 @@ Namespace Enums
         AttachSign = 50
         eSignature = 60
         Other = 200
-        Attachment = 1
-        MeetingApproval = 2
+        Attachment = eSignature
+        MeetingApproval = Meeting
         OrdinanceApproval = 3
-        ReferralToCommittee = 4
+        ReferralToCommittee = Meeting
         ReviewComment = 5
         ReviewDocument = 6
         ITM_SUBST = 7
-        ITM_VOTE = 8
+        ITM_VOTE = Meeting
     End Enum
 End Namespace
