@@ -8,6 +8,10 @@ Imports System.ComponentModel
 ' names of each such value are ordered here so that the name 021 uses (or, for M2Common-only
 ' enumerations, the main name) is the one given: for example DataFileType.DocRevision rather than
 ' DocXml, which table lookups by name and 021 rely on. Check this again after adding a member.
+' The first name of a value stays declared first (the stand-in server names lookup rows after it).
+' Where both can't hold, ToString gives an alias of the same value, which parses back to it: for
+' MeetingStatus 10, Minutes (with Active, an alias of Scheduled: the names the meeting and minutes
+' windows use for the open meeting).
 
 ''' <summary>
 ''' Stored as a Byte. The names ending in File (and a few older names) are aliases of the newer
@@ -602,7 +606,7 @@ Public Enum VoterRole
     Seconder = 20
     Voter = 30
     Clerk = 1
-    Maker = 2
+    Maker = Mover
     President = 3
     Secretary = 4
 End Enum
@@ -612,9 +616,9 @@ Public Enum MeetingStatus
     NeedsResolution = 20
     Cancelled = 110
     Closed = 120
-    Active = 1
-    Complete = 2
-    Minutes = 3
+    Active = Scheduled
+    Complete = Closed
+    Minutes = Scheduled
     RecapMinutes = 4
     PendingApproval = 5
 End Enum

@@ -749,9 +749,9 @@ Namespace Enums
         Scheduled = 10
         Cancelled = 110
         Closed = 120
-        Active = 1
-        Complete = 2
-        Minutes = 3
+        Active = Scheduled
+        Complete = Closed
+        Minutes = Scheduled
         RecapMinutes = 4
         PendingApproval = 5
     End Enum

@@ -6,10 +6,10 @@ Namespace Enums
         DisallowSignup = 0
         AllowSignupOnSectionOnly = 10
         AllowSignupOnItemsInSection = 20
-        AllowBySection = 1
-        AllowSpeaker = 2
+        AllowBySection = AllowSignupOnSectionOnly
+        AllowSpeaker = AllowSignupOnItemsInSection
         [Default] = 3
-        DenyAll = 4
+        DenyAll = DisallowSignup
         SingleWordMotionControlsAutoPopulation = 5
     End Enum
 End Namespace

@@ -10,7 +10,7 @@ Namespace Enums
         Away = 50
         Excused = 60
         Recused = 70
-        Aye = 1
+        Aye = Yes
         Blank = 2
         Required = 3
         LaidonTable = 4

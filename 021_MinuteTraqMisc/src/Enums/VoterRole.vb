@@ -7,7 +7,7 @@ Namespace Enums
         Seconder = 20
         Voter = 30
         Clerk = 1
-        Maker = 2
+        Maker = Mover
         President = 3
         Secretary = 4
     End Enum
