@@ -278,9 +278,14 @@ End Enum
 
 ''' <summary>
 ''' The tables of the model, with the values of MinuteTraqMisc.Enums.M2Table; ResolutionNew is
-''' Resolution (a legislative file).
+''' Resolution (a legislative file). The names the agenda, minutes and speaker code compare a child's
+''' or form's table with are aliases of the tables the outline wrappers set: App_Attachment is
+''' Attachment; App_Resolution and tResolution are Resolution; AcceptMinutes is Minutes; User is
+''' UserAccount; Agendas and tblAgendaItems are AgendaItem. The outline node kinds keep their own.
 ''' </summary>
 Public Enum M2Table As Integer
+    tblAgendaItems = 46
+    SECTION_SPEAKER = 68
     [Default] = 0
     Agenda = 1
     Annotation = 2
@@ -334,28 +339,26 @@ Public Enum M2Table As Integer
     CategoryWorkItem = 49
     AgendaCheckoutOptions = 50
     MinutesCheckoutOptions = 51
-    AcceptMinutes = 52
-    AgendaHeader = 53
-    AgendaMinutes = 54
-    AgendaOutline = 55
-    Agendas = 56
-    App_Attachment = 57
-    App_Resolution = 58
-    GPSpeakerDetails = 59
-    GPSpeakerItemDetails = 60
-    ITEM_SPEAKER = 61
-    LookupCustomField = 62
-    M2_Contact = 63
-    MinutesHeader = 64
-    MinutesItems = 65
-    MinutesOutline = 66
-    OutlineRoot = 67
-    SECTION_SPEAKER = 68
-    SpeakerSignupItemHeader = 69
-    User = 70
+    App_Attachment = Attachment
+    tResolution = Resolution
+    User = UserAccount
     tblAgendaFormatI = 71
-    tblAgendaItems = 72
-    tResolution = 73
+    LookupCustomField = 62
+    MinutesItems = 65
+    AgendaHeader = 53
+    ITEM_SPEAKER = 61
+    GPSpeakerDetails = 59
+    OutlineRoot = 67
+    AcceptMinutes = Minutes
+    AgendaOutline = 55
+    AgendaMinutes = 54
+    GPSpeakerItemDetails = 60
+    MinutesOutline = 66
+    MinutesHeader = 64
+    SpeakerSignupItemHeader = 69
+    App_Resolution = Resolution
+    Agendas = AgendaItem
+    M2_Contact = 63
 End Enum
 
 ''' <summary>

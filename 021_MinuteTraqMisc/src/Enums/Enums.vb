@@ -544,13 +544,18 @@ Namespace Enums
 #End Region
 
 #Region "M2Table"
+    ''' <summary>
+    ''' Aliases as in M2Common's M2Table (see there), ordered so ToString gives the tables' names.
+    ''' </summary>
     Public Enum M2Table As Integer
         ''' <summary>
         ''' 0 is also the value of any M2Table field that was never set, so an unset field means the
         ''' empty table.
         ''' </summary>
-        [Default] = 0         'Use as the Empty Table
+        User = 16
 
+        SECTION_SPEAKER = 68
+        [Default] = 0         'Use as the Empty Table
         Agenda = 1
         Annotation = 2
         AnnotationGroup = 3
@@ -600,28 +605,26 @@ Namespace Enums
         MinutesItem = 47
         SpeakerSignupItem = 48
         CategoryWorkItem = 49
-        AcceptMinutes = 52
-        AgendaHeader = 53
-        AgendaMinutes = 54
-        AgendaOutline = 55
-        Agendas = 56
-        App_Attachment = 57
-        App_Resolution = 58
-        GPSpeakerDetails = 59
-        GPSpeakerItemDetails = 60
-        ITEM_SPEAKER = 61
-        LookupCustomField = 62
-        M2_Contact = 63
-        MinutesHeader = 64
-        MinutesItems = 65
-        MinutesOutline = 66
-        OutlineRoot = 67
-        SECTION_SPEAKER = 68
-        SpeakerSignupItemHeader = 69
-        User = 70
         tblAgendaFormatI = 71
-        tblAgendaItems = 72
-        tResolution = 73
+        M2_Contact = 63
+        SpeakerSignupItemHeader = 69
+        AgendaHeader = 53
+        GPSpeakerItemDetails = 60
+        App_Attachment = Attachment
+        Agendas = AgendaItem
+        MinutesOutline = 66
+        ITEM_SPEAKER = 61
+        App_Resolution = Resolution
+        AgendaMinutes = 54
+        OutlineRoot = 67
+        tResolution = Resolution
+        MinutesHeader = 64
+        GPSpeakerDetails = 59
+        tblAgendaItems = AgendaItem
+        AgendaOutline = 55
+        MinutesItems = 65
+        LookupCustomField = 62
+        AcceptMinutes = Minutes
     End Enum
 #End Region
 
