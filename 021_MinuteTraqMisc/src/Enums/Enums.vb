@@ -501,6 +501,7 @@ Namespace Enums
         AgendaPrintBoard = 63
         AgendaPrintPublic = 64
         AgendaPrintStaff = 65
+        ResolutionDoc = ResolutionBody ' as in M2Common; placed here so ToString gives ResolutionBody
         AgendaSummary = 66
         AgendaTOC = 67
         AgendaTableFinancial = 68
@@ -533,7 +534,6 @@ Namespace Enums
         PublicAgendaHeaderFooter = 98
         PublicMinutesHeader = 99
         PublicMinutesHeaderFooter = 100
-        ResolutionDoc = 101
         ResolutionPrint = 102
         SessionContent = 103
         SnapshotPrint = 104
