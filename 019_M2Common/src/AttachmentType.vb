@@ -1,24 +1,33 @@
+''' <summary>
+''' The AttachmentTypeID of an attachment (the AttachmentType table): File, FileLink, Note, WebLink.
+''' The other names the forms use are aliases of those: FileBased, UplinkFile, FileCopy, Pdf and
+''' Document are File (an uploaded file); Link and FileLinkSafeReadOnly are FileLink; Editor is
+''' Note; Photo and ExternalFile are WebLink (an address). Agenda, Main, Transcript and Unknown
+''' only say where an existing attachment is opened from, and Legislative names no stored type, so
+''' they keep values of their own. The names are ordered so that ToString (the attachment grid's
+''' Type) gives File, FileLink, Note and WebLink.
+''' </summary>
 Public Enum AttachmentType As Byte
+    Unknown = 14
+    Legislative = 60
 	File = 10
 	FileLink = 20
 	Note = 30
 	WebLink = 40
-	Pdf = 50
-	Legislative = 60
 
     Agenda = 1
-    Document = 2
-    Editor = 3
-    ExternalFile = 4
-    FileBased = 5
-    FileCopy = 6
-    FileLinkSafeReadOnly = 7
-    Link = 8
     Main = 9
-    Photo = 12
     Transcript = 13
-    Unknown = 14
-    UplinkFile = 15
+    FileCopy = File
+    ExternalFile = WebLink
+    Editor = Note
+    Pdf = File
+    FileBased = File
+    FileLinkSafeReadOnly = FileLink
+    UplinkFile = File
+    Document = File
+    Link = FileLink
+    Photo = WebLink
 End Enum
 
 ''' <summary>
@@ -45,10 +54,10 @@ Public Enum AttachmentNumberingFormat As Byte
 	''' a
 	''' </summary>
 	SequentialLetters = 12
-    Letter = 1
-    Number = 2
-    NumberSeq = 3
-    Number_Full = 5
+    Letter = SequentialLetters
+    Number = Standard
+    NumberSeq = SequentialNumbers
+    Number_Full = Full
 End Enum
 
 ''' <summary>
@@ -72,17 +81,17 @@ Public Enum AttachmentIncludeOption As Byte
 	''' then combine the pages with a PDF editor, possibly even using command-line tools to 
 	''' perform the task</remarks>
 	Include = 30
-    Always = 1
-    AsAppended = 2
-    CheckAllDocument = 3
-    DeadLink = 4
-    IncludeInAgenda = 5
-    IncludeLink = 6
-    LargeFile = 7
-    Never = 8
-    [Private] = 9
-    Unmapped = 11
-    DoNotInclude = 10
+    Always = Include
+    AsAppended = Include
+    CheckAllDocument = Include
+    DeadLink = ReferenceOnly
+    IncludeInAgenda = Include
+    IncludeLink = ReferenceOnly
+    LargeFile = Include
+    Never = None
+    [Private] = None
+    Unmapped = None
+    DoNotInclude = None
     Minutes_AppendixPDF = 12
 End Enum
 
@@ -117,13 +126,13 @@ Public Enum AttachmentReviewStatus As Byte
 	''' </summary>
 	Completed = 120
 
-    Approved = 1
-    Complete = 2
+    Approved = Final
+    Complete = Completed
     None = 3
-    Reject = 4
-    Reset = 5
-    Returned = 6
+    Reject = Rejected
+    Reset = Pending
+    Returned = Rejected
     Skipped = 7
-    Stopped = 8
+    Stopped = Rejected
     Resolved = 9
 End Enum

@@ -8,6 +8,10 @@ Imports System.ComponentModel
 ' names of each such value are ordered here so that the name 021 uses (or, for M2Common-only
 ' enumerations, the main name) is the one given: for example DataFileType.DocRevision rather than
 ' DocXml, which table lookups by name and 021 rely on. Check this again after adding a member.
+' The first name of a value stays declared first (the stand-in server names lookup rows after it).
+' Where both can't hold, ToString gives an alias of the same value, which parses back to it: for
+' MeetingStatus 10, Minutes (with Active, an alias of Scheduled: the names the meeting and minutes
+' windows use for the open meeting).
 
 ''' <summary>
 ''' Stored as a Byte. The names ending in File (and a few older names) are aliases of the newer
@@ -278,9 +282,14 @@ End Enum
 
 ''' <summary>
 ''' The tables of the model, with the values of MinuteTraqMisc.Enums.M2Table; ResolutionNew is
-''' Resolution (a legislative file).
+''' Resolution (a legislative file). The names the agenda, minutes and speaker code compare a child's
+''' or form's table with are aliases of the tables the outline wrappers set: App_Attachment is
+''' Attachment; App_Resolution and tResolution are Resolution; AcceptMinutes is Minutes; User is
+''' UserAccount; Agendas and tblAgendaItems are AgendaItem. The outline node kinds keep their own.
 ''' </summary>
 Public Enum M2Table As Integer
+    tblAgendaItems = 46
+    SECTION_SPEAKER = 68
     [Default] = 0
     Agenda = 1
     Annotation = 2
@@ -334,28 +343,26 @@ Public Enum M2Table As Integer
     CategoryWorkItem = 49
     AgendaCheckoutOptions = 50
     MinutesCheckoutOptions = 51
-    AcceptMinutes = 52
-    AgendaHeader = 53
-    AgendaMinutes = 54
-    AgendaOutline = 55
-    Agendas = 56
-    App_Attachment = 57
-    App_Resolution = 58
-    GPSpeakerDetails = 59
-    GPSpeakerItemDetails = 60
-    ITEM_SPEAKER = 61
-    LookupCustomField = 62
-    M2_Contact = 63
-    MinutesHeader = 64
-    MinutesItems = 65
-    MinutesOutline = 66
-    OutlineRoot = 67
-    SECTION_SPEAKER = 68
-    SpeakerSignupItemHeader = 69
-    User = 70
+    App_Attachment = Attachment
+    tResolution = Resolution
+    User = UserAccount
     tblAgendaFormatI = 71
-    tblAgendaItems = 72
-    tResolution = 73
+    LookupCustomField = 62
+    MinutesItems = 65
+    AgendaHeader = 53
+    ITEM_SPEAKER = 61
+    GPSpeakerDetails = 59
+    OutlineRoot = 67
+    AcceptMinutes = Minutes
+    AgendaOutline = 55
+    AgendaMinutes = 54
+    GPSpeakerItemDetails = 60
+    MinutesOutline = 66
+    MinutesHeader = 64
+    SpeakerSignupItemHeader = 69
+    App_Resolution = Resolution
+    Agendas = AgendaItem
+    M2_Contact = 63
 End Enum
 
 ''' <summary>
@@ -398,13 +405,16 @@ Public Enum ResolutionStatus As Byte
     MeetingTargeted = 4
     PreApproved = 5
     QC = 6
-    Routing = 7
+    Routing = Routed_for_Approval
 End Enum
 
 ''' <summary>
 ''' Pending is the only open state; Final (100) separates it from the closed ones, so "less than
 ''' Final" selects work items still waiting. Signed and SignatureSkipped are the outcomes of a
 ''' signature work item and are sent by name. Integer-based, so a filter can use -1 for "any".
+''' The work item tools' names are aliases: NotStarted, Waiting and WaitingForApproval are Pending,
+''' Approved and Passed are Completed, Underway (Skip) is Skipped; placed so that ToString gives
+''' the first names. AddedByReceiptOrMeeting, Removed, ResponseNeeded and None have no stored status.
 ''' </summary>
 Public Enum ResolutionApprovalStatus
     Pending = 10
@@ -412,18 +422,18 @@ Public Enum ResolutionApprovalStatus
     Rejected = 110
     Completed = 120
     Skipped = 130
+    NotStarted = Pending
     Signed = 140
-    SignatureSkipped = 150
+    Passed = Completed
     AddedByReceiptOrMeeting = 1
-    Approved = 2
-    None = 3
-    NotStarted = 4
-    Passed = 5
     Removed = 6
+    Approved = Completed
+    SignatureSkipped = 150
     ResponseNeeded = 7
-    Underway = 8
-    Waiting = 9
-    WaitingForApproval = 11
+    Waiting = Pending
+    None = 3
+    Underway = Skipped
+    WaitingForApproval = Pending
 End Enum
 
 ''' <summary>
@@ -450,6 +460,8 @@ End Enum
 ''' <summary>
 ''' Work item kinds of the approval workflow. MeetingGroup items route a file to a meeting group,
 ''' PackageApproval items approve a whole meeting packet.
+''' Attachment (an attachment's signing step) is eSignature; MeetingApproval, ITM_VOTE and
+''' ReferralToCommittee (meeting steps) are Meeting.
 ''' </summary>
 Public Enum WorkItemType As Byte
     Review = 10
@@ -465,14 +477,14 @@ Public Enum WorkItemType As Byte
     CalculateTime = 100
     Other = 200
     OutboundMail = 100
-    Attachment = 1
-    MeetingApproval = 2
-    OrdinanceApproval = 3
-    ReferralToCommittee = 4
-    ReviewComment = 5
     ReviewDocument = 6
+    ITM_VOTE = Meeting
+    Attachment = eSignature
+    ReviewComment = 5
     ITM_SUBST = 7
-    ITM_VOTE = 8
+    MeetingApproval = Meeting
+    ReferralToCommittee = Meeting
+    OrdinanceApproval = 3
 End Enum
 
 ''' <summary>
@@ -524,9 +536,9 @@ Public Enum ClerkInRoutingEditPermissions
     CanNotEdit = 10
     CanAlwaysEdit = 20
     CanEditIfNotLockedByOther = 30
-    Always = 1
-    IfNotLockedByOther = 2
-    Never = 3
+    Always = CanAlwaysEdit
+    IfNotLockedByOther = CanEditIfNotLockedByOther
+    Never = CanNotEdit
 End Enum
 
 Public Enum OutlineFormat
@@ -601,7 +613,7 @@ Public Enum VoterRole
     Seconder = 20
     Voter = 30
     Clerk = 1
-    Maker = 2
+    Maker = Mover
     President = 3
     Secretary = 4
 End Enum
@@ -611,9 +623,9 @@ Public Enum MeetingStatus
     NeedsResolution = 20
     Cancelled = 110
     Closed = 120
-    Active = 1
-    Complete = 2
-    Minutes = 3
+    Active = Scheduled
+    Complete = Closed
+    Minutes = Scheduled
     RecapMinutes = 4
     PendingApproval = 5
 End Enum

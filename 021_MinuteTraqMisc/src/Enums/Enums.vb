@@ -31,10 +31,10 @@ Namespace Enums
         Day = 30
         OperatingYear = 40
         Never = 50
-        Annually = 1
-        Daily = 2
-        Monthly = 3
-        Operational = 4
+        Annually = CalendarYear
+        Daily = Day
+        Monthly = Month
+        Operational = OperatingYear
     End Enum
 
     ''' <summary>
@@ -105,9 +105,9 @@ Namespace Enums
         CanNotEdit = 10
         CanAlwaysEdit = 20
         CanEditIfNotLockedByOther = 30
-        Always = 1
-        IfNotLockedByOther = 2
-        Never = 3
+        Always = CanAlwaysEdit
+        IfNotLockedByOther = CanEditIfNotLockedByOther
+        Never = CanNotEdit
     End Enum
 
     ''' <summary>
@@ -276,42 +276,46 @@ Namespace Enums
         AllDepartments = 2
     End Enum
 
+    ''' <summary>
+    ''' The same values as M2Common's AttachmentType (see there which names are aliases of a stored
+    ''' type, and why in this order).
+    ''' </summary>
     Public Enum AttachmentType As Byte
+        Unknown = 14
         File = 10
         FileLink = 20
         Note = 30
         WebLink = 40
-        Agenda = 1
-        Document = 2
-        Editor = 3
-        ExternalFile = 4
-        FileBased = 5
-        FileCopy = 6
-        FileLinkSafeReadOnly = 7
-        Link = 8
         Main = 9
-        PDF = 11
-        Photo = 12
         Transcript = 13
-        Unknown = 14
-        UplinkFile = 15
+        Agenda = 1
+        FileBased = File
+        PDF = File
+        UplinkFile = File
+        Document = File
+        FileCopy = File
+        Photo = WebLink
+        ExternalFile = WebLink
+        Link = FileLink
+        Editor = Note
+        FileLinkSafeReadOnly = FileLink
     End Enum
 
     Public Enum AttachmentIncludeOption As Byte
         None = 10
         ReferenceOnly = 20
         Include = 30
-        Always = 1
-        AsAppended = 2
-        CheckAllDocument = 3
-        DeadLink = 4
-        IncludeInAgenda = 5
-        IncludeLink = 6
-        LargeFile = 7
-        Never = 8
-        [Private] = 9
-        Unmapped = 11
-        DoNotInclude = 10
+        Always = Include
+        AsAppended = Include
+        CheckAllDocument = Include
+        DeadLink = ReferenceOnly
+        IncludeInAgenda = Include
+        IncludeLink = ReferenceOnly
+        LargeFile = Include
+        Never = None
+        [Private] = None
+        Unmapped = None
+        DoNotInclude = None
         Minutes_AppendixPDF = 12
     End Enum
 
@@ -321,8 +325,8 @@ Namespace Enums
         Confidential = 50
         Internal = 60
         [Public] = 80
-        DepartmentOnly = 1
-        InternalOnly = 2
+        DepartmentOnly = Departmental
+        InternalOnly = [Private]
     End Enum
 
     Public Enum DepartmentManagementActionType As Byte
@@ -497,6 +501,7 @@ Namespace Enums
         AgendaPrintBoard = 63
         AgendaPrintPublic = 64
         AgendaPrintStaff = 65
+        ResolutionDoc = ResolutionBody ' as in M2Common; placed here so ToString gives ResolutionBody
         AgendaSummary = 66
         AgendaTOC = 67
         AgendaTableFinancial = 68
@@ -529,7 +534,6 @@ Namespace Enums
         PublicAgendaHeaderFooter = 98
         PublicMinutesHeader = 99
         PublicMinutesHeaderFooter = 100
-        ResolutionDoc = 101
         ResolutionPrint = 102
         SessionContent = 103
         SnapshotPrint = 104
@@ -540,13 +544,18 @@ Namespace Enums
 #End Region
 
 #Region "M2Table"
+    ''' <summary>
+    ''' Aliases as in M2Common's M2Table (see there), ordered so ToString gives the tables' names.
+    ''' </summary>
     Public Enum M2Table As Integer
         ''' <summary>
         ''' 0 is also the value of any M2Table field that was never set, so an unset field means the
         ''' empty table.
         ''' </summary>
-        [Default] = 0         'Use as the Empty Table
+        User = 16
 
+        SECTION_SPEAKER = 68
+        [Default] = 0         'Use as the Empty Table
         Agenda = 1
         Annotation = 2
         AnnotationGroup = 3
@@ -596,28 +605,26 @@ Namespace Enums
         MinutesItem = 47
         SpeakerSignupItem = 48
         CategoryWorkItem = 49
-        AcceptMinutes = 52
-        AgendaHeader = 53
-        AgendaMinutes = 54
-        AgendaOutline = 55
-        Agendas = 56
-        App_Attachment = 57
-        App_Resolution = 58
-        GPSpeakerDetails = 59
-        GPSpeakerItemDetails = 60
-        ITEM_SPEAKER = 61
-        LookupCustomField = 62
-        M2_Contact = 63
-        MinutesHeader = 64
-        MinutesItems = 65
-        MinutesOutline = 66
-        OutlineRoot = 67
-        SECTION_SPEAKER = 68
-        SpeakerSignupItemHeader = 69
-        User = 70
         tblAgendaFormatI = 71
-        tblAgendaItems = 72
-        tResolution = 73
+        M2_Contact = 63
+        SpeakerSignupItemHeader = 69
+        AgendaHeader = 53
+        GPSpeakerItemDetails = 60
+        App_Attachment = Attachment
+        Agendas = AgendaItem
+        MinutesOutline = 66
+        ITEM_SPEAKER = 61
+        App_Resolution = Resolution
+        AgendaMinutes = 54
+        OutlineRoot = 67
+        tResolution = Resolution
+        MinutesHeader = 64
+        GPSpeakerDetails = 59
+        tblAgendaItems = AgendaItem
+        AgendaOutline = 55
+        MinutesItems = 65
+        LookupCustomField = 62
+        AcceptMinutes = Minutes
     End Enum
 #End Region
 
@@ -745,9 +752,9 @@ Namespace Enums
         Scheduled = 10
         Cancelled = 110
         Closed = 120
-        Active = 1
-        Complete = 2
-        Minutes = 3
+        Active = Scheduled
+        Complete = Closed
+        Minutes = Scheduled
         RecapMinutes = 4
         PendingApproval = 5
     End Enum
