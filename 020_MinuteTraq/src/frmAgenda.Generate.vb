@@ -167,7 +167,21 @@ Partial Class frmAgenda
                         ProgressUpdate("Generating Staff Agenda")
                         M2Generator.GenerateMinutesOrAgendaOrLetter(oInterop, msWorkPathStaff, TemplateSetDocType.StaffAgendaPackets, moRecord.AgendaID, moGenerateParameters, dsMain)
                     End If
-                    SetWorkPaths(msWorkPath, msWorkPathPublic, msWorkPathBoard, msWorkPathStaff)
+                    If (moGenerateParameters.BuildSteps And GenerateBuildSteps.PDFBuild) = GenerateBuildSteps.PDFBuild Then
+                        ' The PDF build converts each version built above; the PDFs become the agenda's
+                        ' documents, each also kept as its header (SaveFileData stores it for a pdf).
+                        ProgressUpdate("Generating PDF Agenda")
+                        Dim aWord = {msWorkPath, msWorkPathPublic, msWorkPathBoard, msWorkPathStaff}
+                        Main.App.PDFPrintManager.BatchConvert(aWord.Where(Function(s) s IsNot Nothing).Select(Function(s) New PDFPrinting.BatchTask(s)).ToList())
+                        Dim aPDF = aWord.Select(Function(s) If(s Is Nothing, Nothing, IO.Path.ChangeExtension(s, ".pdf"))).ToArray()
+                        SetWorkPaths(aPDF(0), aPDF(1), aPDF(2), aPDF(3))
+                        IO.File.Copy(WorkPath, WorkPathHeader, True)
+                        IO.File.Copy(WorkPathPublic, WorkPathPublicHeader, True)
+                        If aPDF(2) IsNot Nothing Then IO.File.Copy(WorkPathBoard, WorkPathBoardHeader, True)
+                        If aPDF(3) IsNot Nothing Then IO.File.Copy(WorkPathStaff, WorkPathStaffHeader, True)
+                    Else
+                        SetWorkPaths(msWorkPath, msWorkPathPublic, msWorkPathBoard, msWorkPathStaff)
+                    End If
                     moRecord.Generated = Now
 
                     Main.Data.CleanupAgendaSnapshots(dsMain, moGenerateParameters.BuildAppendixAny, moGenerateParameters.LegiFilesInAnyAppendix)

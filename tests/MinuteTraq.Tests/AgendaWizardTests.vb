@@ -1,5 +1,4 @@
 Imports NUnit.Framework
-Imports DocumentFormat.OpenXml.Packaging
 
 ''' <summary>
 ''' The agenda wizard of a new meeting (Main.App.OpenAgenda(0, MeetingID), as its command opens it) and its own tools,
@@ -103,15 +102,21 @@ Public Class AgendaWizardTests
         Assert.AreEqual(1, oMessages.Count, String.Join(" | ", oMessages))
         StringAssert.StartsWith("Agenda Generated", oMessages(0))
 
-        ' The document the server keeps for the agenda holds the items.
+        ' The document the server keeps for the agenda is the PDF the dialog's "Build the PDF document" asked for
+        ' (converted from the Word build), and it holds the items.
         Dim iAgenda = Main.Data.AgendaGet(0, iMeeting).Agenda(0).AgendaID
         Main.Data.AgendaGet(iAgenda, 0, #1/2/0001#, #12/29/9999#, #12/29/9999#, #12/29/9999#)
-        Using oDoc = WordprocessingDocument.Open(Main.Data.GetCachedFilePath(M2Common.DataFileType.Agenda, iAgenda, Nothing), False)
-            Dim sText = String.Join(" | ", oDoc.MainDocumentPart.Document.Body.Elements(Of DocumentFormat.OpenXml.Wordprocessing.Paragraph).Select(Function(p) p.InnerText))
-            For Each sTitle In {"Consent Agenda", "Roll Call", "New Section", "Statement", "Motion"}
-                StringAssert.Contains(sTitle, sText)
+        Dim sText As String = ""
+        Using oPdf = PdfSharp.Pdf.IO.PdfReader.Open(Main.Data.GetCachedFilePath(M2Common.DataFileType.Agenda, iAgenda, Nothing), PdfSharp.Pdf.IO.PdfDocumentOpenMode.ReadOnly)
+            For Each oPage As PdfSharp.Pdf.PdfPage In oPdf.Pages
+                For Each oOp In PdfSharp.Pdf.Content.ContentReader.ReadContent(oPage).OfType(Of PdfSharp.Pdf.Content.Objects.COperator)()
+                    sText &= String.Concat(oOp.Operands.OfType(Of PdfSharp.Pdf.Content.Objects.CString).Select(Function(c) c.Value)) & " "
+                Next
             Next
         End Using
+        For Each sTitle In {"Consent Agenda", "Roll Call", "New Section", "Statement", "Motion"}
+            StringAssert.Contains(sTitle, sText)
+        Next
     End Sub
 
 End Class
