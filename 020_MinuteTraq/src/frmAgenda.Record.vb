@@ -60,6 +60,8 @@ Partial Class frmAgenda
         If moRecord Is Nothing OrElse dsMain Is Nothing Then Return MsgBoxResult.No
         SaveFields()
         If Not dsMain.Tables.Cast(Of DataTable).Any(Function(t) M2Common.Util.HasChanges(t)) Then Return MsgBoxResult.Yes
+        ' A new agenda left untouched (no items, nothing generated or imported) is not offered for saving, as a blank new meeting is not.
+        If Prompt AndAlso moRecord.RowState = DataRowState.Added AndAlso moRecord.IsGeneratedNull AndAlso Not dsMain.Tables.Cast(Of DataTable).Any(Function(t) t IsNot dsMain.Agenda AndAlso M2Common.Util.HasChanges(t)) Then Return MsgBoxResult.No
 
         Dim Answer As MsgBoxResult = StandardUtil.PromptSave("Agenda", Prompt)
         If Answer <> MsgBoxResult.Yes Then Return Answer

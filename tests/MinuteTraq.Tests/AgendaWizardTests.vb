@@ -68,7 +68,7 @@ Public Class AgendaWizardTests
         Main.App.OpenAgenda(0, iMeeting)
         Dim frm As frmAgenda = Main.App.Agenda
         ClientSession.DoEvents()
-        Dim oMessages = ClientSession.AnswerMessageBoxes(DialogResult.No) ' the unsaved new agendas are not kept
+        Dim oMessages = ClientSession.AnswerMessageBoxes(DialogResult.No) ' the untouched new agendas are left without asking
         Dim fnTitle = Function(iID As Integer) Main.Data.Cache.Util.GetMeetingDate(iID, "Unknown", "M/d/yyyy h:mm tt") & " Agenda"
         frm.cmdNextMeeting.PerformClick()
         ClientSession.DoEvents()
@@ -77,7 +77,7 @@ Public Class AgendaWizardTests
         frm.cmdPreviousMeeting.PerformClick()
         ClientSession.DoEvents()
         Assert.AreEqual(fnTitle(iBefore), frm.Text, "Previous Meeting opens the group's meeting before.")
-        Assert.IsTrue(oMessages.All(Function(m) m.StartsWith("Save Changes?")), String.Join(" | ", oMessages))
+        Assert.AreEqual(0, oMessages.Count, String.Join(" | ", oMessages))
     End Sub
 
     <Test>
@@ -117,6 +117,20 @@ Public Class AgendaWizardTests
         For Each sTitle In {"Consent Agenda", "Roll Call", "New Section", "Statement", "Motion"}
             StringAssert.Contains(sTitle, sText)
         Next
+    End Sub
+
+    <Test>
+    Public Sub AnUntouchedNewAgendaClosesWithoutAsking()
+        Dim iMeeting = ClientSession.AddMeeting(UniqueDay())
+        ClientSession.StartMessageWatch()
+        Main.App.OpenAgenda(0, iMeeting)
+        ClientSession.DoEvents()
+        Dim oMessages = ClientSession.AnswerMessageBoxes(DialogResult.Cancel)
+        Dim frm As frmAgenda = Main.App.Agenda
+        frm.Close()
+        ClientSession.DoEvents()
+        Assert.IsTrue(frm.IsDisposed, "The untouched new agenda closes.")
+        Assert.AreEqual(0, oMessages.Count, String.Join(" | ", oMessages))
     End Sub
 
 End Class
