@@ -1,5 +1,4 @@
 Imports NUnit.Framework
-Imports DocumentFormat.OpenXml.Packaging
 
 ''' <summary>
 ''' The agenda wizard of a new meeting (Main.App.OpenAgenda(0, MeetingID), as its command opens it) and its own tools,
@@ -69,7 +68,7 @@ Public Class AgendaWizardTests
         Main.App.OpenAgenda(0, iMeeting)
         Dim frm As frmAgenda = Main.App.Agenda
         ClientSession.DoEvents()
-        Dim oMessages = ClientSession.AnswerMessageBoxes(DialogResult.No) ' the unsaved new agendas are not kept
+        Dim oMessages = ClientSession.AnswerMessageBoxes(DialogResult.No) ' the untouched new agendas are left without asking
         Dim fnTitle = Function(iID As Integer) Main.Data.Cache.Util.GetMeetingDate(iID, "Unknown", "M/d/yyyy h:mm tt") & " Agenda"
         frm.cmdNextMeeting.PerformClick()
         ClientSession.DoEvents()
@@ -78,7 +77,7 @@ Public Class AgendaWizardTests
         frm.cmdPreviousMeeting.PerformClick()
         ClientSession.DoEvents()
         Assert.AreEqual(fnTitle(iBefore), frm.Text, "Previous Meeting opens the group's meeting before.")
-        Assert.IsTrue(oMessages.All(Function(m) m.StartsWith("Save Changes?")), String.Join(" | ", oMessages))
+        Assert.AreEqual(0, oMessages.Count, String.Join(" | ", oMessages))
     End Sub
 
     <Test>
@@ -103,15 +102,35 @@ Public Class AgendaWizardTests
         Assert.AreEqual(1, oMessages.Count, String.Join(" | ", oMessages))
         StringAssert.StartsWith("Agenda Generated", oMessages(0))
 
-        ' The document the server keeps for the agenda holds the items.
+        ' The document the server keeps for the agenda is the PDF the dialog's "Build the PDF document" asked for
+        ' (converted from the Word build), and it holds the items.
         Dim iAgenda = Main.Data.AgendaGet(0, iMeeting).Agenda(0).AgendaID
         Main.Data.AgendaGet(iAgenda, 0, #1/2/0001#, #12/29/9999#, #12/29/9999#, #12/29/9999#)
-        Using oDoc = WordprocessingDocument.Open(Main.Data.GetCachedFilePath(M2Common.DataFileType.Agenda, iAgenda, Nothing), False)
-            Dim sText = String.Join(" | ", oDoc.MainDocumentPart.Document.Body.Elements(Of DocumentFormat.OpenXml.Wordprocessing.Paragraph).Select(Function(p) p.InnerText))
-            For Each sTitle In {"Consent Agenda", "Roll Call", "New Section", "Statement", "Motion"}
-                StringAssert.Contains(sTitle, sText)
+        Dim sText As String = ""
+        Using oPdf = PdfSharp.Pdf.IO.PdfReader.Open(Main.Data.GetCachedFilePath(M2Common.DataFileType.Agenda, iAgenda, Nothing), PdfSharp.Pdf.IO.PdfDocumentOpenMode.ReadOnly)
+            For Each oPage As PdfSharp.Pdf.PdfPage In oPdf.Pages
+                For Each oOp In PdfSharp.Pdf.Content.ContentReader.ReadContent(oPage).OfType(Of PdfSharp.Pdf.Content.Objects.COperator)()
+                    sText &= String.Concat(oOp.Operands.OfType(Of PdfSharp.Pdf.Content.Objects.CString).Select(Function(c) c.Value)) & " "
+                Next
             Next
         End Using
+        For Each sTitle In {"Consent Agenda", "Roll Call", "New Section", "Statement", "Motion"}
+            StringAssert.Contains(sTitle, sText)
+        Next
+    End Sub
+
+    <Test>
+    Public Sub AnUntouchedNewAgendaClosesWithoutAsking()
+        Dim iMeeting = ClientSession.AddMeeting(UniqueDay())
+        ClientSession.StartMessageWatch()
+        Main.App.OpenAgenda(0, iMeeting)
+        ClientSession.DoEvents()
+        Dim oMessages = ClientSession.AnswerMessageBoxes(DialogResult.Cancel)
+        Dim frm As frmAgenda = Main.App.Agenda
+        frm.Close()
+        ClientSession.DoEvents()
+        Assert.IsTrue(frm.IsDisposed, "The untouched new agenda closes.")
+        Assert.AreEqual(0, oMessages.Count, String.Join(" | ", oMessages))
     End Sub
 
 End Class
