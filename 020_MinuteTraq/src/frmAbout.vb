@@ -31,6 +31,9 @@ Public Class frmAbout
 
     Private Sub timClose_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles timClose.Tick
         timClose.Stop()
+        ' While a modal dialog (the start's connect dialog) is up, the other windows are disabled
+        ' and Mono does not close a disabled form.
+        Enabled = True
         Close()
     End Sub
 End Class

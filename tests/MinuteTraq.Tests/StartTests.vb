@@ -38,4 +38,35 @@ Public Class StartTests
             If Main.App.MainForm IsNot Nothing Then Main.App.MainForm.Close()
         End Try
     End Sub
+
+    ''' <summary>
+    ''' Main's start (StartMinuteTraq) shows its splash for 2 seconds: it is gone while the connect dialog that the
+    ''' start shows after it is still up (the splash, disabled by the modal dialog, stayed for the whole session).
+    ''' </summary>
+    <Test>
+    Public Sub StartsSplashClosesAfterItsTimeWhileTheConnectDialogIsUp()
+        Dim fSplashShown, fSplashOpen As Boolean
+        Dim dStart = Date.Now
+        Dim oTimer As New Timer With {.Interval = 200}
+        AddHandler oTimer.Tick, Sub()
+                                    fSplashShown = fSplashShown OrElse Application.OpenForms.OfType(Of frmAbout)().Any()
+                                    If Date.Now < dStart.AddSeconds(4) Then Exit Sub
+                                    Dim oConnect = Application.OpenForms.OfType(Of frmConnect)().FirstOrDefault(Function(f) f.Visible)
+                                    If oConnect IsNot Nothing Then
+                                        fSplashOpen = Application.OpenForms.OfType(Of frmAbout)().Any()
+                                        oConnect.cmdCancel.PerformClick()
+                                    ElseIf Main.App.MainForm IsNot Nothing AndAlso Main.App.MainForm.Visible OrElse Date.Now > dStart.AddSeconds(60) Then
+                                        oTimer.Stop()
+                                        Main.App.MainForm.Close()
+                                    End If
+                                End Sub
+        oTimer.Start()
+        Try
+            Main.StartMinuteTraq()
+        Finally
+            oTimer.Dispose()
+        End Try
+        Assert.IsTrue(fSplashShown, "The start shows its splash.")
+        Assert.IsFalse(fSplashOpen, "The splash closed after its 2 seconds, while the connect dialog is up.")
+    End Sub
 End Class
