@@ -3978,6 +3978,8 @@ Partial Public Class DB_1_0
         
         Private columnCreated As Global.System.Data.DataColumn
         
+        Private columnEmail As Global.System.Data.DataColumn
+        
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "16.0.0.0")>  _
         Public Sub New()
@@ -4077,6 +4079,13 @@ Partial Public Class DB_1_0
             End Get
         End Property
         
+        '''<summary>The speaker's e-mail, as the kiosk sends it and 022's SpeakerSignupOutlineView reads it ("Email").</summary>
+        Public ReadOnly Property EmailColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnEmail
+            End Get
+        End Property
+        
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "16.0.0.0"),  _
          Global.System.ComponentModel.Browsable(false)>  _
@@ -4160,6 +4169,7 @@ Partial Public Class DB_1_0
             Me.columnAddress = MyBase.Columns("Address")
             Me.columnComment = MyBase.Columns("Comment")
             Me.columnCreated = MyBase.Columns("Created")
+            Me.columnEmail = MyBase.Columns("Email")
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -4181,6 +4191,8 @@ Partial Public Class DB_1_0
             MyBase.Columns.Add(Me.columnComment)
             Me.columnCreated = New Global.System.Data.DataColumn("Created", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnCreated)
+            Me.columnEmail = New Global.System.Data.DataColumn("Email", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnEmail)
             Me.Constraints.Add(New Global.System.Data.UniqueConstraint("PK_SpeakerSignup", New Global.System.Data.DataColumn() {Me.columnSpeakerSignupID}, true))
             Me.columnSpeakerSignupID.AutoIncrement = true
             Me.columnSpeakerSignupID.AutoIncrementSeed = -1

@@ -413,6 +413,8 @@ Class SpeakerSignupGridHelper
         'Add each column to the grid seperately (tricky to code a loop for this!
         'Add Name column
         SetUltraGridColumn(mGrid, "Name", True, "", 0, -1, 0, CFixedColumnWidth).Nullable = Nullable.[Nothing]
+        'Add Email column
+        SetUltraGridColumn(mGrid, "Email", True, "", 0, -1, 0, CFixedColumnWidth).Nullable = Nullable.[Nothing]
         'Add Phone column
         SetUltraGridColumn(mGrid, "Phone", True, "", 0, -1, 0, CFixedColumnWidth).Nullable = Nullable.[Nothing]
         'Add Address column

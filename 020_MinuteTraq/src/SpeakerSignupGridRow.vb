@@ -49,6 +49,15 @@ Friend Class SpeakerSignupGridRow
         End Set
     End Property
 
+    Public Property Email As String
+        Get
+            Return mSpeaker.ContactInfo.Email
+        End Get
+        Set(value As String)
+            mSpeaker.ContactInfo.Email = value
+        End Set
+    End Property
+
     Public Property Phone As String
         Get
             Return mSpeaker.ContactInfo.Phone

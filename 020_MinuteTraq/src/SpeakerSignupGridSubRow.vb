@@ -34,6 +34,13 @@ Friend Class SpeakerSignupGridSubRow
         End Set
     End Property
 
+    ''' <summary>The item's ID under the name the grid's item rows are found by (GetSpeakerItemFromRow).</summary>
+    Public ReadOnly Property ItemID As Long
+        Get
+            Return mItem.ID
+        End Get
+    End Property
+
     Public Property SpeakerItemID As Long
         Get
             Return mItem.SpeakerID

@@ -404,7 +404,7 @@ Public Class SpeakerSignupHandler
 
     Private Sub SyncAgendaAndMinutesItems()
         ' Linking and name refresh only apply when the form edits minutes.
-        If mForm.TableType = M2Table.MinutesItem Then
+        If mForm.TableType = M2Table.Minutes Then
             Dim treeOutlineItems As OutlineCollection = mForm.GetTreeOutlineItems()
             Dim agendaItems As IOutlineItem() = mForm.AgendaOutlineItems.Ne.ToArray()
 

@@ -969,7 +969,17 @@ namespace Infragistics.Win.UltraWinGrid
         internal ChildBandsCollection(UltraGridRow row)
         {
             var drv = row.ListObject as DataRowView;
-            if (drv == null || row.Band.Layout == null) return;
+            if (row.Band.Layout == null) return;
+            if (drv == null)
+            {
+                // an object's list properties: the child bands that binding made for them (GridControl.ListBand)
+                foreach (UltraGridBand band in row.Band.Layout.Bands)
+                {
+                    var pd = band.ParentIndex == row.Band.Index && row.ListObject != null ? row.Band.Fields?.Find(band.Key, false) : null;
+                    if (pd != null && pd.GetValue(row.ListObject) is IList items) list.Add(new UltraGridChildBand(band, new RowsCollection(row.Grid, band, items, row)));
+                }
+                return;
+            }
             foreach (DataRelation rel in drv.Row.Table.ChildRelations)
             {
                 var band = row.Band.Layout.Bands[rel.RelationName] ?? row.Band.Layout.Bands.Add(new UltraGridBand(rel.RelationName, row.Band.Index));

@@ -4,9 +4,9 @@
 //   GET /api/Meeting/SpeakerSignupInfo       the meetings open for sign-up (today and later, by date) -> SpeakerSignupInfoModel[]
 //   GET /api/Meeting/{id}/SpeakerSignupInfo  one meeting (404 when there is none) -> SpeakerSignupInfoModel
 //   PUT /api/Meeting/SignUpToSpeak           (SpeakerSignupCreateModel) a SpeakerSignup row -> SpeakerSignupResponse
-// The data set has no table for speaker items (positions and comments on agenda items), so the
-// meetings are offered without items and a sign-up naming items is refused (400), as POST
-// /api/Meeting/Speakers does.
+// Each meeting comes with the items of its agenda that take sign-ups. The items a speaker names (speaker
+// items: an agenda or minutes item, position, comment) are kept in a table of this server's own,
+// SpeakerSignupItem (the typed DataSet has none), which GET /api/Meeting/{id}/Speakers hands back.
 using System;
 using System.Collections.Generic;
 using System.Data;
@@ -41,6 +41,43 @@ namespace MinuteTraqServer
             return null;
         }
 
+        /// <summary>The stand-in's table of speaker items, added to an agency's data set before it is read.</summary>
+        internal static void AddSpeakerItemTable(DataSet db)
+        {
+            var t = db.Tables.Add("SpeakerSignupItem");
+            t.PrimaryKey = new[] { t.Columns.Add("SpeakerSignupItemID", typeof(long)) };
+            t.Columns.Add("SpeakerSignupID", typeof(int));
+            t.Columns.Add("AgendaItemID", typeof(long));
+            t.Columns.Add("MinutesItemID", typeof(long));
+            t.Columns.Add("Comments", typeof(string));
+            t.Columns.Add("SpeakerApproves", typeof(bool));
+            t.Columns.Add("Requested", typeof(DateTime));
+        }
+
+        /// <summary>A speaker's items as 022's SpeakerSignupItemOutlineView (the item's title with its agenda or minutes item).</summary>
+        private static object[] SpeakerItems(DB_1_0 db, DataRow speaker)
+        {
+            Func<DataTable, object, object> item = (t, id) =>
+            {
+                if (id == DBNull.Value) return null;
+                DataRow r = t.Rows.Find(id);
+                return new { ID = Convert.ToInt64(id), Name = r == null ? null : r["Title"] as string, NeedsToBeResolved = false };
+            };
+            return Rows(db.Tables["SpeakerSignupItem"]).Where(r => Equals(r["SpeakerSignupID"], speaker["SpeakerSignupID"])).Select(r => (object)new
+            {
+                SpeakerID = Convert.ToInt32(r["SpeakerSignupID"]),
+                Details = new
+                {
+                    ID = Convert.ToInt64(r["SpeakerSignupItemID"]),
+                    AgendaItem = item(db.AgendaItem, r["AgendaItemID"]),
+                    MinutesItem = item(db.MinutesItem, r["MinutesItemID"]),
+                    Comments = r["Comments"] as string,
+                    SpeakerApproves = r["SpeakerApproves"] as bool?,
+                    Requested = (DateTime)r["Requested"],
+                },
+            }).ToArray();
+        }
+
         private static DataRow FindMeeting(DB_1_0 db, long meetingId)
         {
             DataRow m = db.Meeting.Rows.Find((int)meetingId);
@@ -48,7 +85,7 @@ namespace MinuteTraqServer
             return m;
         }
 
-        /// <summary>A meeting as 022's MeetingSummary (ID, Date, MeetingGroup, Type), with no speaker items.</summary>
+        /// <summary>A meeting as 022's MeetingSummary (ID, Date, MeetingGroup, Type), with the agenda's items that take sign-ups.</summary>
         private static object SpeakerSignupInfo(DB_1_0 db, DataRow m)
         {
             DataRow dept = m["DepartmentID"] == DBNull.Value ? null : db.Department.Rows.Find(m["DepartmentID"]);
@@ -62,8 +99,41 @@ namespace MinuteTraqServer
                     MeetingGroup = Lookup(dept, "DepartmentID", "DepartmentName"),
                     Type = Lookup(type, "MeetingTypeID", "MeetingTypeName"),
                 },
-                Items = new object[0],
+                Items = SignupItems(db, Convert.ToInt32(m["MeetingID"])),
             };
+        }
+
+        /// <summary>
+        /// The items of the meeting's agenda that take speaker sign-ups, in outline order, by 021's rule
+        /// (IOutlineItemExtensions.CanSelectForSpeakerSignup): a section whose policy is sign-up on the
+        /// section only, the default speaker section, and the resolutions, public hearings and
+        /// communications whose nearest section with a policy takes sign-ups on its items.
+        /// </summary>
+        private static object[] SignupItems(DB_1_0 db, int meetingId)
+        {
+            var agendas = new HashSet<int>(Rows(db.Agenda).Where(a => Convert.ToInt32(a["MeetingID"]) == meetingId).Select(a => Convert.ToInt32(a["AgendaID"])));
+            var items = Rows(db.AgendaItem).Where(i => agendas.Contains(Convert.ToInt32(i["AgendaID"]))).ToDictionary(i => Convert.ToInt64(i["AgendaItemID"]));
+            Func<DataRow, DataRow> parent = i => i["ParentItemID"] != DBNull.Value && items.ContainsKey(Convert.ToInt64(i["ParentItemID"])) ? items[Convert.ToInt64(i["ParentItemID"])] : null;
+            Func<DataRow, byte?> policy = i => i["SpeakerSignupPolicyID"] == DBNull.Value ? (byte?)null : Convert.ToByte(i["SpeakerSignupPolicyID"]);
+            Func<DataRow, bool> takesSignups = i =>
+            {
+                var type = (MinutesItemType)Convert.ToInt32(i["MinutesItemTypeID"]);
+                if ((type == MinutesItemType.Section || type == MinutesItemType.ConsentAgenda) && policy(i) == (byte)MinuteTraqMisc.Enums.SpeakerSignupPolicy.AllowSignupOnSectionOnly) return true;
+                if (true.Equals(i["IsSpeakerSignupDefault"])) return true;
+                if (type != MinutesItemType.Resolution && type != MinutesItemType.PublicHearing && type != MinutesItemType.Communication) return false;
+                for (DataRow p = parent(i); p != null; p = parent(p))
+                    if (policy(p).HasValue) return policy(p) == (byte)MinuteTraqMisc.Enums.SpeakerSignupPolicy.AllowSignupOnItemsInSection;
+                return false;
+            };
+            // outline order: each item's path of sort numbers from the top
+            Func<DataRow, string> path = null;
+            path = i => (parent(i) == null ? "" : path(parent(i)) + "/") + Convert.ToInt32(i["Sort"] == DBNull.Value ? 0 : i["Sort"]).ToString("D5", CultureInfo.InvariantCulture);
+            return items.Values.Where(takesSignups).OrderBy(path, StringComparer.Ordinal).Select(i => (object)new
+            {
+                Item = new { ID = Convert.ToInt64(i["AgendaItemID"]), TableType = MinuteTraqMisc.Enums.M2Table.AgendaItem },
+                ItemType = Convert.ToInt32(i["MinutesItemTypeID"]),
+                Title = i["Title"] as string,
+            }).ToArray();
         }
 
         /// <summary>A speaker signs up for a meeting: the name is required; the meeting must exist.</summary>
@@ -75,19 +145,34 @@ namespace MinuteTraqServer
             var contact = model["ContactInfo"] as JObject;
             string sName = contact == null ? null : (string)contact["Name"];
             if (string.IsNullOrWhiteSpace(sName)) throw new ApiException(400, "The speaker's name is required.");
-            if (model["Items"] is JArray items && items.Count > 0)
-                throw new ApiException(400, "Speaker items (agenda positions, comment files) are not kept by the stand-in MinuteTraq server.");
+            var aItems = model["Items"] as JArray ?? new JArray();
+            if (aItems.Any(i => LookupId(i["AgendaItem"]) <= 0 && LookupId(i["MinutesItem"]) <= 0)) throw new ApiException(400, "A speaker item names no agenda or minutes item.");
             long iUser = LookupId(contact["User"]);
-            c.Store.AddRow("SpeakerSignup", r =>
+            DataRow speaker = c.Store.AddRow("SpeakerSignup", r =>
             {
                 r["MeetingID"] = meeting["MeetingID"];
                 r["Name"] = sName;
+                r["Email"] = (string)contact["Email"] ?? (object)DBNull.Value;
                 r["Phone"] = (string)contact["Phone"] ?? (object)DBNull.Value;
                 r["Address"] = (string)contact["Address"] ?? (object)DBNull.Value;
                 r["UserID"] = iUser > 0 ? (object)(int)iUser : DBNull.Value;
                 r["Comment"] = (string)model["Comment"] ?? (object)DBNull.Value;
                 r["Created"] = DateTime.Now;
             });
+            DataTable items = c.Store.Table("SpeakerSignupItem");
+            foreach (JToken item in aItems)
+            {
+                long iAgendaItem = LookupId(item["AgendaItem"]), iMinutesItem = LookupId(item["MinutesItem"]);
+                DataRow r = items.NewRow();
+                r["SpeakerSignupItemID"] = c.Store.NextId(items, items.PrimaryKey[0]);
+                r["SpeakerSignupID"] = speaker["SpeakerSignupID"];
+                r["AgendaItemID"] = iAgendaItem > 0 ? (object)iAgendaItem : DBNull.Value;
+                r["MinutesItemID"] = iMinutesItem > 0 ? (object)iMinutesItem : DBNull.Value;
+                r["Comments"] = (string)item["Comments"] ?? (object)DBNull.Value;
+                r["SpeakerApproves"] = (bool?)item["SpeakerApproves"] ?? (object)DBNull.Value;
+                r["Requested"] = DateTime.Now;
+                items.Rows.Add(r);
+            }
             c.Store.Save();
             return new { Success = true, Message = "Thank you, " + sName + ". You are signed up to speak." };
         }

@@ -391,7 +391,7 @@ namespace MinuteTraqServer
             return new { ID = Convert.ToInt64(m["MeetingID"]), Name = sName, NeedsToBeResolved = false };
         }
 
-        /// <summary>The speakers signed up for a meeting (SpeakerSignup rows; the stand-in keeps no speaker items).</summary>
+        /// <summary>The speakers signed up for a meeting (SpeakerSignup rows, with the items they signed up for at the kiosk).</summary>
         private static object Speakers(DB_1_0 db, int meetingId)
         {
             return Rows(db.SpeakerSignup).Where(r => r["MeetingID"] != DBNull.Value && Convert.ToInt32(r["MeetingID"]) == meetingId)
@@ -408,14 +408,14 @@ namespace MinuteTraqServer
                 ContactInfo = new
                 {
                     Name = r["Name"] as string,
-                    Email = u == null ? null : u["Email"] as string,
+                    Email = r["Email"] as string ?? (u == null ? null : u["Email"] as string),
                     Phone = r["Phone"] as string,
                     Address = r["Address"] as string,
                     User = u == null ? null : new { ID = Convert.ToInt64(u["UserID"]), Name = (string)u["UserName"], NeedsToBeResolved = false },
                 },
                 Date = r["Created"] == DBNull.Value ? DateTime.MinValue : (DateTime)r["Created"],
                 Comment = r["Comment"] as string,
-                Items = new object[0],
+                Items = SpeakerItems(db, r),
                 Deleted = false,
                 WasDeleted = false,
             };
@@ -423,7 +423,7 @@ namespace MinuteTraqServer
 
         /// <summary>
         /// Saves speakers (new when ID is 0 or less, removed when Deleted). Speaker items (agenda
-        /// positions, comment files) are refused: the data set has no table for them.
+        /// positions, comment files) are refused: the stand-in keeps only those of a kiosk's sign-up.
         /// </summary>
         private static object SaveSpeakers(HttpContext context, Caller c, DB_1_0 db)
         {
@@ -449,6 +449,7 @@ namespace MinuteTraqServer
                     row["Name"] = (string)contact?["Name"] ?? (object)DBNull.Value;
                     row["Phone"] = (string)contact?["Phone"] ?? (object)DBNull.Value;
                     row["Address"] = (string)contact?["Address"] ?? (object)DBNull.Value;
+                    row["Email"] = (string)contact?["Email"] ?? (object)DBNull.Value;
                     var user = contact?["User"];
                     row["UserID"] = user != null && user.Type == Newtonsoft.Json.Linq.JTokenType.Object ? (object)(int)(long)user["ID"] : DBNull.Value;
                     row["Comment"] = (string)v["Comment"] ?? (object)DBNull.Value;

@@ -54,6 +54,7 @@ namespace MinuteTraqServer
                 Directory.CreateDirectory(DataFolder);
                 string sPath = Path.Combine(DataFolder, agency.ToLowerInvariant() + ".xml");
                 var db = NewSet();
+                ApiHandler.AddSpeakerItemTable(db);
                 if (File.Exists(sPath))
                 {
                     db.ReadXml(sPath, XmlReadMode.IgnoreSchema);
@@ -79,7 +80,14 @@ namespace MinuteTraqServer
 
         public static DB_1_0 NewSet()
         {
-            return new DB_1_0 { EnforceConstraints = false };
+            var db = new DB_1_0 { EnforceConstraints = false };
+            // the fields the program keeps beside the schema (021 FieldsWithoutSchema): an item's speaker sign-up policy
+            foreach (DataTable t in new DataTable[] { db.AgendaItem, db.MinutesItem })
+            {
+                t.Columns.Add("SpeakerSignupPolicyID", typeof(byte));
+                t.Columns.Add("IsSpeakerSignupDefault", typeof(bool));
+            }
+            return db;
         }
 
         public void Save()

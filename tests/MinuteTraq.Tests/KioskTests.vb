@@ -97,6 +97,80 @@ Public Class KioskTests
         Assert.AreEqual("555-0100", oSpeaker.Phone)
     End Sub
 
+    ''' <summary>
+    ''' The kiosk offers the items of the meeting's agenda that take sign-ups (two of its three sections take them
+    ''' on themselves); a speaker picks both, gives an e-mail and signs up. The Minutes Maker of the meeting, filled
+    ''' from the agenda, lists the speaker with that e-mail and, under the speaker, the two items of its minutes.
+    ''' </summary>
+    <Test>
+    Public Sub SpeakerSignsUpForAgendaItemsAndTheMinutesMakerShowsTheSpeakerUnderThem()
+        Dim iMeeting = ClientSession.AddMeeting(Today.AddYears(100).AddMinutes(New Random(Guid.NewGuid.GetHashCode).Next(1, 500000)))
+        Dim aTitles = {"Call to order", "Public comment", "Budget"}
+        Dim dsAgenda As New M2Common.DB With {.EnforceConstraints = False}
+        Dim oAgenda = dsAgenda.Agenda.NewAgendaRow
+        oAgenda.MeetingID = iMeeting
+        oAgenda.OutlineFormatID = Main.Data.Cache.OutlineFormat(0).OutlineFormatID
+        dsAgenda.Agenda.AddAgendaRow(oAgenda)
+        For i = 0 To aTitles.Length - 1
+            Dim oItem = dsAgenda.AgendaItem.NewAgendaItemRow
+            oItem.AgendaID = oAgenda.AgendaID
+            oItem.MinutesItemTypeID = M2Common.MinutesItemType.Section
+            oItem.Title = aTitles(i)
+            oItem.ItemNum = CShort(i + 1)
+            oItem.Sort = CShort(i + 1)
+            dsAgenda.AgendaItem.AddAgendaItemRow(oItem)
+            If i > 0 Then MinuteTraqMisc.FieldsWithoutSchema.SetSpeakerSignupPolicy(oItem, MinuteTraqMisc.Enums.SpeakerSignupPolicy.AllowSignupOnSectionOnly)
+        Next
+        Main.Data.AgendaUpdate(dsAgenda, False)
+
+        Dim sName = "Speaker " & Guid.NewGuid.ToString("N")
+        Dim aOffered As String() = Nothing
+        Dim sMessage As String = Nothing
+        Dim fnMeetingRow = Function(frm As frmEBKiosk) frm.gridUpcomingMeetings.Rows.FirstOrDefault(Function(r) CType(r.ListObject, EBoardroom.MeetingsDisplayModel).Id = iMeeting)
+        Dim iDone = RunKiosk(
+            Function(frm) fnMeetingRow(frm) IsNot Nothing,
+            Function(frm)
+                ClickRow(frm.gridUpcomingMeetings, fnMeetingRow(frm).Index)
+                Return True
+            End Function,
+            Function(frm) frm.cmdNext_Signup.Enabled AndAlso frm.cmdNext_Signup.Visible,
+            Function(frm)
+                frm.txtName.Text = sName
+                frm.txtEmail.Text = "speaker@mail.example"
+                frm.txtPhone.Text = "555-0100"
+                frm.txtAddress.Text = "1 Main Street"
+                frm.cmdNext_Signup.PerformClick()
+                aOffered = frm.gridItemSelection.Rows.Select(Function(r) CStr(r.Cells("Title").Value)).ToArray()
+                ClickRow(frm.gridItemSelection, 0)
+                ClickRow(frm.gridItemSelection, 1)
+                frm.cmdNext_ItemSelection.PerformClick()
+                frm.cmdSignUp.PerformClick()
+                sMessage = frm.lblSignupMessage.Text
+                Return True
+            End Function)
+
+        Assert.AreEqual(4, iDone, "The kiosk went through every step.")
+        Assert.AreEqual({"Public comment", "Budget"}, aOffered, "The kiosk offers the agenda's items that take sign-ups.")
+        StringAssert.Contains(sName, sMessage, "The kiosk shows the server's answer.")
+
+        Main.App.OpenMinutes(0, iMeeting)
+        Dim frmMinutes As frmMinutes = Main.App.Minutes
+        ClientSession.DoEvents()
+        ClientSession.ClickTool(frmMinutes.tbForm, "MinutesAutoFillAgenda")
+        Dim oRow As Infragistics.Win.UltraWinGrid.UltraGridRow = Nothing
+        For i = 1 To 50
+            ClientSession.DoEvents()
+            oRow = frmMinutes.gridSpeakers.Rows.FirstOrDefault(Function(r) CStr(r.Cells("Name").Value) = sName)
+            If oRow IsNot Nothing Then Exit For
+            Threading.Thread.Sleep(100)
+        Next
+        Assert.IsNotNull(oRow, "The Minutes Maker lists the speaker.")
+        Assert.AreEqual("speaker@mail.example", oRow.Cells("Email").Value)
+        Dim aItems = aTitles.Skip(1).Select(Function(t) frmMinutes.dsMain.MinutesItem.Cast(Of M2Common.DB_1_0.MinutesItemRow).Single(Function(m) m.Title = t).MinutesItemID).ToArray()
+        Assert.AreEqual(aItems, oRow.ChildBands(0).Rows.Select(Function(r) CLng(r.Cells("ItemOrSection").Value)).ToArray(), "The speaker is under the two items.")
+        ClientSession.CloseOpenForms()
+    End Sub
+
     <Test>
     Public Sub KioskWithoutItsServerShowsItIsNotConnectedAndOffersNoMeeting()
         moRelay.Gone = True

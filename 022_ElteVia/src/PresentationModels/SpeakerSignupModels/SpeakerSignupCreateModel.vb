@@ -11,13 +11,15 @@ Namespace PresentationModels.SpeakerSignupModels
         Public Property Address As String
         Public Property User As Lookup
         ''' <summary>
-        ''' Copies contact details into a signup row. Text fields go through Ne with an empty-string
-        ''' default. An empty user lookup sets UserID to database null.
+        ''' Copies contact details into a signup row. Text fields (the e-mail under the column name
+        ''' SpeakerSignupOutlineView reads) go through Ne with an empty-string default. An empty user lookup sets UserID to
+        ''' database null.
         ''' </summary>
         Public Sub FillInto(speaker As SpeakerSignupRow)
             speaker.Name = Ne(Me.Name, "")
             speaker.Phone = Ne(Me.Phone, "")
             speaker.Address = Ne(Me.Address, "")
+            speaker("Email") = Ne(Me.Email, "")
             If Me.User.IsNullOrEmpty() Then
                 speaker.SetUserIDNull()
             Else

@@ -119,6 +119,10 @@ Public Class SpeakerSignupItemOutlineView
         Return other
     End Function
 
+    ''' <summary>
+    ''' Kept out of JSON output, as SpeakerSignupOutlineView's self-returning property is.
+    ''' </summary>
+    <Newtonsoft.Json.JsonIgnore>
     Public ReadOnly Property Value As SpeakerSignupItemOutlineView Implements IMergeable(Of SpeakerSignupItemOutlineView).Value
         Get
             Return Me
