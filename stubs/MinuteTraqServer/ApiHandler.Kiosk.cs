@@ -111,8 +111,8 @@ namespace MinuteTraqServer
         /// </summary>
         private static object[] SignupItems(DB_1_0 db, int meetingId)
         {
-            var agendas = new HashSet<int>(Rows(db.Agenda).Where(a => Convert.ToInt32(a["MeetingID"]) == meetingId).Select(a => Convert.ToInt32(a["AgendaID"])));
-            var items = Rows(db.AgendaItem).Where(i => agendas.Contains(Convert.ToInt32(i["AgendaID"]))).ToDictionary(i => Convert.ToInt64(i["AgendaItemID"]));
+            var agendas = new HashSet<int>(Rows(db.Agenda).Where(a => Equals(a["MeetingID"], meetingId)).Select(a => Convert.ToInt32(a["AgendaID"])));
+            var items = Rows(db.AgendaItem).Where(i => i["AgendaID"] != DBNull.Value && i["MinutesItemTypeID"] != DBNull.Value && agendas.Contains(Convert.ToInt32(i["AgendaID"]))).ToDictionary(i => Convert.ToInt64(i["AgendaItemID"]));
             Func<DataRow, DataRow> parent = i => i["ParentItemID"] != DBNull.Value && items.ContainsKey(Convert.ToInt64(i["ParentItemID"])) ? items[Convert.ToInt64(i["ParentItemID"])] : null;
             Func<DataRow, byte?> policy = i => i["SpeakerSignupPolicyID"] == DBNull.Value ? (byte?)null : Convert.ToByte(i["SpeakerSignupPolicyID"]);
             Func<DataRow, bool> takesSignups = i =>

@@ -1,15 +1,17 @@
 Namespace Enums
     ''' <summary>
-    ''' DisallowSignup is zero, so an unset policy disallows signup.
+    ''' DisallowSignup is zero, so an unset policy disallows signup. AllowBySection, AllowSpeaker and
+    ''' DenyAll are the names the outline's speaker sign-up menu (SpeakerSignupTreeHandler: by section,
+    ''' by item, deny) stores: signup on the section itself, on the items in the section, none.
     ''' </summary>
     Public Enum SpeakerSignupPolicy As Byte
         DisallowSignup = 0
         AllowSignupOnSectionOnly = 10
         AllowSignupOnItemsInSection = 20
-        AllowBySection = 1
-        AllowSpeaker = 2
+        AllowBySection = 10
+        AllowSpeaker = 20
         [Default] = 3
-        DenyAll = 4
+        DenyAll = 0
         SingleWordMotionControlsAutoPopulation = 5
     End Enum
 End Namespace
