@@ -67,12 +67,7 @@ Partial Class frmAgenda
             Dim dsResult As M2Common.DB = Main.Data.AgendaUpdate(CType(dsMain.GetChanges, M2Common.DB), False)
             If dsResult IsNot Nothing Then
                 ' Added rows come back under the keys the server gave them: the rows under temporary keys make way.
-                For Each oTable As DataTable In dsResult.Tables
-                    If oTable.Rows.Count = 0 OrElse Not dsMain.Tables.Contains(oTable.TableName) Then Continue For
-                    For Each oRow As DataRow In dsMain.Tables(oTable.TableName).Select("", "", DataViewRowState.Added)
-                        If oRow.RowState = DataRowState.Added Then oRow.Table.Rows.Remove(oRow)
-                    Next
-                Next
+                M2Common.Util.RemoveRowsSavedUnderNewKeys(dsMain, dsResult)
                 dsMain.Merge(dsResult)
             End If
             dsMain.AcceptChanges()

@@ -551,7 +551,8 @@ Partial Public Class frmMinutes
 
 
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
-        If disposing Then
+        ' Under Mono a closed MDI child is disposed twice (by its MDI client as it closes, then by WM_CLOSE): the second lets nothing go.
+        If disposing AndAlso Not IsDisposed Then
             ' Transcription is stopped before timFootPedal is disposed, so the timer is off and
             ' the pedal disconnected first.
             StopTranscription()

@@ -189,8 +189,6 @@ Partial Public Class frmMinutes
 
 
     Protected Overrides Sub OnClosed(e As EventArgs)
-        MyBase.OnClosed(e)
-
         ' Every value saved here is read back in OnLoad. SaveUserOptions writes all of them
         ' together.
         Main.App.MinutesMakerSplitWidth = Me.pnlNavigator.Width
@@ -201,6 +199,8 @@ Partial Public Class frmMinutes
 
         StopDatasetListeners()
         StopEBoardroom(False)
+        ' Last: under Mono the MDI client disposes the closed child here (its timers and tree go).
+        MyBase.OnClosed(e)
     End Sub
 
 

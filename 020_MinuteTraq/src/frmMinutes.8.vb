@@ -158,6 +158,8 @@ Partial Public Class frmMinutes
             RemoveAddedAndDeletedRows(dsMain.ResolutionApproval)
             RemoveAddedAndDeletedRows(dsMain.Annotation)
             RemoveAddedAndDeletedRows(dsMain.AnnotationGroup)
+            ' Added rows come back under the keys the server gave them: the rows under temporary keys make way.
+            M2Common.Util.RemoveRowsSavedUnderNewKeys(dsMain, savedDS)
 
             dsMain.AcceptChanges()
             ' PreserveChanges is False, so values from the saved copy overwrite local ones; the

@@ -333,10 +333,12 @@ Partial Public Class frmMinutes
         RefreshEBToolbarButton()
     End Sub
 
-    ''' <summary>The e-Boardroom start button shows whether this form's boardroom runs.</summary>
+    ''' <summary>The e-Boardroom start buttons show whether this form's boardroom runs.</summary>
     Private Sub RefreshEBToolbarButton()
+        Dim fRunning As Boolean = moEBServer IsNot Nothing AndAlso moEBServer.IsRunning
         Dim oTool = MTCUtil.InfragisticsUtil.GetCheckTool(tbForm, "MinutesEBStart2", True)
-        If oTool IsNot Nothing Then oTool.InitializeChecked(moEBServer IsNot Nothing AndAlso moEBServer.IsRunning)
+        If oTool IsNot Nothing Then oTool.InitializeChecked(fRunning)
+        CType(tbForm.Tools("MinutesEBStart"), Infragistics.Win.UltraWinToolbars.PopupMenuTool).Checked = fRunning
     End Sub
 
     ''' <summary>Redraws the tree nodes of the public speakers.</summary>

@@ -79,6 +79,10 @@ Partial Public Class frmMinutes
                     NewTask()
                 Case "MinutesTranscribing", "MinutesTranscriptionMode"
                     If CType(e.Tool, StateButtonTool).Checked Then StartTranscription() Else StopTranscription()
+                Case "MinutesEBStart", "MinutesEBStart2"
+                    ' The toolbar's segmented Start button and the state button: checked starts the boardroom, unchecked stops it.
+                    If CBool(CObj(e.Tool).Checked) Then StartEBoardroom() Else StopEBoardroom(True)
+                    RefreshEBToolbarButton()
                 Case "MinutesTimeMode", "TimeDimShowDates"
                     OpenTimeDimensions()
 

@@ -224,13 +224,28 @@ namespace Infragistics.Win.UltraWinToolbars
         public PopupMenuTool(string key) : base(key) { }
         public ToolsCollection Tools { get { if (tools == null) tools = new ToolsCollection(this); var r = Root as PopupMenuTool; return r != null && r != this ? r.Tools : tools; } }
         public DropDownArrowStyle DropDownArrowStyle { get; set; }
+        bool isChecked;
+        /// <summary>The state of a segmented state button (shared by all instances of the key); set by code it raises nothing.</summary>
+        public bool Checked
+        {
+            get { var r = Root as PopupMenuTool; return r != null && r != this ? r.Checked : isChecked; }
+            set { var r = Root as PopupMenuTool; if (r != null && r != this) r.Checked = value; else if (isChecked != value) { isChecked = value; Manager?.RefreshTool(Key); } }
+        }
         public PopupMenuSettings Settings { get; } = new PopupMenuSettings();
         public void ShowPopup() { ShowPopup(Cursor.Position); }
         public void ShowPopup(Point screenPoint) { Manager?.BuildPopup(Key)?.Show(screenPoint); }
         public void ShowPopup(Point screenPoint, Control owner) { ShowPopup(screenPoint); }
+        /// <summary>A segmented state button: a click toggles the state (ToolClick), its arrow opens the menu.</summary>
+        internal bool IsStateButton { get { var r = Root as PopupMenuTool ?? this; return r.DropDownArrowStyle == DropDownArrowStyle.SegmentedStateButton; } }
         internal override ToolStripItem CreateItem(bool inMenu)
         {
+            if (!inMenu && IsStateButton) return new ToolStripSplitButton();
             return inMenu ? new ToolStripMenuItem() : (ToolStripItem)new ToolStripDropDownButton();
+        }
+        internal override void UpdateItem(ToolStripItem item, bool inMenu)
+        {
+            base.UpdateItem(item, inMenu);
+            if (item is ToolStripSplitButton b) b.BackColor = Checked ? SystemColors.ControlDark : Color.Empty;
         }
     }
 
@@ -686,6 +701,7 @@ namespace Infragistics.Win.UltraWinToolbars
             if (tool is PopupMenuTool pm)
             {
                 var dd = (ToolStripDropDownItem)item;
+                if (item is ToolStripSplitButton sp) sp.Click += (s, e) => { ((PopupMenuTool)root).Checked = !((PopupMenuTool)root).Checked; RaiseToolClick(root, null); };
                 dd.DropDownItems.Add(new ToolStripMenuItem("..."));
                 dd.DropDownOpening += (s, e) =>
                 {

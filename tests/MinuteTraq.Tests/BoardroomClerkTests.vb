@@ -6,12 +6,11 @@ Imports EBoardroom.Messages
 Imports NUnit.Framework
 
 ''' <summary>
-''' The clerk's side of the digital boardroom as the Minutes Maker starts it (frmMinutes.StartEBoardroom:
-''' the boardroom server with the meeting, its members and their rights, the meeting's documents
-''' offered, the clerk's own client signed in), and a board member's voter (frmEBVoter, -Vote
-''' -ENABLEANNOTATIONS) that gets the meeting's agenda PDF the stand-in server holds. The Minutes
-''' Maker itself does not open here yet (its window is another job's), so the steps of StartEBoardroom
-''' are taken as it takes them. Needs a display (Xvfb) and the stand-in server, as CI gives.
+''' The clerk's side of the digital boardroom as the Minutes Maker starts it (its Start button:
+''' frmMinutes.StartEBoardroom, the boardroom server with the meeting, its members and their rights, the
+''' meeting's documents offered, the clerk's own client signed in), and a board member's voter (frmEBVoter,
+''' -Vote -ENABLEANNOTATIONS) that signs in to it, gets the meeting's agenda PDF the stand-in server holds and
+''' votes. Needs a display (Xvfb) and the stand-in server, as CI gives.
 ''' </summary>
 <TestFixture>
 Public Class BoardroomClerkTests
@@ -40,7 +39,7 @@ Public Class BoardroomClerkTests
         If moServer IsNot Nothing Then moServer.Stop()
         SetUseFoxit(mfUseFoxit)
         Main.NoFullScreenMode = mfNoFullScreenMode
-        ClientSession.DoEvents()
+        ClientSession.CloseOpenForms()
     End Sub
 
     <Test>
@@ -86,6 +85,62 @@ Public Class BoardroomClerkTests
         ' The member's voter finds the boardroom on this machine, signs in and opens the board agenda (none
         ' cached from an earlier run: the client takes a cached file of the same size as the one offered).
         File.Delete(moClerk.GetCachedFileResourcePath(EBStandardFiles.AgendaBoard))
+        SignInVoter()
+
+        Dim oViewer As FoxitPDFViewer = moVoter.pgeAgenda.Controls.OfType(Of FoxitPDFViewer)().Single()
+        WaitUntil(Function() oViewer.Visible AndAlso oViewer.PageCount = 1, "The board agenda opens in the voter's viewer.")
+        StringAssert.Contains("Board agenda of " & msLogin, oViewer.GetPageText(0))
+        Assert.AreEqual(EBStandardFiles.AgendaBoard, moVoter.AgendaView)
+    End Sub
+
+    <Test>
+    Public Sub StartButtonStartsTheBoardroomWhereTheMembersVoteIsCounted()
+        ' The meeting's minutes with a motion, and the member on the roll call as a voter, present.
+        Dim iVoterID As Integer = SaveBoardMember()
+        Dim iMeetingID As Integer = SaveMeeting()
+        File.Delete(Main.Data.BackupPath & "Minutes Backup " & iMeetingID & ".xml")
+        Main.App.OpenMinutes(0, iMeetingID)
+        Dim oMinutes As frmMinutes = Main.App.Minutes
+        ClientSession.DoEvents()
+        Dim oAttendance As DB_1_0.AttendanceRow = oMinutes.dsMain.Attendance.NewAttendanceRow()
+        oAttendance.MeetingID = iMeetingID
+        oAttendance.UserID = iVoterID
+        oAttendance.FullName = msLogin
+        oAttendance.Voter = True
+        oAttendance.AttendanceStatusID = CByte(AttendanceStatus.Present)
+        oMinutes.dsMain.Attendance.AddAttendanceRow(oAttendance)
+        ClientSession.ClickTool(oMinutes.tbForm, "MinutesAddMotion")
+        ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
+        ClientSession.ClickTool(oMinutes.tbForm, "MinutesHome")
+
+        ' Start (the boardroom's rules as they come), then the member's voter signs in to it.
+        Dim oStart = CType(oMinutes.tbForm.Tools("MinutesEBStart"), Infragistics.Win.UltraWinToolbars.PopupMenuTool)
+        ClientSession.OnShown(Of frmEBStart)(Sub(f) f.cmdStart.PerformClick())
+        ClientSession.ClickTool(oMinutes, oMinutes.tbForm, "MinutesEBStart")
+        Dim oServerField = GetType(frmMinutes).GetField("_moEBServer", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Dim oServer = CType(oServerField.GetValue(oMinutes), EBServer)
+        Assert.IsTrue(oServer IsNot Nothing AndAlso oServer.IsRunning, "The boardroom runs.")
+        Assert.IsTrue(oStart.Checked, "The Start button shows it.")
+        SignInVoter()
+
+        ' The clerk starts the vote on the motion (once the boardroom has the roll call); the member votes Yes.
+        Dim oClerk = CType(GetType(frmMinutes).GetField("_moEBClient", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(oMinutes), EBClient)
+        WaitUntil(Function() oClerk.Credentials.CanStartVote, "The clerk may start votes.")
+        oMinutes.DoTask("EBVoteStart")
+        WaitUntil(Function() moVoter.cmdVoteYes.Enabled, "The vote reaches the voter.")
+        moVoter.cmdVoteYes.PerformClick()
+        WaitUntil(Function() oServer.VoteInfo.GetUserVote(iVoterID) = EBVote.Yes, "The boardroom counts the member's Yes.")
+
+        ' Start again (confirmed) stops it.
+        ClientSession.AnswerMessageBoxes(DialogResult.Yes)
+        ClientSession.ClickTool(oMinutes, oMinutes.tbForm, "MinutesEBStart")
+        Assert.IsNull(oServerField.GetValue(oMinutes), "The boardroom stopped.")
+        Assert.IsFalse(oServer.IsRunning)
+        Assert.IsFalse(oStart.Checked)
+    End Sub
+
+    ''' <summary>The member's voter finds the boardroom on this machine and signs in.</summary>
+    Private Sub SignInVoter()
         Main.App.UpdateEBServerIPFile("127.0.0.1")
         EBClient.ServerInfoProviders.Start()
         moVoter = New frmEBVoter
@@ -96,11 +151,6 @@ Public Class BoardroomClerkTests
         moVoter.txtPassword.Text = msPassword
         moVoter.cmdLogin.PerformClick()
         WaitUntil(Function() moVoter.pgeMainUI.Tab.Selected, "The voter signs in.")
-
-        Dim oViewer As FoxitPDFViewer = moVoter.pgeAgenda.Controls.OfType(Of FoxitPDFViewer)().Single()
-        WaitUntil(Function() oViewer.Visible AndAlso oViewer.PageCount = 1, "The board agenda opens in the voter's viewer.")
-        StringAssert.Contains("Board agenda of " & msLogin, oViewer.GetPageText(0))
-        Assert.AreEqual(EBStandardFiles.AgendaBoard, moVoter.AgendaView)
     End Sub
 
     ''' <summary>A user with a password.</summary>

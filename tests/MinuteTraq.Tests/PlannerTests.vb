@@ -49,8 +49,9 @@ Public Class PlannerTests
         Main.App.OpenPlanner(0)
         Dim frm As frmPlanner = Main.App.Planner
         ClientSession.DoEvents()
-        ' Every meeting group's files and meetings.
+        ' Every meeting group's files and meetings (the box emptied, as the user leaves it; it opens on the user's group).
         frm.cboMeetingGroups.Value = Nothing
+        frm.cboMeetingGroups.ParseAndValidate()
         frm.txtText.Text = sTitle
         ClickOn(frm.cmdRefresh)
         Assert.AreEqual(1, frm.gridMain.Rows.Count, "The planner lists the file found.")

@@ -702,14 +702,14 @@ Public Class ClientMasterData
 				' Zero means no group is chosen yet. The fallback reads Main.Master's user
 				' account, not this instance's, and assigning through the property can raise
 				' MeetingGroupChanged from inside this getter.
-				If miCurrentMeetingGroupID = 0 AndAlso CurrentUser IsNot Nothing Then CurrentMeetingGroupID = Main.Master.CurrentUserAccount.MeetingGroupID
+				If miCurrentMeetingGroupID = 0 AndAlso CurrentUser IsNot Nothing Then Me.CurrentMeetingGroupID = Main.Master.CurrentUserAccount.MeetingGroupID
 				Dim row = Cache.Department.FindByDepartmentID(miCurrentMeetingGroupID)
 				' A stored ID that is not a department row, is not flagged as a meeting group, or
 				' is inactive gets replaced. row may be Nothing when it is passed on to
 				' FindMeetingGroupID, and the replacement also raises the event if the value
 				' differs.
 				If (row Is Nothing OrElse Not row.MeetingGroup OrElse row.Inactive) Then
-					CurrentMeetingGroupID = Cache.Util.FindMeetingGroupID(row)
+					Me.CurrentMeetingGroupID = Cache.Util.FindMeetingGroupID(row)
 				End If
 				Return miCurrentMeetingGroupID
 			End Get

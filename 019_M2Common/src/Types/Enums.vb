@@ -611,7 +611,8 @@ Public Enum MeetingStatus
     Complete = 2
     Minutes = 3
     RecapMinutes = 4
-    PendingApproval = 5
+    ' Minutes pending approval: a meeting still Scheduled (stored as such), which the minutes tools open first.
+    PendingApproval = 10
 End Enum
 
 Public Enum RecordType As Byte

@@ -1,0 +1,55 @@
+Imports NUnit.Framework
+
+''' <summary>
+''' The Minutes Maker as the main window opens it (File > New > Minutes, the Minutes Maker command) and
+''' closes it, and its Save, against the stand-in server (MINUTETRAQ_SERVER, else 127.0.0.1:8002).
+''' Needs a display (Xvfb).
+''' </summary>
+<TestFixture>
+Public Class MinutesMakerTests
+    Inherits ClientSessionFixture
+
+    <Test>
+    Public Sub FileNewMinutesOpensTheMinutesMakerOnAMeetingOfTheGroup()
+        ' No last meeting: the Minutes Maker takes a meeting of the user's meeting group whose minutes are pending.
+        Main.App.MinutesMakerLastMeeting = 0
+        Dim lMessages = ClientSession.AnswerMessageBoxes(DialogResult.No)
+        ClientSession.ClickMainTool("FileNewMinutes")
+
+        Dim oMinutes = ClientSession.OpenedForm(Of frmMinutes)()
+        Assert.IsFalse(lMessages.Any(Function(m) m.StartsWith("Error")), String.Join(" | ", lMessages))
+        Dim oMeeting = Main.Data.Cache.Meeting.FindByMeetingID(oMinutes.dsMain.Minutes.Single().MeetingID)
+        Assert.IsNotNull(oMeeting, "The minutes are those of a meeting.")
+        Assert.AreEqual(M2Common.Main.Master.CurrentMeetingGroupID, oMeeting.DepartmentID)
+        Assert.AreNotEqual(0, oMeeting.DepartmentID, "The user's meeting group is known.")
+    End Sub
+
+    <Test>
+    Public Sub MinutesSavedOnceCloseAndOpenAgainAsSaved()
+        Dim iMeeting = ClientSession.AddMeeting(New Date(2300, 1, 1).AddDays(New Random(Guid.NewGuid.GetHashCode).Next(1, 300000)).AddHours(18))
+        IO.File.Delete(Main.Data.BackupPath & "Minutes Backup " & iMeeting & ".xml")
+        ClientSession.StartMessageWatch()
+        Main.App.OpenMinutes(0, iMeeting)
+        Dim oMinutes As frmMinutes = Main.App.Minutes
+        ClientSession.DoEvents()
+        ClientSession.ClickTool(oMinutes.tbForm, "MinutesAddStatement")
+        ClientSession.ClickTool(oMinutes.tbForm, "MinutesAddMotion")
+        ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
+
+        ' The items are held once, under the keys the server gave them.
+        Dim aSaved = Main.Data.MinutesGet(0, iMeeting).MinutesItem.Cast(Of M2Common.DB_1_0.MinutesItemRow).Select(Function(i) i.MinutesItemID).OrderBy(Function(i) i).ToArray()
+        Assert.AreEqual(2, aSaved.Length)
+        CollectionAssert.AreEqual(aSaved, oMinutes.dsMain.MinutesItem.Cast(Of M2Common.DB_1_0.MinutesItemRow).Select(Function(i) i.MinutesItemID).OrderBy(Function(i) i).ToArray())
+
+        ' Closed as the user closes it: no error, nothing left to save.
+        oMinutes.Close()
+        ClientSession.DoEvents()
+        Assert.IsTrue(oMinutes.IsDisposed, "The Minutes Maker closed.")
+        Main.App.OpenMinutes(0, iMeeting)
+        oMinutes = Main.App.Minutes
+        ClientSession.DoEvents()
+        CollectionAssert.AreEqual(aSaved, oMinutes.dsMain.MinutesItem.Cast(Of M2Common.DB_1_0.MinutesItemRow).Select(Function(i) i.MinutesItemID).OrderBy(Function(i) i).ToArray())
+        Assert.IsFalse(oMinutes.HasChanges, "The minutes open as saved.")
+    End Sub
+
+End Class
