@@ -61,10 +61,11 @@ Partial Public Class frmMinutes
                     PublishMinutes()
                 Case "MinutesGenerate", "MinutesGenerate2"
                     Generate()
-                Case "MinutesGenerateWord"
-                    GenerateWordMinutes()
-                Case "MinutesGeneratePDF"
-                    GeneratePDFMinutes()
+                Case "MinutesGenerateWord", "MinutesGeneratePDF"
+                    ' One step alone, with the parameters the Generate dialog starts from (as the supplemental reports take them).
+                    FillGenerationParameters(False).Item2.Dispose()
+                    FillCaches()
+                    If sKey = "MinutesGenerateWord" Then GenerateWordMinutes() Else GeneratePDFMinutes()
                 Case "MinutesSynchronizeAttachments"
                     SynchronizeAttachments()
                 Case "MinutesSaveBackup"
