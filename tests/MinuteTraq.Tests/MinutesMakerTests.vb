@@ -25,20 +25,21 @@ Public Class MinutesMakerTests
     End Sub
 
     <Test>
-    Public Sub MinutesSavedOnceCloseAndOpenAgainAsSaved()
+    Public Sub MinutesWithRollCallStatementAndMotionSaveOnceCloseAndOpenAgainAsSaved()
         Dim iMeeting = ClientSession.AddMeeting(New Date(2300, 1, 1).AddDays(New Random(Guid.NewGuid.GetHashCode).Next(1, 300000)).AddHours(18))
         IO.File.Delete(Main.Data.BackupPath & "Minutes Backup " & iMeeting & ".xml")
         ClientSession.StartMessageWatch()
         Main.App.OpenMinutes(0, iMeeting)
         Dim oMinutes As frmMinutes = Main.App.Minutes
         ClientSession.DoEvents()
+        ClientSession.ClickTool(oMinutes.tbForm, "MinutesAddRollCall")
         ClientSession.ClickTool(oMinutes.tbForm, "MinutesAddStatement")
         ClientSession.ClickTool(oMinutes.tbForm, "MinutesAddMotion")
         ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
 
         ' The items are held once, under the keys the server gave them.
         Dim aSaved = Main.Data.MinutesGet(0, iMeeting).MinutesItem.Cast(Of M2Common.DB_1_0.MinutesItemRow).Select(Function(i) i.MinutesItemID).OrderBy(Function(i) i).ToArray()
-        Assert.AreEqual(2, aSaved.Length)
+        Assert.AreEqual(3, aSaved.Length)
         CollectionAssert.AreEqual(aSaved, oMinutes.dsMain.MinutesItem.Cast(Of M2Common.DB_1_0.MinutesItemRow).Select(Function(i) i.MinutesItemID).OrderBy(Function(i) i).ToArray())
 
         ' Closed as the user closes it: no error, nothing left to save.
