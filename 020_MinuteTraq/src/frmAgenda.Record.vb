@@ -18,6 +18,8 @@ Partial Class frmAgenda
         moRecord = Nothing
         If AgendaID <> 0 OrElse MeetingID <> 0 Then
             Dim dsAgenda As M2Common.DB = Main.Data.AgendaGet(AgendaID, MeetingID)
+            ' The server's rows hold no changes: the documents the data layer moved to its cache (their FileData cleared) are none.
+            dsAgenda.AcceptChanges()
             ' The grids' row filters read moRecord while the merge fills them: the fetched row
             ' stands in until dsMain's own row is found below.
             moRecord = If(AgendaID <> 0, dsAgenda.Agenda.FindByAgendaID(CInt(AgendaID)), CType(dsAgenda.Agenda.Select("MeetingID=" & MeetingID).FirstOrDefault, AgendaRow))
@@ -70,9 +72,10 @@ Partial Class frmAgenda
                 M2Common.Util.RemoveRowsSavedUnderNewKeys(dsMain, dsResult)
                 dsMain.Merge(dsResult)
             End If
-            dsMain.AcceptChanges()
+            ' The record is found again before AcceptChanges, whose row events the outline listeners compare with it.
             Dim oSaved As AgendaRow = CType(dsMain.Agenda.Select("MeetingID=" & iMeetingID).FirstOrDefault, AgendaRow)
             If oSaved IsNot Nothing Then moRecord = oSaved
+            dsMain.AcceptChanges()
             If ShowSaved Then StandardUtil.PlaySound(ApplicationSound.Save)
             Return MsgBoxResult.Yes
         Catch ex As Exception

@@ -1,0 +1,117 @@
+Imports NUnit.Framework
+Imports DocumentFormat.OpenXml.Packaging
+
+''' <summary>
+''' The agenda wizard of a new meeting (Main.App.OpenAgenda(0, MeetingID), as its command opens it) and its own tools,
+''' against the stand-in server (ClientSession): the tools add two sections and an item of each kind, which Save keeps
+''' through closing and reopening; Next/Previous Meeting open the neighbouring meetings of the group; Generate builds the
+''' agenda document (011, from the supplied default templates) holding the items, Publish runs, and the agenda reopened
+''' with its documents closes without asking. Needs a display (Xvfb).
+''' </summary>
+<TestFixture>
+Public Class AgendaWizardTests
+    Inherits ClientSessionFixture
+
+    ''' <summary>A day no other test's meetings use.</summary>
+    Private Shared Function UniqueDay() As Date
+        Return Today.AddYears(300).AddDays(New Random(Guid.NewGuid.GetHashCode).Next(1, 300000)).AddHours(18)
+    End Function
+
+    ''' <summary>
+    ''' The new meeting's agenda in the wizard, with a consent agenda, a roll call, two sections, a statement and a motion
+    ''' added by their tools (a message box that nobody answers fails the test in CloseOpenForms).
+    ''' </summary>
+    Private Shared Function NewAgendaWithItems(iMeeting As Integer) As frmAgenda
+        ClientSession.StartMessageWatch()
+        Main.App.OpenAgenda(0, iMeeting)
+        Dim frm As frmAgenda = Main.App.Agenda
+        ClientSession.DoEvents()
+        For Each sTool In {"AgendaAddConsentAgenda", "AgendaAddRollCall", "AgendaTreeNewSection", "AgendaTreeNewSection", "AgendaAddStatementBlank", "AgendaAddMotionBlank"}
+            ClientSession.ClickTool(frm.tbForm, sTool)
+        Next
+        Return frm
+    End Function
+
+    <Test>
+    Public Sub NewAgendaKeepsItsItemsThroughSaveCloseAndReopen()
+        Dim iMeeting = ClientSession.AddMeeting(UniqueDay())
+        Dim frm = NewAgendaWithItems(iMeeting)
+        Assert.AreEqual(6, frm.treeMain.Nodes.Count, "The tree shows an item of each kind.")
+        ClientSession.ClickTool(frm.tbForm, "FileSave")
+        frm.Close()
+        ClientSession.DoEvents()
+        Assert.IsTrue(frm.IsDisposed, "The saved agenda closes.")
+
+        Main.App.OpenAgenda(0, iMeeting)
+        ClientSession.DoEvents()
+        CollectionAssert.AreEqual({"I. Consent Agenda", "II. Roll Call", "III. New Section", "IV. New Section", "V. Statement", "VI. Motion"}, Main.App.Agenda.treeMain.Nodes.Cast(Of Infragistics.Win.UltraWinTree.UltraTreeNode).Select(Function(n) n.Text).ToArray())
+        ' No message box came up (one the watch closed fails the test here).
+        ClientSession.CloseOpenForms()
+        Assert.AreEqual(6, Main.Data.AgendaGet(0, iMeeting).AgendaItem.Count, "The server holds each item once.")
+    End Sub
+
+    <Test>
+    Public Sub NextAndPreviousMeetingOpenTheNeighbouringMeetingsOfTheGroup()
+        Dim dDay = UniqueDay()
+        Dim iBefore = ClientSession.AddMeeting(dDay), iMeeting = ClientSession.AddMeeting(dDay.AddDays(2)), iAfter = ClientSession.AddMeeting(dDay.AddDays(4))
+        ' A meeting of another group between them is passed over.
+        Dim iGroup = Main.Data.Cache.Meeting.FindByMeetingID(iMeeting).DepartmentID
+        Dim ds As New M2Common.DB
+        Dim oOther = ds.Meeting.NewMeetingRow
+        oOther.DepartmentID = CInt(Main.Data.Cache.Department.Select("MeetingGroup = True AND DepartmentID <> " & iGroup)(0)("DepartmentID"))
+        oOther.MeetingTypeID = Main.Data.Cache.MeetingType(0).MeetingTypeID
+        oOther.MeetingStatusID = M2Common.MeetingStatus.Scheduled
+        oOther.MeetingDate = dDay.AddDays(3)
+        ds.Meeting.AddMeetingRow(oOther)
+        Main.Data.MeetingUpdate(ds)
+
+        ClientSession.StartMessageWatch()
+        Main.App.OpenAgenda(0, iMeeting)
+        Dim frm As frmAgenda = Main.App.Agenda
+        ClientSession.DoEvents()
+        Dim oMessages = ClientSession.AnswerMessageBoxes(DialogResult.No) ' the unsaved new agendas are not kept
+        Dim fnTitle = Function(iID As Integer) Main.Data.Cache.Util.GetMeetingDate(iID, "Unknown", "M/d/yyyy h:mm tt") & " Agenda"
+        frm.cmdNextMeeting.PerformClick()
+        ClientSession.DoEvents()
+        Assert.AreEqual(fnTitle(iAfter), frm.Text, "Next Meeting opens the group's next meeting.")
+        frm.cmdPreviousMeeting.PerformClick()
+        frm.cmdPreviousMeeting.PerformClick()
+        ClientSession.DoEvents()
+        Assert.AreEqual(fnTitle(iBefore), frm.Text, "Previous Meeting opens the group's meeting before.")
+        Assert.IsTrue(oMessages.All(Function(m) m.StartsWith("Save Changes?")), String.Join(" | ", oMessages))
+    End Sub
+
+    <Test>
+    Public Sub GenerateBuildsTheAgendaDocumentHoldingItsItemsAndPublishRuns()
+        Dim iMeeting = ClientSession.AddMeeting(UniqueDay())
+        Dim frm = NewAgendaWithItems(iMeeting)
+        ClientSession.ClickTool(frm.tbForm, "FileSave")
+        ' As for a new user, no template is cached yet: the supplied ones come from the server.
+        IO.Directory.Delete(IO.Path.GetDirectoryName(Main.Data.GetCachedTemplatePath(0)), True)
+        Dim oMessages = ClientSession.AnswerMessageBoxes(DialogResult.OK)
+        ClientSession.OnShown(Of frmGenerateParameters)(Sub(f) f.cmdOK.PerformClick())
+        ClientSession.ClickTool(frm.tbForm, "AgendaGenerate")
+        ClientSession.ClickTool(frm.tbForm, "FileSave")
+        ClientSession.OnShown(Of frmPublish)(Sub(f) f.cmdOK.PerformClick())
+        ClientSession.ClickTool(frm.tbForm, "AgendaPublish")
+        ' Reopened with its documents, the unchanged agenda closes without asking.
+        frm.Close()
+        Main.App.OpenAgenda(0, iMeeting)
+        ClientSession.DoEvents()
+        Main.App.Agenda.Close()
+        ClientSession.DoEvents()
+        Assert.AreEqual(1, oMessages.Count, String.Join(" | ", oMessages))
+        StringAssert.StartsWith("Agenda Generated", oMessages(0))
+
+        ' The document the server keeps for the agenda holds the items.
+        Dim iAgenda = Main.Data.AgendaGet(0, iMeeting).Agenda(0).AgendaID
+        Main.Data.AgendaGet(iAgenda, 0, #1/2/0001#, #12/29/9999#, #12/29/9999#, #12/29/9999#)
+        Using oDoc = WordprocessingDocument.Open(Main.Data.GetCachedFilePath(M2Common.DataFileType.Agenda, iAgenda, Nothing), False)
+            Dim sText = String.Join(" | ", oDoc.MainDocumentPart.Document.Body.Elements(Of DocumentFormat.OpenXml.Wordprocessing.Paragraph).Select(Function(p) p.InnerText))
+            For Each sTitle In {"Consent Agenda", "Roll Call", "New Section", "Statement", "Motion"}
+                StringAssert.Contains(sTitle, sText)
+            Next
+        End Using
+    End Sub
+
+End Class
