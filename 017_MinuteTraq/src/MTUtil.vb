@@ -864,20 +864,21 @@ Public Module MTUtil
   End Function
 
   ''' <summary>
-  ''' Builds a column name such as "PageNumBoard" or "PageNumPublicAppendix". Board minutes keep
-  ''' plain "PageNum" or "PageNumAppendix", and any other document type throws.
+  ''' Builds a column name such as "PageNumBoard" or "PageNumPublicAppendix": a Board, Public or Staff agenda
+  ''' and its minutes share one name; the full versions keep plain "PageNum" or "PageNumAppendix", and any
+  ''' other document type throws.
   ''' </summary>
   Public Function GetPageNumColName(ByVal iVersion As M2Common.TemplateSetDocType, Optional ByVal Appendix As Boolean = False) As String
     Dim strVersion As String = "PageNum"
 
     Select Case iVersion
-      Case M2Common.TemplateSetDocType.BoardMeetingPacket, M2Common.TemplateSetDocType.CurrentBoardMeeting
+      Case M2Common.TemplateSetDocType.BoardMeetingPacket, M2Common.TemplateSetDocType.CurrentBoardMeeting, M2Common.TemplateSetDocType.AgendaBoard, M2Common.TemplateSetDocType.MinutesBoard
         strVersion &= "Board"
-      Case M2Common.TemplateSetDocType.PublicMeetingPacket, M2Common.TemplateSetDocType.CurrentPublicMeeting
+      Case M2Common.TemplateSetDocType.PublicMeetingPacket, M2Common.TemplateSetDocType.CurrentPublicMeeting, M2Common.TemplateSetDocType.AgendaPublic, M2Common.TemplateSetDocType.MinutesPublic
         strVersion &= "Public"
-      Case M2Common.TemplateSetDocType.StaffMeetingPacket, M2Common.TemplateSetDocType.CurrentStaffMeeting
+      Case M2Common.TemplateSetDocType.StaffMeetingPacket, M2Common.TemplateSetDocType.CurrentStaffMeeting, M2Common.TemplateSetDocType.AgendaStaff, M2Common.TemplateSetDocType.MinutesStaff
         strVersion &= "Staff"
-      Case M2Common.TemplateSetDocType.BoardMinutes, M2Common.TemplateSetDocType.CurrentBoardMinutes
+      Case M2Common.TemplateSetDocType.BoardMinutes, M2Common.TemplateSetDocType.CurrentBoardMinutes, M2Common.TemplateSetDocType.AgendaFull, M2Common.TemplateSetDocType.MinutesFull
       Case Else
         Throw New Exception("Invalid document version to get Page # column name.")
     End Select

@@ -233,7 +233,6 @@ Partial Public Class frmMinutes
     Private Function AddPDFBatchIfNotAlreadyDone(ByVal oTasks As List(Of BatchTask), ByVal sOrigin As String, Optional ByVal bUseCachedCopy As Boolean = True) As String
 
         Dim bAlwaysUseSafePDFs = Main.App.PDFPrintingAlwaysProcessPDFs
-        sOrigin = sOrigin.ToLower
         Dim sPDF As String
 
         If bAlwaysUseSafePDFs AndAlso M2Common.Util.IsPDF(sOrigin) Then
@@ -241,10 +240,9 @@ Partial Public Class frmMinutes
             If xResult = TalraLix.BelleTorUtilPublic.PDFAppendResult.Success Then
                 Return sOrigin
             End If
-            ' Lowercasing at the top lets this Replace match ".PDF" as well, e.g. "c:\work\a.pdf"
-            ' becomes "c:\work\a-safe.pdf". Every path returned from this function is the
-            ' lowercased form.
-            Dim sSafePath = sOrigin.Replace(".pdf", SafePDFTag & ".pdf")
+            ' The path keeps its case (file names are case-sensitive under Mono), e.g. "c:\work\a.PDF"
+            ' becomes "c:\work\a-safe.PDF".
+            Dim sSafePath = IO.Path.ChangeExtension(sOrigin, Nothing) & SafePDFTag & IO.Path.GetExtension(sOrigin)
             ' A safe copy at least as new as the original holds output from an earlier conversion,
             ' so it is copied over the original and no task is queued.
             If bUseCachedCopy AndAlso IO.File.Exists(sSafePath) AndAlso

@@ -443,9 +443,10 @@ namespace Microsoft.Office.Interop.Word
                 return Found;
             }
 
-            // Replacing: the range ends on the last replacement.
+            // Replacing one: the range ends on the replacement; replacing all: it stays on the text searched
+            // (WordUtil merges field after field into the same range).
             bool any = false;
-            int pos = from;
+            int pos = from, searchedStart = from;
             while (true)
             {
                 var m = FindIn(rx, story.Text, pos, to, true);
@@ -460,6 +461,7 @@ namespace Microsoft.Office.Interop.Word
                 if (mode == WdReplace.wdReplaceOne) break;
                 if (m.Length == 0) pos++;
             }
+            if (any && mode == WdReplace.wdReplaceAll) { range.start = searchedStart; range.end = to; }
             Found = any;
             return any;
         }

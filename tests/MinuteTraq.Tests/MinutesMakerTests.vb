@@ -53,4 +53,31 @@ Public Class MinutesMakerTests
         Assert.IsFalse(oMinutes.HasChanges, "The minutes open as saved.")
     End Sub
 
+    <Test>
+    Public Sub GenerateBuildsTheMinutesDocumentAndPdfWithTheItems()
+        Dim iMeeting = ClientSession.AddMeeting(New Date(2300, 1, 1).AddDays(New Random(Guid.NewGuid.GetHashCode).Next(1, 300000)).AddHours(18))
+        IO.File.Delete(Main.Data.BackupPath & "Minutes Backup " & iMeeting & ".xml")
+        Main.App.OpenMinutes(0, iMeeting)
+        Dim oMinutes As frmMinutes = Main.App.Minutes
+        ClientSession.DoEvents()
+        ClientSession.ClickTool(oMinutes.tbForm, "MinutesAddRollCall")
+        ClientSession.ClickTool(oMinutes.tbForm, "MinutesAddStatement")
+        ClientSession.ClickTool(oMinutes.tbForm, "MinutesAddMotion")
+        ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
+        Dim iMinutesID = oMinutes.dsMain.Minutes.Single().MinutesID
+
+        ' Generate with the dialog's choices (a first build: the Word document and its PDF), from the supplied templates.
+        Dim lMessages = ClientSession.AnswerMessageBoxes(DialogResult.OK)
+        ClientSession.OnShown(Of frmGenerateParameters)(Sub(f) f.cmdOK.PerformClick())
+        ClientSession.ClickTool(oMinutes.tbForm, "MinutesGenerate")
+        Assert.IsTrue(lMessages.Any(Function(m) m.StartsWith("Minutes Generated")), String.Join(" | ", lMessages))
+
+        Dim sText = New Aspose.Words.Document(Main.Data.GetWorkFilePath(M2Common.DataFileType.Minutes, iMinutesID, "doc")).GetText()
+        For Each sTitle In {"Roll Call", "Statement", "Motion"}
+            StringAssert.Contains(sTitle, sText, "The minutes document holds the " & sTitle & ".")
+        Next
+        Dim aPdf = IO.File.ReadAllBytes(Main.Data.GetWorkFilePath(M2Common.DataFileType.Minutes, iMinutesID, "pdf"))
+        Assert.AreEqual("%PDF", Text.Encoding.ASCII.GetString(aPdf, 0, 4), "The PDF version is built.")
+    End Sub
+
 End Class
