@@ -91,7 +91,8 @@ Public Class LegislationFormsTests
 
     <Test>
     Public Sub NewFileTypeFromTheListIsSavedOnTheServer()
-        Dim iTemplateID = CInt(Main.Data.Cache.Template.Select("TemplateName = '" & SavedTemplateName(M2Common.TemplateType.LegiFile) & "'")(0)("TemplateID"))
+        ' The printout is the supplied one (a new agency has no other): the legislative file printout the server ships.
+        Dim iTemplateID = CInt(MinuteTraqData.DefaultTemplateFromType(M2Common.TemplateType.ResolutionPrintout))
         Main.App.OpenLegiFileTypeList()
         Dim frmList = OpenedForm(Of frmLegiFileTypeList)()
         ClickTool(frmList, frmList.tbForm, "LegiFileTypeNew")
