@@ -61,10 +61,11 @@ Partial Public Class frmMinutes
                     PublishMinutes()
                 Case "MinutesGenerate", "MinutesGenerate2"
                     Generate()
-                Case "MinutesGenerateWord"
-                    GenerateWordMinutes()
-                Case "MinutesGeneratePDF"
-                    GeneratePDFMinutes()
+                Case "MinutesGenerateWord", "MinutesGeneratePDF"
+                    ' One step alone, with the parameters the Generate dialog starts from (as the supplemental reports take them).
+                    FillGenerationParameters(False).Item2.Dispose()
+                    FillCaches()
+                    If sKey = "MinutesGenerateWord" Then GenerateWordMinutes() Else GeneratePDFMinutes()
                 Case "MinutesSynchronizeAttachments"
                     SynchronizeAttachments()
                 Case "MinutesSaveBackup"
@@ -79,6 +80,10 @@ Partial Public Class frmMinutes
                     NewTask()
                 Case "MinutesTranscribing", "MinutesTranscriptionMode"
                     If CType(e.Tool, StateButtonTool).Checked Then StartTranscription() Else StopTranscription()
+                Case "MinutesEBStart", "MinutesEBStart2"
+                    ' The toolbar's segmented Start button and the state button: checked starts the boardroom, unchecked stops it.
+                    If CBool(CObj(e.Tool).Checked) Then StartEBoardroom() Else StopEBoardroom(True)
+                    RefreshEBToolbarButton()
                 Case "MinutesTimeMode", "TimeDimShowDates"
                     OpenTimeDimensions()
 

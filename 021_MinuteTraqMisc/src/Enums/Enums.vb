@@ -756,7 +756,8 @@ Namespace Enums
         Complete = Closed
         Minutes = Scheduled
         RecapMinutes = 4
-        PendingApproval = 5
+        ' Minutes pending approval: a meeting still Scheduled (stored as such), which the minutes tools open first.
+        PendingApproval = 10
     End Enum
 
 #Region "Document"
