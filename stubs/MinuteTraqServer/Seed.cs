@@ -50,11 +50,11 @@ namespace MinuteTraqServer
         /// The templates the server supplies, which 017 GetTemplateSetItemTemplatePath falls back to when the
         /// template set has no item of a type (DefaultTemplateFromType: the template whose ID is the type, or the
         /// named default for the printout), under the IDs the generators and forms ask for: 011's headers and item
-        /// inserts (Generator: agenda 30, minutes 40, legal notice 75, DBUtil.MinutesItemTypeToInsertTemplateType
-        /// 50-58), the Minutes Maker's document and items (frmMinutes.14), the letters' (frmLetters) and the
+        /// inserts (Generator: agenda 30, minutes 40, letter 50, sign-off sheet 55, legal notice 75, as 017's
+        /// DefaultTemplates numbers them; DBUtil.MinutesItemTypeToInsertTemplateType 51-59 and 115), the Minutes Maker's document and items (frmMinutes.14), the letters' (frmLetters) and the
         /// legislative file printout (type LegiFile, offered by the file type editor). Each is a small .docx of the
-        /// merge fields ({Field}) that 011 and WordUtil fill. Also the default template set (DefaultTemplateSets.Default),
-        /// which a meeting whose type and group name none generates with. Added where missing, on every start.
+        /// merge fields ({Field}) that 011 and WordUtil fill. Also the default template sets (DefaultTemplateSets.Default,
+        /// and .Letters for the letters), which a meeting whose type and group name none generates with. Added where missing, on every start.
         /// </summary>
         public static void DefaultTemplates(Store s)
         {
@@ -67,12 +67,13 @@ namespace MinuteTraqServer
             AddTemplate(s, 40, TemplateType.HeaderMinutes, "Minutes Header", header);
             AddTemplate(s, 42, TemplateType.Legal, "Legal Notice", "{ResNumFull} {ResTitle}");
             AddTemplate(s, 43, TemplateType.Form_SignOff, "Sign-Off Sheet", "{ResNumFull} {ResTitle}");
-            AddTemplate(s, 50, TemplateType.InsertLegislativeFile, "Legislative File Insert", "{OutlineNum} {ResNumFull} {ItemTitle}");
+            AddTemplate(s, 50, TemplateType.HeaderLetter, "Letter Header", "{AgencyName}", "{MeetDate}", "{RecipName}");
+            AddTemplate(s, 59, TemplateType.InsertLegislativeFile, "Legislative File Insert", "{OutlineNum} {ResNumFull} {ItemTitle}");
             AddTemplate(s, 51, TemplateType.InsertPublicHearing, "Public Hearing Insert", item);
             AddTemplate(s, 52, TemplateType.InsertMinutesAcceptance, "Minutes Acceptance Insert", item);
             AddTemplate(s, 53, TemplateType.InsertCommunication, "Communication Insert", item);
             AddTemplate(s, 54, TemplateType.InsertStatement, "Statement Insert", item);
-            AddTemplate(s, 55, TemplateType.InsertMotion, "Motion Insert", item);
+            AddTemplate(s, 55, TemplateType.InsertSignOffSheet, "Sign-Off Sheet Insert", "{RecipName}", "{MeetDate}");
             AddTemplate(s, 56, TemplateType.InsertSection, "Section Insert", item);
             AddTemplate(s, 57, TemplateType.InsertRollCall, "Roll Call Insert", item);
             AddTemplate(s, 58, TemplateType.InsertConsentAgenda, "Consent Agenda Insert", item);
@@ -82,12 +83,16 @@ namespace MinuteTraqServer
             AddTemplate(s, 65, TemplateType.Motion, "Motion", item);
             AddTemplate(s, 67, TemplateType.Section, "Section", item);
             AddTemplate(s, 68, TemplateType.RollCall, "Roll Call", item);
+            AddTemplate(s, 115, TemplateType.InsertMotion, "Motion Insert", item);
             AddTemplate(s, 75, TemplateType.InsertLegalNotice, "Legal Notice Insert", "{ResNumFull} {ResTitle}");
-            if (s.Db.TemplateSet.Rows.Find((int)DefaultTemplateSets.Default) != null) return;
-            DataRow set = s.Db.TemplateSet.NewRow();
-            set["TemplateSetID"] = (int)DefaultTemplateSets.Default; set["TemplateSetName"] = "Default"; set["Predefined"] = true;
-            Store.FillRequired(set);
-            s.Db.TemplateSet.Rows.Add(set);
+            foreach (var id in new[] { DefaultTemplateSets.Default, DefaultTemplateSets.Letters })
+            {
+                if (s.Db.TemplateSet.Rows.Find((int)id) != null) continue;
+                DataRow set = s.Db.TemplateSet.NewRow();
+                set["TemplateSetID"] = (int)id; set["TemplateSetName"] = id.ToString(); set["Predefined"] = true;
+                Store.FillRequired(set);
+                s.Db.TemplateSet.Rows.Add(set);
+            }
         }
 
         private static void AddTemplate(Store s, int id, TemplateType type, string name, params string[] paragraphs)

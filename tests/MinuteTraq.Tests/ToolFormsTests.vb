@@ -275,7 +275,7 @@ Public Class ToolFormsTests
     End Sub
 
     <Test>
-    Public Sub LetterFactoryMakesLettersOfALegalNoticeForTwoRecipients()
+    Public Sub LetterFactoryMakesAndGeneratesLettersOfALegalNoticeForTwoRecipients()
         ' Minutes whose item names a legislative file, a legal notice that came from the file, two residents.
         Dim sKey As String = Guid.NewGuid.ToString("N").Substring(0, 10)
         Dim dsType As New M2Common.DB
@@ -331,6 +331,27 @@ Public Class ToolFormsTests
         Dim dsSaved = Main.Data.LetterGet(0, iMinutes, 0)
         CollectionAssert.AreEquivalent({"Resident " & sKey & " North", "Resident " & sKey & " South"}, dsSaved.Letter.Select(Function(l) l.RecipientRow.RecipientName).ToArray, "A letter for each recipient.")
         Assert.IsTrue(dsSaved.LetterItem.All(Function(i) Not i.IsLegalNoticeIDNull AndAlso i.LegalNoticeID = iNotice))
+
+        ' Generate (fast generation, 011) makes each selected letter's document, which names its recipient.
+        ' As for a new user, no template is cached yet: the supplied ones (the letter header) come from the server.
+        IO.Directory.Delete(IO.Path.GetDirectoryName(Main.Data.GetCachedTemplatePath(0)), True)
+        M2Common.Main.Master.AgencySettings.EnableFastGeneration = True
+        Try
+            For Each oRow In frm.gridLetters.Rows
+                oRow.Cells("Selected").Value = True
+            Next
+            Dim oMessages = ClientSession.AnswerMessageBoxes(DialogResult.OK)
+            frm.cmdFactoryGenerate.PerformClick()
+            ClientSession.DoEvents()
+            Assert.IsFalse(oMessages.Any(Function(m) m.Contains("Error")), String.Join(" | ", oMessages))
+        Finally
+            M2Common.Main.Master.AgencySettings.EnableFastGeneration = False
+        End Try
+        For Each oLetter In dsSaved.Letter
+            Using oDoc = WordprocessingDocument.Open(Main.Data.GetSaveFilePath(M2Common.DataFileType.Letter, oLetter.LetterID, "doc"), False)
+                StringAssert.Contains(oLetter.RecipientRow.RecipientName, oDoc.MainDocumentPart.Document.Body.InnerText)
+            End Using
+        Next
     End Sub
 
     <Test>
