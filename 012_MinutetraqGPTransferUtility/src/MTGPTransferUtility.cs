@@ -808,10 +808,10 @@ namespace MinutetraqGPTransferUtility
                     fileVersion = agenda.FullDocumentDetails.Term;
                 }
 
-                // When neither public nor full document details exist, fileToSync stays empty.
-                // Checking Exists here is what keeps an empty path from being read.
-                FileInfo agendaFile = new FileInfo(fileToSync);
-                if (agendaFile.Exists)
+                // When neither public nor full document details exist, fileToSync stays empty
+                // (FileInfo refuses an empty path), and nothing is uploaded.
+                FileInfo agendaFile = fileToSync.Length == 0 ? null : new FileInfo(fileToSync);
+                if (agendaFile != null && agendaFile.Exists)
                 {
                     // The uploaded document is named after the current event name plus the
                     // document term, for example "<event name> Public". The event is read again

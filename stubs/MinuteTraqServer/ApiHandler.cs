@@ -136,10 +136,6 @@ namespace MinuteTraqServer
                 }
             }
             if (sController == "meetingdoctype") return MeetingDocType(context, c, db, verb, sAction);
-            // A meeting's Tallerio event (the sync record): the stand-in syncs no meetings (null).
-            if (verb == "GET" && sController == "internal" && sAction.Equals("TallerioIntegration", StringComparison.OrdinalIgnoreCase) &&
-                route.Count == 4 && route[2].Equals("Meeting", StringComparison.OrdinalIgnoreCase))
-                return null;
             if (verb == "GET" && sController == "internal" && sAction.Equals("TallerioIntegration", StringComparison.OrdinalIgnoreCase) &&
                 route.Count == 3 && route[2].Equals("SyncHistory", StringComparison.OrdinalIgnoreCase))
                 return SyncHistory(context, db);
@@ -157,7 +153,7 @@ namespace MinuteTraqServer
                 return Speakers(db, int.Parse(sAction, CultureInfo.InvariantCulture));
             if (verb == "POST" && sController == "meeting" && sAction.Equals("Speakers", StringComparison.OrdinalIgnoreCase))
                 return SaveSpeakers(context, c, db);
-            object more = RouteImports(context, c, verb, route) ?? RouteKiosk(context, c, verb, route) ?? RouteLegislativeFile(context, c, verb, route) ?? RouteAttachmentESignature(context, c, verb, route) ?? RouteEncoders(context, c, verb, route);
+            object more = RouteImports(context, c, verb, route) ?? RouteKiosk(context, c, verb, route) ?? RouteLegislativeFile(context, c, verb, route) ?? RouteAttachmentESignature(context, c, verb, route) ?? RouteEncoders(context, c, verb, route) ?? RouteTallerioIntegration(context, c, verb, route);
             if (more != null) return more;
             throw new ApiException(404, verb + " " + context.Request.Path + " is not supported by the stand-in MinuteTraq server.");
         }

@@ -1,4 +1,5 @@
 using System;
+using System.Collections.Generic;
 using System.IO;
 using System.Linq;
 using ElteVia.Models.PresentationModels.TallerioModels;
@@ -17,6 +18,7 @@ namespace MinutetraqGPTransferUtility.Tests
     {
         private FakeMinuteTraqHost _host;
         private GPDataClient _gp;
+        private ClientMasterData _master;
         private MTGPTransferUtility _sync;
         private string _tempDir;
 
@@ -30,6 +32,7 @@ namespace MinutetraqGPTransferUtility.Tests
             _gp = GPDataClient.CreateAndConnect("http://" + _host.Host + "/", "secret", "Bearer");
             var data = new MinuteTraq.MinuteTraqData();
             var master = new ClientMasterData("MinuteTraq", new Version(1, 0), () => data.Cache, (t, id, f) => data.GetCachedFilePath(t, id, f));
+            _master = master;
             M2Common.Main.Initialize(() => master);
             data.ConnectSetup(false, _host.Host, "master", 5000, LM.Auth.Models.UserType.Basic, "admin", "admin");
             data.Connected = true;
@@ -115,6 +118,62 @@ namespace MinutetraqGPTransferUtility.Tests
             var clip = _gp.SearchForClipByEventUID(folderID, ev.UID);
             Assert.AreEqual("No Video - Council", clip.Name);
             StringAssert.Contains("\"GPClipRemoteID\":" + clip.ID, _host.Requests.Single(r => r.Method == "PATCH").Body);
+        }
+
+        // The agenda's sync as frmAgenda runs it, against the stand-in MinuteTraq server (MINUTETRAQ_SERVER,
+        // else 127.0.0.1:8002): its meeting has no event yet, so the meeting group's folder (on the portal
+        // views that the agency's settings name) and the event are made, the agenda document is sent and the event
+        // is recorded.
+        [Test]
+        public void OneWaySyncMeetingAndAgendaToEvent_OnTheServer_MakesTheFolderAndEventWithTheAgendaAndRecordsTheEvent()
+        {
+            var data = new MinuteTraq.MinuteTraqData();
+            var master = new ClientMasterData("MinuteTraq", new Version(1, 0), () => data.Cache, (t, id, f) => data.GetCachedFilePath(t, id, f));
+            M2Common.Main.Initialize(() => master);
+            try
+            {
+                data.Connect(false, Environment.GetEnvironmentVariable("MINUTETRAQ_SERVER") ?? "127.0.0.1:8002", "master", 30000, LM.Auth.Models.UserType.Basic, "admin", "admin");
+                var mt = new MTDataClient(master, data);
+                mt.UpdateGPSettingsSystem(new Dictionary<MinuteTraqMisc.Enums.GPSettingName, string>
+                    { { MinuteTraqMisc.Enums.GPSettingName.HomePageView, "5" }, { MinuteTraqMisc.Enums.GPSettingName.MeetingListView, "9" } });
+                var type = data.Cache.MeetingType.First(t => !t.Inactive);
+                var date = new DateTime(2030, 1, 1).AddMinutes(new Random().Next(500000));
+                var ds = new DB { EnforceConstraints = false };
+                ds.Meeting.AddMeetingRow(FillMeeting(ds.Meeting.NewMeetingRow(), type, date));
+                int meetingID = data.MeetingUpdate(ds).Meeting.Single(m => m.MeetingDate == date).MeetingID;
+                ds = new DB { EnforceConstraints = false };
+                var agenda = ds.Agenda.NewAgendaRow();
+                agenda.MeetingID = meetingID;
+                agenda.Generated = DateTime.Now;
+                agenda.FileData = new byte[] { 37, 80, 68, 70 };
+                agenda.FileFormat = "pdf";
+                agenda.FileUpdated = DateTime.Now;
+                ds.Agenda.AddAgendaRow(agenda);
+                int agendaID = data.AgendaUpdate(ds, false).Agenda[0].AgendaID;
+
+                new MTGPTransferUtility(mt, _gp, _tempDir).OneWaySyncMeetingAndAgendaToEvent(agendaID);
+
+                string group = data.Cache.Department.FindByDepartmentID(type.MeetingGroupID).DepartmentFormalName;
+                var folder = _gp.GetFolderByName(group);
+                CollectionAssert.AreEqual(new[] { 5, 9 }, folder.Views.ToArray());
+                var ev = _gp.GetEventByDetails(date.ToString("MMM d, yyyy h:mm tt") + " - " + group + " - " + type.MeetingTypeName, date, folder.ID);
+                Assert.AreEqual(ev.Name + " Full.pdf", ev.AgendaFile);
+                Assert.AreEqual(ev.ID, mt.GetMeetingSyncDetails(meetingID).EventSyncDetails.GPRemoteID);
+            }
+            finally
+            {
+                if (data.Connected) data.Disconnect();
+                M2Common.Main.Initialize(() => _master);
+            }
+        }
+
+        private static DB_1_0.MeetingRow FillMeeting(DB_1_0.MeetingRow m, DB_1_0.MeetingTypeRow type, DateTime date)
+        {
+            m.MeetingDate = date;
+            m.DepartmentID = type.MeetingGroupID;
+            m.MeetingTypeID = type.MeetingTypeID;
+            m.MeetingStatusID = (byte)MeetingStatus.Scheduled;
+            return m;
         }
     }
 }

@@ -1,0 +1,163 @@
+// Stand-in for the MinuteTraq server: the REST routes of the media-platform sync (012 MTGPTransferUtility
+// through 014 MTDataClient and 022's TallerioIntegrationPresentationServiceRemote):
+//   GET   /api/Internal/TallerioIntegration/Meeting/{id}   the meeting's sync model (date, meeting group,
+//         type, location, and the event and clip the sync recorded; null details when none) -> MeetingSyncReadModel
+//   PATCH /api/Internal/TallerioIntegration/Meeting/{id}   (MeetingSyncUpdateModel) records the event and/or clip
+//   GET   /api/Internal/TallerioIntegration/Agenda?AgendaID=|MeetingID=   the agenda's ID, meeting and documents
+//         (full and public, when it has them; no outline) -> AgendaSyncReadModel (null when none)
+//   GET   /api/Internal/TallerioIntegration/Settings/System   the platform host, key and portal views, from the
+//         agency's settings of the same names (TallerioPlatformHost, MemaPresharedKey, MemaPresharedKeyType,
+//         WebPortalHomePageViewID, WebPortalMeetingListViewID) -> SystemSettingsModel
+//   PATCH /api/Internal/TallerioIntegration/Settings/System   ({GPSettingName: value}) sets those agency settings;
+//         HomePageView and MeetingListView (the names the settings form sends) are the two portal views
+// The data set has no columns for the sync records, so they are kept beside the agency's data file,
+// in <agency>.tallerio.json, by meeting ID.
+using System;
+using System.Collections.Generic;
+using System.Data;
+using System.Globalization;
+using System.IO;
+using System.Linq;
+using System.Web;
+using M2Common;
+using Newtonsoft.Json.Linq;
+
+namespace MinuteTraqServer
+{
+    public partial class ApiHandler
+    {
+        private static object RouteTallerioIntegration(HttpContext context, Caller c, string verb, List<string> route)
+        {
+            if (route.Count < 3 || !route[0].Equals("internal", StringComparison.OrdinalIgnoreCase) ||
+                !route[1].Equals("TallerioIntegration", StringComparison.OrdinalIgnoreCase)) return null;
+            DB_1_0 db = c.Store.Db;
+            string sWhat = route[2];
+            int iMeeting;
+            if (sWhat.Equals("Meeting", StringComparison.OrdinalIgnoreCase) && route.Count == 4 &&
+                int.TryParse(route[3], NumberStyles.Integer, CultureInfo.InvariantCulture, out iMeeting))
+            {
+                if (verb == "GET") return MeetingSync(db, SyncRecord(c, iMeeting), FindMeeting(db, iMeeting));
+                if (verb == "PATCH") return UpdateMeetingSync(c, db, iMeeting, Body(context));
+            }
+            if (verb == "GET" && route.Count == 3 && sWhat.Equals("Agenda", StringComparison.OrdinalIgnoreCase))
+                return AgendaSync(context, db);
+            if (verb == "GET" && route.Count == 4 && sWhat.Equals("Settings", StringComparison.OrdinalIgnoreCase) &&
+                route[3].Equals("System", StringComparison.OrdinalIgnoreCase))
+            {
+                var s = Settings(db);
+                Func<string, string> get = n => { string v; return s.TryGetValue(n, out v) ? v : null; };
+                Func<string, long> id = n => { long v; return long.TryParse(get(n), NumberStyles.Integer, CultureInfo.InvariantCulture, out v) ? v : 0; };
+                return new
+                {
+                    TallerioPlatformHost = get("TallerioPlatformHost"),
+                    MemaPresharedKey = get("MemaPresharedKey"),
+                    MemaPresharedKeyType = get("MemaPresharedKeyType"),
+                    WebPortalHomePageViewID = id("WebPortalHomePageViewID"),
+                    WebPortalMeetingListViewID = id("WebPortalMeetingListViewID"),
+                };
+            }
+            if (verb == "PATCH" && route.Count == 4 && sWhat.Equals("Settings", StringComparison.OrdinalIgnoreCase) &&
+                route[3].Equals("System", StringComparison.OrdinalIgnoreCase))
+            {
+                foreach (var p in Body(context).Properties())
+                {
+                    string sName = p.Name == "HomePageView" ? "WebPortalHomePageViewID" : p.Name == "MeetingListView" ? "WebPortalMeetingListViewID" : p.Name;
+                    DataRow r = Rows(db.ServiceSetting).FirstOrDefault(x => (string)x["SettingName"] == sName) ??
+                                c.Store.AddRow("ServiceSetting", x => x["SettingName"] = sName);
+                    r["SettingValue"] = (string)p.Value ?? (object)DBNull.Value;
+                }
+                c.Store.Save();
+                return new object();
+            }
+            return null;
+        }
+
+        private static DataRow FindMeeting(DB_1_0 db, int meetingId)
+        {
+            DataRow r = db.Meeting.Rows.Find(meetingId);
+            if (r == null || r.RowState == DataRowState.Deleted) throw new ApiException(404, "The meeting " + meetingId + " was not found.");
+            return r;
+        }
+
+        private static object MeetingSync(DB_1_0 db, JObject rec, DataRow m)
+        {
+            DataRow dept = m["DepartmentID"] == DBNull.Value ? null : db.Department.Rows.Find(m["DepartmentID"]);
+            DataRow type = m["MeetingTypeID"] == DBNull.Value ? null : db.MeetingType.Rows.Find(m["MeetingTypeID"]);
+            DataRow loc = m["MeetingLocationID"] == DBNull.Value ? null : db.MeetingLocation.Rows.Find(m["MeetingLocationID"]);
+            Func<string, object> at = col => loc == null ? null : loc[col] as string;
+            Func<string, JObject> details = key => rec[key] as JObject;
+            return new
+            {
+                MeetingID = Convert.ToInt32(m["MeetingID"]),
+                MeetingDate = (DateTime)m["MeetingDate"],
+                MeetingGroupFormalName = dept == null ? null : dept["DepartmentFormalName"] as string,
+                MeetingType = type == null ? null : type["MeetingTypeName"] as string,
+                MeetingLocationStreet1 = at("Address1"),
+                MeetingLocationStreet2 = at("Address2"),
+                MeetingLocationCity = at("AddressCity"),
+                MeetingLocationState = at("AddressState"),
+                MeetingLocationZip = at("AddressPostal"),
+                EventSyncDetails = details("Event"),
+                ClipSyncDetails = details("Clip"),
+            };
+        }
+
+        /// <summary>Records the event and the clip that the update names (a remote ID of 0 leaves that one as it was).</summary>
+        private static object UpdateMeetingSync(Caller c, DB_1_0 db, int meetingId, JObject model)
+        {
+            FindMeeting(db, meetingId);
+            JObject all = TallerioSyncRecords(c);
+            string sKey = meetingId.ToString(CultureInfo.InvariantCulture);
+            JObject rec = all[sKey] as JObject ?? new JObject();
+            Action<string, long, string, string> set = (key, remoteId, field, value) =>
+            {
+                if (remoteId == 0) return;
+                var d = rec[key] as JObject;
+                if (d == null || (long)d["GPRemoteID"] != remoteId)
+                    d = new JObject { ["GPRemoteID"] = remoteId, ["Created"] = DateTime.Now, ["CreatedUserID"] = c.UserID };
+                d["Updated"] = DateTime.Now;
+                d["UpdatedUserID"] = c.UserID;
+                if (value != null) d[field] = value;
+                rec[key] = d;
+            };
+            set("Event", (long?)model["GPEventRemoteID"] ?? 0, "GUID", (string)model["GUID"]);
+            set("Clip", (long?)model["GPClipRemoteID"] ?? 0, "RemoteClipUId", (string)model["RemoteClipUId"]);
+            all[sKey] = rec;
+            File.WriteAllText(TallerioSyncPath(c), all.ToString());
+            return new object();
+        }
+
+        private static object AgendaSync(HttpContext context, DB_1_0 db)
+        {
+            var q = context.Request.QueryString;
+            int iAgenda, iMeeting;
+            int.TryParse(q["AgendaID"], NumberStyles.Integer, CultureInfo.InvariantCulture, out iAgenda);
+            int.TryParse(q["MeetingID"], NumberStyles.Integer, CultureInfo.InvariantCulture, out iMeeting);
+            DataRow a = Rows(db.Agenda).FirstOrDefault(r => iAgenda > 0 ? Convert.ToInt32(r["AgendaID"]) == iAgenda : Convert.ToInt32(r["MeetingID"]) == iMeeting);
+            if (a == null) return JValue.CreateNull(); // as for an agenda that is not published: the sync skips it
+            Func<string, string, object> doc = (suffix, term) => a["FileData" + suffix] == DBNull.Value ? null : new
+            {
+                Term = term,
+                FileFormat = a["FileFormat" + suffix] as string,
+                FileUpdated = a["FileUpdated" + suffix] == DBNull.Value ? DateTime.MinValue : (DateTime)a["FileUpdated" + suffix],
+            };
+            return new { AgendaID = Convert.ToInt32(a["AgendaID"]), MeetingID = Convert.ToInt32(a["MeetingID"]), FullDocumentDetails = doc("", "Full"), PublicDocumentDetails = doc("Public", "Public") };
+        }
+
+        private static JObject SyncRecord(Caller c, int meetingId)
+        {
+            return TallerioSyncRecords(c)[meetingId.ToString(CultureInfo.InvariantCulture)] as JObject ?? new JObject();
+        }
+
+        private static JObject TallerioSyncRecords(Caller c)
+        {
+            string sPath = TallerioSyncPath(c);
+            return File.Exists(sPath) ? JObject.Parse(File.ReadAllText(sPath)) : new JObject();
+        }
+
+        private static string TallerioSyncPath(Caller c)
+        {
+            return Path.Combine(Store.DataFolder, c.Store.Agency.ToLowerInvariant() + ".tallerio.json");
+        }
+    }
+}
