@@ -31,6 +31,7 @@ namespace MinuteTraqServer
                     return;
                 }
                 if (ApiHandler.ESignatureService(a.Context)) { a.CompleteRequest(); return; }
+                if (CaptionsService.Handle(a.Context)) { a.CompleteRequest(); return; }
                 if (!a.Context.Request.Path.StartsWith("/api/", StringComparison.OrdinalIgnoreCase)) return;
                 new ApiHandler().ProcessRequest(a.Context);
                 a.CompleteRequest();

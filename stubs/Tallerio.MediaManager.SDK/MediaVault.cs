@@ -1,5 +1,6 @@
 // Stand-in for the Tallerio MediaManager SDK: the media vault of a folder, which takes chunked
-// uploads and registers them as clips. Uploaded bytes are kept in the server's in-memory store.
+// uploads and registers them as clips. Uploaded bytes are kept in the server's in-memory store and
+// downloaded from the vault's address (VaultDownloads, on 127.0.0.1).
 using System;
 
 namespace Tallerio.MediaManager.SDK
@@ -11,7 +12,7 @@ namespace Tallerio.MediaManager.SDK
         internal MediaVault(MediaStore store, string server, int folderID)
         {
             _store = store;
-            Url = string.Format("http://{0}/MediaVault/", server);
+            Url = string.Format("http://{0}/MediaVault/", VaultDownloads.Authority);
         }
 
         /// <summary>Address of the vault; downloads go to its MediaVault/Download.aspx.</summary>

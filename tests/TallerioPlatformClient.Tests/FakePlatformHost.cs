@@ -9,8 +9,8 @@ using System.Threading;
 namespace TallerioPlatformClient.Tests
 {
     /// <summary>
-    /// Plays the platform host on 127.0.0.1 for the tests: it answers the REST routes and the
-    /// media-vault download with what a test put in Responses, and keeps the requests it got.
+    /// Plays the platform host on 127.0.0.1 for the tests: it answers the REST routes with what a
+    /// test put in Responses, and keeps the requests it got.
     /// </summary>
     public sealed class FakePlatformHost : IDisposable
     {

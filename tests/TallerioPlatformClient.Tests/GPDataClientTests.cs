@@ -9,7 +9,7 @@ using TallerioPlatformClient.Models;
 namespace TallerioPlatformClient.Tests
 {
     // The MediaManager SDK calls go to its stand-in (one in-memory store per server name, here the
-    // fake host's address); the REST calls and the clip download go to the fake host.
+    // fake host's address), the clip download to the SDK stand-in's vault; the REST calls go to the fake host.
     [TestFixture]
     public class GPDataClientTests
     {
@@ -90,18 +90,44 @@ namespace TallerioPlatformClient.Tests
         }
 
         [Test]
-        public void DownloadClipByID_FetchesTheClipFromTheVault()
+        public void DownloadClipByID_GivesBackTheBytesOfTheVideoFile()
         {
             int folderID = _client.CreateFolder("Council", null);
-            int clipID = _client.CreateClip(folderID, DateTime.Today, "Council", "event-uid-3");
-            _host.Answer("GET", "/MediaVault/Download.aspx", "video bytes");
+            var video = new FileInfo(Path.Combine(_tempDir, "meeting.mp4"));
+            var bytes = new byte[(int)(1.5 * 1024 * 1024)];
+            new Random(7).NextBytes(bytes);
+            File.WriteAllBytes(video.FullName, bytes);
+            int clipID = _client.CreateClipFromVideoFile(video, folderID, DateTime.Today, "Council", "event-uid-3");
             var dest = Path.Combine(_tempDir, "clip.mp4");
 
             Assert.IsTrue(_client.DownloadClipByID(clipID, dest));
 
-            Assert.AreEqual("video bytes", File.ReadAllText(dest));
-            Assert.AreEqual("/MediaVault/Download.aspx?server=" + _host.Host + "&clip_id=" + clipID,
-                Uri.UnescapeDataString(_host.Requests.Last().PathAndQuery));
+            CollectionAssert.AreEqual(bytes, File.ReadAllBytes(dest));
+        }
+
+        // The caption service of a platform host that is the stand-in MinuteTraq server (MINUTETRAQ_SERVER,
+        // else localhost:8002: Mono matches the https certificate by the name localhost, not by the address),
+        // over https as the program's config binds it.
+        [Test]
+        public void CreateCaptions_KeepsTheClipsCaptions()
+        {
+            string server = Environment.GetEnvironmentVariable("MINUTETRAQ_SERVER") ?? "localhost:8002";
+            var client = GPDataClient.CreateAndConnect(server, "secret", "Bearer");
+            string clipUID = Guid.NewGuid().ToString();
+
+            int count = client.CreateCaptions(clipUID, new[]
+            {
+                new GPCaptionService.Caption { Time = 0, Caption1 = "Call to order" },
+                new GPCaptionService.Caption { Time = 65000, Caption1 = "Roll call" },
+            });
+
+            Assert.AreEqual(2, count);
+            using (var wc = new System.Net.WebClient())
+            {
+                var kept = System.Xml.Linq.XElement.Parse(wc.DownloadString("https://" + server + "/sdk/captions.php?clipUID=" + clipUID));
+                CollectionAssert.AreEqual(new[] { "0 Call to order", "65000 Roll call" },
+                    kept.Elements().Select(c => (string)c.Elements().First() + " " + (string)c.Elements().Last()));
+            }
         }
 
         [Test]
