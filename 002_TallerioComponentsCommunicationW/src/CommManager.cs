@@ -429,7 +429,8 @@ namespace Tallerio.Components.CommunicationWrapper
                 }
                 finally
                 {
-                    ((IDisposable)_eventChannelFactory).Dispose();
+                    // Close (or Abort) has ended the factory; disposing it would close it again,
+                    // which Mono refuses.
                     _eventChannelFactory = null;
                 }
             }
@@ -449,7 +450,8 @@ namespace Tallerio.Components.CommunicationWrapper
                 }
                 finally
                 {
-                    ((IDisposable)_meetingChannelFactory).Dispose();
+                    // Close (or Abort) has ended the factory; disposing it would close it again,
+                    // which Mono refuses.
                     _meetingChannelFactory = null;
                 }
             }

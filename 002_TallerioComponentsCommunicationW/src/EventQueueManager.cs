@@ -23,7 +23,9 @@ namespace Tallerio.Components.CommunicationWrapper
 
         public EventQueueManager()
         {
-            m_thread = new Thread(OnRun);
+            // A background thread: a queue that is never stopped (its CommManager not disposed, or
+            // not made because its endpoint configuration is missing) does not keep the process alive.
+            m_thread = new Thread(OnRun) { IsBackground = true };
         }
 
         public void Start()
