@@ -353,7 +353,8 @@ namespace Tallerio.Components.CommunicationWrapper
             }
             finally
             {
-                channel.Dispose();
+                // Close (or Abort) has ended the channel; disposing it would close it again, which
+                // under Mono waits out the close timeout once more and then throws.
                 // This only clears the parameter. Callers set their own fields to null themselves.
                 channel = null;
             }
