@@ -2,6 +2,7 @@
 // through 014 MTDataClient and 022's TallerioIntegrationPresentationServiceRemote):
 //   GET   /api/Internal/TallerioIntegration/Meeting/{id}   the meeting's sync model (date, meeting group,
 //         type, location, and the event and clip the sync recorded; null details when none) -> MeetingSyncReadModel
+//         (null for a meeting that is not there)
 //   PATCH /api/Internal/TallerioIntegration/Meeting/{id}   (MeetingSyncUpdateModel) records the event and/or clip
 //   GET   /api/Internal/TallerioIntegration/Agenda?AgendaID=|MeetingID=   the agenda's ID, meeting and documents
 //         (full and public, when it has them; no outline) -> AgendaSyncReadModel (null when none)
@@ -36,7 +37,11 @@ namespace MinuteTraqServer
             if (sWhat.Equals("Meeting", StringComparison.OrdinalIgnoreCase) && route.Count == 4 &&
                 int.TryParse(route[3], NumberStyles.Integer, CultureInfo.InvariantCulture, out iMeeting))
             {
-                if (verb == "GET") return MeetingSync(db, SyncRecord(c, iMeeting), FindMeeting(db, iMeeting));
+                if (verb == "GET")
+                {
+                    DataRow m = db.Meeting.Rows.Find(iMeeting);
+                    return m == null || m.RowState == DataRowState.Deleted ? JValue.CreateNull() : MeetingSync(db, SyncRecord(c, iMeeting), m);
+                }
                 if (verb == "PATCH") return UpdateMeetingSync(c, db, iMeeting, Body(context));
             }
             if (verb == "GET" && route.Count == 3 && sWhat.Equals("Agenda", StringComparison.OrdinalIgnoreCase))
