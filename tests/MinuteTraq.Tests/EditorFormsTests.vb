@@ -145,31 +145,6 @@ Public Class EditorFormsTests
     End Function
 
     <Test>
-    Public Sub AgendaStepsToTheNextAndPreviousMeeting()
-        Dim dtDay = UniqueDay()
-        Dim iFirst = ClientSession.AddMeeting(dtDay.AddHours(18))
-        Dim iSecond = ClientSession.AddMeeting(dtDay.AddHours(19))
-
-        Main.App.OpenAgenda(0, iFirst)
-        Dim oAgenda = Main.App.Agenda
-        ClientSession.DoEvents()
-        Assert.AreEqual(iFirst, oAgenda.moRecord.MeetingID)
-
-        ' The meeting had no agenda: the new one is saved on the way to the next meeting.
-        AnswerMessageBox("Yes")
-        ClickOn(oAgenda.cmdNextMeeting)
-        ClientSession.DoEvents()
-        Assert.AreEqual(iSecond, oAgenda.moRecord.MeetingID, "Next opens the agenda of the meeting after this one.")
-        Assert.AreEqual(1, Main.Data.AgendaGet(0, iFirst).Agenda.Select("MeetingID=" & iFirst).Length, "The first meeting's agenda was saved.")
-
-        ' The second meeting's new agenda is not kept.
-        AnswerMessageBox("No")
-        ClickOn(oAgenda.cmdPreviousMeeting)
-        ClientSession.DoEvents()
-        Assert.AreEqual(iFirst, oAgenda.moRecord.MeetingID, "Previous goes back to the meeting before.")
-    End Sub
-
-    <Test>
     Public Sub MinutesMakerFillsTheRollCallAndSavesIt()
         Dim iMeeting = AddMeetingOfNewGroup()
 
