@@ -795,18 +795,22 @@ Namespace Enums
         ApplicationAvatar = 60
     End Enum
 
+    ''' <summary>
+    ''' Sent is Pending (the status a folder is sent with); Complete and Completed are Signed. They
+    ''' are declared before the first names so that ToString gives Pending and Signed.
+    ''' </summary>
     Public Enum FolderStatus
         Draft = 0
+        Sent = 1
+        Complete = 2
+        Completed = 2
         Pending = 1
         Signed = 2
         Void = 3
         Purged = 4
-        Complete = 5
-        Completed = 6
         Declined = 7
         Expired = 8
         InProgress = 9
-        Sent = 10
     End Enum
 
     ''' <summary>
