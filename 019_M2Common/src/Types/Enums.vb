@@ -555,7 +555,8 @@ End Enum
 
 ''' <summary>
 ''' Stored as a Byte. Complete is Available and Recording24x7 is Live24x7; Paused and Live are
-''' the states of a recording that is held or being broadcast.
+''' the states of a recording that is held or being broadcast. InstantVideo is Available too: the
+''' finished media that the encoder panel's viewer list offers and opens on demand.
 ''' </summary>
 Public Enum MediaStatus As Byte
     Starting = 20
@@ -566,6 +567,8 @@ Public Enum MediaStatus As Byte
     Live24x7 = 45
     Processing = 50
     Uploading = 60
+    Archiving = 1
+    InstantVideo = 100 ' Available; placed here so that ToString still gives Complete for 100
     UploadError = 65
     [Error] = 65
     Uploaded = 70
@@ -573,8 +576,6 @@ Public Enum MediaStatus As Byte
     Complete = 100
     Archived = 200
     [Stopped] = 220
-    Archiving = 1
-    InstantVideo = 2
     LiveStrmOK = 3
     NoMedia = 4
     PublishMsg = 5

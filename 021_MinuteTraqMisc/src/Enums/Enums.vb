@@ -348,6 +348,10 @@ Namespace Enums
     ''' <summary>
     ''' Stored as a Byte, so every value must stay within 0 to 255.
     ''' </summary>
+    ''' <summary>
+    ''' InstantVideo is Available (as in M2Common): the finished media that the encoder panel's
+    ''' viewer list offers and opens on demand.
+    ''' </summary>
     Public Enum MediaStatus As Byte
         ''' <summary>
         ''' Error and UploadError share 65, so a stored 65 cannot tell them apart, and turning it
@@ -373,7 +377,7 @@ Namespace Enums
         LiveChannel = 46
         OnDemandProcessingComplete = 90
         Archiving = 1
-        InstantVideo = 2
+        InstantVideo = Available
         LiveStrmOK = 3
         NoMedia = 4
         PublishMsg = 5
@@ -658,6 +662,9 @@ Namespace Enums
 
 #Region "MediaEncoderPreset"
 
+    ''' <summary>
+    ''' High is HiDef, the preset offered only with the HD streaming licence.
+    ''' </summary>
     Public Enum MediaEncoderPreset
         ''' <summary>
         ''' 0 is the default, so an unset preset reads as Undefined.
@@ -666,6 +673,7 @@ Namespace Enums
         [Undefined] = 0
         <Description("Standard")>
         Standard = 10
+        High = 20 ' HiDef; placed here so that ToString gives HiDef
         <Description("High Definition")>
         HiDef = 20
         <Description("Audio Only")>
@@ -674,7 +682,6 @@ Namespace Enums
         RTMP = 40
         Compact = 1
         Description = 2
-        High = 3
     End Enum
 
 #End Region
