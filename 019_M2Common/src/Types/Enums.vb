@@ -438,23 +438,26 @@ End Enum
 
 ''' <summary>
 ''' The UserTypeID of a user account. Clerk and Digital_Board_Member are normal (internal) users
-''' and Admin is a system account: a clerk is a normal user with clerk permissions.
+''' and Admin is a system account: a clerk is a normal user with clerk permissions. Sponsor and
+''' Boards (the accounts the legislative file's sponsors are chosen from) are normal users too, and
+''' Viewer (the anonymous connection of the boardroom viewer) is a web user. The order keeps
+''' NormalUser, PublicUser and Admin what ToString gives.
 ''' </summary>
 Public Enum UserType As Byte
     <Description("Unknown")> Unknown = 0
     <Description("Clerk")> Clerk = 10
     <Description("Digital Board Member")> Digital_Board_Member = 10
-    <Description("Normal")> NormalUser = 10
     <Description("eCitizen")> WebUser = 20
     <Description("System")> SystemUser = 30
-    <Description("Administrator")> Admin = 30
     <Description("Encoder")> ServiceUser = 40
-    Normal = 10
-    Sponsor = 2
+    Sponsor = Clerk
     User = 10
-    Viewer = 4
-    Boards = 5
+    Viewer = WebUser
     PublicUser = 20
+    <Description("Administrator")> Admin = 30
+    Normal = 10
+    <Description("Normal")> NormalUser = 10
+    Boards = Clerk
 End Enum
 
 ''' <summary>

@@ -1,7 +1,8 @@
 Namespace Enums
     ''' <summary>
     ''' The display text differs from the member name: WebUser shows "eCitizen" and ServiceUser
-    ''' shows "Encoder".
+    ''' shows "Encoder". Sponsor and Boards are normal users and Viewer a web user (as in
+    ''' M2Common); ordered so that ToString gives Normal and PublicUser as before.
     ''' </summary>
     Public Enum UserType As Byte
         <ComponentModel.Description("Unknown")> Unknown = 0
@@ -9,11 +10,11 @@ Namespace Enums
         <ComponentModel.Description("eCitizen")> WebUser = 20
         <ComponentModel.Description("System")> SystemUser = 30
         <ComponentModel.Description("Encoder")> ServiceUser = 40
-        Normal = 10
-        Sponsor = 2
+        Sponsor = NormalUser
         User = 10
-        Viewer = 4
-        Boards = 5
+        Viewer = WebUser
+        Boards = NormalUser
+        Normal = 10
         PublicUser = 20
     End Enum
 End Namespace
