@@ -118,6 +118,23 @@ Public Class LegislativeFileTests
     End Sub
 
     <Test>
+    Public Sub SponsorListOffersTheUsersMarkedAsSponsors()
+        Dim ds As New M2Common.DB
+        Dim oUser = ds.UserAccount.NewUserAccountRow
+        oUser.UserTypeID = M2Common.UserType.NormalUser
+        oUser.UserLogin = "sponsor" & Guid.NewGuid.ToString("N").Substring(0, 8)
+        oUser.UserName = "Council member " & oUser.UserLogin
+        oUser.Password = "sponsor-password"
+        oUser.Sponsor = True
+        ds.UserAccount.AddUserAccountRow(oUser)
+        Main.Data.UserAccountUpdate(CType(ds.GetChanges(), M2Common.DB))
+        Main.Data.Cache.UserAccount.Merge(Main.Data.UserAccountGet().UserAccount)
+
+        Dim frm = OpenNewFile(NewLegiFileType())
+        Assert.IsTrue(frm.txtSponsors.ListBox.Items.Contains(oUser.UserName), "The sponsor list offers the new sponsor.")
+    End Sub
+
+    <Test>
     Public Sub NewLegislativeFileFromATemplateTakesItsTitles()
         ' The template is the file's XML, which the editor reads back from the template cache.
         Dim oBoxes = ClientSession.AnswerMessageBoxes(DialogResult.OK)
