@@ -438,23 +438,26 @@ End Enum
 
 ''' <summary>
 ''' The UserTypeID of a user account. Clerk and Digital_Board_Member are normal (internal) users
-''' and Admin is a system account: a clerk is a normal user with clerk permissions.
+''' and Admin is a system account: a clerk is a normal user with clerk permissions. Sponsor and
+''' Boards (the accounts the legislative file's sponsors are chosen from) are normal users too, and
+''' Viewer (the anonymous connection of the boardroom viewer) is a web user. The order keeps
+''' NormalUser, PublicUser and Admin what ToString gives.
 ''' </summary>
 Public Enum UserType As Byte
     <Description("Unknown")> Unknown = 0
     <Description("Clerk")> Clerk = 10
     <Description("Digital Board Member")> Digital_Board_Member = 10
-    <Description("Normal")> NormalUser = 10
     <Description("eCitizen")> WebUser = 20
     <Description("System")> SystemUser = 30
-    <Description("Administrator")> Admin = 30
     <Description("Encoder")> ServiceUser = 40
-    Normal = 10
-    Sponsor = 2
+    Sponsor = Clerk
     User = 10
-    Viewer = 4
-    Boards = 5
+    Viewer = WebUser
     PublicUser = 20
+    <Description("Administrator")> Admin = 30
+    Normal = 10
+    <Description("Normal")> NormalUser = 10
+    Boards = Clerk
 End Enum
 
 ''' <summary>
@@ -544,18 +547,19 @@ End Enum
 Public Enum OutlineFormat
     None = 0
     Automatic = 10
+    [Default] = Automatic ' an unset format, as in OutlineFormatInfo
     RomanNumeralUpper = 20
     RomanNumeralLower = 25
     LetterUpper = 40
     LetterLower = 45
     Number = 60
-    [Default] = 1
     NotSpecified = 2
 End Enum
 
 ''' <summary>
 ''' Stored as a Byte. Complete is Available and Recording24x7 is Live24x7; Paused and Live are
-''' the states of a recording that is held or being broadcast.
+''' the states of a recording that is held or being broadcast. InstantVideo is Available too: the
+''' finished media that the encoder panel's viewer list offers and opens on demand.
 ''' </summary>
 Public Enum MediaStatus As Byte
     Starting = 20
@@ -566,6 +570,8 @@ Public Enum MediaStatus As Byte
     Live24x7 = 45
     Processing = 50
     Uploading = 60
+    Archiving = 1
+    InstantVideo = 100 ' Available; placed here so that ToString still gives Complete for 100
     UploadError = 65
     [Error] = 65
     Uploaded = 70
@@ -573,8 +579,6 @@ Public Enum MediaStatus As Byte
     Complete = 100
     Archived = 200
     [Stopped] = 220
-    Archiving = 1
-    InstantVideo = 2
     LiveStrmOK = 3
     NoMedia = 4
     PublishMsg = 5

@@ -348,6 +348,10 @@ Namespace Enums
     ''' <summary>
     ''' Stored as a Byte, so every value must stay within 0 to 255.
     ''' </summary>
+    ''' <summary>
+    ''' InstantVideo is Available (as in M2Common): the finished media that the encoder panel's
+    ''' viewer list offers and opens on demand.
+    ''' </summary>
     Public Enum MediaStatus As Byte
         ''' <summary>
         ''' Error and UploadError share 65, so a stored 65 cannot tell them apart, and turning it
@@ -373,7 +377,7 @@ Namespace Enums
         LiveChannel = 46
         OnDemandProcessingComplete = 90
         Archiving = 1
-        InstantVideo = 2
+        InstantVideo = Available
         LiveStrmOK = 3
         NoMedia = 4
         PublishMsg = 5
@@ -658,6 +662,9 @@ Namespace Enums
 
 #Region "MediaEncoderPreset"
 
+    ''' <summary>
+    ''' High is HiDef, the preset offered only with the HD streaming licence.
+    ''' </summary>
     Public Enum MediaEncoderPreset
         ''' <summary>
         ''' 0 is the default, so an unset preset reads as Undefined.
@@ -666,6 +673,7 @@ Namespace Enums
         [Undefined] = 0
         <Description("Standard")>
         Standard = 10
+        High = 20 ' HiDef; placed here so that ToString gives HiDef
         <Description("High Definition")>
         HiDef = 20
         <Description("Audio Only")>
@@ -674,7 +682,6 @@ Namespace Enums
         RTMP = 40
         Compact = 1
         Description = 2
-        High = 3
     End Enum
 
 #End Region
@@ -796,18 +803,22 @@ Namespace Enums
         ApplicationAvatar = 60
     End Enum
 
+    ''' <summary>
+    ''' Sent is Pending (the status a folder is sent with); Complete and Completed are Signed. They
+    ''' are declared before the first names so that ToString gives Pending and Signed.
+    ''' </summary>
     Public Enum FolderStatus
         Draft = 0
+        Sent = 1
+        Complete = 2
+        Completed = 2
         Pending = 1
         Signed = 2
         Void = 3
         Purged = 4
-        Complete = 5
-        Completed = 6
         Declined = 7
         Expired = 8
         InProgress = 9
-        Sent = 10
     End Enum
 
     ''' <summary>
