@@ -335,6 +335,10 @@ Public Class ToolFormsTests
         ' Generate (fast generation, 011) makes each selected letter's document, which names its recipient.
         ' As for a new user, no template is cached yet: the supplied ones (the letter header) come from the server.
         IO.Directory.Delete(IO.Path.GetDirectoryName(Main.Data.GetCachedTemplatePath(0)), True)
+        ' No document of an earlier run's letter with these IDs (Generate skips a letter whose document exists).
+        For Each oLetter In dsSaved.Letter
+            IO.File.Delete(Main.Data.GetSaveFilePath(M2Common.DataFileType.Letter, oLetter.LetterID, "doc"))
+        Next
         M2Common.Main.Master.AgencySettings.EnableFastGeneration = True
         Try
             For Each oRow In frm.gridLetters.Rows
