@@ -120,10 +120,7 @@ Partial Public Class MinuteTraqData
                 ' longer carries the bytes.
                 ' A table without an update stamp (FileUpdatedColumn Nothing) keeps the time of writing.
                 SaveCachedFile(FileType, dRow(IDColumn), DirectCast(dRow(FileDataColumn), Byte()), If(FileUpdatedColumn Is Nothing, Now, dRow(FileUpdatedColumn)))
-                ' a fetched row stays unchanged (else a form holding it saves, and sends, the cleared FileData)
-                Dim fFetched As Boolean = (dRow.RowState = DataRowState.Unchanged)
                 dRow(FileDataColumn) = System.DBNull.Value
-                If fFetched Then dRow.AcceptChanges()
             ElseIf FileUpdatedColumn IsNot Nothing AndAlso dRow.IsNull(FileUpdatedColumn) = False Then
                 aMultiRows.Add(dRow)
             End If
