@@ -58,18 +58,8 @@ Public Class LegislativeFileTests
     <Test>
     Public Sub ExistingLegislativeFileOpensWithItsFieldsAndSavesAChange()
         Dim oBoxes = ClientSession.AnswerMessageBoxes(DialogResult.OK)
-        Dim ds As New M2Common.DB
-        Dim oRow = ds.Resolution.NewResolutionRow
-        oRow.LegiFileTypeID = NewLegiFileType()
-        oRow.ResolutionCategoryID = NewCategory()
-        oRow.Title = "Library hours " & Guid.NewGuid.ToString("N")
-        oRow.ShortTitle = "Library hours"
-        oRow.PreparerUserID = M2Common.Main.Master.CurrentUser.UserID
-        oRow.InitiatorUserID = M2Common.Main.Master.CurrentUser.UserID
-        oRow.DepartmentID = M2Common.Main.Master.CurrentUserPrimeDepartmentID()
-        oRow.FileFormat = "rtf"
-        ds.Resolution.AddResolutionRow(oRow)
-        Dim iID As Long = Main.Data.ResolutionUpdate(ds).Resolution(0).ResolutionID
+        Dim iID As Long = AddFile("Library hours")
+        Dim oRow = Main.Data.ResolutionGet(iID).Resolution.FindByResolutionID(iID)
 
         Main.App.OpenResolution(iID, 0, True, Nothing)
         Dim frm = ClientSession.OpenedForm(Of frmResolution)()
@@ -274,4 +264,47 @@ Public Class LegislativeFileTests
         ClientSession.DoEvents()
         Assert.AreEqual({CLng(frm.Tag)}, frmPlan.gridMain.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Select(Function(r) CLng(r.Cells("ResolutionID").Value)).ToArray())
     End Sub
+
+    ''' <summary>The editor's Complete work item tool stores the step as Completed, the status the workflow reads.</summary>
+    <Test>
+    Public Sub WorkItemCompletedInTheEditorIsStoredAsCompleted()
+        Dim oBoxes = ClientSession.AnswerMessageBoxes(DialogResult.OK)
+        Dim iID As Long = AddFile("Street lights")
+        Dim ds As New M2Common.DB
+        ds = New M2Common.DB
+        Dim oStep = ds.ResolutionApproval.NewResolutionApprovalRow
+        oStep.ResolutionID = iID
+        oStep.StageNum = 1
+        oStep.WorkItemTypeID = M2Common.WorkItemType.Review
+        oStep.Description = "Review"
+        oStep.UserID = M2Common.Main.Master.CurrentUser.UserID
+        oStep.ResolutionApprovalStatusID = M2Common.ResolutionApprovalStatus.Pending
+        ds.ResolutionApproval.AddResolutionApprovalRow(oStep)
+        Dim iStep = Main.Data.ResolutionUpdate(ds).ResolutionApproval(0).ResolutionApprovalID
+
+        Main.App.OpenResolution(iID, 0, True, Nothing)
+        Dim frm = ClientSession.OpenedForm(Of frmResolution)()
+        ClientSession.SelectRow(frm.gridResolutionApproval, "ResolutionApprovalID", CInt(iStep))
+        ClientSession.ClickTool(frm.tbForm, "WorkItemComplete")
+
+        Dim oSaved = Main.Data.ResolutionGet(iID).ResolutionApproval.FindByResolutionApprovalID(iStep)
+        Assert.AreEqual(M2Common.ResolutionApprovalStatus.Completed, CType(oSaved.ResolutionApprovalStatusID, M2Common.ResolutionApprovalStatus), String.Join(" | ", oBoxes))
+    End Sub
+
+    ''' <summary>A legislative file of a new type and category, stored through the data layer (its title made unique).</summary>
+    Private Shared Function AddFile(ByVal sShortTitle As String) As Long
+        Dim ds As New M2Common.DB
+        Dim oRow = ds.Resolution.NewResolutionRow
+        oRow.LegiFileTypeID = NewLegiFileType()
+        oRow.ResolutionCategoryID = NewCategory()
+        oRow.Title = sShortTitle & " " & Guid.NewGuid.ToString("N")
+        oRow.ShortTitle = sShortTitle
+        oRow.PreparerUserID = M2Common.Main.Master.CurrentUser.UserID
+        oRow.InitiatorUserID = M2Common.Main.Master.CurrentUser.UserID
+        oRow.DepartmentID = M2Common.Main.Master.CurrentUserPrimeDepartmentID()
+        oRow.FileFormat = "rtf"
+        ds.Resolution.AddResolutionRow(oRow)
+        Return Main.Data.ResolutionUpdate(ds).Resolution(0).ResolutionID
+    End Function
+
 End Class
