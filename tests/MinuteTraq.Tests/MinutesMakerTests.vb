@@ -54,6 +54,28 @@ Public Class MinutesMakerTests
     End Sub
 
     <Test>
+    Public Sub AnItemFlaggedRedShowsTheFlagIconInTheTreeAndKeepsItWhenReopened()
+        Dim iMeeting = ClientSession.AddMeeting(New Date(2300, 1, 1).AddDays(New Random(Guid.NewGuid.GetHashCode).Next(1, 300000)).AddHours(18))
+        IO.File.Delete(Main.Data.BackupPath & "Minutes Backup " & iMeeting & ".xml")
+        Main.App.OpenMinutes(0, iMeeting)
+        Dim oMinutes As frmMinutes = Main.App.Minutes
+        ClientSession.DoEvents()
+        ClientSession.ClickTool(oMinutes.tbForm, "MinutesAddStatement")
+        ClientSession.ClickTool(oMinutes.tbForm, "FlagRed")
+        ' The tree's flag icons are 6 to 11; a red flag is FlagStatus.Failure's, 8.
+        Assert.AreEqual(8, oMinutes.treeMain.Nodes(0).LeftImages(0), "The flagged item shows its flag.")
+        ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
+        oMinutes.Close()
+        ClientSession.DoEvents()
+
+        Main.App.OpenMinutes(0, iMeeting)
+        oMinutes = Main.App.Minutes
+        ClientSession.DoEvents()
+        Assert.AreEqual(CByte(FlagStatus.Red), oMinutes.dsMain.MinutesItem.Cast(Of M2Common.DB_1_0.MinutesItemRow).Single().FlagStatusID)
+        Assert.AreEqual(8, oMinutes.treeMain.Nodes(0).LeftImages(0), "The reopened item shows its flag.")
+    End Sub
+
+    <Test>
     Public Sub GenerateBuildsTheMinutesDocumentAndPdfWithTheItems()
         Dim iMeeting = ClientSession.AddMeeting(New Date(2300, 1, 1).AddDays(New Random(Guid.NewGuid.GetHashCode).Next(1, 300000)).AddHours(18))
         IO.File.Delete(Main.Data.BackupPath & "Minutes Backup " & iMeeting & ".xml")

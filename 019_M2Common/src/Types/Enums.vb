@@ -559,19 +559,22 @@ End Enum
 ''' <summary>
 ''' Stored as a Byte. Complete is Available and Recording24x7 is Live24x7; Paused and Live are
 ''' the states of a recording that is held or being broadcast. InstantVideo is Available too: the
-''' finished media that the encoder panel's viewer list offers and opens on demand.
+''' finished media that the encoder panel's viewer list offers and opens on demand. As in
+''' MinuteTraqMisc: Recorded is Available, LiveStrmOK Live, Archiving and PublishMsg Processing,
+''' Ready Uploaded; NoMedia stands for no stored status.
 ''' </summary>
 Public Enum MediaStatus As Byte
-    Starting = 20
-    Paused = 30
     Live = 35
     Recording = 40
     Recording24x7 = 45
     Live24x7 = 45
     Processing = 50
     Uploading = 60
-    Archiving = 1
-    InstantVideo = 100 ' Available; placed here so that ToString still gives Complete for 100
+    Archiving = Processing
+    InstantVideo = 100 ' Available; this and the order of Recorded, Starting and Paused keep ToString's names (Complete for 100)
+    Recorded = 100
+    Starting = 20
+    Paused = 30
     UploadError = 65
     [Error] = 65
     Uploaded = 70
@@ -579,11 +582,10 @@ Public Enum MediaStatus As Byte
     Complete = 100
     Archived = 200
     [Stopped] = 220
-    LiveStrmOK = 3
+    LiveStrmOK = Live
     NoMedia = 4
-    PublishMsg = 5
-    Ready = 6
-    Recorded = 7
+    PublishMsg = Processing
+    Ready = Uploaded
 End Enum
 
 ''' <summary>
@@ -609,7 +611,7 @@ Public Enum TranscriptLineType As Byte
     Time = 30
     Pause = 40
     Unrecognized = 100
-    PausedForAccommodation = 1
+    PausedForAccommodation = Pause
 End Enum
 
 Public Enum VoterRole

@@ -350,7 +350,11 @@ Namespace Enums
     ''' </summary>
     ''' <summary>
     ''' InstantVideo is Available (as in M2Common): the finished media that the encoder panel's
-    ''' viewer list offers and opens on demand.
+    ''' viewer list offers and opens on demand. Recorded is Available too (the finished, trimmed
+    ''' recording the minutes' time stamps follow); LiveStrmOK is Live (the media platform's stream
+    ''' started); Archiving and PublishMsg are Processing and Ready is Uploaded (the recordings on
+    ''' their way, which the viewer list offers between those recording and the finished ones).
+    ''' NoMedia stands for no stored status.
     ''' </summary>
     Public Enum MediaStatus As Byte
         ''' <summary>
@@ -376,13 +380,14 @@ Namespace Enums
         Live = 35
         LiveChannel = 46
         OnDemandProcessingComplete = 90
-        Archiving = 1
-        InstantVideo = Available
-        LiveStrmOK = 3
+        ' The aliases stand in this order so that ToString gives the names above.
+        Ready = Uploaded
         NoMedia = 4
-        PublishMsg = 5
-        Ready = 6
-        Recorded = 7
+        Archiving = Processing
+        Recorded = Available
+        LiveStrmOK = Live
+        PublishMsg = Processing
+        InstantVideo = Available
     End Enum
 
     Public Enum MediaVaultStatus As Byte
