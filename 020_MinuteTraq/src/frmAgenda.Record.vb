@@ -78,6 +78,8 @@ Partial Class frmAgenda
             Dim oSaved As AgendaRow = CType(dsMain.Agenda.Select("MeetingID=" & iMeetingID).FirstOrDefault, AgendaRow)
             If oSaved IsNot Nothing Then moRecord = oSaved
             dsMain.AcceptChanges()
+            ' The saved documents are the work files' baseline: they come again from the cache, as LoadFields has them.
+            ResetWorkFiles()
             If ShowSaved Then StandardUtil.PlaySound(ApplicationSound.Save)
             Return MsgBoxResult.Yes
         Catch ex As Exception

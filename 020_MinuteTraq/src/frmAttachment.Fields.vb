@@ -30,7 +30,10 @@ Partial Class frmAttachment
             dsMain.Clear()
             ' An ID of 0 means a new record.
             If AttachmentID <> 0 Then
-                dsMain.Merge(Main.Data.AttachmentGet(AttachmentID))
+                Dim dsAttachment As M2Common.DB = Main.Data.AttachmentGet(AttachmentID)
+                ' The server's rows hold no changes: the document the data layer moved to its cache (its FileData cleared) is none.
+                dsAttachment.AcceptChanges()
+                dsMain.Merge(dsAttachment)
                 moRecord = dsMain.Attachment.FindByAttachmentID(AttachmentID)
                 If Not moRecord.IsFileFormatNull Then
                     msWorkPath = Main.Data.CreateWorkFileFromCached(Main.Data.GetCachedFilePath(DataFileType.Attachment, AttachmentID, Nothing), moRecord.FileFormat, "")

@@ -23,10 +23,18 @@ Partial Class frmAttachment
         Try
             Dim iID As Long = moRecord.AttachmentID
             Dim dsResult As M2Common.DB = Main.Data.AttachmentUpdate(CType(dsMain.GetChanges, M2Common.DB))
-            If dsResult IsNot Nothing Then dsMain.Merge(dsResult)
+            If dsResult IsNot Nothing Then
+                ' A new attachment comes back under the key the server gave it: the row under the temporary key makes way.
+                If moRecord.RowState = DataRowState.Added AndAlso dsResult.Attachment.Count > 0 Then iID = dsResult.Attachment(0).AttachmentID
+                M2Common.Util.RemoveRowsSavedUnderNewKeys(dsMain, dsResult)
+                dsMain.Merge(dsResult)
+            End If
             dsMain.AcceptChanges()
             Dim oSaved As AttachmentRow = dsMain.Attachment.FindByAttachmentID(iID)
             If oSaved IsNot Nothing Then moRecord = oSaved
+            ' The saved document is the work file's baseline: it takes the time the server keeps, as the cached copy does.
+            mfWorkFileChanged = False
+            If msWorkPath IsNot Nothing AndAlso IO.File.Exists(msWorkPath) AndAlso Not moRecord.IsFileUpdatedNull Then IO.File.SetLastWriteTime(msWorkPath, moRecord.FileUpdated)
             If ShowSaved Then StandardUtil.PlaySound(ApplicationSound.Save)
             Return MsgBoxResult.Yes
         Catch ex As Exception

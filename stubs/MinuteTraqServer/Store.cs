@@ -186,6 +186,9 @@ namespace MinuteTraqServer
         {
             if (value == null || value == DBNull.Value) return DBNull.Value;
             if (c.DataType == typeof(bool) && value is string) return bool.Parse((string)value);
+            // a time is kept to the millisecond, as the database's datetime columns keep it (a file's write time, which the
+            // client compares with FileUpdated, holds no finer part under Mono once set from it)
+            if (value is DateTime) { DateTime d = (DateTime)value; return d.AddTicks(-(d.Ticks % TimeSpan.TicksPerMillisecond)); }
             return Convert.ChangeType(value, c.DataType, System.Globalization.CultureInfo.InvariantCulture);
         }
 

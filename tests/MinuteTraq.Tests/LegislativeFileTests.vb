@@ -229,6 +229,43 @@ Public Class LegislativeFileTests
         CollectionAssert.Contains(oShown.ToList, "Checked with the planners")
     End Sub
 
+    ''' <summary>
+    ''' Attach > File, saved with File > Save and closed, asks nothing more; reopened unchanged, it closes without
+    ''' asking; once its document changes, closing asks to save.
+    ''' </summary>
+    <Test>
+    Public Sub AttachedFileClosesUnchangedWithoutAskingAndAsksOnceItsDocumentChanges()
+        Dim oBoxes = ClientSession.AnswerMessageBoxes(DialogResult.No)
+        Dim frm = SavedNewFile()
+        Dim sTxt = ClientSession.TempFile(".txt", "Budget notes")
+        ClientSession.ClickTool(frm.tbForm, "AttachFile")
+        Dim frmAttach = ClientSession.OpenedForm(Of frmAttachment)()
+        ClientSession.OnFileDialog(sTxt)
+        frmAttach.cmdBrowse.PerformClick()
+        ClientSession.DoEvents()
+        frmAttach.cboDepartmentID.SelectedValue = M2Common.Main.Master.CurrentUserPrimeDepartmentID() ' the editor requires one
+        ClientSession.ClickTool(frmAttach.tbForm, "FileSave")
+        CType(frmAttach, Form).Close() ' the window closed
+        ClientSession.DoEvents()
+        Dim iAttachment = Main.Data.ResolutionGet(CLng(frm.Tag)).Attachment.Single.AttachmentID
+        Assert.IsTrue(frmAttach.IsDisposed, "The saved attachment closes. " & String.Join(" | ", oBoxes))
+
+        Main.App.OpenAttachment(iAttachment)
+        frmAttach = ClientSession.OpenedForm(Of frmAttachment)()
+        CType(frmAttach, Form).Close() ' the window closed
+        ClientSession.DoEvents()
+        CollectionAssert.IsEmpty(oBoxes, "Closing the unchanged attachment asks nothing.")
+
+        Main.App.OpenAttachment(iAttachment)
+        frmAttach = ClientSession.OpenedForm(Of frmAttachment)()
+        Dim sWork = CStr(GetType(frmAttachment).GetProperty("CurrentPath", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(frmAttach))
+        IO.File.AppendAllText(sWork, ", revised")
+        CType(frmAttach, Form).Close() ' the window closed
+        ClientSession.DoEvents()
+        Assert.AreEqual(1, oBoxes.Count, String.Join(" | ", oBoxes))
+        StringAssert.Contains("has changed", oBoxes(0))
+    End Sub
+
     <Test>
     Public Sub WorkItemNeedsADescriptionAndIsSavedWithTheFile()
         Dim oBoxes = ClientSession.AnswerMessageBoxes(DialogResult.OK)
