@@ -4,15 +4,20 @@
 //         type, location, and the event and clip the sync recorded; null details when none) -> MeetingSyncReadModel
 //         (null for a meeting that is not there)
 //   PATCH /api/Internal/TallerioIntegration/Meeting/{id}   (MeetingSyncUpdateModel) records the event and/or clip
-//   GET   /api/Internal/TallerioIntegration/Agenda?AgendaID=|MeetingID=   the agenda's ID, meeting and documents
-//         (full and public, when it has them; no outline) -> AgendaSyncReadModel (null when none)
+//   GET   /api/Internal/TallerioIntegration/Agenda?AgendaID=|MeetingID=   the agenda's ID, meeting, documents
+//         (full and public, when it has them) and outline (its items as a tree, with the metadata IDs that the
+//         PATCH stored) -> AgendaSyncReadModel (null when none)
+//   PATCH /api/Internal/TallerioIntegration/Agenda/{id}   (AgendaSyncUpdateModel) records each item's metadata ID
+//   GET   /api/Internal/TallerioIntegration/Minutes?MinutesID=|MeetingID=  the same for minutes (the items'
+//         media positions as their time stamps) -> MinutesSyncReadModel (null when none)
+//   PATCH /api/Internal/TallerioIntegration/Minutes/{id}  (MinutesSyncUpdateModel) records each item's metadata ID
 //   GET   /api/Internal/TallerioIntegration/Settings/System   the platform host, key and portal views, from the
 //         agency's settings of the same names (TallerioPlatformHost, MemaPresharedKey, MemaPresharedKeyType,
 //         WebPortalHomePageViewID, WebPortalMeetingListViewID) -> SystemSettingsModel
 //   PATCH /api/Internal/TallerioIntegration/Settings/System   ({GPSettingName: value}) sets those agency settings;
 //         HomePageView and MeetingListView (the names the settings form sends) are the two portal views
 // The data set has no columns for the sync records, so they are kept beside the agency's data file,
-// in <agency>.tallerio.json, by meeting ID.
+// in <agency>.tallerio.json, by meeting ID (and the items' metadata IDs by "Agenda/{id}" and "Minutes/{id}").
 using System;
 using System.Collections.Generic;
 using System.Data;
@@ -44,8 +49,15 @@ namespace MinuteTraqServer
                 }
                 if (verb == "PATCH") return UpdateMeetingSync(c, db, iMeeting, Body(context));
             }
-            if (verb == "GET" && route.Count == 3 && sWhat.Equals("Agenda", StringComparison.OrdinalIgnoreCase))
-                return AgendaSync(context, db);
+            bool fAgenda = sWhat.Equals("Agenda", StringComparison.OrdinalIgnoreCase);
+            if (fAgenda || sWhat.Equals("Minutes", StringComparison.OrdinalIgnoreCase))
+            {
+                string sTable = fAgenda ? "Agenda" : "Minutes";
+                if (verb == "GET" && route.Count == 3) return DocumentSync(context, c, db, sTable);
+                int iRecord;
+                if (verb == "PATCH" && route.Count == 4 && int.TryParse(route[3], NumberStyles.Integer, CultureInfo.InvariantCulture, out iRecord))
+                    return UpdateItemSync(context, c, db, sTable, iRecord);
+            }
             if (verb == "GET" && route.Count == 4 && sWhat.Equals("Settings", StringComparison.OrdinalIgnoreCase) &&
                 route[3].Equals("System", StringComparison.OrdinalIgnoreCase))
             {
@@ -132,21 +144,76 @@ namespace MinuteTraqServer
             return new object();
         }
 
-        private static object AgendaSync(HttpContext context, DB_1_0 db)
+        /// <summary>The agenda's or the minutes' sync model: <paramref name="table"/> is Agenda or Minutes.</summary>
+        private static object DocumentSync(HttpContext context, Caller c, DB_1_0 db, string table)
         {
             var q = context.Request.QueryString;
-            int iAgenda, iMeeting;
-            int.TryParse(q["AgendaID"], NumberStyles.Integer, CultureInfo.InvariantCulture, out iAgenda);
+            int iRecord, iMeeting;
+            int.TryParse(q[table + "ID"], NumberStyles.Integer, CultureInfo.InvariantCulture, out iRecord);
             int.TryParse(q["MeetingID"], NumberStyles.Integer, CultureInfo.InvariantCulture, out iMeeting);
-            DataRow a = Rows(db.Agenda).FirstOrDefault(r => iAgenda > 0 ? Convert.ToInt32(r["AgendaID"]) == iAgenda : Convert.ToInt32(r["MeetingID"]) == iMeeting);
-            if (a == null) return JValue.CreateNull(); // as for an agenda that is not published: the sync skips it
+            DataRow a = Rows(db.Tables[table]).FirstOrDefault(r => iRecord > 0 ? Convert.ToInt32(r[table + "ID"]) == iRecord : Convert.ToInt32(r["MeetingID"]) == iMeeting);
+            if (a == null) return JValue.CreateNull(); // as for an agenda or minutes not published: the sync skips it
+            string sTerm = table == "Agenda" ? "" : " Minutes";
             Func<string, string, object> doc = (suffix, term) => a["FileData" + suffix] == DBNull.Value ? null : new
             {
-                Term = term,
+                Term = term + sTerm,
                 FileFormat = a["FileFormat" + suffix] as string,
                 FileUpdated = a["FileUpdated" + suffix] == DBNull.Value ? DateTime.MinValue : (DateTime)a["FileUpdated" + suffix],
             };
-            return new { AgendaID = Convert.ToInt32(a["AgendaID"]), MeetingID = Convert.ToInt32(a["MeetingID"]), FullDocumentDetails = doc("", "Full"), PublicDocumentDetails = doc("Public", "Public") };
+            int id = Convert.ToInt32(a[table + "ID"]);
+            // the outline numbers are M2Common's, which read the record's format and the items' places from an M2Common.DB
+            var copy = new DB { EnforceConstraints = false };
+            copy.Merge(new[] { a });
+            copy.Merge(Rows(db.Tables[table + "Item"]).Where(r => Convert.ToInt32(r[table + "ID"]) == id).ToArray());
+            var items = copy.Tables[table + "Item"].Rows.Cast<DataRow>().ToList();
+            JObject metadataIDs = TallerioSyncRecords(c)[table + "/" + id] as JObject ?? new JObject();
+            var model = new JObject
+            {
+                [table + "ID"] = id,
+                ["MeetingID"] = Convert.ToInt32(a["MeetingID"]),
+                ["FullDocumentDetails"] = JToken.FromObject(doc("", "Full") ?? (object)JValue.CreateNull()),
+                ["PublicDocumentDetails"] = JToken.FromObject(doc("Public", "Public") ?? (object)JValue.CreateNull()),
+                ["Outline"] = Outline(table + "Item", items, DBNull.Value, metadataIDs),
+            };
+            return model;
+        }
+
+        /// <summary>The items under <paramref name="parent"/> (DBNull: the top ones) in their order, each with its children.</summary>
+        private static JArray Outline(string itemTable, List<DataRow> items, object parent, JObject metadataIDs)
+        {
+            string sID = itemTable + "ID";
+            var level = new JArray();
+            foreach (DataRow r in items.Where(r => r["ParentItemID"].Equals(parent)).OrderBy(r => r["Sort"] == DBNull.Value ? 0 : Convert.ToInt32(r["Sort"])))
+            {
+                string sKey = Convert.ToString(r[sID], CultureInfo.InvariantCulture);
+                var item = new JObject
+                {
+                    [sID] = Convert.ToInt64(r[sID]),
+                    ["MetadataID"] = (long?)metadataIDs[sKey] ?? 0,
+                    ["Name"] = r["Title"] as string,
+                    ["ItemNumWithSeparator"] = OutlineUtil.GetOutlineNumWithSeparator(r),
+                    ["OrderID"] = r["Sort"] == DBNull.Value ? 0 : Convert.ToInt32(r["Sort"]),
+                    ["Children"] = Outline(itemTable, items, r[sID], metadataIDs),
+                };
+                if (itemTable == "AgendaItem") item["AgendaItemUID"] = r["AgendaItemUID"] as string;
+                else if (r["MediaPosition"] != DBNull.Value) item["TimeStampSeconds"] = (long)Convert.ToDecimal(r["MediaPosition"]);
+                level.Add(item);
+            }
+            return level;
+        }
+
+        /// <summary>Records the metadata ID of each item that the update pairs (the agenda's or the minutes' earlier pairs are replaced).</summary>
+        private static object UpdateItemSync(HttpContext context, Caller c, DB_1_0 db, string table, int id)
+        {
+            DataRow a = db.Tables[table].Rows.Find(id);
+            if (a == null || a.RowState == DataRowState.Deleted) throw new ApiException(404, "The " + table.ToLowerInvariant() + " " + id + " was not found.");
+            var pairs = new JObject();
+            foreach (JToken p in Body(context)[table + "Items"] as JArray ?? new JArray())
+                pairs[Convert.ToString((long)p[table + "ItemID"], CultureInfo.InvariantCulture)] = (long)p["RemoteMetadataID"];
+            JObject all = TallerioSyncRecords(c);
+            all[table + "/" + id] = pairs;
+            File.WriteAllText(TallerioSyncPath(c), all.ToString());
+            return new object();
         }
 
         private static JObject SyncRecord(Caller c, int meetingId)

@@ -122,10 +122,86 @@ namespace MinutetraqGPTransferUtility.Tests
 
         // The agenda's sync as frmAgenda runs it, against the stand-in MinuteTraq server (MINUTETRAQ_SERVER,
         // else 127.0.0.1:8002): its meeting has no event yet, so the meeting group's folder (on the portal
-        // views that the agency's settings name) and the event are made, the agenda document is sent and the event
-        // is recorded.
+        // views that the agency's settings name) and the event are made, the agenda's outline and document are
+        // sent and the event and the items' metadata are recorded.
         [Test]
         public void OneWaySyncMeetingAndAgendaToEvent_OnTheServer_MakesTheFolderAndEventWithTheAgendaAndRecordsTheEvent()
+        {
+            OnTheServer((data, mt, type, date, meetingID) =>
+            {
+                var ds = new DB { EnforceConstraints = false };
+                var agenda = ds.Agenda.NewAgendaRow();
+                agenda.MeetingID = meetingID;
+                agenda.Generated = DateTime.Now;
+                agenda.FileData = new byte[] { 37, 80, 68, 70 };
+                agenda.FileFormat = "pdf";
+                agenda.FileUpdated = DateTime.Now;
+                ds.Agenda.AddAgendaRow(agenda);
+                var item = ds.AgendaItem.NewAgendaItemRow();
+                item.AgendaID = agenda.AgendaID;
+                item.Title = "Call to order";
+                item.MinutesItemTypeID = (byte)MinutesItemTypeEnum.Numbered;
+                ds.AgendaItem.AddAgendaItemRow(item);
+                int agendaID = data.AgendaUpdate(ds, false).Agenda[0].AgendaID;
+
+                new MTGPTransferUtility(mt, _gp, _tempDir).OneWaySyncMeetingAndAgendaToEvent(agendaID);
+
+                string group = data.Cache.Department.FindByDepartmentID(type.MeetingGroupID).DepartmentFormalName;
+                var folder = _gp.GetFolderByName(group);
+                CollectionAssert.AreEqual(new[] { 5, 9 }, folder.Views.ToArray());
+                var ev = _gp.GetEventByDetails(date.ToString("MMM d, yyyy h:mm tt") + " - " + group + " - " + type.MeetingTypeName, date, folder.ID);
+                Assert.AreEqual(ev.Name + " Full.pdf", ev.AgendaFile);
+                Assert.AreEqual(ev.ID, mt.GetMeetingSyncDetails(meetingID).EventSyncDetails.GPRemoteID);
+                var outline = mt.GetAgendaSyncDetails(agendaID, 0).Outline.Single();
+                Assert.AreEqual("1. Call to order", outline.ItemNumWithSeparator + outline.Name);
+                Assert.AreNotEqual(0, outline.MetadataID, "the item's metadata on the event is recorded");
+            });
+        }
+
+        // The minutes' sync as frmMinutes runs it: the meeting has neither event nor clip, so both are made, the
+        // minutes' outline (an item under a heading) goes onto the clip with the full minutes, and the event,
+        // the clip and the items' metadata are recorded.
+        [Test]
+        public void OneWaySyncMeetingAndMinutesToEventAndClip_OnTheServer_MakesTheEventAndClipWithTheMinutesAndRecordsThem()
+        {
+            OnTheServer((data, mt, type, date, meetingID) =>
+            {
+                var ds = new DB { EnforceConstraints = false };
+                var minutes = ds.Minutes.NewMinutesRow();
+                minutes.MeetingID = meetingID;
+                minutes.FileData = new byte[] { 37, 80, 68, 70 };
+                minutes.FileFormat = "pdf";
+                minutes.FileUpdated = DateTime.Now;
+                ds.Minutes.AddMinutesRow(minutes);
+                var heading = ds.MinutesItem.NewMinutesItemRow();
+                heading.MinutesID = minutes.MinutesID;
+                heading.Title = "Public hearings";
+                ds.MinutesItem.AddMinutesItemRow(heading);
+                var item = ds.MinutesItem.NewMinutesItemRow();
+                item.MinutesID = minutes.MinutesID;
+                item.ParentItemID = heading.MinutesItemID;
+                item.Title = "Zoning change";
+                item.MediaPosition = 95;
+                ds.MinutesItem.AddMinutesItemRow(item);
+                int minutesID = data.MinutesUpdate(ds).Minutes[0].MinutesID;
+
+                new MTGPTransferUtility(mt, _gp, _tempDir).OneWaySyncMeetingAndMinutesToEventAndClip(minutesID);
+
+                var synced = mt.GetMeetingSyncDetails(meetingID);
+                var ev = _gp.GetEventByID((int)synced.EventSyncDetails.GPRemoteID);
+                var clip = _gp.SearchForClipByEventUID(ev.FolderID, ev.UID);
+                Assert.AreEqual("No Video - " + ev.Name, clip.Name);
+                Assert.AreEqual(clip.ID, synced.ClipSyncDetails.GPRemoteID);
+                CollectionAssert.AreEqual(new[] { "Full Minutes" }, _gp.GetClipMinutesDocumentsByID(clip.ID).Select(d => d.Name).ToArray());
+                var child = mt.GetMinutesSyncDetails(minutesID, 0).Outline.Single().Children.Single();
+                Assert.AreEqual("1. Zoning change", child.ItemNumWithSeparator + child.Name);
+                Assert.AreEqual(95, child.TimeStampSeconds);
+                Assert.AreNotEqual(0, child.MetadataID, "the item's metadata on the clip is recorded");
+            });
+        }
+
+        /// <summary>Connects to the stand-in server as 020 does, sets the portal views and adds a meeting of a new date.</summary>
+        private void OnTheServer(Action<MinuteTraq.MinuteTraqData, MTDataClient, DB_1_0.MeetingTypeRow, DateTime, int> test)
         {
             var data = new MinuteTraq.MinuteTraqData();
             var master = new ClientMasterData("MinuteTraq", new Version(1, 0), () => data.Cache, (t, id, f) => data.GetCachedFilePath(t, id, f));
@@ -140,25 +216,7 @@ namespace MinutetraqGPTransferUtility.Tests
                 var date = new DateTime(2030, 1, 1).AddMinutes(new Random().Next(500000));
                 var ds = new DB { EnforceConstraints = false };
                 ds.Meeting.AddMeetingRow(FillMeeting(ds.Meeting.NewMeetingRow(), type, date));
-                int meetingID = data.MeetingUpdate(ds).Meeting.Single(m => m.MeetingDate == date).MeetingID;
-                ds = new DB { EnforceConstraints = false };
-                var agenda = ds.Agenda.NewAgendaRow();
-                agenda.MeetingID = meetingID;
-                agenda.Generated = DateTime.Now;
-                agenda.FileData = new byte[] { 37, 80, 68, 70 };
-                agenda.FileFormat = "pdf";
-                agenda.FileUpdated = DateTime.Now;
-                ds.Agenda.AddAgendaRow(agenda);
-                int agendaID = data.AgendaUpdate(ds, false).Agenda[0].AgendaID;
-
-                new MTGPTransferUtility(mt, _gp, _tempDir).OneWaySyncMeetingAndAgendaToEvent(agendaID);
-
-                string group = data.Cache.Department.FindByDepartmentID(type.MeetingGroupID).DepartmentFormalName;
-                var folder = _gp.GetFolderByName(group);
-                CollectionAssert.AreEqual(new[] { 5, 9 }, folder.Views.ToArray());
-                var ev = _gp.GetEventByDetails(date.ToString("MMM d, yyyy h:mm tt") + " - " + group + " - " + type.MeetingTypeName, date, folder.ID);
-                Assert.AreEqual(ev.Name + " Full.pdf", ev.AgendaFile);
-                Assert.AreEqual(ev.ID, mt.GetMeetingSyncDetails(meetingID).EventSyncDetails.GPRemoteID);
+                test(data, mt, type, date, data.MeetingUpdate(ds).Meeting.Single(m => m.MeetingDate == date).MeetingID);
             }
             finally
             {
