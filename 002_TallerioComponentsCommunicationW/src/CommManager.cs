@@ -233,7 +233,7 @@ namespace Tallerio.Components.CommunicationWrapper
                 {
                     if (_eventChannel != null)
                     {
-                        disposeChannel((IClientChannel)_eventChannel);
+                        disposeChannel((IClientChannel)_eventChannel, _eventChannelFactory);
                         _eventChannel = null;
                     }
 
@@ -246,7 +246,7 @@ namespace Tallerio.Components.CommunicationWrapper
 
                     if (_MeetingManagerChannel != null)
                     {
-                        disposeChannel((IClientChannel)_MeetingManagerChannel);
+                        disposeChannel((IClientChannel)_MeetingManagerChannel, _meetingChannelFactory);
                         _MeetingManagerChannel = null;
                     }
 
@@ -325,7 +325,8 @@ namespace Tallerio.Components.CommunicationWrapper
         /// Method to handle proper resource deallocation for IClientChannel
         /// </summary>
         /// <param name="channel"></param>
-        private void disposeChannel(IClientChannel channel)
+        /// <param name="factory">The channel's factory, whose binding gives the close timeout.</param>
+        private void disposeChannel(IClientChannel channel, ChannelFactory factory)
         {
             if (channel == null)
                 return;
@@ -334,8 +335,10 @@ namespace Tallerio.Components.CommunicationWrapper
             {
                 // A faulted channel cannot be closed gracefully, so it is aborted instead. Close
                 // may also throw, and every exception falls back to Abort.
+                // The binding's close timeout is passed on: Mono's client does not read it itself and waits a
+                // minute for an open duplex session to close.
                 if (channel.State != CommunicationState.Faulted)
-                    channel.Close();
+                    channel.Close(factory.Endpoint.Binding.CloseTimeout);
                 else
                     channel.Abort();
             }
@@ -407,10 +410,10 @@ namespace Tallerio.Components.CommunicationWrapper
                 _eventClient.Dispose();
             }
             
-            disposeChannel((IClientChannel)_eventChannel);
+            disposeChannel((IClientChannel)_eventChannel, _eventChannelFactory);
             _eventChannel = null;
             
-            disposeChannel((IClientChannel)_MeetingManagerChannel);
+            disposeChannel((IClientChannel)_MeetingManagerChannel, _meetingChannelFactory);
             _MeetingManagerChannel = null;
 
             if (_eventChannelFactory != null) 
