@@ -167,7 +167,7 @@ namespace MinuteTraqServer
             copy.Merge(Rows(db.Tables[table + "Item"]).Where(r => Convert.ToInt32(r[table + "ID"]) == id).ToArray());
             var items = copy.Tables[table + "Item"].Rows.Cast<DataRow>().ToList();
             JObject metadataIDs = TallerioSyncRecords(c)[table + "/" + id] as JObject ?? new JObject();
-            var model = new JObject
+            return new JObject
             {
                 [table + "ID"] = id,
                 ["MeetingID"] = Convert.ToInt32(a["MeetingID"]),
@@ -175,7 +175,6 @@ namespace MinuteTraqServer
                 ["PublicDocumentDetails"] = JToken.FromObject(doc("Public", "Public") ?? (object)JValue.CreateNull()),
                 ["Outline"] = Outline(table + "Item", items, DBNull.Value, metadataIDs),
             };
-            return model;
         }
 
         /// <summary>The items under <paramref name="parent"/> (DBNull: the top ones) in their order, each with its children.</summary>
