@@ -118,6 +118,7 @@ Partial Public Class frmUserAccount
         Try
             ' mfIsLoading is reset in Finally, so an exception during loading cannot leave it set.
             mfIsLoading = True
+            RefreshDepartments(Nothing, Nothing)
 
             If mfIsNewRecord Then
                 'Name
@@ -258,9 +259,8 @@ Partial Public Class frmUserAccount
                 chkSecurityAccountExpires.Checked = Not moRecord.IsExpiresNull
             End If
 
-            ' Both lists are filtered using the rows and record loaded above, so they must be
-            ' refreshed after loading.
-            RefreshDepartments(Nothing, Nothing)
+            ' The lists are filtered using the rows and record loaded, so they are refreshed after
+            ' loading (the departments and meeting groups first, before the combo's value is set).
             RefreshDelegates(Nothing, Nothing)
             ' New department and delegate rows get this user's ID by default.
             SetDefault(dsMain.UserDepartment, "UserID", moRecord.UserID)

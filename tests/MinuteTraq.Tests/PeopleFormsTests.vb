@@ -126,7 +126,7 @@ Public Class PeopleFormsTests
         oEditor.txtEmail.Text = sLogin & "@mail.example"
         oEditor.txtPassword.Text = "Start-9q"
         oEditor.txtPasswordConfirm.Text = "Start-9q"
-        ' The meeting group picked from the list ("None": the editor shows its value, not its name).
+        ' No meeting group ("None"), which the editor shows by its name once the account reopens.
         oEditor.cboMeetingGroupID.SelectedValue = 0
         oEditor.cmdOK.PerformClick()
         ClientSession.DoEvents()
@@ -141,8 +141,8 @@ Public Class PeopleFormsTests
         ClientSession.SelectRow(oList.gridMain, "UserID", oSaved.UserID)
         ClientSession.ClickTool(oList.tbForm, "UserAccountEdit")
         oEditor = ClientSession.OpenedForm(Of frmUserAccount)()
+        Assert.AreEqual("None", oEditor.cboMeetingGroupID.Text, "The meeting group chosen shows.")
         oEditor.txtPhone.Text = "555-0142"
-        oEditor.cboMeetingGroupID.SelectedValue = 0
         oEditor.cmdOK.PerformClick()
         ClientSession.DoEvents()
         Assert.IsTrue(oEditor.IsDisposed, "Saved, the editor closes. " & If(oEditor.IsDisposed, "", ClientSession.Errors(oEditor)))
