@@ -653,13 +653,9 @@ Partial Public Class MinuteTraqApp
         End If
         If attachment Is Nothing Then
             attachment = DirectCast(OpenForm(New frmAttachment, True), frmAttachment)
-            ' ID 0 (creating an attachment) is never stored or given a Closed handler, so every
+            ' ID 0 (creating an attachment) is stored once saved under its new ID, so every
             ' create call opens its own window.
-            If AttachmentID <> 0 Then
-                attachment.Tag = AttachmentID
-                Attachments.Add(AttachmentID, attachment)
-                AddHandler attachment.Closed, AddressOf Form_Closed
-            End If
+            If AttachmentID <> 0 Then RegisterAttachmentForm(attachment, AttachmentID)
             attachment.OpenRecord(AttachmentID, Resolution, AttachmentType, Path, Title, OpenReadOnly, ResConfidential)
             ' Locking applies only to an existing attachment, since a new one has nothing to check
             ' out.
@@ -669,6 +665,13 @@ Partial Public Class MinuteTraqApp
         Else
             attachment.Focus()
         End If
+    End Sub
+    ''' <summary>The window is found by its attachment's ID (the first registered for an ID wins), as RegisterResolutionForm.</summary>
+    Public Sub RegisterAttachmentForm(ByVal frm As frmAttachment, ByVal iAttachmentID As Long)
+        If Attachments.ContainsKey(iAttachmentID) Then Return
+        frm.Tag = iAttachmentID
+        Attachments.Add(iAttachmentID, frm)
+        AddHandler frm.Closed, AddressOf Form_Closed
     End Sub
     ''' <summary>Opens the E-Signature window for the attachment given in the open arguments.</summary>
     Public Sub OpenESignature(

@@ -31,7 +31,10 @@ Partial Class frmAttachment
             End If
             dsMain.AcceptChanges()
             Dim oSaved As AttachmentRow = dsMain.Attachment.FindByAttachmentID(iID)
-            If oSaved IsNot Nothing Then moRecord = oSaved
+            If oSaved IsNot Nothing Then
+                moRecord = oSaved
+                Main.App.RegisterAttachmentForm(Me, iID) ' a new one: found under its saved ID from now on
+            End If
             ' The saved document is the work file's baseline: it takes the time the server keeps, as the cached copy does.
             mfWorkFileChanged = False
             If msWorkPath IsNot Nothing AndAlso IO.File.Exists(msWorkPath) AndAlso Not moRecord.IsFileUpdatedNull Then IO.File.SetLastWriteTime(msWorkPath, moRecord.FileUpdated)

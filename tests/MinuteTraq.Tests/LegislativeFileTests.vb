@@ -266,6 +266,19 @@ Public Class LegislativeFileTests
         StringAssert.Contains("has changed", oBoxes(0))
     End Sub
 
+    ''' <summary>Attach > File saved with File > Save: opened again from elsewhere, its open window comes forward.</summary>
+    <Test>
+    Public Sub AttachmentSavedWithFileSaveOpensInItsOwnWindowAgain()
+        Dim frm = SavedNewFile()
+        ClientSession.ClickTool(frm.tbForm, "AttachFile")
+        Dim frmAttach = ClientSession.OpenedForm(Of frmAttachment)()
+        frmAttach.txtTitle.Text = "Site plan"
+        frmAttach.cboDepartmentID.SelectedValue = M2Common.Main.Master.CurrentUserPrimeDepartmentID() ' the editor requires one
+        ClientSession.ClickTool(frmAttach.tbForm, "FileSave")
+        Main.App.OpenAttachment(Main.Data.ResolutionGet(CLng(frm.Tag)).Attachment.Single.AttachmentID)
+        Assert.AreEqual(1, Application.OpenForms.OfType(Of frmAttachment).Count, "No second window.")
+    End Sub
+
     <Test>
     Public Sub WorkItemNeedsADescriptionAndIsSavedWithTheFile()
         Dim oBoxes = ClientSession.AnswerMessageBoxes(DialogResult.OK)
