@@ -18,10 +18,6 @@ Public Module GeneratorUtil
         Dim sOutputFile As String
         Dim bOutdated As Boolean
 
-        ' The origin path is lowercased, so every path returned here is lowercase and the ".pdf"
-        ' match below finds the extension whatever its original case.
-        sOrigin = sOrigin.ToLower
-
         'No conversion necessary.
         If Not Main.App.PDFPrintingAlwaysProcessPDFs AndAlso Util.IsPDF(sOrigin) Then Return sOrigin
 
