@@ -49,42 +49,32 @@ namespace MinuteTraqServer
         /// <summary>
         /// The templates the server supplies, which 017 GetTemplateSetItemTemplatePath falls back to when the
         /// template set has no item of a type (DefaultTemplateFromType: the template whose ID is the type, or the
-        /// named default for the printout), under the IDs the generators and forms ask for: 011's headers and item
-        /// inserts (Generator: agenda 30, minutes 40, letter 50, sign-off sheet 55, legal notice 75, as 017's
-        /// DefaultTemplates numbers them; DBUtil.MinutesItemTypeToInsertTemplateType 51-59 and 115), the Minutes Maker's document and items (frmMinutes.14), the letters' (frmLetters) and the
-        /// legislative file printout (type LegiFile, offered by the file type editor). Each is a small .docx of the
-        /// merge fields ({Field}) that 011 and WordUtil fill. Also the default template sets (DefaultTemplateSets.Default,
-        /// and .Letters for the letters), which a meeting whose type and group name none generates with. Added where missing, on every start.
+        /// named default for the printout, the legislative file insert and the public hearing), under 017's
+        /// DefaultTemplates numbers that 011 and the Word generation ask for: the headers (agenda 30, minutes 40,
+        /// letter 50), the sign-off sheet 55, the legal notice 75, the item inserts (DBUtil.MinutesItemTypeToInsertTemplateType,
+        /// frmMinutes.14: 90-130, the legislative file's 23, the public hearing's 95) and the legislative file printout 17
+        /// (type LegiFile, offered by the file type editor). Each is a small .docx of the merge fields ({Field}) that 011
+        /// and WordUtil fill. Also the default template sets (DefaultTemplateSets.Default, and .Letters for the letters),
+        /// which a meeting whose type and group name none generates with. Added where missing, on every start.
         /// </summary>
         public static void DefaultTemplates(Store s)
         {
             string[] header = { "{AgencyName}", "{MeetName}", "{MeetDate}" }, item = { "{OutlineNum} {ItemTitle}" };
-            AddTemplate(s, 10, TemplateType.Minutes, "Minutes", header);
-            AddTemplate(s, 16, TemplateType.MinutesAcceptance, "Minutes Acceptance", item);
             AddTemplate(s, 17, TemplateType.LegiFile, "Legislative File Printout", "{ResTypeName} {ResNumFull}", "{ResTitle}");
-            AddTemplate(s, 22, TemplateType.ConsentAgenda, "Consent Agenda", item);
+            AddTemplate(s, 23, TemplateType.InsertLegislativeFile, "Legislative File Insert", "{OutlineNum} {ResNumFull} {ItemTitle}");
             AddTemplate(s, 30, TemplateType.HeaderAgenda, "Agenda", header);
             AddTemplate(s, 40, TemplateType.HeaderMinutes, "Minutes Header", header);
-            AddTemplate(s, 42, TemplateType.Legal, "Legal Notice", "{ResNumFull} {ResTitle}");
-            AddTemplate(s, 43, TemplateType.Form_SignOff, "Sign-Off Sheet", "{ResNumFull} {ResTitle}");
             AddTemplate(s, 50, TemplateType.HeaderLetter, "Letter Header", "{AgencyName}", "{MeetDate}", "{RecipName}");
-            AddTemplate(s, 59, TemplateType.InsertLegislativeFile, "Legislative File Insert", "{OutlineNum} {ResNumFull} {ItemTitle}");
-            AddTemplate(s, 51, TemplateType.InsertPublicHearing, "Public Hearing Insert", item);
-            AddTemplate(s, 52, TemplateType.InsertMinutesAcceptance, "Minutes Acceptance Insert", item);
-            AddTemplate(s, 53, TemplateType.InsertCommunication, "Communication Insert", item);
-            AddTemplate(s, 54, TemplateType.InsertStatement, "Statement Insert", item);
             AddTemplate(s, 55, TemplateType.InsertSignOffSheet, "Sign-Off Sheet Insert", "{RecipName}", "{MeetDate}");
-            AddTemplate(s, 56, TemplateType.InsertSection, "Section Insert", item);
-            AddTemplate(s, 57, TemplateType.InsertRollCall, "Roll Call Insert", item);
-            AddTemplate(s, 58, TemplateType.InsertConsentAgenda, "Consent Agenda Insert", item);
-            AddTemplate(s, 60, TemplateType.PublicHearing, "Public Hearing", item);
-            AddTemplate(s, 62, TemplateType.Communication, "Communication", item);
-            AddTemplate(s, 63, TemplateType.Statement, "Statement", item);
-            AddTemplate(s, 65, TemplateType.Motion, "Motion", item);
-            AddTemplate(s, 67, TemplateType.Section, "Section", item);
-            AddTemplate(s, 68, TemplateType.RollCall, "Roll Call", item);
-            AddTemplate(s, 115, TemplateType.InsertMotion, "Motion Insert", item);
             AddTemplate(s, 75, TemplateType.InsertLegalNotice, "Legal Notice Insert", "{ResNumFull} {ResTitle}");
+            AddTemplate(s, 90, TemplateType.InsertCommunication, "Communication Insert", item);
+            AddTemplate(s, 95, TemplateType.InsertPublicHearing, "Public Hearing Insert", item);
+            AddTemplate(s, 100, TemplateType.InsertSection, "Section Insert", item);
+            AddTemplate(s, 105, TemplateType.InsertMinutesAcceptance, "Minutes Acceptance Insert", item);
+            AddTemplate(s, 110, TemplateType.InsertStatement, "Statement Insert", item);
+            AddTemplate(s, 115, TemplateType.InsertMotion, "Motion Insert", item);
+            AddTemplate(s, 120, TemplateType.InsertRollCall, "Roll Call Insert", item);
+            AddTemplate(s, 130, TemplateType.InsertConsentAgenda, "Consent Agenda Insert", item);
             foreach (var id in new[] { DefaultTemplateSets.Default, DefaultTemplateSets.Letters })
             {
                 if (s.Db.TemplateSet.Rows.Find((int)id) != null) continue;

@@ -308,6 +308,14 @@ Public Class ToolFormsTests
         oNotice.ShortTitle = "Notice " & sKey
         oNotice.OriginResolutionID = iFile
         oNotice.Publish = Today
+        Using oBody As New IO.MemoryStream
+            Using oDoc = WordprocessingDocument.Create(oBody, WordprocessingDocumentType.Document)
+                oDoc.AddMainDocumentPart().Document = New Wordprocessing.Document(New Wordprocessing.Body(New Wordprocessing.Paragraph(New Wordprocessing.Run(New Wordprocessing.Text("Notice is hereby given")))))
+            End Using
+            oNotice.FileData = oBody.ToArray
+        End Using
+        oNotice.FileFormat = "docx"
+        oNotice.FileUpdated = Now
         oNotice.LegalNoticeStatusID = M2Common.LegalNoticeStatus.Ready
         dsNotice.LegalNotice.AddLegalNoticeRow(oNotice)
         Dim iNotice = Main.Data.LegalNoticeUpdate(dsNotice).LegalNotice(0).LegalNoticeID
@@ -355,6 +363,18 @@ Public Class ToolFormsTests
             Using oDoc = WordprocessingDocument.Open(Main.Data.GetSaveFilePath(M2Common.DataFileType.Letter, oLetter.LetterID, "doc"), False)
                 StringAssert.Contains(oLetter.RecipientRow.RecipientName, oDoc.MainDocumentPart.Document.Body.InnerText)
             End Using
+        Next
+
+        ' The agency's default, Word generation, starts each letter from the same letter header (TemplateType.Letter).
+        For Each oLetter In dsSaved.Letter
+            IO.File.Delete(Main.Data.GetSaveFilePath(M2Common.DataFileType.Letter, oLetter.LetterID, "doc"))
+        Next
+        Dim oWordMessages = ClientSession.AnswerMessageBoxes(DialogResult.OK)
+        frm.cmdFactoryGenerate.PerformClick()
+        ClientSession.DoEvents()
+        Assert.IsFalse(oWordMessages.Any(Function(m) m.Contains("Error")), String.Join(" | ", oWordMessages))
+        For Each oLetter In dsSaved.Letter
+            StringAssert.Contains(oLetter.RecipientRow.RecipientName, New Aspose.Words.Document(Main.Data.GetSaveFilePath(M2Common.DataFileType.Letter, oLetter.LetterID, "doc")).GetText())
         Next
     End Sub
 

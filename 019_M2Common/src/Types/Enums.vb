@@ -797,69 +797,76 @@ End Enum
 ''' <summary>
 ''' The TemplateTypeID of a template: the document it generates (Minutes, Resolution, Letter...)
 ''' or the outline item it is inserted for (Insert...). NoType (0) is a template of no type.
+''' The header and insert types are the template set item types 011 asks for (agenda header 30,
+''' minutes header 40, letter header 50...), numbered as 017's DefaultTemplates, whose supplied
+''' template DefaultTemplateFromType takes for a type; the Word generation's names for the same
+''' items (Minutes, Letter, Section, Motion, Legal...) are their aliases. A legislative file
+''' template is 10 (020 OpenTemplate), an enhanced template 135 (WordUtil, DBUtil). The aliases
+''' stand in the order that makes Mono's ToString give the Header/Insert name (OutlineItem.Kind
+''' reads it) and Resolution.
 ''' </summary>
 Public Enum TemplateType
     NoType = 0
     none = 0
-    Minutes = 10
-    HeaderMinutes = 11
+    Minutes = 40
+    HeaderMinutes = 40
     MinutesArchiveIndex = 12
     HeaderArchiveIndex = 13
     MinutesComments = 14
     MinutesVoteComments = 15
-    MinutesAcceptance = 16
     AgendaRCMinutes = 17
     SingleRollCallMinuteEntry = 18
-    HeaderAgenda = 20
+    HeaderAgenda = 30
     CallToOrder = 21
-    ConsentAgenda = 22
     Cover = 23
     SupplementalReports = 24
-    Resolution_Body = 30
-    LegiFile = 30
-    Resolution = 30
+    Resolution_Body = 10
+    LegiFile = 10
+    ResolutionPrintout = 10
+    Resolution = 10
     Resolution_Comments = 31
     Resolution_Discussion = 32
     LegiFileDiscussion = 32
-    ResolutionInsert = 33
-    ResolutionPrintout = 34
     HeaderLegislativeFile = 35
     NewLegislativeFile = 36
     NewLegislativeBody = 37
     NewLegislativeComments = 38
     NewLegislativeDiscussion = 39
-    Letter = 40
     HeaderLetter = 50
-    Legal = 42
-    Form_SignOff = 43
+    Letter = 50
+    Form_SignOff = 55
     InsertSignOffSheet = 55
+    ResolutionInsert = 59
     InsertLegislativeFile = 59
     InsertPublicHearing = 51
-    InsertMinutesAcceptance = 52
-    InsertCommunication = 53
-    InsertStatement = 54
-    InsertMotion = 115
-    InsertSection = 56
-    InsertRollCall = 57
-    InsertConsentAgenda = 58
+    InsertMinutesAcceptance = 105
+    MinutesAcceptance = 105
+    Communication = 90
+    InsertRollCall = 120
+    InsertConsentAgenda = 130
+    ConsentAgenda = 130
     InsertLegalNotice = 75
-    PublicHearing = 60
-    PublicHearingHeading = 61
-    Communication = 62
-    Statement = 63
+    Legal = 75
+    PublicHearing = 51
+    PublicHearingHeading = 51
+    InsertCommunication = 90
+    InsertStatement = 110
+    Statement = 110
     NewMinutesStatement = 64
-    Motion = 65
-    NewMinutesMotion = 66
-    Section = 67
-    RollCall = 68
+    InsertMotion = 115
+    Motion = 115
+    NewMinutesMotion = 85
+    InsertSection = 100
+    Section = 100
+    RollCall = 120
     Attachment = 70
     General = 71
     ItemText = 72
     Extended = 73
-    EnhancedTemplate = 80
+    EnhancedTemplate = 135
     HTMLTemplate = 81
     HTMLTemplateMotion = 82
-    ApplicationPrintout = 90
+    ApplicationPrintout = 92
     AppointmentPrintout = 91
 End Enum
 
