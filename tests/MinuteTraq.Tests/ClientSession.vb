@@ -314,14 +314,14 @@ Public Module ClientSession
         Return Main.Data.ResolutionCategoryUpdate(ds).ResolutionCategory(0).ResolutionCategoryID
     End Function
 
-    ''' <summary>The name of a template of the type given, saved on the server (made here through the data layer).</summary>
-    Public Function SavedTemplateName(iType As M2Common.TemplateType) As String
+    ''' <summary>The name of a template of the type given, saved on the server (made here through the data layer; aFile: its .docx).</summary>
+    Public Function SavedTemplateName(iType As M2Common.TemplateType, Optional aFile As Byte() = Nothing) As String
         Dim ds As New M2Common.DB
         Dim oRow = ds.Template.NewTemplateRow
         oRow.TemplateName = "Template " & Guid.NewGuid.ToString("N")
         oRow.TemplateTypeID = CByte(iType)
         oRow.FileFormat = "docx"
-        oRow.FileData = New Byte() {1, 2, 3}
+        oRow.FileData = If(aFile, New Byte() {1, 2, 3})
         oRow.Inactive = False
         oRow.Created = Now
         ds.Template.AddTemplateRow(oRow)
@@ -329,11 +329,11 @@ Public Module ClientSession
         Return oRow.TemplateName
     End Function
 
-    ''' <summary>A meeting at the given time, of the first active meeting type's group, on the server; gives its ID.</summary>
-    Public Function AddMeeting(ByVal [When] As Date) As Integer
+    ''' <summary>A meeting at the given time, of the first active meeting type's group (or of the type given), on the server; gives its ID.</summary>
+    Public Function AddMeeting(ByVal [When] As Date, Optional iMeetingTypeID As Integer = 0) As Integer
         Dim ds As New M2Common.DB
         Dim oMeeting = ds.Meeting.NewMeetingRow
-        Dim oType = Main.Data.Cache.MeetingType.Cast(Of M2Common.DB_1_0.MeetingTypeRow).First(Function(t) Not t.Inactive)
+        Dim oType = Main.Data.Cache.MeetingType.Cast(Of M2Common.DB_1_0.MeetingTypeRow).First(Function(t) If(iMeetingTypeID = 0, Not t.Inactive, t.MeetingTypeID = iMeetingTypeID))
         oMeeting.MeetingDate = [When]
         oMeeting.DepartmentID = oType.MeetingGroupID
         oMeeting.MeetingTypeID = oType.MeetingTypeID
@@ -341,6 +341,16 @@ Public Module ClientSession
         ds.Meeting.AddMeetingRow(oMeeting)
         Dim dsSaved = Main.Data.MeetingUpdate(ds)
         Return dsSaved.Meeting.Cast(Of M2Common.DB_1_0.MeetingRow).Single(Function(m) m.MeetingDate = [When]).MeetingID
+    End Function
+
+    ''' <summary>A .docx of one paragraph.</summary>
+    Public Function WriteDocx(ByVal sText As String) As Byte()
+        Using oStream As New IO.MemoryStream
+            Using oDoc = DocumentFormat.OpenXml.Packaging.WordprocessingDocument.Create(oStream, DocumentFormat.OpenXml.WordprocessingDocumentType.Document)
+                oDoc.AddMainDocumentPart().Document = New DocumentFormat.OpenXml.Wordprocessing.Document(New DocumentFormat.OpenXml.Wordprocessing.Body(New DocumentFormat.OpenXml.Wordprocessing.Paragraph(New DocumentFormat.OpenXml.Wordprocessing.Run(New DocumentFormat.OpenXml.Wordprocessing.Text(sText)))))
+            End Using
+            Return oStream.ToArray
+        End Using
     End Function
 
     ''' <summary>A one-page PDF with the given line of text.</summary>

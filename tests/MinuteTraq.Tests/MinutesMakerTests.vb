@@ -80,4 +80,42 @@ Public Class MinutesMakerTests
         Assert.AreEqual("%PDF", Text.Encoding.ASCII.GetString(aPdf, 0, 4), "The PDF version is built.")
     End Sub
 
+    <Test>
+    Public Sub GenerateStartsFromTheMinutesHeaderOfTheMeetingTypesTemplateSet()
+        ' A template set whose minutes header (as the set editor files it) is a template of the user's; a meeting type using the set.
+        Dim sKey = Guid.NewGuid.ToString("N")
+        Dim sTemplate = ClientSession.SavedTemplateName(M2Common.TemplateType.HeaderMinutes, ClientSession.WriteDocx("Proceedings " & sKey))
+        Dim ds As New M2Common.DB
+        Dim oSet = ds.TemplateSet.NewTemplateSetRow
+        oSet.TemplateSetName = "Set " & sKey
+        ds.TemplateSet.AddTemplateSetRow(oSet)
+        Dim oItem = ds.TemplateSetItem.NewTemplateSetItemRow
+        oItem.TemplateSetID = oSet.TemplateSetID
+        oItem.TemplateSetDocTypeID = CByte(M2Common.TemplateSetDocType.Minutes)
+        oItem.TemplateTypeID = CByte(M2Common.TemplateType.HeaderMinutes)
+        oItem.TemplateID = Main.Data.TemplateGet(0, Nothing).Template.Single(Function(t) Not t.IsTemplateNameNull AndAlso t.TemplateName = sTemplate).TemplateID
+        ds.TemplateSetItem.AddTemplateSetItemRow(oItem)
+        Dim iSet = Main.Data.TemplateSetUpdate(ds).TemplateSet.Cast(Of M2Common.DB_1_0.TemplateSetRow).Single(Function(t) t.TemplateSetName = oSet.TemplateSetName).TemplateSetID
+        ds = New M2Common.DB
+        Dim oType = ds.MeetingType.NewMeetingTypeRow
+        oType.MeetingTypeName = "Hearing " & sKey
+        oType.MeetingGroupID = ClientSession.MeetingGroupID()
+        oType.TemplateSetID = iSet
+        ds.MeetingType.AddMeetingTypeRow(oType)
+        Dim iType = Main.Data.MeetingTypeUpdate(ds).MeetingType.Cast(Of M2Common.DB_1_0.MeetingTypeRow).Single(Function(t) t.MeetingTypeName = oType.MeetingTypeName).MeetingTypeID
+
+        Main.App.OpenMinutes(0, ClientSession.AddMeeting(New Date(2300, 1, 1).AddDays(New Random(Guid.NewGuid.GetHashCode).Next(1, 300000)).AddHours(18), iType))
+        Dim oMinutes As frmMinutes = Main.App.Minutes
+        ClientSession.DoEvents()
+        ClientSession.ClickTool(oMinutes.tbForm, "MinutesAddStatement")
+        ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
+        Dim lMessages = ClientSession.AnswerMessageBoxes(DialogResult.OK)
+        ClientSession.OnShown(Of frmGenerateParameters)(Sub(f) f.cmdOK.PerformClick())
+        ClientSession.ClickTool(oMinutes.tbForm, "MinutesGenerate")
+        Assert.IsTrue(lMessages.Any(Function(m) m.StartsWith("Minutes Generated")), String.Join(" | ", lMessages))
+
+        Dim sText = New Aspose.Words.Document(Main.Data.GetWorkFilePath(M2Common.DataFileType.Minutes, oMinutes.dsMain.Minutes.Single().MinutesID, "doc")).GetText()
+        StringAssert.Contains("Proceedings " & sKey, sText, "The minutes start from the set's header.")
+    End Sub
+
 End Class

@@ -308,12 +308,7 @@ Public Class ToolFormsTests
         oNotice.ShortTitle = "Notice " & sKey
         oNotice.OriginResolutionID = iFile
         oNotice.Publish = Today
-        Using oBody As New IO.MemoryStream
-            Using oDoc = WordprocessingDocument.Create(oBody, WordprocessingDocumentType.Document)
-                oDoc.AddMainDocumentPart().Document = New Wordprocessing.Document(New Wordprocessing.Body(New Wordprocessing.Paragraph(New Wordprocessing.Run(New Wordprocessing.Text("Notice is hereby given")))))
-            End Using
-            oNotice.FileData = oBody.ToArray
-        End Using
+        oNotice.FileData = ClientSession.WriteDocx("Notice is hereby given")
         oNotice.FileFormat = "docx"
         oNotice.FileUpdated = Now
         oNotice.LegalNoticeStatusID = M2Common.LegalNoticeStatus.Ready
