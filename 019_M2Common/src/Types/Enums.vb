@@ -705,6 +705,8 @@ End Enum
 ''' AgendaPublic...; Agenda and Minutes are the full versions. The packets of a version (AgendaPackets...) are
 ''' that version, which 011 generates (GeneratingAgenda, GetPageNumColName); Auto is the board's version (it
 ''' keeps the confidential files, as the board's does) and GA (general audience) the public one.
+''' The letters' Word generation reads a letter's items as Law (legal notice letters) and Committee, 011
+''' as Ordinance and Letter; the agenda's supplemental report is generated as Report, the minutes' as Minutes.
 ''' </summary>
 Public Enum TemplateSetDocType
     FullAgenda = 10
@@ -777,11 +779,11 @@ Public Enum TemplateSetDocType
     MemoCommunication = 74
     LettersLegalNotices = 75
     LettersLegiFiles = 76
-    Law = 77
+    Law = 71
     Ordinance = 71
     Resolution = 79
-    Committee = 80
-    Report = 81
+    Committee = 70
+    Report = 10
     CityCouncilMonthlyReport = 82
     YoungBlood = 83
     FormerActions = 84
