@@ -88,16 +88,15 @@ namespace MinuteTraqServer
         /// <summary>A meeting as 022's MeetingSummary (ID, Date, MeetingGroup, Type), with the agenda's items that take sign-ups.</summary>
         private static object SpeakerSignupInfo(DB_1_0 db, DataRow m)
         {
-            DataRow dept = m["DepartmentID"] == DBNull.Value ? null : db.Department.Rows.Find(m["DepartmentID"]);
-            DataRow type = db.MeetingType.Rows.Find(m["MeetingTypeID"]);
             return new
             {
                 Meeting = new
                 {
                     ID = Convert.ToInt32(m["MeetingID"]),
                     Date = (DateTime)m["MeetingDate"],
-                    MeetingGroup = Lookup(dept, "DepartmentID", "DepartmentName"),
-                    Type = Lookup(type, "MeetingTypeID", "MeetingTypeName"),
+                    // a meeting with no group or type gives the empty lookup (022's MeetingSummary.GetTitle reads both names)
+                    MeetingGroup = LookupOf(db, m, "DepartmentID", db.Department, "DepartmentName"),
+                    Type = LookupOf(db, m, "MeetingTypeID", db.MeetingType, "MeetingTypeName"),
                 },
                 Items = SignupItems(db, Convert.ToInt32(m["MeetingID"])),
             };

@@ -102,7 +102,7 @@ Public Class KioskTests
     ''' on themselves); a speaker picks both, gives an e-mail and signs up. The Minutes Maker of the meeting, filled
     ''' from the agenda, lists the speaker with that e-mail and, under the speaker, the two items of its minutes.
     ''' </summary>
-    <Test, Explicit("Passes alone and with the fixtures before it, but in the whole solution's run the kiosk lists no meeting within its 30 s (cause not found yet)")>
+    <Test>
     Public Sub SpeakerSignsUpForAgendaItemsAndTheMinutesMakerShowsTheSpeakerUnderThem()
         Dim iMeeting = ClientSession.AddMeeting(Today.AddYears(100).AddMinutes(New Random(Guid.NewGuid.GetHashCode).Next(1, 500000)))
         Dim aTitles = {"Call to order", "Public comment", "Budget"}
