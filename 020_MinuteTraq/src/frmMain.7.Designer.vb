@@ -17,6 +17,9 @@ Partial Public Class frmMain
         AddHandler Main.Data.BigFileNeededMulti, AddressOf BigFileNeededMulti
         AddHandler Main.Data.BigFileUpload, AddressOf BigFileUpload
         AddHandler Main.Data.BigFileUploadMulti, AddressOf BigFileUploadMulti
+        ' Mono raises MdiChildActivate when a child comes but not when one closes: the MDI area's child leaving
+        ' raises it, so the toolbars, task pane and tabs follow the child that is active then (or none).
+        AddHandler Controls.OfType(Of MdiClient)().First().ControlRemoved, Sub() OnMdiChildActivate(EventArgs.Empty)
         Text = ProgramName
         ConnectionChanged(False, String.Empty, String.Empty, String.Empty, String.Empty)
     End Sub

@@ -63,6 +63,17 @@ Public Class MainWindowTests
         CollectionAssert.DoesNotContain(aFound, iDone, "Its work item is completed.")
     End Sub
 
+    ''' <summary>The Minutes Maker takes the quick links out of the task pane; closed, it gives them back.</summary>
+    <Test>
+    Public Sub ClosingTheMinutesMakerBringsTheQuickLinksBack()
+        Dim oMain As frmMain = Main.App.MainForm
+        Main.App.OpenMinutes(0, ClientSession.AddMeeting(Today.AddYears(300).AddMinutes(New Random(Guid.NewGuid.GetHashCode).Next(1, 500000))))
+        ClientSession.DoEvents()
+        Assert.IsFalse(oMain.pnlTaskPane.Groups("QuickLinks").Visible, "The Minutes Maker hides them.")
+        ClientSession.CloseOpenForms()
+        Assert.IsTrue(oMain.pnlTaskPane.Groups("QuickLinks").Visible)
+    End Sub
+
     <Test>
     Public Sub ViewMenuHidesAndShowsMyShortcutsAndTheResolutionExplorer()
         ClientSession.StartMessageWatch()
