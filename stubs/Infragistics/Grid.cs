@@ -427,7 +427,12 @@ namespace Infragistics.Win.UltraWinGrid
         public void ClearAllFilters() { foreach (var f in filters.Values) f.FilterConditions.Clear(); }
         public int Count { get { return filters.Count; } }
         public FilterLogicalOperator LogicalOperator { get; set; }
-        internal bool Passes(UltraGridRow row) { return filters.Values.All(f => f.Passes(row)); }
+        /// <summary>The column filters that hold conditions, joined by LogicalOperator (Or: a row passes one of them).</summary>
+        internal bool Passes(UltraGridRow row)
+        {
+            var set = filters.Values.Where(f => f.FilterConditions.Count > 0).ToList();
+            return set.Count == 0 || (LogicalOperator == FilterLogicalOperator.Or ? set.Any(f => f.Passes(row)) : set.All(f => f.Passes(row)));
+        }
         public IEnumerator GetEnumerator() { return filters.Values.GetEnumerator(); }
     }
 

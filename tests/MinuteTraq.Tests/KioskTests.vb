@@ -127,20 +127,26 @@ Public Class KioskTests
         Dim aOffered As String() = Nothing
         Dim sMessage As String = Nothing
         Dim fnMeetingRow = Function(frm As frmEBKiosk) frm.gridUpcomingMeetings.Rows.FirstOrDefault(Function(r) CType(r.ListObject, EBoardroom.MeetingsDisplayModel).Id = iMeeting)
+        ' the speaker takes a few seconds over the form (dPicked), while the kiosk fetches the meeting's items again
+        Dim dPicked As Date
         Dim iDone = RunKiosk(
             Function(frm) fnMeetingRow(frm) IsNot Nothing,
             Function(frm)
                 ClickRow(frm.gridUpcomingMeetings, fnMeetingRow(frm).Index)
+                dPicked = Date.Now
                 Return True
             End Function,
-            Function(frm) frm.cmdNext_Signup.Enabled AndAlso frm.cmdNext_Signup.Visible,
+            Function(frm) frm.cmdNext_Signup.Enabled AndAlso frm.cmdNext_Signup.Visible AndAlso Date.Now > dPicked.AddSeconds(3),
             Function(frm)
                 frm.txtName.Text = sName
                 frm.txtEmail.Text = "speaker@mail.example"
                 frm.txtPhone.Text = "555-0100"
                 frm.txtAddress.Text = "1 Main Street"
                 frm.cmdNext_Signup.PerformClick()
-                aOffered = frm.gridItemSelection.Rows.Select(Function(r) CStr(r.Cells("Title").Value)).ToArray()
+                Return True
+            End Function,
+            Function(frm)
+                aOffered = frm.gridItemSelection.Rows.Where(Function(r) Not r.IsFilteredOut).Select(Function(r) CStr(r.Cells("Title").Value)).ToArray()
                 ClickRow(frm.gridItemSelection, 0)
                 ClickRow(frm.gridItemSelection, 1)
                 frm.cmdNext_ItemSelection.PerformClick()
@@ -149,7 +155,7 @@ Public Class KioskTests
                 Return True
             End Function)
 
-        Assert.AreEqual(4, iDone, "The kiosk went through every step.")
+        Assert.AreEqual(5, iDone, "The kiosk went through every step.")
         Assert.AreEqual({"Public comment", "Budget"}, aOffered, "The kiosk offers the agenda's items that take sign-ups.")
         StringAssert.Contains(sName, sMessage, "The kiosk shows the server's answer.")
 
