@@ -102,6 +102,8 @@ namespace MinuteTraqServer
         public static void Fill(Store s)
         {
             Lookups(s);
+            // a motion is voted on: 017 MinutesItemVoteRequired reads its type's RequireVote (the clerk's vote tasks)
+            s.Db.Tables["MinutesItemType"].Select("MinutesItemTypeID=" + (int)M2Common.MinutesItemType.Motion)[0]["RequireVote"] = true;
             s.AddRow("UserConnectionStatus", r => { r["UserConnectionStatusID"] = ConnectionOpen; r["UserConnectionStatusName"] = "Connected"; r["Sort"] = 1; r["Final"] = false; });
             s.AddRow("UserConnectionStatus", r => { r["UserConnectionStatusID"] = ConnectionClosed; r["UserConnectionStatusName"] = "Disconnected"; r["Sort"] = 2; r["Final"] = true; });
 

@@ -126,7 +126,11 @@ Public Class BoardroomClerkTests
         ' The clerk starts the vote on the motion (once the boardroom has the roll call); the member votes Yes.
         Dim oClerk = CType(GetType(frmMinutes).GetField("_moEBClient", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(oMinutes), EBClient)
         WaitUntil(Function() oClerk.Credentials.CanStartVote, "The clerk may start votes.")
-        oMinutes.DoTask("EBVoteStart")
+        oMinutes.treeMain.Nodes(oMinutes.treeMain.Nodes.Count - 1).Selected = True
+        Dim oMain As frmMain = Main.App.MainForm
+        Dim fnStartVote = Function() oMain.pnlTaskPane.Controls.OfType(Of LinkLabel).FirstOrDefault(Function(l) l.Text = "Start Vote")
+        WaitUntil(Function() fnStartVote() IsNot Nothing, "The task pane offers Start Vote.")
+        ClientSession.ClickLink(fnStartVote())
         WaitUntil(Function() moVoter.cmdVoteYes.Enabled, "The vote reaches the voter.")
         moVoter.cmdVoteYes.PerformClick()
         WaitUntil(Function() oServer.VoteInfo.GetUserVote(iVoterID) = EBVote.Yes, "The boardroom counts the member's Yes.")
