@@ -17,7 +17,7 @@ Imports System.Threading
 Imports XPBurn
 Imports M2Common
 Imports MinuteTraq.Dashboard.WebSource.Common
-Imports RecordType = M2Common.RecordType
+Imports RecordType = XPBurn.RecordType
 
 Partial Public Class frmArchiveCD
     Inherits GarnoDor.Controls.Form

@@ -303,7 +303,8 @@ Partial Public Class frmResolution
         SynchRoutingAuto()
 
         If Not oRCRow.IsFunctionalCategoryIDNull AndAlso txtFunctions.IsEmpty = True Then
-          txtFunctions.Value = oRCRow.FunctionalCategoryID
+          ' The box matches its text by name before it tries an ID, so it is given the name.
+          txtFunctions.Value = Main.Data.Cache.Util.GetFunctionalCategoryName(oRCRow.FunctionalCategoryID, CStr(oRCRow.FunctionalCategoryID))
           txtFunctions.ParseAndValidate()
         End If
       End If

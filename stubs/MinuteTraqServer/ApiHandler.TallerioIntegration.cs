@@ -9,8 +9,7 @@
 //   GET   /api/Internal/TallerioIntegration/Settings/System   the platform host, key and portal views, from the
 //         agency's settings of the same names (TallerioPlatformHost, MemaPresharedKey, MemaPresharedKeyType,
 //         WebPortalHomePageViewID, WebPortalMeetingListViewID) -> SystemSettingsModel
-//   PATCH /api/Internal/TallerioIntegration/Settings/System   ({GPSettingName: value}) sets those agency settings;
-//         HomePageView and MeetingListView (the names the settings form sends) are the two portal views
+//   PATCH /api/Internal/TallerioIntegration/Settings/System   ({GPSettingName: value}) sets those agency settings
 // The data set has no columns for the sync records, so they are kept beside the agency's data file,
 // in <agency>.tallerio.json, by meeting ID.
 using System;
@@ -66,7 +65,7 @@ namespace MinuteTraqServer
             {
                 foreach (var p in Body(context).Properties())
                 {
-                    string sName = p.Name == "HomePageView" ? "WebPortalHomePageViewID" : p.Name == "MeetingListView" ? "WebPortalMeetingListViewID" : p.Name;
+                    string sName = p.Name;
                     DataRow r = Rows(db.ServiceSetting).FirstOrDefault(x => (string)x["SettingName"] == sName) ??
                                 c.Store.AddRow("ServiceSetting", x => x["SettingName"] = sName);
                     r["SettingValue"] = (string)p.Value ?? (object)DBNull.Value;

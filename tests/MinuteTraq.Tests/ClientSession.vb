@@ -302,14 +302,15 @@ Public Module ClientSession
         Return iID
     End Function
 
-    ''' <summary>A category of the stand-in server, offered for every file type and department.</summary>
-    Public Function NewCategory() As Integer
+    ''' <summary>A category of the stand-in server, offered for every file type and department (with the default function given).</summary>
+    Public Function NewCategory(Optional iFunction As Integer = 0) As Integer
         Dim ds As New M2Common.DB
         Dim oRow = ds.ResolutionCategory.NewResolutionCategoryRow
         oRow.ResolutionCategoryName = "Parks " & Guid.NewGuid.ToString("N").Substring(0, 8)
         oRow.VisibleAllFileTypes = True
         oRow.VisibleAllDepartments = True
         oRow.Inactive = False
+        If iFunction <> 0 Then oRow.FunctionalCategoryID = iFunction
         ds.ResolutionCategory.AddResolutionCategoryRow(oRow)
         Return Main.Data.ResolutionCategoryUpdate(ds).ResolutionCategory(0).ResolutionCategoryID
     End Function

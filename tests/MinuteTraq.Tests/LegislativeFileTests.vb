@@ -72,6 +72,32 @@ Public Class LegislativeFileTests
         Assert.AreEqual("Library opening hours", Main.Data.ResolutionGet(iID).Resolution.FindByResolutionID(iID).ShortTitle, "The change is saved. " & String.Join(" | ", oBoxes))
     End Sub
 
+    ''' <summary>Choosing the category of a new file (a draft, before Committee status) adds the category's default function.</summary>
+    <Test>
+    Public Sub NewFileTakesTheDefaultFunctionOfTheCategoryChosen()
+        Dim oBoxes = ClientSession.AnswerMessageBoxes(DialogResult.OK)
+        Dim ds As New M2Common.DB
+        Dim oFunction = ds.FunctionalCategory.NewFunctionalCategoryRow
+        oFunction.FunctionalCategoryName = ClientSession.UniqueName("Recreation")
+        oFunction.VisibleAllDepartments = True
+        oFunction.VisibleAllCategories = True
+        ds.FunctionalCategory.AddFunctionalCategoryRow(oFunction)
+        Dim iFunction = Main.Data.FunctionalCategoryUpdate(ds).FunctionalCategory(0).FunctionalCategoryID
+        Dim iCategory = NewCategory(iFunction)
+        Dim frm = OpenNewFile(NewLegiFileType())
+        frm.txtTitle.Text = "Park benches " & Guid.NewGuid.ToString("N")
+        frm.txtShortTitle.Text = "Park benches"
+        frm.cboResolutionCategoryID.Focus()
+        frm.cboResolutionCategoryID.SelectedValue = iCategory
+        frm.txtTitle.Focus() ' leaving the category validates it
+        ClientSession.DoEvents()
+        Assert.AreEqual(oFunction.FunctionalCategoryName, frm.txtFunctions.Text, "The category's function is chosen. " & String.Join(" | ", oBoxes))
+        ClientSession.ClickTool(frm, frm.tbForm, "FileSave")
+
+        Assert.AreEqual({iFunction}, Main.Data.ResolutionGet(CLng(frm.Tag)).ResolutionFunction.Select(Function(r) r.FunctionID).ToArray(), "It is saved with the file.")
+        CollectionAssert.IsEmpty(oBoxes, "Nothing is asked.")
+    End Sub
+
     <Test>
     Public Sub SaveRequiresTheShortTitleAndCategory()
         Dim oBoxes = ClientSession.AnswerMessageBoxes(DialogResult.OK)

@@ -368,25 +368,24 @@ End Enum
 ''' <summary>
 ''' Ordered along a legislative file's life, so callers compare with &lt; and &gt;=. The routing
 ''' names are the older names of the same steps (AuthorSubmittedRev1 is Submitted,
-''' Approval_Rejected is Rejected, Approved is Reviewed, Active is Scheduled, Published is Final).
+''' Approval_Rejected is Rejected, Approved is Reviewed, Active is Scheduled, Published is Final,
+''' TabledAtMeeting is Tabled, Routing is Routed_for_Approval). The legislative file editor's
+''' names are aliases too: PreApproved and QC are Reviewed (the routing is frozen from Approved on),
+''' Committee and MeetingTargeted are Scheduled (the file is on its meeting); Hold and
+''' InformationOnly match no stored status. The first names come first (the server's status
+''' names); the order after them is one under which ToString gives the first names.
 ''' </summary>
 Public Enum ResolutionStatus As Byte
     Draft = 10
-    AuthorSubmittedRev1 = 20
     Submitted = 20
     Routed_for_Approval = 25
     Rejected = 30
-    Approval_Rejected = 30
     ApprovalFailed = 35
     Reviewed = 40
-    Approved = 40
     PhysicallySubmittedAtClerksOffice = 45
-    Active = 50
     Scheduled = 50
     ActiveVoid = 60
     Tabled = 70
-    TabledAtMeeting = 70
-    Published = 100
     Final = 100
     Abandoned = 110
     FileCompleted = 115
@@ -399,13 +398,19 @@ Public Enum ResolutionStatus As Byte
     Amended = 200
     Replaced = 210
     Rescinded = 220
-    Committee = 1
-    Hold = 2
+    Approval_Rejected = Rejected
+    QC = Reviewed
+    AuthorSubmittedRev1 = Submitted
+    PreApproved = Reviewed
+    Committee = Scheduled
     InformationOnly = 3
-    MeetingTargeted = 4
-    PreApproved = 5
-    QC = 6
+    Hold = 2
+    MeetingTargeted = Scheduled
     Routing = Routed_for_Approval
+    Approved = Reviewed
+    Active = Scheduled
+    Published = Final
+    TabledAtMeeting = Tabled
 End Enum
 
 ''' <summary>
@@ -464,7 +469,10 @@ End Enum
 ''' Work item kinds of the approval workflow. MeetingGroup items route a file to a meeting group,
 ''' PackageApproval items approve a whole meeting packet.
 ''' Attachment (an attachment's signing step) is eSignature; MeetingApproval, ITM_VOTE and
-''' ReferralToCommittee (meeting steps) are Meeting.
+''' ReferralToCommittee (meeting steps) are Meeting; ReviewDocument (the review of an attached
+''' document, 011's AttachmentReview) is Attach. OrdinanceApproval, ReviewComment and ITM_SUBST
+''' match no stored type. The order after OutboundMail is one under which ToString gives the
+''' first names.
 ''' </summary>
 Public Enum WorkItemType As Byte
     Review = 10
@@ -480,14 +488,14 @@ Public Enum WorkItemType As Byte
     CalculateTime = 100
     Other = 200
     OutboundMail = 100
-    ReviewDocument = 6
-    ITM_VOTE = Meeting
-    Attachment = eSignature
-    ReviewComment = 5
-    ITM_SUBST = 7
     MeetingApproval = Meeting
     ReferralToCommittee = Meeting
+    ITM_VOTE = Meeting
+    ReviewDocument = Attach
+    Attachment = eSignature
     OrdinanceApproval = 3
+    ReviewComment = 5
+    ITM_SUBST = 7
 End Enum
 
 ''' <summary>
@@ -635,6 +643,10 @@ Public Enum MeetingStatus
     PendingApproval = 10
 End Enum
 
+''' <summary>
+''' The RecordTypeID of a History row. AgendaGen and AgendaRecord (an agenda's history) are Agenda,
+''' MinutesGen is Minutes; CDROM matches no stored type.
+''' </summary>
 Public Enum RecordType As Byte
     LegislativeFile = 10
     PublicHearing = 20
@@ -664,10 +676,10 @@ Public Enum RecordType As Byte
     MediaEvent = 220
     GPEvent = 230
     GPClip = 231
-    AgendaGen = 1
-    AgendaRecord = 2
+    AgendaGen = Agenda
+    AgendaRecord = Agenda
     CDROM = 3
-    MinutesGen = 4
+    MinutesGen = Minutes
 End Enum
 
 Public Enum ClientType
@@ -692,11 +704,14 @@ Public Enum WebUploadVersions As Byte
     [Public] = 20
 End Enum
 
+''' <summary>
+''' Pending (a notice the Minutes Maker makes with its publish date) is Ready.
+''' </summary>
 Public Enum LegalNoticeStatus As Byte
     Draft = 10
     Ready = 20
     Published = 110
-    Pending = 1
+    Pending = Ready
 End Enum
 
 ''' <summary>

@@ -722,14 +722,17 @@ Namespace Enums
 #End Region
 
     ''' <summary>
-    ''' No explicit values, so these are 0 and 1 by position; inserting a member above an existing
-    ''' one changes that member's number.
+    ''' WebPortalMeetingListViewID has no explicit value, so it is 1 by position; inserting a member
+    ''' above it changes its number.
+    ''' Sent by name (the server's setting names): the settings form's HomePageView and
+    ''' MeetingListView are WebPortalHomePageViewID and WebPortalMeetingListViewID; HomePageView is
+    ''' declared first so that ToString gives the server's names.
     ''' </summary>
     Public Enum GPSettingName
-        WebPortalHomePageViewID
+        HomePageView = 0
+        WebPortalHomePageViewID = 0
         WebPortalMeetingListViewID
-        HomePageView = 2
-        MeetingListView = 3
+        MeetingListView = WebPortalMeetingListViewID
     End Enum
 
     Public Enum MediaURLType
@@ -744,12 +747,13 @@ Namespace Enums
 
     ''' <summary>
     ''' Byte storage with no 0 member, so an unset status has no name here.
+    ''' Pending (a notice the Minutes Maker makes with its publish date) is Ready.
     ''' </summary>
     Public Enum LegalNoticeStatus As Byte
         Draft = 10
         Ready = 20
         Published = 110
-        Pending = 1
+        Pending = Ready
     End Enum
 
     ''' <summary>

@@ -3,6 +3,8 @@ Namespace Enums
     ''' The underlying type is Byte, so values cannot exceed 255, and only 232 to 255 remain above
     ''' GPClip. Values such as 125, 181 and 211 slot between existing tens. Only some members carry
     ''' a Description, and no member is zero.
+    ''' AgendaGen and AgendaRecord (an agenda's history) are Agenda, MinutesGen is Minutes (as in
+    ''' M2Common); CDROM matches no stored type.
     ''' </summary>
     Public Enum RecordType As Byte
         LegislativeFile = 10
@@ -33,9 +35,9 @@ Namespace Enums
         MediaEvent = 220
         GPEvent = 230
         GPClip = 231
-        AgendaGen = 1
-        AgendaRecord = 2
+        AgendaGen = Agenda
+        AgendaRecord = Agenda
         CDROM = 3
-        MinutesGen = 4
+        MinutesGen = Minutes
     End Enum
 End Namespace

@@ -2,6 +2,11 @@ Namespace Enums
     ''' <summary>
     ''' Byte-typed, so values must stay within 255; Amended, Replaced and Rescinded already sit at
     ''' 200 to 220. No member is zero.
+    ''' The names the legislative file editor compares the stored status with are aliases (as in
+    ''' M2Common): PreApproved and QC are Reviewed (the routing is frozen from Approved on),
+    ''' Committee and MeetingTargeted are Scheduled (the file is on its meeting); Hold and
+    ''' InformationOnly match no stored status. The order after Rescinded is one under which
+    ''' ToString gives the first names.
     ''' </summary>
     Public Enum ResolutionStatus As Byte
         Draft = 10
@@ -20,12 +25,12 @@ Namespace Enums
         Amended = 200
         Replaced = 210
         Rescinded = 220
-        Committee = 1
         Hold = 2
         InformationOnly = 3
-        MeetingTargeted = 4
-        PreApproved = 5
-        QC = 6
+        PreApproved = Reviewed
+        QC = Reviewed
+        Committee = Scheduled
+        MeetingTargeted = Scheduled
         Routing = 25 ' M2Common's Routed_for_Approval
     End Enum
 End Namespace
