@@ -718,7 +718,14 @@ namespace MinuteTraqServer
         [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/MiniPacketGet_FromIDList", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
         public DB_1_0 MiniPacketGet_FromIDList(string ResolutionIDs, bool fIncludeAttachment)
         {
-            throw NotSupported("MiniPacketGet_FromIDList");
+            // the listed files with their documents and, if asked, their attachments with theirs (017 caches both)
+            Caller s = Begin();
+            DB_1_0 result = s.Store.GetList("Resolution", ResolutionIDs);
+            var ids = new System.Collections.Generic.HashSet<long>(result.Resolution.Select(r => r.ResolutionID));
+            if (fIncludeAttachment)
+                lock (s.Store.Lock) Store.CopyRows(result, Live(s.Store.Db.Attachment).Where(r => r["ResolutionID"] != DBNull.Value && ids.Contains(Convert.ToInt64(r["ResolutionID"]))));
+            result.AcceptChanges();
+            return result;
         }
 
         [WebMethod]

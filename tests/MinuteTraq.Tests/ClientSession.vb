@@ -292,6 +292,7 @@ Public Module ClientSession
         oRow.FullNumResetPolicyID = M2Common.FormalNumberResetPolicyX.Yearly
         oRow.FullNumFormat = "{YEAR}-{NUM}"
         oRow.LegiFileTypeName = "Ordinance " & Guid.NewGuid.ToString("N").Substring(0, 8)
+        oRow.PrintoutTemplateID = CInt(MinuteTraqData.DefaultTemplateFromType(M2Common.TemplateType.ResolutionPrintout)) ' its editor requires one
         If sRequiredText IsNot Nothing Then
             oRow.UserText1Label = sRequiredText
             oRow.UserText1Required = True

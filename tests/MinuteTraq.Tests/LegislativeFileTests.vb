@@ -341,8 +341,47 @@ Public Class LegislativeFileTests
         Assert.AreEqual(M2Common.ResolutionApprovalStatus.Completed, CType(oSaved.ResolutionApprovalStatusID, M2Common.ResolutionApprovalStatus), String.Join(" | ", oBoxes))
     End Sub
 
+    ''' <summary>
+    ''' Search list > select two files with a target meeting, one with an attachment > Generate Mini-Packet, with the
+    ''' attachments: the server sends the files and the attachment, and the printouts are made. (Printout mode opens each
+    ''' printout, which under Mono finds no program, so here the packet stops at the first.)
+    ''' </summary>
+    <Test>
+    Public Sub MiniPacketFromTheListFetchesTheFilesAndAttachmentsAndMakesThePrintouts()
+        Dim oBoxes = ClientSession.AnswerMessageBoxes(DialogResult.Yes)
+        Dim sKey = Guid.NewGuid.ToString("N").Substring(0, 10)
+        Dim iMeeting = ClientSession.AddMeeting(Today.AddYears(170).AddDays(New Random(Guid.NewGuid.GetHashCode).Next(0, 30000)).AddHours(18))
+        Dim aFiles = {AddFile("Parks budget " & sKey, iMeeting), AddFile("Street lights " & sKey, iMeeting)}
+        Dim ds As New M2Common.DB
+        Dim oAttachment = ds.Attachment.NewAttachmentRow
+        oAttachment.ResolutionID = aFiles(0)
+        oAttachment.Title = "Site plan"
+        oAttachment.AttachmentTypeID = MinuteTraqMisc.Enums.AttachmentType.File
+        oAttachment.IncludeAgendaID = M2Common.AttachmentIncludeOption.Include
+        oAttachment.FileFormat = "txt"
+        oAttachment.FileData = System.Text.Encoding.UTF8.GetBytes("Site plan")
+        oAttachment.FileUpdated = Now
+        ds.Attachment.AddAttachmentRow(oAttachment)
+        Dim iAttachment = Main.Data.AttachmentUpdate(ds).Attachment(0).AttachmentID
+        IO.File.Delete(Main.Data.GetCachedFilePath(M2Common.DataFileType.Attachment, iAttachment))
+        Dim aPrintouts = aFiles.Select(Function(id) Main.Data.GetTempWorkFilePath("Printout-" & id & "-" & CInt(MinuteTraqData.DefaultTemplateFromType(M2Common.TemplateType.ResolutionPrintout)) & ".doc")).ToArray
+        Array.ForEach(aPrintouts, AddressOf IO.File.Delete) ' an earlier run's
+
+        Main.App.OpenResolutionList(0)
+        Dim oList = ClientSession.OpenedForm(Of frmResolutionList)()
+        oList.txtText.Text = sKey
+        oList.cmdRefresh.PerformClick()
+        ClientSession.DoEvents()
+        oList.gridMain.Selected.Rows.AddRange(oList.gridMain.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).ToArray)
+        Assert.AreEqual(2, oList.gridMain.Selected.Rows.Count)
+        ClientSession.ClickTool(oList.tbForm, "ResolutionMiniPacket")
+
+        Assert.IsTrue(IO.File.Exists(Main.Data.GetCachedFilePath(M2Common.DataFileType.Attachment, iAttachment)), "The attachment is fetched. " & String.Join(" | ", oBoxes))
+        Assert.IsTrue(aPrintouts.Any(AddressOf IO.File.Exists), "A printout is made. " & String.Join(" | ", oBoxes))
+    End Sub
+
     ''' <summary>A legislative file of a new type and category, stored through the data layer (its title made unique).</summary>
-    Private Shared Function AddFile(ByVal sShortTitle As String) As Long
+    Private Shared Function AddFile(ByVal sShortTitle As String, Optional ByVal iMeetingID As Integer = 0) As Long
         Dim ds As New M2Common.DB
         Dim oRow = ds.Resolution.NewResolutionRow
         oRow.LegiFileTypeID = NewLegiFileType()
@@ -353,6 +392,7 @@ Public Class LegislativeFileTests
         oRow.InitiatorUserID = M2Common.Main.Master.CurrentUser.UserID
         oRow.DepartmentID = M2Common.Main.Master.CurrentUserPrimeDepartmentID()
         oRow.FileFormat = "rtf"
+        If iMeetingID <> 0 Then oRow.MeetingID = iMeetingID
         ds.Resolution.AddResolutionRow(oRow)
         Return Main.Data.ResolutionUpdate(ds).Resolution(0).ResolutionID
     End Function

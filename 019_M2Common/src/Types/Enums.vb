@@ -96,6 +96,9 @@ Public Enum DataFileType As Byte
     MinutesMeta = 44
     MinutesFileMeta = 44
     MinutesMetaPublic = 45
+    ' the mini-packet's attachments, cached as Attachment (017 MiniPacketGet_FromIDList); declared here, where
+    ' ToString keeps the agenda and minutes values' names telling them apart (IWithFile.GetFileFormat)
+    MiniPacket = Attachment
     MinutesMetaBoard = 46
     BoardMinutesMeta = 46
     MinutesMetaStaff = 47
@@ -155,7 +158,6 @@ Public Enum DataFileType As Byte
     FullMinutesHeader = 78
     ItemLegiFile = 79
     LegislativeFilePrintout = 81
-    MiniPacket = 82
     MinutesAppendix = 83
     MinutesContent = 84
     MinutesCover = 85

@@ -524,7 +524,6 @@ Namespace Enums
         FullMinutesHeader = 78
         ItemLegiFile = 79
         LegislativeFilePrintout = 81
-        MiniPacket = 82
         MinutesAppendix = 83
         MinutesContent = 84
         MinutesCover = 85
@@ -549,6 +548,7 @@ Namespace Enums
         SpeakerSignupPacket = 105
         StaffAgendaHeaderFooter = 106
         StaffMinutesHeaderFooter = 107
+        MiniPacket = Attachment ' as in M2Common; last, so ToString gives the names it gave
     End Enum
 #End Region
 
