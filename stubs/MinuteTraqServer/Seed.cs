@@ -144,7 +144,7 @@ namespace MinuteTraqServer
             s.AddRow("UserAccount", r =>
             {
                 r["UserTypeID"] = (byte)LM.Auth.Models.UserType.Viewer;
-                r["UserName"] = "Anonymous"; r["UserLogin"] = "Anonymous"; r["Password"] = "";
+                r["UserName"] = "Anonymous"; r["UserLogin"] = "Anonymous"; r["Password"] = ""; r["Salutation"] = "";
                 r["FirstName"] = "Anonymous"; r["LastName"] = "Viewer"; r["Updated"] = DateTime.Now;
             });
             s.AddRow("UserDepartment", r => { r["UserID"] = admin["UserID"]; r["DepartmentID"] = clerk["DepartmentID"]; r["Prime"] = true; r["Initiator"] = true; r["Preparer"] = true; r["Approver"] = true; });
@@ -167,7 +167,7 @@ namespace MinuteTraqServer
             s.AddRow("UserAccount", r =>
             {
                 r["UserTypeID"] = (byte)LM.Auth.Models.UserType.EBSync;
-                r["UserName"] = login; r["UserLogin"] = login; r["Password"] = password;
+                r["UserName"] = login; r["UserLogin"] = login; r["Password"] = password; r["Salutation"] = "";
                 r["FirstName"] = firstName; r["LastName"] = lastName; r["Updated"] = DateTime.Now;
             });
         }

@@ -114,6 +114,17 @@ Public Class PeopleFormsTests
         Assert.AreEqual(sLogin, ClientSession.OpenedForm(Of frmUserAccount)().txtUserLogin.Text, "The account opens in its editor.")
     End Sub
 
+    ''' <summary>The boardroom's seeded system accounts (display station, kiosk) open in the user account editor.</summary>
+    <Test>
+    Public Sub SeededSystemAccountsOpenInTheUserAccountEditor()
+        Dim oBoxes = ClientSession.AnswerMessageBoxes(DialogResult.OK)
+        For Each sLogin In {"display_station", "MIBEVEL_EBKiosk"}
+            Main.App.OpenUserAccount(Main.Data.UserAccountGet(0).UserAccount.Single(Function(u) u.UserLogin = sLogin).UserID)
+            Assert.AreEqual(sLogin, ClientSession.OpenedForm(Of frmUserAccount)().txtUserLogin.Text, String.Join(" | ", oBoxes))
+        Next
+        CollectionAssert.IsEmpty(oBoxes)
+    End Sub
+
     <Test>
     Public Sub NewUserAccountLogsInWithItsPasswordAndAnEditIsKept()
         Dim sLogin As String = "clerk" & Guid.NewGuid.ToString("N").Substring(0, 12)
