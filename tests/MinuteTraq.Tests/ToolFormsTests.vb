@@ -221,11 +221,11 @@ Public Class ToolFormsTests
                                                    f.txtDateTo.Value = dMeeting.Date
                                                    f.chkIncludeUnfinalizedMinustes.Checked = True
                                                    f.cmdBuild.PerformClick()
-                                                   ' The build runs on a thread of its own; the copy buttons wait for it.
+                                                   ' The build runs on a thread of its own (the copy buttons are enabled until it starts); they wait for it.
                                                    Dim dUntil = Now.AddSeconds(60)
                                                    Dim oPoll As New Timer With {.Interval = 200}
                                                    AddHandler oPoll.Tick, Sub()
-                                                                              If Not f.cmdCopyToCD.Enabled AndAlso Now < dUntil Then Exit Sub
+                                                                              If Not (f.lblStatus.Text = "Build Completed." AndAlso f.cmdCopyToCD.Enabled) AndAlso Now < dUntil Then Exit Sub
                                                                               oPoll.Dispose()
                                                                               sStatus = f.lblStatus.Text
                                                                               oCDMessages = ClientSession.AnswerMessageBoxes(DialogResult.Cancel)
