@@ -436,6 +436,7 @@ Partial Public Class frmMinutes
                             oLegalNotice.FileFormat = oResolution.FileFormat
                             oLegalNotice.FileData = M2Common.Util.ReadBinaryFile(Main.Data.GetCachedResolutionPath(oResolution.ResolutionID))
                         End If
+                        oLegalNotice.FileUpdated = Now() ' the data layer caches the notice's file under its time
                         dsMain.LegalNotice.AddLegalNoticeRow(oLegalNotice)
                     End If
                     oLegalNotice.Publish = txtLegalNoticePublish.ValueDateTime

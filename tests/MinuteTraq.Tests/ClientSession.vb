@@ -303,8 +303,8 @@ Public Module ClientSession
         Return iID
     End Function
 
-    ''' <summary>A category of the stand-in server, offered for every file type and department (with the default function given).</summary>
-    Public Function NewCategory(Optional iFunction As Integer = 0) As Integer
+    ''' <summary>A category of the stand-in server, offered for every file type and department (with the default function and legal notice type given).</summary>
+    Public Function NewCategory(Optional iFunction As Integer = 0, Optional iLegalNoticeType As Integer = 0) As Integer
         Dim ds As New M2Common.DB
         Dim oRow = ds.ResolutionCategory.NewResolutionCategoryRow
         oRow.ResolutionCategoryName = "Parks " & Guid.NewGuid.ToString("N").Substring(0, 8)
@@ -312,6 +312,7 @@ Public Module ClientSession
         oRow.VisibleAllDepartments = True
         oRow.Inactive = False
         If iFunction <> 0 Then oRow.FunctionalCategoryID = iFunction
+        If iLegalNoticeType <> 0 Then oRow.LegalNoticeTypeID = iLegalNoticeType
         ds.ResolutionCategory.AddResolutionCategoryRow(oRow)
         Return Main.Data.ResolutionCategoryUpdate(ds).ResolutionCategory(0).ResolutionCategoryID
     End Function

@@ -310,7 +310,7 @@ Public Class LegislationFormsTests
 #Region "Helpers"
 
     ''' <summary>A legal notice type saved on the server through the data layer (a notice needs one).</summary>
-    Private Shared Function NewLegalNoticeType() As Integer
+    Friend Shared Function NewLegalNoticeType() As Integer
         Dim ds As New M2Common.DB
         Dim oType = ds.LegalNoticeType.NewLegalNoticeTypeRow
         oType.LegalNoticeTypeName = "Notice type " & Guid.NewGuid.ToString("N")

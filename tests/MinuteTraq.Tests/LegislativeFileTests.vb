@@ -407,11 +407,11 @@ Public Class LegislativeFileTests
     End Sub
 
     ''' <summary>A legislative file of a new type and category, stored through the data layer (its title made unique).</summary>
-    Private Shared Function AddFile(ByVal sShortTitle As String, Optional ByVal iMeetingID As Integer = 0) As Long
+    Friend Shared Function AddFile(ByVal sShortTitle As String, Optional ByVal iMeetingID As Integer = 0, Optional ByVal iCategoryID As Integer = 0) As Long
         Dim ds As New M2Common.DB
         Dim oRow = ds.Resolution.NewResolutionRow
         oRow.LegiFileTypeID = NewLegiFileType()
-        oRow.ResolutionCategoryID = NewCategory()
+        oRow.ResolutionCategoryID = If(iCategoryID <> 0, iCategoryID, NewCategory())
         oRow.Title = sShortTitle & " " & Guid.NewGuid.ToString("N")
         oRow.ShortTitle = sShortTitle
         oRow.PreparerUserID = M2Common.Main.Master.CurrentUser.UserID

@@ -53,6 +53,34 @@ Public Class MinutesMakerTests
         Assert.IsFalse(oMinutes.HasChanges, "The minutes open as saved.")
     End Sub
 
+    ''' <summary>A legislative file's item given a publish date makes its legal notice (Pending), saved with the minutes; the notice then opens in its editor with its status.</summary>
+    <Test>
+    Public Sub LegalNoticeMadeForAFileItemIsSavedAndOpensWithItsStatus()
+        Dim oBoxes = ClientSession.AnswerMessageBoxes(DialogResult.OK)
+        Dim iMeeting = ClientSession.AddMeeting(New Date(2300, 1, 1).AddDays(New Random(Guid.NewGuid.GetHashCode).Next(1, 300000)).AddHours(18))
+        Dim iFile = LegislativeFileTests.AddFile("Zoning change", iMeeting, ClientSession.NewCategory(0, LegislationFormsTests.NewLegalNoticeType()))
+        Dim dsFile = Main.Data.ResolutionGet(iFile) ' its document, which the notice copies
+        dsFile.Resolution.FindByResolutionID(iFile).FileData = System.Text.Encoding.ASCII.GetBytes("{\rtf1 Zoning change}")
+        dsFile.Resolution.FindByResolutionID(iFile).FileUpdated = Now
+        Main.Data.ResolutionUpdate(CType(dsFile.GetChanges, M2Common.DB))
+        Main.App.OpenMinutes(0, iMeeting)
+        Dim oMinutes As frmMinutes = Main.App.Minutes
+        ClientSession.DoEvents()
+        oMinutes.gridResolutions.Selected.Rows.AddRange(oMinutes.gridResolutions.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Where(Function(r) CLng(r.Cells("ResolutionID").Value) = iFile).ToArray)
+        ClientSession.ClickTool(oMinutes.tbForm, "MinutesAddResolution")
+        oMinutes.treeMain.Nodes(0).Selected = True
+        ClientSession.DoEvents()
+        oMinutes.txtLegalNoticePublish.Value = Today.AddDays(10)
+        ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
+        Dim iNotice = oMinutes.dsMain.LegalNotice.Cast(Of M2Common.DB_1_0.LegalNoticeRow).Single().LegalNoticeID
+        Assert.AreEqual(CByte(M2Common.LegalNoticeStatus.Pending), Main.Data.LegalNoticeGet(CLng(iNotice)).LegalNotice.FindByLegalNoticeID(iNotice).LegalNoticeStatusID, String.Join(" | ", oBoxes))
+
+        Main.App.OpenLegalNotice(iNotice)
+        Dim frm = ClientSession.OpenedForm(Of frmLegalNotice)()
+        Assert.AreEqual("Ready", frm.cboLegalNoticeStatusID.Text, "The notice shows its status. " & String.Join(" | ", oBoxes))
+        Assert.AreEqual(Today.AddDays(10), frm.txtPublish.ValueDateTime)
+    End Sub
+
     <Test>
     Public Sub AnItemFlaggedRedShowsTheFlagIconInTheTreeAndKeepsItWhenReopened()
         Dim iMeeting = ClientSession.AddMeeting(New Date(2300, 1, 1).AddDays(New Random(Guid.NewGuid.GetHashCode).Next(1, 300000)).AddHours(18))
