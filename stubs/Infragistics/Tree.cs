@@ -116,7 +116,8 @@ namespace Infragistics.Win.UltraWinTree
         internal void Attached() { if (ovr != null) ApplyAppearance(); else ApplyImage(); }
         public ImagesCollection LeftImages { get { return left; } }
         public ImagesCollection RightImages { get { return right; } }
-        public new TreeNodesCollection Nodes { get { return new TreeNodesCollection(base.Nodes, this); } }
+        TreeNodesCollection nodes;
+        public new TreeNodesCollection Nodes { get { return nodes ?? (nodes = new TreeNodesCollection(base.Nodes, this, null)); } }
         public new UltraTreeNode Parent { get { return base.Parent as UltraTreeNode; } }
         public TreeNodesCollection ParentNodesCollection { get { return base.Parent != null ? ((UltraTreeNode)base.Parent).Nodes : (TreeView as UltraTree)?.Nodes; } }
         public UltraTree Control { get { return TreeView as UltraTree; } }
@@ -183,7 +184,8 @@ namespace Infragistics.Win.UltraWinTree
     {
         readonly TreeNodeCollection inner;
         readonly UltraTreeNode parent;
-        internal TreeNodesCollection(TreeNodeCollection inner, UltraTreeNode parent) { this.inner = inner; this.parent = parent; }
+        readonly UltraTree tree;
+        internal TreeNodesCollection(TreeNodeCollection inner, UltraTreeNode parent, UltraTree tree) { this.inner = inner; this.parent = parent; this.tree = tree; }
         public int Count { get { return inner.Count; } }
         public UltraTreeNode this[int index] { get { return (UltraTreeNode)inner[index]; } }
         public UltraTreeNode this[string key] { get { return inner.Cast<TreeNode>().FirstOrDefault(n => n.Name == key) as UltraTreeNode; } }
@@ -198,7 +200,12 @@ namespace Infragistics.Win.UltraWinTree
         public UltraTreeNode Insert(int index, string key, string text) { return Insert(index, new UltraTreeNode(key, text)); }
         public void Remove(UltraTreeNode node) { inner.Remove(node); }
         public void RemoveAt(int index) { inner.RemoveAt(index); }
-        public void Clear() { inner.Clear(); }
+        /// <summary>Removes the nodes without selecting others meanwhile; they leave the selection.</summary>
+        public void Clear()
+        {
+            var t = tree ?? parent?.TreeView as UltraTree;
+            if (t == null) inner.Clear(); else t.RemoveNodes(inner.Clear);
+        }
         public bool Exists(string key) { return inner.ContainsKey(key); }
         public int IndexOf(UltraTreeNode node) { return inner.IndexOf(node); }
         public NodeEnumerator GetEnumerator() { return new NodeEnumerator(inner.Cast<UltraTreeNode>().ToList()); }
@@ -238,11 +245,12 @@ namespace Infragistics.Win.UltraWinTree
     {
         readonly SelectedNodesCollection selected;
         readonly Dictionary<object, string> imageKeys = new Dictionary<object, string>();
-        bool inSelect;
-        public UltraTree() { selected = new SelectedNodesCollection(this); HideSelection = false; FullRowSelect = false; }
+        readonly TreeNodesCollection nodes;
+        bool inSelect, inRemove;
+        public UltraTree() { selected = new SelectedNodesCollection(this); nodes = new TreeNodesCollection(base.Nodes, null, this); HideSelection = false; FullRowSelect = false; }
         public virtual void BeginInit() { }
         public virtual void EndInit() { }
-        public new TreeNodesCollection Nodes { get { return new TreeNodesCollection(base.Nodes, null); } }
+        public new TreeNodesCollection Nodes { get { return nodes; } }
         public SelectedNodesCollection SelectedNodes { get { return selected; } }
         public Override Override { get; set; } = new Override();
         public AppearancesCollection Appearances { get; } = new AppearancesCollection();
@@ -328,10 +336,17 @@ namespace Infragistics.Win.UltraWinTree
             foreach (var o in selected.list) Paint(o, false);
             selected.list.Clear();
         }
+        /// <summary>Removes nodes with no selection of the others (TreeView's own moves on from a removed selected node).</summary>
+        internal void RemoveNodes(Action remove)
+        {
+            inRemove = true;
+            try { remove(); } finally { inRemove = false; }
+            foreach (var o in selected.list.Where(o => o.TreeView != this).ToList()) { selected.list.Remove(o); Paint(o, false); }
+        }
         protected override void OnBeforeSelect(TreeViewCancelEventArgs e)
         {
             base.OnBeforeSelect(e);
-            if (inSelect) return;
+            if (inSelect || inRemove) return;
             // the tree's own selection: a click with Ctrl adds the node to the selection
             e.Cancel = true;
             var n = e.Node as UltraTreeNode;
@@ -366,7 +381,7 @@ namespace Infragistics.Win.UltraWinTree
         public new event BeforeNodeChangedEventHandler BeforeCollapse;
         public event BeforeNodesDeletedEventHandler BeforeDelete;
         public event AfterNodeChangedEventHandler AfterActivate;
-        protected override void OnAfterSelect(TreeViewEventArgs e) { base.OnAfterSelect(e); if (e.Node is UltraTreeNode n) AfterActivate?.Invoke(this, new NodeEventArgs(n)); }
+        protected override void OnAfterSelect(TreeViewEventArgs e) { base.OnAfterSelect(e); if (!inRemove && e.Node is UltraTreeNode n) AfterActivate?.Invoke(this, new NodeEventArgs(n)); }
         protected override void OnAfterExpand(TreeViewEventArgs e) { base.OnAfterExpand(e); if (e.Node is UltraTreeNode n) AfterExpand?.Invoke(this, new NodeEventArgs(n)); }
         protected override void OnAfterCollapse(TreeViewEventArgs e) { base.OnAfterCollapse(e); if (e.Node is UltraTreeNode n) AfterCollapse?.Invoke(this, new NodeEventArgs(n)); }
         protected override void OnBeforeExpand(TreeViewCancelEventArgs e) { base.OnBeforeExpand(e); if (e.Node is UltraTreeNode n) { var a = new CancelableNodeEventArgs(n); BeforeExpand?.Invoke(this, a); e.Cancel = a.Cancel; } }

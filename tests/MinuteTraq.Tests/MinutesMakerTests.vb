@@ -53,6 +53,49 @@ Public Class MinutesMakerTests
         Assert.IsFalse(oMinutes.HasChanges, "The minutes open as saved.")
     End Sub
 
+    <Test>
+    Public Sub SaveWithTheRollCallSelectedReloadsTheOutlineAndKeepsTheRollCallSelected()
+        Dim iMeeting = ClientSession.AddMeeting(New Date(2300, 1, 1).AddDays(New Random(Guid.NewGuid.GetHashCode).Next(1, 300000)).AddHours(18))
+        IO.File.Delete(Main.Data.BackupPath & "Minutes Backup " & iMeeting & ".xml")
+        Main.App.OpenMinutes(0, iMeeting)
+        Dim oMinutes As frmMinutes = Main.App.Minutes
+        ClientSession.DoEvents()
+        ClientSession.ClickTool(oMinutes.tbForm, "MinutesAddRollCall")
+        ClientSession.ClickTool(oMinutes.tbForm, "MinutesAddStatement")
+        ClientSession.ClickTool(oMinutes.tbForm, "MinutesAddMotion")
+        ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
+        oMinutes.treeMain.Nodes(0).Selected = True
+        ClientSession.DoEvents()
+
+        ' Saving reloads the outline; clearing it selects no other item, so the items are not put back meanwhile.
+        ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
+        CollectionAssert.AreEqual({"1. Roll Call", "2. Statement", "3. Motion"}, oMinutes.treeMain.Nodes.Cast(Of Infragistics.Win.UltraWinTree.UltraTreeNode).Select(Function(n) n.Text).ToArray())
+        Assert.AreEqual("1. Roll Call", oMinutes.treeMain.SelectedNodes.Cast(Of Infragistics.Win.UltraWinTree.UltraTreeNode).Single().Text, "The roll call is still the selected item.")
+    End Sub
+
+    <Test>
+    Public Sub LeavingAnItemsTitleKeepsTheItemSelectedAndTheItemsInOrder()
+        Dim iMeeting = ClientSession.AddMeeting(New Date(2300, 1, 1).AddDays(New Random(Guid.NewGuid.GetHashCode).Next(1, 300000)).AddHours(18))
+        IO.File.Delete(Main.Data.BackupPath & "Minutes Backup " & iMeeting & ".xml")
+        Main.App.OpenMinutes(0, iMeeting)
+        Dim oMinutes As frmMinutes = Main.App.Minutes
+        ClientSession.DoEvents()
+        ClientSession.ClickTool(oMinutes.tbForm, "MinutesAddStatement")
+        ClientSession.ClickTool(oMinutes.tbForm, "MinutesAddMotion")
+        ClientSession.ClickTool(oMinutes.tbForm, "MinutesAddStatement")
+        Dim oNode = oMinutes.treeMain.Nodes(1)
+        oNode.Selected = True
+        ClientSession.DoEvents()
+        oMinutes.txtTitle.Focus()
+        oMinutes.txtTitle.Text = "Second reading"
+        oMinutes.treeMain.Focus() ' leaving the title puts it into the item
+        ClientSession.DoEvents()
+
+        CollectionAssert.AreEqual({"1. Statement", "2. Second reading", "3. Statement"}, oMinutes.treeMain.Nodes.Cast(Of Infragistics.Win.UltraWinTree.UltraTreeNode).Select(Function(n) n.Text).ToArray())
+        Assert.AreSame(oNode, oMinutes.treeMain.SelectedNodes(0), "The item stays the selected one.")
+        Assert.AreEqual("Second reading", oMinutes.txtTitle.Text)
+    End Sub
+
     ''' <summary>A legislative file's item given a publish date makes its legal notice (Pending), saved with the minutes; the notice then opens in its editor with its status.</summary>
     <Test>
     Public Sub LegalNoticeMadeForAFileItemIsSavedAndOpensWithItsStatus()
