@@ -653,27 +653,28 @@ namespace Infragistics.Win.UltraWinToolbars
             var cms = new ContextMenuStrip();
             cms.Opening += (s, e) =>
             {
-                var built = BuildPopup(popupKey, c);
                 cms.Items.Clear();
-                if (built == null) { e.Cancel = true; return; }
-                while (built.Items.Count > 0) cms.Items.Add(built.Items[0]);
-                e.Cancel = cms.Items.Count == 0;
+                e.Cancel = !FillPopup(cms.Items, popupKey, c) || cms.Items.Count == 0;
             };
             c.ContextMenuStrip = cms;
         }
 
         /// <summary>A context menu holding the tools of the popup menu tool of this key.</summary>
-        internal ContextMenuStrip BuildPopup(string key) { return BuildPopup(key, null); }
-        internal ContextMenuStrip BuildPopup(string key, Control source)
+        internal ContextMenuStrip BuildPopup(string key)
+        {
+            var cms = new ContextMenuStrip();
+            return FillPopup(cms.Items, key, null) ? cms : null;
+        }
+        /// <summary>Fills a menu with the tools of the popup menu tool of this key (False when there is none or its drop-down is cancelled).</summary>
+        bool FillPopup(ToolStripItemCollection target, string key, Control source)
         {
             var popup = tools.Find(key) as PopupMenuTool;
-            if (popup == null) return null;
+            if (popup == null) return false;
             var e = new BeforeToolDropdownEventArgs(popup, source);
             OnBeforeToolDropdown(e);
-            if (e.Cancel) return null;
-            var cms = new ContextMenuStrip();
-            FillMenu(cms.Items, popup.Tools);
-            return cms;
+            if (e.Cancel) return false;
+            FillMenu(target, popup.Tools);
+            return true;
         }
 
         internal void RefreshTool(string key)

@@ -96,6 +96,29 @@ Public Class MinutesMakerTests
         Assert.AreEqual("Second reading", oMinutes.txtTitle.Text)
     End Sub
 
+    <Test>
+    Public Sub TheOutlinesContextMenuOpensAndItsToolsRun()
+        Dim iMeeting = ClientSession.AddMeeting(New Date(2300, 1, 1).AddDays(New Random(Guid.NewGuid.GetHashCode).Next(1, 300000)).AddHours(18))
+        IO.File.Delete(Main.Data.BackupPath & "Minutes Backup " & iMeeting & ".xml")
+        Main.App.OpenMinutes(0, iMeeting)
+        Dim oMinutes As frmMinutes = Main.App.Minutes
+        ClientSession.DoEvents()
+        ClientSession.ClickTool(oMinutes.tbForm, "MinutesTreeNewSection")
+        oMinutes.treeMain.Nodes(0).Selected = True
+        ClientSession.DoEvents()
+
+        ' A right-click shows the tree's menu (as Control does on WM_CONTEXTMENU); the section's own item is there.
+        Dim oMenu = oMinutes.treeMain.ContextMenuStrip
+        oMenu.Show(oMinutes.treeMain, oMinutes.treeMain.Nodes(0).Bounds.Location)
+        ClientSession.DoEvents()
+        Dim oSignUp = oMenu.Items.OfType(Of ToolStripMenuItem).Single(Function(i) i.Text = "Allow Speaker Sign Up")
+        oSignUp.ShowDropDown()
+        oSignUp.DropDownItems.OfType(Of ToolStripItem).Single(Function(i) i.Text = "Sign up for Items Only").PerformClick()
+        oMenu.Close()
+        ClientSession.DoEvents()
+        Assert.AreEqual(MinuteTraqMisc.Enums.SpeakerSignupPolicy.AllowSpeaker, MinuteTraqMisc.FieldsWithoutSchema.GetSpeakerSignupPolicy(oMinutes.dsMain.MinutesItem(0)), "The tool ran on the section.")
+    End Sub
+
     ''' <summary>A legislative file's item given a publish date makes its legal notice (Pending), saved with the minutes; the notice then opens in its editor with its status.</summary>
     <Test>
     Public Sub LegalNoticeMadeForAFileItemIsSavedAndOpensWithItsStatus()
