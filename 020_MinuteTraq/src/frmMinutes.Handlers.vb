@@ -111,4 +111,14 @@ Partial Public Class frmMinutes
 
 #End Region
 
+#Region " Toolbar dropdowns "
+
+    ''' <summary>The tree's menu shows the selected item's speaker sign-up state, the time grid's what its active item allows.</summary>
+    Private Sub tbForm_BeforeToolDropdown(ByVal sender As Object, ByVal e As BeforeToolDropdownEventArgs) Handles tbForm.BeforeToolDropdown
+        If mSpeakerSignupTreeHandler.HandleBeforeToolDropdown(e.Tool.Key, GetSelectedItem()) Then Return
+        mTimeGridHelper.HandleBeforeToolDropdown(e.Tool.Key)
+    End Sub
+
+#End Region
+
 End Class

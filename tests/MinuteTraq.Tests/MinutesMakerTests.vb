@@ -97,26 +97,32 @@ Public Class MinutesMakerTests
     End Sub
 
     <Test>
-    Public Sub TheOutlinesContextMenuOpensAndItsToolsRun()
+    Public Sub TheOutlinesContextMenuOpensAndItsToolsRunOnTheSelectedItem()
         Dim iMeeting = ClientSession.AddMeeting(New Date(2300, 1, 1).AddDays(New Random(Guid.NewGuid.GetHashCode).Next(1, 300000)).AddHours(18))
         IO.File.Delete(Main.Data.BackupPath & "Minutes Backup " & iMeeting & ".xml")
         Main.App.OpenMinutes(0, iMeeting)
         Dim oMinutes As frmMinutes = Main.App.Minutes
         ClientSession.DoEvents()
         ClientSession.ClickTool(oMinutes.tbForm, "MinutesTreeNewSection")
-        oMinutes.treeMain.Nodes(0).Selected = True
-        ClientSession.DoEvents()
+        ClientSession.ClickTool(oMinutes.tbForm, "MinutesTreeNewSection")
 
-        ' A right-click shows the tree's menu (as Control does on WM_CONTEXTMENU); the section's own item is there.
-        Dim oMenu = oMinutes.treeMain.ContextMenuStrip
-        oMenu.Show(oMinutes.treeMain, oMinutes.treeMain.Nodes(0).Bounds.Location)
-        ClientSession.DoEvents()
-        Dim oSignUp = oMenu.Items.OfType(Of ToolStripMenuItem).Single(Function(i) i.Text = "Allow Speaker Sign Up")
-        oSignUp.ShowDropDown()
-        oSignUp.DropDownItems.OfType(Of ToolStripItem).Single(Function(i) i.Text = "Sign up for Items Only").PerformClick()
-        oMenu.Close()
-        ClientSession.DoEvents()
-        Assert.AreEqual(MinuteTraqMisc.Enums.SpeakerSignupPolicy.AllowSpeaker, MinuteTraqMisc.FieldsWithoutSchema.GetSpeakerSignupPolicy(oMinutes.dsMain.MinutesItem(0)), "The tool ran on the section.")
+        ' Each section in turn: a right-click shows the tree's menu (as Control does on WM_CONTEXTMENU), whose
+        ' "Allow Speaker Sign Up" shows that section's own state; its "Sign up for Items Only" sets it.
+        For Each oNode In oMinutes.treeMain.Nodes
+            oNode.Selected = True
+            ClientSession.DoEvents()
+            Dim oMenu = oMinutes.treeMain.ContextMenuStrip
+            oMenu.Show(oMinutes.treeMain, oNode.Bounds.Location)
+            ClientSession.DoEvents()
+            Dim oSignUp = oMenu.Items.OfType(Of ToolStripMenuItem).Single(Function(i) i.Text = "Allow Speaker Sign Up")
+            oSignUp.ShowDropDown()
+            oSignUp.DropDownItems.OfType(Of ToolStripItem).Single(Function(i) i.Text = "Sign up for Items Only").PerformClick()
+            oMenu.Close()
+            ClientSession.DoEvents()
+        Next
+        For Each oItem As M2Common.DB_1_0.MinutesItemRow In oMinutes.dsMain.MinutesItem
+            Assert.AreEqual(MinuteTraqMisc.Enums.SpeakerSignupPolicy.AllowSpeaker, MinuteTraqMisc.FieldsWithoutSchema.GetSpeakerSignupPolicy(oItem), "The tool ran on the section.")
+        Next
     End Sub
 
     ''' <summary>A legislative file's item given a publish date makes its legal notice (Pending), saved with the minutes; the notice then opens in its editor with its status.</summary>
