@@ -235,6 +235,10 @@ namespace Tallerio.Components.CommunicationWrapper
                     {
                         disposeChannel((IClientChannel)_eventChannel, _eventChannelFactory);
                         _eventChannel = null;
+                        // Under Mono closing the channel disposed its factory's inner factory, so the new channel
+                        // comes from a new factory of the same binding and address.
+                        _eventChannelFactory.Abort();
+                        _eventChannelFactory = new DuplexChannelFactory<IEventServer>(_eventClient, _eventChannelFactory.Endpoint.Binding, _eventChannelFactory.Endpoint.Address);
                     }
 
                     _eventChannel = _eventChannelFactory.CreateChannel();
