@@ -400,7 +400,7 @@ Module Util
 
     Public ReadOnly Property DownloadedUpdateFolderPath() As String
         Get
-            Dim sFolder As String = System.Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\MIBEVEL\MinuteTraq"
+            Dim sFolder As String = System.IO.Path.Combine(System.Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), "MIBEVEL", "MinuteTraq")
             If System.IO.Directory.Exists(sFolder) = False Then
                 Try
                     sFolder = System.IO.Directory.CreateDirectory(sFolder).FullName

@@ -251,9 +251,9 @@ Public Class frmUpdate
         Dim sLogPath As String
 
         If UpdateType = frmUpdate.RunUpdateType.MediaTraqService Then
-            sLogPath = M2Common.Util.VerifyDir(DestinationPath & "\Logs", True) & "\runupdate_log.txt"
+            sLogPath = Path.Combine(M2Common.Util.VerifyDir(DestinationPath & "\Logs", True), "runupdate_log.txt")
         Else
-            sLogPath = Util.DownloadedUpdateFolderPath.TrimEnd("\"c) & "\runupdate_log.txt"
+            sLogPath = Path.Combine(Util.DownloadedUpdateFolderPath, "runupdate_log.txt")
         End If
 
         ' Add Trace

@@ -12,7 +12,7 @@ Public Class ConfigOverride
         Get
             ' The settings file lives in the current user's roaming application data folder,
             ' so each Windows user keeps a separate copy.
-            Return M2Common.Util.VerifyDir(System.Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\MIBEVEL\MinuteTraq\", False) & "\AccelaIntegration.config"
+            Return IO.Path.Combine(M2Common.Util.VerifyDir(System.Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\MIBEVEL\MinuteTraq\", False), "AccelaIntegration.config")
         End Get
     End Property
 

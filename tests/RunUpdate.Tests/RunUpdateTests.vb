@@ -70,16 +70,15 @@ Public Class RunUpdateTests
         EndProcess(moProgram)
         moRunUpdate = Nothing
         moProgram = Nothing
-        ' The "\" separators of RunUpdate's paths put its log and settings beside the config folder
         If Directory.Exists(msFolder) Then Directory.Delete(msFolder, True)
     End Sub
 
 #Region "Helpers"
 
-    ''' <summary>The log file, named as RunUpdate names it</summary>
+    ''' <summary>The log file: runupdate_log.txt in the settings folder</summary>
     Private ReadOnly Property LogPath As String
         Get
-            Return msConfigHome & "\MIBEVEL\MinuteTraq\runupdate_log.txt"
+            Return Path.Combine(msConfigHome, "MIBEVEL", "MinuteTraq", "runupdate_log.txt")
         End Get
     End Property
 
