@@ -162,6 +162,7 @@ Partial Public Class MinuteTraqApp
         Main.Data.Connect(Secure, Server, Agency, Timeout, LM.Auth.Models.UserType.Basic, UserLogin, Password)
         ' The lists the forms pick from (departments, meetings, users...) come with the startup data.
         Main.Data.StartupDataGet()
+        LoadTallerioPlatformSettings(New ElteVia.RemoteClient.AgencyPresentationServiceRemote(M2Common.Main.Master.ConnectionInfo, Function() Main.Data.Connected).StartupData().LicenseInfo)
         ConnectSecure = Secure
         ConnectServer = Server
         ConnectAgency = Agency
@@ -171,6 +172,16 @@ Partial Public Class MinuteTraqApp
         PutOption("ConnectAutoConnect", AutoConnect AndAlso RememberPassword)
         SaveUserOptions()
         If MainForm IsNot Nothing Then MainForm.RefreshControls()
+    End Sub
+
+    ''' <summary>
+    ''' The media-platform options of the agency's licence, and the platform's system settings (host, key, portal
+    ''' views) from the server when the platform integration is on.
+    ''' </summary>
+    Public Sub LoadTallerioPlatformSettings(ByVal LicenseInfo As ElteVia.PresentationModels.AgencyModels.AgencyLicenseInfo)
+        mfTallerioIntegrationEnabled = LicenseInfo.TallerioPlatformIntegrationEnabled
+        mfUseTallerioStreamingEngine = LicenseInfo.UseTallerioStreamingEngine
+        moTallerioSystemSettings = If(mfTallerioIntegrationEnabled, New ElteVia.RemoteClient.TallerioIntegrationPresentationServiceRemote(M2Common.Main.Master.ConnectionInfo, Function() Main.Data.Connected).GetSettingsSystem(), Nothing)
     End Sub
 
     ''' <summary>

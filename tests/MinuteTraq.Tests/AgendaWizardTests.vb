@@ -120,6 +120,67 @@ Public Class AgendaWizardTests
     End Sub
 
     <Test>
+    Public Sub AgendaSyncRunsWithThePlatformSettingsOnceTheLicenceHasTheOption()
+        ' The server grants no licence: connected, the platform option is off and no settings are loaded.
+        Assert.IsFalse(Main.App.TallerioPlatformIntegrationEnabled)
+        Assert.IsNull(Main.App.TallerioSystemSettings)
+        ' The agency's platform settings on the server (the stand-in server as the platform host).
+        Using oClient As New Net.WebClient
+            oClient.Headers("Authorization") = M2Common.Main.Master.ConnectionInfo.AuthorizationHeader
+            oClient.Headers("Content-Type") = "application/json"
+            oClient.UploadString("http://" & ClientSession.Server & "/api/Internal/TallerioIntegration/Settings/System", "PATCH",
+                                 "{""TallerioPlatformHost"":""" & ClientSession.Server & """,""MemaPresharedKey"":""key"",""MemaPresharedKeyType"":""Bearer""}")
+        End Using
+        Dim iMeeting = ClientSession.AddMeeting(UniqueDay())
+        Dim frm = NewAgendaWithItems(iMeeting)
+        ClientSession.ClickTool(frm.tbForm, "FileSave")
+        frm.Close()
+        ' published (only a published agenda is synced)
+        Dim ds = Main.Data.AgendaGet(0, iMeeting)
+        ds.Agenda(0).WebUpload = Now.AddMinutes(-1)
+        Main.Data.AgendaUpdate(ds)
+        Dim oLicense = New ElteVia.RemoteClient.AgencyPresentationServiceRemote(M2Common.Main.Master.ConnectionInfo, Function() Main.Data.Connected).StartupData().LicenseInfo
+        Try
+            ' Behind the licence check: the licence info with the option, as the server would give it.
+            oLicense.TallerioPlatformIntegrationEnabled = True
+            Main.App.LoadTallerioPlatformSettings(oLicense)
+            Assert.AreEqual(ClientSession.Server, Main.App.TallerioSystemSettings.TallerioPlatformHost)
+
+            Main.App.OpenAgenda(0, iMeeting)
+            ClientSession.DoEvents()
+            Dim sMessages As String = Nothing
+            ClientSession.OnShown(Of frmGPProgress)(Sub(f)
+                                                        ' it closes itself when the sync is done, and stays open with an error
+                                                        Dim oPoll As New Timer With {.Interval = 100}
+                                                        AddHandler oPoll.Tick, Sub()
+                                                                                   If Not f.cmdClose.Enabled Then Exit Sub
+                                                                                   oPoll.Stop()
+                                                                                   sMessages = f.txtMessages.Text
+                                                                                   If Not f.IsDisposed Then f.cmdClose.PerformClick()
+                                                                               End Sub
+                                                        oPoll.Start()
+                                                    End Sub)
+            ' The test host has no entry assembly, so System.Web took over the configuration once the server was connected
+            ' and the host's .config (the caption service's endpoint, as the program's) is no longer read: it is for the sync.
+            Dim oChange = GetType(Configuration.ConfigurationManager).GetMethod("ChangeConfigurationSystem", Reflection.BindingFlags.Static Or Reflection.BindingFlags.NonPublic)
+            Dim oWebConfig = oChange.Invoke(Nothing, {Activator.CreateInstance(GetType(Configuration.ConfigurationManager).Assembly.GetType("System.Configuration.ClientConfigurationSystem"), True)})
+            Try
+                ClientSession.ClickMenu(Main.App.Agenda, "Actions", "Platform Sync")
+
+                Dim oEvent = New ElteVia.RemoteClient.TallerioIntegrationPresentationServiceRemote(M2Common.Main.Master.ConnectionInfo, Function() Main.Data.Connected).GetMeeting(iMeeting).EventSyncDetails
+                Assert.IsNotNull(oEvent, "The meeting's event is recorded. " & sMessages)
+                Dim oPlatform = TallerioPlatformClient.GPDataClient.CreateAndConnect(ClientSession.Server, "key", "Bearer")
+                Assert.IsNotNull(oPlatform.GetEventByID(CInt(oEvent.GPRemoteID)), "The event is on the platform the settings name.")
+            Finally
+                oChange.Invoke(Nothing, {oWebConfig})
+            End Try
+        Finally
+            oLicense.TallerioPlatformIntegrationEnabled = False
+            Main.App.LoadTallerioPlatformSettings(oLicense)
+        End Try
+    End Sub
+
+    <Test>
     Public Sub AnUntouchedNewAgendaClosesWithoutAsking()
         Dim iMeeting = ClientSession.AddMeeting(UniqueDay())
         ClientSession.StartMessageWatch()
