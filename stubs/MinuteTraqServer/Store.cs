@@ -299,8 +299,8 @@ namespace MinuteTraqServer
 
         /// <summary>
         /// Saves the added, changed and deleted rows of a client's DataSet. Added rows get keys of
-        /// the server (and rows that point at them through the DataSet's relations follow). Returns
-        /// the rows as saved.
+        /// the server (and rows that point at them through the DataSet's relations follow); a changed
+        /// row with no file (FileData columns) keeps the stored one. Returns the rows as saved.
         /// </summary>
         public DB_1_0 Update(DataSet ds, int userId)
         {
@@ -369,6 +369,8 @@ namespace MinuteTraqServer
                             DataColumn sc = st.Columns[c.ColumnName];
                             if (sc == null || (!fNew && sc.ReadOnly)) continue;
                             if (st.TableName == "UserAccount" && sc.ColumnName == "Password" && !fNew && (string.IsNullOrEmpty(r[c] as string) || (string)r[c] == PasswordHash(target[sc] as string))) continue;
+                            // a saved record's file stays when the row brings none (the client sends its file only when it changed)
+                            if (!fNew && r[c] == DBNull.Value && sc.DataType == typeof(byte[]) && sc.ColumnName.StartsWith("FileData", StringComparison.Ordinal)) continue;
                             target[sc] = r[c] == DBNull.Value ? DBNull.Value : ToColumnType(sc, r[c]);
                         }
                         if (st.Columns.Contains("Updated")) target["Updated"] = dNow;

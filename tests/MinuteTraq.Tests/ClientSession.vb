@@ -173,6 +173,13 @@ Public Module ClientSession
         Return sPath
     End Function
 
+    ''' <summary>The files the session keeps (its cache and work files) are gone, as a second user (another HOME and temp folder) starts without them.</summary>
+    Public Sub RemoveLocalFiles()
+        For Each sFile In {Main.Data.CachePath, Main.Data.WorkPath}.SelectMany(Function(d) IO.Directory.GetFiles(d, "*", IO.SearchOption.AllDirectories))
+            IO.File.Delete(sFile)
+        Next
+    End Sub
+
     ''' <summary>Answers the next file dialog (Open) with the file, typed in as the user does.</summary>
     Public Sub OnFileDialog(sPath As String)
         OnShown(Of Form)(Sub(f)

@@ -292,6 +292,28 @@ Public Class LegislativeFileTests
         StringAssert.Contains("has changed", oBoxes(0))
     End Sub
 
+    ''' <summary>A file opened by a second user and saved with only its short title changed keeps its body on the server.</summary>
+    <Test>
+    Public Sub FileSavedWithOnlyItsShortTitleChangedKeepsItsBody()
+        Dim oBoxes = ClientSession.AnswerMessageBoxes(DialogResult.OK)
+        Dim frm = SavedNewFile()
+        Dim iID = CLng(frm.Tag)
+        frm.fragBody.Text = "Be it resolved that the parks stay open"
+        ClientSession.ClickTool(frm, frm.tbForm, "FileSave")
+        frm.Close(True)
+        ClientSession.RemoveLocalFiles()
+
+        Main.App.OpenResolution(iID, 0, True, Nothing)
+        frm = ClientSession.OpenedForm(Of frmResolution)()
+        frm.txtShortTitle.Text = "Parks"
+        ClientSession.ClickTool(frm, frm.tbForm, "FileSave")
+        frm.Close(True)
+        ClientSession.RemoveLocalFiles()
+
+        Main.App.OpenResolution(iID, 0, True, Nothing)
+        StringAssert.StartsWith("Be it resolved that the parks stay open", ClientSession.OpenedForm(Of frmResolution)().fragBody.Text, String.Join(" | ", oBoxes))
+    End Sub
+
     ''' <summary>Attach > File saved with File > Save: opened again from elsewhere, its open window comes forward.</summary>
     <Test>
     Public Sub AttachmentSavedWithFileSaveOpensInItsOwnWindowAgain()
