@@ -17,6 +17,8 @@ Partial Public Class frmMain
         AddHandler Main.Data.BigFileNeededMulti, AddressOf BigFileNeededMulti
         AddHandler Main.Data.BigFileUpload, AddressOf BigFileUpload
         AddHandler Main.Data.BigFileUploadMulti, AddressOf BigFileUploadMulti
+        ' Its handlers move the files the records point to (~~BIGFILE~~ and the work path) to and from the server.
+        Main.Data.BigFilesEnabled = True
         ' Mono raises MdiChildActivate when a child comes but not when one closes: the MDI area's child leaving
         ' raises it, so the toolbars, task pane and tabs follow the child that is active then (or none).
         AddHandler Controls.OfType(Of MdiClient)().First().ControlRemoved, Sub() OnMdiChildActivate(EventArgs.Empty)

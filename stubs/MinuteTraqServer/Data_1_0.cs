@@ -50,6 +50,7 @@ namespace MinuteTraqServer
         private DB_1_0 Save(DataSet ds)
         {
             Caller s = Begin();
+            if (ds != null) TakeBigFileUploads(s.Store, ds);
             return s.Store.Update(ds, s.UserID);
         }
 

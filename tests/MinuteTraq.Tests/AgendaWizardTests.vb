@@ -102,9 +102,10 @@ Public Class AgendaWizardTests
         Assert.AreEqual(1, oMessages.Count, String.Join(" | ", oMessages))
         StringAssert.StartsWith("Agenda Generated", oMessages(0))
 
-        ' The document the server keeps for the agenda is the PDF the dialog's "Build the PDF document" asked for
-        ' (converted from the Word build), and it holds the items.
+        ' The document the server keeps for the agenda (as a second user reads it) is the PDF the dialog's "Build the PDF
+        ' document" asked for (converted from the Word build), and it holds the items.
         Dim iAgenda = Main.Data.AgendaGet(0, iMeeting).Agenda(0).AgendaID
+        ClientSession.RemoveLocalFiles()
         Main.Data.AgendaGet(iAgenda, 0, #1/2/0001#, #12/29/9999#, #12/29/9999#, #12/29/9999#)
         Dim sText As String = ""
         Using oPdf = PdfSharp.Pdf.IO.PdfReader.Open(Main.Data.GetCachedFilePath(M2Common.DataFileType.Agenda, iAgenda, Nothing), PdfSharp.Pdf.IO.PdfDocumentOpenMode.ReadOnly)
