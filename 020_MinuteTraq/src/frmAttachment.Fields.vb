@@ -14,6 +14,9 @@ Partial Class frmAttachment
     ' reset raises do not validate again.
     Private ph As Boolean
 
+    ' The temporary key of the last new attachment of the session.
+    Private Shared miLastNewAttachmentID As Long
+
     ''' <summary>
     ''' Opens attachment AttachmentID, or with ID 0 a new attachment of the given type on
     ''' Resolution, starting from the file (or address) Path and the Title when given.
@@ -40,6 +43,9 @@ Partial Class frmAttachment
                 End If
             Else
                 If Resolution IsNot Nothing Then dsMain.Resolution.ImportRow(Resolution)
+                ' Each new attachment takes a temporary key of its own (the form's own table numbers each -1), and so its own work file.
+                miLastNewAttachmentID -= 1
+                dsMain.Attachment.AttachmentIDColumn.AutoIncrementSeed = miLastNewAttachmentID
                 moRecord = dsMain.Attachment.NewAttachmentRow
                 If Resolution IsNot Nothing Then moRecord.ResolutionID = Resolution.ResolutionID
                 moRecord.AttachmentTypeID = AttachmentType

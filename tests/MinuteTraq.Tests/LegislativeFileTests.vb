@@ -292,6 +292,28 @@ Public Class LegislativeFileTests
         StringAssert.Contains("has changed", oBoxes(0))
     End Sub
 
+    ''' <summary>Two files attached at once (a new window each), saved: a second user reads each attachment's own document from the server.</summary>
+    <Test>
+    Public Sub FilesAttachedAtOnceKeepTheirOwnDocumentsForASecondUser()
+        Dim oBoxes = ClientSession.AnswerMessageBoxes(DialogResult.No)
+        Dim frm = SavedNewFile()
+        Dim aWindows As New List(Of frmAttachment)
+        For Each sText In {"Site plan", "Budget notes"}
+            ClientSession.ClickTool(frm.tbForm, "AttachFile")
+            aWindows.Add(ClientSession.OpenedForm(Of frmAttachment)())
+            ClientSession.OnFileDialog(ClientSession.TempFile(".txt", sText))
+            aWindows.Last.cmdBrowse.PerformClick()
+            ClientSession.DoEvents()
+            aWindows.Last.cboDepartmentID.SelectedValue = M2Common.Main.Master.CurrentUserPrimeDepartmentID() ' the editor requires one
+        Next
+        aWindows.ForEach(Sub(f) ClientSession.ClickTool(f.tbForm, "FileSave"))
+        ClientSession.CloseOpenForms()
+
+        ClientSession.RemoveLocalFiles()
+        Dim aIDs = Main.Data.ResolutionGet(CLng(frm.Tag)).Attachment.Select(Function(a) a.AttachmentID).ToList()
+        CollectionAssert.AreEquivalent({"Site plan", "Budget notes"}, aIDs.Select(Function(i) IO.File.ReadAllText(Main.Data.GetCachedFilePath(M2Common.DataFileType.Attachment, Main.Data.AttachmentGet(i).Attachment.Single.AttachmentID))), String.Join(" | ", oBoxes))
+    End Sub
+
     ''' <summary>A file opened by a second user and saved with only its short title changed keeps its body on the server.</summary>
     <Test>
     Public Sub FileSavedWithOnlyItsShortTitleChangedKeepsItsBody()
