@@ -70,6 +70,8 @@ Partial Public Class frmMinutes
         If result2 <> MsgBoxResult.Yes Then Return result2
 
 
+        ' The fields, the generated documents and the items go into the record first, as the autosave puts them.
+        SaveFields()
         If Not ValidateAll() Then Return MsgBoxResult.Cancel
         If HasErrors Then
             MsgBox("The Minutes can not be saved because of the following error:" & vbCrLf & vbCrLf & GetFirstError, MsgBoxStyle.Exclamation, "Fix Errors Before Save")

@@ -128,6 +128,12 @@ Public Class MinutesMakerTests
         Next
         Dim aPdf = IO.File.ReadAllBytes(Main.Data.GetWorkFilePath(M2Common.DataFileType.Minutes, iMinutesID, "pdf"))
         Assert.AreEqual("%PDF", Text.Encoding.ASCII.GetString(aPdf, 0, 4), "The PDF version is built.")
+
+        ' Saved, it is the document the server keeps, which a second user reads.
+        ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
+        ClientSession.RemoveLocalFiles()
+        Main.Data.MinutesGet(iMinutesID, 0, #1/2/0001#, #12/29/9999#, #12/29/9999#, #12/29/9999#)
+        CollectionAssert.AreEqual(aPdf, IO.File.ReadAllBytes(Main.Data.GetCachedFilePath(M2Common.DataFileType.Minutes, iMinutesID)), "The server keeps the minutes.")
     End Sub
 
     <Test>
