@@ -567,10 +567,10 @@ Partial Public Class frmMinutes
             ' again.
             If msWorkPath Is Nothing AndAlso Not moRecord.IsFileFormatNull Then
 
-                'Get File
-                Dim tmpFilePath As String = Data.GetCachedFilePath(DataFileType.FullMinutes, moRecord.MinutesID, Nothing)
+                'Get File (the full minutes are cached and fetched as Minutes)
+                Dim tmpFilePath As String = Data.GetCachedFilePath(DataFileType.Minutes, moRecord.MinutesID, Nothing)
                 If Not File.Exists(tmpFilePath) OrElse moRecord.FileUpdated > File.GetLastWriteTime(tmpFilePath) Then
-                    Data.MinutesGet(moRecord.MinutesID, DataFileType.FullMinutes)
+                    Data.MinutesGet(moRecord.MinutesID, DataFileType.Minutes)
                 End If
                 If Not File.Exists(tmpFilePath) Then Return Nothing
 

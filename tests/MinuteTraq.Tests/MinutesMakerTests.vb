@@ -129,11 +129,14 @@ Public Class MinutesMakerTests
         Dim aPdf = IO.File.ReadAllBytes(Main.Data.GetWorkFilePath(M2Common.DataFileType.Minutes, iMinutesID, "pdf"))
         Assert.AreEqual("%PDF", Text.Encoding.ASCII.GetString(aPdf, 0, 4), "The PDF version is built.")
 
-        ' Saved, it is the document the server keeps, which a second user reads.
+        ' Saved, it is the document the server keeps, which a second user opens with the minutes.
         ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
+        oMinutes.Close(True)
         ClientSession.RemoveLocalFiles()
-        Main.Data.MinutesGet(iMinutesID, 0, #1/2/0001#, #12/29/9999#, #12/29/9999#, #12/29/9999#)
-        CollectionAssert.AreEqual(aPdf, IO.File.ReadAllBytes(Main.Data.GetCachedFilePath(M2Common.DataFileType.Minutes, iMinutesID)), "The server keeps the minutes.")
+        Main.App.OpenMinutes(0, iMeeting)
+        ClientSession.DoEvents()
+        Dim sWork = CStr(GetType(frmMinutes).GetProperty("WorkPath", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(Main.App.Minutes))
+        CollectionAssert.AreEqual(aPdf, IO.File.ReadAllBytes(sWork), "The server keeps the minutes.")
     End Sub
 
     <Test>
