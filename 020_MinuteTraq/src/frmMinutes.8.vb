@@ -70,6 +70,8 @@ Partial Public Class frmMinutes
         If result2 <> MsgBoxResult.Yes Then Return result2
 
 
+        ' The fields, the generated documents and the items go into the record first, as the autosave puts them.
+        SaveFields()
         If Not ValidateAll() Then Return MsgBoxResult.Cancel
         If HasErrors Then
             MsgBox("The Minutes can not be saved because of the following error:" & vbCrLf & vbCrLf & GetFirstError, MsgBoxStyle.Exclamation, "Fix Errors Before Save")
@@ -565,10 +567,10 @@ Partial Public Class frmMinutes
             ' again.
             If msWorkPath Is Nothing AndAlso Not moRecord.IsFileFormatNull Then
 
-                'Get File
-                Dim tmpFilePath As String = Data.GetCachedFilePath(DataFileType.FullMinutes, moRecord.MinutesID, Nothing)
+                'Get File (the full minutes are cached and fetched as Minutes)
+                Dim tmpFilePath As String = Data.GetCachedFilePath(DataFileType.Minutes, moRecord.MinutesID, Nothing)
                 If Not File.Exists(tmpFilePath) OrElse moRecord.FileUpdated > File.GetLastWriteTime(tmpFilePath) Then
-                    Data.MinutesGet(moRecord.MinutesID, DataFileType.FullMinutes)
+                    Data.MinutesGet(moRecord.MinutesID, DataFileType.Minutes)
                 End If
                 If Not File.Exists(tmpFilePath) Then Return Nothing
 
