@@ -51,8 +51,8 @@ Friend Class OutlineInserter(Of TRow As DataRow)
         Dim row As TRow = DirectCast(mTable.NewRow, TRow)
         row(mOwnerColumn) = mOwnerID
         row("MinutesItemTypeID") = CByte(itemType)
-        row("Title") = If(title, "")
-        If source IsNot Nothing Then row(LinkOf(source).Item3) = source(LinkOf(source).Item4)
+        ' An item for a record keeps no title of its own, which would stand in for the record's (GetItemTitle's override).
+        If source Is Nothing Then row("Title") = If(title, "") Else row(LinkOf(source).Item3) = source(LinkOf(source).Item4)
         Dim siblings = Children(mOwnerColumn & " = " & mOwnerID, parent)
         If parent IsNot Nothing Then row("ParentItemID") = parent(mKeyColumn)
         If itemNum <= 0 Then

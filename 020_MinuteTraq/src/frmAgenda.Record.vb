@@ -17,8 +17,14 @@ Partial Class frmAgenda
         dsMain.Clear()
         moRecord = Nothing
         If AgendaID <> 0 OrElse MeetingID <> 0 Then
-            Dim dsAgenda As M2Common.DB = Main.Data.AgendaGet(AgendaID, MeetingID)
-            ' The server's rows hold no changes: the documents the data layer moved to its cache (their FileData cleared) are none.
+            ' The wizard's load, as the Minutes Maker's: the agenda with its items, the meeting and, as the main
+            ' window's filters ask, the meeting's legislative files, hearings and communications.
+            Dim ar As IAsyncResult = Main.Data.BeginAgendaGet_Wizard(CInt(AgendaID), MeetingID, Util.ToStringOrNothing(Main.App.MainForm.optResolutionFilterStatus.Value),
+                   CType(Choose(Main.App.MainForm.optResolutionFilterMeeting.CheckedIndex + 1, MinuteTraqService.MeetingFilter.ItemsOnly, MinuteTraqService.MeetingFilter.ItemsWithResolutions, MinuteTraqService.MeetingFilter.ItemsWithPublicHearings), MinuteTraqService.MeetingFilter),
+                   AddressOf MinuteTraqApp.CloseLoading, Nothing)
+            Main.App.OpenLoading("Loading...", Nothing, Nothing)
+            Dim dsAgenda As M2Common.DB = Main.Data.EndAgendaGet_Wizard(ar)
+            ' The server's rows hold no changes: the items' documents the data layer moved to its cache (their FileData cleared) are none.
             dsAgenda.AcceptChanges()
             ' The grids' row filters read moRecord while the merge fills them: the fetched row
             ' stands in until dsMain's own row is found below.

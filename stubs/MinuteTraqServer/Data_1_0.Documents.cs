@@ -265,7 +265,7 @@ namespace MinuteTraqServer
         /// <summary>
         /// What the agenda or minutes wizard works on: the document with its items, the meeting, and
         /// (as the filter asks) the meeting's legislative files of the given statuses, its public
-        /// hearings and communications.
+        /// hearings and communications; for an agenda, also what AgendaGet adds.
         /// </summary>
         private DB_1_0 Wizard(string table, int id, int MeetingID, string ResStatus, MeetingFilter filter)
         {
@@ -295,6 +295,8 @@ namespace MinuteTraqServer
                         Store.CopyRows(result, Live(db.Communication).Where(r => ToInt(r["MeetingID"]) == iMeeting));
                 }
             }
+            // the agenda's history and the file numbers in use, as AgendaGet gives them (the wizard numbers its files)
+            if (table == "Agenda") AddAgendaData(s, result);
             result.AcceptChanges();
             return result;
         }

@@ -4,8 +4,9 @@ Imports NUnit.Framework
 ''' The agenda wizard of a new meeting (Main.App.OpenAgenda(0, MeetingID), as its command opens it) and its own tools,
 ''' against the stand-in server (ClientSession): the tools add two sections and an item of each kind, which Save keeps
 ''' through closing and reopening; Next/Previous Meeting open the neighbouring meetings of the group; Generate builds the
-''' agenda document (011, from the supplied default templates) holding the items, Publish runs, and the agenda reopened
-''' with its documents closes without asking. Needs a display (Xvfb).
+''' agenda document (011, from the supplied default templates) holding the items, Publish keeps the date and versions
+''' set, and the agenda reopened with its documents closes without asking; an agenda's legislative files show, reopen and
+''' are numbered. Needs a display (Xvfb).
 ''' </summary>
 <TestFixture>
 Public Class AgendaWizardTests
@@ -117,6 +118,41 @@ Public Class AgendaWizardTests
         For Each sTitle In {"Consent Agenda", "Roll Call", "New Section", "Statement", "Motion"}
             StringAssert.Contains(sTitle, sText)
         Next
+    End Sub
+
+    <Test>
+    Public Sub AnAgendaWithLegislativeFilesReopensWithThemAndNumbersThemInAgendaOrder()
+        Dim iMeeting = ClientSession.AddMeeting(UniqueDay())
+        Dim iType = ClientSession.NewLegiFileType()
+        Dim aFiles = {LegislativeFileTests.AddFile("Parks levy", iMeeting, 0, iType, M2Common.ResolutionStatus.Submitted), LegislativeFileTests.AddFile("Road repair", iMeeting, 0, iType, M2Common.ResolutionStatus.Submitted)}
+        ClientSession.StartMessageWatch()
+        Main.App.OpenAgenda(0, iMeeting)
+        Dim frm As frmAgenda = Main.App.Agenda
+        ClientSession.DoEvents()
+        ' The submitted files, double-clicked in the list, become items showing their number (none yet: the ID) and title.
+        For Each iFile In aFiles
+            frm.gridResolutions.Selected.Rows.Clear()
+            frm.gridResolutions.Selected.Rows.Add(MTCUtil.InfragisticsUtil.Grid_FindRow(frm.gridResolutions, "ResolutionID", CStr(iFile)))
+            GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(frm.gridResolutions, {EventArgs.Empty})
+            ClientSession.DoEvents()
+        Next
+        Dim fnTexts = Function() Main.App.Agenda.treeMain.Nodes.Cast(Of Infragistics.Win.UltraWinTree.UltraTreeNode).Select(Function(n) n.Text).ToArray()
+        CollectionAssert.AreEqual({"I. " & aFiles(0) & " : Parks levy", "II. " & aFiles(1) & " : Road repair"}, fnTexts())
+        ClientSession.ClickTool(frm.tbForm, "FileSave")
+        frm.Close()
+        ClientSession.DoEvents()
+
+        ' Reopened, Number Documents gives the files the next numbers of their type in agenda order, kept on the server.
+        Main.App.OpenAgenda(0, iMeeting)
+        frm = Main.App.Agenda
+        ClientSession.DoEvents()
+        CollectionAssert.AreEqual({"I. " & aFiles(0) & " : Parks levy", "II. " & aFiles(1) & " : Road repair"}, fnTexts())
+        ClientSession.OnShown(Of frmNumberResolutions)(Sub(f) f.cmdOK.PerformClick())
+        ClientSession.ClickTool(frm.tbForm, "AgendaNumberResolutionsNew")
+        ClientSession.ClickTool(frm.tbForm, "FileSave")
+        Dim iYear = Main.Data.Cache.Meeting.FindByMeetingID(iMeeting).MeetingDate.Year
+        CollectionAssert.AreEqual({iYear & "-1", iYear & "-2"}, aFiles.Select(Function(i) Main.Data.ResolutionGet(i).Resolution.FindByResolutionID(i).ResolutionNumFormatted).ToArray())
+        CollectionAssert.AreEqual({"I. " & iYear & "-1 : Parks levy", "II. " & iYear & "-2 : Road repair"}, fnTexts())
     End Sub
 
     <Test>

@@ -407,10 +407,10 @@ Public Class LegislativeFileTests
     End Sub
 
     ''' <summary>A legislative file of a new type and category, stored through the data layer (its title made unique).</summary>
-    Friend Shared Function AddFile(ByVal sShortTitle As String, Optional ByVal iMeetingID As Integer = 0, Optional ByVal iCategoryID As Integer = 0) As Long
+    Friend Shared Function AddFile(ByVal sShortTitle As String, Optional ByVal iMeetingID As Integer = 0, Optional ByVal iCategoryID As Integer = 0, Optional ByVal iLegiFileTypeID As Short = 0, Optional ByVal iStatus As M2Common.ResolutionStatus = 0) As Long
         Dim ds As New M2Common.DB
         Dim oRow = ds.Resolution.NewResolutionRow
-        oRow.LegiFileTypeID = NewLegiFileType()
+        oRow.LegiFileTypeID = If(iLegiFileTypeID <> 0, iLegiFileTypeID, NewLegiFileType())
         oRow.ResolutionCategoryID = If(iCategoryID <> 0, iCategoryID, NewCategory())
         oRow.Title = sShortTitle & " " & Guid.NewGuid.ToString("N")
         oRow.ShortTitle = sShortTitle
@@ -419,6 +419,7 @@ Public Class LegislativeFileTests
         oRow.DepartmentID = M2Common.Main.Master.CurrentUserPrimeDepartmentID()
         oRow.FileFormat = "rtf"
         If iMeetingID <> 0 Then oRow.MeetingID = iMeetingID
+        If iStatus <> 0 Then oRow.ResolutionStatusID = iStatus
         ds.Resolution.AddResolutionRow(oRow)
         Return Main.Data.ResolutionUpdate(ds).Resolution(0).ResolutionID
     End Function
