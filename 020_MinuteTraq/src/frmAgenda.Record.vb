@@ -32,6 +32,9 @@ Partial Class frmAgenda
             dsMain.Merge(dsAgenda)
             moRecord = Nothing
         End If
+        ' The files' types and departments, which their formal numbers read through the dataset (as the Minutes Maker merges them).
+        dsMain.Merge(Main.Data.Cache.LegiFileType)
+        dsMain.Merge(Main.Data.Cache.Department)
         If AgendaID <> 0 Then
             moRecord = dsMain.Agenda.FindByAgendaID(CInt(AgendaID))
         ElseIf dsMain.Agenda.Rows.Count > 0 Then

@@ -149,10 +149,18 @@ Public Class AgendaWizardTests
         CollectionAssert.AreEqual({"I. " & aFiles(0) & " : Parks levy", "II. " & aFiles(1) & " : Road repair"}, fnTexts())
         ClientSession.OnShown(Of frmNumberResolutions)(Sub(f) f.cmdOK.PerformClick())
         ClientSession.ClickTool(frm.tbForm, "AgendaNumberResolutionsNew")
+        ' Set Document # on the numbered second file: 7 (asked for in an input box).
+        frm.treeMain.ActiveNode = frm.treeMain.Nodes(1)
+        frm.treeMain.Nodes(1).Selected = True
+        ClientSession.OnDialog("Form", Sub(f)
+                                           f.Controls.OfType(Of TextBox).Single().Text = "7"
+                                           f.Controls.OfType(Of Button).First(Function(b) b.Text.Replace("&", "") = "OK").PerformClick()
+                                       End Sub)
+        ClientSession.ClickTool(frm.tbForm, "AgendaTreeSetResolutionNum")
         ClientSession.ClickTool(frm.tbForm, "FileSave")
         Dim iYear = Main.Data.Cache.Meeting.FindByMeetingID(iMeeting).MeetingDate.Year
-        CollectionAssert.AreEqual({iYear & "-1", iYear & "-2"}, aFiles.Select(Function(i) Main.Data.ResolutionGet(i).Resolution.FindByResolutionID(i).ResolutionNumFormatted).ToArray())
-        CollectionAssert.AreEqual({"I. " & iYear & "-1 : Parks levy", "II. " & iYear & "-2 : Road repair"}, fnTexts())
+        CollectionAssert.AreEqual({iYear & "-1", iYear & "-7"}, aFiles.Select(Function(i) Main.Data.ResolutionGet(i).Resolution.FindByResolutionID(i).ResolutionNumFormatted).ToArray())
+        CollectionAssert.AreEqual({"I. " & iYear & "-1 : Parks levy", "II. " & iYear & "-7 : Road repair"}, fnTexts())
     End Sub
 
     <Test>
