@@ -456,8 +456,8 @@ Partial Public Class frmAgenda
                 moRecord.SetWebUploadNull()
             End If
 
-            ' If the record had no pending changes before the publish fields were set, the new
-            ' values are accepted so the record does not show as modified.
+            ' The dialog published the values on the server: if the record had no pending changes
+            ' before the publish fields were set, they are accepted so the record does not show as modified.
             If Not bSaveRecord Then moRecord.AcceptChanges()
         Catch ex As MsgException
             ex.ShowMessageBox()

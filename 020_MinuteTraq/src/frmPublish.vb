@@ -4,10 +4,13 @@ Imports MinuteTraq.GarnoDor.Controls
 
 ''' <summary>
 ''' Asks whether and when an agenda or minutes is published to the web site, and which versions
-''' (frmAgenda and frmMinutes, Publish). Opens with the record's current publish settings; on OK
-''' the caller reads chkPublish, txtPublish and cboWebUploadVersions and saves them on the record.
+''' (frmAgenda and frmMinutes, Publish). Opens with the record's current publish settings; OK publishes
+''' them on the server (AgendaPublish, MinutesPublish), and the caller sets the same values on its record.
 ''' </summary>
 Public Class frmPublish
+
+    Private miType As M2Common.RecordType
+    Private miID As Long
 
     Public Sub New()
         MyBase.New()
@@ -24,6 +27,8 @@ Public Class frmPublish
     ''' <param name="ID">The AgendaID or MinutesID.</param>
     Public Sub New(ByVal Type As M2Common.RecordType, ByVal ID As Long)
         Me.New()
+        miType = Type
+        miID = ID
 
         Dim oRow As DataRow = Nothing
         If Type = M2Common.RecordType.Agenda Then
@@ -56,6 +61,19 @@ Public Class frmPublish
         If chkPublish.Checked AndAlso (txtPublish.ValueDateTimeNullable Is Nothing OrElse cboWebUploadVersions.SelectedValue Is Nothing) Then
             MsgBox("Enter the publish date and the versions to publish.", MsgBoxStyle.Exclamation, Me.Text)
         Else
+            ' No publish date: not published. The versions go with a publish date only.
+            Dim dPublish As Date = If(chkPublish.Checked, txtPublish.ValueDateTime, Nothing)
+            Dim iVersions As Byte = If(chkPublish.Checked, CByte(cboWebUploadVersions.SelectedValueLong), CByte(0))
+            Try
+                If miType = M2Common.RecordType.Agenda Then
+                    Main.Data.AgendaPublish(CInt(miID), Nothing, dPublish, iVersions, 0, 0, 0, 0, "", False)
+                Else
+                    Main.Data.MinutesPublish(CInt(miID), Nothing, dPublish, iVersions, 0, 0, 0, 0, "", False)
+                End If
+            Catch ex As Exception
+                M2Common.ExUtil.ExBox(ex, MsgBoxStyle.Exclamation, Me.Text)
+                Return
+            End Try
             Me.DialogResult = System.Windows.Forms.DialogResult.OK
         End If
     End Sub

@@ -1,6 +1,6 @@
 // Stand-in for the MinuteTraq server: what comes with an agenda or minutes besides their own rows,
 // the agenda's history (History, for the History window) and the numbers of the legislative files
-// in use (ResolutionNumbers, for numbering the files of the agenda or minutes).
+// in use (ResolutionNumbers, for numbering the files of the agenda or minutes); publishing them.
 using System;
 using System.Collections.Generic;
 using System.Data;
@@ -33,6 +33,34 @@ namespace MinuteTraqServer
                 result.Tables.Add(ResolutionNumbers(s.Store.Db));
             }
             result.AcceptChanges();
+        }
+
+        /// <summary>
+        /// AgendaPublish and MinutesPublish: the record's publish date and versions (no publish date:
+        /// not published) and, when given, the date it was finalized; the record as saved, without its
+        /// documents. Distribution to lists is refused (no mail is sent from here).
+        /// </summary>
+        private DB_1_0 Publish(string table, int id, DateTime FinalizeDate, DateTime PublishDate, byte WebUploadVersions, params int[] lists)
+        {
+            if (lists.Any(i => i != 0)) throw NotSupported("Distributing on publishing");
+            Caller s = Begin();
+            var result = Store.NewSet();
+            lock (s.Store.Lock)
+            {
+                DataRow r = s.Store.Db.Tables[table].Rows.Find(id);
+                if (r == null) throw Caller.Fault("No " + table + " " + id + ".", true);
+                r["WebUpload"] = PublishDate == DateTime.MinValue ? DBNull.Value : (object)PublishDate;
+                if (PublishDate != DateTime.MinValue) r["WebUploadVersions"] = WebUploadVersions;
+                if (FinalizeDate != DateTime.MinValue) r["Finalized"] = FinalizeDate;
+                r["Updated"] = DateTime.Now;
+                r["UpdatedUserID"] = s.UserID;
+                s.Store.Save();
+                Store.CopyRows(result, new[] { r });
+                foreach (DataColumn c in result.Tables[table].Columns)
+                    if (c.DataType == typeof(byte[])) result.Tables[table].Rows[0][c] = DBNull.Value;
+            }
+            result.AcceptChanges();
+            return result;
         }
 
         /// <summary>

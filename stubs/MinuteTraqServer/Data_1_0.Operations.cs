@@ -94,7 +94,7 @@ namespace MinuteTraqServer
         [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/AgendaPublish", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
         public DB_1_0 AgendaPublish(int AgendaID, DateTime FinalizeDate, DateTime PublishDate, byte WebUploadVersions, int DistributionListID_Full, int DistributionListID_Public, int DistributionListID_Board, int DistributionListID_Staff, string DistributionMessage, bool AttachDocuments)
         {
-            throw NotSupported("AgendaPublish");
+            return Publish("Agenda", AgendaID, FinalizeDate, PublishDate, WebUploadVersions, DistributionListID_Full, DistributionListID_Public, DistributionListID_Board, DistributionListID_Staff);
         }
 
         [WebMethod]
@@ -784,7 +784,7 @@ namespace MinuteTraqServer
         [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/MinutesPublish", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
         public DB_1_0 MinutesPublish(int MinutesID, DateTime FinalizeDate, DateTime PublishDate, byte WebUploadVersions, int DistributionListID_Full, int DistributionListID_Public, int DistributionListID_Board, int DistributionListID_Staff, string DistributionMessage, bool AttachDocuments)
         {
-            throw NotSupported("MinutesPublish");
+            return Publish("Minutes", MinutesID, FinalizeDate, PublishDate, WebUploadVersions, DistributionListID_Full, DistributionListID_Public, DistributionListID_Board, DistributionListID_Staff);
         }
 
         [WebMethod]

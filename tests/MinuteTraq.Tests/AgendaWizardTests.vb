@@ -82,7 +82,7 @@ Public Class AgendaWizardTests
     End Sub
 
     <Test>
-    Public Sub GenerateBuildsTheAgendaDocumentHoldingItsItemsAndPublishRuns()
+    Public Sub GenerateBuildsTheAgendaDocumentHoldingItsItemsAndPublishKeepsTheDateAndVersionsSet()
         Dim iMeeting = ClientSession.AddMeeting(UniqueDay())
         Dim frm = NewAgendaWithItems(iMeeting)
         ClientSession.ClickTool(frm.tbForm, "FileSave")
@@ -92,7 +92,12 @@ Public Class AgendaWizardTests
         ClientSession.OnShown(Of frmGenerateParameters)(Sub(f) f.cmdOK.PerformClick())
         ClientSession.ClickTool(frm.tbForm, "AgendaGenerate")
         ClientSession.ClickTool(frm.tbForm, "FileSave")
-        ClientSession.OnShown(Of frmPublish)(Sub(f) f.cmdOK.PerformClick())
+        ' Publish & Distribute: the date and versions set in the dialog are kept on the server.
+        ClientSession.OnShown(Of frmPublish)(Sub(f)
+                                                  f.txtPublish.Value = Today.AddDays(3)
+                                                  f.cboWebUploadVersions.SelectedValue = CLng(M2Common.WebUploadVersions.Public)
+                                                  f.cmdOK.PerformClick()
+                                              End Sub)
         ClientSession.ClickTool(frm.tbForm, "AgendaPublish")
         ' Reopened with its documents, the unchanged agenda closes without asking.
         frm.Close()
@@ -105,7 +110,11 @@ Public Class AgendaWizardTests
 
         ' The document the server keeps for the agenda is the PDF the dialog's "Build the PDF document" asked for
         ' (converted from the Word build), and it holds the items.
-        Dim iAgenda = Main.Data.AgendaGet(0, iMeeting).Agenda(0).AgendaID
+        Dim oAgenda = Main.Data.AgendaGet(0, iMeeting).Agenda(0), iAgenda = oAgenda.AgendaID
+        With oAgenda
+            Assert.AreEqual(Today.AddDays(3), .WebUpload, "The publish date set is kept.")
+            Assert.AreEqual(CByte(M2Common.WebUploadVersions.Public), .WebUploadVersions, "The versions set are kept.")
+        End With
         Main.Data.AgendaGet(iAgenda, 0, #1/2/0001#, #12/29/9999#, #12/29/9999#, #12/29/9999#)
         Dim sText As String = ""
         Using oPdf = PdfSharp.Pdf.IO.PdfReader.Open(Main.Data.GetCachedFilePath(M2Common.DataFileType.Agenda, iAgenda, Nothing), PdfSharp.Pdf.IO.PdfDocumentOpenMode.ReadOnly)
