@@ -4,8 +4,9 @@ Imports NUnit.Framework
 ''' The agenda wizard of a new meeting (Main.App.OpenAgenda(0, MeetingID), as its command opens it) and its own tools,
 ''' against the stand-in server (ClientSession): the tools add two sections and an item of each kind, which Save keeps
 ''' through closing and reopening; Next/Previous Meeting open the neighbouring meetings of the group; Generate builds the
-''' agenda document (011, from the supplied default templates) holding the items, Publish runs, and the agenda reopened
-''' with its documents closes without asking. Needs a display (Xvfb).
+''' agenda document (011, from the supplied default templates) holding the items, Publish keeps the date and versions
+''' set, and the agenda reopened with its documents closes without asking; an agenda's legislative files show, reopen and
+''' are numbered. Needs a display (Xvfb).
 ''' </summary>
 <TestFixture>
 Public Class AgendaWizardTests
@@ -81,7 +82,7 @@ Public Class AgendaWizardTests
     End Sub
 
     <Test>
-    Public Sub GenerateBuildsTheAgendaDocumentHoldingItsItemsAndPublishRuns()
+    Public Sub GenerateBuildsTheAgendaDocumentHoldingItsItemsAndPublishKeepsTheDateAndVersionsSet()
         Dim iMeeting = ClientSession.AddMeeting(UniqueDay())
         Dim frm = NewAgendaWithItems(iMeeting)
         ClientSession.ClickTool(frm.tbForm, "FileSave")
@@ -91,7 +92,12 @@ Public Class AgendaWizardTests
         ClientSession.OnShown(Of frmGenerateParameters)(Sub(f) f.cmdOK.PerformClick())
         ClientSession.ClickTool(frm.tbForm, "AgendaGenerate")
         ClientSession.ClickTool(frm.tbForm, "FileSave")
-        ClientSession.OnShown(Of frmPublish)(Sub(f) f.cmdOK.PerformClick())
+        ' Publish & Distribute: the date and versions set in the dialog are kept on the server.
+        ClientSession.OnShown(Of frmPublish)(Sub(f)
+                                                  f.txtPublish.Value = Today.AddDays(3)
+                                                  f.cboWebUploadVersions.SelectedValue = CLng(M2Common.WebUploadVersions.Public)
+                                                  f.cmdOK.PerformClick()
+                                              End Sub)
         ClientSession.ClickTool(frm.tbForm, "AgendaPublish")
         ' Reopened with its documents, the unchanged agenda closes without asking.
         frm.Close()
@@ -102,10 +108,14 @@ Public Class AgendaWizardTests
         Assert.AreEqual(1, oMessages.Count, String.Join(" | ", oMessages))
         StringAssert.StartsWith("Agenda Generated", oMessages(0))
 
-        ' The document the server keeps for the agenda (as a second user reads it) is the PDF the dialog's "Build the PDF
-        ' document" asked for (converted from the Word build), and it holds the items.
-        Dim iAgenda = Main.Data.AgendaGet(0, iMeeting).Agenda(0).AgendaID
-        ClientSession.RemoveLocalFiles()
+        ' The document the server keeps for the agenda is the PDF the dialog's "Build the PDF document" asked for
+        ' (converted from the Word build), and it holds the items.
+        Dim oAgenda = Main.Data.AgendaGet(0, iMeeting).Agenda(0), iAgenda = oAgenda.AgendaID
+        With oAgenda
+            Assert.AreEqual(Today.AddDays(3), .WebUpload, "The publish date set is kept.")
+            Assert.AreEqual(CByte(M2Common.WebUploadVersions.Public), .WebUploadVersions, "The versions set are kept.")
+        End With
+        ClientSession.RemoveLocalFiles() ' as a second user reads it
         Main.Data.AgendaGet(iAgenda, 0, #1/2/0001#, #12/29/9999#, #12/29/9999#, #12/29/9999#)
         Dim sText As String = ""
         Using oPdf = PdfSharp.Pdf.IO.PdfReader.Open(Main.Data.GetCachedFilePath(M2Common.DataFileType.Agenda, iAgenda, Nothing), PdfSharp.Pdf.IO.PdfDocumentOpenMode.ReadOnly)
@@ -179,6 +189,49 @@ Public Class AgendaWizardTests
             oLicense.TallerioPlatformIntegrationEnabled = False
             Main.App.LoadTallerioPlatformSettings(oLicense)
         End Try
+    End Sub
+
+    <Test>
+    Public Sub AnAgendaWithLegislativeFilesReopensWithThemAndNumbersThemInAgendaOrder()
+        Dim iMeeting = ClientSession.AddMeeting(UniqueDay())
+        Dim iType = ClientSession.NewLegiFileType()
+        Dim aFiles = {LegislativeFileTests.AddFile("Parks levy", iMeeting, 0, iType, M2Common.ResolutionStatus.Submitted), LegislativeFileTests.AddFile("Road repair", iMeeting, 0, iType, M2Common.ResolutionStatus.Submitted)}
+        ClientSession.StartMessageWatch()
+        Main.App.OpenAgenda(0, iMeeting)
+        Dim frm As frmAgenda = Main.App.Agenda
+        ClientSession.DoEvents()
+        ' The submitted files, double-clicked in the list, become items showing their number (none yet: the ID) and title.
+        For Each iFile In aFiles
+            frm.gridResolutions.Selected.Rows.Clear()
+            frm.gridResolutions.Selected.Rows.Add(MTCUtil.InfragisticsUtil.Grid_FindRow(frm.gridResolutions, "ResolutionID", CStr(iFile)))
+            GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(frm.gridResolutions, {EventArgs.Empty})
+            ClientSession.DoEvents()
+        Next
+        Dim fnTexts = Function() Main.App.Agenda.treeMain.Nodes.Cast(Of Infragistics.Win.UltraWinTree.UltraTreeNode).Select(Function(n) n.Text).ToArray()
+        CollectionAssert.AreEqual({"I. " & aFiles(0) & " : Parks levy", "II. " & aFiles(1) & " : Road repair"}, fnTexts())
+        ClientSession.ClickTool(frm.tbForm, "FileSave")
+        frm.Close()
+        ClientSession.DoEvents()
+
+        ' Reopened, Number Documents gives the files the next numbers of their type in agenda order, kept on the server.
+        Main.App.OpenAgenda(0, iMeeting)
+        frm = Main.App.Agenda
+        ClientSession.DoEvents()
+        CollectionAssert.AreEqual({"I. " & aFiles(0) & " : Parks levy", "II. " & aFiles(1) & " : Road repair"}, fnTexts())
+        ClientSession.OnShown(Of frmNumberResolutions)(Sub(f) f.cmdOK.PerformClick())
+        ClientSession.ClickTool(frm.tbForm, "AgendaNumberResolutionsNew")
+        ' Set Document # on the numbered second file: 7 (asked for in an input box).
+        frm.treeMain.ActiveNode = frm.treeMain.Nodes(1)
+        frm.treeMain.Nodes(1).Selected = True
+        ClientSession.OnDialog("Form", Sub(f)
+                                           f.Controls.OfType(Of TextBox).Single().Text = "7"
+                                           f.Controls.OfType(Of Button).First(Function(b) b.Text.Replace("&", "") = "OK").PerformClick()
+                                       End Sub)
+        ClientSession.ClickTool(frm.tbForm, "AgendaTreeSetResolutionNum")
+        ClientSession.ClickTool(frm.tbForm, "FileSave")
+        Dim iYear = Main.Data.Cache.Meeting.FindByMeetingID(iMeeting).MeetingDate.Year
+        CollectionAssert.AreEqual({iYear & "-1", iYear & "-7"}, aFiles.Select(Function(i) Main.Data.ResolutionGet(i).Resolution.FindByResolutionID(i).ResolutionNumFormatted).ToArray())
+        CollectionAssert.AreEqual({"I. " & iYear & "-1 : Parks levy", "II. " & iYear & "-7 : Road repair"}, fnTexts())
     End Sub
 
     <Test>
