@@ -370,7 +370,9 @@ namespace Infragistics.Win.UltraWinGrid
         public FilterCondition(UltraGridColumn column, FilterComparisionOperator op, object value) : this(op, value) { Column = column; }
         public UltraGridColumn Column { get; set; }
         public FilterComparisionOperator ComparisionOperator { get; set; }
-        public object CompareValue { get; set; }
+        object compareValue;
+        /// <summary>A new value filters the grid's rows again (once the code that set it returns, or on the next read of the rows), as the real grid does.</summary>
+        public object CompareValue { get { return compareValue; } set { compareValue = value; Column?.Band?.Layout?.Grid?.FilterLater(); } }
         public bool MeetsCriteria(UltraGridRow row)
         {
             var v = Column == null ? null : row.Cells[Column.Key].Value;

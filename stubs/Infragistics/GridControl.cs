@@ -328,7 +328,7 @@ namespace Infragistics.Win.UltraWinGrid
             if (r.IsFilteredOut != e.RowFilteredOut) { r.IsFilteredOut = e.RowFilteredOut; ApplyRowVisibility(r); }
         }
         /// <summary>Like the real grid, rows are filtered once the code that changed the data returns (or reads the rows first), not amid the change.</summary>
-        void FilterLater() { if (!filtersPending && IsHandleCreated) BeginInvoke((Action)(() => { if (!IsDisposed) FilterPending(); })); filtersPending = true; }
+        internal void FilterLater() { if (!filtersPending && IsHandleCreated) BeginInvoke((Action)(() => { if (!IsDisposed) FilterPending(); })); filtersPending = true; }
         internal void FilterPending() { if (filtersPending) RefreshFilters(); }
         internal void RefreshFilters() { filtersPending = false; if (rows == null) return; foreach (var r in rows.Items) ApplyFilter(r); }
         internal void ApplyFilterTo(UltraGridRow r) { ApplyFilter(r); }

@@ -265,7 +265,7 @@ namespace MinuteTraqServer
         /// <summary>
         /// What the agenda or minutes wizard works on: the document with its items, the meeting, and
         /// (as the filter asks) the meeting's legislative files of the given statuses, its public
-        /// hearings and communications; for an agenda, also what AgendaGet adds.
+        /// hearings and communications; for an agenda, also what AgendaGet adds, for minutes the file numbers in use.
         /// </summary>
         private DB_1_0 Wizard(string table, int id, int MeetingID, string ResStatus, MeetingFilter filter)
         {
@@ -280,8 +280,13 @@ namespace MinuteTraqServer
                 {
                     DataRow m = db.Meeting.Rows.Find(iMeeting);
                     if (m != null) Store.CopyRows(result, new[] { m });
-                    // the Minutes Maker's roll call: the meeting's attendance
-                    if (table == "Minutes") Store.CopyRows(result, Live(db.Attendance).Where(r => ToInt(r["MeetingID"]) == iMeeting));
+                    // the Minutes Maker's roll call: the meeting's attendance; the file numbers in use, as MinutesGet
+                    // gives them (the Minutes Maker numbers its files, those of new minutes too)
+                    if (table == "Minutes")
+                    {
+                        Store.CopyRows(result, Live(db.Attendance).Where(r => ToInt(r["MeetingID"]) == iMeeting));
+                        result.Tables.Add(ResolutionNumbers(db));
+                    }
                     if (filter == MeetingFilter.All || filter == MeetingFilter.ItemsWithResolutions)
                     {
                         HashSet<string> statuses = Csv(ResStatus);

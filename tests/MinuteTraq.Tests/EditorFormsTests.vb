@@ -32,9 +32,9 @@ Public Class EditorFormsTests
 
     ''' <summary>
     ''' Adds a meeting group of its own (so the test's members don't join another test's roll call)
-    ''' with one voting member, and a meeting of it; gives the meeting's ID.
+    ''' with one voting member, and a meeting of it (its type generating with the template set given); gives the meeting's ID.
     ''' </summary>
-    Private Shared Function AddMeetingOfNewGroup() As Integer
+    Friend Shared Function AddMeetingOfNewGroup(Optional iTemplateSetID As Integer = 0) As Integer
         Dim sName = "Board " & Guid.NewGuid.ToString
         Dim ds As New M2Common.DB
         Dim oGroup = ds.Department.NewDepartmentRow
@@ -47,6 +47,7 @@ Public Class EditorFormsTests
         Dim oType = ds.MeetingType.NewMeetingTypeRow
         oType.MeetingTypeName = sName
         oType.MeetingGroupID = iGroup
+        If iTemplateSetID <> 0 Then oType.TemplateSetID = iTemplateSetID
         ds.MeetingType.AddMeetingTypeRow(oType)
         Dim iType = Main.Data.MeetingTypeUpdate(ds).MeetingType.Cast(Of M2Common.DB_1_0.MeetingTypeRow).Single(Function(t) t.MeetingTypeName = sName).MeetingTypeID
 

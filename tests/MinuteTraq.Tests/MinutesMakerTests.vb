@@ -9,6 +9,45 @@ Imports NUnit.Framework
 Public Class MinutesMakerTests
     Inherits ClientSessionFixture
 
+    ''' <summary>The Minutes Maker opened on the new minutes of a new meeting far ahead (or of the meeting given), with no earlier run's auto-backup of them.</summary>
+    Friend Shared Function OpenNewMinutes(Optional iMeeting As Integer = 0) As frmMinutes
+        If iMeeting = 0 Then iMeeting = ClientSession.AddMeeting(New Date(2300, 1, 1).AddDays(New Random(Guid.NewGuid.GetHashCode).Next(1, 300000)).AddHours(18))
+        IO.File.Delete(Main.Data.BackupPath & "Minutes Backup " & iMeeting & ".xml")
+        Main.App.OpenMinutes(0, iMeeting)
+        ClientSession.DoEvents()
+        Return Main.App.Minutes
+    End Function
+
+    ''' <summary>Generate with the dialog's choices (a first build: the Word document and, unless fPdf is False, its PDF); gives the Word document's text.</summary>
+    Friend Shared Function GenerateText(oMinutes As frmMinutes, Optional fPdf As Boolean = True) As String
+        Dim lMessages = ClientSession.AnswerMessageBoxes(DialogResult.OK)
+        ClientSession.OnShown(Of frmGenerateParameters)(Sub(f)
+                                                            f.chkBuildPDF.Checked = fPdf
+                                                            f.cmdOK.PerformClick()
+                                                        End Sub)
+        ClientSession.ClickTool(oMinutes.tbForm, "MinutesGenerate")
+        Assert.IsTrue(lMessages.Any(Function(m) m.StartsWith("Minutes Generated")), String.Join(" | ", lMessages))
+        Return New Aspose.Words.Document(Main.Data.GetWorkFilePath(M2Common.DataFileType.Minutes, oMinutes.dsMain.Minutes.Single().MinutesID, "doc")).GetText()
+    End Function
+
+    ''' <summary>A template set whose minutes take the templates given (by type, its text), each a template of the user's as the set editor files it; gives its ID.</summary>
+    Private Shared Function NewTemplateSet(oTemplates As Dictionary(Of M2Common.TemplateType, String)) As Integer
+        Dim ds As New M2Common.DB
+        Dim oSet = ds.TemplateSet.NewTemplateSetRow
+        oSet.TemplateSetName = ClientSession.UniqueName("Set")
+        ds.TemplateSet.AddTemplateSetRow(oSet)
+        For Each kv In oTemplates
+            Dim sTemplate = ClientSession.SavedTemplateName(kv.Key, ClientSession.WriteDocx(kv.Value))
+            Dim oItem = ds.TemplateSetItem.NewTemplateSetItemRow
+            oItem.TemplateSetID = oSet.TemplateSetID
+            oItem.TemplateSetDocTypeID = CByte(M2Common.TemplateSetDocType.Minutes)
+            oItem.TemplateTypeID = CByte(kv.Key)
+            oItem.TemplateID = Main.Data.TemplateGet(0, Nothing).Template.Single(Function(t) Not t.IsTemplateNameNull AndAlso t.TemplateName = sTemplate).TemplateID
+            ds.TemplateSetItem.AddTemplateSetItemRow(oItem)
+        Next
+        Return Main.Data.TemplateSetUpdate(ds).TemplateSet.Single(Function(t) t.TemplateSetName = oSet.TemplateSetName).TemplateSetID
+    End Function
+
     <Test>
     Public Sub FileNewMinutesOpensTheMinutesMakerOnAMeetingOfTheGroup()
         ' No last meeting: the Minutes Maker takes a meeting of the user's meeting group whose minutes are pending.
@@ -55,11 +94,7 @@ Public Class MinutesMakerTests
 
     <Test>
     Public Sub SaveWithTheRollCallSelectedReloadsTheOutlineAndKeepsTheRollCallSelected()
-        Dim iMeeting = ClientSession.AddMeeting(New Date(2300, 1, 1).AddDays(New Random(Guid.NewGuid.GetHashCode).Next(1, 300000)).AddHours(18))
-        IO.File.Delete(Main.Data.BackupPath & "Minutes Backup " & iMeeting & ".xml")
-        Main.App.OpenMinutes(0, iMeeting)
-        Dim oMinutes As frmMinutes = Main.App.Minutes
-        ClientSession.DoEvents()
+        Dim oMinutes = OpenNewMinutes()
         ClientSession.ClickTool(oMinutes.tbForm, "MinutesAddRollCall")
         ClientSession.ClickTool(oMinutes.tbForm, "MinutesAddStatement")
         ClientSession.ClickTool(oMinutes.tbForm, "MinutesAddMotion")
@@ -75,11 +110,7 @@ Public Class MinutesMakerTests
 
     <Test>
     Public Sub LeavingAnItemsTitleKeepsTheItemSelectedAndTheItemsInOrder()
-        Dim iMeeting = ClientSession.AddMeeting(New Date(2300, 1, 1).AddDays(New Random(Guid.NewGuid.GetHashCode).Next(1, 300000)).AddHours(18))
-        IO.File.Delete(Main.Data.BackupPath & "Minutes Backup " & iMeeting & ".xml")
-        Main.App.OpenMinutes(0, iMeeting)
-        Dim oMinutes As frmMinutes = Main.App.Minutes
-        ClientSession.DoEvents()
+        Dim oMinutes = OpenNewMinutes()
         ClientSession.ClickTool(oMinutes.tbForm, "MinutesAddStatement")
         ClientSession.ClickTool(oMinutes.tbForm, "MinutesAddMotion")
         ClientSession.ClickTool(oMinutes.tbForm, "MinutesAddStatement")
@@ -98,11 +129,7 @@ Public Class MinutesMakerTests
 
     <Test>
     Public Sub TheOutlinesContextMenuOpensAndItsToolsRunOnTheSelectedItem()
-        Dim iMeeting = ClientSession.AddMeeting(New Date(2300, 1, 1).AddDays(New Random(Guid.NewGuid.GetHashCode).Next(1, 300000)).AddHours(18))
-        IO.File.Delete(Main.Data.BackupPath & "Minutes Backup " & iMeeting & ".xml")
-        Main.App.OpenMinutes(0, iMeeting)
-        Dim oMinutes As frmMinutes = Main.App.Minutes
-        ClientSession.DoEvents()
+        Dim oMinutes = OpenNewMinutes()
         ClientSession.ClickTool(oMinutes.tbForm, "MinutesTreeNewSection")
         ClientSession.ClickTool(oMinutes.tbForm, "MinutesTreeNewSection")
 
@@ -155,11 +182,8 @@ Public Class MinutesMakerTests
 
     <Test>
     Public Sub AnItemFlaggedRedShowsTheFlagIconInTheTreeAndKeepsItWhenReopened()
-        Dim iMeeting = ClientSession.AddMeeting(New Date(2300, 1, 1).AddDays(New Random(Guid.NewGuid.GetHashCode).Next(1, 300000)).AddHours(18))
-        IO.File.Delete(Main.Data.BackupPath & "Minutes Backup " & iMeeting & ".xml")
-        Main.App.OpenMinutes(0, iMeeting)
-        Dim oMinutes As frmMinutes = Main.App.Minutes
-        ClientSession.DoEvents()
+        Dim oMinutes = OpenNewMinutes()
+        Dim iMeeting = oMinutes.dsMain.Minutes.Single().MeetingID
         ClientSession.ClickTool(oMinutes.tbForm, "MinutesAddStatement")
         ClientSession.ClickTool(oMinutes.tbForm, "FlagRed")
         ' The tree's flag icons are 6 to 11; a red flag is FlagStatus.Failure's, 8.
@@ -177,24 +201,16 @@ Public Class MinutesMakerTests
 
     <Test>
     Public Sub GenerateBuildsTheMinutesDocumentAndPdfWithTheItems()
-        Dim iMeeting = ClientSession.AddMeeting(New Date(2300, 1, 1).AddDays(New Random(Guid.NewGuid.GetHashCode).Next(1, 300000)).AddHours(18))
-        IO.File.Delete(Main.Data.BackupPath & "Minutes Backup " & iMeeting & ".xml")
-        Main.App.OpenMinutes(0, iMeeting)
-        Dim oMinutes As frmMinutes = Main.App.Minutes
-        ClientSession.DoEvents()
+        Dim oMinutes = OpenNewMinutes()
+        Dim iMeeting = oMinutes.dsMain.Minutes.Single().MeetingID
         ClientSession.ClickTool(oMinutes.tbForm, "MinutesAddRollCall")
         ClientSession.ClickTool(oMinutes.tbForm, "MinutesAddStatement")
         ClientSession.ClickTool(oMinutes.tbForm, "MinutesAddMotion")
         ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
         Dim iMinutesID = oMinutes.dsMain.Minutes.Single().MinutesID
 
-        ' Generate with the dialog's choices (a first build: the Word document and its PDF), from the supplied templates.
-        Dim lMessages = ClientSession.AnswerMessageBoxes(DialogResult.OK)
-        ClientSession.OnShown(Of frmGenerateParameters)(Sub(f) f.cmdOK.PerformClick())
-        ClientSession.ClickTool(oMinutes.tbForm, "MinutesGenerate")
-        Assert.IsTrue(lMessages.Any(Function(m) m.StartsWith("Minutes Generated")), String.Join(" | ", lMessages))
-
-        Dim sText = New Aspose.Words.Document(Main.Data.GetWorkFilePath(M2Common.DataFileType.Minutes, iMinutesID, "doc")).GetText()
+        ' Generated from the supplied templates.
+        Dim sText = GenerateText(oMinutes)
         For Each sTitle In {"Roll Call", "Statement", "Motion"}
             StringAssert.Contains(sTitle, sText, "The minutes document holds the " & sTitle & ".")
         Next
@@ -213,40 +229,62 @@ Public Class MinutesMakerTests
 
     <Test>
     Public Sub GenerateStartsFromTheMinutesHeaderOfTheMeetingTypesTemplateSet()
-        ' A template set whose minutes header (as the set editor files it) is a template of the user's; a meeting type using the set.
+        ' A meeting type using a template set whose minutes header is a template of the user's.
         Dim sKey = Guid.NewGuid.ToString("N")
-        Dim sTemplate = ClientSession.SavedTemplateName(M2Common.TemplateType.HeaderMinutes, ClientSession.WriteDocx("Proceedings " & sKey))
-        Dim ds As New M2Common.DB
-        Dim oSet = ds.TemplateSet.NewTemplateSetRow
-        oSet.TemplateSetName = "Set " & sKey
-        ds.TemplateSet.AddTemplateSetRow(oSet)
-        Dim oItem = ds.TemplateSetItem.NewTemplateSetItemRow
-        oItem.TemplateSetID = oSet.TemplateSetID
-        oItem.TemplateSetDocTypeID = CByte(M2Common.TemplateSetDocType.Minutes)
-        oItem.TemplateTypeID = CByte(M2Common.TemplateType.HeaderMinutes)
-        oItem.TemplateID = Main.Data.TemplateGet(0, Nothing).Template.Single(Function(t) Not t.IsTemplateNameNull AndAlso t.TemplateName = sTemplate).TemplateID
-        ds.TemplateSetItem.AddTemplateSetItemRow(oItem)
-        Dim iSet = Main.Data.TemplateSetUpdate(ds).TemplateSet.Cast(Of M2Common.DB_1_0.TemplateSetRow).Single(Function(t) t.TemplateSetName = oSet.TemplateSetName).TemplateSetID
-        ds = New M2Common.DB
-        Dim oType = ds.MeetingType.NewMeetingTypeRow
-        oType.MeetingTypeName = "Hearing " & sKey
-        oType.MeetingGroupID = ClientSession.MeetingGroupID()
-        oType.TemplateSetID = iSet
-        ds.MeetingType.AddMeetingTypeRow(oType)
-        Dim iType = Main.Data.MeetingTypeUpdate(ds).MeetingType.Cast(Of M2Common.DB_1_0.MeetingTypeRow).Single(Function(t) t.MeetingTypeName = oType.MeetingTypeName).MeetingTypeID
-
-        Main.App.OpenMinutes(0, ClientSession.AddMeeting(New Date(2300, 1, 1).AddDays(New Random(Guid.NewGuid.GetHashCode).Next(1, 300000)).AddHours(18), iType))
-        Dim oMinutes As frmMinutes = Main.App.Minutes
-        ClientSession.DoEvents()
+        Dim oMinutes = OpenNewMinutes(EditorFormsTests.AddMeetingOfNewGroup(NewTemplateSet(New Dictionary(Of M2Common.TemplateType, String) From {{M2Common.TemplateType.HeaderMinutes, "Proceedings " & sKey}})))
         ClientSession.ClickTool(oMinutes.tbForm, "MinutesAddStatement")
         ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
-        Dim lMessages = ClientSession.AnswerMessageBoxes(DialogResult.OK)
-        ClientSession.OnShown(Of frmGenerateParameters)(Sub(f) f.cmdOK.PerformClick())
-        ClientSession.ClickTool(oMinutes.tbForm, "MinutesGenerate")
-        Assert.IsTrue(lMessages.Any(Function(m) m.StartsWith("Minutes Generated")), String.Join(" | ", lMessages))
+        StringAssert.Contains("Proceedings " & sKey, GenerateText(oMinutes), "The minutes start from the set's header.")
+    End Sub
 
-        Dim sText = New Aspose.Words.Document(Main.Data.GetWorkFilePath(M2Common.DataFileType.Minutes, oMinutes.dsMain.Minutes.Single().MinutesID, "doc")).GetText()
-        StringAssert.Contains("Proceedings " & sKey, sText, "The minutes start from the set's header.")
+    ''' <summary>
+    ''' A vote result that numbers its files, picked for two legislative file items of a new file type: each file takes
+    ''' the next number of its type, its vote lists the voting member, and the generated minutes show each number and result.
+    ''' </summary>
+    <Test>
+    Public Sub AVoteResultThatNumbersPickedForTwoFileItemsNumbersBothAndFillsTheirVotes()
+        Dim iMeeting = EditorFormsTests.AddMeetingOfNewGroup(NewTemplateSet(New Dictionary(Of M2Common.TemplateType, String) From {{M2Common.TemplateType.Resolution, "{ResNumFull} {MotionResultName}"}}))
+        Dim iType = ClientSession.NewLegiFileType()
+        Dim aFiles = {LegislativeFileTests.AddFile("Parks levy", iMeeting, 0, iType, M2Common.ResolutionStatus.Submitted), LegislativeFileTests.AddFile("Road repair", iMeeting, 0, iType, M2Common.ResolutionStatus.Submitted)}
+        Dim ds As New M2Common.DB
+        Dim oResult = ds.VoteResult.NewVoteResultRow
+        oResult.VoteResultID = -1
+        oResult.MinutesItemTypeID = CByte(M2Common.MinutesItemType.Resolution)
+        oResult.LegiFileTypeID = iType
+        oResult.VoteResultName = "Adopted"
+        oResult.MotionName = "Motion to adopt"
+        oResult.VoteResultRoutingID = M2Common.VoteResultRouting.NoRerouting
+        oResult.RequireVoteInfo = True
+        oResult.AssignNumber = True
+        oResult.Successful = True
+        oResult.Sort = 1
+        ds.VoteResult.AddVoteResultRow(oResult)
+        Dim iResult = Main.Data.VoteResultUpdate(ds).VoteResult.Single().VoteResultID
+        Dim oMinutes = OpenNewMinutes(iMeeting)
+        ClientSession.ClickTool(oMinutes.tbForm, "MinutesFillAttendance")
+        ClientSession.ClickTool(oMinutes.tbForm, "MinutesTreeAllPresent")
+        For Each iFile In aFiles
+            oMinutes.gridResolutions.Selected.Rows.Clear()
+            oMinutes.gridResolutions.Selected.Rows.Add(MTCUtil.InfragisticsUtil.Grid_FindRow(oMinutes.gridResolutions, "ResolutionID", CStr(iFile)))
+            ClientSession.ClickTool(oMinutes.tbForm, "MinutesAddResolution")
+        Next
+        ' The result picked in each item's editor.
+        For Each oNode In oMinutes.treeMain.Nodes
+            oNode.Selected = True
+            ClientSession.DoEvents()
+            oMinutes.cboVoteResultID.Value = iResult
+            ClientSession.DoEvents()
+        Next
+        ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
+
+        Dim iYear = Main.Data.Cache.Meeting.FindByMeetingID(iMeeting).MeetingDate.Year
+        Dim aNumbers = aFiles.Select(Function(i) Main.Data.ResolutionGet(i).Resolution.FindByResolutionID(i).ResolutionNumFormatted).ToArray()
+        CollectionAssert.AreEquivalent({iYear & "-1", iYear & "-2"}, aNumbers)
+        Assert.AreEqual(2, Main.Data.MinutesGet(0, iMeeting).MinutesItemVote.Count, "Each file's vote lists the voting member.")
+        Dim sText = GenerateText(oMinutes)
+        For Each sNumber In aNumbers
+            StringAssert.Contains(sNumber & " Adopted", sText)
+        Next
     End Sub
 
 End Class
