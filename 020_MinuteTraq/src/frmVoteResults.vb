@@ -148,6 +148,10 @@ Public Class frmVoteResults
         oRow.MinutesItemTypeID = CByte(cboMinutesItemTypeID.SelectedValueLong)
         If cboLegiFileTypeID.SelectedValue IsNot Nothing Then oRow.LegiFileTypeID = CShort(cboLegiFileTypeID.SelectedValueLong)
         oRow.VoteResultName = String.Empty
+        ' The Minutes Maker and the generated minutes read these of every result: no routing (the
+        ' next meeting stays hidden) and no motion name until the user gives them.
+        oRow.MotionName = String.Empty
+        oRow.VoteResultRoutingID = M2Common.VoteResultRouting.NoRerouting
         oRow.Sort = CByte(Math.Min(255, M2Common.Util.Nz(dsMain.VoteResult.Compute("MAX(Sort)", RowFilter()), 0) + 1))
         oRow.Successful = False
         oRow.Cancelled = False

@@ -2,7 +2,7 @@ Imports NUnit.Framework
 
 ''' <summary>
 ''' The reference data lists and editors (departments, budget sources, functional categories, tags,
-''' projects) opened as the main window's commands open them, against the stand-in server
+''' projects, vote results) opened as the main window's commands open them, against the stand-in server
 ''' (ClientSession): New on a list opens the editor, OK saves through the data layer, and a fresh
 ''' request to the server reads the record back; a list shows a record, opens it and deletes it; the
 ''' editors refuse an empty or duplicate name. Needs a display (Xvfb) and the stand-in server.
@@ -319,6 +319,33 @@ Public Class ReferenceDataFormsTests
         frm.txtProjectName.Text = sExisting
         frm.cmdOK.PerformClick()
         ClientSession.AssertRefused(frm, frm.txtProjectName, "A Project with this name already exists.")
+    End Sub
+
+    ''' <summary>
+    ''' A vote result added from Lists > Define Vote Results (a motion's) starts with no routing and no motion name,
+    ''' as the Minutes Maker reads them: picked for a motion, it is saved with the minutes and generated.
+    ''' </summary>
+    <Test>
+    Public Sub NewVoteResultFromTheListIsPickedForAMotionSavedAndGenerated()
+        Main.App.OpenVoteResult()
+        Dim frm = ClientSession.OpenedForm(Of frmVoteResults)()
+        frm.UpdateSelectedValues(MinuteTraqMisc.Enums.MinutesItemType.Motion, 0)
+        ClientSession.ClickTool(frm, frm.tbForm, "VoteResultAdd")
+        Dim sName = ClientSession.UniqueName("Carried")
+        frm.dsMain.VoteResult.Select(Nothing, Nothing, DataViewRowState.Added)(0)("VoteResultName") = sName
+        ClientSession.ClickTool(frm, frm.tbForm, "FileSave")
+        frm.Close()
+        Dim iResult = Main.Data.Cache.VoteResult.Single(Function(r) r.VoteResultName = sName).VoteResultID
+
+        Dim oMinutes = MinutesMakerTests.OpenNewMinutes()
+        ClientSession.ClickTool(oMinutes.tbForm, "MinutesAddMotion")
+        oMinutes.treeMain.Nodes(0).Selected = True
+        ClientSession.DoEvents()
+        oMinutes.cboVoteResultID.Value = iResult
+        ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
+        CollectionAssert.IsEmpty(moMessages)
+        Assert.AreEqual(iResult, Main.Data.MinutesGet(0, oMinutes.dsMain.Minutes.Single().MeetingID).MinutesItem.Single().VoteResultID)
+        StringAssert.Contains("Motion", MinutesMakerTests.GenerateText(oMinutes))
     End Sub
 
 End Class
