@@ -462,7 +462,7 @@ Partial Public Class frmMinutes
         End If
 
         If Not String.IsNullOrEmpty(sError) Then
-            e.ErrorProvider.SetError(gridAttendance, sError)
+            e.SetError(sError)
             NavigateRollCall()
         End If
     End Sub

@@ -157,6 +157,14 @@ Public Class EditorFormsTests
         ClickTool(oMinutes.tbForm, "MinutesFillAttendance")
         Assert.Greater(oMinutes.dsMain.Attendance.Select("MeetingID=" & iMeeting).Length, 0, "The meeting group's members are on the roll call.")
 
+        ' Saved once every member has a status: until then Save shows why at the roll call, and sends nothing.
+        Dim sRefusal As String = Nothing
+        AnswerMessageBox("OK", Sub(sText) sRefusal = sText)
+        ClickTool(oMinutes.tbForm, "FileSave")
+        Assert.AreEqual("Error or Invalid Field", sRefusal, "The roll call's error is told.")
+        ClientSession.AssertRefused(oMinutes, oMinutes.gridAttendance, "All Attendance records must have a status.")
+        Assert.AreEqual(0, Main.Data.MinutesGet_Wizard(0, iMeeting, String.Empty, MinuteTraqService.MeetingFilter.ItemsOnly).Minutes.Count, "Nothing was saved.")
+        ClickTool(oMinutes.tbForm, "MinutesTreeAllPresent")
         ClickTool(oMinutes.tbForm, "FileSave")
         Assert.Greater(Main.Data.MinutesGet_Wizard(0, iMeeting, String.Empty, MinuteTraqService.MeetingFilter.ItemsOnly).Attendance.Select("MeetingID=" & iMeeting).Length, 0, "The roll call was saved.")
 
