@@ -356,6 +356,19 @@ Partial Module WordUtil
                 oTable.PreferredWidthType = WdPreferredWidthType.wdPreferredWidthPercent
                 oTable.PreferredWidth = 95
                 oTable.Rows.Alignment = 1
+
+            Case RollCallFormat.TableSimple
+                ' Those present (late and remote ones too) after one heading, those absent or excused
+                ' after the other, as 011's minutes write them; an attendee with no status is in neither.
+                Dim lPresent As New List(Of String), lAbsent As New List(Of String)
+                For Each oAttendee In oAttendees
+                    If oAttendee.IsAttendanceStatusIDNull Then Continue For
+                    Select Case CType(oAttendee.AttendanceStatusID, M2Common.AttendanceStatus)
+                        Case M2Common.AttendanceStatus.Present, M2Common.AttendanceStatus.Late, M2Common.AttendanceStatus.Remote : lPresent.Add(oAttendee.FullName)
+                        Case M2Common.AttendanceStatus.Absent, M2Common.AttendanceStatus.Excused : lAbsent.Add(oAttendee.FullName)
+                    End Select
+                Next
+                oRange.InsertAfter("PRESENT:" & Chr(9) & String.Join(", ", lPresent) & vbCrLf & "ABSENT:" & Chr(9) & String.Join(", ", lAbsent) & vbCrLf)
         End Select
 
         ' Collapse range to right side

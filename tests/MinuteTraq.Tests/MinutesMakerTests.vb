@@ -237,6 +237,17 @@ Public Class MinutesMakerTests
         StringAssert.Contains("Proceedings " & sKey, GenerateText(oMinutes), "The minutes start from the set's header.")
     End Sub
 
+    ''' <summary>The roll call in the agency's format, the code's default (6: the names of those present, then of those absent).</summary>
+    <Test>
+    Public Sub GeneratedMinutesHoldTheRollCallsAttendance()
+        Dim oMinutes = OpenNewMinutes(EditorFormsTests.AddMeetingOfNewGroup(NewTemplateSet(New Dictionary(Of M2Common.TemplateType, String) From {{M2Common.TemplateType.RollCall, "{RollCall}"}})))
+        ClientSession.ClickTool(oMinutes.tbForm, "MinutesAddRollCall")
+        ClientSession.ClickTool(oMinutes.tbForm, "MinutesFillAttendance")
+        ClientSession.ClickTool(oMinutes.tbForm, "MinutesTreeAllPresent")
+        ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
+        StringAssert.Contains("PRESENT:" & vbTab & oMinutes.dsMain.Attendance.Single().FullName & vbCr & "ABSENT:", GenerateText(oMinutes))
+    End Sub
+
     ''' <summary>
     ''' A vote result that numbers its files, picked for two legislative file items of a new file type: each file takes
     ''' the next number of its type, its vote lists the voting member, and the generated minutes show each number and result.
