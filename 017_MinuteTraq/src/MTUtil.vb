@@ -864,21 +864,21 @@ Public Module MTUtil
   End Function
 
   ''' <summary>
-  ''' Builds a column name such as "PageNumBoard" or "PageNumPublicAppendix": a Board, Public or Staff agenda
-  ''' and its minutes share one name; the full versions keep plain "PageNum" or "PageNumAppendix", and any
-  ''' other document type throws.
+  ''' Builds a column name such as "PageNumBoard" or "PageNumPublicAppendix": a Board, Public or Staff agenda,
+  ''' its minutes and that version as the Minutes Maker opens it (Board, Public, Staff) share one name; the full
+  ''' versions keep plain "PageNum" or "PageNumAppendix", and any other document type throws.
   ''' </summary>
   Public Function GetPageNumColName(ByVal iVersion As M2Common.TemplateSetDocType, Optional ByVal Appendix As Boolean = False) As String
     Dim strVersion As String = "PageNum"
 
     Select Case iVersion
-      Case M2Common.TemplateSetDocType.BoardMeetingPacket, M2Common.TemplateSetDocType.CurrentBoardMeeting, M2Common.TemplateSetDocType.AgendaBoard, M2Common.TemplateSetDocType.MinutesBoard
+      Case M2Common.TemplateSetDocType.BoardMeetingPacket, M2Common.TemplateSetDocType.CurrentBoardMeeting, M2Common.TemplateSetDocType.AgendaBoard, M2Common.TemplateSetDocType.MinutesBoard, M2Common.TemplateSetDocType.Board
         strVersion &= "Board"
-      Case M2Common.TemplateSetDocType.PublicMeetingPacket, M2Common.TemplateSetDocType.CurrentPublicMeeting, M2Common.TemplateSetDocType.AgendaPublic, M2Common.TemplateSetDocType.MinutesPublic
+      Case M2Common.TemplateSetDocType.PublicMeetingPacket, M2Common.TemplateSetDocType.CurrentPublicMeeting, M2Common.TemplateSetDocType.AgendaPublic, M2Common.TemplateSetDocType.MinutesPublic, M2Common.TemplateSetDocType.Public
         strVersion &= "Public"
-      Case M2Common.TemplateSetDocType.StaffMeetingPacket, M2Common.TemplateSetDocType.CurrentStaffMeeting, M2Common.TemplateSetDocType.AgendaStaff, M2Common.TemplateSetDocType.MinutesStaff
+      Case M2Common.TemplateSetDocType.StaffMeetingPacket, M2Common.TemplateSetDocType.CurrentStaffMeeting, M2Common.TemplateSetDocType.AgendaStaff, M2Common.TemplateSetDocType.MinutesStaff, M2Common.TemplateSetDocType.Staff
         strVersion &= "Staff"
-      Case M2Common.TemplateSetDocType.BoardMinutes, M2Common.TemplateSetDocType.CurrentBoardMinutes, M2Common.TemplateSetDocType.AgendaFull, M2Common.TemplateSetDocType.MinutesFull
+      Case M2Common.TemplateSetDocType.BoardMinutes, M2Common.TemplateSetDocType.CurrentBoardMinutes, M2Common.TemplateSetDocType.AgendaFull, M2Common.TemplateSetDocType.MinutesFull, M2Common.TemplateSetDocType.Full
       Case Else
         Throw New Exception("Invalid document version to get Page # column name.")
     End Select

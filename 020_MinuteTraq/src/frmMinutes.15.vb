@@ -115,7 +115,7 @@ Partial Public Class frmMinutes
                         ' The Full setting uses the full minutes. Any other setting that is not
                         ' Exclude uses the public minutes. The same rule picks the file type in
                         ' CopyLocal.
-                        Dim xDataFileType = M2Common.Util.IifT(Of DataFileType)(M2Common.Main.Master.AgencySettings.MinutesAcceptanceInclude = MinutesAcceptanceInclude.Full, DataFileType.FullMinutes, DataFileType.PublicMinutes)
+                        Dim xDataFileType = M2Common.Util.IifT(Of DataFileType)(M2Common.Main.Master.AgencySettings.MinutesAcceptanceInclude = MinutesAcceptanceInclude.Full, DataFileType.Minutes, DataFileType.PublicMinutes)
                         sPDF = Main.Data.CreateWorkFileFromCached(Main.Data.GetCachedFilePath(xDataFileType, oAcceptedMinutes.MinutesID, Nothing), oAcceptedMinutes.FileFormat, "")
                         ' No snapshot is recorded for accepted minutes, so the returned path is
                         ' not needed.
@@ -315,12 +315,12 @@ Partial Public Class frmMinutes
 
             'Minutes
             If Not (moRecord.IsFileFormatNull) Then
-                AddLocalCopy(oCopy, DataFileType.FullMinutes, moRecord.MinutesID, WorkPath)
-                AddLocalCopy(oCopy, DataFileType.FullMinutesHeader, moRecord.MinutesID, WorkPathHeader)
+                AddLocalCopy(oCopy, DataFileType.Minutes, moRecord.MinutesID, WorkPath)
+                AddLocalCopy(oCopy, DataFileType.MinutesHeader, moRecord.MinutesID, WorkPathHeader)
             End If
             If Not (moRecord.IsFileFormatPublicNull) Then
                 AddLocalCopy(oCopy, DataFileType.PublicMinutes, moRecord.MinutesID, WorkPathPublic)
-                AddLocalCopy(oCopy, DataFileType.PublicMinutesHeader, moRecord.MinutesID, WorkPathPublicHeader)
+                AddLocalCopy(oCopy, DataFileType.MinutesPublicHeader, moRecord.MinutesID, WorkPathPublicHeader)
             End If
             If Not (moRecord.IsFileFormatBoardNull) Then
                 AddLocalCopy(oCopy, DataFileType.BoardMinutes, moRecord.MinutesID, WorkPathBoard)
@@ -379,7 +379,7 @@ Partial Public Class frmMinutes
                             Next
                         End If
                     Case MinuteTraqMisc.Enums.MinutesItemType.MinutesAcceptance
-                        xFileType = M2Common.Util.IifT(Of DataFileType)(M2Common.Main.Master.AgencySettings.MinutesAcceptanceInclude = MinutesAcceptanceInclude.Full, DataFileType.FullMinutes, DataFileType.PublicMinutes)
+                        xFileType = M2Common.Util.IifT(Of DataFileType)(M2Common.Main.Master.AgencySettings.MinutesAcceptanceInclude = MinutesAcceptanceInclude.Full, DataFileType.Minutes, DataFileType.PublicMinutes)
                         xFileID = oItem.AcceptMinutesID
                         sOrigin = Main.Data.GetWorkFilePath(xFileType, oItem.AcceptMinutesID, "pdf")
                     Case MinuteTraqMisc.Enums.MinutesItemType.Attachment
@@ -457,12 +457,12 @@ Partial Public Class frmMinutes
             sTitle = "Item " & oRow.ItemNumDecimal
         Else
             Select Case iFileType
-                Case DataFileType.FullMinutes : sTitle = Main.App.Terminology.FullMinutes
+                Case DataFileType.Minutes : sTitle = Main.App.Terminology.FullMinutes
                 Case DataFileType.PublicMinutes : sTitle = Main.App.Terminology.PublicMinutes
                 Case DataFileType.BoardMinutes : sTitle = Main.App.Terminology.BoardMinutes
                 Case DataFileType.StaffMinutes : sTitle = Main.App.Terminology.StaffMinutes
-                Case DataFileType.FullMinutesHeader : sTitle = Main.App.Terminology.FullMinutes & " Header"
-                Case DataFileType.PublicMinutesHeader : sTitle = Main.App.Terminology.PublicMinutes & " Header"
+                Case DataFileType.MinutesHeader : sTitle = Main.App.Terminology.FullMinutes & " Header"
+                Case DataFileType.MinutesPublicHeader : sTitle = Main.App.Terminology.PublicMinutes & " Header"
                 Case DataFileType.BoardMinutesHeader : sTitle = Main.App.Terminology.BoardMinutes & " Header"
                 Case DataFileType.StaffMinutesHeader : sTitle = Main.App.Terminology.StaffMinutes & " Header"
                 Case DataFileType.LegislativeFilePrintout : sTitle = M2Common.Main.Master.Terminology.LegislativeFilePrintOut & " " & oRow.FileID

@@ -36,13 +36,13 @@ Partial Public Class frmMinutes
                 Case "MinutesSaveClose"
                     If SaveRecord(False) <> MsgBoxResult.Cancel Then Me.Close(True)
                 Case "FilePrint", "FilePrintPreview", "MinutesOpenFull"
-                    OpenMinutes(TemplateSetDocType.FullMinutes)
+                    OpenMinutes(TemplateSetDocType.Full)
                 Case "MinutesOpenPublic"
-                    OpenMinutes(TemplateSetDocType.PublicMinutes)
+                    OpenMinutes(TemplateSetDocType.Public)
                 Case "MinutesOpenBoard"
-                    OpenMinutes(TemplateSetDocType.BoardMinutes)
+                    OpenMinutes(TemplateSetDocType.Board)
                 Case "MinutesOpenStaff"
-                    OpenMinutes(TemplateSetDocType.StaffMinutes)
+                    OpenMinutes(TemplateSetDocType.Staff)
                 Case "MinutesRefresh"
                     LoadTree()
                 Case "MinutesSettings"

@@ -298,4 +298,25 @@ Public Class MinutesMakerTests
         Next
     End Sub
 
+    ''' <summary>Open > Full Minutes opens the generated Word document in the document window, whose Save keeps the items' pages.</summary>
+    <Test>
+    Public Sub OpenFullMinutesShowsTheGeneratedDocument()
+        Dim oMinutes = OpenNewMinutes()
+        ClientSession.ClickTool(oMinutes.tbForm, "MinutesAddStatement")
+        ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
+        GenerateText(oMinutes, False)
+        Dim sPath As String = Nothing, sTitle As String = Nothing
+        Dim lMessages = ClientSession.AnswerMessageBoxes(DialogResult.OK)
+        ClientSession.OnShown(Of frmEditWordDocument)(Sub(f)
+                                                          sPath = f.OriginalPath
+                                                          sTitle = f.Text
+                                                          f.cmdSave.PerformClick()
+                                                          f.cmdCancel.PerformClick()
+                                                      End Sub)
+        ClientSession.ClickTool(oMinutes.tbForm, "MinutesOpenFull")
+        Assert.AreEqual(Main.Data.GetWorkFilePath(M2Common.DataFileType.Minutes, oMinutes.dsMain.Minutes.Single().MinutesID, "doc"), sPath)
+        Assert.AreEqual(oMinutes.Text & " (Full)", sTitle)
+        CollectionAssert.IsEmpty(lMessages)
+    End Sub
+
 End Class
