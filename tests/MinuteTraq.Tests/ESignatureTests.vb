@@ -164,15 +164,7 @@ Public Class ESignatureTests
     <Test>
     Public Sub FilesAttachedToALegislativeFileAreSavedWithTheirContentsAndThePdfIsSentForSigning()
         Dim oBoxes = ClientSession.AnswerMessageBoxes(DialogResult.OK)
-        Dim ds As New M2Common.DB
-        Dim oFile = ds.Resolution.NewResolutionRow
-        oFile.LegiFileTypeID = ClientSession.NewLegiFileType()
-        oFile.ResolutionCategoryID = ClientSession.NewCategory()
-        oFile.Title = "Attached " & Guid.NewGuid.ToString("N")
-        oFile.ShortTitle = "Attached"
-        oFile.FileFormat = "rtf"
-        ds.Resolution.AddResolutionRow(oFile)
-        Dim iFile As Long = Main.Data.ResolutionUpdate(ds).Resolution(0).ResolutionID
+        Dim iFile = LegislativeFileTests.AddFile("Attached")
         Dim sPdf = Path.Combine(Path.GetTempPath(), Guid.NewGuid.ToString("N") & ".pdf")
         File.WriteAllBytes(sPdf, ClientSession.WritePdf("Please sign"))
         Dim sTxt = ClientSession.TempFile(".txt", "Budget notes")
