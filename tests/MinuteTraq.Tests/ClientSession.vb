@@ -15,6 +15,7 @@ Public Module ClientSession
     Private moTexts As List(Of String)
     Private moWatch As Timer
     Private ReadOnly moUnanswered As New List(Of String)
+    Private ReadOnly moUnhandled As New List(Of String)
 
     Public ReadOnly Property Server As String
         Get
@@ -26,6 +27,10 @@ Public Module ClientSession
         If Main.App IsNot Nothing AndAlso Main.App.MainForm IsNot Nothing AndAlso Not Main.App.MainForm.IsDisposed AndAlso Main.Data IsNot Nothing AndAlso Main.Data.Connected Then Exit Sub
         Dim oMaster As New M2Common.ClientMasterData("MinuteTraq", M2Common.Util.M2CommonVersion, Function() Main.Data.Cache, Function(t, id, f) Main.Data.GetCachedFilePath(t, id, f))
         M2Common.Main.Initialize(Function() oMaster)
+        ' As Main does, an exception a window's handler leaves is caught (kept for the test's end) rather than ending the
+        ' program's windows, so it fails the test that caused it, not every later one.
+        RemoveHandler Application.ThreadException, AddressOf KeepUnhandled
+        AddHandler Application.ThreadException, AddressOf KeepUnhandled
         Main.Data = New MinuteTraqData
         Main.App = New MinuteTraqApp
         Main.App.Load()
@@ -267,9 +272,14 @@ Public Module ClientSession
         moAnswerer.Stop()
         If moWatch IsNot Nothing Then moWatch.Dispose()
         moWatch = Nothing
-        Dim sUnanswered = String.Join(" | ", moUnanswered)
+        Dim sUnanswered = String.Join(" | ", moUnanswered.Concat(moUnhandled))
         moUnanswered.Clear()
+        moUnhandled.Clear()
         If sUnanswered <> "" Then Assert.Fail("Unexpected message: " & sUnanswered)
+    End Sub
+
+    Private Sub KeepUnhandled(sender As Object, e As Threading.ThreadExceptionEventArgs)
+        moUnhandled.Add("Unhandled: " & e.Exception.ToString())
     End Sub
 
     ''' <summary>A meeting group (board, council or commission) of the agency.</summary>
