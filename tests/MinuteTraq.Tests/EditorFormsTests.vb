@@ -32,9 +32,9 @@ Public Class EditorFormsTests
 
     ''' <summary>
     ''' Adds a meeting group of its own (so the test's members don't join another test's roll call)
-    ''' with one voting member, and a meeting of it; gives the meeting's ID.
+    ''' with one voting member, and a meeting of it (its type generating with the template set given); gives the meeting's ID.
     ''' </summary>
-    Private Shared Function AddMeetingOfNewGroup() As Integer
+    Friend Shared Function AddMeetingOfNewGroup(Optional iTemplateSetID As Integer = 0) As Integer
         Dim sName = "Board " & Guid.NewGuid.ToString
         Dim ds As New M2Common.DB
         Dim oGroup = ds.Department.NewDepartmentRow
@@ -47,6 +47,7 @@ Public Class EditorFormsTests
         Dim oType = ds.MeetingType.NewMeetingTypeRow
         oType.MeetingTypeName = sName
         oType.MeetingGroupID = iGroup
+        If iTemplateSetID <> 0 Then oType.TemplateSetID = iTemplateSetID
         ds.MeetingType.AddMeetingTypeRow(oType)
         Dim iType = Main.Data.MeetingTypeUpdate(ds).MeetingType.Cast(Of M2Common.DB_1_0.MeetingTypeRow).Single(Function(t) t.MeetingTypeName = sName).MeetingTypeID
 
@@ -156,6 +157,14 @@ Public Class EditorFormsTests
         ClickTool(oMinutes.tbForm, "MinutesFillAttendance")
         Assert.Greater(oMinutes.dsMain.Attendance.Select("MeetingID=" & iMeeting).Length, 0, "The meeting group's members are on the roll call.")
 
+        ' Saved once every member has a status: until then Save shows why at the roll call, and sends nothing.
+        Dim sRefusal As String = Nothing
+        AnswerMessageBox("OK", Sub(sText) sRefusal = sText)
+        ClickTool(oMinutes.tbForm, "FileSave")
+        Assert.AreEqual("Error or Invalid Field", sRefusal, "The roll call's error is told.")
+        ClientSession.AssertRefused(oMinutes, oMinutes.gridAttendance, "All Attendance records must have a status.")
+        Assert.AreEqual(0, Main.Data.MinutesGet_Wizard(0, iMeeting, String.Empty, MinuteTraqService.MeetingFilter.ItemsOnly).Minutes.Count, "Nothing was saved.")
+        ClickTool(oMinutes.tbForm, "MinutesTreeAllPresent")
         ClickTool(oMinutes.tbForm, "FileSave")
         Assert.Greater(Main.Data.MinutesGet_Wizard(0, iMeeting, String.Empty, MinuteTraqService.MeetingFilter.ItemsOnly).Attendance.Select("MeetingID=" & iMeeting).Length, 0, "The roll call was saved.")
 
