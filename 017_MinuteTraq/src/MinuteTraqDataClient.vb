@@ -159,6 +159,8 @@ Partial Public Class MinuteTraqData
         'deliberately not calling startup again as it will mean a reset on the server which we don't want just yet
         On Error Resume Next
         If Connected Then
+            ' The recent documents AddMRU changed in the work cache are kept on the server for the next session.
+            UserMRUUpdate()
             MyBase.Disconnect()
         End If
 

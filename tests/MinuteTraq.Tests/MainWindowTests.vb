@@ -74,6 +74,18 @@ Public Class MainWindowTests
         Assert.IsTrue(oMain.pnlTaskPane.Groups("QuickLinks").Visible)
     End Sub
 
+    ''' <summary>The recent documents are kept on the server at File > Disconnect: the next session lists them.</summary>
+    <Test>
+    Public Sub RecentDocumentsOpenedInASessionAreListedInTheNext()
+        Dim iFile = LegislativeFileTests.AddFile("Recent file")
+        ClientSession.AnswerMessageBoxes(DialogResult.OK) ' the file has no document to show
+        Main.App.OpenResolution(iFile, 0, True, Nothing)
+        ClientSession.ClickMainTool("FileDisconnect")
+        Main.App.ConnectTo(False, ClientSession.Server, "master", 100000, "admin", "admin")
+        Dim oMain As frmMain = Main.App.MainForm
+        CollectionAssert.Contains(oMain.pnlTaskPane.Groups("RecentDocuments").Items.Cast(Of Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarItem).Select(Function(i) i.Key).ToList, "R-" & iFile)
+    End Sub
+
     <Test>
     Public Sub ViewMenuHidesAndShowsMyShortcutsAndTheResolutionExplorer()
         ClientSession.StartMessageWatch()
