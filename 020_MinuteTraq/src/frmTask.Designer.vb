@@ -32,6 +32,8 @@ Partial Class frmTask
     Friend WithEvents txtDueDate As MinuteTraq.GarnoDor.Controls.DateBox
     Friend WithEvents lblSummary As MinuteTraq.GarnoDor.Controls.Label
     Friend WithEvents txtSummary As MinuteTraq.GarnoDor.Controls.TextBox
+    Friend WithEvents lblAssignedUsers As MinuteTraq.GarnoDor.Controls.Label
+    Friend WithEvents lstAssignedUsers As System.Windows.Forms.CheckedListBox
     Friend WithEvents frmTask_Fill_Panel As System.Windows.Forms.Panel
     Friend WithEvents _frmTask_Toolbars_Dock_Area_Left As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
     Friend WithEvents _frmTask_Toolbars_Dock_Area_Right As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
@@ -73,6 +75,8 @@ Partial Class frmTask
         Me.txtDueDate = New MinuteTraq.GarnoDor.Controls.DateBox()
         Me.lblSummary = New MinuteTraq.GarnoDor.Controls.Label()
         Me.txtSummary = New MinuteTraq.GarnoDor.Controls.TextBox()
+        Me.lblAssignedUsers = New MinuteTraq.GarnoDor.Controls.Label()
+        Me.lstAssignedUsers = New System.Windows.Forms.CheckedListBox()
         Me.frmTask_Fill_Panel = New System.Windows.Forms.Panel()
         Me._frmTask_Toolbars_Dock_Area_Left = New Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea()
         Me._frmTask_Toolbars_Dock_Area_Right = New Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea()
@@ -220,6 +224,23 @@ Partial Class frmTask
         Me.txtSummary.Size = New System.Drawing.Size(264, 60)
         Me.txtSummary.TabIndex = 14
         '
+        'lblAssignedUsers
+        '
+        Me.lblAssignedUsers.BackColorInternal = System.Drawing.Color.Transparent
+        Me.lblAssignedUsers.Location = New System.Drawing.Point(12, 272)
+        Me.lblAssignedUsers.Name = "lblAssignedUsers"
+        Me.lblAssignedUsers.Size = New System.Drawing.Size(120, 16)
+        Me.lblAssignedUsers.TabIndex = 15
+        Me.lblAssignedUsers.Text = "Assigned To"
+        '
+        'lstAssignedUsers
+        '
+        Me.lstAssignedUsers.CheckOnClick = True
+        Me.lstAssignedUsers.Location = New System.Drawing.Point(136, 268)
+        Me.lstAssignedUsers.Name = "lstAssignedUsers"
+        Me.lstAssignedUsers.Size = New System.Drawing.Size(264, 94)
+        Me.lstAssignedUsers.TabIndex = 16
+        '
         'cmdOK
         '
         Me.cmdOK.DialogResult = System.Windows.Forms.DialogResult.OK
@@ -279,7 +300,7 @@ Partial Class frmTask
         Me.lblReadOnly.Appearance = Appearance2
         Me.lblReadOnly.BackColorInternal = System.Drawing.Color.Transparent
         Me.lblReadOnly.Dock = System.Windows.Forms.DockStyle.Bottom
-        Me.lblReadOnly.Location = New System.Drawing.Point(0, 275)
+        Me.lblReadOnly.Location = New System.Drawing.Point(0, 377)
         Me.lblReadOnly.Name = "lblReadOnly"
         Me.lblReadOnly.Size = New System.Drawing.Size(540, 24)
         Me.lblReadOnly.TabIndex = 105
@@ -317,6 +338,8 @@ Partial Class frmTask
         Me.frmTask_Fill_Panel.Controls.Add(Me.cmdNext)
         Me.frmTask_Fill_Panel.Controls.Add(Me.cmdCancel)
         Me.frmTask_Fill_Panel.Controls.Add(Me.cmdOK)
+        Me.frmTask_Fill_Panel.Controls.Add(Me.lstAssignedUsers)
+        Me.frmTask_Fill_Panel.Controls.Add(Me.lblAssignedUsers)
         Me.frmTask_Fill_Panel.Controls.Add(Me.txtSummary)
         Me.frmTask_Fill_Panel.Controls.Add(Me.lblSummary)
         Me.frmTask_Fill_Panel.Controls.Add(Me.txtDueDate)
@@ -335,7 +358,7 @@ Partial Class frmTask
         Me.frmTask_Fill_Panel.Dock = System.Windows.Forms.DockStyle.Fill
         Me.frmTask_Fill_Panel.Location = New System.Drawing.Point(0, 48)
         Me.frmTask_Fill_Panel.Name = "frmTask_Fill_Panel"
-        Me.frmTask_Fill_Panel.Size = New System.Drawing.Size(540, 299)
+        Me.frmTask_Fill_Panel.Size = New System.Drawing.Size(540, 401)
         Me.frmTask_Fill_Panel.TabIndex = 0
         '
         '_frmTask_Toolbars_Dock_Area_Left
@@ -346,7 +369,7 @@ Partial Class frmTask
         Me._frmTask_Toolbars_Dock_Area_Left.ForeColor = System.Drawing.SystemColors.ControlText
         Me._frmTask_Toolbars_Dock_Area_Left.Location = New System.Drawing.Point(0, 48)
         Me._frmTask_Toolbars_Dock_Area_Left.Name = "_frmTask_Toolbars_Dock_Area_Left"
-        Me._frmTask_Toolbars_Dock_Area_Left.Size = New System.Drawing.Size(0, 299)
+        Me._frmTask_Toolbars_Dock_Area_Left.Size = New System.Drawing.Size(0, 401)
         Me._frmTask_Toolbars_Dock_Area_Left.ToolbarsManager = Me.tbForm
         '
         '_frmTask_Toolbars_Dock_Area_Right
@@ -357,7 +380,7 @@ Partial Class frmTask
         Me._frmTask_Toolbars_Dock_Area_Right.ForeColor = System.Drawing.SystemColors.ControlText
         Me._frmTask_Toolbars_Dock_Area_Right.Location = New System.Drawing.Point(540, 48)
         Me._frmTask_Toolbars_Dock_Area_Right.Name = "_frmTask_Toolbars_Dock_Area_Right"
-        Me._frmTask_Toolbars_Dock_Area_Right.Size = New System.Drawing.Size(0, 299)
+        Me._frmTask_Toolbars_Dock_Area_Right.Size = New System.Drawing.Size(0, 401)
         Me._frmTask_Toolbars_Dock_Area_Right.ToolbarsManager = Me.tbForm
         '
         '_frmTask_Toolbars_Dock_Area_Top
@@ -377,7 +400,7 @@ Partial Class frmTask
         Me._frmTask_Toolbars_Dock_Area_Bottom.BackColor = System.Drawing.SystemColors.Control
         Me._frmTask_Toolbars_Dock_Area_Bottom.DockedPosition = Infragistics.Win.UltraWinToolbars.DockedPosition.Bottom
         Me._frmTask_Toolbars_Dock_Area_Bottom.ForeColor = System.Drawing.SystemColors.ControlText
-        Me._frmTask_Toolbars_Dock_Area_Bottom.Location = New System.Drawing.Point(0, 347)
+        Me._frmTask_Toolbars_Dock_Area_Bottom.Location = New System.Drawing.Point(0, 449)
         Me._frmTask_Toolbars_Dock_Area_Bottom.Name = "_frmTask_Toolbars_Dock_Area_Bottom"
         Me._frmTask_Toolbars_Dock_Area_Bottom.Size = New System.Drawing.Size(540, 0)
         Me._frmTask_Toolbars_Dock_Area_Bottom.ToolbarsManager = Me.tbForm
@@ -387,7 +410,7 @@ Partial Class frmTask
         Me.AcceptButton = Me.cmdOK
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
         Me.CancelButton = Me.cmdCancel
-        Me.ClientSize = New System.Drawing.Size(540, 347)
+        Me.ClientSize = New System.Drawing.Size(540, 449)
         Me.Controls.Add(Me.frmTask_Fill_Panel)
         Me.Controls.Add(Me._frmTask_Toolbars_Dock_Area_Left)
         Me.Controls.Add(Me._frmTask_Toolbars_Dock_Area_Right)

@@ -78,6 +78,10 @@ Public Class frmTask
     Private Sub LoadLists()
         InfragisticsUtil.TableToValueList(cboTaskStatusID, Main.Data.Cache.TaskStatus, "TaskStatusName", Nothing, "TaskStatusID")
         InfragisticsUtil.TableToValueList(cboTaskPriorityID, Main.Data.Cache.TaskPriority, "TaskPriorityName", Nothing, "TaskPriorityID")
+        ' A task is assigned to the agency's active users.
+        lstAssignedUsers.Items.Clear()
+        lstAssignedUsers.Items.AddRange(Main.Data.Cache.UserAccount.Select("UserTypeID = " & CInt(M2Common.UserType.User) & " AND Inactive = False", "UserName"))
+        lstAssignedUsers.DisplayMember = "UserName"
     End Sub
 
     Private Sub LoadFields()
@@ -102,6 +106,9 @@ Public Class frmTask
             txtDueDate.ValueDateTime = moRecord.DueDate
         End If
         txtSummary.Value = If(moRecord.IsSummaryNull, String.Empty, moRecord.Summary)
+        For i As Integer = 0 To lstAssignedUsers.Items.Count - 1
+            lstAssignedUsers.SetItemChecked(i, dsMain.Util.IsTaskAssigned(moRecord.TaskID, CType(lstAssignedUsers.Items(i), UserAccountRow).UserID))
+        Next
 
         ' Every user keeps tasks.
         Me.ReadOnly = False
@@ -123,6 +130,7 @@ Public Class frmTask
         If SaveRecord(True) = MsgBoxResult.Cancel Then Return
 
         dsMain.Task.Clear()
+        dsMain.TaskAssignment.Clear()
         ' An ID of 0 means a new record.
         If TaskID <> 0 Then
             dsMain.Merge(Main.Data.TaskGet(TaskID))
@@ -225,7 +233,18 @@ Public Class frmTask
             moRecord.Summary = txtSummary.Text.Trim
         End If
 
-        If Not M2Common.Util.HasChanges(dsMain.Task) Then Return MsgBoxResult.Yes
+        ' The users checked are the task's assignments: a row for each one newly checked, none for those unchecked.
+        For i As Integer = 0 To lstAssignedUsers.Items.Count - 1
+            Dim iUserID As Integer = CType(lstAssignedUsers.Items(i), UserAccountRow).UserID
+            Dim aAssigned As DataRow() = dsMain.TaskAssignment.Select("TaskID=" & moRecord.TaskID & " AND UserID=" & iUserID)
+            If lstAssignedUsers.GetItemChecked(i) AndAlso aAssigned.Length = 0 Then
+                dsMain.TaskAssignment.AddTaskAssignmentRow(moRecord, iUserID)
+            ElseIf Not lstAssignedUsers.GetItemChecked(i) Then
+                Array.ForEach(aAssigned, Sub(r) r.Delete())
+            End If
+        Next
+
+        If Not M2Common.Util.HasChanges(dsMain.Task) AndAlso Not M2Common.Util.HasChanges(dsMain.TaskAssignment) Then Return MsgBoxResult.Yes
 
         Dim Answer As MsgBoxResult = StandardUtil.PromptSave("Task Record", Prompt)
         If Answer <> MsgBoxResult.Yes Then Return Answer
@@ -233,8 +252,11 @@ Public Class frmTask
 
         Try
             Dim dsResult As M2Common.DB = Main.Data.TaskUpdate(CType(dsMain.GetChanges, M2Common.DB))
+            ' The task is read again with all its assignments (a change of assignments alone sends no task row).
+            Dim iTaskID As Integer = If(dsResult.Task.Count > 0, dsResult.Task(0).TaskID, moRecord.TaskID)
             dsMain.Task.Clear()
-            dsMain.Merge(dsResult)
+            dsMain.TaskAssignment.Clear()
+            dsMain.Merge(Main.Data.TaskGet(iTaskID))
 
             ' Clear discards the old row, so moRecord is pointed at the saved row.
             moRecord = dsMain.Task(0)

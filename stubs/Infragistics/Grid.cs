@@ -879,7 +879,9 @@ namespace Infragistics.Win.UltraWinGrid
         public bool IsExpanded { get { return Expanded; } }
         public string ToolTipText { get; set; }
         public string Description { get; set; }
-        public int Height { get; set; }
+        int height;
+        /// <summary>The row's height on screen unless the code set one.</summary>
+        public int Height { get { return height > 0 || Grid == null ? height : Grid.View.RowTemplate.Height; } set { height = value; } }
         public Activation Activation { get; set; }
         public object Tag { get; set; }
         public bool Selected

@@ -21,8 +21,9 @@ namespace Infragistics.Win.UltraWinGrid
 
     /// <summary>
     /// The grid's view. A list of data rows (a table's Select) keeps rows that a later refill removed from
-    /// their table until the code binds the grid again; painting stops at them instead of throwing out of
-    /// the paint (Mono's answer to that closes every window, the main window too).
+    /// their table until the code binds the grid again; painting stops at them, and at the cells of a column
+    /// a refill removed, instead of throwing out of the paint (Mono's answer to that closes every window,
+    /// the main window too).
     /// </summary>
     class RowsView : DataGridView
     {
@@ -30,6 +31,7 @@ namespace Infragistics.Win.UltraWinGrid
         {
             try { base.OnPaint(e); }
             catch (System.Reflection.TargetInvocationException x) when (x.InnerException is RowNotInTableException) { }
+            catch (InvalidOperationException x) when (x.TargetSite?.DeclaringType == typeof(DataGridViewCellPaintingEventArgs)) { }
         }
     }
 
@@ -316,7 +318,15 @@ namespace Infragistics.Win.UltraWinGrid
             try { View.Rows[i].Visible = !r.HiddenResolved; }
             catch (InvalidOperationException)
             {
-                try { View.CurrentCell = null; View.Rows[i].Visible = !r.HiddenResolved; } catch { }
+                // DataGridView keeps the row at its binding's position shown: the position moves to a row that stays
+                var shown = rows.Items.FirstOrDefault(o => !o.HiddenResolved);
+                try
+                {
+                    View.CurrentCell = null;
+                    if (shown != null) ((CurrencyManager)View.BindingContext[View.DataSource, View.DataMember]).Position = ViewIndexOf(shown);
+                    View.Rows[i].Visible = !r.HiddenResolved;
+                }
+                catch { }
             }
         }
         void ApplyAllRowVisibility() { if (rows != null) foreach (var r in rows.Items) if (r.HiddenResolved || (ViewIndexOf(r) < View.RowCount && !View.Rows[ViewIndexOf(r)].Visible)) ApplyRowVisibility(r); }

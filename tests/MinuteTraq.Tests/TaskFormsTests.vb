@@ -36,6 +36,34 @@ Public Class TaskFormsTests
         Assert.AreEqual(Today.AddDays(3), Main.Data.TaskGet(iID).Task.FindByTaskID(iID).DueDate.Date)
     End Sub
 
+    ''' <summary>The dashboard lists the task checked for the user in the editor; the task assigned to nobody is hidden.</summary>
+    <Test>
+    Public Sub TaskAssignedInTheEditorIsSavedWithItsAssignmentAndShowsOnlyOnTheUsersDashboard()
+        Main.App.OpenTaskList()
+        Dim frmList = ClientSession.OpenedForm(Of frmTaskList)()
+        Dim aSubjects = {"Task " & Guid.NewGuid.ToString("N"), "Task " & Guid.NewGuid.ToString("N")}
+        For Each sSubject In aSubjects
+            ClientSession.ClickTool(frmList, frmList.tbForm, "TaskNew")
+            Dim frm = ClientSession.OpenedForm(Of frmTask)()
+            frm.txtSubject.Text = sSubject
+            frm.lstAssignedUsers.SetItemChecked(frm.lstAssignedUsers.FindStringExact("admin"), sSubject = aSubjects(0))
+            frm.cmdOK.PerformClick()
+        Next
+        Dim iID = CInt(frmList.dsMain.Task.Select("Subject = " & M2Common.Util.Quote(aSubjects(0)))(0)("TaskID"))
+        Assert.AreEqual({M2Common.Main.Master.CurrentUser.UserID}, Main.Data.TaskGet(iID).TaskAssignment.Select(Function(a) a.UserID).ToArray, "The task is saved assigned to the user.")
+
+        Main.App.OpenDashboard()
+        Dim frmDash As frmDashboard = Main.App.Dashboard
+        ClientSession.DoEvents()
+        Dim oView = frmDash.gridTask.Controls.OfType(Of DataGridView).Single
+        Dim oRows = frmDash.gridTask.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).ToList
+        Dim ViewRow = Function(sSubject As String) oView.Rows(oRows.Single(Function(r) CStr(r.Cells("Subject").Value) = sSubject).Index)
+        Assert.IsTrue(ViewRow(aSubjects(0)).Visible AndAlso ViewRow(aSubjects(0)).Displayed, "The user's task shows.")
+        Assert.IsFalse(ViewRow(aSubjects(1)).Visible, "The task assigned to nobody is hidden.")
+        Assert.IsTrue(oRows.All(Function(r) oView.Rows(r.Index).Visible = Not r.HiddenResolved), "Only the rows the dashboard keeps show.")
+        frmDash.Close()
+    End Sub
+
     <Test>
     Public Sub TaskMayNotBeDueBeforeItStarts()
         Main.App.OpenTask(0, 0)
