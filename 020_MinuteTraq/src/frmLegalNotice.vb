@@ -181,7 +181,8 @@ Public Class frmLegalNotice
         If txtPublish.IsEmpty Then
             moRecord.SetPublishNull()
         Else
-            moRecord.Publish = txtPublish.ValueDateTime
+            ' The date as the box shows it: typed text is read before the box is left (a toolbar Save).
+            moRecord.Publish = txtPublish.GetDateTime()
         End If
         If cboLegalNoticeStatusID.SelectedValue Is Nothing Then
             moRecord.SetLegalNoticeStatusIDNull()

@@ -201,6 +201,36 @@ Public Class LegislationFormsTests
         Assert.AreEqual(Today.AddDays(7), oSaved.Publish.Date)
     End Sub
 
+    ''' <summary>
+    ''' A new session's list shows the notices of the server; one saved with its date typed in (the box not left) keeps
+    ''' that date and closes untouched without asking.
+    ''' </summary>
+    <Test>
+    Public Sub LegalNoticesListOfANewSessionShowsTheServersNoticesWhichCloseUntouchedWithoutAsking()
+        Dim iTypeID = NewLegalNoticeType()
+        Main.App.OpenLegalNotice(0)
+        Dim frm = OpenedForm(Of frmLegalNotice)()
+        Dim sTitle = "Notice " & Guid.NewGuid.ToString("N")
+        frm.txtShortTitle.Text = sTitle
+        frm.cboLegalNoticeTypeID.SelectedValue = iTypeID
+        frm.cboLegalNoticeStatusID.SelectedIndex = 0
+        frm.txtPublish.Text = "12/22/2026"
+        frm.cmdOK.PerformClick()
+        ClickMainTool("FileDisconnect")
+        Main.App.ConnectTo(False, ClientSession.Server, "master", 100000, "admin", "admin")
+
+        Main.App.OpenLegalNoticeList()
+        Dim frmList = OpenedForm(Of frmLegalNoticeList)()
+        Dim oListed = frmList.dsMain.LegalNotice.Select("ShortTitle = " & M2Common.Util.Quote(sTitle))
+        Assert.AreEqual(1, oListed.Length, "The list shows the notice on the server.")
+        Main.App.OpenLegalNotice(CInt(oListed(0)("LegalNoticeID")))
+        frm = OpenedForm(Of frmLegalNotice)()
+        Assert.AreEqual(#12/22/2026#, frm.txtPublish.ValueDateTime)
+        frm.Close()
+        ClientSession.DoEvents()
+        Assert.IsTrue(frm.IsDisposed, "The untouched notice closes without asking.")
+    End Sub
+
     <Test>
     Public Sub NewPublicHearingFromTheListIsSavedOnTheServer()
         Main.App.OpenPublicHearingList()
