@@ -77,7 +77,7 @@ Partial Public Class frmArchiveCD
                       Group oRes By sName = DS.Util.GetUserFullName(oSponsor.UserID, "Unknown") Into aRes = Group
                       Order By sName
         For Each oGroup In oGroups
-            AddResolutionTable(sw, M2Common.Util.EncodeHtmlText(oGroup.sName), oGroup.aRes.OrderBy(Function(r) r.ResolutionNum).ToArray)
+            AddResolutionTable(sw, M2Common.Util.EncodeHtmlText(oGroup.sName), oGroup.aRes.OrderBy(Function(r) If(r.IsResolutionNumNull, 0, r.ResolutionNum)).ToArray)
         Next
     End Sub
 
@@ -88,7 +88,7 @@ Partial Public Class frmArchiveCD
                       Group oRes By sName = DS.Util.GetResolutionCategoryName(oRes.ResolutionCategoryID, "Unknown") Into aRes = Group
                       Order By sName
         For Each oGroup In oGroups
-            AddResolutionTable(sw, M2Common.Util.EncodeHtmlText(oGroup.sName), oGroup.aRes.OrderBy(Function(r) r.ResolutionNum).ToArray)
+            AddResolutionTable(sw, M2Common.Util.EncodeHtmlText(oGroup.sName), oGroup.aRes.OrderBy(Function(r) If(r.IsResolutionNumNull, 0, r.ResolutionNum)).ToArray)
         Next
     End Sub
 
@@ -103,7 +103,7 @@ Partial Public Class frmArchiveCD
                       Group oRes By sName = DS.Util.GetFunctionalCategoryName(oCategory.FunctionalCategoryID, "Unknown") Into aRes = Group
                       Order By sName
         For Each oGroup In oGroups
-            AddResolutionTable(sw, M2Common.Util.EncodeHtmlText(oGroup.sName), oGroup.aRes.OrderBy(Function(r) r.ResolutionNum).ToArray)
+            AddResolutionTable(sw, M2Common.Util.EncodeHtmlText(oGroup.sName), oGroup.aRes.OrderBy(Function(r) If(r.IsResolutionNumNull, 0, r.ResolutionNum)).ToArray)
         Next
     End Sub
 
@@ -115,7 +115,7 @@ Partial Public Class frmArchiveCD
                       Group oRes By sName = DS.Util.GetProjectName(oLink.ProjectID, "Unknown") Into aRes = Group
                       Order By sName
         For Each oGroup In oGroups
-            AddResolutionTable(sw, M2Common.Util.EncodeHtmlText(oGroup.sName), oGroup.aRes.OrderBy(Function(r) r.ResolutionNum).ToArray)
+            AddResolutionTable(sw, M2Common.Util.EncodeHtmlText(oGroup.sName), oGroup.aRes.OrderBy(Function(r) If(r.IsResolutionNumNull, 0, r.ResolutionNum)).ToArray)
         Next
     End Sub
 

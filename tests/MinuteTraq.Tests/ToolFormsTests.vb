@@ -209,6 +209,7 @@ Public Class ToolFormsTests
         oMinutes.MeetingID = iMeeting
         ds.Minutes.AddMinutesRow(oMinutes)
         Main.Data.MinutesUpdate(ds)
+        Dim iFile = LegislativeFileTests.AddFile("Unnumbered file", iMeeting) ' a file of the meeting with no number
         Dim sFolder = IO.Path.Combine(msFolder, "Archive")
         Dim sBefore = Main.App.ArchiveCDDirectory
         Main.App.ArchiveCDDirectory = sFolder
@@ -245,6 +246,7 @@ Public Class ToolFormsTests
         Assert.AreEqual("Build Completed.", sStatus, String.Join(" | ", oBuildMessages))
         Assert.IsTrue(IO.File.Exists(IO.Path.Combine(sFolder, "Index.html")))
         Assert.IsTrue(IO.File.Exists(IO.Path.Combine(sFolder, "Meetings", "Meeting-" & iMeeting & ".html")), "The meeting has its page.")
+        StringAssert.Contains(Main.Data.ResolutionGet(iFile).Resolution(0).Title, IO.File.ReadAllText(IO.Path.Combine(sFolder, "Resolutions", "ResolutionsByCategory.html")), "The unnumbered file is listed.")
         StringAssert.Contains("No CD Writing drives detected.", oCDMessages(0))
         StringAssert.Contains("Please Insert Blank CD.", oCDMessages(1), "Burn finds no disc to write.")
     End Sub
