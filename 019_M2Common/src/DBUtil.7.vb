@@ -141,7 +141,7 @@ Partial Public Class DBUtil
 	''' Orders approvals by ascending StageNum.
 	''' </summary>
 	Private Function CompareApproval(ByVal oResApp1 As DB.ResolutionApprovalRow, ByVal oResApp2 As DB.ResolutionApprovalRow)
-		Return oResApp1.StageNum - oResApp2.StageNum
+		Return CInt(oResApp1.StageNum) - oResApp2.StageNum
 	End Function
 
 #End Region

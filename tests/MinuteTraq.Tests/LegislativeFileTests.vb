@@ -411,6 +411,38 @@ Public Class LegislativeFileTests
         Assert.AreEqual(M2Common.ResolutionApprovalStatus.Completed, CType(oSaved.ResolutionApprovalStatusID, M2Common.ResolutionApprovalStatus), String.Join(" | ", oBoxes))
     End Sub
 
+    ''' <summary>A submitted file with a workflow of two steps, each the current user's (pending).</summary>
+    Private Function FileInTwoStepWorkflow() As Long
+        Dim iID As Long = AddFile("Zoning", iStatus:=M2Common.ResolutionStatus.Submitted)
+        Dim ds As New M2Common.DB
+        For iStage As Byte = 1 To 2
+            Dim oStep = ds.ResolutionApproval.NewResolutionApprovalRow
+            oStep.ResolutionID = iID
+            oStep.StageNum = iStage
+            oStep.WorkItemTypeID = M2Common.WorkItemType.ResolutionApproval
+            oStep.Description = "Approval " & iStage
+            oStep.UserID = M2Common.Main.Master.CurrentUser.UserID
+            oStep.ResolutionApprovalStatusID = M2Common.ResolutionApprovalStatus.Pending
+            ds.ResolutionApproval.AddResolutionApprovalRow(oStep)
+        Next
+        Main.Data.ResolutionUpdate(ds)
+        Return iID
+    End Function
+
+    ''' <summary>The editor's Approve on a file whose workflow has two steps records the first step's approval.</summary>
+    <Test>
+    Public Sub ApproveOnAFileWithTwoStepsCompletesTheFirstStep()
+        Dim oBoxes = ClientSession.AnswerMessageBoxes(DialogResult.OK)
+        Dim iID = FileInTwoStepWorkflow()
+        Main.App.OpenResolution(iID, 0, True, Nothing)
+        Dim frm = ClientSession.OpenedForm(Of frmResolution)()
+        ClientSession.OnShown(Of frmResolutionApproval)(Sub(f) f.cmdOK.PerformClick())
+        ClientSession.ClickTool(frm.tbForm, "ResolutionApprove")
+
+        Dim aSteps = Main.Data.ResolutionGet(iID).ResolutionApproval.OrderBy(Function(r) r.StageNum).Select(Function(r) CType(r.ResolutionApprovalStatusID, M2Common.ResolutionApprovalStatus)).ToArray
+        Assert.AreEqual({M2Common.ResolutionApprovalStatus.Completed, M2Common.ResolutionApprovalStatus.Pending}, aSteps, String.Join(" | ", oBoxes))
+    End Sub
+
     ''' <summary>
     ''' Search list > select two files with a target meeting, one with an attachment > Generate Mini-Packet, with the
     ''' attachments: the server sends the files and the attachment, and the printouts are made. (Printout mode opens each
