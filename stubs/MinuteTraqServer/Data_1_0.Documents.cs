@@ -490,7 +490,7 @@ namespace MinuteTraqServer
 
         /// <summary>
         /// Records a decision on an approval step (refused when the step changed since OriginalUpdated).
-        /// A rejection sends the file back to the step ToApprovalID (it and the later steps wait again)
+        /// A rejection sends the file back to the step ToApprovalID (it and the later steps wait again; the file, in routing, is Submitted)
         /// or, without one, marks the file rejected, the other steps starting over when ClearApprovals
         /// asks it (ClearApprovals then comes back True). When no step is left waiting, a file in
         /// routing becomes approved. Returns the file (without documents) and its approval steps.
@@ -528,7 +528,7 @@ namespace MinuteTraqServer
                 if (status == ResolutionApprovalStatus.Rejected && to != null)
                 {
                     foreach (DataRow x in steps.Where(x => ToInt(x["StageNum"]) >= ToInt(to["StageNum"]))) ResetApproval(x, dNow);
-                    res["ResolutionStatusID"] = (byte)ResolutionStatus.Routed_for_Approval;
+                    res["ResolutionStatusID"] = (byte)ResolutionStatus.Submitted; // back in routing
                 }
                 else if (status == ResolutionApprovalStatus.Rejected)
                 {
@@ -542,7 +542,7 @@ namespace MinuteTraqServer
                 else if (!steps.Any(x => Convert.ToInt32(x["ResolutionApprovalStatusID"]) == (int)ResolutionApprovalStatus.Pending))
                 {
                     var current = (ResolutionStatus)Convert.ToByte(res["ResolutionStatusID"]);
-                    if (current == ResolutionStatus.Submitted || current == ResolutionStatus.Routed_for_Approval) res["ResolutionStatusID"] = (byte)ResolutionStatus.Approved;
+                    if (current == ResolutionStatus.Submitted) res["ResolutionStatusID"] = (byte)ResolutionStatus.Approved;
                 }
                 res["Updated"] = dNow;
                 res["UpdatedUserID"] = s.UserID;

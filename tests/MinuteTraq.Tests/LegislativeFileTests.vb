@@ -443,6 +443,29 @@ Public Class LegislativeFileTests
         Assert.AreEqual({M2Common.ResolutionApprovalStatus.Completed, M2Common.ResolutionApprovalStatus.Pending}, aSteps, String.Join(" | ", oBoxes))
     End Sub
 
+    ''' <summary>A file whose second step rejected it back to the first (the data layer's reject to a step) is in routing again: it opens as Submitted.</summary>
+    <Test>
+    Public Sub FileRejectedBackToAStepOpensAsSubmitted()
+        Dim oBoxes = ClientSession.AnswerMessageBoxes(DialogResult.OK)
+        Dim iID = FileInTwoStepWorkflow()
+        Dim aSteps = Main.Data.ResolutionGet(iID).ResolutionApproval.OrderBy(Function(r) r.StageNum).ToArray
+        Main.Data.ResolutionApprovalUpdate(aSteps(0).ResolutionApprovalID, M2Common.ResolutionApprovalStatus.Completed, "", Nothing)
+        Main.Data.ResolutionApprovalUpdate(aSteps(1).ResolutionApprovalID, M2Common.ResolutionApprovalStatus.Rejected, "Not yet", Nothing, aSteps(0).ResolutionApprovalID)
+
+        Main.App.OpenResolution(iID, 0, True, Nothing)
+        Dim frm = ClientSession.OpenedForm(Of frmResolution)()
+        Assert.IsTrue(MTCUtil.InfragisticsUtil.GetCheckTool(frm.tbForm, "ResolutionStatusSubmitted").Checked, String.Join(" | ", oBoxes))
+        CollectionAssert.IsEmpty(oBoxes)
+
+        ' In routing, a change of category warns that the approvals not in the new category go.
+        Dim iCategory = NewCategory()
+        frm.cboResolutionCategoryID.Focus()
+        frm.cboResolutionCategoryID.SelectedValue = iCategory
+        frm.txtTitle.Focus() ' leaving the category validates it
+        ClientSession.DoEvents()
+        Assert.AreEqual(1, oBoxes.Where(Function(m) m.StartsWith("Changing Legislative Category")).Count, String.Join(" | ", oBoxes))
+    End Sub
+
     ''' <summary>
     ''' Search list > select two files with a target meeting, one with an attachment > Generate Mini-Packet, with the
     ''' attachments: the server sends the files and the attachment, and the printouts are made. (Printout mode opens each

@@ -371,7 +371,8 @@ End Enum
 ''' Ordered along a legislative file's life, so callers compare with &lt; and &gt;=. The routing
 ''' names are the older names of the same steps (AuthorSubmittedRev1 is Submitted,
 ''' Approval_Rejected is Rejected, Approved is Reviewed, Active is Scheduled, Published is Final,
-''' TabledAtMeeting is Tabled, Routing is Routed_for_Approval). The legislative file editor's
+''' TabledAtMeeting is Tabled, Routed_for_Approval and Routing are
+''' Submitted: a file in routing, rejected back to a step too, is Submitted). The legislative file editor's
 ''' names are aliases too: PreApproved and QC are Reviewed (the routing is frozen from Approved on),
 ''' Committee and MeetingTargeted are Scheduled (the file is on its meeting); Hold and
 ''' InformationOnly match no stored status. The first names come first (the server's status
@@ -380,7 +381,6 @@ End Enum
 Public Enum ResolutionStatus As Byte
     Draft = 10
     Submitted = 20
-    Routed_for_Approval = 25
     Rejected = 30
     ApprovalFailed = 35
     Reviewed = 40
@@ -403,12 +403,13 @@ Public Enum ResolutionStatus As Byte
     Approval_Rejected = Rejected
     QC = Reviewed
     AuthorSubmittedRev1 = Submitted
+    Routed_for_Approval = Submitted
+    Routing = Submitted
     PreApproved = Reviewed
     Committee = Scheduled
     InformationOnly = 3
     Hold = 2
     MeetingTargeted = Scheduled
-    Routing = Routed_for_Approval
     Approved = Reviewed
     Active = Scheduled
     Published = Final

@@ -4,7 +4,8 @@ Namespace Enums
     ''' 200 to 220. No member is zero.
     ''' The names the legislative file editor compares the stored status with are aliases (as in
     ''' M2Common): PreApproved and QC are Reviewed (the routing is frozen from Approved on),
-    ''' Committee and MeetingTargeted are Scheduled (the file is on its meeting); Hold and
+    ''' Committee and MeetingTargeted are Scheduled (the file is on its meeting), Routing is
+    ''' Submitted (a file in routing); Hold and
     ''' InformationOnly match no stored status. The order after Rescinded is one under which
     ''' ToString gives the first names.
     ''' </summary>
@@ -27,10 +28,10 @@ Namespace Enums
         Rescinded = 220
         Hold = 2
         InformationOnly = 3
-        PreApproved = Reviewed
-        QC = Reviewed
         Committee = Scheduled
+        PreApproved = Reviewed
+        Routing = Submitted ' M2Common's Routed_for_Approval
         MeetingTargeted = Scheduled
-        Routing = 25 ' M2Common's Routed_for_Approval
+        QC = Reviewed
     End Enum
 End Namespace
