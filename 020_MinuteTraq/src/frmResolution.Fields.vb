@@ -118,11 +118,11 @@ Partial Public Class frmResolution
 
         moRecord.TrackChanges = GetCheckTool(tbForm, "ResolutionTrackChanges", False).Checked
 
-        'Editors: only an editor with changes is written back (the body of a new file always, so its saved format and data agree)
+        'Editors: only an editor with changes is written back (the body of a new file always, so its saved format and data agree;
+        'an empty body keeps its format, which LoadFields gives a body that has none)
         If fragBody.HasChanges OrElse moRecord.RowState = DataRowState.Added Then
             If fragBody.IsEmpty Then
                 moRecord.SetFileDataNull()
-                moRecord.SetFileFormatNull()
                 moRecord.SetFileUpdatedNull()
             Else
                 moRecord.FileData = fragBody.FileData

@@ -79,7 +79,9 @@ Public Class frmTemplateSelect
     End Function
 
     ''' <summary>
-    ''' The active templates that match the use and, for a legislative file, its type.
+    ''' The active templates that match the use and, for a legislative file, its type; a new file is
+    ''' offered no supplied default (a predefined template, such as the printout the generator merges),
+    ''' as the editor's own template lists leave them out.
     ''' </summary>
     Private Sub ShowTemplates()
         dsMain.Template.Clear()
@@ -87,6 +89,7 @@ Public Class frmTemplateSelect
         For Each oTemplate As TemplateRow In Main.Data.Cache.Template.Select("Inactive = False OR Inactive IS NULL", "TemplateName")
             If Not oTemplate.MatchesUsage(moUsage) Then Continue For
             If mfLegislative AndAlso Not oTemplate.IsLegiFileTypeIDNull AndAlso oTemplate.LegiFileTypeID <> iLegiFileTypeID Then Continue For
+            If mfLegislative AndAlso Not oTemplate.IsPredefinedTemplateNull AndAlso oTemplate.PredefinedTemplate Then Continue For
             dsMain.Template.ImportRow(oTemplate)
         Next
         dsMain.Template.AcceptChanges()

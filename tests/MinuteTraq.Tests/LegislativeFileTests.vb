@@ -411,6 +411,37 @@ Public Class LegislativeFileTests
         Assert.AreEqual(M2Common.ResolutionApprovalStatus.Completed, CType(oSaved.ResolutionApprovalStatusID, M2Common.ResolutionApprovalStatus), String.Join(" | ", oBoxes))
     End Sub
 
+    ''' <summary>A new file (the selector's defaults: no template) starts with an empty body, and saved so it opens again without an error.</summary>
+    <Test>
+    Public Sub NewFileStartsWithAnEmptyBodyAndSavedSoReopens()
+        Dim oBoxes = ClientSession.AnswerMessageBoxes(DialogResult.OK)
+        Dim iCategory = NewCategory()
+        Dim frm = OpenNewFile(NewLegiFileType())
+        Assert.IsTrue(frm.fragBody.IsEmpty, "No supplied printout is taken as the body: " & frm.fragBody.Text)
+        frm.txtTitle.Text = "Bike lanes " & Guid.NewGuid.ToString("N")
+        frm.txtShortTitle.Text = "Bike lanes"
+        frm.cboResolutionCategoryID.SelectedValue = iCategory
+        ClientSession.ClickTool(frm, frm.tbForm, "FileSave")
+        Dim iID = CLng(frm.Tag)
+        frm.Close(True)
+
+        Main.App.OpenResolution(iID, 0, True, Nothing)
+        frm = ClientSession.OpenedForm(Of frmResolution)()
+        Assert.IsTrue(frm.fragBody.IsEmpty)
+        CollectionAssert.IsEmpty(oBoxes, "The body with no text opens.")
+    End Sub
+
+    ''' <summary>Right after the first save of a new file (its body empty) nothing is left to save: closing asks nothing.</summary>
+    <Test>
+    Public Sub FirstSaveOfANewFileLeavesNothingToSave()
+        Dim oBoxes = ClientSession.AnswerMessageBoxes(DialogResult.Cancel)
+        Dim frm = SavedNewFile()
+        frm.Close()
+        ClientSession.DoEvents()
+        Assert.IsTrue(frm.IsDisposed, String.Join(" | ", oBoxes))
+        CollectionAssert.IsEmpty(oBoxes)
+    End Sub
+
     ''' <summary>A submitted file with a workflow of two steps, each the current user's (pending).</summary>
     Private Function FileInTwoStepWorkflow() As Long
         Dim iID As Long = AddFile("Zoning", iStatus:=M2Common.ResolutionStatus.Submitted)

@@ -1102,6 +1102,9 @@ Partial Public Class FragmentEditor
 
             If FileFormat = "doc" AndAlso Not Main.App.IsWordAvailable Then
                 Me.Text = "Microsoft Word is currently not installed." + vbCrLf + "You will not be able to edit or view this document."
+            ElseIf Not IO.File.Exists(WorkPath) Then
+                ' No work file (a body stored empty has no cached file): an empty document
+                MyBase.Clear()
             Else
 
                 'Turn a Doc File Into RTF if that is what it is, and put the result into a temp name that is not the same as the existing file
