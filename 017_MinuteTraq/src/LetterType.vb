@@ -13,5 +13,6 @@ Public Enum LetterType
   ''' the small pool of legal notice recipients.
   ''' </summary>
   LegalNoticeLetter = 20
-    Official = 1
+  ''' <summary>The Letter Factory's name of a resolution letter (the letter that names a file).</summary>
+  Official = ResolutionLetter
 End Enum

@@ -206,17 +206,22 @@ namespace Infragistics.Win.UltraWinGrid
                 if (r.ListObject == list[e.NewIndex]) { FireInitializeRow(r, true); FilterLater(); View.InvalidateRow(e.NewIndex); return; }
             }
             if (updating > 0 || syncSuspended > 0) { reloadPending = true; return; }
-            Reload(e.ListChangedType == ListChangedType.ItemAdded || e.ListChangedType == ListChangedType.Reset);
+            Reload(e.ListChangedType == ListChangedType.ItemAdded || e.ListChangedType == ListChangedType.Reset, e.ListChangedType == ListChangedType.Reset);
         }
-        void Reload(bool fireNew)
+        /// <summary>
+        /// Rows new after a reset of the data (a table merged in) are initialized as the real grid syncs its rows: once the
+        /// code that changed the data returns (or reads the rows first), with the filters, not amid the merge.
+        /// </summary>
+        void Reload(bool fireNew, bool later = false)
         {
             reloadPending = false;
             var known = new HashSet<UltraGridRow>(rows?.Items ?? new List<UltraGridRow>());
             BuildRows();
-            foreach (var r in rows.Items) if (!known.Contains(r) || !fireNew) FireInitializeRow(r, known.Contains(r));
+            foreach (var r in rows.Items) if (!known.Contains(r) || !fireNew) { if (later) initPending.Add(r); else FireInitializeRow(r, known.Contains(r)); }
             FilterLater();
             View.Invalidate();
         }
+        readonly List<UltraGridRow> initPending = new List<UltraGridRow>();
         internal void FireInitializeRow(UltraGridRow r, bool reInit) { if (EventManager.AllEventsEnabled) OnInitializeRow(new InitializeRowEventArgs(r, reInit)); }
 
         // ---- view configuration ----
@@ -329,7 +334,13 @@ namespace Infragistics.Win.UltraWinGrid
         }
         /// <summary>Like the real grid, rows are filtered once the code that changed the data returns (or reads the rows first), not amid the change.</summary>
         void FilterLater() { if (!filtersPending && IsHandleCreated) BeginInvoke((Action)(() => { if (!IsDisposed) FilterPending(); })); filtersPending = true; }
-        internal void FilterPending() { if (filtersPending) RefreshFilters(); }
+        internal void FilterPending()
+        {
+            var init = initPending.Where(r => rows.Items.Contains(r)).ToList();
+            initPending.Clear();
+            foreach (var r in init) FireInitializeRow(r, false);
+            if (filtersPending) RefreshFilters();
+        }
         internal void RefreshFilters() { filtersPending = false; if (rows == null) return; foreach (var r in rows.Items) ApplyFilter(r); }
         internal void ApplyFilterTo(UltraGridRow r) { ApplyFilter(r); }
         internal void ApplySort(UltraGridBand band)

@@ -37,7 +37,7 @@ namespace MinuteTraqServer
             // Letter types: the members of 017's LetterType (in MinuteTraq.Data, which the server does not
             // reference), under which the letter factory files its letters.
             DataTable letterTypes = s.Db.Tables["LetterType"];
-            foreach (var kv in new Dictionary<byte, string> { { 1, "Official" }, { 10, "Resolution Letter" }, { 20, "Legal Notice Letter" } })
+            foreach (var kv in new Dictionary<byte, string> { { 10, "Resolution Letter" }, { 20, "Legal Notice Letter" } })
                 if (letterTypes.Rows.Find(kv.Key) == null) letterTypes.Rows.Add(kv.Key, kv.Value);
             // Outline formats show an example of their numbering in the editors' format lists.
             var examples = new Dictionary<int, string> { { 0, "(none)" }, { 1, "Default" }, { 2, "Not Specified" }, { 10, "Automatic" }, { 20, "I." }, { 25, "i." }, { 40, "A." }, { 45, "a." }, { 60, "1." } };
@@ -60,7 +60,7 @@ namespace MinuteTraqServer
         public static void DefaultTemplates(Store s)
         {
             string[] header = { "{AgencyName}", "{MeetName}", "{MeetDate}" }, item = { "{OutlineNum} {ItemTitle}" };
-            AddTemplate(s, 17, TemplateType.LegiFile, "Legislative File Printout", "{ResTypeName} {ResNumFull}", "{ResTitle}");
+            AddTemplate(s, 17, TemplateType.LegiFile, "Legislative File Printout", "{DocTypeName} {ResNumFull}", "{ResTitle}");
             AddTemplate(s, 23, TemplateType.InsertLegislativeFile, "Legislative File Insert", "{OutlineNum} {ResNumFull} {ItemTitle}");
             AddTemplate(s, 30, TemplateType.HeaderAgenda, "Agenda", header);
             AddTemplate(s, 40, TemplateType.HeaderMinutes, "Minutes Header", header);

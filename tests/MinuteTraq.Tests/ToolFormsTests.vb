@@ -373,6 +373,63 @@ Public Class ToolFormsTests
         Next
     End Sub
 
+    ''' <summary>
+    ''' Letter Factory for minutes with a legislative file's item: a letter to a resident (who takes a sign-off sheet) added on
+    ''' the file's page is filed as a resolution letter, reopens under that type, and Generate (by Word, the agency's default)
+    ''' makes it with the file's values and the sign-off sheet.
+    ''' </summary>
+    <Test>
+    Public Sub LetterFactoryMakesAFileLetterThatReopensAndGeneratesWithTheFilesValues()
+        Dim sKey As String = Guid.NewGuid.ToString("N").Substring(0, 10)
+        Dim iFile = LegislativeFileTests.AddFile("Rezoning " & sKey)
+        Dim ds As New M2Common.DB
+        Dim oMinutes = ds.Minutes.NewMinutesRow
+        oMinutes.MeetingID = ClientSession.SaveMeeting(Today.AddYears(160).AddDays(New Random(Guid.NewGuid.GetHashCode).Next(0, 30000)).AddHours(18)).MeetingID
+        ds.Minutes.AddMinutesRow(oMinutes)
+        Dim oItem = ds.MinutesItem.NewMinutesItemRow
+        oItem.MinutesID = oMinutes.MinutesID
+        oItem.Title = "Rezoning " & sKey
+        oItem.ResolutionID = iFile
+        ds.MinutesItem.AddMinutesItemRow(oItem)
+        Dim iMinutes As Integer = Main.Data.MinutesUpdate(ds).Minutes(0).MinutesID
+        Dim dsPeople As New M2Common.DB
+        Dim oRecipient = dsPeople.Recipient.NewRecipientRow
+        oRecipient.RecipientName = "Resident " & sKey
+        oRecipient.SignOff = True
+        dsPeople.Recipient.AddRecipientRow(oRecipient)
+        Main.Data.RecipientUpdate(dsPeople)
+
+        Main.App.OpenLetters(iMinutes, 0)
+        Dim frm As frmLetters = Main.App.Letters
+        ClientSession.DoEvents()
+        frm.treeMain.GetNodeByKey("F" & iFile).Selected = True
+        ClientSession.DoEvents()
+        frm.txtResolutionAddRecipient.Text = "Resident " & sKey
+        frm.cmdResolutionAddRecipient.PerformClick()
+        ClientSession.ClickTool(frm, frm.tbForm, "FileSave")
+        Dim oLetter = Main.Data.LetterGet(0, iMinutes, 0).Letter.Single
+        Assert.AreEqual(LetterType.ResolutionLetter, CType(oLetter.LetterTypeID, LetterType), "The file's letter is a resolution letter.")
+        frm.Close(True)
+        ClientSession.DoEvents()
+
+        Main.App.OpenLetters(iMinutes, 0)
+        frm = Main.App.Letters
+        ClientSession.DoEvents()
+        Assert.AreEqual(1, frm.treeMain.GetNodeByKey("T" & CInt(LetterType.ResolutionLetter)).Nodes.Count, "The letter reopens under its type.")
+        IO.File.Delete(Main.Data.GetSaveFilePath(M2Common.DataFileType.Letter, oLetter.LetterID, "doc")) ' an earlier run's
+        frm.gridLetters.Rows(0).Cells("Selected").Value = True
+        Dim oMessages = ClientSession.AnswerMessageBoxes(DialogResult.Yes) ' the vote not recorded yet: go on
+        frm.cmdFactoryGenerate.PerformClick()
+        ClientSession.DoEvents()
+        Assert.IsFalse(oMessages.Any(Function(m) m.Contains("Error")), String.Join(" | ", oMessages))
+        Dim sText = New Aspose.Words.Document(Main.Data.GetSaveFilePath(M2Common.DataFileType.Letter, oLetter.LetterID, "doc")).GetText()
+        Dim oFile = Main.Data.ResolutionGet(iFile).Resolution.FindByResolutionID(iFile)
+        StringAssert.Contains(Main.Data.Cache.Util.GetLegiFileTypeName(oFile.LegiFileTypeID, "") & " ", sText, "The file's values are merged.")
+        StringAssert.Contains(oFile.Title, sText)
+        StringAssert.DoesNotContain("{", sText)
+        StringAssert.Contains("Resident " & sKey, sText, "The sign-off sheet names the recipient.")
+    End Sub
+
     <Test>
     Public Sub DiagnosticConsoleShowsTheLinesTheProgramAdds()
         ' Help > Debug Mode opens the console only in expert mode (-ExpertMode), which the test host is not.
