@@ -411,6 +411,92 @@ Public Class LegislativeFileTests
         Assert.AreEqual(M2Common.ResolutionApprovalStatus.Completed, CType(oSaved.ResolutionApprovalStatusID, M2Common.ResolutionApprovalStatus), String.Join(" | ", oBoxes))
     End Sub
 
+    ''' <summary>A new file (the selector's defaults: no template) starts with an empty body, and saved so it opens again without an error.</summary>
+    <Test>
+    Public Sub NewFileStartsWithAnEmptyBodyAndSavedSoReopens()
+        Dim oBoxes = ClientSession.AnswerMessageBoxes(DialogResult.OK)
+        Dim iCategory = NewCategory()
+        Dim frm = OpenNewFile(NewLegiFileType())
+        Assert.IsTrue(frm.fragBody.IsEmpty, "No supplied printout is taken as the body: " & frm.fragBody.Text)
+        frm.txtTitle.Text = "Bike lanes " & Guid.NewGuid.ToString("N")
+        frm.txtShortTitle.Text = "Bike lanes"
+        frm.cboResolutionCategoryID.SelectedValue = iCategory
+        ClientSession.ClickTool(frm, frm.tbForm, "FileSave")
+        Dim iID = CLng(frm.Tag)
+        frm.Close(True)
+
+        Main.App.OpenResolution(iID, 0, True, Nothing)
+        frm = ClientSession.OpenedForm(Of frmResolution)()
+        Assert.IsTrue(frm.fragBody.IsEmpty)
+        CollectionAssert.IsEmpty(oBoxes, "The body with no text opens.")
+    End Sub
+
+    ''' <summary>Right after the first save of a new file (its body empty) nothing is left to save: closing asks nothing.</summary>
+    <Test>
+    Public Sub FirstSaveOfANewFileLeavesNothingToSave()
+        Dim oBoxes = ClientSession.AnswerMessageBoxes(DialogResult.Cancel)
+        Dim frm = SavedNewFile()
+        frm.Close()
+        ClientSession.DoEvents()
+        Assert.IsTrue(frm.IsDisposed, String.Join(" | ", oBoxes))
+        CollectionAssert.IsEmpty(oBoxes)
+    End Sub
+
+    ''' <summary>A submitted file with a workflow of two steps, each the current user's (pending).</summary>
+    Private Function FileInTwoStepWorkflow() As Long
+        Dim iID As Long = AddFile("Zoning", iStatus:=M2Common.ResolutionStatus.Submitted)
+        Dim ds As New M2Common.DB
+        For iStage As Byte = 1 To 2
+            Dim oStep = ds.ResolutionApproval.NewResolutionApprovalRow
+            oStep.ResolutionID = iID
+            oStep.StageNum = iStage
+            oStep.WorkItemTypeID = M2Common.WorkItemType.ResolutionApproval
+            oStep.Description = "Approval " & iStage
+            oStep.UserID = M2Common.Main.Master.CurrentUser.UserID
+            oStep.ResolutionApprovalStatusID = M2Common.ResolutionApprovalStatus.Pending
+            ds.ResolutionApproval.AddResolutionApprovalRow(oStep)
+        Next
+        Main.Data.ResolutionUpdate(ds)
+        Return iID
+    End Function
+
+    ''' <summary>The editor's Approve on a file whose workflow has two steps records the first step's approval.</summary>
+    <Test>
+    Public Sub ApproveOnAFileWithTwoStepsCompletesTheFirstStep()
+        Dim oBoxes = ClientSession.AnswerMessageBoxes(DialogResult.OK)
+        Dim iID = FileInTwoStepWorkflow()
+        Main.App.OpenResolution(iID, 0, True, Nothing)
+        Dim frm = ClientSession.OpenedForm(Of frmResolution)()
+        ClientSession.OnShown(Of frmResolutionApproval)(Sub(f) f.cmdOK.PerformClick())
+        ClientSession.ClickTool(frm.tbForm, "ResolutionApprove")
+
+        Dim aSteps = Main.Data.ResolutionGet(iID).ResolutionApproval.OrderBy(Function(r) r.StageNum).Select(Function(r) CType(r.ResolutionApprovalStatusID, M2Common.ResolutionApprovalStatus)).ToArray
+        Assert.AreEqual({M2Common.ResolutionApprovalStatus.Completed, M2Common.ResolutionApprovalStatus.Pending}, aSteps, String.Join(" | ", oBoxes))
+    End Sub
+
+    ''' <summary>A file whose second step rejected it back to the first (the data layer's reject to a step) is in routing again: it opens as Submitted.</summary>
+    <Test>
+    Public Sub FileRejectedBackToAStepOpensAsSubmitted()
+        Dim oBoxes = ClientSession.AnswerMessageBoxes(DialogResult.OK)
+        Dim iID = FileInTwoStepWorkflow()
+        Dim aSteps = Main.Data.ResolutionGet(iID).ResolutionApproval.OrderBy(Function(r) r.StageNum).ToArray
+        Main.Data.ResolutionApprovalUpdate(aSteps(0).ResolutionApprovalID, M2Common.ResolutionApprovalStatus.Completed, "", Nothing)
+        Main.Data.ResolutionApprovalUpdate(aSteps(1).ResolutionApprovalID, M2Common.ResolutionApprovalStatus.Rejected, "Not yet", Nothing, aSteps(0).ResolutionApprovalID)
+
+        Main.App.OpenResolution(iID, 0, True, Nothing)
+        Dim frm = ClientSession.OpenedForm(Of frmResolution)()
+        Assert.IsTrue(MTCUtil.InfragisticsUtil.GetCheckTool(frm.tbForm, "ResolutionStatusSubmitted").Checked, String.Join(" | ", oBoxes))
+        CollectionAssert.IsEmpty(oBoxes)
+
+        ' In routing, a change of category warns that the approvals not in the new category go.
+        Dim iCategory = NewCategory()
+        frm.cboResolutionCategoryID.Focus()
+        frm.cboResolutionCategoryID.SelectedValue = iCategory
+        frm.txtTitle.Focus() ' leaving the category validates it
+        ClientSession.DoEvents()
+        Assert.AreEqual(1, oBoxes.Where(Function(m) m.StartsWith("Changing Legislative Category")).Count, String.Join(" | ", oBoxes))
+    End Sub
+
     ''' <summary>
     ''' Search list > select two files with a target meeting, one with an attachment > Generate Mini-Packet, with the
     ''' attachments: the server sends the files and the attachment, and the printouts are made. (Printout mode opens each
