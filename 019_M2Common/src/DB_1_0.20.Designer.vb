@@ -111,6 +111,8 @@ Partial Public Class DB_1_0
             Me.Constraints.Add(New Global.System.Data.UniqueConstraint("PK_UserDepartment", New Global.System.Data.DataColumn() {Me.columnUserID, Me.columnDepartmentID}, true))
             Me.columnUserID.AllowDBNull = false
             Me.columnDepartmentID.AllowDBNull = false
+            Me.columnClerk.DefaultValue = CType(0,Integer)
+            Me.columnClerkPermissions.DefaultValue = CType(0,Byte)
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _

@@ -26,6 +26,7 @@ Public Class BoardroomClerkTests
     <SetUp>
     Public Sub Connect()
         ClientSession.Connect()
+        ClientSession.StartMessageWatch()
         mfUseFoxit = PDFViewerRegistration.UseFoxit
         SetUseFoxit(True)
         mfNoFullScreenMode = Main.NoFullScreenMode
@@ -157,7 +158,10 @@ Public Class BoardroomClerkTests
         WaitUntil(Function() moVoter.pgeMainUI.Tab.Selected, "The voter signs in.")
     End Sub
 
-    ''' <summary>A user with a password.</summary>
+    ''' <summary>
+    ''' A user with a password and a voter seat in the meetings' group, saved as the account editor saves a seat
+    ''' (its department and Voter; the boardroom reads its Clerk).
+    ''' </summary>
     Private Function SaveBoardMember() As Integer
         msLogin = "member" & Guid.NewGuid().ToString("N").Substring(0, 8)
         msPassword = "pw" & Guid.NewGuid().ToString("N").Substring(0, 6)
@@ -170,6 +174,11 @@ Public Class BoardroomClerkTests
         oUser.LastName = msLogin
         oUser.Password = msPassword
         ds.UserAccount.AddUserAccountRow(oUser)
+        Dim oSeat As DB_1_0.UserDepartmentRow = ds.UserDepartment.NewUserDepartmentRow()
+        oSeat.UserID = oUser.UserID
+        oSeat.DepartmentID = ClientSession.MeetingGroupID()
+        oSeat.Voter = True
+        ds.UserDepartment.AddUserDepartmentRow(oSeat)
         Return CInt(Main.Data.UserAccountUpdate(ds).UserAccount.Select("UserLogin='" & msLogin & "'")(0)("UserID"))
     End Function
 
