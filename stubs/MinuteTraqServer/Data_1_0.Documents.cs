@@ -282,6 +282,17 @@ namespace MinuteTraqServer
                     if (m != null) Store.CopyRows(result, new[] { m });
                     // the Minutes Maker's roll call: the meeting's attendance
                     if (table == "Minutes") Store.CopyRows(result, Live(db.Attendance).Where(r => ToInt(r["MeetingID"]) == iMeeting));
+                    // and the meeting's agenda with its items (without its documents), which the Minutes Maker matches its
+                    // items to (frmMinutes.AgendaOutlineItems: the speakers' agenda items, UpdatedAgendaItemFromMinutesItem)
+                    if (table == "Minutes")
+                    {
+                        var agendas = Live(db.Agenda).Where(r => ToInt(r["MeetingID"]) == iMeeting).ToList();
+                        Store.CopyRows(result, agendas);
+                        foreach (DataRow r in result.Agenda.Rows)
+                            foreach (DataColumn c in result.Agenda.Columns)
+                                if (c.DataType == typeof(byte[])) r[c] = DBNull.Value;
+                        Store.CopyRows(result, Live(db.AgendaItem).Where(r => agendas.Any(a => Equals(a["AgendaID"], r["AgendaID"]))));
+                    }
                     if (filter == MeetingFilter.All || filter == MeetingFilter.ItemsWithResolutions)
                     {
                         HashSet<string> statuses = Csv(ResStatus);

@@ -174,6 +174,25 @@ Public Class KioskTests
         Assert.AreEqual("speaker@mail.example", oRow.Cells("Email").Value)
         Dim aItems = aTitles.Skip(1).Select(Function(t) frmMinutes.dsMain.MinutesItem.Cast(Of M2Common.DB_1_0.MinutesItemRow).Single(Function(m) m.Title = t).MinutesItemID).ToArray()
         Assert.AreEqual(aItems, oRow.ChildBands(0).Rows.Select(Function(r) CLng(r.Cells("ItemOrSection").Value)).ToArray(), "The speaker is under the two items.")
+
+        ' Saved and opened again (the items under the server's keys), also after Refresh Speakers.
+        ClientSession.ClickTool(frmMinutes.tbForm, "FileSave")
+        frmMinutes.Close(True)
+        Main.App.OpenMinutes(0, iMeeting)
+        frmMinutes = Main.App.Minutes
+        aItems = aTitles.Skip(1).Select(Function(t) frmMinutes.dsMain.MinutesItem.Cast(Of M2Common.DB_1_0.MinutesItemRow).Single(Function(m) m.Title = t).MinutesItemID).ToArray()
+        For Each sTool In {Nothing, "PublicSpeakersRefreshList"}
+            If sTool IsNot Nothing Then ClientSession.ClickTool(frmMinutes.tbForm, sTool)
+            Dim aShown As Long() = Nothing
+            For i = 1 To 50
+                ClientSession.DoEvents()
+                oRow = frmMinutes.gridSpeakers.Rows.FirstOrDefault(Function(r) CStr(r.Cells("Name").Value) = sName)
+                If oRow IsNot Nothing Then aShown = oRow.ChildBands(0).Rows.Select(Function(r) CLng(r.Cells("ItemOrSection").Value)).ToArray()
+                If aShown IsNot Nothing AndAlso aItems.SequenceEqual(aShown) Then Exit For
+                Threading.Thread.Sleep(100)
+            Next
+            Assert.AreEqual(aItems, aShown, "The reopened minutes show the speaker under the two items" & If(sTool Is Nothing, ".", " after " & sTool & "."))
+        Next
         ClientSession.CloseOpenForms()
     End Sub
 
