@@ -829,6 +829,12 @@ Partial Public Class EBServer
 			ElseIf (message.MessageType = EBMessageType.VoteSubmit) Then
 				Dim voteSubmit As VoteSubmitMessage = MessageWrapperMapper.TryMap(Of VoteSubmitMessage)(message, Nothing, False)
 				mVoteInfo.Vote(oConnection.Credentials.UserID, voteSubmit.Vote)
+				' "Finish the vote when everyone has voted": the last present voter's vote ends it as End Vote does.
+				Dim aPresent = mUsers.GetPresentVoters().ToArray()
+				If mSettings.AutoStopVote AndAlso aPresent.Length > 0 AndAlso aPresent.All(Function(a) mVoteInfo.GetUserVote(a.UserID) <> EBVote.Undefined) Then
+					mVoteInfo.VoteEnd(False)
+					message = New MessageWrapper(EBMessageType.VoteEnd, New VoteEndRequestMessage())
+				End If
 			ElseIf (message.MessageType = EBMessageType.VoteEnd) Then
 				HandleVoteEnd(message)
 

@@ -89,12 +89,60 @@ Partial Public Class frmMinutes
             SaveEditorAll()
             ' The server takes the votes already recorded in the dataset before the vote starts.
             EBCopyVoteFromDataset()
-            Dim oVoteInfo As EBVoteInfo = moEBClient.VoteStart(aItems, oArgs)
+            moEBClient.VoteStart(aItems, oArgs)
+            ' The pane offers End Vote and Cancel Vote at once; the server's vote messages set the
+            ' flag from then on (timEBRefresh).
             mIsCurrentlyVoting = True
-            EBOnVoteChanged(oVoteInfo)
+            RefreshVotePage()
+            App.RefreshEBoardroomPanel()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "e-Boardroom Vote")
         End Try
+    End Sub
+
+    ''' <summary>
+    ''' A message the clerk's client received: the speaker queue's handlers get it; a vote the
+    ''' server ended goes into the minutes.
+    ''' </summary>
+    Private Sub EBHandleClientMessage(ByVal oMessage As MessageWrapper)
+        For Each oHandler In mEBMessageHandlers
+            oHandler.HandleMessage(oMessage)
+        Next
+        If oMessage.MessageType = EBMessageType.VoteEnd Then EBVoteEnded(MessageWrapperMapper.TryGetVoteInfo(oMessage))
+    End Sub
+
+    ''' <summary>
+    ''' The vote the server ended (End Vote, Cancel Vote, or the last present member's vote when
+    ''' the vote finishes itself): unless cancelled, each member's vote, the mover and seconder,
+    ''' and the result by the minutes' own pass rules go into the vote's items; the members get
+    ''' the vote history with the result (a cancelled vote as cancelled).
+    ''' </summary>
+    Private Sub EBVoteEnded(ByVal oVoteInfo As EBVoteInfo)
+        If Not EBIsRunning OrElse moRecord Is Nothing OrElse oVoteInfo Is Nothing Then Exit Sub
+        If Not oVoteInfo.LastVoteWasCancelled Then
+            For Each iItemID As Long In oVoteInfo.VoteItems
+                Dim oItem As MinutesItemRow = dsMain.MinutesItem.FindByMinutesItemID(CInt(iItemID))
+                If oItem Is Nothing Then Continue For
+                FillVoteRecords(oItem)
+                For Each oVote As MinutesItemVoteRow In oItem.GetMinutesItemVoteRows()
+                    If oVote.RowState = DataRowState.Deleted Then Continue For
+                    Select Case oVoteInfo.GetUserVote(oVote.UserID)
+                        Case EBVote.Yes : oVote.VoteID = MinuteTraqMisc.Enums.Vote.Yes
+                        Case EBVote.No : oVote.VoteID = MinuteTraqMisc.Enums.Vote.No
+                        Case EBVote.Abstain : oVote.VoteID = MinuteTraqMisc.Enums.Vote.Abstain
+                    End Select
+                    oVote.VoterRoleID = If(oVote.UserID = oVoteInfo.MoverID, MinuteTraqMisc.Enums.VoterRole.Mover, If(oVote.UserID = oVoteInfo.SeconderID, MinuteTraqMisc.Enums.VoterRole.Seconder, MinuteTraqMisc.Enums.VoterRole.Voter))
+                Next
+                Dim fPassed As Boolean = oItem.Util.MinutesItemSuccessfulVote(oItem, moRecord.MeetingID, moEBServer.MeetingInfo.MinutesUnanimousVote).IsPassed
+                Dim oResult As VoteResultRow = Main.Data.Cache.Util.GetDefaultVoteResult(oItem, fPassed)
+                If oResult IsNot Nothing Then oItem.VoteResultID = oResult.VoteResultID
+                ValidateItem(oItem, False, Nothing)
+            Next
+            If mCurrentItem IsNot Nothing AndAlso oVoteInfo.VoteItems.Contains(mCurrentItem.ID) Then SetupTabMinutesItem(mCurrentItem)
+        End If
+        Dim oHistory As EBVoteInfoCollection = moRecord.GetVoteHistory(moEBServer.MeetingInfo, moEBClient.Attendance)
+        If oVoteInfo.LastVoteWasCancelled Then oHistory.Merge(oVoteInfo)
+        moEBClient.SendMessage(Of VoteHistoryMessage)(EBMessageType.VoteHistory, oHistory, True, True)
     End Sub
 
     ''' <summary>
@@ -260,6 +308,11 @@ Partial Public Class frmMinutes
             moEBClient = New EBClient
             moEBClient.Start("localhost", M2Common.Main.Master.CurrentUser.UserLogin, M2Common.Main.Master.CurrentUserAccount.Password)
             mfEBStarted = True
+            ' The speaker queue's side of the clerk's client: its manager, the sync of the queue
+            ' with the minutes' speakers, and the handlers of the client's messages.
+            mSpeakerQueueManager = New EBSpeakerQueueManager(moEBClient, mSpeakerSignupHandler, mSpeakerQueueSyncHelper, Me, App.MainForm.ctlSpeakerQueue)
+            mSpeakerQueueSyncHelper.SetDependencies(Me, mSpeakerQueueManager, mSpeakerSignupHandler, moEBClient, App.MainForm.ctlSpeakerQueue)
+            mEBMessageHandlers = New List(Of IEBMessageHandler) From {mSpeakerQueueManager, mSpeakerQueueSyncHelper, mSpeakerSignupGridHandler}
 
             ' The clerk's client signs in on its own thread; the outline goes once it has.
             Dim dStart As Date = Date.Now

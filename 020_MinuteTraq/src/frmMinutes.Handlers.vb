@@ -55,7 +55,8 @@ Partial Public Class frmMinutes
 
     ''' <summary>
     ''' Shows who is connected, passes roll-call changes on to the boardroom (at most once a
-    ''' second), and takes in the messages the clerk's own boardroom client has received.
+    ''' second), takes in the messages the clerk's own boardroom client has received, and syncs
+    ''' the speaker queue with the minutes' speakers.
     ''' </summary>
     Private Sub timEBRefresh_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles timEBRefresh.Tick
         ' The status update pumps messages, so a slow tick must not start another one.
@@ -74,14 +75,14 @@ Partial Public Class frmMinutes
             If moEBClient IsNot Nothing Then
                 Dim fReceived As Boolean = False
                 For i As Integer = 1 To 50
-                    If moEBClient.CheckClientMessages() Is Nothing Then Exit For
+                    Dim oMessage As Global.EBoardroom.Messages.MessageWrapper = moEBClient.CheckClientMessages()
+                    If oMessage Is Nothing Then Exit For
                     fReceived = True
+                    EBHandleClientMessage(oMessage)
                 Next
                 ' The client has already applied the messages to its vote, timer and queue state.
-                If fReceived Then
-                    RefreshVotePage()
-                    App.RefreshEBoardroomPanel()
-                End If
+                If fReceived Then EBOnVoteChanged(moEBClient.VoteInfo)
+                mSpeakerQueueSyncHelper.SyncIfNeeded()
             End If
         Catch ex As Exception
             ExUtil.ExLog(ex, MTErrorLevel.Error, True)

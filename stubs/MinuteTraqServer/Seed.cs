@@ -72,7 +72,7 @@ namespace MinuteTraqServer
             AddTemplate(s, 100, TemplateType.InsertSection, "Section Insert", item);
             AddTemplate(s, 105, TemplateType.InsertMinutesAcceptance, "Minutes Acceptance Insert", item);
             AddTemplate(s, 110, TemplateType.InsertStatement, "Statement Insert", item);
-            AddTemplate(s, 115, TemplateType.InsertMotion, "Motion Insert", item);
+            AddTemplate(s, 115, TemplateType.InsertMotion, "Motion Insert", "{OutlineNum} {ItemTitle}", "{MotionBlockText}");
             AddTemplate(s, 120, TemplateType.InsertRollCall, "Roll Call Insert", item);
             AddTemplate(s, 130, TemplateType.InsertConsentAgenda, "Consent Agenda Insert", item);
             foreach (var id in new[] { DefaultTemplateSets.Default, DefaultTemplateSets.Letters })

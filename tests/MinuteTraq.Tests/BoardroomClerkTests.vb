@@ -95,46 +95,111 @@ Public Class BoardroomClerkTests
     End Sub
 
     <Test>
-    Public Sub StartButtonStartsTheBoardroomWhereTheMembersVoteIsCounted()
-        ' The meeting's minutes with a motion, and the member on the roll call as a voter, present.
+    Public Sub StartButtonStartsTheBoardroomWhereTheClerkEndsTheVoteAndTheMembersVotesGoIntoTheMinutes()
+        ' The minutes' default results of a motion (when the agency has none yet).
+        Dim dsResults As New DB
+        For Each fSuccessful In {True, False}
+            If Main.Data.Cache.Util.GetDefaultVoteResult(MinutesItemType.Motion, 0, fSuccessful) IsNot Nothing Then Continue For
+            Dim oResult As DB_1_0.VoteResultRow = dsResults.VoteResult.NewVoteResultRow()
+            oResult.VoteResultID = CShort(If(fSuccessful, -1, -2))
+            oResult.MinutesItemTypeID = CByte(MinutesItemType.Motion)
+            oResult.VoteResultName = If(fSuccessful, "Carried", "Failed")
+            oResult.MotionName = "Motion"
+            oResult.Successful = fSuccessful
+            oResult.DefaultResult = True
+            oResult.RequireVoteInfo = True
+            oResult.VoteResultRoutingID = CByte(VoteResultRouting.NoRerouting)
+            dsResults.VoteResult.AddVoteResultRow(oResult)
+        Next
+        If dsResults.HasChanges() Then Main.Data.VoteResultUpdate(dsResults)
+
+        ' The meeting's minutes with a motion, and two members on the roll call as voters, present.
+        Dim iSecondID As Integer = SaveBoardMember()
+        Dim sSecondLogin As String = msLogin, sSecondPassword As String = msPassword
         Dim iVoterID As Integer = SaveBoardMember()
         Dim iMeetingID As Integer = SaveMeeting()
         File.Delete(Main.Data.BackupPath & "Minutes Backup " & iMeetingID & ".xml")
         Main.App.OpenMinutes(0, iMeetingID)
         Dim oMinutes As frmMinutes = Main.App.Minutes
         ClientSession.DoEvents()
-        Dim oAttendance As DB_1_0.AttendanceRow = oMinutes.dsMain.Attendance.NewAttendanceRow()
-        oAttendance.MeetingID = iMeetingID
-        oAttendance.UserID = iVoterID
-        oAttendance.FullName = msLogin
-        oAttendance.Voter = True
-        oAttendance.AttendanceStatusID = CByte(AttendanceStatus.Present)
-        oMinutes.dsMain.Attendance.AddAttendanceRow(oAttendance)
+        For Each iMember In {iVoterID, iSecondID}
+            Dim oAttendance As DB_1_0.AttendanceRow = oMinutes.dsMain.Attendance.NewAttendanceRow()
+            oAttendance.MeetingID = iMeetingID
+            oAttendance.UserID = iMember
+            oAttendance.FullName = If(iMember = iVoterID, msLogin, sSecondLogin)
+            oAttendance.Voter = True
+            oAttendance.AttendanceStatusID = CByte(AttendanceStatus.Present)
+            oMinutes.dsMain.Attendance.AddAttendanceRow(oAttendance)
+        Next
         ClientSession.ClickTool(oMinutes.tbForm, "MinutesAddMotion")
         ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
         ClientSession.ClickTool(oMinutes.tbForm, "MinutesHome")
 
-        ' Start (the boardroom's rules as they come), then the member's voter signs in to it.
+        ' Start (the clerk ends votes), then the members sign in to it: one with the voter.
         Dim oStart = CType(oMinutes.tbForm.Tools("MinutesEBStart"), Infragistics.Win.UltraWinToolbars.PopupMenuTool)
-        ClientSession.OnShown(Of frmEBStart)(Sub(f) f.cmdStart.PerformClick())
+        ClientSession.OnShown(Of frmEBStart)(Sub(f)
+                                                  f.chkAutoFinishVote.Checked = False
+                                                  f.cmdStart.PerformClick()
+                                              End Sub)
         ClientSession.ClickTool(oMinutes, oMinutes.tbForm, "MinutesEBStart")
         Dim oServerField = GetType(frmMinutes).GetField("_moEBServer", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
         Dim oServer = CType(oServerField.GetValue(oMinutes), EBServer)
         Assert.IsTrue(oServer IsNot Nothing AndAlso oServer.IsRunning, "The boardroom runs.")
         Assert.IsTrue(oStart.Checked, "The Start button shows it.")
         SignInVoter()
+        Dim oSecond As New EBClient
+        Try
+            oSecond.Start("127.0.0.1", sSecondLogin, sSecondPassword)
 
-        ' The clerk starts the vote on the motion (once the boardroom has the roll call); the member votes Yes.
-        Dim oClerk = CType(GetType(frmMinutes).GetField("_moEBClient", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(oMinutes), EBClient)
-        WaitUntil(Function() oClerk.Credentials.CanStartVote, "The clerk may start votes.")
-        oMinutes.treeMain.Nodes(oMinutes.treeMain.Nodes.Count - 1).Selected = True
-        Dim oMain As frmMain = Main.App.MainForm
-        Dim fnStartVote = Function() oMain.pnlTaskPane.Controls.OfType(Of LinkLabel).FirstOrDefault(Function(l) l.Text = "Start Vote")
-        WaitUntil(Function() fnStartVote() IsNot Nothing, "The task pane offers Start Vote.")
-        ClientSession.ClickLink(fnStartVote())
-        WaitUntil(Function() moVoter.cmdVoteYes.Enabled, "The vote reaches the voter.")
-        moVoter.cmdVoteYes.PerformClick()
-        WaitUntil(Function() oServer.VoteInfo.GetUserVote(iVoterID) = EBVote.Yes, "The boardroom counts the member's Yes.")
+            ' The clerk starts the vote on the motion (once the boardroom has the roll call); the pane offers
+            ' End Vote and Cancel Vote. The members vote Yes and No; the clerk ends the vote from the pane.
+            Dim oClerk = CType(GetType(frmMinutes).GetField("_moEBClient", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(oMinutes), EBClient)
+            WaitUntil(Function() oClerk.Credentials.CanStartVote AndAlso oSecond.Credentials.IsVoter, "The clerk may start votes.")
+            Dim oMotion = oMinutes.dsMain.MinutesItem.Cast(Of DB_1_0.MinutesItemRow).Single(Function(m) m.MinutesItemTypeID = MinutesItemType.Motion)
+            oMinutes.treeMain.Nodes(oMinutes.treeMain.Nodes.Count - 1).Selected = True
+            Dim oMain As frmMain = Main.App.MainForm
+            Dim fnLink = Function(sCaption As String) oMain.pnlTaskPane.Controls.OfType(Of LinkLabel).FirstOrDefault(Function(l) l.Text = sCaption)
+            WaitUntil(Function() fnLink("Start Vote") IsNot Nothing, "The task pane offers Start Vote.")
+            ClientSession.ClickLink(fnLink("Start Vote"))
+            WaitUntil(Function() moVoter.cmdVoteYes.Enabled AndAlso oSecond.IsVoting, "The vote reaches the members.")
+            WaitUntil(Function() fnLink("End Vote") IsNot Nothing AndAlso fnLink("Cancel Vote") IsNot Nothing AndAlso fnLink("Start Vote") Is Nothing, "The task pane offers End Vote and Cancel Vote.")
+            moVoter.cmdVoteYes.PerformClick()
+            oSecond.VoteSend(EBVote.No)
+            WaitUntil(Function() oServer.VoteInfo.GetUserVote(iVoterID) = EBVote.Yes AndAlso oServer.VoteInfo.GetUserVote(iSecondID) = EBVote.No, "The boardroom counts the members' votes.")
+            ClientSession.ClickLink(fnLink("End Vote"))
+
+            ' The minutes hold each member's vote, the mover and the result their pass rules give (one Yes of two
+            ' present voters fails); the members see that result.
+            Dim fnVote = Function(iUser As Integer) oMotion.GetMinutesItemVoteRows().SingleOrDefault(Function(v) v.UserID = iUser)
+            WaitUntil(Function() Not oMotion.IsVoteResultIDNull, "The vote goes into the minutes.")
+            Assert.AreEqual(CByte(MinuteTraqMisc.Enums.Vote.Yes), fnVote(iVoterID).VoteID)
+            Assert.AreEqual(CByte(MinuteTraqMisc.Enums.Vote.No), fnVote(iSecondID).VoteID)
+            Assert.AreEqual(CByte(VoterRole.Mover), fnVote(iVoterID).VoterRoleID, "The first Yes moved the motion.")
+            Dim oFailed = Main.Data.Cache.Util.GetDefaultVoteResult(MinutesItemType.Motion, 0, False)
+            Assert.AreEqual(oFailed.VoteResultID, oMotion.VoteResultID)
+            WaitUntil(Function() fnLink("Start Vote") IsNot Nothing AndAlso fnLink("End Vote") Is Nothing, "The task pane offers Start Vote again.")
+            WaitUntil(Function() moVoter.lblVoteBarResult.Text = oFailed.VoteResultName, "The voter sees the result.")
+
+            ' Saved while the boardroom runs (no message), the server holds them.
+            Dim lMessages = ClientSession.AnswerMessageBoxes(DialogResult.OK)
+            ClientSession.ClickTool(oMinutes, oMinutes.tbForm, "FileSave")
+            Dim dsSaved = Main.Data.MinutesGet(0, iMeetingID)
+            Dim oSaved = dsSaved.MinutesItem.Cast(Of DB_1_0.MinutesItemRow).Single(Function(m) m.MinutesItemTypeID = MinutesItemType.Motion)
+            Assert.AreEqual(oFailed.VoteResultID, oSaved.VoteResultID)
+            CollectionAssert.AreEquivalent({CByte(MinuteTraqMisc.Enums.Vote.Yes), CByte(MinuteTraqMisc.Enums.Vote.No)}, oSaved.GetMinutesItemVoteRows().Select(Function(v) v.VoteID))
+            WaitUntil(Function() Not oMinutes.dsMain.HasChanges(), "The minutes are saved.")
+            CollectionAssert.IsEmpty(lMessages)
+
+            ' The generated minutes tell the result and how each member voted.
+            ClientSession.OnShown(Of frmGenerateParameters)(Sub(f) f.cmdOK.PerformClick())
+            ClientSession.ClickTool(oMinutes.tbForm, "MinutesGenerate")
+            Dim sText = New Aspose.Words.Document(Main.Data.GetWorkFilePath(M2Common.DataFileType.Minutes, oMinutes.dsMain.Minutes.Single().MinutesID, "doc")).GetText()
+            StringAssert.Contains("RESULT:" & vbTab & oFailed.VoteResultName.ToUpper(), sText)
+            StringAssert.Contains("AYES:" & vbTab & "Board " & msLogin, sText)
+            StringAssert.Contains("NAYS:" & vbTab & "Board " & sSecondLogin, sText)
+        Finally
+            oSecond.Stop()
+        End Try
 
         ' Start again (confirmed) stops it.
         ClientSession.AnswerMessageBoxes(DialogResult.Yes)

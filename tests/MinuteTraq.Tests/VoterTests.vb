@@ -18,6 +18,7 @@ Public Class VoterTests
 
     Private Const ItemID As Long = 1001
     Private moServer As EBServer
+    Private moSettings As EBSettings
     Private moClerk As EBClient
     Private moVoter As frmEBVoter
     Private msLogin As String
@@ -51,7 +52,7 @@ Public Class VoterTests
         miVoterID = CInt(dsSaved.UserAccount.Select("UserLogin='" & msLogin & "'")(0)("UserID"))
 
         ' The clerk's side, as frmMinutes.StartEBoardroom does: the meeting, its attendance (this
-        ' member votes), the rights from the server's accounts, and the agenda PDF to hand out.
+        ' member votes, present), the rights from the server's accounts, and the agenda PDF to hand out.
         Dim dsMeetings As DB = Main.Data.MeetingGet(0, Date.Today.AddYears(-1), Date.Today.AddYears(1), "", 0)
         Dim oMeeting As DB_1_0.MeetingRow = CType(dsMeetings.Meeting.Rows(0), DB_1_0.MeetingRow)
         Dim dsMembers As New DB
@@ -63,10 +64,11 @@ Public Class VoterTests
         oAttendance.MeetingID = oMeeting.MeetingID
         oAttendance.UserID = miVoterID
         oAttendance.Voter = True
+        oAttendance.AttendanceStatusID = CByte(AttendanceStatus.Present)
         dsMembers.Attendance.AddAttendanceRow(oAttendance)
 
-        Dim oSettings As New EBSettings()
-        moServer = New EBServer(New MinuteTraq.EBoardroom.EBAuthenticationProvider(oSettings), oSettings, Nothing, New EBSpeakerQueueSyncHelper)
+        moSettings = New EBSettings()
+        moServer = New EBServer(New MinuteTraq.EBoardroom.EBAuthenticationProvider(moSettings), moSettings, Nothing, New EBSpeakerQueueSyncHelper)
         moServer.FillBoardMemberInfo(dsMembers)
         moServer.LocatorDescription = "Council - " & msLogin
         moServer.AgencyServer = Main.Data.ConnectedServer
@@ -118,6 +120,20 @@ Public Class VoterTests
         WaitUntil(Function() moServer.VoteInfo.GetUserVote(miVoterID) = EBVote.Yes, "The server counts the voter's Yes.")
         Assert.AreEqual(1, moServer.VoteInfo.VoteSummary.Yes)
         WaitUntil(Function() moClerk.VoteInfo.GetUserVote(miVoterID) = EBVote.Yes, "The clerk sees the Yes.")
+    End Sub
+
+    <Test>
+    Public Sub WhenTheVoteFinishesOnceEveryoneHasVotedTheLastPresentVoterEndsIt()
+        ' The start dialog's "Finish the vote when everyone has voted".
+        moSettings.AutoStopVote = True
+        SignIn()
+        moClerk.VoteStart(New Long() {ItemID})
+        WaitUntil(Function() moVoter.cmdVoteYes.Enabled, "The vote reaches the voter.")
+        PressKey(Keys.Alt Or Keys.Y)
+
+        WaitUntil(Function() Not moServer.VoteInfo.IsVoting, "The only present voter's Yes ends the vote.")
+        Assert.AreEqual(EBVote.Yes, moServer.VoteInfo.GetUserVote(miVoterID))
+        WaitUntil(Function() moClerk.VoteInfo IsNot Nothing AndAlso Not moClerk.IsVoting AndAlso moClerk.VoteInfo.GetUserVote(miVoterID) = EBVote.Yes, "The clerk's minutes get the ended vote.")
     End Sub
 
     <Test>
