@@ -92,10 +92,17 @@ Partial Public Class frmMinutes
     End Sub
 
     ''' <summary>
-    ''' Each connected member gets the voter and chairperson flags of their roll-call row. Votes
-    ''' may be started once every roll-call row has a status.
+    ''' The boardroom's attendance follows the roll call (who votes, who is present: the votes
+    ''' counted, the end of a vote when everyone has voted), and each connected member gets the
+    ''' voter and chairperson flags of their roll-call row. Votes may be started once every
+    ''' roll-call row has a status.
     ''' </summary>
     Private Sub EBSyncUserData()
+        Dim dsMembers As New DB
+        dsMembers.Merge(dsMain.Attendance)
+        dsMembers.Merge(Main.Data.Cache.UserAccount)
+        moEBServer.FillBoardMemberInfo(dsMembers)
+        moEBServer.SendAttendanceInfo()
         Dim fRollCallCompleted As Boolean =
             dsMain.Attendance.Select("MeetingID = " & moRecord.MeetingID).Length > 0 AndAlso
             M2Common.Util.FindRow(dsMain.Attendance, "MeetingID = " & moRecord.MeetingID & " AND AttendanceStatusID IS NULL", Nothing, DataViewRowState.CurrentRows) Is Nothing
