@@ -265,7 +265,7 @@ namespace MinuteTraqServer
         /// <summary>
         /// What the agenda or minutes wizard works on: the document with its items, the meeting, and
         /// (as the filter asks) the meeting's legislative files of the given statuses, its public
-        /// hearings and communications; for an agenda, also what AgendaGet adds.
+        /// hearings and communications; for an agenda, also what AgendaGet adds, for minutes the file numbers in use.
         /// </summary>
         private DB_1_0 Wizard(string table, int id, int MeetingID, string ResStatus, MeetingFilter filter)
         {
@@ -280,12 +280,14 @@ namespace MinuteTraqServer
                 {
                     DataRow m = db.Meeting.Rows.Find(iMeeting);
                     if (m != null) Store.CopyRows(result, new[] { m });
-                    // the Minutes Maker's roll call: the meeting's attendance
-                    if (table == "Minutes") Store.CopyRows(result, Live(db.Attendance).Where(r => ToInt(r["MeetingID"]) == iMeeting));
-                    // and the meeting's agenda with its items (without its documents), which the Minutes Maker matches its
-                    // items to (frmMinutes.AgendaOutlineItems: the speakers' agenda items, UpdatedAgendaItemFromMinutesItem)
+                    // the Minutes Maker's roll call: the meeting's attendance; the file numbers in use, as MinutesGet
+                    // gives them (the Minutes Maker numbers its files, those of new minutes too); and the meeting's agenda
+                    // with its items (without its documents), which the Minutes Maker matches its items to
+                    // (frmMinutes.AgendaOutlineItems: the speakers' agenda items, UpdatedAgendaItemFromMinutesItem)
                     if (table == "Minutes")
                     {
+                        Store.CopyRows(result, Live(db.Attendance).Where(r => ToInt(r["MeetingID"]) == iMeeting));
+                        result.Tables.Add(ResolutionNumbers(db));
                         var agendas = Live(db.Agenda).Where(r => ToInt(r["MeetingID"]) == iMeeting).ToList();
                         Store.CopyRows(result, agendas);
                         foreach (DataRow r in result.Agenda.Rows)
