@@ -216,13 +216,14 @@ Public Class frmVoteResults
     Private Function RowsError() As String
         For Each oRow As VoteResultRow In dsMain.VoteResult.Select(Nothing, Nothing, DataViewRowState.CurrentRows)
             If oRow.IsVoteResultNameNull OrElse oRow.VoteResultName.Trim.Length = 0 Then Return "Every vote result needs a name."
-            ' Names and the default are counted within one item type and file type.
+            ' Names are counted within one item type and file type, the default within those and its outcome
+            ' (DBUtil.GetDefaultVoteResult takes one for a vote that passed and one for a vote that failed).
             Dim sGroup As String = If(oRow.IsMinutesItemTypeIDNull, "MinutesItemTypeID IS NULL", "MinutesItemTypeID = " & oRow.MinutesItemTypeID) & " AND " & _
                 If(oRow.IsLegiFileTypeIDNull, "LegiFileTypeID IS NULL", "LegiFileTypeID = " & oRow.LegiFileTypeID) & " AND VoteResultID <> " & oRow.VoteResultID
             If dsMain.VoteResult.Select(sGroup & " AND VoteResultName = " & M2Common.Util.Quote(oRow.VoteResultName.Trim)).Length > 0 Then
                 Return "The vote result """ & oRow.VoteResultName.Trim & """ is listed twice."
             End If
-            If Not oRow.IsDefaultResultNull AndAlso oRow.DefaultResult AndAlso dsMain.VoteResult.Select(sGroup & " AND DefaultResult = True").Length > 0 Then
+            If Not oRow.IsDefaultResultNull AndAlso oRow.DefaultResult AndAlso dsMain.VoteResult.Select(sGroup & " AND DefaultResult = True AND Successful = " & (Not oRow.IsSuccessfulNull AndAlso oRow.Successful)).Length > 0 Then
                 Return "Only one vote result can be the default."
             End If
         Next

@@ -96,22 +96,23 @@ Public Class BoardroomClerkTests
 
     <Test>
     Public Sub StartButtonStartsTheBoardroomWhereTheClerkEndsTheVoteAndTheMembersVotesGoIntoTheMinutes()
-        ' The minutes' default results of a motion (when the agency has none yet).
-        Dim dsResults As New DB
+        ' The default results of a motion, for a vote that passed and one that failed (when the agency has none yet),
+        ' as Lists > Define Vote Results makes them.
+        Main.App.OpenVoteResult()
+        Dim frmResults = ClientSession.OpenedForm(Of frmVoteResults)()
+        frmResults.UpdateSelectedValues(MinuteTraqMisc.Enums.MinutesItemType.Motion, 0)
         For Each fSuccessful In {True, False}
             If Main.Data.Cache.Util.GetDefaultVoteResult(MinutesItemType.Motion, 0, fSuccessful) IsNot Nothing Then Continue For
-            Dim oResult As DB_1_0.VoteResultRow = dsResults.VoteResult.NewVoteResultRow()
-            oResult.VoteResultID = CShort(If(fSuccessful, -1, -2))
-            oResult.MinutesItemTypeID = CByte(MinutesItemType.Motion)
+            ClientSession.ClickTool(frmResults, frmResults.tbForm, "VoteResultAdd")
+            Dim oResult = CType(frmResults.dsMain.VoteResult.Select("VoteResultName = ''")(0), DB_1_0.VoteResultRow)
             oResult.VoteResultName = If(fSuccessful, "Carried", "Failed")
-            oResult.MotionName = "Motion"
             oResult.Successful = fSuccessful
             oResult.DefaultResult = True
             oResult.RequireVoteInfo = True
-            oResult.VoteResultRoutingID = CByte(VoteResultRouting.NoRerouting)
-            dsResults.VoteResult.AddVoteResultRow(oResult)
         Next
-        If dsResults.HasChanges() Then Main.Data.VoteResultUpdate(dsResults)
+        ClientSession.ClickTool(frmResults, frmResults.tbForm, "FileSave")
+        frmResults.Close()
+        Assert.IsNotNull(Main.Data.Cache.Util.GetDefaultVoteResult(MinutesItemType.Motion, 0, True), "A passed vote has its default result.")
 
         ' The meeting's minutes with a motion, and two members on the roll call as voters, present.
         Dim iSecondID As Integer = SaveBoardMember()
