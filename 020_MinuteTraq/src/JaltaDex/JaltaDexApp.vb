@@ -341,19 +341,20 @@ Partial Public Class MinuteTraqApp
         Loading.AsyncAction = AsyncAction
         Loading.AsyncArgs = AsyncArgs
         ' The call the box waits for may have ended before it shows (CloseLoading then finds no
-        ' window to close): it is not shown, or it closes as soon as it shows.
+        ' window to close): it is not shown, or it closes as soon as it shows (each time: the box
+        ' is reused, and Shown is raised only the first time).
         Dim oLoading As frmLoading = Loading
         SyncLock LoadingLock
             If mfLoadingCallEnded Then mfLoadingCallEnded = False : Return
         End SyncLock
         Dim onShown As EventHandler = Sub()
                                           SyncLock LoadingLock
-                                              If mfLoadingCallEnded Then oLoading.Close()
+                                              If oLoading.Visible AndAlso mfLoadingCallEnded Then oLoading.BeginInvoke(New MethodInvoker(AddressOf oLoading.Close))
                                           End SyncLock
                                       End Sub
-        AddHandler oLoading.Shown, onShown
+        AddHandler oLoading.VisibleChanged, onShown
         Loading.ShowDialog()
-        RemoveHandler oLoading.Shown, onShown
+        RemoveHandler oLoading.VisibleChanged, onShown
         SyncLock LoadingLock
             mfLoadingCallEnded = False
         End SyncLock
