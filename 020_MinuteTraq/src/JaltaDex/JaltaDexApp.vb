@@ -341,8 +341,8 @@ Partial Public Class MinuteTraqApp
         Loading.AsyncAction = AsyncAction
         Loading.AsyncArgs = AsyncArgs
         ' The call the box waits for may have ended before it shows (CloseLoading then finds no
-        ' window to close): it is not shown, or it closes as soon as it shows (each time: the box
-        ' is reused, and Shown is raised only the first time).
+        ' window to close, or a Close that Mono drops before the box's modal loop runs): it is not
+        ' shown, or it closes from its loop as soon as it is visible.
         Dim oLoading As frmLoading = Loading
         SyncLock LoadingLock
             If mfLoadingCallEnded Then mfLoadingCallEnded = False : Return
