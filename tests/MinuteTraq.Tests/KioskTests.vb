@@ -40,9 +40,11 @@ Public Class KioskTests
         Dim iStep As Integer = 0
         Dim dStart = Date.Now
         Dim oTimer As New Timer With {.Interval = 200}
+        Dim oKiosk As frmEBKiosk = Nothing
         AddHandler oTimer.Tick, Sub()
                                     Dim frm = Application.OpenForms.OfType(Of frmEBKiosk)().FirstOrDefault()
                                     If frm Is Nothing Then Exit Sub
+                                    oKiosk = frm
                                     If iStep < steps.Length AndAlso steps(iStep)(frm) Then iStep += 1
                                     If iStep >= steps.Length OrElse Date.Now > dStart.AddSeconds(30) Then
                                         oTimer.Stop()
@@ -54,6 +56,14 @@ Public Class KioskTests
             Main.StartEBoardroomKiosk()
         Finally
             oTimer.Dispose()
+            ' A fetch of the closed kiosk still running would set its own connection once answered:
+            ' its gates are free once none runs.
+            If oKiosk IsNot Nothing Then
+                Dim aGates = {"mRequestGate", "mLiveRequestGate"}.Select(Function(s) CType(GetType(frmEBKiosk).GetField(s, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(oKiosk), Threading.AutoResetEvent)).ToArray()
+                For Each oGate In aGates
+                    If oGate.WaitOne(15000) Then oGate.Set()
+                Next
+            End If
             Main.Data = oData
             M2Common.Main.Master.ConnectionInfo.ConnectionID = iConnection
         End Try
