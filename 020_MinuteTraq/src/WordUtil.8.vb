@@ -317,8 +317,8 @@ Partial Friend Module WordUtil
 
         ' Mover and seconder always use full names. Only the vote lists follow the name option
         ' parsed from sFormat.
-        Dim sMoved As String = Main.Data.Cache.Util.GetVoterSentenceByRole(oItem, VoterRole.President, ", ", NameCondenseOption.FirstMiddleLastName)
-        Dim sSeconded As String = Main.Data.Cache.Util.GetVoterSentenceByRole(oItem, VoterRole.Secretary, ", ", NameCondenseOption.FirstMiddleLastName)
+        Dim sMoved As String = Main.Data.Cache.Util.GetVoterSentenceByRole(oItem, VoterRole.Mover, ", ", NameCondenseOption.FirstMiddleLastName)
+        Dim sSeconded As String = Main.Data.Cache.Util.GetVoterSentenceByRole(oItem, VoterRole.Seconder, ", ", NameCondenseOption.FirstMiddleLastName)
         Dim sAyes As String = Main.Data.Cache.Util.GetVoterSentenceByVote(oItem, dpc_Vote.Aye, ", ", oNameType)
         Dim sNayes As String = Main.Data.Cache.Util.GetVoterSentenceByVote(oItem, dpc_Vote.Nay, ", ", oNameType)
         Dim sAbstained As String = Main.Data.Cache.Util.GetVoterSentenceByVote(oItem, dpc_Vote.Abstain, ", ", oNameType)

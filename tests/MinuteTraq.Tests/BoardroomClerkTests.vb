@@ -191,11 +191,12 @@ Public Class BoardroomClerkTests
             WaitUntil(Function() Not oMinutes.dsMain.HasChanges(), "The minutes are saved.")
             CollectionAssert.IsEmpty(lMessages)
 
-            ' The generated minutes tell the result and how each member voted.
+            ' The generated minutes tell the result, the mover and how each member voted.
             ClientSession.OnShown(Of frmGenerateParameters)(Sub(f) f.cmdOK.PerformClick())
             ClientSession.ClickTool(oMinutes.tbForm, "MinutesGenerate")
             Dim sText = New Aspose.Words.Document(Main.Data.GetWorkFilePath(M2Common.DataFileType.Minutes, oMinutes.dsMain.Minutes.Single().MinutesID, "doc")).GetText()
             StringAssert.Contains("RESULT:" & vbTab & oFailed.VoteResultName.ToUpper(), sText)
+            StringAssert.Contains("MOVER:" & vbTab & "Board " & msLogin, sText)
             StringAssert.Contains("AYES:" & vbTab & "Board " & msLogin, sText)
             StringAssert.Contains("NAYS:" & vbTab & "Board " & sSecondLogin, sText)
         Finally
