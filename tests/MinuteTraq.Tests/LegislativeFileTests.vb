@@ -416,8 +416,18 @@ Public Class LegislativeFileTests
     Public Sub NewFileStartsWithAnEmptyBodyAndSavedSoReopens()
         Dim oBoxes = ClientSession.AnswerMessageBoxes(DialogResult.OK)
         Dim iCategory = NewCategory()
-        Dim frm = OpenNewFile(NewLegiFileType())
-        Assert.IsTrue(frm.fragBody.IsEmpty, "No supplied printout is taken as the body: " & frm.fragBody.Text)
+        Dim iType = NewLegiFileType()
+        Dim aOffered As M2Common.DB_1_0.TemplateRow() = Nothing
+        ClientSession.OnShown(Of frmTemplateSelect)(Sub(dlg)
+                                                        dlg.cboLegiFileType.SelectedValue = iType
+                                                        aOffered = dlg.dsMain.Template.ToArray()
+                                                        dlg.gridMain.ActiveRow = Nothing
+                                                        dlg.cmdOK.PerformClick()
+                                                    End Sub)
+        Main.App.OpenResolution(0, 0, True, Nothing)
+        Dim frm = ClientSession.OpenedForm(Of frmResolution)()
+        Assert.IsFalse(aOffered.Any(Function(t) Not t.IsPredefinedTemplateNull AndAlso t.PredefinedTemplate), "No supplied printout is offered as the body.")
+        Assert.IsTrue(frm.fragBody.IsEmpty, frm.fragBody.Text)
         frm.txtTitle.Text = "Bike lanes " & Guid.NewGuid.ToString("N")
         frm.txtShortTitle.Text = "Bike lanes"
         frm.cboResolutionCategoryID.SelectedValue = iCategory
