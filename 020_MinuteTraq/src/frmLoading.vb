@@ -13,6 +13,19 @@ Public Class frmLoading
     End Sub
 
     Private Sub frmLoading_Shown(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Shown
-        If AsyncAction IsNot Nothing Then BeginInvoke(AsyncAction, New Object() {AsyncArgs})
+        If AsyncAction IsNot Nothing Then BeginInvoke(New MethodInvoker(AddressOf RunAsyncAction))
+    End Sub
+
+    ''' <summary>
+    ''' An action that fails ends the box, and its error goes where the program's other window errors
+    ''' go (Mono keeps the exception of a BeginInvoke to itself, which left the box open for good).
+    ''' </summary>
+    Private Sub RunAsyncAction()
+        Try
+            AsyncAction(AsyncArgs)
+        Catch ex As Exception
+            Close()
+            Application.OnThreadException(ex)
+        End Try
     End Sub
 End Class
