@@ -132,6 +132,7 @@ Public Class DialogFormsTests
         Dim oStep = ds.ResolutionApproval.NewResolutionApprovalRow
         oStep.ResolutionID = oRecord.ResolutionID
         oStep.StageNum = 1
+        oStep.WorkItemTypeID = M2Common.WorkItemType.ResolutionApproval
         oStep.Description = "Finance review"
         oStep.UserID = M2Common.Main.Master.CurrentUser.UserID
         oStep.ResolutionApprovalStatusID = M2Common.ResolutionApprovalStatus.Pending
@@ -162,6 +163,7 @@ Public Class DialogFormsTests
         Dim oStep = ds.ResolutionApproval.NewResolutionApprovalRow
         oStep.ResolutionID = oRecord.ResolutionID
         oStep.StageNum = 1
+        oStep.WorkItemTypeID = M2Common.WorkItemType.ResolutionApproval
         oStep.UserID = M2Common.Main.Master.CurrentUser.UserID
         oStep.ResolutionApprovalStatusID = M2Common.ResolutionApprovalStatus.Pending
         ds.ResolutionApproval.AddResolutionApprovalRow(oStep)
