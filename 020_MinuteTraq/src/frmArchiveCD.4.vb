@@ -390,8 +390,21 @@ Partial Public Class frmArchiveCD
 #End Region
 
 #Region "UI Functions"
+    ''' <summary>
+    ''' The build and copy threads show their messages on the window's thread (under Mono a box or a
+    ''' control changed from another thread drew at the same time as the window and broke the program).
+    ''' </summary>
+    Private Function MsgBox(ByVal Prompt As Object, Optional ByVal Buttons As MsgBoxStyle = MsgBoxStyle.OkOnly, Optional ByVal Title As Object = Nothing) As MsgBoxResult
+        If InvokeRequired Then Return CType(Invoke(New Func(Of Object, MsgBoxStyle, Object, MsgBoxResult)(AddressOf MsgBox), Prompt, Buttons, Title), MsgBoxResult)
+        Return Interaction.MsgBox(Prompt, Buttons, Title)
+    End Function
+
     Private Sub SetUpdateStatus(Optional ByVal Percentage As Double = -1,
                                 Optional ByVal Status As String = Nothing)
+        If InvokeRequired Then
+            Invoke(New Action(Of Double, String)(AddressOf SetUpdateStatus), Percentage, Status)
+            Return
+        End If
 
 
         If (Percentage >= 0) Then
@@ -412,6 +425,10 @@ Partial Public Class frmArchiveCD
 
 
     Private Sub RefreshControls(Optional ByVal setProgressZero As Boolean = False)
+        If InvokeRequired Then
+            Invoke(New Action(Of Boolean)(AddressOf RefreshControls), setProgressZero)
+            Return
+        End If
 
         'these are here to avoid rewriting the code in new routine bIsBuilt
         'and bShowCD which would have to be transformed to functions instead of subs
@@ -604,6 +621,10 @@ Partial Public Class frmArchiveCD
     End Function
 
     Private Sub InitializeStatus()
+        If InvokeRequired Then
+            Invoke(New MethodInvoker(AddressOf InitializeStatus))
+            Return
+        End If
 
         pbMain.Value = 0
         mfRunning = False

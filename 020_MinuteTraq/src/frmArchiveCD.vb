@@ -419,7 +419,7 @@ Partial Public Class frmArchiveCD
             SetUpdateStatus(sStatuBarPecentage, "XML File")
             XMLwrite("archive.xml", sArchiveDirectory & sXMLPath)
 
-            lblStatus.Text = "Build Completed."
+            SetUpdateStatus(-1, "Build Completed.")
             mfRunning = False
             MsgBox("The build is complete.", MsgBoxStyle.Information, "Build Complete")
             RefreshControls(False)
@@ -517,7 +517,7 @@ Partial Public Class frmArchiveCD
                 MsgBox(sArchiveDirectory & " Not Found", MsgBoxStyle.Exclamation, "Error While Copying")
                 Return
             End If
-            lblStatus.Text = "Copy to Folder Completed."
+            SetUpdateStatus(-1, "Copy to Folder Completed.")
             mfRunning = False
             RefreshControls(False)
 
