@@ -400,7 +400,9 @@ Partial Public Class frmMain
                     miProgressTimed = 0
                 End If
 
-                ProgressJobUpdate(miProgressTimed)
+                ' The bar is drawn on the window's thread (under Mono, drawing it from this one at the same
+                ' time as the window broke the program).
+                BeginInvoke(New Action(Of Integer)(AddressOf ProgressJobUpdate), miProgressTimed)
                 Thread.Sleep(CProgressTimedSleep)
             Loop
         Catch ex As Exception

@@ -49,11 +49,12 @@ Namespace MTCUtil
                     Dim start = DateTime.Now
                     ' InvokeRequired is False while the form has no handle, so calling
                     ' InvokeIfNeeded then would run uiOperation on this worker thread. The loop
-                    ' waits up to 15 seconds, in 100 ms steps, for the handle to be created. After
-                    ' that it carries on anyway.
+                    ' waits up to 15 seconds, in 100 ms steps, for the handle to be created. A form
+                    ' that has none by then (not shown, or closed meanwhile) is left as it is.
                     While Not form.IsHandleCreated AndAlso M2Common.Util.SecondsAgo(start) < 15
                         Threading.Thread.Sleep(100)
                     End While
+                    If Not form.IsHandleCreated Then Exit Sub
 
                     InvokeIfNeeded(form, uiOperation, result)
                 End Sub,
