@@ -92,7 +92,7 @@ namespace Infragistics.Win.UltraWinEditors
             if (dropDown == null)
             {
                 dropDown = new ToolStripDropDown { Padding = Padding.Empty, AutoSize = true };
-                dropDown.Items.Add(new ToolStripControlHost(Control) { Padding = Padding.Empty, Margin = Padding.Empty, AutoSize = false, Size = Control.Size });
+                dropDown.Items.Add(Infragistics.Win.UltraWinToolbars.ToolBase.NoFinalizer(new ToolStripControlHost(Control) { Padding = Padding.Empty, Margin = Padding.Empty, AutoSize = false, Size = Control.Size }));
                 dropDown.Closed += (s, a) => AfterCloseUp?.Invoke(this, EventArgs.Empty);
             }
             dropDown.Show(Owner, new Point(0, Owner.Height));

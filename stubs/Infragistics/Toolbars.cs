@@ -136,6 +136,11 @@ namespace Infragistics.Win.UltraWinToolbars
             t.shared = shared; return t;
         }
         internal virtual void CopyStateFrom(ToolBase root) { }
+        /// <summary>
+        /// Mono's ToolStripControlHost disposes its control from the finalizer thread when it is not disposed
+        /// (X11 calls beside the window's thread, which broke the program); it goes with its strip or stays.
+        /// </summary>
+        internal static ToolStripItem NoFinalizer(ToolStripControlHost item) { GC.SuppressFinalize(item); return item; }
         /// <summary>Makes the WinForms item of this tool (menu or toolbar).</summary>
         internal virtual ToolStripItem CreateItem(bool inMenu)
         {
@@ -325,7 +330,7 @@ namespace Infragistics.Win.UltraWinToolbars
         public int SelectedIndex { get; set; } = -1;
         public Appearance EditAppearance { get; set; } = new Appearance();
         /// <summary>Text can be typed in, as in the control's default drop-down style.</summary>
-        internal override ToolStripItem CreateItem(bool inMenu) { return new ToolStripComboBox { DropDownStyle = ComboBoxStyle.DropDown }; }
+        internal override ToolStripItem CreateItem(bool inMenu) { return NoFinalizer(new ToolStripComboBox { DropDownStyle = ComboBoxStyle.DropDown }); }
         internal override void UpdateItem(ToolStripItem item, bool inMenu)
         {
             var c = (ToolStripComboBox)item;
@@ -344,7 +349,7 @@ namespace Infragistics.Win.UltraWinToolbars
         public TextBoxTool(string key) : base(key) { }
         public string Text { get; set; }
         public Appearance EditAppearance { get; set; } = new Appearance();
-        internal override ToolStripItem CreateItem(bool inMenu) { return new ToolStripTextBox(); }
+        internal override ToolStripItem CreateItem(bool inMenu) { return NoFinalizer(new ToolStripTextBox()); }
         internal override void UpdateItem(ToolStripItem item, bool inMenu)
         {
             item.Enabled = SharedProps.Enabled; item.Visible = VisibleResolved;

@@ -51,14 +51,24 @@ namespace Infragistics.Win
             return Enum.TryParse(s, true, out b) ? b : DefaultableBoolean.Default;
         }
         internal bool IsSet { get { return name != null || size > 0 || bold != 0 || italic != 0 || underline != 0 || strikeout != 0; } }
-        /// <summary>The font these settings make from a base font.</summary>
+        static readonly Dictionary<Tuple<string, float, FontStyle>, Font> made = new Dictionary<Tuple<string, float, FontStyle>, Font>();
+        /// <summary>
+        /// The font these settings make from a base font: one for each name, size and style (the grid asks on every
+        /// cell it paints, and Mono's GDI+ broke the program freeing the fonts left over beside the window's thread).
+        /// </summary>
         public Font ToFont(Font baseFont)
         {
             if (!IsSet || baseFont == null) return baseFont;
             FontStyle st = baseFont.Style;
             st = Apply(st, FontStyle.Bold, bold); st = Apply(st, FontStyle.Italic, italic);
             st = Apply(st, FontStyle.Underline, underline); st = Apply(st, FontStyle.Strikeout, strikeout);
-            return new Font(name ?? baseFont.FontFamily.Name, size > 0 ? size : baseFont.SizeInPoints, st);
+            var key = Tuple.Create(name ?? baseFont.FontFamily.Name, size > 0 ? size : baseFont.SizeInPoints, st);
+            lock (made)
+            {
+                Font f;
+                if (!made.TryGetValue(key, out f)) made[key] = f = new Font(key.Item1, key.Item2, key.Item3);
+                return f;
+            }
         }
         static FontStyle Apply(FontStyle st, FontStyle f, DefaultableBoolean b)
         {
