@@ -376,14 +376,11 @@ Public Class ToolFormsTests
     End Sub
 
     ''' <summary>
-    ''' Letter Factory for minutes with a legislative file's item: a letter to a resident (who takes a sign-off sheet) added on
-    ''' the file's page is filed as a resolution letter, reopens under that type, and Generate (by Word, the agency's default)
-    ''' makes it with the file's values and the sign-off sheet.
+    ''' The Letter Factory opened for minutes with a legislative file's item, with a letter to a resident (who takes a
+    ''' sign-off sheet) added on the file's page and saved.
     ''' </summary>
-    <Test>
-    Public Sub LetterFactoryMakesAFileLetterThatReopensAndGeneratesWithTheFilesValues()
-        Dim sKey As String = Guid.NewGuid.ToString("N").Substring(0, 10)
-        Dim iFile = LegislativeFileTests.AddFile("Rezoning " & sKey)
+    Private Function OpenLettersWithAFileLetter(ByVal sKey As String, ByRef iFile As Integer, ByRef iMinutes As Integer) As frmLetters
+        iFile = LegislativeFileTests.AddFile("Rezoning " & sKey)
         Dim ds As New M2Common.DB
         Dim oMinutes = ds.Minutes.NewMinutesRow
         oMinutes.MeetingID = ClientSession.SaveMeeting(Today.AddYears(160).AddDays(New Random(Guid.NewGuid.GetHashCode).Next(0, 30000)).AddHours(18)).MeetingID
@@ -393,7 +390,7 @@ Public Class ToolFormsTests
         oItem.Title = "Rezoning " & sKey
         oItem.ResolutionID = iFile
         ds.MinutesItem.AddMinutesItemRow(oItem)
-        Dim iMinutes As Integer = Main.Data.MinutesUpdate(ds).Minutes(0).MinutesID
+        iMinutes = Main.Data.MinutesUpdate(ds).Minutes(0).MinutesID
         Dim dsPeople As New M2Common.DB
         Dim oRecipient = dsPeople.Recipient.NewRecipientRow
         oRecipient.RecipientName = "Resident " & sKey
@@ -409,6 +406,17 @@ Public Class ToolFormsTests
         frm.txtResolutionAddRecipient.Text = "Resident " & sKey
         frm.cmdResolutionAddRecipient.PerformClick()
         ClientSession.ClickTool(frm, frm.tbForm, "FileSave")
+        Return frm
+    End Function
+
+    ''' <summary>
+    ''' Letter Factory: the file's letter is filed as a resolution letter, reopens under that type, and Generate (by Word,
+    ''' the agency's default) makes it with the file's values and the sign-off sheet.
+    ''' </summary>
+    <Test>
+    Public Sub LetterFactoryMakesAFileLetterThatReopensAndGeneratesWithTheFilesValues()
+        Dim sKey As String = Guid.NewGuid.ToString("N").Substring(0, 10), iFile, iMinutes As Integer
+        Dim frm = OpenLettersWithAFileLetter(sKey, iFile, iMinutes)
         Dim oLetter = Main.Data.LetterGet(0, iMinutes, 0).Letter.Single
         Assert.AreEqual(LetterType.ResolutionLetter, CType(oLetter.LetterTypeID, LetterType), "The file's letter is a resolution letter.")
         frm.Close(True)
@@ -430,6 +438,19 @@ Public Class ToolFormsTests
         StringAssert.Contains(oFile.Title, sText)
         StringAssert.DoesNotContain("{", sText)
         StringAssert.Contains("Resident " & sKey, sText, "The sign-off sheet names the recipient.")
+    End Sub
+
+    ''' <summary>Selecting a saved letter's node shows its settings and keeps them: Save stores the sign-off sheet still taken.</summary>
+    <Test>
+    Public Sub LetterFactoryKeepsALettersSignOffWhenItsNodeIsSelected()
+        Dim iFile, iMinutes As Integer
+        Dim frm = OpenLettersWithAFileLetter(Guid.NewGuid.ToString("N").Substring(0, 10), iFile, iMinutes)
+        Dim iLetter = Main.Data.LetterGet(0, iMinutes, 0).Letter.Single.LetterID
+        frm.treeMain.GetNodeByKey("L" & iLetter).Selected = True
+        ClientSession.DoEvents()
+        Assert.IsTrue(frm.chkSignOff.Checked, "The letter's page shows its sign-off sheet.")
+        ClientSession.ClickTool(frm, frm.tbForm, "FileSave")
+        Assert.IsTrue(Main.Data.LetterGet(0, iMinutes, 0).Letter.Single.SignOff, "Save keeps the sign-off sheet.")
     End Sub
 
     <Test>
