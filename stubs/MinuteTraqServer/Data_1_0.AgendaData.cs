@@ -11,7 +11,10 @@ namespace MinuteTraqServer
 {
     public partial class Data_1_0
     {
-        /// <summary>Adds to the result the history rows of the agendas in it, and the file numbers in use.</summary>
+        /// <summary>
+        /// Adds to the result the history rows of the agendas in it, and the file numbers in use when it holds an agenda
+        /// or a meeting (the wizard's new agenda, which numbers its files before it is saved).
+        /// </summary>
         private static void AddAgendaData(Caller s, DB_1_0 result)
         {
             lock (s.Store.Lock)
@@ -19,7 +22,7 @@ namespace MinuteTraqServer
                 DB_1_0 db = s.Store.Db;
                 var ids = new HashSet<int>(result.Agenda.Rows.Cast<DataRow>().Select(r => Convert.ToInt32(r["AgendaID"])));
                 Store.CopyRows(result, Live(db.History).Where(h => h["AgendaID"] != DBNull.Value && ids.Contains(Convert.ToInt32(h["AgendaID"]))));
-                if (ids.Count > 0) result.Tables.Add(ResolutionNumbers(db));
+                if (ids.Count > 0 || result.Meeting.Rows.Count > 0) result.Tables.Add(ResolutionNumbers(db));
             }
             result.AcceptChanges();
         }

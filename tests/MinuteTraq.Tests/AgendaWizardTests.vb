@@ -6,7 +6,7 @@ Imports NUnit.Framework
 ''' through closing and reopening; Next/Previous Meeting open the neighbouring meetings of the group; Generate builds the
 ''' agenda document (011, from the supplied default templates) holding the items, Publish keeps the date and versions
 ''' set, and the agenda reopened with its documents closes without asking; an agenda's legislative files show, reopen and
-''' are numbered. Needs a display (Xvfb).
+''' are numbered (those of a new agenda too). Needs a display (Xvfb).
 ''' </summary>
 <TestFixture>
 Public Class AgendaWizardTests
@@ -232,6 +232,32 @@ Public Class AgendaWizardTests
         Dim iYear = Main.Data.Cache.Meeting.FindByMeetingID(iMeeting).MeetingDate.Year
         CollectionAssert.AreEqual({iYear & "-1", iYear & "-7"}, aFiles.Select(Function(i) Main.Data.ResolutionGet(i).Resolution.FindByResolutionID(i).ResolutionNumFormatted).ToArray())
         CollectionAssert.AreEqual({"I. " & iYear & "-1 : Parks levy", "II. " & iYear & "-7 : Road repair"}, fnTexts())
+    End Sub
+
+    ''' <summary>
+    ''' A new file of the type given, submitted for a new meeting, double-clicked into that meeting's new agenda, numbered
+    ''' by Number Documents and saved: its number as the server keeps it.
+    ''' </summary>
+    Private Shared Function NumberedOnNewAgenda(iType As Short) As String
+        Dim iMeeting = ClientSession.AddMeeting(UniqueDay())
+        Dim iFile = LegislativeFileTests.AddFile("Parks levy", iMeeting, 0, iType, M2Common.ResolutionStatus.Submitted)
+        ClientSession.StartMessageWatch()
+        Main.App.OpenAgenda(0, iMeeting)
+        Dim frm As frmAgenda = Main.App.Agenda
+        ClientSession.DoEvents()
+        frm.gridResolutions.Selected.Rows.Add(MTCUtil.InfragisticsUtil.Grid_FindRow(frm.gridResolutions, "ResolutionID", CStr(iFile)))
+        GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(frm.gridResolutions, {EventArgs.Empty})
+        ClientSession.DoEvents()
+        ClientSession.OnShown(Of frmNumberResolutions)(Sub(f) f.cmdOK.PerformClick())
+        ClientSession.ClickTool(frm.tbForm, "AgendaNumberResolutionsNew")
+        ClientSession.ClickTool(frm.tbForm, "FileSave")
+        ClientSession.CloseOpenForms()
+        Return Main.Data.ResolutionGet(iFile).Resolution.FindByResolutionID(iFile).ResolutionNumFormatted
+    End Function
+
+    <Test>
+    Public Sub NumberDocumentsNumbersTheFilesOfANewAgenda()
+        StringAssert.EndsWith("-1", NumberedOnNewAgenda(ClientSession.NewLegiFileType()))
     End Sub
 
     <Test>
