@@ -102,9 +102,9 @@ Public Class FormalNumber
                     lngVal += CalendarDate.Year * 1000000000000000
                     lngVal += CalendarDate.Month * 10000000000000
                     lngVal += CalendarDate.Day * 100000000000
-                Case DB_1_0.enumFullNumResetPolicy.None
-                    ' With no reset, the year digits hold the operating year, not the calendar
-                    ' year, and the month and day digits stay zero.
+                Case DB_1_0.enumFullNumResetPolicy.OperatingYear
+                    ' The year digits hold the operating year, not the calendar year, and the
+                    ' month and day digits stay zero.
                     lngVal += OperatingYear.Year * 1000000000000000
             End Select
 
@@ -133,7 +133,7 @@ Public Class FormalNumber
 
             'can get a valid date if there is 13 digits for year and month only.
             If value.ToString.Length >= 19 Then
-                If moLegiFileType.FullNumResetPolicyID = DB_1_0.enumFullNumResetPolicy.None Then
+                If moLegiFileType.FullNumResetPolicyID = DB_1_0.enumFullNumResetPolicy.OperatingYear Then
                     ' The month and day digits are ignored here; the date becomes the first day of
                     ' the operating year's start month.
                     mCalendarDate = New DateTimeZ(iYear, miOperatingYearMonth, 1) 'set date as 1 of the operating year.

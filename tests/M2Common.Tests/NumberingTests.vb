@@ -19,9 +19,9 @@ Public Class NumberingTests
     End Sub
 
     <Test>
-    Public Sub NumberWithoutResetUsesTheOperatingYear()
+    Public Sub OperatingYearNumberPacksTheOperatingYear()
         ' The operating year starts in July, so March 2014 still belongs to the one begun in 2013.
-        Dim oType As DB_1_0.LegiFileTypeRow = NewLegiFileType(DB_1_0.enumFullNumResetPolicy.None, "{OPYEAR}{OPEND}-{NUM}")
+        Dim oType As DB_1_0.LegiFileTypeRow = NewLegiFileType(DB_1_0.enumFullNumResetPolicy.OperatingYear, "{OPYEAR}{OPEND}-{NUM}")
         Dim oNumber As New FormalNumber(7, oType, Nothing, New DateTimeZ(#3/5/2014#))
         oNumber.Number = 5
 

@@ -6,7 +6,8 @@ Imports NUnit.Framework
 ''' through closing and reopening; Next/Previous Meeting open the neighbouring meetings of the group; Generate builds the
 ''' agenda document (011, from the supplied default templates) holding the items, Publish keeps the date and versions
 ''' set, and the agenda reopened with its documents closes without asking; an agenda's legislative files show, reopen and
-''' are numbered (those of a new agenda too). Needs a display (Xvfb).
+''' are numbered (those of a new agenda too, a type that never resets counting on from agenda to agenda). Needs a
+''' display (Xvfb).
 ''' </summary>
 <TestFixture>
 Public Class AgendaWizardTests
@@ -258,6 +259,13 @@ Public Class AgendaWizardTests
     <Test>
     Public Sub NumberDocumentsNumbersTheFilesOfANewAgenda()
         StringAssert.EndsWith("-1", NumberedOnNewAgenda(ClientSession.NewLegiFileType()))
+    End Sub
+
+    <Test>
+    Public Sub AFileTypeThatNeverResetsCountsOnFromAgendaToAgenda()
+        Dim iType = ClientSession.NewLegiFileType(iPolicy:=M2Common.FormalNumberResetPolicyX.None)
+        StringAssert.EndsWith("-1", NumberedOnNewAgenda(iType))
+        StringAssert.EndsWith("-2", NumberedOnNewAgenda(iType), "The number stored on the first agenda is counted.")
     End Sub
 
     <Test>

@@ -301,12 +301,12 @@ Public Module ClientSession
         Return Main.Data.MeetingUpdate(ds).Meeting(0)
     End Function
 
-    ''' <summary>A file type of the stand-in server (sRequiredText: the label of its first text field, then required).</summary>
-    Public Function NewLegiFileType(Optional sRequiredText As String = Nothing) As Short
+    ''' <summary>A file type of the stand-in server (sRequiredText: the label of its first text field, then required; numbers resetting yearly unless iPolicy says otherwise).</summary>
+    Public Function NewLegiFileType(Optional sRequiredText As String = Nothing, Optional iPolicy As M2Common.FormalNumberResetPolicyX = M2Common.FormalNumberResetPolicyX.Yearly) As Short
         Dim ds As New M2Common.DB
         Dim oRow = ds.LegiFileType.NewLegiFileTypeRow
         oRow.LegiFileTypeID = -1 ' numbered by the server
-        oRow.FullNumResetPolicyID = M2Common.FormalNumberResetPolicyX.Yearly
+        oRow.FullNumResetPolicyID = iPolicy
         oRow.FullNumFormat = "{YEAR}-{NUM}"
         oRow.LegiFileTypeName = "Ordinance " & Guid.NewGuid.ToString("N").Substring(0, 8)
         oRow.PrintoutTemplateID = CInt(MinuteTraqData.DefaultTemplateFromType(M2Common.TemplateType.ResolutionPrintout)) ' its editor requires one
