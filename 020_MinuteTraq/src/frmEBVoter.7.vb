@@ -275,6 +275,7 @@ Partial Public Class frmEBVoter
                 pgeVoteSummary.Tab.Selected = True
                 pgeResultsSummary.Tab.Selected = True
                 lblVoteBarResult.Text = ResultText(oInfo)
+                lblVoteBarResult.Visible = True
                 Dim oSummary As EBVoteSummary = oInfo.VoteSummary
                 lblVoteBarYes.Text = "Yes: " & oSummary.Yes
                 lblVoteBarNo.Text = "No: " & oSummary.No
@@ -339,6 +340,7 @@ Partial Public Class frmEBVoter
         If Not pgeResults.Tab.Selected Then Exit Sub
 
         Dim oInfo As EBVoteInfo = VoteInfoForResultsPage
+        lblVoteResult.Visible = oInfo IsNot Nothing
         If oInfo Is Nothing Then
             If fForce OrElse msLastResultsDisplay IsNot Nothing Then
                 msLastResultsDisplay = Nothing

@@ -1115,7 +1115,7 @@ Partial Class frmEBVoter
         Me.lblVoteBarResult.ForeColor = System.Drawing.Color.Green
         Me.lblVoteBarResult.Location = New System.Drawing.Point(0, 1)
         Me.lblVoteBarResult.Name = "lblVoteBarResult"
-        Me.lblVoteBarResult.Size = New System.Drawing.Size(756, 41)
+        Me.lblVoteBarResult.Size = New System.Drawing.Size(756, 45)
         Me.lblVoteBarResult.TabIndex = 30
         Me.lblVoteBarResult.Text = "PASS / FAIL"
         Me.lblVoteBarResult.TextAlign = System.Drawing.ContentAlignment.TopCenter

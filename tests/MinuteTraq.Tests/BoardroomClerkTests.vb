@@ -179,7 +179,11 @@ Public Class BoardroomClerkTests
             Dim oFailed = Main.Data.Cache.Util.GetDefaultVoteResult(MinutesItemType.Motion, 0, False)
             Assert.AreEqual(oFailed.VoteResultID, oMotion.VoteResultID)
             WaitUntil(Function() fnLink("Start Vote") IsNot Nothing AndAlso fnLink("End Vote") Is Nothing, "The task pane offers Start Vote again.")
-            WaitUntil(Function() moVoter.lblVoteBarResult.Text = oFailed.VoteResultName, "The voter sees the result.")
+            WaitUntil(Function() moVoter.lblVoteBarResult.Visible AndAlso moVoter.lblVoteBarResult.Text = oFailed.VoteResultName, "The voter sees the result on the vote bar.")
+            Assert.GreaterOrEqual(moVoter.lblVoteBarResult.Height, moVoter.lblVoteBarResult.Font.Height, "The label holds its line of text (Mono draws none that does not fit).")
+            ClientSession.ClickTool(moVoter.tbMain, "Results")
+            Assert.IsTrue(moVoter.lblVoteResult.Visible, "The Results page shows the result.")
+            Assert.AreEqual(oFailed.VoteResultName, moVoter.lblVoteResult.Text)
 
             ' Saved while the boardroom runs (no message), the server holds them.
             Dim lMessages = ClientSession.AnswerMessageBoxes(DialogResult.OK)
