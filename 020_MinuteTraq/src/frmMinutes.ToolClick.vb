@@ -68,6 +68,8 @@ Partial Public Class frmMinutes
                     If sKey = "MinutesGenerateWord" Then GenerateWordMinutes() Else GeneratePDFMinutes()
                 Case "MinutesSynchronizeAttachments"
                     SynchronizeAttachments()
+                Case "MinutesGPSync"
+                    SyncMinutesWithTallerioPlatform()
                 Case "MinutesSaveBackup"
                     SaveBackup()
                 Case "MinutesOpenBackup"

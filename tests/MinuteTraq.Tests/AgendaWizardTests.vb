@@ -135,13 +135,6 @@ Public Class AgendaWizardTests
         ' The server grants no licence: connected, the platform option is off and no settings are loaded.
         Assert.IsFalse(Main.App.TallerioPlatformIntegrationEnabled)
         Assert.IsNull(Main.App.TallerioSystemSettings)
-        ' The agency's platform settings on the server (the stand-in server as the platform host).
-        Using oClient As New Net.WebClient
-            oClient.Headers("Authorization") = M2Common.Main.Master.ConnectionInfo.AuthorizationHeader
-            oClient.Headers("Content-Type") = "application/json"
-            oClient.UploadString("http://" & ClientSession.Server & "/api/Internal/TallerioIntegration/Settings/System", "PATCH",
-                                 "{""TallerioPlatformHost"":""" & ClientSession.Server & """,""MemaPresharedKey"":""key"",""MemaPresharedKeyType"":""Bearer""}")
-        End Using
         Dim iMeeting = ClientSession.AddMeeting(UniqueDay())
         Dim frm = NewAgendaWithItems(iMeeting)
         ClientSession.ClickTool(frm.tbForm, "FileSave")
@@ -150,18 +143,37 @@ Public Class AgendaWizardTests
         Dim ds = Main.Data.AgendaGet(0, iMeeting)
         ds.Agenda(0).WebUpload = Now.AddMinutes(-1)
         Main.Data.AgendaUpdate(ds)
+        SyncBehindTheLicence(Sub()
+                                 Main.App.OpenAgenda(0, iMeeting)
+                                 ClientSession.DoEvents()
+                                 ClientSession.ClickMenu(Main.App.Agenda, "Actions", "Platform Sync")
+                             End Sub,
+                             Sub(oPlatform, oSynced, sMessages)
+                                 Assert.IsNotNull(oSynced.EventSyncDetails, "The meeting's event is recorded. " & sMessages)
+                                 Assert.IsNotNull(oPlatform.GetEventByID(CInt(oSynced.EventSyncDetails.GPRemoteID)), "The event is on the platform the settings name.")
+                             End Sub, iMeeting)
+    End Sub
+
+    ''' <summary>
+    ''' Runs a platform command (oSync) from behind the licence check: the agency's platform settings on the server (the
+    ''' stand-in server as the platform host) and the licence info with the option, as the server would give it. oCheck gets
+    ''' the platform, the meeting's sync record and the sync's messages (its progress window closes itself when the sync is
+    ''' done, and stays open with an error).
+    ''' </summary>
+    Friend Shared Sub SyncBehindTheLicence(oSync As Action, oCheck As Action(Of TallerioPlatformClient.GPDataClient, ElteVia.Models.PresentationModels.TallerioModels.MeetingSyncReadModel, String), iMeeting As Integer)
+        Using oClient As New Net.WebClient
+            oClient.Headers("Authorization") = M2Common.Main.Master.ConnectionInfo.AuthorizationHeader
+            oClient.Headers("Content-Type") = "application/json"
+            oClient.UploadString("http://" & ClientSession.Server & "/api/Internal/TallerioIntegration/Settings/System", "PATCH",
+                                 "{""TallerioPlatformHost"":""" & ClientSession.Server & """,""MemaPresharedKey"":""key"",""MemaPresharedKeyType"":""Bearer""}")
+        End Using
         Dim oLicense = New ElteVia.RemoteClient.AgencyPresentationServiceRemote(M2Common.Main.Master.ConnectionInfo, Function() Main.Data.Connected).StartupData().LicenseInfo
+        Dim sMessages As String = Nothing
         Try
-            ' Behind the licence check: the licence info with the option, as the server would give it.
             oLicense.TallerioPlatformIntegrationEnabled = True
             Main.App.LoadTallerioPlatformSettings(oLicense)
             Assert.AreEqual(ClientSession.Server, Main.App.TallerioSystemSettings.TallerioPlatformHost)
-
-            Main.App.OpenAgenda(0, iMeeting)
-            ClientSession.DoEvents()
-            Dim sMessages As String = Nothing
             ClientSession.OnShown(Of frmGPProgress)(Sub(f)
-                                                        ' it closes itself when the sync is done, and stays open with an error
                                                         Dim oPoll As New Timer With {.Interval = 100}
                                                         AddHandler oPoll.Tick, Sub()
                                                                                    If Not f.cmdClose.Enabled Then Exit Sub
@@ -176,12 +188,9 @@ Public Class AgendaWizardTests
             Dim oChange = GetType(Configuration.ConfigurationManager).GetMethod("ChangeConfigurationSystem", Reflection.BindingFlags.Static Or Reflection.BindingFlags.NonPublic)
             Dim oWebConfig = oChange.Invoke(Nothing, {Activator.CreateInstance(GetType(Configuration.ConfigurationManager).Assembly.GetType("System.Configuration.ClientConfigurationSystem"), True)})
             Try
-                ClientSession.ClickMenu(Main.App.Agenda, "Actions", "Platform Sync")
-
-                Dim oEvent = New ElteVia.RemoteClient.TallerioIntegrationPresentationServiceRemote(M2Common.Main.Master.ConnectionInfo, Function() Main.Data.Connected).GetMeeting(iMeeting).EventSyncDetails
-                Assert.IsNotNull(oEvent, "The meeting's event is recorded. " & sMessages)
-                Dim oPlatform = TallerioPlatformClient.GPDataClient.CreateAndConnect(ClientSession.Server, "key", "Bearer")
-                Assert.IsNotNull(oPlatform.GetEventByID(CInt(oEvent.GPRemoteID)), "The event is on the platform the settings name.")
+                oSync()
+                oCheck(TallerioPlatformClient.GPDataClient.CreateAndConnect(ClientSession.Server, "key", "Bearer"),
+                       New ElteVia.RemoteClient.TallerioIntegrationPresentationServiceRemote(M2Common.Main.Master.ConnectionInfo, Function() Main.Data.Connected).GetMeeting(iMeeting), sMessages)
             Finally
                 oChange.Invoke(Nothing, {oWebConfig})
             End Try

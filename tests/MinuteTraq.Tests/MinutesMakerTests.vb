@@ -319,4 +319,23 @@ Public Class MinutesMakerTests
         CollectionAssert.IsEmpty(lMessages)
     End Sub
 
+    ''' <summary>Actions > Platform Sync of published minutes (from behind the licence) runs the sync their Save runs.</summary>
+    <Test>
+    Public Sub PlatformSyncOfPublishedMinutesMakesTheMeetingsClipOnThePlatform()
+        Dim oMinutes = OpenNewMinutes()
+        Dim iMeeting = oMinutes.dsMain.Minutes.Single().MeetingID
+        ClientSession.ClickTool(oMinutes.tbForm, "MinutesAddStatement")
+        ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
+        oMinutes.Close()
+        ' published (only published minutes are synced)
+        Dim ds = Main.Data.MinutesGet(0, iMeeting)
+        ds.Minutes(0).WebUpload = Now.AddMinutes(-1)
+        Main.Data.MinutesUpdate(ds)
+        AgendaWizardTests.SyncBehindTheLicence(Sub() ClientSession.ClickMenu(OpenNewMinutes(iMeeting), "Actions", "Platform Sync"),
+                                               Sub(oPlatform, oSynced, sMessages)
+                                                   Assert.IsNotNull(oSynced.ClipSyncDetails, "The meeting's clip is recorded. " & sMessages)
+                                                   Assert.IsNotNull(oPlatform.GetClipByID(CInt(oSynced.ClipSyncDetails.GPRemoteID)), "The clip is on the platform the settings name.")
+                                               End Sub, iMeeting)
+    End Sub
+
 End Class
