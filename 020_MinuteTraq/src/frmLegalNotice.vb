@@ -125,6 +125,9 @@ Public Class frmLegalNotice
                 Close(True)
                 Return
             End If
+            ' The server's row holds no change: its file, which the data layer moved to its cache
+            ' (FileData cleared), is none.
+            moRecord.AcceptChanges()
         Else
             moRecord = dsMain.LegalNotice.NewLegalNoticeRow
             dsMain.LegalNotice.AddLegalNoticeRow(moRecord)

@@ -427,9 +427,10 @@ Partial Public Class frmMinutes
                         oLegalNotice.ShortTitle = oResolution.ShortTitle
                         oLegalNotice.Description = oResolution.Title
                         oLegalNotice.LegalNoticeStatusID = MinuteTraqMisc.Enums.LegalNoticeStatus.Pending
-                        ' When a resolution has no file format, the notice gets a text file
+                        ' When a resolution has no body (no file format, or a format kept with no
+                        ' stored document, which leaves no cached file), the notice gets a text file
                         ' holding a single space.
-                        If oResolution.IsFileFormatNull Then
+                        If oResolution.IsFileFormatNull OrElse Not System.IO.File.Exists(Main.Data.GetCachedResolutionPath(oResolution.ResolutionID)) Then
                             oLegalNotice.FileFormat = "txt"
                             oLegalNotice.FileData = M2Common.Util.StringToFileData(" ")
                         Else

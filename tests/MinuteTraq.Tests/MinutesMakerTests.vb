@@ -180,6 +180,30 @@ Public Class MinutesMakerTests
         Assert.AreEqual(Today.AddDays(10), frm.txtPublish.ValueDateTime)
     End Sub
 
+    ''' <summary>A file saved with an untouched body (its format kept, no document stored) gets its notice too; the notice closes untouched without asking.</summary>
+    <Test>
+    Public Sub LegalNoticeMadeForAFileItemWithNoBodyIsSavedAndClosesUntouchedWithoutAsking()
+        Dim oBoxes = ClientSession.AnswerMessageBoxes(DialogResult.Cancel)
+        Dim iMeeting = ClientSession.AddMeeting(New Date(2300, 1, 1).AddDays(New Random(Guid.NewGuid.GetHashCode).Next(1, 300000)).AddHours(18))
+        Dim iFile = LegislativeFileTests.AddFile("Zoning change", iMeeting, ClientSession.NewCategory(0, LegislationFormsTests.NewLegalNoticeType()))
+        Main.App.OpenMinutes(0, iMeeting)
+        Dim oMinutes As frmMinutes = Main.App.Minutes
+        ClientSession.DoEvents()
+        oMinutes.gridResolutions.Selected.Rows.AddRange(oMinutes.gridResolutions.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Where(Function(r) CLng(r.Cells("ResolutionID").Value) = iFile).ToArray)
+        ClientSession.ClickTool(oMinutes.tbForm, "MinutesAddResolution")
+        oMinutes.treeMain.Nodes(0).Selected = True
+        ClientSession.DoEvents()
+        oMinutes.txtLegalNoticePublish.Value = Today.AddDays(10)
+        ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
+        Assert.AreEqual(1, oMinutes.dsMain.LegalNotice.Count, "The notice is made. " & String.Join(" | ", oBoxes))
+
+        Main.App.OpenLegalNotice(oMinutes.dsMain.LegalNotice(0).LegalNoticeID)
+        Dim frm = ClientSession.OpenedForm(Of frmLegalNotice)()
+        frm.Close()
+        ClientSession.DoEvents()
+        Assert.IsTrue(frm.IsDisposed, "The untouched notice closes without asking. " & String.Join(" | ", oBoxes))
+    End Sub
+
     <Test>
     Public Sub AnItemFlaggedRedShowsTheFlagIconInTheTreeAndKeepsItWhenReopened()
         Dim oMinutes = OpenNewMinutes()
