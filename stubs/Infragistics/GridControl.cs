@@ -27,6 +27,10 @@ namespace Infragistics.Win.UltraWinGrid
     /// </summary>
     class RowsView : DataGridView
     {
+        /// <summary>True while a row is hidden with no row left to hold the binding's position: Mono's view then has no
+        /// binding manager to refuse the row at that position (the real grid hides every row its filters leave out).</summary>
+        internal bool Unbound;
+        public override BindingContext BindingContext { get { return Unbound ? null : base.BindingContext; } set { base.BindingContext = value; } }
         protected override void OnPaint(PaintEventArgs e)
         {
             try { base.OnPaint(e); }
@@ -56,6 +60,7 @@ namespace Infragistics.Win.UltraWinGrid
                 SelectionMode = DataGridViewSelectionMode.FullRowSelect, MultiSelect = false, ReadOnly = false,
                 AllowUserToResizeRows = false, StandardTab = true
             };
+            View.DataBindingComplete += (s, e) => ApplyAllRowVisibility();
             Controls.Add(View);
             ActiveRowScrollRegion = new RowScrollRegion(this);
             Selected = new Selected(this);
@@ -323,18 +328,23 @@ namespace Infragistics.Win.UltraWinGrid
             try { View.Rows[i].Visible = !r.HiddenResolved; }
             catch (InvalidOperationException)
             {
-                // DataGridView keeps the row at its binding's position shown: the position moves to a row that stays
+                // DataGridView keeps the row at its binding's position shown: the position moves to a row that stays,
+                // or, with none, the row is hidden while the view has no binding manager
                 var shown = rows.Items.FirstOrDefault(o => !o.HiddenResolved);
                 try
                 {
                     View.CurrentCell = null;
                     if (shown != null) ((CurrencyManager)View.BindingContext[View.DataSource, View.DataMember]).Position = ViewIndexOf(shown);
+                    ((RowsView)View).Unbound = shown == null;
                     View.Rows[i].Visible = !r.HiddenResolved;
                 }
                 catch { }
+                finally { ((RowsView)View).Unbound = false; }
             }
         }
-        void ApplyAllRowVisibility() { if (rows != null) foreach (var r in rows.Items) if (r.HiddenResolved || (ViewIndexOf(r) < View.RowCount && !View.Rows[ViewIndexOf(r)].Visible)) ApplyRowVisibility(r); }
+        /// <summary>The view's rows as the grid's rows are: the view shows its rows again when it binds anew (shown on
+        /// another tab, a reset of its list), which the filters, unchanged, do not hide again.</summary>
+        void ApplyAllRowVisibility() { if (rows != null) foreach (var r in rows.Items) if (ViewIndexOf(r) < View.RowCount && View.Rows[ViewIndexOf(r)].Visible == r.HiddenResolved) ApplyRowVisibility(r); }
         void ApplyFilter(UltraGridRow r)
         {
             bool outFlag = !r.Band.ColumnFilters.Passes(r);
@@ -351,7 +361,7 @@ namespace Infragistics.Win.UltraWinGrid
             foreach (var r in init) FireInitializeRow(r, false);
             if (filtersPending) RefreshFilters();
         }
-        internal void RefreshFilters() { filtersPending = false; if (rows == null) return; foreach (var r in rows.Items) ApplyFilter(r); }
+        internal void RefreshFilters() { filtersPending = false; if (rows == null) return; foreach (var r in rows.Items) ApplyFilter(r); ApplyAllRowVisibility(); }
         internal void ApplyFilterTo(UltraGridRow r) { ApplyFilter(r); }
         internal void ApplySort(UltraGridBand band)
         {

@@ -204,6 +204,18 @@ Public Class MinutesMakerTests
         Assert.IsTrue(frm.IsDisposed, "The untouched notice closes without asking. " & String.Join(" | ", oBoxes))
     End Sub
 
+    ''' <summary>The Minutes tab offers earlier meetings' minutes to accept: for the earliest meeting its filters leave out every row, the minutes being made too, and none shows.</summary>
+    <Test>
+    Public Sub MinutesTabOfTheEarliestMeetingShowsNoMinutes()
+        Dim oMinutes = OpenNewMinutes(ClientSession.AddMeeting(New Date(1900, 1, 1).AddDays(New Random(Guid.NewGuid.GetHashCode).Next(1, 3000)).AddHours(18)))
+        oMinutes.pgeMinutes.Tab.Selected = True
+        ClientSession.DoEvents()
+        Dim oView = oMinutes.gridMinutes.Controls.OfType(Of DataGridView).Single
+        Assert.IsTrue(oMinutes.gridMinutes.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).All(Function(r) r.HiddenResolved), "The filters leave out every row.")
+        Assert.AreNotEqual(0, oView.RowCount)
+        Assert.IsFalse(oView.Rows.Cast(Of DataGridViewRow).Any(Function(r) r.Visible), "No minutes show.")
+    End Sub
+
     <Test>
     Public Sub AnItemFlaggedRedShowsTheFlagIconInTheTreeAndKeepsItWhenReopened()
         Dim oMinutes = OpenNewMinutes()
