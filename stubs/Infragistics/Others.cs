@@ -355,9 +355,11 @@ namespace Infragistics.Win.UltraWinExplorerBar
                 {
                     if (!i.Visible) continue;
                     var item = i;
-                    var link = new LinkLabel { Text = i.Text ?? i.Key, Location = new Point(16, y), AutoSize = false, Width = Math.Max(20, ClientSize.Width - 20), Height = 20, Enabled = i.Settings.Enabled != DefaultableBoolean.False };
+                    // the icon stands beside the link: Mono's LinkLabel cuts off the start of a text it pads or aligns away from the left
                     var img = i.Settings.AppearancesSmall.Appearance.Image as Image;
-                    if (img != null) { link.Image = img; link.ImageAlign = ContentAlignment.MiddleLeft; link.Padding = new Padding(img.Width + 2, 0, 0, 0); }
+                    int x = 16;
+                    if (img != null) { Controls.Add(new PictureBox { Image = img, Location = new Point(x, y + (20 - img.Height) / 2), Size = img.Size }); x += img.Width + 2; }
+                    var link = new LinkLabel { Text = i.Text ?? i.Key, Location = new Point(x, y), AutoSize = false, Width = Math.Max(20, ClientSize.Width - x - 4), Height = 20, Enabled = i.Settings.Enabled != DefaultableBoolean.False };
                     link.LinkClicked += (s, e) => ItemClick?.Invoke(this, new ItemEventArgs(item));
                     Controls.Add(link);
                     y += link.Height;
