@@ -56,6 +56,8 @@ Partial Class frmAgenda
 
         mSpeakerSignupHandler.ReloadData(True)
         LoadFields()
+        ' A saved agenda is listed under Recent Documents, as the Minutes Maker lists its minutes.
+        If moRecord.RowState <> DataRowState.Added Then Main.App.AddMRU(moRecord)
         InitDatasetListeners()
     End Sub
 
@@ -87,6 +89,7 @@ Partial Class frmAgenda
             Dim oSaved As AgendaRow = CType(dsMain.Agenda.Select("MeetingID=" & iMeetingID).FirstOrDefault, AgendaRow)
             If oSaved IsNot Nothing Then moRecord = oSaved
             dsMain.AcceptChanges()
+            Main.App.AddMRU(moRecord)
             ' The saved documents are the work files' baseline: they come again from the cache, as LoadFields has them.
             ResetWorkFiles()
             If ShowSaved Then StandardUtil.PlaySound(ApplicationSound.Save)

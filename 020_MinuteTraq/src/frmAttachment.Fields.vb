@@ -58,6 +58,8 @@ Partial Class frmAttachment
             End If
 
             LoadFields()
+            ' A saved attachment is listed under Recent Documents.
+            If moRecord.RowState <> DataRowState.Added Then Main.App.AddMRU(moRecord)
 
             ' A new attachment starts from the file or address it was created with.
             If AttachmentID = 0 AndAlso Not Util.Empty(Path) Then

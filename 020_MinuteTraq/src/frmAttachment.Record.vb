@@ -34,6 +34,7 @@ Partial Class frmAttachment
             If oSaved IsNot Nothing Then
                 moRecord = oSaved
                 Main.App.RegisterAttachmentForm(Me, iID) ' a new one: found under its saved ID from now on
+                Main.App.AddMRU(moRecord)
             End If
             ' The saved document is the work file's baseline: it takes the time the server keeps, as the cached copy does.
             mfWorkFileChanged = False

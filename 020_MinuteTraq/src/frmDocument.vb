@@ -242,6 +242,8 @@ Public Class frmDocument
         msNewFilePath = Nothing
 
         LoadFields()
+        ' A saved document is listed under Recent Documents.
+        If moRecord.RowState <> DataRowState.Added Then Main.App.AddMRU(moRecord)
     End Sub
 
 #End Region
@@ -353,6 +355,7 @@ Public Class frmDocument
             msNewFilePath = Nothing
 
             LoadFields()
+            Main.App.AddMRU(moRecord)
             StandardUtil.PlaySound(ApplicationSound.Save)
             Return MsgBoxResult.Yes
 

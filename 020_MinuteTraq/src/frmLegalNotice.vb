@@ -131,6 +131,8 @@ Public Class frmLegalNotice
         End If
 
         LoadFields()
+        ' A saved notice is listed under Recent Documents.
+        If moRecord.RowState <> DataRowState.Added Then Main.App.AddMRU(moRecord)
     End Sub
 
 #End Region
@@ -150,6 +152,7 @@ Public Class frmLegalNotice
         moRecord = oLegalNotice
         mfExternalRow = True
         LoadFields()
+        If moRecord.RowState <> DataRowState.Added Then Main.App.AddMRU(moRecord)
     End Sub
 
 #End Region
@@ -214,6 +217,7 @@ Public Class frmLegalNotice
             dsMain.AcceptChanges()
 
             LoadFields()
+            Main.App.AddMRU(moRecord)
             StandardUtil.PlaySound(ApplicationSound.Save)
             Return MsgBoxResult.Yes
 

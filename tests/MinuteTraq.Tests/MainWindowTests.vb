@@ -86,6 +86,35 @@ Public Class MainWindowTests
         CollectionAssert.Contains(oMain.pnlTaskPane.Groups("RecentDocuments").Items.Cast(Of Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarItem).Select(Function(i) i.Key).ToList, "R-" & iFile)
     End Sub
 
+    ''' <summary>An agenda opened in the wizard and a document opened in its editor are listed in the next session.</summary>
+    <Test>
+    Public Sub RecentAgendaAndDocumentOpenedInASessionAreListedInTheNext()
+        Dim ds As New M2Common.DB
+        Dim oAgenda = ds.Agenda.NewAgendaRow
+        oAgenda.MeetingID = ClientSession.AddMeeting(Today.AddYears(300).AddMinutes(New Random(Guid.NewGuid.GetHashCode).Next(1, 500000)))
+        ds.Agenda.AddAgendaRow(oAgenda)
+        Dim iAgenda = Main.Data.AgendaUpdate(ds, False).Agenda(0).AgendaID
+        Dim dsType As New M2Common.DB
+        Dim oType = dsType.DocumentType.NewDocumentTypeRow
+        oType.DocumentTypeName = ClientSession.UniqueName("Recent type")
+        oType.PluralName = oType.DocumentTypeName
+        dsType.DocumentType.AddDocumentTypeRow(oType)
+        ds = New M2Common.DB
+        Dim oDocument = ds.Document.NewDocumentRow
+        oDocument.DocumentTypeID = Main.Data.DocumentTypeUpdate(dsType).DocumentType(0).DocumentTypeID
+        oDocument.Title = "Recent document"
+        ds.Document.AddDocumentRow(oDocument)
+        Dim iDocument = Main.Data.DocumentUpdate(ds).Document(0).DocumentID
+
+        Main.App.OpenAgenda(iAgenda, 0)
+        Main.App.OpenDocument(iDocument)
+        ClientSession.ClickMainTool("FileDisconnect")
+        Main.App.ConnectTo(False, ClientSession.Server, "master", 100000, "admin", "admin")
+        Dim oMain As frmMain = Main.App.MainForm
+        Dim aKeys = oMain.pnlTaskPane.Groups("RecentDocuments").Items.Cast(Of Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarItem).Select(Function(i) i.Key).ToList
+        CollectionAssert.IsSubsetOf({"A-" & iAgenda, "D-" & iDocument}, aKeys)
+    End Sub
+
     <Test>
     Public Sub ViewMenuHidesAndShowsMyShortcutsAndTheResolutionExplorer()
         ClientSession.StartMessageWatch()
