@@ -131,6 +131,30 @@ Public Class TaskFormsTests
         Assert.AreEqual("Bring it to the vote", oSaved(0)("Instructions"))
     End Sub
 
+    ''' <summary>The task list and the media event list of a new session show the rows the server holds.</summary>
+    <Test>
+    Public Sub TaskAndMediaEventListsOfANewSessionShowTheServersRows()
+        Dim ds As New M2Common.DB
+        Dim oTask = ds.Task.NewTaskRow
+        oTask.Subject = ClientSession.UniqueName("Task")
+        oTask.TaskStatusID = M2Common.TaskStatusID.Pending
+        ds.Task.AddTaskRow(oTask)
+        Dim iTask = Main.Data.TaskUpdate(ds).Task(0).TaskID
+        ds = New M2Common.DB
+        Dim oEvent = ds.MediaEvent.NewMediaEventRow
+        oEvent.Title = ClientSession.UniqueName("Event")
+        oEvent.EventDate = Now
+        ds.MediaEvent.AddMediaEventRow(oEvent)
+        Dim iEvent = Main.Data.MediaEventUpdate(ds).MediaEvent(0).MediaEventID
+        ClientSession.ClickMainTool("FileDisconnect")
+        Main.App.ConnectTo(False, ClientSession.Server, "master", 100000, "admin", "admin")
+
+        Main.App.OpenTaskList()
+        Assert.IsNotNull(ClientSession.OpenedForm(Of frmTaskList)().dsMain.Task.FindByTaskID(iTask), "The task list shows the server's task.")
+        ClientSession.ClickMainTool("ListsMediaEvents")
+        Assert.IsNotNull(ClientSession.OpenedForm(Of frmMediaEventList)().dsMain.MediaEvent.FindByMediaEventID(iEvent), "The media event list shows the server's event.")
+    End Sub
+
     <Test>
     Public Sub MeetingWorkItemNeedsItsMeeting()
         Dim iResolutionID = NewLegislativeItem()
