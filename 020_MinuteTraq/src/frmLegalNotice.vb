@@ -134,6 +134,8 @@ Public Class frmLegalNotice
         End If
 
         LoadFields()
+        ' A saved notice is listed under Recent Documents.
+        If moRecord.RowState <> DataRowState.Added Then Main.App.AddMRU(moRecord)
     End Sub
 
 #End Region
@@ -153,6 +155,7 @@ Public Class frmLegalNotice
         moRecord = oLegalNotice
         mfExternalRow = True
         LoadFields()
+        If moRecord.RowState <> DataRowState.Added Then Main.App.AddMRU(moRecord)
     End Sub
 
 #End Region
@@ -217,6 +220,7 @@ Public Class frmLegalNotice
             dsMain.AcceptChanges()
 
             LoadFields()
+            Main.App.AddMRU(moRecord)
             StandardUtil.PlaySound(ApplicationSound.Save)
             Return MsgBoxResult.Yes
 
