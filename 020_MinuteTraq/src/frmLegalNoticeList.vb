@@ -21,9 +21,8 @@ Public Class frmLegalNoticeList
     Protected Overrides Sub OnLoad(ByVal e As System.EventArgs)
         MyBase.OnLoad(e)
         AddHandler Main.Data.RefreshLegalNotices, AddressOf Data_RefreshLegalNotices
-        ' The cache holds notices only after they have been fetched once.
-        If Main.Data.Cache.LegalNotice.Count = 0 Then RefreshList()
-        ShowList()
+        ' The server's notices: the cache may hold none of them, or only those this session opened or saved.
+        RefreshList()
     End Sub
 
     Protected Overrides Sub OnClosed(ByVal e As System.EventArgs)

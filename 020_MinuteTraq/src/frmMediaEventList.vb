@@ -25,9 +25,8 @@ Public Class frmMediaEventList
         Dim vlLookup As New Infragistics.Win.ValueList
         InfragisticsUtil.TableToValueList(vlLookup, Main.Data.Cache.MediaEventType, "MediaEventTypeName")
         gridMain.DisplayLayout.Bands(0).Columns("MediaEventTypeID").ValueList = vlLookup
-        ' The cache holds events only after they have been fetched once.
-        If Main.Data.Cache.MediaEvent.Count = 0 Then RefreshList()
-        ShowList()
+        ' The server's events: the cache may hold none of them, or only those this session opened or saved.
+        RefreshList()
     End Sub
 
     Protected Overrides Sub OnClosed(ByVal e As System.EventArgs)

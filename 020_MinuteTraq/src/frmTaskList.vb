@@ -21,9 +21,8 @@ Public Class frmTaskList
     Protected Overrides Sub OnLoad(ByVal e As System.EventArgs)
         MyBase.OnLoad(e)
         AddHandler Main.Data.RefreshTasks, AddressOf Data_RefreshTasks
-        ' The cache holds tasks only after they have been fetched once.
-        If Main.Data.Cache.Task.Count = 0 Then RefreshList()
-        ShowList()
+        ' The server's tasks: the cache may hold none of them, or only those this session opened or saved.
+        RefreshList()
     End Sub
 
     Protected Overrides Sub OnClosed(ByVal e As System.EventArgs)

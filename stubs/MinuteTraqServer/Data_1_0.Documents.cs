@@ -306,6 +306,12 @@ namespace MinuteTraqServer
                         Store.CopyRows(result, Live(db.PublicHearing).Where(r => ToInt(r["MeetingID"]) == iMeeting));
                     if (filter == MeetingFilter.All)
                         Store.CopyRows(result, Live(db.Communication).Where(r => ToInt(r["MeetingID"]) == iMeeting));
+                    // the legal notices made for the minutes' files (the Minutes Maker shows each item's notice)
+                    if (table == "Minutes")
+                    {
+                        var fileIds = new HashSet<int>(result.Resolution.Rows.Cast<DataRow>().Concat(result.MinutesItem.Rows.Cast<DataRow>()).Select(r => ToInt(r["ResolutionID"])));
+                        CopyWithoutFiles(result, Live(db.LegalNotice).Where(r => fileIds.Contains(ToInt(r["OriginResolutionID"]))));
+                    }
                 }
             }
             // the agenda's history and the file numbers in use, as AgendaGet gives them (the wizard numbers its files)

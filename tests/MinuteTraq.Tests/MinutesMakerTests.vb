@@ -202,6 +202,14 @@ Public Class MinutesMakerTests
         frm.Close()
         ClientSession.DoEvents()
         Assert.IsTrue(frm.IsDisposed, "The untouched notice closes without asking. " & String.Join(" | ", oBoxes))
+
+        ' reopened, the Minutes Maker shows the item's notice (setting the date again would make a second one)
+        Dim iMinutes = oMinutes.dsMain.Minutes(0).MinutesID
+        oMinutes.Close()
+        ClientSession.DoEvents()
+        Main.App.OpenMinutes(iMinutes, iMeeting)
+        ClientSession.DoEvents()
+        Assert.AreEqual(1, Main.App.Minutes.dsMain.LegalNotice.Count, "The reopened minutes hold the notice.")
     End Sub
 
     ''' <summary>The Minutes tab offers earlier meetings' minutes to accept: for the earliest meeting its filters leave out every row, the minutes being made too, and none shows.</summary>

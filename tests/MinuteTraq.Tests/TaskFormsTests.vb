@@ -131,16 +131,20 @@ Public Class TaskFormsTests
         Assert.AreEqual("Bring it to the vote", oSaved(0)("Instructions"))
     End Sub
 
-    ''' <summary>The task list and the media event list of a new session show the rows the server holds.</summary>
+    ''' <summary>The task list and the media event list of a new session show the rows the server holds, also when
+    ''' the session has saved a task of its own before (the cache then holds only that one).</summary>
     <Test>
     Public Sub TaskAndMediaEventListsOfANewSessionShowTheServersRows()
+        Dim NewTask = Function()
+                          Dim dsTask As New M2Common.DB
+                          Dim oTask = dsTask.Task.NewTaskRow
+                          oTask.Subject = ClientSession.UniqueName("Task")
+                          oTask.TaskStatusID = M2Common.TaskStatusID.Pending
+                          dsTask.Task.AddTaskRow(oTask)
+                          Return Main.Data.TaskUpdate(dsTask).Task(0).TaskID
+                      End Function
+        Dim iTask = NewTask()
         Dim ds As New M2Common.DB
-        Dim oTask = ds.Task.NewTaskRow
-        oTask.Subject = ClientSession.UniqueName("Task")
-        oTask.TaskStatusID = M2Common.TaskStatusID.Pending
-        ds.Task.AddTaskRow(oTask)
-        Dim iTask = Main.Data.TaskUpdate(ds).Task(0).TaskID
-        ds = New M2Common.DB
         Dim oEvent = ds.MediaEvent.NewMediaEventRow
         oEvent.Title = ClientSession.UniqueName("Event")
         oEvent.EventDate = Now
@@ -148,6 +152,7 @@ Public Class TaskFormsTests
         Dim iEvent = Main.Data.MediaEventUpdate(ds).MediaEvent(0).MediaEventID
         ClientSession.ClickMainTool("FileDisconnect")
         Main.App.ConnectTo(False, ClientSession.Server, "master", 100000, "admin", "admin")
+        NewTask()
 
         Main.App.OpenTaskList()
         Assert.IsNotNull(ClientSession.OpenedForm(Of frmTaskList)().dsMain.Task.FindByTaskID(iTask), "The task list shows the server's task.")
