@@ -290,7 +290,7 @@ namespace Infragistics.Win.UltraWinEditors
             HookEditor(combo);
             list.ValueListItems.ListChanged += (s, e) => Reload();
             combo.SelectedIndexChanged += (s, e) => { if (!syncing) { OnSelectionChanged(EventArgs.Empty); RaiseValueChangedIfNew(); } };
-            combo.TextChanged += (s, e) => { OnTextChanged(e); if (!syncing) RaiseValueChangedIfNew(); };
+            combo.TextChanged += (s, e) => { if (!syncing) SelectItemOfText(); OnTextChanged(e); if (!syncing) RaiseValueChangedIfNew(); };
             combo.DropDown += (s, e) => { var a = new CancelEventArgs(); OnBeforeDropDown(a); };
             combo.DropDownClosed += (s, e) => OnAfterCloseUp(EventArgs.Empty);
         }
@@ -305,9 +305,33 @@ namespace Infragistics.Win.UltraWinEditors
                 combo.Items.Clear();
                 foreach (ValueListItem i in list.ValueListItems) combo.Items.Add(i);
                 if (sel != null) combo.SelectedIndex = combo.Items.IndexOf(sel);
+                // a list filled anew (new items of the same values) keeps the item its text names, as the editor keeps its value
+                if (combo.SelectedIndex < 0 && combo.DropDownStyle != ComboBoxStyle.DropDownList && FindStringExact(combo.Text) >= 0) combo.SelectedIndex = FindStringExact(combo.Text);
                 combo.EndUpdate();
             }
             finally { syncing = false; }
+        }
+        /// <summary>
+        /// Text typed (or set) in the edit portion picks the item it names, and no item where it names none, so the
+        /// value follows the text (Mono's combo keeps the item picked before: a typed format read as the empty
+        /// item's value, a typed policy as its text).
+        /// </summary>
+        void SelectItemOfText()
+        {
+            var sel = combo.SelectedItem as ValueListItem;
+            if (combo.DropDownStyle == ComboBoxStyle.DropDownList || (sel != null && string.Equals(sel.DisplayText ?? "", combo.Text, StringComparison.OrdinalIgnoreCase))) return;
+            int index = FindStringExact(combo.Text);
+            if (index == combo.SelectedIndex) return;
+            string text = combo.Text; int start = combo.SelectionStart;
+            syncing = true;
+            try
+            {
+                combo.SelectedIndex = index;
+                if (index < 0) combo.Text = text; // leaving the item clears the text
+                combo.SelectionStart = start;
+            }
+            finally { syncing = false; }
+            OnSelectionChanged(EventArgs.Empty);
         }
         void RaiseValueChangedIfNew()
         {

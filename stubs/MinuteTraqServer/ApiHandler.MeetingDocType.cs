@@ -2,8 +2,10 @@
 // MeetingDocTypePresentationServiceRemote, which frmLegiFileType calls): GET /api/MeetingDocType/New (a blank
 // type), GET /api/MeetingDocType/{id} and POST /api/MeetingDocType (adds the type without an ID, else changes
 // it), over the LegiFileType rows (the custom fields are the row's labels; multi-select ones have no column
-// and stay blank).
+// and stay blank); and POST /api/MeetingDoc/ReformatNumbers (022's MeetingDocPresentationServiceRemote, which
+// the editor calls after a changed format or reset policy): the type's numbered files numbered anew.
 using System;
+using System.Collections.Generic;
 using System.Data;
 using System.Linq;
 using System.Web;
@@ -28,6 +30,39 @@ namespace MinuteTraqServer
             if (verb == "POST" && action == "")
                 return SaveMeetingDocType(context, c, db);
             throw new ApiException(404, verb + " " + context.Request.Path + " is not supported by the stand-in MinuteTraq server.");
+        }
+
+        /// <summary>
+        /// The files of the type (DocType) with a number: each number is packed again by the type's reset policy and
+        /// written in its format and prefix (019 FormalNumber, as the program numbers a file: the sequence and the
+        /// date it was numbered on are kept), unless PreviewOnly. The answer is the headers of the files whose
+        /// number changes.
+        /// </summary>
+        private static object ReformatNumbers(HttpContext context, Caller c, DB_1_0 db)
+        {
+            short iType;
+            if (!short.TryParse(context.Request.QueryString["DocType"], out iType) || db.LegiFileType.Rows.Find(iType) == null)
+                throw new ApiException(404, "There is no legislative file type " + context.Request.QueryString["DocType"] + ".");
+            bool fPreview = string.Equals(context.Request.QueryString["PreviewOnly"], "True", StringComparison.OrdinalIgnoreCase);
+            int iOperatingYearMonth;
+            if (!int.TryParse(Setting(db, "OperatingYearMonth"), out iOperatingYearMonth)) iOperatingYearMonth = 1; // the client's default
+            JArray keys = ExternalKeys(c);
+            var changed = new List<object>();
+            foreach (DB_1_0.ResolutionRow r in Rows(db.Resolution).Cast<DB_1_0.ResolutionRow>().Where(r => !r.IsLegiFileTypeIDNull() && r.LegiFileTypeID == iType && !r.IsResolutionNumNull()).ToList())
+            {
+                var number = new FormalNumber(iOperatingYearMonth, r, default(DateTimeZ));
+                long iNum = number.Value;
+                string sFormatted = number.ToString();
+                if (iNum == r.ResolutionNum && !r.IsResolutionNumFormattedNull() && sFormatted == r.ResolutionNumFormatted) continue;
+                changed.Add(new { ID = r.ResolutionID, ExternalKey = ExternalKey(keys, "Resolution", r.ResolutionID), ShortTitle = r["ShortTitle"] as string });
+                if (fPreview) continue;
+                r.ResolutionNum = iNum;
+                r.ResolutionNumFormatted = sFormatted;
+                r["Updated"] = DateTime.Now;
+                r["UpdatedUserID"] = c.UserID;
+            }
+            if (!fPreview && changed.Count > 0) c.Store.Save();
+            return changed;
         }
 
         private static object LookupOf(DB_1_0 db, DataRow r, string column, DataTable table, string nameColumn)

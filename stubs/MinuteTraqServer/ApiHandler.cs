@@ -137,6 +137,7 @@ namespace MinuteTraqServer
                 }
             }
             if (sController == "meetingdoctype") return MeetingDocType(context, c, db, verb, sAction);
+            if (verb == "POST" && sController == "meetingdoc" && sAction.Equals("ReformatNumbers", StringComparison.OrdinalIgnoreCase)) return ReformatNumbers(context, c, db);
             if (verb == "GET" && sController == "internal" && sAction.Equals("TallerioIntegration", StringComparison.OrdinalIgnoreCase) &&
                 route.Count == 3 && route[2].Equals("SyncHistory", StringComparison.OrdinalIgnoreCase))
                 return SyncHistory(context, db);

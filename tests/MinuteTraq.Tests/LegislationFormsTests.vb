@@ -122,6 +122,53 @@ Public Class LegislationFormsTests
         Assert.IsTrue(frm.chkRequireSponsor.Checked)
     End Sub
 
+    ''' <summary>
+    ''' A number format typed in (not one of the list's) is checked against the reset policy and stored; a reset
+    ''' policy changed later, once confirmed, is saved and the server reformats the numbers of the type's files.
+    ''' </summary>
+    <Test>
+    Public Sub TypedNumberFormatIsStoredAndAChangedResetPolicyReformatsTheNumbers()
+        Main.App.OpenLegiFileTypeList()
+        Dim frmList = OpenedForm(Of frmLegiFileTypeList)()
+        ClickTool(frmList, frmList.tbForm, "LegiFileTypeNew")
+        Dim frm = OpenedForm(Of frmLegiFileType)()
+        Dim sName = UniqueName("File type")
+        frm.txtLegiFileTypeName.Text = sName
+        frm.txtPluralName.Text = sName & "s"
+        frm.txtNumPrefix.Text = "ORD"
+        frm.cboPrintoutTemplate.SelectedValue = CInt(MinuteTraqData.DefaultTemplateFromType(M2Common.TemplateType.ResolutionPrintout))
+        frm.cboFullNumFormat.Text = "{PRE}-{NUM}"
+        frm.cmdOK.PerformClick()
+        AssertRefused(frm, frm.cboFullNumFormat, "Formal number must contain the year and number.")
+        frm.cboFullNumFormat.Text = "{PRE}-{NUM}/{YEAR:yy}"
+        frm.cmdOK.PerformClick()
+        DoEvents()
+        Assert.IsTrue(frm.IsDisposed, "OK saves and closes the editor.")
+        Dim oType = Main.Data.LegiFileTypeGet().LegiFileType.Single(Function(t) t.LegiFileTypeName = sName)
+        Assert.AreEqual("{PRE}-{NUM}/{YEAR:yy}", oType.FullNumFormat)
+
+        ' A file of the type numbered 7 on 3/5/2031; the type then resets monthly, with the month in its format.
+        Dim ds As New M2Common.DB
+        Dim oFile = ds.Resolution.NewResolutionRow
+        oFile.LegiFileTypeID = oType.LegiFileTypeID
+        oFile.ResolutionNumDate = #3/5/2031#
+        oFile.ResolutionNum = 2031000000000000007L
+        oFile.ResolutionNumFormatted = "ORD-7/31"
+        ds.Resolution.AddResolutionRow(oFile)
+        Dim iFile = Main.Data.ResolutionUpdate(ds).Resolution(0).ResolutionID
+        Main.App.OpenLegiFileType(oType.LegiFileTypeID)
+        frm = OpenedForm(Of frmLegiFileType)()
+        OnMessageBox(Sub(m) m.DialogResult = DialogResult.Yes) ' the warning that the numbers will be reformatted
+        frm.cboFormalNumResetPolicy.Text = "Monthly"
+        frm.cboFullNumFormat.Text = "{PRE}-{DATE:yyMM}-{NUM}"
+        frm.cmdOK.PerformClick()
+        DoEvents()
+        Assert.IsTrue(frm.IsDisposed, "OK saves and closes the editor.")
+        Dim oSaved = Main.Data.ResolutionGet(iFile).Resolution.FindByResolutionID(iFile)
+        Assert.AreEqual(2031030000000000007L, oSaved.ResolutionNum, "The number is packed with the month it was given in.")
+        Assert.AreEqual("ORD-3103-7", oSaved.ResolutionNumFormatted)
+    End Sub
+
     <Test>
     Public Sub NewOrganizationGroupTypeFromTheListIsSavedOnTheServer()
         Main.App.OpenOrgGroupTypeList()
