@@ -121,7 +121,7 @@ Partial Public Class frmAgenda
 					MTCUtil.InfragisticsUtil.Grid_ReInitializeAll(gridResolutions)
 					MTCUtil.InfragisticsUtil.Grid_ReInitializeAll(gridMinutes)
 				Case "AgendaOpenFull"
-                    OpenAgenda(TemplateSetDocType.FullAgendaPortrait)
+                    OpenAgenda(TemplateSetDocType.Agenda)
 
 
 				Case "AgendaTreeLinkAttachment"
@@ -130,9 +130,9 @@ Partial Public Class frmAgenda
 					UpdateAttackmentLink(AttachmentIncludeOption.CheckAllDocument)
 
 				Case "AgendaOpenPublic"
-					OpenAgenda(TemplateSetDocType.PublicAgendaPortrait)
+					OpenAgenda(TemplateSetDocType.AgendaPublic)
 				Case "AgendaOpenBoard"
-					OpenAgenda(TemplateSetDocType.BoardsAgenda)
+					OpenAgenda(TemplateSetDocType.AgendaBoard)
 				Case "AgendaOpenStaff"
 					OpenAgenda(TemplateSetDocType.StaffAgenda)
 				Case "AgendaSaveDefaultOutline"

@@ -446,7 +446,8 @@ Partial Public Class frmAgenda
     Private Function FillGenerationParameters(ByVal showPrompt As Boolean) As M2Common.Tuple(Of DialogResult, frmGenerateParameters)
         ' Option Compare Text makes these "=" tests case-insensitive, so "DOC" or "Docx" also
         ' enable printing to Word.
-        Dim fPrintToWordPossible As Boolean = ((Not moRecord.IsFileFormatNull) AndAlso (moRecord.FileFormat = "doc" Or moRecord.FileFormat = "docx"))
+        ' An agenda not generated yet gets its Word document too (the PDF is made from it).
+        Dim fPrintToWordPossible As Boolean = (moRecord.IsFileFormatNull OrElse (moRecord.FileFormat = "doc" Or moRecord.FileFormat = "docx"))
         Dim dtmWebUpload As DateTime
         ' A null WebUpload leaves dtmWebUpload at its default of DateTime.MinValue.
         If Not moRecord.IsWebUploadNull Then dtmWebUpload = moRecord.WebUpload

@@ -130,6 +130,31 @@ Public Class AgendaWizardTests
         Next
     End Sub
 
+    ''' <summary>Open > Full Agenda opens the generated Word document in the document window, whose Save keeps the items' pages.</summary>
+    <Test>
+    Public Sub OpenFullAgendaShowsTheGeneratedDocument()
+        Dim frm = NewAgendaWithItems(ClientSession.AddMeeting(UniqueDay()))
+        ClientSession.ClickTool(frm.tbForm, "FileSave")
+        Dim lMessages = ClientSession.AnswerMessageBoxes(DialogResult.OK)
+        ClientSession.OnShown(Of frmGenerateParameters)(Sub(f)
+                                                            f.chkBuildPDF.Checked = Not f.chkBuildWord.Checked ' the Word build (where none is offered, the PDF one)
+                                                            f.cmdOK.PerformClick()
+                                                        End Sub)
+        ClientSession.ClickTool(frm.tbForm, "AgendaGenerate")
+        Dim sPath As String = Nothing, sTitle As String = Nothing
+        ClientSession.OnShown(Of frmEditWordDocument)(Sub(f)
+                                                          sPath = f.OriginalPath
+                                                          sTitle = f.Text
+                                                          f.cmdSave.PerformClick()
+                                                          f.cmdCancel.PerformClick()
+                                                      End Sub)
+        ClientSession.ClickTool(frm.tbForm, "AgendaOpenFull")
+        Assert.AreEqual(Main.Data.GetWorkFilePath(M2Common.DataFileType.Agenda, frm.dsMain.Agenda.Single().AgendaID, "doc"), sPath)
+        Assert.AreEqual(frm.Text & " (Full)", sTitle)
+        Assert.AreEqual(1, lMessages.Count, String.Join(" | ", lMessages))
+        StringAssert.StartsWith("Agenda Generated", lMessages(0))
+    End Sub
+
     <Test>
     Public Sub AgendaSyncRunsWithThePlatformSettingsOnceTheLicenceHasTheOption()
         ' The server grants no licence: connected, the platform option is off and no settings are loaded.
