@@ -340,7 +340,8 @@ Partial Public Class frmEBVoter
         If Not pgeResults.Tab.Selected Then Exit Sub
 
         Dim oInfo As EBVoteInfo = VoteInfoForResultsPage
-        lblVoteResult.Visible = oInfo IsNot Nothing
+        ' An item with no vote held has no result to show (its tally is empty)
+        lblVoteResult.Visible = oInfo IsNot Nothing AndAlso (oInfo.HasVoteStarted OrElse oInfo.VotedCount > 0 OrElse oInfo.LastVoteWasCancelled)
         If oInfo Is Nothing Then
             If fForce OrElse msLastResultsDisplay IsNot Nothing Then
                 msLastResultsDisplay = Nothing
@@ -766,12 +767,15 @@ Partial Public Class frmEBVoter
                 RefreshVoteDisplay(True)
             Case EBMessageType.VoteStart
                 mfSwitchToVotingItemOnResultsPage = True
+                mfRecalcVoteInfoForResultsPage = True
                 ShowVoteBar = True
                 RefreshToolbar()
                 RefreshVoteDisplay(True)
             Case EBMessageType.VoteProgress, EBMessageType.VoteSend, EBMessageType.VoteEnd, EBMessageType.VoteEnded,
                  EBMessageType.VoteUpdateMoverAndSeconder, EBMessageType.VoteHistory, EBMessageType.VoteHistoryUpdate,
                  EBMessageType.Attendance
+                ' an open Results page follows the vote (its vote info is read again, as when the page opens)
+                mfRecalcVoteInfoForResultsPage = True
                 RefreshToolbar()
                 RefreshVoteDisplay(True)
             Case EBMessageType.SpeakerQueue

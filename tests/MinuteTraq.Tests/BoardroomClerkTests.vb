@@ -156,6 +156,8 @@ Public Class BoardroomClerkTests
             ' End Vote and Cancel Vote. The members vote Yes and No; the clerk ends the vote from the pane.
             Dim oClerk = CType(GetType(frmMinutes).GetField("_moEBClient", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(oMinutes), EBClient)
             WaitUntil(Function() oClerk.Credentials.CanStartVote AndAlso oSecond.Credentials.IsVoter, "The clerk may start votes.")
+            ClientSession.ClickTool(moVoter.tbMain, "Results")
+            Assert.IsFalse(moVoter.lblVoteResult.Visible, "No result is shown before a vote is held.")
             Dim oMotion = oMinutes.dsMain.MinutesItem.Cast(Of DB_1_0.MinutesItemRow).Single(Function(m) m.MinutesItemTypeID = MinutesItemType.Motion)
             oMinutes.treeMain.Nodes(oMinutes.treeMain.Nodes.Count - 1).Selected = True
             Dim oMain As frmMain = Main.App.MainForm
@@ -181,9 +183,7 @@ Public Class BoardroomClerkTests
             WaitUntil(Function() fnLink("Start Vote") IsNot Nothing AndAlso fnLink("End Vote") Is Nothing, "The task pane offers Start Vote again.")
             WaitUntil(Function() moVoter.lblVoteBarResult.Visible AndAlso moVoter.lblVoteBarResult.Text = oFailed.VoteResultName, "The voter sees the result on the vote bar.")
             Assert.GreaterOrEqual(moVoter.lblVoteBarResult.Height, moVoter.lblVoteBarResult.Font.Height, "The label holds its line of text (Mono draws none that does not fit).")
-            ClientSession.ClickTool(moVoter.tbMain, "Results")
-            Assert.IsTrue(moVoter.lblVoteResult.Visible, "The Results page shows the result.")
-            Assert.AreEqual(oFailed.VoteResultName, moVoter.lblVoteResult.Text)
+            WaitUntil(Function() moVoter.lblVoteResult.Visible AndAlso moVoter.lblVoteResult.Text = oFailed.VoteResultName, "The open Results page shows the result.")
 
             ' Saved while the boardroom runs (no message), the server holds them.
             Dim lMessages = ClientSession.AnswerMessageBoxes(DialogResult.OK)
