@@ -152,6 +152,20 @@ Public Class MinutesMakerTests
         Next
     End Sub
 
+    ''' <summary>The Minutes Maker of the meeting, given the file's item with a publish date ten days on (which makes its notice), saved.</summary>
+    Private Shared Function SaveMinutesWithTheFilesNotice(iFile As Long, iMeeting As Integer) As frmMinutes
+        Main.App.OpenMinutes(0, iMeeting)
+        Dim oMinutes As frmMinutes = Main.App.Minutes
+        ClientSession.DoEvents()
+        oMinutes.gridResolutions.Selected.Rows.AddRange(oMinutes.gridResolutions.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Where(Function(r) CLng(r.Cells("ResolutionID").Value) = iFile).ToArray)
+        ClientSession.ClickTool(oMinutes.tbForm, "MinutesAddResolution")
+        oMinutes.treeMain.Nodes(0).Selected = True
+        ClientSession.DoEvents()
+        oMinutes.txtLegalNoticePublish.Value = Today.AddDays(10)
+        ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
+        Return oMinutes
+    End Function
+
     ''' <summary>A legislative file's item given a publish date makes its legal notice (Pending), saved with the minutes; the notice then opens in its editor with its status.</summary>
     <Test>
     Public Sub LegalNoticeMadeForAFileItemIsSavedAndOpensWithItsStatus()
@@ -162,15 +176,7 @@ Public Class MinutesMakerTests
         dsFile.Resolution.FindByResolutionID(iFile).FileData = System.Text.Encoding.ASCII.GetBytes("{\rtf1 Zoning change}")
         dsFile.Resolution.FindByResolutionID(iFile).FileUpdated = Now
         Main.Data.ResolutionUpdate(CType(dsFile.GetChanges, M2Common.DB))
-        Main.App.OpenMinutes(0, iMeeting)
-        Dim oMinutes As frmMinutes = Main.App.Minutes
-        ClientSession.DoEvents()
-        oMinutes.gridResolutions.Selected.Rows.AddRange(oMinutes.gridResolutions.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Where(Function(r) CLng(r.Cells("ResolutionID").Value) = iFile).ToArray)
-        ClientSession.ClickTool(oMinutes.tbForm, "MinutesAddResolution")
-        oMinutes.treeMain.Nodes(0).Selected = True
-        ClientSession.DoEvents()
-        oMinutes.txtLegalNoticePublish.Value = Today.AddDays(10)
-        ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
+        Dim oMinutes = SaveMinutesWithTheFilesNotice(iFile, iMeeting)
         Dim iNotice = oMinutes.dsMain.LegalNotice.Cast(Of M2Common.DB_1_0.LegalNoticeRow).Single().LegalNoticeID
         Assert.AreEqual(CByte(M2Common.LegalNoticeStatus.Pending), Main.Data.LegalNoticeGet(CLng(iNotice)).LegalNotice.FindByLegalNoticeID(iNotice).LegalNoticeStatusID, String.Join(" | ", oBoxes))
 
@@ -186,15 +192,7 @@ Public Class MinutesMakerTests
         Dim oBoxes = ClientSession.AnswerMessageBoxes(DialogResult.Cancel)
         Dim iMeeting = ClientSession.AddMeeting(New Date(2300, 1, 1).AddDays(New Random(Guid.NewGuid.GetHashCode).Next(1, 300000)).AddHours(18))
         Dim iFile = LegislativeFileTests.AddFile("Zoning change", iMeeting, ClientSession.NewCategory(0, LegislationFormsTests.NewLegalNoticeType()))
-        Main.App.OpenMinutes(0, iMeeting)
-        Dim oMinutes As frmMinutes = Main.App.Minutes
-        ClientSession.DoEvents()
-        oMinutes.gridResolutions.Selected.Rows.AddRange(oMinutes.gridResolutions.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Where(Function(r) CLng(r.Cells("ResolutionID").Value) = iFile).ToArray)
-        ClientSession.ClickTool(oMinutes.tbForm, "MinutesAddResolution")
-        oMinutes.treeMain.Nodes(0).Selected = True
-        ClientSession.DoEvents()
-        oMinutes.txtLegalNoticePublish.Value = Today.AddDays(10)
-        ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
+        Dim oMinutes = SaveMinutesWithTheFilesNotice(iFile, iMeeting)
         Assert.AreEqual(1, oMinutes.dsMain.LegalNotice.Count, "The notice is made. " & String.Join(" | ", oBoxes))
 
         Main.App.OpenLegalNotice(oMinutes.dsMain.LegalNotice(0).LegalNoticeID)
