@@ -222,11 +222,14 @@ Public Class ToolFormsTests
                                                    f.txtDateTo.Value = dMeeting.Date
                                                    f.chkIncludeUnfinalizedMinustes.Checked = True
                                                    f.cmdBuild.PerformClick()
-                                                   ' The build runs on a thread of its own (the copy buttons are enabled until it starts); they wait for it.
+                                                   ' The build runs on a thread of its own (the copy buttons are enabled until it starts); they wait for it
+                                                   ' to end, as a user does (Back and Cancel abort a build thread still running, which then reports
+                                                   ' from that thread, in a box that disables the main window while it is open).
+                                                   Dim oThread = GetType(frmArchiveCD).GetField("oCopyThread", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
                                                    Dim dUntil = Now.AddSeconds(60)
                                                    Dim oPoll As New Timer With {.Interval = 200}
                                                    AddHandler oPoll.Tick, Sub()
-                                                                              If Not (f.lblStatus.Text = "Build Completed." AndAlso f.cmdCopyToCD.Enabled) AndAlso Now < dUntil Then Exit Sub
+                                                                              If Not (f.lblStatus.Text = "Build Completed." AndAlso f.cmdCopyToCD.Enabled AndAlso Not CType(oThread.GetValue(f), Threading.Thread).IsAlive) AndAlso Now < dUntil Then Exit Sub
                                                                               oPoll.Dispose()
                                                                               sStatus = f.lblStatus.Text
                                                                               oCDMessages = ClientSession.AnswerMessageBoxes(DialogResult.Cancel)
