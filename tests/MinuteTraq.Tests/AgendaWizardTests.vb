@@ -142,16 +142,9 @@ Public Class AgendaWizardTests
                                                             f.cmdOK.PerformClick()
                                                         End Sub)
         ClientSession.ClickTool(frm.tbForm, "AgendaGenerate")
-        Dim sPath As String = Nothing, sTitle As String = Nothing
-        ClientSession.OnShown(Of frmEditWordDocument)(Sub(f)
-                                                          sPath = f.OriginalPath
-                                                          sTitle = f.Text
-                                                          f.cmdSave.PerformClick()
-                                                          f.cmdCancel.PerformClick()
-                                                      End Sub)
-        ClientSession.ClickTool(frm.tbForm, "AgendaOpenFull")
-        Assert.AreEqual(Main.Data.GetWorkFilePath(M2Common.DataFileType.Agenda, frm.dsMain.Agenda.Single().AgendaID, "doc"), sPath)
-        Assert.AreEqual(frm.Text & " (Full)", sTitle)
+        Dim sDocument = ClientSession.OpenedDocument(frm.tbForm, "AgendaOpenFull")
+        Assert.AreEqual(Main.Data.GetWorkFilePath(M2Common.DataFileType.Agenda, frm.dsMain.Agenda.Single().AgendaID, "doc"), sDocument(0))
+        Assert.AreEqual(frm.Text & " (Full)", sDocument(1))
         Assert.AreEqual(1, lMessages.Count, String.Join(" | ", lMessages))
         StringAssert.StartsWith("Agenda Generated", lMessages(0))
     End Sub

@@ -120,6 +120,19 @@ Public Module ClientSession
     End Sub
 
     ''' <summary>Clicks a tool of a toolbar (ListItemKey: the item of a list tool): its ToolClick handlers run as for a click.</summary>
+    ''' <summary>Clicks the tool and gives the path and caption of the document window it opens (whose Save is pressed, then Cancel).</summary>
+    Public Function OpenedDocument(ByVal oManager As UltraToolbarsManager, ByVal Key As String) As String()
+        Dim sPath As String = Nothing, sTitle As String = Nothing
+        OnShown(Of frmEditWordDocument)(Sub(f)
+                                            sPath = f.OriginalPath
+                                            sTitle = f.Text
+                                            f.cmdSave.PerformClick()
+                                            f.cmdCancel.PerformClick()
+                                        End Sub)
+        ClickTool(oManager, Key)
+        Return {sPath, sTitle}
+    End Function
+
     Public Sub ClickTool(ByVal oManager As UltraToolbarsManager, ByVal Key As String, Optional ByVal ListItemKey As String = Nothing)
         Dim oField = GetType(UltraToolbarsManager).GetField("ToolClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
         Dim oHandlers = CType(oField.GetValue(oManager), [Delegate])

@@ -347,17 +347,10 @@ Public Class MinutesMakerTests
         ClientSession.ClickTool(oMinutes.tbForm, "MinutesAddStatement")
         ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
         GenerateText(oMinutes, False)
-        Dim sPath As String = Nothing, sTitle As String = Nothing
         Dim lMessages = ClientSession.AnswerMessageBoxes(DialogResult.OK)
-        ClientSession.OnShown(Of frmEditWordDocument)(Sub(f)
-                                                          sPath = f.OriginalPath
-                                                          sTitle = f.Text
-                                                          f.cmdSave.PerformClick()
-                                                          f.cmdCancel.PerformClick()
-                                                      End Sub)
-        ClientSession.ClickTool(oMinutes.tbForm, "MinutesOpenFull")
-        Assert.AreEqual(Main.Data.GetWorkFilePath(M2Common.DataFileType.Minutes, oMinutes.dsMain.Minutes.Single().MinutesID, "doc"), sPath)
-        Assert.AreEqual(oMinutes.Text & " (Full)", sTitle)
+        Dim sDocument = ClientSession.OpenedDocument(oMinutes.tbForm, "MinutesOpenFull")
+        Assert.AreEqual(Main.Data.GetWorkFilePath(M2Common.DataFileType.Minutes, oMinutes.dsMain.Minutes.Single().MinutesID, "doc"), sDocument(0))
+        Assert.AreEqual(oMinutes.Text & " (Full)", sDocument(1))
         CollectionAssert.IsEmpty(lMessages)
     End Sub
 
