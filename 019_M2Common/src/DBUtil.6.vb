@@ -362,7 +362,7 @@ Partial Public Class DBUtil
     Public Function AgendaItemComputePosition(oItem As DB_1_0.AgendaItemRow) As Integer
         ' Top-level items are looked up under DBNull. Example: siblings numbered 1, 3 and 5 with
         ' this item at 4 give 2 + 1 = 3.
-        Return AgendaItemsIndexByParentID.FindRows(If(oItem.IsParentItemIDNull, Convert.DBNull, oItem.ParentItemID)).Where(Function(p) p.Row.Item("ItemNum") < oItem.ItemNum).Count + 1
+        Return AgendaItemsIndexByParentID.FindRows(If(oItem.IsParentItemIDNull, Convert.DBNull, oItem.ParentItemID)).Where(Function(p) p.Row.Item("AgendaID") = oItem.AgendaID AndAlso p.Row.Item("ItemNum") < oItem.ItemNum).Count + 1
     End Function
 
 End Class

@@ -5,7 +5,8 @@ Imports NUnit.Framework
 ''' against the stand-in server (ClientSession): the tools add two sections and an item of each kind, which Save keeps
 ''' through closing and reopening; Next/Previous Meeting open the neighbouring meetings of the group; Generate builds the
 ''' agenda document (011, from the supplied default templates) holding the items, Publish keeps the date and versions
-''' set, and the agenda reopened with its documents closes without asking; an agenda's legislative files show, reopen and
+''' set, and the agenda reopened with its documents closes without asking; one generated after another agenda was opened
+''' numbers only its own items; an agenda's legislative files show, reopen and
 ''' are numbered (those of a new agenda too, a type that never resets counting on from agenda to agenda). Needs a
 ''' display (Xvfb).
 ''' </summary>
@@ -116,7 +117,15 @@ Public Class AgendaWizardTests
             Assert.AreEqual(Today.AddDays(3), .WebUpload, "The publish date set is kept.")
             Assert.AreEqual(CByte(M2Common.WebUploadVersions.Public), .WebUploadVersions, "The versions set are kept.")
         End With
-        ClientSession.RemoveLocalFiles() ' as a second user reads it
+        Dim sText = StoredAgendaText(iAgenda)
+        For Each sTitle In {"Consent Agenda", "Roll Call", "New Section", "Statement", "Motion"}
+            StringAssert.Contains(sTitle, sText)
+        Next
+    End Sub
+
+    ''' <summary>The text of the agenda's document that the server keeps, as a second user reads it (no local files).</summary>
+    Private Shared Function StoredAgendaText(iAgenda As Integer) As String
+        ClientSession.RemoveLocalFiles()
         Main.Data.AgendaGet(iAgenda, 0, #1/2/0001#, #12/29/9999#, #12/29/9999#, #12/29/9999#)
         Dim sText As String = ""
         Using oPdf = PdfSharp.Pdf.IO.PdfReader.Open(Main.Data.GetCachedFilePath(M2Common.DataFileType.Agenda, iAgenda, Nothing), PdfSharp.Pdf.IO.PdfDocumentOpenMode.ReadOnly)
@@ -126,9 +135,24 @@ Public Class AgendaWizardTests
                 Next
             Next
         End Using
-        For Each sTitle In {"Consent Agenda", "Roll Call", "New Section", "Statement", "Motion"}
-            StringAssert.Contains(sTitle, sText)
-        Next
+        Return sText
+    End Function
+
+    ''' <summary>An agenda generated after another agenda was opened in the session numbers its own items only.</summary>
+    <Test>
+    Public Sub AnAgendaGeneratedAfterAnotherWasOpenedNumbersItsItemsFromOne()
+        Dim frmOther = NewAgendaWithItems(ClientSession.AddMeeting(UniqueDay()))
+        ClientSession.ClickTool(frmOther.tbForm, "FileSave")
+        frmOther.Close()
+        Dim frm = NewAgendaWithItems(ClientSession.AddMeeting(UniqueDay()))
+        ClientSession.ClickTool(frm.tbForm, "FileSave")
+        ClientSession.AnswerMessageBoxes(DialogResult.OK)
+        ClientSession.OnShown(Of frmGenerateParameters)(Sub(f) f.cmdOK.PerformClick())
+        ClientSession.ClickTool(frm.tbForm, "AgendaGenerate")
+        ClientSession.ClickTool(frm.tbForm, "FileSave")
+        Dim sText = StoredAgendaText(frm.dsMain.Agenda.Single().AgendaID)
+        Dim aNumbers = Text.RegularExpressions.Regex.Matches(sText, "(\d+) +(Consent Agenda|Roll Call|New Section|Statement|Motion)").Cast(Of Text.RegularExpressions.Match).Select(Function(m) m.Groups(1).Value)
+        CollectionAssert.AreEqual({"1", "2", "3", "4", "5", "6"}, aNumbers, sText)
     End Sub
 
     ''' <summary>Open > Full Agenda opens the generated Word document in the document window, whose Save keeps the items' pages.</summary>
