@@ -145,7 +145,7 @@ Start1:
         For Each AttachmentRow In AttachmentTable.Rows
             If AttachmentRow.RowState <> DataRowState.Deleted AndAlso Not AttachmentRow.IsFileFormatNull Then
                 SetUpdateStatus(sStatuBarPecentage, "Copying Attachment-" & AttachmentRow.AttachmentID & "." & AttachmentRow.FileFormat)
-                File.Copy(Main.Data.GetCachedFilePath(DataFileType.AttachmentData, AttachmentRow.AttachmentID, Nothing), sArchiveDirectory & AttachmentsDir & "Attachment-" & AttachmentRow.AttachmentID & "." & AttachmentRow.FileFormat, True)
+                File.Copy(Main.Data.GetCachedFilePath(DataFileType.Attachment, AttachmentRow.AttachmentID, Nothing), sArchiveDirectory & AttachmentsDir & "Attachment-" & AttachmentRow.AttachmentID & "." & AttachmentRow.FileFormat, True)
             End If
         Next
 

@@ -518,18 +518,7 @@ Public Class LegislativeFileTests
         Dim sKey = Guid.NewGuid.ToString("N").Substring(0, 10)
         Dim iMeeting = ClientSession.AddMeeting(Today.AddYears(170).AddDays(New Random(Guid.NewGuid.GetHashCode).Next(0, 30000)).AddHours(18))
         Dim aFiles = {AddFile("Parks budget " & sKey, iMeeting), AddFile("Street lights " & sKey, iMeeting)}
-        Dim ds As New M2Common.DB
-        Dim oAttachment = ds.Attachment.NewAttachmentRow
-        oAttachment.ResolutionID = aFiles(0)
-        oAttachment.Title = "Site plan"
-        oAttachment.AttachmentTypeID = MinuteTraqMisc.Enums.AttachmentType.File
-        oAttachment.IncludeAgendaID = M2Common.AttachmentIncludeOption.Include
-        oAttachment.FileFormat = "txt"
-        oAttachment.FileData = System.Text.Encoding.UTF8.GetBytes("Site plan")
-        oAttachment.FileUpdated = Now
-        ds.Attachment.AddAttachmentRow(oAttachment)
-        Dim iAttachment = Main.Data.AttachmentUpdate(ds).Attachment(0).AttachmentID
-        IO.File.Delete(Main.Data.GetCachedFilePath(M2Common.DataFileType.Attachment, iAttachment))
+        Dim iAttachment = AddAttachment(aFiles(0))
         Dim aPrintouts = aFiles.Select(Function(id) Main.Data.GetTempWorkFilePath("Printout-" & id & "-" & CInt(MinuteTraqData.DefaultTemplateFromType(M2Common.TemplateType.ResolutionPrintout)) & ".doc")).ToArray
         Array.ForEach(aPrintouts, AddressOf IO.File.Delete) ' an earlier run's
 
@@ -545,6 +534,23 @@ Public Class LegislativeFileTests
         Assert.IsTrue(IO.File.Exists(Main.Data.GetCachedFilePath(M2Common.DataFileType.Attachment, iAttachment)), "The attachment is fetched. " & String.Join(" | ", oBoxes))
         Assert.IsTrue(aPrintouts.Any(AddressOf IO.File.Exists), "A printout is made. " & String.Join(" | ", oBoxes))
     End Sub
+
+    ''' <summary>A text attachment "Site plan" of the file, on the server and not cached here; gives its ID.</summary>
+    Friend Shared Function AddAttachment(ByVal iResolutionID As Long) As Integer
+        Dim ds As New M2Common.DB
+        Dim oAttachment = ds.Attachment.NewAttachmentRow
+        oAttachment.ResolutionID = iResolutionID
+        oAttachment.Title = "Site plan"
+        oAttachment.AttachmentTypeID = MinuteTraqMisc.Enums.AttachmentType.File
+        oAttachment.IncludeAgendaID = M2Common.AttachmentIncludeOption.Include
+        oAttachment.FileFormat = "txt"
+        oAttachment.FileData = System.Text.Encoding.UTF8.GetBytes("Site plan")
+        oAttachment.FileUpdated = Now
+        ds.Attachment.AddAttachmentRow(oAttachment)
+        Dim iAttachment = Main.Data.AttachmentUpdate(ds).Attachment(0).AttachmentID
+        IO.File.Delete(Main.Data.GetCachedFilePath(M2Common.DataFileType.Attachment, iAttachment))
+        Return iAttachment
+    End Function
 
     ''' <summary>A legislative file of a new type and category, stored through the data layer (its title made unique).</summary>
     Friend Shared Function AddFile(ByVal sShortTitle As String, Optional ByVal iMeetingID As Integer = 0, Optional ByVal iCategoryID As Integer = 0, Optional ByVal iLegiFileTypeID As Short = 0, Optional ByVal iStatus As M2Common.ResolutionStatus = 0) As Long

@@ -210,6 +210,7 @@ Public Class ToolFormsTests
         ds.Minutes.AddMinutesRow(oMinutes)
         Main.Data.MinutesUpdate(ds)
         Dim iFile = LegislativeFileTests.AddFile("Unnumbered file", iMeeting) ' a file of the meeting with no number
+        Dim iAttachment = LegislativeFileTests.AddAttachment(iFile)
         Dim sFolder = IO.Path.Combine(msFolder, "Archive")
         Dim sBefore = Main.App.ArchiveCDDirectory
         Main.App.ArchiveCDDirectory = sFolder
@@ -250,6 +251,7 @@ Public Class ToolFormsTests
         Assert.IsTrue(IO.File.Exists(IO.Path.Combine(sFolder, "Index.html")))
         Assert.IsTrue(IO.File.Exists(IO.Path.Combine(sFolder, "Meetings", "Meeting-" & iMeeting & ".html")), "The meeting has its page.")
         StringAssert.Contains(Main.Data.ResolutionGet(iFile).Resolution(0).Title, IO.File.ReadAllText(IO.Path.Combine(sFolder, "Resolutions", "ResolutionsByCategory.html")), "The unnumbered file is listed.")
+        Assert.AreEqual("Site plan", IO.File.ReadAllText(IO.Path.Combine(sFolder, "Attachments", "Attachment-" & iAttachment & ".txt")), "The file's attachment is copied.")
         StringAssert.Contains("No CD Writing drives detected.", oCDMessages(0))
         StringAssert.Contains("Please Insert Blank CD.", oCDMessages(1), "Burn finds no disc to write.")
     End Sub
