@@ -79,6 +79,8 @@ Partial Class frmAgenda
 
         Try
             Dim iMeetingID As Integer = moRecord.MeetingID
+            ' A new item in the editor makes way for its saved row too: it is found again by its place in the outline (Sort, which SaveFields numbered).
+            Dim iEditorSort As Short = If(moCurrentItem IsNot Nothing AndAlso moCurrentItem.RowState = DataRowState.Added, moCurrentItem.Sort, 0S)
             Dim dsResult As M2Common.DB = Main.Data.AgendaUpdate(CType(dsMain.GetChanges, M2Common.DB), False)
             If dsResult IsNot Nothing Then
                 ' Added rows come back under the keys the server gave them: the rows under temporary keys make way.
@@ -88,6 +90,10 @@ Partial Class frmAgenda
             ' The record is found again before AcceptChanges, whose row events the outline listeners compare with it.
             Dim oSaved As AgendaRow = CType(dsMain.Agenda.Select("MeetingID=" & iMeetingID).FirstOrDefault, AgendaRow)
             If oSaved IsNot Nothing Then moRecord = oSaved
+            If iEditorSort <> 0 Then
+                moCurrentItem = CType(dsMain.AgendaItem.Select("AgendaID=" & moRecord.AgendaID & " AND Sort=" & iEditorSort)(0), AgendaItemRow)
+                mCurrentItemNew = AgendaItemWrapperUtil.Wrap(moCurrentItem)
+            End If
             dsMain.AcceptChanges()
             Main.App.AddMRU(moRecord)
             ' The saved documents are the work files' baseline: they come again from the cache, as LoadFields has them.

@@ -51,6 +51,23 @@ Public Class AgendaWizardTests
         Assert.AreEqual(6, Main.Data.AgendaGet(0, iMeeting).AgendaItem.Count, "The server holds each item once.")
     End Sub
 
+    ''' <summary>Save while the item editor shows a newly added item: the editor goes on with the saved item, whose title typed then is saved on closing.</summary>
+    <Test>
+    Public Sub SaveWithTheEditorOnANewItemGoesOnWithTheSavedItem()
+        Dim iMeeting = ClientSession.AddMeeting(UniqueDay())
+        Dim frm = NewAgendaWithItems(iMeeting)
+        frm.treeMain.Nodes(0).Selected = True
+        ClientSession.ClickTool(frm.tbForm, "AgendaEditMode")
+        ClientSession.ClickTool(frm.tbForm, "AgendaAddStatementBlank")
+        ClientSession.ClickTool(frm.tbForm, "FileSave")
+        frm.txtTitle.Text = "Budget hearing"
+        Dim oMessages = ClientSession.AnswerMessageBoxes(DialogResult.Yes)
+        frm.Close()
+        ClientSession.DoEvents()
+        Assert.IsTrue(frm.IsDisposed, "The saved agenda closes. " & String.Join(" | ", oMessages))
+        Assert.AreEqual(1, Main.Data.AgendaGet(0, iMeeting).AgendaItem.Select("Title = 'Budget hearing'").Length)
+    End Sub
+
     <Test>
     Public Sub NextAndPreviousMeetingOpenTheNeighbouringMeetingsOfTheGroup()
         Dim dDay = UniqueDay()
