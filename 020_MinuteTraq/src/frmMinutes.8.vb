@@ -172,6 +172,8 @@ Partial Public Class frmMinutes
             ' Looked up again by MeetingID so moRecord points at the row in dsMain as it stands
             ' after the merge.
             moRecord = Util.FindRowT(Of DB_1_0.MinutesRow)(dsMain.Minutes, "MeetingID=" & moMeeting.MeetingID)
+            ' The numbering helper held the record as it was before the save: it is made again on this one.
+            moNumberingHelper = Nothing
 
             ' Read before LoadFields so the Speakers tab can be set up again afterwards.
             Dim fSelectSpeakers As Boolean = ActiveFilter = "Speakers"

@@ -290,15 +290,8 @@ Public Class MinutesMakerTests
         StringAssert.Contains("PRESENT:" & vbTab & oMinutes.dsMain.Attendance.Single().FullName & vbCr & "ABSENT:", GenerateText(oMinutes))
     End Sub
 
-    ''' <summary>
-    ''' A vote result that numbers its files, picked for two legislative file items of a new file type: each file takes
-    ''' the next number of its type, its vote lists the voting member, and the generated minutes show each number and result.
-    ''' </summary>
-    <Test>
-    Public Sub AVoteResultThatNumbersPickedForTwoFileItemsNumbersBothAndFillsTheirVotes()
-        Dim iMeeting = EditorFormsTests.AddMeetingOfNewGroup(NewTemplateSet(New Dictionary(Of M2Common.TemplateType, String) From {{M2Common.TemplateType.Resolution, "{ResNumFull} {MotionResultName}"}}))
-        Dim iType = ClientSession.NewLegiFileType()
-        Dim aFiles = {LegislativeFileTests.AddFile("Parks levy", iMeeting, 0, iType, M2Common.ResolutionStatus.Submitted), LegislativeFileTests.AddFile("Road repair", iMeeting, 0, iType, M2Common.ResolutionStatus.Submitted)}
+    ''' <summary>A vote result that numbers the files of the type given (and asks for the vote); gives its ID.</summary>
+    Private Shared Function NumberingVoteResult(iType As Short) As Integer
         Dim ds As New M2Common.DB
         Dim oResult = ds.VoteResult.NewVoteResultRow
         oResult.VoteResultID = -1
@@ -312,7 +305,19 @@ Public Class MinutesMakerTests
         oResult.Successful = True
         oResult.Sort = 1
         ds.VoteResult.AddVoteResultRow(oResult)
-        Dim iResult = Main.Data.VoteResultUpdate(ds).VoteResult.Single().VoteResultID
+        Return Main.Data.VoteResultUpdate(ds).VoteResult.Single().VoteResultID
+    End Function
+
+    ''' <summary>
+    ''' A vote result that numbers its files, picked for two legislative file items of a new file type: each file takes
+    ''' the next number of its type, its vote lists the voting member, and the generated minutes show each number and result.
+    ''' </summary>
+    <Test>
+    Public Sub AVoteResultThatNumbersPickedForTwoFileItemsNumbersBothAndFillsTheirVotes()
+        Dim iMeeting = EditorFormsTests.AddMeetingOfNewGroup(NewTemplateSet(New Dictionary(Of M2Common.TemplateType, String) From {{M2Common.TemplateType.Resolution, "{ResNumFull} {MotionResultName}"}}))
+        Dim iType = ClientSession.NewLegiFileType()
+        Dim aFiles = {LegislativeFileTests.AddFile("Parks levy", iMeeting, 0, iType, M2Common.ResolutionStatus.Submitted), LegislativeFileTests.AddFile("Road repair", iMeeting, 0, iType, M2Common.ResolutionStatus.Submitted)}
+        Dim iResult = NumberingVoteResult(iType)
         Dim oMinutes = OpenNewMinutes(iMeeting)
         ClientSession.ClickTool(oMinutes.tbForm, "MinutesFillAttendance")
         ClientSession.ClickTool(oMinutes.tbForm, "MinutesTreeAllPresent")
@@ -338,6 +343,28 @@ Public Class MinutesMakerTests
         For Each sNumber In aNumbers
             StringAssert.Contains(sNumber & " Adopted", sText)
         Next
+    End Sub
+
+    ''' <summary>New minutes: a file numbered by its vote result before the first save, and another after it, take the next numbers of their type.</summary>
+    <Test>
+    Public Sub AFileNumberedAfterTheFirstSaveOfNewMinutesTakesTheNextNumber()
+        Dim iMeeting = ClientSession.AddMeeting(New Date(2300, 1, 1).AddDays(New Random(Guid.NewGuid.GetHashCode).Next(1, 300000)).AddHours(18))
+        Dim iType = ClientSession.NewLegiFileType()
+        Dim aFiles = {LegislativeFileTests.AddFile("Parks levy", iMeeting, 0, iType, M2Common.ResolutionStatus.Submitted), LegislativeFileTests.AddFile("Road repair", iMeeting, 0, iType, M2Common.ResolutionStatus.Submitted)}
+        Dim iResult = NumberingVoteResult(iType)
+        Dim oMinutes = OpenNewMinutes(iMeeting)
+        For Each iFile In aFiles
+            oMinutes.gridResolutions.Selected.Rows.Clear()
+            oMinutes.gridResolutions.Selected.Rows.Add(MTCUtil.InfragisticsUtil.Grid_FindRow(oMinutes.gridResolutions, "ResolutionID", CStr(iFile)))
+            ClientSession.ClickTool(oMinutes.tbForm, "MinutesAddResolution")
+            oMinutes.treeMain.Nodes(oMinutes.treeMain.Nodes.Count - 1).Selected = True
+            ClientSession.DoEvents()
+            oMinutes.cboVoteResultID.Value = iResult
+            ClientSession.DoEvents()
+            ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
+        Next
+        Dim iYear = Main.Data.Cache.Meeting.FindByMeetingID(iMeeting).MeetingDate.Year
+        CollectionAssert.AreEqual({iYear & "-1", iYear & "-2"}, aFiles.Select(Function(i) Main.Data.ResolutionGet(i).Resolution.FindByResolutionID(i).ResolutionNumFormatted).ToArray())
     End Sub
 
     ''' <summary>Open > Full Minutes opens the generated Word document in the document window, whose Save keeps the items' pages.</summary>
