@@ -163,7 +163,7 @@ Public Class frmMediaEvent
         If txtEventDate.IsEmpty Then
             moRecord.SetEventDateNull()
         Else
-            moRecord.EventDate = txtEventDate.ValueDateTime
+            moRecord.EventDate = txtEventDate.GetDateTime()
         End If
         If txtContentURL.IsEmpty Then
             moRecord.SetContentURLNull()

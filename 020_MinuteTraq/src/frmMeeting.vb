@@ -146,7 +146,7 @@ Public Class frmMeeting
     Private Sub txtResolutionDueDate_Validate(ByVal sender As Object, ByVal e As FormValidationEventArgs) Handles txtResolutionDueDate.Validate
         ' Items are due before the meeting they go to.
         If txtResolutionDueDate.IsEmpty OrElse txtMeetingDate.IsEmpty Then Return
-        If txtResolutionDueDate.ValueDateTime > txtMeetingDate.ValueDateTime Then
+        If txtResolutionDueDate.GetDateTime() > txtMeetingDate.GetDateTime() Then
             e.SetError("The items due date must not be after the meeting date.")
         End If
     End Sub
@@ -174,8 +174,8 @@ Public Class frmMeeting
             moRecord.DepartmentID = cboDepartmentID.SelectedValue
         End If
         If cboMeetingTypeID.SelectedValue IsNot Nothing Then moRecord.MeetingTypeID = cboMeetingTypeID.SelectedValue
-        If Not txtMeetingDate.IsEmpty Then moRecord.MeetingDate = txtMeetingDate.ValueDateTime
-        If Not txtResolutionDueDate.IsEmpty Then moRecord.ResolutionDueDate = txtResolutionDueDate.ValueDateTime
+        If Not txtMeetingDate.IsEmpty Then moRecord.MeetingDate = txtMeetingDate.GetDateTime()
+        If Not txtResolutionDueDate.IsEmpty Then moRecord.ResolutionDueDate = txtResolutionDueDate.GetDateTime()
         If cboMeetingLocationID.SelectedValue IsNot Nothing Then moRecord.MeetingLocationID = cboMeetingLocationID.SelectedValue
         If cboMeetingStatusID.SelectedValue IsNot Nothing Then moRecord.MeetingStatusID = cboMeetingStatusID.SelectedValue
 

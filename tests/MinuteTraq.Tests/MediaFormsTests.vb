@@ -44,7 +44,7 @@ Public Class MediaFormsTests
         Dim sTitle = "Town hall " & Guid.NewGuid.ToString("N")
         frm.cboMediaEventTypeID.SelectedValue = iTypeID
         frm.txtTitle.Text = sTitle
-        frm.txtEventDate.ValueDateTime = New Date(2026, 3, 4, 18, 0, 0)
+        frm.txtEventDate.Text = "3/4/2026 6:00 PM" ' typed: saved before the box is left
         frm.cmdOK.PerformClick()
         ClientSession.DoEvents()
 

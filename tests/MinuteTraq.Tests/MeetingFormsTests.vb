@@ -33,8 +33,8 @@ Public Class MeetingFormsTests
         Dim iTypeID = Main.Data.Cache.MeetingType(0).MeetingTypeID
         frm.cboDepartmentID.SelectedValue = MeetingGroupID()
         frm.cboMeetingTypeID.SelectedValue = iTypeID
-        frm.txtMeetingDate.ValueDateTime = dMeeting
-        frm.txtResolutionDueDate.ValueDateTime = dMeeting.AddDays(-10)
+        frm.txtMeetingDate.Text = dMeeting.ToString(frm.txtMeetingDate.DateFormat) ' typed: saved before the boxes are left
+        frm.txtResolutionDueDate.Text = dMeeting.AddDays(-10).ToString(frm.txtMeetingDate.DateFormat)
         frm.cboMeetingLocationID.SelectedValue = Main.Data.Cache.MeetingLocation(0).MeetingLocationID
         frm.cboMeetingStatusID.SelectedValue = M2Common.MeetingStatus.Scheduled
         frm.cmdOK.PerformClick()
@@ -111,7 +111,7 @@ Public Class MeetingFormsTests
 
         Dim dMeeting = UniqueMeetingDate()
         frm.txtMeetingDate.ValueDateTime = dMeeting
-        frm.txtResolutionDueDate.ValueDateTime = dMeeting.AddDays(1)
+        frm.txtResolutionDueDate.Text = dMeeting.AddDays(1).ToString(frm.txtMeetingDate.DateFormat) ' typed, the box not left
         frm.cmdOK.PerformClick()
         ClientSession.AssertRefused(frm, frm.txtResolutionDueDate, "The items due date must not be after the meeting date.")
     End Sub
