@@ -430,6 +430,7 @@ Public Class ToolFormsTests
         ClientSession.DoEvents()
         Assert.AreEqual(1, frm.treeMain.GetNodeByKey("T" & CInt(LetterType.ResolutionLetter)).Nodes.Count, "The letter reopens under its type.")
         IO.File.Delete(Main.Data.GetSaveFilePath(M2Common.DataFileType.Letter, oLetter.LetterID, "doc")) ' an earlier run's
+        Assert.IsFalse(frm.pnlDetailsHeading.Bounds.IntersectsWith(frm.gridLetters.Bounds), "The page's banner leaves the letter grid uncovered.")
         frm.gridLetters.Rows(0).Cells("Selected").Value = True
         Dim oMessages = ClientSession.AnswerMessageBoxes(DialogResult.Yes) ' the vote not recorded yet: go on
         frm.cmdFactoryGenerate.PerformClick()
