@@ -35,8 +35,9 @@ Partial Public Class frmAttachment
             Select Case AttachType
                 Case AttachmentType.FileBased
                     If mfWorkFileChanged Then Return True
-                    ' File.GetLastWriteTime does not throw for a missing file. It returns a fixed
-                    ' early date, which differs from the stored time and so reports a change.
+                    ' With no path there is no file to compare. File.GetLastWriteTime does not throw for a
+                    ' missing file: it returns a fixed early date, which differs from the stored time and so reports a change.
+                    If CurrentPath Is Nothing Then Return False
                     Dim modifiedTime As DateTime = File.GetLastWriteTime(CurrentPath)
                     Dim originalModifiedTime As New DateTime
                     ' Without an original row version, the comparison base stays at the DateTime

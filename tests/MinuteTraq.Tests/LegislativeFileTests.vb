@@ -233,7 +233,7 @@ Public Class LegislativeFileTests
     End Sub
 
     <Test>
-    Public Sub AttachmentCommentShowsInItsHistoryWhenReopened()
+    Public Sub AttachmentWithOnlyATitleShowsItsCommentWhenReopenedAndCloses()
         ' The comment's input box is a modal window: it is answered here, not by AnswerMessageBoxes.
         ClientSession.StartMessageWatch()
         Dim frm = SavedNewFile()
@@ -253,6 +253,8 @@ Public Class LegislativeFileTests
         frmAttach = ClientSession.OpenedForm(Of frmAttachment)()
         Dim oShown = frmAttach.gridHistory.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Where(Function(r) Not r.HiddenResolved).Select(Function(r) CStr(r.Cells("Comment").Value))
         CollectionAssert.Contains(oShown.ToList, "Checked with the planners")
+        CType(frmAttach, Form).Close() ' the window closed: the attachment has no file
+        Assert.IsTrue(frmAttach.IsDisposed, "The attachment with no file closes.")
     End Sub
 
     ''' <summary>
