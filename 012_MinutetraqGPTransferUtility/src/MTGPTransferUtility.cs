@@ -808,6 +808,12 @@ namespace MinutetraqGPTransferUtility
                     fileVersion = agenda.FullDocumentDetails.Term;
                 }
 
+                //in case not retrieved by initial sync (the session that generated the agenda has it)
+                if (fileToSync.Length > 0 && !File.Exists(fileToSync))
+                {
+                    _mtClient.GetAgendaDB(agenda.AgendaID, agenda.MeetingID);
+                }
+
                 // When neither public nor full document details exist, fileToSync stays empty
                 // (FileInfo refuses an empty path), and nothing is uploaded.
                 FileInfo agendaFile = fileToSync.Length == 0 ? null : new FileInfo(fileToSync);

@@ -157,11 +157,16 @@ Public Class AgendaWizardTests
         Dim iMeeting = ClientSession.AddMeeting(UniqueDay())
         Dim frm = NewAgendaWithItems(iMeeting)
         ClientSession.ClickTool(frm.tbForm, "FileSave")
+        Dim oMessages = ClientSession.AnswerMessageBoxes(DialogResult.OK)
+        ClientSession.OnShown(Of frmGenerateParameters)(Sub(f) f.cmdOK.PerformClick())
+        ClientSession.ClickTool(frm.tbForm, "AgendaGenerate")
+        ClientSession.ClickTool(frm.tbForm, "FileSave")
         frm.Close()
-        ' published (only a published agenda is synced)
+        ' published (only a published agenda is synced), and synced as a second user (without the generated files)
         Dim ds = Main.Data.AgendaGet(0, iMeeting)
         ds.Agenda(0).WebUpload = Now.AddMinutes(-1)
         Main.Data.AgendaUpdate(ds)
+        ClientSession.RemoveLocalFiles()
         SyncBehindTheLicence(Sub()
                                  Main.App.OpenAgenda(0, iMeeting)
                                  ClientSession.DoEvents()
@@ -169,8 +174,9 @@ Public Class AgendaWizardTests
                              End Sub,
                              Sub(oPlatform, oSynced, sMessages)
                                  Assert.IsNotNull(oSynced.EventSyncDetails, "The meeting's event is recorded. " & sMessages)
-                                 Assert.IsNotNull(oPlatform.GetEventByID(CInt(oSynced.EventSyncDetails.GPRemoteID)), "The event is on the platform the settings name.")
+                                 Assert.IsNotNull(oPlatform.GetEventByID(CInt(oSynced.EventSyncDetails.GPRemoteID)).AgendaFile, "The event on the platform the settings name has the agenda's document.")
                              End Sub, iMeeting)
+        StringAssert.StartsWith("Agenda Generated", oMessages.Single())
     End Sub
 
     ''' <summary>
