@@ -21,11 +21,7 @@ Public Class SettingsTests
 
     <TearDown>
     Public Sub RestoreSettingsFolder()
-        ' The settings path is built with "\" separators, so on Unix the file may sit beside the
-        ' folder rather than in it.
-        Dim sFile As String = New Config.MinuteTraqSettings().Path
         Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", msOldConfigHome)
-        If IO.File.Exists(sFile) Then IO.File.Delete(sFile)
         If IO.Directory.Exists(msFolder) Then IO.Directory.Delete(msFolder, True)
     End Sub
 
@@ -37,7 +33,7 @@ Public Class SettingsTests
 
         Dim oReader As New Config.MinuteTraqSettings()
 
-        StringAssert.StartsWith(msFolder, oReader.Path)
+        Assert.AreEqual(IO.Path.Combine(msFolder, "MIBEVEL", "MinuteTraq", "MinuteTraq.exe.config"), oReader.Path, "The file RunUpdate reads, in the settings folder.")
         Assert.AreEqual("master", oReader.ConnectAgency)
         Assert.AreEqual("admin", oReader.ConnectUserName)
     End Sub

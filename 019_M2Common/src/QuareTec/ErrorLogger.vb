@@ -18,7 +18,7 @@ Public Class ErrorLogger
     ''' The folder sits under the user's temp path. The constructor creates it, so later writes
     ''' never need to check for it.
     ''' </summary>
-    Private msErrorFolder As String = Path.GetTempPath & "MinuteTraq\ErrorLog\"
+    Private msErrorFolder As String = Path.Combine(Path.GetTempPath, "MinuteTraq", "ErrorLog")
     Private msErrorFilename As String
     Private moHandler As ErrorHandler
 
@@ -35,7 +35,7 @@ Public Class ErrorLogger
             ' The name is fixed once per instance and reused, so every save overwrites the same
             ' file. It is built to the millisecond on a 12-hour clock with an AM/PM marker.
             If Util.Empty(msErrorFilename) Then
-                msErrorFilename = msErrorFolder & Now.ToString("yyyy-MM-dd hh.mm.ss.fff tt") & ".log"
+                msErrorFilename = Path.Combine(msErrorFolder, Now.ToString("yyyy-MM-dd hh.mm.ss.fff tt") & ".log")
             End If
 
             Return msErrorFilename

@@ -32,7 +32,7 @@ Namespace Config
         Public Overrides ReadOnly Property Path As String
             Get
                 ' Built fresh on every read. Nothing is cached, unlike the encoder settings.
-                Dim sPath As String = (Util.VerifyDir(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) + "\MIBEVEL\MinuteTraq\", False) + "\MinuteTraq.exe.config")
+                Dim sPath As String = IO.Path.Combine(Util.VerifyDir(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) + "\MIBEVEL\MinuteTraq\", False), "MinuteTraq.exe.config")
                 Try
                     ' Copies the file from the other application data folder, and only when no
                     ' config exists at the new path. An existing file is never overwritten.
