@@ -110,6 +110,7 @@ Public Class DirectorySyncTests
                                     frm.txtMTPassword.Text = "admin"
                                     frm.txtDefaultPassword.Text = "first-" & msKey
                                     frm.chkConnectSecure.Checked = False
+                                    frm.chkAutoConnect.Checked = True ' the saved setting the -ActiveDirectorySync run reads
                                     frm.cmdSync.PerformClick()
                                     sLog = frm.lstLog.Items.Cast(Of String)().ToArray()
                                     frm.Close()
