@@ -394,9 +394,9 @@ Partial Public Class frmEBVoter
             imgVoteResultNext.Enabled = False
         End If
 
-        If mfSwitchToVotingItemOnResultsPage AndAlso oItem IsNot Nothing Then
+        If mfSwitchToVotingItemOnResultsPage AndAlso GetNode(VoteInfo.VoteItemID) IsNot Nothing Then
             mfSwitchToVotingItemOnResultsPage = False
-            ShowNode(GetNode(oItem.ID), True)
+            ShowNode(GetNode(VoteInfo.VoteItemID), True)
         End If
     End Sub
 

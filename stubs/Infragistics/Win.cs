@@ -83,7 +83,7 @@ namespace Infragistics.Win
     {
         public event EventHandler Changed;
         readonly FontData fontData = new FontData();
-        Color foreColor = Color.Empty, backColor = Color.Empty, backColor2 = Color.Empty, borderColor = Color.Empty;
+        Color foreColor = Color.Empty, backColor = Color.Empty, backColor2 = Color.Empty, borderColor = Color.Empty; bool backColorSet;
         object image; HAlign textHAlign; VAlign textVAlign;
         public Appearance() { fontData.Changed += (s, e) => OnChanged(); }
         public Appearance(string key) : this() { Key = key; }
@@ -92,7 +92,7 @@ namespace Infragistics.Win
         protected void OnChanged() { Changed?.Invoke(this, EventArgs.Empty); }
         public string Key { get; set; }
         public Color ForeColor { get { return foreColor; } set { foreColor = value; OnChanged(); } }
-        public Color BackColor { get { return backColor; } set { backColor = value; OnChanged(); } }
+        public Color BackColor { get { return backColor; } set { backColor = value; backColorSet = true; OnChanged(); } }
         public Color BackColor2 { get { return backColor2; } set { backColor2 = value; OnChanged(); } }
         public Color BorderColor { get { return borderColor; } set { borderColor = value; OnChanged(); } }
         public Color BackColorDisabled { get; set; }
@@ -141,6 +141,7 @@ namespace Infragistics.Win
             if (c == null) return;
             if (!foreColor.IsEmpty) c.ForeColor = foreColor;
             if (!backColor.IsEmpty && backColor.A == 255) c.BackColor = backColor;
+            else if (backColor.IsEmpty && backColorSet) c.ResetBackColor(); // a colour set back to Empty gives the control its default
             if (fontData.IsSet) c.Font = fontData.ToFont(c.Font);
             if (Cursor != null) c.Cursor = Cursor;
         }
