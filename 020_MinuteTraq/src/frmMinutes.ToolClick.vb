@@ -86,6 +86,8 @@ Partial Public Class frmMinutes
                     ' The toolbar's segmented Start button and the state button: checked starts the boardroom, unchecked stops it.
                     If CBool(CObj(e.Tool).Checked) Then StartEBoardroom() Else StopEBoardroom(True)
                     RefreshEBToolbarButton()
+                Case "EBSetasCurrentItem"
+                    EBUpdateAgendaSelection()
                 Case "MinutesTimeMode", "TimeDimShowDates"
                     OpenTimeDimensions()
 
