@@ -152,19 +152,19 @@ Public Class BoardroomClerkTests
         Try
             oSecond.Start("127.0.0.1", sSecondLogin, sSecondPassword)
 
-            ' The clerk starts the vote on the motion (once the boardroom has the roll call); the pane offers
-            ' End Vote and Cancel Vote. The members vote Yes and No; the clerk ends the vote from the pane.
+            ' The clerk starts the vote on the motion (once the boardroom has the roll call); the voter opens Results once
+            ' it is offered (not before a first vote); the pane offers End Vote and Cancel Vote. The members vote Yes and
+            ' No; the clerk ends the vote from the pane.
             Dim oClerk = CType(GetType(frmMinutes).GetField("_moEBClient", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(oMinutes), EBClient)
             WaitUntil(Function() oClerk.Credentials.CanStartVote AndAlso oSecond.Credentials.IsVoter, "The clerk may start votes.")
-            ClientSession.ClickTool(moVoter.tbMain, "Results")
-            Assert.IsFalse(moVoter.lblVoteResult.Visible, "No result is shown before a vote is held.")
             Dim oMotion = oMinutes.dsMain.MinutesItem.Cast(Of DB_1_0.MinutesItemRow).Single(Function(m) m.MinutesItemTypeID = MinutesItemType.Motion)
             oMinutes.treeMain.Nodes(oMinutes.treeMain.Nodes.Count - 1).Selected = True
             Dim oMain As frmMain = Main.App.MainForm
             Dim fnLink = Function(sCaption As String) oMain.pnlTaskPane.Controls.OfType(Of LinkLabel).FirstOrDefault(Function(l) l.Text = sCaption)
             WaitUntil(Function() fnLink("Start Vote") IsNot Nothing, "The task pane offers Start Vote.")
             ClientSession.ClickLink(fnLink("Start Vote"))
-            WaitUntil(Function() moVoter.cmdVoteYes.Enabled AndAlso oSecond.IsVoting, "The vote reaches the members.")
+            WaitUntil(Function() moVoter.cmdVoteYes.Enabled AndAlso oSecond.IsVoting AndAlso moVoter.tbMain.Tools("Results").SharedProps.Enabled, "The vote reaches the members.")
+            ClientSession.ClickTool(moVoter.tbMain, "Results")
             WaitUntil(Function() fnLink("End Vote") IsNot Nothing AndAlso fnLink("Cancel Vote") IsNot Nothing AndAlso fnLink("Start Vote") Is Nothing, "The task pane offers End Vote and Cancel Vote.")
             moVoter.cmdVoteYes.PerformClick()
             oSecond.VoteSend(EBVote.No)
@@ -203,6 +203,20 @@ Public Class BoardroomClerkTests
             StringAssert.Contains("MOVER:" & vbTab & "Board " & msLogin, sText)
             StringAssert.Contains("AYES:" & vbTab & "Board " & msLogin, sText)
             StringAssert.Contains("NAYS:" & vbTab & "Board " & sSecondLogin, sText)
+
+            ' The clerk votes a second motion: the voter's open Results page goes to it from the first, and the last vote's Yes is not marked.
+            ClientSession.ClickTool(oMinutes.tbForm, "MinutesAddMotion")
+            ClientSession.ClickLink(fnLink("Start Vote"))
+            Dim iNext = CLng(oMinutes.treeMain.SelectedNodes(0).Key)
+            WaitUntil(Function() moVoter.SelectedMinutesItemID = iNext AndAlso moVoter.lblVoteResult.Text = "Voting...", "The open Results page follows the vote on the second motion.")
+            Assert.AreNotEqual(Color.Gold, moVoter.cmdVoteYes.BackColor, "The last vote's Yes is not marked.")
+
+            ' The clerk makes it the boardroom's current item from the outline's menu.
+            Dim oMenu = oMinutes.treeMain.ContextMenuStrip
+            oMenu.Show(oMinutes.treeMain, Point.Empty)
+            oMenu.Items.OfType(Of ToolStripMenuItem).Single(Function(i) i.Text = "Set as Current Item").PerformClick()
+            oMenu.Close()
+            WaitUntil(Function() oSecond.MinutesCurrentItemID = iNext, "The second motion is the members' current item.")
         Finally
             oSecond.Stop()
         End Try
