@@ -154,7 +154,7 @@ Partial Public Class frmArchiveCD
         If fbdBrowse.SelectedPath.EndsWith("/") Or fbdBrowse.SelectedPath.EndsWith("\") Then
             sCopyToFolderDirectory = fbdBrowse.SelectedPath
         Else
-            sCopyToFolderDirectory = fbdBrowse.SelectedPath & "\"
+            sCopyToFolderDirectory = fbdBrowse.SelectedPath & IO.Path.DirectorySeparatorChar
         End If
         ' Option Compare Text makes this comparison case-insensitive.
         If txtArchiveCDTempPath.Text = fbdBrowse.SelectedPath Then
@@ -502,7 +502,7 @@ Partial Public Class frmArchiveCD
                     If Not System.IO.Directory.Exists(sLastDirectory) Then
                         System.IO.Directory.CreateDirectory(sLastDirectory)
                     End If
-                    System.IO.File.Copy(fi.FullName, sLastDirectory.TrimEnd("\"c) & "\" & fi.Name)
+                    System.IO.File.Copy(fi.FullName, System.IO.Path.Combine(sLastDirectory, fi.Name))
 
                     ' Status is shown only when the percentage lands exactly on a multiple of 5.
                     ' With 20 files every file reports. With 7 files only the last one does.

@@ -200,7 +200,7 @@ Public Class ToolFormsTests
     End Sub
 
     <Test>
-    Public Sub ArchiveCDBuildsTheArchiveOfTheDatesAndFindsNoRecorder()
+    Public Sub ArchiveCDBuildsTheArchiveOfTheDatesCopiesItTwiceToAFolderAndFindsNoRecorder()
         ' A meeting with minutes on a day of its own, and the archive's folder (a user option).
         Dim dMeeting = Today.AddYears(170).AddDays(New Random(Guid.NewGuid.GetHashCode).Next(0, 30000)).AddHours(18)
         Dim iMeeting = ClientSession.SaveMeeting(dMeeting).MeetingID
@@ -215,7 +215,8 @@ Public Class ToolFormsTests
         Dim sBefore = Main.App.ArchiveCDDirectory
         Main.App.ArchiveCDDirectory = sFolder
 
-        Dim sStatus As String = Nothing
+        Dim sCopy = IO.Directory.CreateDirectory(IO.Path.Combine(msFolder, "Copy")).FullName
+        Dim sStatus As String = Nothing, sCopied As String = ""
         Dim oCDMessages As List(Of String) = Nothing
         Dim oBuildMessages = ClientSession.AnswerMessageBoxes(DialogResult.OK)
         ClientSession.OnShown(Of frmArchiveCD)(Sub(f)
@@ -233,6 +234,15 @@ Public Class ToolFormsTests
                                                                               If Not (f.lblStatus.Text = "Build Completed." AndAlso f.cmdCopyToCD.Enabled AndAlso Not CType(oThread.GetValue(f), Threading.Thread).IsAlive) AndAlso Now < dUntil Then Exit Sub
                                                                               oPoll.Dispose()
                                                                               sStatus = f.lblStatus.Text
+                                                                              ' Copy to Folder twice into the same folder (the folder dialog and the question answered OK).
+                                                                              For i = 1 To 2
+                                                                                  f.fbdBrowse.SelectedPath = sCopy
+                                                                                  f.cmdCopyToFolder.PerformClick()
+                                                                                  Do While CType(oThread.GetValue(f), Threading.Thread).IsAlive
+                                                                                      Application.DoEvents()
+                                                                                  Loop
+                                                                                  sCopied &= f.lblStatus.Text & " "
+                                                                              Next
                                                                               oCDMessages = ClientSession.AnswerMessageBoxes(DialogResult.Cancel)
                                                                               f.cmdCopyToCD.PerformClick()
                                                                               f.cmdCDBurn.PerformClick()
@@ -252,6 +262,9 @@ Public Class ToolFormsTests
         Assert.IsTrue(IO.File.Exists(IO.Path.Combine(sFolder, "Meetings", "Meeting-" & iMeeting & ".html")), "The meeting has its page.")
         StringAssert.Contains(Main.Data.ResolutionGet(iFile).Resolution(0).Title, IO.File.ReadAllText(IO.Path.Combine(sFolder, "Resolutions", "ResolutionsByCategory.html")), "The unnumbered file is listed.")
         Assert.AreEqual("Site plan", IO.File.ReadAllText(IO.Path.Combine(sFolder, "Attachments", "Attachment-" & iAttachment & ".txt")), "The file's attachment is copied.")
+        Assert.AreEqual("Copy to Folder Completed. Copy to Folder Completed. ", sCopied, String.Join(" | ", oBuildMessages))
+        Assert.AreEqual("Site plan", IO.File.ReadAllText(IO.Path.Combine(sCopy, "Attachments", "Attachment-" & iAttachment & ".txt")), "The copy holds the subfolders' files.")
+        Assert.IsTrue(IO.File.Exists(IO.Path.Combine(sCopy, "Index.html")), "The copy holds the index.")
         StringAssert.Contains("No CD Writing drives detected.", oCDMessages(0))
         StringAssert.Contains("Please Insert Blank CD.", oCDMessages(1), "Burn finds no disc to write.")
     End Sub
