@@ -211,6 +211,7 @@ Partial Public Class frmAgenda
             StopDatasetListeners()
 
             Me.Validate()
+            SaveEditorAll()
 
             ' File data goes in before SaveTree and FixData run on the record.
             SaveFileData()

@@ -13,6 +13,7 @@ Partial Class frmAgenda
     ''' </summary>
     Public Sub OpenRecord(ByVal AgendaID As Long, ByVal MeetingID As Integer)
         If moRecord IsNot Nothing AndAlso SaveRecord(True) = MsgBoxResult.Cancel Then Return
+        CloseEditor(True)
 
         dsMain.Clear()
         moRecord = Nothing

@@ -52,7 +52,7 @@ Partial Public Class frmMain
                     Main.App.Disconnect()
                 Case "FileSave"
                     'Pass the event on to the active MDI child
-                    CObj(Me.ActiveMdiChild).SaveRecord()
+                    CObj(Me.ActiveMdiChild).SaveRecord(False)
                 Case "FilePrint", "FilePrintPreview"
                 Case "FileExit"
                     ' Disconnect runs before Close. It still happens if the close is later

@@ -69,6 +69,43 @@ Public Class AgendaWizardTests
         Assert.AreEqual(1, Main.Data.AgendaGet(0, iMeeting).AgendaItem.Select("Title = 'Budget hearing'").Length)
     End Sub
 
+    ''' <summary>A title typed into the item editor and saved by the toolbar's Save while the box has the focus is kept.</summary>
+    <Test>
+    Public Sub ATitleTypedInTheEditorIsSavedByTheToolbarsSave()
+        Dim iMeeting = ClientSession.AddMeeting(UniqueDay())
+        Dim frm = NewAgendaWithItems(iMeeting)
+        frm.treeMain.Nodes(4).Selected = True
+        ClientSession.ClickTool(frm.tbForm, "AgendaEditMode")
+        frm.txtTitle.Text = "Budget hearing"
+        ClientSession.ClickTool(frm.tbForm, "FileSave")
+        Assert.AreEqual(1, Main.Data.AgendaGet(0, iMeeting).AgendaItem.Select("Title = 'Budget hearing'").Length)
+    End Sub
+
+    ''' <summary>Next Meeting while the item editor shows an item: the wizard then closes.</summary>
+    <Test>
+    Public Sub NextMeetingWithTheEditorOnAnItemLetsTheWizardClose()
+        Dim dDay = UniqueDay()
+        ClientSession.AddMeeting(dDay.AddDays(1))
+        Dim frm = NewAgendaWithItems(ClientSession.AddMeeting(dDay))
+        frm.treeMain.Nodes(4).Selected = True
+        ClientSession.ClickTool(frm.tbForm, "AgendaEditMode")
+        Dim oMessages = ClientSession.AnswerMessageBoxes(DialogResult.No)
+        frm.cmdNextMeeting.PerformClick()
+        ClientSession.DoEvents()
+        frm.Close()
+        ClientSession.DoEvents()
+        Assert.IsTrue(frm.IsDisposed, "The wizard closes. " & String.Join(" | ", oMessages))
+    End Sub
+
+    ''' <summary>The main window's Save saves the wizard's agenda.</summary>
+    <Test>
+    Public Sub TheMainWindowsSaveSavesTheAgenda()
+        Dim iMeeting = ClientSession.AddMeeting(UniqueDay())
+        NewAgendaWithItems(iMeeting)
+        ClientSession.ClickMainTool("FileSave")
+        Assert.AreEqual(6, Main.Data.AgendaGet(0, iMeeting).AgendaItem.Count)
+    End Sub
+
     <Test>
     Public Sub NextAndPreviousMeetingOpenTheNeighbouringMeetingsOfTheGroup()
         Dim dDay = UniqueDay()
