@@ -51,7 +51,7 @@ namespace Infragistics.Win.Misc
         public bool UseAppStyling { get; set; }
     }
 
-    /// <summary>Button; its Appearance styles the WinForms button.</summary>
+    /// <summary>Button; its Appearance styles the WinForms button (its ImageBackground stretched over it).</summary>
     public class UltraButton : Button, ISupportInitialize
     {
         Appearance appearance, hotTrack;
@@ -69,6 +69,7 @@ namespace Infragistics.Win.Misc
             appearance.ApplyTo(this);
             var img = appearance.GetImage(ImageList);
             if (img != null) { Image = ImageSize.IsEmpty || img.Size == ImageSize ? img : new Bitmap(img, ImageSize); }
+            if (appearance.ImageBackground != null) { BackgroundImage = appearance.ImageBackground; BackgroundImageLayout = ImageLayout.Stretch; }
             TextAlign = Appearance.Align(appearance.TextHAlign, appearance.TextVAlign, TextAlign);
             if (appearance.ImageHAlign != HAlign.Default || appearance.ImageVAlign != VAlign.Default)
                 ImageAlign = Appearance.Align(appearance.ImageHAlign, appearance.ImageVAlign, ImageAlign);
