@@ -123,6 +123,20 @@ Public Class VoterTests
     End Sub
 
     <Test>
+    Public Sub TheVoteButtonsDrawApart()
+        SignIn()
+        moClerk.VoteStart(New Long() {ItemID})
+        WaitUntil(Function() moVoter.cmdVoteYes.Enabled, "The vote reaches the voter.")
+        ' The buttons have no text: their pictures tell Yes, No and Abstain apart.
+        Dim fnDrawn = Function(oButton As Control)
+                          Dim oBitmap As New Bitmap(oButton.Width, oButton.Height)
+                          oButton.DrawToBitmap(oBitmap, New Rectangle(Point.Empty, oButton.Size))
+                          Return String.Join(",", From x In Enumerable.Range(0, oBitmap.Width) From y In Enumerable.Range(0, oBitmap.Height) Select oBitmap.GetPixel(x, y).ToArgb())
+                      End Function
+        Assert.AreEqual(3, {fnDrawn(moVoter.cmdVoteYes), fnDrawn(moVoter.cmdVoteNo), fnDrawn(moVoter.cmdVoteAbstain)}.Distinct().Count(), "Yes, No and Abstain draw alike.")
+    End Sub
+
+    <Test>
     Public Sub WhenTheVoteFinishesOnceEveryoneHasVotedTheLastPresentVoterEndsIt()
         ' The start dialog's "Finish the vote when everyone has voted".
         moSettings.AutoStopVote = True
