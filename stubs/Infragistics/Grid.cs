@@ -538,12 +538,13 @@ namespace Infragistics.Win.UltraWinGrid
         internal bool HasCellAppearance() { return cellAppearance != null; }
         public Appearance CellButtonAppearance { get; set; } = new Appearance();
         public object Editor { get; set; }
-        /// <summary>The value list (a ValueList, IValueList, or a key of the layout's ValueLists).</summary>
+        /// <summary>The value list (a ValueList, IValueList, or a key or the designer's number of one of the layout's ValueLists).</summary>
         public object ValueList
         {
             get
             {
                 if (valueList is string key) return Band?.Layout?.ValueLists[key];
+                if (valueList is int number) return Band?.Layout?.ValueLists.FindNumber(number);
                 return valueList;
             }
             set { valueList = value; Raise(); }

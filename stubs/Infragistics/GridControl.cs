@@ -39,6 +39,18 @@ namespace Infragistics.Win.UltraWinGrid
         }
     }
 
+    /// <summary>A text cell: the text its column's value list shows stands for the list's data value (the view commits an
+    /// unchanged cell's text too; Mono's view raises no CellParsing).</summary>
+    class ValueListCell : DataGridViewTextBoxCell
+    {
+        public override object ParseFormattedValue(object formattedValue, DataGridViewCellStyle cellStyle, TypeConverter formattedValueTypeConverter, TypeConverter valueTypeConverter)
+        {
+            var vl = (DataGridView?.Parent as UltraGridBase)?.ColumnFor(OwningColumn)?.ValueList as IValueList;
+            int i = -1; var d = vl?.GetValue(Convert.ToString(formattedValue), ref i);
+            return i >= 0 ? d : base.ParseFormattedValue(formattedValue, cellStyle, formattedValueTypeConverter, valueTypeConverter);
+        }
+    }
+
     /// <summary>Base of the grid controls: data binding, layout, rows and selection over a DataGridView.</summary>
     public abstract class UltraGridBase : UserControl, ISupportInitialize
     {
@@ -114,7 +126,8 @@ namespace Infragistics.Win.UltraWinGrid
                 int pos = band.Columns.Count == 0 ? 0 : band.Columns.list.Max(c => c.Header.VisiblePosition) + 1;
                 foreach (PropertyDescriptor pd in band.Fields)
                 {
-                    if (typeof(IList).IsAssignableFrom(pd.PropertyType) && pd.PropertyType != typeof(byte[])) { ListBand(pd, band); continue; }
+                    // a relation (or list property) is a child band, not a column of cells: the designer's column of its name goes
+                    if (typeof(IList).IsAssignableFrom(pd.PropertyType) && pd.PropertyType != typeof(byte[])) { ListBand(pd, band); band.Columns.list.Remove(band.Columns.Find(pd.Name)); continue; }
                     var c = band.Columns.Find(pd.Name);
                     if (c == null)
                     {
@@ -250,7 +263,7 @@ namespace Infragistics.Win.UltraWinGrid
                     var dc = View.Columns[c.Key];
                     if (dc == null)
                     {
-                        dc = c.DataType == typeof(bool) && c.IsBound ? new DataGridViewCheckBoxColumn() : c.Style == ColumnStyle.Button ? (DataGridViewColumn)new DataGridViewButtonColumn() : new DataGridViewTextBoxColumn();
+                        dc = c.DataType == typeof(bool) && c.IsBound ? new DataGridViewCheckBoxColumn() : c.Style == ColumnStyle.Button ? (DataGridViewColumn)new DataGridViewButtonColumn() : new DataGridViewTextBoxColumn { CellTemplate = new ValueListCell() };
                         dc.Name = c.Key;
                         if (c.IsBound) dc.DataPropertyName = c.Key;
                         View.Columns.Add(dc);

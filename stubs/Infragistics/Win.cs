@@ -236,7 +236,9 @@ namespace Infragistics.Win
         readonly ValueListItemsCollection items;
         Appearance appearance;
         public ValueList() { items = new ValueListItemsCollection(this); }
-        public ValueList(int key) : this() { Key = key.ToString(); }
+        /// <summary>A designer's list: the designer's columns name it by this number (UltraGridColumn(key, position, number)).</summary>
+        public ValueList(int key) : this() { Key = key.ToString(); Number = key; }
+        internal int? Number;
         public string Key { get; set; }
         public Size PreferredDropDownSize { get; set; }
         public ValueListSortStyle SortStyle { get; set; }
@@ -301,6 +303,7 @@ namespace Infragistics.Win
         public int Count { get { return lists.Count; } }
         public ValueList this[int index] { get { return lists[index]; } }
         public ValueList this[string key] { get { return lists.Find(v => v.Key == key); } }
+        internal ValueList FindNumber(int number) { return lists.Find(v => v.Number == number); }
         public ValueList Add(string key) { var v = new ValueList { Key = key }; lists.Add(v); return v; }
         public ValueList Add(ValueList v) { lists.Add(v); return v; }
         public void AddRange(ValueList[] range) { lists.AddRange(range); }

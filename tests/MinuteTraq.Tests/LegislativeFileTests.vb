@@ -537,6 +537,22 @@ Public Class LegislativeFileTests
         Assert.IsTrue(aPrintouts.Any(AddressOf IO.File.Exists), "A printout is made. " & String.Join(" | ", oBoxes))
     End Sub
 
+    ''' <summary>Search > Legislative Files shows a file's department by its name, and the file's related records in no column of cells.</summary>
+    <Test>
+    Public Sub SearchListShowsTheDepartmentsNameAndNoColumnOfRelatedRecords()
+        Dim sKey = Guid.NewGuid.ToString("N").Substring(0, 10)
+        AddFile("Parks budget " & sKey)
+        Main.App.OpenResolutionList(0)
+        Dim oList = ClientSession.OpenedForm(Of frmResolutionList)()
+        oList.txtText.Text = sKey
+        oList.cmdRefresh.PerformClick()
+        ClientSession.DoEvents()
+        Dim oView = oList.gridMain.Controls.OfType(Of DataGridView).Single
+        Dim aShown = oView.Columns.Cast(Of DataGridViewColumn).Where(Function(c) c.Visible).Select(Function(c) c.Name & "=" & CStr(oView(c.Index, 0).FormattedValue)).ToArray
+        CollectionAssert.Contains(aShown, "DepartmentID=" & Main.Data.Cache.Department.FindByDepartmentID(M2Common.Main.Master.CurrentUserPrimeDepartmentID()).DepartmentName)
+        Assert.IsFalse(aShown.Any(Function(s) s.Contains("System.Data")), String.Join(" | ", aShown))
+    End Sub
+
     ''' <summary>A text attachment "Site plan" of the file, on the server and not cached here; gives its ID.</summary>
     Friend Shared Function AddAttachment(ByVal iResolutionID As Long) As Integer
         Dim ds As New M2Common.DB
