@@ -80,6 +80,7 @@ Partial Class frmAttachment
     Private Sub LoadFields()
         txtTitle.Text = If(moRecord.IsTitleNull, String.Empty, moRecord.Title)
         txtPath.Text = If(moRecord.IsPathNull, String.Empty, moRecord.Path)
+        RefreshDepartments(MTDataAction.None, Nothing)
         cboDepartmentID.SelectedValue = If(moRecord.IsDepartmentIDNull, Nothing, CObj(moRecord.DepartmentID))
         If Not moRecord.IsAttachmentVisibilityIDNull Then optSecurity.Value = moRecord.AttachmentVisibilityID
         If Not moRecord.IsIncludeAgendaIDNull Then optIncludeAgenda.Value = moRecord.IncludeAgendaID

@@ -294,6 +294,35 @@ Public Class LegislativeFileTests
         StringAssert.Contains("has changed", oBoxes(0))
     End Sub
 
+    ''' <summary>An attachment of the admin's department, opened by a user of no department and closed untouched, asks nothing.</summary>
+    <Test>
+    Public Sub AttachmentOfADepartmentNotTheUsersClosesUntouchedWithoutAsking()
+        Dim oBoxes = ClientSession.AnswerMessageBoxes(DialogResult.Yes)
+        Dim iAttachment = AddAttachment(AddFile("Parks budget"), M2Common.Main.Master.CurrentUserPrimeDepartmentID())
+        Dim ds As New M2Common.DB
+        Dim oUser = ds.UserAccount.NewUserAccountRow
+        oUser.UserTypeID = M2Common.UserType.NormalUser
+        oUser.UserLogin = "reader" & Guid.NewGuid.ToString("N").Substring(0, 8)
+        oUser.UserName = oUser.UserLogin
+        oUser.Password = "reader-password"
+        ds.UserAccount.AddUserAccountRow(oUser)
+        Main.Data.UserAccountUpdate(ds)
+        Try
+            Main.App.Disconnect()
+            Main.App.ConnectTo(False, ClientSession.Server, "master", 100000, oUser.UserLogin, "reader-password")
+            Main.App.OpenAttachment(iAttachment)
+            Dim frmAttach = ClientSession.OpenedForm(Of frmAttachment)()
+            CType(frmAttach, Form).Close() ' the window closed
+            ClientSession.DoEvents()
+            Assert.IsTrue(frmAttach.IsDisposed, "The attachment closes. " & String.Join(" | ", oBoxes))
+            CollectionAssert.IsEmpty(oBoxes, "Closing the untouched attachment asks nothing.")
+        Finally
+            ClientSession.CloseOpenForms()
+            Main.App.Disconnect()
+            Main.App.ConnectTo(False, ClientSession.Server, "master", 100000, "admin", "admin")
+        End Try
+    End Sub
+
     ''' <summary>Two files attached at once (a new window each), saved: a second user reads each attachment's own document from the server.</summary>
     <Test>
     Public Sub FilesAttachedAtOnceKeepTheirOwnDocumentsForASecondUser()
@@ -537,8 +566,8 @@ Public Class LegislativeFileTests
         Assert.IsTrue(aPrintouts.Any(AddressOf IO.File.Exists), "A printout is made. " & String.Join(" | ", oBoxes))
     End Sub
 
-    ''' <summary>A text attachment "Site plan" of the file, on the server and not cached here; gives its ID.</summary>
-    Friend Shared Function AddAttachment(ByVal iResolutionID As Long) As Integer
+    ''' <summary>A text attachment "Site plan" of the file (and department given), on the server and not cached here; gives its ID.</summary>
+    Friend Shared Function AddAttachment(ByVal iResolutionID As Long, Optional ByVal iDepartmentID As Integer = 0) As Integer
         Dim ds As New M2Common.DB
         Dim oAttachment = ds.Attachment.NewAttachmentRow
         oAttachment.ResolutionID = iResolutionID
@@ -548,6 +577,7 @@ Public Class LegislativeFileTests
         oAttachment.FileFormat = "txt"
         oAttachment.FileData = System.Text.Encoding.UTF8.GetBytes("Site plan")
         oAttachment.FileUpdated = Now
+        If iDepartmentID <> 0 Then oAttachment.DepartmentID = iDepartmentID
         ds.Attachment.AddAttachmentRow(oAttachment)
         Dim iAttachment = Main.Data.AttachmentUpdate(ds).Attachment(0).AttachmentID
         IO.File.Delete(Main.Data.GetCachedFilePath(M2Common.DataFileType.Attachment, iAttachment))
