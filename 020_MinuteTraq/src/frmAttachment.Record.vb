@@ -11,7 +11,7 @@ Partial Class frmAttachment
     ''' Prompt asks first (Cancel keeps the form open); ShowSaved plays the save sound; Quiet logs
     ''' errors instead of showing them.
     ''' </summary>
-    Public Function SaveRecord(ByVal Prompt As Boolean, ByVal ShowSaved As Boolean, ByVal Quiet As Boolean, ByVal KeepOpen As Boolean) As MsgBoxResult
+    Public Function SaveRecord(ByVal Prompt As Boolean, Optional ByVal ShowSaved As Boolean = False, Optional ByVal Quiet As Boolean = False, Optional ByVal KeepOpen As Boolean = False) As MsgBoxResult
         If moRecord Is Nothing OrElse dsMain Is Nothing Then Return MsgBoxResult.No
         ' HasChanges first copies the controls' values into the record.
         If Not HasChanges Then Return MsgBoxResult.Yes
