@@ -37,6 +37,14 @@ namespace Infragistics.Win.UltraWinGrid
             catch (System.Reflection.TargetInvocationException x) when (x.InnerException is RowNotInTableException) { }
             catch (InvalidOperationException x) when (x.TargetSite?.DeclaringType == typeof(DataGridViewCellPaintingEventArgs)) { }
         }
+        /// <summary>Mono's view moves the current cell off a removed last row to the row before it and, that one hidden,
+        /// on to the removed row itself, which it selects and keeps selected once removed (its Dispose then throws): a row
+        /// past the end of the list is the one being removed, so the view keeps no current cell instead.</summary>
+        protected override void SetSelectedRowCore(int rowIndex, bool selected)
+        {
+            if (selected && DataSource is IList l && rowIndex >= l.Count) { CurrentCell = null; return; }
+            base.SetSelectedRowCore(rowIndex, selected);
+        }
     }
 
     /// <summary>Base of the grid controls: data binding, layout, rows and selection over a DataGridView.</summary>

@@ -367,6 +367,42 @@ Public Class MinutesMakerTests
         CollectionAssert.AreEqual({iYear & "-1", iYear & "-2"}, aFiles.Select(Function(i) Main.Data.ResolutionGet(i).Resolution.FindByResolutionID(i).ResolutionNumFormatted).ToArray())
     End Sub
 
+    ''' <summary>
+    ''' Closed after the active vote row of a second item was saved new (the first item's row, filtered out, stands
+    ''' before it), the Minutes Maker closes without an error, and Search > Minutes > Edit opens the minutes again.
+    ''' </summary>
+    <Test>
+    Public Sub ClosedAfterANewActiveVoteRowWasSavedTheMinutesOpenAgainFromTheSearch()
+        Dim iMeeting = EditorFormsTests.AddMeetingOfNewGroup()
+        Dim iType = ClientSession.NewLegiFileType()
+        Dim aFiles = {LegislativeFileTests.AddFile("Parks levy", iMeeting, 0, iType, M2Common.ResolutionStatus.Submitted), LegislativeFileTests.AddFile("Road repair", iMeeting, 0, iType, M2Common.ResolutionStatus.Submitted)}
+        Dim iResult = NumberingVoteResult(iType)
+        Dim oMinutes = OpenNewMinutes(iMeeting)
+        ClientSession.ClickTool(oMinutes.tbForm, "MinutesFillAttendance")
+        ClientSession.ClickTool(oMinutes.tbForm, "MinutesTreeAllPresent")
+        For Each iFile In aFiles
+            oMinutes.gridResolutions.Selected.Rows.Clear()
+            oMinutes.gridResolutions.Selected.Rows.Add(MTCUtil.InfragisticsUtil.Grid_FindRow(oMinutes.gridResolutions, "ResolutionID", CStr(iFile)))
+            ClientSession.ClickTool(oMinutes.tbForm, "MinutesAddResolution")
+            oMinutes.treeMain.Nodes(oMinutes.treeMain.Nodes.Count - 1).Selected = True
+            ClientSession.DoEvents()
+            oMinutes.cboVoteResultID.Value = iResult
+            ClientSession.DoEvents()
+            oMinutes.gridMinutesItemVote.ActiveRow = oMinutes.gridMinutesItemVote.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Single(Function(r) Not r.HiddenResolved)
+            ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
+        Next
+        Dim iMinutes = oMinutes.dsMain.Minutes.Single().MinutesID
+        oMinutes.Close()
+        ClientSession.DoEvents()
+        Assert.IsTrue(oMinutes.IsDisposed, "The Minutes Maker closed.")
+
+        ClientSession.ClickMainTool("SearchMinutes")
+        Dim oList = ClientSession.OpenedForm(Of frmMinutesList)()
+        ClientSession.SelectRow(oList.gridMain, "MinutesID", iMinutes)
+        ClientSession.ClickTool(oList.tbForm, "MinutesEdit")
+        Assert.AreEqual(iMinutes, ClientSession.OpenedForm(Of frmMinutes)().dsMain.Minutes.Single().MinutesID, "Edit opens the minutes.")
+    End Sub
+
     ''' <summary>Open > Full Minutes opens the generated Word document in the document window, whose Save keeps the items' pages.</summary>
     <Test>
     Public Sub OpenFullMinutesShowsTheGeneratedDocument()
