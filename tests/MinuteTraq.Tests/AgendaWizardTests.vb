@@ -34,6 +34,14 @@ Public Class AgendaWizardTests
         Return frm
     End Function
 
+    ''' <summary>The new meeting's agenda with its items, the item editor open on the item at that place of the outline.</summary>
+    Private Shared Function NewAgendaWithTheEditorOn(iMeeting As Integer, iNode As Integer) As frmAgenda
+        Dim frm = NewAgendaWithItems(iMeeting)
+        frm.treeMain.Nodes(iNode).Selected = True
+        ClientSession.ClickTool(frm.tbForm, "AgendaEditMode")
+        Return frm
+    End Function
+
     <Test>
     Public Sub NewAgendaKeepsItsItemsThroughSaveCloseAndReopen()
         Dim iMeeting = ClientSession.AddMeeting(UniqueDay())
@@ -56,9 +64,7 @@ Public Class AgendaWizardTests
     <Test>
     Public Sub SaveWithTheEditorOnANewItemGoesOnWithTheSavedItem()
         Dim iMeeting = ClientSession.AddMeeting(UniqueDay())
-        Dim frm = NewAgendaWithItems(iMeeting)
-        frm.treeMain.Nodes(0).Selected = True
-        ClientSession.ClickTool(frm.tbForm, "AgendaEditMode")
+        Dim frm = NewAgendaWithTheEditorOn(iMeeting, 0)
         ClientSession.ClickTool(frm.tbForm, "AgendaAddStatementBlank")
         ClientSession.ClickTool(frm.tbForm, "FileSave")
         frm.txtTitle.Text = "Budget hearing"
@@ -73,9 +79,7 @@ Public Class AgendaWizardTests
     <Test>
     Public Sub ATitleTypedInTheEditorIsSavedByTheToolbarsSave()
         Dim iMeeting = ClientSession.AddMeeting(UniqueDay())
-        Dim frm = NewAgendaWithItems(iMeeting)
-        frm.treeMain.Nodes(4).Selected = True
-        ClientSession.ClickTool(frm.tbForm, "AgendaEditMode")
+        Dim frm = NewAgendaWithTheEditorOn(iMeeting, 4)
         frm.txtTitle.Text = "Budget hearing"
         ClientSession.ClickTool(frm.tbForm, "FileSave")
         Assert.AreEqual(1, Main.Data.AgendaGet(0, iMeeting).AgendaItem.Select("Title = 'Budget hearing'").Length)
@@ -86,9 +90,7 @@ Public Class AgendaWizardTests
     Public Sub NextMeetingWithTheEditorOnAnItemLetsTheWizardClose()
         Dim dDay = UniqueDay()
         ClientSession.AddMeeting(dDay.AddDays(1))
-        Dim frm = NewAgendaWithItems(ClientSession.AddMeeting(dDay))
-        frm.treeMain.Nodes(4).Selected = True
-        ClientSession.ClickTool(frm.tbForm, "AgendaEditMode")
+        Dim frm = NewAgendaWithTheEditorOn(ClientSession.AddMeeting(dDay), 4)
         Dim oMessages = ClientSession.AnswerMessageBoxes(DialogResult.No)
         frm.cmdNextMeeting.PerformClick()
         ClientSession.DoEvents()

@@ -353,6 +353,13 @@ Public Class MinutesMakerTests
         Dim aFiles = {LegislativeFileTests.AddFile("Parks levy", iMeeting, 0, iType, M2Common.ResolutionStatus.Submitted), LegislativeFileTests.AddFile("Road repair", iMeeting, 0, iType, M2Common.ResolutionStatus.Submitted)}
         Dim iResult = NumberingVoteResult(iType)
         Dim oMinutes = OpenNewMinutes(iMeeting)
+        AddFileItemsSavingEach(oMinutes, aFiles, iResult)
+        Dim iYear = Main.Data.Cache.Meeting.FindByMeetingID(iMeeting).MeetingDate.Year
+        CollectionAssert.AreEqual({iYear & "-1", iYear & "-2"}, aFiles.Select(Function(i) Main.Data.ResolutionGet(i).Resolution.FindByResolutionID(i).ResolutionNumFormatted).ToArray())
+    End Sub
+
+    ''' <summary>Each file made an item of the minutes, its vote result picked in the item's editor, then saved (bActivateVote: the item's vote row made the active row before the save).</summary>
+    Private Shared Sub AddFileItemsSavingEach(oMinutes As frmMinutes, aFiles As Long(), iResult As Integer, Optional bActivateVote As Boolean = False)
         For Each iFile In aFiles
             oMinutes.gridResolutions.Selected.Rows.Clear()
             oMinutes.gridResolutions.Selected.Rows.Add(MTCUtil.InfragisticsUtil.Grid_FindRow(oMinutes.gridResolutions, "ResolutionID", CStr(iFile)))
@@ -361,10 +368,9 @@ Public Class MinutesMakerTests
             ClientSession.DoEvents()
             oMinutes.cboVoteResultID.Value = iResult
             ClientSession.DoEvents()
+            If bActivateVote Then oMinutes.gridMinutesItemVote.ActiveRow = oMinutes.gridMinutesItemVote.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Single(Function(r) Not r.HiddenResolved)
             ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
         Next
-        Dim iYear = Main.Data.Cache.Meeting.FindByMeetingID(iMeeting).MeetingDate.Year
-        CollectionAssert.AreEqual({iYear & "-1", iYear & "-2"}, aFiles.Select(Function(i) Main.Data.ResolutionGet(i).Resolution.FindByResolutionID(i).ResolutionNumFormatted).ToArray())
     End Sub
 
     ''' <summary>
@@ -380,17 +386,7 @@ Public Class MinutesMakerTests
         Dim oMinutes = OpenNewMinutes(iMeeting)
         ClientSession.ClickTool(oMinutes.tbForm, "MinutesFillAttendance")
         ClientSession.ClickTool(oMinutes.tbForm, "MinutesTreeAllPresent")
-        For Each iFile In aFiles
-            oMinutes.gridResolutions.Selected.Rows.Clear()
-            oMinutes.gridResolutions.Selected.Rows.Add(MTCUtil.InfragisticsUtil.Grid_FindRow(oMinutes.gridResolutions, "ResolutionID", CStr(iFile)))
-            ClientSession.ClickTool(oMinutes.tbForm, "MinutesAddResolution")
-            oMinutes.treeMain.Nodes(oMinutes.treeMain.Nodes.Count - 1).Selected = True
-            ClientSession.DoEvents()
-            oMinutes.cboVoteResultID.Value = iResult
-            ClientSession.DoEvents()
-            oMinutes.gridMinutesItemVote.ActiveRow = oMinutes.gridMinutesItemVote.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Single(Function(r) Not r.HiddenResolved)
-            ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
-        Next
+        AddFileItemsSavingEach(oMinutes, aFiles, iResult, True)
         Dim iMinutes = oMinutes.dsMain.Minutes.Single().MinutesID
         oMinutes.Close()
         ClientSession.DoEvents()
