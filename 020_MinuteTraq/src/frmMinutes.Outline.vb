@@ -188,4 +188,10 @@ Partial Class frmMinutes
         MyBase.Close()
     End Sub
 
+    Protected Overrides Sub OnClosing(ByVal e As System.ComponentModel.CancelEventArgs)
+        ' A quiet close, or minutes with nothing changed, closes without asking; Cancel in the save prompt keeps the form open.
+        If Not mfQuietClose AndAlso HasChanges Then e.Cancel = (SaveRecord(True) = MsgBoxResult.Cancel)
+        MyBase.OnClosing(e)
+    End Sub
+
 End Class

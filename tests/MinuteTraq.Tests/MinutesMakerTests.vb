@@ -92,6 +92,23 @@ Public Class MinutesMakerTests
         Assert.IsFalse(oMinutes.HasChanges, "The minutes open as saved.")
     End Sub
 
+    ''' <summary>Closed as the user closes it (the close box) with an item added and not saved, the Minutes Maker asks to save: Cancel keeps it open, Yes saves the item.</summary>
+    <Test>
+    Public Sub ClosedWithAnUnsavedItemTheMinutesMakerAsksToSave()
+        Dim oMinutes = OpenNewMinutes()
+        Dim iMeeting = oMinutes.dsMain.Minutes.Single().MeetingID
+        ClientSession.ClickTool(oMinutes.tbForm, "MinutesAddStatement")
+        Dim lMessages = ClientSession.AnswerMessageBoxes(DialogResult.Cancel)
+        oMinutes.Close()
+        ClientSession.DoEvents()
+        Assert.IsFalse(oMinutes.IsDisposed, "Cancel keeps it open. " & String.Join(" | ", lMessages))
+        ClientSession.AnswerMessageBoxes(DialogResult.Yes)
+        oMinutes.Close()
+        ClientSession.DoEvents()
+        Assert.IsTrue(oMinutes.IsDisposed, "Yes saves and closes.")
+        Assert.AreEqual(1, Main.Data.MinutesGet(0, iMeeting).MinutesItem.Count, "The item was saved.")
+    End Sub
+
     <Test>
     Public Sub SaveWithTheRollCallSelectedReloadsTheOutlineAndKeepsTheRollCallSelected()
         Dim oMinutes = OpenNewMinutes()
