@@ -194,11 +194,11 @@ Partial Public Class MinuteTraqApp
     End Function
 
     ''' <summary>
-    ''' Closes the record windows and disconnects; nothing happens when not connected.
+    ''' Closes the record windows and disconnects; nothing happens when not connected, and it stops (still connected) when a window stays open (Cancel in its save question).
     ''' </summary>
     Public Sub Disconnect()
         If Main.Data Is Nothing OrElse Not Main.Data.Connected Then Return
-        CloseAllForms()
+        If Not CloseAllForms() Then Return
         Main.Data.Disconnect()
         If MainForm IsNot Nothing AndAlso Not MainForm.IsDisposed Then MainForm.RefreshControls()
     End Sub

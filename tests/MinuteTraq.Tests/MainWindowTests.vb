@@ -74,6 +74,17 @@ Public Class MainWindowTests
         Assert.IsTrue(oMain.pnlTaskPane.Groups("QuickLinks").Visible)
     End Sub
 
+    ''' <summary>File > Exit with unsaved minutes, their save question answered Cancel: the Minutes Maker stays open and the session connected.</summary>
+    <Test>
+    Public Sub FileExitCancelledInTheMinutesMakerKeepsTheSessionConnected()
+        Dim oMinutes = MinutesMakerTests.OpenNewMinutes()
+        ClientSession.ClickTool(oMinutes.tbForm, "MinutesAddStatement")
+        Dim lMessages = ClientSession.AnswerMessageBoxes(DialogResult.Cancel)
+        ClientSession.ClickMainTool("FileExit")
+        Assert.IsFalse(oMinutes.IsDisposed, "The Minutes Maker stays open.")
+        Assert.IsTrue(Main.Data.Connected, "The session stays connected. " & String.Join(" | ", lMessages))
+    End Sub
+
     ''' <summary>The recent documents are kept on the server at File > Disconnect: the next session lists them.</summary>
     <Test>
     Public Sub RecentDocumentsOpenedInASessionAreListedInTheNext()
