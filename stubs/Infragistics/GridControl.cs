@@ -127,7 +127,18 @@ namespace Infragistics.Win.UltraWinGrid
             list = ResolveList(dataSource, dataMember);
             bindingList = list as IBindingList;
             if (bindingList != null) bindingList.ListChanged += List_ListChanged;
-            var band = ResolveBand();
+            BindColumns(ResolveBand());
+            cache.Clear();
+            BuildRows();
+            // raised when data is bound, not when the data source is cleared (a form's handler lays out its columns)
+            if (list != null) OnInitializeLayout(new InitializeLayoutEventArgs(layout));
+            ConfigureView();
+            foreach (var r in rows.Items) FireInitializeRow(r, false);
+            RefreshFilters();
+        }
+        /// <summary>Band 0's columns from the fields of the list's items (the designer's columns of their names take them).</summary>
+        void BindColumns(UltraGridBand band)
+        {
             band.Fields = ItemProperties(list);
             if (band.Fields != null)
             {
@@ -147,13 +158,6 @@ namespace Infragistics.Win.UltraWinGrid
                     c.DataType = System.Nullable.GetUnderlyingType(pd.PropertyType) ?? pd.PropertyType;
                 }
             }
-            cache.Clear();
-            BuildRows();
-            // raised when data is bound, not when the data source is cleared (a form's handler lays out its columns)
-            if (list != null) OnInitializeLayout(new InitializeLayoutEventArgs(layout));
-            ConfigureView();
-            foreach (var r in rows.Items) FireInitializeRow(r, false);
-            RefreshFilters();
         }
         /// <summary>A list property of the items is a child band (named after it) with the columns of the list's items.</summary>
         void ListBand(PropertyDescriptor pd, UltraGridBand parent)
@@ -227,7 +231,9 @@ namespace Infragistics.Win.UltraWinGrid
         }
         void List_ListChanged(object sender, ListChangedEventArgs e)
         {
-            if (e.ListChangedType == ListChangedType.PropertyDescriptorAdded || e.ListChangedType == ListChangedType.PropertyDescriptorDeleted || e.ListChangedType == ListChangedType.PropertyDescriptorChanged) return;
+            // a column added to the bound table (a designer's table filled in after the grid was bound) is a column of the grid too
+            if (e.ListChangedType == ListChangedType.PropertyDescriptorAdded) { BindColumns(layout.Bands[0]); ConfigureView(); return; }
+            if (e.ListChangedType == ListChangedType.PropertyDescriptorDeleted || e.ListChangedType == ListChangedType.PropertyDescriptorChanged) return;
             if (e.ListChangedType == ListChangedType.ItemChanged && e.NewIndex >= 0 && rows != null && e.NewIndex < rows.Count && !(updating > 0 || syncSuspended > 0))
             {
                 var r = rows[e.NewIndex];

@@ -472,6 +472,40 @@ Public Class ToolFormsTests
         Assert.IsTrue(Main.Data.LetterGet(0, iMinutes, 0).Letter.Single.SignOff, "Save keeps the sign-off sheet.")
     End Sub
 
+    ''' <summary>Letter Factory, Missing: a recipient of the file without a letter shows on the page with the file and its source.</summary>
+    <Test>
+    Public Sub LetterFactoryMissingPageShowsAFileRecipientWithoutALetter()
+        Dim sKey As String = Guid.NewGuid.ToString("N").Substring(0, 10), iFile, iMinutes As Integer
+        OpenLettersWithAFileLetter(sKey, iFile, iMinutes).Close(True)
+        Dim dsPeople As New M2Common.DB
+        Dim oRecipient = dsPeople.Recipient.NewRecipientRow
+        oRecipient.RecipientName = "Neighbour " & sKey
+        dsPeople.Recipient.AddRecipientRow(oRecipient)
+        Dim ds As New M2Common.DB
+        Dim oFileRecipient = ds.ResolutionRecipient.NewResolutionRecipientRow
+        oFileRecipient.ResolutionID = iFile
+        oFileRecipient.RecipientID = Main.Data.RecipientUpdate(dsPeople).Recipient(0).RecipientID
+        ds.ResolutionRecipient.AddResolutionRecipientRow(oFileRecipient)
+        Main.Data.ResolutionUpdate(ds)
+        If Main.Data.DistributionListGet(10).DistributionList.Count = 0 Then ' the page lists the members of list 10 too
+            Dim dsList As New M2Common.DB
+            Dim oList = dsList.DistributionList.NewDistributionListRow
+            oList.DistributionListID = 10
+            oList.DistributionListName = "Letters"
+            dsList.DistributionList.AddDistributionListRow(oList)
+            Main.Data.DistributionListUpdate(dsList)
+        End If
+
+        Main.App.OpenLetters(iMinutes, 0)
+        Dim frm As frmLetters = Main.App.Letters
+        ClientSession.DoEvents()
+        ClientSession.ClickTool(frm, frm.tbForm, "LetterMissing")
+        Dim oView = frm.gridMissing.Controls.OfType(Of DataGridView).Single
+        Dim aShown = oView.Columns.Cast(Of DataGridViewColumn).Where(Function(c) c.Visible).Select(Function(c) CStr(oView(c.Index, 0).FormattedValue)).ToArray
+        CollectionAssert.IsSubsetOf({"Neighbour " & sKey, "Resolution Recipient"}, aShown, String.Join(" | ", aShown))
+        StringAssert.Contains("Rezoning " & sKey, String.Join(" | ", aShown), "The file is named.")
+    End Sub
+
     <Test>
     Public Sub DiagnosticConsoleShowsTheLinesTheProgramAdds()
         ' Help > Debug Mode opens the console only in expert mode (-ExpertMode), which the test host is not.
