@@ -567,7 +567,8 @@ namespace Infragistics.Win.UltraWinGrid
                 { var b = new BeforeCellUpdateEventArgs(c, e.FormattedValue); BeforeCellUpdate?.Invoke(this, b); if (b.Cancel) { v.CancelEdit(); } }
             };
             v.CellEndEdit += (s, e) => AfterExitEditMode?.Invoke(this, EventArgs.Empty);
-            v.CellValueChanged += (s, e) => { if (e.RowIndex >= 0 && e.ColumnIndex >= 0) { var c = CellFor(v[e.ColumnIndex, e.RowIndex]); if (c != null) AfterCellUpdate?.Invoke(this, new CellEventArgs(c)); } };
+            // the value typed into a cell of an unbound column, which the view keeps in its own cell, is the row's value of that column
+            v.CellValueChanged += (s, e) => { if (e.RowIndex >= 0 && e.ColumnIndex >= 0) { var c = CellFor(v[e.ColumnIndex, e.RowIndex]); if (c != null && c.Column.IsUnbound) c.Value = v[e.ColumnIndex, e.RowIndex].Value; if (c != null) AfterCellUpdate?.Invoke(this, new CellEventArgs(c)); } };
             v.CurrentCellDirtyStateChanged += (s, e) => { if (v.IsCurrentCellDirty) { var c = ActiveCell; if (c != null) CellChange?.Invoke(this, new CellEventArgs(c)); if (v.CurrentCell is DataGridViewCheckBoxCell) v.CommitEdit(DataGridViewDataErrorContexts.Commit); } };
             v.RowValidated += (s, e) => { var r = RowForViewIndex(e.RowIndex); if (r != null && r.DataChanged) AfterRowUpdate?.Invoke(this, new RowEventArgs(r)); };
             v.UserDeletingRow += (s, e) =>

@@ -582,6 +582,33 @@ Public Class LegislativeFileTests
         Assert.IsFalse(aShown.Any(Function(s) s.Contains("System.Data")), String.Join(" | ", aShown))
     End Sub
 
+    ''' <summary>Links: the Doc ID and link type typed into a new link row link the related file, saved with the file.</summary>
+    <Test>
+    Public Sub DocIDTypedIntoANewLinkRowLinksTheRelatedFile()
+        Dim oBoxes = ClientSession.AnswerMessageBoxes(DialogResult.OK)
+        Dim iRelated As Long = AddFile("Zoning map")
+        Dim iID As Long = AddFile("Zoning change")
+        Main.App.OpenResolution(iID, 0, True, Nothing)
+        Dim frm = ClientSession.OpenedForm(Of frmResolution)()
+        GetType(Windows.Forms.Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm.lblResLinkInsert, {EventArgs.Empty})
+        ClientSession.DoEvents()
+        Dim oView = frm.gridLink.Controls.OfType(Of DataGridView).Single
+        Dim Type = Sub(sColumn As String, sText As String)
+                       oView.CurrentCell = oView(sColumn, oView.RowCount - 1)
+                       oView.BeginEdit(True)
+                       oView.EditingControl.Text = sText
+                       oView.EndEdit()
+                   End Sub
+        Type("ResLinkTypeID", Main.Data.Cache.Util.GetResLinkTypeName(M2Common.ResLinkType.Reference))
+        Type("DocID", CStr(iRelated))
+        ClientSession.ClickTool(frm, frm.tbForm, "FileSave")
+
+        Dim oLink = Main.Data.ResolutionGet(iID).ResLink.SingleOrDefault(Function(l) l.ResolutionID = iID)
+        Assert.IsNotNull(oLink, "The link is saved. " & String.Join(" | ", oBoxes))
+        Assert.AreEqual(iRelated, oLink.ToResolutionID)
+        Assert.AreEqual(M2Common.ResLinkType.Reference, CType(oLink.ResLinkTypeID, M2Common.ResLinkType))
+    End Sub
+
     ''' <summary>A text attachment "Site plan" of the file (and department given), on the server and not cached here; gives its ID.</summary>
     Friend Shared Function AddAttachment(ByVal iResolutionID As Long, Optional ByVal iDepartmentID As Integer = 0) As Integer
         Dim ds As New M2Common.DB
