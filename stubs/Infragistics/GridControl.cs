@@ -127,7 +127,18 @@ namespace Infragistics.Win.UltraWinGrid
             list = ResolveList(dataSource, dataMember);
             bindingList = list as IBindingList;
             if (bindingList != null) bindingList.ListChanged += List_ListChanged;
-            var band = ResolveBand();
+            BindColumns(ResolveBand());
+            cache.Clear();
+            BuildRows();
+            // raised when data is bound, not when the data source is cleared (a form's handler lays out its columns)
+            if (list != null) OnInitializeLayout(new InitializeLayoutEventArgs(layout));
+            ConfigureView();
+            foreach (var r in rows.Items) FireInitializeRow(r, false);
+            RefreshFilters();
+        }
+        /// <summary>Band 0's columns from the fields of the list's items (the designer's columns of their names take them).</summary>
+        void BindColumns(UltraGridBand band)
+        {
             band.Fields = ItemProperties(list);
             if (band.Fields != null)
             {
@@ -147,13 +158,6 @@ namespace Infragistics.Win.UltraWinGrid
                     c.DataType = System.Nullable.GetUnderlyingType(pd.PropertyType) ?? pd.PropertyType;
                 }
             }
-            cache.Clear();
-            BuildRows();
-            // raised when data is bound, not when the data source is cleared (a form's handler lays out its columns)
-            if (list != null) OnInitializeLayout(new InitializeLayoutEventArgs(layout));
-            ConfigureView();
-            foreach (var r in rows.Items) FireInitializeRow(r, false);
-            RefreshFilters();
         }
         /// <summary>A list property of the items is a child band (named after it) with the columns of the list's items.</summary>
         void ListBand(PropertyDescriptor pd, UltraGridBand parent)
@@ -227,7 +231,9 @@ namespace Infragistics.Win.UltraWinGrid
         }
         void List_ListChanged(object sender, ListChangedEventArgs e)
         {
-            if (e.ListChangedType == ListChangedType.PropertyDescriptorAdded || e.ListChangedType == ListChangedType.PropertyDescriptorDeleted || e.ListChangedType == ListChangedType.PropertyDescriptorChanged) return;
+            // a column added to the bound table (a designer's table filled in after the grid was bound) is a column of the grid too
+            if (e.ListChangedType == ListChangedType.PropertyDescriptorAdded) { BindColumns(layout.Bands[0]); ConfigureView(); return; }
+            if (e.ListChangedType == ListChangedType.PropertyDescriptorDeleted || e.ListChangedType == ListChangedType.PropertyDescriptorChanged) return;
             if (e.ListChangedType == ListChangedType.ItemChanged && e.NewIndex >= 0 && rows != null && e.NewIndex < rows.Count && !(updating > 0 || syncSuspended > 0))
             {
                 var r = rows[e.NewIndex];
@@ -561,7 +567,8 @@ namespace Infragistics.Win.UltraWinGrid
                 { var b = new BeforeCellUpdateEventArgs(c, e.FormattedValue); BeforeCellUpdate?.Invoke(this, b); if (b.Cancel) { v.CancelEdit(); } }
             };
             v.CellEndEdit += (s, e) => AfterExitEditMode?.Invoke(this, EventArgs.Empty);
-            v.CellValueChanged += (s, e) => { if (e.RowIndex >= 0 && e.ColumnIndex >= 0) { var c = CellFor(v[e.ColumnIndex, e.RowIndex]); if (c != null) AfterCellUpdate?.Invoke(this, new CellEventArgs(c)); } };
+            // the value typed into a cell of an unbound column, which the view keeps in its own cell, is the row's value of that column
+            v.CellValueChanged += (s, e) => { if (e.RowIndex >= 0 && e.ColumnIndex >= 0) { var c = CellFor(v[e.ColumnIndex, e.RowIndex]); if (c != null && c.Column.IsUnbound) c.Value = v[e.ColumnIndex, e.RowIndex].Value; if (c != null) AfterCellUpdate?.Invoke(this, new CellEventArgs(c)); } };
             v.CurrentCellDirtyStateChanged += (s, e) => { if (v.IsCurrentCellDirty) { var c = ActiveCell; if (c != null) CellChange?.Invoke(this, new CellEventArgs(c)); if (v.CurrentCell is DataGridViewCheckBoxCell) v.CommitEdit(DataGridViewDataErrorContexts.Commit); } };
             v.RowValidated += (s, e) => { var r = RowForViewIndex(e.RowIndex); if (r != null && r.DataChanged) AfterRowUpdate?.Invoke(this, new RowEventArgs(r)); };
             v.UserDeletingRow += (s, e) =>
