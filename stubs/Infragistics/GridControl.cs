@@ -119,6 +119,8 @@ namespace Infragistics.Win.UltraWinGrid
         public void SuspendRowSynchronization() { syncSuspended++; }
         public void ResumeRowSynchronization() { if (syncSuspended > 0) syncSuspended--; if (syncSuspended == 0 && reloadPending) Reload(true); }
         public void UpdateData() { View.EndEdit(); if (View.DataSource != null && BindingContext != null) try { BindingContext[View.DataSource].EndCurrentEdit(); } catch { } }
+        /// <summary>The grid losing the focus commits its row (the real grid's default update mode: on row change or lost focus).</summary>
+        protected override void OnLeave(EventArgs e) { UpdateData(); base.OnLeave(e); }
 
         // ---- binding ----
         void Bind()
@@ -453,7 +455,7 @@ namespace Infragistics.Win.UltraWinGrid
             var cur = View.CurrentCell;
             switch (action)
             {
-                case UltraGridAction.ExitEditMode: return View.EndEdit();
+                case UltraGridAction.ExitEditMode: if (!View.EndEdit()) return false; UpdateData(); return true; // the row's edit ended too: a save reads the changes from the data next
                 case UltraGridAction.EnterEditMode: case UltraGridAction.EnterEditModeAndDropdown: return View.BeginEdit(true);
                 case UltraGridAction.AcceptValue: case UltraGridAction.CommitRow: UpdateData(); return true;
                 case UltraGridAction.UndoCell: return View.CancelEdit();

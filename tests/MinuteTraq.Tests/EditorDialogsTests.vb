@@ -28,7 +28,7 @@ Public Class EditorDialogsTests
     End Sub
 
     ''' <summary>A budget source saved on the server, inactive when asked.</summary>
-    Private Shared Function SaveBudgetSource(sName As String, fInactive As Boolean) As M2Common.DB_1_0.BudgetSourceRow
+    Friend Shared Function SaveBudgetSource(sName As String, fInactive As Boolean) As M2Common.DB_1_0.BudgetSourceRow
         Dim ds As New M2Common.DB
         Dim oNew = ds.BudgetSource.NewBudgetSourceRow
         oNew.BudgetSourceName = sName

@@ -483,6 +483,35 @@ Public Class LegislativeFileTests
         CollectionAssert.IsEmpty(oBoxes)
     End Sub
 
+    ''' <summary>A saved budget line's Source typed over in its cell, then the Save tool: the server keeps the new source.</summary>
+    <Test>
+    Public Sub BudgetLineSourceChangedInTheGridIsSaved()
+        Dim oBoxes = ClientSession.AnswerMessageBoxes(DialogResult.OK)
+        Dim iID As Long = AddFile("Road repairs")
+        Dim aSources = {"Roads", "Parks"}.Select(Function(s) EditorDialogsTests.SaveBudgetSource(ClientSession.UniqueName(s), False)).ToArray()
+        Dim ds = Main.Data.ResolutionGet(iID)
+        ds.Resolution.FindByResolutionID(iID).FinImpAffectsBudget = True
+        Dim oLine = ds.ResolutionBudgetLine.NewResolutionBudgetLineRow
+        oLine.ResolutionID = iID
+        oLine.LineNum = 1
+        oLine.BudgetSourceID = aSources(0).BudgetSourceID
+        oLine.Amount = 500
+        oLine.Timing = Today
+        ds.ResolutionBudgetLine.AddResolutionBudgetLineRow(oLine)
+        Main.Data.ResolutionUpdate(CType(ds.GetChanges, M2Common.DB))
+
+        Main.App.OpenResolution(iID, 0, True, Nothing)
+        Dim frm = ClientSession.OpenedForm(Of frmResolution)()
+        ClientSession.ClickMenu(frm, "View", "Financial Impact")
+        Dim oGrid = frm.gridResolutionBudgetLine
+        oGrid.ActiveCell = oGrid.Rows(0).Cells("BudgetSourceID")
+        oGrid.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.EnterEditMode)
+        oGrid.Controls.OfType(Of DataGridView).Single.EditingControl.Text = aSources(1).AccountNum & " · " & aSources(1).BudgetSourceName
+        ClientSession.ClickTool(frm, frm.tbForm, "FileSave")
+
+        Assert.AreEqual(aSources(1).BudgetSourceID, Main.Data.ResolutionGet(iID).ResolutionBudgetLine.Single.BudgetSourceID, String.Join(" | ", oBoxes))
+    End Sub
+
     ''' <summary>A submitted file with a workflow of two steps, each the current user's (pending).</summary>
     Private Function FileInTwoStepWorkflow() As Long
         Dim iID As Long = AddFile("Zoning", iStatus:=M2Common.ResolutionStatus.Submitted)
