@@ -9,7 +9,7 @@ Partial Class frmUserAccount
 
     Public Function SaveRecord(ByVal Prompt As Boolean) As MsgBoxResult
         If moRecord Is Nothing OrElse dsMain Is Nothing Then Return MsgBoxResult.No
-        Me.Validate()
+        gridUserDepartment.UpdateData()
         If Not Me.ReadOnly Then SaveFields()
         If Not (Util.HasChanges(dsMain.UserAccount) OrElse Util.HasChanges(dsMain.UserDepartment) OrElse Util.HasChanges(dsMain.UserDelegate) OrElse Util.HasChanges(dsMain.ContentFile)) Then Return MsgBoxResult.Yes
 

@@ -168,6 +168,30 @@ Public Class PeopleFormsTests
         End Try
     End Sub
 
+    ''' <summary>The Title cell of a user's only department (the row current as the editor opens) typed over, then OK: the server keeps it.</summary>
+    <Test>
+    Public Sub TitleTypedInTheUsersOnlyDepartmentRowIsSaved()
+        Dim sLogin As String = NewUser("Start-9q")
+        Dim ds As New M2Common.DB
+        Dim oDepartment = ds.UserDepartment.NewUserDepartmentRow
+        oDepartment.UserID = Main.Data.UserAccountGet(0).UserAccount.Single(Function(u) u.UserLogin = sLogin).UserID
+        oDepartment.DepartmentID = M2Common.Main.Master.CurrentUserPrimeDepartmentID()
+        oDepartment.Prime = True
+        ds.UserDepartment.AddUserDepartmentRow(oDepartment)
+        Main.Data.UserAccountUpdate(ds)
+
+        Main.App.OpenUserAccount(oDepartment.UserID)
+        Dim oEditor = ClientSession.OpenedForm(Of frmUserAccount)()
+        Dim oGrid = oEditor.gridUserDepartment
+        oGrid.ActiveCell = oGrid.ActiveRow.Cells("Title")
+        oGrid.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.EnterEditMode)
+        oGrid.Controls.OfType(Of DataGridView).Single.EditingControl.Text = "Deputy Clerk"
+        oEditor.cmdOK.PerformClick()
+        ClientSession.DoEvents()
+
+        Assert.AreEqual("Deputy Clerk", Main.Data.UserAccountGet(oDepartment.UserID).UserDepartment.Single()("Title"))
+    End Sub
+
     <Test>
     Public Sub NewUserAccountNeedsALoginAndTheSamePasswordConfirmation()
         Dim sEmail As String = Guid.NewGuid.ToString("N") & "@mail.example"
