@@ -361,7 +361,8 @@ namespace MinuteTraqServer
                             if (old != null) old.Delete();
                             continue;
                         }
-                        DataRow target = pk.Length == 0 ? null : st.Rows.Find(pk.Select(c => ToColumnType(c, r[c.ColumnName])).ToArray());
+                        // a changed row is found by its original key, which the change may have altered
+                        DataRow target = pk.Length == 0 ? null : st.Rows.Find(pk.Select(c => ToColumnType(c, r[c.ColumnName, r.RowState == DataRowState.Modified ? DataRowVersion.Original : DataRowVersion.Current])).ToArray());
                         bool fNew = target == null;
                         if (fNew) target = st.NewRow();
                         foreach (DataColumn c in t.Columns)

@@ -75,6 +75,30 @@ Public Class ServerTests
         Assert.IsNotNull(moData.Cache.Meeting.FindByMeetingID(iID))
     End Sub
 
+    ''' <summary>A user's department changed (User Accounts' department grid) is stored in place of the old one.</summary>
+    <Test>
+    Public Sub UserAccountUpdate_StoresAChangedDepartmentInPlaceOfTheOld()
+        Connect()
+        moData.StartupDataGet()
+        Dim dsMain As New DB
+        Dim oUser As DB_1_0.UserAccountRow = dsMain.UserAccount.NewUserAccountRow
+        oUser.UserTypeID = CByte(LM.Auth.Models.UserType.Basic)
+        oUser.UserLogin = "clerk" & Guid.NewGuid.ToString("N").Substring(0, 12)
+        oUser.UserName = oUser.UserLogin
+        dsMain.UserAccount.AddUserAccountRow(oUser)
+        Dim oDepartment As DB_1_0.UserDepartmentRow = dsMain.UserDepartment.NewUserDepartmentRow
+        oDepartment.UserID = oUser.UserID
+        oDepartment.DepartmentID = moData.Cache.Department(0).DepartmentID
+        dsMain.UserDepartment.AddUserDepartmentRow(oDepartment)
+        Dim iUserID As Integer = moData.UserAccountUpdate(dsMain).UserAccount(0).UserID
+
+        Dim dsSaved As DB = moData.UserAccountGet(iUserID)
+        dsSaved.UserDepartment.Single().DepartmentID = moData.Cache.Department(1).DepartmentID
+        moData.UserAccountUpdate(CType(dsSaved.GetChanges, DB))
+
+        Assert.AreEqual({moData.Cache.Department(1).DepartmentID}, moData.UserAccountGet(iUserID).UserDepartment.Select(Function(r) r.DepartmentID).ToArray)
+    End Sub
+
     <Test>
     Public Sub Disconnect_ClosesTheConnectionOnTheServer()
         Connect()
