@@ -68,6 +68,7 @@ namespace MinuteTraqServer
                     if (t.Columns.Contains("ResolutionID"))
                         Store.CopyRows(result, Live(t).Where(r => ResolutionID == 0 || (r["ResolutionID"] != DBNull.Value && Convert.ToInt64(r["ResolutionID"]) == ResolutionID)));
                 }
+                CopyRecipients(result, s.Store.Db, Live(result.ResolutionRecipient));
             }
             result.AcceptChanges();
             return result;

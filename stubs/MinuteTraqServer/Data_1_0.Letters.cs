@@ -42,8 +42,7 @@ namespace MinuteTraqServer
                     var letters = Live(db.Letter).Where(r => ToInt(r["MinutesID"]) == id).ToList();
                     var letterIds = new HashSet<int>(letters.Select(r => ToInt(r["LetterID"])));
                     var listRecipients = Live(db.DistributionListRecipient).ToList();
-                    var recipientIds = new HashSet<int>(letters.Concat(fileRecipients).Concat(listRecipients).Select(r => ToInt(r["RecipientID"])));
-                    Store.CopyRows(result, Live(db.Recipient).Where(r => recipientIds.Contains(ToInt(r["RecipientID"]))));
+                    CopyRecipients(result, db, letters.Concat(fileRecipients).Concat(listRecipients));
                     Store.CopyRows(result, Live(db.DistributionList));
                     Store.CopyRows(result, listRecipients);
                     Store.CopyRows(result, letters);
@@ -52,6 +51,13 @@ namespace MinuteTraqServer
             }
             result.AcceptChanges();
             return result;
+        }
+
+        /// <summary>The Recipient rows that the rows name (RecipientID).</summary>
+        private static void CopyRecipients(DB_1_0 result, DB_1_0 db, IEnumerable<DataRow> rows)
+        {
+            var recipientIds = new HashSet<int>(rows.Select(r => ToInt(r["RecipientID"])));
+            Store.CopyRows(result, Live(db.Recipient).Where(r => recipientIds.Contains(ToInt(r["RecipientID"]))));
         }
     }
 }

@@ -345,6 +345,27 @@ Public Class LegislativeFileTests
         CollectionAssert.AreEquivalent({"Site plan", "Budget notes"}, aIDs.Select(Function(i) IO.File.ReadAllText(Main.Data.GetCachedFilePath(M2Common.DataFileType.Attachment, Main.Data.AttachmentGet(i).Attachment.Single.AttachmentID))), String.Join(" | ", oBoxes))
     End Sub
 
+    ''' <summary>A file with recipients, opened in a new session (no recipient cached): Recipient Tracking names them, and Add/Remove Recipients opens with them chosen.</summary>
+    <Test>
+    Public Sub FileRecipientsShowByNameInANewSession()
+        Dim sName = "Resident " & Guid.NewGuid.ToString("N")
+        Dim iID = AddFileWithRecipients("Zoning", sName)
+        Main.App.Disconnect()
+        Main.App.ConnectTo(False, ClientSession.Server, "master", 100000, "admin", "admin")
+
+        Main.App.OpenResolution(iID, 0, True, Nothing)
+        Dim frm = ClientSession.OpenedForm(Of frmResolution)()
+        Assert.IsTrue(frm.gridResolutionRecipient.Visible, "Recipient Tracking shows.")
+        Assert.AreEqual(sName, frm.gridResolutionRecipient.Rows.Single.Cells("RecipientID").Text)
+        Dim aChosen As String() = Nothing
+        ClientSession.OnShown(Of frmSelectRecipients)(Sub(f)
+                                                          aChosen = f.gridMain.Rows.Where(Function(r) r.Selected).Select(Function(r) CStr(r.Cells("RecipientName").Value)).ToArray
+                                                          f.cmdCancel.PerformClick()
+                                                      End Sub)
+        ClientSession.ClickLink(frm.lnkSelectRecipients)
+        CollectionAssert.AreEqual({sName}, aChosen)
+    End Sub
+
     ''' <summary>A file opened by a second user and saved with only its short title changed keeps its body on the server.</summary>
     <Test>
     Public Sub FileSavedWithOnlyItsShortTitleChangedKeepsItsBody()
@@ -616,6 +637,25 @@ Public Class LegislativeFileTests
         If iStatus <> 0 Then oRow.ResolutionStatusID = iStatus
         ds.Resolution.AddResolutionRow(oRow)
         Return Main.Data.ResolutionUpdate(ds).Resolution(0).ResolutionID
+    End Function
+
+    ''' <summary>A file (AddFile) whose recipients are new recipients of these names.</summary>
+    Friend Shared Function AddFileWithRecipients(ByVal sShortTitle As String, ParamArray aNames As String()) As Long
+        Dim iID = AddFile(sShortTitle)
+        Dim dsPeople As New M2Common.DB, ds As New M2Common.DB
+        For Each sName In aNames
+            Dim oRecipient = dsPeople.Recipient.NewRecipientRow
+            oRecipient.RecipientName = sName
+            dsPeople.Recipient.AddRecipientRow(oRecipient)
+        Next
+        For Each oRecipient In Main.Data.RecipientUpdate(dsPeople).Recipient
+            Dim oLink = ds.ResolutionRecipient.NewResolutionRecipientRow
+            oLink.ResolutionID = iID
+            oLink.RecipientID = oRecipient.RecipientID
+            ds.ResolutionRecipient.AddResolutionRecipientRow(oLink)
+        Next
+        Main.Data.ResolutionUpdate(ds)
+        Return iID
     End Function
 
 End Class
