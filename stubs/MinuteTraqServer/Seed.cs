@@ -39,6 +39,9 @@ namespace MinuteTraqServer
             DataTable letterTypes = s.Db.Tables["LetterType"];
             foreach (var kv in new Dictionary<byte, string> { { 10, "Resolution Letter" }, { 20, "Legal Notice Letter" } })
                 if (letterTypes.Rows.Find(kv.Key) == null) letterTypes.Rows.Add(kv.Key, kv.Value);
+            // The distribution list of 017's DistributionLists.AllResolutions, whose recipients the letter factory
+            // gives a letter for every file (frmLetters CreateAllMissingLetters, RefreshMissing).
+            if (s.Db.DistributionList.Rows.Find(10) == null) s.Db.DistributionList.Rows.Add(10, "All Resolutions");
             // Outline formats show an example of their numbering in the editors' format lists.
             var examples = new Dictionary<int, string> { { 0, "(none)" }, { 1, "Default" }, { 2, "Not Specified" }, { 10, "Automatic" }, { 20, "I." }, { 25, "i." }, { 40, "A." }, { 45, "a." }, { 60, "1." } };
             foreach (DataRow r in s.Db.Tables["OutlineFormat"].Rows)

@@ -399,16 +399,7 @@ Public Class ToolFormsTests
     ''' </summary>
     Private Function OpenLettersWithAFileLetter(ByVal sKey As String, ByRef iFile As Integer, ByRef iMinutes As Integer) As frmLetters
         iFile = LegislativeFileTests.AddFile("Rezoning " & sKey)
-        Dim ds As New M2Common.DB
-        Dim oMinutes = ds.Minutes.NewMinutesRow
-        oMinutes.MeetingID = ClientSession.SaveMeeting(Today.AddYears(160).AddDays(New Random(Guid.NewGuid.GetHashCode).Next(0, 30000)).AddHours(18)).MeetingID
-        ds.Minutes.AddMinutesRow(oMinutes)
-        Dim oItem = ds.MinutesItem.NewMinutesItemRow
-        oItem.MinutesID = oMinutes.MinutesID
-        oItem.Title = "Rezoning " & sKey
-        oItem.ResolutionID = iFile
-        ds.MinutesItem.AddMinutesItemRow(oItem)
-        iMinutes = Main.Data.MinutesUpdate(ds).Minutes(0).MinutesID
+        iMinutes = MinutesOfAFile(iFile, "Rezoning " & sKey)
         Dim dsPeople As New M2Common.DB
         Dim oRecipient = dsPeople.Recipient.NewRecipientRow
         oRecipient.RecipientName = "Resident " & sKey
@@ -426,6 +417,35 @@ Public Class ToolFormsTests
         ClientSession.ClickTool(frm, frm.tbForm, "FileSave")
         Return frm
     End Function
+
+    ''' <summary>New minutes of a meeting (far ahead) whose item, of this title, names the file.</summary>
+    Private Function MinutesOfAFile(ByVal iFile As Long, ByVal sTitle As String) As Integer
+        Dim ds As New M2Common.DB
+        Dim oMinutes = ds.Minutes.NewMinutesRow
+        oMinutes.MeetingID = ClientSession.SaveMeeting(Today.AddYears(160).AddDays(New Random(Guid.NewGuid.GetHashCode).Next(0, 30000)).AddHours(18)).MeetingID
+        ds.Minutes.AddMinutesRow(oMinutes)
+        Dim oItem = ds.MinutesItem.NewMinutesItemRow
+        oItem.MinutesID = oMinutes.MinutesID
+        oItem.Title = sTitle
+        oItem.ResolutionID = iFile
+        ds.MinutesItem.AddMinutesItemRow(oItem)
+        Return Main.Data.MinutesUpdate(ds).Minutes(0).MinutesID
+    End Function
+
+    ''' <summary>Letter Factory, Start > Create Missing Letters, then Create Letters on the Missing page: a letter to the recipient of the minutes' file.</summary>
+    <Test>
+    Public Sub LetterFactoryCreatesTheMissingLetterOfTheFilesRecipient()
+        Dim sName As String = "Resident " & Guid.NewGuid.ToString("N")
+        Dim iMinutes = MinutesOfAFile(LegislativeFileTests.AddFileWithRecipients("Rezoning", sName), "Rezoning")
+        Main.App.OpenLetters(iMinutes, 0)
+        Dim frm As frmLetters = Main.App.Letters
+        ClientSession.DoEvents()
+        frm.cmdStartCreate.PerformClick()
+        Assert.AreEqual(1, frm.dtMissing.Rows.Count, "The Missing page lists the recipient's letter.")
+        frm.cmdCreateAllLetters.PerformClick()
+        ClientSession.ClickTool(frm, frm.tbForm, "FileSave")
+        Assert.AreEqual(sName, Main.Data.LetterGet(0, iMinutes, 0).Letter.Single.RecipientRow.RecipientName)
+    End Sub
 
     ''' <summary>
     ''' Letter Factory: the file's letter is filed as a resolution letter, reopens under that type, and Generate (by Word,
