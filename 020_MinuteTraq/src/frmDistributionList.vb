@@ -117,8 +117,8 @@ Public Class frmDistributionList
     ''' </summary>
     Private Sub LoadLists()
         InfragisticsUtil.TableToValueList(cboOwnerDepartmentID, Main.Data.Cache.Department, "DepartmentName")
-        ' The members are shown by name; the cache holds recipients only after they have been fetched once.
-        If Main.Data.Cache.Recipient.Count = 0 Then Main.Data.RecipientGet()
+        ' The members are shown by name; every recipient is fetched, as the cache may hold only those of the records opened so far.
+        Main.Data.RecipientGet()
         Dim vlRecipients As New Infragistics.Win.ValueList
         InfragisticsUtil.TableToValueList(vlRecipients, Main.Data.Cache.Recipient, "RecipientName")
         gridRecipients.DisplayLayout.Bands(0).Columns("RecipientID").ValueList = vlRecipients

@@ -44,8 +44,8 @@ Public Class frmSelectRecipients
     Protected Overrides Sub OnLoad(ByVal e As System.EventArgs)
         MyBase.OnLoad(e)
         Try
-            ' The cache holds recipients only after they have been fetched once.
-            If Main.Data.Cache.Recipient.Count = 0 Then Main.Data.RecipientGet()
+            ' Every recipient is fetched: the cache may hold only those of the records opened so far.
+            Main.Data.RecipientGet()
         Catch ex As Exception
             ExUtil.ExBox(ex, MsgBoxStyle.Critical, "Error Loading Recipients")
         End Try

@@ -345,11 +345,13 @@ Public Class LegislativeFileTests
         CollectionAssert.AreEquivalent({"Site plan", "Budget notes"}, aIDs.Select(Function(i) IO.File.ReadAllText(Main.Data.GetCachedFilePath(M2Common.DataFileType.Attachment, Main.Data.AttachmentGet(i).Attachment.Single.AttachmentID))), String.Join(" | ", oBoxes))
     End Sub
 
-    ''' <summary>A file with recipients, opened in a new session (no recipient cached): Recipient Tracking names them, and Add/Remove Recipients opens with them chosen.</summary>
+    ''' <summary>A file with recipients, opened in a new session (no recipient cached): Recipient Tracking names them, and Add/Remove Recipients opens with them chosen among the others.</summary>
     <Test>
     Public Sub FileRecipientsShowByNameInANewSession()
         Dim sName = "Resident " & Guid.NewGuid.ToString("N")
         Dim iID = AddFileWithRecipients("Zoning", sName)
+        Dim sOther = "Resident " & Guid.NewGuid.ToString("N")
+        AddFileWithRecipients("Parks", sOther)
         Main.App.Disconnect()
         Main.App.ConnectTo(False, ClientSession.Server, "master", 100000, "admin", "admin")
 
@@ -357,13 +359,15 @@ Public Class LegislativeFileTests
         Dim frm = ClientSession.OpenedForm(Of frmResolution)()
         Assert.IsTrue(frm.gridResolutionRecipient.Visible, "Recipient Tracking shows.")
         Assert.AreEqual(sName, frm.gridResolutionRecipient.Rows.Single.Cells("RecipientID").Text)
-        Dim aChosen As String() = Nothing
+        Dim aChosen As String() = Nothing, aListed As String() = Nothing
         ClientSession.OnShown(Of frmSelectRecipients)(Sub(f)
+                                                          aListed = f.gridMain.Rows.Select(Function(r) CStr(r.Cells("RecipientName").Value)).ToArray
                                                           aChosen = f.gridMain.Rows.Where(Function(r) r.Selected).Select(Function(r) CStr(r.Cells("RecipientName").Value)).ToArray
                                                           f.cmdCancel.PerformClick()
                                                       End Sub)
         ClientSession.ClickLink(frm.lnkSelectRecipients)
         CollectionAssert.AreEqual({sName}, aChosen)
+        CollectionAssert.Contains(aListed, sOther)
     End Sub
 
     ''' <summary>A file opened by a second user and saved with only its short title changed keeps its body on the server.</summary>

@@ -432,17 +432,22 @@ Public Class ToolFormsTests
         Return Main.Data.MinutesUpdate(ds).Minutes(0).MinutesID
     End Function
 
-    ''' <summary>Letter Factory, Start > Create Missing Letters, then Create Letters on the Missing page: a letter to the recipient of the minutes' file.</summary>
+    ''' <summary>Letter Factory, Start > Create Missing Letters: the Missing page shows the file's recipient with the file, and its Add makes the letter that Save stores.</summary>
     <Test>
-    Public Sub LetterFactoryCreatesTheMissingLetterOfTheFilesRecipient()
+    Public Sub LetterFactoryMissingPageShowsTheFilesRecipientWhoseAddMakesTheLetter()
         Dim sName As String = "Resident " & Guid.NewGuid.ToString("N")
-        Dim iMinutes = MinutesOfAFile(LegislativeFileTests.AddFileWithRecipients("Rezoning", sName), "Rezoning")
+        Dim iMinutes = MinutesOfAFile(LegislativeFileTests.AddFileWithRecipients("Rezoning " & sName, sName), "Rezoning")
         Main.App.OpenLetters(iMinutes, 0)
         Dim frm As frmLetters = Main.App.Letters
         ClientSession.DoEvents()
         frm.cmdStartCreate.PerformClick()
-        Assert.AreEqual(1, frm.dtMissing.Rows.Count, "The Missing page lists the recipient's letter.")
-        frm.cmdCreateAllLetters.PerformClick()
+        Dim oView = frm.gridMissing.Controls.OfType(Of DataGridView).Single
+        Dim aShown = oView.Columns.Cast(Of DataGridViewColumn).Where(Function(c) c.Visible).Select(Function(c) CStr(oView(c.Index, 0).FormattedValue)).ToArray
+        CollectionAssert.IsSubsetOf({sName, "Resolution Recipient"}, aShown, String.Join(" | ", aShown))
+        StringAssert.Contains("Rezoning " & sName, String.Join(" | ", aShown), "The file is named.")
+        ' Add, as a click on the row's button
+        GetType(DataGridView).GetMethod("OnCellContentClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(oView, {New DataGridViewCellEventArgs(oView.Columns.OfType(Of DataGridViewButtonColumn).Single.Index, 0)})
+        Assert.AreEqual(0, frm.dtMissing.Rows.Count, "The letter is no longer missing.")
         ClientSession.ClickTool(frm, frm.tbForm, "FileSave")
         Assert.AreEqual(sName, Main.Data.LetterGet(0, iMinutes, 0).Letter.Single.RecipientRow.RecipientName)
     End Sub
@@ -490,40 +495,6 @@ Public Class ToolFormsTests
         Assert.IsTrue(frm.chkSignOff.Checked, "The letter's page shows its sign-off sheet.")
         ClientSession.ClickTool(frm, frm.tbForm, "FileSave")
         Assert.IsTrue(Main.Data.LetterGet(0, iMinutes, 0).Letter.Single.SignOff, "Save keeps the sign-off sheet.")
-    End Sub
-
-    ''' <summary>Letter Factory, Missing: a recipient of the file without a letter shows on the page with the file and its source.</summary>
-    <Test>
-    Public Sub LetterFactoryMissingPageShowsAFileRecipientWithoutALetter()
-        Dim sKey As String = Guid.NewGuid.ToString("N").Substring(0, 10), iFile, iMinutes As Integer
-        OpenLettersWithAFileLetter(sKey, iFile, iMinutes).Close(True)
-        Dim dsPeople As New M2Common.DB
-        Dim oRecipient = dsPeople.Recipient.NewRecipientRow
-        oRecipient.RecipientName = "Neighbour " & sKey
-        dsPeople.Recipient.AddRecipientRow(oRecipient)
-        Dim ds As New M2Common.DB
-        Dim oFileRecipient = ds.ResolutionRecipient.NewResolutionRecipientRow
-        oFileRecipient.ResolutionID = iFile
-        oFileRecipient.RecipientID = Main.Data.RecipientUpdate(dsPeople).Recipient(0).RecipientID
-        ds.ResolutionRecipient.AddResolutionRecipientRow(oFileRecipient)
-        Main.Data.ResolutionUpdate(ds)
-        If Main.Data.DistributionListGet(10).DistributionList.Count = 0 Then ' the page lists the members of list 10 too
-            Dim dsList As New M2Common.DB
-            Dim oList = dsList.DistributionList.NewDistributionListRow
-            oList.DistributionListID = 10
-            oList.DistributionListName = "Letters"
-            dsList.DistributionList.AddDistributionListRow(oList)
-            Main.Data.DistributionListUpdate(dsList)
-        End If
-
-        Main.App.OpenLetters(iMinutes, 0)
-        Dim frm As frmLetters = Main.App.Letters
-        ClientSession.DoEvents()
-        ClientSession.ClickTool(frm, frm.tbForm, "LetterMissing")
-        Dim oView = frm.gridMissing.Controls.OfType(Of DataGridView).Single
-        Dim aShown = oView.Columns.Cast(Of DataGridViewColumn).Where(Function(c) c.Visible).Select(Function(c) CStr(oView(c.Index, 0).FormattedValue)).ToArray
-        CollectionAssert.IsSubsetOf({"Neighbour " & sKey, "Resolution Recipient"}, aShown, String.Join(" | ", aShown))
-        StringAssert.Contains("Rezoning " & sKey, String.Join(" | ", aShown), "The file is named.")
     End Sub
 
     <Test>
