@@ -312,16 +312,7 @@ Public Class ToolFormsTests
         oFile.Created = Now
         dsFile.Resolution.AddResolutionRow(oFile)
         Dim iFile = Main.Data.ResolutionUpdate(dsFile).Resolution.Cast(Of M2Common.DB_1_0.ResolutionRow).Single(Function(r) r.Title = oFile.Title).ResolutionID
-        Dim ds As New M2Common.DB
-        Dim oMinutes = ds.Minutes.NewMinutesRow
-        oMinutes.MeetingID = ClientSession.SaveMeeting(Today.AddYears(160).AddDays(New Random(Guid.NewGuid.GetHashCode).Next(0, 30000)).AddHours(18)).MeetingID
-        ds.Minutes.AddMinutesRow(oMinutes)
-        Dim oItem = ds.MinutesItem.NewMinutesItemRow
-        oItem.MinutesID = oMinutes.MinutesID
-        oItem.Title = oFile.Title
-        oItem.ResolutionID = iFile
-        ds.MinutesItem.AddMinutesItemRow(oItem)
-        Dim iMinutes As Integer = Main.Data.MinutesUpdate(ds).Minutes(0).MinutesID
+        Dim iMinutes As Integer = MinutesOfAFile(iFile, oFile.Title)
         Dim dsNotice As New M2Common.DB
         Dim oNotice = dsNotice.LegalNotice.NewLegalNoticeRow
         oNotice.LegalNoticeTypeID = iType
