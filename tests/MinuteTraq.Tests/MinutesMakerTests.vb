@@ -109,6 +109,35 @@ Public Class MinutesMakerTests
         Assert.AreEqual(1, Main.Data.MinutesGet(0, iMeeting).MinutesItem.Count, "The item was saved.")
     End Sub
 
+    ''' <summary>Minutes holding a speaker signed up (as the kiosk signs up) for their item close unchanged without asking.</summary>
+    <Test>
+    Public Sub MinutesWithASignedUpSpeakerCloseUnchangedWithoutAsking()
+        Dim oMinutes = OpenNewMinutes()
+        Dim iMeeting = oMinutes.dsMain.Minutes.Single().MeetingID
+        ClientSession.ClickTool(oMinutes.tbForm, "MinutesAddStatement")
+        ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
+        Dim oSignup As New ElteVia.PresentationModels.SpeakerSignupModels.SpeakerSignupCreateModel With {.Meeting = New MinuteTraqMisc.LookupModels.Lookup(iMeeting)}
+        oSignup.ContactInfo.Name = ClientSession.UniqueName("Speaker")
+        oSignup.Items = {New ElteVia.PresentationModels.SpeakerSignupModels.SpeakerSignupItemDetail With {.MinutesItem = New MinuteTraqMisc.LookupModels.Lookup(oMinutes.dsMain.MinutesItem(0).MinutesItemID)}}
+        Dim oService As New ElteVia.RemoteClient.SpeakerSignupPresentationServiceRemote(M2Common.Main.Master.ConnectionInfo, ClientLocalFileHelper.Instance, Function() Main.Data.Connected)
+        Assert.IsTrue(oService.SignupToSpeak(oSignup).Success)
+        oMinutes.Close()
+        ClientSession.DoEvents()
+
+        oMinutes = OpenNewMinutes(iMeeting)
+        For i = 1 To 50
+            ClientSession.DoEvents()
+            If oMinutes.gridSpeakers.Rows.Count > 0 Then Exit For
+            Threading.Thread.Sleep(100)
+        Next
+        Assert.AreEqual(1, oMinutes.gridSpeakers.Rows.Count, "The Minutes Maker lists the speaker.")
+        Dim lMessages = ClientSession.AnswerMessageBoxes(DialogResult.Cancel)
+        oMinutes.Close()
+        ClientSession.DoEvents()
+        Assert.IsTrue(oMinutes.IsDisposed, "The unchanged minutes close. " & String.Join(" | ", lMessages))
+        CollectionAssert.IsEmpty(lMessages, "Nothing is asked.")
+    End Sub
+
     <Test>
     Public Sub SaveWithTheRollCallSelectedReloadsTheOutlineAndKeepsTheRollCallSelected()
         Dim oMinutes = OpenNewMinutes()

@@ -4,11 +4,11 @@ Namespace Global.M2Common
 Partial Public Class ReflectionHelper
 
     ''' <summary>
-    ''' Compares two objects member by member (public properties and fields, list items by
-    ''' position, going down into nested objects) and returns the path of the first member whose
-    ''' values differ, such as "Items[2].Name"; "" when the objects themselves differ (one is
-    ''' Nothing, or they are of other types or simple values that are not equal). Nothing when
-    ''' no difference is found.
+    ''' Compares two objects member by member (public properties but those kept out of JSON, as in
+    ''' a JSONHelper.Copy snapshot, and public fields; list items by position, going down into nested
+    ''' objects) and returns the path of the first member whose values differ, such as
+    ''' "Items[2].Name"; "" when the objects themselves differ (one is Nothing, or they are of other
+    ''' types or simple values that are not equal). Nothing when no difference is found.
     ''' </summary>
     Public Shared Function GetFirstDifference(a As Object, b As Object) As String
         Return GetFirstDifference(a, b, "")
@@ -38,7 +38,7 @@ Partial Public Class ReflectionHelper
         End If
 
         For Each oProp As PropertyInfo In oType.GetProperties(BindingFlags.Instance Or BindingFlags.Public)
-            If Not oProp.CanRead OrElse oProp.GetIndexParameters.Length > 0 Then Continue For
+            If Not oProp.CanRead OrElse oProp.GetIndexParameters.Length > 0 OrElse oProp.IsDefined(GetType(Newtonsoft.Json.JsonIgnoreAttribute), True) Then Continue For
             Dim sDiff As String = GetFirstDifference(oProp.GetValue(a, Nothing), oProp.GetValue(b, Nothing), JoinPath(sPath, oProp.Name))
             If sDiff IsNot Nothing Then Return sDiff
         Next
