@@ -66,7 +66,8 @@ namespace MinuteTraqServer
                 {
                     DataTable t = s.Store.Db.Tables[sTable];
                     if (t.Columns.Contains("ResolutionID"))
-                        Store.CopyRows(result, Live(t).Where(r => ResolutionID == 0 || (r["ResolutionID"] != DBNull.Value && Convert.ToInt64(r["ResolutionID"]) == ResolutionID)));
+                        Store.CopyRows(result, Live(t).Where(r => ResolutionID == 0 || (r["ResolutionID"] != DBNull.Value && Convert.ToInt64(r["ResolutionID"]) == ResolutionID)
+                            || (t.Columns.Contains("ToResolutionID") && r["ToResolutionID"] != DBNull.Value && Convert.ToInt64(r["ToResolutionID"]) == ResolutionID)));
                 }
                 CopyRecipients(result, s.Store.Db, Live(result.ResolutionRecipient));
             }

@@ -663,6 +663,33 @@ Public Class LegislativeFileTests
         Assert.AreEqual(M2Common.ResLinkType.Reference, CType(oLink.ResLinkTypeID, M2Common.ResLinkType))
     End Sub
 
+    ''' <summary>Links: a file that another file links to, opened in a new session, lists that inbound link, read-only, by the linking file's title; its save keeps the other file's link.</summary>
+    <Test>
+    Public Sub FileLinkedToByAnotherShowsTheInboundLinkInANewSession()
+        Dim iID As Long = AddFile("Zoning map")
+        Dim iFrom As Long = AddFile("Zoning change")
+        Dim ds As New M2Common.DB
+        Dim oLink = ds.ResLink.NewResLinkRow
+        oLink.ResolutionID = iFrom
+        oLink.ToResolutionID = iID
+        oLink.ResLinkTypeID = M2Common.ResLinkType.Reference
+        ds.ResLink.AddResLinkRow(oLink)
+        Main.Data.ResolutionUpdate(ds)
+        Main.App.Disconnect()
+        Main.App.ConnectTo(False, ClientSession.Server, "master", 100000, "admin", "admin")
+
+        Main.App.OpenResolution(iID, 0, True, Nothing)
+        Dim frm = ClientSession.OpenedForm(Of frmResolution)()
+        Assert.IsTrue(frm.pnlResLink.Visible, "View > Links shows.")
+        Dim oRow = frm.gridLink.Rows.Single
+        Assert.AreEqual(CStr(iFrom), oRow.Cells("DocID").Text)
+        StringAssert.Contains("Zoning change", oRow.Cells("Title").Text)
+        Assert.AreEqual(Infragistics.Win.UltraWinGrid.Activation.NoEdit, oRow.Activation)
+        frm.txtShortTitle.Text = "Zoning map 2"
+        ClientSession.ClickTool(frm, frm.tbForm, "FileSave")
+        Assert.AreEqual(iID, Main.Data.ResolutionGet(iFrom).ResLink.Single(Function(l) l.ResolutionID = iFrom).ToResolutionID, "The other file's link is kept.")
+    End Sub
+
     ''' <summary>A text attachment "Site plan" of the file (and department given), on the server and not cached here; gives its ID.</summary>
     Friend Shared Function AddAttachment(ByVal iResolutionID As Long, Optional ByVal iDepartmentID As Integer = 0) As Integer
         Dim ds As New M2Common.DB
