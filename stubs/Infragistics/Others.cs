@@ -543,7 +543,7 @@ namespace Infragistics.Win.UltraWinTabbedMdi
     }
     public delegate void MdiTabEventHandler(object sender, MdiTabEventArgs e);
 
-    /// <summary>Tabbed MDI: a strip over the MDI area with a tab per MDI child of the parent form; a click activates that child.</summary>
+    /// <summary>Tabbed MDI: a strip over the MDI area with a tab per MDI child of the parent form, showing its title as it changes; a click activates that child.</summary>
     public class UltraTabbedMdiManager : Component, ISupportInitialize
     {
         Form parent;
@@ -569,6 +569,7 @@ namespace Infragistics.Win.UltraWinTabbedMdi
             var children = parent.MdiChildren.Where(f => !f.IsDisposed && f.Visible).ToArray();
             foreach (var child in children)
             {
+                child.TextChanged -= RefreshTabs; child.TextChanged += RefreshTabs;
                 var tab = new ToolStripButton(child.Text) { Checked = child == parent.ActiveMdiChild };
                 tab.Click += (o, a) => child.Activate();
                 strip.Items.Add(tab);

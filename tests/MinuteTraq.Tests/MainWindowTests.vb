@@ -3,7 +3,7 @@ Imports NUnit.Framework
 ''' <summary>
 ''' The main window's task pane and View menu against the stand-in server (ClientSession): each quick link
 ''' lists the legislative files it names (the search sends its filters as ranges and "My..." forms); View >
-''' My Shortcuts and View > Resolution Explorer hide and show their panes. Needs a display (Xvfb).
+''' My Shortcuts and View > Resolution Explorer hide and show their panes; a window's tab shows its title. Needs a display (Xvfb).
 ''' </summary>
 <TestFixture>
 Public Class MainWindowTests
@@ -124,6 +124,24 @@ Public Class MainWindowTests
         Dim oMain As frmMain = Main.App.MainForm
         Dim aKeys = oMain.pnlTaskPane.Groups("RecentDocuments").Items.Cast(Of Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarItem).Select(Function(i) i.Key).ToList
         CollectionAssert.IsSubsetOf({"A-" & iAgenda, "D-" & iDocument}, aKeys)
+    End Sub
+
+    ''' <summary>Search > Resolutions, a saved file opened (Edit): its window tab shows its short title.</summary>
+    <Test>
+    Public Sub FileOpenedFromSearchShowsItsShortTitleOnItsTab()
+        ClientSession.AnswerMessageBoxes(DialogResult.OK) ' the file has no document to show
+        Dim sTitle = ClientSession.UniqueName("Tab file")
+        Dim iFile = LegislativeFileTests.AddFile(sTitle)
+        ClientSession.ClickMainTool("SearchResolutions")
+        Dim oList = ClientSession.OpenedForm(Of frmResolutionList)()
+        oList.txtText.Text = sTitle
+        oList.cmdRefresh.PerformClick()
+        ClientSession.SelectRow(oList.gridMain, "ResolutionID", CInt(iFile))
+        ClientSession.ClickTool(oList.tbForm, "ResolutionEdit")
+        ClientSession.OpenedForm(Of frmResolution)()
+        Dim oMain As frmMain = Main.App.MainForm
+        Dim aTabs = oMain.Controls.OfType(Of ToolStrip).SelectMany(Function(s) s.Items.OfType(Of ToolStripButton)).Where(Function(b) b.Checked).Select(Function(b) b.Text)
+        CollectionAssert.Contains(aTabs.ToList, sTitle)
     End Sub
 
     <Test>
