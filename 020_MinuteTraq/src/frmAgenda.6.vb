@@ -210,7 +210,7 @@ Partial Public Class frmAgenda
             ' including when a format mismatch throws.
             StopDatasetListeners()
 
-            Me.Validate()
+            gridTime.UpdateData()
             SaveEditorAll()
 
             ' File data goes in before SaveTree and FixData run on the record.

@@ -85,6 +85,17 @@ Public Class AgendaWizardTests
         Assert.AreEqual(1, Main.Data.AgendaGet(0, iMeeting).AgendaItem.Select("Title = 'Budget hearing'").Length)
     End Sub
 
+    ''' <summary>A duration typed into the Time grid and saved by the toolbar's Save while the cell is in edit mode is kept.</summary>
+    <Test>
+    Public Sub ADurationTypedInTheTimeGridIsSavedByTheToolbarsSave()
+        Dim iMeeting = ClientSession.AddMeeting(UniqueDay())
+        Dim frm = NewAgendaWithItems(iMeeting)
+        ClientSession.ClickTool(frm.tbForm, "AgendaTimeMode")
+        frm.gridTime.Controls.OfType(Of DataGridView).Single.EditingControl.Text = "15"
+        ClientSession.ClickTool(frm.tbForm, "FileSave")
+        Assert.AreEqual(1, Main.Data.AgendaGet(0, iMeeting).AgendaItem.Select("Duration = 900").Length)
+    End Sub
+
     ''' <summary>Next Meeting while the item editor shows an item: the wizard then closes.</summary>
     <Test>
     Public Sub NextMeetingWithTheEditorOnAnItemLetsTheWizardClose()
