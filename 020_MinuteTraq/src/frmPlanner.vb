@@ -171,7 +171,7 @@ Partial Public Class frmPlanner
             ' the previous search would stay in the grid.
             dsMain.Resolution.Clear()
             ' Commits any pending edit in the filter controls before their values are read below.
-            Me.Validate()
+            Me.ValidateChildren()
 
             Dim dsFind As M2Common.DB
             ' Only the one ID that matches cmdOther.Tag receives cboOther's value; the other two

@@ -207,7 +207,7 @@ Partial Public Class frmResolutionList
             ' Merge combines rows, so the old results are cleared first.
             dsMain.Resolution.Clear()
             ' Commits any pending edit in the filter controls before their values are read below.
-            Me.Validate()
+            Me.ValidateChildren()
 
             ' Either the status or the vote result filters the documents, as SearchStatus selects.
             Dim fByResult As Boolean = (CStr(cmdStatus.Tag) = "Result")

@@ -636,6 +636,21 @@ Public Class LegislativeFileTests
         Assert.IsFalse(aShown.Any(Function(s) s.Contains("System.Data")), String.Join(" | ", aShown))
     End Sub
 
+    ''' <summary>Search > Legislative Files: a date typed into the date box, the box not left, is searched with by the toolbar's Refresh List.</summary>
+    <Test>
+    Public Sub SearchListRefreshedFromTheToolbarSearchesWithTheDateTypedAndNotLeft()
+        Dim sKey = Guid.NewGuid.ToString("N").Substring(0, 10)
+        AddFile("Parks budget " & sKey)
+        Main.App.OpenResolutionList(0)
+        Dim oList = ClientSession.OpenedForm(Of frmResolutionList)()
+        oList.txtText.Text = sKey
+        ClientSession.ClickTool(oList.tbForm, "ResolutionRefreshList")
+        Assert.AreEqual(1, oList.gridMain.Rows.Count, "The file is found.")
+        oList.txtDateFrom.Text = Today.AddDays(1).ToString(oList.txtDateFrom.DateFormat)
+        ClientSession.ClickTool(oList.tbForm, "ResolutionRefreshList")
+        Assert.AreEqual(0, oList.gridMain.Rows.Count, "The file of today is not found from tomorrow on.")
+    End Sub
+
     ''' <summary>Links: the Doc ID and link type typed into a new link row link the related file, saved with the file.</summary>
     <Test>
     Public Sub DocIDTypedIntoANewLinkRowLinksTheRelatedFile()

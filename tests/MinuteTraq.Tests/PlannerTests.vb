@@ -72,6 +72,25 @@ Public Class PlannerTests
         frm.Close()
     End Sub
 
+    ''' <summary>A date typed into the planner's From box, the box not left, is searched with by the toolbar's Refresh List.</summary>
+    <Test>
+    Public Sub PlannerRefreshedFromTheToolbarSearchesWithTheDateTypedAndNotLeft()
+        Dim sTitle = "Planned " & Guid.NewGuid.ToString
+        AddResolution(sTitle)
+        Main.App.OpenPlanner(0)
+        Dim frm As frmPlanner = Main.App.Planner
+        ClientSession.DoEvents()
+        frm.cboMeetingGroups.Value = Nothing
+        frm.cboMeetingGroups.ParseAndValidate()
+        frm.txtText.Text = sTitle
+        ClientSession.ClickTool(frm.tbForm, "ResolutionRefreshList")
+        Assert.AreEqual(1, frm.gridMain.Rows.Count, "The planner lists the file found.")
+        frm.txtDateFrom.Text = Today.AddDays(1).ToString(frm.txtDateFrom.DateFormat)
+        ClientSession.ClickTool(frm.tbForm, "ResolutionRefreshList")
+        Assert.AreEqual(0, frm.gridMain.Rows.Count, "The file of today is not listed from tomorrow on.")
+        frm.Close()
+    End Sub
+
     <Test>
     Public Sub DashboardListsTheFileWaitingForApprovalAndApprovesIt()
         Dim iResolution = AddResolution("Waiting " & Guid.NewGuid.ToString)
