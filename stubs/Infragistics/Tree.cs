@@ -125,11 +125,11 @@ namespace Infragistics.Win.UltraWinTree
         public bool Visible { get; set; } = true;
         public bool Enabled { get; set; } = true;
         public new bool IsSelected { get { return Selected; } }
-        /// <summary>Whether the node is in its tree's SelectedNodes.</summary>
+        /// <summary>Whether the node is in its tree's SelectedNodes (set on a selected node, it changes nothing).</summary>
         public bool Selected
         {
             get { var t = TreeView as UltraTree; return t != null && t.SelectedNodes.Contains(this); }
-            set { var t = TreeView as UltraTree; if (t == null) return; if (value) t.SelectNode(this, true); else t.UnselectNode(this); }
+            set { var t = TreeView as UltraTree; if (t == null) return; if (!value) t.UnselectNode(this); else if (!Selected) t.SelectNode(this, true); }
         }
         public new Rectangle Bounds { get { return base.Bounds; } }
         public void BringIntoView() { EnsureVisible(); }
@@ -151,17 +151,21 @@ namespace Infragistics.Win.UltraWinTree
         {
             var coll = node.base_ParentCollection;
             if (coll == null || node == this) return;
-            bool sel = Selected;
-            Remove();
-            int i = node.Index;
-            switch (pos)
+            // moved with no selection of others meanwhile: it stays selected (and active), with no selection event
+            bool active = base.IsSelected;
+            node.Control.RemoveNodes(() =>
             {
-                case NodePosition.Previous: coll.Insert(i, this); break;
-                case NodePosition.Next: coll.Insert(i + 1, this); break;
-                case NodePosition.First: coll.Insert(0, this); break;
-                default: coll.Add(this); break;
-            }
-            if (sel) Selected = true;
+                Remove();
+                int i = node.Index;
+                switch (pos)
+                {
+                    case NodePosition.Previous: coll.Insert(i, this); break;
+                    case NodePosition.Next: coll.Insert(i + 1, this); break;
+                    case NodePosition.First: coll.Insert(0, this); break;
+                    default: coll.Add(this); break;
+                }
+                if (active) Control.ActiveNode = this;
+            });
         }
         public void Reposition(TreeNodesCollection nodes) { Remove(); nodes.Add(this); }
         /// <summary>Moves this node into a nodes collection at an index.</summary>

@@ -99,6 +99,35 @@ Public Class AgendaWizardTests
         Assert.IsTrue(frm.IsDisposed, "The wizard closes. " & String.Join(" | ", oMessages))
     End Sub
 
+    ''' <summary>
+    ''' Agenda Tree > Sort > By Title on the motion and a legislative file, clicked and Ctrl+clicked while the item editor is
+    ''' open: the file moves above the motion, each shown once, and the saved agenda holds that order numbered without a gap.
+    ''' </summary>
+    <Test>
+    Public Sub SortByTitleWithTheEditorOnMovesTheSelectedItemsAndSavesTheirOrder()
+        Dim iMeeting = ClientSession.AddMeeting(UniqueDay())
+        Dim iFile = LegislativeFileTests.AddFile("Parks levy", iMeeting, 0, ClientSession.NewLegiFileType(), M2Common.ResolutionStatus.Submitted)
+        Dim frm = NewAgendaWithTheEditorOn(iMeeting, 5)
+        frm.gridResolutions.Selected.Rows.Add(MTCUtil.InfragisticsUtil.Grid_FindRow(frm.gridResolutions, "ResolutionID", CStr(iFile)))
+        GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(frm.gridResolutions, {EventArgs.Empty})
+        ClientSession.DoEvents()
+        ' A statement below the file, for the tree to select in the file's place while the file moves.
+        ClientSession.ClickTool(frm.tbForm, "AgendaAddStatementBlank")
+        ' The motion clicked, then the file with Ctrl held (which Mono reads from its X keyboard's key state).
+        frm.treeMain.Nodes(5).Selected = True
+        Dim oKeyboard = GetType(Control).Assembly.GetType("System.Windows.Forms.XplatUIX11").GetField("Keyboard", Reflection.BindingFlags.Static Or Reflection.BindingFlags.NonPublic).GetValue(Nothing)
+        Dim aKeys = DirectCast(oKeyboard.GetType().GetField("key_state_table", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(oKeyboard), Byte())
+        aKeys(Keys.ControlKey) = &H80
+        frm.treeMain.ActiveNode = frm.treeMain.Nodes(6)
+        aKeys(Keys.ControlKey) = 0
+        ClientSession.ClickTool(frm.tbForm, "AgendaTreeSortTitle")
+        ClientSession.ClickTool(frm.tbForm, "FileSave")
+        CollectionAssert.AreEqual({"V. Statement", "VI. " & iFile & " : Parks levy", "VII. Motion", "VIII. Statement"}, frm.treeMain.Nodes.Cast(Of Infragistics.Win.UltraWinTree.UltraTreeNode).Skip(4).Select(Function(n) n.Text).ToArray())
+        Dim aSaved = Main.Data.AgendaGet(0, iMeeting).AgendaItem.Cast(Of M2Common.DB_1_0.AgendaItemRow).OrderBy(Function(i) i.Sort).ToArray()
+        CollectionAssert.AreEqual({1, 2, 3, 4, 5, 6, 7, 8}, aSaved.Select(Function(i) CInt(i.Sort)).ToArray())
+        Assert.AreEqual(iFile, aSaved(5).ResolutionID, "The file is saved above the motion.")
+    End Sub
+
     ''' <summary>The main window's Save saves the wizard's agenda.</summary>
     <Test>
     Public Sub TheMainWindowsSaveSavesTheAgenda()
