@@ -600,6 +600,7 @@ namespace Infragistics.Win.UltraWinGrid
         public void AddRange(object[] columns) { foreach (UltraGridColumn c in columns) Attach(c); band.ColumnsChanged(); }
         public void Remove(UltraGridColumn c) { list.Remove(c); band.ColumnsChanged(); }
         public void Remove(string key) { var c = Find(key); if (c != null) Remove(c); }
+        public void Remove(int index) { Remove(list[index]); }
         public void Clear() { list.Clear(); band.ColumnsChanged(); }
         public ColumnEnumerator GetEnumerator() { return new ColumnEnumerator(list); }
         IEnumerator<UltraGridColumn> IEnumerable<UltraGridColumn>.GetEnumerator() { return list.GetEnumerator(); }

@@ -72,11 +72,12 @@ Public Class PlannerTests
         frm.Close()
     End Sub
 
-    ''' <summary>A date typed into the planner's From box, the box not left, is searched with by the toolbar's Refresh List.</summary>
+    ''' <summary>A date typed into the planner's From box, the box not left, is searched with by the toolbar's Refresh List, files and meeting columns.</summary>
     <Test>
     Public Sub PlannerRefreshedFromTheToolbarSearchesWithTheDateTypedAndNotLeft()
         Dim sTitle = "Planned " & Guid.NewGuid.ToString
         AddResolution(sTitle)
+        Dim iMeeting = ClientSession.AddMeeting(Today.AddDays(-1).AddMinutes(New Random(Guid.NewGuid.GetHashCode).Next(1, 1400)))
         Main.App.OpenPlanner(0)
         Dim frm As frmPlanner = Main.App.Planner
         ClientSession.DoEvents()
@@ -88,6 +89,7 @@ Public Class PlannerTests
         frm.txtDateFrom.Text = Today.AddDays(1).ToString(frm.txtDateFrom.DateFormat)
         ClientSession.ClickTool(frm.tbForm, "ResolutionRefreshList")
         Assert.AreEqual(0, frm.gridMain.Rows.Count, "The file of today is not listed from tomorrow on.")
+        Assert.IsFalse(frm.gridMain.DisplayLayout.Bands(0).Columns.Exists("MeetingID-" & iMeeting), "Yesterday's meeting has no column from tomorrow on.")
         frm.Close()
     End Sub
 
