@@ -85,7 +85,7 @@ Public Class AgendaWizardTests
         Assert.AreEqual(1, Main.Data.AgendaGet(0, iMeeting).AgendaItem.Select("Title = 'Budget hearing'").Length)
     End Sub
 
-    ''' <summary>A duration typed into the Time grid and saved by the toolbar's Save while the cell is in edit mode is kept.</summary>
+    ''' <summary>A duration typed into the Time grid and saved by the toolbar's Save while the cell is in edit mode is kept, before and after the new agenda's first save.</summary>
     <Test>
     Public Sub ADurationTypedInTheTimeGridIsSavedByTheToolbarsSave()
         Dim iMeeting = ClientSession.AddMeeting(UniqueDay())
@@ -94,6 +94,11 @@ Public Class AgendaWizardTests
         frm.gridTime.Controls.OfType(Of DataGridView).Single.EditingControl.Text = "15"
         ClientSession.ClickTool(frm.tbForm, "FileSave")
         Assert.AreEqual(1, Main.Data.AgendaGet(0, iMeeting).AgendaItem.Select("Duration = 900").Length)
+        ' The first save gave the new agenda its key: the grid still lists its items, and a second duration is kept too.
+        MTCUtil.InfragisticsUtil.Grid_EditCell(frm.gridTime, 1, "DurationMin")
+        frm.gridTime.Controls.OfType(Of DataGridView).Single.EditingControl.Text = "20"
+        ClientSession.ClickTool(frm.tbForm, "FileSave")
+        Assert.AreEqual(1, Main.Data.AgendaGet(0, iMeeting).AgendaItem.Select("Duration = 1200").Length)
     End Sub
 
     ''' <summary>Next Meeting while the item editor shows an item: the wizard then closes.</summary>
