@@ -167,9 +167,13 @@ namespace Infragistics.Win.UltraWinTree
                 if (active) Control.ActiveNode = this;
             });
         }
-        public void Reposition(TreeNodesCollection nodes) { Remove(); nodes.Add(this); }
-        /// <summary>Moves this node into a nodes collection at an index.</summary>
-        public void Reposition(TreeNodesCollection nodes, int index) { Remove(); nodes.Insert(Math.Min(index, nodes.Count), this); }
+        public void Reposition(TreeNodesCollection nodes) { Reposition(nodes, nodes.Count); }
+        /// <summary>Moves this node into a nodes collection at an index (as above, it keeps its selection with no selection event).</summary>
+        public void Reposition(TreeNodesCollection nodes, int index)
+        {
+            bool active = base.IsSelected;
+            Control.RemoveNodes(() => { Remove(); nodes.Insert(Math.Min(index, nodes.Count), this); if (active) Control.ActiveNode = this; });
+        }
         internal TreeNodeCollection base_ParentCollection { get { return base.Parent != null ? base.Parent.Nodes : base.TreeView?.Nodes; } }
     }
 

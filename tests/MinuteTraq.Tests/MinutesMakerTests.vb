@@ -173,6 +173,45 @@ Public Class MinutesMakerTests
         Assert.AreEqual("Second reading", oMinutes.txtTitle.Text)
     End Sub
 
+    ''' <summary>Tree > Move of the item the editor shows into another section (minutes filled from an agenda whose first section holds it): it moves once and stays the edited item, and the save numbers it there.</summary>
+    <Test>
+    Public Sub MoveWithTheEditorOnMovesTheItemOnceAndSavesItInTheOtherSection()
+        Dim iMeeting = ClientSession.AddMeeting(New Date(2300, 1, 1).AddDays(New Random(Guid.NewGuid.GetHashCode).Next(1, 300000)).AddHours(18))
+        Dim ds As New M2Common.DB With {.EnforceConstraints = False}
+        Dim oAgenda = ds.Agenda.NewAgendaRow
+        oAgenda.MeetingID = iMeeting
+        oAgenda.OutlineFormatID = Main.Data.Cache.OutlineFormat(0).OutlineFormatID
+        ds.Agenda.AddAgendaRow(oAgenda)
+        For Each sTitle In {"Old business", "New business", "Budget"}
+            Dim oItem = ds.AgendaItem.NewAgendaItemRow
+            oItem.AgendaID = oAgenda.AgendaID
+            oItem.MinutesItemTypeID = If(sTitle = "Budget", M2Common.MinutesItemType.Statement, M2Common.MinutesItemType.Section)
+            oItem.Title = sTitle
+            oItem.ItemNum = CShort(If(sTitle = "New business", 2, 1))
+            If sTitle = "Budget" Then oItem.ParentItemID = ds.AgendaItem(0).AgendaItemID
+            ds.AgendaItem.AddAgendaItemRow(oItem)
+        Next
+        Main.Data.AgendaUpdate(ds, False)
+        Dim oMinutes = OpenNewMinutes(iMeeting)
+        ClientSession.ClickTool(oMinutes.tbForm, "MinutesAutoFillAgenda")
+        oMinutes.treeMain.Nodes(0).Nodes(0).Selected = True
+        ClientSession.DoEvents()
+
+        ClientSession.OnShown(Of frmMinutesMakerMoveItem)(Sub(f)
+                                                             f.cboSectionID.SelectedIndex = 0
+                                                             f.cmdOK.PerformClick()
+                                                         End Sub)
+        ClientSession.ClickTool(oMinutes.tbForm, "MinutesTreeMove")
+        Dim oSection = oMinutes.treeMain.Nodes(1)
+        CollectionAssert.AreEqual({"1. Budget"}, oSection.Nodes.Cast(Of Infragistics.Win.UltraWinTree.UltraTreeNode).Select(Function(n) n.Text).ToArray(), "The item is moved once.")
+        Assert.AreSame(oSection.Nodes(0), oMinutes.treeMain.SelectedNodes(0), "The moved item stays the selected one.")
+        Assert.AreEqual("Budget", oMinutes.txtTitle.Text, "The editor stays on the moved item.")
+        ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
+        Dim aSaved = Main.Data.MinutesGet(0, iMeeting).MinutesItem.Cast(Of M2Common.DB_1_0.MinutesItemRow).OrderBy(Function(i) i.Sort).ToArray()
+        CollectionAssert.AreEqual({1, 2, 3, 4}, aSaved.Select(Function(i) CInt(i.Sort)).ToArray())
+        Assert.AreEqual("Budget", aSaved(3).Title, "The item is saved in the other section.")
+    End Sub
+
     <Test>
     Public Sub TheOutlinesContextMenuOpensAndItsToolsRunOnTheSelectedItem()
         Dim oMinutes = OpenNewMinutes()
