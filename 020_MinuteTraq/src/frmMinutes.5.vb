@@ -108,7 +108,7 @@ Partial Public Class frmMinutes
         For Each oItem As DB_1_0.MinutesItemRow In liSelectedItems
             ' Do not add the moved item again just create a placeholder in the original section.
             Dim oNewItem As DB_1_0.MinutesItemRow = dsMain.MinutesItem.NewMinutesItemRow
-            oNewItem.ParentItemID = oItem.ParentItemID
+            If Not oItem.IsParentItemIDNull Then oNewItem.ParentItemID = oItem.ParentItemID
             oNewItem.MinutesItemTypeID = MinutesItemType.Statement
             oNewItem.Title = oFrm.ResolvePlaceholderText(oItem, False)
             oNewItem.ItemNum = oItem.ItemNum
@@ -117,7 +117,7 @@ Partial Public Class frmMinutes
             iItemNum += 1
             ' This must run before ParentItemID is overwritten on the next line, because it is
             ' passed the item's old parent as well as the new one.
-            AdjustVoteHistory(oItem.ID, oItem.ParentItemID, Convert.ToInt64(iNewParentID))
+            AdjustVoteHistory(oItem.ID, If(oItem.IsParentItemIDNull, 0, oItem.ParentItemID), Convert.ToInt64(iNewParentID))
             oItem.ParentItemID = iNewParentID
             oItem.ItemNum = iItemNum
             liMovedNodes.Add(oItem)

@@ -212,6 +212,26 @@ Public Class MinutesMakerTests
         Assert.AreEqual("Budget", aSaved(3).Title, "The item is saved in the other section.")
     End Sub
 
+    ''' <summary>Tree > Move of a motion added from the toolbar (at the top level) into a section: it moves there once, its placeholder stays at the top level, and the save stores both.</summary>
+    <Test>
+    Public Sub MoveOfATopLevelItemIntoASectionSavesItThereAndItsPlaceholderAtTheTopLevel()
+        Dim oMinutes = OpenNewMinutes()
+        ClientSession.ClickTool(oMinutes.tbForm, "MinutesTreeNewSection")
+        ClientSession.ClickTool(oMinutes.tbForm, "MinutesAddMotion")
+        Dim lMessages = ClientSession.AnswerMessageBoxes(DialogResult.OK)
+        ClientSession.OnShown(Of frmMinutesMakerMoveItem)(Sub(f)
+                                                             f.cboSectionID.SelectedIndex = 0
+                                                             f.cmdOK.PerformClick()
+                                                         End Sub)
+        ClientSession.ClickTool(oMinutes.tbForm, "MinutesTreeMove")
+        Assert.IsEmpty(lMessages)
+        CollectionAssert.AreEqual({"1. Motion"}, oMinutes.treeMain.Nodes(0).Nodes.Cast(Of Infragistics.Win.UltraWinTree.UltraTreeNode).Select(Function(n) n.Text).ToArray(), "The item is moved once.")
+        ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
+        Dim aSaved = Main.Data.MinutesGet(0, oMinutes.dsMain.Minutes.Single().MeetingID).MinutesItem.Cast(Of M2Common.DB_1_0.MinutesItemRow).ToArray()
+        Assert.AreEqual(aSaved.Single(Function(i) i.Title = "New Section").MinutesItemID, aSaved.Single(Function(i) i.Title = "Motion").ParentItemID, "The item is saved in the section.")
+        Assert.IsTrue(aSaved.Single(Function(i) i.Title = "Motion (moved to New Section)").IsParentItemIDNull, "Its placeholder is saved at the top level.")
+    End Sub
+
     <Test>
     Public Sub TheOutlinesContextMenuOpensAndItsToolsRunOnTheSelectedItem()
         Dim oMinutes = OpenNewMinutes()
