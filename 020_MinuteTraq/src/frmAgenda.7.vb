@@ -424,6 +424,10 @@ Partial Public Class frmAgenda
 						loRow.Duration = lnDuration
 					End If
 				End If
+				' The item editor's duration box shows it too, so the editor's save writes back no earlier value.
+				If loRow Is moCurrentItem Then
+					If loRow.IsDurationNull Then txtDuration.Text = String.Empty Else txtDuration.ValueInt32 = loRow.Duration \ 60
+				End If
 
 			ElseIf e.Cell.Column.Key = "Start" Then
 				' Input that is not a date is ignored and Start stays as it was.

@@ -101,6 +101,31 @@ Public Class AgendaWizardTests
         Assert.AreEqual(1, Main.Data.AgendaGet(0, iMeeting).AgendaItem.Select("Duration = 1200").Length)
     End Sub
 
+    ''' <summary>
+    ''' A duration typed into the Time grid for the item the editor shows is kept by the toolbar's Save, with the editor shown
+    ''' again before it or not, and by closing: the editor's old duration is not written over it.
+    ''' </summary>
+    <Test>
+    Public Sub ADurationTypedInTheTimeGridForTheEditorsItemIsSavedByTheToolbarsSave()
+        Dim iMeeting = ClientSession.AddMeeting(UniqueDay())
+        Dim frm = NewAgendaWithTheEditorOn(iMeeting, 4)
+        Dim fnType = Sub(sMinutes As String)
+                         ClientSession.ClickTool(frm.tbForm, "AgendaTimeMode")
+                         Dim oRow = MTCUtil.InfragisticsUtil.Grid_FindRow(frm.gridTime, "AgendaItemID", CStr(DirectCast(frm, IFormWithOutline).CurrentItem.ID))
+                         MTCUtil.InfragisticsUtil.Grid_EditCell(frm.gridTime, oRow.Index, "DurationMin")
+                         frm.gridTime.Controls.OfType(Of DataGridView).Single.EditingControl.Text = sMinutes
+                     End Sub
+        fnType("15")
+        ClientSession.ClickTool(frm.tbForm, "AgendaEditMode")
+        ClientSession.ClickTool(frm.tbForm, "FileSave")
+        Assert.AreEqual(1, Main.Data.AgendaGet(0, iMeeting).AgendaItem.Select("Duration = 900").Length, "Typed, then the editor shown.")
+        fnType("20")
+        ClientSession.ClickTool(frm.tbForm, "FileSave")
+        ClientSession.AnswerMessageBoxes(DialogResult.Yes)
+        frm.Close()
+        Assert.AreEqual(1, Main.Data.AgendaGet(0, iMeeting).AgendaItem.Select("Duration = 1200").Length, "Typed and saved from the grid, then closed.")
+    End Sub
+
     ''' <summary>Next Meeting while the item editor shows an item: the wizard then closes.</summary>
     <Test>
     Public Sub NextMeetingWithTheEditorOnAnItemLetsTheWizardClose()
