@@ -48,13 +48,16 @@ namespace Infragistics.Win.UltraWinGrid
     }
 
     /// <summary>A text cell: the text its column's value list shows stands for the list's data value (the view commits an
-    /// unchanged cell's text too; Mono's view raises no CellParsing).</summary>
+    /// unchanged cell's text too; Mono's view raises no CellParsing). A cell of an unbound column whose DataType is a number
+    /// takes a number or nothing: other text is refused (the view's DataError, the cell keeping its value), as the real grid's.</summary>
     class ValueListCell : DataGridViewTextBoxCell
     {
         public override object ParseFormattedValue(object formattedValue, DataGridViewCellStyle cellStyle, TypeConverter formattedValueTypeConverter, TypeConverter valueTypeConverter)
         {
-            var vl = (DataGridView?.Parent as UltraGridBase)?.ColumnFor(OwningColumn)?.ValueList as IValueList;
-            int i = -1; var d = vl?.GetValue(Convert.ToString(formattedValue), ref i);
+            var c = (DataGridView?.Parent as UltraGridBase)?.ColumnFor(OwningColumn); var s = Convert.ToString(formattedValue);
+            int i = -1; var d = (c?.ValueList as IValueList)?.GetValue(s, ref i);
+            var t = c == null ? TypeCode.Empty : Type.GetTypeCode(c.DataType);
+            if (i < 0 && t >= TypeCode.SByte && t <= TypeCode.Decimal && c.IsUnbound) return s == "" ? DBNull.Value : TypeDescriptor.GetConverter(c.DataType).ConvertFromString(s);
             return i >= 0 ? d : base.ParseFormattedValue(formattedValue, cellStyle, formattedValueTypeConverter, valueTypeConverter);
         }
     }

@@ -440,4 +440,21 @@ Public Class AgendaWizardTests
         Assert.AreEqual(0, oMessages.Count, String.Join(" | ", oMessages))
     End Sub
 
+    ''' <summary>Letters typed as a duration in the Time grid are refused with a message, and the save keeps the duration stored.</summary>
+    <Test>
+    Public Sub LettersTypedAsADurationAreRefusedAndTheSavedDurationIsKept()
+        Dim iMeeting = ClientSession.AddMeeting(UniqueDay())
+        Dim frm = NewAgendaWithItems(iMeeting)
+        ClientSession.ClickTool(frm.tbForm, "AgendaTimeMode")
+        MTCUtil.InfragisticsUtil.Grid_EditCell(frm.gridTime, 0, "DurationMin")
+        frm.gridTime.Controls.OfType(Of DataGridView).Single.EditingControl.Text = "15"
+        ClientSession.ClickTool(frm.tbForm, "FileSave")
+        MTCUtil.InfragisticsUtil.Grid_EditCell(frm.gridTime, 0, "DurationMin")
+        frm.gridTime.Controls.OfType(Of DataGridView).Single.EditingControl.Text = "abc"
+        Dim oMessages = ClientSession.AnswerMessageBoxes(DialogResult.OK)
+        ClientSession.ClickTool(frm.tbForm, "FileSave")
+        StringAssert.Contains("abc", String.Join(" | ", oMessages), "The letters are refused with a message.")
+        Assert.AreEqual(1, Main.Data.AgendaGet(0, iMeeting).AgendaItem.Select("Duration = 900").Length, "The duration saved before is kept.")
+    End Sub
+
 End Class
