@@ -582,7 +582,13 @@ namespace Infragistics.Win.UltraWinGrid
         public bool Contains(string key) { return Exists(key); }
         public int IndexOf(UltraGridColumn c) { return list.IndexOf(c); }
         public int IndexOf(string key) { return list.FindIndex(c => string.Equals(c.Key, key, StringComparison.OrdinalIgnoreCase)); }
-        internal UltraGridColumn Attach(UltraGridColumn c) { c.Band = band; c.Changed += (s, e) => band.ColumnChanged(c); list.Add(c); return c; }
+        /// <summary>Adds a column; one made with a sort indicator (the designer's) is one of the band's sorted columns.</summary>
+        internal UltraGridColumn Attach(UltraGridColumn c)
+        {
+            c.Band = band; c.Changed += (s, e) => band.ColumnChanged(c); list.Add(c);
+            if (c.SortIndicator == SortIndicator.Ascending || c.SortIndicator == SortIndicator.Descending) band.SortedColumns.list.Add(new KeyValuePair<UltraGridColumn, bool>(c, c.SortIndicator == SortIndicator.Descending));
+            return c;
+        }
         /// <summary>Adds an unbound column.</summary>
         public UltraGridColumn Add(string key) { var c = Attach(new UltraGridColumn(key) { IsUnbound = !band.HasField(key) }); c.Header.VisiblePosition = list.Count - 1; band.ColumnsChanged(); return c; }
         public UltraGridColumn Add(string key, string caption) { var c = Add(key); c.Header.Caption = caption; return c; }

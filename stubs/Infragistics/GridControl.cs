@@ -395,12 +395,16 @@ namespace Infragistics.Win.UltraWinGrid
         }
         internal void RefreshFilters() { filtersPending = false; if (rows == null) return; foreach (var r in rows.Items) ApplyFilter(r); ApplyAllRowVisibility(); }
         internal void ApplyFilterTo(UltraGridRow r) { ApplyFilter(r); }
+        string gridSort, ownSort;
+        /// <summary>The band's sorted columns sort a DataView through its Sort; with none, the Sort the code set on the view itself is kept (or put back).</summary>
         internal void ApplySort(UltraGridBand band)
         {
             if (band != layout.Bands[0] || View.DataSource == null) return;
             if (list is DataView dv)
             {
-                dv.Sort = string.Join(", ", band.SortedColumns.list.Where(k => band.HasField(k.Key.Key)).Select(k => "[" + k.Key.Key + "]" + (k.Value ? " DESC" : "")));
+                if (dv.Sort != gridSort) ownSort = dv.Sort;
+                var sort = string.Join(", ", band.SortedColumns.list.Where(k => band.HasField(k.Key.Key)).Select(k => "[" + k.Key.Key + "]" + (k.Value ? " DESC" : "")));
+                dv.Sort = gridSort = sort == "" ? ownSort : sort;
                 return;
             }
             var first = band.SortedColumns.list.FirstOrDefault();

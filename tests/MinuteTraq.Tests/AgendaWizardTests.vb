@@ -457,4 +457,38 @@ Public Class AgendaWizardTests
         Assert.AreEqual(1, Main.Data.AgendaGet(0, iMeeting).AgendaItem.Select("Duration = 900").Length, "The duration saved before is kept.")
     End Sub
 
+    ''' <summary>
+    ''' An agenda whose items were added out of order: the Time grid lists them in the outline's order, and a duration
+    ''' typed in its first row is saved on the outline's first item.
+    ''' </summary>
+    <Test>
+    Public Sub TheTimeGridListsTheItemsInTheOutlinesOrder()
+        Dim ds As New M2Common.DB With {.EnforceConstraints = False}
+        Dim oAgenda = ds.Agenda.NewAgendaRow
+        oAgenda.MeetingID = ClientSession.AddMeeting(UniqueDay())
+        oAgenda.OutlineFormatID = Main.Data.Cache.OutlineFormat(0).OutlineFormatID
+        ds.Agenda.AddAgendaRow(oAgenda)
+        For Each sTitle In {"Public comment", "Call to order"}
+            Dim oItem = ds.AgendaItem.NewAgendaItemRow
+            oItem.AgendaID = oAgenda.AgendaID
+            oItem.MinutesItemTypeID = M2Common.MinutesItemType.Section
+            oItem.Title = sTitle
+            oItem.ItemNum = 2 - ds.AgendaItem.Count
+            oItem.Sort = oItem.ItemNum
+            ds.AgendaItem.AddAgendaItemRow(oItem)
+        Next
+        Main.Data.AgendaUpdate(ds, False)
+
+        ClientSession.StartMessageWatch()
+        Main.App.OpenAgenda(0, oAgenda.MeetingID)
+        Dim frm As frmAgenda = Main.App.Agenda
+        ClientSession.DoEvents()
+        ClientSession.ClickTool(frm.tbForm, "AgendaTimeMode")
+        CollectionAssert.AreEqual({"Call to order", "Public comment"}, frm.gridTime.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Select(Function(r) CStr(r.Cells("ItemTitle").Value).Trim()).ToArray())
+        MTCUtil.InfragisticsUtil.Grid_EditCell(frm.gridTime, 0, "DurationMin")
+        frm.gridTime.Controls.OfType(Of DataGridView).Single.EditingControl.Text = "15"
+        ClientSession.ClickTool(frm.tbForm, "FileSave")
+        Assert.AreEqual(1, Main.Data.AgendaGet(0, oAgenda.MeetingID).AgendaItem.Select("Title = 'Call to order' AND Duration = 900").Length)
+    End Sub
+
 End Class
