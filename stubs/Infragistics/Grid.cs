@@ -172,7 +172,7 @@ namespace Infragistics.Win.UltraWinGrid
     public delegate void BeforeColRegionRemovedEventHandler(object sender, BeforeColRegionRemovedEventArgs e);
 
     // ---------- layout settings ----------
-    /// <summary>Settings of the grid or a band (styling only, except the Allow*/SelectType* flags).</summary>
+    /// <summary>Settings of the grid or a band (styling only, except the Allow*/SelectType* flags and WrapHeaderText).</summary>
     public class UltraGridOverride
     {
         internal event EventHandler Changed;

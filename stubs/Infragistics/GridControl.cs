@@ -289,8 +289,9 @@ namespace Infragistics.Win.UltraWinGrid
                     }
                     ApplyColumnTo(c, dc);
                 }
-                int i = 0;
-                foreach (var c in wanted) { var dc = View.Columns[c.Key]; if (dc != null) dc.DisplayIndex = Math.Min(i++, View.Columns.Count - 1); }
+                // Mono's view sorts its columns by DisplayIndex after each one is set, putting the two holding the same index in no fixed
+                // order, and numbers them anew: each column in turn is put past the last one (no tie), which leaves them in this order
+                foreach (var c in wanted) { var dc = View.Columns[c.Key]; if (dc != null) dc.DisplayIndex = View.Columns.Count; }
                 if (View.DataSource != list) View.DataSource = list;
                 ApplyOverride();
                 View.ResumeLayout();
@@ -320,6 +321,14 @@ namespace Infragistics.Win.UltraWinGrid
             var dc = View.Columns[c.Key];
             if (dc == null) { ConfigureView(); return; }
             ApplyColumnTo(c, dc);
+            FitHeaders();
+        }
+        /// <summary>WrapHeaderText: the header row holds every line of the shown captions, at least the view's 23 (Mono's view never
+        /// sizes it itself; a caption's PreferredSize is its text alone, the header's borders left out).</summary>
+        void FitHeaders()
+        {
+            if (layout.Override.WrapHeaderText == DefaultableBoolean.True)
+                View.ColumnHeadersHeight = Math.Max(23, View.Columns.Cast<DataGridViewColumn>().Where(c => c.Visible).Select(c => c.HeaderCell.PreferredSize.Height + 4).DefaultIfEmpty().Max());
         }
         internal void ApplyOverride()
         {
@@ -334,6 +343,7 @@ namespace Infragistics.Win.UltraWinGrid
             var del = b != null && b.AllowDelete != DefaultableBoolean.Default ? b.AllowDelete : o.AllowDelete;
             View.AllowUserToDeleteRows = del == DefaultableBoolean.True;
             View.RowHeadersVisible = o.RowSelectors == DefaultableBoolean.True;
+            FitHeaders();
             // A click on a cell edits it (see UltraGrid's CellClick). Not the view's EditOnEnter: Mono's opens an editor on every new current cell,
             // one the code or a reset list makes too, and commits its unchanged text later, over values set since or into a row gone.
             ClickEdits = click == CellClickAction.Edit || click == CellClickAction.EditAndSelectText;

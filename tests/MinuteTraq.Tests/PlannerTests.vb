@@ -93,6 +93,26 @@ Public Class PlannerTests
         frm.Close()
     End Sub
 
+    ''' <summary>With five meetings in range the planner's meeting columns stand in date order, each header showing the group's initials and the date below.</summary>
+    <Test>
+    Public Sub PlannerShowsFiveMeetingColumnsInDateOrderWithTheirDates()
+        Dim dFirst = Today.AddYears(200).AddDays(New Random(Guid.NewGuid.GetHashCode).Next(1, 30000))
+        Dim aMeetings = Enumerable.Range(0, 5).Select(Function(i) ClientSession.AddMeeting(dFirst.AddDays(i * 15).AddHours(18))).ToArray()
+        Main.App.OpenPlanner(0)
+        Dim frm As frmPlanner = Main.App.Planner
+        ClientSession.DoEvents()
+        frm.cboMeetingGroups.Value = Nothing
+        frm.cboMeetingGroups.ParseAndValidate()
+        frm.txtDateFrom.Text = dFirst.ToString(frm.txtDateFrom.DateFormat)
+        frm.txtDateTo.Text = dFirst.AddDays(70).ToString(frm.txtDateTo.DateFormat)
+        ClientSession.ClickTool(frm.tbForm, "ResolutionRefreshList")
+        Dim oView = frm.gridMain.Controls.OfType(Of DataGridView).Single
+        Dim aShown = oView.Columns.Cast(Of DataGridViewColumn).Where(Function(c) c.Name.StartsWith("MeetingID-")).OrderBy(Function(c) c.DisplayIndex).ToArray()
+        CollectionAssert.AreEqual(aMeetings.Select(Function(i) "MeetingID-" & i), aShown.Select(Function(c) c.Name), "The meeting columns stand in date order.")
+        Assert.Greater(oView.ColumnHeadersHeight, TextRenderer.MeasureText(aShown(0).HeaderText, oView.ColumnHeadersDefaultCellStyle.Font).Height, "The header row holds both lines of " & aShown(0).HeaderText)
+        frm.Close()
+    End Sub
+
     <Test>
     Public Sub DashboardListsTheFileWaitingForApprovalAndApprovesIt()
         Dim iResolution = AddResolution("Waiting " & Guid.NewGuid.ToString)
