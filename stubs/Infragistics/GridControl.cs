@@ -48,13 +48,16 @@ namespace Infragistics.Win.UltraWinGrid
     }
 
     /// <summary>A text cell: the text its column's value list shows stands for the list's data value (the view commits an
-    /// unchanged cell's text too; Mono's view raises no CellParsing).</summary>
+    /// unchanged cell's text too; Mono's view raises no CellParsing). A cell of an unbound column whose DataType is a number
+    /// takes a number or nothing: other text is refused (the view's DataError, the cell keeping its value), as the real grid's.</summary>
     class ValueListCell : DataGridViewTextBoxCell
     {
         public override object ParseFormattedValue(object formattedValue, DataGridViewCellStyle cellStyle, TypeConverter formattedValueTypeConverter, TypeConverter valueTypeConverter)
         {
-            var vl = (DataGridView?.Parent as UltraGridBase)?.ColumnFor(OwningColumn)?.ValueList as IValueList;
-            int i = -1; var d = vl?.GetValue(Convert.ToString(formattedValue), ref i);
+            var c = (DataGridView?.Parent as UltraGridBase)?.ColumnFor(OwningColumn); var s = Convert.ToString(formattedValue);
+            int i = -1; var d = (c?.ValueList as IValueList)?.GetValue(s, ref i);
+            var t = c == null ? TypeCode.Empty : Type.GetTypeCode(c.DataType);
+            if (i < 0 && t >= TypeCode.SByte && t <= TypeCode.Decimal && c.IsUnbound) return s == "" ? DBNull.Value : TypeDescriptor.GetConverter(c.DataType).ConvertFromString(s);
             return i >= 0 ? d : base.ParseFormattedValue(formattedValue, cellStyle, formattedValueTypeConverter, valueTypeConverter);
         }
     }
@@ -286,8 +289,9 @@ namespace Infragistics.Win.UltraWinGrid
                     }
                     ApplyColumnTo(c, dc);
                 }
-                int i = 0;
-                foreach (var c in wanted) { var dc = View.Columns[c.Key]; if (dc != null) dc.DisplayIndex = Math.Min(i++, View.Columns.Count - 1); }
+                // Mono's view sorts its columns by DisplayIndex after each one is set, putting the two holding the same index in no fixed
+                // order, and numbers them anew: each column in turn is put past the last one (no tie), which leaves them in this order
+                foreach (var c in wanted) { var dc = View.Columns[c.Key]; if (dc != null) dc.DisplayIndex = View.Columns.Count; }
                 if (View.DataSource != list) View.DataSource = list;
                 ApplyOverride();
                 View.ResumeLayout();
@@ -317,6 +321,14 @@ namespace Infragistics.Win.UltraWinGrid
             var dc = View.Columns[c.Key];
             if (dc == null) { ConfigureView(); return; }
             ApplyColumnTo(c, dc);
+            FitHeaders();
+        }
+        /// <summary>WrapHeaderText: the header row holds every line of the shown captions, at least the view's 23 (Mono's view never
+        /// sizes it itself; a caption's PreferredSize is its text alone, the header's borders left out).</summary>
+        void FitHeaders()
+        {
+            if (layout.Override.WrapHeaderText == DefaultableBoolean.True)
+                View.ColumnHeadersHeight = Math.Max(23, View.Columns.Cast<DataGridViewColumn>().Where(c => c.Visible).Select(c => c.HeaderCell.PreferredSize.Height + 4).DefaultIfEmpty().Max());
         }
         internal void ApplyOverride()
         {
@@ -331,6 +343,7 @@ namespace Infragistics.Win.UltraWinGrid
             var del = b != null && b.AllowDelete != DefaultableBoolean.Default ? b.AllowDelete : o.AllowDelete;
             View.AllowUserToDeleteRows = del == DefaultableBoolean.True;
             View.RowHeadersVisible = o.RowSelectors == DefaultableBoolean.True;
+            FitHeaders();
             // A click on a cell edits it (see UltraGrid's CellClick). Not the view's EditOnEnter: Mono's opens an editor on every new current cell,
             // one the code or a reset list makes too, and commits its unchanged text later, over values set since or into a row gone.
             ClickEdits = click == CellClickAction.Edit || click == CellClickAction.EditAndSelectText;
@@ -392,12 +405,16 @@ namespace Infragistics.Win.UltraWinGrid
         }
         internal void RefreshFilters() { filtersPending = false; if (rows == null) return; foreach (var r in rows.Items) ApplyFilter(r); ApplyAllRowVisibility(); }
         internal void ApplyFilterTo(UltraGridRow r) { ApplyFilter(r); }
+        string gridSort, ownSort;
+        /// <summary>The band's sorted columns sort a DataView through its Sort; with none, the Sort the code set on the view itself is kept (or put back).</summary>
         internal void ApplySort(UltraGridBand band)
         {
             if (band != layout.Bands[0] || View.DataSource == null) return;
             if (list is DataView dv)
             {
-                dv.Sort = string.Join(", ", band.SortedColumns.list.Where(k => band.HasField(k.Key.Key)).Select(k => "[" + k.Key.Key + "]" + (k.Value ? " DESC" : "")));
+                if (dv.Sort != gridSort) ownSort = dv.Sort;
+                var sort = string.Join(", ", band.SortedColumns.list.Where(k => band.HasField(k.Key.Key)).Select(k => "[" + k.Key.Key + "]" + (k.Value ? " DESC" : "")));
+                dv.Sort = gridSort = sort == "" ? ownSort : sort;
                 return;
             }
             var first = band.SortedColumns.list.FirstOrDefault();
