@@ -488,24 +488,11 @@ Public Class AgendaWizardTests
     ''' </summary>
     <Test>
     Public Sub TheTimeGridListsTheItemsInTheOutlinesOrder()
-        Dim ds As New M2Common.DB With {.EnforceConstraints = False}
-        Dim oAgenda = ds.Agenda.NewAgendaRow
-        oAgenda.MeetingID = ClientSession.AddMeeting(UniqueDay())
-        oAgenda.OutlineFormatID = Main.Data.Cache.OutlineFormat(0).OutlineFormatID
-        ds.Agenda.AddAgendaRow(oAgenda)
-        For Each sTitle In {"Public comment", "Call to order"}
-            Dim oItem = ds.AgendaItem.NewAgendaItemRow
-            oItem.AgendaID = oAgenda.AgendaID
-            oItem.MinutesItemTypeID = M2Common.MinutesItemType.Section
-            oItem.Title = sTitle
-            oItem.ItemNum = 2 - ds.AgendaItem.Count
-            oItem.Sort = oItem.ItemNum
-            ds.AgendaItem.AddAgendaItemRow(oItem)
-        Next
-        Main.Data.AgendaUpdate(ds, False)
+        Dim iMeeting = ClientSession.AddMeeting(UniqueDay())
+        ClientSession.AddAgendaOfSections(iMeeting, {"Call to order", "Public comment"}, True)
 
         ClientSession.StartMessageWatch()
-        Main.App.OpenAgenda(0, oAgenda.MeetingID)
+        Main.App.OpenAgenda(0, iMeeting)
         Dim frm As frmAgenda = Main.App.Agenda
         ClientSession.DoEvents()
         ClientSession.ClickTool(frm.tbForm, "AgendaTimeMode")
@@ -513,7 +500,7 @@ Public Class AgendaWizardTests
         MTCUtil.InfragisticsUtil.Grid_EditCell(frm.gridTime, 0, "DurationMin")
         frm.gridTime.Controls.OfType(Of DataGridView).Single.EditingControl.Text = "15"
         ClientSession.ClickTool(frm.tbForm, "FileSave")
-        Assert.AreEqual(1, Main.Data.AgendaGet(0, oAgenda.MeetingID).AgendaItem.Select("Title = 'Call to order' AND Duration = 900").Length)
+        Assert.AreEqual(1, Main.Data.AgendaGet(0, iMeeting).AgendaItem.Select("Title = 'Call to order' AND Duration = 900").Length)
     End Sub
 
 End Class

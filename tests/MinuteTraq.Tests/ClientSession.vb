@@ -376,6 +376,26 @@ Public Module ClientSession
         Return dsSaved.Meeting.Cast(Of M2Common.DB_1_0.MeetingRow).Single(Function(m) m.MeetingDate = [When]).MeetingID
     End Function
 
+    ''' <summary>Saves an agenda of the meeting whose sections are the titles, numbered in their order (added to the data
+    ''' from the last to the first with bAddedLastFirst), and returns the server's answer.</summary>
+    Public Function AddAgendaOfSections(ByVal iMeetingID As Integer, ByVal aTitles As String(), Optional ByVal bAddedLastFirst As Boolean = False) As M2Common.DB
+        Dim ds As New M2Common.DB With {.EnforceConstraints = False}
+        Dim oAgenda = ds.Agenda.NewAgendaRow
+        oAgenda.MeetingID = iMeetingID
+        oAgenda.OutlineFormatID = Main.Data.Cache.OutlineFormat(0).OutlineFormatID
+        ds.Agenda.AddAgendaRow(oAgenda)
+        For Each i In If(bAddedLastFirst, Enumerable.Range(0, aTitles.Length).Reverse(), Enumerable.Range(0, aTitles.Length))
+            Dim oItem = ds.AgendaItem.NewAgendaItemRow
+            oItem.AgendaID = oAgenda.AgendaID
+            oItem.MinutesItemTypeID = M2Common.MinutesItemType.Section
+            oItem.Title = aTitles(i)
+            oItem.ItemNum = CShort(i + 1)
+            oItem.Sort = oItem.ItemNum
+            ds.AgendaItem.AddAgendaItemRow(oItem)
+        Next
+        Return Main.Data.AgendaUpdate(ds, False)
+    End Function
+
     ''' <summary>A .docx of one paragraph.</summary>
     Public Function WriteDocx(ByVal sText As String) As Byte()
         Using oStream As New IO.MemoryStream

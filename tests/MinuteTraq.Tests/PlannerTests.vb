@@ -170,21 +170,7 @@ Public Class PlannerTests
 
     <Test>
     Public Sub RightClickOnAnAgendaItemSelectsItAndTheTaskPaneShowsIt()
-        Dim ds As New M2Common.DB With {.EnforceConstraints = False}
-        Dim oAgenda = ds.Agenda.NewAgendaRow
-        oAgenda.MeetingID = ClientSession.AddMeeting(Today.AddYears(150).AddMinutes(New Random(Guid.NewGuid.GetHashCode).Next(1, 500000)))
-        oAgenda.OutlineFormatID = Main.Data.Cache.OutlineFormat(0).OutlineFormatID
-        ds.Agenda.AddAgendaRow(oAgenda)
-        For Each sTitle In {"Call to order", "Public comment"}
-            Dim oItem = ds.AgendaItem.NewAgendaItemRow
-            oItem.AgendaID = oAgenda.AgendaID
-            oItem.MinutesItemTypeID = M2Common.MinutesItemType.Section
-            oItem.Title = sTitle
-            oItem.ItemNum = ds.AgendaItem.Count + 1
-            oItem.Sort = oItem.ItemNum
-            ds.AgendaItem.AddAgendaItemRow(oItem)
-        Next
-        Dim dsSaved = Main.Data.AgendaUpdate(ds, False)
+        Dim dsSaved = ClientSession.AddAgendaOfSections(ClientSession.AddMeeting(Today.AddYears(150).AddMinutes(New Random(Guid.NewGuid.GetHashCode).Next(1, 500000))), {"Call to order", "Public comment"})
 
         Main.App.OpenAgenda(CInt(dsSaved.Agenda(0).AgendaID), 0)
         Dim frm As frmAgenda = Main.App.Agenda
