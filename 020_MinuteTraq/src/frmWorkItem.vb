@@ -181,6 +181,8 @@ Public Class frmWorkItem
             moRecord.SetMeetingIDNull()
         Else
             moRecord.MeetingID = cboMeetingID.SelectedValue
+            Dim oMeeting As MeetingRow = Main.Data.Cache.Meeting.FindByMeetingID(moRecord.MeetingID)
+            If moRecord.WorkItemTypeID = M2Common.WorkItemType.Meeting AndAlso moRecord.IsDepartmentIDNull AndAlso oMeeting IsNot Nothing AndAlso Not oMeeting.IsDepartmentIDNull Then moRecord.DepartmentID = oMeeting.DepartmentID
         End If
         If txtDueDate.IsEmpty Then
             moRecord.SetDueDateNull()

@@ -441,6 +441,30 @@ Public Class LegislativeFileTests
         Assert.AreEqual({CLng(frm.Tag)}, frmPlan.gridMain.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Select(Function(r) CLng(r.Cells("ResolutionID").Value)).ToArray())
     End Sub
 
+    ''' <summary>Work Item > New of type Meeting, a meeting chosen and no department: the item takes its meeting's group, and the file saves and opens again.</summary>
+    <Test>
+    Public Sub MeetingWorkItemWithNoDepartmentTakesItsMeetingsAndTheFileSavesAndReopens()
+        Dim oBoxes = ClientSession.AnswerMessageBoxes(DialogResult.OK)
+        Dim oMeeting = ClientSession.SaveMeeting(Today.AddDays(20))
+        Dim frm = SavedNewFile()
+        ClientSession.OnShown(Of frmWorkItem)(Sub(f)
+                                                  f.cboWorkItemTypeID.SelectedValue = CByte(M2Common.WorkItemType.Meeting)
+                                                  f.cboMeetingID.SelectedValue = oMeeting.MeetingID
+                                                  f.txtDescription.Text = "Council vote"
+                                                  f.cmdOK.PerformClick()
+                                              End Sub)
+        ClientSession.ClickTool(frm.tbForm, "WorkItemNew")
+        ClientSession.ClickTool(frm, frm.tbForm, "FileSave")
+        Dim iID = CLng(frm.Tag)
+        frm.Close(True)
+
+        Main.App.OpenResolution(iID, 0, True, Nothing)
+        frm = ClientSession.OpenedForm(Of frmResolution)()
+        Assert.AreEqual(oMeeting.DepartmentID, Main.Data.ResolutionGet(iID).ResolutionApproval.Single.DepartmentID, String.Join(" | ", oBoxes))
+        Assert.AreEqual(1, frm.gridResolutionApproval.Rows.Count, "The file's approvals show the meeting item.")
+        CollectionAssert.IsEmpty(oBoxes)
+    End Sub
+
     ''' <summary>The editor's Complete work item tool stores the step as Completed, the status the workflow reads.</summary>
     <Test>
     Public Sub WorkItemCompletedInTheEditorIsStoredAsCompleted()
