@@ -139,6 +139,10 @@ namespace MinuteTraqServer
                 });
                 if (Limit > 0) rows = rows.Take(Limit);
                 CopyResolutionHeaders(result, rows);
+                // with the found files' rows the callers read from their cache: the work items (the planner's meeting cells,
+                // routing status), sponsors, projects and functions (the lists' columns)
+                foreach (string sTable in new[] { "ResolutionApproval", "ResolutionSponsor", "ResolutionProject", "ResolutionFunction" })
+                    Store.CopyRows(result, result.Resolution.Rows.Cast<DataRow>().SelectMany(r => linked(db.Tables[sTable], "ResolutionID", Convert.ToInt64(r["ResolutionID"]))));
             }
             result.AcceptChanges();
             return result;

@@ -3,9 +3,10 @@ Imports NUnit.Framework
 ''' <summary>
 ''' The work planner and the dashboard opened from the main window's commands (Main.App.OpenPlanner,
 ''' Main.App.OpenDashboard), and the agenda wizard's tree, against the stand-in server (ClientSession):
-''' a file's meeting cell in the planner opens its work item, which is saved; the dashboard lists a file
-''' waiting for the user's approval and approves it; a right click on an agenda item in the tree selects it and the
-''' task pane shows it; the agenda shows the speakers signed up for its meeting. Needs a display (Xvfb).
+''' a file's meeting cell in the planner opens its work item, which is saved, and a new session's planner shows the
+''' stored work item in its cell; the dashboard lists a file waiting for the user's approval and approves it; a right
+''' click on an agenda item in the tree selects it and the task pane shows it; the agenda shows the speakers signed up
+''' for its meeting. Needs a display (Xvfb).
 ''' </summary>
 <TestFixture>
 Public Class PlannerTests
@@ -69,6 +70,34 @@ Public Class PlannerTests
         Dim oSaved = Main.Data.ResolutionGet(iResolution).ResolutionApproval.Select("MeetingID=" & iMeeting)
         Assert.AreEqual(1, oSaved.Length)
         Assert.AreEqual("Council vote", oSaved(0)("Description"))
+        frm.Close()
+    End Sub
+
+    ''' <summary>A new session's planner shows a file's stored work item in its meeting cell, the file not opened in the session.</summary>
+    <Test>
+    Public Sub NewSessionsPlannerShowsTheStoredWorkItemInItsMeetingCell()
+        Dim sTitle = "Planned " & Guid.NewGuid.ToString
+        Dim ds As New M2Common.DB
+        Dim oStep = ds.ResolutionApproval.NewResolutionApprovalRow
+        oStep.ResolutionID = AddResolution(sTitle)
+        oStep.MeetingID = ClientSession.AddMeeting(Today.AddDays(10).AddMinutes(New Random(Guid.NewGuid.GetHashCode).Next(1, 1400)))
+        oStep.StageNum = 1
+        oStep.Description = "Council vote"
+        oStep.WorkItemTypeID = M2Common.WorkItemType.Meeting
+        oStep.ResolutionApprovalStatusID = M2Common.ResolutionApprovalStatus.Pending
+        ds.ResolutionApproval.AddResolutionApprovalRow(oStep)
+        Main.Data.ResolutionUpdate(ds)
+        Main.App.Disconnect()
+        Main.App.ConnectTo(False, ClientSession.Server, "master", 100000, "admin", "admin")
+
+        Main.App.OpenPlanner(0)
+        Dim frm As frmPlanner = Main.App.Planner
+        ClientSession.DoEvents()
+        frm.cboMeetingGroups.Value = Nothing
+        frm.cboMeetingGroups.ParseAndValidate()
+        frm.txtText.Text = sTitle
+        ClickOn(frm.cmdRefresh)
+        Assert.AreEqual("Council vote", frm.gridMain.Rows(0).Cells("MeetingID-" & oStep.MeetingID).Value)
         frm.Close()
     End Sub
 
