@@ -59,7 +59,7 @@ Partial Public Class frmMinutes
     ''' the speaker queue with the minutes' speakers.
     ''' </summary>
     Private Sub timEBRefresh_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles timEBRefresh.Tick
-        ' The status update pumps messages, so a slow tick must not start another one.
+        ' A slow tick must not start another one.
         If mfInRefresh Then Return
         mfInRefresh = True
         Try

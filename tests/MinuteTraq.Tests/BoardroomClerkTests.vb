@@ -229,6 +229,40 @@ Public Class BoardroomClerkTests
         Assert.IsFalse(oStart.Checked)
     End Sub
 
+    ''' <summary>
+    ''' File > Exit with the boardroom started from the Minutes Maker, clicked while the boardroom's refresh tick runs (ten a
+    ''' second): the program ends, Main's Application.Run of the main window returns.
+    ''' </summary>
+    <Test>
+    Public Sub FileExitWithTheBoardroomRunningEndsTheProgram()
+        Dim oMinutes = MinutesMakerTests.OpenNewMinutes()
+        ClientSession.OnShown(Of frmEBStart)(Sub(f) f.cmdStart.PerformClick())
+        ClientSession.ClickTool(oMinutes, oMinutes.tbForm, "MinutesEBStart")
+        Dim oMain As frmMain = Main.App.MainForm
+        Dim oToolClick = CType(GetType(Infragistics.Win.UltraWinToolbars.UltraToolbarsManager).GetField("ToolClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(oMain.tbMain), [Delegate])
+        ' The click waits in the queue while the tick runs (raised with no DoEvents after it, which would take the quit message).
+        oMain.BeginInvoke(Sub()
+                              oMain.BeginInvoke(Sub() oToolClick.DynamicInvoke(oMain.tbMain, New Infragistics.Win.UltraWinToolbars.ToolClickEventArgs(oMain.tbMain.Tools("FileExit"), Nothing)))
+                              GetType(Timer).GetMethod("OnTick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(oMinutes.timEBRefresh, {EventArgs.Empty})
+                          End Sub)
+        ' Run as Main runs the main window; one still running 30 s later is ended here.
+        Dim oRun As New ApplicationContext(oMain)
+        Dim fEnded = True
+        Dim oGuard As New Timer With {.Interval = 30000}
+        AddHandler oGuard.Tick, Sub()
+                                    fEnded = False
+                                    oGuard.Stop()
+                                    oRun.MainForm = Nothing
+                                    oRun.ExitThread()
+                                End Sub
+        oGuard.Start()
+        ClientSession.AnswerMessageBoxes(DialogResult.No)
+        Application.Run(oRun)
+        oGuard.Dispose()
+        Assert.IsTrue(fEnded, "The program ended.")
+        Assert.IsFalse(Main.Data.Connected)
+    End Sub
+
     ''' <summary>The member's voter finds the boardroom on this machine and signs in.</summary>
     Private Sub SignInVoter()
         Main.App.UpdateEBServerIPFile("127.0.0.1")

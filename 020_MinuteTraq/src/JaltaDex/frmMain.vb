@@ -298,7 +298,9 @@ Partial Public Class frmMain
             If oPanel.Visible <> Visible Then
                 oPanel.Visible = Visible
             End If
-            Application.DoEvents()
+            ' Refreshed, not pumped: the boardroom's refresh tick calls this ten times a second, and a File > Exit
+            ' handled inside a DoEvents here lost Mono's quit message, so the program kept running.
+            sbMain.Refresh()
         End If
     End Sub
 
