@@ -249,6 +249,9 @@ Partial Public Class frmMinutes
     End Sub
 
     Private Sub txtTitle_Validated(sender As System.Object, e As System.EventArgs) Handles txtTitle.Validated
+        ' Mono's form close validates every control, Windows' only the focused one: a title box the user is not in
+        ' (the focus in the tree after a pick) saves nothing, so the close stamps no Start.
+        If Not txtTitle.ContainsFocus Then Exit Sub
         ' With Tallerio Platform integration on, a title change also saves the record right away
         ' instead of only the editor.
         If App.TallerioPlatformIntegrationEnabled = True Then

@@ -109,6 +109,23 @@ Public Class MinutesMakerTests
         Assert.AreEqual(1, Main.Data.MinutesGet(0, iMeeting).MinutesItem.Count, "The item was saved.")
     End Sub
 
+    ''' <summary>A saved item with no Start picked in the tree, then the Minutes Maker closed: nothing is asked and no Start is stored.</summary>
+    <Test>
+    Public Sub ClosedAfterAPickTheMinutesMakerAsksNothingAndStoresNoStart()
+        Dim oMinutes = OpenNewMinutes()
+        Dim iMeeting = oMinutes.dsMain.Minutes.Single().MeetingID
+        ClientSession.ClickTool(oMinutes.tbForm, "MinutesAddStatement")
+        ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
+        oMinutes.treeMain.Focus()
+        oMinutes.treeMain.Nodes(0).Selected = True
+        ClientSession.DoEvents()
+        Dim lMessages = ClientSession.AnswerMessageBoxes(DialogResult.Yes)
+        oMinutes.Close()
+        ClientSession.DoEvents()
+        CollectionAssert.IsEmpty(lMessages, "Nothing is asked.")
+        Assert.IsTrue(Main.Data.MinutesGet(0, iMeeting).MinutesItem.Single().IsStartNull, "No Start is stored.")
+    End Sub
+
     ''' <summary>Minutes holding a speaker signed up (as the kiosk signs up) for their item close unchanged without asking.</summary>
     <Test>
     Public Sub MinutesWithASignedUpSpeakerCloseUnchangedWithoutAsking()
