@@ -474,7 +474,7 @@ namespace Infragistics.Win.UltraWinGrid
     public class UltraGridColumn
     {
         readonly ColumnHeader header = new ColumnHeader();
-        bool hidden; int width; Activation activation; string format; object valueList; Appearance cellAppearance;
+        bool hidden; int width; Activation activation; string format; object valueList; Appearance cellAppearance; ColumnStyle style;
         internal event EventHandler Changed;
         /// <summary>A column; it counts as unbound until bound data holds a field of its key.</summary>
         public UltraGridColumn(string key) { Key = key; IsUnbound = true; header.Column = this; header.Changed += (s, e) => Raise(); }
@@ -500,7 +500,7 @@ namespace Infragistics.Win.UltraWinGrid
         public Infragistics.Win.AutoCompleteMode AutoCompleteMode { get; set; }
         public ExcludeFromColumnChooser ExcludeFromColumnChooser { get; set; }
         public string ColumnChooserCaption { get; set; }
-        public ColumnStyle Style { get; set; }
+        public ColumnStyle Style { get { return style; } set { style = value; Raise(); } }
         public Type DataType { get; set; } = typeof(string);
         public bool IsBound { get { return !IsUnbound; } }
         internal bool IsUnbound { get; set; }

@@ -290,8 +290,9 @@ namespace Infragistics.Win.UltraWinGrid
                     ApplyColumnTo(c, dc);
                 }
                 // Mono's view sorts its columns by DisplayIndex after each one is set, putting the two holding the same index in no fixed
-                // order, and numbers them anew: each column in turn is put past the last one (no tie), which leaves them in this order
-                foreach (var c in wanted) { var dc = View.Columns[c.Key]; if (dc != null) dc.DisplayIndex = View.Columns.Count; }
+                // order, and numbers them anew: each column in turn is put past the last one (no tie), which leaves them in this order,
+                // the hidden ones after the shown (Mono's view, a click moving to another row, counted the hidden columns before the cell as shown and scrolled it from under the mouse)
+                foreach (var c in wanted.OrderBy(c => c.Hidden)) { var dc = View.Columns[c.Key]; if (dc != null) dc.DisplayIndex = View.Columns.Count; }
                 if (View.DataSource != list) View.DataSource = list;
                 ApplyOverride();
                 View.ResumeLayout();
@@ -319,7 +320,8 @@ namespace Infragistics.Win.UltraWinGrid
         {
             if (initializing || configuring || c.Band != layout.Bands[0]) return;
             var dc = View.Columns[c.Key];
-            if (dc == null) { ConfigureView(); return; }
+            if (dc is DataGridViewTextBoxColumn && c.Style == ColumnStyle.Button) { View.Columns.Remove(dc); dc = null; } // a Style set once the column was made: its view column a button one
+            if (dc == null || dc.Visible == c.Hidden) { ConfigureView(); return; }
             ApplyColumnTo(c, dc);
             FitHeaders();
         }

@@ -33,17 +33,23 @@ Public Class PlannerTests
         ClientSession.DoEvents()
     End Sub
 
-    ''' <summary>Raises an event of the grid as the grid itself does (ClickCellButton: a click on a cell's button).</summary>
-    Private Shared Sub RaiseEvent_(ByVal Target As Object, ByVal EventName As String, ByVal e As EventArgs)
-        Dim oField = Target.GetType.GetField(EventName, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-        DirectCast(oField.GetValue(Target), [Delegate]).DynamicInvoke(Target, e)
+    ''' <summary>Clicks a grid's cell as the user's mouse does (pressed, released and clicked amid the cell, scrolled into view if it is not shown).</summary>
+    Private Shared Sub ClickCell(ByVal Grid As Infragistics.Win.UltraWinGrid.UltraGrid, ByVal iRow As Integer, ByVal sColumn As String)
+        Dim oView = Grid.Controls.OfType(Of DataGridView).Single
+        Dim iColumn = oView.Columns(sColumn).Index
+        If oView.GetCellDisplayRectangle(iColumn, iRow, False).Right > oView.ClientSize.Width Then oView.FirstDisplayedScrollingColumnIndex = iColumn
+        Dim oAt = oView.GetCellDisplayRectangle(iColumn, iRow, False)
+        For Each sEvent In {"OnMouseDown", "OnMouseUp", "OnMouseClick"}
+            GetType(DataGridView).GetMethod(sEvent, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(oView, {New MouseEventArgs(MouseButtons.Left, 1, oAt.X + oAt.Width \ 2, oAt.Y + oAt.Height \ 2, 0)})
+        Next
         ClientSession.DoEvents()
     End Sub
 
     <Test>
     Public Sub PlannerMeetingCellOpensTheFilesWorkItemWhichIsSaved()
         Dim sTitle = "Planned " & Guid.NewGuid.ToString
-        Dim iResolution = AddResolution(sTitle)
+        AddResolution(sTitle)
+        AddResolution(sTitle)
         Dim iMeeting = ClientSession.AddMeeting(Today.AddDays(10).AddMinutes(New Random(Guid.NewGuid.GetHashCode).Next(1, 1400)))
 
         Main.App.OpenPlanner(0)
@@ -54,8 +60,8 @@ Public Class PlannerTests
         frm.cboMeetingGroups.ParseAndValidate()
         frm.txtText.Text = sTitle
         ClickOn(frm.cmdRefresh)
-        Assert.AreEqual(1, frm.gridMain.Rows.Count, "The planner lists the file found.")
-        Dim oCell = frm.gridMain.Rows(0).Cells("MeetingID-" & iMeeting)
+        Assert.AreEqual(2, frm.gridMain.Rows.Count, "The planner lists the files found.")
+        Dim iResolution = CLng(frm.gridMain.Rows(1).Cells("ResolutionID").Value)
 
         Dim fMeeting As Boolean
         ClientSession.OnShown(Of frmWorkItem)(Sub(f)
@@ -63,7 +69,7 @@ Public Class PlannerTests
                                                   f.txtDescription.Text = "Council vote"
                                                   f.cmdOK.PerformClick()
                                               End Sub)
-        RaiseEvent_(frm.gridMain, "ClickCellButton", New Infragistics.Win.UltraWinGrid.CellEventArgs(oCell))
+        ClickCell(frm.gridMain, 1, "MeetingID-" & iMeeting) ' the second file's cell: the click moves to another row
 
         Assert.IsTrue(fMeeting, "The work item takes the file to the cell's meeting.")
         Dim oSaved = Main.Data.ResolutionGet(iResolution).ResolutionApproval.Select("MeetingID=" & iMeeting)
