@@ -398,6 +398,8 @@ namespace Infragistics.Win.UltraWinGrid
         }
         /// <summary>Like the real grid, rows are filtered once the code that changed the data returns (or reads the rows first), not amid the change.</summary>
         internal void FilterLater() { if (!filtersPending && IsHandleCreated) BeginInvoke((Action)(() => { if (!IsDisposed) FilterPending(); })); filtersPending = true; }
+        /// <summary>What waited for the handle (a grid on a page not shown yet) is filtered and initialized once the grid has one.</summary>
+        protected override void OnHandleCreated(EventArgs e) { base.OnHandleCreated(e); if (filtersPending) { filtersPending = false; FilterLater(); } }
         internal void FilterPending()
         {
             var init = initPending.Where(r => rows.Items.Contains(r)).ToList();

@@ -488,6 +488,18 @@ Public Class ToolFormsTests
         Assert.IsTrue(Main.Data.LetterGet(0, iMinutes, 0).Letter.Single.SignOff, "Save keeps the sign-off sheet.")
     End Sub
 
+    ''' <summary>Letter Factory: the first letter picked shows its item, the file, on the Letter page (not a blank row).</summary>
+    <Test>
+    Public Sub LetterFactoryShowsTheFirstLetterPickedWithItsItem()
+        Dim sKey As String = Guid.NewGuid.ToString("N").Substring(0, 10), iFile, iMinutes As Integer
+        Dim frm = OpenLettersWithAFileLetter(sKey, iFile, iMinutes)
+        frm.treeMain.GetNodeByKey("L" & Main.Data.LetterGet(0, iMinutes, 0).Letter.Single.LetterID).Selected = True
+        ClientSession.DoEvents()
+        Dim oView = frm.gridLetterItem.Controls.OfType(Of DataGridView).Single
+        Dim aShown = oView.Rows.Cast(Of DataGridViewRow).Where(Function(r) r.Visible).Select(Function(r) CStr(r.Cells("Title").FormattedValue)).ToArray
+        CollectionAssert.AreEqual({"Rezoning " & sKey}, aShown)
+    End Sub
+
     <Test>
     Public Sub DiagnosticConsoleShowsTheLinesTheProgramAdds()
         ' Help > Debug Mode opens the console only in expert mode (-ExpertMode), which the test host is not.
