@@ -300,7 +300,8 @@ namespace MinuteTraqServer
         /// <summary>
         /// Saves the added, changed and deleted rows of a client's DataSet. Added rows get keys of
         /// the server (and rows that point at them through the DataSet's relations follow); a changed
-        /// row with no file (FileData columns) keeps the stored one. Returns the rows as saved.
+        /// row with no file (FileData columns) keeps the stored one. Returns the rows as saved, and the
+        /// unchanged rows sent (such as the record the changes belong to) as stored.
         /// </summary>
         public DB_1_0 Update(DataSet ds, int userId)
         {
@@ -353,7 +354,14 @@ namespace MinuteTraqServer
                     var saved = new List<DataRow>();
                     foreach (DataRow r in t.Rows.Cast<DataRow>().ToList())
                     {
-                        if (r.RowState == DataRowState.Unchanged || r.RowState == DataRowState.Detached) continue;
+                        if (r.RowState == DataRowState.Detached) continue;
+                        if (r.RowState == DataRowState.Unchanged)
+                        {
+                            // sent unchanged so the receiver knows which record the changes belong to: back as stored
+                            DataRow stored = pk.Length == 0 ? null : st.Rows.Find(pk.Select(c => ToColumnType(c, r[c.ColumnName])).ToArray());
+                            if (stored != null) saved.Add(stored);
+                            continue;
+                        }
                         if (r.RowState == DataRowState.Deleted)
                         {
                             if (pk.Length == 0) continue;

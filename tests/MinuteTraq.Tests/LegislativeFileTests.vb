@@ -532,6 +532,27 @@ Public Class LegislativeFileTests
         CollectionAssert.IsEmpty(oBoxes)
     End Sub
 
+    ''' <summary>Edit > Duplicate of a file window: the copy's window saves it (a fresh request reads it back) and closes.</summary>
+    <Test>
+    Public Sub DuplicateOfAFileSavesTheCopyAndCloses()
+        Dim oBoxes = ClientSession.AnswerMessageBoxes(DialogResult.Cancel)
+        Dim iID As Long = AddFile("Library hours")
+        Main.App.OpenResolution(iID, 0, True, Nothing)
+        Dim frm = ClientSession.OpenedForm(Of frmResolution)()
+        ClientSession.ClickTool(frm.tbForm, "EditDuplicate")
+        Dim frmCopy = ClientSession.OpenedForm(Of frmResolution)()
+        Assert.AreNotSame(frm, frmCopy, "The copy opens in a window of its own.")
+        ClientSession.ClickTool(frmCopy, frmCopy.tbForm, "FileSave")
+        frmCopy.Close()
+        ClientSession.DoEvents()
+
+        CollectionAssert.IsEmpty(oBoxes)
+        Assert.IsTrue(frmCopy.IsDisposed, "The copy's window closes.")
+        Dim oCopy = Main.Data.ResolutionGet(CLng(frmCopy.Tag)).Resolution.FindByResolutionID(CLng(frmCopy.Tag))
+        Assert.AreNotEqual(iID, oCopy.ResolutionID)
+        Assert.AreEqual("Library hours", oCopy.ShortTitle)
+    End Sub
+
     ''' <summary>A saved budget line's Source typed over in its cell, then the Save tool: the server keeps the new source.</summary>
     <Test>
     Public Sub BudgetLineSourceChangedInTheGridIsSaved()
