@@ -140,9 +140,11 @@ namespace MinuteTraqServer
                 if (Limit > 0) rows = rows.Take(Limit);
                 CopyResolutionHeaders(result, rows);
                 // with the found files' rows the callers read from their cache: the work items (the planner's meeting cells,
-                // routing status), sponsors, projects and functions (the lists' columns)
-                foreach (string sTable in new[] { "ResolutionApproval", "ResolutionSponsor", "ResolutionProject", "ResolutionFunction" })
+                // routing status), sponsors, projects and functions (the lists' columns), and from the search's data set: the
+                // attachments (the lists' attachments icon and tooltip), without their files
+                foreach (string sTable in new[] { "ResolutionApproval", "ResolutionSponsor", "ResolutionProject", "ResolutionFunction", "Attachment" })
                     Store.CopyRows(result, result.Resolution.Rows.Cast<DataRow>().SelectMany(r => linked(db.Tables[sTable], "ResolutionID", Convert.ToInt64(r["ResolutionID"]))));
+                foreach (DataRow r in result.Attachment.Rows) r["FileData"] = DBNull.Value;
             }
             result.AcceptChanges();
             return result;

@@ -681,6 +681,21 @@ Public Class LegislativeFileTests
         Assert.IsFalse(aShown.Any(Function(s) s.Contains("System.Data")), String.Join(" | ", aShown))
     End Sub
 
+    ''' <summary>Search > Legislative Files: a file with an attachment shows the attachments' icon, its tooltip naming the attachment and its format.</summary>
+    <Test>
+    Public Sub SearchListShowsAFilesAttachmentsByIconAndTooltip()
+        Dim sKey = Guid.NewGuid.ToString("N").Substring(0, 10)
+        AddAttachment(AddFile("Parks budget " & sKey))
+        Main.App.OpenResolutionList(0)
+        Dim oList = ClientSession.OpenedForm(Of frmResolutionList)()
+        oList.txtText.Text = sKey
+        oList.cmdRefresh.PerformClick()
+        ClientSession.DoEvents()
+        Dim oCell = oList.gridMain.Rows.Single.Cells("AttachmentCount")
+        Assert.IsInstanceOf(Of System.Drawing.Image)(oCell.Value, "The attachments' icon shows.")
+        Assert.AreEqual("Site plan (txt)", oCell.ToolTipText)
+    End Sub
+
     ''' <summary>Search > Legislative Files: a date typed into the date box, the box not left, is searched with by the toolbar's Refresh List.</summary>
     <Test>
     Public Sub SearchListRefreshedFromTheToolbarSearchesWithTheDateTypedAndNotLeft()
