@@ -532,6 +532,27 @@ Public Class LegislativeFileTests
         CollectionAssert.IsEmpty(oBoxes)
     End Sub
 
+    ''' <summary>Edit > Duplicate of a file window: the copy's window saves it (a fresh request reads it back) and closes.</summary>
+    <Test>
+    Public Sub DuplicateOfAFileSavesTheCopyAndCloses()
+        Dim oBoxes = ClientSession.AnswerMessageBoxes(DialogResult.Cancel)
+        Dim iID As Long = AddFile("Library hours")
+        Main.App.OpenResolution(iID, 0, True, Nothing)
+        Dim frm = ClientSession.OpenedForm(Of frmResolution)()
+        ClientSession.ClickTool(frm.tbForm, "EditDuplicate")
+        Dim frmCopy = ClientSession.OpenedForm(Of frmResolution)()
+        Assert.AreNotSame(frm, frmCopy, "The copy opens in a window of its own.")
+        ClientSession.ClickTool(frmCopy, frmCopy.tbForm, "FileSave")
+        frmCopy.Close()
+        ClientSession.DoEvents()
+
+        CollectionAssert.IsEmpty(oBoxes)
+        Assert.IsTrue(frmCopy.IsDisposed, "The copy's window closes.")
+        Dim oCopy = Main.Data.ResolutionGet(CLng(frmCopy.Tag)).Resolution.FindByResolutionID(CLng(frmCopy.Tag))
+        Assert.AreNotEqual(iID, oCopy.ResolutionID)
+        Assert.AreEqual("Library hours", oCopy.ShortTitle)
+    End Sub
+
     ''' <summary>A saved budget line's Source typed over in its cell, then the Save tool: the server keeps the new source.</summary>
     <Test>
     Public Sub BudgetLineSourceChangedInTheGridIsSaved()
@@ -658,6 +679,21 @@ Public Class LegislativeFileTests
         Dim aShown = oView.Columns.Cast(Of DataGridViewColumn).Where(Function(c) c.Visible).Select(Function(c) c.Name & "=" & CStr(oView(c.Index, 0).FormattedValue)).ToArray
         CollectionAssert.Contains(aShown, "DepartmentID=" & Main.Data.Cache.Department.FindByDepartmentID(M2Common.Main.Master.CurrentUserPrimeDepartmentID()).DepartmentName)
         Assert.IsFalse(aShown.Any(Function(s) s.Contains("System.Data")), String.Join(" | ", aShown))
+    End Sub
+
+    ''' <summary>Search > Legislative Files: a file with an attachment shows the attachments' icon, its tooltip naming the attachment and its format.</summary>
+    <Test>
+    Public Sub SearchListShowsAFilesAttachmentsByIconAndTooltip()
+        Dim sKey = Guid.NewGuid.ToString("N").Substring(0, 10)
+        AddAttachment(AddFile("Parks budget " & sKey))
+        Main.App.OpenResolutionList(0)
+        Dim oList = ClientSession.OpenedForm(Of frmResolutionList)()
+        oList.txtText.Text = sKey
+        oList.cmdRefresh.PerformClick()
+        ClientSession.DoEvents()
+        Dim oCell = oList.gridMain.Rows.Single.Cells("AttachmentCount")
+        Assert.IsInstanceOf(Of System.Drawing.Image)(oCell.Value, "The attachments' icon shows.")
+        Assert.AreEqual("Site plan (txt)", oCell.ToolTipText)
     End Sub
 
     ''' <summary>Search > Legislative Files: a date typed into the date box, the box not left, is searched with by the toolbar's Refresh List.</summary>
