@@ -445,7 +445,8 @@ Partial Public Class frmResolutionList
                         Main.App.OpenResolution(0L, 0, True, Nothing)
 
                     Case "ResolutionDuplicate"
-                        Main.App.OpenResolution(0L, 0, True, dsMain.Resolution.FindByResolutionID(GetID()))
+                        ' As the file window's Duplicate: the copy is made from the file itself (its record and custom fields, not the list's row).
+                        Main.App.DuplicateRes(Main.Data.ResolutionGet(GetID()).Resolution.FindByResolutionID(GetID()), New ElteVia.RemoteClient.MeetingDocPresentationServiceRemote(Main.Master.ConnectionInfo, Function() Main.Data.Connected).GetCustomFields(GetID()), YesNoPrompt.Prompt)
 
                     Case "ResolutionHistory"
                         Main.App.OpenResolutionHistory(GetID())

@@ -675,6 +675,35 @@ Public Class LegislativeFileTests
         Assert.AreEqual(0, oList.gridMain.Rows.Count, "The file of today is not found from tomorrow on.")
     End Sub
 
+    ''' <summary>
+    ''' Search > Legislative Files, Edit > Duplicate of a found file with a custom field: the copy opens as a new file
+    ''' with the file's titles and custom field, as the file window's Duplicate makes it (no template is chosen).
+    ''' </summary>
+    <Test>
+    Public Sub DuplicateOfAFileFoundInSearchOpensTheFilesCopy()
+        Dim oBoxes = ClientSession.AnswerMessageBoxes(DialogResult.OK)
+        Dim sKey = Guid.NewGuid.ToString("N").Substring(0, 10)
+        Dim iID = AddFile("Parks budget " & sKey, iLegiFileTypeID:=NewLegiFileType("Ward"))
+        Dim ds = Main.Data.ResolutionGet(iID)
+        ds.Resolution(0).UserText1 = "Ward 3"
+        Main.Data.ResolutionUpdate(CType(ds.GetChanges, M2Common.DB))
+        Main.App.OpenResolutionList(0)
+        Dim oList = ClientSession.OpenedForm(Of frmResolutionList)()
+        oList.txtText.Text = sKey
+        oList.cmdRefresh.PerformClick()
+        ClientSession.SelectRow(oList.gridMain, "ResolutionID", CInt(iID))
+        ' A template selector (the old way) is cancelled, so the test ends.
+        Dim oSelector As New Timer With {.Interval = 100, .Enabled = True}
+        AddHandler oSelector.Tick, Sub() Application.OpenForms.OfType(Of frmTemplateSelect).ToList.ForEach(Sub(f) f.cmdCancel.PerformClick())
+        ClientSession.ClickTool(oList.tbForm, "ResolutionDuplicate")
+        oSelector.Dispose()
+
+        Dim frm = ClientSession.OpenedForm(Of frmResolution)()
+        Assert.AreEqual("Parks budget " & sKey, frm.txtShortTitle.Text, "The copy has the file's data. " & String.Join(" | ", oBoxes))
+        Assert.AreEqual("Ward 3", frm.txtUserText1.Text)
+        Assert.IsNull(frm.Tag, "The copy is a new file.")
+    End Sub
+
     ''' <summary>Links: the Doc ID and link type typed into a new link row link the related file, saved with the file.</summary>
     <Test>
     Public Sub DocIDTypedIntoANewLinkRowLinksTheRelatedFile()
