@@ -135,6 +135,7 @@ Partial Class frmLegalNotice
         Me.txtPublish.DateFormat = "M/d/yyyy h:mm tt"
         Me.txtPublish.Location = New System.Drawing.Point(136, 88)
         Me.txtPublish.Name = "txtPublish"
+        Me.txtPublish.RequiredField = True
         Me.txtPublish.Size = New System.Drawing.Size(160, 21)
         Me.txtPublish.TabIndex = 6
         '

@@ -278,6 +278,22 @@ Public Class LegislationFormsTests
         Assert.IsTrue(frm.IsDisposed, "The untouched notice closes without asking.")
     End Sub
 
+    ''' <summary>A notice saved with no Publish date is refused at the date, as at its other required fields, and not stored.</summary>
+    <Test>
+    Public Sub LegalNoticeWithNoPublishDateIsRefusedAndNotStored()
+        Dim iTypeID = NewLegalNoticeType()
+        Main.App.OpenLegalNotice(0)
+        Dim frm = OpenedForm(Of frmLegalNotice)()
+        Dim sTitle = UniqueName("Notice")
+        frm.txtShortTitle.Text = sTitle
+        frm.cboLegalNoticeTypeID.SelectedValue = iTypeID
+        frm.cboLegalNoticeStatusID.SelectedIndex = 0
+        frm.cmdOK.PerformClick()
+
+        AssertRefused(frm, frm.txtPublish, "Required Field")
+        Assert.AreEqual(0, Main.Data.LegalNoticeFind(sTitle, "", Nothing, Nothing, "", 0, "").LegalNotice.Count, "Nothing is stored.")
+    End Sub
+
     <Test>
     Public Sub NewPublicHearingFromTheListIsSavedOnTheServer()
         Main.App.OpenPublicHearingList()
