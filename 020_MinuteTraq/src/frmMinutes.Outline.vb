@@ -121,7 +121,9 @@ Partial Class frmMinutes
             AndAlso oItem.IsVoteResultIDNull Then
             problems.Add("No vote result")
         End If
-        Dim sError As String = String.Join("; ", problems)
+        ' An error's RowError starts with "E" (a warning's with another letter), which GetFirstError
+        ' and RefreshDetailError read as its kind and do not show; an "E" error blocks the save.
+        Dim sError As String = If(problems.Count = 0, "", "E" & String.Join("; ", problems))
         If oItem.RowError <> sError Then oItem.RowError = sError
         If Recurse Then
             For Each oChild As MinutesItemRow In dsMain.MinutesItem.Select("ParentItemID=" & oItem.MinutesItemID, "ItemNum")

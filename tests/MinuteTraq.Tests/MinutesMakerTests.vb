@@ -126,6 +126,38 @@ Public Class MinutesMakerTests
         Assert.IsTrue(Main.Data.MinutesGet(0, iMeeting).MinutesItem.Single().IsStartNull, "No Start is stored.")
     End Sub
 
+    ''' <summary>A motion with votes and no vote result (one asking for the vote picked, then none): its editor reads "No vote result", and the save is refused with it.</summary>
+    <Test>
+    Public Sub AMotionWithVotesAndNoVoteResultShowsTheErrorAndIsNotSaved()
+        Dim ds As New M2Common.DB
+        Dim oResult = ds.VoteResult.NewVoteResultRow
+        oResult.VoteResultID = -1
+        oResult.MinutesItemTypeID = CByte(M2Common.MinutesItemType.Motion)
+        oResult.VoteResultName = ClientSession.UniqueName("Carried")
+        oResult.VoteResultRoutingID = M2Common.VoteResultRouting.NoRerouting
+        oResult.RequireVoteInfo = True
+        ds.VoteResult.AddVoteResultRow(oResult)
+        Dim iResult = Main.Data.VoteResultUpdate(ds).VoteResult.Single().VoteResultID
+        Dim iMeeting = EditorFormsTests.AddMeetingOfNewGroup()
+        Dim oMinutes = OpenNewMinutes(iMeeting)
+        ClientSession.ClickTool(oMinutes.tbForm, "MinutesAddRollCall")
+        ClientSession.ClickTool(oMinutes.tbForm, "MinutesFillAttendance")
+        ClientSession.ClickTool(oMinutes.tbForm, "MinutesTreeAllPresent")
+        ClientSession.ClickTool(oMinutes.tbForm, "MinutesAddMotion")
+        oMinutes.treeMain.Nodes(1).Selected = True
+        ClientSession.DoEvents()
+        oMinutes.cboVoteResultID.Value = iResult
+        ClientSession.DoEvents()
+        oMinutes.cboVoteResultID.Value = Nothing
+        ClientSession.DoEvents()
+        Assert.AreEqual(1, oMinutes.dsMain.MinutesItemVote.Count, "The motion has its vote.")
+        Assert.AreEqual("No vote result", oMinutes.lblDetailError.Text)
+        Dim lMessages = ClientSession.AnswerMessageBoxes(DialogResult.OK)
+        ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
+        StringAssert.Contains("Motion: No vote result", String.Join(" | ", lMessages))
+        Assert.AreEqual(0, Main.Data.MinutesGet(0, iMeeting).MinutesItem.Count, "Nothing is saved.")
+    End Sub
+
     ''' <summary>Minutes holding a speaker signed up (as the kiosk signs up) for their item close unchanged without asking.</summary>
     <Test>
     Public Sub MinutesWithASignedUpSpeakerCloseUnchangedWithoutAsking()
