@@ -237,7 +237,8 @@ Partial Public Class frmLetters
 
         Me.gridLetters.DrawFilter = New NoRowBorders_DrawFilter
 
-        SetSplitWidth(pnlNavigator, Main.App.LetterWizardSplitWidth, pnlDetails, splitTree.MinExtra)
+        ' Until a close has stored the width (0, a new user), the designer's stays.
+        If Main.App.LetterWizardSplitWidth > 0 Then SetSplitWidth(pnlNavigator, Main.App.LetterWizardSplitWidth, pnlDetails, splitTree.MinExtra)
 
         ' The lookup tables are merged before RefreshValueLists, which builds the value lists
         ' from them.

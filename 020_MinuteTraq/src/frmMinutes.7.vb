@@ -122,9 +122,10 @@ Partial Public Class frmMinutes
         dsMain.Merge(Main.Data.Cache.UserAccount)
         dsMain.Merge(Main.Data.Cache.LegiFileType)
 
-        ' The split sizes and title options restored here are written back in OnClosed.
-        SetSplitWidth(Me.pnlNavigator, Main.App.MinutesMakerSplitWidth, Me.pnlDetails, Me.splitTree.MinExtra)
-        SetSplitHeight(Me.pnlVote, Main.App.MinutesMakerSplitHeight, Me.pnlComments, Me.splitVote.MinExtra)
+        ' The split sizes and title options restored here are written back in OnClosed; until a close
+        ' has stored them (0, a new user), the designer's split sizes stay.
+        If Main.App.MinutesMakerSplitWidth > 0 Then SetSplitWidth(Me.pnlNavigator, Main.App.MinutesMakerSplitWidth, Me.pnlDetails, Me.splitTree.MinExtra)
+        If Main.App.MinutesMakerSplitHeight > 0 Then SetSplitHeight(Me.pnlVote, Main.App.MinutesMakerSplitHeight, Me.pnlComments, Me.splitVote.MinExtra)
         mfViewFullTitle = Main.App.MinutesMakerViewFullTitle
         mfViewWrapTitle = Main.App.MinutesMakerViewWrapTitle
 

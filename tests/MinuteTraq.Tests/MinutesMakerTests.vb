@@ -158,6 +158,43 @@ Public Class MinutesMakerTests
         Assert.AreEqual(0, Main.Data.MinutesGet(0, iMeeting).MinutesItem.Count, "Nothing is saved.")
     End Sub
 
+    ''' <summary>Clicks the node as the mouse does: the control that the form shows at the node's place gets the button's press and release.</summary>
+    Private Shared Sub ClickNode(oForm As Form, oNode As TreeNode)
+        Dim oAt = oNode.TreeView.PointToScreen(New Drawing.Point(oNode.Bounds.X + 4, oNode.Bounds.Y + oNode.Bounds.Height \ 2))
+        Dim oHit As Control = oForm
+        Do
+            Dim oChild = oHit.GetChildAtPoint(oHit.PointToClient(oAt), GetChildAtPointSkip.Invisible)
+            If oChild Is Nothing Then Exit Do
+            oHit = oChild
+        Loop
+        Dim oLocal = oHit.PointToClient(oAt)
+        For Each iMessage In {&H201, &H202} ' WM_LBUTTONDOWN, WM_LBUTTONUP
+            GetType(Control).GetMethod("WndProc", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(oHit, {Message.Create(oHit.Handle, iMessage, New IntPtr(If(iMessage = &H201, 1, 0)), New IntPtr(oLocal.Y << 16 Or oLocal.X))})
+        Next
+        ClientSession.DoEvents()
+    End Sub
+
+    ''' <summary>A new user's first Minutes Maker and Letter Factory (no split size stored yet) show the outline tree, and a click on a node picks it.</summary>
+    <Test>
+    Public Sub ANewUsersFirstMinutesMakerAndLetterFactoryPickTheNodeClickedInTheTree()
+        ' what a new user's options give
+        Main.App.MinutesMakerSplitWidth = 0
+        Main.App.MinutesMakerSplitHeight = 0
+        Main.App.LetterWizardSplitWidth = 0
+        Dim oMinutes = OpenNewMinutes()
+        ClientSession.ClickTool(oMinutes.tbForm, "MinutesAddStatement")
+        ClientSession.ClickTool(oMinutes.tbForm, "MinutesAddMotion")
+        ClickNode(oMinutes, oMinutes.treeMain.Nodes(0))
+        Assert.AreEqual("Statement", oMinutes.txtTitle.Text, "The click picks the statement.")
+        ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
+        Main.App.OpenLetters(oMinutes.dsMain.Minutes.Single().MinutesID, 0)
+        Dim oLetters As frmLetters = Main.App.Letters
+        ClientSession.DoEvents()
+        Dim oNode = oLetters.treeMain.Nodes(2)
+        ClickNode(oLetters, oNode)
+        Assert.AreSame(oNode, oLetters.treeMain.ActiveNode, "The click picks the node.")
+    End Sub
+
     ''' <summary>Minutes holding a speaker signed up (as the kiosk signs up) for their item close unchanged without asking.</summary>
     <Test>
     Public Sub MinutesWithASignedUpSpeakerCloseUnchangedWithoutAsking()
