@@ -267,7 +267,8 @@ namespace MinuteTraqServer
         /// <summary>
         /// What the agenda or minutes wizard works on: the document with its items, the meeting, and
         /// (as the filter asks) the meeting's legislative files of the given statuses, its public
-        /// hearings and communications; for an agenda, also what AgendaGet adds, for minutes the file numbers in use.
+        /// hearings and communications; for an agenda, also what AgendaGet adds, for minutes the file numbers in use
+        /// and the legal notices and work items of the minutes' files.
         /// </summary>
         private DB_1_0 Wizard(string table, int id, int MeetingID, string ResStatus, MeetingFilter filter)
         {
@@ -308,11 +309,13 @@ namespace MinuteTraqServer
                         Store.CopyRows(result, Live(db.PublicHearing).Where(r => ToInt(r["MeetingID"]) == iMeeting));
                     if (filter == MeetingFilter.All)
                         Store.CopyRows(result, Live(db.Communication).Where(r => ToInt(r["MeetingID"]) == iMeeting));
-                    // the legal notices made for the minutes' files (the Minutes Maker shows each item's notice)
+                    // the legal notices made for the minutes' files (the Minutes Maker shows each item's notice), and
+                    // the files' work items (an item's Edit Work Items link finds those it added, and numbers a new one's stage)
                     if (table == "Minutes")
                     {
                         var fileIds = new HashSet<int>(result.Resolution.Rows.Cast<DataRow>().Concat(result.MinutesItem.Rows.Cast<DataRow>()).Select(r => ToInt(r["ResolutionID"])));
                         CopyWithoutFiles(result, Live(db.LegalNotice).Where(r => fileIds.Contains(ToInt(r["OriginResolutionID"]))));
+                        Store.CopyRows(result, Live(db.ResolutionApproval).Where(r => fileIds.Contains(ToInt(r["ResolutionID"]))));
                     }
                 }
             }

@@ -158,10 +158,10 @@ Public Class MinutesMakerTests
         Assert.AreEqual(0, Main.Data.MinutesGet(0, iMeeting).MinutesItem.Count, "Nothing is saved.")
     End Sub
 
-    ''' <summary>Clicks the node as the mouse does: the control that the form shows at the node's place gets the button's press and release.</summary>
-    Private Shared Sub ClickNode(oForm As Form, oNode As TreeNode)
-        Dim oAt = oNode.TreeView.PointToScreen(New Drawing.Point(oNode.Bounds.X + 4, oNode.Bounds.Y + oNode.Bounds.Height \ 2))
-        Dim oHit As Control = oForm
+    ''' <summary>Clicks the control's point as the mouse does: the control that its form shows there gets the button's press and release.</summary>
+    Private Shared Sub ClickAt(oControl As Control, oPoint As Drawing.Point)
+        Dim oAt = oControl.PointToScreen(oPoint)
+        Dim oHit As Control = oControl.FindForm()
         Do
             Dim oChild = oHit.GetChildAtPoint(oHit.PointToClient(oAt), GetChildAtPointSkip.Invisible)
             If oChild Is Nothing Then Exit Do
@@ -174,6 +174,11 @@ Public Class MinutesMakerTests
         ClientSession.DoEvents()
     End Sub
 
+    ''' <summary>Clicks the node as the mouse does.</summary>
+    Private Shared Sub ClickNode(oNode As TreeNode)
+        ClickAt(oNode.TreeView, New Drawing.Point(oNode.Bounds.X + 4, oNode.Bounds.Y + oNode.Bounds.Height \ 2))
+    End Sub
+
     ''' <summary>A new user's first Minutes Maker and Letter Factory (no split size stored yet) show the outline tree, and a click on a node picks it.</summary>
     <Test>
     Public Sub ANewUsersFirstMinutesMakerAndLetterFactoryPickTheNodeClickedInTheTree()
@@ -184,15 +189,55 @@ Public Class MinutesMakerTests
         Dim oMinutes = OpenNewMinutes()
         ClientSession.ClickTool(oMinutes.tbForm, "MinutesAddStatement")
         ClientSession.ClickTool(oMinutes.tbForm, "MinutesAddMotion")
-        ClickNode(oMinutes, oMinutes.treeMain.Nodes(0))
+        ClickNode(oMinutes.treeMain.Nodes(0))
         Assert.AreEqual("Statement", oMinutes.txtTitle.Text, "The click picks the statement.")
         ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
         Main.App.OpenLetters(oMinutes.dsMain.Minutes.Single().MinutesID, 0)
         Dim oLetters As frmLetters = Main.App.Letters
         ClientSession.DoEvents()
         Dim oNode = oLetters.treeMain.Nodes(2)
-        ClickNode(oLetters, oNode)
+        ClickNode(oNode)
         Assert.AreSame(oNode, oLetters.treeMain.ActiveNode, "The click picks the node.")
+    End Sub
+
+    ''' <summary>
+    ''' A file item's work item added through its Edit Work Items link and saved: once the minutes are opened again, the
+    ''' link finds it (Edit Work Items, the item opened), and its OK keeps it the file's only one.
+    ''' </summary>
+    <Test>
+    Public Sub AFileItemsWorkItemIsFoundByItsLinkWhenTheMinutesAreOpenedAgain()
+        Dim iMeeting = ClientSession.AddMeeting(New Date(2300, 1, 1).AddDays(New Random(Guid.NewGuid.GetHashCode).Next(1, 300000)).AddHours(18))
+        Dim iType = ClientSession.NewLegiFileType()
+        NumberingVoteResult(iType) ' a vote result of the file's type shows the item's vote and its link
+        Dim iFile = LegislativeFileTests.AddFile("Parks levy", iMeeting, 0, iType, M2Common.ResolutionStatus.Submitted)
+        Dim oMinutes = OpenNewMinutes(iMeeting)
+        oMinutes.gridResolutions.Selected.Rows.Add(MTCUtil.InfragisticsUtil.Grid_FindRow(oMinutes.gridResolutions, "ResolutionID", CStr(iFile)))
+        ClientSession.ClickTool(oMinutes.tbForm, "MinutesAddResolution")
+        oMinutes.treeMain.Nodes(0).Selected = True
+        ClientSession.DoEvents()
+        ClientSession.OnShown(Of frmWorkItem)(Sub(f)
+                                                  f.cboUserID.SelectedValue = M2Common.Main.Master.CurrentUser.UserID
+                                                  f.txtDescription.Text = "Review the levy"
+                                                  f.cmdOK.PerformClick()
+                                              End Sub)
+        ClickAt(oMinutes.lnkEditWorkItems, New Drawing.Point(8, 8))
+        ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
+        oMinutes.Close()
+        ClientSession.DoEvents()
+
+        oMinutes = OpenNewMinutes(iMeeting)
+        oMinutes.treeMain.Nodes(0).Selected = True
+        ClientSession.DoEvents()
+        Assert.AreEqual("Edit Work Items", oMinutes.lnkEditWorkItems.Text)
+        Dim sOpened As String = Nothing
+        ClientSession.OnShown(Of frmWorkItem)(Sub(f)
+                                                  sOpened = f.txtDescription.Text
+                                                  f.cmdOK.PerformClick()
+                                              End Sub)
+        ClickAt(oMinutes.lnkEditWorkItems, New Drawing.Point(8, 8))
+        ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
+        Assert.AreEqual("Review the levy", sOpened, "The link opens the stored work item.")
+        Assert.AreEqual(1, Main.Data.ResolutionGet(iFile).ResolutionApproval.Count, "The file has its one work item.")
     End Sub
 
     ''' <summary>Minutes holding a speaker signed up (as the kiosk signs up) for their item close unchanged without asking.</summary>
