@@ -126,6 +126,120 @@ Public Class MinutesMakerTests
         Assert.IsTrue(Main.Data.MinutesGet(0, iMeeting).MinutesItem.Single().IsStartNull, "No Start is stored.")
     End Sub
 
+    ''' <summary>A motion with votes and no vote result (one asking for the vote picked, then none): its editor reads "No vote result", and the save is refused with it.</summary>
+    <Test>
+    Public Sub AMotionWithVotesAndNoVoteResultShowsTheErrorAndIsNotSaved()
+        Dim ds As New M2Common.DB
+        Dim oResult = ds.VoteResult.NewVoteResultRow
+        oResult.VoteResultID = -1
+        oResult.MinutesItemTypeID = CByte(M2Common.MinutesItemType.Motion)
+        oResult.VoteResultName = ClientSession.UniqueName("Carried")
+        oResult.VoteResultRoutingID = M2Common.VoteResultRouting.NoRerouting
+        oResult.RequireVoteInfo = True
+        ds.VoteResult.AddVoteResultRow(oResult)
+        Dim iResult = Main.Data.VoteResultUpdate(ds).VoteResult.Single().VoteResultID
+        Dim iMeeting = EditorFormsTests.AddMeetingOfNewGroup()
+        Dim oMinutes = OpenNewMinutes(iMeeting)
+        ClientSession.ClickTool(oMinutes.tbForm, "MinutesAddRollCall")
+        ClientSession.ClickTool(oMinutes.tbForm, "MinutesFillAttendance")
+        ClientSession.ClickTool(oMinutes.tbForm, "MinutesTreeAllPresent")
+        ClientSession.ClickTool(oMinutes.tbForm, "MinutesAddMotion")
+        oMinutes.treeMain.Nodes(1).Selected = True
+        ClientSession.DoEvents()
+        oMinutes.cboVoteResultID.Value = iResult
+        ClientSession.DoEvents()
+        oMinutes.cboVoteResultID.Value = Nothing
+        ClientSession.DoEvents()
+        Assert.AreEqual(1, oMinutes.dsMain.MinutesItemVote.Count, "The motion has its vote.")
+        Assert.AreEqual("No vote result", oMinutes.lblDetailError.Text)
+        Dim lMessages = ClientSession.AnswerMessageBoxes(DialogResult.OK)
+        ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
+        StringAssert.Contains("Motion: No vote result", String.Join(" | ", lMessages))
+        Assert.AreEqual(0, Main.Data.MinutesGet(0, iMeeting).MinutesItem.Count, "Nothing is saved.")
+    End Sub
+
+    ''' <summary>Clicks the control's point as the mouse does: the control that its form shows there gets the button's press and release.</summary>
+    Private Shared Sub ClickAt(oControl As Control, oPoint As Drawing.Point)
+        Dim oAt = oControl.PointToScreen(oPoint)
+        Dim oHit As Control = oControl.FindForm()
+        Do
+            Dim oChild = oHit.GetChildAtPoint(oHit.PointToClient(oAt), GetChildAtPointSkip.Invisible)
+            If oChild Is Nothing Then Exit Do
+            oHit = oChild
+        Loop
+        Dim oLocal = oHit.PointToClient(oAt)
+        For Each iMessage In {&H201, &H202} ' WM_LBUTTONDOWN, WM_LBUTTONUP
+            GetType(Control).GetMethod("WndProc", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(oHit, {Message.Create(oHit.Handle, iMessage, New IntPtr(If(iMessage = &H201, 1, 0)), New IntPtr(oLocal.Y << 16 Or oLocal.X))})
+        Next
+        ClientSession.DoEvents()
+    End Sub
+
+    ''' <summary>Clicks the node as the mouse does.</summary>
+    Private Shared Sub ClickNode(oNode As TreeNode)
+        ClickAt(oNode.TreeView, New Drawing.Point(oNode.Bounds.X + 4, oNode.Bounds.Y + oNode.Bounds.Height \ 2))
+    End Sub
+
+    ''' <summary>A new user's first Minutes Maker and Letter Factory (no split size stored yet) show the outline tree, and a click on a node picks it.</summary>
+    <Test>
+    Public Sub ANewUsersFirstMinutesMakerAndLetterFactoryPickTheNodeClickedInTheTree()
+        ' what a new user's options give
+        Main.App.MinutesMakerSplitWidth = 0
+        Main.App.MinutesMakerSplitHeight = 0
+        Main.App.LetterWizardSplitWidth = 0
+        Dim oMinutes = OpenNewMinutes()
+        ClientSession.ClickTool(oMinutes.tbForm, "MinutesAddStatement")
+        ClientSession.ClickTool(oMinutes.tbForm, "MinutesAddMotion")
+        ClickNode(oMinutes.treeMain.Nodes(0))
+        Assert.AreEqual("Statement", oMinutes.txtTitle.Text, "The click picks the statement.")
+        ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
+        Main.App.OpenLetters(oMinutes.dsMain.Minutes.Single().MinutesID, 0)
+        Dim oLetters As frmLetters = Main.App.Letters
+        ClientSession.DoEvents()
+        Dim oNode = oLetters.treeMain.Nodes(2)
+        ClickNode(oNode)
+        Assert.AreSame(oNode, oLetters.treeMain.ActiveNode, "The click picks the node.")
+    End Sub
+
+    ''' <summary>
+    ''' A file item's work item added through its Edit Work Items link and saved: once the minutes are opened again, the
+    ''' link finds it (Edit Work Items, the item opened), and its OK keeps it the file's only one.
+    ''' </summary>
+    <Test>
+    Public Sub AFileItemsWorkItemIsFoundByItsLinkWhenTheMinutesAreOpenedAgain()
+        Dim iMeeting = ClientSession.AddMeeting(New Date(2300, 1, 1).AddDays(New Random(Guid.NewGuid.GetHashCode).Next(1, 300000)).AddHours(18))
+        Dim iType = ClientSession.NewLegiFileType()
+        NumberingVoteResult(iType) ' a vote result of the file's type shows the item's vote and its link
+        Dim iFile = LegislativeFileTests.AddFile("Parks levy", iMeeting, 0, iType, M2Common.ResolutionStatus.Submitted)
+        Dim oMinutes = OpenNewMinutes(iMeeting)
+        oMinutes.gridResolutions.Selected.Rows.Add(MTCUtil.InfragisticsUtil.Grid_FindRow(oMinutes.gridResolutions, "ResolutionID", CStr(iFile)))
+        ClientSession.ClickTool(oMinutes.tbForm, "MinutesAddResolution")
+        oMinutes.treeMain.Nodes(0).Selected = True
+        ClientSession.DoEvents()
+        ClientSession.OnShown(Of frmWorkItem)(Sub(f)
+                                                  f.cboUserID.SelectedValue = M2Common.Main.Master.CurrentUser.UserID
+                                                  f.txtDescription.Text = "Review the levy"
+                                                  f.cmdOK.PerformClick()
+                                              End Sub)
+        ClickAt(oMinutes.lnkEditWorkItems, New Drawing.Point(8, 8))
+        ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
+        oMinutes.Close()
+        ClientSession.DoEvents()
+
+        oMinutes = OpenNewMinutes(iMeeting)
+        oMinutes.treeMain.Nodes(0).Selected = True
+        ClientSession.DoEvents()
+        Assert.AreEqual("Edit Work Items", oMinutes.lnkEditWorkItems.Text)
+        Dim sOpened As String = Nothing
+        ClientSession.OnShown(Of frmWorkItem)(Sub(f)
+                                                  sOpened = f.txtDescription.Text
+                                                  f.cmdOK.PerformClick()
+                                              End Sub)
+        ClickAt(oMinutes.lnkEditWorkItems, New Drawing.Point(8, 8))
+        ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
+        Assert.AreEqual("Review the levy", sOpened, "The link opens the stored work item.")
+        Assert.AreEqual(1, Main.Data.ResolutionGet(iFile).ResolutionApproval.Count, "The file has its one work item.")
+    End Sub
+
     ''' <summary>Minutes holding a speaker signed up (as the kiosk signs up) for their item close unchanged without asking.</summary>
     <Test>
     Public Sub MinutesWithASignedUpSpeakerCloseUnchangedWithoutAsking()
