@@ -282,7 +282,8 @@ namespace Infragistics.Win.UltraWinGrid
                     var dc = View.Columns[c.Key];
                     if (dc == null)
                     {
-                        dc = c.DataType == typeof(bool) && c.IsBound ? new DataGridViewCheckBoxColumn() : c.Style == ColumnStyle.Button ? (DataGridViewColumn)new DataGridViewButtonColumn() : new DataGridViewTextBoxColumn { CellTemplate = new ValueListCell() };
+                        dc = c.DataType == typeof(bool) && c.IsBound ? new DataGridViewCheckBoxColumn() : c.Style == ColumnStyle.Button ? (DataGridViewColumn)new DataGridViewButtonColumn()
+                            : typeof(Image).IsAssignableFrom(c.DataType) ? new DataGridViewImageColumn() : new DataGridViewTextBoxColumn { CellTemplate = new ValueListCell() };
                         dc.Name = c.Key;
                         if (c.IsBound) dc.DataPropertyName = c.Key;
                         View.Columns.Add(dc);
@@ -536,6 +537,8 @@ namespace Infragistics.Win.UltraWinGrid
     public class UltraGrid : UltraGridBase
     {
         Point dragStart; bool dragArmed;
+        readonly ToolTip cellTip = new ToolTip();
+        static readonly Image NoImage = new Bitmap(1, 1);
         public UltraGrid()
         {
             var v = View;
@@ -565,6 +568,10 @@ namespace Infragistics.Win.UltraWinGrid
                 if (e.ColumnIndex >= 0) { var c = CellFor(v[e.ColumnIndex, e.RowIndex]); if (c != null) DoubleClickCell?.Invoke(this, new DoubleClickCellEventArgs(c)); }
                 if (r != null) DoubleClickRow?.Invoke(this, new DoubleClickRowEventArgs(r));
             };
+            // a cell's tooltip under the mouse (Mono's view shows a cell's ErrorText alone)
+            v.CellMouseEnter += (s, e) => { var c = e.RowIndex >= 0 && e.ColumnIndex >= 0 ? CellFor(v[e.ColumnIndex, e.RowIndex]) : null; if (!string.IsNullOrEmpty(c?.ToolTipText)) { var r = v.GetCellDisplayRectangle(e.ColumnIndex, e.RowIndex, false); cellTip.Show(c.ToolTipText, v, r.Left, r.Bottom + 2, 5000); } };
+            v.CellMouseLeave += (s, e) => cellTip.Hide(v);
+            v.Disposed += (s, e) => cellTip.Dispose();
             v.SelectionChanged += (s, e) => AfterSelectChange?.Invoke(this, new AfterSelectChangeEventArgs(typeof(UltraGridRow)));
             UltraGridRow lastActive = null; UltraGridCell lastCell = null;
             v.CurrentCellChanged += (s, e) =>
@@ -622,6 +629,7 @@ namespace Infragistics.Win.UltraWinGrid
             var col = ColumnFor(View.Columns[e.ColumnIndex]);
             if (col == null) return;
             if (col.IsUnbound) { e.Value = r.GetCellValue(col); e.FormattingApplied = false; }
+            if (View.Columns[e.ColumnIndex] is DataGridViewImageColumn && !(e.Value is Image)) { e.Value = NoImage; e.FormattingApplied = true; } // none shown (Mono's view draws its missing-image mark for none)
             var vl = col.ValueList as IValueList;
             if (vl != null) { int i = -1; var t = vl.GetText(e.Value, ref i); if (t != null) { e.Value = t; e.FormattingApplied = true; } }
             if (r.HasAppearance) ApplyStyle(r.Appearance, e.CellStyle);

@@ -676,24 +676,40 @@ Public Class LegislativeFileTests
         oList.cmdRefresh.PerformClick()
         ClientSession.DoEvents()
         Dim oView = oList.gridMain.Controls.OfType(Of DataGridView).Single
-        Dim aShown = oView.Columns.Cast(Of DataGridViewColumn).Where(Function(c) c.Visible).Select(Function(c) c.Name & "=" & CStr(oView(c.Index, 0).FormattedValue)).ToArray
+        Dim aShown = oView.Columns.Cast(Of DataGridViewColumn).Where(Function(c) c.Visible).Select(Function(c) c.Name & "=" & TryCast(oView(c.Index, 0).FormattedValue, String)).ToArray
         CollectionAssert.Contains(aShown, "DepartmentID=" & Main.Data.Cache.Department.FindByDepartmentID(M2Common.Main.Master.CurrentUserPrimeDepartmentID()).DepartmentName)
         Assert.IsFalse(aShown.Any(Function(s) s.Contains("System.Data")), String.Join(" | ", aShown))
     End Sub
 
-    ''' <summary>Search > Legislative Files: a file with an attachment shows the attachments' icon, its tooltip naming the attachment and its format.</summary>
+    ''' <summary>Search > Legislative Files: a file with an attachment shows the attachments' icon (a file without, none), and the mouse on it the tooltip naming the attachment and its format.</summary>
     <Test>
     Public Sub SearchListShowsAFilesAttachmentsByIconAndTooltip()
         Dim sKey = Guid.NewGuid.ToString("N").Substring(0, 10)
         AddAttachment(AddFile("Parks budget " & sKey))
+        AddFile("Street lights " & sKey)
         Main.App.OpenResolutionList(0)
         Dim oList = ClientSession.OpenedForm(Of frmResolutionList)()
         oList.txtText.Text = sKey
         oList.cmdRefresh.PerformClick()
         ClientSession.DoEvents()
-        Dim oCell = oList.gridMain.Rows.Single.Cells("AttachmentCount")
-        Assert.IsInstanceOf(Of System.Drawing.Image)(oCell.Value, "The attachments' icon shows.")
-        Assert.AreEqual("Site plan (txt)", oCell.ToolTipText)
+        Dim oView = oList.gridMain.Controls.OfType(Of DataGridView).Single
+        Dim iColumn = oView.Columns("AttachmentCount").Index
+        Dim iWith = Enumerable.Range(0, 2).Single(Function(i) CStr(DirectCast(oView.Rows(i).DataBoundItem, DataRowView)("ShortTitle")).StartsWith("Parks"))
+        Assert.IsInstanceOf(Of DataGridViewImageCell)(oView(iColumn, iWith), "The cell shows an image.")
+        ' What the view draws in each file's cell: the icon's colours on the cell's, or the cell's alone.
+        Dim oDrawn As New Bitmap(oView.Width, oView.Height)
+        oView.DrawToBitmap(oDrawn, New Rectangle(Point.Empty, oDrawn.Size))
+        Dim aColours = Enumerable.Range(0, 2).Select(Function(i) oView.GetCellDisplayRectangle(iColumn, i, False)).Select(Function(r) Enumerable.Range(r.Left + 1, r.Width - 2).SelectMany(Function(x) Enumerable.Range(r.Top + 1, r.Height - 2).Select(Function(y) oDrawn.GetPixel(x, y))).Distinct.Count).ToArray
+        Assert.Greater(aColours(iWith), 1, "The attachments' icon shows.")
+        Assert.AreEqual(1, aColours(1 - iWith), "No icon for the file without attachments.")
+
+        Dim oAt = oView.GetCellDisplayRectangle(iColumn, iWith, False)
+        GetType(DataGridView).GetMethod("OnMouseMove", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(oView, {New MouseEventArgs(MouseButtons.None, 0, oAt.X + oAt.Width \ 2, oAt.Y + oAt.Height \ 2, 0)})
+        ' the tooltip window of the grid's ToolTip (Mono's)
+        Dim oTip = GetType(Infragistics.Win.UltraWinGrid.UltraGrid).GetFields(Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Single(Function(f) f.FieldType Is GetType(ToolTip)).GetValue(oList.gridMain)
+        Dim oTipWindow = DirectCast(GetType(ToolTip).GetField("tooltip_window", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(oTip), System.Windows.Forms.Control)
+        Assert.IsTrue(oTipWindow.Visible, "The tooltip shows.")
+        Assert.AreEqual("Site plan (txt)", oTipWindow.Text)
     End Sub
 
     ''' <summary>Search > Legislative Files: a date typed into the date box, the box not left, is searched with by the toolbar's Refresh List.</summary>
