@@ -384,7 +384,8 @@ namespace MinuteTraqServer
                         }
                         if (st.Columns.Contains("Updated")) target["Updated"] = dNow;
                         if (st.Columns.Contains("UpdatedUserID") && userId > 0) target["UpdatedUserID"] = userId;
-                        if (fNew && st.Columns.Contains("Created") && target["Created"] == DBNull.Value) target["Created"] = dNow;
+                        // a new row's Created is the server's; a client's copy of another record sends it empty (DBNull, or an empty date: FixData)
+                        if (fNew && st.Columns.Contains("Created") && (target["Created"] == DBNull.Value || DateTime.MinValue.Equals(target["Created"]))) target["Created"] = dNow;
                         if (fNew && st.Columns.Contains("CreatedUserID") && userId > 0 && target["CreatedUserID"] == DBNull.Value) target["CreatedUserID"] = userId;
                         FillRequired(target);
                         if (fNew) st.Rows.Add(target);

@@ -551,6 +551,7 @@ Public Class LegislativeFileTests
         Dim oCopy = Main.Data.ResolutionGet(CLng(frmCopy.Tag)).Resolution.FindByResolutionID(CLng(frmCopy.Tag))
         Assert.AreNotEqual(iID, oCopy.ResolutionID)
         Assert.AreEqual("Library hours", oCopy.ShortTitle)
+        Assert.AreEqual(Date.Today, oCopy.Created.Date, "The copy is prepared today, not on the empty date of the copied record.")
     End Sub
 
     ''' <summary>A saved budget line's Source typed over in its cell, then the Save tool: the server keeps the new source.</summary>
