@@ -69,7 +69,7 @@ namespace Infragistics.Win.UltraWinGrid
         readonly Dictionary<object, UltraGridRow> cache = new Dictionary<object, UltraGridRow>();
         object dataSource; string dataMember = "";
         RowsCollection rows; IList list; IBindingList bindingList;
-        bool initializing, reloadPending, configuring, filtersPending; int updating, syncSuspended;
+        bool initializing, reloadPending, configuring, filtersPending, viewPending; int updating, syncSuspended;
         internal DataGridView View { get; private set; }
         internal bool ClickEdits { get; private set; }
 
@@ -268,6 +268,20 @@ namespace Infragistics.Win.UltraWinGrid
         internal void ConfigureView()
         {
             if (initializing || configuring) return;
+            // A list bound amid the view's commit of a cell (code rebinding from that cell's own change) is shown once the commit
+            // is over, at the same cell: Mono's view goes on with a cell of its rows and columns as they were (Enter's move to the next row).
+            if (View.DataSource != list && View.IsCurrentCellInEditMode)
+            {
+                if (!viewPending) BeginInvoke((Action)(() =>
+                {
+                    viewPending = false; var at = View.CurrentCellAddress;
+                    if (IsDisposed) return;
+                    ConfigureView();
+                    if (at.Y >= 0 && at.Y < View.RowCount && at.X >= 0 && at.X < View.ColumnCount) try { View.CurrentCell = View[at.X, at.Y]; } catch { }
+                }));
+                viewPending = true;
+                return;
+            }
             configuring = true;
             try
             {
@@ -421,8 +435,10 @@ namespace Infragistics.Win.UltraWinGrid
                 dv.Sort = gridSort = sort == "" ? ownSort : sort;
                 return;
             }
+            // only a list that sorts itself: Mono's view, given another (an array), sorts nothing but first commits the cell in edit,
+            // which, amid that cell's own commit (a sort the code refreshes as the cell's new value changes its data), commits it again and again
             var first = band.SortedColumns.list.FirstOrDefault();
-            if (first.Key != null && View.Columns[first.Key.Key] != null) try { View.Sort(View.Columns[first.Key.Key], first.Value ? ListSortDirection.Descending : ListSortDirection.Ascending); } catch { }
+            if (first.Key != null && View.Columns[first.Key.Key] != null && bindingList != null && bindingList.SupportsSorting) try { View.Sort(View.Columns[first.Key.Key], first.Value ? ListSortDirection.Descending : ListSortDirection.Ascending); } catch { }
         }
 
         // ---- selection and activation ----

@@ -126,6 +126,26 @@ Public Class MinutesMakerTests
         Assert.IsTrue(Main.Data.MinutesGet(0, iMeeting).MinutesItem.Single().IsStartNull, "No Start is stored.")
     End Sub
 
+    ''' <summary>A Start typed into the Time Dimensions grid and committed (Enter, which moves to the next item) is the item's Start on the meeting's day, and is saved.</summary>
+    <Test>
+    Public Sub AStartTypedInTheTimeDimensionsGridIsStoredAndSaved()
+        Dim dMeeting = New Date(2300, 1, 1).AddDays(New Random(Guid.NewGuid.GetHashCode).Next(1, 300000)).AddHours(18)
+        Dim oMinutes = OpenNewMinutes(ClientSession.AddMeeting(dMeeting))
+        ClientSession.ClickTool(oMinutes.tbForm, "MinutesAddStatement")
+        ClientSession.ClickTool(oMinutes.tbForm, "MinutesAddStatement")
+        ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
+        ClientSession.StartMessageWatch()
+        ClientSession.ClickTool(oMinutes.tbForm, "MinutesTimeMode")
+        Dim oView = oMinutes.gridTime.Controls.OfType(Of DataGridView).Single
+        oView.CurrentCell = oView("Start", 0)
+        oView.BeginEdit(True)
+        oView.EditingControl.Text = "7:12 PM"
+        GetType(Control).GetMethod("ProcessDialogKey", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(oView.EditingControl, {Keys.Enter})
+        ClientSession.DoEvents()
+        ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
+        Assert.AreEqual(dMeeting.Date.AddHours(19).AddMinutes(12), Main.Data.MinutesGet(0, oMinutes.dsMain.Minutes.Single().MeetingID).MinutesItem.Single(Function(i) Not i.IsStartNull).Start)
+    End Sub
+
     ''' <summary>Minutes holding a speaker signed up (as the kiosk signs up) for their item close unchanged without asking.</summary>
     <Test>
     Public Sub MinutesWithASignedUpSpeakerCloseUnchangedWithoutAsking()
