@@ -225,7 +225,7 @@ namespace Infragistics.Win.UltraWinEditors
     {
         readonly EditorWithText editor;
         readonly TextBox textBox;
-        object lastValue = ""; // the value of the empty text box it starts with
+        object lastValue; // the value of the empty text box it starts with
         public UltraTextEditor()
         {
             editor = CreateEditorWithText() ?? new EditorWithText();
@@ -247,10 +247,10 @@ namespace Infragistics.Win.UltraWinEditors
             lastValue = v;
             OnValueChanged(EventArgs.Empty);
         }
-        /// <summary>The text, or Nothing (DBNull) when empty and nullable.</summary>
+        /// <summary>The text, or Nothing when empty and nullable.</summary>
         public override object Value
         {
-            get { return textBox == null ? null : textBox.Text; }
+            get { return textBox == null || textBox.Text.Length == 0 && Nullable ? null : textBox.Text; }
             set { textBox.Text = value == null || value is DBNull ? "" : Convert.ToString(value); RaiseValueChangedIfNew(); }
         }
         public override string Text { get { return textBox == null ? base.Text : textBox.Text; } set { if (textBox == null) base.Text = value; else textBox.Text = value ?? ""; } }

@@ -465,6 +465,24 @@ Public Class AgendaWizardTests
         Assert.AreEqual(0, oMessages.Count, String.Join(" | ", oMessages))
     End Sub
 
+    ''' <summary>Changes of an agenda never generated nor uploaded lists its items changed since two weeks ago, the date its box then shows: the file just put on it, not the statement (no log, no change date).</summary>
+    <Test>
+    Public Sub ChangesListsTheItemsChangedSinceTwoWeeksAgo()
+        Dim iMeeting = ClientSession.AddMeeting(UniqueDay())
+        Dim iFile = LegislativeFileTests.AddFile("Parks levy", iMeeting, 0, ClientSession.NewLegiFileType(), M2Common.ResolutionStatus.Submitted)
+        ClientSession.StartMessageWatch()
+        Main.App.OpenAgenda(0, iMeeting)
+        Dim frm As frmAgenda = Main.App.Agenda
+        ClientSession.DoEvents()
+        frm.gridResolutions.Selected.Rows.Add(MTCUtil.InfragisticsUtil.Grid_FindRow(frm.gridResolutions, "ResolutionID", CStr(iFile)))
+        GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(frm.gridResolutions, {EventArgs.Empty})
+        ClientSession.ClickTool(frm.tbForm, "AgendaAddStatementBlank")
+        ClientSession.ClickTool(frm.tbForm, "FileSave")
+        ClientSession.ClickTool(frm.tbForm, "AgendaViewChanges")
+        Assert.AreEqual(Today.AddDays(-14), frm.dtAgendaChanges.ValueDateTime.Date)
+        CollectionAssert.AreEqual({iFile}, frm.gridChanges.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Where(Function(r) Not r.HiddenResolved).Select(Function(r) CLng(DirectCast(r.ListObject, DataRowView)("ResolutionID"))).ToArray())
+    End Sub
+
     ''' <summary>Letters typed as a duration in the Time grid are refused with a message, and the save keeps the duration stored.</summary>
     <Test>
     Public Sub LettersTypedAsADurationAreRefusedAndTheSavedDurationIsKept()
