@@ -283,14 +283,22 @@ namespace Infragistics.Win.UltraWinEditors
     {
         readonly ComboBox combo = new ComboBox { IntegralHeight = false };
         readonly ValueList list = new ValueList();
-        object lastValue; bool syncing;
+        object lastValue; bool syncing, typing, typed;
         public UltraComboEditor()
         {
             Height = combo.PreferredHeight;
             HookEditor(combo);
             list.ValueListItems.ListChanged += (s, e) => Reload();
             combo.SelectedIndexChanged += (s, e) => { if (!syncing) { OnSelectionChanged(EventArgs.Empty); RaiseValueChangedIfNew(); } };
-            combo.TextChanged += (s, e) => { if (!syncing) SelectItemOfText(); OnTextChanged(e); if (!syncing) RaiseValueChangedIfNew(); };
+            // A character typed with auto-complete on changes the text once the combo has appended the item it begins: Mono's combo
+            // raises TextChanged for the typed text alone first, and appends to the text as that left it (a value picked then, its whole text selected, took the letter)
+            combo.KeyPress += (s, e) =>
+            {
+                if (typing || char.IsControl(e.KeyChar) || combo.AutoCompleteMode == System.Windows.Forms.AutoCompleteMode.None || !IsHandleCreated) return;
+                typing = true;
+                BeginInvoke((Action)(() => { typing = false; if (typed && !IsDisposed) TextChangedNow(EventArgs.Empty); typed = false; }));
+            };
+            combo.TextChanged += (s, e) => { if (typing) typed = true; else TextChangedNow(e); };
             combo.DropDown += (s, e) => { var a = new CancelEventArgs(); OnBeforeDropDown(a); };
             combo.DropDownClosed += (s, e) => OnAfterCloseUp(EventArgs.Empty);
         }
@@ -311,6 +319,7 @@ namespace Infragistics.Win.UltraWinEditors
             }
             finally { syncing = false; }
         }
+        void TextChangedNow(EventArgs e) { if (!syncing) SelectItemOfText(); OnTextChanged(e); if (!syncing) RaiseValueChangedIfNew(); }
         /// <summary>
         /// Text typed (or set) in the edit portion picks the item it names, and no item where it names none, so the
         /// value follows the text (Mono's combo keeps the item picked before: a typed format read as the empty
@@ -322,13 +331,13 @@ namespace Infragistics.Win.UltraWinEditors
             if (combo.DropDownStyle == ComboBoxStyle.DropDownList || (sel != null && string.Equals(sel.DisplayText ?? "", combo.Text, StringComparison.OrdinalIgnoreCase))) return;
             int index = FindStringExact(combo.Text);
             if (index == combo.SelectedIndex) return;
-            string text = combo.Text; int start = combo.SelectionStart;
+            string text = combo.Text; int start = combo.SelectionStart, length = combo.SelectionLength;
             syncing = true;
             try
             {
                 combo.SelectedIndex = index;
                 if (index < 0) combo.Text = text; // leaving the item clears the text
-                combo.SelectionStart = start;
+                combo.Select(start, length); // picking it selected the whole text
             }
             finally { syncing = false; }
             OnSelectionChanged(EventArgs.Empty);

@@ -55,6 +55,26 @@ Public Class LegislativeFileTests
         Assert.AreEqual(iCategory, oSaved.ResolutionCategoryID)
         Assert.AreEqual(M2Common.Main.Master.CurrentUser.UserID, oSaved.PreparerUserID)
     End Sub
+    ''' <summary>A category typed into a new file's Category box (auto-complete appends the rest of the item the letters begin) keeps its first letter, and the file is saved with it.</summary>
+    <Test>
+    Public Sub ACategoryTypedIntoANewFilesCategoryBoxKeepsItsFirstLetterAndIsSaved()
+        Dim oBoxes = ClientSession.AnswerMessageBoxes(DialogResult.OK)
+        Dim iCategory = NewCategory()
+        Dim frm = OpenNewFile(NewLegiFileType())
+        frm.txtTitle.Text = "Parks budget " & Guid.NewGuid.ToString("N")
+        frm.txtShortTitle.Text = "Parks budget"
+        ' typed as the keyboard types: each character a WM_CHAR message to the focused combo
+        Dim oCombo = DirectCast(frm.cboResolutionCategoryID.EditControl, ComboBox)
+        oCombo.Focus()
+        For Each c In Main.Data.Cache.ResolutionCategory.FindByResolutionCategoryID(iCategory).ResolutionCategoryName.Substring(0, 10)
+            GetType(ComboBox).GetMethod("WndProc", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(oCombo, {Message.Create(oCombo.Handle, &H102, New IntPtr(AscW(c)), IntPtr.Zero)})
+            ClientSession.DoEvents()
+        Next
+        ClientSession.ClickTool(frm, frm.tbForm, "FileSave")
+        Assert.IsNotNull(frm.Tag, "The file is saved. " & String.Join(" | ", oBoxes))
+        Assert.AreEqual(iCategory, Main.Data.ResolutionGet(CLng(frm.Tag)).Resolution.FindByResolutionID(CLng(frm.Tag)).ResolutionCategoryID)
+    End Sub
+
     <Test>
     Public Sub ExistingLegislativeFileOpensWithItsFieldsAndSavesAChange()
         Dim oBoxes = ClientSession.AnswerMessageBoxes(DialogResult.OK)
