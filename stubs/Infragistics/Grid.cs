@@ -593,11 +593,12 @@ namespace Infragistics.Win.UltraWinGrid
         public UltraGridColumn Add(string key) { var c = Attach(new UltraGridColumn(key) { IsUnbound = !band.HasField(key) }); c.Header.VisiblePosition = list.Count - 1; band.ColumnsChanged(); return c; }
         public UltraGridColumn Add(string key, string caption) { var c = Add(key); c.Header.Caption = caption; return c; }
         public UltraGridColumn Add(UltraGridColumn c) { Attach(c); band.ColumnsChanged(); return c; }
-        /// <summary>Inserts an unbound column at an index.</summary>
+        /// <summary>Inserts an unbound column at an index (a column of that key already there, inserted as the grid was bound before, is the one moved there).</summary>
         public UltraGridColumn Insert(int index, string key)
         {
-            var c = new UltraGridColumn(key) { IsUnbound = !band.HasField(key) };
-            c.Band = band; c.Changed += (s, e) => band.ColumnChanged(c);
+            var c = Find(key);
+            if (c != null) list.Remove(c);
+            else { c = new UltraGridColumn(key) { IsUnbound = !band.HasField(key) }; c.Band = band; c.Changed += (s, e) => band.ColumnChanged(c); }
             list.Insert(Math.Min(Math.Max(0, index), list.Count), c);
             c.Header.VisiblePosition = index;
             band.ColumnsChanged();

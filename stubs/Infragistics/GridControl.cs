@@ -42,9 +42,14 @@ namespace Infragistics.Win.UltraWinGrid
         /// past the end of the list is the one being removed, so the view keeps no current cell instead.</summary>
         protected override void SetSelectedRowCore(int rowIndex, bool selected)
         {
-            if (selected && DataSource is IList l && rowIndex >= l.Count) { CurrentCell = null; return; }
+            if (selected && DataSource is IList l && rowIndex >= l.Count + (AllowUserToAddRows ? 1 : 0)) { CurrentCell = null; return; }
             base.SetSelectedRowCore(rowIndex, selected);
         }
+        /// <summary>The add row (the view's new row) entered: the grid adds the item itself. Mono's view added it through its binding
+        /// manager, whose move to it made the view add one more, committing the first one blank.</summary>
+        protected override void OnUserAddedRow(DataGridViewRowEventArgs e) { (Parent as UltraGridBase)?.AddRowEntered(); }
+        protected override void OnCellValueChanged(DataGridViewCellEventArgs e) { (Parent as UltraGridBase)?.AddRowTyped(e.RowIndex); base.OnCellValueChanged(e); }
+        protected override void OnRowLeave(DataGridViewCellEventArgs e) { base.OnRowLeave(e); (Parent as UltraGridBase)?.EndAddRow(e.RowIndex); }
     }
 
     /// <summary>A text cell: the text its column's value list shows stands for the list's data value (the view commits an
@@ -121,7 +126,7 @@ namespace Infragistics.Win.UltraWinGrid
         public void EndUpdate(bool invalidate) { if (updating > 0) updating--; if (updating == 0 && reloadPending) Reload(true); View.Invalidate(); }
         public void SuspendRowSynchronization() { syncSuspended++; }
         public void ResumeRowSynchronization() { if (syncSuspended > 0) syncSuspended--; if (syncSuspended == 0 && reloadPending) Reload(true); }
-        public void UpdateData() { View.EndEdit(); if (View.DataSource != null && BindingContext != null) try { BindingContext[View.DataSource].EndCurrentEdit(); } catch { } }
+        public void UpdateData() { View.EndEdit(); EndAddRow(-1); if (View.DataSource != null && BindingContext != null) try { BindingContext[View.DataSource].EndCurrentEdit(); } catch { } }
         /// <summary>The grid losing the focus commits its row (the real grid's default update mode: on row change or lost focus).</summary>
         protected override void OnLeave(EventArgs e) { UpdateData(); base.OnLeave(e); }
 
@@ -309,6 +314,7 @@ namespace Infragistics.Win.UltraWinGrid
                 foreach (var c in wanted.OrderBy(c => c.Hidden)) { var dc = View.Columns[c.Key]; if (dc != null) dc.DisplayIndex = View.Columns.Count; }
                 if (View.DataSource != list) View.DataSource = list;
                 ApplyOverride();
+                if (View.AllowUserToAddRows && View.CurrentCellAddress.Y == View.NewRowIndex && added == null) View.CurrentCell = null; // as a click enters it
                 View.ResumeLayout();
             }
             finally { configuring = false; }
@@ -358,6 +364,8 @@ namespace Infragistics.Win.UltraWinGrid
             View.ReadOnly = upd == DefaultableBoolean.False;
             var del = b != null && b.AllowDelete != DefaultableBoolean.Default ? b.AllowDelete : o.AllowDelete;
             View.AllowUserToDeleteRows = del == DefaultableBoolean.True;
+            var add = b != null && b.AllowAddNew != AllowAddNew.Default ? b.AllowAddNew : o.AllowAddNew;
+            View.AllowUserToAddRows = (add == AllowAddNew.TemplateOnBottom || add == AllowAddNew.FixedAddRowOnTop) && bindingList != null && bindingList.AllowNew;
             View.RowHeadersVisible = o.RowSelectors == DefaultableBoolean.True;
             FitHeaders();
             // A click on a cell edits it (see UltraGrid's CellClick). Not the view's EditOnEnter: Mono's opens an editor on every new current cell,
@@ -405,6 +413,7 @@ namespace Infragistics.Win.UltraWinGrid
         void ApplyAllRowVisibility() { if (rows != null) foreach (var r in rows.Items) if (ViewIndexOf(r) < View.RowCount && View.Rows[ViewIndexOf(r)].Visible == r.HiddenResolved) ApplyRowVisibility(r); }
         void ApplyFilter(UltraGridRow r)
         {
+            if (r.ListObject == added) return; // the add row's item, not kept yet, is not filtered
             bool outFlag = !r.Band.ColumnFilters.Passes(r);
             var e = new FilterRowEventArgs(r, outFlag);
             OnFilterRow(e);
@@ -544,6 +553,36 @@ namespace Infragistics.Win.UltraWinGrid
             else if (!e.Cancel) MessageBox.Show(FindForm(), e.ErrorText, "Data Error", MessageBoxButtons.OK, MessageBoxIcon.Error);
         }
         internal void RaiseError(string text, Exception ex) { OnError(new ErrorEventArgs(text, ex)); }
+        internal virtual void RaiseAfterRowInsert(UltraGridRow r) { }
+
+        // ---- the add row (Override.AllowAddNew TemplateOnBottom or FixedAddRowOnTop: the view's new row, at the bottom either way) ----
+        object added; bool addedTyped; // the item the add row made, and whether a value was typed into it
+        internal void AddRowEntered()
+        {
+            if (configuring) return; // a list bound empty makes the add row current, not the user
+            if (added == null) BeginInvoke((Action)(() =>
+            {
+                if (IsDisposed || added != null || bindingList == null || !View.AllowUserToAddRows || View.CurrentCellAddress.Y != View.NewRowIndex) return;
+                int col = Math.Max(0, View.CurrentCellAddress.X);
+                added = bindingList.AddNew(); addedTyped = false;
+                var r = rows.Items.FirstOrDefault(x => x.ListObject == added);
+                if (r != null) RaiseAfterRowInsert(r);
+                try { View.CurrentCell = View[col, list.IndexOf(added)]; } catch { }
+            }));
+        }
+        internal void AddRowTyped(int i) { if (added != null && i == list.IndexOf(added)) addedTyped = true; }
+        /// <summary>The row of the item the add row made left (or the grid's edits ended, -1): kept when a value was typed into it, else dropped.</summary>
+        internal void EndAddRow(int i)
+        {
+            if (added == null || i >= 0 && i != list.IndexOf(added)) return;
+            var item = added; int at = list.IndexOf(item); added = null;
+            Action<bool> end = keep => { if (item is IEditableObject eo) { if (keep) eo.EndEdit(); else eo.CancelEdit(); } else if (list is ICancelAddNew c) { if (keep) c.EndNew(at); else c.CancelNew(at); } };
+            if (!addedTyped) { BeginInvoke(end, false); return; } // after the view's move off the row
+            try { end(true); }
+            catch (Exception x) { end(false); RaiseError(x.Message, x); return; }
+            // Mono's data view tells the item added once more as it is kept, and Mono's view shows it twice: the view's rows are made anew
+            BeginInvoke((Action)(() => { var cur = View.CurrentCellAddress; (View.BindingContext?[list] as CurrencyManager)?.Refresh(); if (cur.Y >= 0 && cur.Y < View.RowCount && cur.X >= 0) try { View.CurrentCell = View[cur.X, cur.Y]; } catch { } }));
+        }
         internal virtual void RaiseBeforeRowsDeleted(BeforeRowsDeletedEventArgs e) { }
         internal virtual void RaiseAfterRowsDeleted() { }
     }
@@ -618,7 +657,6 @@ namespace Infragistics.Win.UltraWinGrid
                 e.Cancel = a.Cancel || (a.DisplayPromptMsg && MessageBox.Show(FindForm(), "You have selected " + a.Rows.Length + " row(s) for deletion.\nChoose Yes to delete the rows or No to exit.", "Delete Rows", MessageBoxButtons.YesNo, MessageBoxIcon.Question) != DialogResult.Yes);
             };
             v.UserDeletedRow += (s, e) => AfterRowsDeleted?.Invoke(this, EventArgs.Empty);
-            v.UserAddedRow += (s, e) => { var r = RowForViewIndex(e.Row.Index); if (r != null) AfterRowInsert?.Invoke(this, new RowEventArgs(r)); };
             v.DataError += (s, e) =>
             {
                 var a = new CellDataErrorEventArgs(false); CellDataError?.Invoke(this, a);
@@ -652,6 +690,7 @@ namespace Infragistics.Win.UltraWinGrid
                 s.Font = a.FontData.ToFont(s.Font ?? DefaultFont);
         }
 
+        internal override void RaiseAfterRowInsert(UltraGridRow r) { AfterRowInsert?.Invoke(this, new RowEventArgs(r)); }
         internal override void RaiseBeforeRowsDeleted(BeforeRowsDeletedEventArgs e) { BeforeRowsDeleted?.Invoke(this, e); }
         internal override void RaiseAfterRowsDeleted() { AfterRowsDeleted?.Invoke(this, EventArgs.Empty); }
 

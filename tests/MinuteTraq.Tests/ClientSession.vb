@@ -155,6 +155,19 @@ Public Module ClientSession
         oGrid.ActiveRow = oRow
     End Sub
 
+    ''' <summary>Clicks a grid's cell as the user's mouse does (the view focused, pressed, released and clicked amid the cell, scrolled into view if it is not shown; iRow a row of the view, its add row too).</summary>
+    Public Sub ClickCell(ByVal Grid As Infragistics.Win.UltraWinGrid.UltraGrid, ByVal iRow As Integer, ByVal sColumn As String)
+        Dim oView = Grid.Controls.OfType(Of DataGridView).Single
+        Dim iColumn = oView.Columns(sColumn).Index
+        If oView.GetCellDisplayRectangle(iColumn, iRow, False).Right > oView.ClientSize.Width Then oView.FirstDisplayedScrollingColumnIndex = iColumn
+        Dim oAt = oView.GetCellDisplayRectangle(iColumn, iRow, False)
+        oView.Focus() ' the press gives it the focus
+        For Each sEvent In {"OnMouseDown", "OnMouseUp", "OnMouseClick"}
+            GetType(DataGridView).GetMethod(sEvent, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(oView, {New MouseEventArgs(MouseButtons.Left, 1, oAt.X + oAt.Width \ 2, oAt.Y + oAt.Height \ 2, 0)})
+        Next
+        DoEvents()
+    End Sub
+
     ''' <summary>The editor stayed open after OK, with the error shown at the control.</summary>
     Public Sub AssertRefused(oForm As GarnoDor.Controls.Form, oControl As Control, sError As String)
         DoEvents()

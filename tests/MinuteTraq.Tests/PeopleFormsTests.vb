@@ -192,6 +192,28 @@ Public Class PeopleFormsTests
         Assert.AreEqual("Deputy Clerk", Main.Data.UserAccountGet(oDepartment.UserID).UserDepartment.Single()("Title"))
     End Sub
 
+    ''' <summary>A department given to a user through the Departments grid's add row (clicked, the department typed, Prime ticked), then OK: the server keeps it.</summary>
+    <Test>
+    Public Sub ADepartmentAddedThroughTheDepartmentsGridsAddRowIsSaved()
+        Dim sLogin As String = NewUser("Start-9q")
+        Dim iUserID = Main.Data.UserAccountGet(0).UserAccount.Single(Function(u) u.UserLogin = sLogin).UserID
+        Dim oDepartment = Main.Data.Cache.Department.FindByDepartmentID(ClientSession.MeetingGroupID())
+        Main.App.OpenUserAccount(iUserID)
+        Dim oEditor = ClientSession.OpenedForm(Of frmUserAccount)()
+        Dim oGrid = oEditor.gridUserDepartment
+        Dim oView = oGrid.Controls.OfType(Of DataGridView).Single
+        ClientSession.ClickCell(oGrid, oView.NewRowIndex, "DepartmentID")
+        oGrid.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.EnterEditMode)
+        oView.EditingControl.Text = oDepartment.DepartmentName
+        ClientSession.ClickCell(oGrid, oView.CurrentCell.RowIndex, "Prime")
+        oEditor.cmdOK.PerformClick()
+        ClientSession.DoEvents()
+
+        Dim oSaved = Main.Data.UserAccountGet(iUserID).UserDepartment.Cast(Of M2Common.DB_1_0.UserDepartmentRow).Single()
+        Assert.AreEqual(oDepartment.DepartmentID, oSaved.DepartmentID)
+        Assert.IsTrue(oSaved.Prime)
+    End Sub
+
     <Test>
     Public Sub NewUserAccountNeedsALoginAndTheSamePasswordConfirmation()
         Dim sEmail As String = Guid.NewGuid.ToString("N") & "@mail.example"

@@ -34,18 +34,6 @@ Public Class PlannerTests
         ClientSession.DoEvents()
     End Sub
 
-    ''' <summary>Clicks a grid's cell as the user's mouse does (pressed, released and clicked amid the cell, scrolled into view if it is not shown).</summary>
-    Private Shared Sub ClickCell(ByVal Grid As Infragistics.Win.UltraWinGrid.UltraGrid, ByVal iRow As Integer, ByVal sColumn As String)
-        Dim oView = Grid.Controls.OfType(Of DataGridView).Single
-        Dim iColumn = oView.Columns(sColumn).Index
-        If oView.GetCellDisplayRectangle(iColumn, iRow, False).Right > oView.ClientSize.Width Then oView.FirstDisplayedScrollingColumnIndex = iColumn
-        Dim oAt = oView.GetCellDisplayRectangle(iColumn, iRow, False)
-        For Each sEvent In {"OnMouseDown", "OnMouseUp", "OnMouseClick"}
-            GetType(DataGridView).GetMethod(sEvent, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(oView, {New MouseEventArgs(MouseButtons.Left, 1, oAt.X + oAt.Width \ 2, oAt.Y + oAt.Height \ 2, 0)})
-        Next
-        ClientSession.DoEvents()
-    End Sub
-
     <Test>
     Public Sub PlannerMeetingCellOpensTheFilesWorkItemWhichIsSaved()
         Dim sTitle = "Planned " & Guid.NewGuid.ToString
@@ -70,7 +58,7 @@ Public Class PlannerTests
                                                   f.txtDescription.Text = "Council vote"
                                                   f.cmdOK.PerformClick()
                                               End Sub)
-        ClickCell(frm.gridMain, 1, "MeetingID-" & iMeeting) ' the second file's cell: the click moves to another row
+        ClientSession.ClickCell(frm.gridMain, 1, "MeetingID-" & iMeeting) ' the second file's cell: the click moves to another row
 
         Assert.IsTrue(fMeeting, "The work item takes the file to the cell's meeting.")
         Dim oSaved = Main.Data.ResolutionGet(iResolution).ResolutionApproval.Select("MeetingID=" & iMeeting)
