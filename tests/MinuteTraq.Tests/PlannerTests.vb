@@ -130,7 +130,8 @@ Public Class PlannerTests
         frm.txtDateTo.Text = dFirst.AddDays(70).ToString(frm.txtDateTo.DateFormat)
         ClientSession.ClickTool(frm.tbForm, "ResolutionRefreshList")
         Dim oView = frm.gridMain.Controls.OfType(Of DataGridView).Single
-        Dim aShown = oView.Columns.Cast(Of DataGridViewColumn).Where(Function(c) c.Name.StartsWith("MeetingID-")).OrderBy(Function(c) c.DisplayIndex).ToArray()
+        Dim aShown = oView.Columns.Cast(Of DataGridViewColumn).Where(Function(c) aMeetings.Any(Function(i) c.Name = "MeetingID-" & i)).OrderBy(Function(c) c.DisplayIndex).ToArray()
+        ' (other tests' meetings may fall in the same range: the test's own five are compared)
         CollectionAssert.AreEqual(aMeetings.Select(Function(i) "MeetingID-" & i), aShown.Select(Function(c) c.Name), "The meeting columns stand in date order.")
         Assert.Greater(oView.ColumnHeadersHeight, TextRenderer.MeasureText(aShown(0).HeaderText, oView.ColumnHeadersDefaultCellStyle.Font).Height, "The header row holds both lines of " & aShown(0).HeaderText)
         frm.Close()
