@@ -1,9 +1,10 @@
 // Stand-in for the MinuteTraq server: the REST routes of the legislative file types (022's
 // MeetingDocTypePresentationServiceRemote, which frmLegiFileType calls): GET /api/MeetingDocType/New (a blank
 // type), GET /api/MeetingDocType/{id} and POST /api/MeetingDocType (adds the type without an ID, else changes
-// it), over the LegiFileType rows (the custom fields are the row's labels; multi-select ones have no column
-// and stay blank); and POST /api/MeetingDoc/ReformatNumbers (022's MeetingDocPresentationServiceRemote, which
-// the editor calls after a changed format or reset policy): the type's numbered files numbered anew.
+// it), over the LegiFileType rows (the custom fields are the row's labels, a lookup field's values its
+// LegiLookup rows; multi-select ones have no column and stay blank); and POST /api/MeetingDoc/ReformatNumbers
+// (022's MeetingDocPresentationServiceRemote, which the editor calls after a changed format or reset policy):
+// the type's numbered files numbered anew.
 using System;
 using System.Collections.Generic;
 using System.Data;
@@ -97,12 +98,12 @@ namespace MinuteTraqServer
                 },
                 CustomFields = new
                 {
-                    Text = CustomFields(r, "UserText", 2),
-                    Lookup = CustomFields(r, "UserLookup", 4),
-                    MultiSelect = CustomFields(r, null, 4),
-                    Date = CustomFields(r, "UserDate", 2),
-                    User = CustomFields(r, "UserUser", 2),
-                    Department = CustomFields(r, "UserDept", 2),
+                    Text = CustomFields(db, r, "UserText", 2),
+                    Lookup = CustomFields(db, r, "UserLookup", 4),
+                    MultiSelect = CustomFields(db, r, null, 4),
+                    Date = CustomFields(db, r, "UserDate", 2),
+                    User = CustomFields(db, r, "UserUser", 2),
+                    Department = CustomFields(db, r, "UserDept", 2),
                 },
                 Requirements = new
                 {
@@ -115,8 +116,9 @@ namespace MinuteTraqServer
             };
         }
 
-        /// <summary>The custom fields of one kind (slots as the client's model has them): the row's labels; no columns, blank.</summary>
-        private static object[] CustomFields(DataRow r, string prefix, int count)
+        /// <summary>The custom fields of one kind (slots as the client's model has them): the row's labels, a lookup field's
+        /// values the type's LegiLookup rows of its RefNum (1 to 4); no columns, blank.</summary>
+        private static object[] CustomFields(DB_1_0 db, DataRow r, string prefix, int count)
         {
             return Enumerable.Range(1, count).Select(i => (object)new
             {
@@ -124,6 +126,8 @@ namespace MinuteTraqServer
                 Label = r == null || prefix == null ? null : r[prefix + i + "Label"] as string,
                 Required = r != null && prefix != null && r[prefix + i + "Required"] is bool && (bool)r[prefix + i + "Required"],
                 Inactive = false,
+                LookupValues = r == null || prefix != "UserLookup" ? new object[0] : Rows(db.LegiLookup).Where(l => Equals(l["LegiFileTypeID"], r["LegiFileTypeID"]) && Convert.ToInt32(l["RefNum"]) == i)
+                    .Select(l => (object)new { ID = Convert.ToInt64(l["LegiLookupID"]), Name = l["LegiLookupName"] as string, Inactive = l["Inactive"] is bool && (bool)l["Inactive"] }).ToArray(),
             }).ToArray();
         }
 
@@ -190,11 +194,38 @@ namespace MinuteTraqServer
                         JToken f = fields != null && fields.Count >= i ? fields[i - 1] : null;
                         r[kind[1] + i + "Label"] = f == null || f.Type == JTokenType.Null ? DBNull.Value : text(f["Label"]);
                         r[kind[1] + i + "Required"] = f != null && f.Type != JTokenType.Null && ((bool?)f["Required"] ?? false);
+                        if (kind[0] == "Lookup" && f != null && f.Type == JTokenType.Object && f["LookupValues"] is JArray) SaveLookupValues(db, ds, r, i, (JArray)f["LookupValues"]);
                     }
                 }
             if (r.RowState == DataRowState.Detached) ds.LegiFileType.Rows.Add(r);
             DB_1_0 saved = c.Store.Update(ds, c.UserID);
             return MeetingDocTypeView(db, db.LegiFileType.Rows.Find(saved.LegiFileType.Rows[0]["LegiFileTypeID"]));
+        }
+
+        /// <summary>The values of the type's lookup field refNum as LegiLookup rows: one sent without an ID is added (with a
+        /// key the server replaces; it follows a new type's key), one with its ID changed, a stored one not sent deleted.</summary>
+        private static void SaveLookupValues(DB_1_0 db, DB_1_0 ds, DataRow type, int refNum, JArray values)
+        {
+            var sent = values.Select(v => (long?)v["ID"] ?? 0).ToList();
+            foreach (DataRow old in Rows(db.LegiLookup).Where(l => Equals(l["LegiFileTypeID"], type["LegiFileTypeID"]) && Convert.ToInt32(l["RefNum"]) == refNum).ToList())
+            {
+                ds.LegiLookup.ImportRow(old);
+                if (!sent.Contains(Convert.ToInt64(old["LegiLookupID"]))) ds.LegiLookup.Rows.Find(old["LegiLookupID"]).Delete();
+            }
+            foreach (JToken v in values)
+            {
+                DataRow l = ((long?)v["ID"] ?? 0) > 0 ? ds.LegiLookup.Rows.Find((long)v["ID"]) : null;
+                if (l == null)
+                {
+                    l = ds.LegiLookup.NewRow();
+                    l["LegiLookupID"] = -(ds.LegiLookup.Rows.Count + 1);
+                    l["LegiFileTypeID"] = type["LegiFileTypeID"];
+                    l["RefNum"] = refNum;
+                    ds.LegiLookup.Rows.Add(l);
+                }
+                l["LegiLookupName"] = (string)v["Name"];
+                l["Inactive"] = (bool?)v["Inactive"] ?? false;
+            }
         }
     }
 }

@@ -169,6 +169,31 @@ Public Class LegislationFormsTests
         Assert.AreEqual("ORD-3103-7", oSaved.ResolutionNumFormatted)
     End Sub
 
+    ''' <summary>A lookup value typed into the add row of a lookup field's values is saved with the type.</summary>
+    <Test>
+    Public Sub LookupValueAddedThroughTheValuesGridsAddRowIsSavedWithTheType()
+        Dim iType = NewLegiFileType()
+        Main.App.OpenLegiFileType(iType)
+        Dim frm = OpenedForm(Of frmLegiFileType)()
+        frm.txtPluralName.Text = "Ordinances"
+        frm.chkUserLookup1Label.Checked = True
+        frm.txtUserLookup1Label.Text = "Ward"
+        frm.txtUserLookup1Label.Controls.OfType(Of Button).Single.PerformClick() ' the field's values
+        Dim oView = frm.gridLegiLookup.Controls.OfType(Of DataGridView).Single
+        ClickCell(frm.gridLegiLookup, oView.NewRowIndex, "Name")
+        frm.gridLegiLookup.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.EnterEditMode)
+        oView.EditingControl.Text = "North Ward"
+        frm.cmdOK.Focus() ' the press gives it the focus
+        frm.cmdOK.PerformClick()
+        DoEvents()
+        Assert.IsTrue(frm.IsDisposed, "OK saves and closes the editor.")
+
+        Main.App.OpenLegiFileType(iType)
+        frm = OpenedForm(Of frmLegiFileType)()
+        frm.txtUserLookup1Label.Controls.OfType(Of Button).Single.PerformClick()
+        Assert.AreEqual({"North Ward"}, frm.gridLegiLookup.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Select(Function(r) CStr(r.Cells("Name").Value)).ToArray())
+    End Sub
+
     <Test>
     Public Sub NewOrganizationGroupTypeFromTheListIsSavedOnTheServer()
         Main.App.OpenOrgGroupTypeList()
