@@ -368,6 +368,7 @@ namespace Infragistics.Win.UltraWinGrid
             var add = b != null && b.AllowAddNew != AllowAddNew.Default ? b.AllowAddNew : o.AllowAddNew;
             View.AllowUserToAddRows = (add == AllowAddNew.TemplateOnBottom || add == AllowAddNew.FixedAddRowOnTop) && bindingList != null && bindingList.AllowNew;
             View.RowHeadersVisible = o.RowSelectors == DefaultableBoolean.True;
+            View.StandardTab = layout.TabNavigation == TabNavigation.NextControl; // Tab goes from cell to cell (NextControlOnLastCell: on from the last)
             FitHeaders();
             // A click on a cell edits it (see UltraGrid's CellClick). Not the view's EditOnEnter: Mono's opens an editor on every new current cell,
             // one the code or a reset list makes too, and commits its unchanged text later, over values set since or into a row gone.

@@ -84,4 +84,33 @@ Public Class MediaEncoderTests
         Assert.IsFalse(Main.Data.MediaEncoderGet().MediaEncoder.Any(Function(r) r.MediaEncoderName = sName), "Nothing is saved. " & String.Join(" | ", oBoxes))
     End Sub
 
+    <Test>
+    Public Sub ARouteTypedIntoTheRoutingGridsAddRowIsSaved()
+        Dim oBoxes = ClientSession.AnswerMessageBoxes(DialogResult.OK)
+        Main.App.OpenMediaEncoderList()
+        Dim frmList = ClientSession.OpenedForm(Of frmMediaEncoderList)()
+        ClientSession.ClickTool(frmList, frmList.tbForm, "MediaEncoderNew")
+        Dim frm = ClientSession.OpenedForm(Of frmMediaEncoder)()
+        Dim sName = "Routed encoder " & Guid.NewGuid.ToString("N")
+        frm.txtMediaEncoderName.Text = sName
+        frm.tabForm.SelectedTab = frm.tabForm.Tabs(1)
+        ClientSession.DoEvents()
+        Dim oView = frm.gridMediaRouting.Controls.OfType(Of DataGridView).Single
+        ClientSession.ClickCell(frm.gridMediaRouting, oView.NewRowIndex, "Subnet")
+        ' As a user types each cell and tabs on, each cell shown on the page.
+        For Each sText In {"10.1.0.0", "255.255.0.0", "http://127.0.0.1/live", Nothing, "1"}
+            Dim oCell = frm.pgeSecurityAndRouting.RectangleToClient(oView.RectangleToScreen(oView.GetCellDisplayRectangle(oView.CurrentCell.ColumnIndex, oView.CurrentCell.RowIndex, False)))
+            Assert.IsTrue(frm.pgeSecurityAndRouting.ClientRectangle.Contains(oCell), oView.CurrentCell.OwningColumn.Name & " is shown on the page, at " & oCell.ToString)
+            If sText IsNot Nothing Then oView.BeginEdit(True) : oView.EditingControl.Text = sText
+            GetType(Control).GetMethod("ProcessDialogKey", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(If(oView.EditingControl, oView), {Keys.Tab})
+        Next
+        frm.cmdOK.PerformClick()
+        ClientSession.DoEvents()
+
+        Assert.IsTrue(frm.IsDisposed, "OK saves and closes the editor. " & String.Join(" | ", oBoxes) & ClientSession.Errors(frm))
+        Dim iEncoderID = Main.Data.MediaEncoderGet().MediaEncoder.Single(Function(r) r.MediaEncoderName = sName).MediaEncoderID
+        Dim oRoute = Main.Data.MediaRoutingGet().MediaRouting.Single(Function(r) r.MediaEncoderID = iEncoderID)
+        Assert.AreEqual({"10.1.0.0", "255.255.0.0", "http://127.0.0.1/live", "1"}, {oRoute.Subnet, oRoute.Mask, oRoute.MediaURL, CStr(oRoute.PrioritySort)})
+    End Sub
+
 End Class
