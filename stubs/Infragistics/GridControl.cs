@@ -564,20 +564,23 @@ namespace Infragistics.Win.UltraWinGrid
             if (configuring) return; // a list bound empty makes the add row current, not the user
             if (added == null) BeginInvoke((Action)(() =>
             {
-                if (IsDisposed || added != null || bindingList == null || !View.AllowUserToAddRows || View.CurrentCellAddress.Y != View.NewRowIndex) return;
+                // Mono's view, moved onto the add row, sets its binding manager's position to it, which the manager holds at the last item, moving the view back there
+                if (IsDisposed || added != null || bindingList == null || !View.AllowUserToAddRows || View.CurrentCellAddress.Y < View.NewRowIndex - 1) return;
                 int col = Math.Max(0, View.CurrentCellAddress.X);
                 added = bindingList.AddNew(); addedTyped = false;
                 var r = rows.Items.FirstOrDefault(x => x.ListObject == added);
                 if (r != null) RaiseAfterRowInsert(r);
-                try { View.CurrentCell = View[col, list.IndexOf(added)]; } catch { }
+                try { View.CurrentCell = View[col, AddedIndex()]; } catch { }
             }));
         }
-        internal void AddRowTyped(int i) { if (added != null && i == list.IndexOf(added)) addedTyped = true; }
+        /// <summary>The index of the item the add row made, found by reference: a new item can equal another (the lookup values' Equals compares their IDs, 0 until saved).</summary>
+        int AddedIndex() { for (int i = list.Count - 1; i >= 0; i--) if (ReferenceEquals(list[i], added)) return i; return -1; }
+        internal void AddRowTyped(int i) { if (added != null && i == AddedIndex()) addedTyped = true; }
         /// <summary>The row of the item the add row made left (or the grid's edits ended, -1): kept when a value was typed into it, else dropped.</summary>
         internal void EndAddRow(int i)
         {
-            if (added == null || i >= 0 && i != list.IndexOf(added)) return;
-            var item = added; int at = list.IndexOf(item); added = null;
+            if (added == null || i >= 0 && i != AddedIndex()) return;
+            var item = added; int at = AddedIndex(); added = null;
             Action<bool> end = keep => { if (item is IEditableObject eo) { if (keep) eo.EndEdit(); else eo.CancelEdit(); } else if (list is ICancelAddNew c) { if (keep) c.EndNew(at); else c.CancelNew(at); } };
             if (!addedTyped) { BeginInvoke(end, false); return; } // after the view's move off the row
             try { end(true); }

@@ -169,29 +169,45 @@ Public Class LegislationFormsTests
         Assert.AreEqual("ORD-3103-7", oSaved.ResolutionNumFormatted)
     End Sub
 
-    ''' <summary>A lookup value typed into the add row of a lookup field's values is saved with the type.</summary>
+    ''' <summary>Lookup values typed into the add row of a lookup field's values (empty, then below the first row of
+    ''' two: Mono's binding manager held the click at the last row, whose value the typing replaced) are saved with the type.</summary>
     <Test>
     Public Sub LookupValueAddedThroughTheValuesGridsAddRowIsSavedWithTheType()
         Dim iType = NewLegiFileType()
+        Dim frm As frmLegiFileType = Nothing
+        Dim Add = Sub(sName As String)
+                      Dim oView = frm.gridLegiLookup.Controls.OfType(Of DataGridView).Single
+                      ClickCell(frm.gridLegiLookup, oView.NewRowIndex, "Name")
+                      frm.gridLegiLookup.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.EnterEditMode)
+                      oView.EditingControl.Text = sName
+                  End Sub
+        Dim Reopen = Sub()
+                         Main.App.OpenLegiFileType(iType)
+                         frm = OpenedForm(Of frmLegiFileType)()
+                         frm.txtUserLookup1Label.Controls.OfType(Of Button).Single.PerformClick() ' the field's values
+                     End Sub
+        Dim Save = Sub()
+                       frm.cmdOK.Focus() ' the press gives it the focus
+                       frm.cmdOK.PerformClick()
+                       DoEvents()
+                       Assert.IsTrue(frm.IsDisposed, "OK saves and closes the editor.")
+                   End Sub
         Main.App.OpenLegiFileType(iType)
-        Dim frm = OpenedForm(Of frmLegiFileType)()
+        frm = OpenedForm(Of frmLegiFileType)()
         frm.txtPluralName.Text = "Ordinances"
         frm.chkUserLookup1Label.Checked = True
         frm.txtUserLookup1Label.Text = "Ward"
-        frm.txtUserLookup1Label.Controls.OfType(Of Button).Single.PerformClick() ' the field's values
-        Dim oView = frm.gridLegiLookup.Controls.OfType(Of DataGridView).Single
-        ClickCell(frm.gridLegiLookup, oView.NewRowIndex, "Name")
-        frm.gridLegiLookup.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.EnterEditMode)
-        oView.EditingControl.Text = "North Ward"
-        frm.cmdOK.Focus() ' the press gives it the focus
-        frm.cmdOK.PerformClick()
-        DoEvents()
-        Assert.IsTrue(frm.IsDisposed, "OK saves and closes the editor.")
-
-        Main.App.OpenLegiFileType(iType)
-        frm = OpenedForm(Of frmLegiFileType)()
         frm.txtUserLookup1Label.Controls.OfType(Of Button).Single.PerformClick()
-        Assert.AreEqual({"North Ward"}, frm.gridLegiLookup.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Select(Function(r) CStr(r.Cells("Name").Value)).ToArray())
+        Add("North Ward")
+        Add("South Ward")
+        Save()
+
+        Reopen()
+        Add("East Ward")
+        Save()
+
+        Reopen()
+        Assert.AreEqual({"North Ward", "South Ward", "East Ward"}, frm.gridLegiLookup.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Select(Function(r) CStr(r.Cells("Name").Value)).ToArray())
     End Sub
 
     <Test>
