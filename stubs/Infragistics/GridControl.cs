@@ -46,8 +46,9 @@ namespace Infragistics.Win.UltraWinGrid
             base.SetSelectedRowCore(rowIndex, selected);
         }
         /// <summary>The add row (the view's new row) entered: the grid adds the item itself. Mono's view added it through its binding
-        /// manager, whose move to it made the view add one more, committing the first one blank.</summary>
-        protected override void OnUserAddedRow(DataGridViewRowEventArgs e) { (Parent as UltraGridBase)?.AddRowEntered(); }
+        /// manager, whose move to it made the view add one more, committing the first one blank. Moving onto the add row, Mono's view
+        /// sets its binding manager's position there, which the manager holds at the last item, moving the view back to it.</summary>
+        protected override void OnUserAddedRow(DataGridViewRowEventArgs e) { (Parent as UltraGridBase)?.AddRowEntered(CurrentCellAddress.Y == NewRowIndex - 1); }
         protected override void OnCellValueChanged(DataGridViewCellEventArgs e) { (Parent as UltraGridBase)?.AddRowTyped(e.RowIndex); base.OnCellValueChanged(e); }
         protected override void OnRowLeave(DataGridViewCellEventArgs e) { base.OnRowLeave(e); (Parent as UltraGridBase)?.EndAddRow(e.RowIndex); }
     }
@@ -559,13 +560,12 @@ namespace Infragistics.Win.UltraWinGrid
 
         // ---- the add row (Override.AllowAddNew TemplateOnBottom or FixedAddRowOnTop: the view's new row, at the bottom either way) ----
         object added; bool addedTyped; // the item the add row made, and whether a value was typed into it
-        internal void AddRowEntered()
+        internal void AddRowEntered(bool movedBack)
         {
             if (configuring) return; // a list bound empty makes the add row current, not the user
             if (added == null) BeginInvoke((Action)(() =>
             {
-                // Mono's view, moved onto the add row, sets its binding manager's position to it, which the manager holds at the last item, moving the view back there
-                if (IsDisposed || added != null || bindingList == null || !View.AllowUserToAddRows || View.CurrentCellAddress.Y < View.NewRowIndex - 1) return;
+                if (IsDisposed || added != null || bindingList == null || !View.AllowUserToAddRows || View.CurrentCellAddress.Y != View.NewRowIndex - (movedBack ? 1 : 0)) return;
                 int col = Math.Max(0, View.CurrentCellAddress.X);
                 added = bindingList.AddNew(); addedTyped = false;
                 var r = rows.Items.FirstOrDefault(x => x.ListObject == added);
