@@ -126,7 +126,7 @@ namespace MinuteTraqServer
                 Label = r == null || prefix == null ? null : r[prefix + i + "Label"] as string,
                 Required = r != null && prefix != null && r[prefix + i + "Required"] is bool && (bool)r[prefix + i + "Required"],
                 Inactive = false,
-                LookupValues = r == null || prefix != "UserLookup" ? new object[0] : Rows(db.LegiLookup).Where(l => Equals(l["LegiFileTypeID"], r["LegiFileTypeID"]) && Convert.ToInt32(l["RefNum"]) == i)
+                LookupValues = r == null || prefix != "UserLookup" ? new object[0] : LookupRows(db, r, i)
                     .Select(l => (object)new { ID = Convert.ToInt64(l["LegiLookupID"]), Name = l["LegiLookupName"] as string, Inactive = l["Inactive"] is bool && (bool)l["Inactive"] }).ToArray(),
             }).ToArray();
         }
@@ -202,12 +202,18 @@ namespace MinuteTraqServer
             return MeetingDocTypeView(db, db.LegiFileType.Rows.Find(saved.LegiFileType.Rows[0]["LegiFileTypeID"]));
         }
 
+        /// <summary>The stored values (LegiLookup rows) of the type's lookup field refNum.</summary>
+        private static IEnumerable<DataRow> LookupRows(DB_1_0 db, DataRow type, int refNum)
+        {
+            return Rows(db.LegiLookup).Where(l => Equals(l["LegiFileTypeID"], type["LegiFileTypeID"]) && Convert.ToInt32(l["RefNum"]) == refNum);
+        }
+
         /// <summary>The values of the type's lookup field refNum as LegiLookup rows: one sent without an ID is added (with a
         /// key the server replaces; it follows a new type's key), one with its ID changed, a stored one not sent deleted.</summary>
         private static void SaveLookupValues(DB_1_0 db, DB_1_0 ds, DataRow type, int refNum, JArray values)
         {
             var sent = values.Select(v => (long?)v["ID"] ?? 0).ToList();
-            foreach (DataRow old in Rows(db.LegiLookup).Where(l => Equals(l["LegiFileTypeID"], type["LegiFileTypeID"]) && Convert.ToInt32(l["RefNum"]) == refNum).ToList())
+            foreach (DataRow old in LookupRows(db, type, refNum).ToList())
             {
                 ds.LegiLookup.ImportRow(old);
                 if (!sent.Contains(Convert.ToInt64(old["LegiLookupID"]))) ds.LegiLookup.Rows.Find(old["LegiLookupID"]).Delete();

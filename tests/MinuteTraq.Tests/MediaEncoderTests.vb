@@ -10,13 +10,19 @@ Imports NUnit.Framework
 Public Class MediaEncoderTests
     Inherits ClientSessionFixture
 
-    <Test>
-    Public Sub NewMediaEncoderFromTheListIsSavedAndListed()
-        Dim oBoxes = ClientSession.AnswerMessageBoxes(DialogResult.OK)
+    ''' <summary>The editor of a new encoder, opened by the list's New tool.</summary>
+    Private Shared Function NewEncoderFromTheList() As frmMediaEncoder
         Main.App.OpenMediaEncoderList()
         Dim frmList = ClientSession.OpenedForm(Of frmMediaEncoderList)()
         ClientSession.ClickTool(frmList, frmList.tbForm, "MediaEncoderNew")
-        Dim frm = ClientSession.OpenedForm(Of frmMediaEncoder)()
+        Return ClientSession.OpenedForm(Of frmMediaEncoder)()
+    End Function
+
+    <Test>
+    Public Sub NewMediaEncoderFromTheListIsSavedAndListed()
+        Dim oBoxes = ClientSession.AnswerMessageBoxes(DialogResult.OK)
+        Dim frm = NewEncoderFromTheList()
+        Dim frmList = ClientSession.OpenedForm(Of frmMediaEncoderList)()
         Dim sName = "Chamber encoder " & Guid.NewGuid.ToString("N")
         ' What the new encoder's page asks for (the older encoders' network name is not on it).
         frm.txtMediaEncoderName.Text = sName
@@ -63,10 +69,7 @@ Public Class MediaEncoderTests
     <Test>
     Public Sub MediaEncoderNeedsAUsage()
         Dim oBoxes = ClientSession.AnswerMessageBoxes(DialogResult.OK)
-        Main.App.OpenMediaEncoderList()
-        Dim frmList = ClientSession.OpenedForm(Of frmMediaEncoderList)()
-        ClientSession.ClickTool(frmList, frmList.tbForm, "MediaEncoderNew")
-        Dim frm = ClientSession.OpenedForm(Of frmMediaEncoder)()
+        Dim frm = NewEncoderFromTheList()
         Dim sName = "Unused encoder " & Guid.NewGuid.ToString("N")
         frm.txtMediaEncoderName.Text = sName
         frm.txtNetworkName.Text = "Council chamber"
@@ -87,10 +90,7 @@ Public Class MediaEncoderTests
     <Test>
     Public Sub ARouteTypedIntoTheRoutingGridsAddRowIsSaved()
         Dim oBoxes = ClientSession.AnswerMessageBoxes(DialogResult.OK)
-        Main.App.OpenMediaEncoderList()
-        Dim frmList = ClientSession.OpenedForm(Of frmMediaEncoderList)()
-        ClientSession.ClickTool(frmList, frmList.tbForm, "MediaEncoderNew")
-        Dim frm = ClientSession.OpenedForm(Of frmMediaEncoder)()
+        Dim frm = NewEncoderFromTheList()
         Dim sName = "Routed encoder " & Guid.NewGuid.ToString("N")
         frm.txtMediaEncoderName.Text = sName
         frm.tabForm.SelectedTab = frm.tabForm.Tabs(1)
