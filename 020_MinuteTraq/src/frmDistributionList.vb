@@ -117,7 +117,7 @@ Public Class frmDistributionList
     ''' </summary>
     Private Sub LoadLists()
         InfragisticsUtil.TableToValueList(cboOwnerDepartmentID, Main.Data.Cache.Department, "DepartmentName")
-        ' The members are shown by name; every recipient is fetched, as the cache may hold only those of the records opened so far.
+        ' The members are shown by name; every recipient is fetched, as others may have been added since the start-up data came.
         Main.Data.RecipientGet()
         Dim vlRecipients As New Infragistics.Win.ValueList
         InfragisticsUtil.TableToValueList(vlRecipients, Main.Data.Cache.Recipient, "RecipientName")

@@ -21,7 +21,6 @@ Public Class frmRecipientList
     Protected Overrides Sub OnLoad(ByVal e As System.EventArgs)
         MyBase.OnLoad(e)
         AddHandler Main.Data.RefreshRecipients, AddressOf Data_RefreshRecipients
-        ' The cache holds recipients only after they have been fetched once.
         If Main.Data.Cache.Recipient.Count = 0 Then RefreshList()
         ShowList()
     End Sub

@@ -44,7 +44,7 @@ Public Class frmSelectRecipients
     Protected Overrides Sub OnLoad(ByVal e As System.EventArgs)
         MyBase.OnLoad(e)
         Try
-            ' Every recipient is fetched: the cache may hold only those of the records opened so far.
+            ' Every recipient is fetched: others may have been added since the start-up data came.
             Main.Data.RecipientGet()
         Catch ex As Exception
             ExUtil.ExBox(ex, MsgBoxStyle.Critical, "Error Loading Recipients")

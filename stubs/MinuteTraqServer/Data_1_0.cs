@@ -27,7 +27,7 @@ namespace MinuteTraqServer
         {
             "Agency", "AgencySetting", "BudgetSource", "CommunicationType", "Department", "DistributionList",
             "DocumentType", "DocumentLookup", "FunctionalCategory", "LegalNoticeType", "LegiFileType", "LegiLookup",
-            "MeetingLocation", "MeetingType", "MeetingSegment", "Meeting", "Project", "ResolutionCategory",
+            "MeetingLocation", "MeetingType", "MeetingSegment", "Meeting", "Project", "Recipient", "ResolutionCategory",
             "ResolutionSaveReason", "Template", "TemplateSet", "TemplateSetItem", "TemplateSetSetting", "Terminology",
             "UserAccount", "UserDepartment", "UserDelegate", "VoteResult", "VotePassBasis", "Tag", "OrgGroupType",
             "MediaEventType", "ContentFileType", "AttachmentCategory", "FullNumResetPolicy", "CategoryVisibility",

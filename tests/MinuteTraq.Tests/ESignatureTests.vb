@@ -142,6 +142,28 @@ Public Class ESignatureTests
         Assert.AreEqual(iAttachment, oSteps(1).AttachmentID)
     End Sub
 
+    ''' <summary>A recipient stored before the session began is offered by name, and a folder sent to its e-mail address does not store it again.</summary>
+    <Test>
+    Public Sub ARecipientStoredBeforeTheSessionIsOfferedByNameAndNotStoredAgain()
+        Dim ds As New M2Common.DB
+        Dim oStored = ds.Recipient.NewRecipientRow
+        oStored.RecipientName = "Treasurer " & Guid.NewGuid.ToString("N")
+        oStored.Email = oStored.RecipientName.Replace(" ", ".") & "@example.org"
+        ds.Recipient.AddRecipientRow(oStored)
+        Main.Data.RecipientUpdate(ds)
+        Main.App.Disconnect()
+        Main.App.ConnectTo(False, ClientSession.Server, "master", 100000, "admin", "admin")
+
+        Dim oForm = OpenESignature(AddPdfAttachment("Budget " & Guid.NewGuid.ToString))
+        Dim oRecipient = oForm.pnlRecipients.Controls.OfType(Of ESignatureRecipientInputPanel).First()
+        CollectionAssert.Contains(oRecipient.Controls.OfType(Of TextBox).First().AutoCompleteCustomSource, oStored.RecipientName, "The name box offers the stored name.")
+        oRecipient.RecipientName = oStored.RecipientName
+        oRecipient.Email = oStored.Email
+        ClientSession.ClickLink(oForm.lnkSubmitNow)
+        Assert.IsTrue(oForm.IsDisposed, "The document was sent.")
+        Assert.AreEqual(1, Main.Data.RecipientGet().Recipient.Where(Function(r) Not r.IsEmailNull AndAlso r.Email = oStored.Email).Count, "The recipient is stored once.")
+    End Sub
+
     <Test>
     Public Sub SendingWithoutARecipientIsRefused()
         Dim iAttachment = AddPdfAttachment("Unsigned " & Guid.NewGuid.ToString)
