@@ -104,9 +104,15 @@ Partial Public Class frmESignature
             msDocumentPath = If(args.Path, GetDocumentFile(oAttachment))
 
             mFolder = FolderEditModel.FromFolder(args.AttachmentID, sTitle, mESignaturePresentationService.GetESignatureFolder(args.AttachmentID))
-            mFolder.Subject = sTitle
-            mFolder.ExpireDays = CExpirationDaysDefault
-            mFolder.WarnDays = CDaysBeforeExpirationReminderDefault
+            ' A folder kept before brings its options from the signing service; a new one takes the title and the defaults.
+            Dim oOptions As Options = If(mFolder.FolderID Is Nothing, Nothing, mESignatureRemoteService.GetFolder(mFolder.FolderID)?.Options)
+            If oOptions Is Nothing Then oOptions = New Options With {.EmailSubject = sTitle, .ExpireRequestAfterSubmissionDays = CExpirationDaysDefault, .SendWarningsPriorExpirationDays = CDaysBeforeExpirationReminderDefault}
+            mFolder.Subject = oOptions.EmailSubject
+            mFolder.Message = oOptions.AllSignersMessage
+            mFolder.ExpireDays = oOptions.ExpireRequestAfterSubmissionDays
+            mFolder.WarnDays = oOptions.SendWarningsPriorExpirationDays
+            ' Only a folder that waits for its routing step is kept as a draft.
+            chkSubmitforSigningAfterWorkflow.Checked = mFolder.FolderID IsNot Nothing AndAlso mFolder.Status = FolderStatus.Draft
 
             Me.Text = "eSignature - " & sTitle
             lblHeading.Text = sTitle

@@ -36,6 +36,21 @@ Public Class ESignatureTests
         Return Main.Data.AttachmentUpdate(ds).Attachment.Cast(Of M2Common.DB_1_0.AttachmentRow).Single(Function(a) a.Title = Title).AttachmentID
     End Function
 
+    ''' <summary>The routing of the attachment's file: one review step; gives the file's ID.</summary>
+    Private Shared Function AddReviewStep(ByVal AttachmentID As Integer) As Long
+        Dim iResolution = Main.Data.AttachmentGet(AttachmentID).Attachment.FindByAttachmentID(AttachmentID).ResolutionID
+        Dim ds As New M2Common.DB
+        Dim oStep = ds.ResolutionApproval.NewResolutionApprovalRow
+        oStep.ResolutionID = iResolution
+        oStep.StageNum = 1
+        oStep.WorkItemTypeID = M2Common.WorkItemType.Review
+        oStep.ResolutionApprovalStatusID = M2Common.ResolutionApprovalStatus.Pending
+        ds.ResolutionApproval.AddResolutionApprovalRow(oStep)
+        Main.Data.ResolutionUpdate(ds)
+        Main.Data.ResolutionGet(iResolution)
+        Return iResolution
+    End Function
+
     ''' <summary>Opens the e-signature window of the attachment as frmAttachment's PrepareESignatureSubmission does.</summary>
     Private Shared Function OpenESignature(ByVal AttachmentID As Integer) As frmESignature
         Dim oSettings = New ElteVia.RemoteClient.GlobalSettingsPresentationServiceRemote(M2Common.Main.Master.ConnectionInfo, Function() Main.Data.Connected).GetGlobalSettings()
@@ -112,17 +127,7 @@ Public Class ESignatureTests
     Public Sub DocumentSentAfterTheWorkflowWaitsAsADraftWithASigningStep()
         Dim sTitle = "Agreement " & Guid.NewGuid.ToString
         Dim iAttachment = AddPdfAttachment(sTitle)
-        ' the file's routing: one review step
-        Dim iResolution = Main.Data.AttachmentGet(iAttachment).Attachment.FindByAttachmentID(iAttachment).ResolutionID
-        Dim ds As New M2Common.DB
-        Dim oStep = ds.ResolutionApproval.NewResolutionApprovalRow
-        oStep.ResolutionID = iResolution
-        oStep.StageNum = 1
-        oStep.WorkItemTypeID = M2Common.WorkItemType.Review
-        oStep.ResolutionApprovalStatusID = M2Common.ResolutionApprovalStatus.Pending
-        ds.ResolutionApproval.AddResolutionApprovalRow(oStep)
-        Main.Data.ResolutionUpdate(ds)
-        Main.Data.ResolutionGet(iResolution)
+        Dim iResolution = AddReviewStep(iAttachment)
         Dim oForm = OpenESignature(iAttachment)
 
         Dim oRecipient = oForm.pnlRecipients.Controls.OfType(Of ESignatureRecipientInputPanel).First()
@@ -162,6 +167,35 @@ Public Class ESignatureTests
         ClientSession.ClickLink(oForm.lnkSubmitNow)
         Assert.IsTrue(oForm.IsDisposed, "The document was sent.")
         Assert.AreEqual(1, Main.Data.RecipientGet().Recipient.Where(Function(r) Not r.IsEmailNull AndAlso r.Email = oStored.Email).Count, "The recipient is stored once.")
+    End Sub
+
+    ''' <summary>A draft kept for the workflow, opened again: its subject, message, days and workflow choice come back, and OK keeps it waiting.</summary>
+    <Test>
+    Public Sub ADraftOpenedAgainKeepsItsSubjectDaysAndWorkflowChoice()
+        Dim iAttachment = AddPdfAttachment("Lease " & Guid.NewGuid.ToString)
+        AddReviewStep(iAttachment)
+        Dim oForm = OpenESignature(iAttachment)
+        Dim oRecipient = oForm.pnlRecipients.Controls.OfType(Of ESignatureRecipientInputPanel).First()
+        oRecipient.RecipientName = "Tenant " & Guid.NewGuid.ToString
+        oRecipient.Email = "tenant@example.org"
+        oForm.txtMessageSubject.Text = "Please sign the lease"
+        oForm.txtMessageBody.Text = "Both copies, please."
+        oForm.numExpireDays.Value = 30
+        oForm.numWarnedDays.Value = 3
+        oForm.chkSubmitforSigningAfterWorkflow.Checked = True
+        oForm.btnOk_ToWorkFlow.PerformClick()
+        ClientSession.DoEvents()
+        Assert.IsTrue(oForm.IsDisposed, "The draft is kept.")
+
+        oForm = OpenESignature(iAttachment)
+        Assert.AreEqual("Please sign the lease", oForm.txtMessageSubject.Text)
+        Assert.AreEqual("Both copies, please.", oForm.txtMessageBody.Text)
+        Assert.AreEqual(30, oForm.numExpireDays.ValueInt32)
+        Assert.AreEqual(3, oForm.numWarnedDays.ValueInt32)
+        Assert.IsTrue(oForm.chkSubmitforSigningAfterWorkflow.Checked, "It still waits for the workflow.")
+        oForm.btnOk_ToWorkFlow.PerformClick()
+        ClientSession.DoEvents()
+        Assert.AreEqual(MinuteTraqMisc.Enums.FolderStatus.Draft, FolderRecord(iAttachment).FolderStatus, "OK keeps it a draft.")
     End Sub
 
     <Test>
