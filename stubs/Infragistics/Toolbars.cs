@@ -719,6 +719,11 @@ namespace Infragistics.Win.UltraWinToolbars
                     dd.DropDownItems.Clear();
                     if (!a.Cancel) FillMenu(dd.DropDownItems, ((PopupMenuTool)root).Tools);
                 };
+                // Mono's strip shows an item's tip half a second after the mouse entered it, also once the item's menu is open, where
+                // the tip lies on the menu's first item and takes its click (Submit did nothing): an open menu's item shows no tip
+                bool autoTip = dd.AutoToolTip;
+                dd.DropDownOpened += (s, e) => { dd.AutoToolTip = false; dd.ToolTipText = null; };
+                dd.DropDownClosed += (s, e) => { dd.AutoToolTip = autoTip; dd.ToolTipText = tool.SharedProps.ToolTipText; };
             }
             else if (tool is ComboBoxTool ct)
             {

@@ -147,6 +147,29 @@ Public Module ClientSession
         DoEvents()
     End Sub
 
+    Private Declare Function XOpenDisplay Lib "libX11.so.6" (ByVal sName As IntPtr) As IntPtr
+    Private Declare Function XFlush Lib "libX11.so.6" (ByVal pDisplay As IntPtr) As Integer
+    Private Declare Function XTestFakeMotionEvent Lib "libXtst.so.6" (ByVal pDisplay As IntPtr, ByVal iScreen As Integer, ByVal iX As Integer, ByVal iY As Integer, ByVal iDelay As ULong) As Integer
+    Private Declare Function XTestFakeButtonEvent Lib "libXtst.so.6" (ByVal pDisplay As IntPtr, ByVal iButton As UInteger, ByVal iPress As Integer, ByVal iDelay As ULong) As Integer
+    Private mpDisplay As IntPtr
+
+    ''' <summary>
+    ''' A click of the mouse at the point of the screen as real X input (the mouse moved there and its left button pressed and
+    ''' released: the window the X server finds on top there takes it), then the forms' messages handled for the time given.
+    ''' </summary>
+    Public Sub ClickScreen(oAt As Point, iThenMilliseconds As Integer)
+        If mpDisplay = IntPtr.Zero Then mpDisplay = XOpenDisplay(IntPtr.Zero)
+        XTestFakeMotionEvent(mpDisplay, -1, oAt.X, oAt.Y, 0)
+        XTestFakeButtonEvent(mpDisplay, 1, 1, 0)
+        XTestFakeButtonEvent(mpDisplay, 1, 0, 0)
+        XFlush(mpDisplay)
+        Dim dEnd = Date.Now.AddMilliseconds(iThenMilliseconds)
+        Do While Date.Now < dEnd
+            DoEvents()
+            Threading.Thread.Sleep(20)
+        Loop
+    End Sub
+
     ''' <summary>Makes the grid row of the record the active one, as a click on it does.</summary>
     Public Sub SelectRow(oGrid As Infragistics.Win.UltraWinGrid.UltraGrid, sKeyColumn As String, iID As Integer)
         DoEvents()

@@ -635,6 +635,23 @@ Public Class LegislativeFileTests
         Assert.AreEqual({M2Common.ResolutionApprovalStatus.Completed, M2Common.ResolutionApprovalStatus.Pending}, aSteps, String.Join(" | ", oBoxes))
     End Sub
 
+    ''' <summary>
+    ''' The file's Submit drop-down clicked by the mouse (real X input), then its Submit, the mouse moved down onto it, within
+    ''' the second the button's tip shows: on a file with no target meeting the program says the meeting is missing.
+    ''' </summary>
+    <Test>
+    Public Sub SubmitClickedInTheActionDropDownSaysTheMeetingIsMissing()
+        Dim oBoxes = ClientSession.AnswerMessageBoxes(DialogResult.OK)
+        Dim frm = SavedNewFile()
+        Dim oButton = frm.Controls.OfType(Of System.Windows.Forms.Control).SelectMany(Function(c) c.Controls.OfType(Of ToolStrip)).SelectMany(Function(s) s.Items.OfType(Of ToolStripDropDownButton)).First(Function(b) b.Text = "Submit")
+        Dim oAt = oButton.Owner.PointToScreen(New Point(oButton.Bounds.X + oButton.Width \ 2, oButton.Bounds.Y + oButton.Height \ 2))
+        ClientSession.ClickScreen(oAt, 1000)
+        Dim oSubmit = oButton.DropDownItems(0)
+        Assert.AreEqual("Submit", oSubmit.Text)
+        ClientSession.ClickScreen(New Point(oAt.X + 10, oButton.DropDown.PointToScreen(New Point(0, oSubmit.Bounds.Bottom - 6)).Y), 1000)
+        Assert.That(oBoxes, Has.Some.Contains("Target Meeting is a required field"))
+    End Sub
+
     ''' <summary>A file whose second step rejected it back to the first (the data layer's reject to a step) is in routing again: it opens as Submitted.</summary>
     <Test>
     Public Sub FileRejectedBackToAStepOpensAsSubmitted()
