@@ -294,6 +294,9 @@ namespace Infragistics.Win.UltraWinEditors
             // raises TextChanged for the typed text alone first, and appends to the text as that left it (a value picked then, its whole text selected, took the letter)
             combo.KeyPress += (s, e) =>
             {
+                // Mono's combo leaves its item at any key pressed in its text, unseen, also at one that changes no text (Escape):
+                // the item the text names is picked again
+                if (char.IsControl(e.KeyChar) && IsHandleCreated) BeginInvoke((Action)(() => { if (!IsDisposed) SelectItemOfText(); }));
                 if (typing || char.IsControl(e.KeyChar) || combo.AutoCompleteMode == System.Windows.Forms.AutoCompleteMode.None || !IsHandleCreated) return;
                 typing = true;
                 BeginInvoke((Action)(() => { typing = false; if (typed && !IsDisposed) TextChangedNow(EventArgs.Empty); typed = false; }));

@@ -652,6 +652,28 @@ Public Class LegislativeFileTests
         Assert.That(oBoxes, Has.Some.Contains("Target Meeting is a required field"))
     End Sub
 
+    ''' <summary>
+    ''' Escape pressed in a saved file's Department box (as the keyboard sends it) leaves its department: Save &amp; Close keeps
+    ''' it (a fresh request reads it back), and no error comes.
+    ''' </summary>
+    <Test>
+    Public Sub EscapeInTheDepartmentBoxLeavesTheDepartment()
+        Dim oBoxes = ClientSession.AnswerMessageBoxes(DialogResult.OK)
+        Dim frm = SavedNewFile()
+        Dim iID = CLng(frm.Tag)
+        Dim iDepartment = Main.Data.ResolutionGet(iID).Resolution.FindByResolutionID(iID).DepartmentID
+        Dim oCombo = DirectCast(frm.cboDepartmentID.EditControl, ComboBox)
+        oCombo.Focus()
+        For Each iMessage In {&H100, &H102, &H101} ' key down, character, key up
+            GetType(ComboBox).GetMethod("WndProc", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(oCombo, {Message.Create(oCombo.Handle, iMessage, New IntPtr(Keys.Escape), IntPtr.Zero)})
+            ClientSession.DoEvents()
+        Next
+        ClientSession.ClickTool(frm, frm.tbForm, "ResolutionSaveClose")
+        Assert.IsTrue(frm.IsDisposed, String.Join(" | ", oBoxes))
+        Assert.AreEqual(iDepartment, Main.Data.ResolutionGet(iID).Resolution.FindByResolutionID(iID)("DepartmentID"))
+        CollectionAssert.IsEmpty(oBoxes)
+    End Sub
+
     ''' <summary>A file whose second step rejected it back to the first (the data layer's reject to a step) is in routing again: it opens as Submitted.</summary>
     <Test>
     Public Sub FileRejectedBackToAStepOpensAsSubmitted()
