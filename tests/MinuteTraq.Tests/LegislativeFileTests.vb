@@ -635,6 +635,45 @@ Public Class LegislativeFileTests
         Assert.AreEqual({M2Common.ResolutionApprovalStatus.Completed, M2Common.ResolutionApprovalStatus.Pending}, aSteps, String.Join(" | ", oBoxes))
     End Sub
 
+    ''' <summary>
+    ''' The file's Submit drop-down clicked by the mouse (real X input), then its Submit, the mouse moved down onto it, within
+    ''' the second the button's tip shows: on a file with no target meeting the program says the meeting is missing.
+    ''' </summary>
+    <Test>
+    Public Sub SubmitClickedInTheActionDropDownSaysTheMeetingIsMissing()
+        Dim oBoxes = ClientSession.AnswerMessageBoxes(DialogResult.OK)
+        Dim frm = SavedNewFile()
+        Dim oButton = frm.Controls.OfType(Of System.Windows.Forms.Control).SelectMany(Function(c) c.Controls.OfType(Of ToolStrip)).SelectMany(Function(s) s.Items.OfType(Of ToolStripDropDownButton)).First(Function(b) b.Text = "Submit")
+        Dim oAt = oButton.Owner.PointToScreen(New Point(oButton.Bounds.X + oButton.Width \ 2, oButton.Bounds.Y + oButton.Height \ 2))
+        ClientSession.ClickScreen(oAt, 1000)
+        Dim oSubmit = oButton.DropDownItems(0)
+        Assert.AreEqual("Submit", oSubmit.Text)
+        ClientSession.ClickScreen(New Point(oAt.X + 10, oButton.DropDown.PointToScreen(New Point(0, oSubmit.Bounds.Bottom - 6)).Y), 1000)
+        Assert.That(oBoxes, Has.Some.Contains("Target Meeting is a required field"))
+    End Sub
+
+    ''' <summary>
+    ''' Escape pressed in a saved file's Department box (as the keyboard sends it) leaves its department: Save &amp; Close keeps
+    ''' it (a fresh request reads it back), and no error comes.
+    ''' </summary>
+    <Test>
+    Public Sub EscapeInTheDepartmentBoxLeavesTheDepartment()
+        Dim oBoxes = ClientSession.AnswerMessageBoxes(DialogResult.OK)
+        Dim frm = SavedNewFile()
+        Dim iID = CLng(frm.Tag)
+        Dim iDepartment = Main.Data.ResolutionGet(iID).Resolution.FindByResolutionID(iID).DepartmentID
+        Dim oCombo = DirectCast(frm.cboDepartmentID.EditControl, ComboBox)
+        oCombo.Focus()
+        For Each iMessage In {&H100, &H102, &H101} ' key down, character, key up
+            GetType(ComboBox).GetMethod("WndProc", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(oCombo, {Message.Create(oCombo.Handle, iMessage, New IntPtr(Keys.Escape), IntPtr.Zero)})
+            ClientSession.DoEvents()
+        Next
+        ClientSession.ClickTool(frm, frm.tbForm, "ResolutionSaveClose")
+        Assert.IsTrue(frm.IsDisposed, String.Join(" | ", oBoxes))
+        Assert.AreEqual(iDepartment, Main.Data.ResolutionGet(iID).Resolution.FindByResolutionID(iID)("DepartmentID"))
+        CollectionAssert.IsEmpty(oBoxes)
+    End Sub
+
     ''' <summary>A file whose second step rejected it back to the first (the data layer's reject to a step) is in routing again: it opens as Submitted.</summary>
     <Test>
     Public Sub FileRejectedBackToAStepOpensAsSubmitted()
