@@ -111,6 +111,7 @@ Partial Public Class DB_1_0
             Me.Constraints.Add(New Global.System.Data.UniqueConstraint("PK_UserDepartment", New Global.System.Data.DataColumn() {Me.columnUserID, Me.columnDepartmentID}, true))
             Me.columnUserID.AllowDBNull = false
             Me.columnDepartmentID.AllowDBNull = false
+            Me.columnVoter.DefaultValue = CType(false,Boolean)
             Me.columnClerk.DefaultValue = CType(0,Integer)
             Me.columnClerkPermissions.DefaultValue = CType(0,Byte)
         End Sub

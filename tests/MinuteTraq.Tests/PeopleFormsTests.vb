@@ -214,6 +214,25 @@ Public Class PeopleFormsTests
         Assert.IsTrue(oSaved.Prime)
     End Sub
 
+    ''' <summary>A meeting group's row just added through the add row takes Voter at once (its Voter is False, not null).</summary>
+    <Test>
+    Public Sub VoterTickedOnADepartmentJustAddedIsSaved()
+        Dim sLogin As String = NewUser("Start-9q")
+        Dim iUserID = Main.Data.UserAccountGet(0).UserAccount.Single(Function(u) u.UserLogin = sLogin).UserID
+        Main.App.OpenUserAccount(iUserID)
+        Dim oEditor = ClientSession.OpenedForm(Of frmUserAccount)()
+        Dim oView = oEditor.gridUserDepartment.Controls.OfType(Of DataGridView).Single
+        ClientSession.ClickCell(oEditor.gridUserDepartment, oView.NewRowIndex, "DepartmentID")
+        oEditor.gridUserDepartment.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.EnterEditMode)
+        oView.EditingControl.Text = Main.Data.Cache.Department.FindByDepartmentID(ClientSession.MeetingGroupID()).DepartmentName
+        ClientSession.ClickCell(oEditor.gridUserDepartment, oView.CurrentCell.RowIndex, "Prime")
+        ClientSession.ClickCell(oEditor.gridUserDepartment, oView.CurrentCell.RowIndex, "Voter")
+        oEditor.cmdOK.PerformClick()
+        ClientSession.DoEvents()
+
+        Assert.IsTrue(Main.Data.UserAccountGet(iUserID).UserDepartment.Cast(Of M2Common.DB_1_0.UserDepartmentRow).Single().Voter)
+    End Sub
+
     <Test>
     Public Sub NewUserAccountNeedsALoginAndTheSamePasswordConfirmation()
         Dim sEmail As String = Guid.NewGuid.ToString("N") & "@mail.example"
