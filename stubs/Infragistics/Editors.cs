@@ -487,20 +487,31 @@ namespace Infragistics.Win.UltraWinEditors
             SuspendLayout();
             foreach (var r in radios) { Controls.Remove(r); r.Dispose(); }
             radios.Clear();
-            int x = 2, y = 2;
             for (int i = 0; i < list.ValueListItems.Count; i++)
             {
                 var item = list.ValueListItems[i];
-                var r = new RadioButton { Text = item.DisplayText, AutoSize = true, Tag = i, Checked = i == checkedIndex, BackColor = Color.Transparent };
-                r.Location = new Point(x + TextIndentation, y);
+                var r = new RadioButton { Text = item.DisplayText, Tag = i, Checked = i == checkedIndex, BackColor = Color.Transparent };
                 r.CheckedChanged += Radio_CheckedChanged;
                 Controls.Add(r);
                 radios.Add(r);
-                if (ItemOrigin.X >= 0 && ItemSpacingVertical >= 0 && VerticalItems) y += r.PreferredSize.Height + ItemSpacingVertical;
-                else x += r.PreferredSize.Width + ItemSpacingHorizontal + 8;
             }
             ResumeLayout();
             building = false;
+        }
+        /// <summary>The items in rows, ItemSpacingHorizontal apart, an item that would pass the set's width starting the next row,
+        /// ItemSpacingVertical below, each row as high as a line of text (the designers size the sets so: one item a row in a narrow
+        /// set, as their descriptions beside them stand, all in one in a wide one).</summary>
+        protected override void OnLayout(LayoutEventArgs e)
+        {
+            base.OnLayout(e);
+            int x = 2, y = 2, h = Font.Height + 1;
+            foreach (var r in radios)
+            {
+                int w; using (var m = new RadioButton { Text = r.Text, Font = r.Font, AutoSize = true }) w = m.PreferredSize.Width; // its circle and text
+                if (x > 2 && x + TextIndentation + w > ClientSize.Width) { x = 2; y += h + ItemSpacingVertical; }
+                r.Bounds = new Rectangle(x + TextIndentation, y, w, h);
+                x += TextIndentation + w + ItemSpacingHorizontal;
+            }
         }
         void Radio_CheckedChanged(object sender, EventArgs e)
         {
@@ -538,8 +549,6 @@ namespace Infragistics.Win.UltraWinEditors
         public int TextIndentation { get; set; }
         public int ItemSpacingHorizontal { get; set; }
         public int ItemSpacingVertical { get; set; }
-        public Point ItemOrigin { get; set; }
-        public bool VerticalItems { get; set; }
         public Color BackColorInternal { get { return BackColor; } set { BackColor = value; } }
         public new UIElementBorderStyle BorderStyle { get; set; }
         public bool UseAppStyling { get; set; }

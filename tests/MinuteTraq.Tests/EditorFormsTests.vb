@@ -227,6 +227,36 @@ Public Class EditorFormsTests
         Assert.AreEqual(1, Main.Data.ResolutionGet(iResolution).ResLog.Select("AttachmentID=" & iAttachment & " AND Comment=" & M2Common.Util.SQLStr(sComment)).Length, "The comment was saved in the file's log.")
     End Sub
 
+    ''' <summary>Each Security and Agendas option of an attachment's Options tab lies within its set, and the ones clicked are saved.</summary>
+    <Test>
+    Public Sub AttachmentSecurityAndAgendaOptionsCanEachBePickedAndAreSaved()
+        Dim iResolution = AddResolution("Options " & Guid.NewGuid.ToString)
+        Dim ds As New M2Common.DB
+        Dim oAttachment = ds.Attachment.NewAttachmentRow
+        oAttachment.ResolutionID = iResolution
+        oAttachment.Title = "Attachment " & Guid.NewGuid.ToString
+        oAttachment.DepartmentID = M2Common.Main.Master.CurrentUserPrimeDepartmentID()
+        ds.Attachment.AddAttachmentRow(oAttachment)
+        Dim iAttachment = Main.Data.AttachmentUpdate(ds).Attachment.Cast(Of M2Common.DB_1_0.AttachmentRow).Single(Function(a) a.Title = oAttachment.Title).AttachmentID
+
+        Main.App.OpenAttachment(iAttachment)
+        Dim oForm As frmAttachment = DirectCast(Main.App.Attachments(iAttachment), frmAttachment)
+        oForm.tabMain.Tabs(4).Selected = True
+        ClientSession.DoEvents()
+        For Each oSet In {oForm.optSecurity, oForm.optIncludeAgenda}
+            For Each oItem In oSet.Controls.OfType(Of RadioButton)()
+                Assert.IsTrue(oSet.ClientRectangle.Contains(oItem.Bounds), oItem.Text & " lies within its set.")
+            Next
+        Next
+        ClickOn(oForm.optSecurity.Controls.OfType(Of RadioButton).Single(Function(r) r.Text = "Public"))
+        ClickOn(oForm.optIncludeAgenda.Controls.OfType(Of RadioButton).Single(Function(r) r.Text = "Linked"))
+        ClickTool(oForm.tbForm, "FileSave")
+
+        Dim oSaved = Main.Data.ResolutionGet(iResolution).Attachment.FindByAttachmentID(iAttachment)
+        Assert.AreEqual(80, oSaved.AttachmentVisibilityID)
+        Assert.AreEqual(20, oSaved.IncludeAgendaID)
+    End Sub
+
     <Test>
     Public Sub AgendaItemEditedInTheEditorIsSavedWithTheAgenda()
         Dim ds As New M2Common.DB With {.EnforceConstraints = False}
