@@ -138,6 +138,7 @@ namespace Infragistics.Win.UltraWinGrid
             list = ResolveList(dataSource, dataMember);
             bindingList = list as IBindingList;
             if (bindingList != null) bindingList.ListChanged += List_ListChanged;
+            WatchResets();
             BindColumns(ResolveBand());
             cache.Clear();
             BuildRows();
@@ -464,6 +465,15 @@ namespace Infragistics.Win.UltraWinGrid
             return l;
         }
         internal bool IsRowSelected(UltraGridRow r) { var i = ViewIndexOf(r); return i >= 0 && i < View.RowCount && View.Rows[i].Selected; }
+        // ---- a reset of the bound list (a table's AcceptChanges): Mono's view selects its binding manager's row anew, for which the real
+        // grid raises no AfterSelectChange (the code refreshes what hangs on the selection itself after binding its grids anew) ----
+        IBindingList watched; int resetting;
+        /// <summary>The bound list's resets are watched ahead of the binding manager the view makes for it (kept so as the grid is bound anew).</summary>
+        void WatchResets() { if (watched == bindingList) return; if (watched != null) watched.ListChanged -= ListReset; watched = bindingList; if (watched != null) watched.ListChanged += ListReset; }
+        void ListReset(object s, ListChangedEventArgs e) { if (e.ListChangedType == ListChangedType.Reset && IsHandleCreated && resetting++ == 0) BeginInvoke((Action)(() => resetting = 0)); }
+        /// <summary>True from a reset of the bound list until the code that made it returns.</summary>
+        internal bool Resetting { get { return resetting > 0; } }
+
         internal void SelectRow(UltraGridRow r, bool on) { var i = ViewIndexOf(r); if (i >= 0 && i < View.RowCount) View.Rows[i].Selected = on; }
         internal void ClearSelectedRows() { View.ClearSelection(); }
         internal bool ActivateRow(UltraGridRow r)
@@ -631,7 +641,7 @@ namespace Infragistics.Win.UltraWinGrid
             v.CellMouseEnter += (s, e) => { var c = e.RowIndex >= 0 && e.ColumnIndex >= 0 ? CellFor(v[e.ColumnIndex, e.RowIndex]) : null; if (!string.IsNullOrEmpty(c?.ToolTipText)) { var r = v.GetCellDisplayRectangle(e.ColumnIndex, e.RowIndex, false); cellTip.Show(c.ToolTipText, v, r.Left, r.Bottom + 2, 5000); } };
             v.CellMouseLeave += (s, e) => cellTip.Hide(v);
             v.Disposed += (s, e) => cellTip.Dispose();
-            v.SelectionChanged += (s, e) => AfterSelectChange?.Invoke(this, new AfterSelectChangeEventArgs(typeof(UltraGridRow)));
+            v.SelectionChanged += (s, e) => { if (!Resetting) AfterSelectChange?.Invoke(this, new AfterSelectChangeEventArgs(typeof(UltraGridRow))); };
             UltraGridRow lastActive = null; UltraGridCell lastCell = null;
             v.CurrentCellChanged += (s, e) =>
             {

@@ -60,6 +60,26 @@ Public Class AgendaWizardTests
         Assert.AreEqual(6, Main.Data.AgendaGet(0, iMeeting).AgendaItem.Count, "The server holds each item once.")
     End Sub
 
+    ''' <summary>A new agenda's first save with the tree focused on a section just added, a file listed beside it: no error, and the tree keeps the section.</summary>
+    <Test>
+    Public Sub FirstSaveWithTheTreeOnANewSectionKeepsTheTree()
+        Dim iMeeting = ClientSession.AddMeeting(UniqueDay())
+        LegislativeFileTests.AddFile("Parks levy", iMeeting, 0, ClientSession.NewLegiFileType(), M2Common.ResolutionStatus.Submitted)
+        Dim oMessages = ClientSession.AnswerMessageBoxes(DialogResult.OK)
+        Main.App.OpenAgenda(0, iMeeting)
+        Dim frm As frmAgenda = Main.App.Agenda
+        ClientSession.DoEvents()
+        ClientSession.ClickTool(frm.tbForm, "AgendaTreeNewSection")
+        frm.treeMain.Nodes(0).EndEdit(False)
+        frm.treeMain.Nodes(0).Selected = True
+        frm.treeMain.Focus()
+        ClientSession.ClickTool(frm.tbForm, "FileSave")
+
+        CollectionAssert.IsEmpty(oMessages)
+        Assert.AreEqual(1, frm.treeMain.Nodes.Count, "The tree shows the saved section.")
+        Assert.AreEqual(1, Main.Data.AgendaGet(0, iMeeting).AgendaItem.Count)
+    End Sub
+
     ''' <summary>Save while the item editor shows a newly added item: the editor goes on with the saved item, whose title typed then is saved on closing.</summary>
     <Test>
     Public Sub SaveWithTheEditorOnANewItemGoesOnWithTheSavedItem()
