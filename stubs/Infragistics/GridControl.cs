@@ -87,7 +87,9 @@ namespace Infragistics.Win.UltraWinGrid
                 Dock = DockStyle.Fill, AutoGenerateColumns = false, AllowUserToAddRows = false, AllowUserToDeleteRows = false,
                 RowHeadersVisible = false, BackgroundColor = SystemColors.Window, BorderStyle = BorderStyle.FixedSingle,
                 SelectionMode = DataGridViewSelectionMode.FullRowSelect, MultiSelect = false, ReadOnly = false,
-                AllowUserToResizeRows = false, StandardTab = true
+                AllowUserToResizeRows = false, StandardTab = true,
+                // the real grid's rows and header, as the code sizes its grids (19 px a row, 22 for the header with the borders)
+                RowTemplate = { Height = 19 }, ColumnHeadersHeight = 20
             };
             View.DataBindingComplete += (s, e) => ApplyAllRowVisibility();
             Controls.Add(View);
@@ -347,12 +349,12 @@ namespace Infragistics.Win.UltraWinGrid
             ApplyColumnTo(c, dc);
             FitHeaders();
         }
-        /// <summary>WrapHeaderText: the header row holds every line of the shown captions, at least the view's 23 (Mono's view never
+        /// <summary>WrapHeaderText: the header row holds every line of the shown captions, at least the view's 20 (Mono's view never
         /// sizes it itself; a caption's PreferredSize is its text alone, the header's borders left out).</summary>
         void FitHeaders()
         {
             if (layout.Override.WrapHeaderText == DefaultableBoolean.True)
-                View.ColumnHeadersHeight = Math.Max(23, View.Columns.Cast<DataGridViewColumn>().Where(c => c.Visible).Select(c => c.HeaderCell.PreferredSize.Height + 4).DefaultIfEmpty().Max());
+                View.ColumnHeadersHeight = Math.Max(20, View.Columns.Cast<DataGridViewColumn>().Where(c => c.Visible).Select(c => c.HeaderCell.PreferredSize.Height + 4).DefaultIfEmpty().Max());
         }
         internal void ApplyOverride()
         {

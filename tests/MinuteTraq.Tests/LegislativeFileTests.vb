@@ -603,6 +603,37 @@ Public Class LegislativeFileTests
         Assert.AreEqual(aSources(1).BudgetSourceID, Main.Data.ResolutionGet(iID).ResolutionBudgetLine.Single.BudgetSourceID, String.Join(" | ", oBoxes))
     End Sub
 
+    ''' <summary>A file with two budget lines and three work items: its budget grid and its work items grid, sized by the window for their rows, show each row whole.</summary>
+    <Test>
+    Public Sub EachBudgetLineAndWorkItemOfAFileShowsWholeInItsGrid()
+        Dim iID As Long = AddFile("Road repairs")
+        Dim ds = Main.Data.ResolutionGet(iID)
+        ds.Resolution.FindByResolutionID(iID).FinImpAffectsBudget = True
+        For i = 1 To 3
+            If i < 3 Then
+                Dim oLine = ds.ResolutionBudgetLine.NewResolutionBudgetLineRow
+                oLine.ResolutionID = iID
+                oLine.LineNum = CShort(i)
+                oLine.Amount = 100 * i
+                ds.ResolutionBudgetLine.AddResolutionBudgetLineRow(oLine)
+            End If
+            Dim oStep = ds.ResolutionApproval.NewResolutionApprovalRow
+            oStep.ResolutionID = iID
+            oStep.StageNum = CByte(i)
+            oStep.WorkItemTypeID = M2Common.WorkItemType.Review
+            oStep.Description = "Review " & i
+            oStep.UserID = M2Common.Main.Master.CurrentUser.UserID
+            ds.ResolutionApproval.AddResolutionApprovalRow(oStep)
+        Next
+        Main.Data.ResolutionUpdate(CType(ds.GetChanges, M2Common.DB))
+
+        Main.App.OpenResolution(iID, 0, True, Nothing)
+        Dim frm = ClientSession.OpenedForm(Of frmResolution)()
+        For Each oGrid In {frm.gridResolutionBudgetLine, frm.gridResolutionApproval}
+            Assert.AreEqual(oGrid.Rows.Count, oGrid.Controls.OfType(Of DataGridView).Single.DisplayedRowCount(False), oGrid.Name & " shows each row whole.")
+        Next
+    End Sub
+
     ''' <summary>A submitted file with a workflow of two steps, each the current user's (pending).</summary>
     Private Function FileInTwoStepWorkflow() As Long
         Dim iID As Long = AddFile("Zoning", iStatus:=M2Common.ResolutionStatus.Submitted)
