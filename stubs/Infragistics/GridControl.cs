@@ -50,7 +50,14 @@ namespace Infragistics.Win.UltraWinGrid
         /// sets its binding manager's position there, which the manager holds at the last item, moving the view back to it.</summary>
         protected override void OnUserAddedRow(DataGridViewRowEventArgs e) { (Parent as UltraGridBase)?.AddRowEntered(CurrentCellAddress.Y == NewRowIndex - 1); }
         protected override void OnCellValueChanged(DataGridViewCellEventArgs e) { (Parent as UltraGridBase)?.AddRowTyped(e.RowIndex); base.OnCellValueChanged(e); }
-        protected override void OnRowLeave(DataGridViewCellEventArgs e) { base.OnRowLeave(e); (Parent as UltraGridBase)?.EndAddRow(e.RowIndex); }
+        /// <summary>The current cell moving to another row: leaving the add row's item, the grid ends it first. Mono's view leaves the row (OnRowLeave)
+        /// on a move within it too, and its binding manager, moving off the item, ends it amid the move, which a sorted view, moving the kept item,
+        /// makes the view's rows anew under.</summary>
+        protected override bool SetCurrentCellAddressCore(int columnIndex, int rowIndex, bool setAnchorCellAddress, bool validateCurrentCell, bool throughMouseClick)
+        {
+            if (rowIndex != CurrentCellAddress.Y && Parent is UltraGridBase g && !g.LeaveAddRow(CurrentCellAddress.Y, ref rowIndex)) return false;
+            return base.SetCurrentCellAddressCore(columnIndex, rowIndex, setAnchorCellAddress, validateCurrentCell, throughMouseClick);
+        }
     }
 
     /// <summary>A text cell: the text its column's value list shows stands for the list's data value (the view commits an
@@ -129,7 +136,7 @@ namespace Infragistics.Win.UltraWinGrid
         public void EndUpdate(bool invalidate) { if (updating > 0) updating--; if (updating == 0 && reloadPending) Reload(true); View.Invalidate(); }
         public void SuspendRowSynchronization() { syncSuspended++; }
         public void ResumeRowSynchronization() { if (syncSuspended > 0) syncSuspended--; if (syncSuspended == 0 && reloadPending) Reload(true); }
-        public void UpdateData() { View.EndEdit(); EndAddRow(-1); if (View.DataSource != null && BindingContext != null) try { BindingContext[View.DataSource].EndCurrentEdit(); } catch { } }
+        public void UpdateData() { View.EndEdit(); EndAddRow(); if (View.DataSource != null && BindingContext != null) try { BindingContext[View.DataSource].EndCurrentEdit(); } catch { } }
         /// <summary>The grid losing the focus commits its row (the real grid's default update mode: on row change or lost focus).</summary>
         protected override void OnLeave(EventArgs e) { UpdateData(); base.OnLeave(e); }
 
@@ -576,15 +583,27 @@ namespace Infragistics.Win.UltraWinGrid
             }));
         }
         /// <summary>The index of the item the add row made, found by reference: a new item can equal another (the lookup values' Equals compares their IDs, 0 until saved).</summary>
-        int AddedIndex() { for (int i = list.Count - 1; i >= 0; i--) if (ReferenceEquals(list[i], added)) return i; return -1; }
+        int AddedIndex() { return IndexOfItem(added); }
+        int IndexOfItem(object o) { for (int i = list.Count - 1; i >= 0; i--) if (ReferenceEquals(list[i], o)) return i; return -1; }
         internal void AddRowTyped(int i) { if (added != null && i == AddedIndex()) addedTyped = true; }
-        /// <summary>The row of the item the add row made left (or the grid's edits ended, -1): kept when a value was typed into it, else dropped.</summary>
-        internal void EndAddRow(int i)
+        /// <summary>The view leaving row `from` for row `to`: the add row's item there is ended first, the cell's edit ended into it; gives the place of the target row then.</summary>
+        internal bool LeaveAddRow(int from, ref int to)
         {
-            if (added == null || i >= 0 && i != AddedIndex()) return;
+            if (added == null || from < 0 || from != AddedIndex()) return true;
+            var target = to >= 0 && to < list.Count ? list[to] : null;
+            if (View.IsCurrentCellInEditMode && !View.EndEdit()) return false;
+            EndAddRow(true);
+            to = target != null ? IndexOfItem(target) : Math.Min(to, View.RowCount - 1);
+            return true;
+        }
+        /// <summary>The item the add row made, its row left (or the grid's edits ended): kept when a value was typed into it, else dropped.</summary>
+        internal void EndAddRow(bool leaving = false)
+        {
+            if (added == null) return;
             var item = added; int at = AddedIndex(); added = null;
             Action<bool> end = keep => { if (item is IEditableObject eo) { if (keep) eo.EndEdit(); else eo.CancelEdit(); } else if (list is ICancelAddNew c) { if (keep) c.EndNew(at); else c.CancelNew(at); } };
-            if (!addedTyped) { BeginInvoke(end, false); return; } // after the view's move off the row
+            if (!addedTyped && !leaving) { BeginInvoke(end, false); return; } // the edits ended on its row: dropped once the current event is over
+            if (!addedTyped) { end(false); return; }
             try { end(true); }
             catch (Exception x) { end(false); RaiseError(x.Message, x); return; }
             // Mono's data view tells the item added once more as it is kept, and Mono's view shows it twice: the view's rows are made anew

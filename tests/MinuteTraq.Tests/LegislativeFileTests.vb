@@ -603,6 +603,43 @@ Public Class LegislativeFileTests
         Assert.AreEqual(aSources(1).BudgetSourceID, Main.Data.ResolutionGet(iID).ResolutionBudgetLine.Single.BudgetSourceID, String.Join(" | ", oBoxes))
     End Sub
 
+    ''' <summary>A file's budget grid: Down from its one line into the add row, a second line typed cell by cell with Tab, Save: both lines are stored.</summary>
+    <Test>
+    Public Sub ASecondBudgetLineTypedIntoTheAddRowIsSaved()
+        Dim oBoxes = ClientSession.AnswerMessageBoxes(DialogResult.OK)
+        Dim iID As Long = AddFile("Road repairs")
+        Dim aSources = {"Roads", "Parks"}.Select(Function(s) EditorDialogsTests.SaveBudgetSource(ClientSession.UniqueName(s), False)).ToArray()
+        Dim ds = Main.Data.ResolutionGet(iID)
+        ds.Resolution.FindByResolutionID(iID).FinImpAffectsBudget = True
+        Dim oLine = ds.ResolutionBudgetLine.NewResolutionBudgetLineRow
+        oLine.ResolutionID = iID
+        oLine.LineNum = 1
+        oLine.BudgetSourceID = aSources(0).BudgetSourceID
+        oLine.Amount = 500
+        oLine.Timing = Today
+        ds.ResolutionBudgetLine.AddResolutionBudgetLineRow(oLine)
+        Main.Data.ResolutionUpdate(CType(ds.GetChanges, M2Common.DB))
+
+        Main.App.OpenResolution(iID, 0, True, Nothing)
+        Dim frm = ClientSession.OpenedForm(Of frmResolution)()
+        ClientSession.ClickMenu(frm, "View", "Financial Impact")
+        Dim oView = frm.gridResolutionBudgetLine.Controls.OfType(Of DataGridView).Single
+        ClientSession.ClickCell(frm.gridResolutionBudgetLine, 0, "BudgetSourceID")
+        GetType(DataGridView).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(oView, {New KeyEventArgs(Keys.Down)})
+        ClientSession.DoEvents()
+        For Each sText In {aSources(1).AccountNum & " · " & aSources(1).BudgetSourceName, "Signs", "250", Today.ToShortDateString}
+            oView.BeginEdit(True)
+            oView.EditingControl.Text = sText
+            GetType(System.Windows.Forms.Control).GetMethod("ProcessDialogKey", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(oView.EditingControl, {Keys.Tab})
+        Next
+        ClientSession.DoEvents()
+        ClientSession.ClickTool(frm, frm.tbForm, "FileSave")
+
+        Dim aLines = Main.Data.ResolutionGet(iID).ResolutionBudgetLine.OrderBy(Function(l) l.Amount).ToArray()
+        CollectionAssert.AreEqual({aSources(1).BudgetSourceID, aSources(0).BudgetSourceID}, aLines.Select(Function(l) l.BudgetSourceID), String.Join(" | ", oBoxes))
+        Assert.AreEqual({250D, 500D}, aLines.Select(Function(l) l.Amount).ToArray())
+    End Sub
+
     ''' <summary>A file with two budget lines and three work items: its budget grid and its work items grid, sized by the window for their rows, show each row whole.</summary>
     <Test>
     Public Sub EachBudgetLineAndWorkItemOfAFileShowsWholeInItsGrid()
