@@ -592,18 +592,17 @@ namespace Infragistics.Win.UltraWinGrid
             if (added == null || from < 0 || from != AddedIndex()) return true;
             var target = to >= 0 && to < list.Count ? list[to] : null;
             if (View.IsCurrentCellInEditMode && !View.EndEdit()) return false;
-            EndAddRow(true);
+            EndAddRow();
             to = target != null ? IndexOfItem(target) : Math.Min(to, View.RowCount - 1);
             return true;
         }
         /// <summary>The item the add row made, its row left (or the grid's edits ended): kept when a value was typed into it, else dropped.</summary>
-        internal void EndAddRow(bool leaving = false)
+        internal void EndAddRow()
         {
             if (added == null) return;
             var item = added; int at = AddedIndex(); added = null;
             Action<bool> end = keep => { if (item is IEditableObject eo) { if (keep) eo.EndEdit(); else eo.CancelEdit(); } else if (list is ICancelAddNew c) { if (keep) c.EndNew(at); else c.CancelNew(at); } };
-            if (!addedTyped && !leaving) { BeginInvoke(end, false); return; } // the edits ended on its row: dropped once the current event is over
-            if (!addedTyped) { end(false); return; }
+            if (!addedTyped) { end(false); return; } // before the edits end (the binding manager, ending them, would keep it blank)
             try { end(true); }
             catch (Exception x) { end(false); RaiseError(x.Message, x); return; }
             // Mono's data view tells the item added once more as it is kept, and Mono's view shows it twice: the view's rows are made anew

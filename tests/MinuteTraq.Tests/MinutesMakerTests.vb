@@ -546,6 +546,24 @@ Public Class MinutesMakerTests
         StringAssert.Contains("PRESENT:" & vbTab & oMinutes.dsMain.Attendance.Single().FullName & vbCr & "ABSENT:", GenerateText(oMinutes))
     End Sub
 
+    ''' <summary>Roll call: Enter on the last attendee moves into the add row, whose new row AfterRowInsert numbers, and Save leaves it: no blank attendee is kept and the minutes save.</summary>
+    <Test>
+    Public Sub EnterOnTheLastAttendeeLeavesNoBlankAttendeeAndTheMinutesSave()
+        Dim oBoxes = ClientSession.AnswerMessageBoxes(DialogResult.OK)
+        Dim iMeeting = EditorFormsTests.AddMeetingOfNewGroup()
+        Dim oMinutes = OpenNewMinutes(iMeeting)
+        ClientSession.ClickTool(oMinutes.tbForm, "MinutesAddRollCall")
+        ClientSession.ClickTool(oMinutes.tbForm, "MinutesFillAttendance")
+        ClientSession.ClickTool(oMinutes.tbForm, "MinutesTreeAllPresent")
+        Dim oView = oMinutes.gridAttendance.Controls.OfType(Of DataGridView).Single
+        ClientSession.ClickCell(oMinutes.gridAttendance, oView.NewRowIndex - 1, "FullName")
+        GetType(DataGridView).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(oView, {New KeyEventArgs(Keys.Enter)})
+        ClientSession.DoEvents()
+        ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
+
+        Assert.AreEqual(1, Main.Data.MinutesGet_Wizard(0, iMeeting, String.Empty, MinuteTraqService.MeetingFilter.ItemsOnly).Attendance.Select("MeetingID=" & iMeeting).Length, "The member's attendance alone is saved. " & String.Join(" | ", oBoxes) & ClientSession.Errors(oMinutes))
+    End Sub
+
     ''' <summary>A vote result that numbers the files of the type given (and asks for the vote); gives its ID.</summary>
     Private Shared Function NumberingVoteResult(iType As Short) As Integer
         Dim ds As New M2Common.DB
