@@ -816,7 +816,7 @@ namespace Infragistics.Win.UltraWinGrid
         public int SelLength { get; set; }
         public bool DroppedDown { get; set; }
         public object ValueList { get { return Column.ValueList; } set { } }
-        public EmbeddableEditorBase EditorResolved { get { return new EditorWithCombo { Value = Value }; } }
+        public EmbeddableEditorBase EditorResolved { get { return new CellEditor(this); } }
         public EmbeddableEditorBase Editor { get { return EditorResolved; } }
         public object Tag { get; set; }
         public Appearance Appearance
@@ -829,6 +829,23 @@ namespace Infragistics.Win.UltraWinGrid
         public void Refresh() { Row.Refresh(); }
         public bool SetValue(object value, bool storeInUndo) { Value = value; return true; }
         public override string ToString() { return Text; }
+    }
+
+    /// <summary>A cell's editor as the code reads and sets it: amid the cell's edit, the text being typed (its value list's item, the one
+    /// that text names), a value set shown in the edit as its item's text; else the cell's own value.</summary>
+    class CellEditor : EditorWithCombo
+    {
+        readonly UltraGridCell cell;
+        internal CellEditor(UltraGridCell cell) { this.cell = cell; }
+        Control Editing { get { return cell.IsInEditMode ? cell.Row.Grid.View.EditingControl : null; } }
+        public override string CurrentEditText { get { return Editing?.Text ?? cell.Text; } }
+        public override object Value
+        {
+            get { return Editing != null ? Editing.Text : cell.Value; }
+            set { int i = -1; if (Editing == null) cell.Value = value; else Editing.Text = (cell.Column.ValueList as IValueList)?.GetText(value, ref i) ?? Convert.ToString(value); }
+        }
+        public override int SelectedIndex { get { int i = -1; (cell.Column.ValueList as IValueList)?.GetValue(CurrentEditText, ref i); return i; } set { } }
+        public override bool ExitEditMode(bool forceExit, bool applyChanges) { var v = cell.Row.Grid?.View; return v == null || (applyChanges ? v.EndEdit() : v.CancelEdit()); }
     }
 
     public class CellEnumerator : IEnumerator

@@ -61,17 +61,66 @@ namespace Infragistics.Win.UltraWinGrid
     }
 
     /// <summary>A text cell: the text its column's value list shows stands for the list's data value (the view commits an
-    /// unchanged cell's text too; Mono's view raises no CellParsing). A cell of an unbound column whose DataType is a number
-    /// takes a number or nothing: other text is refused (the view's DataError, the cell keeping its value), as the real grid's.</summary>
+    /// unchanged cell's text too; Mono's view raises no CellParsing), and is edited in a drop-down of the list's texts, as the real
+    /// grid shows a value list (text may be typed too; emptied, the cell holds nothing). A cell of an unbound column whose DataType is
+    /// a number takes a number or nothing: other text is refused (the view's DataError, the cell keeping its value), as the real grid's.</summary>
     class ValueListCell : DataGridViewTextBoxCell
     {
+        ValueList List { get { return (DataGridView?.Parent as UltraGridBase)?.ColumnFor(OwningColumn)?.ValueList as ValueList; } }
+        public override Type EditType { get { return List != null ? typeof(ValueListEditor) : base.EditType; } }
+        public override void InitializeEditingControl(int rowIndex, object initialFormattedValue, DataGridViewCellStyle dataGridViewCellStyle)
+        {
+            var e = DataGridView.EditingControl as ValueListEditor; var vl = List;
+            if (e == null || vl == null) { base.InitializeEditingControl(rowIndex, initialFormattedValue, dataGridViewCellStyle); return; }
+            e.Items.Clear();
+            foreach (ValueListItem i in vl.ValueListItems) e.Items.Add(i.DisplayText);
+            e.Text = Convert.ToString(initialFormattedValue);
+        }
         public override object ParseFormattedValue(object formattedValue, DataGridViewCellStyle cellStyle, TypeConverter formattedValueTypeConverter, TypeConverter valueTypeConverter)
         {
-            var c = (DataGridView?.Parent as UltraGridBase)?.ColumnFor(OwningColumn); var s = Convert.ToString(formattedValue);
+            var g = DataGridView?.Parent as UltraGridBase; var c = g?.ColumnFor(OwningColumn); var s = Convert.ToString(formattedValue);
             int i = -1; var d = (c?.ValueList as IValueList)?.GetValue(s, ref i);
+            // text that is no item: the code's BeforeExitEditMode is asked first, as the real grid asks it before taking the text (Mono's view
+            // parses it before CellValidating); it may refuse the text or put an item's value in its place
+            if (i < 0 && s != "" && c?.ValueList != null && IsInEditMode && !g.exitAsked)
+            {
+                g.exitAsked = true;
+                if (g.RaiseBeforeExitEditMode()) throw new OperationCanceledException();
+                s = DataGridView.EditingControl?.Text ?? s; d = ((IValueList)c.ValueList).GetValue(s, ref i);
+            }
             var t = c == null ? TypeCode.Empty : Type.GetTypeCode(c.DataType);
-            if (i < 0 && t >= TypeCode.SByte && t <= TypeCode.Decimal && c.IsUnbound) return s == "" ? DBNull.Value : TypeDescriptor.GetConverter(c.DataType).ConvertFromString(s);
+            if (i < 0 && (t >= TypeCode.SByte && t <= TypeCode.Decimal && c.IsUnbound || s == "" && c?.ValueList != null)) return s == "" ? DBNull.Value : TypeDescriptor.GetConverter(c.DataType).ConvertFromString(s);
             return i >= 0 ? d : base.ParseFormattedValue(formattedValue, cellStyle, formattedValueTypeConverter, valueTypeConverter);
+        }
+    }
+
+    /// <summary>The editor of a value-list cell: a drop-down of the list's texts to pick from, into which text may be typed too. A pick is
+    /// the list's selected item and raises the grid's CellListSelect; Up and Down move in the list while it is dropped down, else from the cell.</summary>
+    class ValueListEditor : ComboBox, IDataGridViewEditingControl
+    {
+        public DataGridView EditingControlDataGridView { get; set; }
+        public object EditingControlFormattedValue { get { return Text; } set { Text = Convert.ToString(value); } }
+        public int EditingControlRowIndex { get; set; }
+        public bool EditingControlValueChanged { get; set; }
+        public Cursor EditingPanelCursor { get { return Cursors.Default; } }
+        public bool RepositionEditingControlOnValueChange { get { return false; } }
+        public void ApplyCellStyleToEditingControl(DataGridViewCellStyle style) { Font = style.Font; }
+        public bool EditingControlWantsInputKey(Keys key, bool dataGridViewWantsInputKey)
+        {
+            var k = key & Keys.KeyCode;
+            if (k == Keys.Up || k == Keys.Down) return DroppedDown || (key & Keys.Alt) != 0;
+            if (k == Keys.Escape || k == Keys.Enter) return DroppedDown;
+            return k == Keys.Left || k == Keys.Right || k == Keys.Home || k == Keys.End;
+        }
+        public object GetEditingControlFormattedValue(DataGridViewDataErrorContexts context) { return Text; }
+        public void PrepareEditingControlForEdit(bool selectAll) { Focus(); if (selectAll) SelectAll(); }
+        protected override void OnTextChanged(EventArgs e) { base.OnTextChanged(e); EditingControlValueChanged = true; EditingControlDataGridView?.NotifyCurrentCellDirty(true); }
+        protected override void OnSelectionChangeCommitted(EventArgs e)
+        {
+            base.OnSelectionChangeCommitted(e);
+            var g = EditingControlDataGridView?.Parent as UltraGridBase;
+            if (g?.ActiveCell?.Column.ValueList is ValueList vl) vl.SelectedItemIndex = SelectedIndex;
+            g?.RaiseCellListSelect();
         }
     }
 
@@ -566,6 +615,11 @@ namespace Infragistics.Win.UltraWinGrid
         }
         internal void RaiseError(string text, Exception ex) { OnError(new ErrorEventArgs(text, ex)); }
         internal virtual void RaiseAfterRowInsert(UltraGridRow r) { }
+        internal virtual void RaiseCellListSelect() { }
+        /// <summary>Raises BeforeExitEditMode; true when it was cancelled.</summary>
+        internal virtual bool RaiseBeforeExitEditMode() { return false; }
+        /// <summary>BeforeExitEditMode raised already as the view took a value-list cell's text (Mono's view parses it before CellValidating).</summary>
+        internal bool exitAsked;
 
         // ---- the add row (Override.AllowAddNew TemplateOnBottom or FixedAddRowOnTop: the view's new row, at the bottom either way) ----
         object added; bool addedTyped; // the item the add row made, and whether a value was typed into it
@@ -638,7 +692,7 @@ namespace Infragistics.Win.UltraWinGrid
             v.DragDrop += (s, e) => OnDragDrop(e);
             v.DragEnter += (s, e) => OnDragEnter(e);
             v.AllowDrop = false;
-            v.CellClick += (s, e) => { var c = e.RowIndex >= 0 && e.ColumnIndex >= 0 ? CellFor(v[e.ColumnIndex, e.RowIndex]) : null; if (c != null) ClickCell?.Invoke(this, new ClickCellEventArgs(c)); if (c != null && ClickEdits && !v.IsCurrentCellInEditMode) v.BeginEdit(true); };
+            v.CellClick += (s, e) => { var c = e.RowIndex >= 0 && e.ColumnIndex >= 0 ? CellFor(v[e.ColumnIndex, e.RowIndex]) : null; if (c != null) ClickCell?.Invoke(this, new ClickCellEventArgs(c)); if (c != null && (ClickEdits || c.Column.ValueList != null) && !v.IsCurrentCellInEditMode) v.BeginEdit(true); }; // a value-list cell shows its drop-down
             v.CellContentClick += (s, e) => { if (e.RowIndex >= 0 && e.ColumnIndex >= 0 && v.Columns[e.ColumnIndex] is DataGridViewButtonColumn) { var c = CellFor(v[e.ColumnIndex, e.RowIndex]); if (c != null) ClickCellButton?.Invoke(this, new CellEventArgs(c)); } };
             v.CellDoubleClick += (s, e) =>
             {
@@ -669,8 +723,7 @@ namespace Infragistics.Win.UltraWinGrid
             v.CellValidating += (s, e) =>
             {
                 if (!v.IsCurrentCellInEditMode) return;
-                var a = new BeforeExitEditModeEventArgs(false, false); BeforeExitEditMode?.Invoke(this, a);
-                if (a.Cancel) { e.Cancel = true; return; }
+                if (exitAsked) exitAsked = false; else if (RaiseBeforeExitEditMode()) { e.Cancel = true; return; }
                 var c = CellFor(v[e.ColumnIndex, e.RowIndex]);
                 if (c != null && !Equals(Convert.ToString(e.FormattedValue), c.Text))
                 { var b = new BeforeCellUpdateEventArgs(c, e.FormattedValue); BeforeCellUpdate?.Invoke(this, b); if (b.Cancel) { v.CancelEdit(); } }
@@ -690,13 +743,14 @@ namespace Infragistics.Win.UltraWinGrid
             v.UserDeletedRow += (s, e) => AfterRowsDeleted?.Invoke(this, EventArgs.Empty);
             v.DataError += (s, e) =>
             {
+                exitAsked = false;
+                if (e.Exception is OperationCanceledException) { e.ThrowException = false; return; } // BeforeExitEditMode cancelled: the cell stays in its edit
                 var a = new CellDataErrorEventArgs(false); CellDataError?.Invoke(this, a);
                 e.ThrowException = false;
                 if (a.RaiseErrorEvent) RaiseError(e.Exception?.Message ?? "Data error", e.Exception);
                 if (a.RestoreOriginalValue) e.Cancel = false;
             };
             v.Scroll += (s, e) => { if (e.ScrollOrientation == ScrollOrientation.VerticalScroll) AfterRowRegionScroll?.Invoke(this, new RowScrollRegionEventArgs(ActiveRowScrollRegion)); };
-            v.EditingControlShowing += (s, e) => { if (e.Control is ComboBox) CellListSelect?.Invoke(this, new CellEventArgs(ActiveCell)); };
             v.CellFormatting += View_CellFormatting;
         }
 
@@ -723,6 +777,8 @@ namespace Infragistics.Win.UltraWinGrid
         }
 
         internal override void RaiseAfterRowInsert(UltraGridRow r) { AfterRowInsert?.Invoke(this, new RowEventArgs(r)); }
+        internal override bool RaiseBeforeExitEditMode() { var a = new BeforeExitEditModeEventArgs(false, false); BeforeExitEditMode?.Invoke(this, a); return a.Cancel; }
+        internal override void RaiseCellListSelect() { var c = ActiveCell; if (c != null) CellListSelect?.Invoke(this, new CellEventArgs(c)); }
         internal override void RaiseBeforeRowsDeleted(BeforeRowsDeletedEventArgs e) { BeforeRowsDeleted?.Invoke(this, e); }
         internal override void RaiseAfterRowsDeleted() { AfterRowsDeleted?.Invoke(this, EventArgs.Empty); }
 

@@ -248,6 +248,8 @@ namespace Infragistics.Win
         public Appearance Appearance { get { return appearance ?? (appearance = new Appearance()); } set { appearance = value; } }
         public ValueListItemsCollection ValueListItems { get { return items; } }
         public int SelectedIndex { get; set; }
+        /// <summary>The item last picked from the list in a grid cell's drop-down.</summary>
+        public int SelectedItemIndex { get { return SelectedIndex; } set { SelectedIndex = value; } }
         public ValueListItem SelectedItem { get { return SelectedIndex >= 0 && SelectedIndex < items.Count ? items[SelectedIndex] : null; } }
 
         public ValueListItem FindByDataValue(object value)
@@ -372,7 +374,7 @@ namespace Infragistics.Win
     {
         public EditorWithCombo() { }
         public EditorWithCombo(EmbeddableEditorOwnerBase owner) : base(owner) { }
-        public int SelectedIndex { get; set; }
+        public virtual int SelectedIndex { get; set; }
         public int TextLength { get { return CurrentEditText.Length; } }
         public IValueList ValueList { get; set; }
     }

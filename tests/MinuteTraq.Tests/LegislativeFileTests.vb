@@ -574,22 +574,28 @@ Public Class LegislativeFileTests
         Assert.AreEqual(Date.Today, oCopy.Created.Date, "The copy is prepared today, not on the empty date of the copied record.")
     End Sub
 
-    ''' <summary>A saved budget line's Source typed over in its cell, then the Save tool: the server keeps the new source.</summary>
-    <Test>
-    Public Sub BudgetLineSourceChangedInTheGridIsSaved()
-        Dim oBoxes = ClientSession.AnswerMessageBoxes(DialogResult.OK)
+    ''' <summary>A file that affects the budget, with a line of 500 from the source given.</summary>
+    Private Function FileWithABudgetLine(iSourceID As Integer) As Long
         Dim iID As Long = AddFile("Road repairs")
-        Dim aSources = {"Roads", "Parks"}.Select(Function(s) EditorDialogsTests.SaveBudgetSource(ClientSession.UniqueName(s), False)).ToArray()
         Dim ds = Main.Data.ResolutionGet(iID)
         ds.Resolution.FindByResolutionID(iID).FinImpAffectsBudget = True
         Dim oLine = ds.ResolutionBudgetLine.NewResolutionBudgetLineRow
         oLine.ResolutionID = iID
         oLine.LineNum = 1
-        oLine.BudgetSourceID = aSources(0).BudgetSourceID
+        oLine.BudgetSourceID = iSourceID
         oLine.Amount = 500
         oLine.Timing = Today
         ds.ResolutionBudgetLine.AddResolutionBudgetLineRow(oLine)
         Main.Data.ResolutionUpdate(CType(ds.GetChanges, M2Common.DB))
+        Return iID
+    End Function
+
+    ''' <summary>A saved budget line's Source typed over in its cell, then the Save tool: the server keeps the new source.</summary>
+    <Test>
+    Public Sub BudgetLineSourceChangedInTheGridIsSaved()
+        Dim oBoxes = ClientSession.AnswerMessageBoxes(DialogResult.OK)
+        Dim aSources = {"Roads", "Parks"}.Select(Function(s) EditorDialogsTests.SaveBudgetSource(ClientSession.UniqueName(s), False)).ToArray()
+        Dim iID = FileWithABudgetLine(aSources(0).BudgetSourceID)
 
         Main.App.OpenResolution(iID, 0, True, Nothing)
         Dim frm = ClientSession.OpenedForm(Of frmResolution)()
@@ -607,18 +613,8 @@ Public Class LegislativeFileTests
     <Test>
     Public Sub ASecondBudgetLineTypedIntoTheAddRowIsSaved()
         Dim oBoxes = ClientSession.AnswerMessageBoxes(DialogResult.OK)
-        Dim iID As Long = AddFile("Road repairs")
         Dim aSources = {"Roads", "Parks"}.Select(Function(s) EditorDialogsTests.SaveBudgetSource(ClientSession.UniqueName(s), False)).ToArray()
-        Dim ds = Main.Data.ResolutionGet(iID)
-        ds.Resolution.FindByResolutionID(iID).FinImpAffectsBudget = True
-        Dim oLine = ds.ResolutionBudgetLine.NewResolutionBudgetLineRow
-        oLine.ResolutionID = iID
-        oLine.LineNum = 1
-        oLine.BudgetSourceID = aSources(0).BudgetSourceID
-        oLine.Amount = 500
-        oLine.Timing = Today
-        ds.ResolutionBudgetLine.AddResolutionBudgetLineRow(oLine)
-        Main.Data.ResolutionUpdate(CType(ds.GetChanges, M2Common.DB))
+        Dim iID = FileWithABudgetLine(aSources(0).BudgetSourceID)
 
         Main.App.OpenResolution(iID, 0, True, Nothing)
         Dim frm = ClientSession.OpenedForm(Of frmResolution)()
@@ -638,6 +634,30 @@ Public Class LegislativeFileTests
         Dim aLines = Main.Data.ResolutionGet(iID).ResolutionBudgetLine.OrderBy(Function(l) l.Amount).ToArray()
         CollectionAssert.AreEqual({aSources(1).BudgetSourceID, aSources(0).BudgetSourceID}, aLines.Select(Function(l) l.BudgetSourceID), String.Join(" | ", oBoxes))
         Assert.AreEqual({250D, 500D}, aLines.Select(Function(l) l.Amount).ToArray())
+    End Sub
+
+    ''' <summary>A budget line's Source cell, clicked, drops down the sources to pick from: emptied and left, it holds no source (no data error), and the source picked is saved.</summary>
+    <Test>
+    Public Sub ABudgetLinesSourcePickedFromTheCellsListIsSaved()
+        Dim oBoxes = ClientSession.AnswerMessageBoxes(DialogResult.OK)
+        Dim aSources = {"Roads", "Parks"}.Select(Function(s) EditorDialogsTests.SaveBudgetSource(ClientSession.UniqueName(s), False)).ToArray()
+        Dim iID = FileWithABudgetLine(aSources(0).BudgetSourceID)
+        Main.App.OpenResolution(iID, 0, True, Nothing)
+        Dim frm = ClientSession.OpenedForm(Of frmResolution)()
+        ClientSession.ClickMenu(frm, "View", "Financial Impact")
+        Dim oView = frm.gridResolutionBudgetLine.Controls.OfType(Of DataGridView).Single
+        ClientSession.ClickCell(frm.gridResolutionBudgetLine, 0, "BudgetSourceID")
+        Dim oList = TryCast(oView.EditingControl, ComboBox)
+        Assert.IsNotNull(oList, "The Source cell drops down a list.")
+        oList.Text = ""
+        GetType(System.Windows.Forms.Control).GetMethod("ProcessDialogKey", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(oList, {Keys.Tab})
+        CollectionAssert.IsEmpty(oBoxes, "An emptied Source is no data error.")
+        ClientSession.ClickCell(frm.gridResolutionBudgetLine, 0, "BudgetSourceID")
+        oList = CType(oView.EditingControl, ComboBox)
+        oList.SelectedIndex = oList.FindStringExact(aSources(1).AccountNum & " · " & aSources(1).BudgetSourceName)
+        ClientSession.ClickTool(frm, frm.tbForm, "FileSave")
+
+        Assert.AreEqual(aSources(1).BudgetSourceID, Main.Data.ResolutionGet(iID).ResolutionBudgetLine.Single.BudgetSourceID, String.Join(" | ", oBoxes))
     End Sub
 
     ''' <summary>A file with two budget lines and three work items: its budget grid and its work items grid, sized by the window for their rows, show each row whole.</summary>
