@@ -50,21 +50,77 @@ namespace Infragistics.Win.UltraWinGrid
         /// sets its binding manager's position there, which the manager holds at the last item, moving the view back to it.</summary>
         protected override void OnUserAddedRow(DataGridViewRowEventArgs e) { (Parent as UltraGridBase)?.AddRowEntered(CurrentCellAddress.Y == NewRowIndex - 1); }
         protected override void OnCellValueChanged(DataGridViewCellEventArgs e) { (Parent as UltraGridBase)?.AddRowTyped(e.RowIndex); base.OnCellValueChanged(e); }
-        protected override void OnRowLeave(DataGridViewCellEventArgs e) { base.OnRowLeave(e); (Parent as UltraGridBase)?.EndAddRow(e.RowIndex); }
+        /// <summary>The current cell moving to another row: leaving the add row's item, the grid ends it first. Mono's view leaves the row (OnRowLeave)
+        /// on a move within it too, and its binding manager, moving off the item, ends it amid the move, which a sorted view, moving the kept item,
+        /// makes the view's rows anew under.</summary>
+        protected override bool SetCurrentCellAddressCore(int columnIndex, int rowIndex, bool setAnchorCellAddress, bool validateCurrentCell, bool throughMouseClick)
+        {
+            if (rowIndex != CurrentCellAddress.Y && Parent is UltraGridBase g && !g.LeaveAddRow(CurrentCellAddress.Y, ref rowIndex)) return false;
+            return base.SetCurrentCellAddressCore(columnIndex, rowIndex, setAnchorCellAddress, validateCurrentCell, throughMouseClick);
+        }
     }
 
     /// <summary>A text cell: the text its column's value list shows stands for the list's data value (the view commits an
-    /// unchanged cell's text too; Mono's view raises no CellParsing). A cell of an unbound column whose DataType is a number
-    /// takes a number or nothing: other text is refused (the view's DataError, the cell keeping its value), as the real grid's.</summary>
+    /// unchanged cell's text too; Mono's view raises no CellParsing), and is edited in a drop-down of the list's texts, as the real
+    /// grid shows a value list (text may be typed too; emptied, the cell holds nothing). A cell of an unbound column whose DataType is
+    /// a number takes a number or nothing: other text is refused (the view's DataError, the cell keeping its value), as the real grid's.</summary>
     class ValueListCell : DataGridViewTextBoxCell
     {
+        ValueList List { get { return (DataGridView?.Parent as UltraGridBase)?.ColumnFor(OwningColumn)?.ValueList as ValueList; } }
+        public override Type EditType { get { return List != null ? typeof(ValueListEditor) : base.EditType; } }
+        public override void InitializeEditingControl(int rowIndex, object initialFormattedValue, DataGridViewCellStyle dataGridViewCellStyle)
+        {
+            var e = DataGridView.EditingControl as ValueListEditor; var vl = List;
+            if (e == null || vl == null) { base.InitializeEditingControl(rowIndex, initialFormattedValue, dataGridViewCellStyle); return; }
+            e.Items.Clear();
+            foreach (ValueListItem i in vl.ValueListItems) e.Items.Add(i.DisplayText);
+            e.Text = Convert.ToString(initialFormattedValue);
+        }
         public override object ParseFormattedValue(object formattedValue, DataGridViewCellStyle cellStyle, TypeConverter formattedValueTypeConverter, TypeConverter valueTypeConverter)
         {
-            var c = (DataGridView?.Parent as UltraGridBase)?.ColumnFor(OwningColumn); var s = Convert.ToString(formattedValue);
+            var g = DataGridView?.Parent as UltraGridBase; var c = g?.ColumnFor(OwningColumn); var s = Convert.ToString(formattedValue);
             int i = -1; var d = (c?.ValueList as IValueList)?.GetValue(s, ref i);
+            // text that is no item: the code's BeforeExitEditMode is asked first, as the real grid asks it before taking the text (Mono's view
+            // parses it before CellValidating); it may refuse the text or put an item's value in its place
+            if (i < 0 && s != "" && c?.ValueList != null && IsInEditMode && !g.exitAsked)
+            {
+                g.exitAsked = true;
+                if (g.RaiseBeforeExitEditMode()) throw new OperationCanceledException();
+                s = DataGridView.EditingControl?.Text ?? s; d = ((IValueList)c.ValueList).GetValue(s, ref i);
+            }
             var t = c == null ? TypeCode.Empty : Type.GetTypeCode(c.DataType);
-            if (i < 0 && t >= TypeCode.SByte && t <= TypeCode.Decimal && c.IsUnbound) return s == "" ? DBNull.Value : TypeDescriptor.GetConverter(c.DataType).ConvertFromString(s);
+            if (i < 0 && (t >= TypeCode.SByte && t <= TypeCode.Decimal && c.IsUnbound || s == "" && c?.ValueList != null)) return s == "" ? DBNull.Value : TypeDescriptor.GetConverter(c.DataType).ConvertFromString(s);
             return i >= 0 ? d : base.ParseFormattedValue(formattedValue, cellStyle, formattedValueTypeConverter, valueTypeConverter);
+        }
+    }
+
+    /// <summary>The editor of a value-list cell: a drop-down of the list's texts to pick from, into which text may be typed too. A pick is
+    /// the list's selected item and raises the grid's CellListSelect; Up and Down move in the list while it is dropped down, else from the cell.</summary>
+    class ValueListEditor : ComboBox, IDataGridViewEditingControl
+    {
+        public DataGridView EditingControlDataGridView { get; set; }
+        public object EditingControlFormattedValue { get { return Text; } set { Text = Convert.ToString(value); } }
+        public int EditingControlRowIndex { get; set; }
+        public bool EditingControlValueChanged { get; set; }
+        public Cursor EditingPanelCursor { get { return Cursors.Default; } }
+        public bool RepositionEditingControlOnValueChange { get { return false; } }
+        public void ApplyCellStyleToEditingControl(DataGridViewCellStyle style) { Font = style.Font; }
+        public bool EditingControlWantsInputKey(Keys key, bool dataGridViewWantsInputKey)
+        {
+            var k = key & Keys.KeyCode;
+            if (k == Keys.Up || k == Keys.Down) return DroppedDown || (key & Keys.Alt) != 0;
+            if (k == Keys.Escape || k == Keys.Enter) return DroppedDown;
+            return k == Keys.Left || k == Keys.Right || k == Keys.Home || k == Keys.End;
+        }
+        public object GetEditingControlFormattedValue(DataGridViewDataErrorContexts context) { return Text; }
+        public void PrepareEditingControlForEdit(bool selectAll) { Focus(); if (selectAll) SelectAll(); }
+        protected override void OnTextChanged(EventArgs e) { base.OnTextChanged(e); EditingControlValueChanged = true; EditingControlDataGridView?.NotifyCurrentCellDirty(true); }
+        protected override void OnSelectionChangeCommitted(EventArgs e)
+        {
+            base.OnSelectionChangeCommitted(e);
+            var g = EditingControlDataGridView?.Parent as UltraGridBase;
+            if (g?.ActiveCell?.Column.ValueList is ValueList vl) vl.SelectedItemIndex = SelectedIndex;
+            g?.RaiseCellListSelect();
         }
     }
 
@@ -87,7 +143,9 @@ namespace Infragistics.Win.UltraWinGrid
                 Dock = DockStyle.Fill, AutoGenerateColumns = false, AllowUserToAddRows = false, AllowUserToDeleteRows = false,
                 RowHeadersVisible = false, BackgroundColor = SystemColors.Window, BorderStyle = BorderStyle.FixedSingle,
                 SelectionMode = DataGridViewSelectionMode.FullRowSelect, MultiSelect = false, ReadOnly = false,
-                AllowUserToResizeRows = false, StandardTab = true
+                AllowUserToResizeRows = false, StandardTab = true,
+                // the real grid's rows and header, as the code sizes its grids (19 px a row, 22 for the header with the borders)
+                RowTemplate = { Height = 19 }, ColumnHeadersHeight = 20
             };
             View.DataBindingComplete += (s, e) => ApplyAllRowVisibility();
             Controls.Add(View);
@@ -127,7 +185,7 @@ namespace Infragistics.Win.UltraWinGrid
         public void EndUpdate(bool invalidate) { if (updating > 0) updating--; if (updating == 0 && reloadPending) Reload(true); View.Invalidate(); }
         public void SuspendRowSynchronization() { syncSuspended++; }
         public void ResumeRowSynchronization() { if (syncSuspended > 0) syncSuspended--; if (syncSuspended == 0 && reloadPending) Reload(true); }
-        public void UpdateData() { View.EndEdit(); EndAddRow(-1); if (View.DataSource != null && BindingContext != null) try { BindingContext[View.DataSource].EndCurrentEdit(); } catch { } }
+        public void UpdateData() { View.EndEdit(); EndAddRow(); if (View.DataSource != null && BindingContext != null) try { BindingContext[View.DataSource].EndCurrentEdit(); } catch { } }
         /// <summary>The grid losing the focus commits its row (the real grid's default update mode: on row change or lost focus).</summary>
         protected override void OnLeave(EventArgs e) { UpdateData(); base.OnLeave(e); }
 
@@ -348,12 +406,12 @@ namespace Infragistics.Win.UltraWinGrid
             ApplyColumnTo(c, dc);
             FitHeaders();
         }
-        /// <summary>WrapHeaderText: the header row holds every line of the shown captions, at least the view's 23 (Mono's view never
+        /// <summary>WrapHeaderText: the header row holds every line of the shown captions, at least the view's 20 (Mono's view never
         /// sizes it itself; a caption's PreferredSize is its text alone, the header's borders left out).</summary>
         void FitHeaders()
         {
             if (layout.Override.WrapHeaderText == DefaultableBoolean.True)
-                View.ColumnHeadersHeight = Math.Max(23, View.Columns.Cast<DataGridViewColumn>().Where(c => c.Visible).Select(c => c.HeaderCell.PreferredSize.Height + 4).DefaultIfEmpty().Max());
+                View.ColumnHeadersHeight = Math.Max(20, View.Columns.Cast<DataGridViewColumn>().Where(c => c.Visible).Select(c => c.HeaderCell.PreferredSize.Height + 4).DefaultIfEmpty().Max());
         }
         internal void ApplyOverride()
         {
@@ -567,6 +625,11 @@ namespace Infragistics.Win.UltraWinGrid
         }
         internal void RaiseError(string text, Exception ex) { OnError(new ErrorEventArgs(text, ex)); }
         internal virtual void RaiseAfterRowInsert(UltraGridRow r) { }
+        internal virtual void RaiseCellListSelect() { }
+        /// <summary>Raises BeforeExitEditMode; true when it was cancelled.</summary>
+        internal virtual bool RaiseBeforeExitEditMode() { return false; }
+        /// <summary>BeforeExitEditMode raised already as the view took a value-list cell's text (Mono's view parses it before CellValidating).</summary>
+        internal bool exitAsked;
 
         // ---- the add row (Override.AllowAddNew TemplateOnBottom or FixedAddRowOnTop: the view's new row, at the bottom either way) ----
         object added; bool addedTyped; // the item the add row made, and whether a value was typed into it
@@ -584,15 +647,26 @@ namespace Infragistics.Win.UltraWinGrid
             }));
         }
         /// <summary>The index of the item the add row made, found by reference: a new item can equal another (the lookup values' Equals compares their IDs, 0 until saved).</summary>
-        int AddedIndex() { for (int i = list.Count - 1; i >= 0; i--) if (ReferenceEquals(list[i], added)) return i; return -1; }
+        int AddedIndex() { return IndexOfItem(added); }
+        int IndexOfItem(object o) { for (int i = list.Count - 1; i >= 0; i--) if (ReferenceEquals(list[i], o)) return i; return -1; }
         internal void AddRowTyped(int i) { if (added != null && i == AddedIndex()) addedTyped = true; }
-        /// <summary>The row of the item the add row made left (or the grid's edits ended, -1): kept when a value was typed into it, else dropped.</summary>
-        internal void EndAddRow(int i)
+        /// <summary>The view leaving row `from` for row `to`: the add row's item there is ended first, the cell's edit ended into it; gives the place of the target row then.</summary>
+        internal bool LeaveAddRow(int from, ref int to)
         {
-            if (added == null || i >= 0 && i != AddedIndex()) return;
+            if (added == null || from < 0 || from != AddedIndex()) return true;
+            var target = to >= 0 && to < list.Count ? list[to] : null;
+            if (View.IsCurrentCellInEditMode && !View.EndEdit()) return false;
+            EndAddRow();
+            to = target != null ? IndexOfItem(target) : Math.Min(to, View.RowCount - 1);
+            return true;
+        }
+        /// <summary>The item the add row made, its row left (or the grid's edits ended): kept when a value was typed into it, else dropped.</summary>
+        internal void EndAddRow()
+        {
+            if (added == null) return;
             var item = added; int at = AddedIndex(); added = null;
             Action<bool> end = keep => { if (item is IEditableObject eo) { if (keep) eo.EndEdit(); else eo.CancelEdit(); } else if (list is ICancelAddNew c) { if (keep) c.EndNew(at); else c.CancelNew(at); } };
-            if (!addedTyped) { BeginInvoke(end, false); return; } // after the view's move off the row
+            if (!addedTyped) { end(false); return; } // before the edits end (the binding manager, ending them, would keep it blank)
             try { end(true); }
             catch (Exception x) { end(false); RaiseError(x.Message, x); return; }
             // Mono's data view tells the item added once more as it is kept, and Mono's view shows it twice: the view's rows are made anew
@@ -628,7 +702,7 @@ namespace Infragistics.Win.UltraWinGrid
             v.DragDrop += (s, e) => OnDragDrop(e);
             v.DragEnter += (s, e) => OnDragEnter(e);
             v.AllowDrop = false;
-            v.CellClick += (s, e) => { var c = e.RowIndex >= 0 && e.ColumnIndex >= 0 ? CellFor(v[e.ColumnIndex, e.RowIndex]) : null; if (c != null) ClickCell?.Invoke(this, new ClickCellEventArgs(c)); if (c != null && ClickEdits && !v.IsCurrentCellInEditMode) v.BeginEdit(true); };
+            v.CellClick += (s, e) => { var c = e.RowIndex >= 0 && e.ColumnIndex >= 0 ? CellFor(v[e.ColumnIndex, e.RowIndex]) : null; if (c != null) ClickCell?.Invoke(this, new ClickCellEventArgs(c)); if (c != null && (ClickEdits || c.Column.ValueList != null) && !v.IsCurrentCellInEditMode) v.BeginEdit(true); }; // a value-list cell shows its drop-down
             v.CellContentClick += (s, e) => { if (e.RowIndex >= 0 && e.ColumnIndex >= 0 && v.Columns[e.ColumnIndex] is DataGridViewButtonColumn) { var c = CellFor(v[e.ColumnIndex, e.RowIndex]); if (c != null) ClickCellButton?.Invoke(this, new CellEventArgs(c)); } };
             v.CellDoubleClick += (s, e) =>
             {
@@ -659,8 +733,7 @@ namespace Infragistics.Win.UltraWinGrid
             v.CellValidating += (s, e) =>
             {
                 if (!v.IsCurrentCellInEditMode) return;
-                var a = new BeforeExitEditModeEventArgs(false, false); BeforeExitEditMode?.Invoke(this, a);
-                if (a.Cancel) { e.Cancel = true; return; }
+                if (exitAsked) exitAsked = false; else if (RaiseBeforeExitEditMode()) { e.Cancel = true; return; }
                 var c = CellFor(v[e.ColumnIndex, e.RowIndex]);
                 if (c != null && !Equals(Convert.ToString(e.FormattedValue), c.Text))
                 { var b = new BeforeCellUpdateEventArgs(c, e.FormattedValue); BeforeCellUpdate?.Invoke(this, b); if (b.Cancel) { v.CancelEdit(); } }
@@ -680,13 +753,14 @@ namespace Infragistics.Win.UltraWinGrid
             v.UserDeletedRow += (s, e) => AfterRowsDeleted?.Invoke(this, EventArgs.Empty);
             v.DataError += (s, e) =>
             {
+                exitAsked = false;
+                if (e.Exception is OperationCanceledException) { e.ThrowException = false; return; } // BeforeExitEditMode cancelled: the cell stays in its edit
                 var a = new CellDataErrorEventArgs(false); CellDataError?.Invoke(this, a);
                 e.ThrowException = false;
                 if (a.RaiseErrorEvent) RaiseError(e.Exception?.Message ?? "Data error", e.Exception);
                 if (a.RestoreOriginalValue) e.Cancel = false;
             };
             v.Scroll += (s, e) => { if (e.ScrollOrientation == ScrollOrientation.VerticalScroll) AfterRowRegionScroll?.Invoke(this, new RowScrollRegionEventArgs(ActiveRowScrollRegion)); };
-            v.EditingControlShowing += (s, e) => { if (e.Control is ComboBox) CellListSelect?.Invoke(this, new CellEventArgs(ActiveCell)); };
             v.CellFormatting += View_CellFormatting;
         }
 
@@ -713,6 +787,8 @@ namespace Infragistics.Win.UltraWinGrid
         }
 
         internal override void RaiseAfterRowInsert(UltraGridRow r) { AfterRowInsert?.Invoke(this, new RowEventArgs(r)); }
+        internal override bool RaiseBeforeExitEditMode() { var a = new BeforeExitEditModeEventArgs(false, false); BeforeExitEditMode?.Invoke(this, a); return a.Cancel; }
+        internal override void RaiseCellListSelect() { var c = ActiveCell; if (c != null) CellListSelect?.Invoke(this, new CellEventArgs(c)); }
         internal override void RaiseBeforeRowsDeleted(BeforeRowsDeletedEventArgs e) { BeforeRowsDeleted?.Invoke(this, e); }
         internal override void RaiseAfterRowsDeleted() { AfterRowsDeleted?.Invoke(this, EventArgs.Empty); }
 
