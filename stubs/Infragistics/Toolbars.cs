@@ -240,13 +240,23 @@ namespace Infragistics.Win.UltraWinToolbars
         public void ShowPopup() { ShowPopup(Cursor.Position); }
         public void ShowPopup(Point screenPoint) { Manager?.BuildPopup(Key)?.Show(screenPoint); }
         public void ShowPopup(Point screenPoint, Control owner) { ShowPopup(screenPoint); }
-        /// <summary>A segmented state button: a click toggles the state (ToolClick), its arrow opens the menu.</summary>
-        internal bool IsStateButton { get { var r = Root as PopupMenuTool ?? this; return r.DropDownArrowStyle == DropDownArrowStyle.SegmentedStateButton; } }
+        /// <summary>
+        /// On a toolbar: a segmented button's face raises ToolClick (a segmented state button's toggles the state first), its
+        /// arrow opens the menu; a button with no arrow (None) raises ToolClick and opens the menu; others open the menu.
+        /// </summary>
+        internal DropDownArrowStyle ArrowStyle { get { return (Root as PopupMenuTool ?? this).DropDownArrowStyle; } }
+        internal bool IsStateButton { get { return ArrowStyle == DropDownArrowStyle.SegmentedStateButton; } }
         internal override ToolStripItem CreateItem(bool inMenu)
         {
-            if (!inMenu && IsStateButton) return new ToolStripSplitButton();
+            if (!inMenu && (IsStateButton || ArrowStyle == DropDownArrowStyle.Segmented)) return new ToolStripSplitButton();
+            if (!inMenu && ArrowStyle == DropDownArrowStyle.None) return new ClickDropDownButton { ShowDropDownArrow = false };
             return inMenu ? new ToolStripMenuItem() : (ToolStripItem)new ToolStripDropDownButton();
         }
+        /// <summary>
+        /// A button with no arrow, whose menu is opened by its click once the command has run (Mono's drop-down button opens
+        /// it as it is pressed, and the open menu would hold the keys of the command's dialogs).
+        /// </summary>
+        internal class ClickDropDownButton : ToolStripDropDownButton { protected override void OnMouseDown(MouseEventArgs e) { } }
         internal override void UpdateItem(ToolStripItem item, bool inMenu)
         {
             base.UpdateItem(item, inMenu);
@@ -710,7 +720,8 @@ namespace Infragistics.Win.UltraWinToolbars
             if (tool is PopupMenuTool pm)
             {
                 var dd = (ToolStripDropDownItem)item;
-                if (item is ToolStripSplitButton sp) sp.Click += (s, e) => { ((PopupMenuTool)root).Checked = !((PopupMenuTool)root).Checked; RaiseToolClick(root, null); };
+                if (item is ToolStripSplitButton sp) sp.Click += (s, e) => { if (sp.DropDownButtonPressed) return; if (pm.IsStateButton) ((PopupMenuTool)root).Checked = !((PopupMenuTool)root).Checked; RaiseToolClick(root, null); };
+                else if (item is PopupMenuTool.ClickDropDownButton) dd.Click += (s, e) => { RaiseToolClick(root, null); if (!dd.IsDisposed) dd.ShowDropDown(); };
                 dd.DropDownItems.Add(new ToolStripMenuItem("..."));
                 dd.DropDownOpening += (s, e) =>
                 {

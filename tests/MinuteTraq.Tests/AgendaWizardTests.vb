@@ -299,6 +299,19 @@ Public Class AgendaWizardTests
         StringAssert.StartsWith("Agenda Generated", lMessages(0))
     End Sub
 
+    ''' <summary>The toolbar's Generate, a button with a menu and no arrow, generates the agenda as it is clicked, then drops its menu down.</summary>
+    <Test>
+    Public Sub GenerateOnTheToolbarBuildsTheAgendaThenDropsItsMenuDown()
+        Dim frm = NewAgendaWithItems(ClientSession.AddMeeting(UniqueDay()))
+        ClientSession.ClickTool(frm.tbForm, "FileSave")
+        Dim lMessages = ClientSession.AnswerMessageBoxes(DialogResult.OK)
+        ClientSession.OnShown(Of frmGenerateParameters)(Sub(f) f.cmdOK.PerformClick())
+        Dim oGenerate = DirectCast(ClientSession.ClickTool(frm, frm.tbForm, "AgendaGenerate2"), ToolStripDropDownItem)
+        StringAssert.StartsWith("Agenda Generated", lMessages.Single())
+        Assert.IsTrue(oGenerate.DropDown.Visible, "The menu (its reports) drops down.")
+        oGenerate.HideDropDown()
+    End Sub
+
     <Test>
     Public Sub AgendaSyncRunsWithThePlatformSettingsOnceTheLicenceHasTheOption()
         ' The server grants no licence: connected, the platform option is off and no settings are loaded.

@@ -79,14 +79,15 @@ Public Module ClientSession
         Return oForm
     End Function
 
-    ''' <summary>Clicks the toolbar button the tool of this key shows on the form (by its caption, as the user sees it).</summary>
-    Public Sub ClickTool(oForm As Form, oManager As UltraToolbarsManager, sKey As String)
+    ''' <summary>Clicks the toolbar button the tool of this key shows on the form (by its caption, as the user sees it); gives the button.</summary>
+    Public Function ClickTool(oForm As Form, oManager As UltraToolbarsManager, sKey As String) As ToolStripItem
         Dim sCaption = If(oManager.Tools(sKey).SharedProps.Caption, sKey)
-        Dim oItem = ToolStripsOf(oForm).SelectMany(Function(s) s.Items.OfType(Of ToolStripItem)()).FirstOrDefault(Function(i) i.Text = sCaption)
+        Dim oItem = ToolStripsOf(oForm).SelectMany(Function(s) s.Items.OfType(Of ToolStripItem)()).FirstOrDefault(Function(i) i.Text = sCaption AndAlso i.Available)
         Assert.IsNotNull(oItem, "The toolbar shows " & sKey & ".")
         oItem.PerformClick()
         DoEvents()
-    End Sub
+        Return oItem
+    End Function
 
     Private Iterator Function ToolStripsOf(oControl As Control) As IEnumerable(Of ToolStrip)
         For Each oChild As Control In oControl.Controls

@@ -18,14 +18,14 @@ Public Class MinutesMakerTests
         Return Main.App.Minutes
     End Function
 
-    ''' <summary>Generate with the dialog's choices (a first build: the Word document and, unless fPdf is False, its PDF); gives the Word document's text.</summary>
+    ''' <summary>The toolbar's Generate with the dialog's choices (a first build: the Word document and, unless fPdf is False, its PDF); gives the Word document's text.</summary>
     Friend Shared Function GenerateText(oMinutes As frmMinutes, Optional fPdf As Boolean = True) As String
         Dim lMessages = ClientSession.AnswerMessageBoxes(DialogResult.OK)
         ClientSession.OnShown(Of frmGenerateParameters)(Sub(f)
                                                             f.chkBuildPDF.Checked = fPdf
                                                             f.cmdOK.PerformClick()
                                                         End Sub)
-        ClientSession.ClickTool(oMinutes.tbForm, "MinutesGenerate")
+        ClientSession.ClickTool(oMinutes, oMinutes.tbForm, "MinutesGenerate2")
         Assert.IsTrue(lMessages.Any(Function(m) m.StartsWith("Minutes Generated")), String.Join(" | ", lMessages))
         Return New Aspose.Words.Document(Main.Data.GetWorkFilePath(M2Common.DataFileType.Minutes, oMinutes.dsMain.Minutes.Single().MinutesID, "doc")).GetText()
     End Function
