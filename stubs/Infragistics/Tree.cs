@@ -132,6 +132,8 @@ namespace Infragistics.Win.UltraWinTree
             set { var t = TreeView as UltraTree; if (t == null) return; if (!value) t.UnselectNode(this); else if (!Selected) t.SelectNode(this, true); }
         }
         public new Rectangle Bounds { get { return base.Bounds; } }
+        /// <summary>Removes the node as Nodes.Clear does: no other node is selected meanwhile, and it leaves SelectedNodes.</summary>
+        public new void Remove() { var t = TreeView as UltraTree; if (t == null) base.Remove(); else t.RemoveNodes(base.Remove); }
         public void BringIntoView() { EnsureVisible(); }
         public void BringIntoView(bool includeChildren) { EnsureVisible(); }
         public new void BeginEdit() { base.BeginEdit(); }
@@ -155,7 +157,7 @@ namespace Infragistics.Win.UltraWinTree
             bool active = base.IsSelected;
             node.Control.RemoveNodes(() =>
             {
-                Remove();
+                base.Remove();
                 int i = node.Index;
                 switch (pos)
                 {
@@ -172,7 +174,7 @@ namespace Infragistics.Win.UltraWinTree
         public void Reposition(TreeNodesCollection nodes, int index)
         {
             bool active = base.IsSelected;
-            Control.RemoveNodes(() => { Remove(); nodes.Insert(Math.Min(index, nodes.Count), this); if (active) Control.ActiveNode = this; });
+            Control.RemoveNodes(() => { base.Remove(); nodes.Insert(Math.Min(index, nodes.Count), this); if (active) Control.ActiveNode = this; });
         }
         internal TreeNodeCollection base_ParentCollection { get { return base.Parent != null ? base.Parent.Nodes : base.TreeView?.Nodes; } }
     }

@@ -60,9 +60,9 @@ Public Class AgendaWizardTests
         Assert.AreEqual(6, Main.Data.AgendaGet(0, iMeeting).AgendaItem.Count, "The server holds each item once.")
     End Sub
 
-    ''' <summary>A new agenda's first save with the tree focused on a section just added, a file listed beside it: no error, and the tree keeps the section.</summary>
+    ''' <summary>A new agenda's first save with the tree focused on a section just added, a file listed beside it: no error, the tree keeps the section, and the agenda is then generated (the section's node under its temporary key no longer selected).</summary>
     <Test>
-    Public Sub FirstSaveWithTheTreeOnANewSectionKeepsTheTree()
+    Public Sub FirstSaveWithTheTreeOnANewSectionKeepsTheTreeAndGenerates()
         Dim iMeeting = ClientSession.AddMeeting(UniqueDay())
         LegislativeFileTests.AddFile("Parks levy", iMeeting, 0, ClientSession.NewLegiFileType(), M2Common.ResolutionStatus.Submitted)
         Dim oMessages = ClientSession.AnswerMessageBoxes(DialogResult.OK)
@@ -78,6 +78,9 @@ Public Class AgendaWizardTests
         CollectionAssert.IsEmpty(oMessages)
         Assert.AreEqual(1, frm.treeMain.Nodes.Count, "The tree shows the saved section.")
         Assert.AreEqual(1, Main.Data.AgendaGet(0, iMeeting).AgendaItem.Count)
+        ClientSession.OnShown(Of frmGenerateParameters)(Sub(f) f.cmdOK.PerformClick())
+        ClientSession.ClickTool(frm.tbForm, "AgendaGenerate")
+        StringAssert.StartsWith("Agenda Generated", oMessages.Single())
     End Sub
 
     ''' <summary>Save while the item editor shows a newly added item: the editor goes on with the saved item, whose title typed then is saved on closing.</summary>
