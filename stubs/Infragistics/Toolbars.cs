@@ -571,7 +571,7 @@ namespace Infragistics.Win.UltraWinToolbars
         readonly List<UltraToolbarsDockArea> dockAreas = new List<UltraToolbarsDockArea>();
         readonly Dictionary<string, List<KeyValuePair<ToolStripItem, ToolBase>>> items = new Dictionary<string, List<KeyValuePair<ToolStripItem, ToolBase>>>();
         readonly Dictionary<Control, string> contextMenus = new Dictionary<Control, string>();
-        bool initializing; int updating; Control container;
+        bool initializing, rebuildOnClose; int updating; Control container;
 
         static readonly List<WeakReference<UltraToolbarsManager>> managers = new List<WeakReference<UltraToolbarsManager>>();
         public UltraToolbarsManager()
@@ -805,7 +805,17 @@ namespace Infragistics.Win.UltraWinToolbars
         /// <summary>Builds the toolbars into the dock areas (or the container).</summary>
         internal void Rebuild()
         {
-            if (initializing || updating > 0) return;
+            if (initializing || updating > 0 || rebuildOnClose) return;
+            // a menu of these toolbars that is open stays (built anew, its button would go from under it): once it closes
+            var open = items.Values.SelectMany(l => l).Select(p => p.Key).OfType<ToolStripDropDownItem>().FirstOrDefault(i => i.DropDown.Visible);
+            if (open != null && open.Owner != null && open.Owner.IsHandleCreated)
+            {
+                rebuildOnClose = true;
+                ToolStripDropDownClosedEventHandler closed = null;
+                closed = (s, e) => { open.DropDown.Closed -= closed; open.Owner.BeginInvoke(new MethodInvoker(() => { rebuildOnClose = false; Rebuild(); })); };
+                open.DropDown.Closed += closed;
+                return;
+            }
             var top = dockAreas.FirstOrDefault(a => a.DockedPosition == DockedPosition.Top);
             Control host = top;
             if (host == null && container != null)

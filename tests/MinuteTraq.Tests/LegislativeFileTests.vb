@@ -725,7 +725,8 @@ Public Class LegislativeFileTests
 
     ''' <summary>
     ''' The file's Submit drop-down clicked by the mouse (real X input), then its Submit, the mouse moved down onto it, within
-    ''' the second the button's tip shows: on a file with no target meeting the program says the meeting is missing.
+    ''' the second the button's tip shows and after the lock check refreshed the toolbar: on a file with no target meeting the
+    ''' program says the meeting is missing.
     ''' </summary>
     <Test>
     Public Sub SubmitClickedInTheActionDropDownSaysTheMeetingIsMissing()
@@ -736,6 +737,8 @@ Public Class LegislativeFileTests
         ClientSession.ClickScreen(oAt, 1000)
         Dim oSubmit = oButton.DropDownItems(0)
         Assert.AreEqual("Submit", oSubmit.Text)
+        ' the lock check's refresh, as it comes while the menu is open (its toolbar refresh)
+        GetType(frmResolution).GetMethod("RefreshLockAndReadOnly", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, Nothing)
         ClientSession.ClickScreen(New Point(oAt.X + 10, oButton.DropDown.PointToScreen(New Point(0, oSubmit.Bounds.Bottom - 6)).Y), 1000)
         Assert.That(oBoxes, Has.Some.Contains("Target Meeting is a required field"))
     End Sub
