@@ -203,16 +203,21 @@ Public Class EditorFormsTests
         Assert.AreEqual(iResolution, CLng(Main.App.ResolutionList.gridMain.Rows(0).Cells("ResolutionID").Value))
     End Sub
 
-    <Test>
-    Public Sub AttachmentTakesACommentThatIsSavedWithIt()
-        Dim iResolution = AddResolution("Commented " & Guid.NewGuid.ToString)
+    ''' <summary>Stores an attachment of the file given (in the current user's primary department, which the editor requires); gives its ID.</summary>
+    Private Shared Function NewAttachment(iResolution As Long) As Long
         Dim ds As New M2Common.DB
         Dim oAttachment = ds.Attachment.NewAttachmentRow
         oAttachment.ResolutionID = iResolution
         oAttachment.Title = "Attachment " & Guid.NewGuid.ToString
-        oAttachment.DepartmentID = M2Common.Main.Master.CurrentUserPrimeDepartmentID() ' the editor requires one
+        oAttachment.DepartmentID = M2Common.Main.Master.CurrentUserPrimeDepartmentID()
         ds.Attachment.AddAttachmentRow(oAttachment)
-        Dim iAttachment = Main.Data.AttachmentUpdate(ds).Attachment.Cast(Of M2Common.DB_1_0.AttachmentRow).Single(Function(a) a.Title = oAttachment.Title).AttachmentID
+        Return Main.Data.AttachmentUpdate(ds).Attachment.Cast(Of M2Common.DB_1_0.AttachmentRow).Single(Function(a) a.Title = oAttachment.Title).AttachmentID
+    End Function
+
+    <Test>
+    Public Sub AttachmentTakesACommentThatIsSavedWithIt()
+        Dim iResolution = AddResolution("Commented " & Guid.NewGuid.ToString)
+        Dim iAttachment = NewAttachment(iResolution)
 
         Main.App.OpenAttachment(iAttachment)
         Dim oForm As frmAttachment = DirectCast(Main.App.Attachments(iAttachment), frmAttachment)
@@ -231,13 +236,7 @@ Public Class EditorFormsTests
     <Test>
     Public Sub AttachmentSecurityAndAgendaOptionsCanEachBePickedAndAreSaved()
         Dim iResolution = AddResolution("Options " & Guid.NewGuid.ToString)
-        Dim ds As New M2Common.DB
-        Dim oAttachment = ds.Attachment.NewAttachmentRow
-        oAttachment.ResolutionID = iResolution
-        oAttachment.Title = "Attachment " & Guid.NewGuid.ToString
-        oAttachment.DepartmentID = M2Common.Main.Master.CurrentUserPrimeDepartmentID()
-        ds.Attachment.AddAttachmentRow(oAttachment)
-        Dim iAttachment = Main.Data.AttachmentUpdate(ds).Attachment.Cast(Of M2Common.DB_1_0.AttachmentRow).Single(Function(a) a.Title = oAttachment.Title).AttachmentID
+        Dim iAttachment = NewAttachment(iResolution)
 
         Main.App.OpenAttachment(iAttachment)
         Dim oForm As frmAttachment = DirectCast(Main.App.Attachments(iAttachment), frmAttachment)

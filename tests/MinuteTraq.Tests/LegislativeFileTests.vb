@@ -590,16 +590,22 @@ Public Class LegislativeFileTests
         Return iID
     End Function
 
+    ''' <summary>Two budget sources (Roads, Parks) and a file whose budget line takes the first, opened on its Financial Impact.</summary>
+    Private Function OpenedFileWithABudgetLine(ByRef aSources As M2Common.DB_1_0.BudgetSourceRow(), ByRef iID As Long) As frmResolution
+        aSources = {"Roads", "Parks"}.Select(Function(s) EditorDialogsTests.SaveBudgetSource(ClientSession.UniqueName(s), False)).ToArray()
+        iID = FileWithABudgetLine(aSources(0).BudgetSourceID)
+        Main.App.OpenResolution(iID, 0, True, Nothing)
+        Dim frm = ClientSession.OpenedForm(Of frmResolution)()
+        ClientSession.ClickMenu(frm, "View", "Financial Impact")
+        Return frm
+    End Function
+
     ''' <summary>A saved budget line's Source typed over in its cell, then the Save tool: the server keeps the new source.</summary>
     <Test>
     Public Sub BudgetLineSourceChangedInTheGridIsSaved()
         Dim oBoxes = ClientSession.AnswerMessageBoxes(DialogResult.OK)
-        Dim aSources = {"Roads", "Parks"}.Select(Function(s) EditorDialogsTests.SaveBudgetSource(ClientSession.UniqueName(s), False)).ToArray()
-        Dim iID = FileWithABudgetLine(aSources(0).BudgetSourceID)
-
-        Main.App.OpenResolution(iID, 0, True, Nothing)
-        Dim frm = ClientSession.OpenedForm(Of frmResolution)()
-        ClientSession.ClickMenu(frm, "View", "Financial Impact")
+        Dim aSources As M2Common.DB_1_0.BudgetSourceRow() = Nothing, iID As Long
+        Dim frm = OpenedFileWithABudgetLine(aSources, iID)
         Dim oGrid = frm.gridResolutionBudgetLine
         oGrid.ActiveCell = oGrid.Rows(0).Cells("BudgetSourceID")
         oGrid.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.EnterEditMode)
@@ -613,12 +619,8 @@ Public Class LegislativeFileTests
     <Test>
     Public Sub ASecondBudgetLineTypedIntoTheAddRowIsSaved()
         Dim oBoxes = ClientSession.AnswerMessageBoxes(DialogResult.OK)
-        Dim aSources = {"Roads", "Parks"}.Select(Function(s) EditorDialogsTests.SaveBudgetSource(ClientSession.UniqueName(s), False)).ToArray()
-        Dim iID = FileWithABudgetLine(aSources(0).BudgetSourceID)
-
-        Main.App.OpenResolution(iID, 0, True, Nothing)
-        Dim frm = ClientSession.OpenedForm(Of frmResolution)()
-        ClientSession.ClickMenu(frm, "View", "Financial Impact")
+        Dim aSources As M2Common.DB_1_0.BudgetSourceRow() = Nothing, iID As Long
+        Dim frm = OpenedFileWithABudgetLine(aSources, iID)
         Dim oView = frm.gridResolutionBudgetLine.Controls.OfType(Of DataGridView).Single
         ClientSession.ClickCell(frm.gridResolutionBudgetLine, 0, "BudgetSourceID")
         GetType(DataGridView).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(oView, {New KeyEventArgs(Keys.Down)})
@@ -640,11 +642,8 @@ Public Class LegislativeFileTests
     <Test>
     Public Sub ABudgetLinesSourcePickedFromTheCellsListIsSaved()
         Dim oBoxes = ClientSession.AnswerMessageBoxes(DialogResult.OK)
-        Dim aSources = {"Roads", "Parks"}.Select(Function(s) EditorDialogsTests.SaveBudgetSource(ClientSession.UniqueName(s), False)).ToArray()
-        Dim iID = FileWithABudgetLine(aSources(0).BudgetSourceID)
-        Main.App.OpenResolution(iID, 0, True, Nothing)
-        Dim frm = ClientSession.OpenedForm(Of frmResolution)()
-        ClientSession.ClickMenu(frm, "View", "Financial Impact")
+        Dim aSources As M2Common.DB_1_0.BudgetSourceRow() = Nothing, iID As Long
+        Dim frm = OpenedFileWithABudgetLine(aSources, iID)
         Dim oView = frm.gridResolutionBudgetLine.Controls.OfType(Of DataGridView).Single
         ClientSession.ClickCell(frm.gridResolutionBudgetLine, 0, "BudgetSourceID")
         Dim oList = TryCast(oView.EditingControl, ComboBox)
