@@ -52,6 +52,7 @@ Partial Class frmAgenda
             moRecord.MeetingID = MeetingID
             dsMain.Agenda.AddAgendaRow(moRecord)
         End If
+        AgendaItemWrapperUtil.SetForm(moRecord, Me)
         moMeeting = Main.Data.Cache.Meeting.FindByMeetingID(moRecord.MeetingID)
         If moMeeting IsNot Nothing AndAlso Not moMeeting.IsDepartmentIDNull Then miMeetingGroupID = moMeeting.DepartmentID
 

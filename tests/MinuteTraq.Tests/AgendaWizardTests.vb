@@ -557,4 +557,21 @@ Public Class AgendaWizardTests
         Assert.AreEqual(1, Main.Data.AgendaGet(0, iMeeting).AgendaItem.Select("Title = 'Call to order' AND Duration = 900").Length)
     End Sub
 
+    ''' <summary>A saved item deleted by the tree's Delete > Yes: no error, and the saved agenda holds it no more.</summary>
+    <Test>
+    Public Sub ASavedItemDeletedFromTheTreeIsGoneOnceTheAgendaIsSaved()
+        Dim iMeeting = ClientSession.AddMeeting(UniqueDay())
+        Dim frm = NewAgendaWithItems(iMeeting)
+        ClientSession.ClickTool(frm.tbForm, "FileSave")
+        Dim oMessages = ClientSession.AnswerMessageBoxes(DialogResult.OK)
+        frm.treeMain.Nodes(4).Selected = True
+        ClientSession.OnShown(Of frmPromptRemoveFromOutline)(Sub(f) f.cmdYes.PerformClick())
+        ClientSession.ClickTool(frm.tbForm, "AgendaTreeDelete")
+        ClientSession.ClickTool(frm.tbForm, "FileSave")
+        CollectionAssert.IsEmpty(oMessages)
+        Dim oSaved = Main.Data.AgendaGet(0, iMeeting).AgendaItem
+        Assert.AreEqual(5, oSaved.Count)
+        Assert.AreEqual(0, oSaved.Select("Title = 'Statement'").Length)
+    End Sub
+
 End Class
