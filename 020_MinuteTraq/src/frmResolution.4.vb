@@ -345,7 +345,7 @@ Partial Public Class frmResolution
 
       ' When a save returns exactly one budget source while the source cell is being edited, put
       ' its ID into the editor so the new source becomes the cell's value.
-      If Not dsReturn Is Nothing AndAlso Action = MTDataAction.Save AndAlso dsReturn.BudgetSource.Count = 1 AndAlso Not Me.gridResolutionBudgetLine.ActiveCell Is Nothing AndAlso Me.gridResolutionBudgetLine.ActiveCell.Column.Key = "BudgetSourceID" AndAlso Me.gridResolutionBudgetLine.ActiveCell.IsInEditMode Then
+      If Not dsReturn Is Nothing AndAlso Action = MTDataAction.BudgetSourceUpdate AndAlso dsReturn.BudgetSource.Count = 1 AndAlso Not Me.gridResolutionBudgetLine.ActiveCell Is Nothing AndAlso Me.gridResolutionBudgetLine.ActiveCell.Column.Key = "BudgetSourceID" AndAlso Me.gridResolutionBudgetLine.ActiveCell.IsInEditMode Then
         Me.gridResolutionBudgetLine.ActiveCell.EditorResolved.Value = dsReturn.BudgetSource(0).BudgetSourceID
       End If
     Finally

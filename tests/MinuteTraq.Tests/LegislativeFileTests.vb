@@ -1015,4 +1015,30 @@ Public Class LegislativeFileTests
         Return iID
     End Function
 
+    ''' <summary>A budget line's Source typed that is not in the list, the question answered Set Up and the source saved there: the cell takes the new source with no data error, and the file's save stores it.</summary>
+    <Test>
+    Public Sub ABudgetSourceSetUpFromTheCellBecomesTheLinesSourceAndIsSaved()
+        Dim oBoxes = ClientSession.AnswerMessageBoxes(DialogResult.OK)
+        Dim aSources As M2Common.DB_1_0.BudgetSourceRow() = Nothing, iID As Long
+        Dim frm = OpenedFileWithABudgetLine(aSources, iID)
+        Dim sName = ClientSession.UniqueName("Sidewalks")
+        ClientSession.OnShown(Of frmListItemNotFound)(Sub(dlg) dlg.cmdSetup.PerformClick())
+        ClientSession.OnShown(Of frmBudgetSource)(Sub(dlg)
+                                                     dlg.txtAccountNum.Text = "4420"
+                                                     dlg.cmdOK.PerformClick()
+                                                 End Sub)
+        ClientSession.ClickCell(frm.gridResolutionBudgetLine, 0, "BudgetSourceID")
+        Dim oList = CType(frm.gridResolutionBudgetLine.Controls.OfType(Of DataGridView).Single.EditingControl, ComboBox)
+        oList.Text = sName
+        GetType(System.Windows.Forms.Control).GetMethod("ProcessDialogKey", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(oList, {Keys.Tab})
+        Dim sSource = frm.gridResolutionBudgetLine.Rows(0).Cells("BudgetSourceID").Text
+        frm.gridResolutionBudgetLine.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.UndoCell) ' a cell left in its edit with the typed text is asked about again as the window closes
+        CollectionAssert.IsEmpty(oBoxes, "The source set up is no data error.")
+        Assert.AreEqual("4420 · " & sName, sSource)
+        ClientSession.ClickTool(frm, frm.tbForm, "FileSave")
+
+        Dim iSource = Main.Data.ResolutionGet(iID).ResolutionBudgetLine.Single.BudgetSourceID
+        Assert.AreEqual(sName, Main.Data.BudgetSourceGet(iSource).BudgetSource(0).BudgetSourceName, String.Join(" | ", oBoxes))
+    End Sub
+
 End Class
