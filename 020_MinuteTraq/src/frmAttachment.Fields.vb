@@ -51,7 +51,7 @@ Partial Class frmAttachment
                 moRecord.AttachmentTypeID = AttachmentType
                 moRecord.AttachmentVisibilityID = Main.Master.AgencySettings.DefaultAttachmentVisibility
                 moRecord.IncludeAgendaID = Main.Master.AgencySettings.DefaultAttachmentIncludeOption
-                moRecord.IncludeLetterID = Main.Master.AgencySettings.DefaultAttachmentIncludeOption
+                ' The Letters option, which the designer hides, keeps its None (M2Common.DB's default): IsIncluded counts it.
                 If Resolution IsNot Nothing AndAlso Not Resolution.IsDepartmentIDNull Then moRecord.DepartmentID = Resolution.DepartmentID
                 If Title IsNot Nothing Then moRecord.Title = Title
                 dsMain.Attachment.AddAttachmentRow(moRecord)

@@ -368,4 +368,30 @@ Public Class EditorFormsTests
         Assert.IsTrue(fGrid, "The roll call item shows the attendance grid.")
     End Sub
 
+    ''' <summary>A new attachment of a PDF with Agendas None is saved Private, another Departmental: the hidden Letters option no longer counts it as included.</summary>
+    <Test>
+    Public Sub ANewPdfAttachmentWithAgendasNoneIsSavedPrivateOrDepartmental()
+        Dim iResolution = AddResolution("Private " & Guid.NewGuid.ToString)
+        Dim sPdf = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid.ToString("N") & ".pdf")
+        IO.File.WriteAllBytes(sPdf, ClientSession.WritePdf("Private"))
+        ClientSession.StartMessageWatch()
+        For Each sSecurity In {"Private", "Departmental"}
+            Main.App.OpenAttachment(0, Main.Data.ResolutionGet(iResolution).Resolution(0), AttachmentType.File, sPdf, sSecurity)
+            Dim oForm = ClientSession.OpenedForm(Of frmAttachment)()
+            oForm.cboDepartmentID.SelectedValue = M2Common.Main.Master.CurrentUserPrimeDepartmentID() ' the editor requires one
+            oForm.tabMain.Tabs(4).Selected = True
+            ClickOn(oForm.optIncludeAgenda.Controls.OfType(Of RadioButton).Single(Function(r) r.Text = "None"))
+            ClickOn(oForm.optSecurity.Controls.OfType(Of RadioButton).Single(Function(r) r.Text = sSecurity))
+            oForm.cmdOK.PerformClick()
+            ClientSession.DoEvents()
+        Next
+        ' No "Security Conflict" came up (one the watch closed fails the test here).
+        ClientSession.CloseOpenForms()
+
+        Dim oSaved = Main.Data.ResolutionGet(iResolution).Attachment
+        Assert.AreEqual(20, oSaved.Single(Function(a) a.Title = "Private").AttachmentVisibilityID)
+        Assert.AreEqual(40, oSaved.Single(Function(a) a.Title = "Departmental").AttachmentVisibilityID)
+        Assert.IsTrue(oSaved.All(Function(a) a.IncludeAgendaID = 10), "Agendas None is kept.")
+    End Sub
+
 End Class
