@@ -112,7 +112,7 @@ Partial Public Class frmResolution
         '5.6.2 (946)
         Dim isMine As Boolean = (M2Common.Main.Master.CurrentUser.UserID = moRecord.PreparerUserID)
         Dim isIgnorant As Boolean = (M2Common.Main.Master.CurrentUser.UserID = Util.Ne(moRecord.Item("InitiatorUserID"), 0))
-        Dim isPreparer As Boolean = M2Common.Main.Master.CurrentUserIsPreparer(moRecord.DepartmentID)
+        Dim isPreparer As Boolean = M2Common.Main.Master.CurrentUserIsPreparer(Util.Ne(moRecord.Item("DepartmentID"), 0))
 
         ' Branches are tried in order and the first match wins. Viewing a revision, a lock by
         ' another user, or a clerk lock without clerk edit rights makes the form read-only

@@ -1041,4 +1041,25 @@ Public Class LegislativeFileTests
         Assert.AreEqual(sName, Main.Data.BudgetSourceGet(iSource).BudgetSource(0).BudgetSourceName, String.Join(" | ", oBoxes))
     End Sub
 
+    ''' <summary>
+    ''' A saved file's Department box emptied (its text gone, as Ctrl+A and BackSpace leave it): the lock check's refresh, which
+    ''' comes once the change is locked, goes on; Save refuses the empty department, and with one picked again stores it.
+    ''' </summary>
+    <Test>
+    Public Sub AnEmptiedDepartmentPassesTheLockCheckAndSaveRefusesIt()
+        Dim oBoxes = ClientSession.AnswerMessageBoxes(DialogResult.OK)
+        Dim frm = SavedNewFile()
+        Dim iID = CLng(frm.Tag)
+        Dim iDepartment = frm.cboDepartmentID.SelectedValue
+        DirectCast(frm.cboDepartmentID.EditControl, ComboBox).Text = ""
+        Assert.IsTrue(frm.HasChanges, "The lock check finds the change.")
+        GetType(frmResolution).GetMethod("RefreshLockAndReadOnly", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, Nothing)
+        ClientSession.ClickTool(frm, frm.tbForm, "FileSave")
+        Assert.AreEqual("Required Field", frm.ErrorProvider.GetError(frm.cboDepartmentID))
+        frm.cboDepartmentID.SelectedValue = iDepartment
+        ClientSession.ClickTool(frm, frm.tbForm, "ResolutionSaveClose")
+        Assert.IsTrue(frm.IsDisposed, String.Join(" | ", oBoxes))
+        Assert.AreEqual(iDepartment, Main.Data.ResolutionGet(iID).Resolution.FindByResolutionID(iID).DepartmentID)
+    End Sub
+
 End Class
