@@ -802,6 +802,7 @@ namespace Infragistics.Win.UltraWinToolbars
             RaiseToolClick(tool, null);
         }
 
+        static readonly System.Reflection.MethodInfo dismiss = typeof(ToolStrip).GetMethod("Dismiss", System.Reflection.BindingFlags.Instance | System.Reflection.BindingFlags.NonPublic, null, Type.EmptyTypes, null);
         /// <summary>Builds the toolbars into the dock areas (or the container).</summary>
         internal void Rebuild()
         {
@@ -828,7 +829,9 @@ namespace Infragistics.Win.UltraWinToolbars
             if (host == null) return;
             HookShortcuts(host);
             host.SuspendLayout();
-            foreach (var old in host.Controls.OfType<ToolStrip>().ToList()) { host.Controls.Remove(old); old.Dispose(); }
+            // a menu bar left with Escape keeps the keyboard (Mono's capture, which is given the keys and clicks, also once the
+            // strip is disposed): an old strip lets it go first, as a click elsewhere makes it
+            foreach (var old in host.Controls.OfType<ToolStrip>().ToList()) { dismiss?.Invoke(old, null); host.Controls.Remove(old); old.Dispose(); }
             items.Clear();
             foreach (UltraToolbar bar in toolbars.Cast<UltraToolbar>().OrderByDescending(b => b.DockedRow).ThenByDescending(b => b.DockedColumn))
             {

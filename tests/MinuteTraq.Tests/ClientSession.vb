@@ -171,6 +171,31 @@ Public Module ClientSession
         Loop
     End Sub
 
+    Private Declare Function XTestFakeKeyEvent Lib "libXtst.so.6" (ByVal pDisplay As IntPtr, ByVal iKeycode As UInteger, ByVal iPress As Integer, ByVal iDelay As ULong) As Integer
+    Private Declare Function XKeysymToKeycode Lib "libX11.so.6" (ByVal pDisplay As IntPtr, ByVal iKeysym As IntPtr) As Byte
+    Private Declare Ansi Function XStringToKeysym Lib "libX11.so.6" (ByVal sName As String) As IntPtr
+
+    ''' <summary>
+    ''' Keys (X key names: "Escape", "End", "x") pressed and released in turn as real X input, to the window that has the
+    ''' keyboard, then the forms' messages handled for the time given in a message loop, as the program's own runs (which gives
+    ''' keys to the menu that has the keyboard).
+    ''' </summary>
+    Public Sub PressKeys(iThenMilliseconds As Integer, ParamArray aKeys As String())
+        If mpDisplay = IntPtr.Zero Then mpDisplay = XOpenDisplay(IntPtr.Zero)
+        For Each sKey In aKeys
+            Dim iCode = XKeysymToKeycode(mpDisplay, XStringToKeysym(sKey))
+            XTestFakeKeyEvent(mpDisplay, iCode, 1, 0)
+            XTestFakeKeyEvent(mpDisplay, iCode, 0, 0)
+        Next
+        XFlush(mpDisplay)
+        Dim oLoop As New ApplicationContext
+        Using oEnd As New Timer With {.Interval = iThenMilliseconds}
+            AddHandler oEnd.Tick, Sub() oLoop.ExitThread()
+            oEnd.Start()
+            Application.Run(oLoop)
+        End Using
+    End Sub
+
     ''' <summary>Makes the grid row of the record the active one, as a click on it does.</summary>
     Public Sub SelectRow(oGrid As Infragistics.Win.UltraWinGrid.UltraGrid, sKeyColumn As String, iID As Integer)
         DoEvents()

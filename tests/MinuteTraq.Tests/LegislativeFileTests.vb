@@ -1062,4 +1062,25 @@ Public Class LegislativeFileTests
         Assert.AreEqual(iDepartment, Main.Data.ResolutionGet(iID).Resolution.FindByResolutionID(iID).DepartmentID)
     End Sub
 
+    ''' <summary>
+    ''' A file window's File menu clicked and left with Escape (real X input), then the lock check's refresh of the toolbar, then
+    ''' keys typed: they go on into the box that has the focus, and Save &amp; Close stores them.
+    ''' </summary>
+    <Test>
+    Public Sub KeysTypedAfterTheFileMenuWasLeftWithEscapeAndTheLockCheckAreSaved()
+        Dim oBoxes = ClientSession.AnswerMessageBoxes(DialogResult.OK)
+        Dim frm = SavedNewFile()
+        Dim iID = CLng(frm.Tag)
+        ClientSession.ClickScreen(frm.txtShortTitle.PointToScreen(New Point(frm.txtShortTitle.Width - 5, 5)), 300)
+        Dim oFile = frm.Controls.OfType(Of System.Windows.Forms.Control).SelectMany(Function(c) c.Controls.OfType(Of MenuStrip)).Single.Items(0)
+        Assert.AreEqual("File", oFile.Text.Replace("&", ""))
+        ClientSession.ClickScreen(oFile.Owner.PointToScreen(New Point(oFile.Bounds.X + oFile.Width \ 2, oFile.Bounds.Y + oFile.Height \ 2)), 500)
+        ClientSession.PressKeys(500, "Escape")
+        GetType(frmResolution).GetMethod("RefreshLockAndReadOnly", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, Nothing)
+        ClientSession.PressKeys(500, "End", "x", "y")
+        ClientSession.ClickTool(frm, frm.tbForm, "ResolutionSaveClose")
+        Assert.IsTrue(frm.IsDisposed, String.Join(" | ", oBoxes))
+        Assert.AreEqual("Parks budgetxy", Main.Data.ResolutionGet(iID).Resolution.FindByResolutionID(iID).ShortTitle)
+    End Sub
+
 End Class
