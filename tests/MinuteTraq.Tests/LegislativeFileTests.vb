@@ -1041,4 +1041,46 @@ Public Class LegislativeFileTests
         Assert.AreEqual(sName, Main.Data.BudgetSourceGet(iSource).BudgetSource(0).BudgetSourceName, String.Join(" | ", oBoxes))
     End Sub
 
+    ''' <summary>
+    ''' A saved file's Department box emptied (its text gone, as Ctrl+A and BackSpace leave it): the lock check's refresh, which
+    ''' comes once the change is locked, goes on; Save refuses the empty department, and with one picked again stores it.
+    ''' </summary>
+    <Test>
+    Public Sub AnEmptiedDepartmentPassesTheLockCheckAndSaveRefusesIt()
+        Dim oBoxes = ClientSession.AnswerMessageBoxes(DialogResult.OK)
+        Dim frm = SavedNewFile()
+        Dim iID = CLng(frm.Tag)
+        Dim iDepartment = frm.cboDepartmentID.SelectedValue
+        DirectCast(frm.cboDepartmentID.EditControl, ComboBox).Text = ""
+        Assert.IsTrue(frm.HasChanges, "The lock check finds the change.")
+        GetType(frmResolution).GetMethod("RefreshLockAndReadOnly", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, Nothing)
+        ClientSession.ClickTool(frm, frm.tbForm, "FileSave")
+        Assert.AreEqual("Required Field", frm.ErrorProvider.GetError(frm.cboDepartmentID))
+        frm.cboDepartmentID.SelectedValue = iDepartment
+        ClientSession.ClickTool(frm, frm.tbForm, "ResolutionSaveClose")
+        Assert.IsTrue(frm.IsDisposed, String.Join(" | ", oBoxes))
+        Assert.AreEqual(iDepartment, Main.Data.ResolutionGet(iID).Resolution.FindByResolutionID(iID).DepartmentID)
+    End Sub
+
+    ''' <summary>
+    ''' A file window's File menu clicked and left with Escape (real X input), then the lock check's refresh of the toolbar, then
+    ''' keys typed: they go on into the box that has the focus, and Save &amp; Close stores them.
+    ''' </summary>
+    <Test>
+    Public Sub KeysTypedAfterTheFileMenuWasLeftWithEscapeAndTheLockCheckAreSaved()
+        Dim oBoxes = ClientSession.AnswerMessageBoxes(DialogResult.OK)
+        Dim frm = SavedNewFile()
+        Dim iID = CLng(frm.Tag)
+        ClientSession.ClickScreen(frm.txtShortTitle.PointToScreen(New Point(frm.txtShortTitle.Width - 5, 5)), 300)
+        Dim oFile = frm.Controls.OfType(Of System.Windows.Forms.Control).SelectMany(Function(c) c.Controls.OfType(Of MenuStrip)).Single.Items(0)
+        Assert.AreEqual("File", oFile.Text.Replace("&", ""))
+        ClientSession.ClickScreen(oFile.Owner.PointToScreen(New Point(oFile.Bounds.X + oFile.Width \ 2, oFile.Bounds.Y + oFile.Height \ 2)), 500)
+        ClientSession.PressKeys(500, "Escape")
+        GetType(frmResolution).GetMethod("RefreshLockAndReadOnly", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, Nothing)
+        ClientSession.PressKeys(500, "End", "x", "y")
+        ClientSession.ClickTool(frm, frm.tbForm, "ResolutionSaveClose")
+        Assert.IsTrue(frm.IsDisposed, String.Join(" | ", oBoxes))
+        Assert.AreEqual("Parks budgetxy", Main.Data.ResolutionGet(iID).Resolution.FindByResolutionID(iID).ShortTitle)
+    End Sub
+
 End Class
