@@ -49,7 +49,10 @@ namespace Infragistics.Win.UltraWinGrid
         /// manager, whose move to it made the view add one more, committing the first one blank. Moving onto the add row, Mono's view
         /// sets its binding manager's position there, which the manager holds at the last item, moving the view back to it.</summary>
         protected override void OnUserAddedRow(DataGridViewRowEventArgs e) { (Parent as UltraGridBase)?.AddRowEntered(CurrentCellAddress.Y == NewRowIndex - 1); }
-        protected override void OnCellValueChanged(DataGridViewCellEventArgs e) { (Parent as UltraGridBase)?.AddRowTyped(e.RowIndex); base.OnCellValueChanged(e); }
+        /// <summary>A value put into a cell types into its row; Mono's view, ending an edit, commits the cell's unchanged value too, which is none.</summary>
+        protected override void OnCellValueChanged(DataGridViewCellEventArgs e) { if (!IsCurrentCellInEditMode || !Equals(this[e.ColumnIndex, e.RowIndex].Value, editValue)) (Parent as UltraGridBase)?.AddRowTyped(e.RowIndex); base.OnCellValueChanged(e); }
+        object editValue;
+        protected override void OnCellBeginEdit(DataGridViewCellCancelEventArgs e) { editValue = this[e.ColumnIndex, e.RowIndex].Value; base.OnCellBeginEdit(e); }
         /// <summary>The current cell moving to another row: leaving the add row's item, the grid ends it first. Mono's view leaves the row (OnRowLeave)
         /// on a move within it too, and its binding manager, moving off the item, ends it amid the move, which a sorted view, moving the kept item,
         /// makes the view's rows anew under.</summary>
@@ -579,7 +582,9 @@ namespace Infragistics.Win.UltraWinGrid
             switch (action)
             {
                 case UltraGridAction.ExitEditMode: if (!View.EndEdit()) return false; UpdateData(); return true; // the row's edit ended too: a save reads the changes from the data next
-                case UltraGridAction.EnterEditMode: case UltraGridAction.EnterEditModeAndDropdown: return View.BeginEdit(true);
+                case UltraGridAction.EnterEditMode: case UltraGridAction.EnterEditModeAndDropdown:
+                    if (ActiveCell != null) return View.BeginEdit(true);
+                    BeginInvoke((Action)(() => View.BeginEdit(true))); return true; // the add row: once its item is there (the code reads the active cell as the edit begins)
                 case UltraGridAction.AcceptValue: case UltraGridAction.CommitRow: UpdateData(); return true;
                 case UltraGridAction.UndoCell: return View.CancelEdit();
                 case UltraGridAction.BelowCell: case UltraGridAction.NextRow: return Move(cur, 1, 0);
@@ -656,12 +661,12 @@ namespace Infragistics.Win.UltraWinGrid
             if (added == null || from < 0 || from != AddedIndex()) return true;
             var target = to >= 0 && to < list.Count ? list[to] : null;
             if (View.IsCurrentCellInEditMode && !View.EndEdit()) return false;
-            EndAddRow();
+            EndAddRow(true);
             to = target != null ? IndexOfItem(target) : Math.Min(to, View.RowCount - 1);
             return true;
         }
         /// <summary>The item the add row made, its row left (or the grid's edits ended): kept when a value was typed into it, else dropped.</summary>
-        internal void EndAddRow()
+        internal void EndAddRow(bool amidMove = false)
         {
             if (added == null) return;
             var item = added; int at = AddedIndex(); added = null;
@@ -670,7 +675,9 @@ namespace Infragistics.Win.UltraWinGrid
             try { end(true); }
             catch (Exception x) { end(false); RaiseError(x.Message, x); return; }
             // Mono's data view tells the item added once more as it is kept, and Mono's view shows it twice: the view's rows are made anew
-            BeginInvoke((Action)(() => { var cur = View.CurrentCellAddress; (View.BindingContext?[list] as CurrencyManager)?.Refresh(); if (cur.Y >= 0 && cur.Y < View.RowCount && cur.X >= 0) try { View.CurrentCell = View[cur.X, cur.Y]; } catch { } }));
+            // (once the view's move of its current cell is over, when amid it; else at once, before the code moves in them)
+            Action anew = () => { var cur = View.CurrentCellAddress; (View.BindingContext?[list] as CurrencyManager)?.Refresh(); if (cur.Y >= 0 && cur.Y < View.RowCount && cur.X >= 0) try { View.CurrentCell = View[cur.X, cur.Y]; } catch { } };
+            if (amidMove) BeginInvoke(anew); else anew();
         }
         internal virtual void RaiseBeforeRowsDeleted(BeforeRowsDeletedEventArgs e) { }
         internal virtual void RaiseAfterRowsDeleted() { }

@@ -366,4 +366,31 @@ Public Class PeopleFormsTests
         Main.Data.UserAccountUpdate(ds)
         Return oUser.UserLogin
     End Function
+
+    ''' <summary>A user's Departments: Voter clicked on the last row, Down into the add row (no cell in edit), another department typed into the row it makes, then OK: both are saved.</summary>
+    <Test>
+    Public Sub DownIntoTheDepartmentsAddRowAfterAClickOnVoterTakesAnotherDepartment()
+        Dim sLogin As String = NewUser("Start-9q")
+        Dim ds As New M2Common.DB
+        Dim oDepartment = ds.UserDepartment.NewUserDepartmentRow
+        oDepartment.UserID = Main.Data.UserAccountGet(0).UserAccount.Single(Function(u) u.UserLogin = sLogin).UserID
+        oDepartment.DepartmentID = ClientSession.MeetingGroupID()
+        oDepartment.Prime = True
+        ds.UserDepartment.AddUserDepartmentRow(oDepartment)
+        Main.Data.UserAccountUpdate(ds)
+        Dim oOther = Main.Data.Cache.Department.Cast(Of M2Common.DB_1_0.DepartmentRow).First(Function(d) Not d.MeetingGroup)
+        Main.App.OpenUserAccount(oDepartment.UserID)
+        Dim oEditor = ClientSession.OpenedForm(Of frmUserAccount)()
+        Dim oView = oEditor.gridUserDepartment.Controls.OfType(Of DataGridView).Single
+        ClientSession.ClickCell(oEditor.gridUserDepartment, 0, "Voter")
+        GetType(DataGridView).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(oView, {New KeyEventArgs(Keys.Down)})
+        ClientSession.DoEvents()
+        ClientSession.ClickCell(oEditor.gridUserDepartment, oView.CurrentCell.RowIndex, "DepartmentID")
+        oEditor.gridUserDepartment.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.EnterEditMode)
+        oView.EditingControl.Text = oOther.DepartmentName
+        oEditor.cmdOK.PerformClick()
+        ClientSession.DoEvents()
+
+        CollectionAssert.AreEquivalent({oDepartment.DepartmentID, oOther.DepartmentID}, Main.Data.UserAccountGet(oDepartment.UserID).UserDepartment.Cast(Of M2Common.DB_1_0.UserDepartmentRow).Select(Function(d) d.DepartmentID).ToArray())
+    End Sub
 End Class
