@@ -659,6 +659,7 @@ namespace Infragistics.Win.UltraWinGrid
         internal bool LeaveAddRow(int from, ref int to)
         {
             if (added == null || from < 0 || from != AddedIndex()) return true;
+            if (!addedTyped && to == View.NewRowIndex) { to = from; return true; } // the add row below its untyped item: that row stays (not dropped amid Mono's click there)
             var target = to >= 0 && to < list.Count ? list[to] : null;
             if (View.IsCurrentCellInEditMode && !View.EndEdit()) return false;
             EndAddRow(true);

@@ -367,7 +367,7 @@ Public Class PeopleFormsTests
         Return oUser.UserLogin
     End Function
 
-    ''' <summary>A user's Departments: Voter clicked on the last row, Down into the add row (no cell in edit), another department typed into the row it makes, then OK: both are saved.</summary>
+    ''' <summary>A user's Departments: Voter clicked on the last row, Down into the add row (no cell in edit), a click on the add row below the blank row it makes, another department typed into that row, then OK: both are saved.</summary>
     <Test>
     Public Sub DownIntoTheDepartmentsAddRowAfterAClickOnVoterTakesAnotherDepartment()
         Dim sLogin As String = NewUser("Start-9q")
@@ -385,6 +385,7 @@ Public Class PeopleFormsTests
         ClientSession.ClickCell(oEditor.gridUserDepartment, 0, "Voter")
         GetType(DataGridView).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(oView, {New KeyEventArgs(Keys.Down)})
         ClientSession.DoEvents()
+        ClientSession.ClickCell(oEditor.gridUserDepartment, oView.NewRowIndex, "DepartmentID")
         ClientSession.ClickCell(oEditor.gridUserDepartment, oView.CurrentCell.RowIndex, "DepartmentID")
         oEditor.gridUserDepartment.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.EnterEditMode)
         oView.EditingControl.Text = oOther.DepartmentName
