@@ -30,6 +30,7 @@ namespace Infragistics.Win.UltraWinGrid
         /// <summary>True while a row is hidden with no row left to hold the binding's position: Mono's view then has no
         /// binding manager to refuse the row at that position (the real grid hides every row its filters leave out).</summary>
         internal bool Unbound;
+        internal void Resized() { OnResize(EventArgs.Empty); }
         public override BindingContext BindingContext { get { return Unbound ? null : base.BindingContext; } set { base.BindingContext = value; } }
         protected override void OnPaint(PaintEventArgs e)
         {
@@ -476,13 +477,14 @@ namespace Infragistics.Win.UltraWinGrid
         /// <summary>The view's rows as the grid's rows are: the view shows its rows again when it binds anew (shown on
         /// another tab, a reset of its list), which the filters, unchanged, do not hide again.</summary>
         void ApplyAllRowVisibility() { if (rows != null) foreach (var r in rows.Items) if (ViewIndexOf(r) < View.RowCount && View.Rows[ViewIndexOf(r)].Visible == r.HiddenResolved) ApplyRowVisibility(r); }
-        void ApplyFilter(UltraGridRow r)
+        bool ApplyFilter(UltraGridRow r)
         {
-            if (r.ListObject == added) return; // the add row's item, not kept yet, is not filtered
+            if (r.ListObject == added) return false; // the add row's item, not kept yet, is not filtered
             bool outFlag = !r.Band.ColumnFilters.Passes(r);
             var e = new FilterRowEventArgs(r, outFlag);
             OnFilterRow(e);
-            if (r.IsFilteredOut != e.RowFilteredOut) { r.IsFilteredOut = e.RowFilteredOut; ApplyRowVisibility(r); }
+            if (r.IsFilteredOut == e.RowFilteredOut) return false;
+            r.IsFilteredOut = e.RowFilteredOut; ApplyRowVisibility(r); return true;
         }
         /// <summary>Like the real grid, rows are filtered once the code that changed the data returns (or reads the rows first), not amid the change.</summary>
         internal void FilterLater() { if (!filtersPending && IsHandleCreated) BeginInvoke((Action)(() => { if (!IsDisposed) FilterPending(); })); filtersPending = true; }
@@ -495,7 +497,15 @@ namespace Infragistics.Win.UltraWinGrid
             foreach (var r in init) FireInitializeRow(r, false);
             if (filtersPending) RefreshFilters();
         }
-        internal void RefreshFilters() { filtersPending = false; if (rows == null) return; foreach (var r in rows.Items) ApplyFilter(r); ApplyAllRowVisibility(); }
+        /// <summary>Rows the filters show or hide anew are shown from the top: Mono's view kept its first displayed row, above which the rows now
+        /// shown could lie with no scroll bar to reach them (its scroll bar's value made anew into that row as the view is resized).</summary>
+        internal void RefreshFilters()
+        {
+            filtersPending = false; if (rows == null) return;
+            bool anew = false; foreach (var r in rows.Items) anew |= ApplyFilter(r);
+            ApplyAllRowVisibility();
+            if (anew) { foreach (var b in View.Controls.OfType<VScrollBar>()) b.Value = b.Minimum; ((RowsView)View).Resized(); }
+        }
         internal void ApplyFilterTo(UltraGridRow r) { ApplyFilter(r); }
         string gridSort, ownSort;
         /// <summary>The band's sorted columns sort a DataView through its Sort; with none, the Sort the code set on the view itself is kept (or put back).</summary>

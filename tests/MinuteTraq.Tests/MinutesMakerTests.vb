@@ -706,4 +706,57 @@ Public Class MinutesMakerTests
                                                End Sub, iMeeting)
     End Sub
 
+    ''' <summary>Two motions of a group of five voters voted in turn in the vote grid: the first's last voter, then Down into its add row; the second's first voter shows below the header, takes its vote, and both votes are saved.</summary>
+    <Test>
+    Public Sub EachMotionsVoterCanBeVotedAfterDownIntoTheVoteGridsAddRow()
+        Dim ds As New M2Common.DB
+        Dim oResult = ds.VoteResult.NewVoteResultRow
+        oResult.VoteResultID = -1
+        oResult.MinutesItemTypeID = CByte(M2Common.MinutesItemType.Motion)
+        oResult.VoteResultName = ClientSession.UniqueName("Carried")
+        oResult.VoteResultRoutingID = M2Common.VoteResultRouting.NoRerouting
+        oResult.RequireVoteInfo = True
+        ds.VoteResult.AddVoteResultRow(oResult)
+        Dim iResult = Main.Data.VoteResultUpdate(ds).VoteResult.Single().VoteResultID
+        Dim iMeeting = EditorFormsTests.AddMeetingOfNewGroup()
+        ds = New M2Common.DB
+        For i = 1 To 4
+            Dim oUser = ds.UserAccount.NewUserAccountRow
+            oUser.UserLogin = ClientSession.UniqueName("voter")
+            oUser.UserName = oUser.UserLogin
+            oUser.FirstName = "Member"
+            oUser.LastName = oUser.UserLogin
+            ds.UserAccount.AddUserAccountRow(oUser)
+            Dim oMember = ds.UserDepartment.NewUserDepartmentRow
+            oMember.UserID = oUser.UserID
+            oMember.DepartmentID = Main.Data.Cache.Meeting.FindByMeetingID(iMeeting).DepartmentID
+            oMember.Voter = True
+            ds.UserDepartment.AddUserDepartmentRow(oMember)
+        Next
+        Main.Data.UserAccountUpdate(ds)
+        Dim oMinutes = OpenNewMinutes(iMeeting)
+        For Each sTool In {"MinutesAddRollCall", "MinutesFillAttendance", "MinutesTreeAllPresent", "MinutesAddMotion", "MinutesAddMotion"}
+            ClientSession.ClickTool(oMinutes.tbForm, sTool)
+        Next
+        Dim oGrid = oMinutes.gridMinutesItemVote
+        Dim oView = oGrid.Controls.OfType(Of DataGridView).Single
+        Dim oVote = Main.Data.Cache.Vote(0)
+        For Each iNode In {1, 2}
+            oMinutes.treeMain.Nodes(iNode).Selected = True
+            ClientSession.DoEvents()
+            oMinutes.cboVoteResultID.Value = iResult
+            ClientSession.DoEvents()
+            Dim aVoters = oGrid.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Where(Function(r) Not r.HiddenResolved).Select(Function(r) r.Index).ToArray()
+            Dim iVoter = If(iNode = 1, aVoters.Last, aVoters.First)
+            Assert.Greater(oView.GetCellDisplayRectangle(oView.Columns("VoteID").Index, iVoter, False).Height, 0, "The voter's row shows (motion " & iNode & ").")
+            ClientSession.ClickCell(oGrid, iVoter, "VoteID")
+            oView.EditingControl.Text = oVote.VoteName
+            GetType(DataGridView).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(oView, {New KeyEventArgs(Keys.Down)})
+            ClientSession.DoEvents()
+        Next
+        ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
+
+        Assert.AreEqual(2, Main.Data.MinutesGet(0, iMeeting).MinutesItemVote.Cast(Of M2Common.DB_1_0.MinutesItemVoteRow).Count(Function(v) Not v.IsVoteIDNull AndAlso v.VoteID = oVote.VoteID))
+    End Sub
+
 End Class
