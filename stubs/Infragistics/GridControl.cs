@@ -31,6 +31,17 @@ namespace Infragistics.Win.UltraWinGrid
         /// binding manager to refuse the row at that position (the real grid hides every row its filters leave out).</summary>
         internal bool Unbound;
         internal void Resized() { OnResize(EventArgs.Empty); }
+        /// <summary>Ctrl+click on a row: Mono's view, moving its binding manager to the row clicked, selects that row alone (its handler of the move
+        /// sees no Ctrl), which the click then toggles off; the rows selected before stay selected and the one clicked is toggled.</summary>
+        protected override void OnMouseDown(MouseEventArgs e)
+        {
+            int i = HitTest(e.X, e.Y).RowIndex;
+            var before = ModifierKeys == Keys.Control && MultiSelect && SelectionMode == DataGridViewSelectionMode.FullRowSelect && i >= 0 ? SelectedRows.Cast<DataGridViewRow>().Select(r => r.Index).ToList() : null;
+            base.OnMouseDown(e);
+            if (before == null || i >= RowCount) return;
+            foreach (var j in before) if (j != i && j < RowCount) Rows[j].Selected = true;
+            Rows[i].Selected = !before.Contains(i);
+        }
         public override BindingContext BindingContext { get { return Unbound ? null : base.BindingContext; } set { base.BindingContext = value; } }
         protected override void OnPaint(PaintEventArgs e)
         {

@@ -156,11 +156,13 @@ Public Module ClientSession
 
     ''' <summary>
     ''' A click of the mouse at the point of the screen as real X input (the mouse moved there and its left button pressed and
-    ''' released: the window the X server finds on top there takes it), then the forms' messages handled for the time given.
+    ''' released: the window the X server finds on top there takes it), then the forms' messages handled for the time given (fControl: with Ctrl held down).
     ''' </summary>
-    Public Sub ClickScreen(oAt As Point, iThenMilliseconds As Integer)
+    Public Sub ClickScreen(oAt As Point, iThenMilliseconds As Integer, Optional fControl As Boolean = False)
         If mpDisplay = IntPtr.Zero Then mpDisplay = XOpenDisplay(IntPtr.Zero)
+        Dim iControl As UInteger = XKeysymToKeycode(mpDisplay, XStringToKeysym("Control_L"))
         XTestFakeMotionEvent(mpDisplay, -1, oAt.X, oAt.Y, 0)
+        If fControl Then XTestFakeKeyEvent(mpDisplay, iControl, 1, 0)
         XTestFakeButtonEvent(mpDisplay, 1, 1, 0)
         XTestFakeButtonEvent(mpDisplay, 1, 0, 0)
         XFlush(mpDisplay)
@@ -169,6 +171,8 @@ Public Module ClientSession
             DoEvents()
             Threading.Thread.Sleep(20)
         Loop
+        If fControl Then XTestFakeKeyEvent(mpDisplay, iControl, 0, 0)
+        XFlush(mpDisplay)
     End Sub
 
     Private Declare Function XTestFakeKeyEvent Lib "libXtst.so.6" (ByVal pDisplay As IntPtr, ByVal iKeycode As UInteger, ByVal iPress As Integer, ByVal iDelay As ULong) As Integer

@@ -341,11 +341,11 @@ Public Class PeopleFormsTests
         Main.App.ConnectTo(False, ClientSession.Server, "master", 100000, Login, Password)
     End Sub
 
-    ''' <summary>A recipient, saved through the data layer.</summary>
-    Private Function NewRecipient() As Integer
+    ''' <summary>A recipient (of the name given), saved through the data layer.</summary>
+    Private Function NewRecipient(Optional ByVal Name As String = Nothing) As Integer
         Dim ds As New M2Common.DB
         Dim oRecipient = ds.Recipient.NewRecipientRow
-        oRecipient.RecipientName = "Resident " & Guid.NewGuid.ToString("N")
+        oRecipient.RecipientName = If(Name, "Resident " & Guid.NewGuid.ToString("N"))
         ds.Recipient.AddRecipientRow(oRecipient)
         Return Main.Data.RecipientUpdate(ds).Recipient(0).RecipientID
     End Function
@@ -393,5 +393,31 @@ Public Class PeopleFormsTests
         ClientSession.DoEvents()
 
         CollectionAssert.AreEquivalent({oDepartment.DepartmentID, oOther.DepartmentID}, Main.Data.UserAccountGet(oDepartment.UserID).UserDepartment.Cast(Of M2Common.DB_1_0.UserDepartmentRow).Select(Function(d) d.DepartmentID).ToArray())
+    End Sub
+
+    ''' <summary>Select Recipients (a distribution list's Select...): a click on a recipient, then Ctrl+click on one not next to it (real X input): both are picked and saved with the list.</summary>
+    <Test>
+    Public Sub RecipientsApartPickedByCtrlClickAreSavedWithTheList()
+        Dim sName = ClientSession.UniqueName("Neighbors")
+        Dim aIDs = {NewRecipient(sName & " A"), NewRecipient(sName & " B"), NewRecipient(sName & " C")}
+        Main.App.OpenDistributionList(0)
+        Dim oEditor = ClientSession.OpenedForm(Of frmDistributionList)()
+        oEditor.txtDistributionListName.Text = sName
+        ClientSession.OnShown(Of frmSelectRecipients)(Sub(f)
+                                                          f.txtFind.Text = sName
+                                                          f.cmdFind.PerformClick()
+                                                          Dim oView = f.gridMain.Controls.OfType(Of DataGridView).Single
+                                                          For Each i In {0, 2}
+                                                              Dim oCell = oView.GetCellDisplayRectangle(0, i, False)
+                                                              ClientSession.ClickScreen(oView.PointToScreen(New Point(oCell.X + oCell.Width \ 2, oCell.Y + oCell.Height \ 2)), 500, i = 2)
+                                                          Next
+                                                          f.cmdOK.PerformClick()
+                                                      End Sub)
+        oEditor.cmdAddRecipients.PerformClick()
+        oEditor.cmdOK.PerformClick()
+        ClientSession.DoEvents()
+
+        Dim iListID As Integer = Main.Data.DistributionListGet().DistributionList.Single(Function(r) r.DistributionListName = sName).DistributionListID
+        CollectionAssert.AreEquivalent({aIDs(0), aIDs(2)}, Main.Data.DistributionListGet(iListID).DistributionListRecipient.Where(Function(r) r.DistributionListID = iListID).Select(Function(r) r.RecipientID).ToArray)
     End Sub
 End Class
