@@ -30,6 +30,18 @@ namespace Infragistics.Win.UltraWinGrid
         /// <summary>True while a row is hidden with no row left to hold the binding's position: Mono's view then has no
         /// binding manager to refuse the row at that position (the real grid hides every row its filters leave out).</summary>
         internal bool Unbound;
+        internal void Resized() { OnResize(EventArgs.Empty); }
+        /// <summary>Ctrl+click on a row: Mono's view, moving its binding manager to the row clicked, selects that row alone (its handler of the move
+        /// sees no Ctrl), which the click then toggles off; the rows selected before stay selected and the one clicked is toggled.</summary>
+        protected override void OnMouseDown(MouseEventArgs e)
+        {
+            int i = HitTest(e.X, e.Y).RowIndex;
+            var before = ModifierKeys == Keys.Control && MultiSelect && SelectionMode == DataGridViewSelectionMode.FullRowSelect && i >= 0 ? SelectedRows.Cast<DataGridViewRow>().Select(r => r.Index).ToList() : null;
+            base.OnMouseDown(e);
+            if (before == null || i >= RowCount) return;
+            foreach (var j in before) if (j != i && j < RowCount) Rows[j].Selected = true;
+            Rows[i].Selected = !before.Contains(i);
+        }
         public override BindingContext BindingContext { get { return Unbound ? null : base.BindingContext; } set { base.BindingContext = value; } }
         protected override void OnPaint(PaintEventArgs e)
         {
@@ -49,7 +61,10 @@ namespace Infragistics.Win.UltraWinGrid
         /// manager, whose move to it made the view add one more, committing the first one blank. Moving onto the add row, Mono's view
         /// sets its binding manager's position there, which the manager holds at the last item, moving the view back to it.</summary>
         protected override void OnUserAddedRow(DataGridViewRowEventArgs e) { (Parent as UltraGridBase)?.AddRowEntered(CurrentCellAddress.Y == NewRowIndex - 1); }
-        protected override void OnCellValueChanged(DataGridViewCellEventArgs e) { (Parent as UltraGridBase)?.AddRowTyped(e.RowIndex); base.OnCellValueChanged(e); }
+        /// <summary>A value put into a cell types into its row; Mono's view, ending an edit, commits the cell's unchanged value too, which is none.</summary>
+        protected override void OnCellValueChanged(DataGridViewCellEventArgs e) { if (!IsCurrentCellInEditMode || !Equals(this[e.ColumnIndex, e.RowIndex].Value, editValue)) (Parent as UltraGridBase)?.AddRowTyped(e.RowIndex); base.OnCellValueChanged(e); }
+        object editValue;
+        protected override void OnCellBeginEdit(DataGridViewCellCancelEventArgs e) { editValue = this[e.ColumnIndex, e.RowIndex].Value; base.OnCellBeginEdit(e); }
         /// <summary>The current cell moving to another row: leaving the add row's item, the grid ends it first. Mono's view leaves the row (OnRowLeave)
         /// on a move within it too, and its binding manager, moving off the item, ends it amid the move, which a sorted view, moving the kept item,
         /// makes the view's rows anew under.</summary>
@@ -473,13 +488,14 @@ namespace Infragistics.Win.UltraWinGrid
         /// <summary>The view's rows as the grid's rows are: the view shows its rows again when it binds anew (shown on
         /// another tab, a reset of its list), which the filters, unchanged, do not hide again.</summary>
         void ApplyAllRowVisibility() { if (rows != null) foreach (var r in rows.Items) if (ViewIndexOf(r) < View.RowCount && View.Rows[ViewIndexOf(r)].Visible == r.HiddenResolved) ApplyRowVisibility(r); }
-        void ApplyFilter(UltraGridRow r)
+        bool ApplyFilter(UltraGridRow r)
         {
-            if (r.ListObject == added) return; // the add row's item, not kept yet, is not filtered
+            if (r.ListObject == added) return false; // the add row's item, not kept yet, is not filtered
             bool outFlag = !r.Band.ColumnFilters.Passes(r);
             var e = new FilterRowEventArgs(r, outFlag);
             OnFilterRow(e);
-            if (r.IsFilteredOut != e.RowFilteredOut) { r.IsFilteredOut = e.RowFilteredOut; ApplyRowVisibility(r); }
+            if (r.IsFilteredOut == e.RowFilteredOut) return false;
+            r.IsFilteredOut = e.RowFilteredOut; ApplyRowVisibility(r); return true;
         }
         /// <summary>Like the real grid, rows are filtered once the code that changed the data returns (or reads the rows first), not amid the change.</summary>
         internal void FilterLater() { if (!filtersPending && IsHandleCreated) BeginInvoke((Action)(() => { if (!IsDisposed) FilterPending(); })); filtersPending = true; }
@@ -492,7 +508,15 @@ namespace Infragistics.Win.UltraWinGrid
             foreach (var r in init) FireInitializeRow(r, false);
             if (filtersPending) RefreshFilters();
         }
-        internal void RefreshFilters() { filtersPending = false; if (rows == null) return; foreach (var r in rows.Items) ApplyFilter(r); ApplyAllRowVisibility(); }
+        /// <summary>Rows the filters show or hide anew are shown from the top: Mono's view kept its first displayed row, above which the rows now
+        /// shown could lie with no scroll bar to reach them (its scroll bar's value made anew into that row as the view is resized).</summary>
+        internal void RefreshFilters()
+        {
+            filtersPending = false; if (rows == null) return;
+            bool anew = false; foreach (var r in rows.Items) anew |= ApplyFilter(r);
+            ApplyAllRowVisibility();
+            if (anew) { foreach (var b in View.Controls.OfType<VScrollBar>()) b.Value = b.Minimum; ((RowsView)View).Resized(); }
+        }
         internal void ApplyFilterTo(UltraGridRow r) { ApplyFilter(r); }
         string gridSort, ownSort;
         /// <summary>The band's sorted columns sort a DataView through its Sort; with none, the Sort the code set on the view itself is kept (or put back).</summary>
@@ -579,7 +603,9 @@ namespace Infragistics.Win.UltraWinGrid
             switch (action)
             {
                 case UltraGridAction.ExitEditMode: if (!View.EndEdit()) return false; UpdateData(); return true; // the row's edit ended too: a save reads the changes from the data next
-                case UltraGridAction.EnterEditMode: case UltraGridAction.EnterEditModeAndDropdown: return View.BeginEdit(true);
+                case UltraGridAction.EnterEditMode: case UltraGridAction.EnterEditModeAndDropdown:
+                    if (ActiveCell != null) return View.BeginEdit(true);
+                    BeginInvoke((Action)(() => View.BeginEdit(true))); return true; // the add row: once its item is there (the code reads the active cell as the edit begins)
                 case UltraGridAction.AcceptValue: case UltraGridAction.CommitRow: UpdateData(); return true;
                 case UltraGridAction.UndoCell: return View.CancelEdit();
                 case UltraGridAction.BelowCell: case UltraGridAction.NextRow: return Move(cur, 1, 0);
@@ -654,14 +680,15 @@ namespace Infragistics.Win.UltraWinGrid
         internal bool LeaveAddRow(int from, ref int to)
         {
             if (added == null || from < 0 || from != AddedIndex()) return true;
+            if (!addedTyped && to == View.NewRowIndex) { to = from; return true; } // the add row below its untyped item: that row stays (not dropped amid Mono's click there)
             var target = to >= 0 && to < list.Count ? list[to] : null;
             if (View.IsCurrentCellInEditMode && !View.EndEdit()) return false;
-            EndAddRow();
+            EndAddRow(true);
             to = target != null ? IndexOfItem(target) : Math.Min(to, View.RowCount - 1);
             return true;
         }
         /// <summary>The item the add row made, its row left (or the grid's edits ended): kept when a value was typed into it, else dropped.</summary>
-        internal void EndAddRow()
+        internal void EndAddRow(bool amidMove = false)
         {
             if (added == null) return;
             var item = added; int at = AddedIndex(); added = null;
@@ -670,7 +697,9 @@ namespace Infragistics.Win.UltraWinGrid
             try { end(true); }
             catch (Exception x) { end(false); RaiseError(x.Message, x); return; }
             // Mono's data view tells the item added once more as it is kept, and Mono's view shows it twice: the view's rows are made anew
-            BeginInvoke((Action)(() => { var cur = View.CurrentCellAddress; (View.BindingContext?[list] as CurrencyManager)?.Refresh(); if (cur.Y >= 0 && cur.Y < View.RowCount && cur.X >= 0) try { View.CurrentCell = View[cur.X, cur.Y]; } catch { } }));
+            // (once the view's move of its current cell is over, when amid it; else at once, before the code moves in them)
+            Action anew = () => { var cur = View.CurrentCellAddress; (View.BindingContext?[list] as CurrencyManager)?.Refresh(); if (cur.Y >= 0 && cur.Y < View.RowCount && cur.X >= 0) try { View.CurrentCell = View[cur.X, cur.Y]; } catch { } };
+            if (amidMove) BeginInvoke(anew); else anew();
         }
         internal virtual void RaiseBeforeRowsDeleted(BeforeRowsDeletedEventArgs e) { }
         internal virtual void RaiseAfterRowsDeleted() { }
