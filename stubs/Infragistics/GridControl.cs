@@ -680,9 +680,9 @@ namespace Infragistics.Win.UltraWinGrid
         internal bool LeaveAddRow(int from, ref int to)
         {
             if (added == null || from < 0 || from != AddedIndex()) return true;
-            if (!addedTyped && to == View.NewRowIndex) { to = from; return true; } // the add row below its untyped item: that row stays (not dropped amid Mono's click there)
             var target = to >= 0 && to < list.Count ? list[to] : null;
             if (View.IsCurrentCellInEditMode && !View.EndEdit()) return false;
+            if (!addedTyped && to == View.NewRowIndex) { to = from; return true; } // the add row below its untyped item: that row stays (not dropped amid Mono's click there)
             EndAddRow(true);
             to = target != null ? IndexOfItem(target) : Math.Min(to, View.RowCount - 1);
             return true;

@@ -455,4 +455,34 @@ Public Class LegislationFormsTests
 
 #End Region
 
+    ''' <summary>A lookup value typed into the values grid's add row and left with Down, the next typed into the row Down made (real X
+    ''' keys): both are saved with the type.</summary>
+    <Test>
+    Public Sub LookupValueTypedIntoTheAddRowAndLeftWithDownIsSavedWithTheNext()
+        Dim iType = NewLegiFileType()
+        Main.App.OpenLegiFileType(iType)
+        Dim frm = OpenedForm(Of frmLegiFileType)()
+        frm.txtPluralName.Text = "Ordinances"
+        frm.chkUserLookup1Label.Checked = True
+        frm.txtUserLookup1Label.Text = "Ward"
+        frm.txtUserLookup1Label.Controls.OfType(Of Button).Single.PerformClick() ' the field's values
+        frm.Height = Screen.PrimaryScreen.WorkingArea.Height ' the window on the screen, the values grid scrolled into it
+        DoEvents()
+        frm.frmLegiFileType_Fill_Panel.AutoScrollPosition = New Point(0, frm.frmLegiFileType_Fill_Panel.DisplayRectangle.Height)
+        DoEvents()
+        Dim oView = frm.gridLegiLookup.Controls.OfType(Of DataGridView).Single
+        Dim oCell = oView.GetCellDisplayRectangle(oView.Columns("Name").Index, oView.NewRowIndex, False)
+        ClickScreen(oView.PointToScreen(New Point(oCell.X + oCell.Width \ 2, oCell.Y + oCell.Height \ 2)), 500)
+        PressKeys(500, "n", "o", "r", "t", "h", "Down", "s", "o", "u", "t", "h", "Tab")
+        frm.cmdOK.Focus() ' the press gives it the focus
+        frm.cmdOK.PerformClick()
+        DoEvents()
+        Assert.IsTrue(frm.IsDisposed, "OK saves and closes the editor.")
+
+        Main.App.OpenLegiFileType(iType)
+        frm = OpenedForm(Of frmLegiFileType)()
+        frm.txtUserLookup1Label.Controls.OfType(Of Button).Single.PerformClick()
+        Assert.AreEqual({"north", "south"}, frm.gridLegiLookup.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Select(Function(r) CStr(r.Cells("Name").Value)).ToArray())
+    End Sub
+
 End Class
