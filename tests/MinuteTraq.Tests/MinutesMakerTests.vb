@@ -126,9 +126,8 @@ Public Class MinutesMakerTests
         Assert.IsTrue(Main.Data.MinutesGet(0, iMeeting).MinutesItem.Single().IsStartNull, "No Start is stored.")
     End Sub
 
-    ''' <summary>A motion with votes and no vote result (one asking for the vote picked, then none): its editor reads "No vote result", and the save is refused with it.</summary>
-    <Test>
-    Public Sub AMotionWithVotesAndNoVoteResultShowsTheErrorAndIsNotSaved()
+    ''' <summary>A motion's vote result that asks for the vote (its ID).</summary>
+    Private Shared Function NewVoteResultAskingForVotes() As Short
         Dim ds As New M2Common.DB
         Dim oResult = ds.VoteResult.NewVoteResultRow
         oResult.VoteResultID = -1
@@ -137,7 +136,13 @@ Public Class MinutesMakerTests
         oResult.VoteResultRoutingID = M2Common.VoteResultRouting.NoRerouting
         oResult.RequireVoteInfo = True
         ds.VoteResult.AddVoteResultRow(oResult)
-        Dim iResult = Main.Data.VoteResultUpdate(ds).VoteResult.Single().VoteResultID
+        Return Main.Data.VoteResultUpdate(ds).VoteResult.Single().VoteResultID
+    End Function
+
+    ''' <summary>A motion with votes and no vote result (one asking for the vote picked, then none): its editor reads "No vote result", and the save is refused with it.</summary>
+    <Test>
+    Public Sub AMotionWithVotesAndNoVoteResultShowsTheErrorAndIsNotSaved()
+        Dim iResult = NewVoteResultAskingForVotes()
         Dim iMeeting = EditorFormsTests.AddMeetingOfNewGroup()
         Dim oMinutes = OpenNewMinutes(iMeeting)
         ClientSession.ClickTool(oMinutes.tbForm, "MinutesAddRollCall")
@@ -709,17 +714,9 @@ Public Class MinutesMakerTests
     ''' <summary>Two motions of a group of five voters voted in turn in the vote grid: the first's last voter, then Down into its add row; the second's first voter shows below the header, takes its vote, and both votes are saved.</summary>
     <Test>
     Public Sub EachMotionsVoterCanBeVotedAfterDownIntoTheVoteGridsAddRow()
+        Dim iResult = NewVoteResultAskingForVotes()
         Dim ds As New M2Common.DB
-        Dim oResult = ds.VoteResult.NewVoteResultRow
-        oResult.VoteResultID = -1
-        oResult.MinutesItemTypeID = CByte(M2Common.MinutesItemType.Motion)
-        oResult.VoteResultName = ClientSession.UniqueName("Carried")
-        oResult.VoteResultRoutingID = M2Common.VoteResultRouting.NoRerouting
-        oResult.RequireVoteInfo = True
-        ds.VoteResult.AddVoteResultRow(oResult)
-        Dim iResult = Main.Data.VoteResultUpdate(ds).VoteResult.Single().VoteResultID
         Dim iMeeting = EditorFormsTests.AddMeetingOfNewGroup()
-        ds = New M2Common.DB
         For i = 1 To 4
             Dim oUser = ds.UserAccount.NewUserAccountRow
             oUser.UserLogin = ClientSession.UniqueName("voter")
