@@ -455,10 +455,10 @@ Public Class LegislationFormsTests
 
 #End Region
 
-    ''' <summary>A lookup value typed into the values grid's add row and left with Down, the next typed into the row Down made (real X
-    ''' keys): both are saved with the type.</summary>
+    ''' <summary>A lookup value typed into the values grid's add row and left with Down, another typed into the row Down made and undone
+    ''' with Escape, the next typed there (real X keys): the first and the next are saved with the type.</summary>
     <Test>
-    Public Sub LookupValueTypedIntoTheAddRowAndLeftWithDownIsSavedWithTheNext()
+    Public Sub LookupValueLeftWithDownAndTheNextTypedAfterAnEscapeAreSaved()
         Dim iType = NewLegiFileType()
         Main.App.OpenLegiFileType(iType)
         Dim frm = OpenedForm(Of frmLegiFileType)()
@@ -473,7 +473,7 @@ Public Class LegislationFormsTests
         Dim oView = frm.gridLegiLookup.Controls.OfType(Of DataGridView).Single
         Dim oCell = oView.GetCellDisplayRectangle(oView.Columns("Name").Index, oView.NewRowIndex, False)
         ClickScreen(oView.PointToScreen(New Point(oCell.X + oCell.Width \ 2, oCell.Y + oCell.Height \ 2)), 500)
-        PressKeys(500, "n", "o", "r", "t", "h", "Down", "s", "o", "u", "t", "h", "Tab")
+        PressKeys(500, "n", "o", "r", "t", "h", "Down", "s", "o", "u", "t", "h", "Escape", "w", "e", "s", "t", "Tab")
         frm.cmdOK.Focus() ' the press gives it the focus
         frm.cmdOK.PerformClick()
         DoEvents()
@@ -482,7 +482,7 @@ Public Class LegislationFormsTests
         Main.App.OpenLegiFileType(iType)
         frm = OpenedForm(Of frmLegiFileType)()
         frm.txtUserLookup1Label.Controls.OfType(Of Button).Single.PerformClick()
-        Assert.AreEqual({"north", "south"}, frm.gridLegiLookup.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Select(Function(r) CStr(r.Cells("Name").Value)).ToArray())
+        Assert.AreEqual({"north", "west"}, frm.gridLegiLookup.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Select(Function(r) CStr(r.Cells("Name").Value)).ToArray())
     End Sub
 
 End Class
