@@ -332,7 +332,7 @@ Public Class AgendaWizardTests
         Dim oGenerate = DirectCast(ClientSession.ClickTool(frm, frm.tbForm, "AgendaGenerate2"), ToolStripDropDownItem)
         StringAssert.StartsWith("Agenda Generated", lMessages.Single())
         Assert.IsTrue(oGenerate.DropDown.Visible, "The menu (its reports) drops down.")
-        oGenerate.HideDropDown()
+        ClientSession.PressKeys(500, "Escape", "Escape") ' the menu closed, then its toolbar left, as a user does (Mono's toolbar keeps the keyboard once the window is gone)
     End Sub
 
     <Test>

@@ -466,9 +466,9 @@ Public Class LegislationFormsTests
         frm.chkUserLookup1Label.Checked = True
         frm.txtUserLookup1Label.Text = "Ward"
         frm.txtUserLookup1Label.Controls.OfType(Of Button).Single.PerformClick() ' the field's values
-        frm.Height = Screen.PrimaryScreen.WorkingArea.Height ' the window on the screen, the values grid scrolled into it
+        frm.WindowState = FormWindowState.Maximized ' the window in the main window, however many opened before it, the values grid scrolled into it
         DoEvents()
-        frm.frmLegiFileType_Fill_Panel.AutoScrollPosition = New Point(0, frm.frmLegiFileType_Fill_Panel.DisplayRectangle.Height)
+        frm.frmLegiFileType_Fill_Panel.ScrollControlIntoView(frm.tabMain)
         DoEvents()
         Dim oView = frm.gridLegiLookup.Controls.OfType(Of DataGridView).Single
         Dim oCell = oView.GetCellDisplayRectangle(oView.Columns("Name").Index, oView.NewRowIndex, False)
