@@ -109,7 +109,7 @@ Public Class MediaEncoderTests
 
         Assert.IsTrue(frm.IsDisposed, "OK saves and closes the editor. " & String.Join(" | ", oBoxes) & ClientSession.Errors(frm))
         Dim iEncoderID = Main.Data.MediaEncoderGet().MediaEncoder.Single(Function(r) r.MediaEncoderName = sName).MediaEncoderID
-        Dim oRoute = Main.Data.MediaRoutingGet().MediaRouting.Single(Function(r) r.MediaEncoderID = iEncoderID)
+        Dim oRoute = Main.Data.MediaRoutingGet().MediaRouting.Single(Function(r) Not r.IsMediaEncoderIDNull AndAlso r.MediaEncoderID = iEncoderID)
         Assert.AreEqual({"10.1.0.0", "255.255.0.0", "http://127.0.0.1/live", "1"}, {oRoute.Subnet, oRoute.Mask, oRoute.MediaURL, CStr(oRoute.PrioritySort)})
     End Sub
 
