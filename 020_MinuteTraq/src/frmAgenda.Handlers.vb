@@ -42,6 +42,25 @@ Partial Public Class frmAgenda
         InfragisticsUtil.Tree_MouseDown(treeMain, e)
     End Sub
 
+    ''' <summary>
+    ''' Rows dragged from the side grids (their SelectionDrag) go into the section they are dropped on, above or below the
+    ''' node they are dropped beside, or at the end on the empty space; a public speaker's item, or a speaker sign-up's node
+    ''' (of no item), takes none.
+    ''' </summary>
+    Private Sub treeMain_DragOver(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles treeMain.DragOver
+        Dim oNode As UltraTreeNode = treeMain.GetNodeFromPoint(treeMain.PointToClient(New Drawing.Point(e.X, e.Y)))
+        e.Effect = If(e.Data.GetDataPresent(GetType(Infragistics.Win.UltraWinGrid.SelectedRowsCollection)) AndAlso (oNode Is Nothing OrElse (GetAgendaItem(oNode) IsNot Nothing AndAlso Not IsIllegalSpeakerDrag(treeMain, oNode))), DragDropEffects.Copy, DragDropEffects.None)
+    End Sub
+
+    Private Sub treeMain_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles treeMain.DragDrop
+        Dim oPoint As Drawing.Point = treeMain.PointToClient(New Drawing.Point(e.X, e.Y))
+        Dim oNode As UltraTreeNode = treeMain.GetNodeFromPoint(oPoint)
+        Dim oItem As IOutlineItem = GetAgendaItem(oNode)
+        AddGridRowsToTree(CType(e.Data.GetData(GetType(Infragistics.Win.UltraWinGrid.SelectedRowsCollection)), IEnumerable), oNode,
+                          TreeDrop_Filter.DropPosition(oNode, oPoint, oItem IsNot Nothing AndAlso (oItem.ItemType = Enums.MinutesItemType.Section OrElse oItem.ItemType = Enums.MinutesItemType.ConsentAgenda)))
+        RefreshEntireTree() ' the siblings after a node dropped beside them are numbered anew
+    End Sub
+
 #End Region
 
 #Region " Toolbar dropdowns "

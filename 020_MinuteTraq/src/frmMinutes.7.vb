@@ -63,6 +63,24 @@ Partial Public Class frmMinutes
         Tree_MouseDown(Me.treeMain, e)
     End Sub
 
+    ' Rows dragged from the side grids (their SelectionDrag) go into the section they are dropped on, above or below the
+    ' node they are dropped beside, or at the end on the empty space; a speaker's item, or a speaker sign-up's node (of no
+    ' item), takes none.
+    Private Sub treeMain_DragOver(sender As Object, e As DragEventArgs) Handles treeMain.DragOver
+        Dim oNode As UltraTreeNode = treeMain.GetNodeFromPoint(treeMain.PointToClient(New Point(e.X, e.Y)))
+        e.Effect = If(e.Data.GetDataPresent(GetType(SelectedRowsCollection)) AndAlso (oNode Is Nothing OrElse (GetMinutesItem(oNode) IsNot Nothing AndAlso Not IsIllegalSpeakerDrag(treeMain, oNode))), DragDropEffects.Copy, DragDropEffects.None)
+    End Sub
+
+    Private Sub treeMain_DragDrop(sender As Object, e As DragEventArgs) Handles treeMain.DragDrop
+        Dim oPoint As Point = treeMain.PointToClient(New Point(e.X, e.Y))
+        Dim oNode As UltraTreeNode = treeMain.GetNodeFromPoint(oPoint)
+        Dim oItem As IOutlineItem = GetMinutesItem(oNode)
+        AddGridRowsToTree(CType(e.Data.GetData(GetType(SelectedRowsCollection)), IEnumerable), oNode,
+                          TreeDrop_Filter.DropPosition(oNode, oPoint, oItem IsNot Nothing AndAlso (oItem.ItemType = Enums.MinutesItemType.Section OrElse oItem.ItemType = Enums.MinutesItemType.ConsentAgenda)))
+        GetTreeOutlineItems.ForceRefresh() ' the outline's items (which number the nodes) take the new ones
+        RefreshEntireTree() ' the siblings after a node dropped beside them are numbered anew
+    End Sub
+
 #End Region
 
     Private Sub cmdPreviousMeeting_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdPreviousMeeting.Click

@@ -557,6 +557,45 @@ Public Class AgendaWizardTests
         Assert.AreEqual(1, Main.Data.AgendaGet(0, iMeeting).AgendaItem.Select("Title = 'Call to order' AND Duration = 900").Length)
     End Sub
 
+    ''' <summary>
+    ''' A file row dragged from its list onto the outline with the mouse (real X input) at a point of a node's row (iAt: 0 to 15
+    ''' down it), or with no node onto the empty space below the nodes.
+    ''' </summary>
+    Friend Shared Sub DragFileOntoTree(oGrid As Infragistics.Win.UltraWinGrid.UltraGrid, iFile As Long, oTree As Infragistics.Win.UltraWinTree.UltraTree, oNode As Infragistics.Win.UltraWinTree.UltraTreeNode, Optional iAt As Integer = 0)
+        Dim oView = oGrid.Controls.OfType(Of DataGridView).Single
+        Dim oRow = oView.GetRowDisplayRectangle(MTCUtil.InfragisticsUtil.Grid_FindRow(oGrid, "ResolutionID", CStr(iFile)).Index, True)
+        Dim oTo = If(oNode Is Nothing, New Point(40, oTree.ClientSize.Height - 20), New Point(oNode.Bounds.X + 10, oNode.Bounds.Y + iAt))
+        ClientSession.DragScreen(oView.PointToScreen(New Point(oRow.X + 40, oRow.Y + oRow.Height \ 2)), oTree.PointToScreen(oTo), 500)
+    End Sub
+
+    ''' <summary>
+    ''' Files dragged from the list onto the outline: onto a section's row they go into it, onto a node's lower or upper part below
+    ''' or above it, onto the empty space at the end; one dragged again is not added twice. The saved agenda holds them so.
+    ''' </summary>
+    <Test>
+    Public Sub FilesDraggedOntoTheOutlineGoIntoASectionBesideANodeOrAtTheEnd()
+        Dim iMeeting = ClientSession.AddMeeting(UniqueDay())
+        Dim iType = ClientSession.NewLegiFileType()
+        Dim aFiles = {"Parks levy", "Road repair", "Library hours", "Bus lanes"}.Select(Function(s) LegislativeFileTests.AddFile(s, iMeeting, 0, iType, M2Common.ResolutionStatus.Submitted)).ToArray()
+        ClientSession.StartMessageWatch()
+        Main.App.OpenAgenda(0, iMeeting)
+        Dim frm As frmAgenda = Main.App.Agenda
+        ClientSession.DoEvents()
+        ClientSession.ClickTool(frm.tbForm, "AgendaTreeNewSection")
+        frm.treeMain.Nodes(0).EndEdit(False)
+        DragFileOntoTree(frm.gridResolutions, aFiles(0), frm.treeMain, frm.treeMain.Nodes(0), 8)
+        frm.treeMain.Nodes(0).Expanded = True
+        DragFileOntoTree(frm.gridResolutions, aFiles(1), frm.treeMain, frm.treeMain.Nodes(0).Nodes(0), 13)
+        DragFileOntoTree(frm.gridResolutions, aFiles(2), frm.treeMain, frm.treeMain.Nodes(0).Nodes(0), 2)
+        DragFileOntoTree(frm.gridResolutions, aFiles(3), frm.treeMain, Nothing)
+        DragFileOntoTree(frm.gridResolutions, aFiles(0), frm.treeMain, Nothing)
+        ClientSession.ClickTool(frm.tbForm, "FileSave")
+        Dim aSaved = Main.Data.AgendaGet(0, iMeeting).AgendaItem.Cast(Of M2Common.DB_1_0.AgendaItemRow).OrderBy(Function(i) i.ItemNum).ToArray()
+        Dim fnFiles = Function(fnIn As Func(Of M2Common.DB_1_0.AgendaItemRow, Boolean)) aSaved.Where(fnIn).Select(Function(i) If(i.IsResolutionIDNull, 0L, i.ResolutionID)).ToArray()
+        CollectionAssert.AreEqual({aFiles(2), aFiles(0), aFiles(1)}, fnFiles(Function(i) Not i.IsParentItemIDNull), "In the section: the file dropped above, the one dropped on it, the one dropped below.")
+        CollectionAssert.AreEqual({0L, aFiles(3)}, fnFiles(Function(i) i.IsParentItemIDNull), "At the top: the section, the file dropped at the end (the file dropped again is not added twice).")
+    End Sub
+
     ''' <summary>A saved item deleted by the tree's Delete > Yes: no error, and the saved agenda holds it no more.</summary>
     <Test>
     Public Sub ASavedItemDeletedFromTheTreeIsGoneOnceTheAgendaIsSaved()

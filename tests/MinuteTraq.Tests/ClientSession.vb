@@ -175,6 +175,38 @@ Public Module ClientSession
         XFlush(mpDisplay)
     End Sub
 
+    ''' <summary>
+    ''' A drag of the mouse from one point of the screen to another as real X input (the left button pressed there, the mouse moved
+    ''' in steps and released), sent from a thread of its own while the forms' messages are handled here (a drag's own message loop
+    ''' runs amid them until the release), then for the time given.
+    ''' </summary>
+    Public Sub DragScreen(oFrom As Point, oTo As Point, iThenMilliseconds As Integer)
+        If mpDisplay = IntPtr.Zero Then mpDisplay = XOpenDisplay(IntPtr.Zero)
+        Dim oMouse As New Threading.Thread(Sub()
+                                               XTestFakeMotionEvent(mpDisplay, -1, oFrom.X, oFrom.Y, 0)
+                                               XTestFakeButtonEvent(mpDisplay, 1, 1, 0)
+                                               For i = 1 To 12
+                                                   XFlush(mpDisplay)
+                                                   Threading.Thread.Sleep(100)
+                                                   XTestFakeMotionEvent(mpDisplay, -1, oFrom.X + (oTo.X - oFrom.X) * i \ 12, oFrom.Y + (oTo.Y - oFrom.Y) * i \ 12, 0)
+                                               Next
+                                               XFlush(mpDisplay)
+                                               Threading.Thread.Sleep(500)
+                                               XTestFakeButtonEvent(mpDisplay, 1, 0, 0)
+                                               XFlush(mpDisplay)
+                                           End Sub)
+        oMouse.Start()
+        Do While oMouse.IsAlive
+            DoEvents()
+            Threading.Thread.Sleep(20)
+        Loop
+        Dim dEnd = Date.Now.AddMilliseconds(iThenMilliseconds)
+        Do While Date.Now < dEnd
+            DoEvents()
+            Threading.Thread.Sleep(20)
+        Loop
+    End Sub
+
     Private Declare Function XTestFakeKeyEvent Lib "libXtst.so.6" (ByVal pDisplay As IntPtr, ByVal iKeycode As UInteger, ByVal iPress As Integer, ByVal iDelay As ULong) As Integer
     Private Declare Function XKeysymToKeycode Lib "libX11.so.6" (ByVal pDisplay As IntPtr, ByVal iKeysym As IntPtr) As Byte
     Private Declare Ansi Function XStringToKeysym Lib "libX11.so.6" (ByVal sName As String) As IntPtr

@@ -756,4 +756,28 @@ Public Class MinutesMakerTests
         Assert.AreEqual(2, Main.Data.MinutesGet(0, iMeeting).MinutesItemVote.Cast(Of M2Common.DB_1_0.MinutesItemVoteRow).Count(Function(v) Not v.IsVoteIDNull AndAlso v.VoteID = oVote.VoteID))
     End Sub
 
+    ''' <summary>
+    ''' Files dragged from the Legislative Files list onto the outline (real X input, AgendaWizardTests.DragFileOntoTree): onto a
+    ''' section's row the first goes into it, onto that file's upper part the second above it; the first dragged again onto the
+    ''' empty space is not added twice. The saved minutes hold them so.
+    ''' </summary>
+    <Test>
+    Public Sub FilesDraggedOntoTheOutlineGoIntoASectionAndAboveAFile()
+        Dim iMeeting = ClientSession.AddMeeting(New Date(2300, 1, 1).AddDays(New Random(Guid.NewGuid.GetHashCode).Next(1, 300000)).AddHours(18))
+        Dim iType = ClientSession.NewLegiFileType()
+        Dim aFiles = {"Parks levy", "Road repair"}.Select(Function(s) LegislativeFileTests.AddFile(s, iMeeting, 0, iType, M2Common.ResolutionStatus.Submitted)).ToArray()
+        Dim oMinutes = OpenNewMinutes(iMeeting)
+        ClientSession.ClickTool(oMinutes.tbForm, "MinutesTreeNewSection")
+        oMinutes.treeMain.Nodes(0).EndEdit(False)
+        oMinutes.tabDetails.Tabs("Resolutions").Selected = True
+        AgendaWizardTests.DragFileOntoTree(oMinutes.gridResolutions, aFiles(0), oMinutes.treeMain, oMinutes.treeMain.Nodes(0), 8)
+        oMinutes.treeMain.Nodes(0).Expanded = True
+        AgendaWizardTests.DragFileOntoTree(oMinutes.gridResolutions, aFiles(1), oMinutes.treeMain, oMinutes.treeMain.Nodes(0).Nodes(0), 2)
+        AgendaWizardTests.DragFileOntoTree(oMinutes.gridResolutions, aFiles(0), oMinutes.treeMain, Nothing)
+        ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
+        Dim aSaved = Main.Data.MinutesGet(0, iMeeting).MinutesItem.Cast(Of M2Common.DB_1_0.MinutesItemRow).OrderBy(Function(i) i.ItemNum).ToArray()
+        Assert.AreEqual(1, aSaved.Count(Function(i) i.IsParentItemIDNull), "The section alone at the top.")
+        CollectionAssert.AreEqual({aFiles(1), aFiles(0)}, aSaved.Where(Function(i) Not i.IsParentItemIDNull).Select(Function(i) CLng(i.ResolutionID)).ToArray())
+    End Sub
+
 End Class
