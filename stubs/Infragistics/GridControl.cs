@@ -789,7 +789,7 @@ namespace Infragistics.Win.UltraWinGrid
                 var a = new CellDataErrorEventArgs(false); CellDataError?.Invoke(this, a);
                 e.ThrowException = false;
                 if (a.RaiseErrorEvent) RaiseError(e.Exception?.Message ?? "Data error", e.Exception);
-                if (a.RestoreOriginalValue) e.Cancel = false;
+                if (a.RestoreOriginalValue) { v.CancelEdit(); v.Focus(); } // the cell's own value kept, its edit ended (Mono's view reads no Cancel: the refused text stayed in edit, which a grid bound anew waited for without end)
             };
             v.Scroll += (s, e) => { if (e.ScrollOrientation == ScrollOrientation.VerticalScroll) AfterRowRegionScroll?.Invoke(this, new RowScrollRegionEventArgs(ActiveRowScrollRegion)); };
             v.CellFormatting += View_CellFormatting;

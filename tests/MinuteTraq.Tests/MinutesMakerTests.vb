@@ -265,6 +265,36 @@ Public Class MinutesMakerTests
         Assert.AreEqual(dMeeting.Date.AddHours(19).AddMinutes(12), Main.Data.MinutesGet(0, oMinutes.dsMain.Minutes.Single().MeetingID).MinutesItem.Single(Function(i) Not i.IsStartNull).Start)
     End Sub
 
+    ''' <summary>
+    ''' A Start that does not parse typed into the Time Dimensions grid (real X keys), then Save: the Start is refused as the
+    ''' Minutes Maker refuses it (no message, the cell keeping its value) and Save goes on; a time typed then is saved. A Save that hangs
+    ''' (the grid waiting for the Start's edit to end) is ended by a guard after 20 seconds and fails the test.
+    ''' </summary>
+    <Test>
+    Public Sub AStartThatDoesNotParseIsRefusedAndSaveGoesOn()
+        Dim dMeeting = New Date(2300, 1, 1).AddDays(New Random(Guid.NewGuid.GetHashCode).Next(1, 300000)).AddHours(18)
+        Dim oMinutes = OpenNewMinutes(ClientSession.AddMeeting(dMeeting))
+        ClientSession.ClickTool(oMinutes.tbForm, "MinutesAddStatement")
+        ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
+        ClientSession.StartMessageWatch()
+        ClientSession.ClickTool(oMinutes.tbForm, "MinutesTimeMode")
+        ClientSession.ClickCell(oMinutes.gridTime, 0, "Start")
+        ClientSession.PressKeys(500, "7", "period", "3", "o", "space", "P", "M")
+        Dim oView = oMinutes.gridTime.Controls.OfType(Of DataGridView).Single, fHung As Boolean
+        Using oGuard As New Threading.Timer(Sub() oView.BeginInvoke(Sub()
+                                                                         fHung = True
+                                                                         oView.CancelEdit()
+                                                                     End Sub), Nothing, 20000, Threading.Timeout.Infinite)
+            ClientSession.ClickTool(oMinutes, oMinutes.tbForm, "FileSave")
+        End Using
+        Assert.IsFalse(fHung, "Save went on past the Start typed.")
+        ClientSession.ClickTool(oMinutes.tbForm, "MinutesTimeMode")
+        ClientSession.ClickCell(oMinutes.gridTime, 0, "Start")
+        ClientSession.PressKeys(500, "7", "space", "P", "M", "Tab")
+        ClientSession.ClickTool(oMinutes, oMinutes.tbForm, "FileSave")
+        Assert.AreEqual(dMeeting.Date.AddHours(19), Main.Data.MinutesGet(0, oMinutes.dsMain.Minutes.Single().MeetingID).MinutesItem.Single().Start)
+    End Sub
+
     ''' <summary>Minutes holding a speaker signed up (as the kiosk signs up) for their item close unchanged without asking.</summary>
     <Test>
     Public Sub MinutesWithASignedUpSpeakerCloseUnchangedWithoutAsking()
