@@ -67,6 +67,9 @@ namespace Infragistics.Win.UltraWinGrid
         protected override void OnCellValueChanged(DataGridViewCellEventArgs e) { if (!IsCurrentCellInEditMode || !Equals(this[e.ColumnIndex, e.RowIndex].Value, editValue)) (Parent as UltraGridBase)?.AddRowTyped(e.RowIndex); base.OnCellValueChanged(e); }
         object editValue;
         protected override void OnCellBeginEdit(DataGridViewCellCancelEventArgs e) { editValue = this[e.ColumnIndex, e.RowIndex].Value; base.OnCellBeginEdit(e); }
+        /// <summary>A commit of the add row's item refused (its data error): Mono's view, ending the edit, then ends its binding manager's edit, which
+        /// kept the item blank under the grid (a sorted list moved it and the view lost its current cell); the view has no binding manager (Unbound) until that is over.</summary>
+        protected override void OnDataError(bool displayErrorDialogIfNoHandler, DataGridViewDataErrorEventArgs e) { base.OnDataError(displayErrorDialogIfNoHandler, e); if (e.Context == DataGridViewDataErrorContexts.Commit && (Parent as UltraGridBase)?.IsAddRowItem(e.RowIndex) == true) { Unbound = true; BeginInvoke((Action)(() => Unbound = false)); } }
         /// <summary>The current cell moving to another row: leaving the add row's item, the grid ends it first. Mono's view leaves the row (OnRowLeave)
         /// on a move within it too, and its binding manager, moving off the item, ends it amid the move, which a sorted view, moving the kept item,
         /// makes the view's rows anew under.</summary>
@@ -678,6 +681,7 @@ namespace Infragistics.Win.UltraWinGrid
         int AddedIndex() { return IndexOfItem(added); }
         int IndexOfItem(object o) { for (int i = list.Count - 1; i >= 0; i--) if (ReferenceEquals(list[i], o)) return i; return -1; }
         internal void AddRowTyped(int i) { if (added != null && i == AddedIndex()) addedTyped = true; }
+        internal bool IsAddRowItem(int i) { return added != null && i == AddedIndex(); }
         /// <summary>The view leaving row `from` for row `to`: the add row's item there is ended first, the cell's edit ended into it; gives the place of the target row then.</summary>
         internal bool LeaveAddRow(int from, ref int to)
         {

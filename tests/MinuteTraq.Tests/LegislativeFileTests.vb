@@ -659,6 +659,27 @@ Public Class LegislativeFileTests
         Assert.AreEqual(aSources(1).BudgetSourceID, Main.Data.ResolutionGet(iID).ResolutionBudgetLine.Single.BudgetSourceID, String.Join(" | ", oBoxes))
     End Sub
 
+    ''' <summary>A blank budget line made with Down, "abc" typed into its Amount, Tab, Tab, Escape (real X keys): refused as on a saved line (a data error, the cell keeping its value), and the program goes on; the line's Timing, Amount and Source then typed, Save stores it.</summary>
+    <Test>
+    Public Sub AMistypedAmountOfABlankLineIsRefusedAndTheLineThenSaved()
+        Dim oBoxes = ClientSession.AnswerMessageBoxes(DialogResult.OK)
+        Dim aSources As M2Common.DB_1_0.BudgetSourceRow() = Nothing, iID As Long
+        Dim frm = OpenedFileWithABudgetLine(aSources, iID)
+        ClientSession.ClickCell(frm.gridResolutionBudgetLine, 0, "Amount")
+        ClientSession.PressKeys(500, "Down", "a", "b", "c", "Tab")
+        ClientSession.PressKeys(500, "Tab", "Escape", "1", "slash", "5", "slash", "2", "0", "2", "7")
+        ClientSession.ClickCell(frm.gridResolutionBudgetLine, 1, "Amount")
+        ClientSession.PressKeys(500, "2", "5", "0")
+        ClientSession.ClickCell(frm.gridResolutionBudgetLine, 1, "BudgetSourceID")
+        frm.gridResolutionBudgetLine.Controls.OfType(Of DataGridView).Single.EditingControl.Text = aSources(1).AccountNum & " · " & aSources(1).BudgetSourceName
+        ClientSession.ClickTool(frm, frm.tbForm, "FileSave")
+
+        Assert.That(oBoxes, Has.Some.Contains("abc is not a valid value"))
+        Dim aLines = Main.Data.ResolutionGet(iID).ResolutionBudgetLine.OrderBy(Function(l) l.Amount).ToArray()
+        Assert.AreEqual({250D, 500D}, aLines.Select(Function(l) l.Amount).ToArray(), String.Join(" | ", oBoxes))
+        Assert.AreEqual({aSources(1).BudgetSourceID, aSources(0).BudgetSourceID}, aLines.Select(Function(l) l.BudgetSourceID).ToArray())
+    End Sub
+
     ''' <summary>A file with two budget lines and three work items: its budget grid and its work items grid, sized by the window for their rows, show each row whole.</summary>
     <Test>
     Public Sub EachBudgetLineAndWorkItemOfAFileShowsWholeInItsGrid()
