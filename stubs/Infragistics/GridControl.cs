@@ -42,8 +42,9 @@ namespace Infragistics.Win.UltraWinGrid
             foreach (var j in before) if (j != i && j < RowCount) Rows[j].Selected = true;
             Rows[i].Selected = !before.Contains(i);
         }
-        /// <summary>Escape ends an edit unsaved: Mono's view then drops its editor, which had the keyboard, and gives the keyboard to no control (its EndEdit gives it back to the view).</summary>
-        protected override bool ProcessDataGridViewKey(KeyEventArgs e) { bool f = e.KeyCode == Keys.Escape && IsCurrentCellInEditMode; bool r = base.ProcessDataGridViewKey(e); if (f) Focus(); return r; }
+        /// <summary>Escape ends an edit unsaved: Mono's view then drops its editor, which had the keyboard, and gives the keyboard to no control (its EndEdit gives it back to the view).
+        /// A key the grid's KeyDown handled (ExcelArrowNavigation's move) is not taken again: Mono's OnKeyDown gives its view the key handled too.</summary>
+        protected override bool ProcessDataGridViewKey(KeyEventArgs e) { if (e.Handled) return true; bool f = e.KeyCode == Keys.Escape && IsCurrentCellInEditMode; bool r = base.ProcessDataGridViewKey(e); if (f) Focus(); return r; }
         public override BindingContext BindingContext { get { return Unbound ? null : base.BindingContext; } set { base.BindingContext = value; } }
         protected override void OnPaint(PaintEventArgs e)
         {

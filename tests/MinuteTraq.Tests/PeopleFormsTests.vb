@@ -395,6 +395,31 @@ Public Class PeopleFormsTests
         CollectionAssert.AreEquivalent({oDepartment.DepartmentID, oOther.DepartmentID}, Main.Data.UserAccountGet(oDepartment.UserID).UserDepartment.Cast(Of M2Common.DB_1_0.UserDepartmentRow).Select(Function(d) d.DepartmentID).ToArray())
     End Sub
 
+    ''' <summary>A user's three Departments (the grid's ExcelArrowNavigation): a click on the first row's Title, then Down and Up (real X keys) move one row each.</summary>
+    <Test>
+    Public Sub DownAndUpInTheDepartmentsGridMoveOneRowEach()
+        Dim sLogin As String = NewUser("Start-9q")
+        Dim iUserID = Main.Data.UserAccountGet(0).UserAccount.Single(Function(u) u.UserLogin = sLogin).UserID
+        Dim ds As New M2Common.DB
+        For Each oDepartment In Main.Data.Cache.Department.Cast(Of M2Common.DB_1_0.DepartmentRow).Take(3)
+            ds.UserDepartment.AddUserDepartmentRow(ds.UserDepartment.NewUserDepartmentRow)
+            ds.UserDepartment.Last.UserID = iUserID
+            ds.UserDepartment.Last.DepartmentID = oDepartment.DepartmentID
+        Next
+        Main.Data.UserAccountUpdate(ds)
+        Main.App.OpenUserAccount(iUserID)
+        Dim oEditor = ClientSession.OpenedForm(Of frmUserAccount)()
+        oEditor.tabMain.Tabs("tabPermissions").Selected = True
+        ClientSession.DoEvents()
+        Dim oView = oEditor.gridUserDepartment.Controls.OfType(Of DataGridView).Single
+        Dim oCell = oView.GetCellDisplayRectangle(oView.Columns("Title").Index, 0, False)
+        ClientSession.ClickScreen(oView.PointToScreen(New Point(oCell.X + oCell.Width \ 2, oCell.Y + oCell.Height \ 2)), 500)
+        ClientSession.PressKeys(500, "Down")
+        Assert.AreEqual(1, oEditor.gridUserDepartment.ActiveRow.Index, "Down moves one row.")
+        ClientSession.PressKeys(500, "Up")
+        Assert.AreEqual(0, oEditor.gridUserDepartment.ActiveRow.Index, "Up moves one row.")
+    End Sub
+
     ''' <summary>Select Recipients (a distribution list's Select...): a click on a recipient, then Ctrl+click on one not next to it (real X input): both are picked and saved with the list.</summary>
     <Test>
     Public Sub RecipientsApartPickedByCtrlClickAreSavedWithTheList()
