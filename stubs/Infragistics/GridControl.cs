@@ -43,8 +43,30 @@ namespace Infragistics.Win.UltraWinGrid
             Rows[i].Selected = !before.Contains(i);
         }
         /// <summary>Escape ends an edit unsaved: Mono's view then drops its editor, which had the keyboard, and gives the keyboard to no control (its EndEdit gives it back to the view).
-        /// A key the grid's KeyDown handled (ExcelArrowNavigation's move) is not taken again: Mono's OnKeyDown gives its view the key handled too.</summary>
-        protected override bool ProcessDataGridViewKey(KeyEventArgs e) { if (e.Handled) return true; bool f = e.KeyCode == Keys.Escape && IsCurrentCellInEditMode; bool r = base.ProcessDataGridViewKey(e); if (f) Focus(); return r; }
+        /// A key the grid's KeyDown handled (ExcelArrowNavigation's move) is not taken again: Mono's OnKeyDown gives its view the key handled too.
+        /// Up and Down move through the grid's Move, over the rows its filters hide (Mono's view, the row next to the current one hidden, went on down to
+        /// the next one shown, so Up stayed).</summary>
+        protected override bool ProcessDataGridViewKey(KeyEventArgs e)
+        {
+            if (e.Handled) return true;
+            bool f = e.KeyCode == Keys.Escape && IsCurrentCellInEditMode; int was = VerticalScrollBar.Value, from = CurrentCellAddress.Y;
+            bool r = (e.KeyData == Keys.Up || e.KeyData == Keys.Down) && Parent is UltraGridBase g ? g.PerformAction(e.KeyData == Keys.Up ? UltraGridAction.AboveCell : UltraGridAction.BelowCell) : base.ProcessDataGridViewKey(e);
+            if (f) Focus();
+            if (CurrentCellAddress.Y != from) BeginInvoke((Action)(() => { if (!IsDisposed) ShowCurrentRow(was); }));
+            return r;
+        }
+        /// <summary>The row a key moved to (and where the key's own ends then moved, such as the add row's item made) is scrolled to from where the view was
+        /// (its scroll bar's value `was`), counting the shown rows only: Mono's view, scrolling to its current cell, counted the rows a filter hides too,
+        /// scrolling the rows above out of view.</summary>
+        void ShowCurrentRow(int was)
+        {
+            int y = CurrentCellAddress.Y, top = -1, at = 0, h = ClientSize.Height - (ColumnHeadersVisible ? ColumnHeadersHeight : 0) - (HorizontalScrollBar.Visible ? HorizontalScrollBar.Height : 0);
+            var tops = new List<int>();
+            for (int i = 0; i < RowCount; i++) if (Rows[i].Visible) { if (i == y) top = at; tops.Add(at); at += Rows[i].Height; }
+            if (top < 0 || tops.Count == RowCount) return; // no row hidden: Mono's view scrolled right
+            int v = VerticalScrollBar.Visible ? tops.First(t => t >= Math.Min(Math.Max(was, top + Rows[y].Height - h), top)) : 0;
+            if (v != VerticalScrollBar.Value) { VerticalScrollBar.Value = Math.Min(v, VerticalScrollBar.Maximum); OnResize(EventArgs.Empty); }
+        }
         public override BindingContext BindingContext { get { return Unbound ? null : base.BindingContext; } set { base.BindingContext = value; } }
         protected override void OnPaint(PaintEventArgs e)
         {

@@ -139,6 +139,27 @@ Public Class MinutesMakerTests
         Return Main.Data.VoteResultUpdate(ds).VoteResult.Single().VoteResultID
     End Function
 
+    ''' <summary>A meeting of a new group of four voters (its ID).</summary>
+    Private Shared Function MeetingOfFourVoters() As Integer
+        Dim ds As New M2Common.DB
+        Dim iMeeting = EditorFormsTests.AddMeetingOfNewGroup()
+        For i = 1 To 4
+            Dim oUser = ds.UserAccount.NewUserAccountRow
+            oUser.UserLogin = ClientSession.UniqueName("voter")
+            oUser.UserName = oUser.UserLogin
+            oUser.FirstName = "Member"
+            oUser.LastName = oUser.UserLogin
+            ds.UserAccount.AddUserAccountRow(oUser)
+            Dim oMember = ds.UserDepartment.NewUserDepartmentRow
+            oMember.UserID = oUser.UserID
+            oMember.DepartmentID = Main.Data.Cache.Meeting.FindByMeetingID(iMeeting).DepartmentID
+            oMember.Voter = True
+            ds.UserDepartment.AddUserDepartmentRow(oMember)
+        Next
+        Main.Data.UserAccountUpdate(ds)
+        Return iMeeting
+    End Function
+
     ''' <summary>A motion with votes and no vote result (one asking for the vote picked, then none): its editor reads "No vote result", and the save is refused with it.</summary>
     <Test>
     Public Sub AMotionWithVotesAndNoVoteResultShowsTheErrorAndIsNotSaved()
@@ -715,22 +736,7 @@ Public Class MinutesMakerTests
     <Test>
     Public Sub EachMotionsVoterCanBeVotedAfterDownIntoTheVoteGridsAddRow()
         Dim iResult = NewVoteResultAskingForVotes()
-        Dim ds As New M2Common.DB
-        Dim iMeeting = EditorFormsTests.AddMeetingOfNewGroup()
-        For i = 1 To 4
-            Dim oUser = ds.UserAccount.NewUserAccountRow
-            oUser.UserLogin = ClientSession.UniqueName("voter")
-            oUser.UserName = oUser.UserLogin
-            oUser.FirstName = "Member"
-            oUser.LastName = oUser.UserLogin
-            ds.UserAccount.AddUserAccountRow(oUser)
-            Dim oMember = ds.UserDepartment.NewUserDepartmentRow
-            oMember.UserID = oUser.UserID
-            oMember.DepartmentID = Main.Data.Cache.Meeting.FindByMeetingID(iMeeting).DepartmentID
-            oMember.Voter = True
-            ds.UserDepartment.AddUserDepartmentRow(oMember)
-        Next
-        Main.Data.UserAccountUpdate(ds)
+        Dim iMeeting = MeetingOfFourVoters()
         Dim oMinutes = OpenNewMinutes(iMeeting)
         For Each sTool In {"MinutesAddRollCall", "MinutesFillAttendance", "MinutesTreeAllPresent", "MinutesAddMotion", "MinutesAddMotion"}
             ClientSession.ClickTool(oMinutes.tbForm, sTool)
@@ -754,6 +760,34 @@ Public Class MinutesMakerTests
         ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
 
         Assert.AreEqual(2, Main.Data.MinutesGet(0, iMeeting).MinutesItemVote.Cast(Of M2Common.DB_1_0.MinutesItemVoteRow).Count(Function(v) Not v.IsVoteIDNull AndAlso v.VoteID = oVote.VoteID))
+    End Sub
+
+    ''' <summary>The first of two voted motions, the second's votes hidden below its voters: a click on its last voter's Vote, Down into the vote grid's add row (that voter still shows), then Up once a voter (real X keys): Up goes back over every voter to the first, which shows.</summary>
+    <Test>
+    Public Sub UpFromTheVoteGridsAddRowGoesBackOverEveryVoterOfTheMotion()
+        Dim iResult = NewVoteResultAskingForVotes()
+        Dim oMinutes = OpenNewMinutes(MeetingOfFourVoters())
+        oMinutes.WindowState = FormWindowState.Maximized ' its vote grid on the screen
+        For Each sTool In {"MinutesAddRollCall", "MinutesFillAttendance", "MinutesTreeAllPresent", "MinutesAddMotion", "MinutesAddMotion"}
+            ClientSession.ClickTool(oMinutes.tbForm, sTool)
+        Next
+        For Each iNode In {1, 2, 1}
+            oMinutes.treeMain.Nodes(iNode).Selected = True
+            ClientSession.DoEvents()
+            oMinutes.cboVoteResultID.Value = iResult
+            ClientSession.DoEvents()
+        Next
+        Dim oGrid = oMinutes.gridMinutesItemVote
+        Dim oView = oGrid.Controls.OfType(Of DataGridView).Single
+        Dim aVoters = oGrid.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Where(Function(r) Not r.HiddenResolved).Select(Function(r) r.Index).ToArray()
+        Dim oCell = oView.GetCellDisplayRectangle(oView.Columns("VoteID").Index, aVoters.Last, False)
+        ClientSession.ClickScreen(oView.PointToScreen(New Point(oCell.X + oCell.Width \ 2, oCell.Y + oCell.Height \ 2)), 500)
+        ClientSession.PressKeys(500, "Down")
+        Assert.Greater(oView.GetCellDisplayRectangle(oView.Columns("VoteID").Index, aVoters.Last, False).Height, 0, "The last voter shows above the add row.")
+        ClientSession.PressKeys(500, aVoters.Select(Function(i) "Up").ToArray())
+
+        Assert.AreEqual(aVoters.First, oGrid.ActiveRow.Index, "Up goes back to the first voter.")
+        Assert.Greater(oView.GetCellDisplayRectangle(oView.Columns("VoteID").Index, aVoters.First, False).Height, 0, "The first voter shows.")
     End Sub
 
 End Class
