@@ -749,7 +749,22 @@ namespace MinuteTraqServer
         [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/MinutesGetItemHistory", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
         public DB_1_0 MinutesGetItemHistory(int iType, long ID)
         {
-            throw NotSupported("MinutesGetItemHistory");
+            // the record's items in any minutes (019 DBUtil.GetMeetingHistory: a hearing's, a file's, accepted minutes'),
+            // with their minutes (without their documents) and meetings, which the history shows
+            string column = iType == (int)MinutesItemType.PublicHearing ? "PublicHearingID" : iType == (int)MinutesItemType.Resolution ? "ResolutionID" : iType == (int)MinutesItemType.MinutesAcceptance ? "AcceptMinutesID" : null;
+            Caller s = Begin();
+            var result = Store.NewSet();
+            lock (s.Store.Lock)
+            {
+                DB_1_0 db = s.Store.Db;
+                var items = Live(db.MinutesItem).Where(r => column != null && ToInt(r["MinutesItemTypeID"]) == iType && r[column] != DBNull.Value && Convert.ToInt64(r[column]) == ID).ToList();
+                var minutes = items.Select(r => db.Minutes.Rows.Find(r["MinutesID"])).Where(m => m != null).ToList();
+                Store.CopyRows(result, items);
+                CopyWithoutFiles(result, minutes);
+                Store.CopyRows(result, minutes.Select(r => db.Meeting.Rows.Find(r["MeetingID"])).Where(m => m != null));
+            }
+            result.AcceptChanges();
+            return result;
         }
 
         [WebMethod]

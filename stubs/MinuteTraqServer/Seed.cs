@@ -70,8 +70,8 @@ namespace MinuteTraqServer
             AddTemplate(s, 50, TemplateType.HeaderLetter, "Letter Header", "{AgencyName}", "{MeetDate}", "{RecipName}");
             AddTemplate(s, 55, TemplateType.InsertSignOffSheet, "Sign-Off Sheet Insert", "{RecipName}", "{MeetDate}");
             AddTemplate(s, 75, TemplateType.InsertLegalNotice, "Legal Notice Insert", "{ResNumFull} {ResTitle}");
-            AddTemplate(s, 90, TemplateType.InsertCommunication, "Communication Insert", item);
-            AddTemplate(s, 95, TemplateType.InsertPublicHearing, "Public Hearing Insert", item);
+            AddTemplate(s, 90, TemplateType.InsertCommunication, "Communication Insert", "{OutlineNum} {CommTitle}");
+            AddTemplate(s, 95, TemplateType.InsertPublicHearing, "Public Hearing Insert", "{OutlineNum} {PubTitle}");
             AddTemplate(s, 100, TemplateType.InsertSection, "Section Insert", item);
             AddTemplate(s, 105, TemplateType.InsertMinutesAcceptance, "Minutes Acceptance Insert", item);
             AddTemplate(s, 110, TemplateType.InsertStatement, "Statement Insert", item);

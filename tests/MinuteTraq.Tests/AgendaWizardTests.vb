@@ -558,12 +558,12 @@ Public Class AgendaWizardTests
     End Sub
 
     ''' <summary>
-    ''' A file row dragged from its list onto the outline with the mouse (real X input) at a point of a node's row (iAt: 0 to 15
-    ''' down it), or with no node onto the empty space below the nodes.
+    ''' A file row (or another record's row, found by its key column sKey) dragged from its list onto the outline with the mouse
+    ''' (real X input) at a point of a node's row (iAt: 0 to 15 down it), or with no node onto the empty space below the nodes.
     ''' </summary>
-    Friend Shared Sub DragFileOntoTree(oGrid As Infragistics.Win.UltraWinGrid.UltraGrid, iFile As Long, oTree As Infragistics.Win.UltraWinTree.UltraTree, oNode As Infragistics.Win.UltraWinTree.UltraTreeNode, Optional iAt As Integer = 0)
+    Friend Shared Sub DragFileOntoTree(oGrid As Infragistics.Win.UltraWinGrid.UltraGrid, iFile As Long, oTree As Infragistics.Win.UltraWinTree.UltraTree, oNode As Infragistics.Win.UltraWinTree.UltraTreeNode, Optional iAt As Integer = 0, Optional sKey As String = "ResolutionID")
         Dim oView = oGrid.Controls.OfType(Of DataGridView).Single
-        Dim oRow = oView.GetRowDisplayRectangle(MTCUtil.InfragisticsUtil.Grid_FindRow(oGrid, "ResolutionID", CStr(iFile)).Index, True)
+        Dim oRow = oView.GetRowDisplayRectangle(MTCUtil.InfragisticsUtil.Grid_FindRow(oGrid, sKey, CStr(iFile)).Index, True)
         Dim oTo = If(oNode Is Nothing, New Point(40, oTree.ClientSize.Height - 20), New Point(oNode.Bounds.X + 10, oNode.Bounds.Y + iAt))
         ClientSession.DragScreen(oView.PointToScreen(New Point(oRow.X + 40, oRow.Y + oRow.Height \ 2)), oTree.PointToScreen(oTo), 500)
     End Sub

@@ -269,7 +269,7 @@ Public Class DocumentFormsTests
     End Sub
 
     ''' <summary>A communication type, saved through the data layer.</summary>
-    Private Function NewCommunicationType() As Integer
+    Friend Shared Function NewCommunicationType() As Integer
         Dim ds As New M2Common.DB
         Dim oType = ds.CommunicationType.NewCommunicationTypeRow
         oType.CommunicationTypeName = "Type " & Guid.NewGuid.ToString("N")

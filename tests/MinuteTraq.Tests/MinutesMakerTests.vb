@@ -759,13 +759,21 @@ Public Class MinutesMakerTests
     ''' <summary>
     ''' Files dragged from the Legislative Files list onto the outline (real X input, AgendaWizardTests.DragFileOntoTree): onto a
     ''' section's row the first goes into it, onto that file's upper part the second above it; the first dragged again onto the
-    ''' empty space is not added twice. The saved minutes hold them so.
+    ''' empty space is not added twice; a hearing and a communication dragged onto the section go in after them. The saved minutes
+    ''' hold them so, and Generate numbers them under the section with the hearing's and the communication's titles.
     ''' </summary>
     <Test>
     Public Sub FilesDraggedOntoTheOutlineGoIntoASectionAndAboveAFile()
         Dim iMeeting = ClientSession.AddMeeting(New Date(2300, 1, 1).AddDays(New Random(Guid.NewGuid.GetHashCode).Next(1, 300000)).AddHours(18))
         Dim iType = ClientSession.NewLegiFileType()
         Dim aFiles = {"Parks levy", "Road repair"}.Select(Function(s) LegislativeFileTests.AddFile(s, iMeeting, 0, iType, M2Common.ResolutionStatus.Submitted)).ToArray()
+        Dim sTitle = Guid.NewGuid.ToString("N"), dsHearing As New M2Common.DB, dsLetter As New M2Common.DB
+        Dim oHearing = dsHearing.PublicHearing.NewPublicHearingRow, oLetter = dsLetter.Communication.NewCommunicationRow
+        oHearing.ShortTitle = "Zoning" : oHearing.Title = "Hearing " & sTitle : oHearing.MeetingID = iMeeting
+        oHearing.PublicHearingStatusID = Main.Data.Cache.PublicHearingStatus(0).PublicHearingStatusID
+        oLetter.Subject = "Letter " & sTitle : oLetter.MeetingID = iMeeting : oLetter.Received = Now : oLetter.CommunicationTypeID = DocumentFormsTests.NewCommunicationType()
+        dsHearing.PublicHearing.AddPublicHearingRow(oHearing) : dsLetter.Communication.AddCommunicationRow(oLetter)
+        Dim iHearing = Main.Data.PublicHearingUpdate(dsHearing).PublicHearing(0).PublicHearingID, iLetter = Main.Data.CommunicationUpdate(dsLetter).Communication(0).CommunicationID
         Dim oMinutes = OpenNewMinutes(iMeeting)
         ClientSession.ClickTool(oMinutes.tbForm, "MinutesTreeNewSection")
         oMinutes.treeMain.Nodes(0).EndEdit(False)
@@ -774,10 +782,18 @@ Public Class MinutesMakerTests
         oMinutes.treeMain.Nodes(0).Expanded = True
         AgendaWizardTests.DragFileOntoTree(oMinutes.gridResolutions, aFiles(1), oMinutes.treeMain, oMinutes.treeMain.Nodes(0).Nodes(0), 2)
         AgendaWizardTests.DragFileOntoTree(oMinutes.gridResolutions, aFiles(0), oMinutes.treeMain, Nothing)
+        oMinutes.tabDetails.Tabs("PublicHearings").Selected = True
+        AgendaWizardTests.DragFileOntoTree(oMinutes.gridPublicHearings, iHearing, oMinutes.treeMain, oMinutes.treeMain.Nodes(0), 8, "PublicHearingID")
+        oMinutes.tabDetails.Tabs("Communications").Selected = True
+        AgendaWizardTests.DragFileOntoTree(oMinutes.gridCommunications, iLetter, oMinutes.treeMain, oMinutes.treeMain.Nodes(0), 8, "CommunicationID")
         ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
         Dim aSaved = Main.Data.MinutesGet(0, iMeeting).MinutesItem.Cast(Of M2Common.DB_1_0.MinutesItemRow).OrderBy(Function(i) i.ItemNum).ToArray()
         Assert.AreEqual(1, aSaved.Count(Function(i) i.IsParentItemIDNull), "The section alone at the top.")
-        CollectionAssert.AreEqual({aFiles(1), aFiles(0)}, aSaved.Where(Function(i) Not i.IsParentItemIDNull).Select(Function(i) CLng(i.ResolutionID)).ToArray())
+        CollectionAssert.AreEqual({aFiles(1), aFiles(0), iHearing, iLetter}, aSaved.Where(Function(i) Not i.IsParentItemIDNull).Select(Function(i) If(i.IsResolutionIDNull, If(i.IsPublicHearingIDNull, i.CommunicationID, i.PublicHearingID), i.ResolutionID)).ToArray())
+        ' Generate merges the hearing with its history (MinutesGetItemHistory)
+        Dim sText = GenerateText(oMinutes, False)
+        StringAssert.Contains("3 Hearing " & sTitle, sText)
+        StringAssert.Contains("4 Letter " & sTitle, sText)
     End Sub
 
 End Class
