@@ -796,7 +796,7 @@ Public Class MinutesMakerTests
     ''' Files dragged from the Legislative Files list onto the outline (real X input, AgendaWizardTests.DragFileOntoTree): onto a
     ''' section's row the first goes into it, onto that file's upper part the second above it; the first dragged again onto the
     ''' empty space is not added twice; a hearing and a communication dragged onto the section go in after them. The saved minutes
-    ''' hold them so, and Generate numbers them under the section with the hearing's and the communication's titles.
+    ''' hold them so, and Generate numbers them under the section, the files' printouts and the hearing's and the communication's titles.
     ''' </summary>
     <Test>
     Public Sub FilesDraggedOntoTheOutlineGoIntoASectionAndAboveAFile()
@@ -828,6 +828,7 @@ Public Class MinutesMakerTests
         CollectionAssert.AreEqual({aFiles(1), aFiles(0), iHearing, iLetter}, aSaved.Where(Function(i) Not i.IsParentItemIDNull).Select(Function(i) If(i.IsResolutionIDNull, If(i.IsPublicHearingIDNull, i.CommunicationID, i.PublicHearingID), i.ResolutionID)).ToArray())
         ' Generate merges the hearing with its history (MinutesGetItemHistory)
         Dim sText = GenerateText(oMinutes, False)
+        StringAssert.IsMatch("\r1\r[^\r]+\rRoad repair [\s\S]*\r2\r[^\r]+\rParks levy ", sText) ' each file's printout with its number
         StringAssert.Contains("3 Hearing " & sTitle, sText)
         StringAssert.Contains("4 Letter " & sTitle, sText)
     End Sub
