@@ -235,14 +235,16 @@ namespace Infragistics.Win.UltraWinGrid
                     // a relation (or list property) is a child band, not a column of cells: the designer's column of its name goes
                     if (typeof(IList).IsAssignableFrom(pd.PropertyType) && pd.PropertyType != typeof(byte[])) { ListBand(pd, band); band.Columns.list.Remove(band.Columns.Find(pd.Name)); continue; }
                     var c = band.Columns.Find(pd.Name);
+                    var type = System.Nullable.GetUnderlyingType(pd.PropertyType) ?? pd.PropertyType;
                     if (c == null)
                     {
-                        c = band.Columns.Attach(new UltraGridColumn(pd.Name));
+                        // bound and typed before its place and Hidden have the view make its column (a Boolean field's a check box, not text)
+                        c = band.Columns.Attach(new UltraGridColumn(pd.Name) { IsUnbound = false, DataType = type });
                         c.Header.VisiblePosition = pos++;
                         c.Hidden = layout.NewColumnLoadStyle == NewColumnLoadStyle.Hide;
                     }
                     c.IsUnbound = false;
-                    c.DataType = System.Nullable.GetUnderlyingType(pd.PropertyType) ?? pd.PropertyType;
+                    c.DataType = type;
                 }
             }
         }

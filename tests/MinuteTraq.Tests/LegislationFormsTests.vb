@@ -485,4 +485,34 @@ Public Class LegislationFormsTests
         Assert.AreEqual({"north", "west"}, frm.gridLegiLookup.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Select(Function(r) CStr(r.Cells("Name").Value)).ToArray())
     End Sub
 
+    ''' <summary>A lookup value's Inactive box (a Boolean field the designer does not list) ticked by a click (real X input), then OK: the value is saved inactive.</summary>
+    <Test>
+    Public Sub LookupValueTickedInactiveByAClickIsSavedInactive()
+        Dim iType = NewLegiFileType()
+        Main.App.OpenLegiFileType(iType)
+        Dim frm = OpenedForm(Of frmLegiFileType)()
+        frm.txtPluralName.Text = "Ordinances"
+        frm.chkUserLookup1Label.Checked = True
+        frm.txtUserLookup1Label.Text = "Ward"
+        frm.txtUserLookup1Label.Controls.OfType(Of Button).Single.PerformClick() ' the field's values
+        frm.WindowState = FormWindowState.Maximized
+        DoEvents()
+        frm.frmLegiFileType_Fill_Panel.ScrollControlIntoView(frm.tabMain)
+        DoEvents()
+        Dim oView = frm.gridLegiLookup.Controls.OfType(Of DataGridView).Single
+        Dim oCell = oView.GetCellDisplayRectangle(oView.Columns("Name").Index, oView.NewRowIndex, False)
+        ClickScreen(oView.PointToScreen(New Point(oCell.X + oCell.Width \ 2, oCell.Y + oCell.Height \ 2)), 500)
+        PressKeys(500, "n", "o", "r", "t", "h", "Down", "s", "o", "u", "t", "h", "Tab")
+        oCell = oView.GetCellDisplayRectangle(oView.Columns("Inactive").Index, 0, False)
+        ClickScreen(oView.PointToScreen(New Point(oCell.X + oCell.Width \ 2, oCell.Y + oCell.Height \ 2)), 500)
+        frm.cmdOK.Focus() ' the press gives it the focus
+        frm.cmdOK.PerformClick()
+        DoEvents()
+
+        Main.App.OpenLegiFileType(iType)
+        frm = OpenedForm(Of frmLegiFileType)()
+        frm.txtUserLookup1Label.Controls.OfType(Of Button).Single.PerformClick()
+        Assert.AreEqual({"north True", "south False"}, frm.gridLegiLookup.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Select(Function(r) r.Cells("Name").Value & " " & r.Cells("Inactive").Value).ToArray())
+    End Sub
+
 End Class
