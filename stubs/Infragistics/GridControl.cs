@@ -68,11 +68,14 @@ namespace Infragistics.Win.UltraWinGrid
             if (v != VerticalScrollBar.Value) { VerticalScrollBar.Value = Math.Min(v, VerticalScrollBar.Maximum); OnResize(EventArgs.Empty); }
         }
         public override BindingContext BindingContext { get { return Unbound ? null : base.BindingContext; } set { base.BindingContext = value; } }
+        /// <summary>Rows that all fit again (the add row's blank item dropped as the grid is left): Mono's view, painting, hides its scroll bar but keeps
+        /// its scroll, so the first rows stayed above the view with no scroll bar to reach them; the view then shows from the top.</summary>
         protected override void OnPaint(PaintEventArgs e)
         {
             try { base.OnPaint(e); }
             catch (System.Reflection.TargetInvocationException x) when (x.InnerException is RowNotInTableException) { }
             catch (InvalidOperationException x) when (x.TargetSite?.DeclaringType == typeof(DataGridViewCellPaintingEventArgs)) { }
+            if (!VerticalScrollBar.Visible && VerticalScrollBar.Value > 0) { VerticalScrollBar.Value = 0; OnResize(EventArgs.Empty); }
         }
         /// <summary>Mono's view moves the current cell off a removed last row to the row before it and, that one hidden,
         /// on to the removed row itself, which it selects and keeps selected once removed (its Dispose then throws): a row

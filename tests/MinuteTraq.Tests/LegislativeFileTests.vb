@@ -680,6 +680,19 @@ Public Class LegislativeFileTests
         Assert.AreEqual({aSources(1).BudgetSourceID, aSources(0).BudgetSourceID}, aLines.Select(Function(l) l.BudgetSourceID).ToArray())
     End Sub
 
+    ''' <summary>Down from a file's one budget line makes a blank line, then a click on the short title leaves the grid (real X input), dropping the blank line: the line shows in the grid.</summary>
+    <Test>
+    Public Sub TheBudgetLineShowsWhenTheBlankLineDownMadeIsDropped()
+        Dim aSources As M2Common.DB_1_0.BudgetSourceRow() = Nothing, iID As Long
+        Dim frm = OpenedFileWithABudgetLine(aSources, iID)
+        ClientSession.ClickCell(frm.gridResolutionBudgetLine, 0, "Amount")
+        ClientSession.PressKeys(500, "Down")
+        ClientSession.ClickScreen(frm.txtShortTitle.PointToScreen(New Point(5, 5)), 500)
+        Dim oView = frm.gridResolutionBudgetLine.Controls.OfType(Of DataGridView).Single
+        Assert.AreEqual(2, oView.RowCount, "The blank line is dropped.")
+        Assert.Greater(oView.GetCellDisplayRectangle(oView.Columns("Amount").Index, 0, False).Height, 0, "The line shows.")
+    End Sub
+
     ''' <summary>A file with two budget lines and three work items: its budget grid and its work items grid, sized by the window for their rows, show each row whole.</summary>
     <Test>
     Public Sub EachBudgetLineAndWorkItemOfAFileShowsWholeInItsGrid()
