@@ -571,7 +571,7 @@ namespace Infragistics.Win.UltraWinToolbars
         readonly List<UltraToolbarsDockArea> dockAreas = new List<UltraToolbarsDockArea>();
         readonly Dictionary<string, List<KeyValuePair<ToolStripItem, ToolBase>>> items = new Dictionary<string, List<KeyValuePair<ToolStripItem, ToolBase>>>();
         readonly Dictionary<Control, string> contextMenus = new Dictionary<Control, string>();
-        bool initializing, rebuildOnClose; int updating; Control container;
+        bool initializing, rebuildOnClose; int updating; Control container; string built;
 
         static readonly List<WeakReference<UltraToolbarsManager>> managers = new List<WeakReference<UltraToolbarsManager>>();
         public UltraToolbarsManager()
@@ -603,7 +603,21 @@ namespace Infragistics.Win.UltraWinToolbars
         public void BeginInit() { initializing = true; }
         public void EndInit() { initializing = false; Rebuild(); }
         public void BeginUpdate() { updating++; }
-        public void EndUpdate() { if (updating > 0) updating--; Rebuild(); }
+        /// <summary>
+        /// Builds the toolbars anew only when the update changed what they are made of, as the real manager keeps its menus (a click
+        /// waiting on a strip disposed meanwhile was lost); else the text and combo boxes show their text and values, and, no menu
+        /// being open, a menu bar left with Escape lets the keyboard go as a rebuild made it.
+        /// </summary>
+        public void EndUpdate()
+        {
+            if (updating > 0) updating--;
+            if (Shape() != built) Rebuild();
+            else if (updating == 0)
+            {
+                foreach (var kv in items.Values.SelectMany(l => l).Where(p => p.Value is TextBoxTool).ToList()) kv.Value.UpdateItem(kv.Key, false);
+                if (OpenItem == null) foreach (UltraToolbar b in toolbars) if (b.Strip != null) dismiss?.Invoke(b.Strip, null);
+            }
+        }
         public void EndUpdate(bool refresh) { EndUpdate(); }
 
         public RootToolsCollection Tools { get { return tools; } }
@@ -802,13 +816,18 @@ namespace Infragistics.Win.UltraWinToolbars
             RaiseToolClick(tool, null);
         }
 
+        /// <summary>What the toolbars are made of: the tools, the toolbars and their tools with their instance properties (shared ones show as they change).</summary>
+        string Shape() { return tools.Count + ";" + string.Join(";", toolbars.Cast<UltraToolbar>().Select(b => b.GetHashCode() + ":" + string.Join(",", b.Tools.list.Select(t => t.GetHashCode() + " " + t.InstanceProps.IsFirstInGroup + t.InstanceProps.Visible + t.InstanceProps.DisplayStyle)))); }
+
+        ToolStripDropDownItem OpenItem { get { return items.Values.SelectMany(l => l).Select(p => p.Key).OfType<ToolStripDropDownItem>().FirstOrDefault(i => i.DropDown.Visible); } }
+
         static readonly System.Reflection.MethodInfo dismiss = typeof(ToolStrip).GetMethod("Dismiss", System.Reflection.BindingFlags.Instance | System.Reflection.BindingFlags.NonPublic, null, Type.EmptyTypes, null);
         /// <summary>Builds the toolbars into the dock areas (or the container).</summary>
         internal void Rebuild()
         {
             if (initializing || updating > 0 || rebuildOnClose) return;
             // a menu of these toolbars that is open stays (built anew, its button would go from under it): once it closes
-            var open = items.Values.SelectMany(l => l).Select(p => p.Key).OfType<ToolStripDropDownItem>().FirstOrDefault(i => i.DropDown.Visible);
+            var open = OpenItem;
             if (open != null && open.Owner != null && open.Owner.IsHandleCreated)
             {
                 rebuildOnClose = true;
@@ -849,6 +868,7 @@ namespace Infragistics.Win.UltraWinToolbars
                 if (bar.IsMainMenuBar && dock.FindForm() is Form f && f.MainMenuStrip == null) f.MainMenuStrip = (MenuStrip)strip;
             }
             host.ResumeLayout();
+            built = Shape();
         }
     }
 }

@@ -1104,4 +1104,29 @@ Public Class LegislativeFileTests
         Assert.AreEqual("Parks budgetxy", Main.Data.ResolutionGet(iID).Resolution.FindByResolutionID(iID).ShortTitle)
     End Sub
 
+    ''' <summary>
+    ''' File clicked on a changed file as the lock check takes it (the click waits while the check asks the server, and the check's
+    ''' toolbar refresh comes first), then Save in the File menu: the change is saved.
+    ''' </summary>
+    <Test>
+    Public Sub SaveClickedInTheFileMenuAsTheLockCheckRefreshesTheToolbarIsSaved()
+        Dim oBoxes = ClientSession.AnswerMessageBoxes(DialogResult.OK)
+        Dim frm = SavedNewFile()
+        Dim iID = CLng(frm.Tag)
+        frm.txtShortTitle.Text = "Parks levy"
+        Dim oFile = DirectCast(frm.Controls.OfType(Of System.Windows.Forms.Control).SelectMany(Function(c) c.Controls.OfType(Of MenuStrip)).Single.Items(0), ToolStripMenuItem)
+        ClientSession.ClickScreen(oFile.Owner.PointToScreen(New Point(oFile.Bounds.X + oFile.Width \ 2, oFile.Bounds.Y + oFile.Height \ 2)), 0)
+        Threading.Thread.Sleep(300) ' the click waits unhandled, as while the lock check asks the server
+        GetType(frmResolution).GetMethod("RefreshLockAndReadOnly", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, Nothing)
+        For i = 1 To 30
+            ClientSession.DoEvents()
+            If oFile.DropDown.Visible Then Exit For
+            Threading.Thread.Sleep(100)
+        Next
+        Assert.IsTrue(oFile.DropDown.Visible, "The File menu opens. " & String.Join(" | ", oBoxes))
+        Dim oSave = oFile.DropDownItems.Cast(Of ToolStripItem).First(Function(i) i.Text = frm.tbForm.Tools("FileSave").SharedProps.Caption)
+        ClientSession.ClickScreen(oFile.DropDown.PointToScreen(New Point(oSave.Bounds.X + 20, oSave.Bounds.Y + oSave.Height \ 2)), 1000)
+        Assert.AreEqual("Parks levy", Main.Data.ResolutionGet(iID).Resolution.FindByResolutionID(iID).ShortTitle, String.Join(" | ", oBoxes))
+    End Sub
+
 End Class
