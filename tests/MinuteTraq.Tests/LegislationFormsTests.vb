@@ -455,11 +455,8 @@ Public Class LegislationFormsTests
 
 #End Region
 
-    ''' <summary>A lookup value typed into the values grid's add row and left with Down, another typed into the row Down made and undone
-    ''' with Escape, the next typed there (real X keys): the first and the next are saved with the type.</summary>
-    <Test>
-    Public Sub LookupValueLeftWithDownAndTheNextTypedAfterAnEscapeAreSaved()
-        Dim iType = NewLegiFileType()
+    ''' <summary>The type's editor, its first lookup field named Ward, the field's values grid in view and its add row clicked (real X input).</summary>
+    Private Function LookupValuesAddRowClicked(iType As Short) As frmLegiFileType
         Main.App.OpenLegiFileType(iType)
         Dim frm = OpenedForm(Of frmLegiFileType)()
         frm.txtPluralName.Text = "Ordinances"
@@ -473,6 +470,15 @@ Public Class LegislationFormsTests
         Dim oView = frm.gridLegiLookup.Controls.OfType(Of DataGridView).Single
         Dim oCell = oView.GetCellDisplayRectangle(oView.Columns("Name").Index, oView.NewRowIndex, False)
         ClickScreen(oView.PointToScreen(New Point(oCell.X + oCell.Width \ 2, oCell.Y + oCell.Height \ 2)), 500)
+        Return frm
+    End Function
+
+    ''' <summary>A lookup value typed into the values grid's add row and left with Down, another typed into the row Down made and undone
+    ''' with Escape, the next typed there (real X keys): the first and the next are saved with the type.</summary>
+    <Test>
+    Public Sub LookupValueLeftWithDownAndTheNextTypedAfterAnEscapeAreSaved()
+        Dim iType = NewLegiFileType()
+        Dim frm = LookupValuesAddRowClicked(iType)
         PressKeys(500, "n", "o", "r", "t", "h", "Down", "s", "o", "u", "t", "h", "Escape", "w", "e", "s", "t", "Tab")
         frm.cmdOK.Focus() ' the press gives it the focus
         frm.cmdOK.PerformClick()
@@ -489,21 +495,10 @@ Public Class LegislationFormsTests
     <Test>
     Public Sub LookupValueTickedInactiveByAClickIsSavedInactive()
         Dim iType = NewLegiFileType()
-        Main.App.OpenLegiFileType(iType)
-        Dim frm = OpenedForm(Of frmLegiFileType)()
-        frm.txtPluralName.Text = "Ordinances"
-        frm.chkUserLookup1Label.Checked = True
-        frm.txtUserLookup1Label.Text = "Ward"
-        frm.txtUserLookup1Label.Controls.OfType(Of Button).Single.PerformClick() ' the field's values
-        frm.WindowState = FormWindowState.Maximized
-        DoEvents()
-        frm.frmLegiFileType_Fill_Panel.ScrollControlIntoView(frm.tabMain)
-        DoEvents()
+        Dim frm = LookupValuesAddRowClicked(iType)
         Dim oView = frm.gridLegiLookup.Controls.OfType(Of DataGridView).Single
-        Dim oCell = oView.GetCellDisplayRectangle(oView.Columns("Name").Index, oView.NewRowIndex, False)
-        ClickScreen(oView.PointToScreen(New Point(oCell.X + oCell.Width \ 2, oCell.Y + oCell.Height \ 2)), 500)
         PressKeys(500, "n", "o", "r", "t", "h", "Down", "s", "o", "u", "t", "h", "Tab")
-        oCell = oView.GetCellDisplayRectangle(oView.Columns("Inactive").Index, 0, False)
+        Dim oCell = oView.GetCellDisplayRectangle(oView.Columns("Inactive").Index, 0, False)
         ClickScreen(oView.PointToScreen(New Point(oCell.X + oCell.Width \ 2, oCell.Y + oCell.Height \ 2)), 500)
         frm.cmdOK.Focus() ' the press gives it the focus
         frm.cmdOK.PerformClick()
