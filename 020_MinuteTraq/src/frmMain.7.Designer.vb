@@ -579,7 +579,7 @@ Partial Public Class frmMain
         StateButtonTool114.SharedPropsInternal.Caption = "Disable All Caps Fix"
         StateButtonTool114.MenuDisplayStyle = Infragistics.Win.UltraWinToolbars.StateButtonMenuDisplayStyle.DisplayCheckmark
         PopupMenuTool115.SharedPropsInternal.Caption = "&View"
-        PopupMenuTool115.Tools.AddRange(New Infragistics.Win.UltraWinToolbars.ToolBase() {StateButtonTool116, StateButtonTool117, StateButtonTool118, StateButtonTool119, PopupMenuTool120, ButtonTool121})
+        PopupMenuTool115.Tools.AddRange(New Infragistics.Win.UltraWinToolbars.ToolBase() {StateButtonTool116, StateButtonTool117, StateButtonTool118, StateButtonTool119, StateButtonTool132, PopupMenuTool120, ButtonTool121})
         StateButtonTool122.SharedPropsInternal.Caption = "Use Window Tabs"
         StateButtonTool122.MenuDisplayStyle = Infragistics.Win.UltraWinToolbars.StateButtonMenuDisplayStyle.DisplayCheckmark
         StateButtonTool123.SharedPropsInternal.Caption = "Task Pane"
@@ -591,7 +591,7 @@ Partial Public Class frmMain
         StateButtonTool125.MenuDisplayStyle = Infragistics.Win.UltraWinToolbars.StateButtonMenuDisplayStyle.DisplayCheckmark
         StateButtonTool125.Checked = True
         PopupMenuTool126.SharedPropsInternal.Caption = "&Media"
-        PopupMenuTool126.Tools.AddRange(New Infragistics.Win.UltraWinToolbars.ToolBase() {StateButtonTool127, StateButtonTool128, StateButtonTool129, StateButtonTool130, StateButtonTool131, StateButtonTool132, ButtonTool133})
+        PopupMenuTool126.Tools.AddRange(New Infragistics.Win.UltraWinToolbars.ToolBase() {StateButtonTool127, StateButtonTool128, StateButtonTool129, StateButtonTool130, StateButtonTool131, ButtonTool133})
         ButtonTool134.SharedPropsInternal.Caption = "Open Media Viewer"
         StateButtonTool135.SharedPropsInternal.Caption = "Media Speed Faster"
         StateButtonTool135.MenuDisplayStyle = Infragistics.Win.UltraWinToolbars.StateButtonMenuDisplayStyle.DisplayCheckmark

@@ -155,4 +155,15 @@ Public Class MainWindowTests
             Assert.IsFalse(oMain.dockMain.PaneFromKey(aPane(1)).Closed, aPane(0) & " shows it again.")
         Next
     End Sub
+
+    ''' <summary>View > Media Encoder Panel, as a user who may make minutes clicks it: the task pane shows the media control panel; clicked again, hides it.</summary>
+    <Test>
+    Public Sub ViewMenuShowsAndHidesTheMediaEncoderPanel()
+        ClientSession.StartMessageWatch()
+        Dim oMain As frmMain = Main.App.MainForm
+        ClientSession.ClickMenu(oMain, "View", "Media Encoder Panel")
+        Assert.IsTrue(oMain.pnlTaskPane.Groups("MediatraqControl").Visible, "The panel shows.")
+        ClientSession.ClickMenu(oMain, "View", "Media Encoder Panel")
+        Assert.IsFalse(oMain.pnlTaskPane.Groups("MediatraqControl").Visible, "The panel hides.")
+    End Sub
 End Class
