@@ -869,7 +869,22 @@ Partial Public Class frmMain
         UltraTab5.TabPage = Me.pgeEncoderError
         Me.tabEncoderPanel.Controls.Add(Me.pgeEncoderError)
         Me.pgeReady.Controls.Add(Me.btnEncoderStart)
-        Me.pgeReady.Controls.Add(Me.lblEncoderStatus)
+        Me.UltraTabSharedControlsPage1.Controls.Add(Me.lblEncoderStatus)
+        ' The status shows atop every page, 47 or 27 high as RefreshTabPage sets it; below it each page's
+        ' text, and its buttons, which RefreshTabPage spreads across (DistributeEvenly sets their Left).
+        Me.lblEncoderStatus.Dock = System.Windows.Forms.DockStyle.Top
+        Me.lblEncoderStatus.Size = New System.Drawing.Size(210, 47)
+        Me.btnEncoderStart.Location = New System.Drawing.Point(67, 50)
+        Me.lblMediaDescription.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.lblMediaDescription2.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.lbl24x7.Dock = System.Windows.Forms.DockStyle.Top
+        Me.lbl24x7.Size = New System.Drawing.Size(210, 56)
+        Me.btnEncoderStart2.Location = New System.Drawing.Point(67, 86)
+        Me.lblEncoderError.Dock = System.Windows.Forms.DockStyle.Top
+        Me.lblEncoderError.Size = New System.Drawing.Size(210, 45)
+        Me.btnShowEncoderErrors.Location = New System.Drawing.Point(20, 95)
+        Me.btnShowEncoderErrors.Visible = False
+        Me.btnCloseEncoderPanel2.Location = New System.Drawing.Point(115, 95)
         Me.pgeRecording.Controls.Add(Me.lblMediaDescription)
         Me.pgeRecording.Controls.Add(Me.pnlPause)
         Me.pnlPause.Controls.Add(Me.btnPause)
@@ -895,10 +910,13 @@ Partial Public Class frmMain
         Me.btnShowEncoderErrors.Text = "Errors"
         Me.btnCloseEncoderPanel2.Text = "Close"
         Me.btnHideEncoderPanel.Text = "Hide"
-        Me.btnStopEncoder.Dock = System.Windows.Forms.DockStyle.Right
-        Me.btnResume.Dock = System.Windows.Forms.DockStyle.Right
-        Me.btnPause.Dock = System.Windows.Forms.DockStyle.Left
-        Me.btnPauseG1.Dock = System.Windows.Forms.DockStyle.Left
+        ' Pause (a G2 encoder's), Pause (G1) and Resume share one spot: RefreshTabPage shows the one the status calls for.
+        Me.btnPause.Location = New System.Drawing.Point(20, 2)
+        Me.btnPauseG1.Location = New System.Drawing.Point(20, 2)
+        Me.btnPauseG1.Visible = False
+        Me.btnResume.Location = New System.Drawing.Point(20, 2)
+        Me.btnResume.Visible = False
+        Me.btnStopEncoder.Location = New System.Drawing.Point(115, 2)
         Me.tabEncoderPanel.Tabs.Add(UltraTab1)
         Me.tabEncoderPanel.Tabs.Add(UltraTab2)
         Me.tabEncoderPanel.Tabs.Add(UltraTab3)
@@ -906,6 +924,8 @@ Partial Public Class frmMain
         Me.tabEncoderPanel.Tabs.Add(UltraTab5)
         Me.tabEncoderPanel.Controls.Add(Me.UltraTabSharedControlsPage1)
         Me.tabEncoderPanel.Dock = System.Windows.Forms.DockStyle.Fill
+        ' The code picks the page (RefreshTabPage): the tabs show no headers.
+        Me.tabEncoderPanel.Style = Infragistics.Win.UltraWinTabControl.UltraTabControlStyle.Wizard
         Me.tabEncoderPanel.Name = "tabEncoderPanel"
         Me.pnlEncoderOuter.Controls.Add(Me.tabEncoderPanel)
         Me.pnlEncoderOuter.Controls.Add(Me.btnHideEncoderPanel)
@@ -914,7 +934,7 @@ Partial Public Class frmMain
         Me.pnlEncoderOuter.Name = "pnlEncoderOuter"
         Me.UltraExplorerBarContainerControl5.Controls.Add(Me.pnlEncoderOuter)
         Me.UltraExplorerBarContainerControl5.Name = "UltraExplorerBarContainerControl5"
-        Me.UltraExplorerBarContainerControl5.Size = New System.Drawing.Size(210, 140)
+        Me.UltraExplorerBarContainerControl5.Size = New System.Drawing.Size(210, 150)
         '
         'task pane views (resolutions, minutes, letters)
         '

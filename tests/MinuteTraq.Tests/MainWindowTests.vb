@@ -166,4 +166,38 @@ Public Class MainWindowTests
         ClientSession.ClickMenu(oMain, "View", "Media Encoder Panel")
         Assert.IsFalse(oMain.pnlTaskPane.Groups("MediatraqControl").Visible, "The panel hides.")
     End Sub
+
+    ''' <summary>The panel's page for each status the encoder reports: the status atop it, and every control it shows inside it, on no other.</summary>
+    <Test>
+    Public Sub MediaEncoderPanelPagesShowTheirControlsApart()
+        Dim oMain As frmMain = Main.App.MainForm
+        ClientSession.ClickMenu(oMain, "View", "Media Encoder Panel")
+        Dim oHelper = DirectCast(Main.App.EncoderRemoteControl, EncoderRemoteControlHelper)
+        oHelper.PauseTimer()
+        ClientSession.DoEvents()
+        ' The encoder as the server reports it (its polling paused).
+        Dim oEncoder As New ElteVia.PresentationModels.MediaEncoderModels.EncoderRemoteControlView With {.ID = 1, .Name = "Chamber", .IsG2Encoder = True}
+        Dim oField = GetType(EncoderRemoteControlHelper).GetField("mEncoder", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Dim oLoaded = oField.GetValue(oHelper)
+        oField.SetValue(oHelper, oEncoder)
+        Dim oTabs = oMain.tabEncoderPanel
+        Try
+            Assert.IsFalse(Enumerable.Range(0, oTabs.TabCount).Any(Function(i) oTabs.GetTabRect(i).Width > 0 AndAlso oTabs.TabPages(i).Text = ""), "No tab shows without a caption.")
+            For Each iStatus In {MinuteTraqMisc.Enums.MediaEncoderStatus.ConnectedInactive, MinuteTraqMisc.Enums.MediaEncoderStatus.ConnectedRecording, MinuteTraqMisc.Enums.MediaEncoderStatus.AutoPaused, MinuteTraqMisc.Enums.MediaEncoderStatus.Active24x7, MinuteTraqMisc.Enums.MediaEncoderStatus.ErrorWarning}
+                oEncoder.Status = iStatus
+                oMain.RefreshControls()
+                Dim oPage As Control = oMain.tabEncoderPanel.SelectedTab.TabPage
+                Dim aShown = oPage.Controls.Cast(Of Control).Where(Function(c) c.Visible).SelectMany(Function(c) If(c Is oMain.pnlPause, c.Controls.Cast(Of Control).Where(Function(b) b.Visible), {c})).ToList
+                Dim fnAt = Function(c As Control) oPage.RectangleToClient(c.RectangleToScreen(c.ClientRectangle))
+                Assert.AreEqual(oPage, oMain.lblEncoderStatus.Parent, iStatus.ToString & ": the status shows on its page.")
+                For Each c In aShown
+                    Assert.IsTrue(oPage.ClientRectangle.Contains(fnAt(c)), iStatus.ToString & ": " & c.Text & " lies inside the page.")
+                    Assert.IsFalse(aShown.Any(Function(o) o IsNot c AndAlso fnAt(o).IntersectsWith(fnAt(c))), iStatus.ToString & ": " & c.Text & " lies on no other control.")
+                Next
+            Next
+        Finally
+            oField.SetValue(oHelper, oLoaded)
+            ClientSession.ClickMenu(oMain, "View", "Media Encoder Panel")
+        End Try
+    End Sub
 End Class
