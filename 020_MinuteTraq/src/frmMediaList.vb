@@ -22,6 +22,8 @@ Public Class frmMediaList
     Protected Overrides Sub OnLoad(ByVal e As System.EventArgs)
         MyBase.OnLoad(e)
         AddHandler Main.Data.RefreshMedias, AddressOf Data_RefreshMedias
+        ' The server's rows and media events: the cache may hold none of them, or only those this session opened or saved.
+        RefreshList()
         ' The status and event columns show names rather than IDs.
         Dim vlStatus As New Infragistics.Win.ValueList
         InfragisticsUtil.TableToValueList(vlStatus, Main.Data.Cache.MediaStatus, "MediaStatusName")
@@ -29,7 +31,6 @@ Public Class frmMediaList
         Dim vlEvent As New Infragistics.Win.ValueList
         InfragisticsUtil.TableToValueList(vlEvent, Main.Data.Cache.MediaEvent, "Title")
         gridMain.DisplayLayout.Bands(0).Columns("MediaEventID").ValueList = vlEvent
-        ShowList()
     End Sub
 
     Protected Overrides Sub OnClosed(ByVal e As System.EventArgs)
@@ -62,6 +63,7 @@ Public Class frmMediaList
     Public Sub RefreshList()
         Try
             Me.Cursor = Cursors.WaitCursor
+            Main.Data.MediaEventGet()
             Main.Data.MediaGet(0, 0, 0, False)
         Catch ex As Exception
             ExUtil.ExBox(ex, MsgBoxStyle.Critical, "Error Loading Media")

@@ -25,6 +25,12 @@ Public Class frmMediaUpload
     Protected Overrides Sub OnLoad(ByVal e As System.EventArgs)
         MyBase.OnLoad(e)
         InfragisticsUtil.TableToValueList(cboMeetingID, Main.Data.Cache.Meeting, "{MeetingDate:M/d/yyyy h:mm tt}", Nothing, "MeetingDate DESC")
+        ' The server's media events: the start-up data hold none, and the cache only those this session fetched.
+        Try
+            Main.Data.MediaEventGet()
+        Catch ex As Exception
+            ExUtil.ExBox(ex, MsgBoxStyle.Critical, "Error Loading Media Events")
+        End Try
         InfragisticsUtil.TableToValueList(cboMediaEventID, Main.Data.Cache.MediaEvent, "Title", Nothing, "EventDate DESC")
         txtStarted.ValueDateTime = Now
     End Sub

@@ -26,7 +26,8 @@ Public Class frmTaidenConfigList
         Dim vlLookup As New Infragistics.Win.ValueList
         InfragisticsUtil.TableToValueList(vlLookup, Main.Data.Cache.Department, "DepartmentName")
         gridMain.DisplayLayout.Bands(0).Columns("MeetingGroupID").ValueList = vlLookup
-        ShowList()
+        ' The server's rows: the cache may hold none of them, or only those this session opened or saved.
+        RefreshList()
     End Sub
 
     Protected Overrides Sub OnClosed(ByVal e As System.EventArgs)

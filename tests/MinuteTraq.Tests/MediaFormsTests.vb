@@ -254,6 +254,59 @@ Public Class MediaFormsTests
         End Using
     End Sub
 
+    <Test>
+    Public Sub RecordingUploadedInANewSessionIsStoredUnderAServersMediaEvent()
+        Dim oBoxes = ClientSession.AnswerMessageBoxes(DialogResult.OK)
+        UseLocalMediaStorage()
+        Dim iEventID = SavedMediaEvent().MediaEventID
+        ClientSession.ClickMainTool("FileDisconnect")
+        Main.App.ConnectTo(False, ClientSession.Server, "master", 100000, "admin", "admin")
+        Dim sFile = ClientSession.TempFile(".mp4", "recording " & Guid.NewGuid.ToString("N"))
+        Dim iListed As Integer
+        ClientSession.OnShown(Of frmMediaUpload)(Sub(frm)
+                                                     iListed = frm.cboMediaEventID.Items.Count
+                                                     frm.txtFile.Text = sFile
+                                                     frm.cboMediaEventID.SelectedValue = iEventID
+                                                     frm.cmdOK.PerformClick()
+                                                     If Not frm.IsDisposed Then frm.Close()
+                                                 End Sub)
+        ClientSession.ClickMainTool("ToolsMediaUpload")
+
+        Assert.Greater(iListed, 0, "The upload lists the server's media events. " & String.Join(" | ", oBoxes))
+        Dim oSaved = Main.Data.MediaGet(0, 0, 0, False).Media.Where(Function(r) Not r.IsMediaURLNull AndAlso r.MediaURL.EndsWith("/" & IO.Path.GetFileName(sFile))).ToArray()
+        Assert.AreEqual(1, oSaved.Length, "The recording is saved. " & String.Join(" | ", oBoxes))
+        Assert.AreEqual(iEventID, oSaved(0).MediaEventID, "It is filed under the event.")
+    End Sub
+
+    <Test>
+    Public Sub MediaAndTaidenConfigListsOfANewSessionShowTheServersRows()
+        Dim oEvent = SavedMediaEvent()
+        Dim ds As New M2Common.DB
+        Dim oMedia = ds.Media.NewMediaRow
+        oMedia.MediaEventID = oEvent.MediaEventID
+        oMedia.MediaStatusID = CByte(M2Common.MediaStatus.Uploaded)
+        oMedia.Started = Now
+        oMedia.Created = Now
+        ds.Media.AddMediaRow(oMedia)
+        Dim iMediaID = Main.Data.MediaUpdate(ds).Media(0).MediaID
+        Dim dsConfig As New M2Common.DB
+        Dim oConfig = dsConfig.TaidenConfig.NewTaidenConfigRow
+        oConfig.TaidenConfigName = ClientSession.UniqueName("Chamber")
+        oConfig.HostName = "127.0.0.1"
+        dsConfig.TaidenConfig.AddTaidenConfigRow(oConfig)
+        Dim iConfigID = Main.Data.TaidenConfigUpdate(dsConfig).TaidenConfig(0).TaidenConfigID
+        ClientSession.ClickMainTool("FileDisconnect")
+        Main.App.ConnectTo(False, ClientSession.Server, "master", 100000, "admin", "admin")
+
+        ClientSession.ClickMainTool("ListsMedia")
+        Dim frmMedia = ClientSession.OpenedForm(Of frmMediaList)()
+        Dim oRow = MTCUtil.InfragisticsUtil.Grid_FindRow(frmMedia.gridMain, "MediaID", CStr(iMediaID))
+        Assert.IsNotNull(oRow, "Lists > Media shows the server's recording.")
+        Assert.AreEqual(oEvent.Title, oRow.Cells("MediaEventID").Text, "It names its event.")
+        ClientSession.ClickMainTool("ListsTaidenConfigs")
+        Assert.IsNotNull(ClientSession.OpenedForm(Of frmTaidenConfigList)().dsMain.TaidenConfig.FindByTaidenConfigID(iConfigID), "Lists > Taiden Configs shows the server's configuration.")
+    End Sub
+
     ''' <summary>
     ''' Points the program's media upload settings at the stand-in server's storage (its /s3/ route),
     ''' as the program's configuration file would.
@@ -264,6 +317,16 @@ Public Class MediaFormsTests
         oSettings.Set("MediaUploadServiceURL", "http://" & ClientSession.Server & "/s3")
         oSettings.Set("MediaUploadBucket", "media")
     End Sub
+
+    ''' <summary>A media event saved on the server (made here through the data layer).</summary>
+    Private Function SavedMediaEvent() As M2Common.DB_1_0.MediaEventRow
+        Dim ds As New M2Common.DB
+        Dim oEvent = ds.MediaEvent.NewMediaEventRow
+        oEvent.Title = ClientSession.UniqueName("Event")
+        oEvent.EventDate = Now
+        ds.MediaEvent.AddMediaEventRow(oEvent)
+        Return Main.Data.MediaEventUpdate(ds).MediaEvent(0)
+    End Function
 
     ''' <summary>A media event type saved on the server (made here through the data layer).</summary>
     Private Function SavedMediaEventTypeID() As Short
