@@ -6,7 +6,7 @@ Imports MinuteTraqMisc.Enums
 ''' </summary>
 Public Module MediaStatusExtensions
 
-    ''' <summary>True while the encoder is starting, recording, paused in a meeting or live.</summary>
+    ''' <summary>True while the encoder is starting, recording, pausing, paused or stopping in a meeting, or live.</summary>
     <Extension()>
     Public Function IsActiveStatus(ByVal status As MediaEncoderStatus) As Boolean
         Select Case status
@@ -21,12 +21,18 @@ Public Module MediaStatusExtensions
         End Select
     End Function
 
-    ''' <summary>The status as words: Live24x7 gives "Live 24x7", ConnectedRecording gives "Connected Recording".</summary>
+    ''' <summary>The status as words: Live24x7 gives "Live 24x7", Disconnected_MustWaitForEncoderToRestart gives "Disconnected - Must Wait For Encoder To Restart".</summary>
     <Extension()>
     Public Function ToStringEx(ByVal status As MediaEncoderStatus) As String
         If status = MediaEncoderStatus.Live24x7 OrElse status = MediaEncoderStatus.Active24x7 Then Return "Live 24x7"
         Dim s As String = status.ToString.Replace("_", " - ")
         Return System.Text.RegularExpressions.Regex.Replace(s, "(?<=[a-z])(?=[A-Z])", " ")
+    End Function
+
+    ''' <summary>The preset's Description attribute, as the profile lists show it: HiDef gives "High Definition".</summary>
+    <Extension()>
+    Public Function Description(ByVal preset As MediaEncoderPreset) As String
+        Return MinuteTraqMisc.Utilities.EnumUtility.GetEnumDescription(preset)
     End Function
 
     ''' <summary>True while the meeting's media is being recorded, is live or is being uploaded.</summary>

@@ -113,4 +113,47 @@ Public Class MediaEncoderTests
         Assert.AreEqual({"10.1.0.0", "255.255.0.0", "http://127.0.0.1/live", "1"}, {oRoute.Subnet, oRoute.Mask, oRoute.MediaURL, CStr(oRoute.PrioritySort)})
     End Sub
 
+    <Test>
+    Public Sub PauseResumeAndStopOnTheEncoderPanelShowTheStatusEachCommandSets()
+        ' The panel open and its status poll held: each button on the page of the status the encoder reports, then
+        ' the status its command sets (PauseIntent, Starting, Stopping) on the panel, with its icon and page.
+        Dim oBoxes = ClientSession.AnswerMessageBoxes(DialogResult.Yes)
+        Dim frm = Main.App.MainForm
+        frm.ShowMediaControlPanel()
+        Dim oHelper = DirectCast(Main.App.EncoderRemoteControl, EncoderRemoteControlHelper)
+        Do
+            oHelper.PauseTimer()
+            Threading.Thread.Sleep(3000)
+            ClientSession.DoEvents()
+        Loop While oHelper.IsTimerRunning
+        Dim oUI = DirectCast(GetType(frmMain).GetProperty("RemoteControlUI", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(frm), IEncoderRemoteControlUI)
+        For Each oStep In {Tuple.Create(MinuteTraqMisc.Enums.MediaEncoderStatus.Recording, "Pause", "Pausing"),
+                           Tuple.Create(MinuteTraqMisc.Enums.MediaEncoderStatus.Paused, "Resume", "Starting"),
+                           Tuple.Create(MinuteTraqMisc.Enums.MediaEncoderStatus.Recording, "Stop", "Stopping")}
+            oHelper.CurrentEncoder.Status = oStep.Item1
+            oUI.RefreshDisplay()
+            Dim oButton As Button = {frm.btnPause, frm.btnPauseG1, frm.btnResume, frm.btnStopEncoder}.Single(Function(b) b.Visible AndAlso b.Text = oStep.Item2)
+            oButton.PerformClick()
+            Assert.AreEqual(oStep.Item3, frm.lblEncoderStatus.Text, String.Join(" | ", oBoxes))
+            Assert.IsTrue(frm.pgeTransitioning.Tab.Selected, oStep.Item3 & " shows the transition page.")
+        Next
+        Assert.AreEqual(1, oBoxes.Count, "Stop asks, and no command fails: " & String.Join(" | ", oBoxes))
+    End Sub
+
+    <Test>
+    Public Sub TheStartPopupAndTheEncoderEditorListTheProfilesByName()
+        Dim aProfiles As String() = Nothing
+        ClientSession.OnShown(Of frmMediaEncoderPopup)(Sub(f)
+                                                         aProfiles = f.cboProfile.Items.Cast(Of Infragistics.Win.ValueListItem).Select(Function(i) i.DisplayText).ToArray
+                                                         f.cmdCancel.PerformClick()
+                                                     End Sub)
+        frmMediaEncoderPopup.ShowForStart()
+        Dim frm = NewEncoderFromTheList()
+        Dim sPreset = frm.cboEncoderPreset.Text
+        frm.cmdCancel.PerformClick()
+
+        Assert.AreEqual({"Standard", "Compact"}, aProfiles, "The Start popup's profiles.")
+        Assert.AreEqual("Standard", sPreset, "The editor's preset.")
+    End Sub
+
 End Class

@@ -686,12 +686,19 @@ Namespace Enums
         <Description("RTMP Live Stream")>
         RTMP = 40
         Compact = 1
-        Description = 2
     End Enum
 
 #End Region
 #Region "MediaEncoderStatus"
 
+    ''' <summary>
+    ''' The later names are those the encoder panel reads, each an alias of the status it means:
+    ''' starting (StartingFinal, LiveStarting), recording (Live, ConnectedRecording), paused
+    ''' (AutoPaused), pausing (PauseIntent, Transitioning), stopping (ContinuingLive, StoppedPending),
+    ''' stopped and ready to start (ConnectedInactive, Ready), initializing (ConnectingToInternet),
+    ''' error (ErrorWarning), disconnected (Offline, ClientDisconnected, NotConnected). Ordered so
+    ''' that ToString gives the first names.
+    ''' </summary>
     Public Enum MediaEncoderStatus
         Unknown = 0
         Initialize = 10
@@ -704,24 +711,24 @@ Namespace Enums
         [Error] = 70
         Disconnected = 80
         [Live24x7] = 90
-        StartingFinal = 25
-        Live = 45
+        Offline = Disconnected
+        StartingFinal = Starting
+        Live = Recording
         Active24x7 = 90
-        AutoPaused = 2
-        ClientDisconnected = 3
-        ConnectedInactive = 4
-        ConnectedRecording = 5
-        ConnectingToInternet = 6
-        ContinuingLive = 7
+        ConnectedRecording = Recording
+        AutoPaused = Paused
+        ClientDisconnected = Disconnected
+        ConnectedInactive = Stopped
+        ConnectingToInternet = Initialize
+        ContinuingLive = Stopping
         Disconnected_MustWaitForEncoderToRestart = 8
-        ErrorWarning = 9
-        LiveStarting = 11
-        NotConnected = 12
-        Offline = 13
-        PauseIntent = 14
-        Ready = 15
-        Transitioning = 16
-        StoppedPending = 17
+        ErrorWarning = [Error]
+        LiveStarting = Starting
+        NotConnected = Disconnected
+        PauseIntent = Pausing
+        Transitioning = Pausing
+        StoppedPending = Stopping
+        Ready = Stopped
         StreamingServerNotReady = 18
     End Enum
 #End Region
