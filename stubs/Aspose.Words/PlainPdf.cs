@@ -289,31 +289,41 @@ namespace Aspose.Words
                     cellLines.Add(lines);
                     rowH = Math.Max(rowH, lines.Sum(l => l.Item2.Size * 1.2) + 4);
                 }
-                rowH = Math.Min(Math.Max(rowH, 14), lay.H - lay.Top - lay.Bottom);
-                lay.Need(rowH);
-                if (lay.Render)
+                rowH = Math.Max(rowH, 14);
+                lay.Need(Math.Min(rowH, lay.H - lay.Top - lay.Bottom));
+                // A row taller than the room left goes on over the next pages, each cell's lines from where the page before left them.
+                var next = new int[cells.Length];
+                for (bool more = true; more; )
                 {
-                    double y = lay.Y;
+                    double y = lay.Y, h = Math.Min(rowH, lay.H - lay.Bottom - y);
+                    more = false;
                     for (int i = 0; i < cells.Length; i++)
                     {
                         double x = x0 + i * cw;
-                        var lines = cellLines[i];
-                        var fill = cells[i].CellFormat.Shading.BackgroundPatternColor;
-                        lay.Cur.Draw.Add(g =>
+                        var lines = new List<(string, XFont)>();
+                        for (double yy = y + 2; next[i] < cellLines[i].Count && (yy + cellLines[i][next[i]].Item2.Size <= y + h || lines.Count == 0 && y <= lay.Top); next[i]++)
                         {
-                            if (!fill.IsEmpty) g.DrawRectangle(new XSolidBrush(XColor.FromArgb(fill.R, fill.G, fill.B)), x, y, cw, rowH);
-                            g.DrawRectangle(XPens.Gray, x, y, cw, rowH);
+                            lines.Add(cellLines[i][next[i]]);
+                            yy += cellLines[i][next[i]].Item2.Size * 1.2;
+                        }
+                        more |= next[i] < cellLines[i].Count;
+                        var fill = cells[i].CellFormat.Shading.BackgroundPatternColor;
+                        if (lay.Render) lay.Cur.Draw.Add(g =>
+                        {
+                            if (!fill.IsEmpty) g.DrawRectangle(new XSolidBrush(XColor.FromArgb(fill.R, fill.G, fill.B)), x, y, cw, h);
+                            g.DrawRectangle(XPens.Gray, x, y, cw, h);
                             double yy = y + 2;
                             foreach (var (s, f) in lines)
                             {
-                                if (yy + f.Size > y + rowH) break;
                                 g.DrawString(s, f, XBrushes.Black, x + 3, yy + f.Size);
                                 yy += f.Size * 1.2;
                             }
                         });
                     }
+                    lay.Y += h;
+                    rowH = cellLines.Select((l, i) => l.Skip(next[i]).Sum(c => c.Item2.Size * 1.2) + 4).Max();
+                    if (more) lay.NewPage();
                 }
-                lay.Y += rowH;
             }
         }
 

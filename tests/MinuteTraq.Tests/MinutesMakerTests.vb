@@ -133,6 +133,7 @@ Public Class MinutesMakerTests
         oResult.VoteResultID = -1
         oResult.MinutesItemTypeID = CByte(M2Common.MinutesItemType.Motion)
         oResult.VoteResultName = ClientSession.UniqueName("Carried")
+        oResult.MotionName = String.Empty ' as the vote results' editor makes a row
         oResult.VoteResultRoutingID = M2Common.VoteResultRouting.NoRerouting
         oResult.RequireVoteInfo = True
         ds.VoteResult.AddVoteResultRow(oResult)
@@ -140,9 +141,9 @@ Public Class MinutesMakerTests
     End Function
 
     ''' <summary>A meeting of a new group of four voters (its ID).</summary>
-    Private Shared Function MeetingOfFourVoters() As Integer
+    Private Shared Function MeetingOfFourVoters(Optional iTemplateSetID As Integer = 0) As Integer
         Dim ds As New M2Common.DB
-        Dim iMeeting = EditorFormsTests.AddMeetingOfNewGroup()
+        Dim iMeeting = EditorFormsTests.AddMeetingOfNewGroup(iTemplateSetID)
         For i = 1 To 4
             Dim oUser = ds.UserAccount.NewUserAccountRow
             oUser.UserLogin = ClientSession.UniqueName("voter")
@@ -859,6 +860,39 @@ Public Class MinutesMakerTests
 
         Assert.AreEqual(aVoters.First, oGrid.ActiveRow.Index, "Up goes back to the first voter.")
         Assert.Greater(oView.GetCellDisplayRectangle(oView.Columns("VoteID").Index, aVoters.First, False).Height, 0, "The first voter shows.")
+    End Sub
+
+    ''' <summary>A motion of five voters, voted, generated with its PDF and saved: the PDF the server keeps, as a second user opens it, holds every voter's row of the vote table.</summary>
+    <Test>
+    Public Sub TheKeptMinutesPdfHoldsEveryVotersRow()
+        Dim iResult = NewVoteResultAskingForVotes()
+        Dim oMinutes = OpenNewMinutes(MeetingOfFourVoters(NewTemplateSet(New Dictionary(Of M2Common.TemplateType, String) From {{M2Common.TemplateType.InsertMotion, "{MotionTable}"}})))
+        For Each sTool In {"MinutesAddRollCall", "MinutesFillAttendance", "MinutesTreeAllPresent", "MinutesAddMotion"}
+            ClientSession.ClickTool(oMinutes.tbForm, sTool)
+        Next
+        oMinutes.treeMain.Nodes(1).Selected = True
+        ClientSession.DoEvents()
+        oMinutes.cboVoteResultID.Value = iResult
+        ClientSession.DoEvents()
+        ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
+        Dim aVoters = oMinutes.dsMain.Attendance.Select(Function(a) a.FullName).ToArray()
+        GenerateText(oMinutes)
+        ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
+        Dim iMeeting = oMinutes.dsMain.Minutes.Single().MeetingID
+        oMinutes.Close(True)
+        ClientSession.RemoveLocalFiles()
+        Main.App.OpenMinutes(0, iMeeting)
+        ClientSession.DoEvents()
+        Dim sText = ""
+        Using oPdf = PdfSharp.Pdf.IO.PdfReader.Open(CStr(GetType(frmMinutes).GetProperty("WorkPath", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(Main.App.Minutes)), PdfSharp.Pdf.IO.PdfDocumentOpenMode.ReadOnly)
+            For Each oPage As PdfSharp.Pdf.PdfPage In oPdf.Pages
+                sText &= String.Concat(PdfSharp.Pdf.Content.ContentReader.ReadContent(oPage).OfType(Of PdfSharp.Pdf.Content.Objects.COperator)().SelectMany(Function(o) o.Operands.OfType(Of PdfSharp.Pdf.Content.Objects.CString)).Select(Function(c) c.Value & " "))
+            Next
+        End Using
+        Assert.AreEqual(5, aVoters.Length, "Five voters attend.")
+        For Each sVoter In aVoters
+            StringAssert.Contains(sVoter, sText, "The PDF holds the voter's row.")
+        Next
     End Sub
 
 End Class
