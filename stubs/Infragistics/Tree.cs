@@ -153,10 +153,12 @@ namespace Infragistics.Win.UltraWinTree
         {
             var coll = node.base_ParentCollection;
             if (coll == null || node == this) return;
-            // moved with no selection of others meanwhile: it stays selected (and active), with no selection event
+            // moved with no selection of others meanwhile: it stays selected (and active), with no selection event;
+            // it is unselected before it leaves (TreeView collapses a selected node it removes) and keeps its expansion
             bool active = base.IsSelected;
             node.Control.RemoveNodes(() =>
             {
+                if (active) Control.ActiveNode = null;
                 base.Remove();
                 int i = node.Index;
                 switch (pos)
@@ -174,7 +176,7 @@ namespace Infragistics.Win.UltraWinTree
         public void Reposition(TreeNodesCollection nodes, int index)
         {
             bool active = base.IsSelected;
-            Control.RemoveNodes(() => { base.Remove(); nodes.Insert(Math.Min(index, nodes.Count), this); if (active) Control.ActiveNode = this; });
+            Control.RemoveNodes(() => { if (active) Control.ActiveNode = null; base.Remove(); nodes.Insert(Math.Min(index, nodes.Count), this); if (active) Control.ActiveNode = this; });
         }
         internal TreeNodeCollection base_ParentCollection { get { return base.Parent != null ? base.Parent.Nodes : base.TreeView?.Nodes; } }
     }

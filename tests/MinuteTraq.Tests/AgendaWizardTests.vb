@@ -613,4 +613,43 @@ Public Class AgendaWizardTests
         Assert.AreEqual(0, oSaved.Select("Title = 'Statement'").Length)
     End Sub
 
+    ''' <summary>
+    ''' The node before an expanded section holding an item deleted by the tree's Delete > Yes: the section stands once, still
+    ''' expanded, and the saved agenda holds it no more. The tree is hidden and held in an update meanwhile, so that a node
+    ''' standing twice fails the test rather than looping in the tree's painting and EndUpdate.
+    ''' </summary>
+    <Test>
+    Public Sub TheNodeBeforeAnExpandedSectionDeletedLeavesTheSectionOnceAndIsGoneOnceSaved()
+        Dim iMeeting = ClientSession.AddMeeting(UniqueDay())
+        Dim ds = ClientSession.AddAgendaOfSections(iMeeting, {"Call to order", "Public comment", "Adjourn"})
+        Dim oSection = ds.AgendaItem.Cast(Of M2Common.DB_1_0.AgendaItemRow).Single(Function(r) r.Title = "Public comment")
+        Dim oItem = ds.AgendaItem.NewAgendaItemRow
+        oItem.AgendaID = oSection.AgendaID
+        oItem.ParentItemID = oSection.AgendaItemID
+        oItem.MinutesItemTypeID = M2Common.MinutesItemType.Statement
+        oItem.Title = "Speaker"
+        oItem.ItemNum = 1
+        ds.AgendaItem.AddAgendaItemRow(oItem)
+        Main.Data.AgendaUpdate(ds, False)
+        ClientSession.StartMessageWatch()
+        Main.App.OpenAgenda(0, iMeeting)
+        Dim frm As frmAgenda = Main.App.Agenda
+        ClientSession.DoEvents()
+        Dim aNodes = {frm.treeMain.Nodes(1), frm.treeMain.Nodes(2)}
+        aNodes(0).Expanded = True
+        frm.treeMain.Nodes(0).Selected = True
+        ClientSession.OnShown(Of frmPromptRemoveFromOutline)(Sub(f) f.cmdYes.PerformClick())
+        frm.treeMain.Hide()
+        frm.treeMain.BeginUpdate()
+        ClientSession.ClickTool(frm.tbForm, "AgendaTreeDelete")
+        CollectionAssert.AreEqual(aNodes, frm.treeMain.Nodes.Cast(Of Infragistics.Win.UltraWinTree.UltraTreeNode)().ToArray())
+        Assert.IsTrue(aNodes(0).Expanded, "The section stays expanded.")
+        frm.treeMain.EndUpdate()
+        frm.treeMain.Show()
+        ClientSession.ClickTool(frm.tbForm, "FileSave")
+        Dim oSaved = Main.Data.AgendaGet(0, iMeeting).AgendaItem
+        Assert.AreEqual(3, oSaved.Count)
+        Assert.AreEqual(0, oSaved.Select("Title = 'Call to order'").Length)
+    End Sub
+
 End Class
