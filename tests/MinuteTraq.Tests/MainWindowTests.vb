@@ -161,6 +161,7 @@ Public Class MainWindowTests
     Public Sub ViewMenuShowsAndHidesTheMediaEncoderPanel()
         ClientSession.StartMessageWatch()
         Dim oMain As frmMain = Main.App.MainForm
+        oMain.HideMediaControlPanel(False) ' as an earlier test may have left it
         ClientSession.ClickMenu(oMain, "View", "Media Encoder Panel")
         Assert.IsTrue(oMain.pnlTaskPane.Groups("MediatraqControl").Visible, "The panel shows.")
         ClientSession.ClickMenu(oMain, "View", "Media Encoder Panel")
@@ -171,10 +172,14 @@ Public Class MainWindowTests
     <Test>
     Public Sub MediaEncoderPanelPagesShowTheirControlsApart()
         Dim oMain As frmMain = Main.App.MainForm
+        oMain.HideMediaControlPanel(False)
         ClientSession.ClickMenu(oMain, "View", "Media Encoder Panel")
         Dim oHelper = DirectCast(Main.App.EncoderRemoteControl, EncoderRemoteControlHelper)
-        oHelper.PauseTimer()
-        ClientSession.DoEvents()
+        Do
+            oHelper.PauseTimer()
+            Threading.Thread.Sleep(1000)
+            ClientSession.DoEvents()
+        Loop While oHelper.IsTimerRunning
         ' The encoder as the server reports it (its polling paused).
         Dim oEncoder As New ElteVia.PresentationModels.MediaEncoderModels.EncoderRemoteControlView With {.ID = 1, .Name = "Chamber", .IsG2Encoder = True}
         Dim oField = GetType(EncoderRemoteControlHelper).GetField("mEncoder", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
