@@ -3,7 +3,7 @@
 // MediaEncoder and MediaRouting rows that the SOAP operations (MediaEncoderGet, MediaRoutingGet) read:
 //   GET  /api/Encoder/New?IsG1=   a new record (ID 0) with the MediaEncoder columns' defaults -> EncoderDetailModel
 //   GET  /api/Encoder/{id}        one encoder with its routing (404 when there is none) -> EncoderDetailModel
-//   GET  /api/Encoder             the encoders -> EncoderSummaryView[]
+//   GET  /api/Encoder             the encoders, with their device's status (ApiHandler.Recording.cs) -> EncoderSummaryView[]
 //   POST /api/Encoder/            (EncoderDetailModel) adds (ID 0) or changes an encoder and its routing -> EncoderDetailModel
 // The name is required and unique (400). Whether an encoder is of the second generation follows
 // its version (from 8.5 on, as DBExtensions.IsOldEncoder reads it); a new record takes the first
@@ -32,8 +32,9 @@ namespace MinuteTraqServer
             DB_1_0 db = c.Store.Db;
             string sAction = route.Count > 1 ? route[1] : "";
             int iEncoder;
+            JObject extras = EncoderExtras(c);
             if (verb == "GET" && sAction == "")
-                return Rows(db.MediaEncoder).OrderBy(r => (string)r["MediaEncoderName"]).Select(r => EncoderSummary(r)).ToList();
+                return Rows(db.MediaEncoder).OrderBy(r => (string)r["MediaEncoderName"]).Select(r => EncoderSummary(r, extras[Convert.ToString(r["MediaEncoderID"], CultureInfo.InvariantCulture)])).ToList();
             if (verb == "GET" && route.Count == 2 && sAction.Equals("New", StringComparison.OrdinalIgnoreCase))
                 return NewEncoder(db, string.Equals(context.Request.QueryString["IsG1"], "True", StringComparison.OrdinalIgnoreCase));
             if (verb == "GET" && route.Count == 2 && int.TryParse(sAction, NumberStyles.Integer, CultureInfo.InvariantCulture, out iEncoder))
@@ -73,15 +74,15 @@ namespace MinuteTraqServer
             };
         }
 
-        private static object EncoderSummary(DataRow r)
+        private static object EncoderSummary(DataRow r, JToken more)
         {
             return new
             {
                 ID = Convert.ToInt32(r["MediaEncoderID"]),
                 Name = r["MediaEncoderName"] as string,
-                Status = ToIntOrZero(r["Status"]),
+                Status = DeviceStatus(r).ToString(),
                 Preset = ToIntOrZero(r["MediaEncoderPresetID"]),
-                Abilities = Abilities(r, null),
+                Abilities = Abilities(r, more),
                 EncoderEventID = 0L,
                 Version = EncoderVersion(r).ToString(),
             };

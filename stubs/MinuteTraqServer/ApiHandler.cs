@@ -141,21 +141,13 @@ namespace MinuteTraqServer
             if (verb == "GET" && sController == "internal" && sAction.Equals("TallerioIntegration", StringComparison.OrdinalIgnoreCase) &&
                 route.Count == 3 && route[2].Equals("SyncHistory", StringComparison.OrdinalIgnoreCase))
                 return SyncHistory(context, db);
-            // A meeting's recording (the Minutes Maker's media view): the stand-in records no
-            // meetings, so there is none (null), as for a meeting nobody recorded.
-            if (verb == "GET" && sController == "media" && sAction.Equals("FromMeeting", StringComparison.OrdinalIgnoreCase) && route.Count == 3)
-                return null;
-            // The encoder best placed to record a meeting: the stand-in assigns no encoder to a meeting,
-            // so the summary names none (ID 0).
-            if (verb == "GET" && sController == "encoder" && sAction.Equals("BestForMeeting", StringComparison.OrdinalIgnoreCase) && route.Count == 3)
-                return new { ID = 0 };
             if (verb == "GET" && sController == "meeting" && sAction == "")
                 return MeetingList(context, db);
             if (verb == "GET" && sController == "meeting" && route.Count == 3 && route[2].Equals("Speakers", StringComparison.OrdinalIgnoreCase))
                 return Speakers(db, int.Parse(sAction, CultureInfo.InvariantCulture));
             if (verb == "POST" && sController == "meeting" && sAction.Equals("Speakers", StringComparison.OrdinalIgnoreCase))
                 return SaveSpeakers(context, c, db);
-            object more = RouteImports(context, c, verb, route) ?? RouteKiosk(context, c, verb, route) ?? RouteLegislativeFile(context, c, verb, route) ?? RouteAttachmentESignature(context, c, verb, route) ?? RouteEncoders(context, c, verb, route) ?? RouteTallerioIntegration(context, c, verb, route);
+            object more = RouteImports(context, c, verb, route) ?? RouteKiosk(context, c, verb, route) ?? RouteLegislativeFile(context, c, verb, route) ?? RouteAttachmentESignature(context, c, verb, route) ?? RouteEncoders(context, c, verb, route) ?? RouteRecording(context, c, verb, route) ?? RouteTallerioIntegration(context, c, verb, route);
             if (more != null) return more;
             throw new ApiException(404, verb + " " + context.Request.Path + " is not supported by the stand-in MinuteTraq server.");
         }
@@ -325,9 +317,10 @@ namespace MinuteTraqServer
 
         /// <summary>
         /// Meetings by Range (All, Recent = last 30 days, Upcoming, Past, or a range
-        /// "yyyy-M-d[-H-m-s]~yyyy-M-d[-H-m-s]") and Group (All or a department ID).
+        /// "yyyy-M-d[-H-m-s]~yyyy-M-d[-H-m-s]"; None, as the media panel asks: all) and Group (All or a
+        /// department ID); each as the view given makes it, else as 022's MeetingListItemModel.
         /// </summary>
-        private static object MeetingList(HttpContext context, DB_1_0 db)
+        private static object MeetingList(HttpContext context, DB_1_0 db, Func<DataRow, object> view = null)
         {
             string sRange = context.Request.QueryString["Range"] ?? "All";
             string sGroup = context.Request.QueryString["Group"] ?? "All";
@@ -338,7 +331,7 @@ namespace MinuteTraqServer
             DateTime today = DateTime.Today;
             switch (sRange.ToLowerInvariant())
             {
-                case "all": break;
+                case "all": case "none": break;
                 case "recent": dFrom = today.AddDays(-30); dTo = today.AddDays(1); fDescending = true; break;
                 case "upcoming": dFrom = today; break;
                 case "past": dTo = today; fDescending = true; break;
@@ -356,6 +349,7 @@ namespace MinuteTraqServer
                 return d >= dFrom && d < dTo && (iGroup == 0 || (m["DepartmentID"] != DBNull.Value && Convert.ToInt32(m["DepartmentID"]) == iGroup));
             });
             meetings = fDescending ? meetings.OrderByDescending(m => (DateTime)m["MeetingDate"]) : meetings.OrderBy(m => (DateTime)m["MeetingDate"]);
+            if (view != null) return meetings.Take(500).Select(view).ToList();
             return meetings.Take(500).Select(m =>
             {
                 DataRow dept = m["DepartmentID"] == DBNull.Value ? null : db.Department.Rows.Find(m["DepartmentID"]);

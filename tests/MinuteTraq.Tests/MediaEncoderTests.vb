@@ -156,4 +156,141 @@ Public Class MediaEncoderTests
         Assert.AreEqual("Standard", sPreset, "The editor's preset.")
     End Sub
 
+    ''' <summary>An encoder of the stand-in server, whose plain device is connected and idle.</summary>
+    Private Shared Function SavedEncoderID(sName As String) As Short
+        Dim ds As New M2Common.DB
+        Dim oEncoder = ds.MediaEncoder.NewMediaEncoderRow
+        oEncoder.MediaEncoderName = sName
+        oEncoder.IsEncoder = True
+        ds.MediaEncoder.AddMediaEncoderRow(oEncoder)
+        Return Main.Data.MediaEncoderUpdate(ds).MediaEncoder(0).MediaEncoderID
+    End Function
+
+    ''' <summary>A meeting of today (at a time of its own) on the server.</summary>
+    Private Shared Function TodaysMeetingID() As Integer
+        Return ClientSession.AddMeeting(Date.Today.AddHours(8).AddSeconds(New Random().Next(36000)))
+    End Function
+
+    ''' <summary>Lets the forms and the panel's server calls run until the condition holds (at most 20 seconds).</summary>
+    Private Shared Function Within(fnDone As Func(Of Boolean)) As Boolean
+        Dim dEnd = Date.Now.AddSeconds(20)
+        Do Until fnDone() OrElse Date.Now > dEnd
+            ClientSession.DoEvents()
+            Threading.Thread.Sleep(100)
+        Loop
+        Return fnDone()
+    End Function
+
+    ''' <summary>The main window's encoder panel shown with the encoder picked; its helper once the encoder is loaded.</summary>
+    Private Shared Function PanelOf(iEncoderID As Integer) As EncoderRemoteControlHelper
+        Main.App.LastSelectedMediaEncoderID = iEncoderID
+        Main.App.MainForm.ShowMediaControlPanel()
+        Dim oPanel = DirectCast(Main.App.EncoderRemoteControl, EncoderRemoteControlHelper)
+        Assert.IsTrue(Within(Function() oPanel.CurrentEncoder.ID = iEncoderID), "The panel loads the encoder picked.")
+        Return oPanel
+    End Function
+
+    ''' <summary>The panel recording the meeting on the encoder, started as the Start popup starts it.</summary>
+    Private Shared Function RecordingPanel(iEncoderID As Integer, iMeetingID As Integer) As EncoderRemoteControlHelper
+        Dim oPanel = PanelOf(iEncoderID)
+        oPanel.StartMediaEncoder(New MinuteTraqMisc.LookupModels.TypedLookup(iMeetingID, MinuteTraqMisc.Enums.M2Table.Meeting), False, MinuteTraqMisc.Enums.MediaEncoderPreset.Standard)
+        Assert.IsTrue(Within(Function() oPanel.CurrentEncoderStatus = MinuteTraqMisc.Enums.MediaEncoderStatus.ConnectedRecording), "The encoder reports that it records: " & oPanel.CurrentEncoderStatus.ToString)
+        Return oPanel
+    End Function
+
+    <Test>
+    Public Sub TheMediaPanelShowsThePickedEncoderAndOffersTodaysMeetingAndEventToRecord()
+        Dim sName = ClientSession.UniqueName("Chamber encoder")
+        Dim iEncoderID = SavedEncoderID(sName)
+        Dim iMeetingID = TodaysMeetingID()
+        Dim ds As New M2Common.DB
+        Dim oType = ds.MediaEventType.NewMediaEventTypeRow
+        oType.MediaEventTypeID = -1
+        oType.MediaEventTypeName = ClientSession.UniqueName("Town hall")
+        ds.MediaEventType.AddMediaEventTypeRow(oType)
+        Dim oEvent = ds.MediaEvent.NewMediaEventRow
+        oEvent.MediaEventTypeID = Main.Data.MediaEventTypeUpdate(ds).MediaEventType(0).MediaEventTypeID
+        oEvent.Title = ClientSession.UniqueName("Budget hearing")
+        oEvent.EventDate = Date.Today.AddHours(19)
+        ds.MediaEvent.AddMediaEventRow(oEvent)
+        Dim iEventID = Main.Data.MediaEventUpdate(ds).MediaEvent.Single(Function(e) e.Title = oEvent.Title).MediaEventID
+
+        Dim oPanel = PanelOf(iEncoderID)
+        Assert.IsTrue(Within(Function() Main.App.MainForm.pnlTaskPane.Groups("MediatraqControl").Text = sName & " »"),
+                      "The panel's header names the encoder picked: " & Main.App.MainForm.pnlTaskPane.Groups("MediatraqControl").Text)
+        Assert.IsTrue(Within(Function() oPanel.GetMeeting(iMeetingID) IsNot Nothing AndAlso oPanel.GetMediaEvent(iEventID) IsNot Nothing), "The panel loads today's meeting and event.")
+        Dim aMeetings As String() = Nothing, aEvents As String() = Nothing
+        ClientSession.OnShown(Of frmMediaEncoderPopup)(Sub(f)
+                                                          aMeetings = f.cboMeetingOrEvent.Items.Cast(Of Infragistics.Win.ValueListItem).Select(Function(i) CStr(i.DataValue)).ToArray
+                                                          f.optEvent.Checked = True
+                                                          aEvents = f.cboMeetingOrEvent.Items.Cast(Of Infragistics.Win.ValueListItem).Select(Function(i) CStr(i.DataValue)).ToArray
+                                                          f.cmdCancel.PerformClick()
+                                                      End Sub)
+        Main.App.MainForm.btnEncoderStart.PerformClick()
+        Main.App.MainForm.HideMediaControlPanel(False)
+
+        CollectionAssert.Contains(aMeetings, "M" & iMeetingID, "The Start popup offers today's meeting.")
+        CollectionAssert.Contains(aEvents, "E" & iEventID, "The Start popup offers today's media event.")
+    End Sub
+
+    <Test>
+    Public Sub StartFromThePanelRecordsTheMeetingOnTheEncoder()
+        Dim iEncoderID = SavedEncoderID(ClientSession.UniqueName("Annex encoder"))
+        Dim iMeetingID = TodaysMeetingID()
+        Dim oPanel = RecordingPanel(iEncoderID, iMeetingID)
+
+        Dim oMedia = Main.Data.MediaGet(0, iMeetingID, 0, False).Media.Single()
+        Assert.AreEqual(iEncoderID, oMedia.MediaEncoderID, "The server holds the meeting's media record, of the encoder.")
+        Assert.AreEqual(CByte(MediaStatus.Recording), oMedia.MediaStatusID)
+        oPanel.ReloadData()
+        Assert.IsTrue(Within(Function() oPanel.GetRecentMedia().Any(Function(m) m.ID = oMedia.MediaID AndAlso m.Status = MinuteTraqMisc.Enums.MediaStatus.Recording)),
+                      "The viewer's media menu lists the recording.")
+        oPanel.StopMediaEncoder(New Date(1, 1, 2), New Date(1, 1, 2))
+        Main.App.MainForm.HideMediaControlPanel(False)
+    End Sub
+
+    <Test>
+    Public Sub PauseResumeAndStopFromThePanelFollowTheRecording()
+        Dim iEncoderID = SavedEncoderID(ClientSession.UniqueName("Lobby encoder"))
+        Dim iMeetingID = TodaysMeetingID()
+        Dim oPanel = RecordingPanel(iEncoderID, iMeetingID)
+        Dim fnMediaStatus = Function() CType(Main.Data.MediaGet(0, iMeetingID, 0, False).Media.Single().MediaStatusID, MediaStatus)
+
+        ' The Pause button, then Resume (the pause and start toggle)
+        oPanel.SetPauseType(MinuteTraqMisc.Enums.PauseType.Pause)
+        oPanel.ChangeEncoderState()
+        Assert.IsTrue(Within(Function() oPanel.CurrentEncoderStatus = MinuteTraqMisc.Enums.MediaEncoderStatus.AutoPaused), "Pause pauses: " & oPanel.CurrentEncoderStatus.ToString)
+        Assert.AreEqual(MediaStatus.Paused, fnMediaStatus())
+        oPanel.ChangeEncoderState()
+        Assert.IsTrue(Within(Function() oPanel.CurrentEncoderStatus = MinuteTraqMisc.Enums.MediaEncoderStatus.ConnectedRecording), "Resume records again: " & oPanel.CurrentEncoderStatus.ToString)
+        Assert.AreEqual(MediaStatus.Recording, fnMediaStatus())
+        ' Stop, as the Stop button does once the user confirms it (frmMediaEncoderPopup.ShowForStop)
+        oPanel.StopMediaEncoder(New Date(1, 1, 2), New Date(1, 1, 2))
+        Assert.IsTrue(Within(Function() oPanel.CurrentEncoderStatus = MinuteTraqMisc.Enums.MediaEncoderStatus.ConnectedInactive), "Stop ends the recording: " & oPanel.CurrentEncoderStatus.ToString)
+        Main.App.MainForm.HideMediaControlPanel(False)
+        Assert.AreEqual(MediaStatus.Stopped, fnMediaStatus())
+    End Sub
+
+    <Test>
+    Public Sub APauseTheEncoderRefusesReachesThePanelsErrors()
+        Dim oPanel = PanelOf(SavedEncoderID(ClientSession.UniqueName("Idle encoder")))
+        oPanel.PauseMediaEncoder()
+        Threading.Thread.Sleep(1000)
+        oPanel.CheckServerForErrors()
+        Main.App.MainForm.HideMediaControlPanel(False)
+
+        Assert.IsTrue(Within(Function() oPanel.RecentEncoderErrors.Any(Function(e) e.Message.Contains("not recording"))), "The encoder's error is read back for the Errors button.")
+    End Sub
+
+    <Test>
+    Public Sub TheMeetingsRecordingStartIsKeptForTheMinutes()
+        Dim iMeetingID = TodaysMeetingID()
+        Dim dStart = Date.Today.AddHours(9).AddMilliseconds(250)
+        Main.App.EncoderRemoteControl.UpdateRecordingTimestampStart(iMeetingID, dStart, 1500)
+
+        Dim oMeeting = Main.Data.MeetingGet(iMeetingID, Nothing, Nothing, Nothing, 0).Meeting.Single()
+        Assert.AreEqual(dStart, oMeeting.TimestampStart)
+        Assert.AreEqual(1500, oMeeting.TimestampStartDelta)
+    End Sub
+
 End Class
