@@ -809,7 +809,9 @@ namespace Infragistics.Win.UltraWinGrid
         }
         public string ToolTipText { get; set; }
         public Activation Activation { get; set; }
-        public bool Hidden { get; set; }
+        bool hidden;
+        /// <summary>A hidden cell shows nothing and takes no edit (its row shown anew).</summary>
+        public bool Hidden { get { return hidden; } set { hidden = value; Row.Grid?.ApplyCellAppearance(this); } }
         public bool Selected { get; set; }
         public bool IsInEditMode { get { var dgv = Row.Grid?.View; return dgv != null && dgv.IsCurrentCellInEditMode && dgv.CurrentCell != null && Row.Grid.CellFor(dgv.CurrentCell) == this; } }
         public int SelStart { get; set; }

@@ -32,11 +32,14 @@ namespace Infragistics.Win.UltraWinGrid
         internal bool Unbound;
         internal void Resized() { OnResize(EventArgs.Empty); }
         /// <summary>Ctrl+click on a row: Mono's view, moving its binding manager to the row clicked, selects that row alone (its handler of the move
-        /// sees no Ctrl), which the click then toggles off; the rows selected before stay selected and the one clicked is toggled.</summary>
+        /// sees no Ctrl), which the click then toggles off; the rows selected before stay selected and the one clicked is toggled (in a single-select
+        /// grid it stays selected, as the real grid keeps it: a drag from it carried no row). A press gives the view the keyboard: after a dialog
+        /// opened amid a click (a refusal, a window) Mono left the view the active control with no focus, and the click set none.</summary>
         protected override void OnMouseDown(MouseEventArgs e)
         {
+            if (!ContainsFocus) Focus();
             int i = HitTest(e.X, e.Y).RowIndex;
-            var before = ModifierKeys == Keys.Control && MultiSelect && SelectionMode == DataGridViewSelectionMode.FullRowSelect && i >= 0 ? SelectedRows.Cast<DataGridViewRow>().Select(r => r.Index).ToList() : null;
+            var before = ModifierKeys == Keys.Control && SelectionMode == DataGridViewSelectionMode.FullRowSelect && i >= 0 ? (MultiSelect ? SelectedRows.Cast<DataGridViewRow>().Select(r => r.Index) : Enumerable.Empty<int>()).ToList() : null;
             base.OnMouseDown(e);
             if (before == null || i >= RowCount) return;
             foreach (var j in before) if (j != i && j < RowCount) Rows[j].Selected = true;
@@ -45,12 +48,13 @@ namespace Infragistics.Win.UltraWinGrid
         /// <summary>Escape ends an edit unsaved: Mono's view then drops its editor, which had the keyboard, and gives the keyboard to no control (its EndEdit gives it back to the view).
         /// A key the grid's KeyDown handled (ExcelArrowNavigation's move) is not taken again: Mono's OnKeyDown gives its view the key handled too.
         /// Up and Down move through the grid's Move, over the rows its filters hide (Mono's view, the row next to the current one hidden, went on down to
-        /// the next one shown, so Up stayed).</summary>
+        /// the next one shown, so Up stayed); so does Tab from cell to cell, over the hidden columns (Mono's went onto them, leaving no current row).</summary>
         protected override bool ProcessDataGridViewKey(KeyEventArgs e)
         {
             if (e.Handled) return true;
             bool f = e.KeyCode == Keys.Escape && IsCurrentCellInEditMode; int was = VerticalScrollBar.Value, from = CurrentCellAddress.Y;
-            bool r = (e.KeyData == Keys.Up || e.KeyData == Keys.Down) && Parent is UltraGridBase g ? g.PerformAction(e.KeyData == Keys.Up ? UltraGridAction.AboveCell : UltraGridAction.BelowCell) : base.ProcessDataGridViewKey(e);
+            bool r = (e.KeyData == Keys.Up || e.KeyData == Keys.Down) && Parent is UltraGridBase g ? g.PerformAction(e.KeyData == Keys.Up ? UltraGridAction.AboveCell : UltraGridAction.BelowCell)
+                : (e.KeyData & ~Keys.Shift) == Keys.Tab && !StandardTab && Parent is UltraGridBase t ? t.PerformAction(e.Shift ? UltraGridAction.PrevCellByTab : UltraGridAction.NextCellByTab) : base.ProcessDataGridViewKey(e);
             if (f) Focus();
             if (CurrentCellAddress.Y != from) BeginInvoke((Action)(() => { if (!IsDisposed) ShowCurrentRow(was); }));
             return r;
@@ -92,7 +96,8 @@ namespace Infragistics.Win.UltraWinGrid
         /// <summary>A value put into a cell types into its row; Mono's view, ending an edit, commits the cell's unchanged value too, which is none.</summary>
         protected override void OnCellValueChanged(DataGridViewCellEventArgs e) { if (!IsCurrentCellInEditMode || !Equals(this[e.ColumnIndex, e.RowIndex].Value, editValue)) (Parent as UltraGridBase)?.AddRowTyped(e.RowIndex); base.OnCellValueChanged(e); }
         object editValue;
-        protected override void OnCellBeginEdit(DataGridViewCellCancelEventArgs e) { editValue = this[e.ColumnIndex, e.RowIndex].Value; base.OnCellBeginEdit(e); }
+        /// <summary>An empty check box is its False: Mono's view commits the box's False into it (the add row's item left, not typed into).</summary>
+        protected override void OnCellBeginEdit(DataGridViewCellCancelEventArgs e) { var c = this[e.ColumnIndex, e.RowIndex]; editValue = c is DataGridViewCheckBoxCell && (c.Value == null || c.Value is DBNull) ? false : c.Value; base.OnCellBeginEdit(e); }
         /// <summary>A commit of the add row's item refused (its data error): Mono's view, ending the edit, then ends its binding manager's edit, which
         /// kept the item blank under the grid (a sorted list moved it and the view lost its current cell); the view has no binding manager (Unbound) until that is over.</summary>
         protected override void OnDataError(bool displayErrorDialogIfNoHandler, DataGridViewDataErrorEventArgs e) { base.OnDataError(displayErrorDialogIfNoHandler, e); if (e.Context == DataGridViewDataErrorContexts.Commit && (Parent as UltraGridBase)?.IsAddRowItem(e.RowIndex) == true) { Unbound = true; BeginInvoke((Action)(() => Unbound = false)); } }
@@ -643,8 +648,10 @@ namespace Infragistics.Win.UltraWinGrid
                 case UltraGridAction.UndoCell: return View.CancelEdit();
                 case UltraGridAction.BelowCell: case UltraGridAction.NextRow: return Move(cur, 1, 0);
                 case UltraGridAction.AboveCell: case UltraGridAction.PrevRow: return Move(cur, -1, 0);
-                case UltraGridAction.NextCell: case UltraGridAction.NextCellByTab: return Move(cur, 0, 1);
-                case UltraGridAction.PrevCell: case UltraGridAction.PrevCellByTab: return Move(cur, 0, -1);
+                case UltraGridAction.NextCell: return Move(cur, 0, 1);
+                case UltraGridAction.PrevCell: return Move(cur, 0, -1);
+                case UltraGridAction.NextCellByTab: return Move(cur, 0, 1, true);
+                case UltraGridAction.PrevCellByTab: return Move(cur, 0, -1, true);
                 case UltraGridAction.FirstRowInGrid: return rows != null && rows.Count > 0 && ActivateRow(rows[0]);
                 case UltraGridAction.LastRowInGrid: return rows != null && rows.Count > 0 && ActivateRow(rows[rows.Count - 1]);
                 case UltraGridAction.DeleteRows: foreach (var r in SelectedRowList()) r.Delete(false); return true;
@@ -653,7 +660,8 @@ namespace Infragistics.Win.UltraWinGrid
                 default: return false;
             }
         }
-        bool Move(DataGridViewCell cur, int dRow, int dCol)
+        /// <summary>Moves the current cell; by Tab (wrap) past a row's last or first shown cell, onto the next or previous row's first or last.</summary>
+        bool Move(DataGridViewCell cur, int dRow, int dCol, bool wrap = false)
         {
             if (cur == null) return false;
             int r = cur.RowIndex + dRow, c = cur.ColumnIndex;
@@ -661,6 +669,7 @@ namespace Infragistics.Win.UltraWinGrid
             {
                 var cols = View.Columns.Cast<DataGridViewColumn>().Where(x => x.Visible).OrderBy(x => x.DisplayIndex).ToList();
                 int at = cols.FindIndex(x => x.Index == c) + dCol;
+                if ((at < 0 || at >= cols.Count) && wrap && cols.Count > 0) { at = at < 0 ? cols.Count - 1 : 0; r += dRow = dCol; }
                 if (at < 0 || at >= cols.Count) return false;
                 c = cols[at].Index;
             }
@@ -789,7 +798,7 @@ namespace Infragistics.Win.UltraWinGrid
             v.CellBeginEdit += (s, e) =>
             {
                 var c = CellFor(v[e.ColumnIndex, e.RowIndex]);
-                if (c != null && (c.Activation == Activation.NoEdit || c.Activation == Activation.Disabled || c.Row.Activation == Activation.NoEdit || c.Row.Activation == Activation.Disabled)) { e.Cancel = true; return; }
+                if (c != null && (c.Hidden || c.Activation == Activation.NoEdit || c.Activation == Activation.Disabled || c.Row.Activation == Activation.NoEdit || c.Row.Activation == Activation.Disabled)) { e.Cancel = true; return; }
                 var a = new CancelEventArgs(); BeforeEnterEditMode?.Invoke(this, a); e.Cancel = a.Cancel;
                 if (!a.Cancel) AfterEnterEditMode?.Invoke(this, EventArgs.Empty);
             };
@@ -802,8 +811,9 @@ namespace Infragistics.Win.UltraWinGrid
                 { var b = new BeforeCellUpdateEventArgs(c, e.FormattedValue); BeforeCellUpdate?.Invoke(this, b); if (b.Cancel) { v.CancelEdit(); } }
             };
             v.CellEndEdit += (s, e) => AfterExitEditMode?.Invoke(this, EventArgs.Empty);
-            // the value typed into a cell of an unbound column, which the view keeps in its own cell, is the row's value of that column
-            v.CellValueChanged += (s, e) => { if (e.RowIndex >= 0 && e.ColumnIndex >= 0) { var c = CellFor(v[e.ColumnIndex, e.RowIndex]); if (c != null && c.Column.IsUnbound) c.Value = v[e.ColumnIndex, e.RowIndex].Value; if (c != null) AfterCellUpdate?.Invoke(this, new CellEventArgs(c)); } };
+            // the value typed into a cell of an unbound column, which the view keeps in its own cell, is the row's value of that column; the add row's
+            // item, apart from its table until kept, tells no change of its list: its row is initialized anew here, as a row is on a change of its data
+            v.CellValueChanged += (s, e) => { if (e.RowIndex >= 0 && e.ColumnIndex >= 0) { var c = CellFor(v[e.ColumnIndex, e.RowIndex]); if (c != null && c.Column.IsUnbound) c.Value = v[e.ColumnIndex, e.RowIndex].Value; if (c != null) AfterCellUpdate?.Invoke(this, new CellEventArgs(c)); if (c != null && IsAddRowItem(e.RowIndex)) FireInitializeRow(c.Row, true); } };
             v.CurrentCellDirtyStateChanged += (s, e) => { if (v.IsCurrentCellDirty) { var c = ActiveCell; if (c != null) CellChange?.Invoke(this, new CellEventArgs(c)); if (v.CurrentCell is DataGridViewCheckBoxCell) v.CommitEdit(DataGridViewDataErrorContexts.Commit); } };
             v.RowValidated += (s, e) => { var r = RowForViewIndex(e.RowIndex); if (r != null && r.DataChanged) AfterRowUpdate?.Invoke(this, new RowEventArgs(r)); };
             v.UserDeletingRow += (s, e) =>
@@ -825,6 +835,8 @@ namespace Infragistics.Win.UltraWinGrid
             };
             v.Scroll += (s, e) => { if (e.ScrollOrientation == ScrollOrientation.VerticalScroll) AfterRowRegionScroll?.Invoke(this, new RowScrollRegionEventArgs(ActiveRowScrollRegion)); };
             v.CellFormatting += View_CellFormatting;
+            // a hidden cell shows its row's background alone
+            v.CellPainting += (s, e) => { var r = RowForViewIndex(e.RowIndex); var c = e.ColumnIndex >= 0 ? ColumnFor(v.Columns[e.ColumnIndex]) : null; if (r != null && c != null && r.Cells[c].Hidden) { e.Paint(e.ClipBounds, e.PaintParts & ~DataGridViewPaintParts.ContentForeground); e.Handled = true; } };
         }
 
         void View_CellFormatting(object sender, DataGridViewCellFormattingEventArgs e)

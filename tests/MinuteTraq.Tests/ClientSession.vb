@@ -178,12 +178,14 @@ Public Module ClientSession
     ''' <summary>
     ''' A drag of the mouse from one point of the screen to another as real X input (the left button pressed there, the mouse moved
     ''' in steps and released), sent from a thread of its own while the forms' messages are handled here (a drag's own message loop
-    ''' runs amid them until the release), then for the time given.
+    ''' runs amid them until the release), then for the time given (fControl: with Ctrl held down).
     ''' </summary>
-    Public Sub DragScreen(oFrom As Point, oTo As Point, iThenMilliseconds As Integer)
+    Public Sub DragScreen(oFrom As Point, oTo As Point, iThenMilliseconds As Integer, Optional fControl As Boolean = False)
         If mpDisplay = IntPtr.Zero Then mpDisplay = XOpenDisplay(IntPtr.Zero)
+        Dim iControl As UInteger = XKeysymToKeycode(mpDisplay, XStringToKeysym("Control_L"))
         Dim oMouse As New Threading.Thread(Sub()
                                                XTestFakeMotionEvent(mpDisplay, -1, oFrom.X, oFrom.Y, 0)
+                                               If fControl Then XTestFakeKeyEvent(mpDisplay, iControl, 1, 0)
                                                XTestFakeButtonEvent(mpDisplay, 1, 1, 0)
                                                For i = 1 To 12
                                                    XFlush(mpDisplay)
@@ -193,6 +195,7 @@ Public Module ClientSession
                                                XFlush(mpDisplay)
                                                Threading.Thread.Sleep(500)
                                                XTestFakeButtonEvent(mpDisplay, 1, 0, 0)
+                                               If fControl Then XTestFakeKeyEvent(mpDisplay, iControl, 0, 0)
                                                XFlush(mpDisplay)
                                            End Sub)
         oMouse.Start()

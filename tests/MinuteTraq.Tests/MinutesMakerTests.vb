@@ -861,4 +861,25 @@ Public Class MinutesMakerTests
         Assert.Greater(oView.GetCellDisplayRectangle(oView.Columns("VoteID").Index, aVoters.First, False).Height, 0, "The first voter shows.")
     End Sub
 
+    ''' <summary>Files' rows in the Legislative Files list dragged onto the outline's section (real X input), the first clicked before it is pressed, the second pressed with Ctrl held down: both go into the section, and the saved minutes hold them.</summary>
+    <Test>
+    Public Sub FileRowsClickedOrPressedWithCtrlThenDraggedGoIntoTheSection()
+        Dim iMeeting = ClientSession.AddMeeting(New Date(2300, 1, 1).AddDays(New Random(Guid.NewGuid.GetHashCode).Next(1, 300000)).AddHours(18))
+        Dim iType = ClientSession.NewLegiFileType()
+        Dim aFiles = {"Parks levy", "Road repair"}.Select(Function(s) LegislativeFileTests.AddFile(s, iMeeting, 0, iType, M2Common.ResolutionStatus.Submitted)).ToArray()
+        Dim oMinutes = OpenNewMinutes(iMeeting)
+        ClientSession.ClickTool(oMinutes.tbForm, "MinutesTreeNewSection")
+        oMinutes.treeMain.Nodes(0).EndEdit(False)
+        oMinutes.tabDetails.Tabs("Resolutions").Selected = True
+        Dim oView = oMinutes.gridResolutions.Controls.OfType(Of DataGridView).Single
+        For Each iFile In aFiles
+            Dim oRow = oView.GetRowDisplayRectangle(MTCUtil.InfragisticsUtil.Grid_FindRow(oMinutes.gridResolutions, "ResolutionID", CStr(iFile)).Index, True)
+            Dim oFrom = oView.PointToScreen(New Point(oRow.X + 40, oRow.Y + oRow.Height \ 2)), oNode = oMinutes.treeMain.Nodes(0).Bounds
+            If iFile = aFiles(0) Then ClientSession.ClickScreen(oFrom, 300)
+            ClientSession.DragScreen(oFrom, oMinutes.treeMain.PointToScreen(New Point(oNode.X + 10, oNode.Y + 8)), 500, iFile = aFiles(1))
+        Next
+        ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
+        CollectionAssert.AreEquivalent(aFiles, Main.Data.MinutesGet(0, iMeeting).MinutesItem.Cast(Of M2Common.DB_1_0.MinutesItemRow).Where(Function(i) Not i.IsParentItemIDNull).Select(Function(i) i.ResolutionID).ToArray())
+    End Sub
+
 End Class

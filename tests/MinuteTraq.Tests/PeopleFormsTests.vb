@@ -445,4 +445,82 @@ Public Class PeopleFormsTests
         Dim iListID As Integer = Main.Data.DistributionListGet().DistributionList.Single(Function(r) r.DistributionListName = sName).DistributionListID
         CollectionAssert.AreEquivalent({aIDs(0), aIDs(2)}, Main.Data.DistributionListGet(iListID).DistributionListRecipient.Where(Function(r) r.DistributionListID = iListID).Select(Function(r) r.RecipientID).ToArray)
     End Sub
+
+    ''' <summary>Clicks the cell of a grid's row (a row of the view, its add row too) as real X input.</summary>
+    Private Shared Sub ClickCellOnScreen(ByVal oGrid As Infragistics.Win.UltraWinGrid.UltraGrid, ByVal iRow As Integer, ByVal sColumn As String)
+        Dim oView = oGrid.Controls.OfType(Of DataGridView).Single
+        Dim oCell = oView.GetCellDisplayRectangle(oView.Columns(sColumn).Index, iRow, False)
+        ClientSession.ClickScreen(oView.PointToScreen(New Point(oCell.X + oCell.Width \ 2, oCell.Y + oCell.Height \ 2)), 500)
+    End Sub
+
+    ''' <summary>
+    ''' A user's Departments (real X input): Public Works (no meeting group) typed into the add row, then a click on its Voter (hidden) is
+    ''' no refusal and ticks nothing; its Prime clicked, Down into the add row makes a blank row, and a click on the add row below stays in
+    ''' that row, where Planning Commission is typed. OK saves the three departments, Public Works the prime one and no voter.
+    ''' </summary>
+    <Test>
+    Public Sub ANonMeetingGroupsVoterTakesNoClickAndTheAddRowClickedAfterDownStaysInTheBlankRow()
+        Dim sLogin As String = NewUser("Start-9q")
+        Dim iUserID = Main.Data.UserAccountGet(0).UserAccount.Single(Function(u) u.UserLogin = sLogin).UserID
+        Dim ds As New M2Common.DB
+        ds.UserDepartment.AddUserDepartmentRow(ds.UserDepartment.NewUserDepartmentRow)
+        ds.UserDepartment.Last.UserID = iUserID
+        ds.UserDepartment.Last.DepartmentID = ClientSession.MeetingGroupID()
+        ds.UserDepartment.Last.Prime = False
+        Main.Data.UserAccountUpdate(ds)
+        Main.App.OpenUserAccount(iUserID)
+        Dim oEditor = ClientSession.OpenedForm(Of frmUserAccount)()
+        oEditor.tabMain.Tabs("tabPermissions").Selected = True
+        ClientSession.DoEvents()
+        Dim oGrid = oEditor.gridUserDepartment
+        Dim oView = oGrid.Controls.OfType(Of DataGridView).Single
+        Dim oWorks = Main.Data.Cache.Department.Cast(Of M2Common.DB_1_0.DepartmentRow).First(Function(d) Not d.MeetingGroup)
+        Dim oPlanning = Main.Data.Cache.Department.Cast(Of M2Common.DB_1_0.DepartmentRow).First(Function(d) d.MeetingGroup AndAlso d.DepartmentID <> ClientSession.MeetingGroupID())
+        Dim oBoxes = ClientSession.AnswerMessageBoxes(DialogResult.OK)
+        ClickCellOnScreen(oGrid, oView.NewRowIndex, "DepartmentID")
+        oGrid.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.EnterEditMode)
+        oView.EditingControl.Text = oWorks.DepartmentName
+        ClickCellOnScreen(oGrid, 1, "Voter")
+        ClickCellOnScreen(oGrid, 1, "Prime")
+        ClientSession.PressKeys(500, "Down")
+        ClickCellOnScreen(oGrid, oView.NewRowIndex, "DepartmentID")
+        Assert.AreEqual(3, oGrid.Rows.Count, "The click on the add row stays in the blank row Down made.")
+        oGrid.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.EnterEditMode)
+        oView.EditingControl.Text = oPlanning.DepartmentName
+        oEditor.cmdOK.PerformClick()
+        ClientSession.DoEvents()
+
+        CollectionAssert.IsEmpty(oBoxes, "No refusal.")
+        Dim oSaved = Main.Data.UserAccountGet(iUserID).UserDepartment.Cast(Of M2Common.DB_1_0.UserDepartmentRow).ToArray()
+        CollectionAssert.AreEquivalent({ClientSession.MeetingGroupID(), oWorks.DepartmentID, oPlanning.DepartmentID}, oSaved.Select(Function(d) d.DepartmentID).ToArray())
+        Dim oWorksSaved = oSaved.Single(Function(d) d.DepartmentID = oWorks.DepartmentID)
+        Assert.IsTrue(oWorksSaved.Prime AndAlso Not oWorksSaved.Voter, "Public Works is the prime department, no voter.")
+    End Sub
+
+    ''' <summary>Select Recipients (a distribution list's Select...): a click on the first recipient's first cell, Tab through its last shown cell onto the next recipient, then Down onto the third (real X keys): the third is picked and saved with the list.</summary>
+    <Test>
+    Public Sub TabThroughARecipientsLastCellThenDownPicksTheRecipientBelow()
+        Dim sName = ClientSession.UniqueName("Tabbed")
+        Dim aIDs = {NewRecipient(sName & " A"), NewRecipient(sName & " B"), NewRecipient(sName & " C")}
+        Main.App.OpenDistributionList(0)
+        Dim oEditor = ClientSession.OpenedForm(Of frmDistributionList)()
+        oEditor.txtDistributionListName.Text = sName
+        ClientSession.OnShown(Of frmSelectRecipients)(Sub(f)
+                                                          f.txtFind.Text = sName
+                                                          f.cmdFind.PerformClick()
+                                                          Dim aShown = f.gridMain.Controls.OfType(Of DataGridView).Single.Columns.Cast(Of DataGridViewColumn).Where(Function(c) c.Visible).ToArray()
+                                                          ClickCellOnScreen(f.gridMain, 0, aShown.OrderBy(Function(c) c.DisplayIndex).First.Name)
+                                                          ClientSession.PressKeys(1000, aShown.Select(Function(c) "Tab").ToArray())
+                                                          ClientSession.DoEvents()
+                                                          ClientSession.PressKeys(1000, "Down")
+                                                          ClientSession.DoEvents()
+                                                          f.cmdOK.PerformClick()
+                                                      End Sub)
+        oEditor.cmdAddRecipients.PerformClick()
+        oEditor.cmdOK.PerformClick()
+        ClientSession.DoEvents()
+
+        Dim iListID As Integer = Main.Data.DistributionListGet().DistributionList.Single(Function(r) r.DistributionListName = sName).DistributionListID
+        CollectionAssert.AreEqual({aIDs(2)}, Main.Data.DistributionListGet(iListID).DistributionListRecipient.Where(Function(r) r.DistributionListID = iListID).Select(Function(r) r.RecipientID).ToArray)
+    End Sub
 End Class

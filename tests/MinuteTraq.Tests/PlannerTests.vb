@@ -240,4 +240,28 @@ Public Class PlannerTests
         ClientSession.CloseOpenForms()
     End Sub
 
+    ''' <summary>A click on a file's meeting cell opens its Work Item window, closed with Cancel; then a click on the second file's row and Up (real X input): Up takes the planner to the first file.</summary>
+    <Test>
+    Public Sub UpAfterAClickThatFollowsTheWorkItemWindowMovesInThePlanner()
+        Dim sTitle = "Planned " & Guid.NewGuid.ToString
+        AddResolution(sTitle)
+        AddResolution(sTitle)
+        Dim iMeeting = ClientSession.AddMeeting(Today.AddDays(10).AddMinutes(New Random(Guid.NewGuid.GetHashCode).Next(1, 1400)))
+        Main.App.OpenPlanner(0)
+        Dim frm As frmPlanner = Main.App.Planner
+        ClientSession.DoEvents()
+        frm.cboMeetingGroups.Value = Nothing
+        frm.cboMeetingGroups.ParseAndValidate()
+        frm.txtText.Text = sTitle
+        ClickOn(frm.cmdRefresh)
+        Dim oView = frm.gridMain.Controls.OfType(Of DataGridView).Single
+        ClientSession.OnShown(Of frmWorkItem)(Sub(f) f.cmdCancel.PerformClick())
+        For Each oCell In {oView.GetCellDisplayRectangle(oView.Columns("MeetingID-" & iMeeting).Index, 0, False), oView.GetCellDisplayRectangle(oView.Columns.Cast(Of DataGridViewColumn).Where(Function(c) c.Visible).OrderBy(Function(c) c.DisplayIndex).First.Index, 1, False)}
+            ClientSession.ClickScreen(oView.PointToScreen(New Point(oCell.X + oCell.Width \ 2, oCell.Y + oCell.Height \ 2)), 1000)
+        Next
+        ClientSession.PressKeys(1000, "Up")
+        Assert.AreEqual(0, frm.gridMain.ActiveRow.Index, "Up moves to the first file.")
+        frm.Close()
+    End Sub
+
 End Class
