@@ -448,6 +448,7 @@ Partial Public Class frmResolution
 
     Private Sub gridResolutionBudgetLine_AfterRowInsert(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.RowEventArgs) Handles gridResolutionBudgetLine.AfterRowInsert
         frmDiagnosticConsole.AddLine("gridResolutionBudgetLine_AfterRowInsert")
+        e.Row.Cells("LineNum").Value = Nz(dsMain.ResolutionBudgetLine.Compute("MAX(LineNum)", "ResolutionID=" & moRecord.ResolutionID), 0) + 1
         ResizeResolutionBudgetLineGrid()
     End Sub
 

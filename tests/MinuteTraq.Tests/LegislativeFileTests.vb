@@ -1142,4 +1142,21 @@ Public Class LegislativeFileTests
         Assert.AreEqual("Parks levy", Main.Data.ResolutionGet(iID).Resolution.FindByResolutionID(iID).ShortTitle, String.Join(" | ", oBoxes))
     End Sub
 
+    ''' <summary>A line typed into a file's budget grid below its saved line (real X keys), then Save: the lines are stored and shown in the order typed.</summary>
+    <Test>
+    Public Sub ABudgetLineTypedIntoTheAddRowIsStoredAndShownAfterTheLineAbove()
+        Dim oBoxes = ClientSession.AnswerMessageBoxes(DialogResult.OK)
+        Dim aSources As M2Common.DB_1_0.BudgetSourceRow() = Nothing, iID As Long
+        Dim frm = OpenedFileWithABudgetLine(aSources, iID)
+        ClientSession.ClickCell(frm.gridResolutionBudgetLine, 0, "Amount")
+        ClientSession.PressKeys(500, "Down", "2", "5", "0", "Tab", "1", "slash", "5", "slash", "2", "0", "2", "7")
+        ClientSession.ClickCell(frm.gridResolutionBudgetLine, 1, "BudgetSourceID")
+        Dim oView = frm.gridResolutionBudgetLine.Controls.OfType(Of DataGridView).Single
+        oView.EditingControl.Text = aSources(1).AccountNum & " · " & aSources(1).BudgetSourceName
+        ClientSession.ClickTool(frm, frm.tbForm, "FileSave")
+
+        Assert.AreEqual({500D, 250D}, Main.Data.ResolutionGet(iID).ResolutionBudgetLine.OrderBy(Function(l) l.LineNum).Select(Function(l) l.Amount).ToArray(), String.Join(" | ", oBoxes))
+        Assert.AreEqual({500D, 250D}, {0, 1}.Select(Function(i) CDec(oView.Rows(i).Cells("Amount").Value)).ToArray(), "Shown in the order typed.")
+    End Sub
+
 End Class
