@@ -213,11 +213,14 @@ Public Class GPEncoderRemoteControlUI
                 Dim camName = kvp.Value & GPEncoderRemoteControlUI.CArrowChar
 
                 mEncoderContextMenu.MenuItems.Add(camName, Sub()
-                                                               ' Changes only the selection and header text. The
-                                                               ' status shown still belongs to the chosen event.
+                                                               ' The encoder picked shows its own live event and
+                                                               ' status (none while it records nothing).
                                                                mCurrentlySelectedCameraID = camID
+                                                               SetChosenEvent(Nothing)
+                                                               SetEncoderStatus(Nothing)
 
                                                                Group.Text = camName
+                                                               RefreshEncoderListAsync()
                                                            End Sub)
             Next
 
@@ -517,7 +520,7 @@ Public Class GPEncoderRemoteControlUI
     End Sub
     ''' <summary>
     ''' Duplicate IDs keep the first encoder. An existing selection survives the reload; otherwise
-    ''' the first key is selected.
+    ''' the live event's encoder, else the first key, is selected.
     ''' </summary>
     Private Sub RefreshWorkerDoWork(ByVal sender As Object, ByVal e As DoWorkEventArgs)
         ConnectGPClient()
@@ -534,24 +537,25 @@ Public Class GPEncoderRemoteControlUI
                 End If
             Next
 
+            ' below uses moGPClient - a class variable - unguardedly in the background thread
+            GetLiveEvent()
+
             If Me.mCurrentlySelectedCameraID Is Nothing AndAlso mCameras.Any() Then
                 ' get first camera - if any
                 mCurrentlySelectedCameraID = mCameras.First().Key
             End If
-
-            ' below uses moGPClient - a class variable - unguardedly in the background thread
-            GetLiveEvent()
         End SyncLock
     End Sub
 
     ' MT-540 enforcing a single streamURL
     Public Sub GetLiveEvent()
-        ' Takes only the first running event whose status is not 5, and only while no event is
-        ' chosen, so a chosen event is never replaced. Once an event is chosen, every later reload
-        ' clears the stream URL, and the viewer is not opened again.
+        ' Takes only the first running event (of the picked encoder, once one is picked) whose
+        ' status is not 5, and only while no event is chosen, so a chosen event is never replaced.
+        ' Once an event is chosen, every later reload clears the stream URL, and the viewer is not
+        ' opened again.
         Dim events = moGPClient.GetAllEvents()
         For Each ev In events
-            If moGPClient IsNot Nothing AndAlso moChosenEvent Is Nothing AndAlso ev.Status = "Running" Then
+            If moGPClient IsNot Nothing AndAlso moChosenEvent Is Nothing AndAlso ev.Status = "Running" AndAlso (mCurrentlySelectedCameraID Is Nothing OrElse ev.CameraID = mCurrentlySelectedCameraID) Then
 
                 Dim encoderStatus As DTO.GPEncoderStatus = moGPClient.GetEncoderStatusAPI(ev.UID)
 
@@ -566,7 +570,8 @@ Public Class GPEncoderRemoteControlUI
                     tempEv.SetAttributeValue("Name", ev.Name)
                     SetChosenEvent(New DTO.GPMeetingListItem(tempEv))
                     SetEncoderStatus(encoderStatus)
-                    RefreshDisplay()
+                    ' On the reload's worker the controls are not touched: OnRefreshWorkerComplete shows it.
+                    If Not mForm.InvokeRequired Then RefreshDisplay()
                     streamURL = moGPClient.GetMeetingStreamURL(ev.UID) ' HTTP
                     mForm.StreamURL = streamURL
                     Exit Sub ' just want to fetch the first encoder state - avoid manipulating the streamURL

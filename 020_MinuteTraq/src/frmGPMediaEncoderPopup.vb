@@ -467,7 +467,7 @@ Public Class frmGPMediaEncoderPopup
 
             btnStart.Enabled = (moChosenEvent IsNot Nothing)
             btnStart.Visible = True
-         ElseIf moLastEncoderStatus.EncoderStatus = GPEncoderStatus.EncoderState.Mixed OrElse moLastEncoderStatus.EncoderStatus = GPEncoderStatus.EncoderState.Recording Then
+         ElseIf moLastEncoderStatus.EncoderStatus = GPEncoderStatus.EncoderState.Mixed OrElse moLastEncoderStatus.EncoderStatus = GPEncoderStatus.EncoderState.Recording OrElse moLastEncoderStatus.EncoderStatus = GPEncoderStatus.EncoderState.Paused Then
             btnStart.Enabled = False
             btnStart.Visible = False
             cboEvent.Enabled = False
@@ -650,6 +650,7 @@ Public Class frmGPMediaEncoderPopup
             Dim elmt = New XElement("chosenEvent")
             elmt.SetAttributeValue("ID", moChosenEvent.UID)
             elmt.SetAttributeValue("Name", moChosenEvent.Name)
+            moLoadedEventList.Clear() ' the choice replaces an earlier one (LastLoadedEvent is the first)
             If moLoadedEventList.ContainsKey(moChosenEvent.UID) Then
                moLoadedEventList(moChosenEvent.UID) = New GPMeetingListItem(elmt)
             Else

@@ -363,6 +363,7 @@ namespace Infragistics.Win.UltraWinEditors
             }
             set
             {
+                int before = combo.SelectedIndex;
                 syncing = true;
                 try
                 {
@@ -375,6 +376,7 @@ namespace Infragistics.Win.UltraWinEditors
                     }
                 }
                 finally { syncing = false; }
+                if (combo.SelectedIndex != before) OnSelectionChanged(EventArgs.Empty); // the item set picks it, as a click does
                 RaiseValueChangedIfNew();
             }
         }

@@ -333,13 +333,14 @@ namespace Infragistics.Win.UltraWinExplorerBar
                 if (!g.Visible) continue;
                 var grp = g;
                 var head = new LinkLabel { Text = g.Text ?? g.Key, Location = new Point(4, y), AutoSize = false, Width = Math.Max(20, ClientSize.Width - 8), Height = 22, Font = new Font(Font, FontStyle.Bold), LinkBehavior = LinkBehavior.HoverUnderline };
-                head.Click += (s, e) =>
+                // once the click's mouse-up is done: what the click does may build the headers anew, disposing this one
+                head.Click += (s, e) => BeginInvoke((Action)(() =>
                 {
                     GroupClick?.Invoke(this, new GroupEventArgs(grp));
                     var a = new CancelableGroupEventArgs(grp);
                     if (grp.Expanded) GroupCollapsing?.Invoke(this, a); else GroupExpanding?.Invoke(this, a);
                     if (!a.Cancel) grp.Expanded = !grp.Expanded;
-                };
+                }));
                 g.header = head;
                 Controls.Add(head);
                 y += head.Height;

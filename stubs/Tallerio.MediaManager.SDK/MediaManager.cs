@@ -40,6 +40,7 @@ namespace Tallerio.MediaManager.SDK
             if (string.IsNullOrEmpty(key)) throw new ArgumentException("No key given.", "key");
             Server = server;
             _store = MediaStore.ForServer(server);
+            PlatformApi.Register(server);
         }
 
         public void Disconnect()
@@ -76,6 +77,7 @@ namespace Tallerio.MediaManager.SDK
                     ClassName = className,
                     Priority = priority
                 });
+                store.Save();
             }
         }
 
@@ -90,6 +92,7 @@ namespace Tallerio.MediaManager.SDK
                 stored.ID = store.NextID();
                 stored.UID = Guid.NewGuid().ToString();
                 store.Events.Add(stored);
+                store.Save();
                 return stored.ID;
             }
         }
@@ -132,6 +135,7 @@ namespace Tallerio.MediaManager.SDK
                 var stored = ev.Copy();
                 stored.UID = store.Events[index].UID;
                 store.Events[index] = stored;
+                store.Save();
             }
         }
 
@@ -149,6 +153,7 @@ namespace Tallerio.MediaManager.SDK
                     Contents = doc.FileContents ?? new byte[0]
                 };
                 ev.AgendaFile = fileName;
+                store.Save();
             }
         }
 
@@ -206,6 +211,7 @@ namespace Tallerio.MediaManager.SDK
                 stored.FileName = store.Clips[index].FileName;
                 stored.MinutesFile = store.Clips[index].MinutesFile;
                 store.Clips[index] = stored;
+                store.Save();
             }
         }
 
@@ -245,6 +251,7 @@ namespace Tallerio.MediaManager.SDK
                     Contents = contents ?? new byte[0]
                 });
                 clip.MinutesFile = FileName(minutesName, extension);
+                store.Save();
             }
         }
 
@@ -273,6 +280,7 @@ namespace Tallerio.MediaManager.SDK
                     var last = store.MinutesDocuments.LastOrDefault(x => x.ClipID == removed.ClipID);
                     clip.MinutesFile = last == null ? null : FileName(last.Data.Name, last.Extension);
                 }
+                store.Save();
             }
         }
 
@@ -288,6 +296,7 @@ namespace Tallerio.MediaManager.SDK
                 var stored = folder.Copy();
                 stored.ID = store.NextID();
                 store.Folders.Add(stored);
+                store.Save();
                 return stored.ID;
             }
         }
@@ -309,6 +318,7 @@ namespace Tallerio.MediaManager.SDK
                 var stored = camera.Copy();
                 stored.ID = store.NextID();
                 store.Cameras.Add(stored);
+                store.Save();
                 return stored.ID;
             }
         }
@@ -328,6 +338,7 @@ namespace Tallerio.MediaManager.SDK
             lock (store.Sync)
             {
                 store.Cameras[IndexOf(store.Cameras, x => x.ID == camera.ID, "Camera", camera.ID)] = camera.Copy();
+                store.Save();
             }
         }
 
@@ -382,6 +393,7 @@ namespace Tallerio.MediaManager.SDK
 
             var mappings = new List<KeyMapping>();
             AddNodes(store, target, prefix, 0, metaData, includeChildren, mappings);
+            store.Save();
             return mappings.ToArray();
         }
 

@@ -71,6 +71,7 @@ namespace Tallerio.MediaManager.SDK
                 _store.Clips.Add(clip);
                 _store.ClipMedia[clip.ID] = upload.Data.ToArray();
                 _store.Uploads.Remove(uploadID);
+                _store.Save();
                 return clip.ID;
             }
         }

@@ -113,4 +113,80 @@ Public Class MediaEncoderTests
         Assert.AreEqual({"10.1.0.0", "255.255.0.0", "http://127.0.0.1/live", "1"}, {oRoute.Subnet, oRoute.Mask, oRoute.MediaURL, CStr(oRoute.PrioritySort)})
     End Sub
 
+    ''' <summary>
+    ''' With the platform integration on (from behind the licence), the panel works on the media platform (the SDK
+    ''' stand-in): the meeting an encoder records shows under the encoder's name, Pause and Resume clicked on the panel
+    ''' reach the platform, and a second encoder picked from the header's menu shows its own state (it records nothing).
+    ''' </summary>
+    <Test>
+    Public Sub PlatformRecordingIsPausedAndResumedFromThePanel()
+        Using oClient As New Net.WebClient
+            oClient.Headers("Authorization") = M2Common.Main.Master.ConnectionInfo.AuthorizationHeader
+            oClient.Headers("Content-Type") = "application/json"
+            oClient.UploadString("http://" & ClientSession.Server & "/api/Internal/TallerioIntegration/Settings/System", "PATCH",
+                                 "{""TallerioPlatformHost"":""" & ClientSession.Server & """,""MemaPresharedKey"":""key"",""MemaPresharedKeyType"":""Bearer""}")
+        End Using
+        Dim oLicense = New ElteVia.RemoteClient.AgencyPresentationServiceRemote(M2Common.Main.Master.ConnectionInfo, Function() Main.Data.Connected).StartupData().LicenseInfo
+        ' the host's .config names the caption endpoint the platform client reads (see AgendaWizardTests.SyncBehindTheLicence)
+        Dim oChange = GetType(Configuration.ConfigurationManager).GetMethod("ChangeConfigurationSystem", Reflection.BindingFlags.Static Or Reflection.BindingFlags.NonPublic)
+        Dim oWebConfig = oChange.Invoke(Nothing, {Activator.CreateInstance(GetType(Configuration.ConfigurationManager).Assembly.GetType("System.Configuration.ClientConfigurationSystem"), True)})
+        Dim frm = Main.App.MainForm
+        ' as on the program's own thread, the panel's background reloads end on this one (NUnit may leave it without)
+        Threading.SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext())
+        Dim fnWait = Sub(fnDone As Func(Of Boolean))
+                         Dim dEnd = Now.AddSeconds(10)
+                         Do Until fnDone() OrElse Now > dEnd
+                             ClientSession.DoEvents()
+                             Threading.Thread.Sleep(50)
+                         Loop
+                     End Sub
+        Dim fnClick = Sub(oButton As Control) ClientSession.ClickScreen(oButton.PointToScreen(New Point(oButton.Width \ 2, oButton.Height \ 2)), 500)
+        Try
+            oLicense.TallerioPlatformIntegrationEnabled = True
+            Main.App.LoadTallerioPlatformSettings(oLicense)
+            Dim oPlatform = TallerioPlatformClient.GPDataClient.CreateAndConnect(ClientSession.Server, "key", "Bearer")
+            Dim sEncoder = ClientSession.UniqueName("Chamber")
+            Dim sSecond = ClientSession.UniqueName("Annex")
+            Dim iEncoder = oPlatform.CreateEncoder(New Tallerio.MediaManager.SDK.CameraData With {.Name = sEncoder})
+            oPlatform.CreateEncoder(New Tallerio.MediaManager.SDK.CameraData With {.Name = sSecond})
+            Dim oEvent = oPlatform.GetEventByID(oPlatform.CreateEvent(New Tallerio.MediaManager.SDK.EventData With {.Name = ClientSession.UniqueName("Council"), .StartTime = Now, .MeetingTime = Now, .CameraID = iEncoder, .FolderID = oPlatform.CreateFolder("Council", Nothing)}))
+            oPlatform.StartEventAPI(oEvent.UID)
+            frm.ToggleMediaTraqControls(True)
+            Dim oGroup = frm.pnlTaskPane.Groups("MediatraqControl")
+            fnWait(Function() frm.lblEncoderStatus.Text = "Recording")
+
+            Assert.AreEqual({sEncoder & GPEncoderRemoteControlUI.CArrowChar, "Recording", oEvent.Name}, {oGroup.Text, frm.lblEncoderStatus.Text, frm.lblMediaDescription.Text})
+            fnClick(frm.btnPauseG1)
+            Assert.AreEqual({"Paused", "Paused"}, {oPlatform.GetEncoderStatusAPI(oEvent.UID).EncoderStatus.ToString, frm.lblEncoderStatus.Text})
+            ' Stop asks first: its window offers Stop for the paused meeting (closed here unanswered).
+            Dim aOffered As Boolean() = Nothing
+            ClientSession.OnShown(Of frmGPMediaEncoderPopup)(Sub(f)
+                                                                fnWait(Function() f.ControlBox AndAlso f.cboEvent.SelectedValue IsNot Nothing)
+                                                                aOffered = {f.btnStop.Visible, f.btnStart.Visible}
+                                                                f.Close()
+                                                            End Sub)
+            fnClick(frm.btnStopEncoder)
+            Assert.AreEqual({True, False}, aOffered)
+            fnClick(frm.btnResume)
+            Assert.AreEqual({"Recording", "Recording"}, {oPlatform.GetEncoderStatusAPI(oEvent.UID).EncoderStatus.ToString, frm.lblEncoderStatus.Text})
+            ' The header's menu (the other encoders, by name) is picked from as the user does.
+            Dim oHeader = oGroup.UIElement.Rect
+            Dim oPick As New Timer With {.Interval = 1000}
+            AddHandler oPick.Tick, Sub()
+                                       oPick.Stop()
+                                       ClientSession.ClickScreen(frm.pnlTaskPane.PointToScreen(New Point(oHeader.X + 30, oHeader.Y + 33)), 0)
+                                   End Sub
+            oPick.Start()
+            ClientSession.ClickScreen(frm.pnlTaskPane.PointToScreen(New Point(oHeader.X + 20, oHeader.Y + oHeader.Height \ 2)), 1500)
+            fnWait(Function() frm.lblEncoderStatus.Text = "")
+            Assert.AreEqual({sSecond & GPEncoderRemoteControlUI.CArrowChar, "", "", True}, {oGroup.Text, frm.lblEncoderStatus.Text, frm.lblMediaDescription.Text, frm.btnEncoderStart.Visible})
+        Finally
+            oChange.Invoke(Nothing, {oWebConfig})
+            frm.HideMediaControlPanel(False)
+            frm.tmrEncoderUI.Enabled = False
+            oLicense.TallerioPlatformIntegrationEnabled = False
+            Main.App.LoadTallerioPlatformSettings(oLicense)
+        End Try
+    End Sub
+
 End Class

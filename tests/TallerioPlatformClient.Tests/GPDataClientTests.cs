@@ -9,7 +9,8 @@ using TallerioPlatformClient.Models;
 namespace TallerioPlatformClient.Tests
 {
     // The MediaManager SDK calls go to its stand-in (one in-memory store per server name, here the
-    // fake host's address), the clip download to the SDK stand-in's vault; the REST calls go to the fake host.
+    // fake host's address), the clip download to the SDK stand-in's vault; the REST calls go to the fake host,
+    // but for the events and clips that store keeps and every meeting's status, which the SDK stand-in answers.
     [TestFixture]
     public class GPDataClientTests
     {
@@ -192,9 +193,10 @@ namespace TallerioPlatformClient.Tests
         [Test]
         public void GetEncoderStatusAPI_ReadsTheStateAndGivesNullForAnUnknownMeeting()
         {
-            _host.Answer("GET", "/api/events/ev1/status", "{\"EncoderStatus\":\"Recording\"}");
+            var ev = NewEvent("Council", new DateTime(2021, 3, 4, 18, 30, 0), _client.CreateFolder("Council", null));
+            _client.StartEventAPI(ev.UID);
 
-            Assert.AreEqual(GPEncoderStatus.EncoderState.Recording, _client.GetEncoderStatusAPI("ev1").EncoderStatus);
+            Assert.AreEqual(GPEncoderStatus.EncoderState.Recording, _client.GetEncoderStatusAPI(ev.UID).EncoderStatus);
             Assert.IsNull(_client.GetEncoderStatusAPI("nope"));
         }
 
