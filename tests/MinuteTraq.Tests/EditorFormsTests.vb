@@ -168,7 +168,7 @@ Public Class EditorFormsTests
         ClickTool(oMinutes.tbForm, "FileSave")
         Assert.Greater(Main.Data.MinutesGet_Wizard(0, iMeeting, String.Empty, MinuteTraqService.MeetingFilter.ItemsOnly).Attendance.Select("MeetingID=" & iMeeting).Length, 0, "The roll call was saved.")
 
-        ' A guest on the roll call (no user account) cannot be made a voter; a member can.
+        ' A guest on the roll call (no user account) cannot be made a voter (the cell is hidden) nor chair (the user is told why); a member can.
         Dim oGuest = oMinutes.dsMain.Attendance.NewAttendanceRow
         oGuest.MeetingID = iMeeting
         oGuest.FullName = "Guest " & Guid.NewGuid.ToString
@@ -181,6 +181,8 @@ Public Class EditorFormsTests
         Dim oGrid = oMinutes.gridAttendance
         oGrid.ActiveCell = oGrid.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Single(Function(r) Object.Equals(r.Cells("FullName").Value, oGuest.FullName)).Cells("Voter")
         Assert.IsFalse(oGrid.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.EnterEditMode), "The guest's Voter cell does not open for editing.")
+        oGrid.ActiveCell = oGrid.ActiveCell.Row.Cells("Chairperson")
+        Assert.IsFalse(oGrid.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.EnterEditMode), "The guest's Chair cell does not open for editing.")
         ClientSession.DoEvents()
         Assert.AreEqual("Invalid Option", sMessage, "The user is told why.")
 
