@@ -103,11 +103,12 @@ namespace Infragistics.Win.UltraWinGrid
         protected override void OnDataError(bool displayErrorDialogIfNoHandler, DataGridViewDataErrorEventArgs e) { base.OnDataError(displayErrorDialogIfNoHandler, e); if (e.Context == DataGridViewDataErrorContexts.Commit && (Parent as UltraGridBase)?.IsAddRowItem(e.RowIndex) == true) { Unbound = true; BeginInvoke((Action)(() => Unbound = false)); } }
         /// <summary>The current cell moving to another row: leaving the add row's item, the grid ends it first. Mono's view leaves the row (OnRowLeave)
         /// on a move within it too, and its binding manager, moving off the item, ends it amid the move, which a sorted view, moving the kept item,
-        /// makes the view's rows anew under.</summary>
+        /// makes the view's rows anew under. A press on the current cell of a grid whose click selects the row (RowSelect) edits nothing: Mono's view
+        /// opened its editor there, which then took the next press (a side-grid row clicked, then pressed to drag it, started no drag).</summary>
         protected override bool SetCurrentCellAddressCore(int columnIndex, int rowIndex, bool setAnchorCellAddress, bool validateCurrentCell, bool throughMouseClick)
         {
             if (rowIndex != CurrentCellAddress.Y && Parent is UltraGridBase g && !g.LeaveAddRow(CurrentCellAddress.Y, ref rowIndex)) return false;
-            return base.SetCurrentCellAddressCore(columnIndex, rowIndex, setAnchorCellAddress, validateCurrentCell, throughMouseClick);
+            return base.SetCurrentCellAddressCore(columnIndex, rowIndex, setAnchorCellAddress, validateCurrentCell, throughMouseClick && (Parent as UltraGridBase)?.ClickSelectsRow != true);
         }
     }
 
@@ -185,6 +186,7 @@ namespace Infragistics.Win.UltraWinGrid
         bool initializing, reloadPending, configuring, filtersPending, viewPending; int updating, syncSuspended;
         internal DataGridView View { get; private set; }
         internal bool ClickEdits { get; private set; }
+        internal bool ClickSelectsRow { get; private set; }
 
         protected UltraGridBase()
         {
@@ -486,6 +488,7 @@ namespace Infragistics.Win.UltraWinGrid
             // A click on a cell edits it (see UltraGrid's CellClick). Not the view's EditOnEnter: Mono's opens an editor on every new current cell,
             // one the code or a reset list makes too, and commits its unchanged text later, over values set since or into a row gone.
             ClickEdits = click == CellClickAction.Edit || click == CellClickAction.EditAndSelectText;
+            ClickSelectsRow = click == CellClickAction.RowSelect;
             View.EditMode = DataGridViewEditMode.EditOnKeystrokeOrF2;
         }
 

@@ -916,4 +916,27 @@ Public Class MinutesMakerTests
         CollectionAssert.AreEquivalent(aFiles, Main.Data.MinutesGet(0, iMeeting).MinutesItem.Cast(Of M2Common.DB_1_0.MinutesItemRow).Where(Function(i) Not i.IsParentItemIDNull).Select(Function(i) i.ResolutionID).ToArray())
     End Sub
 
+    ''' <summary>A hearing's row in the Public Hearings list clicked twice, the second click on its current cell, then pressed and dragged onto the outline's section (real X input): the click opens no editor to take the press, the hearing goes into the section, and the saved minutes hold it.</summary>
+    <Test>
+    Public Sub AHearingRowClickedOnItsCurrentCellThenDraggedGoesIntoTheSection()
+        Dim iMeeting = ClientSession.AddMeeting(New Date(2300, 1, 1).AddDays(New Random(Guid.NewGuid.GetHashCode).Next(1, 300000)).AddHours(18))
+        Dim ds As New M2Common.DB, oHearing = ds.PublicHearing.NewPublicHearingRow
+        oHearing.ShortTitle = "Zoning" : oHearing.Title = "Hearing " & Guid.NewGuid.ToString("N") : oHearing.MeetingID = iMeeting
+        oHearing.PublicHearingStatusID = Main.Data.Cache.PublicHearingStatus(0).PublicHearingStatusID
+        ds.PublicHearing.AddPublicHearingRow(oHearing)
+        Dim iHearing = Main.Data.PublicHearingUpdate(ds).PublicHearing(0).PublicHearingID
+        Dim oMinutes = OpenNewMinutes(iMeeting)
+        ClientSession.ClickTool(oMinutes.tbForm, "MinutesTreeNewSection")
+        oMinutes.treeMain.Nodes(0).EndEdit(False)
+        oMinutes.tabDetails.Tabs("PublicHearings").Selected = True
+        Dim oView = oMinutes.gridPublicHearings.Controls.OfType(Of DataGridView).Single
+        Dim oRow = oView.GetRowDisplayRectangle(MTCUtil.InfragisticsUtil.Grid_FindRow(oMinutes.gridPublicHearings, "PublicHearingID", CStr(iHearing)).Index, True)
+        Dim oFrom = oView.PointToScreen(New Point(oRow.X + 40, oRow.Y + oRow.Height \ 2)), oNode = oMinutes.treeMain.Nodes(0).Bounds
+        ClientSession.ClickScreen(oFrom, 1000)
+        ClientSession.ClickScreen(oFrom, 1000)
+        ClientSession.DragScreen(oFrom, oMinutes.treeMain.PointToScreen(New Point(oNode.X + 10, oNode.Y + 8)), 500)
+        ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
+        CollectionAssert.AreEqual({iHearing}, Main.Data.MinutesGet(0, iMeeting).MinutesItem.Cast(Of M2Common.DB_1_0.MinutesItemRow).Where(Function(i) Not i.IsParentItemIDNull).Select(Function(i) i.PublicHearingID).ToArray())
+    End Sub
+
 End Class
