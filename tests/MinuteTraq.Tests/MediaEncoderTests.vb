@@ -320,7 +320,12 @@ Public Class MediaEncoderTests
                              Threading.Thread.Sleep(50)
                          Loop
                      End Sub
-        Dim fnClick = Sub(oButton As Control) ClientSession.ClickScreen(oButton.PointToScreen(New Point(oButton.Width \ 2, oButton.Height \ 2)), 500)
+        ' The panel is the task pane's last group: scrolled down to it first, as a user does when the pane's links fill it.
+        Dim fnClick = Sub(oButton As Control)
+                          frm.pnlTaskPane.AutoScrollPosition = New Point(0, frm.pnlTaskPane.DisplayRectangle.Height)
+                          ClientSession.DoEvents()
+                          ClientSession.ClickScreen(oButton.PointToScreen(New Point(oButton.Width \ 2, oButton.Height \ 2)), 500)
+                      End Sub
         Try
             oLicense.TallerioPlatformIntegrationEnabled = True
             Main.App.LoadTallerioPlatformSettings(oLicense)
