@@ -1193,12 +1193,13 @@ Partial Public Class EncoderRemoteControlHelper
                 ' These are copied to locals so each menu item's handler uses its own encoder.
                 Dim EncoderID As Integer = Encoder.ID
                 Dim EncoderName As String = Encoder.Name
-                ' The selected encoder is left out. A click only sets the selection and the group
-                ' caption.
+                ' The selected encoder is left out. A click sets the selection and the group caption,
+                ' and loads the encoder picked.
                 If Encoder.ID <> Main.App.LastSelectedMediaEncoderID Then
                     mEncoderContextMenu.MenuItems.Add(EncoderName, Sub()
                                                                        Main.App.LastSelectedMediaEncoderID = EncoderID
                                                                        Group.Text = EncoderName & " »"
+                                                                       ReloadData()
                                                                    End Sub)
                 End If
             Next

@@ -171,9 +171,9 @@ Public Class MediaEncoderTests
         Return ClientSession.AddMeeting(Date.Today.AddHours(8).AddSeconds(New Random().Next(36000)))
     End Function
 
-    ''' <summary>Lets the forms and the panel's server calls run until the condition holds (at most 20 seconds).</summary>
-    Private Shared Function Within(fnDone As Func(Of Boolean)) As Boolean
-        Dim dEnd = Date.Now.AddSeconds(20)
+    ''' <summary>Lets the forms and the panel's server calls run until the condition holds (at most 20 seconds, or those given).</summary>
+    Private Shared Function Within(fnDone As Func(Of Boolean), Optional iSeconds As Integer = 20) As Boolean
+        Dim dEnd = Date.Now.AddSeconds(iSeconds)
         Do Until fnDone() OrElse Date.Now > dEnd
             ClientSession.DoEvents()
             Threading.Thread.Sleep(100)
@@ -280,6 +280,57 @@ Public Class MediaEncoderTests
         Main.App.MainForm.HideMediaControlPanel(False)
 
         Assert.IsTrue(Within(Function() oPanel.RecentEncoderErrors.Any(Function(e) e.Message.Contains("not recording"))), "The encoder's error is read back for the Errors button.")
+    End Sub
+
+    <Test>
+    Public Sub ASecondEncoderPickedInThePanelsMenuShowsItsOwnStatus()
+        Dim sSecond = ClientSession.UniqueName("Annex")
+        Dim iSecond = SavedEncoderID(sSecond)
+        Dim iFirst = SavedEncoderID(ClientSession.UniqueName("Dais"))
+        Dim oPanel = RecordingPanel(iFirst, TodaysMeetingID())
+        Dim frm = Main.App.MainForm
+        Dim oHeader = frm.pnlTaskPane.Groups("MediatraqControl").UIElement.Rect
+        ' The header clicked beside its caption (the mouse moved there first); in the menu it opens (the other encoders, the
+        ' items sharing its height) the second encoder's item is clicked. A menu still open after that is closed, so that the
+        ' test fails rather than hangs.
+        Dim iTick = 0
+        Using oTimer As New Timer With {.Interval = 1000}
+            AddHandler oTimer.Tick, Sub()
+                                        Dim oMenu = DirectCast(GetType(EncoderRemoteControlHelper).GetField("mEncoderContextMenu", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(oPanel), ContextMenu)
+                                        Dim oWnd = If(oMenu Is Nothing, Nothing, TryCast(GetType(Menu).GetField("Wnd", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(oMenu), Control))
+                                        If oWnd Is Nothing Then Exit Sub
+                                        iTick += 1
+                                        Dim iItem = oMenu.MenuItems.Cast(Of MenuItem).ToList().FindIndex(Function(m) m.Text = sSecond)
+                                        If iTick = 1 Then ClientSession.ClickScreen(oWnd.PointToScreen(New Point(oWnd.Width \ 2, (2 * iItem + 1) * oWnd.Height \ (2 * oMenu.MenuItems.Count))), 0)
+                                        If iTick = 4 Then oWnd.Hide()
+                                    End Sub
+            oTimer.Start()
+            Dim oAt = frm.pnlTaskPane.PointToScreen(New Point(oHeader.Right - 40, oHeader.Y + oHeader.Height \ 2))
+            Cursor.Position = oAt
+            Within(Function() False, 1)
+            ClientSession.ClickScreen(oAt, 1000)
+        End Using
+        Dim fLoaded = Within(Function() oPanel.CurrentEncoder.ID = iSecond AndAlso frm.lblEncoderStatus.Text = "Stopped", 5)
+        Dim sShown = frm.pnlTaskPane.Groups("MediatraqControl").Text & " " & frm.lblEncoderStatus.Text
+        PanelOf(iFirst).StopMediaEncoder(New Date(1, 1, 2), New Date(1, 1, 2))
+        frm.HideMediaControlPanel(False)
+
+        Assert.IsTrue(fLoaded, "The panel loads the second encoder, idle.")
+        Assert.AreEqual(sSecond & " » Stopped", sShown)
+    End Sub
+
+    <Test>
+    Public Sub ClosingTheMinutesOfTheMeetingBeingRecordedOffersToStopIt()
+        Dim iMeetingID = TodaysMeetingID()
+        Dim oPanel = RecordingPanel(SavedEncoderID(ClientSession.UniqueName("Gallery encoder")), iMeetingID)
+        Dim oMinutes = MinutesMakerTests.OpenNewMinutes(iMeetingID)
+        Dim oBoxes = ClientSession.AnswerMessageBoxes(DialogResult.Yes)
+        ClientSession.ClickTool(oMinutes.tbForm, "MinutesSaveClose")
+        Dim fStopped = Within(Function() oPanel.CurrentEncoderStatus = MinuteTraqMisc.Enums.MediaEncoderStatus.ConnectedInactive)
+        Main.App.MainForm.HideMediaControlPanel(False)
+
+        StringAssert.Contains("Stop recording now?", String.Join(" | ", oBoxes), "Save & Close asks whether to stop the recording.")
+        Assert.IsTrue(fStopped, "Yes stops it: " & oPanel.CurrentEncoderStatus.ToString)
     End Sub
 
     <Test>

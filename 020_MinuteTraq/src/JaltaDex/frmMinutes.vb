@@ -159,7 +159,7 @@ Partial Public Class frmMinutes
     End Property
 
 
-    Private Sub frmMinutes_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub frmMinutes_FormClosed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Closed
         ' No notification is sent when no meeting was loaded.
         If moMeeting IsNot Nothing Then
             Main.App.EncoderRemoteControl.OnMinutesMakerClosed(M2Common.CommonUtil.CommonUtilMod.ToInt(moMeeting.ID))
