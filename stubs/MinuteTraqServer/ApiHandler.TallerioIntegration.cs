@@ -4,6 +4,12 @@
 //         type, location, and the event and clip the sync recorded; null details when none) -> MeetingSyncReadModel
 //         (null for a meeting that is not there)
 //   PATCH /api/Internal/TallerioIntegration/Meeting/{id}   (MeetingSyncUpdateModel) records the event and/or clip
+//         (the clip's UID also while it has no ID, as the media panel's Start sends it)
+//   GET   /api/Internal/TallerioIntegration/GetMeetingByRemoteEventId?id=   the sync model of the meeting whose
+//         recorded event has that ID (null when none) -> MeetingSyncReadModel
+//   GET   /api/Internal/TallerioIntegration/GetAgendaAPI?EventUID=   the agenda items of the meeting whose recorded
+//         event has that UID, each with its parent's UID (its own at the top), the meeting group's formal name and
+//         the meeting's clip -> List<AgendaSyncApi>
 //   GET   /api/Internal/TallerioIntegration/Agenda?AgendaID=|MeetingID=   the agenda's ID, meeting, documents
 //         (full and public, when it has them) and outline (its items as a tree, with the metadata IDs that the
 //         PATCH stored) -> AgendaSyncReadModel (null when none)
@@ -48,6 +54,15 @@ namespace MinuteTraqServer
                 }
                 if (verb == "PATCH") return UpdateMeetingSync(c, db, iMeeting, Body(context));
             }
+            var q = context.Request.QueryString;
+            if (verb == "GET" && route.Count == 3 && sWhat.Equals("GetMeetingByRemoteEventId", StringComparison.OrdinalIgnoreCase))
+            {
+                JProperty hit = TallerioSyncRecords(c).Properties().FirstOrDefault(p => (string)p.Value["Event"]?["GPRemoteID"] == q["id"]);
+                DataRow m = hit == null ? null : db.Meeting.Rows.Find(int.Parse(hit.Name, CultureInfo.InvariantCulture));
+                return m == null || m.RowState == DataRowState.Deleted ? JValue.CreateNull() : MeetingSync(db, (JObject)hit.Value, m);
+            }
+            if (verb == "GET" && route.Count == 3 && sWhat.Equals("GetAgendaAPI", StringComparison.OrdinalIgnoreCase))
+                return AgendaSyncApi(c, db, q["EventUID"]);
             bool fAgenda = sWhat.Equals("Agenda", StringComparison.OrdinalIgnoreCase);
             if (fAgenda || sWhat.Equals("Minutes", StringComparison.OrdinalIgnoreCase))
             {
@@ -118,7 +133,10 @@ namespace MinuteTraqServer
             };
         }
 
-        /// <summary>Records the event and the clip that the update names (a remote ID of 0 leaves that one as it was).</summary>
+        /// <summary>
+        /// Records the event and the clip that the update names (a remote ID of 0 leaves that one as it was, but for
+        /// the clip UID the panel's Start sends before the clip has an ID).
+        /// </summary>
         private static object UpdateMeetingSync(Caller c, DB_1_0 db, int meetingId, JObject model)
         {
             FindMeeting(db, meetingId);
@@ -127,9 +145,9 @@ namespace MinuteTraqServer
             JObject rec = all[sKey] as JObject ?? new JObject();
             Action<string, long, string, string> set = (key, remoteId, field, value) =>
             {
-                if (remoteId == 0) return;
+                if (remoteId == 0 && value == null) return;
                 var d = rec[key] as JObject;
-                if (d == null || (long)d["GPRemoteID"] != remoteId)
+                if (d == null || (remoteId != 0 && (long)d["GPRemoteID"] != remoteId))
                     d = new JObject { ["GPRemoteID"] = remoteId, ["Created"] = DateTime.Now, ["CreatedUserID"] = c.UserID };
                 d["Updated"] = DateTime.Now;
                 d["UpdatedUserID"] = c.UserID;
@@ -141,6 +159,30 @@ namespace MinuteTraqServer
             all[sKey] = rec;
             File.WriteAllText(TallerioSyncPath(c), all.ToString());
             return new object();
+        }
+
+        /// <summary>
+        /// The agenda items of the meeting whose event the panel's Start recorded under <paramref name="eventUid"/>
+        /// (none when no meeting or agenda), each with its parent's UID (its own at the top) and the meeting's clip.
+        /// </summary>
+        private static object AgendaSyncApi(Caller c, DB_1_0 db, string eventUid)
+        {
+            JProperty hit = TallerioSyncRecords(c).Properties().FirstOrDefault(p => eventUid != null && (string)p.Value["Event"]?["GUID"] == eventUid);
+            DataRow a = hit == null ? null : Rows(db.Agenda).FirstOrDefault(r => Convert.ToString(r["MeetingID"], CultureInfo.InvariantCulture) == hit.Name);
+            if (a == null) return new object[0];
+            DataRow m = db.Meeting.Rows.Find(a["MeetingID"]);
+            DataRow dept = m["DepartmentID"] == DBNull.Value ? null : db.Department.Rows.Find(m["DepartmentID"]);
+            var items = Rows(db.AgendaItem).Where(r => r["AgendaID"].Equals(a["AgendaID"])).ToList();
+            return items.Select(r => new
+            {
+                AgendaItemID = Convert.ToInt32(r["AgendaItemID"]),
+                Title = r["Title"] as string,
+                Updated = ((DateTime)a["Updated"]).ToString("s", CultureInfo.InvariantCulture),
+                AgendaItemUID = r["AgendaItemUID"] as string,
+                ParentAgendaItemUID = (items.FirstOrDefault(p => p["AgendaItemID"].Equals(r["ParentItemID"])) ?? r)["AgendaItemUID"] as string,
+                MeetingGroupFormalName = dept == null ? null : dept["DepartmentFormalName"] as string,
+                ClipSyncDetailsAPI = hit.Value["Clip"],
+            }).ToList();
         }
 
         /// <summary>The agenda's or the minutes' sync model: <paramref name="table"/> is Agenda or Minutes.</summary>

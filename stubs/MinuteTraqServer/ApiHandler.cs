@@ -147,7 +147,7 @@ namespace MinuteTraqServer
                 return Speakers(db, int.Parse(sAction, CultureInfo.InvariantCulture));
             if (verb == "POST" && sController == "meeting" && sAction.Equals("Speakers", StringComparison.OrdinalIgnoreCase))
                 return SaveSpeakers(context, c, db);
-            object more = RouteImports(context, c, verb, route) ?? RouteKiosk(context, c, verb, route) ?? RouteLegislativeFile(context, c, verb, route) ?? RouteAttachmentESignature(context, c, verb, route) ?? RouteEncoders(context, c, verb, route) ?? RouteRecording(context, c, verb, route) ?? RouteTallerioIntegration(context, c, verb, route);
+            object more = RouteImports(context, c, verb, route) ?? RouteKiosk(context, c, verb, route) ?? RouteLegislativeFile(context, c, verb, route) ?? RouteAttachmentESignature(context, c, verb, route) ?? RouteEncoders(context, c, verb, route) ?? RouteRecording(context, c, verb, route) ?? RouteTallerioIntegration(context, c, verb, route) ?? RouteMedia(context, c, verb, route);
             if (more != null) return more;
             throw new ApiException(404, verb + " " + context.Request.Path + " is not supported by the stand-in MinuteTraq server.");
         }

@@ -369,4 +369,72 @@ Public Class MediaEncoderTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' With the platform integration on, Start on the panel records the meeting whose event the platform sync made (the server's
+    ''' sync record names it), and Stop, asked in its window, stops it: the server keeps the meeting's media record and clip.
+    ''' </summary>
+    <Test>
+    Public Sub PlatformRecordingIsStartedAndStoppedFromThePanel()
+        Using oClient As New Net.WebClient
+            oClient.Headers("Authorization") = M2Common.Main.Master.ConnectionInfo.AuthorizationHeader
+            oClient.Headers("Content-Type") = "application/json"
+            oClient.UploadString("http://" & ClientSession.Server & "/api/Internal/TallerioIntegration/Settings/System", "PATCH",
+                                 "{""TallerioPlatformHost"":""" & ClientSession.Server & """,""MemaPresharedKey"":""key"",""MemaPresharedKeyType"":""Bearer""}")
+        End Using
+        Dim oLicense = New ElteVia.RemoteClient.AgencyPresentationServiceRemote(M2Common.Main.Master.ConnectionInfo, Function() Main.Data.Connected).StartupData().LicenseInfo
+        Dim oChange = GetType(Configuration.ConfigurationManager).GetMethod("ChangeConfigurationSystem", Reflection.BindingFlags.Static Or Reflection.BindingFlags.NonPublic)
+        Dim oWebConfig = oChange.Invoke(Nothing, {Activator.CreateInstance(GetType(Configuration.ConfigurationManager).Assembly.GetType("System.Configuration.ClientConfigurationSystem"), True)})
+        Dim frm = Main.App.MainForm
+        Threading.SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext())
+        Dim fnClick = Sub(oButton As Control) ClientSession.ClickScreen(oButton.PointToScreen(New Point(oButton.Width \ 2, oButton.Height \ 2)), 500)
+        Dim oSync As New ElteVia.RemoteClient.TallerioIntegrationPresentationServiceRemote(M2Common.Main.Master.ConnectionInfo, Function() Main.Data.Connected)
+        Dim oMedia As New ElteVia.RemoteClient.MediaPresentationServiceRemote(M2Common.Main.Master.ConnectionInfo, Function() Main.Data.Connected)
+        Dim sError As String = Nothing
+        Try
+            oLicense.TallerioPlatformIntegrationEnabled = True
+            Main.App.LoadTallerioPlatformSettings(oLicense)
+            Dim oPlatform = TallerioPlatformClient.GPDataClient.CreateAndConnect(ClientSession.Server, "key", "Bearer")
+            For Each oRunning In oPlatform.GetAllEvents().Where(Function(e) e.Status = "Running")
+                oPlatform.StopMeetingAPI(oRunning.UID) ' an earlier test's recording
+            Next
+            Dim iMeetingID = TodaysMeetingID()
+            ClientSession.AddAgendaOfSections(iMeetingID, {"Call to order"})
+            Dim iEncoder = oPlatform.CreateEncoder(New Tallerio.MediaManager.SDK.CameraData With {.Name = ClientSession.UniqueName("Chamber")})
+            Dim oEvent = oPlatform.GetEventByID(oPlatform.CreateEvent(New Tallerio.MediaManager.SDK.EventData With {.Name = ClientSession.UniqueName("Council"), .StartTime = Now, .MeetingTime = Now, .CameraID = iEncoder, .FolderID = oPlatform.CreateFolder("Council", Nothing)}))
+            ' the meeting's event, as the agenda's platform sync records it (012 OneWaySyncMeetingToEvent)
+            oSync.UpdateMeeting(New ElteVia.Models.PresentationModels.TallerioModels.MeetingSyncUpdateModel With {.MeetingID = iMeetingID, .GPEventRemoteID = oEvent.ID})
+            frm.ToggleMediaTraqControls(True)
+            Assert.IsTrue(Within(Function() frm.btnEncoderStart.Visible), "The panel offers Start.")
+            ClientSession.OnShown(Of frmGPMediaEncoderPopup)(Sub(f)
+                                                                Within(Function() f.ControlBox AndAlso f.cboEvent.Items.Count > 0)
+                                                                f.cboEvent.SelectedValue = oEvent.UID
+                                                                fnClick(f.btnStart)
+                                                                Within(Function() Not f.Visible)
+                                                                sError = f.lblMessage.Text
+                                                                f.Close()
+                                                            End Sub)
+            fnClick(frm.btnEncoderStart)
+            Assert.AreEqual({"Recording", oEvent.Name}, {frm.lblEncoderStatus.Text, frm.lblMediaDescription.Text}, sError)
+            Dim oClip = oPlatform.SearchForClipByEventUID(oEvent.FolderID, oEvent.UID)
+            Assert.AreEqual(oClip.UID, oSync.GetMeeting(iMeetingID).ClipSyncDetails?.RemoteClipUId)
+            Assert.AreEqual(MinuteTraqMisc.Enums.MediaStatus.LiveStrmOK, oMedia.GetRecordingView(iMeetingID).Status)
+            ClientSession.OnShown(Of frmGPMediaEncoderPopup)(Sub(f)
+                                                                Within(Function() f.ControlBox AndAlso f.btnStop.Visible AndAlso f.cboEvent.SelectedValue IsNot Nothing)
+                                                                fnClick(f.btnStop)
+                                                                Within(Function() Not f.Visible)
+                                                                sError = f.lblMessage.Text
+                                                                f.Close()
+                                                            End Sub)
+            fnClick(frm.btnStopEncoder)
+            Assert.AreEqual({"Stopped", oClip.ID.ToString, oClip.UID}, {frm.lblEncoderStatus.Text, oSync.GetMeeting(iMeetingID).ClipSyncDetails.GPRemoteID.ToString, oSync.GetMeeting(iMeetingID).ClipSyncDetails.RemoteClipUId}, sError)
+            Assert.AreEqual(MinuteTraqMisc.Enums.MediaStatus.PublishMsg, oMedia.GetRecordingView(iMeetingID).Status)
+        Finally
+            oChange.Invoke(Nothing, {oWebConfig})
+            frm.HideMediaControlPanel(False)
+            frm.tmrEncoderUI.Enabled = False
+            oLicense.TallerioPlatformIntegrationEnabled = False
+            Main.App.LoadTallerioPlatformSettings(oLicense)
+        End Try
+    End Sub
+
 End Class
