@@ -6,7 +6,8 @@
 //   PATCH /api/Internal/TallerioIntegration/Meeting/{id}   (MeetingSyncUpdateModel) records the event and/or clip
 //         (the clip's UID also while it has no ID, as the media panel's Start sends it)
 //   GET   /api/Internal/TallerioIntegration/GetMeetingByRemoteEventId?id=   the sync model of the meeting whose
-//         recorded event has that ID (null when none) -> MeetingSyncReadModel
+//         recorded event has that ID, the newest if several have (each program's platform stand-in numbers its events
+//         from 1), null when none -> MeetingSyncReadModel
 //   GET   /api/Internal/TallerioIntegration/GetAgendaAPI?EventUID=   the agenda items of the meeting whose recorded
 //         event has that UID, each with its parent's UID (its own at the top), the meeting group's formal name and
 //         the meeting's clip -> List<AgendaSyncApi>
@@ -57,7 +58,7 @@ namespace MinuteTraqServer
             var q = context.Request.QueryString;
             if (verb == "GET" && route.Count == 3 && sWhat.Equals("GetMeetingByRemoteEventId", StringComparison.OrdinalIgnoreCase))
             {
-                JProperty hit = TallerioSyncRecords(c).Properties().FirstOrDefault(p => (string)p.Value["Event"]?["GPRemoteID"] == q["id"]);
+                JProperty hit = TallerioSyncRecords(c).Properties().LastOrDefault(p => (string)p.Value["Event"]?["GPRemoteID"] == q["id"]);
                 DataRow m = hit == null ? null : db.Meeting.Rows.Find(int.Parse(hit.Name, CultureInfo.InvariantCulture));
                 return m == null || m.RowState == DataRowState.Deleted ? JValue.CreateNull() : MeetingSync(db, (JObject)hit.Value, m);
             }

@@ -193,6 +193,10 @@ Public Class MediaEncoderTests
     ''' <summary>The panel recording the meeting on the encoder, started as the Start popup starts it.</summary>
     Private Shared Function RecordingPanel(iEncoderID As Integer, iMeetingID As Integer) As EncoderRemoteControlHelper
         Dim oPanel = PanelOf(iEncoderID)
+        ' Started once the panel's reloads are in, as a user starts it: an encoder view that lands amid the Start (OnEncoderLoaded, the
+        ' status then Starting) makes the encoder's last recorded meeting the current one in the very lookup the command is sending.
+        Within(Function() oPanel.GetMeeting(iMeetingID) IsNot Nothing)
+        Within(Function() False, 2)
         oPanel.StartMediaEncoder(New MinuteTraqMisc.LookupModels.TypedLookup(iMeetingID, MinuteTraqMisc.Enums.M2Table.Meeting), False, MinuteTraqMisc.Enums.MediaEncoderPreset.Standard)
         Assert.IsTrue(Within(Function() oPanel.CurrentEncoderStatus = MinuteTraqMisc.Enums.MediaEncoderStatus.ConnectedRecording), "The encoder reports that it records: " & oPanel.CurrentEncoderStatus.ToString)
         Return oPanel
@@ -289,8 +293,10 @@ Public Class MediaEncoderTests
         Dim iFirst = SavedEncoderID(ClientSession.UniqueName("Dais"))
         Dim oPanel = RecordingPanel(iFirst, TodaysMeetingID())
         Dim frm = Main.App.MainForm
+        frm.pnlTaskPane.AutoScrollPosition = New Point(0, frm.pnlTaskPane.DisplayRectangle.Height)
+        ClientSession.DoEvents()
         Dim oHeader = frm.pnlTaskPane.Groups("MediatraqControl").UIElement.Rect
-        ' The header clicked beside its caption (the mouse moved there first); in the menu it opens (the other encoders, the
+        ' The header (the task pane scrolled down to it) clicked beside its caption (the mouse moved there first); in the menu it opens (the other encoders, the
         ' items sharing its height) the second encoder's item is clicked. A menu still open after that is closed, so that the
         ' test fails rather than hangs.
         Dim iTick = 0
@@ -371,12 +377,14 @@ Public Class MediaEncoderTests
                              Threading.Thread.Sleep(50)
                          Loop
                      End Sub
-        ' The panel is the task pane's last group: scrolled down to it first, as a user does when the pane's links fill it.
-        Dim fnClick = Sub(oButton As Control)
-                          frm.pnlTaskPane.AutoScrollPosition = New Point(0, frm.pnlTaskPane.DisplayRectangle.Height)
-                          ClientSession.DoEvents()
-                          ClientSession.ClickScreen(oButton.PointToScreen(New Point(oButton.Width \ 2, oButton.Height \ 2)), 500)
-                      End Sub
+        ' The window fills the screen, as a user enlarges it to reach the panel (the task pane's last group) when the media viewer
+        ' and the pane's links above it push it out of view.
+        Dim oBounds = frm.Bounds
+        frm.Bounds = Screen.PrimaryScreen.WorkingArea
+        Dim fnClick = Sub(oButton As Control) ClientSession.ClickScreen(oButton.PointToScreen(New Point(oButton.Width \ 2, oButton.Height \ 2)), 500)
+        ' The classic panel's status poll stopped, as the platform's panel takes its place (the program turns the option on only at
+        ' the start; the poll of the panel left behind would run on beside the next test's).
+        Main.App.EncoderRemoteControl.DisableTimer()
         Try
             oLicense.TallerioPlatformIntegrationEnabled = True
             Main.App.LoadTallerioPlatformSettings(oLicense)
@@ -418,6 +426,7 @@ Public Class MediaEncoderTests
             Assert.AreEqual({sSecond & GPEncoderRemoteControlUI.CArrowChar, "", "", True}, {oGroup.Text, frm.lblEncoderStatus.Text, frm.lblMediaDescription.Text, frm.btnEncoderStart.Visible})
         Finally
             oChange.Invoke(Nothing, {oWebConfig})
+            frm.Bounds = oBounds
             frm.HideMediaControlPanel(False)
             frm.tmrEncoderUI.Enabled = False
             oLicense.TallerioPlatformIntegrationEnabled = False
@@ -442,10 +451,16 @@ Public Class MediaEncoderTests
         Dim oWebConfig = oChange.Invoke(Nothing, {Activator.CreateInstance(GetType(Configuration.ConfigurationManager).Assembly.GetType("System.Configuration.ClientConfigurationSystem"), True)})
         Dim frm = Main.App.MainForm
         Threading.SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext())
+        ' (the window enlarged to show the panel, as in PlatformRecordingIsPausedAndResumedFromThePanel)
+        Dim oBounds = frm.Bounds
+        frm.Bounds = Screen.PrimaryScreen.WorkingArea
         Dim fnClick = Sub(oButton As Control) ClientSession.ClickScreen(oButton.PointToScreen(New Point(oButton.Width \ 2, oButton.Height \ 2)), 500)
         Dim oSync As New ElteVia.RemoteClient.TallerioIntegrationPresentationServiceRemote(M2Common.Main.Master.ConnectionInfo, Function() Main.Data.Connected)
         Dim oMedia As New ElteVia.RemoteClient.MediaPresentationServiceRemote(M2Common.Main.Master.ConnectionInfo, Function() Main.Data.Connected)
         Dim sError As String = Nothing
+        ' The classic panel's status poll stopped, as the platform's panel takes its place (the program turns the option on only at
+        ' the start; the poll of the panel left behind would run on beside the next test's).
+        Main.App.EncoderRemoteControl.DisableTimer()
         Try
             oLicense.TallerioPlatformIntegrationEnabled = True
             Main.App.LoadTallerioPlatformSettings(oLicense)
@@ -459,8 +474,12 @@ Public Class MediaEncoderTests
             Dim oEvent = oPlatform.GetEventByID(oPlatform.CreateEvent(New Tallerio.MediaManager.SDK.EventData With {.Name = ClientSession.UniqueName("Council"), .StartTime = Now, .MeetingTime = Now, .CameraID = iEncoder, .FolderID = oPlatform.CreateFolder("Council", Nothing)}))
             ' the meeting's event, as the agenda's platform sync records it (012 OneWaySyncMeetingToEvent)
             oSync.UpdateMeeting(New ElteVia.Models.PresentationModels.TallerioModels.MeetingSyncUpdateModel With {.MeetingID = iMeetingID, .GPEventRemoteID = oEvent.ID})
+            ' Start is clicked once the panel's encoder list has reloaded (a Start shown from an earlier test is clicked on no encoder).
+            Dim oUI = GetType(frmMain).GetProperty("RemoteControlUI", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(frm)
+            Dim fnReloaded = Function() CType(GetType(GPEncoderRemoteControlUI).GetField("mLastCameraReloadTime", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(oUI), Date?)
+            Dim dBefore = Now
             frm.ToggleMediaTraqControls(True)
-            Assert.IsTrue(Within(Function() frm.btnEncoderStart.Visible), "The panel offers Start.")
+            Assert.IsTrue(Within(Function() fnReloaded() >= dBefore AndAlso frm.btnEncoderStart.Visible), "The panel offers Start.")
             ClientSession.OnShown(Of frmGPMediaEncoderPopup)(Sub(f)
                                                                 Within(Function() f.ControlBox AndAlso f.cboEvent.Items.Count > 0)
                                                                 f.cboEvent.SelectedValue = oEvent.UID
@@ -486,6 +505,7 @@ Public Class MediaEncoderTests
             Assert.AreEqual(MinuteTraqMisc.Enums.MediaStatus.PublishMsg, oMedia.GetRecordingView(iMeetingID).Status)
         Finally
             oChange.Invoke(Nothing, {oWebConfig})
+            frm.Bounds = oBounds
             frm.HideMediaControlPanel(False)
             frm.tmrEncoderUI.Enabled = False
             oLicense.TallerioPlatformIntegrationEnabled = False
