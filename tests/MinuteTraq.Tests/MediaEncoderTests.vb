@@ -351,12 +351,10 @@ Public Class MediaEncoderTests
     End Sub
 
     ''' <summary>
-    ''' With the platform integration on (from behind the licence), the panel works on the media platform (the SDK
-    ''' stand-in): the meeting an encoder records shows under the encoder's name, Pause and Resume clicked on the panel
-    ''' reach the platform, and a second encoder picked from the header's menu shows its own state (it records nothing).
+    ''' Runs the test with the platform integration on (from behind the licence) against the media platform's stand-in on the
+    ''' test server, handing it the platform's client, then turns the integration off again.
     ''' </summary>
-    <Test>
-    Public Sub PlatformRecordingIsPausedAndResumedFromThePanel()
+    Private Shared Sub OnThePlatform(fnTest As Action(Of TallerioPlatformClient.GPDataClient))
         Using oClient As New Net.WebClient
             oClient.Headers("Authorization") = M2Common.Main.Master.ConnectionInfo.AuthorizationHeader
             oClient.Headers("Content-Type") = "application/json"
@@ -370,60 +368,17 @@ Public Class MediaEncoderTests
         Dim frm = Main.App.MainForm
         ' as on the program's own thread, the panel's background reloads end on this one (NUnit may leave it without)
         Threading.SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext())
-        Dim fnWait = Sub(fnDone As Func(Of Boolean))
-                         Dim dEnd = Now.AddSeconds(10)
-                         Do Until fnDone() OrElse Now > dEnd
-                             ClientSession.DoEvents()
-                             Threading.Thread.Sleep(50)
-                         Loop
-                     End Sub
         ' The window fills the screen, as a user enlarges it to reach the panel (the task pane's last group) when the media viewer
         ' and the pane's links above it push it out of view.
         Dim oBounds = frm.Bounds
         frm.Bounds = Screen.PrimaryScreen.WorkingArea
-        Dim fnClick = Sub(oButton As Control) ClientSession.ClickScreen(oButton.PointToScreen(New Point(oButton.Width \ 2, oButton.Height \ 2)), 500)
         ' The classic panel's status poll stopped, as the platform's panel takes its place (the program turns the option on only at
         ' the start; the poll of the panel left behind would run on beside the next test's).
         Main.App.EncoderRemoteControl.DisableTimer()
         Try
             oLicense.TallerioPlatformIntegrationEnabled = True
             Main.App.LoadTallerioPlatformSettings(oLicense)
-            Dim oPlatform = TallerioPlatformClient.GPDataClient.CreateAndConnect(ClientSession.Server, "key", "Bearer")
-            Dim sEncoder = ClientSession.UniqueName("Chamber")
-            Dim sSecond = ClientSession.UniqueName("Annex")
-            Dim iEncoder = oPlatform.CreateEncoder(New Tallerio.MediaManager.SDK.CameraData With {.Name = sEncoder})
-            oPlatform.CreateEncoder(New Tallerio.MediaManager.SDK.CameraData With {.Name = sSecond})
-            Dim oEvent = oPlatform.GetEventByID(oPlatform.CreateEvent(New Tallerio.MediaManager.SDK.EventData With {.Name = ClientSession.UniqueName("Council"), .StartTime = Now, .MeetingTime = Now, .CameraID = iEncoder, .FolderID = oPlatform.CreateFolder("Council", Nothing)}))
-            oPlatform.StartEventAPI(oEvent.UID)
-            frm.ToggleMediaTraqControls(True)
-            Dim oGroup = frm.pnlTaskPane.Groups("MediatraqControl")
-            fnWait(Function() frm.lblEncoderStatus.Text = "Recording")
-
-            Assert.AreEqual({sEncoder & GPEncoderRemoteControlUI.CArrowChar, "Recording", oEvent.Name}, {oGroup.Text, frm.lblEncoderStatus.Text, frm.lblMediaDescription.Text})
-            fnClick(frm.btnPauseG1)
-            Assert.AreEqual({"Paused", "Paused"}, {oPlatform.GetEncoderStatusAPI(oEvent.UID).EncoderStatus.ToString, frm.lblEncoderStatus.Text})
-            ' Stop asks first: its window offers Stop for the paused meeting (closed here unanswered).
-            Dim aOffered As Boolean() = Nothing
-            ClientSession.OnShown(Of frmGPMediaEncoderPopup)(Sub(f)
-                                                                fnWait(Function() f.ControlBox AndAlso f.cboEvent.SelectedValue IsNot Nothing)
-                                                                aOffered = {f.btnStop.Visible, f.btnStart.Visible}
-                                                                f.Close()
-                                                            End Sub)
-            fnClick(frm.btnStopEncoder)
-            Assert.AreEqual({True, False}, aOffered)
-            fnClick(frm.btnResume)
-            Assert.AreEqual({"Recording", "Recording"}, {oPlatform.GetEncoderStatusAPI(oEvent.UID).EncoderStatus.ToString, frm.lblEncoderStatus.Text})
-            ' The header's menu (the other encoders, by name) is picked from as the user does.
-            Dim oHeader = oGroup.UIElement.Rect
-            Dim oPick As New Timer With {.Interval = 1000}
-            AddHandler oPick.Tick, Sub()
-                                       oPick.Stop()
-                                       ClientSession.ClickScreen(frm.pnlTaskPane.PointToScreen(New Point(oHeader.X + 30, oHeader.Y + 33)), 0)
-                                   End Sub
-            oPick.Start()
-            ClientSession.ClickScreen(frm.pnlTaskPane.PointToScreen(New Point(oHeader.X + 20, oHeader.Y + oHeader.Height \ 2)), 1500)
-            fnWait(Function() frm.lblEncoderStatus.Text = "")
-            Assert.AreEqual({sSecond & GPEncoderRemoteControlUI.CArrowChar, "", "", True}, {oGroup.Text, frm.lblEncoderStatus.Text, frm.lblMediaDescription.Text, frm.btnEncoderStart.Visible})
+            fnTest(TallerioPlatformClient.GPDataClient.CreateAndConnect(ClientSession.Server, "key", "Bearer"))
         Finally
             oChange.Invoke(Nothing, {oWebConfig})
             frm.Bounds = oBounds
@@ -434,37 +389,69 @@ Public Class MediaEncoderTests
         End Try
     End Sub
 
+    ''' <summary>A click on the middle of the control, as real X input.</summary>
+    Private Shared Sub ClickOn(oButton As Control)
+        ClientSession.ClickScreen(oButton.PointToScreen(New Point(oButton.Width \ 2, oButton.Height \ 2)), 500)
+    End Sub
+
+    ''' <summary>
+    ''' With the platform integration on (from behind the licence), the panel works on the media platform (the SDK
+    ''' stand-in): the meeting an encoder records shows under the encoder's name, Pause and Resume clicked on the panel
+    ''' reach the platform, and a second encoder picked from the header's menu shows its own state (it records nothing).
+    ''' </summary>
+    <Test>
+    Public Sub PlatformRecordingIsPausedAndResumedFromThePanel()
+        Dim frm = Main.App.MainForm
+        OnThePlatform(Sub(oPlatform)
+            Dim sEncoder = ClientSession.UniqueName("Chamber")
+            Dim sSecond = ClientSession.UniqueName("Annex")
+            Dim iEncoder = oPlatform.CreateEncoder(New Tallerio.MediaManager.SDK.CameraData With {.Name = sEncoder})
+            oPlatform.CreateEncoder(New Tallerio.MediaManager.SDK.CameraData With {.Name = sSecond})
+            Dim oEvent = oPlatform.GetEventByID(oPlatform.CreateEvent(New Tallerio.MediaManager.SDK.EventData With {.Name = ClientSession.UniqueName("Council"), .StartTime = Now, .MeetingTime = Now, .CameraID = iEncoder, .FolderID = oPlatform.CreateFolder("Council", Nothing)}))
+            oPlatform.StartEventAPI(oEvent.UID)
+            frm.ToggleMediaTraqControls(True)
+            Dim oGroup = frm.pnlTaskPane.Groups("MediatraqControl")
+            Within(Function() frm.lblEncoderStatus.Text = "Recording")
+
+            Assert.AreEqual({sEncoder & GPEncoderRemoteControlUI.CArrowChar, "Recording", oEvent.Name}, {oGroup.Text, frm.lblEncoderStatus.Text, frm.lblMediaDescription.Text})
+            ClickOn(frm.btnPauseG1)
+            Assert.AreEqual({"Paused", "Paused"}, {oPlatform.GetEncoderStatusAPI(oEvent.UID).EncoderStatus.ToString, frm.lblEncoderStatus.Text})
+            ' Stop asks first: its window offers Stop for the paused meeting (closed here unanswered).
+            Dim aOffered As Boolean() = Nothing
+            ClientSession.OnShown(Of frmGPMediaEncoderPopup)(Sub(f)
+                                                                Within(Function() f.ControlBox AndAlso f.cboEvent.SelectedValue IsNot Nothing)
+                                                                aOffered = {f.btnStop.Visible, f.btnStart.Visible}
+                                                                f.Close()
+                                                            End Sub)
+            ClickOn(frm.btnStopEncoder)
+            Assert.AreEqual({True, False}, aOffered)
+            ClickOn(frm.btnResume)
+            Assert.AreEqual({"Recording", "Recording"}, {oPlatform.GetEncoderStatusAPI(oEvent.UID).EncoderStatus.ToString, frm.lblEncoderStatus.Text})
+            ' The header's menu (the other encoders, by name) is picked from as the user does.
+            Dim oHeader = oGroup.UIElement.Rect
+            Dim oPick As New Timer With {.Interval = 1000}
+            AddHandler oPick.Tick, Sub()
+                                       oPick.Stop()
+                                       ClientSession.ClickScreen(frm.pnlTaskPane.PointToScreen(New Point(oHeader.X + 30, oHeader.Y + 33)), 0)
+                                   End Sub
+            oPick.Start()
+            ClientSession.ClickScreen(frm.pnlTaskPane.PointToScreen(New Point(oHeader.X + 20, oHeader.Y + oHeader.Height \ 2)), 1500)
+            Within(Function() frm.lblEncoderStatus.Text = "")
+            Assert.AreEqual({sSecond & GPEncoderRemoteControlUI.CArrowChar, "", "", True}, {oGroup.Text, frm.lblEncoderStatus.Text, frm.lblMediaDescription.Text, frm.btnEncoderStart.Visible})
+        End Sub)
+    End Sub
+
     ''' <summary>
     ''' With the platform integration on, Start on the panel records the meeting whose event the platform sync made (the server's
     ''' sync record names it), and Stop, asked in its window, stops it: the server keeps the meeting's media record and clip.
     ''' </summary>
     <Test>
     Public Sub PlatformRecordingIsStartedAndStoppedFromThePanel()
-        Using oClient As New Net.WebClient
-            oClient.Headers("Authorization") = M2Common.Main.Master.ConnectionInfo.AuthorizationHeader
-            oClient.Headers("Content-Type") = "application/json"
-            oClient.UploadString("http://" & ClientSession.Server & "/api/Internal/TallerioIntegration/Settings/System", "PATCH",
-                                 "{""TallerioPlatformHost"":""" & ClientSession.Server & """,""MemaPresharedKey"":""key"",""MemaPresharedKeyType"":""Bearer""}")
-        End Using
-        Dim oLicense = New ElteVia.RemoteClient.AgencyPresentationServiceRemote(M2Common.Main.Master.ConnectionInfo, Function() Main.Data.Connected).StartupData().LicenseInfo
-        Dim oChange = GetType(Configuration.ConfigurationManager).GetMethod("ChangeConfigurationSystem", Reflection.BindingFlags.Static Or Reflection.BindingFlags.NonPublic)
-        Dim oWebConfig = oChange.Invoke(Nothing, {Activator.CreateInstance(GetType(Configuration.ConfigurationManager).Assembly.GetType("System.Configuration.ClientConfigurationSystem"), True)})
         Dim frm = Main.App.MainForm
-        Threading.SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext())
-        ' (the window enlarged to show the panel, as in PlatformRecordingIsPausedAndResumedFromThePanel)
-        Dim oBounds = frm.Bounds
-        frm.Bounds = Screen.PrimaryScreen.WorkingArea
-        Dim fnClick = Sub(oButton As Control) ClientSession.ClickScreen(oButton.PointToScreen(New Point(oButton.Width \ 2, oButton.Height \ 2)), 500)
         Dim oSync As New ElteVia.RemoteClient.TallerioIntegrationPresentationServiceRemote(M2Common.Main.Master.ConnectionInfo, Function() Main.Data.Connected)
         Dim oMedia As New ElteVia.RemoteClient.MediaPresentationServiceRemote(M2Common.Main.Master.ConnectionInfo, Function() Main.Data.Connected)
         Dim sError As String = Nothing
-        ' The classic panel's status poll stopped, as the platform's panel takes its place (the program turns the option on only at
-        ' the start; the poll of the panel left behind would run on beside the next test's).
-        Main.App.EncoderRemoteControl.DisableTimer()
-        Try
-            oLicense.TallerioPlatformIntegrationEnabled = True
-            Main.App.LoadTallerioPlatformSettings(oLicense)
-            Dim oPlatform = TallerioPlatformClient.GPDataClient.CreateAndConnect(ClientSession.Server, "key", "Bearer")
+        OnThePlatform(Sub(oPlatform)
             For Each oRunning In oPlatform.GetAllEvents().Where(Function(e) e.Status = "Running")
                 oPlatform.StopMeetingAPI(oRunning.UID) ' an earlier test's recording
             Next
@@ -483,34 +470,27 @@ Public Class MediaEncoderTests
             ClientSession.OnShown(Of frmGPMediaEncoderPopup)(Sub(f)
                                                                 Within(Function() f.ControlBox AndAlso f.cboEvent.Items.Count > 0)
                                                                 f.cboEvent.SelectedValue = oEvent.UID
-                                                                fnClick(f.btnStart)
+                                                                ClickOn(f.btnStart)
                                                                 Within(Function() Not f.Visible)
                                                                 sError = f.lblMessage.Text
                                                                 f.Close()
                                                             End Sub)
-            fnClick(frm.btnEncoderStart)
+            ClickOn(frm.btnEncoderStart)
             Assert.AreEqual({"Recording", oEvent.Name}, {frm.lblEncoderStatus.Text, frm.lblMediaDescription.Text}, sError)
             Dim oClip = oPlatform.SearchForClipByEventUID(oEvent.FolderID, oEvent.UID)
             Assert.AreEqual(oClip.UID, oSync.GetMeeting(iMeetingID).ClipSyncDetails?.RemoteClipUId)
             Assert.AreEqual(MinuteTraqMisc.Enums.MediaStatus.LiveStrmOK, oMedia.GetRecordingView(iMeetingID).Status)
             ClientSession.OnShown(Of frmGPMediaEncoderPopup)(Sub(f)
                                                                 Within(Function() f.ControlBox AndAlso f.btnStop.Visible AndAlso f.cboEvent.SelectedValue IsNot Nothing)
-                                                                fnClick(f.btnStop)
+                                                                ClickOn(f.btnStop)
                                                                 Within(Function() Not f.Visible)
                                                                 sError = f.lblMessage.Text
                                                                 f.Close()
                                                             End Sub)
-            fnClick(frm.btnStopEncoder)
+            ClickOn(frm.btnStopEncoder)
             Assert.AreEqual({"Stopped", oClip.ID.ToString, oClip.UID}, {frm.lblEncoderStatus.Text, oSync.GetMeeting(iMeetingID).ClipSyncDetails.GPRemoteID.ToString, oSync.GetMeeting(iMeetingID).ClipSyncDetails.RemoteClipUId}, sError)
             Assert.AreEqual(MinuteTraqMisc.Enums.MediaStatus.PublishMsg, oMedia.GetRecordingView(iMeetingID).Status)
-        Finally
-            oChange.Invoke(Nothing, {oWebConfig})
-            frm.Bounds = oBounds
-            frm.HideMediaControlPanel(False)
-            frm.tmrEncoderUI.Enabled = False
-            oLicense.TallerioPlatformIntegrationEnabled = False
-            Main.App.LoadTallerioPlatformSettings(oLicense)
-        End Try
+        End Sub)
     End Sub
 
 End Class
