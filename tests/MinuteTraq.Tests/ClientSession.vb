@@ -247,7 +247,9 @@ Public Module ClientSession
     Public Sub ClickCell(ByVal Grid As Infragistics.Win.UltraWinGrid.UltraGrid, ByVal iRow As Integer, ByVal sColumn As String)
         Dim oView = Grid.Controls.OfType(Of DataGridView).Single
         Dim iColumn = oView.Columns(sColumn).Index
-        If oView.GetCellDisplayRectangle(iColumn, iRow, False).Right > oView.ClientSize.Width Then oView.FirstDisplayedScrollingColumnIndex = iColumn
+        ' a column out of view (no rectangle: the planner's meeting columns beyond the grid's width) or cut at the right is scrolled to first
+        Dim oShown = oView.GetCellDisplayRectangle(iColumn, iRow, False)
+        If oShown.Width = 0 OrElse oShown.Right > oView.ClientSize.Width Then oView.FirstDisplayedScrollingColumnIndex = iColumn
         Dim oAt = oView.GetCellDisplayRectangle(iColumn, iRow, False)
         oView.Focus() ' the press gives it the focus
         For Each sEvent In {"OnMouseDown", "OnMouseUp", "OnMouseClick"}
