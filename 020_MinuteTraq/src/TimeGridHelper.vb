@@ -401,9 +401,10 @@ Friend Class TimeGridHelper
             If (enabled) Then
                 Dim hasMediaPointData = False
 
-                ' Sync From Here is offered only when the active item has a start time but no
-                ' media position, and CheckIfTranscriptExists returns False.
-                If hasRow AndAlso item.StartTime IsNot Nothing AndAlso item.MediaPosition Is Nothing AndAlso Not Main.App.EncoderRemoteControl.CheckIfTranscriptExists Then hasMediaPointData = True
+                ' Sync From Here is offered only when the active item has a start time and a
+                ' media position (the point the items after it are synced from), and
+                ' CheckIfTranscriptExists returns False.
+                If hasRow AndAlso item.StartTime IsNot Nothing AndAlso item.MediaPosition IsNot Nothing AndAlso Not Main.App.EncoderRemoteControl.CheckIfTranscriptExists Then hasMediaPointData = True
                 mForm.ToolbarManager.Tools("TimeDimSynchFromHere").SharedProps.Enabled = hasMediaPointData
                 If hasMediaPointData Then
                     mForm.ToolbarManager.Tools("TimeDimSynchFromHere").SharedProps.Caption = "Re-Sync to Media (Starting at " & item.StartTime.Value.ToString("h:mm:ss tt") & ")"
@@ -600,9 +601,9 @@ Friend Class TimeGridHelper
             If eResult = MsgBoxResult.Yes Then
                 'Clear out the old mediaposition data
                 For Each oDR As M2Common.DB_1_0.MinutesItemRow In DS.MinutesItem.Select(sFilter & " AND MediaPosition Is Not Null")
-                    ' Zero marks the row for recalculation, because the filter applied next picks
-                    ' up rows whose MediaPosition is Null or 0.
-                    oDR.MediaPosition = 0
+                    ' An emptied point marks the row for recalculation, because the filter applied
+                    ' next picks up rows whose MediaPosition is Null or 0 (and G1 fills only empty ones).
+                    oDR.SetMediaPositionNull()
                 Next
             End If
 

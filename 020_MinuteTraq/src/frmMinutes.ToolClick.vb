@@ -30,6 +30,9 @@ Partial Public Class frmMinutes
                 Next
             End If
 
+            ' The time grid's own tools (its TimeDimensions menu, Show Dates, Live Meeting Mode's check).
+            mTimeGridHelper.HandleToolClick(sKey)
+
             Select Case sKey
                 Case "FileSave"
                     SaveRecord(False)
@@ -88,8 +91,31 @@ Partial Public Class frmMinutes
                     RefreshEBToolbarButton()
                 Case "EBSetasCurrentItem"
                     EBUpdateAgendaSelection()
-                Case "MinutesTimeMode", "TimeDimShowDates"
-                    OpenTimeDimensions()
+                Case "EBRefreshUserCredentials"
+                    ' The accounts fetched anew reach the boardroom's credentials (RefreshUserAccounts).
+                    Data.UserAccountGet(0)
+                Case "EBVoteRealTime"
+                    If moEBServer IsNot Nothing Then moEBServer.SetRealTimeVoteResults(CType(e.Tool, StateButtonTool).Checked)
+                Case "EBLimitStartVote"
+                    If mEBSettings IsNot Nothing Then mEBSettings.OnlyClerksAndChairpersonCanStartVote = CType(e.Tool, StateButtonTool).Checked : EBUserDataNeedsSync = True
+                Case "EBTimerAutostop"
+                    If moEBServer IsNot Nothing Then moEBServer.Timer.AutoStop = CType(e.Tool, StateButtonTool).Checked
+                Case "MinutesTimeMode"
+                    If IsTimeDimensionsOpen Then CloseTimeDimensions() Else OpenTimeDimensions()
+
+                    ' Media
+                Case "MediaLink"
+                    mTimeGridHelper.LinkMedia(IsTimeDimensionsOpen, GetSelectedItem())
+                Case "MediaView", "MediaDownload", "MediaGoTo"
+                    ' As Live Meeting Mode opens it; Go To Media at the selected item's media point, Download from a copy on this machine.
+                    App.MainForm.OpenMediaViewerForLiveOrDVRMeeting(MeetingMedia, If(sKey = "MediaGoTo", GetSelectedItem().MediaPosition.GetValueOrDefault(), 0), MediaViewerMode.SideBar, sKey = "MediaDownload")
+                Case "MediaEncoderTool"
+                    ' As the main window's View > Media Encoder Panel; on the platform with the meeting's event, which its Start offers.
+                    If CType(e.Tool, StateButtonTool).Checked AndAlso App.TallerioPlatformIntegrationEnabled Then
+                        App.MainForm.ShowMediaControlPanelMeMa(moSyncedEvent?.EventSyncDetails?.GUID)
+                    Else
+                        App.MainForm.ToggleMediaTraqControls(CType(e.Tool, StateButtonTool).Checked)
+                    End If
 
                     ' Navigation
                 Case "MinutesNextItem"

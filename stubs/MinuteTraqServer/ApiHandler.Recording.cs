@@ -13,7 +13,9 @@
 // refused (false) and logged as the encoder's error (a History row of the encoder, severity Error), which
 // LatestErrors reads. An encoder that has had no command is connected and idle (ConnectedInactive).
 // Statuses go out by the enum member's name, media statuses by number (M2Common's MediaStatus, whose Paused
-// 022's MinuteTraqMisc.Enums.MediaStatus lacks). The device streams nothing: media have no URLs.
+// 022's MinuteTraqMisc.Enums.MediaStatus lacks). The device streams nothing: a media record's only URL is the file it
+// keeps (MediaURL: an upload's stored file, the platform's stream), given as its stream and its download; its Created
+// (position 0 of the recording, from which MediaRecordingView reckons positions) is when the recording started.
 //   GET  /api/Encoder/{id}/Status                      -> EncoderStatusView
 //   GET  /api/Encoder/{id}/RemoteControl/{meetingId}   -> EncoderRemoteControlView
 //   GET  /api/Encoder/{id}/LatestErrors?Range=[&Limit=] -> EncoderErrorView[]
@@ -357,11 +359,11 @@ namespace MinuteTraqServer
             return new
             {
                 ID = Convert.ToInt64(media["MediaID"]),
-                Created = (DateTime)media["Created"],
+                Created = (DateTime)(media["Started"] == DBNull.Value ? media["Created"] : media["Started"]),
                 Updated = (DateTime)media["Updated"],
                 FileFormat = media["FileFormat"] as string,
                 Status = Convert.ToByte(media["MediaStatusID"]),
-                URLInfo = new { ID = Convert.ToInt32(media["MediaID"]), StreamURLs = new object[0], DownloadURLS = new object[0], DownloadFiles = new object[0], IsViewable = false },
+                URLInfo = new { ID = Convert.ToInt32(media["MediaID"]), StreamURLs = MediaUrls(media, MinuteTraqMisc.Enums.MediaURLType.OnDemand), DownloadURLS = MediaUrls(media, MinuteTraqMisc.Enums.MediaURLType.Download), DownloadFiles = new object[0], IsViewable = media["MediaURL"] is string },
                 Encoder = LookupOrEmpty(media["MediaEncoderID"] == DBNull.Value ? null : db.MediaEncoder.Rows.Find(media["MediaEncoderID"]), "MediaEncoderID", "MediaEncoderName"),
                 Meeting = meeting == null ? null : new
                 {
@@ -382,6 +384,14 @@ namespace MinuteTraqServer
                 MtgEvtStart = TimeText(media["Started"]),
                 ServerTime = TimeText(DateTime.Now),
             };
+        }
+
+        /// <summary>The file the media record keeps (MediaURL), as a URL of the type given; none when it keeps none.</summary>
+        private static object[] MediaUrls(DataRow media, MinuteTraqMisc.Enums.MediaURLType type)
+        {
+            string sUrl = media["MediaURL"] as string;
+            if (string.IsNullOrEmpty(sUrl)) return new object[0];
+            return new object[] { new { MediaID = Convert.ToInt32(media["MediaID"]), URL = sUrl, Format = media["FileFormat"] as string ?? "", Quality = 1, URLType = (int)type } };
         }
 
         /// <summary>The media records of the filter (taken in its DateRange, of its MediaStatus, meetings and encoder), newest first.</summary>

@@ -230,6 +230,52 @@ Public Class BoardroomClerkTests
     End Sub
 
     ''' <summary>
+    ''' The menu of the Minutes Maker's boardroom Start, the boardroom started with a member (a present voter) signed in: Update Vote
+    ''' Results in Real Time reaches the member's meeting; Only Allow Clerks and Chairperson to Start Vote takes the member's right to
+    ''' start a vote; Stop when Timer Reaches 0 ticked then unticked lets the speaker timer started next run over; Refresh User
+    ''' Credentials lets a member whose account was made after Start sign in.
+    ''' </summary>
+    <Test>
+    Public Sub TheBoardroomStartsMenuSetsItsRulesAndRefreshesTheCredentials()
+        Dim iVoterID As Integer = SaveBoardMember()
+        Dim iMeetingID As Integer = SaveMeeting()
+        File.Delete(Main.Data.BackupPath & "Minutes Backup " & iMeetingID & ".xml")
+        Main.App.OpenMinutes(0, iMeetingID)
+        Dim oMinutes As frmMinutes = Main.App.Minutes
+        ClientSession.DoEvents()
+        Dim oAttendance As DB_1_0.AttendanceRow = oMinutes.dsMain.Attendance.NewAttendanceRow()
+        oAttendance.MeetingID = iMeetingID
+        oAttendance.UserID = iVoterID
+        oAttendance.FullName = msLogin
+        oAttendance.Voter = True
+        oAttendance.AttendanceStatusID = CByte(AttendanceStatus.Present)
+        oMinutes.dsMain.Attendance.AddAttendanceRow(oAttendance)
+        ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
+        ClientSession.OnShown(Of frmEBStart)(Sub(f) f.cmdStart.PerformClick())
+        ClientSession.ClickTool(oMinutes, oMinutes.tbForm, "MinutesEBStart")
+        Dim oMember As New EBClient, oLate As New EBClient
+        Try
+            oMember.Start("127.0.0.1", msLogin, msPassword)
+            WaitUntil(Function() oMember.Credentials.CanStartVote, "The member may start votes.")
+            For Each sCommand In {"Update Vote Results in Real Time", "Only Allow Clerks and Chairperson to Start Vote", "Stop when Timer Reaches 0", "Stop when Timer Reaches 0"}
+                ClientSession.ClickMenu(oMinutes, "Start ", sCommand)
+            Next
+            Dim oMain As frmMain = Main.App.MainForm
+            WaitUntil(Function() oMain.pnlTaskPane.Controls.OfType(Of LinkLabel).Any(Function(l) l.Text = "Start Speaker Timer"), "The task pane offers the timer.")
+            ClientSession.ClickLink(oMain.pnlTaskPane.Controls.OfType(Of LinkLabel).First(Function(l) l.Text = "Start Speaker Timer"))
+            WaitUntil(Function() oMember.MeetingInfo.ShowVoteResultsInRealTime AndAlso Not oMember.Credentials.CanStartVote AndAlso oMember.Timer.Active AndAlso Not oMember.Timer.AutoStop,
+                      "The member gets the rules (real time results, no vote start, a timer that runs over).")
+            SaveBoardMember(True)
+            ClientSession.ClickMenu(oMinutes, "Start ", "Refresh User Credentials")
+            oLate.Start("127.0.0.1", msLogin, msPassword)
+            WaitUntil(Function() oLate.ConnectionStatus = EBClientStatus.Authenticated, "The member made after Start signs in.")
+        Finally
+            oMember.Stop()
+            oLate.Stop()
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' File > Exit with the boardroom started from the Minutes Maker, clicked while the boardroom's refresh tick runs (ten a
     ''' second): the program ends, Main's Application.Run of the main window returns.
     ''' </summary>
@@ -279,9 +325,10 @@ Public Class BoardroomClerkTests
 
     ''' <summary>
     ''' A user with a password and a voter seat in the meetings' group, saved as the account editor saves a seat
-    ''' (its department and Voter; the boardroom reads its Clerk).
+    ''' (its department and Voter; the boardroom reads its Clerk); fElsewhere: by the server's operation alone, as another
+    ''' clerk's program saves it (this program's data layer tells its open windows of the accounts it saves).
     ''' </summary>
-    Private Function SaveBoardMember() As Integer
+    Private Function SaveBoardMember(Optional fElsewhere As Boolean = False) As Integer
         msLogin = "member" & Guid.NewGuid().ToString("N").Substring(0, 8)
         msPassword = "pw" & Guid.NewGuid().ToString("N").Substring(0, 6)
         Dim ds As New DB
@@ -298,7 +345,7 @@ Public Class BoardroomClerkTests
         oSeat.DepartmentID = ClientSession.MeetingGroupID()
         oSeat.Voter = True
         ds.UserDepartment.AddUserDepartmentRow(oSeat)
-        Return CInt(Main.Data.UserAccountUpdate(ds).UserAccount.Select("UserLogin='" & msLogin & "'")(0)("UserID"))
+        Return CInt(If(fElsewhere, DirectCast(Main.Data, MinuteTraqService.Data_1_0).UserAccountUpdate(ds), Main.Data.UserAccountUpdate(ds)).UserAccount.Select("UserLogin='" & msLogin & "'")(0)("UserID"))
     End Function
 
     Private Shared Function SaveMeeting() As Integer

@@ -395,6 +395,44 @@ Public Class MediaEncoderTests
     End Sub
 
     ''' <summary>
+    ''' The Minutes Maker's MediaTraq Encoder button shows and hides the main window's media control panel (as View > Media Encoder
+    ''' Panel does); with the platform integration on (from behind the licence) it shows the platform's panel, whose Start offers the
+    ''' meeting's event (the one the platform sync recorded for it).
+    ''' </summary>
+    <Test>
+    Public Sub TheMinutesMakersEncoderButtonShowsThePanelWithTheMeetingsPlatformEvent()
+        Dim frm = Main.App.MainForm
+        frm.HideMediaControlPanel(False)
+        Dim oMinutes = MinutesMakerTests.OpenNewMinutes()
+        ClientSession.ClickTool(oMinutes, oMinutes.tbForm, "MediaEncoderTool")
+        Dim fShown = frm.pnlTaskPane.Groups("MediatraqControl").Visible
+        ClientSession.ClickTool(oMinutes, oMinutes.tbForm, "MediaEncoderTool")
+        Assert.AreEqual({True, False}, {fShown, frm.pnlTaskPane.Groups("MediatraqControl").Visible}, "The button shows the panel, then hides it.")
+        oMinutes.Close(True)
+        Dim sOffered As String = Nothing
+        OnThePlatform(Sub(oPlatform)
+            Dim iMeetingID = TodaysMeetingID()
+            Dim iEncoder = oPlatform.CreateEncoder(New Tallerio.MediaManager.SDK.CameraData With {.Name = ClientSession.UniqueName("Chamber")})
+            Dim oEvent = oPlatform.GetEventByID(oPlatform.CreateEvent(New Tallerio.MediaManager.SDK.EventData With {.Name = ClientSession.UniqueName("Council"), .StartTime = Now, .MeetingTime = Now, .CameraID = iEncoder, .FolderID = oPlatform.CreateFolder("Council", Nothing)}))
+            Dim oSync As New ElteVia.RemoteClient.TallerioIntegrationPresentationServiceRemote(M2Common.Main.Master.ConnectionInfo, Function() Main.Data.Connected)
+            oSync.UpdateMeeting(New ElteVia.Models.PresentationModels.TallerioModels.MeetingSyncUpdateModel With {.MeetingID = iMeetingID, .GPEventRemoteID = oEvent.ID, .GUID = oEvent.UID})
+            oMinutes = MinutesMakerTests.OpenNewMinutes(iMeetingID)
+            Dim oUI = GetType(frmMain).GetProperty("RemoteControlUI", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(frm)
+            Dim fnReloaded = Function() CType(GetType(GPEncoderRemoteControlUI).GetField("mLastCameraReloadTime", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(oUI), Date?)
+            Dim dBefore = Now
+            ClientSession.ClickTool(oMinutes, oMinutes.tbForm, "MediaEncoderTool")
+            Assert.IsTrue(Within(Function() fnReloaded() >= dBefore AndAlso frm.btnEncoderStart.Visible), "The platform's panel offers Start.")
+            ClientSession.OnShown(Of frmGPMediaEncoderPopup)(Sub(f)
+                                                                Within(Function() f.ControlBox AndAlso f.cboEvent.Items.Count > 0)
+                                                                sOffered = CStr(f.cboEvent.SelectedValue)
+                                                                f.Close()
+                                                            End Sub)
+            ClickOn(frm.btnEncoderStart)
+            Assert.AreEqual(oEvent.UID, sOffered, "Start offers the meeting's event.")
+        End Sub)
+    End Sub
+
+    ''' <summary>
     ''' With the platform integration on (from behind the licence), the panel works on the media platform (the SDK
     ''' stand-in): the meeting an encoder records shows under the encoder's name, Pause and Resume clicked on the panel
     ''' reach the platform, and a second encoder picked from the header's menu shows its own state (it records nothing).

@@ -317,6 +317,154 @@ Public Class MinutesMakerTests
         Assert.AreEqual(dMeeting.Date.AddHours(19), Main.Data.MinutesGet(0, oMinutes.dsMain.Minutes.Single().MeetingID).MinutesItem.Single().Start)
     End Sub
 
+    ''' <summary>
+    ''' The Minutes Maker of a new meeting at the time given that an encoder recorded from its start (its media record, at the
+    ''' URL given), holding two statements that start 1 and 2 minutes in (with those media points unless fBlank), saved.
+    ''' </summary>
+    Friend Shared Function RecordedMinutes(dMeeting As Date, Optional fBlank As Boolean = False, Optional sURL As String = Nothing) As frmMinutes
+        Dim iMeeting = ClientSession.AddMeeting(dMeeting)
+        Dim ds As New M2Common.DB, dsMedia As New M2Common.DB
+        Dim oEncoder = ds.MediaEncoder.NewMediaEncoderRow
+        oEncoder.MediaEncoderName = ClientSession.UniqueName("Chamber")
+        oEncoder.IsEncoder = True
+        ds.MediaEncoder.AddMediaEncoderRow(oEncoder)
+        Dim oMedia = dsMedia.Media.NewMediaRow
+        oMedia.MeetingID = iMeeting
+        oMedia.MediaEncoderID = Main.Data.MediaEncoderUpdate(ds).MediaEncoder(0).MediaEncoderID
+        oMedia.MediaStatusID = CByte(M2Common.MediaStatus.Recorded)
+        oMedia.Created = dMeeting
+        oMedia.Started = dMeeting
+        If sURL IsNot Nothing Then oMedia.MediaURL = sURL : oMedia.FileFormat = "mp4"
+        dsMedia.Media.AddMediaRow(oMedia)
+        Main.Data.MediaUpdate(dsMedia)
+        Dim oMinutes = OpenNewMinutes(iMeeting)
+        ClientSession.ClickTool(oMinutes.tbForm, "MinutesAddStatement")
+        ClientSession.ClickTool(oMinutes.tbForm, "MinutesAddStatement")
+        For i = 0 To 1
+            oMinutes.dsMain.MinutesItem(i).Start = dMeeting.AddMinutes(i + 1)
+            If Not fBlank Then oMinutes.dsMain.MinutesItem(i).MediaPosition = 60 * (i + 1)
+        Next
+        ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
+        Return oMinutes
+    End Function
+
+    ''' <summary>Clicks the command of the Time Dimensions grid's right-click menu, answering the input box it asks with the text given.</summary>
+    Private Shared Sub ClickTimeMenu(oMinutes As frmMinutes, sCaption As String, Optional sAnswer As String = Nothing)
+        If sAnswer IsNot Nothing Then ClientSession.OnDialog("Form", Sub(f)
+                                                                       f.Controls.OfType(Of TextBox).Single().Text = sAnswer
+                                                                       f.Controls.OfType(Of Button).First(Function(b) b.Text.Replace("&", "") = "OK").PerformClick()
+                                                                   End Sub)
+        Dim oMenu = oMinutes.gridTime.ContextMenuStrip
+        oMenu.Show(oMinutes.gridTime, Point.Empty)
+        ClientSession.DoEvents()
+        oMenu.Items.OfType(Of ToolStripItem).Single(Function(i) i.Text = sCaption).PerformClick()
+        oMenu.Close()
+        ClientSession.DoEvents()
+    End Sub
+
+    ''' <summary>
+    ''' The Time Dimensions grid's menu moves the starts (of items with a media point): Add Seconds to All Times (15) and Subtract
+    ''' Seconds from All Times (5) every item's, Add Seconds to Time (3) and Subtract Seconds from Time (4) the start of the row
+    ''' clicked; the minutes are saved with them.
+    ''' </summary>
+    <Test>
+    Public Sub TheTimeGridsMenuMovesEveryStartOrTheStartOfTheRowClicked()
+        Dim dMeeting = New Date(2300, 1, 1).AddDays(New Random(Guid.NewGuid.GetHashCode).Next(1, 300000)).AddHours(18)
+        Dim oMinutes = RecordedMinutes(dMeeting)
+        ClientSession.StartMessageWatch()
+        ClientSession.ClickTool(oMinutes.tbForm, "MinutesTimeMode")
+        ClickTimeMenu(oMinutes, "Add Seconds to All Times", "15")
+        ClickTimeMenu(oMinutes, "Subtract Seconds from All Times", "5")
+        ClientSession.ClickCell(oMinutes.gridTime, 0, "Title")
+        ClickTimeMenu(oMinutes, "Add Seconds to Time", "3")
+        ClientSession.ClickCell(oMinutes.gridTime, 1, "Title")
+        ClickTimeMenu(oMinutes, "Subtract Seconds from Time", "4")
+        ClientSession.ClickTool(oMinutes, oMinutes.tbForm, "FileSave")
+        CollectionAssert.AreEqual({dMeeting.AddSeconds(73), dMeeting.AddSeconds(126)}, Main.Data.MinutesGet(0, oMinutes.dsMain.Minutes.Single().MeetingID).MinutesItem.Cast(Of M2Common.DB_1_0.MinutesItemRow).OrderBy(Function(i) i.ItemNum).Select(Function(i) i.Start).ToArray())
+    End Sub
+
+    ''' <summary>
+    ''' The Time Dimensions grid's menu keeps the media points: Sync to Media (All Blank) fills each item's from its start (the
+    ''' seconds since the recording began); with the first item's point put later, Re-Sync to Media (Starting Here) clicked on it
+    ''' (and confirmed) syncs the items after it from it; Clear All Media Points empties them.
+    ''' </summary>
+    <Test>
+    Public Sub TheTimeGridsMenuSyncsTheMediaPointsAndClearsThem()
+        Dim dMeeting = New Date(2300, 1, 1).AddDays(New Random(Guid.NewGuid.GetHashCode).Next(1, 300000)).AddHours(18)
+        Dim oMinutes = RecordedMinutes(dMeeting, True)
+        ClientSession.StartMessageWatch()
+        ClientSession.ClickTool(oMinutes.tbForm, "MinutesTimeMode")
+        Dim fnPoints = Function() oMinutes.dsMain.MinutesItem.Cast(Of M2Common.DB_1_0.MinutesItemRow).Select(Function(i) If(i.IsMediaPositionNull, -1D, i.MediaPosition)).ToArray()
+        ClickTimeMenu(oMinutes, "Sync to Media (All Blank)")
+        Dim aSynced = fnPoints()
+        oMinutes.dsMain.MinutesItem(0).MediaPosition = 90
+        ClientSession.ClickCell(oMinutes.gridTime, 0, "Title")
+        Dim lAsked = ClientSession.AnswerMessageBoxes(DialogResult.OK)
+        ClickTimeMenu(oMinutes, "Re-Sync to Media (Starting at 6:01:00 PM)")
+        Dim aResynced = fnPoints()
+        ClickTimeMenu(oMinutes, "Clear All Media Points")
+        CollectionAssert.AreEqual({60D, 120D}, aSynced)
+        CollectionAssert.AreEqual({90D, 150D}, aResynced, String.Join(" | ", lAsked))
+        CollectionAssert.AreEqual({-1D, -1D}, fnPoints())
+    End Sub
+
+
+    ''' <summary>
+    ''' The Time Dimensions' other ticks: Live Meeting Mode ticked with no recording running is refused (its message) and unticked;
+    ''' Show Dates (the grid's menu) shows the starts with their dates; Time Dimensions unticked closes the grid.
+    ''' </summary>
+    <Test>
+    Public Sub LiveMeetingModeShowDatesAndTimeDimensionsUntickedDoWhatTheirTicksSay()
+        Dim oMinutes = OpenNewMinutes()
+        ClientSession.ClickTool(oMinutes.tbForm, "MinutesAddStatement")
+        ClientSession.ClickTool(oMinutes, oMinutes.tbForm, "MinutesTimeMode")
+        Dim lMessages = ClientSession.AnswerMessageBoxes(DialogResult.OK)
+        ClientSession.ClickTool(oMinutes, oMinutes.tbForm, "MinutesTranscribing")
+        StringAssert.Contains("A Live Meeting Recording must be started prior to selecting 'Live Meeting Mode'.", String.Join(" | ", lMessages))
+        Assert.IsFalse(MTCUtil.InfragisticsUtil.GetCheckTool(oMinutes.tbForm, "MinutesTranscribing", False).Checked, "Live Meeting Mode is unticked.")
+        ClickTimeMenu(oMinutes, "Show Dates")
+        Assert.AreEqual("MM/dd/yy hh:mm:ss tt", oMinutes.gridTime.DisplayLayout.Bands(0).Columns("Start").Format)
+        ClientSession.ClickTool(oMinutes, oMinutes.tbForm, "MinutesTimeMode")
+        Assert.IsFalse(oMinutes.pgeTime.Tab.Selected, "Time Dimensions closed.")
+    End Sub
+
+    ''' <summary>
+    ''' The meeting's recording (a file the server keeps): Actions > View Media plays it in the main window's viewer (of a meeting
+    ''' with none, it tells so), Actions > Download Media for Faster Response plays a copy of it on this machine; the outline's Go To
+    ''' Media plays it from the selected item's media point, and Actions > Link Media to Item (Ctrl+L) sets the selected item's media
+    ''' point to where it plays.
+    ''' </summary>
+    <Test>
+    Public Sub MediaCommandsPlayTheMeetingsRecordingAndLinkTheSelectedItemToIt()
+        Dim lMessages = ClientSession.AnswerMessageBoxes(DialogResult.OK)
+        Dim oNone = OpenNewMinutes()
+        ClientSession.ClickMenu(oNone, "Actions", "View Media")
+        StringAssert.Contains("This media is not yet ready to be streamed.", String.Join(" | ", lMessages))
+        oNone.Close(True)
+        Dim sURL = "http://" & ClientSession.Server & "/s3/media/meeting/" & Guid.NewGuid.ToString("N") & ".mp4"
+        Dim aFile = Text.Encoding.ASCII.GetBytes("video " & sURL)
+        Using oClient As New Net.WebClient
+            oClient.UploadData(sURL, "PUT", aFile)
+        End Using
+        Dim oMinutes = RecordedMinutes(New Date(2300, 1, 1).AddDays(New Random(Guid.NewGuid.GetHashCode).Next(1, 300000)).AddHours(18), False, sURL)
+        ClientSession.StartMessageWatch()
+        ClientSession.ClickMenu(oMinutes, "Actions", "View Media")
+        Dim oViewer = Main.App.MainForm.moMediaViewer
+        Assert.IsTrue(oViewer IsNot Nothing AndAlso oViewer.IsPlayingOrPaused AndAlso oViewer.moPlayer.URL = sURL, "View Media plays the recording.")
+        ClientSession.ClickMenu(oMinutes, "Actions", "Download Media for Faster Response")
+        Assert.IsTrue(IO.File.Exists(oViewer.moPlayer.URL) AndAlso oViewer.IsPlayingOrPaused, "Download plays a copy: " & oViewer.moPlayer.URL)
+        CollectionAssert.AreEqual(aFile, IO.File.ReadAllBytes(oViewer.moPlayer.URL))
+        oMinutes.treeMain.Nodes(1).Selected = True
+        Dim oMenu = oMinutes.treeMain.ContextMenuStrip
+        oMenu.Show(oMinutes.treeMain, Point.Empty)
+        oMenu.Items.OfType(Of ToolStripItem).Single(Function(i) i.Text = "Go To Media").PerformClick()
+        oMenu.Close()
+        Assert.AreEqual(120, oViewer.CurrentPosition, 5, "Go To Media plays from the item's media point.")
+        oMinutes.treeMain.Nodes(0).Selected = True
+        ClientSession.ClickMenu(oMinutes, "Actions", "Link Media to Item")
+        Assert.AreEqual(120, oMinutes.dsMain.MinutesItem(0).MediaPosition, 5, "The first item's media point is where the recording plays.")
+    End Sub
+
     ''' <summary>Minutes holding a speaker signed up (as the kiosk signs up) for their item close unchanged without asking.</summary>
     <Test>
     Public Sub MinutesWithASignedUpSpeakerCloseUnchangedWithoutAsking()

@@ -155,13 +155,12 @@ Namespace PresentationModels.MediaModels
         End Property
 
         ''' <summary>
-        ''' This always reports a meeting, even for event media. Meeting must be set, or this
-        ''' throws.
+        ''' This always reports a meeting, even for event media; with no meeting set, meeting 0.
         ''' </summary>
         Private ReadOnly Property MeetingOrEvent As TypedLookup Implements IMediaLite.MeetingOrEvent
             Get
                 Return New TypedLookup() With {
-                    .ID = Meeting.ID,
+                    .ID = MeetingID,
                     .TableType = MinuteTraqMisc.Enums.M2Table.Meeting
                 }
             End Get
