@@ -371,6 +371,9 @@ namespace Infragistics.Win.UltraWinTree
             base.OnNodeMouseClick(e);
             if (e.Button == MouseButtons.Left && e.Node == base.SelectedNode && e.Node is UltraTreeNode n && !selected.Contains(n)) SelectNode(n, (ModifierKeys & Keys.Control) == 0);
         }
+        /// <summary>A press gives the tree the keyboard: after a message box opened from it (the Delete key's question) Mono left the tree the active
+        /// control with no focus, and the click set none (Delete, Up and Down then reached it no more).</summary>
+        protected override void OnMouseDown(MouseEventArgs e) { if (!ContainsFocus) Focus(); base.OnMouseDown(e); }
         protected override void OnKeyDown(KeyEventArgs e)
         {
             base.OnKeyDown(e);

@@ -652,4 +652,27 @@ Public Class AgendaWizardTests
         Assert.AreEqual(0, oSaved.Select("Title = 'Call to order'").Length)
     End Sub
 
+    ''' <summary>The outline after the Delete key's question answered No (real X input: a node clicked, Delete, No clicked): a click on a node, then Down moves to the next node, and Delete asks again, whose Yes removes it.</summary>
+    <Test>
+    Public Sub TheOutlineTakesItsKeysOnAClickAfterTheDeleteKeysQuestion()
+        Dim frm = NewAgendaWithItems(ClientSession.AddMeeting(UniqueDay()))
+        Dim ClickNode = Sub(i As Integer)
+                            Dim oAt = frm.treeMain.Nodes(i).Bounds
+                            ClientSession.ClickScreen(frm.treeMain.PointToScreen(New Point(oAt.X + oAt.Width \ 2, oAt.Y + oAt.Height \ 2)), 500)
+                        End Sub
+        Dim Answer = Sub(fYes As Boolean) ClientSession.OnShown(Of frmPromptRemoveFromOutline)(Sub(f)
+                                                                                                 Dim oButton = If(fYes, f.cmdYes, f.cmdNo)
+                                                                                                 ClientSession.ClickScreen(oButton.PointToScreen(New Point(oButton.Width \ 2, oButton.Height \ 2)), 300)
+                                                                                             End Sub)
+        ClickNode(4)
+        Answer(False)
+        ClientSession.PressKeys(1500, "Delete")
+        ClickNode(0)
+        ClientSession.PressKeys(500, "Down")
+        Assert.AreSame(frm.treeMain.Nodes(1), frm.treeMain.ActiveNode, "Down moves to the next node.")
+        Answer(True)
+        ClientSession.PressKeys(1500, "Delete")
+        Assert.AreEqual(5, frm.treeMain.Nodes.Count, "Delete asks again, and Yes removes the node.")
+    End Sub
+
 End Class
