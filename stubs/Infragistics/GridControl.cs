@@ -663,9 +663,13 @@ namespace Infragistics.Win.UltraWinGrid
                 default: return false;
             }
         }
-        /// <summary>Moves the current cell; by Tab (wrap) past a row's last or first shown cell, onto the next or previous row's first or last.</summary>
+        /// <summary>Moves the current cell; by Tab (wrap) past a row's last or first shown cell, onto the next or previous row's first or last.
+        /// With no current cell left by the add row's untyped item dropped as the grid's edits ended (an arrow key's ExitEditMode), it moves from that
+        /// item's place, the add row again (Down stays in it).</summary>
         bool Move(DataGridViewCell cur, int dRow, int dCol, bool wrap = false)
         {
+            if (cur == null && dropped.Y >= 0 && dropped.Y < View.RowCount) { cur = View[dropped.X, dropped.Y]; dRow = Math.Min(dRow, 0); }
+            dropped = new Point(-1, -1);
             if (cur == null) return false;
             int r = cur.RowIndex + dRow, c = cur.ColumnIndex;
             if (dCol != 0)
@@ -704,6 +708,7 @@ namespace Infragistics.Win.UltraWinGrid
 
         // ---- the add row (Override.AllowAddNew TemplateOnBottom or FixedAddRowOnTop: the view's new row, at the bottom either way) ----
         object added; bool addedTyped; // the item the add row made, and whether a value was typed into it
+        Point dropped = new Point(-1, -1); // the current cell of the add row's untyped item dropped as the grid's edits ended (none: -1)
         internal void AddRowEntered(bool movedBack)
         {
             if (configuring) return; // a list bound empty makes the add row current, not the user
@@ -738,8 +743,9 @@ namespace Infragistics.Win.UltraWinGrid
         {
             if (added == null) return;
             var item = added; int at = AddedIndex(); added = null;
-            Action<bool> end = keep => { if (item is IEditableObject eo) { if (keep) eo.EndEdit(); else eo.CancelEdit(); } else if (list is ICancelAddNew c) { if (keep) c.EndNew(at); else c.CancelNew(at); } };
-            if (!addedTyped) { end(false); return; } // before the edits end (the binding manager, ending them, would keep it blank)
+            // (a BindingList's CancelNew goes by the index IndexOf gave its new item, found by Equals: for a lookup value another unsaved one's, IDs 0, so it removed none)
+            Action<bool> end = keep => { if (item is IEditableObject eo) { if (keep) eo.EndEdit(); else eo.CancelEdit(); } else if (list is ICancelAddNew c) { if (keep) c.EndNew(at); else { c.CancelNew(at); if (IndexOfItem(item) >= 0) list.RemoveAt(IndexOfItem(item)); } } };
+            if (!addedTyped) { dropped = !amidMove && View.CurrentCellAddress.Y == at ? View.CurrentCellAddress : new Point(-1, -1); end(false); return; } // before the edits end (the binding manager, ending them, would keep it blank)
             try { end(true); }
             catch (Exception x) { end(false); RaiseError(x.Message, x); return; }
             // Mono's data view tells the item added once more as it is kept, and Mono's view shows it twice: the view's rows are made anew

@@ -510,4 +510,14 @@ Public Class LegislationFormsTests
         Assert.AreEqual({"north True", "south False"}, frm.gridLegiLookup.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Select(Function(r) r.Cells("Name").Value & " " & r.Cells("Inactive").Value).ToArray())
     End Sub
 
+    ''' <summary>Two new lookup values typed into the values grid's add row, each left with Down, then Up from the blank row below them (real X keys): the blank row goes and the second value is current.</summary>
+    <Test>
+    Public Sub UpFromTheBlankRowBelowTwoNewLookupValuesDropsItAndGoesToTheSecond()
+        Dim frm = LookupValuesAddRowClicked(NewLegiFileType())
+        PressKeys(500, "n", "o", "r", "t", "h", "Down", "s", "o", "u", "t", "h", "Down")
+        PressKeys(500, "Up")
+        Assert.AreEqual({"north", "south"}, frm.gridLegiLookup.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Select(Function(r) CStr(r.Cells("Name").Value)).ToArray())
+        Assert.AreEqual(1, frm.gridLegiLookup.ActiveRow?.Index)
+    End Sub
+
 End Class

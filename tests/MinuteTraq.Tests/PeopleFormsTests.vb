@@ -523,4 +523,36 @@ Public Class PeopleFormsTests
         Dim iListID As Integer = Main.Data.DistributionListGet().DistributionList.Single(Function(r) r.DistributionListName = sName).DistributionListID
         CollectionAssert.AreEqual({aIDs(2)}, Main.Data.DistributionListGet(iListID).DistributionListRecipient.Where(Function(r) r.DistributionListID = iListID).Select(Function(r) r.RecipientID).ToArray)
     End Sub
+
+    ''' <summary>The Departments grid (its page shown) of a new clerk's account holding the departments given.</summary>
+    Private Function DepartmentsGrid(ParamArray aDepartmentIDs As Integer()) As Infragistics.Win.UltraWinGrid.UltraGrid
+        Dim sLogin As String = NewUser("Start-9q")
+        Dim iUserID = Main.Data.UserAccountGet(0).UserAccount.Single(Function(u) u.UserLogin = sLogin).UserID
+        Dim ds As New M2Common.DB
+        For Each iDepartmentID In aDepartmentIDs
+            ds.UserDepartment.AddUserDepartmentRow(ds.UserDepartment.NewUserDepartmentRow)
+            ds.UserDepartment.Last.UserID = iUserID
+            ds.UserDepartment.Last.DepartmentID = iDepartmentID
+            ds.UserDepartment.Last.Prime = False
+        Next
+        Main.Data.UserAccountUpdate(ds)
+        Main.App.OpenUserAccount(iUserID)
+        Dim oEditor = ClientSession.OpenedForm(Of frmUserAccount)()
+        oEditor.tabMain.Tabs("tabPermissions").Selected = True
+        ClientSession.DoEvents()
+        Return oEditor.gridUserDepartment
+    End Function
+
+    ''' <summary>A user's Departments (real X input): a Title typed into the add row (row 1) and Return, which leaves a blank row below; Up then moves to the typed row and Up again to the first.</summary>
+    <Test>
+    Public Sub UpFromTheBlankRowThatReturnLeftMovesToTheRowsAbove()
+        Dim oGrid = DepartmentsGrid(ClientSession.MeetingGroupID())
+        ClickCellOnScreen(oGrid, 1, "Title")
+        ClientSession.PressKeys(500, "a", "b")
+        ClientSession.PressKeys(500, "Return")
+        ClientSession.PressKeys(500, "Up")
+        Assert.AreEqual(1, oGrid.ActiveRow?.Index, "Up from the blank row goes to the typed row.")
+        ClientSession.PressKeys(500, "Up")
+        Assert.AreEqual(0, oGrid.ActiveRow?.Index, "Up again goes to the first row.")
+    End Sub
 End Class
