@@ -93,8 +93,9 @@ namespace Infragistics.Win.UltraWinGrid
         /// manager, whose move to it made the view add one more, committing the first one blank. Moving onto the add row, Mono's view
         /// sets its binding manager's position there, which the manager holds at the last item, moving the view back to it.</summary>
         protected override void OnUserAddedRow(DataGridViewRowEventArgs e) { (Parent as UltraGridBase)?.AddRowEntered(CurrentCellAddress.Y == NewRowIndex - 1); }
-        /// <summary>A value put into a cell types into its row; Mono's view, ending an edit, commits the cell's unchanged value too, which is none.</summary>
-        protected override void OnCellValueChanged(DataGridViewCellEventArgs e) { if (!IsCurrentCellInEditMode || !Equals(this[e.ColumnIndex, e.RowIndex].Value, editValue)) (Parent as UltraGridBase)?.AddRowTyped(e.RowIndex); base.OnCellValueChanged(e); }
+        /// <summary>A value put into a cell types into its row; Mono's view, ending an edit, commits the cell's unchanged value too, which is none
+        /// (an untouched text box commits "" over an empty value).</summary>
+        protected override void OnCellValueChanged(DataGridViewCellEventArgs e) { if (!IsCurrentCellInEditMode || Convert.ToString(this[e.ColumnIndex, e.RowIndex].Value) != Convert.ToString(editValue)) (Parent as UltraGridBase)?.AddRowTyped(e.RowIndex); base.OnCellValueChanged(e); }
         object editValue;
         /// <summary>An empty check box is its False: Mono's view commits the box's False into it (the add row's item left, not typed into).</summary>
         protected override void OnCellBeginEdit(DataGridViewCellCancelEventArgs e) { var c = this[e.ColumnIndex, e.RowIndex]; editValue = c is DataGridViewCheckBoxCell && (c.Value == null || c.Value is DBNull) ? false : c.Value; base.OnCellBeginEdit(e); }

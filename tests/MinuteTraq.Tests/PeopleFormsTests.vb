@@ -555,4 +555,14 @@ Public Class PeopleFormsTests
         ClientSession.PressKeys(500, "Up")
         Assert.AreEqual(0, oGrid.ActiveRow?.Index, "Up again goes to the first row.")
     End Sub
+
+    ''' <summary>A user's Departments (real X input): Down from the only row's Title makes a blank row, its Title in edit; a click on the add row below stays in that row.</summary>
+    <Test>
+    Public Sub TheAddRowClickedBelowABlankRowWhoseTitleIsInEditStaysInIt()
+        Dim oGrid = DepartmentsGrid(ClientSession.MeetingGroupID())
+        ClickCellOnScreen(oGrid, 0, "Title")
+        ClientSession.PressKeys(500, "Down")
+        ClickCellOnScreen(oGrid, oGrid.Controls.OfType(Of DataGridView).Single.NewRowIndex, "Title")
+        Assert.AreEqual(2, oGrid.Rows.Count, "The blank row is not kept, nor a second one made.")
+    End Sub
 End Class
