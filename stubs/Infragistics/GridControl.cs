@@ -664,7 +664,7 @@ namespace Infragistics.Win.UltraWinGrid
                 default: return false;
             }
         }
-        /// <summary>Moves the current cell; by Tab (wrap) past a row's last or first shown cell, onto the next or previous row's first or last.
+        /// <summary>Moves the current cell; by Tab (wrap) past a row's last or first shown cell, onto the next or previous row's first or last, over hidden cells.
         /// With no current cell left by the add row's untyped item dropped as the grid's edits ended (an arrow key's ExitEditMode), it moves from that
         /// item's place, the add row again (Down stays in it).</summary>
         bool Move(DataGridViewCell cur, int dRow, int dCol, bool wrap = false)
@@ -683,6 +683,7 @@ namespace Infragistics.Win.UltraWinGrid
             }
             while (r >= 0 && r < View.RowCount && !View.Rows[r].Visible) r += dRow == 0 ? 1 : dRow;
             if (r < 0 || r >= View.RowCount) return false;
+            if (dCol != 0 && CellFor(View[c, r])?.Hidden == true) return Move(View[c, r], 0, dCol, wrap);
             try { View.CurrentCell = View[c, r]; return true; } catch { return false; }
         }
 

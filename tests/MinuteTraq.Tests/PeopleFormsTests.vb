@@ -565,4 +565,13 @@ Public Class PeopleFormsTests
         ClickCellOnScreen(oGrid, oGrid.Controls.OfType(Of DataGridView).Single.NewRowIndex, "Title")
         Assert.AreEqual(2, oGrid.Rows.Count, "The blank row is not kept, nor a second one made.")
     End Sub
+
+    ''' <summary>A user's Departments (real X input): Tab from a non-meeting group's Manager passes over its hidden Voter and Clerk onto its Title.</summary>
+    <Test>
+    Public Sub TabPassesOverANonMeetingGroupsHiddenVoterAndClerk()
+        Dim oGrid = DepartmentsGrid(Main.Data.Cache.Department.Cast(Of M2Common.DB_1_0.DepartmentRow).First(Function(d) Not d.MeetingGroup).DepartmentID)
+        ClickCellOnScreen(oGrid, 0, "Manager")
+        ClientSession.PressKeys(500, "Tab")
+        Assert.AreEqual("Title", oGrid.ActiveCell?.Column.Key)
+    End Sub
 End Class
