@@ -93,8 +93,9 @@ namespace Infragistics.Win.UltraWinGrid
         /// manager, whose move to it made the view add one more, committing the first one blank. Moving onto the add row, Mono's view
         /// sets its binding manager's position there, which the manager holds at the last item, moving the view back to it.</summary>
         protected override void OnUserAddedRow(DataGridViewRowEventArgs e) { (Parent as UltraGridBase)?.AddRowEntered(CurrentCellAddress.Y == NewRowIndex - 1); }
-        /// <summary>A value put into a cell types into its row; Mono's view, ending an edit, commits the cell's unchanged value too, which is none.</summary>
-        protected override void OnCellValueChanged(DataGridViewCellEventArgs e) { if (!IsCurrentCellInEditMode || !Equals(this[e.ColumnIndex, e.RowIndex].Value, editValue)) (Parent as UltraGridBase)?.AddRowTyped(e.RowIndex); base.OnCellValueChanged(e); }
+        /// <summary>A value put into a cell types into its row; Mono's view, ending an edit, commits the cell's unchanged value too, which is none
+        /// (an untouched text box commits "" over an empty value).</summary>
+        protected override void OnCellValueChanged(DataGridViewCellEventArgs e) { if (!IsCurrentCellInEditMode || Convert.ToString(this[e.ColumnIndex, e.RowIndex].Value) != Convert.ToString(editValue)) (Parent as UltraGridBase)?.AddRowTyped(e.RowIndex); base.OnCellValueChanged(e); }
         object editValue;
         /// <summary>An empty check box is its False: Mono's view commits the box's False into it (the add row's item left, not typed into).</summary>
         protected override void OnCellBeginEdit(DataGridViewCellCancelEventArgs e) { var c = this[e.ColumnIndex, e.RowIndex]; editValue = c is DataGridViewCheckBoxCell && (c.Value == null || c.Value is DBNull) ? false : c.Value; base.OnCellBeginEdit(e); }
@@ -663,9 +664,13 @@ namespace Infragistics.Win.UltraWinGrid
                 default: return false;
             }
         }
-        /// <summary>Moves the current cell; by Tab (wrap) past a row's last or first shown cell, onto the next or previous row's first or last.</summary>
+        /// <summary>Moves the current cell; by Tab (wrap) past a row's last or first shown cell, onto the next or previous row's first or last, over hidden cells.
+        /// With no current cell left by the add row's untyped item dropped as the grid's edits ended (an arrow key's ExitEditMode), it moves from that
+        /// item's place, the add row again (Down stays in it).</summary>
         bool Move(DataGridViewCell cur, int dRow, int dCol, bool wrap = false)
         {
+            if (cur == null && dropped.Y >= 0 && dropped.Y < View.RowCount) { cur = View[dropped.X, dropped.Y]; dRow = Math.Min(dRow, 0); }
+            dropped = new Point(-1, -1);
             if (cur == null) return false;
             int r = cur.RowIndex + dRow, c = cur.ColumnIndex;
             if (dCol != 0)
@@ -678,6 +683,7 @@ namespace Infragistics.Win.UltraWinGrid
             }
             while (r >= 0 && r < View.RowCount && !View.Rows[r].Visible) r += dRow == 0 ? 1 : dRow;
             if (r < 0 || r >= View.RowCount) return false;
+            if (dCol != 0 && CellFor(View[c, r])?.Hidden == true) return Move(View[c, r], 0, dCol, wrap);
             try { View.CurrentCell = View[c, r]; return true; } catch { return false; }
         }
 
@@ -704,6 +710,7 @@ namespace Infragistics.Win.UltraWinGrid
 
         // ---- the add row (Override.AllowAddNew TemplateOnBottom or FixedAddRowOnTop: the view's new row, at the bottom either way) ----
         object added; bool addedTyped; // the item the add row made, and whether a value was typed into it
+        Point dropped = new Point(-1, -1); // the current cell of the add row's untyped item dropped as the grid's edits ended (none: -1)
         internal void AddRowEntered(bool movedBack)
         {
             if (configuring) return; // a list bound empty makes the add row current, not the user
@@ -738,8 +745,9 @@ namespace Infragistics.Win.UltraWinGrid
         {
             if (added == null) return;
             var item = added; int at = AddedIndex(); added = null;
-            Action<bool> end = keep => { if (item is IEditableObject eo) { if (keep) eo.EndEdit(); else eo.CancelEdit(); } else if (list is ICancelAddNew c) { if (keep) c.EndNew(at); else c.CancelNew(at); } };
-            if (!addedTyped) { end(false); return; } // before the edits end (the binding manager, ending them, would keep it blank)
+            // (a BindingList's CancelNew goes by the index IndexOf gave its new item, found by Equals: for a lookup value another unsaved one's, IDs 0, so it removed none)
+            Action<bool> end = keep => { if (item is IEditableObject eo) { if (keep) eo.EndEdit(); else eo.CancelEdit(); } else if (list is ICancelAddNew c) { if (keep) c.EndNew(at); else { c.CancelNew(at); if (IndexOfItem(item) >= 0) list.RemoveAt(IndexOfItem(item)); } } };
+            if (!addedTyped) { dropped = !amidMove && View.CurrentCellAddress.Y == at ? View.CurrentCellAddress : new Point(-1, -1); end(false); return; } // before the edits end (the binding manager, ending them, would keep it blank)
             try { end(true); }
             catch (Exception x) { end(false); RaiseError(x.Message, x); return; }
             // Mono's data view tells the item added once more as it is kept, and Mono's view shows it twice: the view's rows are made anew
