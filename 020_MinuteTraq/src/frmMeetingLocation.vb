@@ -174,31 +174,16 @@ Public Class frmMeetingLocation
         Else
             moRecord.MeetingLocationName = txtMeetingLocationName.Text.Trim
         End If
-        If txtAddress1.IsEmpty Then
-            moRecord.SetAddress1Null()
-        Else
-            moRecord.Address1 = txtAddress1.Text.Trim
-        End If
+        ' Generate merges Address 1, City, State and Postal as text (011 MergeFieldReplacer): only Address 2 is stored null when empty.
+        moRecord.Address1 = txtAddress1.Text.Trim
         If txtAddress2.IsEmpty Then
             moRecord.SetAddress2Null()
         Else
             moRecord.Address2 = txtAddress2.Text.Trim
         End If
-        If txtAddressCity.IsEmpty Then
-            moRecord.SetAddressCityNull()
-        Else
-            moRecord.AddressCity = txtAddressCity.Text.Trim
-        End If
-        If txtAddressState.IsEmpty Then
-            moRecord.SetAddressStateNull()
-        Else
-            moRecord.AddressState = txtAddressState.Text.Trim
-        End If
-        If txtAddressPostal.IsEmpty Then
-            moRecord.SetAddressPostalNull()
-        Else
-            moRecord.AddressPostal = txtAddressPostal.Text.Trim
-        End If
+        moRecord.AddressCity = txtAddressCity.Text.Trim
+        moRecord.AddressState = txtAddressState.Text.Trim
+        moRecord.AddressPostal = txtAddressPostal.Text.Trim
         If cboMediaEncoderID.SelectedValue Is Nothing Then
             moRecord.SetMediaEncoderIDNull()
         Else

@@ -272,6 +272,32 @@ Public Class AgendaWizardTests
         Next
     End Sub
 
+    ''' <summary>A meeting at a location saved in its window with only a name generates its minutes and its agenda.</summary>
+    <Test>
+    Public Sub AMeetingAtALocationWithOnlyANameGeneratesItsMinutesAndAgenda()
+        Dim sLocation = ClientSession.UniqueName("Annex")
+        Main.App.OpenMeetingLocation()
+        Dim frmLocation = ClientSession.OpenedForm(Of frmMeetingLocation)()
+        frmLocation.txtMeetingLocationName.Text = sLocation
+        frmLocation.cmdOK.PerformClick()
+        Dim iMeeting = ClientSession.AddMeeting(UniqueDay())
+        Dim dsMeeting = Main.Data.MeetingGet(iMeeting, Nothing, Nothing, Nothing, 0)
+        dsMeeting.Meeting(0).MeetingLocationID = CInt(Main.Data.Cache.MeetingLocation.Select("MeetingLocationName = " & M2Common.Util.SQLStr(sLocation))(0)("MeetingLocationID"))
+        Main.Data.MeetingUpdate(dsMeeting)
+
+        Dim oMinutes = MinutesMakerTests.OpenNewMinutes(iMeeting)
+        ClientSession.ClickTool(oMinutes.tbForm, "MinutesAddStatement")
+        ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
+        StringAssert.Contains("Statement", MinutesMakerTests.GenerateText(oMinutes, False))
+        oMinutes.Close(True)
+        Dim frm = NewAgendaWithItems(iMeeting)
+        ClientSession.ClickTool(frm.tbForm, "FileSave")
+        Dim oMessages = ClientSession.AnswerMessageBoxes(DialogResult.OK)
+        ClientSession.OnShown(Of frmGenerateParameters)(Sub(f) f.cmdOK.PerformClick())
+        ClientSession.ClickTool(frm.tbForm, "AgendaGenerate")
+        StringAssert.StartsWith("Agenda Generated", oMessages.Single())
+    End Sub
+
     ''' <summary>The text of the agenda's document that the server keeps, as a second user reads it (no local files).</summary>
     Private Shared Function StoredAgendaText(iAgenda As Integer) As String
         ClientSession.RemoveLocalFiles()
