@@ -3,8 +3,8 @@ Imports M2Common.DB_1_0
 Imports MinuteTraq.MTCUtil
 
 ' Saving the attachment, which the form's tools and closing call and no piece declares: the
-' controls' edits are copied into the record and checked, then Main.Data.AttachmentUpdate gets the dataset's
-' changes.
+' controls' edits are copied into the record and checked (a damaged PDF offered for repair, a new attachment
+' logged in its file's log), then Main.Data.AttachmentUpdate gets the dataset's changes.
 Partial Class frmAttachment
 
     ''' <summary>
@@ -18,7 +18,10 @@ Partial Class frmAttachment
 
         Dim Answer As MsgBoxResult = StandardUtil.PromptSave("Attachment", Prompt)
         If Answer <> MsgBoxResult.Yes Then Return Answer
+        ' A repaired PDF is shown for review first; OK then saves it.
+        If Not ValidateCurrentFile() Then Return MsgBoxResult.Cancel
         If Not ValidateAll(True) Then Return MsgBoxResult.Cancel
+        If moRecord.RowState = DataRowState.Added Then CreateLogEntry() ' once the title is validated
 
         Try
             Dim iID As Long = moRecord.AttachmentID

@@ -425,6 +425,30 @@ Public Class LegislativeFileTests
         Assert.AreEqual(1, Application.OpenForms.OfType(Of frmAttachment).Count, "No second window.")
     End Sub
 
+    ''' <summary>A damaged PDF picked for a new attachment is offered for repair as OK is clicked (kept as it is), and the saved attachment's line stands in its file's log.</summary>
+    <Test>
+    Public Sub ANewAttachmentsPdfIsCheckedAndItsAddedLineStandsInTheFilesLog()
+        Dim oBoxes = ClientSession.AnswerMessageBoxes(DialogResult.OK)
+        Dim frm = SavedNewFile()
+        Dim sPdf = ClientSession.TempFile(".pdf", "%PDF-1.4 damaged")
+        ClientSession.ClickTool(frm.tbForm, "AttachFile")
+        Dim frmAttach = ClientSession.OpenedForm(Of frmAttachment)()
+        ClientSession.OnFileDialog(sPdf)
+        frmAttach.cmdBrowse.PerformClick()
+        ClientSession.DoEvents()
+        frmAttach.cboDepartmentID.SelectedValue = M2Common.Main.Master.CurrentUserPrimeDepartmentID() ' the editor requires one
+        Dim sAsked = ""
+        ClientSession.OnShown(Of frmPromptRepairPDF)(Sub(f)
+                                                         sAsked = f.lblMessage.Text
+                                                         f.cmdSkip.PerformClick()
+                                                     End Sub)
+        frmAttach.cmdOK.PerformClick()
+        ClientSession.DoEvents()
+        StringAssert.Contains("is damaged", sAsked, "The PDF picked is checked. " & String.Join(" | ", oBoxes))
+        Dim sLine = "Attachment Added: " & IO.Path.GetFileNameWithoutExtension(sPdf)
+        Assert.AreEqual(1, Main.Data.ResolutionGet(CLng(frm.Tag)).ResLog.Select("Comment = " & M2Common.Util.SQLStr(sLine)).Length, "The file's log holds the line.")
+    End Sub
+
     <Test>
     Public Sub WorkItemNeedsADescriptionAndIsSavedWithTheFile()
         Dim oBoxes = ClientSession.AnswerMessageBoxes(DialogResult.OK)
