@@ -606,6 +606,7 @@ Public Class AgendaWizardTests
         ClientSession.StartMessageWatch()
         Main.App.OpenAgenda(0, iMeeting)
         Dim frm As frmAgenda = Main.App.Agenda
+        frm.WindowState = FormWindowState.Maximized ' the outline's end in the main window, however many windows opened before it
         ClientSession.DoEvents()
         ClientSession.ClickTool(frm.tbForm, "AgendaTreeNewSection")
         frm.treeMain.Nodes(0).EndEdit(False)
