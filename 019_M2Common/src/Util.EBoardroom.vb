@@ -17,7 +17,7 @@ Partial Public Module Util
 	''' original values).
 	''' </summary>
 	Public Function SQLIn(ByVal SourceColumn As DataColumn, ByVal Filter As String, ByVal ColumnName As String, ByVal RowState As DataViewRowState) As String
-		Return SQLIn(If(Empty(ColumnName), SourceColumn.ColumnName, ColumnName), SourceColumn.Table, Filter, SourceColumn.ColumnName, RowState)
+		Return SQLIn(SourceColumn.ColumnName, SourceColumn.Table, Filter, ColumnName, RowState)
 	End Function
 
 End Module

@@ -25,11 +25,6 @@ Class DefaultSectionSpeakerAutoFiller
         End Get
     End Property
 
-    Public Function CanAutofillAny(ByVal speakers As IEnumerable(Of SpeakerSignupOutlineView)) As Boolean Implements ISpeakerAutofiller.CanAutofillAny
-        If speakers Is Nothing Then Return False
-        Return speakers.Any(Function(s) Not WasItemFilled(s))
-    End Function
-
     Public Sub FillAll() Implements ISpeakerAutofiller.FillAll
         mForm.GetTreeOutlineItems.BeginWork()
         Try

@@ -22,6 +22,4 @@ Friend Interface ISpeakerAutofiller
 
     Function CanAutoFill(ByVal speaker As SpeakerSignupOutlineView) As Boolean
     Function CanAutoFill(ByVal speakerItem As SpeakerSignupItemOutlineView) As Boolean
-    ''' <summary>True when some speaker of the collection can still be auto-filled.</summary>
-    Function CanAutofillAny(ByVal speakers As IEnumerable(Of SpeakerSignupOutlineView)) As Boolean
 End Interface

@@ -22,9 +22,11 @@ Friend Module ISpeakerAutofillerExtensions
     ''' <summary>
     ''' Returns False for an empty sequence and stops at the first item that can be filled.
     ''' </summary>
+    <System.Runtime.CompilerServices.Extension()>
     Function CanAutofillAny(ByVal autoFiller As ISpeakerAutofiller, ByVal items As IEnumerable(Of SpeakerSignupOutlineView)) As Boolean
         Return items.Any(Function(i) autoFiller.CanAutoFill(i))
     End Function
+    <System.Runtime.CompilerServices.Extension()>
     Function CanAutofillAny(ByVal autoFiller As ISpeakerAutofiller, ByVal items As IEnumerable(Of SpeakerSignupItemOutlineView)) As Boolean
         Return items.Any(Function(i) autoFiller.CanAutoFill(i))
     End Function

@@ -62,11 +62,6 @@ Friend Class ItemOrSectionSpeakerAutoFiller
     Public Sub Fill(ByVal item As SpeakerSignupModels.SpeakerSignupItemOutlineView) Implements ISpeakerAutofiller.Fill
         FillItem(item, True)
     End Sub
-    Public Function CanAutofillAny(ByVal speakers As IEnumerable(Of SpeakerSignupModels.SpeakerSignupOutlineView)) As Boolean Implements ISpeakerAutofiller.CanAutofillAny
-        If speakers Is Nothing Then Return False
-        Return speakers.Any(Function(s) Not isp_WasItemFilled(s))
-    End Function
-
     Public Sub FillAll() Implements ISpeakerAutofiller.FillAll
         mForm.GetTreeOutlineItems.BeginWork()
         Try

@@ -356,7 +356,7 @@ ByVal oState As System.IAsyncResult _
             ' A trailing backslash is normalised so the file name can be appended. The path is
             ' Nothing when the setting is empty or the folder cannot be reached.
             Dim sPath As String = If(Not Util.Empty(Main.Data.AgencySettings.MinutesExtraBackupFolder),
-                              Main.Data.AgencySettings.MinutesExtraBackupFolder.TrimEnd("\"c) & "\", Nothing)
+                              Util.VerifyDir(Main.Data.AgencySettings.MinutesExtraBackupFolder.TrimEnd("\"c) & "\", False), Nothing)
             'Make sure the location is valid before we use it
             If Util.Empty(sPath) OrElse Not Util.PathExists(sPath, 500) Then Return Nothing Else Return (sPath & "Minutes Backup " & moRecord.MeetingID & ".xml")
         End Get

@@ -317,7 +317,7 @@ Partial Public Class frmMinutes
     If Not item Is Nothing Then
       Dim oItem As MinutesItemRow = AgendaItemWrapperUtil.AsMinutesItem(item)
       Dim dr As AttachmentRow = oItem.AttachmentRow
-      If dr.IncludeAgendaID <> includeOption Then
+      If dr IsNot Nothing AndAlso dr.IncludeAgendaID <> includeOption Then
         Dim oldIncludeAgendaID As Byte = dr.IncludeAgendaID
         dr.IncludeAgendaID = includeOption
         Try

@@ -121,9 +121,11 @@ Partial Public Class frmMinutes
 
 #Region " Toolbar dropdowns "
 
-    ''' <summary>The tree's menu shows the selected item's speaker sign-up state, the time grid's what its active item allows.</summary>
+    ''' <summary>The tree's menu shows the selected item's speaker sign-up state, the speakers grid's the selected speaker's commands, the heading's the meetings, the time grid's what its active item allows.</summary>
     Private Sub tbForm_BeforeToolDropdown(ByVal sender As Object, ByVal e As BeforeToolDropdownEventArgs) Handles tbForm.BeforeToolDropdown
         If mSpeakerSignupTreeHandler.HandleBeforeToolDropdown(e.Tool.Key, GetSelectedItem()) Then Return
+        If e.Tool.Key = "PublicSpeakers" AndAlso mSpeakerSignupGridHandler.HandleBeforeToolDropdown(e.Tool.Key) Then Return
+        If e.Tool.Key = "MinutesMeetings" Then RefreshMeetings()
         mTimeGridHelper.HandleBeforeToolDropdown(e.Tool.Key)
     End Sub
 

@@ -62,6 +62,18 @@ Partial Public Class frmMinutes
                     UnFinalizeMinutes()
                 Case "MinutesPublish"
                     PublishMinutes()
+                Case "MinutesDelete"
+                    App.DeleteMinutes(moRecord.MinutesID)
+                Case "MinutesCancelMeeting"
+                    frmMeetingCancel.ShowForm(moRecord.MeetingRowByMeetingMinutes, Me, "Back to Minutes")
+                Case "ViewMinutesHistory"
+                    App.OpenHistory(RecordType.Minutes, moRecord.MinutesID)
+                Case "MinutesNumberResolutionsNew"
+                    NumberingHelper(0).AssignToAll()
+                Case "MinutesAutoLockAddedItems"
+                    moRecord.AutoLockAddedDocuments = CType(e.Tool, StateButtonTool).Checked
+                Case "ListReports"
+                    GenerateReport(e.ListToolItem)
                 Case "MinutesGenerate", "MinutesGenerate2"
                     Generate()
                 Case "MinutesGenerateWord", "MinutesGeneratePDF"
@@ -77,6 +89,8 @@ Partial Public Class frmMinutes
                     SaveBackup()
                 Case "MinutesOpenBackup"
                     OpenBackup()
+                Case "MinutesOpenExtraBackup"
+                    OpenNetworkBackup()
                 Case "MinutesSaveDefaultOutline"
                     SaveDefaultOutline()
                 Case "MinutesClearDefaultOutline"
@@ -126,6 +140,13 @@ Partial Public Class frmMinutes
                     NavigateHome()
                 Case "MinutesRollCall"
                     NavigateRollCall()
+                Case "Meetings"
+                    OpenRecord(0, Integer.Parse(e.ListToolItem.Key))
+                Case "MinutesViewFullTitle", "MinutesViewWrapTitle"
+                    If sKey = "MinutesViewFullTitle" Then ViewFullTitle = CType(e.Tool, StateButtonTool).Checked Else ViewWrapTitle = CType(e.Tool, StateButtonTool).Checked
+                    RefreshEntireTree()
+                Case "MinutesViewChanges"
+                    If CType(e.Tool, StateButtonTool).Checked Then SetupTabChangesGrid() Else OpenEditor()
 
                     ' Adding items
                 Case "MinutesTreeNewSection"
@@ -151,6 +172,8 @@ Partial Public Class frmMinutes
                 Case "MinutesAddMinutes"
                     Dim oMinutes As DB_1_0.MinutesRow = GetSelectedMinutesFromGrid()
                     If oMinutes IsNot Nothing Then AddMinutes(oMinutes, Nothing, -1) : SaveTree()
+                Case "MinutesAddSpeaker"
+                    SetupTab("Speakers", "Speakers.png", "Add Public Speakers", "Double-click or Right click on the Speakers that you want to add.")
 
                     ' The outline
                 Case "MinutesTreeOpen", "ResolutionOpen"
@@ -164,6 +187,12 @@ Partial Public Class frmMinutes
                     DuplicateSelectedItem()
                 Case "MinutesTreeMove"
                     MoveSelectedNodes()
+                Case "MinutesTreeConsentAgenda"
+                    ChangeItemType(If(CType(e.Tool, StateButtonTool).Checked, MinutesItemType.ConsentAgenda, MinutesItemType.MajorSection))
+                Case "MinutesTreeLinkAttachment"
+                    UpdateIncludeAgendaID(AttachmentIncludeOption.IncludeLink)
+                Case "MinutesTreeLinkAttachmentCheck"
+                    UpdateIncludeAgendaID(AttachmentIncludeOption.CheckAllDocument)
                 Case "MinutesTreeDoNotNumber"
                     SetDoNotNumberSelection(CType(e.Tool, StateButtonTool).Checked)
                 Case "MinutesTreeContinuousNumbering"
@@ -203,6 +232,11 @@ Partial Public Class frmMinutes
                 Case "MinAcceptOpen"
                     Dim oMinutes As DB_1_0.MinutesRow = GetSelectedMinutesFromGrid()
                     If oMinutes IsNot Nothing Then App.OpenMinutes(oMinutes.MinutesID)
+                Case "MinAcceptViewFull"
+                    Dim oMinutes As DB_1_0.MinutesRow = GetSelectedMinutesFromGrid()
+                    If oMinutes IsNot Nothing Then App.OpenPrintableMinutes(oMinutes.MinutesID)
+                Case "ChooseColumns"
+                    gridResolutions.ShowColumnChooser("Choose Columns")
                 Case "PublicSpeakersRefreshList"
                     RequerySpeakers(True)
                 Case "ChangeIndicatorRefresh"

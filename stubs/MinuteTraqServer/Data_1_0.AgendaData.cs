@@ -1,6 +1,7 @@
 // Stand-in for the MinuteTraq server: what comes with an agenda or minutes besides their own rows,
-// the agenda's history (History, for the History window) and the numbers of the legislative files
-// in use (ResolutionNumbers, for numbering the files of the agenda or minutes); publishing them.
+// the minutes' meeting, the agenda's and the minutes' history (History, for the History window) and the
+// numbers of the legislative files in use (ResolutionNumbers, for numbering the files of the agenda or
+// minutes); publishing them.
 using System;
 using System.Collections.Generic;
 using System.Data;
@@ -27,12 +28,15 @@ namespace MinuteTraqServer
             result.AcceptChanges();
         }
 
-        /// <summary>Adds to the result the file numbers in use, when it holds minutes.</summary>
+        /// <summary>Adds to the result the meetings and history rows of the minutes in it and the file numbers in use, when it holds minutes.</summary>
         private static void AddMinutesData(Caller s, DB_1_0 result)
         {
             if (result.Minutes.Rows.Count == 0) return;
             lock (s.Store.Lock)
             {
+                var ids = new HashSet<int>(result.Minutes.Rows.Cast<DataRow>().Select(r => Convert.ToInt32(r["MinutesID"])));
+                Store.CopyRows(result, result.Minutes.Rows.Cast<DataRow>().Select(r => s.Store.Db.Meeting.Rows.Find(r["MeetingID"])).Where(m => m != null).ToList());
+                Store.CopyRows(result, Live(s.Store.Db.History).Where(h => h["MinutesID"] != DBNull.Value && ids.Contains(Convert.ToInt32(h["MinutesID"]))));
                 result.Tables.Add(ResolutionNumbers(s.Store.Db));
             }
             result.AcceptChanges();

@@ -234,7 +234,7 @@ namespace MinuteTraqServer
             }
         }
 
-        /// <summary>Resolutions of a meeting (or all), by file status, meeting status and meeting group (comma-separated IDs).</summary>
+        /// <summary>Resolutions of a meeting (or all), by file status, meeting status and meeting group (comma-separated IDs), with their attachments without their files (the Agenda Wizard's and the Minutes Maker's lists clear theirs and take these).</summary>
         [WebMethod]
         [SoapDocumentMethod(Ns + "/ResolutionMeetingFind", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
         public DB_1_0 ResolutionMeetingFind(int MeetingID, string Status, string MeetingStatus, string MeetingGroup)
@@ -259,6 +259,8 @@ namespace MinuteTraqServer
                     return true;
                 });
                 CopyResolutionHeaders(result, rows);
+                var ids = new HashSet<int>(result.Resolution.Rows.Cast<DataRow>().Select(r => ToInt(r["ResolutionID"])));
+                CopyWithoutFiles(result, Live(db.Attachment).Where(r => ids.Contains(ToInt(r["ResolutionID"]))));
             }
             result.AcceptChanges();
             return result;
@@ -268,7 +270,7 @@ namespace MinuteTraqServer
         /// What the agenda or minutes wizard works on: the document with its items, the meeting, and
         /// (as the filter asks) the meeting's legislative files of the given statuses, its public
         /// hearings and communications; for an agenda, also what AgendaGet adds, for minutes the file numbers in use
-        /// and the legal notices and work items of the minutes' files.
+        /// and the legal notices, attachments and work items of the minutes' files.
         /// </summary>
         private DB_1_0 Wizard(string table, int id, int MeetingID, string ResStatus, MeetingFilter filter)
         {
@@ -309,12 +311,14 @@ namespace MinuteTraqServer
                         Store.CopyRows(result, Live(db.PublicHearing).Where(r => ToInt(r["MeetingID"]) == iMeeting));
                     if (filter == MeetingFilter.All)
                         Store.CopyRows(result, Live(db.Communication).Where(r => ToInt(r["MeetingID"]) == iMeeting));
-                    // the legal notices made for the minutes' files (the Minutes Maker shows each item's notice), and
-                    // the files' work items (an item's Edit Work Items link finds those it added, and numbers a new one's stage)
+                    // the legal notices made for the minutes' files (the Minutes Maker shows each item's notice), the
+                    // files' attachments without their files (its attachment items show them, AutoFill From Agenda finds them),
+                    // and the files' work items (an item's Edit Work Items link finds those it added, and numbers a new one's stage)
                     if (table == "Minutes")
                     {
                         var fileIds = new HashSet<int>(result.Resolution.Rows.Cast<DataRow>().Concat(result.MinutesItem.Rows.Cast<DataRow>()).Select(r => ToInt(r["ResolutionID"])));
                         CopyWithoutFiles(result, Live(db.LegalNotice).Where(r => fileIds.Contains(ToInt(r["OriginResolutionID"]))));
+                        CopyWithoutFiles(result, Live(db.Attachment).Where(r => fileIds.Contains(ToInt(r["ResolutionID"]))));
                         Store.CopyRows(result, Live(db.ResolutionApproval).Where(r => fileIds.Contains(ToInt(r["ResolutionID"]))));
                     }
                 }

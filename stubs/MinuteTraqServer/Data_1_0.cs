@@ -28,7 +28,7 @@ namespace MinuteTraqServer
             "Agency", "AgencySetting", "BudgetSource", "CommunicationType", "Department", "DistributionList",
             "DocumentType", "DocumentLookup", "FunctionalCategory", "LegalNoticeType", "LegiFileType", "LegiLookup",
             "MeetingLocation", "MeetingType", "MeetingSegment", "Meeting", "Project", "Recipient", "ResolutionCategory",
-            "ResolutionSaveReason", "Template", "TemplateSet", "TemplateSetItem", "TemplateSetSetting", "Terminology",
+            "ResolutionSaveReason", "Template", "TemplateUsage", "TemplateSet", "TemplateSetItem", "TemplateSetSetting", "Terminology",
             "UserAccount", "UserDepartment", "UserDelegate", "VoteResult", "VotePassBasis", "Tag", "OrgGroupType",
             "MediaEventType", "ContentFileType", "AttachmentCategory", "FullNumResetPolicy", "CategoryVisibility",
             "FunctionVisibility", "CategoryWorkItem", "SecurityLockOut", "SavedView", "MediaEncoder"

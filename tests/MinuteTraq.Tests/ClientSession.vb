@@ -104,7 +104,7 @@ Public Module ClientSession
         Dim oItem As ToolStripItem = Nothing
         For i = 0 To aCaptions.Length - 1
             Dim sCaption = aCaptions(i)
-            oItem = oItems.FirstOrDefault(Function(t) (t.Text & "").Replace("&", "") = sCaption)
+            oItem = oItems.FirstOrDefault(Function(t) (t.Text & "").Replace("&", "") = sCaption AndAlso t.Available)
             Assert.IsNotNull(oItem, "The menu shows " & sCaption & ".")
             If i < aCaptions.Length - 1 Then
                 DirectCast(oItem, ToolStripDropDownItem).ShowDropDown()

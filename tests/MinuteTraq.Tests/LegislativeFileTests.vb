@@ -1028,6 +1028,7 @@ Public Class LegislativeFileTests
         oAttachment.IncludeAgendaID = M2Common.AttachmentIncludeOption.Include
         oAttachment.FileFormat = "txt"
         oAttachment.FileData = System.Text.Encoding.UTF8.GetBytes("Site plan")
+        oAttachment.FileSize = oAttachment.FileData.Length
         oAttachment.FileUpdated = Now
         If iDepartmentID <> 0 Then oAttachment.DepartmentID = iDepartmentID
         ds.Attachment.AddAttachmentRow(oAttachment)

@@ -465,9 +465,8 @@ Public Class MinutesMakerTests
         Assert.AreEqual(120, oMinutes.dsMain.MinutesItem(0).MediaPosition, 5, "The first item's media point is where the recording plays.")
     End Sub
 
-    ''' <summary>Minutes holding a speaker signed up (as the kiosk signs up) for their item close unchanged without asking.</summary>
-    <Test>
-    Public Sub MinutesWithASignedUpSpeakerCloseUnchangedWithoutAsking()
+    ''' <summary>Saved minutes of a statement, a speaker signed up for it (as the kiosk signs up), opened again once the Speakers list shows the speaker.</summary>
+    Private Shared Function MinutesWithASignedUpSpeaker() As frmMinutes
         Dim oMinutes = OpenNewMinutes()
         Dim iMeeting = oMinutes.dsMain.Minutes.Single().MeetingID
         ClientSession.ClickTool(oMinutes.tbForm, "MinutesAddStatement")
@@ -487,6 +486,13 @@ Public Class MinutesMakerTests
             Threading.Thread.Sleep(100)
         Next
         Assert.AreEqual(1, oMinutes.gridSpeakers.Rows.Count, "The Minutes Maker lists the speaker.")
+        Return oMinutes
+    End Function
+
+    ''' <summary>Minutes holding a speaker signed up (as the kiosk signs up) for their item close unchanged without asking.</summary>
+    <Test>
+    Public Sub MinutesWithASignedUpSpeakerCloseUnchangedWithoutAsking()
+        Dim oMinutes = MinutesWithASignedUpSpeaker()
         Dim lMessages = ClientSession.AnswerMessageBoxes(DialogResult.Cancel)
         oMinutes.Close()
         ClientSession.DoEvents()
@@ -1085,6 +1091,286 @@ Public Class MinutesMakerTests
         ClientSession.DragScreen(oFrom, oMinutes.treeMain.PointToScreen(New Point(oNode.X + 10, oNode.Y + 8)), 500)
         ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
         CollectionAssert.AreEqual({iHearing}, Main.Data.MinutesGet(0, iMeeting).MinutesItem.Cast(Of M2Common.DB_1_0.MinutesItemRow).Where(Function(i) Not i.IsParentItemIDNull).Select(Function(i) i.PublicHearingID).ToArray())
+    End Sub
+
+    ''' <summary>Right-clicks the control (its menu shown there, as a right-click shows it) and clicks the menu's item of that caption (its second with fSecond); gives the captions the menu shows.</summary>
+    Private Shared Function ClickContextMenu(oControl As Control, sCaption As String, Optional fSecond As Boolean = False) As String()
+        Dim oMenu = oControl.ContextMenuStrip
+        oMenu.Show(oControl, New Drawing.Point(8, 8))
+        ClientSession.DoEvents()
+        Dim aShown = oMenu.Items.OfType(Of ToolStripItem).Where(Function(i) i.Available).ToArray()
+        Dim oItem = aShown.Where(Function(i) i.Text = sCaption).Skip(If(fSecond, 1, 0)).FirstOrDefault()
+        Assert.IsTrue(oItem IsNot Nothing OrElse sCaption Is Nothing, "The menu shows " & sCaption & ": " & String.Join(", ", aShown.Select(Function(i) i.Text)))
+        If oItem IsNot Nothing Then oItem.PerformClick()
+        oMenu.Close()
+        ClientSession.DoEvents()
+        Return aShown.Select(Function(i) i.Text).ToArray()
+    End Function
+
+    ''' <summary>Actions > Delete Minutes asks first: Cancel keeps the saved minutes, OK deletes them on the server and closes the Minutes Maker.</summary>
+    <Test>
+    Public Sub DeleteMinutesAsksThenDeletesTheMinutesOrKeepsThem()
+        Dim oMinutes = OpenNewMinutes()
+        Dim iMeeting = oMinutes.dsMain.Minutes.Single().MeetingID
+        ClientSession.ClickTool(oMinutes.tbForm, "MinutesAddStatement")
+        ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
+        Dim lMessages = ClientSession.AnswerMessageBoxes(DialogResult.Cancel)
+        ClientSession.ClickMenu(oMinutes, "Actions", "Delete Minutes")
+        StringAssert.Contains("Are you sure you want to delete this Minutes?", String.Join(" | ", lMessages))
+        Assert.IsFalse(oMinutes.IsDisposed, "Cancel keeps the Minutes Maker open.")
+        Assert.AreEqual(1, Main.Data.MinutesGet(0, iMeeting).Minutes.Count, "Cancel keeps the minutes.")
+        lMessages = ClientSession.AnswerMessageBoxes(DialogResult.OK)
+        ClientSession.ClickMenu(oMinutes, "Actions", "Delete Minutes")
+        Assert.IsTrue(oMinutes.IsDisposed, "The Minutes Maker closes. " & String.Join(" | ", lMessages))
+        Assert.AreEqual(0, Main.Data.MinutesGet(0, iMeeting).Minutes.Count, "OK deletes the minutes.")
+    End Sub
+
+    ''' <summary>Actions > Cancel Meeting... opens the cancel window on the meeting; its Cancel Meeting marks the meeting cancelled, which the save stores.</summary>
+    <Test>
+    Public Sub CancelMeetingMarksTheMeetingCancelledAndTheSaveStoresIt()
+        Dim oMinutes = OpenNewMinutes()
+        Dim iMeeting = oMinutes.dsMain.Minutes.Single().MeetingID
+        ClientSession.ClickMenu(oMinutes, "Actions", "Cancel Meeting...")
+        Dim oCancel = ClientSession.OpenedForm(Of frmMeetingCancel)()
+        oCancel.cmdCancelMeeting.PerformClick()
+        ClientSession.DoEvents()
+        ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
+        Assert.AreEqual(CByte(M2Common.MeetingStatus.Cancelled), Main.Data.MeetingGet(iMeeting, Nothing, Nothing, Nothing, 0).Meeting.FindByMeetingID(iMeeting).MeetingStatusID)
+    End Sub
+
+    ''' <summary>Actions > View History opens the History window on the saved minutes' history.</summary>
+    <Test>
+    Public Sub ViewHistoryShowsTheMinutesHistory()
+        Dim oMinutes = OpenNewMinutes()
+        ClientSession.ClickTool(oMinutes.tbForm, "MinutesAddStatement")
+        ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
+        Dim ds As New M2Common.DB With {.EnforceConstraints = False}, oRow = ds.History.NewHistoryRow
+        oRow.MinutesID = oMinutes.dsMain.Minutes.Single().MinutesID
+        oRow.RecordTypeID = M2Common.RecordType.Minutes
+        oRow.Comment = ClientSession.UniqueName("Minutes generated")
+        oRow.Created = Now
+        oRow.CreatedUserID = M2Common.Main.Master.CurrentUser.UserID
+        ds.History.AddHistoryRow(oRow)
+        Main.Data.MinutesUpdate(ds)
+        ClientSession.ClickMenu(oMinutes, "Actions", "View History")
+        Dim oHistory = ClientSession.OpenedForm(Of frmHistory)()
+        Assert.AreEqual("History of the Minutes", oHistory.Text)
+        CollectionAssert.AreEqual({oRow.Comment}, oHistory.dsMain.History.Select(Function(r) r.Comment).ToArray)
+    End Sub
+
+    ''' <summary>Actions > Number Documents numbers the minutes' file (its dialog's OK), and the save keeps the number.</summary>
+    <Test>
+    Public Sub NumberDocumentsNumbersTheMinutesFile()
+        Dim iMeeting = ClientSession.AddMeeting(New Date(2300, 1, 1).AddDays(New Random(Guid.NewGuid.GetHashCode).Next(1, 300000)).AddHours(18))
+        Dim iFile = LegislativeFileTests.AddFile("Parks levy", iMeeting, 0, ClientSession.NewLegiFileType(), M2Common.ResolutionStatus.Submitted)
+        Dim oMinutes = OpenNewMinutes(iMeeting)
+        oMinutes.gridResolutions.Selected.Rows.Add(MTCUtil.InfragisticsUtil.Grid_FindRow(oMinutes.gridResolutions, "ResolutionID", CStr(iFile)))
+        ClientSession.ClickTool(oMinutes.tbForm, "MinutesAddResolution")
+        ClientSession.OnShown(Of frmNumberResolutions)(Sub(f) f.cmdOK.PerformClick())
+        ClientSession.ClickMenu(oMinutes, "Actions", "Number Documents")
+        ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
+        StringAssert.EndsWith("-1", Main.Data.ResolutionGet(iFile).Resolution.FindByResolutionID(iFile).ResolutionNumFormatted)
+    End Sub
+
+    ''' <summary>Actions > Automatically Lock Added Items (new minutes lock them) ticked, then unticked, is kept unticked with the saved minutes.</summary>
+    <Test>
+    Public Sub AutomaticallyLockAddedItemsIsSavedWithTheMinutes()
+        Dim oMinutes = OpenNewMinutes()
+        Dim iMeeting = oMinutes.dsMain.Minutes.Single().MeetingID
+        ClientSession.ClickMenu(oMinutes, "Actions", "Automatically Lock Added Items")
+        ClientSession.ClickMenu(oMinutes, "Actions", "Automatically Lock Added Items")
+        ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
+        Assert.IsFalse(Main.Data.MinutesGet(0, iMeeting).Minutes.Single().AutoLockAddedDocuments)
+    End Sub
+
+    ''' <summary>With the agency's extra backup folder set, Actions > Open Network Backup loads the autosave's copy there, with no error: the saved file and its attachment it kept, not the motion added after it.</summary>
+    <Test>
+    Public Sub OpenNetworkBackupLoadsTheAutosavesCopyInTheExtraFolder()
+        Dim sFolder = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid.ToString("N"))).FullName
+        Dim sKept = Main.Data.AgencySettings.MinutesExtraBackupFolder
+        Main.Data.AgencySettings.MinutesExtraBackupFolder = sFolder
+        Try
+            Dim oMinutes = MinutesFilledFromTheAgenda(MeetingWithAFile())
+            ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
+            ClientSession.StartMessageWatch()
+            GetType(frmMinutes).GetMethod("timAutoSave_Tick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(oMinutes, {Nothing, EventArgs.Empty})
+            ClientSession.ClickTool(oMinutes.tbForm, "MinutesAddMotion")
+            ClientSession.ClickMenu(oMinutes, "Actions", "Open Network Backup")
+            CollectionAssert.AreEqual({M2Common.MinutesItemType.Resolution, M2Common.MinutesItemType.Attachment}, oMinutes.dsMain.MinutesItem.Select(Function(i) CType(i.MinutesItemTypeID, M2Common.MinutesItemType)).ToArray(), "The outline is the copy's, without the motion added after it.")
+        Finally
+            Main.Data.AgencySettings.MinutesExtraBackupFolder = sKept
+        End Try
+    End Sub
+
+    ''' <summary>A meeting far ahead with a submitted file of a new type (its title "Parks levy ..."), and the file's attachment (included); gives the meeting's, the file's and the attachment's IDs.</summary>
+    Private Shared Function MeetingWithAFile() As Long()
+        Dim iMeeting = ClientSession.AddMeeting(New Date(2300, 1, 1).AddDays(New Random(Guid.NewGuid.GetHashCode).Next(1, 300000)).AddHours(18))
+        Dim iFile = LegislativeFileTests.AddFile("Parks levy", iMeeting, 0, ClientSession.NewLegiFileType(), M2Common.ResolutionStatus.Submitted)
+        Dim ds = Main.Data.ResolutionGet(iFile) ' of the meeting's group, as the file window makes it
+        ds.Resolution.FindByResolutionID(iFile).MeetingGroupID = Main.Data.Cache.Meeting.FindByMeetingID(iMeeting).DepartmentID
+        Main.Data.ResolutionUpdate(CType(ds.GetChanges, M2Common.DB))
+        Return {iMeeting, iFile, LegislativeFileTests.AddAttachment(iFile)}
+    End Function
+
+    ''' <summary>The Minutes Maker of the meeting with the file made an item of it (its row picked in the Legislative Files list, Add > Legislative File).</summary>
+    Private Shared Function MinutesWithTheFile(aIDs As Long()) As frmMinutes
+        Dim oMinutes = OpenNewMinutes(CInt(aIDs(0)))
+        oMinutes.gridResolutions.Selected.Rows.Add(MTCUtil.InfragisticsUtil.Grid_FindRow(oMinutes.gridResolutions, "ResolutionID", CStr(aIDs(1))))
+        ClientSession.ClickTool(oMinutes.tbForm, "MinutesAddResolution")
+        Return oMinutes
+    End Function
+
+    ''' <summary>The Minutes Maker of the meeting (MeetingWithAFile) whose agenda, saved through the data layer, holds the file and its attachment below it, filled from it by Actions > Auto Fill From Agenda.</summary>
+    Private Shared Function MinutesFilledFromTheAgenda(aIDs As Long()) As frmMinutes
+        Dim ds As New M2Common.DB With {.EnforceConstraints = False}, oAgenda = ds.Agenda.NewAgendaRow
+        oAgenda.MeetingID = CInt(aIDs(0))
+        oAgenda.OutlineFormatID = Main.Data.Cache.OutlineFormat(0).OutlineFormatID
+        ds.Agenda.AddAgendaRow(oAgenda)
+        For Each iType In {M2Common.MinutesItemType.Resolution, M2Common.MinutesItemType.Attachment}
+            Dim oItem = ds.AgendaItem.NewAgendaItemRow
+            oItem.AgendaID = oAgenda.AgendaID
+            oItem.MinutesItemTypeID = CByte(iType)
+            oItem.ItemNum = 1
+            If iType = M2Common.MinutesItemType.Resolution Then oItem.ResolutionID = aIDs(1) Else oItem.AttachmentID = aIDs(2) : oItem.ParentItemID = ds.AgendaItem(0).AgendaItemID
+            ds.AgendaItem.AddAgendaItemRow(oItem)
+        Next
+        Main.Data.AgendaUpdate(ds, False)
+        Dim oMinutes = OpenNewMinutes(CInt(aIDs(0)))
+        ClientSession.ClickMenu(oMinutes, "Actions", "Auto Fill From Agenda")
+        Return oMinutes
+    End Function
+
+    ''' <summary>
+    ''' The outline's menu: Consent Agenda on a section makes it a consent agenda; Link Attachment on it (no attachment) does
+    ''' nothing; on the file's attachment (put in from the agenda by Actions > Auto Fill From Agenda) Link Attachment includes it as a link,
+    ''' and the checked Link Attachment includes the whole of it, as the server keeps it.
+    ''' </summary>
+    <Test>
+    Public Sub ConsentAgendaAndLinkAttachmentFromTheOutlinesMenu()
+        Dim aIDs = MeetingWithAFile()
+        Dim oMinutes = MinutesFilledFromTheAgenda(aIDs)
+        Dim lMessages = ClientSession.AnswerMessageBoxes(DialogResult.OK)
+        ClientSession.ClickTool(oMinutes.tbForm, "MinutesTreeNewSection")
+        Dim oSection = oMinutes.treeMain.Nodes(1)
+        oSection.EndEdit(False)
+        oSection.Selected = True
+        ClickContextMenu(oMinutes.treeMain, "Consent Agenda")
+        ClickContextMenu(oMinutes.treeMain, "Link Attachment")
+        Assert.AreEqual(CByte(M2Common.MinutesItemType.ConsentAgenda), oMinutes.dsMain.MinutesItem.Single(Function(i) i.IsResolutionIDNull AndAlso i.IsAttachmentIDNull).MinutesItemTypeID)
+        ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
+        Dim oAttachment = oMinutes.treeMain.GetNodeByKey(CStr(oMinutes.dsMain.MinutesItem.Single(Function(i) Not i.IsAttachmentIDNull).MinutesItemID))
+        oAttachment.Selected = True
+        ClickContextMenu(oMinutes.treeMain, "Link Attachment")
+        Assert.AreEqual(CByte(M2Common.AttachmentIncludeOption.IncludeLink), Main.Data.AttachmentGet(aIDs(2)).Attachment.Single().IncludeAgendaID)
+        ClickContextMenu(oMinutes.treeMain, "Link Attachment", True)
+        Assert.AreEqual(CByte(M2Common.AttachmentIncludeOption.CheckAllDocument), Main.Data.AttachmentGet(aIDs(2)).Attachment.Single().IncludeAgendaID)
+        Assert.IsFalse(lMessages.Any(Function(m) m.Contains("rror")), String.Join(" | ", lMessages))
+    End Sub
+
+    ''' <summary>
+    ''' View > Full Title shows the file item's full title in the outline and View > Wrap Titles wraps the titles; the toolbar's
+    ''' Changes shows the items changed (the file just added) and, clicked again, the item's editor.
+    ''' </summary>
+    <Test>
+    Public Sub ViewFullTitleWrapTitlesAndChanges()
+        Dim aIDs = MeetingWithAFile()
+        Dim oMinutes = MinutesWithTheFile(aIDs)
+        ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
+        oMinutes.treeMain.Nodes(0).Selected = True
+        ClientSession.ClickMenu(oMinutes, "View", "Full Title")
+        StringAssert.Contains(Main.Data.ResolutionGet(aIDs(1)).Resolution.Single().Title, oMinutes.treeMain.Nodes(0).Text)
+        ClientSession.ClickMenu(oMinutes, "View", "Wrap Titles")
+        Assert.AreEqual(Infragistics.Win.DefaultableBoolean.True, oMinutes.treeMain.Nodes(0).Override.Multiline)
+        ClientSession.ClickTool(oMinutes, oMinutes.tbForm, "MinutesViewChanges")
+        Assert.IsTrue(oMinutes.tabDetails.Tabs("Changes").Selected, "Changes shows the changed items.")
+        CollectionAssert.AreEqual({aIDs(1)}, oMinutes.gridChanges.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Where(Function(r) Not r.HiddenResolved).Select(Function(r) CLng(r.Cells("ResolutionID").Value)).ToArray())
+        ClientSession.ClickTool(oMinutes, oMinutes.tbForm, "MinutesViewChanges")
+        Assert.IsTrue(oMinutes.tabDetails.Tabs("MinutesItem").Selected, "Changes again shows the item.")
+    End Sub
+
+    ''' <summary>
+    ''' Add > Public Speakers shows the Speakers page; an earlier meeting's generated minutes, picked in the Minutes list (its menu's Refresh List), open in
+    ''' the document window from its menu's View Minutes (Full); the Legislative Files list's Choose Columns hides a column unticked.
+    ''' </summary>
+    <Test>
+    Public Sub AddSpeakersViewFullMinutesAndChooseColumns()
+        Dim dEarlier = New Date(2300, 1, 1).AddDays(New Random(Guid.NewGuid.GetHashCode).Next(1, 300000)).AddHours(18)
+        Dim oEarlier = OpenNewMinutes(ClientSession.AddMeeting(dEarlier))
+        ClientSession.ClickTool(oEarlier.tbForm, "MinutesAddStatement")
+        ClientSession.ClickTool(oEarlier.tbForm, "FileSave")
+        GenerateText(oEarlier, False)
+        ClientSession.ClickTool(oEarlier.tbForm, "FileSave")
+        Dim iEarlier = oEarlier.dsMain.Minutes.Single().MinutesID
+        ClientSession.CloseOpenForms() ' and the message boxes no more answered
+        ClientSession.StartMessageWatch()
+        Dim ds = Main.Data.MinutesGet(iEarlier, 0) ' finalized (the Minutes list offers minutes of statuses 20 to 109)
+        ds.Minutes.FindByMinutesID(iEarlier).MinutesStatusID = M2Common.MinutesStatus.Finalized
+        Main.Data.MinutesUpdate(CType(ds.GetChanges, M2Common.DB))
+        Dim oMinutes = OpenNewMinutes(ClientSession.AddMeeting(dEarlier.AddDays(7)))
+        ClientSession.ClickMenu(oMinutes, "Add", "Public Speakers")
+        Assert.IsTrue(oMinutes.tabDetails.Tabs("Speakers").Selected, "The Speakers page shows.")
+        oMinutes.tabDetails.Tabs("Minutes").Selected = True
+        ClickContextMenu(oMinutes.gridMinutes, "Refresh List")
+        oMinutes.gridMinutes.Selected.Rows.Clear()
+        oMinutes.gridMinutes.Selected.Rows.Add(MTCUtil.InfragisticsUtil.Grid_FindRow(oMinutes.gridMinutes, "MinutesID", CStr(iEarlier)))
+        Dim sOpened As String = Nothing
+        ClientSession.OnShown(Of frmEditWordDocument)(Sub(f)
+                                                          sOpened = f.OriginalPath
+                                                          f.cmdOK.PerformClick()
+                                                      End Sub)
+        ClickContextMenu(oMinutes.gridMinutes, "View Minutes (Full)")
+        Assert.AreEqual(Main.Data.GetCachedFilePath(M2Common.DataFileType.Minutes, iEarlier, Nothing), sOpened)
+        oMinutes.tabDetails.Tabs("Resolutions").Selected = True
+        Dim sUnticked As String = Nothing
+        ClientSession.OnDialog("Form", Sub(f)
+                                           Dim oList = f.Controls.OfType(Of CheckedListBox).Single()
+                                           sUnticked = CStr(oList.Items(0))
+                                           oList.SetItemChecked(0, False)
+                                           f.Close()
+                                       End Sub)
+        ClickContextMenu(oMinutes.gridResolutions, "Choose Columns")
+        Assert.IsTrue(oMinutes.gridResolutions.DisplayLayout.Bands(0).Columns.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridColumn).First(Function(c) If(c.Header.Caption, c.Key) = sUnticked).Hidden, "The column unticked is hidden.")
+    End Sub
+
+    ''' <summary>
+    ''' Generate > a report of a template meant for the minutes' reports builds that report; the heading's menu lists the group's
+    ''' completed meetings, and the one picked opens in the Minutes Maker.
+    ''' </summary>
+    <Test>
+    Public Sub GenerateBuildsAReportAndTheHeadingsMeetingsOpenAnother()
+        Dim dDay = New Date(2300, 1, 1).AddDays(New Random(Guid.NewGuid.GetHashCode).Next(1, 300000)).AddHours(18)
+        Dim iDone = ClientSession.AddMeeting(dDay)
+        Dim ds = Main.Data.MeetingGet(iDone, Nothing, Nothing, Nothing, 0)
+        ds.Meeting(0).MeetingStatusID = M2Common.MeetingStatus.Complete
+        Main.Data.MeetingUpdate(ds)
+        Dim sReport = ClientSession.UniqueName("Report")
+        ds = New M2Common.DB
+        Dim oTemplate = ds.Template.NewTemplateRow, oUsage = ds.TemplateUsage.NewTemplateUsageRow
+        oTemplate.TemplateName = sReport : oTemplate.TemplateTypeID = CByte(M2Common.TemplateType.Minutes) : oTemplate.FileFormat = "docx"
+        oTemplate.FileData = ClientSession.WriteDocx(sReport) : oTemplate.Inactive = False : oTemplate.Created = Now
+        ds.Template.AddTemplateRow(oTemplate)
+        oUsage.TemplateID = oTemplate.TemplateID : oUsage.TemplateTypeID = CByte(M2Common.TemplateType.Minutes) : oUsage.ReportName = sReport
+        ds.TemplateUsage.AddTemplateUsageRow(oUsage)
+        Main.Data.TemplateUpdate(ds)
+        Dim oMinutes = OpenNewMinutes(ClientSession.AddMeeting(dDay.AddDays(7)))
+        Dim lMessages = ClientSession.AnswerMessageBoxes(DialogResult.OK)
+        ClientSession.ClickMenu(oMinutes, "Generate", sReport)
+        StringAssert.Contains(sReport, New Aspose.Words.Document(Main.Data.GetWorkFilePath(M2Common.DataFileType.Minutes, oMinutes.dsMain.Minutes.Single().MinutesID, "doc")).GetText(), String.Join(" | ", lMessages))
+        ClientSession.AnswerMessageBoxes(DialogResult.No)
+        Dim oDone = Main.Data.Cache.Meeting.FindByMeetingID(iDone)
+        ClickContextMenu(oMinutes.lblHeading, oDone.MeetingDate.ToString("MM/dd/yyyy hh:mm tt (ddd)") & " - " & oDone.MeetingTypeRow.MeetingTypeName)
+        Assert.AreEqual(iDone, Main.App.Minutes.dsMain.Minutes.Single().MeetingID)
+    End Sub
+
+    ''' <summary>The Speakers list's menu is made for the row picked: with the speaker picked it offers Edit Speaker and Delete Public Speaker, with none neither.</summary>
+    <Test>
+    Public Sub TheSpeakersMenuOffersTheCommandsOfThePickedSpeaker()
+        Dim oMinutes = MinutesWithASignedUpSpeaker()
+        oMinutes.tabDetails.Tabs("Speakers").Selected = True
+        oMinutes.gridSpeakers.ActiveRow = Nothing
+        CollectionAssert.IsNotSupersetOf(ClickContextMenu(oMinutes.gridSpeakers, Nothing), {"Edit"}, "Nothing picked, nothing to edit.")
+        oMinutes.gridSpeakers.ActiveRow = oMinutes.gridSpeakers.Rows(0)
+        CollectionAssert.IsSupersetOf(ClickContextMenu(oMinutes.gridSpeakers, Nothing), {"Edit Speaker", "Delete Public Speaker"})
     End Sub
 
 End Class

@@ -161,7 +161,7 @@ Public Enum DataFileType As Byte
     MinutesAppendix = 83
     MinutesContent = 84
     MinutesCover = 85
-    MinutesFull = 86
+    MinutesFull = 12
     MinutesHeaderFooter = 87
     MinutesItemClerkApproval = 88
     MinutesItemClerkCommentsFile = 89
