@@ -247,9 +247,15 @@ Public Module ClientSession
     Public Sub ClickCell(ByVal Grid As Infragistics.Win.UltraWinGrid.UltraGrid, ByVal iRow As Integer, ByVal sColumn As String)
         Dim oView = Grid.Controls.OfType(Of DataGridView).Single
         Dim iColumn = oView.Columns(sColumn).Index
-        ' a column out of view (no rectangle: the planner's meeting columns beyond the grid's width) or cut at the right is scrolled to first
+        ' a cell beyond the grid's width or cut at the right (the planner's meeting columns) is scrolled to the middle as the user drags
+        ' the scroll bar: Mono's view follows neither FirstDisplayedScrollingColumnIndex nor HorizontalScrollingOffset set in code, and
+        ' a press on a cell out of view scrolls it in under the pointer, so the release fell on another column or none
         Dim oShown = oView.GetCellDisplayRectangle(iColumn, iRow, False)
-        If oShown.Width = 0 OrElse oShown.Right > oView.ClientSize.Width Then oView.FirstDisplayedScrollingColumnIndex = iColumn
+        If oShown.Right > oView.ClientSize.Width Then
+            Dim oBar = oView.Controls.OfType(Of HScrollBar).Single
+            oBar.Value = Math.Max(0, Math.Min(oBar.Maximum - oBar.LargeChange + 1, oBar.Value + oShown.X + oShown.Width \ 2 - oView.ClientSize.Width \ 2))
+            GetType(ScrollBar).GetMethod("OnScroll", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(oBar, {New ScrollEventArgs(ScrollEventType.ThumbPosition, oBar.Value, ScrollOrientation.HorizontalScroll)})
+        End If
         Dim oAt = oView.GetCellDisplayRectangle(iColumn, iRow, False)
         oView.Focus() ' the press gives it the focus
         For Each sEvent In {"OnMouseDown", "OnMouseUp", "OnMouseClick"}
