@@ -455,10 +455,7 @@ Public Class MinutesMakerTests
         Assert.IsTrue(IO.File.Exists(oViewer.moPlayer.URL) AndAlso oViewer.IsPlayingOrPaused, "Download plays a copy: " & oViewer.moPlayer.URL)
         CollectionAssert.AreEqual(aFile, IO.File.ReadAllBytes(oViewer.moPlayer.URL))
         oMinutes.treeMain.Nodes(1).Selected = True
-        Dim oMenu = oMinutes.treeMain.ContextMenuStrip
-        oMenu.Show(oMinutes.treeMain, Point.Empty)
-        oMenu.Items.OfType(Of ToolStripItem).Single(Function(i) i.Text = "Go To Media").PerformClick()
-        oMenu.Close()
+        ClickContextMenu(oMinutes.treeMain, "Go To Media")
         Assert.AreEqual(120, oViewer.CurrentPosition, 5, "Go To Media plays from the item's media point.")
         oMinutes.treeMain.Nodes(0).Selected = True
         ClientSession.ClickMenu(oMinutes, "Actions", "Link Media to Item")
@@ -1161,11 +1158,8 @@ Public Class MinutesMakerTests
     ''' <summary>Actions > Number Documents numbers the minutes' file (its dialog's OK), and the save keeps the number.</summary>
     <Test>
     Public Sub NumberDocumentsNumbersTheMinutesFile()
-        Dim iMeeting = ClientSession.AddMeeting(New Date(2300, 1, 1).AddDays(New Random(Guid.NewGuid.GetHashCode).Next(1, 300000)).AddHours(18))
-        Dim iFile = LegislativeFileTests.AddFile("Parks levy", iMeeting, 0, ClientSession.NewLegiFileType(), M2Common.ResolutionStatus.Submitted)
-        Dim oMinutes = OpenNewMinutes(iMeeting)
-        oMinutes.gridResolutions.Selected.Rows.Add(MTCUtil.InfragisticsUtil.Grid_FindRow(oMinutes.gridResolutions, "ResolutionID", CStr(iFile)))
-        ClientSession.ClickTool(oMinutes.tbForm, "MinutesAddResolution")
+        Dim aIDs = MeetingWithAFile(), iFile = aIDs(1)
+        Dim oMinutes = MinutesWithTheFile(aIDs)
         ClientSession.OnShown(Of frmNumberResolutions)(Sub(f) f.cmdOK.PerformClick())
         ClientSession.ClickMenu(oMinutes, "Actions", "Number Documents")
         ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
