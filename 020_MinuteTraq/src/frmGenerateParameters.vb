@@ -30,7 +30,8 @@ Public Class frmGenerateParameters
 
     ''' <param name="DocumentName">"Agenda" or "Minutes", for the captions.</param>
     ''' <param name="OfferBoardAndStaff">True where Board and Staff versions can be built (agendas).</param>
-    ''' <param name="PrintToWordPossible">True when the record's document is a Word document.</param>
+    ''' <param name="PrintToWordPossible">True when the record's document is a Word document, from which the PDF can be made again
+    ''' without building it; else the Word document is built from the items (a stored PDF is no source).</param>
     ''' <param name="Finalized">True when the record is finalized.</param>
     ''' <param name="WebUploadDate">The record's publish date (the default date when not published).</param>
     ''' <param name="WebUploadVersions">The record's published versions.</param>
@@ -51,7 +52,7 @@ Public Class frmGenerateParameters
         chkFinalizeDocument.Text = "Finalize the " & DocumentName
 
         chkBuildWord.Enabled = PrintToWordPossible
-        chkBuildWord.Checked = PrintToWordPossible
+        chkBuildWord.Checked = True
         chkBuildPDF.Checked = True
         mfOfferBoardAndStaff = OfferBoardAndStaff
         chkBuildBoard.Visible = OfferBoardAndStaff

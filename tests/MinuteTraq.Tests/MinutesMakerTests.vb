@@ -733,6 +733,17 @@ Public Class MinutesMakerTests
         CollectionAssert.AreEqual(aPdf, IO.File.ReadAllBytes(sWork), "The server keeps the minutes.")
     End Sub
 
+    ''' <summary>Generate again once the minutes are a PDF: the Word document is built anew from the items, so it holds the section added since.</summary>
+    <Test>
+    Public Sub GenerateAgainBuildsTheMinutesFromTheItemsAddedSince()
+        Dim oMinutes = OpenNewMinutes()
+        ClientSession.ClickTool(oMinutes.tbForm, "MinutesAddStatement")
+        GenerateText(oMinutes)
+        ClientSession.ClickTool(oMinutes.tbForm, "MinutesTreeNewSection")
+        oMinutes.treeMain.Nodes(1).EndEdit(False)
+        StringAssert.Contains("New Section", GenerateText(oMinutes), "The second build holds the section.")
+    End Sub
+
     <Test>
     Public Sub GenerateStartsFromTheMinutesHeaderOfTheMeetingTypesTemplateSet()
         ' A meeting type using a template set whose minutes header is a template of the user's.
