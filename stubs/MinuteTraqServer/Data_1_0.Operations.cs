@@ -151,6 +151,9 @@ namespace MinuteTraqServer
         [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/AttachmentUpdate", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
         public DB_1_0 AttachmentUpdate(DB_1_0 ds)
         {
+            // the attachments and their own rows (reviews, log lines); the rest a caller sends along (the Minutes Maker
+            // sends its whole data, unsaved items too) is not the attachment update's to store
+            if (ds != null) foreach (DataTable t in ds.Tables) if (t.TableName != "Attachment" && t.TableName != "AttachmentReview" && t.TableName != "ResLog") t.Clear();
             return Save(ds);
         }
 

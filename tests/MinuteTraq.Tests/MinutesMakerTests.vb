@@ -1272,6 +1272,20 @@ Public Class MinutesMakerTests
         Assert.IsFalse(lMessages.Any(Function(m) m.Contains("rror")), String.Join(" | ", lMessages))
     End Sub
 
+    ''' <summary>Link Attachment on the attachment while an item is not saved yet: the attachment's updates store no item, so the save stores it once.</summary>
+    <Test>
+    Public Sub LinkAttachmentStoresNoUnsavedItemAgain()
+        Dim aIDs = MeetingWithAFile()
+        Dim oMinutes = MinutesFilledFromTheAgenda(aIDs)
+        ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
+        ClientSession.ClickTool(oMinutes.tbForm, "MinutesAddStatement")
+        oMinutes.treeMain.GetNodeByKey(CStr(oMinutes.dsMain.MinutesItem.Single(Function(i) Not i.IsAttachmentIDNull).MinutesItemID)).Selected = True
+        ClickContextMenu(oMinutes.treeMain, "Link Attachment")
+        ClickContextMenu(oMinutes.treeMain, "Link Attachment", True)
+        ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
+        Assert.AreEqual(3, Main.Data.MinutesGet(0, CInt(aIDs(0))).MinutesItem.Count, "The file, its attachment and the statement, each once.")
+    End Sub
+
     ''' <summary>
     ''' View > Full Title shows the file item's full title in the outline and View > Wrap Titles wraps the titles; the toolbar's
     ''' Changes shows the items changed (the file just added) and, clicked again, the item's editor.
