@@ -733,6 +733,17 @@ Public Class MinutesMakerTests
         CollectionAssert.AreEqual(aPdf, IO.File.ReadAllBytes(sWork), "The server keeps the minutes.")
     End Sub
 
+    ''' <summary>Generate again once the minutes are a PDF: the Word document is built anew from the items, so it holds the section added since.</summary>
+    <Test>
+    Public Sub GenerateAgainBuildsTheMinutesFromTheItemsAddedSince()
+        Dim oMinutes = OpenNewMinutes()
+        ClientSession.ClickTool(oMinutes.tbForm, "MinutesAddStatement")
+        GenerateText(oMinutes)
+        ClientSession.ClickTool(oMinutes.tbForm, "MinutesTreeNewSection")
+        oMinutes.treeMain.Nodes(1).EndEdit(False)
+        StringAssert.Contains("New Section", GenerateText(oMinutes), "The second build holds the section.")
+    End Sub
+
     <Test>
     Public Sub GenerateStartsFromTheMinutesHeaderOfTheMeetingTypesTemplateSet()
         ' A meeting type using a template set whose minutes header is a template of the user's.
@@ -1259,6 +1270,20 @@ Public Class MinutesMakerTests
         ClickContextMenu(oMinutes.treeMain, "Link Attachment", True)
         Assert.AreEqual(CByte(M2Common.AttachmentIncludeOption.CheckAllDocument), Main.Data.AttachmentGet(aIDs(2)).Attachment.Single().IncludeAgendaID)
         Assert.IsFalse(lMessages.Any(Function(m) m.Contains("rror")), String.Join(" | ", lMessages))
+    End Sub
+
+    ''' <summary>Link Attachment on the attachment while an item is not saved yet: the attachment's updates store no item, so the save stores it once.</summary>
+    <Test>
+    Public Sub LinkAttachmentStoresNoUnsavedItemAgain()
+        Dim aIDs = MeetingWithAFile()
+        Dim oMinutes = MinutesFilledFromTheAgenda(aIDs)
+        ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
+        ClientSession.ClickTool(oMinutes.tbForm, "MinutesAddStatement")
+        oMinutes.treeMain.GetNodeByKey(CStr(oMinutes.dsMain.MinutesItem.Single(Function(i) Not i.IsAttachmentIDNull).MinutesItemID)).Selected = True
+        ClickContextMenu(oMinutes.treeMain, "Link Attachment")
+        ClickContextMenu(oMinutes.treeMain, "Link Attachment", True)
+        ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
+        Assert.AreEqual(3, Main.Data.MinutesGet(0, CInt(aIDs(0))).MinutesItem.Count, "The file, its attachment and the statement, each once.")
     End Sub
 
     ''' <summary>
