@@ -31,7 +31,7 @@ namespace MinuteTraqServer
             "ResolutionSaveReason", "Template", "TemplateUsage", "TemplateSet", "TemplateSetItem", "TemplateSetSetting", "Terminology",
             "UserAccount", "UserDepartment", "UserDelegate", "VoteResult", "VotePassBasis", "Tag", "OrgGroupType",
             "MediaEventType", "ContentFileType", "AttachmentCategory", "FullNumResetPolicy", "CategoryVisibility",
-            "FunctionVisibility", "CategoryWorkItem", "SecurityLockOut", "SavedView", "MediaEncoder"
+            "FunctionVisibility", "CategoryWorkItem", "SecurityLockOut", "SavedView", "MediaEncoder", "Media"
         };
 
         private Caller mCaller;
@@ -99,7 +99,7 @@ namespace MinuteTraqServer
                 // program asks for StartupDataGet only on Lists > Refresh)
                 foreach (string sTable in StartupTables) Store.CopyTable(result, db.Tables[sTable]);
             }
-            foreach (DataRow r in result.Template.Rows) r["FileData"] = DBNull.Value;
+            foreach (DataRow r in result.Template.Rows.Cast<DataRow>().Concat(result.Media.Rows.Cast<DataRow>())) r["FileData"] = DBNull.Value;
             result.AcceptChanges();
             return result;
         }
@@ -149,8 +149,8 @@ namespace MinuteTraqServer
                 Store.CopyRows(result, Own(db.UserMRU, s));
                 Store.CopyRows(result, Own(db.UserSetting, s));
             }
-            // template documents come with TemplateGet
-            foreach (DataRow r in result.Template.Rows) r["FileData"] = DBNull.Value;
+            // template documents come with TemplateGet, recordings with MediaGet
+            foreach (DataRow r in result.Template.Rows.Cast<DataRow>().Concat(result.Media.Rows.Cast<DataRow>())) r["FileData"] = DBNull.Value;
             result.AcceptChanges();
             return result;
         }

@@ -319,9 +319,11 @@ Public Class MinutesMakerTests
 
     ''' <summary>
     ''' The Minutes Maker of a new meeting at the time given that an encoder recorded from its start (its media record, at the
-    ''' URL given), holding two statements that start 1 and 2 minutes in (with those media points unless fBlank), saved.
+    ''' URL given; fElsewhere: stored by the server's operation alone, as the encoder or another program stores it, then the
+    ''' main window's Lists > Refresh), holding two statements that start 1 and 2 minutes in (with those media points unless
+    ''' fBlank), saved.
     ''' </summary>
-    Friend Shared Function RecordedMinutes(dMeeting As Date, Optional fBlank As Boolean = False, Optional sURL As String = Nothing) As frmMinutes
+    Friend Shared Function RecordedMinutes(dMeeting As Date, Optional fBlank As Boolean = False, Optional sURL As String = Nothing, Optional fElsewhere As Boolean = False) As frmMinutes
         Dim iMeeting = ClientSession.AddMeeting(dMeeting)
         Dim ds As New M2Common.DB, dsMedia As New M2Common.DB
         Dim oEncoder = ds.MediaEncoder.NewMediaEncoderRow
@@ -336,7 +338,7 @@ Public Class MinutesMakerTests
         oMedia.Started = dMeeting
         If sURL IsNot Nothing Then oMedia.MediaURL = sURL : oMedia.FileFormat = "mp4"
         dsMedia.Media.AddMediaRow(oMedia)
-        Main.Data.MediaUpdate(dsMedia)
+        If fElsewhere Then DirectCast(Main.Data, MinuteTraqService.Data_1_0).MediaUpdate(dsMedia) : ClientSession.ClickMainTool("ListsRefreshStartup") Else Main.Data.MediaUpdate(dsMedia)
         Dim oMinutes = OpenNewMinutes(iMeeting)
         ClientSession.ClickTool(oMinutes.tbForm, "MinutesAddStatement")
         ClientSession.ClickTool(oMinutes.tbForm, "MinutesAddStatement")
@@ -408,6 +410,19 @@ Public Class MinutesMakerTests
         CollectionAssert.AreEqual({-1D, -1D}, fnPoints())
     End Sub
 
+
+    ''' <summary>
+    ''' Sync to Media (All Blank) finds a recording this program did not store (the encoder's, another program's) once the lists are
+    ''' refreshed (Lists > Refresh), with Lists > Media never opened: each item's media point from its start.
+    ''' </summary>
+    <Test>
+    Public Sub SyncToMediaFindsARecordingStoredElsewhereOnceTheListsAreRefreshed()
+        Dim oMinutes = RecordedMinutes(New Date(2300, 1, 1).AddDays(New Random(Guid.NewGuid.GetHashCode).Next(1, 300000)).AddHours(18), True, Nothing, True)
+        ClientSession.StartMessageWatch()
+        ClientSession.ClickTool(oMinutes.tbForm, "MinutesTimeMode")
+        ClickTimeMenu(oMinutes, "Sync to Media (All Blank)")
+        CollectionAssert.AreEqual({60D, 120D}, oMinutes.dsMain.MinutesItem.Cast(Of M2Common.DB_1_0.MinutesItemRow).Select(Function(i) If(i.IsMediaPositionNull, -1D, i.MediaPosition)).ToArray())
+    End Sub
 
     ''' <summary>
     ''' The Time Dimensions' other ticks: Live Meeting Mode ticked with no recording running is refused (its message) and unticked;
