@@ -478,7 +478,7 @@ namespace Infragistics.Win.UltraWinGrid
         internal event EventHandler Changed;
         /// <summary>A column; it counts as unbound until bound data holds a field of its key.</summary>
         public UltraGridColumn(string key) { Key = key; IsUnbound = true; header.Column = this; header.Changed += (s, e) => Raise(); }
-        public UltraGridColumn(string key, int visiblePosition) : this(key) { header.VisiblePosition = visiblePosition; }
+        public UltraGridColumn(string key, int visiblePosition) : this(key) { header.VisiblePosition = visiblePosition; MadeUnbound = visiblePosition >= 0; }
         public UltraGridColumn(string key, int visiblePosition, object valueList) : this(key, visiblePosition) { this.valueList = valueList; }
         public UltraGridColumn(string key, int visiblePosition, object valueList, int sortIndex, SortIndicator sortIndicator, bool hidden) : this(key, visiblePosition, valueList)
         { SortIndicator = sortIndicator; this.hidden = hidden; }
@@ -504,6 +504,8 @@ namespace Infragistics.Win.UltraWinGrid
         public Type DataType { get; set; } = typeof(string);
         public bool IsBound { get { return !IsUnbound; } }
         internal bool IsUnbound { get; set; }
+        /// <summary>Designed: one of the designer's band (AddRange), of a field of its data (a table's column or relation) unless MadeUnbound (with its index).</summary>
+        internal bool Designed, MadeUnbound;
         public Nullable Nullable { get; set; }
         public object DefaultCellValue { get; set; }
         public string MaskInput { get; set; }
@@ -604,7 +606,7 @@ namespace Infragistics.Win.UltraWinGrid
             band.ColumnsChanged();
             return c;
         }
-        public void AddRange(object[] columns) { foreach (UltraGridColumn c in columns) Attach(c); band.ColumnsChanged(); }
+        public void AddRange(object[] columns) { foreach (UltraGridColumn c in columns) Attach(c).Designed = true; band.ColumnsChanged(); }
         public void Remove(UltraGridColumn c) { list.Remove(c); band.ColumnsChanged(); }
         public void Remove(string key) { var c = Find(key); if (c != null) Remove(c); }
         public void Remove(int index) { Remove(list[index]); }

@@ -283,6 +283,8 @@ namespace Infragistics.Win.UltraWinGrid
                     c.IsUnbound = false;
                     c.DataType = type;
                 }
+                // the designer's columns of fields the data has not (its table's relations among them: child bands) are not shown, as the grid drops them
+                foreach (var c in band.Columns.list.Where(c => c.Designed && !c.MadeUnbound && c.IsUnbound && !band.HasField(c.Key))) c.Hidden = true;
             }
         }
         /// <summary>A list property of the items is a child band (named after it) with the columns of the list's items.</summary>
@@ -449,7 +451,9 @@ namespace Infragistics.Win.UltraWinGrid
             dc.ReadOnly = c.CellActivation != Activation.AllowEdit || !c.IsBound && c.Style == ColumnStyle.Button;
             dc.DefaultCellStyle.Format = c.Format;
             dc.SortMode = DataGridViewColumnSortMode.Automatic;
-            dc.AutoSizeMode = layout.AutoFitStyle == AutoFitStyle.ResizeAllColumns ? DataGridViewAutoSizeColumnMode.Fill : DataGridViewAutoSizeColumnMode.NotSet;
+            // ResizeAllColumns: the shown columns take the grid's width, none past its MaxWidth
+            dc.AutoSizeMode = layout.AutoFitStyle != AutoFitStyle.ResizeAllColumns ? DataGridViewAutoSizeColumnMode.NotSet : c.MaxWidth > 0 ? DataGridViewAutoSizeColumnMode.None : DataGridViewAutoSizeColumnMode.Fill;
+            if (dc.AutoSizeMode == DataGridViewAutoSizeColumnMode.None) dc.Width = c.MaxWidth;
             if (dc.AutoSizeMode == DataGridViewAutoSizeColumnMode.Fill && c.Width > 0) dc.FillWeight = c.Width;
             if (c.HasCellAppearance()) c.CellAppearance.ApplyTo(dc.DefaultCellStyle);
         }

@@ -424,6 +424,18 @@ Public Class MinutesMakerTests
         CollectionAssert.AreEqual({60D, 120D}, oMinutes.dsMain.MinutesItem.Cast(Of M2Common.DB_1_0.MinutesItemRow).Select(Function(i) If(i.IsMediaPositionNull, -1D, i.MediaPosition)).ToArray())
     End Sub
 
+    ''' <summary>The Time Dimensions grid shows its own columns, none of the designer's relations, and each item's whole title in Item Title.</summary>
+    <Test>
+    Public Sub TheTimeGridShowsEachItemsWholeTitle()
+        Dim oMinutes = OpenNewMinutes()
+        ClientSession.ClickTool(oMinutes.tbForm, "MinutesAddStatement")
+        ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
+        ClientSession.ClickTool(oMinutes, oMinutes.tbForm, "MinutesTimeMode")
+        Dim oView = oMinutes.gridTime.Controls.OfType(Of DataGridView).Single
+        CollectionAssert.AreEqual({"Outline #", "Item Title", "Start", "Duration", "Media Point"}, oView.Columns.Cast(Of DataGridViewColumn).Where(Function(c) c.Visible).OrderBy(Function(c) c.DisplayIndex).Select(Function(c) c.HeaderText).ToArray())
+        Assert.GreaterOrEqual(oView.Columns("Title").Width, oView.Rows(0).Cells("Title").PreferredSize.Width, "Item Title holds the item's title.")
+    End Sub
+
     ''' <summary>
     ''' The Time Dimensions' other ticks: Live Meeting Mode ticked with no recording running is refused (its message) and unticked;
     ''' Show Dates (the grid's menu) shows the starts with their dates; Time Dimensions unticked closes the grid.
