@@ -453,7 +453,7 @@ namespace Infragistics.Win.UltraWinGrid
             dc.SortMode = DataGridViewColumnSortMode.Automatic;
             // ResizeAllColumns: the shown columns take the grid's width, none past its MaxWidth
             dc.AutoSizeMode = layout.AutoFitStyle != AutoFitStyle.ResizeAllColumns ? DataGridViewAutoSizeColumnMode.NotSet : c.MaxWidth > 0 ? DataGridViewAutoSizeColumnMode.None : DataGridViewAutoSizeColumnMode.Fill;
-            if (dc.AutoSizeMode == DataGridViewAutoSizeColumnMode.None) dc.Width = c.MaxWidth;
+            if (dc.AutoSizeMode == DataGridViewAutoSizeColumnMode.None) dc.Width = Math.Max(c.MaxWidth, dc.MinimumWidth);
             if (dc.AutoSizeMode == DataGridViewAutoSizeColumnMode.Fill && c.Width > 0) dc.FillWeight = c.Width;
             if (c.HasCellAppearance()) c.CellAppearance.ApplyTo(dc.DefaultCellStyle);
         }
