@@ -114,6 +114,9 @@ Partial Public Class frmMinutes
                     If mEBSettings IsNot Nothing Then mEBSettings.OnlyClerksAndChairpersonCanStartVote = CType(e.Tool, StateButtonTool).Checked : EBUserDataNeedsSync = True
                 Case "EBTimerAutostop"
                     If moEBServer IsNot Nothing Then moEBServer.Timer.AutoStop = CType(e.Tool, StateButtonTool).Checked
+                Case "EBSetTime", "EBSetTimeCustom"
+                    ' The length of the speaker timers started next: Set Speaker Time's minutes, or Custom Time's mm:ss.
+                    If moEBServer IsNot Nothing Then moEBServer.Timer.Seconds = If(sKey = "EBSetTime", CInt(e.ListToolItem.Value) * 60, CInt(TimeSpan.Parse("0:" & CType(e.Tool, TextBoxTool).Text.Trim).TotalSeconds))
                 Case "MinutesTimeMode"
                     If IsTimeDimensionsOpen Then CloseTimeDimensions() Else OpenTimeDimensions()
 
@@ -272,6 +275,11 @@ Partial Public Class frmMinutes
         Catch ex As Exception
             ExBox(ex, "There was an error in ToolClick" & vbCrLf & ex.Message, MsgBoxStyle.Exclamation, "Error Performing Command")
         End Try
+    End Sub
+
+    ' Custom Time's "Set Time (mm:ss)" box takes its time with Enter, as the main window's Quick Find box its text.
+    Private Sub tbForm_ToolKeyDown(ByVal sender As Object, ByVal e As ToolKeyEventArgs) Handles tbForm.ToolKeyDown
+        If e.Tool.Key = "EBSetTimeCustom" AndAlso e.KeyCode = Keys.Enter Then tbForm_ToolClick(sender, New ToolClickEventArgs(e.Tool, Nothing))
     End Sub
 
 End Class

@@ -562,6 +562,21 @@ namespace Infragistics.Win.UltraWinToolbars
         public UltraToolbarsManager ToolbarsManager { get { return manager; } set { manager = value; value?.AttachDockArea(this); } }
     }
 
+    /// <summary>Enter in a text box tool is its ToolKeyDown, as in the real toolbar: in a drop-down menu Mono's menu took the key
+    /// before the box (the box of Custom Time in the Minutes Maker's boardroom Start menu).</summary>
+    sealed class EnterFilter : IMessageFilter
+    {
+        internal static readonly System.Runtime.CompilerServices.ConditionalWeakTable<Control, Action> Boxes = new System.Runtime.CompilerServices.ConditionalWeakTable<Control, Action>();
+        static EnterFilter() { Application.AddMessageFilter(new EnterFilter()); }
+        public bool PreFilterMessage(ref Message m)
+        {
+            Action raise; var c = m.Msg == 0x100 && (Keys)(int)m.WParam == Keys.Enter ? Control.FromHandle(m.HWnd) : null;
+            if (c == null || !Boxes.TryGetValue(c, out raise)) return false;
+            raise();
+            return true;
+        }
+    }
+
     /// <summary>Builds menus and toolbars from its tools and raises their events.</summary>
     public class UltraToolbarsManager : Component, ISupportInitialize
     {
@@ -762,6 +777,7 @@ namespace Infragistics.Win.UltraWinToolbars
                 var t = (ToolStripTextBox)item;
                 t.TextChanged += (s, e) => { ((TextBoxTool)root).Text = t.Text; OnToolValueChanged(new ToolEventArgs(root)); };
                 t.KeyDown += (s, e) => ToolKeyDown?.Invoke(this, new ToolKeyEventArgs(root, e.KeyData));
+                EnterFilter.Boxes.Add(t.TextBox, () => ToolKeyDown?.Invoke(this, new ToolKeyEventArgs(root, Keys.Enter)));
             }
             else if (!(tool is LabelTool))
             {

@@ -237,32 +237,14 @@ Public Class BoardroomClerkTests
     ''' </summary>
     <Test>
     Public Sub TheBoardroomStartsMenuSetsItsRulesAndRefreshesTheCredentials()
-        Dim iVoterID As Integer = SaveBoardMember()
-        Dim iMeetingID As Integer = SaveMeeting()
-        File.Delete(Main.Data.BackupPath & "Minutes Backup " & iMeetingID & ".xml")
-        Main.App.OpenMinutes(0, iMeetingID)
-        Dim oMinutes As frmMinutes = Main.App.Minutes
-        ClientSession.DoEvents()
-        Dim oAttendance As DB_1_0.AttendanceRow = oMinutes.dsMain.Attendance.NewAttendanceRow()
-        oAttendance.MeetingID = iMeetingID
-        oAttendance.UserID = iVoterID
-        oAttendance.FullName = msLogin
-        oAttendance.Voter = True
-        oAttendance.AttendanceStatusID = CByte(AttendanceStatus.Present)
-        oMinutes.dsMain.Attendance.AddAttendanceRow(oAttendance)
-        ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
-        ClientSession.OnShown(Of frmEBStart)(Sub(f) f.cmdStart.PerformClick())
-        ClientSession.ClickTool(oMinutes, oMinutes.tbForm, "MinutesEBStart")
         Dim oMember As New EBClient, oLate As New EBClient
         Try
-            oMember.Start("127.0.0.1", msLogin, msPassword)
+            Dim oMinutes = BoardroomStartedWithAMember(oMember)
             WaitUntil(Function() oMember.Credentials.CanStartVote, "The member may start votes.")
             For Each sCommand In {"Update Vote Results in Real Time", "Only Allow Clerks and Chairperson to Start Vote", "Stop when Timer Reaches 0", "Stop when Timer Reaches 0"}
                 ClientSession.ClickMenu(oMinutes, "Start ", sCommand)
             Next
-            Dim oMain As frmMain = Main.App.MainForm
-            WaitUntil(Function() oMain.pnlTaskPane.Controls.OfType(Of LinkLabel).Any(Function(l) l.Text = "Start Speaker Timer"), "The task pane offers the timer.")
-            ClientSession.ClickLink(oMain.pnlTaskPane.Controls.OfType(Of LinkLabel).First(Function(l) l.Text = "Start Speaker Timer"))
+            ClickTimerLink("Start Speaker Timer")
             WaitUntil(Function() oMember.MeetingInfo.ShowVoteResultsInRealTime AndAlso Not oMember.Credentials.CanStartVote AndAlso oMember.Timer.Active AndAlso Not oMember.Timer.AutoStop,
                       "The member gets the rules (real time results, no vote start, a timer that runs over).")
             SaveBoardMember(True)
@@ -272,6 +254,29 @@ Public Class BoardroomClerkTests
         Finally
             oMember.Stop()
             oLate.Stop()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The Start menu's Set Speaker Time and Custom Time's Set Time (mm:ss) box (Enter) set the length of the speaker timer started
+    ''' next: 1 Minute runs the member's timer 60 seconds, 0:45 typed 45.
+    ''' </summary>
+    <Test>
+    Public Sub SetSpeakerTimeAndCustomTimeSetTheLengthOfTheMembersTimer()
+        Dim oMember As New EBClient
+        Try
+            Dim oMinutes = BoardroomStartedWithAMember(oMember)
+            Dim fnSeconds = Function() If(oMember.Timer IsNot Nothing AndAlso oMember.Timer.Active, CInt((oMember.Timer.StopTimeClerk - oMember.Timer.CurrentTimeClerk).TotalSeconds), 0)
+            ClientSession.ClickMenu(oMinutes, "Start ", "1 Minute")
+            ClickTimerLink("Start Speaker Timer")
+            WaitUntil(Function() fnSeconds() = 60, "The member's timer runs 1 minute: " & fnSeconds())
+            ClickTimerLink("Stop Speaker Timer")
+            WaitUntil(Function() fnSeconds() = 0, "The member's timer stops.")
+            SetCustomTime(oMinutes, "0:45")
+            ClickTimerLink("Start Speaker Timer")
+            WaitUntil(Function() fnSeconds() = 45, "The member's timer runs 0:45: " & fnSeconds())
+        Finally
+            oMember.Stop()
         End Try
     End Sub
 
@@ -307,6 +312,53 @@ Public Class BoardroomClerkTests
         oGuard.Dispose()
         Assert.IsTrue(fEnded, "The program ended.")
         Assert.IsFalse(Main.Data.Connected)
+    End Sub
+
+    ''' <summary>
+    ''' The Minutes Maker of a new meeting whose roll call holds a new board member (a present voter), saved, its boardroom started from
+    ''' the Start button, and the member signed in to it from the client given.
+    ''' </summary>
+    Private Function BoardroomStartedWithAMember(oMember As EBClient) As frmMinutes
+        Dim iVoterID As Integer = SaveBoardMember()
+        Dim iMeetingID As Integer = SaveMeeting()
+        File.Delete(Main.Data.BackupPath & "Minutes Backup " & iMeetingID & ".xml")
+        Main.App.OpenMinutes(0, iMeetingID)
+        Dim oMinutes As frmMinutes = Main.App.Minutes
+        ClientSession.DoEvents()
+        Dim oAttendance As DB_1_0.AttendanceRow = oMinutes.dsMain.Attendance.NewAttendanceRow()
+        oAttendance.MeetingID = iMeetingID
+        oAttendance.UserID = iVoterID
+        oAttendance.FullName = msLogin
+        oAttendance.Voter = True
+        oAttendance.AttendanceStatusID = CByte(AttendanceStatus.Present)
+        oMinutes.dsMain.Attendance.AddAttendanceRow(oAttendance)
+        ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
+        ClientSession.OnShown(Of frmEBStart)(Sub(f) f.cmdStart.PerformClick())
+        ClientSession.ClickTool(oMinutes, oMinutes.tbForm, "MinutesEBStart")
+        oMember.Start("127.0.0.1", msLogin, msPassword)
+        Return oMinutes
+    End Function
+
+    ''' <summary>Clicks the main window's task pane link of the speaker timer given, once it is offered.</summary>
+    Private Shared Sub ClickTimerLink(sCaption As String)
+        Dim oMain As frmMain = Main.App.MainForm
+        WaitUntil(Function() oMain.pnlTaskPane.Controls.OfType(Of LinkLabel).Any(Function(l) l.Text = sCaption), "The task pane offers " & sCaption & ".")
+        ClientSession.ClickLink(oMain.pnlTaskPane.Controls.OfType(Of LinkLabel).First(Function(l) l.Text = sCaption))
+    End Sub
+
+    ''' <summary>The time given put into the Set Time (mm:ss) box of the Minutes Maker's Start menu's Custom Time and Return pressed, the Start button's arrow, Custom Time and the box clicked (real X input), the menus closed after.</summary>
+    Private Shared Sub SetCustomTime(oMinutes As frmMinutes, sTime As String)
+        Dim fnClick = Sub(oItem As ToolStripItem, iX As Integer) ClientSession.ClickScreen(oItem.Owner.PointToScreen(New Point(If(iX < 0, oItem.Bounds.Right + iX, oItem.Bounds.Left + iX), oItem.Bounds.Top + oItem.Bounds.Height \ 2)), 700)
+        Dim oStart = ClientSession.ToolStripsOf(oMinutes).SelectMany(Function(t) t.Items.OfType(Of ToolStripDropDownItem)).First(Function(i) i.Text = "Start ")
+        fnClick(oStart, -4)
+        Dim oCustom = oStart.DropDownItems.OfType(Of ToolStripDropDownItem).First(Function(i) i.Text = "Custom Time")
+        fnClick(oCustom, 40)
+        Dim oBox = oCustom.DropDownItems.OfType(Of ToolStripTextBox).Single()
+        fnClick(oBox, 10)
+        oBox.Text = sTime
+        ClientSession.PressKeys(300, "Return")
+        oStart.HideDropDown()
+        ClientSession.DoEvents()
     End Sub
 
     ''' <summary>The member's voter finds the boardroom on this machine and signs in.</summary>

@@ -89,7 +89,7 @@ Public Module ClientSession
         Return oItem
     End Function
 
-    Private Iterator Function ToolStripsOf(oControl As Control) As IEnumerable(Of ToolStrip)
+    Friend Iterator Function ToolStripsOf(oControl As Control) As IEnumerable(Of ToolStrip)
         For Each oChild As Control In oControl.Controls
             If TypeOf oChild Is ToolStrip Then Yield DirectCast(oChild, ToolStrip)
             For Each oStrip In ToolStripsOf(oChild)
