@@ -121,12 +121,39 @@ Partial Public Class frmMinutes
 
 #Region " Toolbar dropdowns "
 
-    ''' <summary>The tree's menu shows the selected item's speaker sign-up state, the speakers grid's the selected speaker's commands, the heading's the meetings, the time grid's what its active item allows.</summary>
+    ''' <summary>The tree's menu shows the selected item's own state and its speaker sign-up state, the speakers grid's the selected speaker's commands, the heading's the meetings, the time grid's what its active item allows.</summary>
     Private Sub tbForm_BeforeToolDropdown(ByVal sender As Object, ByVal e As BeforeToolDropdownEventArgs) Handles tbForm.BeforeToolDropdown
         If mSpeakerSignupTreeHandler.HandleBeforeToolDropdown(e.Tool.Key, GetSelectedItem()) Then Return
         If e.Tool.Key = "PublicSpeakers" AndAlso mSpeakerSignupGridHandler.HandleBeforeToolDropdown(e.Tool.Key) Then Return
         If e.Tool.Key = "MinutesMeetings" Then RefreshMeetings()
+        If e.Tool.Key = "MinutesTree" Then RefreshTreeMenu()
         mTimeGridHelper.HandleBeforeToolDropdown(e.Tool.Key)
+    End Sub
+
+    ''' <summary>
+    ''' As the wizard's: item commands need a selected item; number and lock commands need a file; Consent Agenda
+    ''' needs a section. The check tools show the selected item's own settings, so a click toggles from them.
+    ''' </summary>
+    Private Sub RefreshTreeMenu()
+        Dim oItem As MinuteTraqMisc.IOutlineItem = GetSelectedItem()
+        Dim fSelected As Boolean = oItem IsNot Nothing
+        Dim fResolution As Boolean = fSelected AndAlso oItem.ItemType = MinuteTraqMisc.Enums.MinutesItemType.Resolution
+        Dim fSection As Boolean = fSelected AndAlso (oItem.ItemType = MinuteTraqMisc.Enums.MinutesItemType.Section OrElse oItem.ItemType = MinuteTraqMisc.Enums.MinutesItemType.ConsentAgenda)
+
+        tbForm.Tools("MinutesTreeOpen").SharedProps.Enabled = fSelected
+        tbForm.Tools("MinutesTreeRename").SharedProps.Enabled = fSelected AndAlso Main.Data.Cache.Util.CanRenameItem(CType(oItem.ItemType, MinutesItemType), True)
+        tbForm.Tools("MinutesTreeDelete").SharedProps.Enabled = fSelected
+        tbForm.Tools("Tag").SharedProps.Enabled = fSelected
+        tbForm.Tools("MinutesTreeSetResolutionNum").SharedProps.Enabled = fResolution
+        tbForm.Tools("MinutesTreeClearResolutionNum").SharedProps.Enabled = fResolution AndAlso AgendaItemWrapperUtil.ResolutionID(oItem) <> 0
+        tbForm.Tools("ResolutionClerkLockToggle").SharedProps.Enabled = fResolution
+        tbForm.Tools("MinutesTreeDoNotNumber").SharedProps.Enabled = fSelected
+        tbForm.Tools("MinutesTreeContinuousNumbering").SharedProps.Enabled = fSelected
+        tbForm.Tools("MinutesTreeConsentAgenda").SharedProps.Enabled = fSection
+
+        MTCUtil.InfragisticsUtil.GetCheckTool(tbForm, "MinutesTreeDoNotNumber", False).InitializeChecked(fSelected AndAlso MinuteTraqMisc.IOutlineItemExtensions.DoNotNumber(oItem))
+        MTCUtil.InfragisticsUtil.GetCheckTool(tbForm, "MinutesTreeContinuousNumbering", False).InitializeChecked(fSelected AndAlso MinuteTraqMisc.IOutlineItemExtensions.ContinuousNumbering(oItem))
+        MTCUtil.InfragisticsUtil.GetCheckTool(tbForm, "MinutesTreeConsentAgenda", False).InitializeChecked(fSelected AndAlso oItem.ItemType = MinuteTraqMisc.Enums.MinutesItemType.ConsentAgenda)
     End Sub
 
 #End Region

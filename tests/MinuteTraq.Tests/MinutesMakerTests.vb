@@ -1261,6 +1261,21 @@ Public Class MinutesMakerTests
         Assert.IsFalse(lMessages.Any(Function(m) m.Contains("rror")), String.Join(" | ", lMessages))
     End Sub
 
+    ''' <summary>The outline's menu shows the selected item's own state: Consent Agenda is offered for a section, ticked for a consent agenda, and not for a file's item.</summary>
+    <Test>
+    Public Sub TheOutlinesMenuOffersConsentAgendaForASectionTickedAsTheItemIs()
+        Dim oMinutes = MinutesWithTheFile(MeetingWithAFile())
+        ClientSession.ClickTool(oMinutes.tbForm, "MinutesTreeNewSection")
+        ClientSession.ClickTool(oMinutes.tbForm, "MinutesTreeNewSection")
+        ClickContextMenu(oMinutes.treeMain, "Consent Agenda") ' on the second section, just added
+        Dim oTool = CType(oMinutes.tbForm.Tools("MinutesTreeConsentAgenda"), Infragistics.Win.UltraWinToolbars.StateButtonTool)
+        For i = 0 To 2
+            oMinutes.treeMain.Nodes(i).Selected = True
+            ClickContextMenu(oMinutes.treeMain, Nothing)
+            CollectionAssert.AreEqual({i > 0, i = 2}, {oTool.SharedProps.Enabled, oTool.Checked}, "Offered, ticked: " & oMinutes.treeMain.Nodes(i).Text)
+        Next
+    End Sub
+
     ''' <summary>
     ''' View > Full Title shows the file item's full title in the outline and View > Wrap Titles wraps the titles; the toolbar's
     ''' Changes shows the items changed (the file just added) and, clicked again, the item's editor.
