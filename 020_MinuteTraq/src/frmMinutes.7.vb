@@ -63,6 +63,12 @@ Partial Public Class frmMinutes
         Tree_MouseDown(Me.treeMain, e)
     End Sub
 
+    Private Sub treeMain_BeforeDelete(ByVal sender As Object, ByVal e As BeforeNodesDeletedEventArgs) Handles treeMain.BeforeDelete
+        ' As the wizard's: the tree's own delete is cancelled, and DeleteSelectedNodes removes the data rows and the nodes together.
+        e.Cancel = True
+        DeleteSelectedNodes(True)
+    End Sub
+
     ' Rows dragged from the side grids (their SelectionDrag) go into the section they are dropped on, above or below the
     ' node they are dropped beside, or at the end on the empty space; a speaker's item, or a speaker sign-up's node (of no
     ' item), takes none.

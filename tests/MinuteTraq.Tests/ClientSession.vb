@@ -235,6 +235,11 @@ Public Module ClientSession
         End Using
     End Sub
 
+    ''' <summary>A click amid the node's text as real X input (ClickScreen), then the forms' messages handled for the time given.</summary>
+    Public Sub ClickNode(oNode As TreeNode, iThenMilliseconds As Integer)
+        ClickScreen(oNode.TreeView.PointToScreen(New Point(oNode.Bounds.X + oNode.Bounds.Width \ 2, oNode.Bounds.Y + oNode.Bounds.Height \ 2)), iThenMilliseconds)
+    End Sub
+
     ''' <summary>Makes the grid row of the record the active one, as a click on it does.</summary>
     Public Sub SelectRow(oGrid As Infragistics.Win.UltraWinGrid.UltraGrid, sKeyColumn As String, iID As Integer)
         DoEvents()

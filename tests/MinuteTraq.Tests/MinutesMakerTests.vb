@@ -1276,6 +1276,23 @@ Public Class MinutesMakerTests
         Next
     End Sub
 
+    ''' <summary>The Delete key on an item asks as the outline menu's Delete does (real X input: the item clicked, Delete): No keeps it, Yes deletes it, and the save stores that.</summary>
+    <Test>
+    Public Sub TheDeleteKeyAsksThenDeletesTheItemAndTheSaveStoresIt()
+        Dim oMinutes = OpenNewMinutes()
+        ClientSession.ClickTool(oMinutes.tbForm, "MinutesAddStatement")
+        ClientSession.ClickTool(oMinutes.tbForm, "MinutesAddMotion")
+        ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
+        For Each iAnswer In {DialogResult.No, DialogResult.Yes}
+            ClientSession.ClickNode(oMinutes.treeMain.Nodes(0), 500)
+            ClientSession.OnShown(Of frmPromptRemoveFromOutline)(Sub(f) f.DialogResult = iAnswer)
+            ClientSession.PressKeys(1500, "Delete")
+            Assert.AreEqual(If(iAnswer = DialogResult.No, 2, 1), oMinutes.treeMain.Nodes.Count, "Asked, answered " & iAnswer.ToString())
+        Next
+        ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
+        CollectionAssert.AreEqual({"Motion"}, Main.Data.MinutesGet(oMinutes.dsMain.Minutes.Single().MinutesID, 0).MinutesItem.Select(Function(i) i.Title).ToArray())
+    End Sub
+
     ''' <summary>
     ''' View > Full Title shows the file item's full title in the outline and View > Wrap Titles wraps the titles; the toolbar's
     ''' Changes shows the items changed (the file just added) and, clicked again, the item's editor.
