@@ -374,6 +374,8 @@ namespace Infragistics.Win.UltraWinTree
         /// <summary>A press gives the tree the keyboard: after a message box opened from it (the Delete key's question) Mono left the tree the active
         /// control with no focus, and the click set none (Delete, Up and Down then reached it no more).</summary>
         protected override void OnMouseDown(MouseEventArgs e) { if (!ContainsFocus) Focus(); base.OnMouseDown(e); }
+        /// <summary>The Delete key raises BeforeDelete. The tree then takes the keyboard back: Mono gives it to no control as the question (BeforeDelete's
+        /// box) closes, where Windows gives it back to the control that had it, so once the box was answered by a key, Up, Down and Delete reached nothing.</summary>
         protected override void OnKeyDown(KeyEventArgs e)
         {
             base.OnKeyDown(e);
@@ -381,6 +383,7 @@ namespace Infragistics.Win.UltraWinTree
             {
                 var a = new BeforeNodesDeletedEventArgs(selected.All.Length > 0 ? selected.All : new[] { ActiveNode });
                 BeforeDelete?.Invoke(this, a);
+                if (!ContainsFocus) Focus();
                 if (!a.Cancel) foreach (var n in a.Nodes) n.Remove();
             }
         }

@@ -683,10 +683,7 @@ Public Class AgendaWizardTests
     <Test>
     Public Sub TheOutlineTakesItsKeysOnAClickAfterTheDeleteKeysQuestion()
         Dim frm = NewAgendaWithItems(ClientSession.AddMeeting(UniqueDay()))
-        Dim ClickNode = Sub(i As Integer)
-                            Dim oAt = frm.treeMain.Nodes(i).Bounds
-                            ClientSession.ClickScreen(frm.treeMain.PointToScreen(New Point(oAt.X + oAt.Width \ 2, oAt.Y + oAt.Height \ 2)), 500)
-                        End Sub
+        Dim ClickNode = Sub(i As Integer) ClientSession.ClickNode(frm.treeMain.Nodes(i), 500)
         Dim Answer = Sub(fYes As Boolean) ClientSession.OnShown(Of frmPromptRemoveFromOutline)(Sub(f)
                                                                                                  Dim oButton = If(fYes, f.cmdYes, f.cmdNo)
                                                                                                  ClientSession.ClickScreen(oButton.PointToScreen(New Point(oButton.Width \ 2, oButton.Height \ 2)), 300)
@@ -700,6 +697,20 @@ Public Class AgendaWizardTests
         Answer(True)
         ClientSession.PressKeys(1500, "Delete")
         Assert.AreEqual(5, frm.treeMain.Nodes.Count, "Delete asks again, and Yes removes the node.")
+    End Sub
+
+    ''' <summary>The outline after the Delete key's question answered by a key (real X input: a node clicked, Delete, Escape): Down moves to the next node, and Delete asks again, whose Return removes it.</summary>
+    <Test>
+    Public Sub TheOutlineTakesItsKeysAfterTheDeleteKeysQuestionAnsweredByAKey()
+        Dim frm = NewAgendaWithItems(ClientSession.AddMeeting(UniqueDay()))
+        ClientSession.ClickNode(frm.treeMain.Nodes(0), 500)
+        ClientSession.OnShown(Of frmPromptRemoveFromOutline)(Sub(f) ClientSession.PressKeys(300, "Escape"))
+        ClientSession.PressKeys(1500, "Delete")
+        ClientSession.PressKeys(500, "Down")
+        Assert.AreSame(frm.treeMain.Nodes(1), frm.treeMain.ActiveNode, "Down moves to the next node.")
+        ClientSession.OnShown(Of frmPromptRemoveFromOutline)(Sub(f) ClientSession.PressKeys(300, "Return"))
+        ClientSession.PressKeys(1500, "Delete")
+        Assert.AreEqual(5, frm.treeMain.Nodes.Count, "Delete asks again, and Return removes the node.")
     End Sub
 
 End Class
