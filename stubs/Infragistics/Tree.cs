@@ -1,6 +1,6 @@
 // Stand-in for the third-party Infragistics WinForms library (Infragistics.Win.UltraWinTree):
 // UltraTree on WinForms' TreeView with keyed nodes and multi-selection (SelectedNodes) shown by
-// highlighting the selected nodes, and the tree events with their Infragistics argument types.
+// highlighting the selected nodes, a Multiline node's text wrapped, and the tree events with their Infragistics argument types.
 using System;
 using System.Collections;
 using System.Collections.Generic;
@@ -50,12 +50,14 @@ namespace Infragistics.Win.UltraWinTree
     public delegate void BeforeNodeChangedEventHandler(object sender, CancelableNodeEventArgs e);
     public delegate void BeforeNodesDeletedEventHandler(object sender, BeforeNodesDeletedEventArgs e);
 
-    /// <summary>Settings of the tree or of one node.</summary>
+    /// <summary>Settings of the tree or of one node (a node's Multiline and MaxLabelWidth tell its tree, which lays its rows out again).</summary>
     public class Override
     {
+        int maxLabelWidth; DefaultableBoolean multiline;
+        internal event EventHandler Changed;
         public Appearance NodeAppearance { get; set; } = new Appearance();
-        public int MaxLabelWidth { get; set; }
-        public DefaultableBoolean Multiline { get; set; }
+        public int MaxLabelWidth { get { return maxLabelWidth; } set { if (maxLabelWidth != value) { maxLabelWidth = value; Changed?.Invoke(this, EventArgs.Empty); } } }
+        public DefaultableBoolean Multiline { get { return multiline; } set { if (multiline != value) { multiline = value; Changed?.Invoke(this, EventArgs.Empty); } } }
         public DefaultableBoolean AllowDelete { get; set; }
         public DefaultableBoolean AllowAddNew { get; set; }
         public DefaultableBoolean AllowUpdate { get; set; }
@@ -92,7 +94,9 @@ namespace Infragistics.Win.UltraWinTree
         public string Key { get { return Name; } set { Name = value; } }
         public object DataKey { get; set; }
         public UltraTreeNodeCellsCollection Cells { get; } = new UltraTreeNodeCellsCollection();
-        public Override Override { get { if (ovr == null) { ovr = new Override(); ovr.NodeAppearance.Changed += (s, e) => ApplyAppearance(); } return ovr; } }
+        public Override Override { get { if (ovr == null) { ovr = new Override(); ovr.NodeAppearance.Changed += (s, e) => ApplyAppearance(); ovr.Changed += (s, e) => (TreeView as UltraTree)?.Relayout(); } return ovr; } }
+        /// <summary>Whether its text is drawn wrapped (Multiline, within MaxLabelWidth).</summary>
+        internal bool Wraps { get { return ovr != null && ovr.Multiline == DefaultableBoolean.True && ovr.MaxLabelWidth > 0; } }
         void ApplyAppearance()
         {
             var a = ovr.NodeAppearance;
@@ -113,7 +117,7 @@ namespace Infragistics.Win.UltraWinTree
             var key = tv.ImageKeyFor(img);
             if (key != null) { ImageKey = key; SelectedImageKey = key; }
         }
-        internal void Attached() { if (ovr != null) ApplyAppearance(); else ApplyImage(); }
+        internal void Attached() { if (ovr != null) ApplyAppearance(); else ApplyImage(); if (Wraps) Control?.Relayout(); }
         public ImagesCollection LeftImages { get { return left; } }
         public ImagesCollection RightImages { get { return right; } }
         TreeNodesCollection nodes;
@@ -131,7 +135,8 @@ namespace Infragistics.Win.UltraWinTree
             get { var t = TreeView as UltraTree; return t != null && t.SelectedNodes.Contains(this); }
             set { var t = TreeView as UltraTree; if (t == null) return; if (!value) t.UnselectNode(this); else if (!Selected) t.SelectNode(this, true); }
         }
-        public new Rectangle Bounds { get { return base.Bounds; } }
+        /// <summary>Its text's place: a wrapped text is at most MaxLabelWidth wide.</summary>
+        public new Rectangle Bounds { get { var b = base.Bounds; if (Wraps) b.Width = Math.Min(b.Width, ovr.MaxLabelWidth); return b; } }
         /// <summary>Removes the node as Nodes.Clear does: no other node is selected meanwhile, and it leaves SelectedNodes.</summary>
         public new void Remove() { var t = TreeView as UltraTree; if (t == null) base.Remove(); else t.RemoveNodes(base.Remove); }
         public void BringIntoView() { EnsureVisible(); }
@@ -386,6 +391,33 @@ namespace Infragistics.Win.UltraWinTree
                 if (!ContainsFocus) Focus();
                 if (!a.Cancel) foreach (var n in a.Nodes) n.Remove();
             }
+        }
+
+        // ---- wrapped text ----
+        int plainHeight; bool relayout;
+        /// <summary>A node's Multiline or MaxLabelWidth was set: the rows are laid out again once the code setting them is done (RefreshEntireTree sets every node's).</summary>
+        internal void Relayout() { if (relayout) return; relayout = true; if (IsHandleCreated) BeginInvoke((Action)LayOutRows); }
+        protected override void OnHandleCreated(EventArgs e) { base.OnHandleCreated(e); if (relayout) LayOutRows(); }
+        static IEnumerable<UltraTreeNode> AllNodes(TreeNodeCollection nodes) { foreach (TreeNode n in nodes) { if (n is UltraTreeNode u) yield return u; foreach (var c in AllNodes(n.Nodes)) yield return c; } }
+        /// <summary>While a node wraps, the tree draws the nodes' text itself, and its rows (TreeView's rows are of one height) take the height of the tallest wrapped text.</summary>
+        void LayOutRows()
+        {
+            relayout = false;
+            if (IsDisposed) return;
+            if (plainHeight == 0) plainHeight = ItemHeight;
+            int h = AllNodes(base.Nodes).Where(n => n.Wraps).Select(n => TextRenderer.MeasureText(n.Text, n.NodeFont ?? Font, new Size(n.Override.MaxLabelWidth, int.MaxValue), TextFormatFlags.WordBreak).Height + 2).DefaultIfEmpty(0).Max();
+            var mode = h > 0 ? TreeViewDrawMode.OwnerDrawText : TreeViewDrawMode.Normal;
+            if (DrawMode != mode) DrawMode = mode;
+            if (ItemHeight != Math.Max(plainHeight, h)) ItemHeight = Math.Max(plainHeight, h);
+        }
+        protected override void OnDrawNode(DrawTreeNodeEventArgs e)
+        {
+            base.OnDrawNode(e);
+            var n = e.Node as UltraTreeNode;
+            if (n == null) return;
+            var r = n.Wraps ? new Rectangle(e.Bounds.X, e.Bounds.Y, n.Override.MaxLabelWidth, e.Bounds.Height) : e.Bounds;
+            using (var b = new SolidBrush(n.BackColor.IsEmpty ? BackColor : n.BackColor)) e.Graphics.FillRectangle(b, r);
+            TextRenderer.DrawText(e.Graphics, n.Text, n.NodeFont ?? Font, r, n.ForeColor.IsEmpty ? ForeColor : n.ForeColor, TextFormatFlags.VerticalCenter | TextFormatFlags.NoPrefix | (n.Wraps ? TextFormatFlags.WordBreak : TextFormatFlags.SingleLine));
         }
 
         // ---- events with the Infragistics argument types ----

@@ -1305,8 +1305,10 @@ Public Class MinutesMakerTests
         oMinutes.treeMain.Nodes(0).Selected = True
         ClientSession.ClickMenu(oMinutes, "View", "Full Title")
         StringAssert.Contains(Main.Data.ResolutionGet(aIDs(1)).Resolution.Single().Title, oMinutes.treeMain.Nodes(0).Text)
+        Dim iLine = oMinutes.treeMain.Nodes(0).Bounds.Height
         ClientSession.ClickMenu(oMinutes, "View", "Wrap Titles")
         Assert.AreEqual(Infragistics.Win.DefaultableBoolean.True, oMinutes.treeMain.Nodes(0).Override.Multiline)
+        Assert.Greater(oMinutes.treeMain.Nodes(0).Bounds.Height, iLine, "The full title is drawn wrapped, on more lines than one.")
         ClientSession.ClickTool(oMinutes, oMinutes.tbForm, "MinutesViewChanges")
         Assert.IsTrue(oMinutes.tabDetails.Tabs("Changes").Selected, "Changes shows the changed items.")
         CollectionAssert.AreEqual({aIDs(1)}, oMinutes.gridChanges.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Where(Function(r) Not r.HiddenResolved).Select(Function(r) CLng(r.Cells("ResolutionID").Value)).ToArray())
