@@ -1313,6 +1313,38 @@ Public Class MinutesMakerTests
         Assert.AreEqual(3, Main.Data.MinutesGet(0, CInt(aIDs(0))).MinutesItem.Count, "The file, its attachment and the statement, each once.")
     End Sub
 
+    ''' <summary>The outline's menu shows the selected item's own state: Consent Agenda is offered for a section, ticked for a consent agenda, and not for a file's item.</summary>
+    <Test>
+    Public Sub TheOutlinesMenuOffersConsentAgendaForASectionTickedAsTheItemIs()
+        Dim oMinutes = MinutesWithTheFile(MeetingWithAFile())
+        ClientSession.ClickTool(oMinutes.tbForm, "MinutesTreeNewSection")
+        ClientSession.ClickTool(oMinutes.tbForm, "MinutesTreeNewSection")
+        ClickContextMenu(oMinutes.treeMain, "Consent Agenda") ' on the second section, just added
+        Dim oTool = CType(oMinutes.tbForm.Tools("MinutesTreeConsentAgenda"), Infragistics.Win.UltraWinToolbars.StateButtonTool)
+        For i = 0 To 2
+            oMinutes.treeMain.Nodes(i).Selected = True
+            ClickContextMenu(oMinutes.treeMain, Nothing)
+            CollectionAssert.AreEqual({i > 0, i = 2}, {oTool.SharedProps.Enabled, oTool.Checked}, "Offered, ticked: " & oMinutes.treeMain.Nodes(i).Text)
+        Next
+    End Sub
+
+    ''' <summary>The Delete key on an item asks as the outline menu's Delete does (real X input: the item clicked, Delete): No keeps it, Yes deletes it, and the save stores that.</summary>
+    <Test>
+    Public Sub TheDeleteKeyAsksThenDeletesTheItemAndTheSaveStoresIt()
+        Dim oMinutes = OpenNewMinutes()
+        ClientSession.ClickTool(oMinutes.tbForm, "MinutesAddStatement")
+        ClientSession.ClickTool(oMinutes.tbForm, "MinutesAddMotion")
+        ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
+        For Each iAnswer In {DialogResult.No, DialogResult.Yes}
+            ClientSession.ClickNode(oMinutes.treeMain.Nodes(0), 500)
+            ClientSession.OnShown(Of frmPromptRemoveFromOutline)(Sub(f) f.DialogResult = iAnswer)
+            ClientSession.PressKeys(1500, "Delete")
+            Assert.AreEqual(If(iAnswer = DialogResult.No, 2, 1), oMinutes.treeMain.Nodes.Count, "Asked, answered " & iAnswer.ToString())
+        Next
+        ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
+        CollectionAssert.AreEqual({"Motion"}, Main.Data.MinutesGet(oMinutes.dsMain.Minutes.Single().MinutesID, 0).MinutesItem.Select(Function(i) i.Title).ToArray())
+    End Sub
+
     ''' <summary>
     ''' View > Full Title shows the file item's full title in the outline and View > Wrap Titles wraps the titles; the toolbar's
     ''' Changes shows the items changed (the file just added) and, clicked again, the item's editor.
@@ -1325,8 +1357,10 @@ Public Class MinutesMakerTests
         oMinutes.treeMain.Nodes(0).Selected = True
         ClientSession.ClickMenu(oMinutes, "View", "Full Title")
         StringAssert.Contains(Main.Data.ResolutionGet(aIDs(1)).Resolution.Single().Title, oMinutes.treeMain.Nodes(0).Text)
+        Dim iLine = oMinutes.treeMain.Nodes(0).Bounds.Height
         ClientSession.ClickMenu(oMinutes, "View", "Wrap Titles")
         Assert.AreEqual(Infragistics.Win.DefaultableBoolean.True, oMinutes.treeMain.Nodes(0).Override.Multiline)
+        Assert.Greater(oMinutes.treeMain.Nodes(0).Bounds.Height, iLine, "The full title is drawn wrapped, on more lines than one.")
         ClientSession.ClickTool(oMinutes, oMinutes.tbForm, "MinutesViewChanges")
         Assert.IsTrue(oMinutes.tabDetails.Tabs("Changes").Selected, "Changes shows the changed items.")
         CollectionAssert.AreEqual({aIDs(1)}, oMinutes.gridChanges.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Where(Function(r) Not r.HiddenResolved).Select(Function(r) CLng(r.Cells("ResolutionID").Value)).ToArray())
