@@ -504,8 +504,9 @@ namespace Infragistics.Win.UltraWinGrid
         public Type DataType { get; set; } = typeof(string);
         public bool IsBound { get { return !IsUnbound; } }
         internal bool IsUnbound { get; set; }
-        /// <summary>Designed: one of the designer's band (AddRange), of a field of its data (a table's column or relation) unless MadeUnbound (with its index).</summary>
-        internal bool Designed, MadeUnbound;
+        /// <summary>Designed: one of the designer's band (AddRange), of a field of its data (a table's column or relation) unless MadeUnbound (with its index);
+        /// Dropped: hidden while the bound data has no field of its key.</summary>
+        internal bool Designed, MadeUnbound, Dropped;
         public Nullable Nullable { get; set; }
         public object DefaultCellValue { get; set; }
         public string MaskInput { get; set; }

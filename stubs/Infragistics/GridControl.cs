@@ -282,9 +282,11 @@ namespace Infragistics.Win.UltraWinGrid
                     }
                     c.IsUnbound = false;
                     c.DataType = type;
+                    if (c.Dropped) c.Hidden = c.Dropped = false;
                 }
-                // the designer's columns of fields the data has not (its table's relations among them: child bands) are not shown, as the grid drops them
-                foreach (var c in band.Columns.list.Where(c => c.Designed && !c.MadeUnbound && c.IsUnbound && !band.HasField(c.Key))) c.Hidden = true;
+                // the designer's columns of fields the data has not (its table's relations among them: child bands) are not shown, as the grid
+                // drops them, until the data has the field (a table's columns added one by one are bound after each)
+                foreach (var c in band.Columns.list.Where(c => c.Designed && !c.MadeUnbound && c.IsUnbound && !c.Hidden && !band.HasField(c.Key))) c.Hidden = c.Dropped = true;
             }
         }
         /// <summary>A list property of the items is a child band (named after it) with the columns of the list's items.</summary>
