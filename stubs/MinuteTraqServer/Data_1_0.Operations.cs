@@ -122,7 +122,16 @@ namespace MinuteTraqServer
         [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/AttachmentDelete", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
         public void AttachmentDelete(long AttachmentID)
         {
-            Remove("Attachment", AttachmentID);
+            Caller s = Begin();
+            lock (s.Store.Lock)
+            {
+                // the deletion stands in the log of a file out of Draft, as the file window shows it (020 frmResolution.DeleteSelectedAttachment)
+                DataRow a = s.Store.Db.Attachment.Rows.Find(AttachmentID);
+                DataRow file = a == null || a["ResolutionID"] == DBNull.Value ? null : s.Store.Db.Resolution.Rows.Find(a["ResolutionID"]);
+                if (file != null && Convert.ToInt32(file["ResolutionStatusID"]) != (int)ResolutionStatus.Draft)
+                    s.Store.AddRow("ResLog", r => { r["ResolutionID"] = file["ResolutionID"]; r["Created"] = DateTime.Now; r["UserID"] = s.UserID; r["Comment"] = "Attachment deleted: " + a["Title"]; });
+                Remove("Attachment", AttachmentID);
+            }
         }
 
         [WebMethod]

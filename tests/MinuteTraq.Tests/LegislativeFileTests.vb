@@ -449,6 +449,19 @@ Public Class LegislativeFileTests
         Assert.AreEqual(1, Main.Data.ResolutionGet(CLng(frm.Tag)).ResLog.Select("Comment = " & M2Common.Util.SQLStr(sLine)).Length, "The file's log holds the line.")
     End Sub
 
+    ''' <summary>An attachment of a file out of Draft deleted in the file window (Delete, OK): the file's log read anew holds the window's line for it.</summary>
+    <Test>
+    Public Sub AnAttachmentDeletedFromAFileOutOfDraftLeavesItsLineInTheFilesLog()
+        Dim iID = AddFile("Parks levy", 0, 0, 0, M2Common.ResolutionStatus.Submitted)
+        AddAttachment(iID)
+        Dim oBoxes = ClientSession.AnswerMessageBoxes(DialogResult.OK)
+        Main.App.OpenResolution(iID, 0, True, Nothing)
+        Dim frm = ClientSession.OpenedForm(Of frmResolution)()
+        frm.gridAttachment.ActiveRow = frm.gridAttachment.Rows(0)
+        ClientSession.ClickTool(frm.tbForm, "AttachDelete")
+        Assert.AreEqual(1, Main.Data.ResolutionGet(iID).ResLog.Select("Comment = " & M2Common.Util.SQLStr("Attachment deleted: Site plan")).Length, String.Join(" | ", oBoxes))
+    End Sub
+
     <Test>
     Public Sub WorkItemNeedsADescriptionAndIsSavedWithTheFile()
         Dim oBoxes = ClientSession.AnswerMessageBoxes(DialogResult.OK)
