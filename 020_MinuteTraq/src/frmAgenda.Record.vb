@@ -72,9 +72,9 @@ Partial Class frmAgenda
                                Optional ByVal Quiet As Boolean = False, Optional ByVal KeepOpen As Boolean = False) As MsgBoxResult
         If moRecord Is Nothing OrElse dsMain Is Nothing Then Return MsgBoxResult.No
         SaveFields()
-        If Not dsMain.Tables.Cast(Of DataTable).Any(Function(t) M2Common.Util.HasChanges(t)) Then Return MsgBoxResult.Yes
+        If Not dsMain.Tables.Cast(Of DataTable).Any(Function(t) M2Common.Util.HasChanges(t)) AndAlso Not mSpeakerSignupHandler.HasChanges Then Return MsgBoxResult.Yes
         ' A new agenda left untouched (no items, nothing generated or imported) is not offered for saving, as a blank new meeting is not.
-        If Prompt AndAlso moRecord.RowState = DataRowState.Added AndAlso moRecord.IsGeneratedNull AndAlso Not dsMain.Tables.Cast(Of DataTable).Any(Function(t) t IsNot dsMain.Agenda AndAlso M2Common.Util.HasChanges(t)) Then Return MsgBoxResult.No
+        If Prompt AndAlso moRecord.RowState = DataRowState.Added AndAlso moRecord.IsGeneratedNull AndAlso Not dsMain.Tables.Cast(Of DataTable).Any(Function(t) t IsNot dsMain.Agenda AndAlso M2Common.Util.HasChanges(t)) AndAlso Not mSpeakerSignupHandler.HasChanges Then Return MsgBoxResult.No
 
         Dim Answer As MsgBoxResult = StandardUtil.PromptSave("Agenda", Prompt)
         If Answer <> MsgBoxResult.Yes Then Return Answer
@@ -83,7 +83,11 @@ Partial Class frmAgenda
             Dim iMeetingID As Integer = moRecord.MeetingID
             ' A new item in the editor makes way for its saved row too: it is found again by its place in the outline (Sort, which SaveFields numbered).
             Dim iEditorSort As Short = If(moCurrentItem IsNot Nothing AndAlso moCurrentItem.RowState = DataRowState.Added, moCurrentItem.Sort, 0S)
+            ' The speakers go with the save, as the Minutes Maker's send theirs (the BlobStorage row the server stores them from); the list then shows them as saved.
+            mSpeakerSignupHandler.BeforeSave(dsMain)
             Dim dsResult As M2Common.DB = Main.Data.AgendaUpdate(CType(dsMain.GetChanges, M2Common.DB), False)
+            mSpeakerSignupHandler.AfterSave()
+            mSpeakerSignupGridHandler.ReloadGrid()
             If dsResult IsNot Nothing Then
                 ' Added rows come back under the keys the server gave them: the rows under temporary keys make way.
                 M2Common.Util.RemoveRowsSavedUnderNewKeys(dsMain, dsResult)

@@ -6,7 +6,8 @@
 //   PUT /api/Meeting/SignUpToSpeak           (SpeakerSignupCreateModel) a SpeakerSignup row -> SpeakerSignupResponse
 // Each meeting comes with the items of its agenda that take sign-ups. The items a speaker names (speaker
 // items: an agenda or minutes item, position, comment) are kept in a table of this server's own,
-// SpeakerSignupItem (the typed DataSet has none), which GET /api/Meeting/{id}/Speakers hands back.
+// SpeakerSignupItem (the typed DataSet has none), as are those the agenda's and minutes' saves send
+// (ApiHandler.StoreSpeakers), which GET /api/Meeting/{id}/Speakers hands back.
 using System;
 using System.Collections.Generic;
 using System.Data;
@@ -52,9 +53,29 @@ namespace MinuteTraqServer
             t.Columns.Add("Comments", typeof(string));
             t.Columns.Add("SpeakerApproves", typeof(bool));
             t.Columns.Add("Requested", typeof(DateTime));
+            foreach (var f in SpeakerItemPlaces) t.Columns.Add(f.Key, f.Value);
         }
 
-        /// <summary>A speaker's items as 022's SpeakerSignupItemOutlineView (the item's title with its agenda or minutes item).</summary>
+        /// <summary>An item's place and time in the agenda and minutes (022's SpeakerSignupItemOutlineView), as their saves send it.</summary>
+        private static readonly Dictionary<string, Type> SpeakerItemPlaces = new Dictionary<string, Type>
+        {
+            { "AutofillAgenda", typeof(bool) }, { "AutofillMinutes", typeof(bool) }, { "AgendaSort", typeof(short) }, { "MinutesSort", typeof(short) },
+            { "StartTime", typeof(DateTime) }, { "Duration", typeof(int) }, { "MediaPosition", typeof(decimal) },
+        };
+
+        /// <summary>A new item of the speaker's, requested now.</summary>
+        private static DataRow AddSpeakerItem(Caller c, DataRow speaker)
+        {
+            DataTable items = c.Store.Table("SpeakerSignupItem");
+            DataRow r = items.NewRow();
+            r["SpeakerSignupItemID"] = c.Store.NextId(items, items.PrimaryKey[0]);
+            r["SpeakerSignupID"] = speaker["SpeakerSignupID"];
+            r["Requested"] = DateTime.Now;
+            items.Rows.Add(r);
+            return r;
+        }
+
+        /// <summary>A speaker's items as 022's SpeakerSignupItemOutlineView (the item's title with its agenda or minutes item, its place and time there).</summary>
         private static object[] SpeakerItems(DB_1_0 db, DataRow speaker)
         {
             Func<DataTable, object, object> item = (t, id) =>
@@ -75,6 +96,13 @@ namespace MinuteTraqServer
                     SpeakerApproves = r["SpeakerApproves"] as bool?,
                     Requested = (DateTime)r["Requested"],
                 },
+                AutofillAgenda = r["AutofillAgenda"] as bool?,
+                AutofillMinutes = r["AutofillMinutes"] as bool?,
+                AgendaSort = r["AgendaSort"] as short?,
+                MinutesSort = r["MinutesSort"] as short?,
+                StartTime = r["StartTime"] as DateTime?,
+                Duration = r["Duration"] as int?,
+                MediaPosition = r["MediaPosition"] as decimal?,
             }).ToArray();
         }
 
@@ -158,19 +186,14 @@ namespace MinuteTraqServer
                 r["Comment"] = (string)model["Comment"] ?? (object)DBNull.Value;
                 r["Created"] = DateTime.Now;
             });
-            DataTable items = c.Store.Table("SpeakerSignupItem");
             foreach (JToken item in aItems)
             {
                 long iAgendaItem = LookupId(item["AgendaItem"]), iMinutesItem = LookupId(item["MinutesItem"]);
-                DataRow r = items.NewRow();
-                r["SpeakerSignupItemID"] = c.Store.NextId(items, items.PrimaryKey[0]);
-                r["SpeakerSignupID"] = speaker["SpeakerSignupID"];
+                DataRow r = AddSpeakerItem(c, speaker);
                 r["AgendaItemID"] = iAgendaItem > 0 ? (object)iAgendaItem : DBNull.Value;
                 r["MinutesItemID"] = iMinutesItem > 0 ? (object)iMinutesItem : DBNull.Value;
                 r["Comments"] = (string)item["Comments"] ?? (object)DBNull.Value;
                 r["SpeakerApproves"] = (bool?)item["SpeakerApproves"] ?? (object)DBNull.Value;
-                r["Requested"] = DateTime.Now;
-                items.Rows.Add(r);
             }
             c.Store.Save();
             return new { Success = true, Message = "Thank you, " + sName + ". You are signed up to speak." };

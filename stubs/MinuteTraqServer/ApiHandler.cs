@@ -424,14 +424,29 @@ namespace MinuteTraqServer
             var views = Newtonsoft.Json.Linq.JArray.Parse(sBody);
             if (views.Any(v => v["Items"] is Newtonsoft.Json.Linq.JArray items && items.Count > 0))
                 throw new ApiException(400, "Speaker items (agenda positions, comment files) are not kept by the stand-in MinuteTraq server.");
-            var saved = new List<DataRow>();
+            var saved = StoreSpeakers(c, views, null).Select(p => p.Value).ToList();
+            c.Store.Save();
+            return saved.Select(r => SpeakerView(db, r)).ToList();
+        }
+
+        /// <summary>
+        /// Stores speakers as 022's SpeakerSignupOutlineView has them: new when ID is 0 or less, removed with their items when
+        /// Deleted, else changed; and their items (SpeakerSignupItem, by Details.ID): new when 0 or less, removed when WasDeleted.
+        /// savedKey gives the key a save gave an agenda or minutes item the caller had numbered (negative). Gives each speaker's ID as sent with its row.
+        /// </summary>
+        internal static List<KeyValuePair<long, DataRow>> StoreSpeakers(Caller c, Newtonsoft.Json.Linq.JArray views, Func<string, long, long> savedKey)
+        {
+            DB_1_0 db = c.Store.Db;
+            DataTable items = c.Store.Table("SpeakerSignupItem");
+            var saved = new List<KeyValuePair<long, DataRow>>();
             foreach (var v in views)
             {
                 int iId = (int?)v["ID"] ?? 0;
                 DataRow r = iId > 0 ? db.SpeakerSignup.Rows.Find(iId) : null;
+                var own = r == null ? new DataRow[0] : Rows(items).Where(i => Equals(i["SpeakerSignupID"], r["SpeakerSignupID"])).ToArray();
                 if ((bool?)v["Deleted"] == true)
                 {
-                    if (r != null) r.Delete();
+                    if (r != null) { foreach (DataRow i in own) i.Delete(); r.Delete(); }
                     continue;
                 }
                 var contact = v["ContactInfo"];
@@ -445,13 +460,31 @@ namespace MinuteTraqServer
                     var user = contact?["User"];
                     row["UserID"] = user != null && user.Type == Newtonsoft.Json.Linq.JTokenType.Object ? (object)(int)(long)user["ID"] : DBNull.Value;
                     row["Comment"] = (string)v["Comment"] ?? (object)DBNull.Value;
+                    if ((DateTime?)v["Date"] > DateTime.MinValue) row["Created"] = (DateTime)v["Date"]; // the time requested, as the list shows it
                 };
-                if (r == null) r = c.Store.AddRow("SpeakerSignup", row => { fill(row); row["Created"] = DateTime.Now; });
+                if (r == null) r = c.Store.AddRow("SpeakerSignup", row => { row["Created"] = DateTime.Now; fill(row); });
                 else fill(r);
-                saved.Add(r);
+                saved.Add(new KeyValuePair<long, DataRow>(iId, r));
+                foreach (var item in v["Items"] as Newtonsoft.Json.Linq.JArray ?? new Newtonsoft.Json.Linq.JArray())
+                {
+                    var d = item["Details"];
+                    DataRow ir = own.FirstOrDefault(i => Convert.ToInt64(i["SpeakerSignupItemID"]) == ((long?)d["ID"] ?? 0));
+                    if ((bool?)item["WasDeleted"] == true) { ir?.Delete(); continue; }
+                    if (ir == null) ir = AddSpeakerItem(c, r);
+                    Func<string, object> outline = table =>
+                    {
+                        long id = LookupId(d[table]);
+                        if (id < 0 && savedKey != null) id = savedKey(table, id);
+                        return id > 0 ? (object)id : DBNull.Value;
+                    };
+                    ir["AgendaItemID"] = outline("AgendaItem");
+                    ir["MinutesItemID"] = outline("MinutesItem");
+                    ir["Comments"] = (string)d["Comments"] ?? (object)DBNull.Value;
+                    ir["SpeakerApproves"] = (bool?)d["SpeakerApproves"] ?? (object)DBNull.Value;
+                    foreach (var f in SpeakerItemPlaces) ir[f.Key] = item[f.Key] == null || item[f.Key].Type == Newtonsoft.Json.Linq.JTokenType.Null ? DBNull.Value : item[f.Key].ToObject(f.Value);
+                }
             }
-            c.Store.Save();
-            return saved.Select(r => SpeakerView(db, r)).ToList();
+            return saved;
         }
 
         private static DateTime ParseQueryDate(string s)

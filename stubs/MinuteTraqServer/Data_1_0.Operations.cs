@@ -101,7 +101,7 @@ namespace MinuteTraqServer
         [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/AgendaUpdate", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
         public DB_1_0 AgendaUpdate(DB_1_0 ds)
         {
-            return Save(ds);
+            return SaveWithSpeakers(ds);
         }
 
         [WebMethod]
@@ -815,7 +815,36 @@ namespace MinuteTraqServer
         [SoapDocumentMethod("http://tempuri.org/MinuteTraqService/Data_1_0/MinutesUpdate", RequestNamespace = Ns, ResponseNamespace = Ns, Use = SoapBindingUse.Literal, ParameterStyle = SoapParameterStyle.Wrapped)]
         public DB_1_0 MinutesUpdate(DB_1_0 ds)
         {
-            return Save(ds);
+            return SaveWithSpeakers(ds);
+        }
+
+        /// <summary>
+        /// An agenda's or minutes' save, with the speakers of its Speakers page, which the save sends as the BlobStorage row
+        /// "SpeakerSignupInfo" (020 SpeakerSignupHandler.BeforeSave, 021 LegacyStorageHelper: 022's SpeakerSignupOutlineView list
+        /// as JSON) and GET /api/Meeting/{id}/Speakers gives back. Speakers' items that name an agenda or minutes item the save adds
+        /// (by the program's key) name it by the key the save gave it, and the outline items that name a speaker added with them
+        /// (a speaker filled into a speakers' section) name it by its new key.
+        /// </summary>
+        private DB_1_0 SaveWithSpeakers(DB_1_0 ds)
+        {
+            DataTable blob = ds == null ? null : ds.Tables["BlobStorage"];
+            DataRow info = blob == null ? null : blob.Rows.Cast<DataRow>().FirstOrDefault(r => r.RowState != DataRowState.Deleted && (r["Key"] as string) == "SpeakerSignupInfo");
+            if (info == null) return Save(ds);
+            string[] outline = { "AgendaItem", "MinutesItem" };
+            var added = outline.ToDictionary(t => t, t => ds.Tables[t].Rows.Cast<DataRow>().Where(r => r.RowState == DataRowState.Added).ToDictionary(r => Convert.ToInt64(r[t + "ID"])));
+            Caller s = Begin();
+            lock (s.Store.Lock)
+            {
+                DB_1_0 result = Save(ds);
+                var speakers = ApiHandler.StoreSpeakers(s, Newtonsoft.Json.Linq.JArray.Parse((string)info["Data"]), (t, id) => added[t].ContainsKey(id) ? Convert.ToInt64(added[t][id][t + "ID"]) : id);
+                foreach (var p in speakers.Where(p => p.Key < 0))
+                    foreach (string t in outline)
+                        foreach (DataRow i in result.Tables[t].Rows.Cast<DataRow>().Where(i => Equals(i["SpeakerSignupID"], (int)p.Key)))
+                            i["SpeakerSignupID"] = s.Store.Db.Tables[t].Rows.Find(i[t + "ID"])["SpeakerSignupID"] = p.Value["SpeakerSignupID"];
+                s.Store.Save();
+                result.AcceptChanges();
+                return result;
+            }
         }
 
         [WebMethod]

@@ -527,6 +527,20 @@ Public Class AgendaWizardTests
         Assert.AreEqual(0, oMessages.Count, String.Join(" | ", oMessages))
     End Sub
 
+    ''' <summary>A speaker added on the wizard's Public Speakers page (New, the name typed) is kept by Save: the meeting's speakers read anew list it.</summary>
+    <Test>
+    Public Sub ASpeakerAddedOnThePublicSpeakersPageIsSaved()
+        Dim iMeeting = ClientSession.AddMeeting(UniqueDay())
+        Main.App.OpenAgenda(0, iMeeting)
+        Dim frm As frmAgenda = Main.App.Agenda
+        ClientSession.DoEvents()
+        ClientSession.ClickTool(frm.tbForm, "AgendaAddSpeaker")
+        MinutesMakerTests.ClickContextMenu(frm.gridSpeakers, "New")
+        ClientSession.PressKeys(500, "m", "a", "r", "y", "Return")
+        ClientSession.ClickTool(frm.tbForm, "FileSave")
+        CollectionAssert.AreEqual({"mary"}, MinutesMakerTests.SavedSpeakers(iMeeting))
+    End Sub
+
     ''' <summary>Changes of an agenda never generated nor uploaded lists its items changed since two weeks ago, the date its box then shows: the file just put on it, not the statement (no log, no change date).</summary>
     <Test>
     Public Sub ChangesListsTheItemsChangedSinceTwoWeeksAgo()

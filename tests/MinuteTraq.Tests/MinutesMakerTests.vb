@@ -486,6 +486,26 @@ Public Class MinutesMakerTests
         Return oMinutes
     End Function
 
+    ''' <summary>The names of the meeting's speakers as the server lists them to the Speakers pages.</summary>
+    Friend Shared Function SavedSpeakers(iMeeting As Integer) As String()
+        Dim oService As New ElteVia.RemoteClient.SpeakerSignupPresentationServiceRemote(M2Common.Main.Master.ConnectionInfo, ClientLocalFileHelper.Instance, Function() Main.Data.Connected)
+        Return oService.GetSpeakers(iMeeting).Select(Function(s) s.ContactInfo.Name).ToArray()
+    End Function
+
+    ''' <summary>On the Speakers page the kiosk's speaker deleted and one added (New, the name typed) are kept by Save: the meeting's speakers read anew are the one added.</summary>
+    <Test>
+    Public Sub SpeakersAddedAndDeletedOnTheSpeakersPageAreSaved()
+        Dim oMinutes = MinutesWithASignedUpSpeaker()
+        oMinutes.tabDetails.Tabs("Speakers").Selected = True
+        oMinutes.gridSpeakers.ActiveRow = oMinutes.gridSpeakers.Rows(0)
+        ClientSession.AnswerMessageBoxes(DialogResult.Yes)
+        ClickContextMenu(oMinutes.gridSpeakers, "Delete Public Speaker")
+        ClickContextMenu(oMinutes.gridSpeakers, "New")
+        ClientSession.PressKeys(500, "a", "d", "a", "Return")
+        ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
+        CollectionAssert.AreEqual({"ada"}, SavedSpeakers(oMinutes.dsMain.Minutes.Single().MeetingID))
+    End Sub
+
     ''' <summary>Minutes holding a speaker signed up (as the kiosk signs up) for their item close unchanged without asking.</summary>
     <Test>
     Public Sub MinutesWithASignedUpSpeakerCloseUnchangedWithoutAsking()
@@ -1091,7 +1111,7 @@ Public Class MinutesMakerTests
     End Sub
 
     ''' <summary>Right-clicks the control (its menu shown there, as a right-click shows it) and clicks the menu's item of that caption (its second with fSecond); gives the captions the menu shows.</summary>
-    Private Shared Function ClickContextMenu(oControl As Control, sCaption As String, Optional fSecond As Boolean = False) As String()
+    Friend Shared Function ClickContextMenu(oControl As Control, sCaption As String, Optional fSecond As Boolean = False) As String()
         Dim oMenu = oControl.ContextMenuStrip
         oMenu.Show(oControl, New Drawing.Point(8, 8))
         ClientSession.DoEvents()
