@@ -603,9 +603,20 @@ Public Class AgendaWizardTests
     ''' </summary>
     Friend Shared Sub DragFileOntoTree(oGrid As Infragistics.Win.UltraWinGrid.UltraGrid, iFile As Long, oTree As Infragistics.Win.UltraWinTree.UltraTree, oNode As Infragistics.Win.UltraWinTree.UltraTreeNode, Optional iAt As Integer = 0, Optional sKey As String = "ResolutionID")
         Dim oView = oGrid.Controls.OfType(Of DataGridView).Single
-        Dim oRow = oView.GetRowDisplayRectangle(MTCUtil.InfragisticsUtil.Grid_FindRow(oGrid, sKey, CStr(iFile)).Index, True)
+        Dim iRow = MTCUtil.InfragisticsUtil.Grid_FindRow(oGrid, sKey, CStr(iFile)).Index
+        Dim oRow = oView.GetRowDisplayRectangle(iRow, True)
         Dim oTo = If(oNode Is Nothing, New Point(40, oTree.ClientSize.Height - 20), New Point(oNode.Bounds.X + 10, oNode.Bounds.Y + iAt))
-        ClientSession.DragScreen(oView.PointToScreen(New Point(oRow.X + 40, oRow.Y + oRow.Height \ 2)), oTree.PointToScreen(oTo), 500)
+        ' Made again when the press went to a tooltip that Mono showed under the pointer during the drag before (the drag takes
+        ' the moves that would hide it) and leaves over the list for its 5 seconds.
+        For iTry = 1 To 2
+            ClientSession.DragScreen(oView.PointToScreen(New Point(oRow.X + 40, oRow.Y + oRow.Height \ 2)), oTree.PointToScreen(oTo), 500)
+            If oView.CurrentCellAddress.Y = iRow Then Return
+            Dim dGone = Date.Now.AddSeconds(6)
+            Do While Date.Now < dGone
+                ClientSession.DoEvents()
+                Threading.Thread.Sleep(50)
+            Loop
+        Next
     End Sub
 
     ''' <summary>
