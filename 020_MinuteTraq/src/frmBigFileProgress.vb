@@ -64,7 +64,8 @@ Public Class frmBigFileProgress
     End Sub
 
     Private Sub moTransfer_TransferUserInputNeeded(ByVal sTitle As String, ByVal sQuestion As String, ByRef fUserAnswer As Boolean, ByRef fUserResponded As Boolean, ByRef fIsEventBeingHandled As Boolean) Handles moTransfer.TransferUserInputNeeded
-        If Not IsHandleCreated Then Return
+        ' Under Mono the handle counts as made before the window knows its thread: Invoke would then ask on this one.
+        If Not IsHandleCreated OrElse Not InvokeRequired Then Return
         fIsEventBeingHandled = True
         Dim fAnswer As Boolean = CBool(Invoke(New Func(Of Boolean)(Function() MsgBox(sQuestion, MsgBoxStyle.YesNo Or MsgBoxStyle.Question, sTitle) = MsgBoxResult.Yes)))
         fUserAnswer = fAnswer
