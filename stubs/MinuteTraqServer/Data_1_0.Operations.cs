@@ -130,7 +130,7 @@ namespace MinuteTraqServer
                 DataRow file = a == null || a["ResolutionID"] == DBNull.Value ? null : s.Store.Db.Resolution.Rows.Find(a["ResolutionID"]);
                 if (file != null && Convert.ToInt32(file["ResolutionStatusID"]) != (int)ResolutionStatus.Draft)
                     s.Store.AddRow("ResLog", r => { r["ResolutionID"] = file["ResolutionID"]; r["Created"] = DateTime.Now; r["UserID"] = s.UserID; r["Comment"] = "Attachment deleted: " + a["Title"]; });
-                Remove("Attachment", AttachmentID);
+                s.Store.Delete("Attachment", AttachmentID);
             }
         }
 
