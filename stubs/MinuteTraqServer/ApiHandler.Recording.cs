@@ -16,6 +16,10 @@
 // 022's MinuteTraqMisc.Enums.MediaStatus lacks). The device streams nothing: a media record's only URL is the file it
 // keeps (MediaURL: an upload's stored file, the platform's stream), given as its stream and its download; its Created
 // (position 0 of the recording, from which MediaRecordingView reckons positions) is when the recording started.
+// As a second-generation encoder does, the device keeps the recording's transcript of sync points (the meeting's or
+// event's Transcript, begun afresh at its start: Time lines of the time and the seconds recorded, at the start and the
+// stop), and while it records reports the point it has reached at each ask; the recording view gives that transcript
+// and the status its update time (TranscriptUpdated), from which the Minutes Maker reckons media points.
 //   GET  /api/Encoder/{id}/Status                      -> EncoderStatusView
 //   GET  /api/Encoder/{id}/RemoteControl/{meetingId}   -> EncoderRemoteControlView
 //   GET  /api/Encoder/{id}/LatestErrors?Range=[&Limit=] -> EncoderErrorView[]
@@ -169,7 +173,7 @@ namespace MinuteTraqServer
                 Status = DeviceStatus(encoder).ToString(),
                 MediaStatus = latest == null ? (byte)MediaStatus.Stopped : Convert.ToByte(latest["MediaStatusID"]),
                 MeetingOrEvent = MeetingOrEvent(media),
-                TranscriptUpdated = DateTime.MinValue,
+                TranscriptUpdated = TranscriptUpdated(db, latest),
                 MediaUpdated = latest == null ? DateTime.MinValue : (DateTime)latest["Updated"],
                 EncoderEventID = 0L,
                 MtgStartTime = media == null ? null : TimeText(media["Started"]),
@@ -194,7 +198,7 @@ namespace MinuteTraqServer
                 IsG3Encoder = v >= G3EncoderVersion,
                 MediaStatus = latest == null ? (byte)MediaStatus.Stopped : Convert.ToByte(latest["MediaStatusID"]),
                 Status = DeviceStatus(encoder).ToString(),
-                TranscriptUpdated = DateTime.MinValue,
+                TranscriptUpdated = meeting != null && Convert.ToInt32(latest["MeetingID"]) == meetingId ? TranscriptUpdated(db, latest) : DateTime.MinValue,
                 MediaUpdated = meeting != null && Convert.ToInt32(latest["MeetingID"]) == meetingId ? (DateTime)latest["Updated"] : DateTime.MinValue,
                 MostRecentRecordedMeeting = meeting,
                 NetworkInfo = new
@@ -257,7 +261,7 @@ namespace MinuteTraqServer
                             break;
                         }
                         bool fPaused = ((long?)(command["PauseGraphic"] as JObject)?["ID"] ?? 0) == (long)MinuteTraqMisc.Enums.PauseType.Paused;
-                        c.Store.AddRow("Media", m =>
+                        DataRow added = c.Store.AddRow("Media", m =>
                         {
                             m[table == Table.Meeting ? "MeetingID" : "MediaEventID"] = (int)iTarget;
                             m["MediaEncoderID"] = encoder["MediaEncoderID"];
@@ -266,6 +270,7 @@ namespace MinuteTraqServer
                             m["Started"] = m["Created"] = m["Updated"] = now;
                             m["CreatedUserID"] = m["UpdatedUserID"] = c.UserID;
                         });
+                        AddSyncPoint(c, db, added, now);
                         next = fPaused ? EncoderStatus.AutoPaused : EncoderStatus.ConnectedRecording;
                     }
                     break;
@@ -280,6 +285,7 @@ namespace MinuteTraqServer
                     {
                         mediaStatus(MediaStatus.Stopped);
                         media["Duration"] = (int)(now - (DateTime)media["Started"]).TotalSeconds;
+                        AddSyncPoint(c, db, media, now);
                     }
                     if (media != null || status == EncoderStatus.Active24x7) next = EncoderStatus.ConnectedInactive;
                     break;
@@ -383,7 +389,57 @@ namespace MinuteTraqServer
                 EncodingPreset = ToIntOrZero(media["MediaEncoderPresetID"]),
                 MtgEvtStart = TimeText(media["Started"]),
                 ServerTime = TimeText(DateTime.Now),
+                Transcript = TranscriptView(db, media),
             };
+        }
+
+        /// <summary>The transcript of the media record's meeting or media event; null when it has none.</summary>
+        private static DataRow MediaTranscript(DB_1_0 db, DataRow media)
+        {
+            string column = media["MeetingID"] != DBNull.Value ? "MeetingID" : "MediaEventID";
+            return Rows(db.Transcript).FirstOrDefault(t => t[column] != DBNull.Value && media[column] != DBNull.Value && Convert.ToInt32(t[column]) == Convert.ToInt32(media[column]));
+        }
+
+        private static bool IsRecordingMedia(DataRow media)
+        {
+            return Convert.ToByte(media["MediaStatusID"]) == (byte)MediaStatus.Recording || Convert.ToByte(media["MediaStatusID"]) == (byte)MediaStatus.Paused;
+        }
+
+        /// <summary>The device's sync point at the time: a Time line of the seconds recorded since the start; the start's begins the transcript afresh.</summary>
+        private static void AddSyncPoint(Caller c, DB_1_0 db, DataRow media, DateTime time)
+        {
+            DataRow transcript = MediaTranscript(db, media) ?? c.Store.AddRow("Transcript", t => { t["MeetingID"] = media["MeetingID"]; t["MediaEventID"] = media["MediaEventID"]; });
+            decimal position = (decimal)(time - (DateTime)media["Started"]).TotalSeconds;
+            if (position == 0) foreach (DataRow old in Rows(db.TranscriptLine).Where(l => Equals(l["TranscriptID"], transcript["TranscriptID"])).ToList()) old.Delete();
+            transcript["Updated"] = time;
+            transcript["UpdatedUserID"] = c.UserID;
+            c.Store.AddRow("TranscriptLine", l =>
+            {
+                l["TranscriptID"] = transcript["TranscriptID"];
+                l["TranscriptLineTypeID"] = (byte)TranscriptLineType.Time;
+                l["Time"] = time;
+                l["MediaPosition"] = l["OriginalMediaPosition"] = position;
+            });
+        }
+
+        /// <summary>When the recording's transcript last changed: now while the device records (it reports as it goes); MinValue with none.</summary>
+        private static DateTime TranscriptUpdated(DB_1_0 db, DataRow media)
+        {
+            DataRow transcript = media == null ? null : MediaTranscript(db, media);
+            return transcript == null ? DateTime.MinValue : IsRecordingMedia(media) ? DateTime.Now : transcript["Updated"] as DateTime? ?? DateTime.MinValue;
+        }
+
+        /// <summary>The recording's transcript (TranscriptView): its lines by time, and while the device records the point it reports now; null with none.</summary>
+        private static object TranscriptView(DB_1_0 db, DataRow media)
+        {
+            DataRow transcript = MediaTranscript(db, media);
+            if (transcript == null) return null;
+            DateTime now = DateTime.Now;
+            var lines = Rows(db.TranscriptLine).Where(l => Equals(l["TranscriptID"], transcript["TranscriptID"])).OrderBy(l => l["Time"] as DateTime? ?? DateTime.MinValue)
+                                               .Select(l => new { LineType = Convert.ToByte(l["TranscriptLineTypeID"]), RealTime = l["Time"] as DateTime? ?? DateTime.MinValue, MediaPosition = l["MediaPosition"] as decimal?, OriginalMediaPosition = l["OriginalMediaPosition"] as decimal?, Text = l["Text"] as string }).ToList();
+            decimal? reached = IsRecordingMedia(media) ? (decimal)(now - (DateTime)media["Started"]).TotalSeconds : (decimal?)null;
+            if (reached != null) lines.Add(new { LineType = (byte)TranscriptLineType.Time, RealTime = now, MediaPosition = reached, OriginalMediaPosition = reached, Text = (string)null });
+            return new { ID = Convert.ToInt64(transcript["TranscriptID"]), MeetingOrEvent = MeetingOrEvent(media), Lines = lines, Updated = reached != null ? now : transcript["Updated"] as DateTime? ?? DateTime.MinValue, Published = transcript["Published"] as DateTime? ?? DateTime.MinValue };
         }
 
         /// <summary>The file the media record keeps (MediaURL), as a URL of the type given; none when it keeps none.</summary>

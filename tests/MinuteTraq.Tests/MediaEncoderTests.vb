@@ -351,6 +351,39 @@ Public Class MediaEncoderTests
     End Sub
 
     ''' <summary>
+    ''' In the session that records the meeting (the panel's Start), with no Lists > Refresh, the Minutes Maker's Time Dimensions give
+    ''' its items media points from the recording: Live Meeting Mode's Timestamp while it records (the seconds recorded, as far as the
+    ''' encoder has reported them), Sync to Media (All Blank) once it is stopped (the seconds from its start).
+    ''' </summary>
+    <Test>
+    Public Sub TheTimeDimensionsGiveMediaPointsFromTheRecordingMadeInTheSession()
+        Dim iMeetingID = TodaysMeetingID()
+        Dim oPanel = RecordingPanel(SavedEncoderID(ClientSession.UniqueName("Dais encoder")), iMeetingID)
+        Dim dStarted = DirectCast(Main.Data, MinuteTraqService.Data_1_0).MediaGet(0, iMeetingID, 0, False).Media.Single().Started
+        Dim oMinutes = MinutesMakerTests.OpenNewMinutes(iMeetingID)
+        ClientSession.ClickTool(oMinutes.tbForm, "MinutesAddStatement")
+        ClientSession.ClickTool(oMinutes.tbForm, "MinutesAddStatement")
+        ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
+        ClientSession.ClickTool(oMinutes, oMinutes.tbForm, "MinutesTimeMode")
+        Dim lMessages = ClientSession.AnswerMessageBoxes(DialogResult.OK)
+        ClientSession.ClickTool(oMinutes, oMinutes.tbForm, "MinutesTranscribing")
+        Within(Function() False, 12)
+        Dim dStamped = Date.Now
+        ClientSession.ClickCell(oMinutes.gridTime, 0, "Timestamp")
+        Dim fnPoint = Function(i As Integer) If(oMinutes.dsMain.MinutesItem(i).IsMediaPositionNull, -1D, oMinutes.dsMain.MinutesItem(i).MediaPosition)
+        Dim nStamped = fnPoint(0)
+        oPanel.StopMediaEncoder(New Date(1, 1, 2), New Date(1, 1, 2))
+        Within(Function() oPanel.CurrentEncoderStatus = MinuteTraqMisc.Enums.MediaEncoderStatus.ConnectedInactive)
+        Main.App.MainForm.HideMediaControlPanel(False)
+        oMinutes.dsMain.MinutesItem(1).Start = dStarted.AddSeconds(5)
+        MinutesMakerTests.ClickTimeMenu(oMinutes, "Sync to Media (All Blank)")
+
+        Assert.Greater(nStamped, 0D, "The Timestamp's point while it records. " & String.Join(" | ", lMessages))
+        Assert.LessOrEqual(nStamped, CDec((dStamped - dStarted).TotalSeconds), "The Timestamp's point while it records.")
+        Assert.AreEqual(5D, fnPoint(1), "Sync to Media's point once stopped.")
+    End Sub
+
+    ''' <summary>
     ''' Runs the test with the platform integration on (from behind the licence) against the media platform's stand-in on the
     ''' test server, handing it the platform's client, then turns the integration off again.
     ''' </summary>

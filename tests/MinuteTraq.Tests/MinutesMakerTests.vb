@@ -351,7 +351,7 @@ Public Class MinutesMakerTests
     End Function
 
     ''' <summary>Clicks the command of the Time Dimensions grid's right-click menu, answering the input box it asks with the text given.</summary>
-    Private Shared Sub ClickTimeMenu(oMinutes As frmMinutes, sCaption As String, Optional sAnswer As String = Nothing)
+    Friend Shared Sub ClickTimeMenu(oMinutes As frmMinutes, sCaption As String, Optional sAnswer As String = Nothing)
         If sAnswer IsNot Nothing Then ClientSession.OnDialog("Form", Sub(f)
                                                                        f.Controls.OfType(Of TextBox).Single().Text = sAnswer
                                                                        f.Controls.OfType(Of Button).First(Function(b) b.Text.Replace("&", "") = "OK").PerformClick()
