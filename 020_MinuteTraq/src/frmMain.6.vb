@@ -259,7 +259,7 @@ Partial Public Class frmMain
             ' The current group may be inactive or not a meeting group. In that case it is not in
             ' the list, and the selection stays at -1.
             If .ListToolItems.Exists(M2Common.Main.Master.CurrentMeetingGroupID) Then
-                Dim tiCurrent As ListToolItem = .ListToolItems(M2Common.Main.Master.CurrentMeetingGroupID)
+                Dim tiCurrent As ListToolItem = .ListToolItems(CStr(M2Common.Main.Master.CurrentMeetingGroupID))
                 If tiCurrent IsNot Nothing Then
                     .SelectedItemIndex = tiCurrent.Index
                 End If

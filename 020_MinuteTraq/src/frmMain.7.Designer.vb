@@ -17,6 +17,12 @@ Partial Public Class frmMain
         AddHandler Main.Data.BigFileNeededMulti, AddressOf BigFileNeededMulti
         AddHandler Main.Data.BigFileUpload, AddressOf BigFileUpload
         AddHandler Main.Data.BigFileUploadMulti, AddressOf BigFileUploadMulti
+        ' The status bar's meeting group button follows the groups and the session's group; the tools follow
+        ' the document types and the user's rights.
+        AddHandler Main.Data.RefreshDepartments, AddressOf RefreshDepartments
+        AddHandler Main.ClientMasterData.MeetingGroupChanged, AddressOf MeetingGroupChanged
+        AddHandler Main.Data.RefreshDocumentTypes, AddressOf RefreshControls
+        AddHandler Main.Data.RefreshUserAccounts, AddressOf RefreshControls
         ' Its handlers move the files the records point to (~~BIGFILE~~ and the work path) to and from the server.
         Main.Data.BigFilesEnabled = True
         ' Mono raises MdiChildActivate when a child comes but not when one closes: the MDI area's child leaving

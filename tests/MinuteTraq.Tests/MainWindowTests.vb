@@ -205,4 +205,32 @@ Public Class MainWindowTests
             ClientSession.ClickMenu(oMain, "View", "Media Encoder Panel")
         End Try
     End Sub
+    ''' <summary>
+    ''' The status bar's meeting group button shows the session's group; clicked (real X input), it lists the meeting groups, and
+    ''' another one picked with the keys is the session's group: File > New > Minutes then opens the minutes of that group's meeting.
+    ''' </summary>
+    <Test>
+    Public Sub TheMeetingGroupButtonListsTheGroupsAndAGroupPickedThereIsTheOneNewMinutesOpen()
+        Dim oMain As frmMain = Main.App.MainForm
+        Dim iGroup = M2Common.Main.Master.CurrentMeetingGroupID
+        Assert.AreEqual(Main.Data.Cache.Util.GetDepartmentName(iGroup, "Unknown"), oMain.cmdMeetingGroup.Text, "The button shows the session's group.")
+        Dim aGroups = Main.Data.Cache.Department.Select("MeetingGroup = True AND Inactive = False", "DepartmentName").Cast(Of M2Common.DB_1_0.DepartmentRow).ToList()
+        Dim oList = CType(oMain.tbMain.Tools("MeetingGroupList"), Infragistics.Win.UltraWinToolbars.ListTool)
+        CollectionAssert.AreEqual(aGroups.Select(Function(g) g.DepartmentName), oList.ListToolItems.Cast(Of Infragistics.Win.UltraWinToolbars.ListToolItem).Select(Function(i) i.Text))
+        Assert.AreEqual(oMain.cmdMeetingGroup.Text, oList.SelectedItem.Text, "The list's selected group is the session's.")
+        Dim oOther = aGroups.First(Function(g) g.DepartmentID <> iGroup)
+        Dim lMessages = ClientSession.AnswerMessageBoxes(DialogResult.No)
+        Try
+            ClientSession.ClickScreen(oMain.cmdMeetingGroup.PointToScreen(New Point(oMain.cmdMeetingGroup.Width \ 2, oMain.cmdMeetingGroup.Height \ 2)), 1000)
+            ClientSession.PressKeys(1000, Enumerable.Repeat("Down", aGroups.IndexOf(oOther) + 1).Concat({"Return"}).ToArray())
+            Assert.AreEqual(oOther.DepartmentID, M2Common.Main.Master.CurrentMeetingGroupID, "The group picked is the session's.")
+            Assert.AreEqual(oOther.DepartmentName, oMain.cmdMeetingGroup.Text)
+            Main.App.MinutesMakerLastMeeting = 0
+            ClientSession.ClickMainTool("FileNewMinutes")
+            Dim oMinutes = ClientSession.OpenedForm(Of frmMinutes)()
+            Assert.AreEqual(oOther.DepartmentID, Main.Data.Cache.Meeting.FindByMeetingID(oMinutes.dsMain.Minutes.Single().MeetingID).DepartmentID, String.Join(" | ", lMessages))
+        Finally
+            M2Common.Main.Master.CurrentMeetingGroupID = iGroup
+        End Try
+    End Sub
 End Class
