@@ -18,9 +18,31 @@ Partial Class frmAgenda
     Private Const TreeIconStatementFolder As Integer = 9
     Private Const TreeIconTagged As Integer = 10
 
-    ''' <summary>Set from the AgendaViewWrapTitle and AgendaViewFullTitle tools.</summary>
-    Friend ViewWrapTitle As Boolean
-    Friend ViewFullTitle As Boolean
+    ''' <summary>
+    ''' View > Wrap Titles and Full Title (AgendaViewWrapTitle, AgendaViewFullTitle tools), kept in mfViewWrapTitle and
+    ''' mfViewFullTitle: as one is set, its tick shows it and the outline is drawn anew.
+    ''' </summary>
+    Friend Property ViewWrapTitle As Boolean
+        Get
+            Return mfViewWrapTitle
+        End Get
+        Set(value As Boolean)
+            mfViewWrapTitle = value
+            MTCUtil.InfragisticsUtil.GetCheckTool(tbForm, "AgendaViewWrapTitle", False).InitializeChecked(value)
+            RefreshEntireTree()
+        End Set
+    End Property
+
+    Friend Property ViewFullTitle As Boolean
+        Get
+            Return mfViewFullTitle
+        End Get
+        Set(value As Boolean)
+            mfViewFullTitle = value
+            MTCUtil.InfragisticsUtil.GetCheckTool(tbForm, "AgendaViewFullTitle", False).InitializeChecked(value)
+            RefreshEntireTree()
+        End Set
+    End Property
 
     Private Function GetAgendaItem(ByVal node As UltraTreeNode) As IOutlineItem
         If node Is Nothing OrElse dsMain Is Nothing Then Return Nothing

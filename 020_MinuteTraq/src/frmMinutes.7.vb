@@ -150,8 +150,8 @@ Partial Public Class frmMinutes
         ' has stored them (0, a new user), the designer's split sizes stay.
         If Main.App.MinutesMakerSplitWidth > 0 Then SetSplitWidth(Me.pnlNavigator, Main.App.MinutesMakerSplitWidth, Me.pnlDetails, Me.splitTree.MinExtra)
         If Main.App.MinutesMakerSplitHeight > 0 Then SetSplitHeight(Me.pnlVote, Main.App.MinutesMakerSplitHeight, Me.pnlComments, Me.splitVote.MinExtra)
-        mfViewFullTitle = Main.App.MinutesMakerViewFullTitle
-        mfViewWrapTitle = Main.App.MinutesMakerViewWrapTitle
+        ViewFullTitle = Main.App.MinutesMakerViewFullTitle
+        ViewWrapTitle = Main.App.MinutesMakerViewWrapTitle
 
         treeMain.DrawFilter = treeMain_DropFilter
 

@@ -13,9 +13,31 @@ Partial Class frmMinutes
     Private Const TreeIconAttachmentToBig As Integer = 11
     Private Const TreeIconSpeaker As Integer = 8
 
-    ''' <summary>Set from the AgendaViewWrapTitle and AgendaViewFullTitle tools.</summary>
-    Friend ViewWrapTitle As Boolean
-    Friend ViewFullTitle As Boolean
+    ''' <summary>
+    ''' View > Wrap Titles and Full Title (MinutesViewWrapTitle, MinutesViewFullTitle tools), kept in mfViewWrapTitle and
+    ''' mfViewFullTitle: as one is set, its tick shows it and the outline is drawn anew.
+    ''' </summary>
+    Friend Property ViewWrapTitle As Boolean
+        Get
+            Return mfViewWrapTitle
+        End Get
+        Set(value As Boolean)
+            mfViewWrapTitle = value
+            MTCUtil.InfragisticsUtil.GetCheckTool(tbForm, "MinutesViewWrapTitle", False).InitializeChecked(value)
+            If moRecord IsNot Nothing Then RefreshEntireTree()
+        End Set
+    End Property
+
+    Friend Property ViewFullTitle As Boolean
+        Get
+            Return mfViewFullTitle
+        End Get
+        Set(value As Boolean)
+            mfViewFullTitle = value
+            MTCUtil.InfragisticsUtil.GetCheckTool(tbForm, "MinutesViewFullTitle", False).InitializeChecked(value)
+            If moRecord IsNot Nothing Then RefreshEntireTree()
+        End Set
+    End Property
 
     Private Function GetMinutesItem(ByVal node As UltraTreeNode) As IOutlineItem
         If node Is Nothing OrElse dsMain Is Nothing Then Return Nothing

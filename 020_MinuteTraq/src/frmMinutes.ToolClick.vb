@@ -147,7 +147,6 @@ Partial Public Class frmMinutes
                     OpenRecord(0, Integer.Parse(e.ListToolItem.Key))
                 Case "MinutesViewFullTitle", "MinutesViewWrapTitle"
                     If sKey = "MinutesViewFullTitle" Then ViewFullTitle = CType(e.Tool, StateButtonTool).Checked Else ViewWrapTitle = CType(e.Tool, StateButtonTool).Checked
-                    RefreshEntireTree()
                 Case "MinutesViewChanges"
                     If CType(e.Tool, StateButtonTool).Checked Then SetupTabChangesGrid() Else OpenEditor()
 

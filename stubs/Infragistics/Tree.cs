@@ -92,6 +92,8 @@ namespace Infragistics.Win.UltraWinTree
         public UltraTreeNode(string key) : this() { Name = key; }
         public UltraTreeNode(string key, string text) : this() { Name = key; Text = text; }
         public string Key { get { return Name; } set { Name = value; } }
+        /// <summary>Its text; a wrapped node's new text lays the rows out again (View > Full Title under Wrap Titles).</summary>
+        public new string Text { get { return base.Text; } set { base.Text = value; if (Wraps) Control?.Relayout(); } }
         public object DataKey { get; set; }
         public UltraTreeNodeCellsCollection Cells { get; } = new UltraTreeNodeCellsCollection();
         public Override Override { get { if (ovr == null) { ovr = new Override(); ovr.NodeAppearance.Changed += (s, e) => ApplyAppearance(); ovr.Changed += (s, e) => (TreeView as UltraTree)?.Relayout(); } return ovr; } }

@@ -164,6 +164,36 @@ Public Class AgendaWizardTests
     End Sub
 
     ''' <summary>
+    ''' View > Full Title and Wrap Titles redraw the wizard's outline at once, on and off: the file's item shows its full title,
+    ''' then wrapped on more lines than one, then its short title on one line again; the menu's ticks follow.
+    ''' </summary>
+    <Test>
+    Public Sub FullTitleAndWrapTitlesRedrawTheOutlineAtOnceOnAndOff()
+        Dim iMeeting = ClientSession.AddMeeting(UniqueDay())
+        Dim iFile = LegislativeFileTests.AddFile("Parks levy", iMeeting, 0, ClientSession.NewLegiFileType(), M2Common.ResolutionStatus.Submitted)
+        ClientSession.StartMessageWatch()
+        Main.App.OpenAgenda(0, iMeeting)
+        Dim frm As frmAgenda = Main.App.Agenda
+        ClientSession.DoEvents()
+        frm.gridResolutions.Selected.Rows.Add(MTCUtil.InfragisticsUtil.Grid_FindRow(frm.gridResolutions, "ResolutionID", CStr(iFile)))
+        GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(frm.gridResolutions, {EventArgs.Empty})
+        ClientSession.DoEvents()
+        Dim iLine = frm.treeMain.Nodes(0).Bounds.Height
+        ClientSession.ClickMenu(frm, "View", "Full Title")
+        StringAssert.Contains(Main.Data.ResolutionGet(iFile).Resolution.Single().Title, frm.treeMain.Nodes(0).Text)
+        ClientSession.ClickMenu(frm, "View", "Wrap Titles")
+        Assert.Greater(frm.treeMain.Nodes(0).Bounds.Height, iLine, "The full title is drawn wrapped.")
+        ClientSession.ClickMenu(frm, "View", "Full Title")
+        StringAssert.EndsWith(": Parks levy", frm.treeMain.Nodes(0).Text)
+        Assert.AreEqual(iLine, frm.treeMain.Nodes(0).Bounds.Height, "The short title, wrapped, takes one line.")
+        ClientSession.ClickMenu(frm, "View", "Wrap Titles")
+        Assert.AreEqual(Infragistics.Win.DefaultableBoolean.False, frm.treeMain.Nodes(0).Override.Multiline)
+        For Each sTool In {"AgendaViewFullTitle", "AgendaViewWrapTitle"}
+            Assert.IsFalse(MTCUtil.InfragisticsUtil.GetCheckTool(frm.tbForm, sTool, False).Checked, sTool & " is unticked.")
+        Next
+    End Sub
+
+    ''' <summary>
     ''' Agenda Tree > Sort > By Title on the motion and a legislative file, clicked and Ctrl+clicked while the item editor is
     ''' open: the file moves above the motion, each shown once, and the saved agenda holds that order numbered without a gap.
     ''' </summary>

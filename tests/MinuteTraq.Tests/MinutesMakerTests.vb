@@ -1366,6 +1366,35 @@ Public Class MinutesMakerTests
     End Sub
 
     ''' <summary>
+    ''' The Minutes Maker closed with View > Full Title and Wrap Titles on reopens with both on: ticked in the View menu, the file's
+    ''' item drawn with its full title, wrapped.
+    ''' </summary>
+    <Test>
+    Public Sub FullTitleAndWrapTitlesLeftOnAreOnWhenTheMinutesMakerReopens()
+        Dim aIDs = MeetingWithAFile()
+        Dim oMinutes = MinutesWithTheFile(aIDs)
+        ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
+        ClientSession.ClickMenu(oMinutes, "View", "Full Title")
+        ClientSession.ClickMenu(oMinutes, "View", "Wrap Titles")
+        ClientSession.CloseOpenForms()
+        oMinutes = OpenNewMinutes(CInt(aIDs(0)))
+        For Each sTool In {"MinutesViewFullTitle", "MinutesViewWrapTitle"}
+            Assert.IsTrue(MTCUtil.InfragisticsUtil.GetCheckTool(oMinutes.tbForm, sTool, False).Checked, sTool & " is ticked.")
+        Next
+        StringAssert.Contains(Main.Data.ResolutionGet(aIDs(1)).Resolution.Single().Title, oMinutes.treeMain.Nodes(0).Text)
+        Assert.AreEqual(Infragistics.Win.DefaultableBoolean.True, oMinutes.treeMain.Nodes(0).Override.Multiline)
+    End Sub
+
+    ''' <summary>After each test: the windows closed and View > Full Title and Wrap Titles, which the Minutes Maker keeps as it closes, put off again.</summary>
+    <TearDown>
+    Public Sub PutViewTitlesOff()
+        ClientSession.CloseOpenForms()
+        Main.App.MinutesMakerViewFullTitle = False
+        Main.App.MinutesMakerViewWrapTitle = False
+        Main.App.SaveUserOptions()
+    End Sub
+
+    ''' <summary>
     ''' View > Full Title shows the file item's full title in the outline and View > Wrap Titles wraps the titles; the toolbar's
     ''' Changes shows the items changed (the file just added) and, clicked again, the item's editor.
     ''' </summary>
