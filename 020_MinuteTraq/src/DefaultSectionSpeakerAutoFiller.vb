@@ -82,13 +82,13 @@ Class DefaultSectionSpeakerAutoFiller
     End Sub
 
     Private Function GetMatchingOutlineItem(ByVal speaker As SpeakerSignupOutlineView, ByVal createIfNotFound As Boolean, ByVal setGlobalSortOrderOnAllItems As Boolean) As IOutlineItem
-        ' Matches on contact ID alone and does not filter on WasRemoved, unlike WasItemFilled.
-        Dim result = mForm.GetTreeOutlineItems.FirstOrDefault(Function(o) o.ChildType = M2Table.M2_Contact AndAlso _
+        ' Matches on speaker ID alone and does not filter on WasRemoved, unlike WasItemFilled.
+        Dim result = mForm.GetTreeOutlineItems.FirstOrDefault(Function(o) o.ChildType = M2Table.SpeakerSignup AndAlso _
                                          o.ChildID = speaker.ID)
         If result Is Nothing AndAlso createIfNotFound Then
             Dim spksection = GetSpeakerSignupSection(True)
             Dim item = mForm.AddNewItem(MinutesItemType.mi_SpkSgnItem)
-            DirectCast(item, IWithSingleNamedChild).Child = New GenericNamedEntity(speaker.ID, M2Table.M2_Contact, speaker.ContactInfo.Name)
+            DirectCast(item, IWithSingleNamedChild).Child = New GenericNamedEntity(speaker.ID, M2Table.SpeakerSignup, speaker.ContactInfo.Name)
             item.Parent = spksection
             ' Placeholder value. The final order is assigned after the siblings have been shifted.
             item.RelativeSortOrder = 0
@@ -152,7 +152,7 @@ Class DefaultSectionSpeakerAutoFiller
     End Function
 
     Public Function WasItemFilled(ByVal speaker As SpeakerSignupOutlineView) As Boolean Implements ISpeakerAutofiller.WasItemFilled
-        Return mForm.GetTreeOutlineItems.FirstOrDefault(Function(o) Not o.WasRemoved AndAlso o.ChildType = M2Table.M2_Contact AndAlso o.ChildID = speaker.ID) IsNot Nothing
+        Return mForm.GetTreeOutlineItems.FirstOrDefault(Function(o) Not o.WasRemoved AndAlso o.ChildType = M2Table.SpeakerSignup AndAlso o.ChildID = speaker.ID) IsNot Nothing
     End Function
 
     Private Function WasItemFilled(ByVal speaker As SpeakerSignupItemOutlineView) As Boolean Implements ISpeakerAutofiller.WasItemFilled

@@ -633,7 +633,7 @@ Class SpeakerSignupGridHelper
                 If item.HasSpoken Then canAddToQueue = True
             End If
             If speaker IsNot Nothing Then
-                Dim correspondingSection As IOutlineItem = mForm.GetTreeOutlineItems().FirstOrDefault(Function(o) o.ChildType = Enums.M2Table.GPSpeakerDetails AndAlso o.ChildID = speaker.ID)
+                Dim correspondingSection As IOutlineItem = mForm.GetTreeOutlineItems().FirstOrDefault(Function(o) o.ChildType = Enums.M2Table.SpeakerSignup AndAlso o.ChildID = speaker.ID)
                 If correspondingSection IsNot Nothing Then
                     If correspondingSection.StartTime IsNot Nothing Then canAddToQueue = True
                 End If
@@ -775,7 +775,7 @@ Class SpeakerSignupGridHelper
                     ' again.
                     GetSelectedSpeakerItem().StartTime = Nothing
                 ElseIf GetSelectedSpeaker() IsNot Nothing Then
-                    Dim tree As IOutlineItem = mForm.GetTreeOutlineItems().FirstOrDefault(Function(o) o.ChildType = Enums.M2Table.GPSpeakerDetails AndAlso o.ChildID = GetSelectedSpeaker().ID)
+                    Dim tree As IOutlineItem = mForm.GetTreeOutlineItems().FirstOrDefault(Function(o) o.ChildType = Enums.M2Table.SpeakerSignup AndAlso o.ChildID = GetSelectedSpeaker().ID)
                     If tree IsNot Nothing Then
                         tree.StartTime = Nothing
                     End If

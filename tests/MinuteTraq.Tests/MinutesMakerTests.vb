@@ -533,6 +533,28 @@ Public Class MinutesMakerTests
         CollectionAssert.AreEqual({"ada"}, SavedSpeakers(oMinutes.dsMain.Minutes.Single().MeetingID))
     End Sub
 
+    ''' <summary>A speaker typed in and saved beside the kiosk's, Auto-Fill Public Speaker on the first, then Auto-Fill All (the agency's Speaker Signup autofill By Default Section): the save keeps both in the default speakers' section, and no other item.</summary>
+    <Test>
+    Public Sub AutoFillPutsTheSpeakersIntoTheSpeakersSectionWhichTheSaveKeeps()
+        ClientSession.StartMessageWatch()
+        Dim oMinutes = MinutesWithASignedUpSpeaker()
+        Dim iMeeting = oMinutes.dsMain.Minutes.Single().MeetingID
+        oMinutes.tabDetails.Tabs("Speakers").Selected = True
+        oMinutes.gridSpeakers.ActiveRow = oMinutes.gridSpeakers.Rows(0)
+        ClickContextMenu(oMinutes.gridSpeakers, "New")
+        ClientSession.PressKeys(500, "a", "d", "a", "Return")
+        ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
+        oMinutes.gridSpeakers.ActiveRow = oMinutes.gridSpeakers.Rows(0)
+        ClickContextMenu(oMinutes.gridSpeakers, "Auto-Fill Public Speaker")
+        ClickContextMenu(oMinutes.gridSpeakers, "Auto-Fill All")
+        ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
+        Dim aItems = Main.Data.MinutesGet(0, iMeeting).MinutesItem.Cast(Of M2Common.DB_1_0.MinutesItemRow).ToArray()
+        Dim oSection = aItems.Single(Function(i) MinuteTraqMisc.FieldsWithoutSchema.GetIsSpeakerSignupDefault(i))
+        Dim oService As New ElteVia.RemoteClient.SpeakerSignupPresentationServiceRemote(M2Common.Main.Master.ConnectionInfo, ClientLocalFileHelper.Instance, Function() Main.Data.Connected)
+        CollectionAssert.AreEquivalent(oService.GetSpeakers(iMeeting).Select(Function(s) s.ID), aItems.Where(Function(i) Not i.IsParentItemIDNull AndAlso i.ParentItemID = oSection.MinutesItemID).Select(Function(i) i.SpeakerSignupID))
+        Assert.AreEqual(2, aItems.Count(Function(i) i.IsParentItemIDNull), "The statement and the speakers' section stand alone at the top.")
+    End Sub
+
     ''' <summary>Minutes holding a speaker signed up (as the kiosk signs up) for their item close unchanged without asking.</summary>
     <Test>
     Public Sub MinutesWithASignedUpSpeakerCloseUnchangedWithoutAsking()
