@@ -54,6 +54,7 @@ namespace MinuteTraqServer
             t.Columns.Add("SpeakerApproves", typeof(bool));
             t.Columns.Add("Requested", typeof(DateTime));
             foreach (var f in SpeakerItemPlaces) t.Columns.Add(f.Key, f.Value);
+            t.Columns["AutofillAgenda"].DefaultValue = t.Columns["AutofillMinutes"].DefaultValue = true; // filled by default (FillItem reads an empty flag as on)
         }
 
         /// <summary>An item's place and time in the agenda and minutes (022's SpeakerSignupItemOutlineView), as their saves send it.</summary>

@@ -481,7 +481,7 @@ namespace MinuteTraqServer
                     ir["MinutesItemID"] = outline("MinutesItem");
                     ir["Comments"] = (string)d["Comments"] ?? (object)DBNull.Value;
                     ir["SpeakerApproves"] = (bool?)d["SpeakerApproves"] ?? (object)DBNull.Value;
-                    foreach (var f in SpeakerItemPlaces) ir[f.Key] = item[f.Key] == null || item[f.Key].Type == Newtonsoft.Json.Linq.JTokenType.Null ? DBNull.Value : item[f.Key].ToObject(f.Value);
+                    foreach (var f in SpeakerItemPlaces) ir[f.Key] = item[f.Key] == null || item[f.Key].Type == Newtonsoft.Json.Linq.JTokenType.Null ? ir.Table.Columns[f.Key].DefaultValue : item[f.Key].ToObject(f.Value);
                 }
             }
             return saved;

@@ -555,6 +555,20 @@ Public Class MinutesMakerTests
         Assert.AreEqual(2, aItems.Count(Function(i) i.IsParentItemIDNull), "The statement and the speakers' section stand alone at the top.")
     End Sub
 
+    ''' <summary>With the agency's Speaker Signup autofill By Item, minutes holding a kiosk sign-up for their statement open with the speaker listed and under the statement.</summary>
+    <Test>
+    Public Sub MinutesWithAKioskSignUpOpenByItemWithTheSpeakerUnderItsItem()
+        Dim iSetting = M2Common.Main.Master.AgencySettings.SpeakerSignupAutoFillDefault
+        M2Common.Main.Master.AgencySettings.SpeakerSignupAutoFillDefault = MinuteTraqMisc.Enums.SpeakerSignupAutofillDefault.ByItem
+        Try
+            ClientSession.StartMessageWatch()
+            Dim oMinutes = MinutesWithASignedUpSpeaker()
+            CollectionAssert.AreEqual({CStr(oMinutes.gridSpeakers.Rows(0).Cells("Name").Value)}, oMinutes.treeMain.Nodes(0).Nodes.Cast(Of TreeNode).Select(Function(n) n.Text).ToArray())
+        Finally
+            M2Common.Main.Master.AgencySettings.SpeakerSignupAutoFillDefault = iSetting
+        End Try
+    End Sub
+
     ''' <summary>Minutes holding a speaker signed up (as the kiosk signs up) for their item close unchanged without asking.</summary>
     <Test>
     Public Sub MinutesWithASignedUpSpeakerCloseUnchangedWithoutAsking()
