@@ -1016,7 +1016,7 @@ namespace Infragistics.Win.UltraWinGrid
                 foreach (UltraGridBand band in row.Band.Layout.Bands)
                 {
                     var pd = band.ParentIndex == row.Band.Index && row.ListObject != null ? row.Band.Fields?.Find(band.Key, false) : null;
-                    if (pd != null && pd.GetValue(row.ListObject) is IList items) list.Add(new UltraGridChildBand(band, new RowsCollection(row.Grid, band, items, row)));
+                    if (pd != null && pd.GetValue(row.ListObject) is IList items) list.Add(new UltraGridChildBand(band, row.Grid?.NestedRows(row, items) ?? new RowsCollection(row.Grid, band, items, row)));
                 }
                 return;
             }
@@ -1145,6 +1145,7 @@ namespace Infragistics.Win.UltraWinGrid
         {
             var dgv = grid.View;
             if (dgv == null) return this;
+            if (dgv.GetChildAtPoint(p) is UltraGridBase n) return n.DisplayLayout.UIElement.ElementFromPoint(new Point(p.X - n.Left, p.Y - n.Top)); // a child band's row
             var hit = dgv.HitTest(p.X, p.Y);
             if (hit.RowIndex >= 0 && hit.ColumnIndex >= 0)
             {

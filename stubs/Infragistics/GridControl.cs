@@ -178,7 +178,7 @@ namespace Infragistics.Win.UltraWinGrid
     }
 
     /// <summary>Base of the grid controls: data binding, layout, rows and selection over a DataGridView.</summary>
-    public abstract class UltraGridBase : UserControl, ISupportInitialize
+    public abstract partial class UltraGridBase : UserControl, ISupportInitialize
     {
         readonly UltraGridLayout layout = new UltraGridLayout();
         readonly Dictionary<object, UltraGridRow> cache = new Dictionary<object, UltraGridRow>();
@@ -202,6 +202,7 @@ namespace Infragistics.Win.UltraWinGrid
                 RowTemplate = { Height = 19 }, ColumnHeadersHeight = 20
             };
             View.DataBindingComplete += (s, e) => ApplyAllRowVisibility();
+            View.Paint += (s, e) => PlaceChildBands(); View.MouseDown += (s, e) => LeaveNested(); // a child band's rows (GridChildBands.cs)
             Controls.Add(View);
             ActiveRowScrollRegion = new RowScrollRegion(this);
             Selected = new Selected(this);
@@ -259,6 +260,7 @@ namespace Infragistics.Win.UltraWinGrid
             ConfigureView();
             foreach (var r in rows.Items) FireInitializeRow(r, false);
             RefreshFilters();
+            MakeChildBands();
         }
         /// <summary>Band 0's columns from the fields of the list's items (the designer's columns of their names take them).</summary>
         void BindColumns(UltraGridBand band)
@@ -353,7 +355,7 @@ namespace Infragistics.Win.UltraWinGrid
                 {
                     var key = o is DataRowView drv ? (object)drv.Row : o;
                     UltraGridRow r;
-                    if (key == null || !cache.TryGetValue(key, out r) || r.Band != band) { r = new UltraGridRow(this, band, o, null); if (key != null) cache[key] = r; }
+                    if (key == null || !cache.TryGetValue(key, out r) || r.Band != band) { r = new UltraGridRow(this, band, o, nestedIn); if (key != null) cache[key] = r; }
                     r.Owner = fresh;
                     fresh.Items.Add(r);
                 }
@@ -384,6 +386,7 @@ namespace Infragistics.Win.UltraWinGrid
             foreach (var r in rows.Items) if (!known.Contains(r) || !fireNew) { if (later) initPending.Add(r); else FireInitializeRow(r, known.Contains(r)); }
             FilterLater();
             View.Invalidate();
+            MakeChildBands();
         }
         readonly List<UltraGridRow> initPending = new List<UltraGridRow>();
         internal void FireInitializeRow(UltraGridRow r, bool reInit) { if (EventManager.AllEventsEnabled) OnInitializeRow(new InitializeRowEventArgs(r, reInit)); }
@@ -608,6 +611,8 @@ namespace Infragistics.Win.UltraWinGrid
         internal void ClearSelectedRows() { View.ClearSelection(); }
         internal bool ActivateRow(UltraGridRow r)
         {
+            if (r.Grid != this && r.Grid != null) { EnterNested(r.Grid); return r.Grid.ActivateRow(r); } // a child band's row, in its nested grid
+            LeaveNested();
             var i = ViewIndexOf(r);
             if (i < 0 || i >= View.RowCount || !View.Rows[i].Visible) return false;
             var col = View.CurrentCell != null && View.CurrentCell.Visible ? View.CurrentCell.ColumnIndex : View.Columns.Cast<DataGridViewColumn>().Where(c => c.Visible).Select(c => c.Index).DefaultIfEmpty(-1).First();
@@ -616,19 +621,21 @@ namespace Infragistics.Win.UltraWinGrid
         }
         internal bool ActivateCell(UltraGridCell c)
         {
+            if (c.Row.Grid != this && c.Row.Grid != null) { EnterNested(c.Row.Grid); return c.Row.Grid.ActivateCell(c); }
+            LeaveNested();
             var i = ViewIndexOf(c.Row); var dc = View.Columns[c.Column.Key];
             if (i < 0 || dc == null || !dc.Visible) return false;
             try { View.CurrentCell = View[dc.Index, i]; return true; } catch { return false; }
         }
         public UltraGridRow ActiveRow
         {
-            get { return View.CurrentRow == null ? null : RowForViewIndex(View.CurrentRow.Index); }
-            set { if (value == null) { try { View.CurrentCell = null; } catch { } } else ActivateRow(value); }
+            get { return ActiveNested?.ActiveRow ?? (View.CurrentRow == null ? null : RowForViewIndex(View.CurrentRow.Index)); }
+            set { if (value == null) { activeNested = null; try { View.CurrentCell = null; } catch { } } else ActivateRow(value); }
         }
         public UltraGridCell ActiveCell
         {
-            get { return CellFor(View.CurrentCell); }
-            set { if (value == null) { try { View.CurrentCell = null; } catch { } } else ActivateCell(value); }
+            get { return ActiveNested?.ActiveCell ?? CellFor(View.CurrentCell); }
+            set { if (value == null) { activeNested = null; try { View.CurrentCell = null; } catch { } } else ActivateCell(value); }
         }
         public UltraGridState CurrentState
         {
@@ -647,6 +654,7 @@ namespace Infragistics.Win.UltraWinGrid
         public bool PerformAction(UltraGridAction action) { return PerformAction(action, false, false); }
         public bool PerformAction(UltraGridAction action, bool shift, bool control)
         {
+            if (ActiveNested != null) return ActiveNested.PerformAction(action, shift, control);
             var cur = View.CurrentCell;
             switch (action)
             {
@@ -766,7 +774,7 @@ namespace Infragistics.Win.UltraWinGrid
     }
 
     /// <summary>The grid: shows the rows of its DataSource and raises the grid events.</summary>
-    public class UltraGrid : UltraGridBase
+    public partial class UltraGrid : UltraGridBase
     {
         Point dragStart; bool dragArmed;
         readonly ToolTip cellTip = new ToolTip();

@@ -569,6 +569,31 @@ Public Class MinutesMakerTests
         End Try
     End Sub
 
+    ''' <summary>The Speakers page draws a speaker's items under the speaker: the kiosk's item, and the one its New Item adds, whose item (the saved speakers' section) picked from the drop-down by clicks is saved.</summary>
+    <Test>
+    Public Sub ASpeakersItemsAreShownAndTheItemPickedForANewOneIsSaved()
+        ClientSession.StartMessageWatch()
+        Dim oMinutes = MinutesWithASignedUpSpeaker()
+        Dim iMeeting = oMinutes.dsMain.Minutes.Single().MeetingID
+        ClientSession.ClickTool(oMinutes.tbForm, "MinutesTreeNewSection")
+        MinuteTraqMisc.FieldsWithoutSchema.SetIsSpeakerSignupDefault(oMinutes.dsMain.MinutesItem.Cast(Of M2Common.DB_1_0.MinutesItemRow).Single(Function(i) i.Title = "New Section"), True)
+        ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
+        oMinutes.tabDetails.Tabs("Speakers").Selected = True
+        ClientSession.DoEvents()
+        Dim oView = oMinutes.gridSpeakers.Controls.OfType(Of DataGridView).Single
+        Dim fnShownItems = Function() oView.Controls.OfType(Of Infragistics.Win.UltraWinGrid.UltraGrid).Where(Function(g) g.Visible).SelectMany(Function(g) g.Controls.OfType(Of DataGridView).Single.Rows.Cast(Of DataGridViewRow)).ToArray()
+        Assert.AreEqual(1, fnShownItems().Length, "The kiosk's item is shown.")
+        oMinutes.gridSpeakers.ActiveRow = oMinutes.gridSpeakers.Rows(0)
+        ClickContextMenu(oMinutes.gridSpeakers, "New Item")
+        Assert.AreEqual(2, fnShownItems().Length, "The new item is shown.")
+        Dim oCombo = fnShownItems().Last.DataGridView.EditingControl
+        ClientSession.ClickScreen(oCombo.PointToScreen(New Point(oCombo.Width - 8, oCombo.Height \ 2)), 500)
+        ClientSession.ClickScreen(oCombo.PointToScreen(New Point(20, oCombo.Height + DirectCast(oCombo, ComboBox).ItemHeight * 3 \ 2)), 500)
+        ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
+        Dim oService As New ElteVia.RemoteClient.SpeakerSignupPresentationServiceRemote(M2Common.Main.Master.ConnectionInfo, ClientLocalFileHelper.Instance, Function() Main.Data.Connected)
+        CollectionAssert.AreEqual({oMinutes.dsMain.MinutesItem.Cast(Of M2Common.DB_1_0.MinutesItemRow).First(Function(i) i.MinutesItemTypeID = M2Common.MinutesItemType.Statement).Title, "New Section"}, oService.GetSpeakers(iMeeting).Single().Items.Select(Function(i) i.Details.MinutesItem.Name).ToArray())
+    End Sub
+
     ''' <summary>Minutes holding a speaker signed up (as the kiosk signs up) for their item close unchanged without asking.</summary>
     <Test>
     Public Sub MinutesWithASignedUpSpeakerCloseUnchangedWithoutAsking()
