@@ -20,7 +20,7 @@ Partial Class frmMinutes
     Private Function GetMinutesItem(ByVal node As UltraTreeNode) As IOutlineItem
         If node Is Nothing OrElse dsMain Is Nothing Then Return Nothing
         Dim id As Long
-        If Not Long.TryParse(node.Key, id) Then Return Nothing
+        If Not Long.TryParse(node.Key, id) Then Return If(node.Key.StartsWith("SPK"), GetTreeOutlineItems.FindByKey(node.Key), Nothing) ' a speaker's item under its item (SpeakerSignupPresenter's "SPK" nodes)
         Dim row As MinutesItemRow = dsMain.MinutesItem.FindByMinutesItemID(id)
         If row Is Nothing OrElse row.RowState = DataRowState.Deleted Then Return Nothing
         Return AgendaItemWrapperUtil.Wrap(row)

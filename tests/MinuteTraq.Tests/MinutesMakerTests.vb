@@ -555,7 +555,7 @@ Public Class MinutesMakerTests
         Assert.AreEqual(2, aItems.Count(Function(i) i.IsParentItemIDNull), "The statement and the speakers' section stand alone at the top.")
     End Sub
 
-    ''' <summary>With the agency's Speaker Signup autofill By Item, minutes holding a kiosk sign-up for their statement open with the speaker listed and under the statement.</summary>
+    ''' <summary>With the agency's Speaker Signup autofill By Item, minutes holding a kiosk sign-up for their statement open with the speaker listed and under the statement, and save so.</summary>
     <Test>
     Public Sub MinutesWithAKioskSignUpOpenByItemWithTheSpeakerUnderItsItem()
         Dim iSetting = M2Common.Main.Master.AgencySettings.SpeakerSignupAutoFillDefault
@@ -564,6 +564,8 @@ Public Class MinutesMakerTests
             ClientSession.StartMessageWatch()
             Dim oMinutes = MinutesWithASignedUpSpeaker()
             CollectionAssert.AreEqual({CStr(oMinutes.gridSpeakers.Rows(0).Cells("Name").Value)}, oMinutes.treeMain.Nodes(0).Nodes.Cast(Of TreeNode).Select(Function(n) n.Text).ToArray())
+            ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
+            CollectionAssert.AreEqual({CStr(oMinutes.gridSpeakers.Rows(0).Cells("Name").Value)}, oMinutes.treeMain.Nodes(0).Nodes.Cast(Of TreeNode).Select(Function(n) n.Text).ToArray(), "Saved without a word, the speaker stays under the statement.")
         Finally
             M2Common.Main.Master.AgencySettings.SpeakerSignupAutoFillDefault = iSetting
         End Try
