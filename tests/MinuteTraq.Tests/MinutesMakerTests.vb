@@ -533,6 +533,69 @@ Public Class MinutesMakerTests
         CollectionAssert.AreEqual({"ada"}, SavedSpeakers(oMinutes.dsMain.Minutes.Single().MeetingID))
     End Sub
 
+    ''' <summary>A speaker typed in and saved beside the kiosk's, Auto-Fill Public Speaker on the first, then Auto-Fill All (the agency's Speaker Signup autofill By Default Section): the save keeps both in the default speakers' section, and no other item.</summary>
+    <Test>
+    Public Sub AutoFillPutsTheSpeakersIntoTheSpeakersSectionWhichTheSaveKeeps()
+        ClientSession.StartMessageWatch()
+        Dim oMinutes = MinutesWithASignedUpSpeaker()
+        Dim iMeeting = oMinutes.dsMain.Minutes.Single().MeetingID
+        oMinutes.tabDetails.Tabs("Speakers").Selected = True
+        oMinutes.gridSpeakers.ActiveRow = oMinutes.gridSpeakers.Rows(0)
+        ClickContextMenu(oMinutes.gridSpeakers, "New")
+        ClientSession.PressKeys(500, "a", "d", "a", "Return")
+        ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
+        oMinutes.gridSpeakers.ActiveRow = oMinutes.gridSpeakers.Rows(0)
+        ClickContextMenu(oMinutes.gridSpeakers, "Auto-Fill Public Speaker")
+        ClickContextMenu(oMinutes.gridSpeakers, "Auto-Fill All")
+        ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
+        Dim aItems = Main.Data.MinutesGet(0, iMeeting).MinutesItem.Cast(Of M2Common.DB_1_0.MinutesItemRow).ToArray()
+        Dim oSection = aItems.Single(Function(i) MinuteTraqMisc.FieldsWithoutSchema.GetIsSpeakerSignupDefault(i))
+        Dim oService As New ElteVia.RemoteClient.SpeakerSignupPresentationServiceRemote(M2Common.Main.Master.ConnectionInfo, ClientLocalFileHelper.Instance, Function() Main.Data.Connected)
+        CollectionAssert.AreEquivalent(oService.GetSpeakers(iMeeting).Select(Function(s) s.ID), aItems.Where(Function(i) Not i.IsParentItemIDNull AndAlso i.ParentItemID = oSection.MinutesItemID).Select(Function(i) i.SpeakerSignupID))
+        Assert.AreEqual(2, aItems.Count(Function(i) i.IsParentItemIDNull), "The statement and the speakers' section stand alone at the top.")
+    End Sub
+
+    ''' <summary>With the agency's Speaker Signup autofill By Item, minutes holding a kiosk sign-up for their statement open with the speaker listed and under the statement, and save so.</summary>
+    <Test>
+    Public Sub MinutesWithAKioskSignUpOpenByItemWithTheSpeakerUnderItsItem()
+        Dim iSetting = M2Common.Main.Master.AgencySettings.SpeakerSignupAutoFillDefault
+        M2Common.Main.Master.AgencySettings.SpeakerSignupAutoFillDefault = MinuteTraqMisc.Enums.SpeakerSignupAutofillDefault.ByItem
+        Try
+            ClientSession.StartMessageWatch()
+            Dim oMinutes = MinutesWithASignedUpSpeaker()
+            CollectionAssert.AreEqual({CStr(oMinutes.gridSpeakers.Rows(0).Cells("Name").Value)}, oMinutes.treeMain.Nodes(0).Nodes.Cast(Of TreeNode).Select(Function(n) n.Text).ToArray())
+            ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
+            CollectionAssert.AreEqual({CStr(oMinutes.gridSpeakers.Rows(0).Cells("Name").Value)}, oMinutes.treeMain.Nodes(0).Nodes.Cast(Of TreeNode).Select(Function(n) n.Text).ToArray(), "Saved without a word, the speaker stays under the statement.")
+        Finally
+            M2Common.Main.Master.AgencySettings.SpeakerSignupAutoFillDefault = iSetting
+        End Try
+    End Sub
+
+    ''' <summary>The Speakers page draws a speaker's items under the speaker: the kiosk's item, and the one its New Item adds, whose item (the saved speakers' section) picked from the drop-down by clicks is saved.</summary>
+    <Test>
+    Public Sub ASpeakersItemsAreShownAndTheItemPickedForANewOneIsSaved()
+        ClientSession.StartMessageWatch()
+        Dim oMinutes = MinutesWithASignedUpSpeaker()
+        Dim iMeeting = oMinutes.dsMain.Minutes.Single().MeetingID
+        ClientSession.ClickTool(oMinutes.tbForm, "MinutesTreeNewSection")
+        MinuteTraqMisc.FieldsWithoutSchema.SetIsSpeakerSignupDefault(oMinutes.dsMain.MinutesItem.Cast(Of M2Common.DB_1_0.MinutesItemRow).Single(Function(i) i.Title = "New Section"), True)
+        ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
+        oMinutes.tabDetails.Tabs("Speakers").Selected = True
+        ClientSession.DoEvents()
+        Dim oView = oMinutes.gridSpeakers.Controls.OfType(Of DataGridView).Single
+        Dim fnShownItems = Function() oView.Controls.OfType(Of Infragistics.Win.UltraWinGrid.UltraGrid).Where(Function(g) g.Visible).SelectMany(Function(g) g.Controls.OfType(Of DataGridView).Single.Rows.Cast(Of DataGridViewRow)).ToArray()
+        Assert.AreEqual(1, fnShownItems().Length, "The kiosk's item is shown.")
+        oMinutes.gridSpeakers.ActiveRow = oMinutes.gridSpeakers.Rows(0)
+        ClickContextMenu(oMinutes.gridSpeakers, "New Item")
+        Assert.AreEqual(2, fnShownItems().Length, "The new item is shown.")
+        Dim oCombo = fnShownItems().Last.DataGridView.EditingControl
+        ClientSession.ClickScreen(oCombo.PointToScreen(New Point(oCombo.Width - 8, oCombo.Height \ 2)), 500)
+        ClientSession.ClickScreen(oCombo.PointToScreen(New Point(20, oCombo.Height + DirectCast(oCombo, ComboBox).ItemHeight * 3 \ 2)), 500)
+        ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
+        Dim oService As New ElteVia.RemoteClient.SpeakerSignupPresentationServiceRemote(M2Common.Main.Master.ConnectionInfo, ClientLocalFileHelper.Instance, Function() Main.Data.Connected)
+        CollectionAssert.AreEqual({oMinutes.dsMain.MinutesItem.Cast(Of M2Common.DB_1_0.MinutesItemRow).First(Function(i) i.MinutesItemTypeID = M2Common.MinutesItemType.Statement).Title, "New Section"}, oService.GetSpeakers(iMeeting).Single().Items.Select(Function(i) i.Details.MinutesItem.Name).ToArray())
+    End Sub
+
     ''' <summary>Minutes holding a speaker signed up (as the kiosk signs up) for their item close unchanged without asking.</summary>
     <Test>
     Public Sub MinutesWithASignedUpSpeakerCloseUnchangedWithoutAsking()
