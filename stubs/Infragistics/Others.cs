@@ -321,28 +321,42 @@ namespace Infragistics.Win.UltraWinExplorerBar
         public event GroupEventHandler GroupClick;
         public event CancelableGroupEventHandler GroupCollapsing;
         public event CancelableGroupEventHandler GroupExpanding;
+        /// <summary>The header of each group and the link (and icon) of each item shown, kept from one rebuild to the next: a press on
+        /// a link and its release are one click though the pane is built anew between them (each boardroom message refreshes it).</summary>
+        readonly Dictionary<object, Control> shown = new Dictionary<object, Control>();
+        Control Kept(object key, List<Control> used, Func<Control> make)
+        {
+            Control c;
+            if (!shown.TryGetValue(key, out c)) { shown[key] = c = make(); Controls.Add(c); }
+            used.Add(c);
+            return c;
+        }
         internal void Rebuild()
         {
             if (updating > 0) return;
             SuspendLayout();
-            foreach (var c in Controls.Cast<Control>().Where(c => !(c is UltraExplorerBarContainerControl)).ToList()) { Controls.Remove(c); c.Dispose(); }
+            var used = new List<Control>();
             foreach (var cc in Controls.OfType<UltraExplorerBarContainerControl>()) cc.Visible = false;
             int y = 0;
             foreach (UltraExplorerBarGroup g in Groups)
             {
                 if (!g.Visible) continue;
                 var grp = g;
-                var head = new LinkLabel { Text = g.Text ?? g.Key, Location = new Point(4, y), AutoSize = false, Width = Math.Max(20, ClientSize.Width - 8), Height = 22, Font = new Font(Font, FontStyle.Bold), LinkBehavior = LinkBehavior.HoverUnderline };
-                // once the click's mouse-up is done: what the click does may build the headers anew, disposing this one
-                head.Click += (s, e) => BeginInvoke((Action)(() =>
+                var head = Kept(g, used, () =>
                 {
-                    GroupClick?.Invoke(this, new GroupEventArgs(grp));
-                    var a = new CancelableGroupEventArgs(grp);
-                    if (grp.Expanded) GroupCollapsing?.Invoke(this, a); else GroupExpanding?.Invoke(this, a);
-                    if (!a.Cancel) grp.Expanded = !grp.Expanded;
-                }));
+                    var h = new LinkLabel { AutoSize = false, Height = 22, Font = new Font(Font, FontStyle.Bold), LinkBehavior = LinkBehavior.HoverUnderline };
+                    // once the click's mouse-up is done: what the click does may build the headers anew, disposing this one
+                    h.Click += (s, e) => BeginInvoke((Action)(() =>
+                    {
+                        GroupClick?.Invoke(this, new GroupEventArgs(grp));
+                        var a = new CancelableGroupEventArgs(grp);
+                        if (grp.Expanded) GroupCollapsing?.Invoke(this, a); else GroupExpanding?.Invoke(this, a);
+                        if (!a.Cancel) grp.Expanded = !grp.Expanded;
+                    }));
+                    return h;
+                });
+                head.Text = g.Text ?? g.Key; head.Location = new Point(4, y); head.Width = Math.Max(20, ClientSize.Width - 8);
                 g.header = head;
-                Controls.Add(head);
                 y += head.Height;
                 if (!g.Expanded) continue;
                 if (g.Container != null)
@@ -359,14 +373,14 @@ namespace Infragistics.Win.UltraWinExplorerBar
                     // the icon stands beside the link: Mono's LinkLabel cuts off the start of a text it pads or aligns away from the left
                     var img = i.Settings.AppearancesSmall.Appearance.Image as Image;
                     int x = 16;
-                    if (img != null) { Controls.Add(new PictureBox { Image = img, Location = new Point(x, y + (20 - img.Height) / 2), Size = img.Size }); x += img.Width + 2; }
-                    var link = new LinkLabel { Text = i.Text ?? i.Key, Location = new Point(x, y), AutoSize = false, Width = Math.Max(20, ClientSize.Width - x - 4), Height = 20, Enabled = i.Settings.Enabled != DefaultableBoolean.False };
-                    link.LinkClicked += (s, e) => ItemClick?.Invoke(this, new ItemEventArgs(item));
-                    Controls.Add(link);
+                    if (img != null) { var pic = (PictureBox)Kept(i.Settings, used, () => new PictureBox()); pic.Image = img; pic.Location = new Point(x, y + (20 - img.Height) / 2); pic.Size = img.Size; x += img.Width + 2; }
+                    var link = Kept(i, used, () => { var l = new LinkLabel { AutoSize = false, Height = 20 }; l.LinkClicked += (s, e) => ItemClick?.Invoke(this, new ItemEventArgs(item)); return l; });
+                    link.Text = i.Text ?? i.Key; link.Location = new Point(x, y); link.Width = Math.Max(20, ClientSize.Width - x - 4); link.Enabled = i.Settings.Enabled != DefaultableBoolean.False;
                     y += link.Height;
                 }
                 y += 6;
             }
+            foreach (var k in shown.Where(k => !used.Contains(k.Value)).ToList()) { shown.Remove(k.Key); Controls.Remove(k.Value); k.Value.Dispose(); }
             ResumeLayout();
         }
     }

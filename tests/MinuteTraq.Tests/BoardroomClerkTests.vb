@@ -281,6 +281,33 @@ Public Class BoardroomClerkTests
     End Sub
 
     ''' <summary>
+    ''' A task pane link pressed and released as real X input while a boardroom message refreshes the pane between the two
+    ''' (frmMain.RefreshEBoardroomPanel): the click is taken, Start Speaker Timer starting the member's timer.
+    ''' </summary>
+    <Test>
+    Public Sub ATaskPaneLinkClickedAsTheBoardroomRefreshesThePaneIsTaken()
+        Dim oMember As New EBClient
+        Try
+            BoardroomStartedWithAMember(oMember)
+            Dim oMain As frmMain = Main.App.MainForm
+            WaitUntil(Function() oMain.pnlTaskPane.Controls.OfType(Of LinkLabel).Any(Function(l) l.Text = "Start Speaker Timer"), "The task pane offers Start Speaker Timer.")
+            Dim oLink = oMain.pnlTaskPane.Controls.OfType(Of LinkLabel).First(Function(l) l.Text = "Start Speaker Timer")
+            Dim oAt = oLink.PointToScreen(New Point(oLink.PreferredWidth \ 2, oLink.Height \ 2))
+            Using oRefresh As New Timer With {.Interval = 600}
+                AddHandler oRefresh.Tick, Sub()
+                                              oRefresh.Stop()
+                                              oMain.RefreshEBoardroomPanel()
+                                          End Sub
+                oRefresh.Start()
+                ClientSession.DragScreen(oAt, oAt, 1000)
+            End Using
+            WaitUntil(Function() oMember.Timer IsNot Nothing AndAlso oMember.Timer.Active, "The click starts the member's timer.")
+        Finally
+            oMember.Stop()
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' File > Exit with the boardroom started from the Minutes Maker, clicked while the boardroom's refresh tick runs (ten a
     ''' second): the program ends, Main's Application.Run of the main window returns.
     ''' </summary>
