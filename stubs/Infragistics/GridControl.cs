@@ -31,6 +31,7 @@ namespace Infragistics.Win.UltraWinGrid
         /// binding manager to refuse the row at that position (the real grid hides every row its filters leave out).</summary>
         internal bool Unbound;
         internal void Resized() { OnResize(EventArgs.Empty); }
+        protected override void OnResize(EventArgs e) { base.OnResize(e); (Parent as UltraGridBase)?.CapWidths(); }
         /// <summary>Ctrl+click on a row: Mono's view, moving its binding manager to the row clicked, selects that row alone (its handler of the move
         /// sees no Ctrl), which the click then toggles off; the rows selected before stay selected and the one clicked is toggled (in a single-select
         /// grid it stays selected, as the real grid keeps it: a drag from it carried no row). A press gives the view the keyboard: after a dialog
@@ -439,6 +440,7 @@ namespace Infragistics.Win.UltraWinGrid
                 View.ResumeLayout();
             }
             finally { configuring = false; }
+            CapWidths(); // the view's fill columns share its width anew (a column set to its designer width as the view was made anew kept it)
             ApplyAllRowVisibility();
         }
         void ApplyColumnTo(UltraGridColumn c, DataGridViewColumn dc)
@@ -453,11 +455,31 @@ namespace Infragistics.Win.UltraWinGrid
             dc.ReadOnly = c.CellActivation != Activation.AllowEdit || !c.IsBound && c.Style == ColumnStyle.Button;
             dc.DefaultCellStyle.Format = c.Format;
             dc.SortMode = DataGridViewColumnSortMode.Automatic;
-            // ResizeAllColumns: the shown columns take the grid's width, none past its MaxWidth
-            dc.AutoSizeMode = layout.AutoFitStyle != AutoFitStyle.ResizeAllColumns ? DataGridViewAutoSizeColumnMode.NotSet : c.MaxWidth > 0 ? DataGridViewAutoSizeColumnMode.None : DataGridViewAutoSizeColumnMode.Fill;
+            // ResizeAllColumns: the shown columns share the grid's width by their widths, none past its MaxWidth (CapWidths)
+            dc.AutoSizeMode = layout.AutoFitStyle != AutoFitStyle.ResizeAllColumns ? DataGridViewAutoSizeColumnMode.NotSet : c.MaxWidth > 0 && c.MaxWidth <= dc.MinimumWidth ? DataGridViewAutoSizeColumnMode.None : DataGridViewAutoSizeColumnMode.Fill;
             if (dc.AutoSizeMode == DataGridViewAutoSizeColumnMode.None) dc.Width = Math.Max(c.MaxWidth, dc.MinimumWidth);
             if (dc.AutoSizeMode == DataGridViewAutoSizeColumnMode.Fill && c.Width > 0) dc.FillWeight = c.Width;
             if (c.HasCellAppearance()) c.CellAppearance.ApplyTo(dc.DefaultCellStyle);
+        }
+        bool capping;
+        /// <summary>ResizeAllColumns: a column whose share of the grid's width is past its MaxWidth is held at its MaxWidth and the others
+        /// share the rest, as the real grid keeps each column within its MaxWidth (the view's fill columns have none).</summary>
+        internal void CapWidths()
+        {
+            if (capping || layout.AutoFitStyle != AutoFitStyle.ResizeAllColumns) return;
+            capping = true;
+            try
+            {
+                var capped = View.Columns.Cast<DataGridViewColumn>().Select(dc => Tuple.Create(dc, ColumnFor(dc))).Where(x => x.Item2 != null && x.Item2.MaxWidth > x.Item1.MinimumWidth).ToList();
+                foreach (var x in capped) x.Item1.AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill;
+                ((RowsView)View).Resized();
+                for (var over = capped; over.Count > 0; ((RowsView)View).Resized())
+                {
+                    over = capped.Where(x => x.Item1.Visible && x.Item1.AutoSizeMode == DataGridViewAutoSizeColumnMode.Fill && x.Item1.Width > x.Item2.MaxWidth).ToList();
+                    foreach (var x in over) { x.Item1.AutoSizeMode = DataGridViewAutoSizeColumnMode.None; x.Item1.Width = x.Item2.MaxWidth; }
+                }
+            }
+            finally { capping = false; }
         }
         internal void ApplyColumn(UltraGridColumn c)
         {
@@ -467,6 +489,7 @@ namespace Infragistics.Win.UltraWinGrid
             if (dc == null || dc.Visible == c.Hidden) { ConfigureView(); return; }
             ApplyColumnTo(c, dc);
             FitHeaders();
+            CapWidths();
         }
         /// <summary>WrapHeaderText: the header row holds every line of the shown captions, at least the view's 20 (Mono's view never
         /// sizes it itself; a caption's PreferredSize is its text alone, the header's borders left out).</summary>

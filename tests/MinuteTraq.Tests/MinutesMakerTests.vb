@@ -437,6 +437,33 @@ Public Class MinutesMakerTests
     End Sub
 
     ''' <summary>
+    ''' Grids whose columns share the grid's width (ResizeAllColumns): the Time grid's Timestamp column shown as Live Meeting Mode shows it
+    ''' (TimeGridHelper.RefreshLiveModeOptions) and hidden again leaves Item Title across the rest of the grid; Search > Resolutions opens
+    ''' with its columns sized by their widths, each within its MaxWidth (Doc #, 85 and at most 110, narrower than Status, 127).
+    ''' </summary>
+    <Test>
+    Public Sub ColumnsSharingTheGridsWidthKeepTheirShareWithinTheirMaxWidth()
+        Dim oMinutes = OpenNewMinutes()
+        ClientSession.ClickTool(oMinutes.tbForm, "MinutesAddStatement")
+        ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
+        ClientSession.ClickTool(oMinutes, oMinutes.tbForm, "MinutesTimeMode")
+        Dim oView = oMinutes.gridTime.Controls.OfType(Of DataGridView).Single
+        For Each fLive In {True, False}
+            oMinutes.gridTime.DisplayLayout.Bands(0).Columns("Timestamp").Hidden = Not fLive
+            ClientSession.DoEvents()
+            Assert.AreEqual(fLive, oView.Columns("Timestamp").Visible)
+            Assert.GreaterOrEqual(oView.Columns("Title").Width, oView.Rows(0).Cells("Title").PreferredSize.Width, "Item Title holds the item's title, Live Meeting Mode " & fLive)
+            Assert.AreEqual(oView.ClientSize.Width, oView.Columns.Cast(Of DataGridViewColumn).Where(Function(c) c.Visible).Sum(Function(c) c.Width), 4, "The columns fill the grid.")
+        Next
+        Main.App.OpenResolutionList(0)
+        Dim oList = ClientSession.OpenedForm(Of frmResolutionList)()
+        ClientSession.DoEvents()
+        Dim oColumns = oList.gridMain.Controls.OfType(Of DataGridView).Single.Columns
+        Assert.LessOrEqual(oColumns("ResolutionNumFormatted").Width, 110)
+        Assert.Less(oColumns("ResolutionNumFormatted").Width, oColumns("ResolutionStatusID").Width, "Doc # (85) is narrower than Status (127).")
+    End Sub
+
+    ''' <summary>
     ''' The Time Dimensions' other ticks: Live Meeting Mode ticked with no recording running is refused (its message) and unticked;
     ''' Show Dates (the grid's menu) shows the starts with their dates; Time Dimensions unticked closes the grid.
     ''' </summary>
