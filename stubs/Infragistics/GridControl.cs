@@ -422,7 +422,7 @@ namespace Infragistics.Win.UltraWinGrid
                     var dc = View.Columns[c.Key];
                     if (dc == null)
                     {
-                        dc = c.DataType == typeof(bool) && c.IsBound ? new DataGridViewCheckBoxColumn() : c.Style == ColumnStyle.Button ? (DataGridViewColumn)new DataGridViewButtonColumn()
+                        dc = c.DataType == typeof(bool) ? new DataGridViewCheckBoxColumn() : c.Style == ColumnStyle.Button ? (DataGridViewColumn)new DataGridViewButtonColumn()
                             : typeof(Image).IsAssignableFrom(c.DataType) ? new DataGridViewImageColumn() : new DataGridViewTextBoxColumn { CellTemplate = new ValueListCell() };
                         dc.Name = c.Key;
                         if (c.IsBound) dc.DataPropertyName = c.Key;

@@ -475,6 +475,26 @@ Public Class ToolFormsTests
         StringAssert.Contains("Resident " & sKey, sText, "The sign-off sheet names the recipient.")
     End Sub
 
+    ''' <summary>Letter Factory: a letter's Selected box (the column Generate, Print and E-mail read) ticked by a click, Generate clicked makes its document.</summary>
+    <Test>
+    Public Sub LetterFactorysSelectedBoxTickedByAClickIsTheLetterGenerated()
+        Dim iFile, iMinutes As Integer
+        Dim frm = OpenLettersWithAFileLetter(Guid.NewGuid.ToString("N").Substring(0, 10), iFile, iMinutes)
+        Dim sDocument = Main.Data.GetSaveFilePath(M2Common.DataFileType.Letter, Main.Data.LetterGet(0, iMinutes, 0).Letter.Single.LetterID, "doc")
+        frm.Close(True)
+        ClientSession.DoEvents()
+        IO.File.Delete(sDocument) ' an earlier run's
+        Main.App.OpenLetters(iMinutes, 0)
+        frm = Main.App.Letters
+        ClientSession.DoEvents()
+        Dim oView = frm.gridLetters.Controls.OfType(Of DataGridView).Single
+        Dim oCell = oView.GetCellDisplayRectangle(oView.Columns("Selected").Index, 0, False)
+        ClientSession.ClickScreen(oView.PointToScreen(New Point(oCell.X + oCell.Width \ 2, oCell.Y + oCell.Height \ 2)), 500)
+        Dim oMessages = ClientSession.AnswerMessageBoxes(DialogResult.Yes) ' the vote not recorded yet: go on
+        ClientSession.ClickScreen(frm.cmdFactoryGenerate.PointToScreen(New Point(frm.cmdFactoryGenerate.Width \ 2, frm.cmdFactoryGenerate.Height \ 2)), 3000)
+        Assert.IsTrue(IO.File.Exists(sDocument), "Generate makes the ticked letter's document. " & String.Join(" | ", oMessages))
+    End Sub
+
     ''' <summary>Selecting a saved letter's node shows its settings and keeps them: Save stores the sign-off sheet still taken.</summary>
     <Test>
     Public Sub LetterFactoryKeepsALettersSignOffWhenItsNodeIsSelected()
