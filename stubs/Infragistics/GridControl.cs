@@ -589,11 +589,14 @@ namespace Infragistics.Win.UltraWinGrid
             if (anew) { foreach (var b in View.Controls.OfType<VScrollBar>()) b.Value = b.Minimum; ((RowsView)View).Resized(); }
         }
         internal void ApplyFilterTo(UltraGridRow r) { ApplyFilter(r); }
-        string gridSort, ownSort;
-        /// <summary>The band's sorted columns sort a DataView through its Sort; with none, the Sort the code set on the view itself is kept (or put back).</summary>
+        string gridSort, ownSort; bool sortPending;
+        /// <summary>The band's sorted columns sort a DataView through its Sort; with none, the Sort the code set on the view itself is kept (or put back).
+        /// A sort set while the add row's item is being typed sorts once that item is ended (Mono's view, the DataView's Sort set amid its new row,
+        /// showed blank rows below it and put what was typed next into that item's row).</summary>
         internal void ApplySort(UltraGridBand band)
         {
             if (band != layout.Bands[0] || View.DataSource == null) return;
+            if (sortPending = added != null || addingNew) return;
             if (list is DataView dv)
             {
                 if (dv.Sort != gridSort) ownSort = dv.Sort;
@@ -738,7 +741,7 @@ namespace Infragistics.Win.UltraWinGrid
         internal bool exitAsked;
 
         // ---- the add row (Override.AllowAddNew TemplateOnBottom or FixedAddRowOnTop: the view's new row, at the bottom either way) ----
-        object added; bool addedTyped; // the item the add row made, and whether a value was typed into it
+        object added; bool addedTyped, addingNew; // the item the add row made, whether a value was typed into it, and whether it is being made
         Point dropped = new Point(-1, -1); // the current cell of the add row's untyped item dropped as the grid's edits ended (none: -1)
         internal void AddRowEntered(bool movedBack)
         {
@@ -747,7 +750,7 @@ namespace Infragistics.Win.UltraWinGrid
             {
                 if (IsDisposed || added != null || bindingList == null || !View.AllowUserToAddRows || View.CurrentCellAddress.Y != View.NewRowIndex - (movedBack ? 1 : 0)) return;
                 int col = Math.Max(0, View.CurrentCellAddress.X);
-                added = bindingList.AddNew(); addedTyped = false;
+                addingNew = true; try { added = bindingList.AddNew(); } finally { addingNew = false; } addedTyped = false;
                 var r = rows.Items.FirstOrDefault(x => x.ListObject == added);
                 if (r != null) RaiseAfterRowInsert(r);
                 try { View.CurrentCell = View[col, AddedIndex()]; } catch { }
@@ -776,9 +779,10 @@ namespace Infragistics.Win.UltraWinGrid
             var item = added; int at = AddedIndex(); added = null;
             // (a BindingList's CancelNew goes by the index IndexOf gave its new item, found by Equals: for a lookup value another unsaved one's, IDs 0, so it removed none)
             Action<bool> end = keep => { if (item is IEditableObject eo) { if (keep) eo.EndEdit(); else eo.CancelEdit(); } else if (list is ICancelAddNew c) { if (keep) c.EndNew(at); else { c.CancelNew(at); if (IndexOfItem(item) >= 0) list.RemoveAt(IndexOfItem(item)); } } };
-            if (!addedTyped) { dropped = !amidMove && View.CurrentCellAddress.Y == at ? View.CurrentCellAddress : new Point(-1, -1); end(false); return; } // before the edits end (the binding manager, ending them, would keep it blank)
+            if (!addedTyped) { dropped = !amidMove && View.CurrentCellAddress.Y == at ? View.CurrentCellAddress : new Point(-1, -1); end(false); if (sortPending) ApplySort(layout.Bands[0]); return; } // before the edits end (the binding manager, ending them, would keep it blank)
             try { end(true); }
             catch (Exception x) { end(false); RaiseError(x.Message, x); return; }
+            if (sortPending) ApplySort(layout.Bands[0]);
             // Mono's data view tells the item added once more as it is kept, and Mono's view shows it twice: the view's rows are made anew
             // (once the view's move of its current cell is over, when amid it; else at once, before the code moves in them)
             Action anew = () => { var cur = View.CurrentCellAddress; (View.BindingContext?[list] as CurrencyManager)?.Refresh(); if (cur.Y >= 0 && cur.Y < View.RowCount && cur.X >= 0) try { View.CurrentCell = View[cur.X, cur.Y]; } catch { } };

@@ -857,6 +857,36 @@ Public Class MinutesMakerTests
         Assert.AreEqual(1, Main.Data.MinutesGet_Wizard(0, iMeeting, String.Empty, MinuteTraqService.MeetingFilter.ItemsOnly).Attendance.Select("MeetingID=" & iMeeting).Length, "The member's attendance alone is saved. " & String.Join(" | ", oBoxes) & ClientSession.Errors(oMinutes))
     End Sub
 
+    ''' <summary>
+    ''' Roll call, an empty attendance grid: a guest typed into the add row, then a second guest typed into the add row below, clicked
+    ''' (real X clicks and keys): each is a row of its own, and Save stores both.
+    ''' </summary>
+    <Test>
+    Public Sub TwoGuestsTypedIntoAnEmptyRollCallAreBothSaved()
+        Dim oBoxes = ClientSession.AnswerMessageBoxes(DialogResult.OK)
+        Dim iMeeting = EditorFormsTests.AddMeetingOfNewGroup()
+        Dim oMinutes = OpenNewMinutes(iMeeting)
+        ClientSession.ClickTool(oMinutes.tbForm, "MinutesAddRollCall")
+        ClientSession.ClickNode(oMinutes.treeMain.Nodes(0), 500)
+        Dim oView = oMinutes.gridAttendance.Controls.OfType(Of DataGridView).Single
+        Dim fnClick = Sub(iRow As Integer, sColumn As String)
+                          Dim oAt = oView.GetCellDisplayRectangle(oView.Columns(sColumn).Index, iRow, False)
+                          ClientSession.ClickScreen(oView.PointToScreen(New Point(oAt.X + oAt.Width \ 2, oAt.Y + oAt.Height \ 2)), 1000)
+                      End Sub
+        Dim fnType = Sub(sText As String) ClientSession.PressKeys(1000, sText.Select(Function(c) If(c = " "c, "space", c.ToString)).ToArray)
+        fnClick(0, "FullName")
+        fnType("ann guest")
+        fnClick(oView.RowCount - 1, "FullName")
+        fnType("bob guest")
+        fnClick(0, "Title")
+        For Each oRow In oMinutes.dsMain.Attendance
+            oRow.AttendanceStatusID = CByte(AttendanceStatus.Present)
+        Next
+        ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
+        Dim aSaved = Main.Data.MinutesGet_Wizard(0, iMeeting, String.Empty, MinuteTraqService.MeetingFilter.ItemsOnly).Attendance.Select("MeetingID=" & iMeeting).Cast(Of DB_1_0.AttendanceRow).Select(Function(r) r.FullName).ToArray
+        CollectionAssert.AreEquivalent({"ann guest", "bob guest"}, aSaved, String.Join(" | ", oBoxes))
+    End Sub
+
     ''' <summary>A vote result that numbers the files of the type given (and asks for the vote); gives its ID.</summary>
     Private Shared Function NumberingVoteResult(iType As Short) As Integer
         Dim ds As New M2Common.DB
