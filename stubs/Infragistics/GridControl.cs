@@ -31,6 +31,7 @@ namespace Infragistics.Win.UltraWinGrid
         /// binding manager to refuse the row at that position (the real grid hides every row its filters leave out).</summary>
         internal bool Unbound;
         internal void Resized() { OnResize(EventArgs.Empty); }
+        protected override void OnResize(EventArgs e) { base.OnResize(e); (Parent as UltraGridBase)?.CapWidths(); }
         /// <summary>Ctrl+click on a row: Mono's view, moving its binding manager to the row clicked, selects that row alone (its handler of the move
         /// sees no Ctrl), which the click then toggles off; the rows selected before stay selected and the one clicked is toggled (in a single-select
         /// grid it stays selected, as the real grid keeps it: a drag from it carried no row). A press gives the view the keyboard: after a dialog
@@ -424,7 +425,7 @@ namespace Infragistics.Win.UltraWinGrid
                     var dc = View.Columns[c.Key];
                     if (dc == null)
                     {
-                        dc = c.DataType == typeof(bool) && c.IsBound ? new DataGridViewCheckBoxColumn() : c.Style == ColumnStyle.Button ? (DataGridViewColumn)new DataGridViewButtonColumn()
+                        dc = c.DataType == typeof(bool) ? new DataGridViewCheckBoxColumn() : c.Style == ColumnStyle.Button ? (DataGridViewColumn)new DataGridViewButtonColumn()
                             : typeof(Image).IsAssignableFrom(c.DataType) ? new DataGridViewImageColumn() : new DataGridViewTextBoxColumn { CellTemplate = new ValueListCell() };
                         dc.Name = c.Key;
                         if (c.IsBound) dc.DataPropertyName = c.Key;
@@ -442,6 +443,7 @@ namespace Infragistics.Win.UltraWinGrid
                 View.ResumeLayout();
             }
             finally { configuring = false; }
+            CapWidths(); // the view's fill columns share its width anew (a column set to its designer width as the view was made anew kept it)
             ApplyAllRowVisibility();
         }
         void ApplyColumnTo(UltraGridColumn c, DataGridViewColumn dc)
@@ -456,11 +458,31 @@ namespace Infragistics.Win.UltraWinGrid
             dc.ReadOnly = c.CellActivation != Activation.AllowEdit || !c.IsBound && c.Style == ColumnStyle.Button;
             dc.DefaultCellStyle.Format = c.Format;
             dc.SortMode = DataGridViewColumnSortMode.Automatic;
-            // ResizeAllColumns: the shown columns take the grid's width, none past its MaxWidth
-            dc.AutoSizeMode = layout.AutoFitStyle != AutoFitStyle.ResizeAllColumns ? DataGridViewAutoSizeColumnMode.NotSet : c.MaxWidth > 0 ? DataGridViewAutoSizeColumnMode.None : DataGridViewAutoSizeColumnMode.Fill;
+            // ResizeAllColumns: the shown columns share the grid's width by their widths, none past its MaxWidth (CapWidths)
+            dc.AutoSizeMode = layout.AutoFitStyle != AutoFitStyle.ResizeAllColumns ? DataGridViewAutoSizeColumnMode.NotSet : c.MaxWidth > 0 && c.MaxWidth <= dc.MinimumWidth ? DataGridViewAutoSizeColumnMode.None : DataGridViewAutoSizeColumnMode.Fill;
             if (dc.AutoSizeMode == DataGridViewAutoSizeColumnMode.None) dc.Width = Math.Max(c.MaxWidth, dc.MinimumWidth);
             if (dc.AutoSizeMode == DataGridViewAutoSizeColumnMode.Fill && c.Width > 0) dc.FillWeight = c.Width;
             if (c.HasCellAppearance()) c.CellAppearance.ApplyTo(dc.DefaultCellStyle);
+        }
+        bool capping;
+        /// <summary>ResizeAllColumns: a column whose share of the grid's width is past its MaxWidth is held at its MaxWidth and the others
+        /// share the rest, as the real grid keeps each column within its MaxWidth (the view's fill columns have none).</summary>
+        internal void CapWidths()
+        {
+            if (capping || layout.AutoFitStyle != AutoFitStyle.ResizeAllColumns) return;
+            capping = true;
+            try
+            {
+                var capped = View.Columns.Cast<DataGridViewColumn>().Select(dc => Tuple.Create(dc, ColumnFor(dc))).Where(x => x.Item2 != null && x.Item2.MaxWidth > x.Item1.MinimumWidth).ToList();
+                foreach (var x in capped) x.Item1.AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill;
+                ((RowsView)View).Resized();
+                for (var over = capped; over.Count > 0; ((RowsView)View).Resized())
+                {
+                    over = capped.Where(x => x.Item1.Visible && x.Item1.AutoSizeMode == DataGridViewAutoSizeColumnMode.Fill && x.Item1.Width > x.Item2.MaxWidth).ToList();
+                    foreach (var x in over) { x.Item1.AutoSizeMode = DataGridViewAutoSizeColumnMode.None; x.Item1.Width = x.Item2.MaxWidth; }
+                }
+            }
+            finally { capping = false; }
         }
         internal void ApplyColumn(UltraGridColumn c)
         {
@@ -470,6 +492,7 @@ namespace Infragistics.Win.UltraWinGrid
             if (dc == null || dc.Visible == c.Hidden) { ConfigureView(); return; }
             ApplyColumnTo(c, dc);
             FitHeaders();
+            CapWidths();
         }
         /// <summary>WrapHeaderText: the header row holds every line of the shown captions, at least the view's 20 (Mono's view never
         /// sizes it itself; a caption's PreferredSize is its text alone, the header's borders left out).</summary>
@@ -569,11 +592,14 @@ namespace Infragistics.Win.UltraWinGrid
             if (anew) { foreach (var b in View.Controls.OfType<VScrollBar>()) b.Value = b.Minimum; ((RowsView)View).Resized(); }
         }
         internal void ApplyFilterTo(UltraGridRow r) { ApplyFilter(r); }
-        string gridSort, ownSort;
-        /// <summary>The band's sorted columns sort a DataView through its Sort; with none, the Sort the code set on the view itself is kept (or put back).</summary>
+        string gridSort, ownSort; bool sortPending;
+        /// <summary>The band's sorted columns sort a DataView through its Sort; with none, the Sort the code set on the view itself is kept (or put back).
+        /// A sort set while the add row's item is being typed sorts once that item is ended (Mono's view, the DataView's Sort set amid its new row,
+        /// showed blank rows below it and put what was typed next into that item's row).</summary>
         internal void ApplySort(UltraGridBand band)
         {
             if (band != layout.Bands[0] || View.DataSource == null) return;
+            if (sortPending = added != null || addingNew) return;
             if (list is DataView dv)
             {
                 if (dv.Sort != gridSort) ownSort = dv.Sort;
@@ -723,7 +749,7 @@ namespace Infragistics.Win.UltraWinGrid
         internal bool exitAsked;
 
         // ---- the add row (Override.AllowAddNew TemplateOnBottom or FixedAddRowOnTop: the view's new row, at the bottom either way) ----
-        object added; bool addedTyped; // the item the add row made, and whether a value was typed into it
+        object added; bool addedTyped, addingNew; // the item the add row made, whether a value was typed into it, and whether it is being made
         Point dropped = new Point(-1, -1); // the current cell of the add row's untyped item dropped as the grid's edits ended (none: -1)
         internal void AddRowEntered(bool movedBack)
         {
@@ -732,7 +758,7 @@ namespace Infragistics.Win.UltraWinGrid
             {
                 if (IsDisposed || added != null || bindingList == null || !View.AllowUserToAddRows || View.CurrentCellAddress.Y != View.NewRowIndex - (movedBack ? 1 : 0)) return;
                 int col = Math.Max(0, View.CurrentCellAddress.X);
-                added = bindingList.AddNew(); addedTyped = false;
+                addingNew = true; try { added = bindingList.AddNew(); } finally { addingNew = false; } addedTyped = false;
                 var r = rows.Items.FirstOrDefault(x => x.ListObject == added);
                 if (r != null) RaiseAfterRowInsert(r);
                 try { View.CurrentCell = View[col, AddedIndex()]; } catch { }
@@ -761,9 +787,10 @@ namespace Infragistics.Win.UltraWinGrid
             var item = added; int at = AddedIndex(); added = null;
             // (a BindingList's CancelNew goes by the index IndexOf gave its new item, found by Equals: for a lookup value another unsaved one's, IDs 0, so it removed none)
             Action<bool> end = keep => { if (item is IEditableObject eo) { if (keep) eo.EndEdit(); else eo.CancelEdit(); } else if (list is ICancelAddNew c) { if (keep) c.EndNew(at); else { c.CancelNew(at); if (IndexOfItem(item) >= 0) list.RemoveAt(IndexOfItem(item)); } } };
-            if (!addedTyped) { dropped = !amidMove && View.CurrentCellAddress.Y == at ? View.CurrentCellAddress : new Point(-1, -1); end(false); return; } // before the edits end (the binding manager, ending them, would keep it blank)
+            if (!addedTyped) { dropped = !amidMove && View.CurrentCellAddress.Y == at ? View.CurrentCellAddress : new Point(-1, -1); end(false); if (sortPending) ApplySort(layout.Bands[0]); return; } // before the edits end (the binding manager, ending them, would keep it blank)
             try { end(true); }
             catch (Exception x) { end(false); RaiseError(x.Message, x); return; }
+            if (sortPending) ApplySort(layout.Bands[0]);
             // Mono's data view tells the item added once more as it is kept, and Mono's view shows it twice: the view's rows are made anew
             // (once the view's move of its current cell is over, when amid it; else at once, before the code moves in them)
             Action anew = () => { var cur = View.CurrentCellAddress; (View.BindingContext?[list] as CurrencyManager)?.Refresh(); if (cur.Y >= 0 && cur.Y < View.RowCount && cur.X >= 0) try { View.CurrentCell = View[cur.X, cur.Y]; } catch { } };

@@ -437,6 +437,33 @@ Public Class MinutesMakerTests
     End Sub
 
     ''' <summary>
+    ''' Grids whose columns share the grid's width (ResizeAllColumns): the Time grid's Timestamp column shown as Live Meeting Mode shows it
+    ''' (TimeGridHelper.RefreshLiveModeOptions) and hidden again leaves Item Title across the rest of the grid; Search > Resolutions opens
+    ''' with its columns sized by their widths, each within its MaxWidth (Doc #, 85 and at most 110, narrower than Status, 127).
+    ''' </summary>
+    <Test>
+    Public Sub ColumnsSharingTheGridsWidthKeepTheirShareWithinTheirMaxWidth()
+        Dim oMinutes = OpenNewMinutes()
+        ClientSession.ClickTool(oMinutes.tbForm, "MinutesAddStatement")
+        ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
+        ClientSession.ClickTool(oMinutes, oMinutes.tbForm, "MinutesTimeMode")
+        Dim oView = oMinutes.gridTime.Controls.OfType(Of DataGridView).Single
+        For Each fLive In {True, False}
+            oMinutes.gridTime.DisplayLayout.Bands(0).Columns("Timestamp").Hidden = Not fLive
+            ClientSession.DoEvents()
+            Assert.AreEqual(fLive, oView.Columns("Timestamp").Visible)
+            Assert.GreaterOrEqual(oView.Columns("Title").Width, oView.Rows(0).Cells("Title").PreferredSize.Width, "Item Title holds the item's title, Live Meeting Mode " & fLive)
+            Assert.AreEqual(oView.ClientSize.Width, oView.Columns.Cast(Of DataGridViewColumn).Where(Function(c) c.Visible).Sum(Function(c) c.Width), 4, "The columns fill the grid.")
+        Next
+        Main.App.OpenResolutionList(0)
+        Dim oList = ClientSession.OpenedForm(Of frmResolutionList)()
+        ClientSession.DoEvents()
+        Dim oColumns = oList.gridMain.Controls.OfType(Of DataGridView).Single.Columns
+        Assert.LessOrEqual(oColumns("ResolutionNumFormatted").Width, 110)
+        Assert.Less(oColumns("ResolutionNumFormatted").Width, oColumns("ResolutionStatusID").Width, "Doc # (85) is narrower than Status (127).")
+    End Sub
+
+    ''' <summary>
     ''' The Time Dimensions' other ticks: Live Meeting Mode ticked with no recording running is refused (its message) and unticked;
     ''' Show Dates (the grid's menu) shows the starts with their dates; Time Dimensions unticked closes the grid.
     ''' </summary>
@@ -891,6 +918,36 @@ Public Class MinutesMakerTests
         ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
 
         Assert.AreEqual(1, Main.Data.MinutesGet_Wizard(0, iMeeting, String.Empty, MinuteTraqService.MeetingFilter.ItemsOnly).Attendance.Select("MeetingID=" & iMeeting).Length, "The member's attendance alone is saved. " & String.Join(" | ", oBoxes) & ClientSession.Errors(oMinutes))
+    End Sub
+
+    ''' <summary>
+    ''' Roll call, an empty attendance grid: a guest typed into the add row, then a second guest typed into the add row below, clicked
+    ''' (real X clicks and keys): each is a row of its own, and Save stores both.
+    ''' </summary>
+    <Test>
+    Public Sub TwoGuestsTypedIntoAnEmptyRollCallAreBothSaved()
+        Dim oBoxes = ClientSession.AnswerMessageBoxes(DialogResult.OK)
+        Dim iMeeting = EditorFormsTests.AddMeetingOfNewGroup()
+        Dim oMinutes = OpenNewMinutes(iMeeting)
+        ClientSession.ClickTool(oMinutes.tbForm, "MinutesAddRollCall")
+        ClientSession.ClickNode(oMinutes.treeMain.Nodes(0), 500)
+        Dim oView = oMinutes.gridAttendance.Controls.OfType(Of DataGridView).Single
+        Dim fnClick = Sub(iRow As Integer, sColumn As String)
+                          Dim oAt = oView.GetCellDisplayRectangle(oView.Columns(sColumn).Index, iRow, False)
+                          ClientSession.ClickScreen(oView.PointToScreen(New Point(oAt.X + oAt.Width \ 2, oAt.Y + oAt.Height \ 2)), 1000)
+                      End Sub
+        Dim fnType = Sub(sText As String) ClientSession.PressKeys(1000, sText.Select(Function(c) If(c = " "c, "space", c.ToString)).ToArray)
+        fnClick(0, "FullName")
+        fnType("ann guest")
+        fnClick(oView.RowCount - 1, "FullName")
+        fnType("bob guest")
+        fnClick(0, "Title")
+        For Each oRow In oMinutes.dsMain.Attendance
+            oRow.AttendanceStatusID = CByte(AttendanceStatus.Present)
+        Next
+        ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
+        Dim aSaved = Main.Data.MinutesGet_Wizard(0, iMeeting, String.Empty, MinuteTraqService.MeetingFilter.ItemsOnly).Attendance.Select("MeetingID=" & iMeeting).Cast(Of DB_1_0.AttendanceRow).Select(Function(r) r.FullName).ToArray
+        CollectionAssert.AreEquivalent({"ann guest", "bob guest"}, aSaved, String.Join(" | ", oBoxes))
     End Sub
 
     ''' <summary>A vote result that numbers the files of the type given (and asks for the vote); gives its ID.</summary>
