@@ -99,6 +99,8 @@ namespace Infragistics.Win.UltraWinTree
         public Override Override { get { if (ovr == null) { ovr = new Override(); ovr.NodeAppearance.Changed += (s, e) => ApplyAppearance(); ovr.Changed += (s, e) => (TreeView as UltraTree)?.Relayout(); } return ovr; } }
         /// <summary>Whether its text is drawn wrapped (Multiline, within MaxLabelWidth).</summary>
         internal bool Wraps { get { return ovr != null && ovr.Multiline == DefaultableBoolean.True && ovr.MaxLabelWidth > 0; } }
+        /// <summary>The width its text wraps at from where it begins (Bounds, where it is drawn): MaxLabelWidth, within what its tree's view leaves beside a vertical scroll bar (Mono's bar lies over the view).</summary>
+        internal int WrapWidth { get { var t = TreeView; return t == null ? ovr.MaxLabelWidth : Math.Max(1, Math.Min(ovr.MaxLabelWidth, t.ClientSize.Width - SystemInformation.VerticalScrollBarWidth - base.Bounds.X)); } }
         void ApplyAppearance()
         {
             var a = ovr.NodeAppearance;
@@ -137,8 +139,8 @@ namespace Infragistics.Win.UltraWinTree
             get { var t = TreeView as UltraTree; return t != null && t.SelectedNodes.Contains(this); }
             set { var t = TreeView as UltraTree; if (t == null) return; if (!value) t.UnselectNode(this); else if (!Selected) t.SelectNode(this, true); }
         }
-        /// <summary>Its text's place: a wrapped text is at most MaxLabelWidth wide.</summary>
-        public new Rectangle Bounds { get { var b = base.Bounds; if (Wraps) b.Width = Math.Min(b.Width, ovr.MaxLabelWidth); return b; } }
+        /// <summary>Its text's place: a wrapped text is at most WrapWidth wide.</summary>
+        public new Rectangle Bounds { get { var b = base.Bounds; if (Wraps) b.Width = Math.Min(b.Width, WrapWidth); return b; } }
         /// <summary>Removes the node as Nodes.Clear does: no other node is selected meanwhile, and it leaves SelectedNodes.</summary>
         public new void Remove() { var t = TreeView as UltraTree; if (t == null) base.Remove(); else t.RemoveNodes(base.Remove); }
         public void BringIntoView() { EnsureVisible(); }
@@ -401,23 +403,25 @@ namespace Infragistics.Win.UltraWinTree
         internal void Relayout() { if (relayout) return; relayout = true; if (IsHandleCreated) BeginInvoke((Action)LayOutRows); }
         protected override void OnHandleCreated(EventArgs e) { base.OnHandleCreated(e); if (relayout) LayOutRows(); }
         static IEnumerable<UltraTreeNode> AllNodes(TreeNodeCollection nodes) { foreach (TreeNode n in nodes) { if (n is UltraTreeNode u) yield return u; foreach (var c in AllNodes(n.Nodes)) yield return c; } }
-        /// <summary>While a node wraps, the tree draws the nodes' text itself, and its rows (TreeView's rows are of one height) take the height of the tallest wrapped text.</summary>
+        static readonly System.Reflection.MethodInfo updateScrollBars = typeof(TreeView).GetMethod("UpdateScrollBars", System.Reflection.BindingFlags.Instance | System.Reflection.BindingFlags.NonPublic);
+        /// <summary>While a node wraps, the tree draws the nodes' text itself, and its rows (TreeView's rows are of one height) take the height of the tallest wrapped text;
+        /// its scroll bar is set anew for them (Mono's ItemHeight only repaints: no bar showed for rows past the view, and Down selected nodes there unseen).</summary>
         void LayOutRows()
         {
             relayout = false;
             if (IsDisposed) return;
             if (plainHeight == 0) plainHeight = ItemHeight;
-            int h = AllNodes(base.Nodes).Where(n => n.Wraps).Select(n => TextRenderer.MeasureText(n.Text, n.NodeFont ?? Font, new Size(n.Override.MaxLabelWidth, int.MaxValue), TextFormatFlags.WordBreak).Height + 2).DefaultIfEmpty(0).Max();
+            int h = AllNodes(base.Nodes).Where(n => n.Wraps).Select(n => TextRenderer.MeasureText(n.Text, n.NodeFont ?? Font, new Size(n.WrapWidth, int.MaxValue), TextFormatFlags.WordBreak).Height + 2).DefaultIfEmpty(0).Max();
             var mode = h > 0 ? TreeViewDrawMode.OwnerDrawText : TreeViewDrawMode.Normal;
             if (DrawMode != mode) DrawMode = mode;
-            if (ItemHeight != Math.Max(plainHeight, h)) ItemHeight = Math.Max(plainHeight, h);
+            if (ItemHeight != Math.Max(plainHeight, h)) { ItemHeight = Math.Max(plainHeight, h); updateScrollBars.Invoke(this, new object[] { false }); }
         }
         protected override void OnDrawNode(DrawTreeNodeEventArgs e)
         {
             base.OnDrawNode(e);
             var n = e.Node as UltraTreeNode;
             if (n == null) return;
-            var r = n.Wraps ? new Rectangle(e.Bounds.X, e.Bounds.Y, n.Override.MaxLabelWidth, e.Bounds.Height) : e.Bounds;
+            var r = n.Wraps ? new Rectangle(n.Bounds.X, e.Bounds.Y, n.WrapWidth, e.Bounds.Height) : e.Bounds;
             using (var b = new SolidBrush(n.BackColor.IsEmpty ? BackColor : n.BackColor)) e.Graphics.FillRectangle(b, r);
             TextRenderer.DrawText(e.Graphics, n.Text, n.NodeFont ?? Font, r, n.ForeColor.IsEmpty ? ForeColor : n.ForeColor, TextFormatFlags.VerticalCenter | TextFormatFlags.NoPrefix | (n.Wraps ? TextFormatFlags.WordBreak : TextFormatFlags.SingleLine));
         }

@@ -768,4 +768,27 @@ Public Class AgendaWizardTests
         Assert.AreEqual(5, frm.treeMain.Nodes.Count, "Delete asks again, and Return removes the node.")
     End Sub
 
+    ''' <summary>
+    ''' An outline longer than the tree with View > Wrap Titles (real X input: the first node clicked, then Down to the last): each
+    ''' node Down moves to is scrolled into the view, its wrapped text whole beside the scroll bar.
+    ''' </summary>
+    <Test>
+    Public Sub DownThroughALongWrappedOutlineShowsEachItemWhole()
+        Dim iMeeting = ClientSession.AddMeeting(UniqueDay())
+        ClientSession.AddAgendaOfSections(iMeeting, Enumerable.Range(1, 12).Select(Function(i) "Report " & i & " of the committees on the works and the budget of the coming year").ToArray())
+        ClientSession.StartMessageWatch()
+        Main.App.OpenAgenda(0, iMeeting)
+        Dim frm As frmAgenda = Main.App.Agenda
+        ClientSession.DoEvents()
+        ClientSession.ClickMenu(frm, "View", "Wrap Titles")
+        Dim oFirst = frm.treeMain.Nodes(0)
+        ClientSession.ClickScreen(frm.treeMain.PointToScreen(New Point(oFirst.Bounds.X + oFirst.Bounds.Width \ 2, oFirst.Bounds.Y + oFirst.Bounds.Height \ 2)), 500)
+        Dim oView = New Rectangle(0, 0, frm.treeMain.ClientSize.Width - SystemInformation.VerticalScrollBarWidth, frm.treeMain.ClientSize.Height)
+        For Each oNode As Infragistics.Win.UltraWinTree.UltraTreeNode In frm.treeMain.Nodes
+            If oNode.Index > 0 Then ClientSession.PressKeys(300, "Down")
+            Assert.AreSame(oNode, frm.treeMain.ActiveNode)
+            Assert.IsTrue(oView.Contains(oNode.Bounds), oNode.Text & " " & oNode.Bounds.ToString() & " lies in the view " & oView.ToString())
+        Next
+    End Sub
+
 End Class
