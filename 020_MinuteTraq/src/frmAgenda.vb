@@ -227,12 +227,12 @@ Partial Public Class frmAgenda
     'Implement IFormWithOutline
     Private Function AddNewItem(type As Enums.MinutesItemType) As IOutlineItem Implements IFormWithOutline.AddNewItem
         Dim row As M2Common.DB_1_0.AgendaItemRow = AddNewItem(type, False)
-        ' When the overload returns no row, a CustomSection row stands in for the section. The
-        ' outline is then refreshed so the new row appears.
+        ' When the overload returns no row (a speaker's item), a Speaker row is added, as the
+        ' Minutes Maker adds one. The outline is then refreshed so the new row appears.
         If row Is Nothing Then
-            'add a custom item to represent the section
+            'add a speaker item
             row = dsMain.AgendaItem.NewAgendaItemRow()
-            row.MinutesItemTypeID = Util.ToByte(Enums.MinutesItemType.CustomSection)
+            row.MinutesItemTypeID = Util.ToByte(Enums.MinutesItemType.Speaker)
             dsMain.AgendaItem.AddAgendaItemRow(row)
             GetTreeOutlineItems.ForceRefresh()
         End If

@@ -302,6 +302,25 @@ Public Class AgendaWizardTests
         Next
     End Sub
 
+    ''' <summary>A speaker signed up as the kiosk signs up, put into the speakers' section by Auto Fill All (the agency's autofill By Default Section): Generate builds the agenda, which holds the speaker.</summary>
+    <Test>
+    Public Sub GenerateBuildsTheAgendaHoldingTheSpeakersThatAutoFillPutIn()
+        Dim iMeeting = ClientSession.AddMeeting(UniqueDay())
+        Dim oSignup As New ElteVia.PresentationModels.SpeakerSignupModels.SpeakerSignupCreateModel With {.Meeting = New MinuteTraqMisc.LookupModels.Lookup(iMeeting)}
+        oSignup.ContactInfo.Name = ClientSession.UniqueName("Speaker")
+        Assert.IsTrue(New ElteVia.RemoteClient.SpeakerSignupPresentationServiceRemote(M2Common.Main.Master.ConnectionInfo, ClientLocalFileHelper.Instance, Function() Main.Data.Connected).SignupToSpeak(oSignup).Success)
+        Dim frm = NewAgendaWithItems(iMeeting)
+        ClientSession.ClickTool(frm.tbForm, "AgendaAddSpeaker")
+        MinutesMakerTests.ClickContextMenu(frm.gridSpeakers, "Auto Fill All")
+        ClientSession.ClickTool(frm.tbForm, "FileSave")
+        Dim oMessages = ClientSession.AnswerMessageBoxes(DialogResult.OK)
+        ClientSession.OnShown(Of frmGenerateParameters)(Sub(f) f.cmdOK.PerformClick())
+        ClientSession.ClickTool(frm.tbForm, "AgendaGenerate")
+        ClientSession.ClickTool(frm.tbForm, "FileSave")
+        StringAssert.StartsWith("Agenda Generated", oMessages.Single())
+        StringAssert.Contains(oSignup.ContactInfo.Name, StoredAgendaText(frm.dsMain.Agenda.Single().AgendaID))
+    End Sub
+
     ''' <summary>A meeting at a location saved in its window with only a name generates its minutes and its agenda.</summary>
     <Test>
     Public Sub AMeetingAtALocationWithOnlyANameGeneratesItsMinutesAndAgenda()
