@@ -69,6 +69,27 @@ Partial Public Class frmMinutes
         DeleteSelectedNodes(True)
     End Sub
 
+    Private Sub treeMain_BeforeLabelEdit(ByVal sender As Object, ByVal e As CancelableNodeEventArgs) Handles treeMain.BeforeLabelEdit
+        ' As the wizard's: the outline number is taken off, so that only the title is edited.
+        Dim oItem As IOutlineItem = GetMinutesItem(e.TreeNode)
+        e.TreeNode.Text = MTUtil.RemoveOutlineTitleSeparator(e.TreeNode.Text, (oItem IsNot Nothing AndAlso Not oItem.DoNotNumber))
+    End Sub
+
+    Private Sub treeMain_AfterLabelEdit(ByVal sender As Object, ByVal e As NodeEventArgs) Handles treeMain.AfterLabelEdit
+        ' As the wizard's: the edited text is the item's title (a file's as its editor's Title keeps it, a speaker's through
+        ' the speaker handler); the editor's Title then shows it, so that its save keeps it.
+        Dim oItem As IOutlineItem = GetMinutesItem(e.TreeNode)
+        Select Case oItem.ItemType
+            Case MinuteTraqMisc.Enums.MinutesItemType.Resolution
+                ResolutionUpdateTitle(e.TreeNode.Text, AgendaItemWrapperUtil.AsMinutesItem(oItem))
+            Case MinuteTraqMisc.Enums.MinutesItemType.Speaker, MinuteTraqMisc.Enums.MinutesItemType.PublicSpeaker
+                mSpeakerSignupTreeHandler.HandleLabelEdit(oItem, e.TreeNode.Text)
+            Case Else
+                oItem.OverrideTitle = e.TreeNode.Text
+        End Select
+        UpdateTreeItem(AgendaItemWrapperUtil.AsMinutesItem(oItem))
+    End Sub
+
     ' Rows dragged from the side grids (their SelectionDrag) go into the section they are dropped on, above or below the
     ' node they are dropped beside, or at the end on the empty space; a speaker's item, or a speaker sign-up's node (of no
     ' item), takes none.

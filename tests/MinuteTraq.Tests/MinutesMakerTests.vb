@@ -728,6 +728,18 @@ Public Class MinutesMakerTests
         Assert.IsTrue(aSaved.Single(Function(i) i.Title = "Motion (moved to New Section)").IsParentItemIDNull, "Its placeholder is saved at the top level.")
     End Sub
 
+    ''' <summary>An item renamed by the outline's menu (Rename, the title typed, Return): the editor shows the new title and the save stores it.</summary>
+    <Test>
+    Public Sub AnItemRenamedInTheOutlineKeepsTheTitleTyped()
+        Dim oMinutes = OpenNewMinutes()
+        ClientSession.ClickTool(oMinutes.tbForm, "MinutesAddStatement")
+        ClickContextMenu(oMinutes.treeMain, "Rename")
+        ClientSession.PressKeys(500, "b", "u", "d", "g", "e", "t", "Return")
+        Assert.AreEqual("budget", oMinutes.txtTitle.Text)
+        ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
+        Assert.AreEqual("budget", Main.Data.MinutesGet(0, oMinutes.dsMain.Minutes.Single().MeetingID).MinutesItem(0).Title)
+    End Sub
+
     <Test>
     Public Sub TheOutlinesContextMenuOpensAndItsToolsRunOnTheSelectedItem()
         Dim oMinutes = OpenNewMinutes()
