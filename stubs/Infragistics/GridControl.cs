@@ -142,6 +142,7 @@ namespace Infragistics.Win.UltraWinGrid
                 if (g.RaiseBeforeExitEditMode()) throw new OperationCanceledException();
                 s = DataGridView.EditingControl?.Text ?? s; d = ((IValueList)c.ValueList).GetValue(s, ref i);
             }
+            if ("".Equals(d) && c.DataType != typeof(string)) d = DataGridView.Rows[RowIndex].DataBoundItem is DataRowView ? (object)DBNull.Value : null; // an item valued "" ("-") in a column of another type: empty
             var t = c == null ? TypeCode.Empty : Type.GetTypeCode(c.DataType);
             if (i < 0 && (t >= TypeCode.SByte && t <= TypeCode.Decimal && c.IsUnbound || s == "" && c?.ValueList != null)) return s == "" ? DBNull.Value : TypeDescriptor.GetConverter(c.DataType).ConvertFromString(s);
             return i >= 0 ? d : base.ParseFormattedValue(formattedValue, cellStyle, formattedValueTypeConverter, valueTypeConverter);
@@ -425,7 +426,7 @@ namespace Infragistics.Win.UltraWinGrid
                     var dc = View.Columns[c.Key];
                     if (dc == null)
                     {
-                        dc = c.DataType == typeof(bool) ? new DataGridViewCheckBoxColumn() : c.Style == ColumnStyle.Button ? (DataGridViewColumn)new DataGridViewButtonColumn()
+                        dc = c.DataType == typeof(bool) && c.ValueList == null ? new DataGridViewCheckBoxColumn() : c.Style == ColumnStyle.Button ? (DataGridViewColumn)new DataGridViewButtonColumn()
                             : typeof(Image).IsAssignableFrom(c.DataType) ? new DataGridViewImageColumn() : new DataGridViewTextBoxColumn { CellTemplate = new ValueListCell() };
                         dc.Name = c.Key;
                         if (c.IsBound) dc.DataPropertyName = c.Key;

@@ -1622,4 +1622,28 @@ Public Class MinutesMakerTests
         CollectionAssert.IsSupersetOf(ClickContextMenu(oMinutes.gridSpeakers, Nothing), {"Edit Speaker", "Delete Public Speaker"})
     End Sub
 
+    ''' <summary>A speaker's item's Position, clicked and edited, offers its list (-, Against, For); For, then - (no position), picked from the drop-down by clicks, is what Save stores.</summary>
+    <Test>
+    Public Sub ASpeakersItemsPositionIsPickedFromItsListAndSaved()
+        Dim oMinutes = MinutesWithASignedUpSpeaker()
+        Dim iMeeting = oMinutes.dsMain.Minutes.Single().MeetingID
+        oMinutes.WindowState = FormWindowState.Maximized ' the item's Position in the main window, however many windows opened before it
+        oMinutes.tabDetails.Tabs("Speakers").Selected = True
+        Dim oService As New ElteVia.RemoteClient.SpeakerSignupPresentationServiceRemote(M2Common.Main.Master.ConnectionInfo, ClientLocalFileHelper.Instance, Function() Main.Data.Connected)
+        For Each oPick In {(2, CType(True, Boolean?)), (0, CType(Nothing, Boolean?))}
+            ClientSession.DoEvents()
+            Dim oView = oMinutes.gridSpeakers.Controls.OfType(Of DataGridView).Single.Controls.OfType(Of Infragistics.Win.UltraWinGrid.UltraGrid).Single(Function(g) g.Visible).Controls.OfType(Of DataGridView).Single
+            Dim oCell = oView.GetCellDisplayRectangle(oView.Columns("Position").Index, 0, False)
+            ClientSession.ClickScreen(oView.PointToScreen(New Point(oCell.X + oCell.Width \ 2, oCell.Y + oCell.Height \ 2)), 500)
+            ClientSession.ClickTool(oMinutes.tbForm, "SpeakerSignupEdit")
+            Assert.IsInstanceOf(Of ComboBox)(oView.EditingControl, "Position is edited in a drop-down.")
+            Dim oCombo = DirectCast(oView.EditingControl, ComboBox)
+            CollectionAssert.AreEqual({"-", "Against", "For"}, oCombo.Items)
+            ClientSession.ClickScreen(oCombo.PointToScreen(New Point(oCombo.Width - 8, oCombo.Height \ 2)), 500)
+            ClientSession.ClickScreen(oCombo.PointToScreen(New Point(20, oCombo.Height + oCombo.ItemHeight * (2 * oPick.Item1 + 1) \ 2)), 500)
+            ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
+            Assert.AreEqual(oPick.Item2, oService.GetSpeakers(iMeeting).Single().Items.Single().Details.SpeakerApproves, oCombo.Items(oPick.Item1).ToString())
+        Next
+    End Sub
+
 End Class
