@@ -149,6 +149,15 @@ namespace Infragistics.Win.UltraWinGrid
         }
     }
 
+    /// <summary>A check box cell: in an unbound column its value is the row's value of the column, which the code sets too (Mono's view draws a box
+    /// from its cell's own value, which kept what it had: a value set in code was not shown, nor one kept as the view's rows were made anew).</summary>
+    class CheckCell : DataGridViewCheckBoxCell
+    {
+        UltraGridCell Cell(int i) { var g = DataGridView?.Parent as UltraGridBase; var r = g?.RowForViewIndex(i); var c = g?.ColumnFor(OwningColumn); return r == null || c == null || !c.IsUnbound ? null : r.Cells[c]; }
+        protected override object GetValue(int rowIndex) { var c = Cell(rowIndex); return c == null ? base.GetValue(rowIndex) : c.Value; }
+        protected override bool SetValue(int rowIndex, object value) { var c = Cell(rowIndex); if (c != null) c.Value = value; return base.SetValue(rowIndex, value); }
+    }
+
     /// <summary>The editor of a value-list cell: a drop-down of the list's texts to pick from, into which text may be typed too. A pick is
     /// the list's selected item and raises the grid's CellListSelect; Up and Down move in the list while it is dropped down, else from the cell.</summary>
     class ValueListEditor : ComboBox, IDataGridViewEditingControl
@@ -426,7 +435,7 @@ namespace Infragistics.Win.UltraWinGrid
                     var dc = View.Columns[c.Key];
                     if (dc == null)
                     {
-                        dc = c.DataType == typeof(bool) && c.ValueList == null ? new DataGridViewCheckBoxColumn() : c.Style == ColumnStyle.Button ? (DataGridViewColumn)new DataGridViewButtonColumn()
+                        dc = c.DataType == typeof(bool) && c.ValueList == null ? new DataGridViewCheckBoxColumn { CellTemplate = new CheckCell() } : c.Style == ColumnStyle.Button ? (DataGridViewColumn)new DataGridViewButtonColumn()
                             : typeof(Image).IsAssignableFrom(c.DataType) ? new DataGridViewImageColumn() : new DataGridViewTextBoxColumn { CellTemplate = new ValueListCell() };
                         dc.Name = c.Key;
                         if (c.IsBound) dc.DataPropertyName = c.Key;

@@ -495,6 +495,19 @@ Public Class ToolFormsTests
         Assert.IsTrue(IO.File.Exists(sDocument), "Generate makes the ticked letter's document. " & String.Join(" | ", oMessages))
     End Sub
 
+    ''' <summary>Letter Factory: All Letters, To Be Printed (the letter is not to be mailed), All Letters and Clear Selection clicked, the letter's Selected box shows what each selects (the view's cell, whose value its box draws).</summary>
+    <Test>
+    Public Sub LetterFactorysSelectionLinksShowWhatTheySelect()
+        Dim iFile, iMinutes As Integer
+        Dim frm = OpenLettersWithAFileLetter(Guid.NewGuid.ToString("N").Substring(0, 10), iFile, iMinutes)
+        Dim oView = frm.gridLetters.Controls.OfType(Of DataGridView).Single
+        For Each oCase In {(frm.lnkSelectAll, True), (frm.lnkSelectToBePrinted, False), (frm.lnkSelectAll, True), (frm.lnkSelectNone, False)}
+            ClientSession.ClickScreen(oCase.Item1.PointToScreen(New Point(8, oCase.Item1.Height \ 2)), 500)
+            Assert.AreEqual(oCase.Item2, CBool(frm.gridLetters.Rows(0).Cells("Selected").Value), oCase.Item1.Text & " selects.")
+            Assert.AreEqual(oCase.Item2, oView("Selected", 0).Value, oCase.Item1.Text & ": the box shows it.")
+        Next
+    End Sub
+
     ''' <summary>Selecting a saved letter's node shows its settings and keeps them: Save stores the sign-off sheet still taken.</summary>
     <Test>
     Public Sub LetterFactoryKeepsALettersSignOffWhenItsNodeIsSelected()
