@@ -454,6 +454,7 @@ namespace Infragistics.Win.UltraWinGrid
             }
             finally { configuring = false; }
             CapWidths(); // the view's fill columns share its width anew (a column set to its designer width as the view was made anew kept it)
+            if (layout.AutoFitStyle == AutoFitStyle.ExtendLastColumn) ((RowsView)View).Resized(); // so does its last column, with the columns now hidden left out
             ApplyAllRowVisibility();
         }
         void ApplyColumnTo(UltraGridColumn c, DataGridViewColumn dc)
@@ -470,6 +471,8 @@ namespace Infragistics.Win.UltraWinGrid
             dc.SortMode = DataGridViewColumnSortMode.Automatic;
             // ResizeAllColumns: the shown columns share the grid's width by their widths, none past its MaxWidth (CapWidths)
             dc.AutoSizeMode = layout.AutoFitStyle != AutoFitStyle.ResizeAllColumns ? DataGridViewAutoSizeColumnMode.NotSet : c.MaxWidth > 0 && c.MaxWidth <= dc.MinimumWidth ? DataGridViewAutoSizeColumnMode.None : DataGridViewAutoSizeColumnMode.Fill;
+            // ExtendLastColumn: the last shown column takes the rest of the grid's width
+            if (layout.AutoFitStyle == AutoFitStyle.ExtendLastColumn && c == c.Band.Columns.list.Where(x => !x.Hidden).OrderBy(x => x.Header.VisiblePosition).LastOrDefault()) dc.AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill;
             if (dc.AutoSizeMode == DataGridViewAutoSizeColumnMode.None) dc.Width = Math.Max(c.MaxWidth, dc.MinimumWidth);
             if (dc.AutoSizeMode == DataGridViewAutoSizeColumnMode.Fill && c.Width > 0) dc.FillWeight = c.Width;
             if (c.HasCellAppearance()) c.CellAppearance.ApplyTo(dc.DefaultCellStyle);

@@ -206,6 +206,23 @@ Public Class KioskTests
         ClientSession.CloseOpenForms()
     End Sub
 
+    ''' <summary>The kiosk's meeting list gives Title, its last shown column, the rest of the list's width (ExtendLastColumn): each meeting's whole title is shown.</summary>
+    <Test>
+    Public Sub KiosksMeetingListShowsEachWholeTitle()
+        Dim iWidth, iWanted As Integer
+        Dim iDone = RunKiosk(
+            Function(frm) frm.gridUpcomingMeetings.Rows.Count > 0,
+            Function(frm)
+                Dim oView = frm.gridUpcomingMeetings.Controls.OfType(Of DataGridView)().First()
+                iWidth = oView.Columns("Title").Width
+                iWanted = oView.Rows.Cast(Of DataGridViewRow).Max(Function(r) r.Cells("Title").PreferredSize.Width)
+                Return True
+            End Function)
+
+        Assert.AreEqual(2, iDone, "The kiosk lists the meetings.")
+        Assert.GreaterOrEqual(iWidth, iWanted, "Title is as wide as its titles want.")
+    End Sub
+
     <Test>
     Public Sub KioskWithoutItsServerShowsItIsNotConnectedAndOffersNoMeeting()
         moRelay.Gone = True
