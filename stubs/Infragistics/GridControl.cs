@@ -142,10 +142,20 @@ namespace Infragistics.Win.UltraWinGrid
                 if (g.RaiseBeforeExitEditMode()) throw new OperationCanceledException();
                 s = DataGridView.EditingControl?.Text ?? s; d = ((IValueList)c.ValueList).GetValue(s, ref i);
             }
+            if ("".Equals(d) && c.DataType != typeof(string)) d = DataGridView.Rows[RowIndex].DataBoundItem is DataRowView ? (object)DBNull.Value : null; // an item valued "" ("-") in a column of another type: empty
             var t = c == null ? TypeCode.Empty : Type.GetTypeCode(c.DataType);
             if (i < 0 && (t >= TypeCode.SByte && t <= TypeCode.Decimal && c.IsUnbound || s == "" && c?.ValueList != null)) return s == "" ? DBNull.Value : TypeDescriptor.GetConverter(c.DataType).ConvertFromString(s);
             return i >= 0 ? d : base.ParseFormattedValue(formattedValue, cellStyle, formattedValueTypeConverter, valueTypeConverter);
         }
+    }
+
+    /// <summary>A check box cell: in an unbound column its value is the row's value of the column, which the code sets too (Mono's view draws a box
+    /// from its cell's own value, which kept what it had: a value set in code was not shown, nor one kept as the view's rows were made anew).</summary>
+    class CheckCell : DataGridViewCheckBoxCell
+    {
+        UltraGridCell Cell(int i) { var g = DataGridView?.Parent as UltraGridBase; var r = g?.RowForViewIndex(i); var c = g?.ColumnFor(OwningColumn); return r == null || c == null || !c.IsUnbound ? null : r.Cells[c]; }
+        protected override object GetValue(int rowIndex) { var c = Cell(rowIndex); return c == null ? base.GetValue(rowIndex) : c.Value; }
+        protected override bool SetValue(int rowIndex, object value) { var c = Cell(rowIndex); if (c != null) c.Value = value; return base.SetValue(rowIndex, value); }
     }
 
     /// <summary>The editor of a value-list cell: a drop-down of the list's texts to pick from, into which text may be typed too. A pick is
@@ -425,7 +435,7 @@ namespace Infragistics.Win.UltraWinGrid
                     var dc = View.Columns[c.Key];
                     if (dc == null)
                     {
-                        dc = c.DataType == typeof(bool) ? new DataGridViewCheckBoxColumn() : c.Style == ColumnStyle.Button ? (DataGridViewColumn)new DataGridViewButtonColumn()
+                        dc = c.DataType == typeof(bool) && c.ValueList == null ? new DataGridViewCheckBoxColumn { CellTemplate = new CheckCell() } : c.Style == ColumnStyle.Button ? (DataGridViewColumn)new DataGridViewButtonColumn()
                             : typeof(Image).IsAssignableFrom(c.DataType) ? new DataGridViewImageColumn() : new DataGridViewTextBoxColumn { CellTemplate = new ValueListCell() };
                         dc.Name = c.Key;
                         if (c.IsBound) dc.DataPropertyName = c.Key;
@@ -444,6 +454,7 @@ namespace Infragistics.Win.UltraWinGrid
             }
             finally { configuring = false; }
             CapWidths(); // the view's fill columns share its width anew (a column set to its designer width as the view was made anew kept it)
+            if (layout.AutoFitStyle == AutoFitStyle.ExtendLastColumn) ((RowsView)View).Resized(); // so does its last column, with the columns now hidden left out
             ApplyAllRowVisibility();
         }
         void ApplyColumnTo(UltraGridColumn c, DataGridViewColumn dc)
@@ -460,6 +471,8 @@ namespace Infragistics.Win.UltraWinGrid
             dc.SortMode = DataGridViewColumnSortMode.Automatic;
             // ResizeAllColumns: the shown columns share the grid's width by their widths, none past its MaxWidth (CapWidths)
             dc.AutoSizeMode = layout.AutoFitStyle != AutoFitStyle.ResizeAllColumns ? DataGridViewAutoSizeColumnMode.NotSet : c.MaxWidth > 0 && c.MaxWidth <= dc.MinimumWidth ? DataGridViewAutoSizeColumnMode.None : DataGridViewAutoSizeColumnMode.Fill;
+            // ExtendLastColumn: the last shown column takes the rest of the grid's width
+            if (layout.AutoFitStyle == AutoFitStyle.ExtendLastColumn && c == c.Band.Columns.list.Where(x => !x.Hidden).OrderBy(x => x.Header.VisiblePosition).LastOrDefault()) dc.AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill;
             if (dc.AutoSizeMode == DataGridViewAutoSizeColumnMode.None) dc.Width = Math.Max(c.MaxWidth, dc.MinimumWidth);
             if (dc.AutoSizeMode == DataGridViewAutoSizeColumnMode.Fill && c.Width > 0) dc.FillWeight = c.Width;
             if (c.HasCellAppearance()) c.CellAppearance.ApplyTo(dc.DefaultCellStyle);
