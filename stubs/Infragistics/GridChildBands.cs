@@ -57,6 +57,7 @@ namespace Infragistics.Win.UltraWinGrid
             foreach (var kv in nested)
             {
                 UltraGridBase n = kv.Value; int i = ViewIndexOf(kv.Key);
+                if (View.IsHandleCreated && !n.IsDisposed && !n.View.IsHandleCreated) _ = n.View.Handle; // made while hidden: Mono's view, made when first shown, binds its rows anew, so a row the code activated as it grew the empty list (and showed it) stayed selected once removed
                 if (i < 0 || i >= View.RowCount || n.rows == null) continue;
                 int shown = n.rows.Items.Count(r => !r.HiddenResolved), h = shown == 0 ? 0 : n.View.ColumnHeadersHeight + shown * n.View.RowTemplate.Height + 3;
                 var vr = View.Rows[i];

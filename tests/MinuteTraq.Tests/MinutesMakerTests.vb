@@ -623,6 +623,27 @@ Public Class MinutesMakerTests
         CollectionAssert.AreEqual({oMinutes.dsMain.MinutesItem.Cast(Of M2Common.DB_1_0.MinutesItemRow).First(Function(i) i.MinutesItemTypeID = M2Common.MinutesItemType.Statement).Title, "New Section"}, oService.GetSpeakers(iMeeting).Single().Items.Select(Function(i) i.Details.MinutesItem.Name).ToArray())
     End Sub
 
+    ''' <summary>New Item on a speaker typed in, who has no items, gives an item row whose section picked from the drop-down by clicks is saved.</summary>
+    <Test>
+    Public Sub NewItemOnASpeakerWithNoItemsTakesTheSectionPickedFromItsDropDown()
+        ClientSession.StartMessageWatch()
+        Dim oMinutes = OpenNewMinutes()
+        ClientSession.ClickTool(oMinutes.tbForm, "MinutesTreeNewSection")
+        MinuteTraqMisc.FieldsWithoutSchema.SetIsSpeakerSignupDefault(oMinutes.dsMain.MinutesItem(0), True)
+        ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
+        oMinutes.tabDetails.Tabs("Speakers").Selected = True
+        ClickContextMenu(oMinutes.gridSpeakers, "New")
+        ClientSession.PressKeys(500, "a", "d", "a", "Return")
+        oMinutes.gridSpeakers.ActiveRow = oMinutes.gridSpeakers.Rows(0)
+        ClickContextMenu(oMinutes.gridSpeakers, "New Item")
+        Dim oCombo = oMinutes.gridSpeakers.Controls.OfType(Of DataGridView).Single.Controls.OfType(Of Infragistics.Win.UltraWinGrid.UltraGrid).Single.Controls.OfType(Of DataGridView).Single.EditingControl
+        ClientSession.ClickScreen(oCombo.PointToScreen(New Point(oCombo.Width - 8, oCombo.Height \ 2)), 500)
+        ClientSession.ClickScreen(oCombo.PointToScreen(New Point(20, oCombo.Height + DirectCast(oCombo, ComboBox).ItemHeight * 3 \ 2)), 500)
+        ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
+        Dim oService As New ElteVia.RemoteClient.SpeakerSignupPresentationServiceRemote(M2Common.Main.Master.ConnectionInfo, ClientLocalFileHelper.Instance, Function() Main.Data.Connected)
+        CollectionAssert.AreEqual({"New Section"}, oService.GetSpeakers(oMinutes.dsMain.Minutes.Single().MeetingID).Single().Items.Select(Function(i) i.Details.MinutesItem.Name).ToArray())
+    End Sub
+
     ''' <summary>Minutes holding a speaker signed up (as the kiosk signs up) for their item close unchanged without asking.</summary>
     <Test>
     Public Sub MinutesWithASignedUpSpeakerCloseUnchangedWithoutAsking()
