@@ -644,6 +644,32 @@ Public Class MinutesMakerTests
         CollectionAssert.AreEqual({"New Section"}, oService.GetSpeakers(oMinutes.dsMain.Minutes.Single().MeetingID).Single().Items.Select(Function(i) i.Details.MinutesItem.Name).ToArray())
     End Sub
 
+    ''' <summary>Runs the steps with the agency's Speaker Signup autofill By Item, put back after.</summary>
+    Private Shared Sub ByItem(fnSteps As Action)
+        Dim iSetting = M2Common.Main.Master.AgencySettings.SpeakerSignupAutoFillDefault
+        M2Common.Main.Master.AgencySettings.SpeakerSignupAutoFillDefault = MinuteTraqMisc.Enums.SpeakerSignupAutofillDefault.ByItem
+        Try
+            fnSteps()
+        Finally
+            M2Common.Main.Master.AgencySettings.SpeakerSignupAutoFillDefault = iSetting
+        End Try
+    End Sub
+
+    ''' <summary>By Item, the kiosk speaker's item deleted on the Speakers page (Delete This Item, Yes) takes the speaker's node from under the statement at once, and the save asks nothing more.</summary>
+    <Test>
+    Public Sub ByItemASpeakersItemDeletedLeavesNoNodeAndTheSaveNoBox()
+        ByItem(Sub()
+                   Dim oMinutes = MinutesWithASignedUpSpeaker()
+                   oMinutes.tabDetails.Tabs("Speakers").Selected = True
+                   oMinutes.gridSpeakers.ActiveRow = oMinutes.gridSpeakers.Rows(0).ChildBands(0).Rows(0)
+                   Dim lMessages = ClientSession.AnswerMessageBoxes(DialogResult.Yes)
+                   ClickContextMenu(oMinutes.gridSpeakers, "Delete This Item")
+                   Assert.AreEqual(0, oMinutes.treeMain.Nodes(0).Nodes.Count, "No node is left under the statement.")
+                   ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
+                   Assert.AreEqual(1, lMessages.Count, "Only the delete is asked: " & String.Join(" | ", lMessages))
+               End Sub)
+    End Sub
+
     ''' <summary>Minutes holding a speaker signed up (as the kiosk signs up) for their item close unchanged without asking.</summary>
     <Test>
     Public Sub MinutesWithASignedUpSpeakerCloseUnchangedWithoutAsking()

@@ -197,7 +197,8 @@ Partial Public Class frmMinutes
         ' ToString("d") gives the enum's numeric value, which the DataTable filter compares
         ' against, for example "MinutesItemTypeID = 5" rather than the name.
         Dim item_type_filter As String = String.Format("MinutesItemTypeID = {0}", Enums.MinutesItemType.Speaker.ToString("d"))
-        RefreshEntireTree(item_type_filter)
+        ' By Item, the speakers stand under the items they signed up for (SpeakerSignupPresenter's nodes): every item is refreshed.
+        RefreshEntireTree(If(M2Common.Main.Master.AgencySettings.SpeakerSignupAutoFillDefault = Enums.SpeakerSignupAutofillDefault.ByItem, Nothing, item_type_filter))
     End Sub
 
     Private Sub RefreshSpeakersInTree(items As IEnumerable(Of IOutlineItem)) _
