@@ -110,10 +110,10 @@ Public Class SpeakerSignupHandler
             Next
         End If
 
-        mForm.OnDataChanged(M2Table.SpeakerSignup, M2Table.SpeakerSignupItem)
-
         CacheCommentsFiles()
         SyncAgendaAndMinutesItems()
+
+        mForm.OnDataChanged(M2Table.SpeakerSignup, M2Table.SpeakerSignupItem)
 
         ' Accept runs only after the comment-file caching and the name sync above. Names rewritten
         ' by the sync then become part of the accepted baseline rather than showing as pending
@@ -407,6 +407,7 @@ Public Class SpeakerSignupHandler
         If mForm.TableType = M2Table.Minutes Then
             Dim treeOutlineItems As OutlineCollection = mForm.GetTreeOutlineItems()
             Dim agendaItems As IOutlineItem() = mForm.AgendaOutlineItems.Ne.ToArray()
+            Dim fLinked As Boolean
 
             'First, fix all speaker signup items that link ONLY to an agenda item
             For Each x In SpeakerCollection.GetOutlineItems() _
@@ -421,10 +422,13 @@ Public Class SpeakerSignupHandler
                     If minutesItem IsNot Nothing Then
 
                         x.Details.MinutesItem = minutesItem.ToLookup
+                        fLinked = True
 
                     End If
                 End If
             Next
+            ' The outline's speaker items, made while looking for the matches, are made anew with the links.
+            If fLinked Then treeOutlineItems.ForceRefresh()
 
             ' Cached names are refreshed from the current outlines so renames show on the speaker
             ' items. A missing link looks up ID 0.

@@ -516,15 +516,28 @@ Public Class MinutesMakerTests
         Assert.AreEqual(120, oMinutes.dsMain.MinutesItem(0).MediaPosition, 5, "The first item's media point is where the recording plays.")
     End Sub
 
-    ''' <summary>Saved minutes of a statement, a speaker signed up for it (as the kiosk signs up), opened again once the Speakers list shows the speaker.</summary>
-    Private Shared Function MinutesWithASignedUpSpeaker() As frmMinutes
+    ''' <summary>
+    ''' Saved minutes of a statement, a speaker signed up for it (as the kiosk signs up), opened again once the Speakers list shows the speaker;
+    ''' fFromTheAgenda: minutes filled from the agenda (Actions > Auto Fill From Agenda) of a section taking sign-ups, the speaker signed up for the agenda's section.
+    ''' </summary>
+    Private Shared Function MinutesWithASignedUpSpeaker(Optional fFromTheAgenda As Boolean = False) As frmMinutes
         Dim oMinutes = OpenNewMinutes()
         Dim iMeeting = oMinutes.dsMain.Minutes.Single().MeetingID
-        ClientSession.ClickTool(oMinutes.tbForm, "MinutesAddStatement")
+        Dim oItem As New ElteVia.PresentationModels.SpeakerSignupModels.SpeakerSignupItemDetail
+        If fFromTheAgenda Then
+            Dim dsAgenda = ClientSession.AddAgendaOfSections(iMeeting, {"Public comment"})
+            MinuteTraqMisc.FieldsWithoutSchema.SetSpeakerSignupPolicy(dsAgenda.AgendaItem(0), MinuteTraqMisc.Enums.SpeakerSignupPolicy.AllowSignupOnSectionOnly)
+            Main.Data.AgendaUpdate(dsAgenda, False)
+            oItem.AgendaItem = New MinuteTraqMisc.LookupModels.Lookup(dsAgenda.AgendaItem(0).AgendaItemID)
+            ClientSession.ClickMenu(oMinutes, "Actions", "Auto Fill From Agenda")
+        Else
+            ClientSession.ClickTool(oMinutes.tbForm, "MinutesAddStatement")
+        End If
         ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
+        If Not fFromTheAgenda Then oItem.MinutesItem = New MinuteTraqMisc.LookupModels.Lookup(oMinutes.dsMain.MinutesItem(0).MinutesItemID)
         Dim oSignup As New ElteVia.PresentationModels.SpeakerSignupModels.SpeakerSignupCreateModel With {.Meeting = New MinuteTraqMisc.LookupModels.Lookup(iMeeting)}
         oSignup.ContactInfo.Name = ClientSession.UniqueName("Speaker")
-        oSignup.Items = {New ElteVia.PresentationModels.SpeakerSignupModels.SpeakerSignupItemDetail With {.MinutesItem = New MinuteTraqMisc.LookupModels.Lookup(oMinutes.dsMain.MinutesItem(0).MinutesItemID)}}
+        oSignup.Items = {oItem}
         Dim oService As New ElteVia.RemoteClient.SpeakerSignupPresentationServiceRemote(M2Common.Main.Master.ConnectionInfo, ClientLocalFileHelper.Instance, Function() Main.Data.Connected)
         Assert.IsTrue(oService.SignupToSpeak(oSignup).Success)
         oMinutes.Close()
@@ -667,6 +680,15 @@ Public Class MinutesMakerTests
                    Assert.AreEqual(0, oMinutes.treeMain.Nodes(0).Nodes.Count, "No node is left under the statement.")
                    ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
                    Assert.AreEqual(1, lMessages.Count, "Only the delete is asked: " & String.Join(" | ", lMessages))
+               End Sub)
+    End Sub
+
+    ''' <summary>By Item, a speaker signed up at the kiosk for the agenda's section after the minutes were filled from the agenda stands under the minutes' section at their first opening.</summary>
+    <Test>
+    Public Sub ByItemAKioskSignUpForAnAgendaSectionStandsUnderItAtTheFirstOpening()
+        ByItem(Sub()
+                   Dim oMinutes = MinutesWithASignedUpSpeaker(True)
+                   CollectionAssert.AreEqual({CStr(oMinutes.gridSpeakers.Rows(0).Cells("Name").Value)}, oMinutes.treeMain.Nodes(0).Nodes.Cast(Of TreeNode).Select(Function(n) n.Text).ToArray())
                End Sub)
     End Sub
 
