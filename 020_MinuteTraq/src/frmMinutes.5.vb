@@ -320,7 +320,7 @@ Partial Public Class frmMinutes
         EBUpdateAgendaOutline()
     End Sub
 
-    Private Function AddNewItem(ByVal iType As MinutesItemType) As DB_1_0.MinutesItemRow
+    Private Function AddNewItem(ByVal iType As MinutesItemType, Optional ByVal fSelect As Boolean = True) As DB_1_0.MinutesItemRow
         Dim oNew As DB_1_0.MinutesItemRow = Nothing
 
         Select Case iType
@@ -341,6 +341,7 @@ Partial Public Class frmMinutes
         If oNew Is Nothing Then Return Nothing
 
         SaveTree()
+        If Not fSelect Then Return oNew ' an item the code names itself (the speakers' section): no editor opened over its name
 
         'NOTE: The call to SaveTree() commits the current editor information and therefore
         ' it is harmless to subsequently call OpenEditor() if the Editor Panel was not open.

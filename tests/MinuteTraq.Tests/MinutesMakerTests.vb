@@ -590,6 +590,7 @@ Public Class MinutesMakerTests
         ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
         Dim aItems = Main.Data.MinutesGet(0, iMeeting).MinutesItem.Cast(Of M2Common.DB_1_0.MinutesItemRow).ToArray()
         Dim oSection = aItems.Single(Function(i) MinuteTraqMisc.FieldsWithoutSchema.GetIsSpeakerSignupDefault(i))
+        Assert.AreEqual("Public Speakers", oSection.Title, "The section keeps the name Auto Fill gives it.")
         Dim oService As New ElteVia.RemoteClient.SpeakerSignupPresentationServiceRemote(M2Common.Main.Master.ConnectionInfo, ClientLocalFileHelper.Instance, Function() Main.Data.Connected)
         CollectionAssert.AreEquivalent(oService.GetSpeakers(iMeeting).Select(Function(s) s.ID), aItems.Where(Function(i) Not i.IsParentItemIDNull AndAlso i.ParentItemID = oSection.MinutesItemID).Select(Function(i) i.SpeakerSignupID))
         Assert.AreEqual(2, aItems.Count(Function(i) i.IsParentItemIDNull), "The statement and the speakers' section stand alone at the top.")

@@ -235,7 +235,7 @@ Partial Public Class frmMinutes
 #Region "Media Pane Logic"
 
     Private Function AddNewOutlineItem(type As Enums.MinutesItemType) As IOutlineItem Implements IFormWithOutline.AddNewItem
-        Dim sir As MinutesItemRow = AddNewItem(type)
+        Dim sir As MinutesItemRow = AddNewItem(type, False)
 
         ' When AddNewItem returns Nothing, a bare Speaker row is added instead, with
         ' SpeakerSignupID and ItemNum set to -1 rather than left null.
