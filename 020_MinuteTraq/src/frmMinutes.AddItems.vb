@@ -69,9 +69,12 @@ Partial Class frmMinutes
         OutlineItems.AddGridRows(rows, dropNode, position, Function(node) AgendaItemWrapperUtil.AsMinutesItem(GetMinutesItem(node)))
     End Sub
 
-    ''' <summary>A section or consent agenda copied from an agenda item: its type and number.</summary>
+    ''' <summary>A section or consent agenda copied from an agenda item: its type and number, and its speaker sign-up policy and default flag.</summary>
     Private Function AddSection(ByVal title As String, ByVal parent As M2Common.DB_1_0.MinutesItemRow, ByVal source As M2Common.DB_1_0.AgendaItemRow) As M2Common.DB_1_0.MinutesItemRow
-        Return OutlineItems.NewRow(title, parent, CType(source.MinutesItemTypeID, M2Common.MinutesItemType), source.ItemNum)
+        Dim oNew = OutlineItems.NewRow(title, parent, CType(source.MinutesItemTypeID, M2Common.MinutesItemType), source.ItemNum)
+        MinuteTraqMisc.FieldsWithoutSchema.SetSpeakerSignupPolicy(oNew, MinuteTraqMisc.FieldsWithoutSchema.GetSpeakerSignupPolicy(source))
+        MinuteTraqMisc.FieldsWithoutSchema.SetIsSpeakerSignupDefault(oNew, MinuteTraqMisc.FieldsWithoutSchema.GetIsSpeakerSignupDefault(source))
+        Return oNew
     End Function
 
     Private Function AddConsentAgenda(ByVal title As String, ByVal parent As M2Common.DB_1_0.MinutesItemRow, ByVal source As M2Common.DB_1_0.AgendaItemRow) As M2Common.DB_1_0.MinutesItemRow

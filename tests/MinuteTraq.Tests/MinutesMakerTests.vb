@@ -693,6 +693,13 @@ Public Class MinutesMakerTests
                End Sub)
     End Sub
 
+    ''' <summary>Minutes filled from the agenda take its section's speaker sign-up policy: the Speakers page shows the kiosk speaker's item by the section's title.</summary>
+    <Test>
+    Public Sub MinutesFilledFromTheAgendaShowTheKioskSpeakersItemByItsTitle()
+        Dim oMinutes = MinutesWithASignedUpSpeaker(True)
+        StringAssert.EndsWith("Public comment", oMinutes.gridSpeakers.Rows(0).ChildBands(0).Rows(0).Cells("ItemOrSection").Text)
+    End Sub
+
     ''' <summary>Minutes holding a speaker signed up (as the kiosk signs up) for their item close unchanged without asking.</summary>
     <Test>
     Public Sub MinutesWithASignedUpSpeakerCloseUnchangedWithoutAsking()
