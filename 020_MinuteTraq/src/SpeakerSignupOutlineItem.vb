@@ -236,12 +236,12 @@ Public Class SpeakerSignupOutlineItem
 
     Private Property ClerkCommentsFile As FileToken
         Get
-            ' Clerk comments are kept per side. For any table type other than these four, the
+            ' Clerk comments are kept per side (the Minutes Maker's table type, Minutes, is the minutes side). For any other table type, the
             ' getter returns Nothing and the setter stores nothing.
             Select Case mAgendaOrMinutes
                 Case Enums.M2Table.AgendaHeader, Enums.M2Table.AgendaOutline
                     Return mOutlineInfo.ClerkAgendaCommentsFile
-                Case Enums.M2Table.MinutesHeader, Enums.M2Table.MinutesOutline
+                Case Enums.M2Table.MinutesHeader, Enums.M2Table.MinutesOutline, Enums.M2Table.Minutes
                     Return mOutlineInfo.ClerkMinutesCommentsFile
                 Case Else
                     Return Nothing
@@ -251,7 +251,7 @@ Public Class SpeakerSignupOutlineItem
             Select Case mAgendaOrMinutes
                 Case Enums.M2Table.AgendaHeader, Enums.M2Table.AgendaOutline
                     mOutlineInfo.ClerkAgendaCommentsFile = value
-                Case Enums.M2Table.MinutesHeader, Enums.M2Table.MinutesOutline
+                Case Enums.M2Table.MinutesHeader, Enums.M2Table.MinutesOutline, Enums.M2Table.Minutes
                     mOutlineInfo.ClerkMinutesCommentsFile = value
             End Select
         End Set
@@ -281,7 +281,7 @@ Public Class SpeakerSignupOutlineItem
             Select Case mAgendaOrMinutes
                 Case Enums.M2Table.AgendaHeader, Enums.M2Table.AgendaOutline
                     Return Enums.DataFileType.AgendaItemClerkCommentsFile
-                Case Enums.M2Table.MinutesHeader, Enums.M2Table.MinutesOutline
+                Case Enums.M2Table.MinutesHeader, Enums.M2Table.MinutesOutline, Enums.M2Table.Minutes
                     Return Enums.DataFileType.MinutesItemClerkCommentsFile
                 Case Else
                     Return Enums.DataFileType.Unknown

@@ -428,7 +428,7 @@ Partial Public Class frmMinutes
       Else
         ' With no edits, a file format left without file data is cleared so the row does not
         ' claim a format for data it lacks.
-        If Not CurrentItemAsMinutesItem.IsFileFormatNull AndAlso CurrentItemAsMinutesItem.IsFileDataNull Then CurrentItemAsMinutesItem.SetFileFormatNull()
+        If CurrentItemAsMinutesItem IsNot Nothing AndAlso Not CurrentItemAsMinutesItem.IsFileFormatNull AndAlso CurrentItemAsMinutesItem.IsFileDataNull Then CurrentItemAsMinutesItem.SetFileFormatNull() ' a row's (not a speaker's under its item)
       End If
     End If
   End Sub

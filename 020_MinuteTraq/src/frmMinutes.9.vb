@@ -454,7 +454,7 @@ Partial Public Class frmMinutes
                     Dim drResolution As ResolutionRow = dsMain.Resolution.FindByResolutionID(CLng(AgendaItemWrapperUtil.ResolutionID(mCurrentItem)))
                     SetupTab("MinutesItem", "Resolution.png", Data.Cache.Util.GetResolutionTypeAndNum(drResolution, False), drResolution.Title)
                 Case MinuteTraqMisc.Enums.MinutesItemType.SpeakerSignup
-                    Dim drSpeaker As SpeakerSignupRow = FindRowT(Of SpeakerSignupRow)(dsMain.SpeakerSignup, "SpeakerSignupID=" & CStr(CurrentItemAsMinutesItem.SpeakerSignupID), Nothing, DataViewRowState.CurrentRows)
+                    Dim drSpeaker As SpeakerSignupRow = FindRowT(Of SpeakerSignupRow)(dsMain.SpeakerSignup, "SpeakerSignupID=" & CStr(If(CurrentItemAsMinutesItem Is Nothing, DirectCast(oItem, SpeakerSignupOutlineItem).Speaker.ID, CurrentItemAsMinutesItem.SpeakerSignupID)), Nothing, DataViewRowState.CurrentRows)
                     SetupTab("MinutesItem", "Speakers.png", "Public Speaker", drSpeaker.Name)
                 Case MinuteTraqMisc.Enums.MinutesItemType.PublicComment
                     SetupTab("MinutesItem", "Speakers.png", "Public Speaker", oItem.GetItemTitle())

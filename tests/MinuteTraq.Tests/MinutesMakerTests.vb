@@ -669,6 +669,17 @@ Public Class MinutesMakerTests
         End Try
     End Sub
 
+    ''' <summary>By Item, the kiosk speaker's node under the statement clicked opens the editor on the speaker, with no error.</summary>
+    <Test>
+    Public Sub ByItemASpeakersNodeUnderItsItemOpensTheEditorOnTheSpeaker()
+        ByItem(Sub()
+                   ClientSession.StartMessageWatch()
+                   Dim oMinutes = MinutesWithASignedUpSpeaker()
+                   ClientSession.ClickNode(oMinutes.treeMain.Nodes(0).Nodes(0), 500)
+                   Assert.AreEqual({"Public Speaker", CStr(oMinutes.gridSpeakers.Rows(0).Cells("Name").Value)}, {oMinutes.lblDetailsTitle.Text, oMinutes.lblDetailsSubject.Text})
+               End Sub)
+    End Sub
+
     ''' <summary>By Item, the kiosk speaker's item deleted on the Speakers page (Delete This Item, Yes) takes the speaker's node from under the statement at once, and the save asks nothing more.</summary>
     <Test>
     Public Sub ByItemASpeakersItemDeletedLeavesNoNodeAndTheSaveNoBox()
