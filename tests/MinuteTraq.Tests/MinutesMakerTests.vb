@@ -642,6 +642,7 @@ Public Class MinutesMakerTests
     Public Sub NewItemOnASpeakerWithNoItemsTakesTheSectionPickedFromItsDropDown()
         ClientSession.StartMessageWatch()
         Dim oMinutes = OpenNewMinutes()
+        oMinutes.WindowState = FormWindowState.Maximized ' its Speakers grid on the screen
         ClientSession.ClickTool(oMinutes.tbForm, "MinutesTreeNewSection")
         MinuteTraqMisc.FieldsWithoutSchema.SetIsSpeakerSignupDefault(oMinutes.dsMain.MinutesItem(0), True)
         ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
