@@ -516,15 +516,28 @@ Public Class MinutesMakerTests
         Assert.AreEqual(120, oMinutes.dsMain.MinutesItem(0).MediaPosition, 5, "The first item's media point is where the recording plays.")
     End Sub
 
-    ''' <summary>Saved minutes of a statement, a speaker signed up for it (as the kiosk signs up), opened again once the Speakers list shows the speaker.</summary>
-    Private Shared Function MinutesWithASignedUpSpeaker() As frmMinutes
+    ''' <summary>
+    ''' Saved minutes of a statement, a speaker signed up for it (as the kiosk signs up), opened again once the Speakers list shows the speaker;
+    ''' fFromTheAgenda: minutes filled from the agenda (Actions > Auto Fill From Agenda) of a section taking sign-ups, the speaker signed up for the agenda's section.
+    ''' </summary>
+    Private Shared Function MinutesWithASignedUpSpeaker(Optional fFromTheAgenda As Boolean = False) As frmMinutes
         Dim oMinutes = OpenNewMinutes()
         Dim iMeeting = oMinutes.dsMain.Minutes.Single().MeetingID
-        ClientSession.ClickTool(oMinutes.tbForm, "MinutesAddStatement")
+        Dim oItem As New ElteVia.PresentationModels.SpeakerSignupModels.SpeakerSignupItemDetail
+        If fFromTheAgenda Then
+            Dim dsAgenda = ClientSession.AddAgendaOfSections(iMeeting, {"Public comment"})
+            MinuteTraqMisc.FieldsWithoutSchema.SetSpeakerSignupPolicy(dsAgenda.AgendaItem(0), MinuteTraqMisc.Enums.SpeakerSignupPolicy.AllowSignupOnSectionOnly)
+            Main.Data.AgendaUpdate(dsAgenda, False)
+            oItem.AgendaItem = New MinuteTraqMisc.LookupModels.Lookup(dsAgenda.AgendaItem(0).AgendaItemID)
+            ClientSession.ClickMenu(oMinutes, "Actions", "Auto Fill From Agenda")
+        Else
+            ClientSession.ClickTool(oMinutes.tbForm, "MinutesAddStatement")
+        End If
         ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
+        If Not fFromTheAgenda Then oItem.MinutesItem = New MinuteTraqMisc.LookupModels.Lookup(oMinutes.dsMain.MinutesItem(0).MinutesItemID)
         Dim oSignup As New ElteVia.PresentationModels.SpeakerSignupModels.SpeakerSignupCreateModel With {.Meeting = New MinuteTraqMisc.LookupModels.Lookup(iMeeting)}
         oSignup.ContactInfo.Name = ClientSession.UniqueName("Speaker")
-        oSignup.Items = {New ElteVia.PresentationModels.SpeakerSignupModels.SpeakerSignupItemDetail With {.MinutesItem = New MinuteTraqMisc.LookupModels.Lookup(oMinutes.dsMain.MinutesItem(0).MinutesItemID)}}
+        oSignup.Items = {oItem}
         Dim oService As New ElteVia.RemoteClient.SpeakerSignupPresentationServiceRemote(M2Common.Main.Master.ConnectionInfo, ClientLocalFileHelper.Instance, Function() Main.Data.Connected)
         Assert.IsTrue(oService.SignupToSpeak(oSignup).Success)
         oMinutes.Close()
@@ -577,6 +590,7 @@ Public Class MinutesMakerTests
         ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
         Dim aItems = Main.Data.MinutesGet(0, iMeeting).MinutesItem.Cast(Of M2Common.DB_1_0.MinutesItemRow).ToArray()
         Dim oSection = aItems.Single(Function(i) MinuteTraqMisc.FieldsWithoutSchema.GetIsSpeakerSignupDefault(i))
+        Assert.AreEqual("Public Speakers", oSection.Title, "The section keeps the name Auto Fill gives it.")
         Dim oService As New ElteVia.RemoteClient.SpeakerSignupPresentationServiceRemote(M2Common.Main.Master.ConnectionInfo, ClientLocalFileHelper.Instance, Function() Main.Data.Connected)
         CollectionAssert.AreEquivalent(oService.GetSpeakers(iMeeting).Select(Function(s) s.ID), aItems.Where(Function(i) Not i.IsParentItemIDNull AndAlso i.ParentItemID = oSection.MinutesItemID).Select(Function(i) i.SpeakerSignupID))
         Assert.AreEqual(2, aItems.Count(Function(i) i.IsParentItemIDNull), "The statement and the speakers' section stand alone at the top.")
@@ -621,6 +635,81 @@ Public Class MinutesMakerTests
         ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
         Dim oService As New ElteVia.RemoteClient.SpeakerSignupPresentationServiceRemote(M2Common.Main.Master.ConnectionInfo, ClientLocalFileHelper.Instance, Function() Main.Data.Connected)
         CollectionAssert.AreEqual({oMinutes.dsMain.MinutesItem.Cast(Of M2Common.DB_1_0.MinutesItemRow).First(Function(i) i.MinutesItemTypeID = M2Common.MinutesItemType.Statement).Title, "New Section"}, oService.GetSpeakers(iMeeting).Single().Items.Select(Function(i) i.Details.MinutesItem.Name).ToArray())
+    End Sub
+
+    ''' <summary>New Item on a speaker typed in, who has no items, gives an item row whose section picked from the drop-down by clicks is saved.</summary>
+    <Test>
+    Public Sub NewItemOnASpeakerWithNoItemsTakesTheSectionPickedFromItsDropDown()
+        ClientSession.StartMessageWatch()
+        Dim oMinutes = OpenNewMinutes()
+        oMinutes.WindowState = FormWindowState.Maximized ' its Speakers grid on the screen
+        ClientSession.ClickTool(oMinutes.tbForm, "MinutesTreeNewSection")
+        MinuteTraqMisc.FieldsWithoutSchema.SetIsSpeakerSignupDefault(oMinutes.dsMain.MinutesItem(0), True)
+        ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
+        oMinutes.tabDetails.Tabs("Speakers").Selected = True
+        ClickContextMenu(oMinutes.gridSpeakers, "New")
+        ClientSession.PressKeys(500, "a", "d", "a", "Return")
+        oMinutes.gridSpeakers.ActiveRow = oMinutes.gridSpeakers.Rows(0)
+        ClickContextMenu(oMinutes.gridSpeakers, "New Item")
+        Dim oCombo = oMinutes.gridSpeakers.Controls.OfType(Of DataGridView).Single.Controls.OfType(Of Infragistics.Win.UltraWinGrid.UltraGrid).Single.Controls.OfType(Of DataGridView).Single.EditingControl
+        ClientSession.ClickScreen(oCombo.PointToScreen(New Point(oCombo.Width - 8, oCombo.Height \ 2)), 500)
+        ClientSession.ClickScreen(oCombo.PointToScreen(New Point(20, oCombo.Height + DirectCast(oCombo, ComboBox).ItemHeight * 3 \ 2)), 500)
+        ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
+        Dim oService As New ElteVia.RemoteClient.SpeakerSignupPresentationServiceRemote(M2Common.Main.Master.ConnectionInfo, ClientLocalFileHelper.Instance, Function() Main.Data.Connected)
+        CollectionAssert.AreEqual({"New Section"}, oService.GetSpeakers(oMinutes.dsMain.Minutes.Single().MeetingID).Single().Items.Select(Function(i) i.Details.MinutesItem.Name).ToArray())
+    End Sub
+
+    ''' <summary>Runs the steps with the agency's Speaker Signup autofill By Item, put back after.</summary>
+    Private Shared Sub ByItem(fnSteps As Action)
+        Dim iSetting = M2Common.Main.Master.AgencySettings.SpeakerSignupAutoFillDefault
+        M2Common.Main.Master.AgencySettings.SpeakerSignupAutoFillDefault = MinuteTraqMisc.Enums.SpeakerSignupAutofillDefault.ByItem
+        Try
+            fnSteps()
+        Finally
+            M2Common.Main.Master.AgencySettings.SpeakerSignupAutoFillDefault = iSetting
+        End Try
+    End Sub
+
+    ''' <summary>By Item, the kiosk speaker's node under the statement clicked opens the editor on the speaker, with no error.</summary>
+    <Test>
+    Public Sub ByItemASpeakersNodeUnderItsItemOpensTheEditorOnTheSpeaker()
+        ByItem(Sub()
+                   ClientSession.StartMessageWatch()
+                   Dim oMinutes = MinutesWithASignedUpSpeaker()
+                   ClientSession.ClickNode(oMinutes.treeMain.Nodes(0).Nodes(0), 500)
+                   Assert.AreEqual({"Public Speaker", CStr(oMinutes.gridSpeakers.Rows(0).Cells("Name").Value)}, {oMinutes.lblDetailsTitle.Text, oMinutes.lblDetailsSubject.Text})
+               End Sub)
+    End Sub
+
+    ''' <summary>By Item, the kiosk speaker's item deleted on the Speakers page (Delete This Item, Yes) takes the speaker's node from under the statement at once, and the save asks nothing more.</summary>
+    <Test>
+    Public Sub ByItemASpeakersItemDeletedLeavesNoNodeAndTheSaveNoBox()
+        ByItem(Sub()
+                   Dim oMinutes = MinutesWithASignedUpSpeaker()
+                   oMinutes.tabDetails.Tabs("Speakers").Selected = True
+                   oMinutes.gridSpeakers.ActiveRow = oMinutes.gridSpeakers.Rows(0).ChildBands(0).Rows(0)
+                   Dim lMessages = ClientSession.AnswerMessageBoxes(DialogResult.Yes)
+                   ClickContextMenu(oMinutes.gridSpeakers, "Delete This Item")
+                   Assert.AreEqual(0, oMinutes.treeMain.Nodes(0).Nodes.Count, "No node is left under the statement.")
+                   ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
+                   Assert.AreEqual(1, lMessages.Count, "Only the delete is asked: " & String.Join(" | ", lMessages))
+               End Sub)
+    End Sub
+
+    ''' <summary>By Item, a speaker signed up at the kiosk for the agenda's section after the minutes were filled from the agenda stands under the minutes' section at their first opening.</summary>
+    <Test>
+    Public Sub ByItemAKioskSignUpForAnAgendaSectionStandsUnderItAtTheFirstOpening()
+        ByItem(Sub()
+                   Dim oMinutes = MinutesWithASignedUpSpeaker(True)
+                   CollectionAssert.AreEqual({CStr(oMinutes.gridSpeakers.Rows(0).Cells("Name").Value)}, oMinutes.treeMain.Nodes(0).Nodes.Cast(Of TreeNode).Select(Function(n) n.Text).ToArray())
+               End Sub)
+    End Sub
+
+    ''' <summary>Minutes filled from the agenda take its section's speaker sign-up policy: the Speakers page shows the kiosk speaker's item by the section's title.</summary>
+    <Test>
+    Public Sub MinutesFilledFromTheAgendaShowTheKioskSpeakersItemByItsTitle()
+        Dim oMinutes = MinutesWithASignedUpSpeaker(True)
+        StringAssert.EndsWith("Public comment", oMinutes.gridSpeakers.Rows(0).ChildBands(0).Rows(0).Cells("ItemOrSection").Text)
     End Sub
 
     ''' <summary>Minutes holding a speaker signed up (as the kiosk signs up) for their item close unchanged without asking.</summary>
