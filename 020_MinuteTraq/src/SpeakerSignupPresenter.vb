@@ -176,10 +176,13 @@ Public Class SpeakerSignupTreeHandler
         'fill in existing nodes
         Dim virtualChildren = mForm.GetTreeOutlineItems.FindByParentID(item.ID).OfType(Of SpeakerSignupOutlineItem).ToArray()
         'Normalize the parent
+        Dim speakerItems = mSpeakerHandler.SpeakerCollection.GetOutlineItems().ToDictionarySafe(Function(o) o.ID, Function(o) o)
         For Each virtualChild As IOutlineItem In virtualChildren
             ' The parent is set to this item before the node loop, so every child is attached
             ' under this item's tree node.
             virtualChild.Parent = item
+            ' ...and takes its speaker's item as the speakers were last loaded (the outline keeps its items over a reload).
+            DirectCast(virtualChild, SpeakerSignupOutlineItem).UpdateOutlineItemReference(speakerItems)
         Next
         For Each virtualChild In virtualChildren
             Dim parentNode = mForm.GetNodeByKey(virtualChild.Parent.ID)

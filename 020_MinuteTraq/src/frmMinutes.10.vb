@@ -244,6 +244,8 @@ Partial Public Class frmMinutes
         mfSavingCurrentItem = False
         mfDisableTreeRefreshes = False
       End Try
+    ElseIf CurrentItemAsMinutesItem Is Nothing Then
+      SaveEditorComments(setStartTime) ' an item that is no row (a speaker's under its item): its comments
     End If
   End Sub
 

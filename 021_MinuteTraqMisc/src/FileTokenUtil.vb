@@ -22,7 +22,7 @@ Public Module FileTokenUtil
             Case FileTokenType.BigFile
                 ' The folder path and Value are joined with no separator added between them.
                 Return File.OpenRead(svc.GetDataFolder(DataFileType.BigFile, 0) & token.Value)
-            Case FileTokenType.Disk
+            Case FileTokenType.Disk, FileTokenType.File
                 ' FileShare.ReadWrite lets the file open while another handle is writing it. A
                 ' Value that doesn't parse becomes record ID 0.
                 Return File.Open(svc.GetDataFilePath(token.DataFileType, M2Common.Util.TryParseLong(token.Value, 0), token.Format), FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
@@ -46,7 +46,7 @@ Public Module FileTokenUtil
                 Return Nothing
             Case FileTokenType.Uploads
                 Return svc.GetTempFilePath(token.Value, token.Format)
-            Case FileTokenType.Disk
+            Case FileTokenType.Disk, FileTokenType.File
                 ' Unlike OpenTokenStream, a non-numeric Value throws here instead of becoming 0.
                 Return svc.GetDataFilePath(token.DataFileType, CType(token.Value, Long), token.Format)
             Case FileTokenType.BigFile

@@ -4,6 +4,9 @@
 //   GET /api/Meeting/SpeakerSignupInfo       the meetings open for sign-up (today and later, by date) -> SpeakerSignupInfoModel[]
 //   GET /api/Meeting/{id}/SpeakerSignupInfo  one meeting (404 when there is none) -> SpeakerSignupInfoModel
 //   PUT /api/Meeting/SignUpToSpeak           (SpeakerSignupCreateModel) a SpeakerSignup row -> SpeakerSignupResponse
+//   PUT /api/Meeting/SpeakerSignupMinutesComments (the file's bytes, x-FileFormat) -> FileToken (Uploads), which the minutes'
+//       save hands on with the speaker's item (ApiHandler.StoreSpeakers keeps the file on the item)
+//   GET /api/Meeting/SpeakerSignupMinutesComments/{item id}  the clerk's minutes comments on a speaker's item (x-Format)
 // Each meeting comes with the items of its agenda that take sign-ups. The items a speaker names (speaker
 // items: an agenda or minutes item, position, comment) are kept in a table of this server's own,
 // SpeakerSignupItem (the typed DataSet has none), as are those the agenda's and minutes' saves send
@@ -39,6 +42,13 @@ namespace MinuteTraqServer
             }
             if (verb == "PUT" && route.Count == 2 && route[1].Equals("SignUpToSpeak", StringComparison.OrdinalIgnoreCase))
                 return SignUpToSpeak(c, db, Body(context));
+            if (route[1].Equals("SpeakerSignupMinutesComments", StringComparison.OrdinalIgnoreCase))
+            {
+                if (verb == "PUT" && route.Count == 2) return UploadFile(context);
+                DataRow item = verb == "GET" && route.Count == 3 && long.TryParse(route[2], NumberStyles.Integer, CultureInfo.InvariantCulture, out long iItem) ? c.Store.Table("SpeakerSignupItem").Rows.Find(iItem) : null;
+                if (item == null || item.RowState == DataRowState.Deleted || item["ClerkMinutesComments"] == DBNull.Value) throw new ApiException(404, "The speaker's item has no minutes comments.");
+                return new ApiFile { Data = (byte[])item["ClerkMinutesComments"], ContentType = "application/octet-stream", Format = item["ClerkMinutesCommentsFormat"] as string };
+            }
             return null;
         }
 
@@ -54,6 +64,9 @@ namespace MinuteTraqServer
             t.Columns.Add("SpeakerApproves", typeof(bool));
             t.Columns.Add("Requested", typeof(DateTime));
             foreach (var f in SpeakerItemPlaces) t.Columns.Add(f.Key, f.Value);
+            t.Columns.Add("ClerkMinutesComments", typeof(byte[])); // the clerk's minutes comments file, its format and when it was stored
+            t.Columns.Add("ClerkMinutesCommentsFormat", typeof(string));
+            t.Columns.Add("ClerkMinutesCommentsUpdated", typeof(DateTime));
             t.Columns["AutofillAgenda"].DefaultValue = t.Columns["AutofillMinutes"].DefaultValue = true; // filled by default (FillItem reads an empty flag as on)
         }
 
@@ -104,6 +117,8 @@ namespace MinuteTraqServer
                 StartTime = r["StartTime"] as DateTime?,
                 Duration = r["Duration"] as int?,
                 MediaPosition = r["MediaPosition"] as decimal?,
+                // the stored file by the item's ID (021 FileToken, File; 022 DownloadClerkMinutesCommentsFile)
+                ClerkMinutesCommentsFile = r["ClerkMinutesComments"] == DBNull.Value ? null : new { Value = r["SpeakerSignupItemID"].ToString(), TokenType = (int)MinuteTraqMisc.Enums.FileTokenType.File, Format = r["ClerkMinutesCommentsFormat"] as string, DataFileType = (int)MinuteTraqMisc.Enums.DataFileType.SpeakerSignupItemMinutesComments, Updated = r["ClerkMinutesCommentsUpdated"] as DateTime? },
             }).ToArray();
         }
 
@@ -164,6 +179,14 @@ namespace MinuteTraqServer
             }).ToArray();
         }
 
+        /// <summary>One past the highest place under an agenda or minutes item: its sub-items' ItemNum and its speakers' places.</summary>
+        private static short NextPlace(Caller c, DataTable outline, string side, long id)
+        {
+            var places = Rows(outline).Where(i => i["ParentItemID"] != DBNull.Value && Convert.ToInt64(i["ParentItemID"]) == id && i["ItemNum"] != DBNull.Value).Select(i => Convert.ToInt32(i["ItemNum"]))
+                .Concat(Rows(c.Store.Table("SpeakerSignupItem")).Where(i => Equals(i[side + "ItemID"], id) && i[side + "Sort"] != DBNull.Value).Select(i => Convert.ToInt32(i[side + "Sort"])));
+            return (short)(places.DefaultIfEmpty(0).Max() + 1);
+        }
+
         /// <summary>A speaker signs up for a meeting: the name is required; the meeting must exist.</summary>
         private static object SignUpToSpeak(Caller c, DB_1_0 db, JObject model)
         {
@@ -195,6 +218,10 @@ namespace MinuteTraqServer
                 r["MinutesItemID"] = iMinutesItem > 0 ? (object)iMinutesItem : DBNull.Value;
                 r["Comments"] = (string)item["Comments"] ?? (object)DBNull.Value;
                 r["SpeakerApproves"] = (bool?)item["SpeakerApproves"] ?? (object)DBNull.Value;
+                // filled by default (AddSpeakerItemTable), an item takes its place under the item it names, as the program's autofill
+                // gives an item it fills (020 ItemOrSectionSpeakerAutoFiller.SetAutofill, 021 GetNextItemNum: past the item's sub-items and speakers)
+                if (iAgendaItem > 0) r["AgendaSort"] = NextPlace(c, db.AgendaItem, "Agenda", iAgendaItem);
+                if (iMinutesItem > 0) r["MinutesSort"] = NextPlace(c, db.MinutesItem, "Minutes", iMinutesItem);
             }
             c.Store.Save();
             return new { Success = true, Message = "Thank you, " + sName + ". You are signed up to speak." };

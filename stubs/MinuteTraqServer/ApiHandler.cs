@@ -90,6 +90,7 @@ namespace MinuteTraqServer
             if (file != null)
             {
                 context.Response.ContentType = file.ContentType;
+                if (file.Format != null) context.Response.AddHeader("x-Format", file.Format); // the extension a download takes (022 DoGetFile)
                 context.Response.BinaryWrite(file.Data);
                 return;
             }
@@ -102,6 +103,7 @@ namespace MinuteTraqServer
         {
             public byte[] Data;
             public string ContentType;
+            public string Format;
         }
 
         private static object Route(HttpContext context, Caller c, string verb, List<string> route)
@@ -482,6 +484,18 @@ namespace MinuteTraqServer
                     ir["Comments"] = (string)d["Comments"] ?? (object)DBNull.Value;
                     ir["SpeakerApproves"] = (bool?)d["SpeakerApproves"] ?? (object)DBNull.Value;
                     foreach (var f in SpeakerItemPlaces) ir[f.Key] = item[f.Key] == null || item[f.Key].Type == Newtonsoft.Json.Linq.JTokenType.Null ? ir.Table.Columns[f.Key].DefaultValue : item[f.Key].ToObject(f.Value);
+                    // the clerk's minutes comments: a file uploaded for the save is taken in, none clears them, the stored one (File) stays
+                    var comments = item["ClerkMinutesCommentsFile"];
+                    if (comments == null || comments.Type == Newtonsoft.Json.Linq.JTokenType.Null) ir["ClerkMinutesComments"] = DBNull.Value;
+                    else if ((int?)comments["TokenType"] == (int)MinuteTraqMisc.Enums.FileTokenType.Uploads)
+                    {
+                        string sPath = System.IO.Path.Combine(UploadFolder, (string)comments["Value"] ?? "");
+                        if (((string)comments["Value"] ?? "").IndexOfAny(System.IO.Path.GetInvalidFileNameChars()) >= 0 || !System.IO.File.Exists(sPath)) throw new ApiException(400, "The uploaded comments file was not found (upload it again).");
+                        ir["ClerkMinutesComments"] = System.IO.File.ReadAllBytes(sPath);
+                        ir["ClerkMinutesCommentsFormat"] = (string)comments["Format"];
+                        ir["ClerkMinutesCommentsUpdated"] = DateTime.Now;
+                        System.IO.File.Delete(sPath);
+                    }
                 }
             }
             return saved;

@@ -670,7 +670,7 @@ Public Class MinutesMakerTests
         End Try
     End Sub
 
-    ''' <summary>By Item, the kiosk speaker's node under the statement clicked opens the editor on the speaker, with no error.</summary>
+    ''' <summary>By Item, the kiosk speaker's node under the statement clicked opens the editor on the speaker, with no error, and the untouched minutes close without asking; the clerk's comments typed there and saved are there when the minutes open again.</summary>
     <Test>
     Public Sub ByItemASpeakersNodeUnderItsItemOpensTheEditorOnTheSpeaker()
         ByItem(Sub()
@@ -678,6 +678,19 @@ Public Class MinutesMakerTests
                    Dim oMinutes = MinutesWithASignedUpSpeaker()
                    ClientSession.ClickNode(oMinutes.treeMain.Nodes(0).Nodes(0), 500)
                    Assert.AreEqual({"Public Speaker", CStr(oMinutes.gridSpeakers.Rows(0).Cells("Name").Value)}, {oMinutes.lblDetailsTitle.Text, oMinutes.lblDetailsSubject.Text})
+                   Dim iMeeting = oMinutes.dsMain.Minutes.Single().MeetingID
+                   For Each sComments In {"", "ada"} ' untouched, the minutes close without a word; then comments typed and saved
+                       If sComments <> "" Then
+                           ClientSession.ClickScreen(oMinutes.fragComments.PointToScreen(New Point(20, 10)), 300)
+                           ClientSession.PressKeys(500, "a", "d", "a")
+                           ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
+                       End If
+                       oMinutes.Close()
+                       ClientSession.DoEvents()
+                       oMinutes = OpenNewMinutes(iMeeting)
+                       ClientSession.ClickNode(oMinutes.treeMain.Nodes(0).Nodes(0), 500)
+                       Assert.AreEqual(sComments, oMinutes.fragComments.Text.Trim(), "The comments typed on the speaker are kept.")
+                   Next
                End Sub)
     End Sub
 
