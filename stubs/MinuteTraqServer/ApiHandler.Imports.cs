@@ -212,6 +212,17 @@ namespace MinuteTraqServer
             return new { Value = sToken, TokenType = (int)MinuteTraqMisc.Enums.FileTokenType.Uploads, Format = sFormat, DataFileType = 0, Updated = DateTime.Now };
         }
 
+        /// <summary>The bytes of the uploaded file the token names, taken out of the uploads (400 when there is none).</summary>
+        private static byte[] TakeUpload(string sToken)
+        {
+            string sPath = Path.Combine(UploadFolder, sToken);
+            if (sToken.IndexOfAny(Path.GetInvalidFileNameChars()) >= 0 || !File.Exists(sPath))
+                throw new ApiException(400, "The uploaded file " + sToken + " was not found (upload it again).");
+            byte[] data = File.ReadAllBytes(sPath);
+            File.Delete(sPath);
+            return data;
+        }
+
         /// <summary>
         /// A new attachment (a file, ID 0) of a legislative file, or a change of one: title, department and the
         /// uploaded file the token names.
@@ -232,12 +243,7 @@ namespace MinuteTraqServer
             JToken token = model["Token"];
             if (token != null && token.Type == JTokenType.Object && !string.IsNullOrEmpty((string)token["Value"]))
             {
-                string sToken = (string)token["Value"];
-                string sPath = Path.Combine(UploadFolder, sToken);
-                if (sToken.IndexOfAny(Path.GetInvalidFileNameChars()) >= 0 || !File.Exists(sPath))
-                    throw new ApiException(400, "The uploaded file " + sToken + " was not found (upload it again).");
-                data = File.ReadAllBytes(sPath);
-                File.Delete(sPath);
+                data = TakeUpload((string)token["Value"]);
                 sFormat = (string)token["Format"];
             }
             Action<DataRow> fill = r =>

@@ -489,12 +489,9 @@ namespace MinuteTraqServer
                     if (comments == null || comments.Type == Newtonsoft.Json.Linq.JTokenType.Null) ir["ClerkMinutesComments"] = DBNull.Value;
                     else if ((int?)comments["TokenType"] == (int)MinuteTraqMisc.Enums.FileTokenType.Uploads)
                     {
-                        string sPath = System.IO.Path.Combine(UploadFolder, (string)comments["Value"] ?? "");
-                        if (((string)comments["Value"] ?? "").IndexOfAny(System.IO.Path.GetInvalidFileNameChars()) >= 0 || !System.IO.File.Exists(sPath)) throw new ApiException(400, "The uploaded comments file was not found (upload it again).");
-                        ir["ClerkMinutesComments"] = System.IO.File.ReadAllBytes(sPath);
+                        ir["ClerkMinutesComments"] = TakeUpload((string)comments["Value"] ?? "");
                         ir["ClerkMinutesCommentsFormat"] = (string)comments["Format"];
                         ir["ClerkMinutesCommentsUpdated"] = DateTime.Now;
-                        System.IO.File.Delete(sPath);
                     }
                 }
             }
