@@ -596,6 +596,23 @@ Public Class MinutesMakerTests
         Assert.AreEqual(2, aItems.Count(Function(i) i.IsParentItemIDNull), "The statement and the speakers' section stand alone at the top.")
     End Sub
 
+    ''' <summary>On minutes with no speakers' section yet, Auto-Fill All alone (By Default Section) puts the kiosk's speaker and one typed in into one "Public Speakers" section, which the save keeps.</summary>
+    <Test>
+    Public Sub AutoFillAllPutsEverySpeakerIntoTheOneSpeakersSectionItMakes()
+        ClientSession.StartMessageWatch()
+        Dim oMinutes = MinutesWithASignedUpSpeaker()
+        Dim iMeeting = oMinutes.dsMain.Minutes.Single().MeetingID
+        oMinutes.tabDetails.Tabs("Speakers").Selected = True
+        ClickContextMenu(oMinutes.gridSpeakers, "New")
+        ClientSession.PressKeys(500, "a", "d", "a", "Return")
+        ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
+        ClickContextMenu(oMinutes.gridSpeakers, "Auto-Fill All")
+        ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
+        Dim aItems = Main.Data.MinutesGet(0, iMeeting).MinutesItem.Cast(Of M2Common.DB_1_0.MinutesItemRow).ToArray()
+        Dim oSection = aItems.Single(Function(i) i.Title = "Public Speakers")
+        Assert.AreEqual(2, aItems.Count(Function(i) Not i.IsParentItemIDNull AndAlso i.ParentItemID = oSection.MinutesItemID), "Both speakers stand in the one section.")
+    End Sub
+
     ''' <summary>With the agency's Speaker Signup autofill By Item, minutes holding a kiosk sign-up for their statement open with the speaker listed and under the statement, and save so.</summary>
     <Test>
     Public Sub MinutesWithAKioskSignUpOpenByItemWithTheSpeakerUnderItsItem()

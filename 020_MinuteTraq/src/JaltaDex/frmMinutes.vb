@@ -249,6 +249,7 @@ Partial Public Class frmMinutes
 
             dsMain.MinutesItem.AddMinutesItemRow(sir)
         End If
+        GetTreeOutlineItems.ForceRefresh() ' the outline takes the new row, as the wizard's AddNewItem refreshes it: Auto-Fill All finds the speakers' section it has just added
 
         Return AgendaItemWrapperUtil.Wrap(sir)
     End Function
