@@ -1,5 +1,6 @@
 // Stand-in for the third-party Infragistics WinForms library (Infragistics.Win.UltraWinEditors):
-// the text and combo editors host a WinForms TextBox/ComboBox, hold a Value and raise ValueChanged;
+// the text and combo editors host a WinForms TextBox/ComboBox, hold a Value and raise ValueChanged, and are
+// Focused (as a Control too) while the hosted box has the focus;
 // editor buttons sit at the right edge and raise EditorButtonClick.
 using System;
 using System.Collections;
@@ -216,7 +217,7 @@ namespace Infragistics.Win.UltraWinEditors
         protected void SetFocusToNextControl(bool forward) { var f = FindForm(); f?.SelectNextControl(this, forward, true, true, true); }
         protected override void OnGotFocus(EventArgs e) { base.OnGotFocus(e); InnerControl?.Focus(); }
         public new bool Focus() { return InnerControl != null && InnerControl.CanFocus ? InnerControl.Focus() : base.Focus(); }
-        public new bool Focused { get { return base.Focused || (InnerControl != null && InnerControl.Focused); } }
+        public override bool Focused { get { return base.Focused || (InnerControl != null && InnerControl.Focused); } }
         public override string Text { get { return InnerControl == null ? base.Text : InnerControl.Text; } set { if (InnerControl != null) InnerControl.Text = value ?? ""; else base.Text = value; } }
     }
 

@@ -217,7 +217,8 @@ Public Module ClientSession
     ''' <summary>
     ''' Keys (X key names: "Escape", "End", "x") pressed and released in turn as real X input, to the window that has the
     ''' keyboard, then the forms' messages handled for the time given in a message loop, as the program's own runs (which gives
-    ''' keys to the menu that has the keyboard).
+    ''' keys to the menu that has the keyboard); within a program's own loop that runs already, no dialog open (the kiosk's: a test's
+    ''' steps run from its timer), as ClickScreen does, since a loop run here would end that one as it ends (Mono).
     ''' </summary>
     Public Sub PressKeys(iThenMilliseconds As Integer, ParamArray aKeys As String())
         If mpDisplay = IntPtr.Zero Then mpDisplay = XOpenDisplay(IntPtr.Zero)
@@ -227,6 +228,14 @@ Public Module ClientSession
             XTestFakeKeyEvent(mpDisplay, iCode, 0, 0)
         Next
         XFlush(mpDisplay)
+        If Application.MessageLoop AndAlso Not Application.OpenForms.Cast(Of Form).Any(Function(f) f.Modal) Then
+            Dim dEnd = Date.Now.AddMilliseconds(iThenMilliseconds)
+            Do While Date.Now < dEnd
+                DoEvents()
+                Threading.Thread.Sleep(20)
+            Loop
+            Exit Sub
+        End If
         Dim oLoop As New ApplicationContext
         Using oEnd As New Timer With {.Interval = iThenMilliseconds}
             AddHandler oEnd.Tick, Sub() oLoop.ExitThread()

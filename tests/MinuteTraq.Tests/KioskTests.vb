@@ -242,6 +242,37 @@ Public Class KioskTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' A speaker types the name, then the e-mail with pauses longer than the kiosk's 1-second refresh, which gives "Your Name"
+    ''' the focus back when no field reports it (real X input): the keys stay in the e-mail, the name is kept.
+    ''' </summary>
+    <Test>
+    Public Sub SpeakerTypingSlowlyKeepsTheFocusInTheEmail()
+        Dim sName As String = Nothing, sEmail As String = Nothing
+        Dim iDone = RunKiosk(
+            Function(frm) frm.gridUpcomingMeetings.Rows.Count > 0,
+            Function(frm)
+                ClickRow(frm.gridUpcomingMeetings, 0)
+                Return True
+            End Function,
+            Function(frm) frm.pgeSignup.Tab.Selected AndAlso frm.txtName.Visible,
+            Function(frm)
+                ClientSession.ClickScreen(frm.txtName.PointToScreen(New Point(20, frm.txtName.Height \ 2)), 300)
+                ClientSession.PressKeys(300, "b", "o", "b")
+                ClientSession.ClickScreen(frm.txtEmail.PointToScreen(New Point(20, frm.txtEmail.Height \ 2)), 300)
+                For Each sKey In {"a", "d", "a"}
+                    ClientSession.PressKeys(1600, sKey)
+                Next
+                sName = frm.txtName.Text
+                sEmail = frm.txtEmail.Text
+                Return True
+            End Function)
+
+        Assert.AreEqual(4, iDone, "The kiosk went through every step.")
+        StringAssert.AreEqualIgnoringCase("bob", sName, "The name is kept.")
+        StringAssert.AreEqualIgnoringCase("ada", sEmail, "The keys went into the e-mail.")
+    End Sub
+
     ''' <summary>A relay of TCP connections to the server; while the server is gone, it drops every connection.</summary>
     Private Class Relay
         Private ReadOnly moListener As TcpListener
