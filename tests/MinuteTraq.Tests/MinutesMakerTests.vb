@@ -1760,4 +1760,16 @@ Public Class MinutesMakerTests
         Next
     End Sub
 
+    ''' <summary>Down through the outline from its first node (real X keys): each node's editor page, selected by code, leaves the keyboard in the outline, and Down reaches the last node.</summary>
+    <Test>
+    Public Sub DownWalksTheWholeOutlineThroughItsEditorPages()
+        Dim oMinutes = OpenNewMinutes()
+        For Each sTool In {"MinutesAddRollCall", "MinutesAddStatement", "MinutesAddMotion"}
+            ClientSession.ClickTool(oMinutes.tbForm, sTool)
+        Next
+        ClientSession.ClickNode(oMinutes.treeMain.Nodes(0), 500)
+        ClientSession.PressKeys(1500, "Down", "Down")
+        Assert.AreSame(oMinutes.treeMain.Nodes(2), oMinutes.treeMain.ActiveNode)
+    End Sub
+
 End Class

@@ -108,4 +108,21 @@ Public Class SettingsFormTests
         Assert.IsTrue(fShown)
         Assert.IsFalse(fError, "The meetings before the live date load without an error.")
     End Sub
+
+    ''' <summary>Down through the page tree from its first node (real X keys): each page, selected by code, leaves the keyboard in the tree, and Down reaches the last node.</summary>
+    <Test>
+    Public Sub DownWalksTheWholePageTree()
+        Dim sLast As String = Nothing, sActive As String = Nothing
+        ClientSession.OnShown(Of frmSettings)(Sub(f)
+                                                  ClientSession.ClickNode(f.treeMain.Nodes(0), 500)
+                                                  ClientSession.PressKeys(1500, Enumerable.Repeat("Down", f.treeMain.Nodes.Count - 1).ToArray())
+                                                  sLast = f.treeMain.Nodes(f.treeMain.Nodes.Count - 1).Key
+                                                  sActive = f.treeMain.ActiveNode.Key
+                                                  f.cmdCancel.PerformClick()
+                                              End Sub)
+
+        Main.App.OpenSettings()
+
+        Assert.AreEqual(sLast, sActive)
+    End Sub
 End Class
