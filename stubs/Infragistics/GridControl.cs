@@ -150,12 +150,15 @@ namespace Infragistics.Win.UltraWinGrid
     }
 
     /// <summary>A check box cell: in an unbound column its value is the row's value of the column, which the code sets too (Mono's view draws a box
-    /// from its cell's own value, which kept what it had: a value set in code was not shown, nor one kept as the view's rows were made anew).</summary>
+    /// from its cell's own value, which kept what it had: a value set in code was not shown, nor one kept as the view's rows were made anew).
+    /// A click on it in a grid whose click selects the row (CellClickAction RowSelect) ticks nothing itself, as the real grid's: the code's ClickCell
+    /// does (the Dashboard's select box; Mono's view toggled it too, in an edit that a click on another row then committed).</summary>
     class CheckCell : DataGridViewCheckBoxCell
     {
         UltraGridCell Cell(int i) { var g = DataGridView?.Parent as UltraGridBase; var r = g?.RowForViewIndex(i); var c = g?.ColumnFor(OwningColumn); return r == null || c == null || !c.IsUnbound ? null : r.Cells[c]; }
         protected override object GetValue(int rowIndex) { var c = Cell(rowIndex); return c == null ? base.GetValue(rowIndex) : c.Value; }
         protected override bool SetValue(int rowIndex, object value) { var c = Cell(rowIndex); if (c != null) c.Value = value; return base.SetValue(rowIndex, value); }
+        protected override void OnContentClick(DataGridViewCellEventArgs e) { if ((DataGridView?.Parent as UltraGridBase)?.ClickSelectsRow != true) base.OnContentClick(e); }
     }
 
     /// <summary>The editor of a value-list cell: a drop-down of the list's texts to pick from, into which text may be typed too. A pick is

@@ -4,9 +4,9 @@ Imports NUnit.Framework
 ''' The work planner and the dashboard opened from the main window's commands (Main.App.OpenPlanner,
 ''' Main.App.OpenDashboard), and the agenda wizard's tree, against the stand-in server (ClientSession):
 ''' a file's meeting cell in the planner opens its work item, which is saved, and a new session's planner shows the
-''' stored work item in its cell; the dashboard lists a file waiting for the user's approval and approves it; a right
-''' click on an agenda item in the tree selects it and the task pane shows it; the agenda shows the speakers signed up
-''' for its meeting. Needs a display (Xvfb).
+''' stored work item in its cell; the dashboard lists a file waiting for the user's approval and approves it, and each
+''' click on a file's select box ticks or unticks it once; a right click on an agenda item in the tree selects it and the
+''' task pane shows it; the agenda shows the speakers signed up for its meeting. Needs a display (Xvfb).
 ''' </summary>
 <TestFixture>
 Public Class PlannerTests
@@ -137,19 +137,24 @@ Public Class PlannerTests
         frm.Close()
     End Sub
 
-    <Test>
-    Public Sub DashboardListsTheFileWaitingForApprovalAndApprovesIt()
-        Dim iResolution = AddResolution("Waiting " & Guid.NewGuid.ToString)
+    ''' <summary>A new file's review step waiting for the user's approval, on the server.</summary>
+    Private Shared Function AddStepWaitingForTheUser() As M2Common.DB_1_0.ResolutionApprovalRow
         Dim ds As New M2Common.DB
         Dim oStep = ds.ResolutionApproval.NewResolutionApprovalRow
-        oStep.ResolutionID = iResolution
+        oStep.ResolutionID = AddResolution("Waiting " & Guid.NewGuid.ToString)
         oStep.StageNum = 1
         oStep.Description = "Legal review"
         oStep.WorkItemTypeID = M2Common.WorkItemType.Review
         oStep.UserID = M2Common.Main.Master.CurrentUser.UserID
         oStep.ResolutionApprovalStatusID = M2Common.ResolutionApprovalStatus.Pending
         ds.ResolutionApproval.AddResolutionApprovalRow(oStep)
-        Dim iStep = Main.Data.ResolutionUpdate(ds).ResolutionApproval.Single.ResolutionApprovalID
+        Return Main.Data.ResolutionUpdate(ds).ResolutionApproval.Single
+    End Function
+
+    <Test>
+    Public Sub DashboardListsTheFileWaitingForApprovalAndApprovesIt()
+        Dim oWaiting = AddStepWaitingForTheUser()
+        Dim iResolution = oWaiting.ResolutionID, iStep = oWaiting.ResolutionApprovalID
 
         Main.App.OpenDashboard()
         Dim frm As frmDashboard = Main.App.Dashboard
@@ -261,6 +266,34 @@ Public Class PlannerTests
         Next
         ClientSession.PressKeys(1000, "Up")
         Assert.AreEqual(0, frm.gridMain.ActiveRow.Index, "Up moves to the first file.")
+        frm.Close()
+    End Sub
+
+    ''' <summary>
+    ''' The dashboard's select boxes of two waiting files clicked by real X input, the first, the second, the first again: each click ticks or
+    ''' unticks the box clicked once, its value as drawn (the grid's click selects the row; the form's ClickCell ticks), and Approve takes the ticked file only.
+    ''' </summary>
+    <Test>
+    Public Sub EachClickOnADashboardSelectBoxTicksOrUnticksItOnceAndApproveTakesTheTickedFile()
+        Dim aSteps = {AddStepWaitingForTheUser(), AddStepWaitingForTheUser()}
+        Main.App.OpenDashboard()
+        Dim frm As frmDashboard = Main.App.Dashboard
+        ClientSession.DoEvents()
+        Dim oView = frm.gridRes.Controls.OfType(Of DataGridView).Single
+        Dim iColumn = oView.Columns("ResolutionSelect").Index
+        Dim aRows = aSteps.Select(Function(s) frm.gridRes.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Single(Function(r) CLng(r.Cells("ResolutionID").Value) = s.ResolutionID)).ToArray
+        For Each oClick In {Tuple.Create(0, "True/True False/False"), Tuple.Create(1, "True/True True/True"), Tuple.Create(0, "False/False True/True")}
+            Dim oAt = oView.GetCellDisplayRectangle(iColumn, aRows(oClick.Item1).Index, False)
+            ClientSession.ClickScreen(oView.PointToScreen(New Point(oAt.X + oAt.Width \ 2, oAt.Y + oAt.Height \ 2)), 1000)
+            Assert.AreEqual(oClick.Item2, String.Join(" ", aRows.Select(Function(r) CStr(r.Cells("ResolutionSelect").Value) & "/" & CStr(oView(iColumn, r.Index).EditedFormattedValue))), "Each file's value and box after a click on file " & oClick.Item1)
+        Next
+
+        ClientSession.OnShown(Of frmTextEntry)(Sub(f)
+                                                   ClientSession.OnShown(Of Form)(Sub(oBox) oBox.DialogResult = DialogResult.OK)
+                                                   f.DialogResult = DialogResult.OK
+                                               End Sub)
+        ClickOn(frm.cmdApprove)
+        CollectionAssert.AreEqual({M2Common.ResolutionApprovalStatus.Pending, M2Common.ResolutionApprovalStatus.Approved}, aSteps.Select(Function(s) CType(Main.Data.ResolutionGet(s.ResolutionID).ResolutionApproval.FindByResolutionApprovalID(s.ResolutionApprovalID).ResolutionApprovalStatusID, M2Common.ResolutionApprovalStatus)), "Approve takes the ticked file alone.")
         frm.Close()
     End Sub
 
