@@ -265,7 +265,7 @@ namespace Infragistics.Win.UltraWinGrid
             list = ResolveList(dataSource, dataMember);
             bindingList = list as IBindingList;
             if (bindingList != null) bindingList.ListChanged += List_ListChanged;
-            WatchResets();
+            WatchResets(); WatchRows();
             BindColumns(ResolveBand());
             cache.Clear();
             BuildRows();
@@ -388,6 +388,13 @@ namespace Infragistics.Win.UltraWinGrid
             if (updating > 0 || syncSuspended > 0) { reloadPending = true; return; }
             Reload(e.ListChangedType == ListChangedType.ItemAdded || e.ListChangedType == ListChangedType.Reset, e.ListChangedType == ListChangedType.Reset);
         }
+        DataTable rowsWatched;
+        /// <summary>The bound table's rows are watched before they change: one other than the row in edit about to be added, changed or deleted (Auto Fill's
+        /// new members and their sort) has the cell in edit committed first, and its row's edit ended (the add row's item aside), as the real grid commits it
+        /// before its rows change (Mono's view commits into the row standing at the edit's place, which the change gave to another row: a status picked, no Tab,
+        /// went onto the new member; and a row left in its edit kept its old place in the sorted view).</summary>
+        void WatchRows() { if (rowsWatched != null) rowsWatched.RowChanging -= RowChanging; rowsWatched = (list as DataView)?.Table; if (rowsWatched != null) rowsWatched.RowChanging += RowChanging; }
+        void RowChanging(object s, DataRowChangeEventArgs e) { var r = View.CurrentRow?.DataBoundItem as DataRowView; if (View.IsCurrentCellInEditMode && r?.Row != e.Row && View.EndEdit() && !IsAddRowItem(View.CurrentRow.Index)) r?.EndEdit(); }
         /// <summary>
         /// Rows new after a reset of the data (a table merged in) are initialized as the real grid syncs its rows: once the
         /// code that changed the data returns (or reads the rows first), with the filters, not amid the merge.

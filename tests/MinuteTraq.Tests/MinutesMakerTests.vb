@@ -142,23 +142,30 @@ Public Class MinutesMakerTests
 
     ''' <summary>A meeting of a new group of four voters (its ID).</summary>
     Private Shared Function MeetingOfFourVoters(Optional iTemplateSetID As Integer = 0) As Integer
-        Dim ds As New M2Common.DB
         Dim iMeeting = EditorFormsTests.AddMeetingOfNewGroup(iTemplateSetID)
         For i = 1 To 4
-            Dim oUser = ds.UserAccount.NewUserAccountRow
-            oUser.UserLogin = ClientSession.UniqueName("voter")
-            oUser.UserName = oUser.UserLogin
-            oUser.FirstName = "Member"
-            oUser.LastName = oUser.UserLogin
-            ds.UserAccount.AddUserAccountRow(oUser)
-            Dim oMember = ds.UserDepartment.NewUserDepartmentRow
-            oMember.UserID = oUser.UserID
-            oMember.DepartmentID = Main.Data.Cache.Meeting.FindByMeetingID(iMeeting).DepartmentID
-            oMember.Voter = True
-            ds.UserDepartment.AddUserDepartmentRow(oMember)
+            AddVoter(iMeeting)
         Next
-        Main.Data.UserAccountUpdate(ds)
         Return iMeeting
+    End Function
+
+    ''' <summary>A new voter of the meeting's group, at the roll call's place given if any (its login, the last name of its attendance's name).</summary>
+    Private Shared Function AddVoter(iMeeting As Integer, Optional iRollCallSort As Short = 0) As String
+        Dim ds As New M2Common.DB
+        Dim oUser = ds.UserAccount.NewUserAccountRow
+        oUser.UserLogin = ClientSession.UniqueName("voter")
+        oUser.UserName = oUser.UserLogin
+        oUser.FirstName = "Member"
+        oUser.LastName = oUser.UserLogin
+        ds.UserAccount.AddUserAccountRow(oUser)
+        Dim oMember = ds.UserDepartment.NewUserDepartmentRow
+        oMember.UserID = oUser.UserID
+        oMember.DepartmentID = Main.Data.Cache.Meeting.FindByMeetingID(iMeeting).DepartmentID
+        oMember.Voter = True
+        If iRollCallSort > 0 Then oMember.RollCallSort = iRollCallSort
+        ds.UserDepartment.AddUserDepartmentRow(oMember)
+        Main.Data.UserAccountUpdate(ds)
+        Return oUser.UserLogin
     End Function
 
     ''' <summary>A motion with votes and no vote result (one asking for the vote picked, then none): its editor reads "No vote result", and the save is refused with it.</summary>
@@ -1758,6 +1765,43 @@ Public Class MinutesMakerTests
             ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
             Assert.AreEqual(oPick.Item2, oService.GetSpeakers(iMeeting).Single().Items.Single().Details.SpeakerApproves, oCombo.Items(oPick.Item1).ToString())
         Next
+    End Sub
+
+    ''' <summary>
+    ''' Roll call: a member's status picked from its drop-down, then another member's title typed (real X clicks and keys), each left in edit (no Tab)
+    ''' as Actions > Auto Fill adds a new member who stands above them: Save stores each value on its own member, none on a new one.
+    ''' </summary>
+    <Test>
+    Public Sub AnAttendanceValueLeftInEditAsAutoFillAddsAMemberIsStoredOnItsOwnMember()
+        Dim oBoxes = ClientSession.AnswerMessageBoxes(DialogResult.OK)
+        Dim iMeeting = EditorFormsTests.AddMeetingOfNewGroup()
+        Dim aMembers As New List(Of String) From {AddVoter(iMeeting, 5), AddVoter(iMeeting, 6)}
+        Dim oMinutes = OpenNewMinutes(iMeeting)
+        oMinutes.WindowState = FormWindowState.Maximized ' the roll call's Status in the main window
+        For Each sTool In {"MinutesAddRollCall", "MinutesFillAttendance", "MinutesTreeAllPresent"}
+            ClientSession.ClickTool(oMinutes.tbForm, sTool)
+        Next
+        ClientSession.ClickNode(oMinutes.treeMain.Nodes(0), 500)
+        Dim oView = oMinutes.gridAttendance.Controls.OfType(Of DataGridView).Single
+        Dim fnClick = Sub(sMember As String, sColumn As String)
+                          Dim oAt = oView.GetCellDisplayRectangle(oView.Columns(sColumn).Index, oView.Rows.Cast(Of DataGridViewRow).Single(Function(r) Convert.ToString(r.Cells("FullName").Value).EndsWith(sMember)).Index, False)
+                          ClientSession.ClickScreen(oView.PointToScreen(New Point(oAt.X + oAt.Width \ 2, oAt.Y + oAt.Height \ 2)), 500)
+                      End Sub
+        fnClick(aMembers(0), "AttendanceStatusID")
+        Dim oCombo = DirectCast(oView.EditingControl, ComboBox)
+        ClientSession.ClickScreen(oCombo.PointToScreen(New Point(oCombo.Width - 8, oCombo.Height \ 2)), 500)
+        ClientSession.ClickScreen(oCombo.PointToScreen(New Point(20, oCombo.Height + oCombo.ItemHeight * (2 * oCombo.FindStringExact("Excused") + 1) \ 2)), 500)
+        aMembers.Add(AddVoter(iMeeting, 1))
+        ClientSession.ClickMenu(oMinutes, "Actions", "Auto Fill")
+        fnClick(aMembers(1), "Title")
+        ClientSession.PressKeys(500, "v", "i", "c", "e")
+        aMembers.Add(AddVoter(iMeeting, 2))
+        ClientSession.ClickMenu(oMinutes, "Actions", "Auto Fill")
+        ClientSession.ClickTool(oMinutes.tbForm, "MinutesTreeMarkRemainingAbsent")
+        ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
+
+        Dim aSaved = Main.Data.MinutesGet_Wizard(0, iMeeting, String.Empty, MinuteTraqService.MeetingFilter.ItemsOnly).Attendance.Select("MeetingID=" & iMeeting).Cast(Of DB_1_0.AttendanceRow).ToList
+        Assert.AreEqual("Excused/ Present/vice Absent/ Absent/", String.Join(" ", aMembers.Select(Function(s) aSaved.Where(Function(r) r.FullName.EndsWith(s)).Select(Function(r) CType(r.AttendanceStatusID, AttendanceStatus).ToString & "/" & If(r.IsTitleNull, "", r.Title)).Single)), "Each member's status and title as saved. " & String.Join(" | ", oBoxes))
     End Sub
 
 End Class
