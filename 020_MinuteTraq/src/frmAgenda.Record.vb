@@ -96,8 +96,9 @@ Partial Class frmAgenda
             ' The record is found again before AcceptChanges, whose row events the outline listeners compare with it.
             Dim oSaved As AgendaRow = CType(dsMain.Agenda.Select("MeetingID=" & iMeetingID).FirstOrDefault, AgendaRow)
             If oSaved IsNot Nothing Then moRecord = oSaved
-            ' The Time grid lists the items under the agenda's saved key (LoadFields filtered it on the key before the save).
+            ' The Time grid lists the items under the agenda's saved key (LoadFields filtered it on the key before the save); items added from now on take it (LoadFields' default).
             DirectCast(gridTime.DataSource, DataView).RowFilter = "AgendaID=" & moRecord.AgendaID
+            M2Common.Util.SetDefault(dsMain.AgendaItem, "AgendaID", moRecord.AgendaID)
             If iEditorSort <> 0 Then
                 moCurrentItem = CType(dsMain.AgendaItem.Select("AgendaID=" & moRecord.AgendaID & " AND Sort=" & iEditorSort)(0), AgendaItemRow)
                 mCurrentItemNew = AgendaItemWrapperUtil.Wrap(moCurrentItem)

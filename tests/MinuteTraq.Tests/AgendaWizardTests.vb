@@ -321,6 +321,29 @@ Public Class AgendaWizardTests
         StringAssert.Contains(oSignup.ContactInfo.Name, StoredAgendaText(frm.dsMain.Agenda.Single().AgendaID))
     End Sub
 
+    ''' <summary>A speaker signed up for the meeting as the kiosk signs up; its name.</summary>
+    Private Shared Function SignUpToSpeak(iMeeting As Integer) As String
+        Dim oSignup As New ElteVia.PresentationModels.SpeakerSignupModels.SpeakerSignupCreateModel With {.Meeting = New MinuteTraqMisc.LookupModels.Lookup(iMeeting)}
+        oSignup.ContactInfo.Name = ClientSession.UniqueName("Speaker")
+        Assert.IsTrue(New ElteVia.RemoteClient.SpeakerSignupPresentationServiceRemote(M2Common.Main.Master.ConnectionInfo, ClientLocalFileHelper.Instance, Function() Main.Data.Connected).SignupToSpeak(oSignup).Success)
+        Return oSignup.ContactInfo.Name
+    End Function
+
+    ''' <summary>In a new agenda saved once, the speaker that Auto Fill All then puts into the speakers' section (By Default Section) is saved in the agenda, under that section.</summary>
+    <Test>
+    Public Sub AutoFillAllAfterANewAgendasFirstSaveStoresTheSpeakersInTheAgenda()
+        Dim iMeeting = ClientSession.AddMeeting(UniqueDay())
+        Dim sName = SignUpToSpeak(iMeeting)
+        Dim frm = NewAgendaWithItems(iMeeting)
+        ClientSession.ClickTool(frm.tbForm, "FileSave")
+        ClientSession.ClickTool(frm.tbForm, "AgendaAddSpeaker")
+        MinutesMakerTests.ClickContextMenu(frm.gridSpeakers, "Auto Fill All")
+        ClientSession.ClickTool(frm.tbForm, "FileSave")
+        Dim aItems = Main.Data.AgendaGet(0, iMeeting).AgendaItem.Cast(Of M2Common.DB_1_0.AgendaItemRow).ToArray()
+        Dim oSection = aItems.Single(Function(i) i.Title = "Public Speakers")
+        CollectionAssert.AreEqual({sName}, aItems.Where(Function(i) Not i.IsParentItemIDNull AndAlso i.ParentItemID = oSection.AgendaItemID).Select(Function(i) i.Title).ToArray())
+    End Sub
+
     ''' <summary>A meeting at a location saved in its window with only a name generates its minutes and its agenda.</summary>
     <Test>
     Public Sub AMeetingAtALocationWithOnlyANameGeneratesItsMinutesAndAgenda()
