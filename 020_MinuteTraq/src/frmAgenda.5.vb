@@ -653,6 +653,7 @@ Partial Public Class frmAgenda
         End Select
 
         If oRow Is Nothing Then Return Nothing 'Nothing Added 
+        GetTreeOutlineItems.ForceRefresh() ' the outline's items take it (a section that the speakers' items may name)
 
         If enterEditMode Then
             If IsEditorOpen Then

@@ -87,7 +87,6 @@ Partial Class frmAgenda
             mSpeakerSignupHandler.BeforeSave(dsMain)
             Dim dsResult As M2Common.DB = Main.Data.AgendaUpdate(CType(dsMain.GetChanges, M2Common.DB), False)
             mSpeakerSignupHandler.AfterSave()
-            mSpeakerSignupGridHandler.ReloadGrid()
             If dsResult IsNot Nothing Then
                 ' Added rows come back under the keys the server gave them: the rows under temporary keys make way.
                 M2Common.Util.RemoveRowsSavedUnderNewKeys(dsMain, dsResult)
@@ -99,6 +98,9 @@ Partial Class frmAgenda
             ' The Time grid lists the items under the agenda's saved key (LoadFields filtered it on the key before the save); items added from now on take it (LoadFields' default).
             DirectCast(gridTime.DataSource, DataView).RowFilter = "AgendaID=" & moRecord.AgendaID
             M2Common.Util.SetDefault(dsMain.AgendaItem, "AgendaID", moRecord.AgendaID)
+            ' The outline's items, which the speakers' items are picked from (the list's drop-down) and placed by, are the saved rows, as the Minutes Maker's save has them; then the speakers are listed.
+            GetTreeOutlineItems.ForceRefresh()
+            mSpeakerSignupGridHandler.ReloadGrid()
             If iEditorSort <> 0 Then
                 moCurrentItem = CType(dsMain.AgendaItem.Select("AgendaID=" & moRecord.AgendaID & " AND Sort=" & iEditorSort)(0), AgendaItemRow)
                 mCurrentItemNew = AgendaItemWrapperUtil.Wrap(moCurrentItem)

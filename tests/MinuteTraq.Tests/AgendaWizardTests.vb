@@ -344,6 +344,34 @@ Public Class AgendaWizardTests
         CollectionAssert.AreEqual({sName}, aItems.Where(Function(i) Not i.IsParentItemIDNull AndAlso i.ParentItemID = oSection.AgendaItemID).Select(Function(i) i.Title).ToArray())
     End Sub
 
+    ''' <summary>A section added in the session, taking sign-ups for itself, is offered in a speaker's new item's drop-down at once; picked there by clicks and saved, it is the item's, shown by its title after the Save and offered again.</summary>
+    <Test>
+    Public Sub ASectionAddedInTheSessionIsOfferedInASpeakersItemDropDown()
+        Dim iMeeting = ClientSession.AddMeeting(UniqueDay())
+        SignUpToSpeak(iMeeting)
+        Dim frm = NewAgendaWithItems(iMeeting)
+        frm.WindowState = FormWindowState.Maximized ' its speakers grid on the screen
+        MinuteTraqMisc.FieldsWithoutSchema.SetSpeakerSignupPolicy(frm.dsMain.AgendaItem.Cast(Of M2Common.DB_1_0.AgendaItemRow).First(Function(i) i.Title = "New Section"), MinuteTraqMisc.Enums.SpeakerSignupPolicy.AllowSignupOnSectionOnly)
+        ClientSession.ClickTool(frm.tbForm, "AgendaAddSpeaker")
+        Dim fnNewItemsList = Function() As ComboBox
+                                 frm.gridSpeakers.ActiveRow = frm.gridSpeakers.Rows(0)
+                                 MinutesMakerTests.ClickContextMenu(frm.gridSpeakers, "New Item")
+                                 Dim oCombo = DirectCast(frm.gridSpeakers.Controls.OfType(Of DataGridView).Single.Controls.OfType(Of Infragistics.Win.UltraWinGrid.UltraGrid).Single.Controls.OfType(Of DataGridView).Single.EditingControl, ComboBox)
+                                 CollectionAssert.AreEqual({"-", "III New Section"}, oCombo.Items.Cast(Of Object).Select(Function(i) oCombo.GetItemText(i)).ToArray(), "The drop-down offers the section.")
+                                 Return oCombo
+                             End Function
+        Dim oList = fnNewItemsList()
+        ClientSession.ClickScreen(oList.PointToScreen(New Point(oList.Width - 8, oList.Height \ 2)), 500)
+        ClientSession.ClickScreen(oList.PointToScreen(New Point(20, oList.Height + oList.ItemHeight * 3 \ 2)), 500)
+        Dim oView = frm.gridSpeakers.Controls.OfType(Of DataGridView).Single
+        ClientSession.ClickScreen(oView.PointToScreen(oView.GetCellDisplayRectangle(oView.Columns("Name").Index, 0, False).Location + New Size(20, 5)), 500) ' the speaker's name: the item's cell left
+        ClientSession.ClickTool(frm.tbForm, "FileSave")
+        Dim oService As New ElteVia.RemoteClient.SpeakerSignupPresentationServiceRemote(M2Common.Main.Master.ConnectionInfo, ClientLocalFileHelper.Instance, Function() Main.Data.Connected)
+        CollectionAssert.AreEqual({"New Section"}, oService.GetSpeakers(iMeeting).Single().Items.Select(Function(i) i.Details.AgendaItem.Name).ToArray())
+        Assert.AreEqual("III New Section", frm.gridSpeakers.Rows(0).ChildBands(0).Rows(0).Cells("ItemOrSection").Text, "The saved item shows its section's title.")
+        fnNewItemsList()
+    End Sub
+
     ''' <summary>A meeting at a location saved in its window with only a name generates its minutes and its agenda.</summary>
     <Test>
     Public Sub AMeetingAtALocationWithOnlyANameGeneratesItsMinutesAndAgenda()
