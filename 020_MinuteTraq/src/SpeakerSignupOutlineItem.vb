@@ -13,8 +13,9 @@ Public Class SpeakerSignupOutlineItem
     Private mSpeaker As SpeakerSignupModels.SpeakerSignupOutlineView
     ''' <summary>
     ''' Picks which of the paired agenda and minutes fields in mOutlineInfo each member reads and
-    ''' writes. RelativeSortOrder, Remove and WasRemoved test only AgendaHeader, so any other value,
-    ''' AgendaOutline included, uses the minutes fields there.
+    ''' writes. RelativeSortOrder, Remove and WasRemoved test only AgendaHeader (which the wizard's
+    ''' table type, Agenda, is taken as), so any other value, AgendaOutline included, uses the
+    ''' minutes fields there.
     ''' </summary>
     Private mAgendaOrMinutes As Enums.M2Table
 
@@ -37,7 +38,7 @@ Public Class SpeakerSignupOutlineItem
     Public Sub New(ByVal item As SpeakerSignupModels.SpeakerSignupItemOutlineView, ByVal speaker As SpeakerSignupModels.SpeakerSignupOutlineView, ByVal parent As IOutlineItem, ByVal agendaOrMinutes As Enums.M2Table)
         mOutlineInfo = item
         mSpeaker = speaker
-        mAgendaOrMinutes = agendaOrMinutes
+        mAgendaOrMinutes = If(agendaOrMinutes = Enums.M2Table.Agenda, Enums.M2Table.AgendaHeader, agendaOrMinutes)
         Me.Parent = parent
         Me.Parent.AddChild(Me)
     End Sub

@@ -252,7 +252,7 @@ Public Class SpeakerSignupTreeHandler
 
         ' Only items set to auto-fill for this table type, linked to an agenda or minutes item,
         ' and not deleted are turned into outline items, in the order given by the table type.
-        Return M2Common.Util.SelectArray(Of SpeakerSignupItemOutlineView, SpeakerSignupOutlineItem)(mSpeakerHandler.SpeakerCollection.GetOutlineItems().Where(Function(o) o.GetAutoFillAgendaOrMinutes(mForm.TableType) AndAlso Not o.Details.AgendaOrMinutesItem(mForm.TableType).IsNullOrEmpty AndAlso Not o.WasDeleted).Sort(mForm.TableType), AddressOf CreateVirtualOutlineItem)
+        Return M2Common.Util.SelectArray(Of SpeakerSignupItemOutlineView, SpeakerSignupOutlineItem)(mSpeakerHandler.SpeakerCollection.GetOutlineItems().Where(Function(o) o.GetAutoFillAgendaOrMinutes(mForm.TableType).GetValueOrDefault AndAlso Not o.Details.AgendaOrMinutesItem(mForm.TableType).IsNullOrEmpty AndAlso Not o.WasDeleted).Sort(mForm.TableType), AddressOf CreateVirtualOutlineItem)
 
     End Function
     Private Function CreateVirtualOutlineItem(item As SpeakerSignupItemOutlineView) As SpeakerSignupOutlineItem
@@ -265,10 +265,10 @@ End Class
 
 Public Module SpeakerTreeUtil
     ''' <summary>
-    ''' Any table other than tblAgendaItems yields the minutes item.
+    ''' Any table other than tblAgendaItems or the wizard's Agenda yields the minutes item.
     ''' </summary>
     Function GetTreeItem(item As SpeakerSignupItemOutlineView, agendaOrMinutes As Enums.M2Table) As Lookup
-        If agendaOrMinutes = Enums.M2Table.tblAgendaItems Then
+        If agendaOrMinutes = Enums.M2Table.tblAgendaItems OrElse agendaOrMinutes = Enums.M2Table.Agenda Then
             Return item.Details.AgendaItem
         Else
             Return item.Details.MinutesItem

@@ -321,10 +321,11 @@ Public Class AgendaWizardTests
         StringAssert.Contains(oSignup.ContactInfo.Name, StoredAgendaText(frm.dsMain.Agenda.Single().AgendaID))
     End Sub
 
-    ''' <summary>A speaker signed up for the meeting as the kiosk signs up; its name.</summary>
-    Private Shared Function SignUpToSpeak(iMeeting As Integer) As String
+    ''' <summary>A speaker signed up for the meeting as the kiosk signs up (for the agenda's item of that ID, else for none); its name.</summary>
+    Private Shared Function SignUpToSpeak(iMeeting As Integer, Optional iAgendaItem As Long = 0) As String
         Dim oSignup As New ElteVia.PresentationModels.SpeakerSignupModels.SpeakerSignupCreateModel With {.Meeting = New MinuteTraqMisc.LookupModels.Lookup(iMeeting)}
         oSignup.ContactInfo.Name = ClientSession.UniqueName("Speaker")
+        If iAgendaItem <> 0 Then oSignup.Items = {New ElteVia.PresentationModels.SpeakerSignupModels.SpeakerSignupItemDetail With {.AgendaItem = New MinuteTraqMisc.LookupModels.Lookup(iAgendaItem)}}
         Assert.IsTrue(New ElteVia.RemoteClient.SpeakerSignupPresentationServiceRemote(M2Common.Main.Master.ConnectionInfo, ClientLocalFileHelper.Instance, Function() Main.Data.Connected).SignupToSpeak(oSignup).Success)
         Return oSignup.ContactInfo.Name
     End Function
@@ -370,6 +371,57 @@ Public Class AgendaWizardTests
         CollectionAssert.AreEqual({"New Section"}, oService.GetSpeakers(iMeeting).Single().Items.Select(Function(i) i.Details.AgendaItem.Name).ToArray())
         Assert.AreEqual("III New Section", frm.gridSpeakers.Rows(0).ChildBands(0).Rows(0).Cells("ItemOrSection").Text, "The saved item shows its section's title.")
         fnNewItemsList()
+    End Sub
+
+    ''' <summary>
+    ''' By Item (the agency's Speaker Signup autofill), kiosk sign-ups for the two sections of a saved agenda: the wizard's outline
+    ''' shows each speaker under its section, and a click on one gives no error; an item added and saved, Generate makes the agenda;
+    ''' a speaker's new item picked by clicks and not yet saved, a section added leaves the grid's menu and the Save without error,
+    ''' and the item Auto-Filled stands under its section after the speaker already there.
+    ''' </summary>
+    <Test>
+    Public Sub ByItemTheSpeakersStandUnderTheirItemsAndTheWizardGoesOnAfterASaveAndASectionAdded()
+        MinutesMakerTests.ByItem(
+            Sub()
+                Dim iMeeting = ClientSession.AddMeeting(UniqueDay())
+                Dim frm = NewAgendaWithItems(iMeeting)
+                For Each oSection In frm.dsMain.AgendaItem.Cast(Of M2Common.DB_1_0.AgendaItemRow).Where(Function(i) i.Title = "New Section")
+                    MinuteTraqMisc.FieldsWithoutSchema.SetSpeakerSignupPolicy(oSection, MinuteTraqMisc.Enums.SpeakerSignupPolicy.AllowSignupOnSectionOnly)
+                Next
+                ClientSession.ClickTool(frm.tbForm, "FileSave")
+                frm.Close()
+                Dim aNames = Main.Data.AgendaGet(0, iMeeting).AgendaItem.Cast(Of M2Common.DB_1_0.AgendaItemRow).Where(Function(i) i.Title = "New Section").OrderBy(Function(i) i.ItemNum).Select(Function(i) SignUpToSpeak(iMeeting, i.AgendaItemID)).ToArray()
+                Main.App.OpenAgenda(0, iMeeting)
+                frm = Main.App.Agenda
+                frm.WindowState = FormWindowState.Maximized ' its tree and speakers grid on the screen
+                ClientSession.DoEvents()
+                Dim fnUnder = Function(iSection As Integer) frm.treeMain.Nodes(2 + iSection).Nodes.Cast(Of TreeNode).Select(Function(n) n.Text).ToArray()
+                CollectionAssert.AreEqual({aNames(0)}, fnUnder(0), "The first section's speaker stands under it.")
+                CollectionAssert.AreEqual({aNames(1)}, fnUnder(1), "The second section's speaker stands under it.")
+                Dim oMessages = ClientSession.AnswerMessageBoxes(DialogResult.OK)
+                ClientSession.ClickNode(frm.treeMain.Nodes(2).Nodes(0), 500)
+                ClientSession.ClickTool(frm.tbForm, "AgendaAddStatementBlank")
+                ClientSession.ClickTool(frm.tbForm, "FileSave")
+                ClientSession.OnShown(Of frmGenerateParameters)(Sub(f) f.cmdOK.PerformClick())
+                ClientSession.ClickTool(frm.tbForm, "AgendaGenerate")
+                StringAssert.StartsWith("Agenda Generated", String.Join(" | ", oMessages))
+
+                ClientSession.ClickTool(frm.tbForm, "AgendaAddSpeaker")
+                Dim oSpeaker = frm.gridSpeakers.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).First(Function(r) CStr(r.Cells("Name").Value) = aNames(0))
+                frm.gridSpeakers.ActiveRow = oSpeaker
+                MinutesMakerTests.ClickContextMenu(frm.gridSpeakers, "New Item")
+                Dim oList = DirectCast(frm.gridSpeakers.Controls.OfType(Of DataGridView).Single.Controls.OfType(Of Infragistics.Win.UltraWinGrid.UltraGrid).First(Function(g) g.Controls.OfType(Of DataGridView).Single.EditingControl IsNot Nothing).Controls.OfType(Of DataGridView).Single.EditingControl, ComboBox)
+                ClientSession.ClickScreen(oList.PointToScreen(New Point(oList.Width - 8, oList.Height \ 2)), 500)
+                ClientSession.ClickScreen(oList.PointToScreen(New Point(20, oList.Height + oList.ItemHeight * 5 \ 2)), 500)
+                Dim oView = frm.gridSpeakers.Controls.OfType(Of DataGridView).Single
+                ClientSession.ClickScreen(oView.PointToScreen(oView.GetCellDisplayRectangle(oView.Columns("Name").Index, oSpeaker.Index, False).Location + New Size(20, 5)), 500) ' the speaker's name: the item's cell left
+                ClientSession.ClickTool(frm.tbForm, "AgendaTreeNewSection")
+                frm.gridSpeakers.ActiveRow = oSpeaker.ChildBands(0).Rows(1)
+                MinutesMakerTests.ClickContextMenu(frm.gridSpeakers, "Auto-Fill This Item")
+                CollectionAssert.AreEqual({aNames(1), aNames(0)}, fnUnder(1), "The speaker's item Auto-Filled stands after the section's first speaker.")
+                ClientSession.ClickTool(frm.tbForm, "FileSave")
+                Assert.AreEqual(1, oMessages.Count, String.Join(" | ", oMessages))
+            End Sub)
     End Sub
 
     ''' <summary>A meeting at a location saved in its window with only a name generates its minutes and its agenda.</summary>

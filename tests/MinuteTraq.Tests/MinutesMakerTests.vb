@@ -660,7 +660,7 @@ Public Class MinutesMakerTests
     End Sub
 
     ''' <summary>Runs the steps with the agency's Speaker Signup autofill By Item, put back after.</summary>
-    Private Shared Sub ByItem(fnSteps As Action)
+    Friend Shared Sub ByItem(fnSteps As Action)
         Dim iSetting = M2Common.Main.Master.AgencySettings.SpeakerSignupAutoFillDefault
         M2Common.Main.Master.AgencySettings.SpeakerSignupAutoFillDefault = MinuteTraqMisc.Enums.SpeakerSignupAutofillDefault.ByItem
         Try
