@@ -66,6 +66,15 @@ Public Module ClientSession
         Next
     End Sub
 
+    ''' <summary>Lets the forms handle their messages for the time given.</summary>
+    Private Sub HandleMessagesFor(iMilliseconds As Integer)
+        Dim dEnd = Date.Now.AddMilliseconds(iMilliseconds)
+        Do While Date.Now < dEnd
+            DoEvents()
+            Threading.Thread.Sleep(20)
+        Loop
+    End Sub
+
     ''' <summary>A name no other test uses.</summary>
     Public Function UniqueName(sPrefix As String) As String
         Return sPrefix & " " & Guid.NewGuid.ToString("N").Substring(0, 12)
@@ -166,11 +175,7 @@ Public Module ClientSession
         XTestFakeButtonEvent(mpDisplay, 1, 1, 0)
         XTestFakeButtonEvent(mpDisplay, 1, 0, 0)
         XFlush(mpDisplay)
-        Dim dEnd = Date.Now.AddMilliseconds(iThenMilliseconds)
-        Do While Date.Now < dEnd
-            DoEvents()
-            Threading.Thread.Sleep(20)
-        Loop
+        HandleMessagesFor(iThenMilliseconds)
         If fControl Then XTestFakeKeyEvent(mpDisplay, iControl, 0, 0)
         XFlush(mpDisplay)
     End Sub
@@ -203,11 +208,7 @@ Public Module ClientSession
             DoEvents()
             Threading.Thread.Sleep(20)
         Loop
-        Dim dEnd = Date.Now.AddMilliseconds(iThenMilliseconds)
-        Do While Date.Now < dEnd
-            DoEvents()
-            Threading.Thread.Sleep(20)
-        Loop
+        HandleMessagesFor(iThenMilliseconds)
     End Sub
 
     Private Declare Function XTestFakeKeyEvent Lib "libXtst.so.6" (ByVal pDisplay As IntPtr, ByVal iKeycode As UInteger, ByVal iPress As Integer, ByVal iDelay As ULong) As Integer
@@ -229,11 +230,7 @@ Public Module ClientSession
         Next
         XFlush(mpDisplay)
         If Application.MessageLoop AndAlso Not Application.OpenForms.Cast(Of Form).Any(Function(f) f.Modal) Then
-            Dim dEnd = Date.Now.AddMilliseconds(iThenMilliseconds)
-            Do While Date.Now < dEnd
-                DoEvents()
-                Threading.Thread.Sleep(20)
-            Loop
+            HandleMessagesFor(iThenMilliseconds)
             Exit Sub
         End If
         Dim oLoop As New ApplicationContext

@@ -583,14 +583,8 @@ Public Class MinutesMakerTests
     ''' <summary>A speaker typed in and saved beside the kiosk's, Auto-Fill Public Speaker on the first, then Auto-Fill All (the agency's Speaker Signup autofill By Default Section): the save keeps both in the default speakers' section, and no other item.</summary>
     <Test>
     Public Sub AutoFillPutsTheSpeakersIntoTheSpeakersSectionWhichTheSaveKeeps()
-        ClientSession.StartMessageWatch()
-        Dim oMinutes = MinutesWithASignedUpSpeaker()
+        Dim oMinutes = MinutesWithASpeakerTypedBesideTheKiosks()
         Dim iMeeting = oMinutes.dsMain.Minutes.Single().MeetingID
-        oMinutes.tabDetails.Tabs("Speakers").Selected = True
-        oMinutes.gridSpeakers.ActiveRow = oMinutes.gridSpeakers.Rows(0)
-        ClickContextMenu(oMinutes.gridSpeakers, "New")
-        ClientSession.PressKeys(500, "a", "d", "a", "Return")
-        ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
         oMinutes.gridSpeakers.ActiveRow = oMinutes.gridSpeakers.Rows(0)
         ClickContextMenu(oMinutes.gridSpeakers, "Auto-Fill Public Speaker")
         ClickContextMenu(oMinutes.gridSpeakers, "Auto-Fill All")
@@ -606,19 +600,26 @@ Public Class MinutesMakerTests
     ''' <summary>On minutes with no speakers' section yet, Auto-Fill All alone (By Default Section) puts the kiosk's speaker and one typed in into one "Public Speakers" section, which the save keeps.</summary>
     <Test>
     Public Sub AutoFillAllPutsEverySpeakerIntoTheOneSpeakersSectionItMakes()
-        ClientSession.StartMessageWatch()
-        Dim oMinutes = MinutesWithASignedUpSpeaker()
+        Dim oMinutes = MinutesWithASpeakerTypedBesideTheKiosks()
         Dim iMeeting = oMinutes.dsMain.Minutes.Single().MeetingID
-        oMinutes.tabDetails.Tabs("Speakers").Selected = True
-        ClickContextMenu(oMinutes.gridSpeakers, "New")
-        ClientSession.PressKeys(500, "a", "d", "a", "Return")
-        ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
         ClickContextMenu(oMinutes.gridSpeakers, "Auto-Fill All")
         ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
         Dim aItems = Main.Data.MinutesGet(0, iMeeting).MinutesItem.Cast(Of M2Common.DB_1_0.MinutesItemRow).ToArray()
         Dim oSection = aItems.Single(Function(i) i.Title = "Public Speakers")
         Assert.AreEqual(2, aItems.Count(Function(i) Not i.IsParentItemIDNull AndAlso i.ParentItemID = oSection.MinutesItemID), "Both speakers stand in the one section.")
     End Sub
+
+    ''' <summary>Minutes with the kiosk's speaker and one typed in beside it on the Speakers page ("ada"), saved.</summary>
+    Private Shared Function MinutesWithASpeakerTypedBesideTheKiosks() As frmMinutes
+        ClientSession.StartMessageWatch()
+        Dim oMinutes = MinutesWithASignedUpSpeaker()
+        oMinutes.tabDetails.Tabs("Speakers").Selected = True
+        oMinutes.gridSpeakers.ActiveRow = oMinutes.gridSpeakers.Rows(0)
+        ClickContextMenu(oMinutes.gridSpeakers, "New")
+        ClientSession.PressKeys(500, "a", "d", "a", "Return")
+        ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
+        Return oMinutes
+    End Function
 
     ''' <summary>With the agency's Speaker Signup autofill By Item, minutes holding a kiosk sign-up for their statement open with the speaker listed and under the statement, and save so.</summary>
     <Test>
