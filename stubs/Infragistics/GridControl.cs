@@ -709,7 +709,9 @@ namespace Infragistics.Win.UltraWinGrid
             {
                 case UltraGridAction.ExitEditMode: if (!View.EndEdit()) return false; UpdateData(); return true; // the row's edit ended too: a save reads the changes from the data next
                 case UltraGridAction.EnterEditMode: case UltraGridAction.EnterEditModeAndDropdown:
-                    if (ActiveCell != null) return View.BeginEdit(true);
+                    // the view takes the focus before its editor does: what another control does on losing it (the tree's label edit ends, and under Mono
+                    // the tree takes the focus back) is over before the edit begins, which it would end (the wizard's Time grid, opened amid a rename)
+                    if (ActiveCell != null) { if (!View.ContainsFocus) View.Focus(); return View.BeginEdit(true); }
                     BeginInvoke((Action)(() => View.BeginEdit(true))); return true; // the add row: once its item is there (the code reads the active cell as the edit begins)
                 case UltraGridAction.AcceptValue: case UltraGridAction.CommitRow: UpdateData(); return true;
                 case UltraGridAction.UndoCell: return View.CancelEdit();
