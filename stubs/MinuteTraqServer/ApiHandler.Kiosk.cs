@@ -204,8 +204,8 @@ namespace MinuteTraqServer
                 r["MeetingID"] = meeting["MeetingID"];
                 r["Name"] = sName;
                 r["Email"] = (string)contact["Email"] ?? (object)DBNull.Value;
-                r["Phone"] = (string)contact["Phone"] ?? (object)DBNull.Value;
-                r["Address"] = (string)contact["Address"] ?? (object)DBNull.Value;
+                r["Phone"] = (string)contact["Phone"] ?? "";
+                r["Address"] = (string)contact["Address"] ?? "";
                 r["UserID"] = iUser > 0 ? (object)(int)iUser : DBNull.Value;
                 r["Comment"] = (string)model["Comment"] ?? (object)DBNull.Value;
                 r["Created"] = DateTime.Now;

@@ -456,8 +456,8 @@ namespace MinuteTraqServer
                 {
                     if (v["Meeting"] != null && v["Meeting"].Type == Newtonsoft.Json.Linq.JTokenType.Object) row["MeetingID"] = (int)(long)v["Meeting"]["ID"];
                     row["Name"] = (string)contact?["Name"] ?? (object)DBNull.Value;
-                    row["Phone"] = (string)contact?["Phone"] ?? (object)DBNull.Value;
-                    row["Address"] = (string)contact?["Address"] ?? (object)DBNull.Value;
+                    row["Phone"] = (string)contact?["Phone"] ?? "";
+                    row["Address"] = (string)contact?["Address"] ?? "";
                     row["Email"] = (string)contact?["Email"] ?? (object)DBNull.Value;
                     var user = contact?["User"];
                     row["UserID"] = user != null && user.Type == Newtonsoft.Json.Linq.JTokenType.Object ? (object)(int)(long)user["ID"] : DBNull.Value;

@@ -609,6 +609,20 @@ Public Class MinutesMakerTests
         Assert.AreEqual(2, aItems.Count(Function(i) Not i.IsParentItemIDNull AndAlso i.ParentItemID = oSection.MinutesItemID), "Both speakers stand in the one section.")
     End Sub
 
+    ''' <summary>Auto-Fill All saved, the node of the speaker typed in (no phone or address) clicked in the outline: Save reloads the minutes without a box.</summary>
+    <Test>
+    Public Sub SaveWithTheNodeOfASpeakerWithNoPhoneClickedReloadsWithoutABox()
+        Dim oMinutes = MinutesWithASpeakerTypedBesideTheKiosks()
+        ClickContextMenu(oMinutes.gridSpeakers, "Auto-Fill All")
+        ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
+        Dim oSection = oMinutes.treeMain.Nodes(1)
+        oSection.Expand()
+        ClientSession.ClickNode(oSection.Nodes.Cast(Of TreeNode).Single(Function(n) n.Text.EndsWith("ada")), 500)
+        Dim lMessages = ClientSession.AnswerMessageBoxes(DialogResult.OK)
+        ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
+        Assert.IsEmpty(lMessages)
+    End Sub
+
     ''' <summary>Minutes with the kiosk's speaker and one typed in beside it on the Speakers page ("ada"), saved.</summary>
     Private Shared Function MinutesWithASpeakerTypedBesideTheKiosks() As frmMinutes
         ClientSession.StartMessageWatch()
