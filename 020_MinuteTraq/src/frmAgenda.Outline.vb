@@ -69,7 +69,7 @@ Partial Class frmAgenda
             If row.RowState = DataRowState.Deleted OrElse row.RowState = DataRowState.Detached Then Return Nothing
             key = row.AgendaItemID.ToString
         ElseIf TypeOf item Is IOutlineItem Then
-            key = DirectCast(item, IOutlineItem).ID.ToString
+            key = If(TypeOf item Is SpeakerSignupOutlineItem, "SPK", "") & DirectCast(item, IOutlineItem).ID.ToString ' a speaker's node under its item is keyed "SPK" and the ID (SpeakerSignupPresenter)
         ElseIf TypeOf item Is Infragistics.Win.UltraWinGrid.UltraGridRow Then
             Dim gr = DirectCast(item, Infragistics.Win.UltraWinGrid.UltraGridRow)
             If gr.Band.Columns.Exists("AgendaItemID") Then key = CStr(gr.Cells("AgendaItemID").Value)

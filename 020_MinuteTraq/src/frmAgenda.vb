@@ -47,7 +47,8 @@ Partial Public Class frmAgenda
             End If
 
             ' Both references point at the same item. The row form is used for the typed
-            ' columns and the outline form for item-level calls.
+            ' columns and the outline form for item-level calls; a speaker's node under its item
+            ' (the outline's SpeakerSignupOutlineItem) has no row, so the editor reads the outline form.
             moCurrentItem = AgendaItemWrapperUtil.AsAgendaItem(item)
             mCurrentItemNew = item
 
@@ -57,7 +58,7 @@ Partial Public Class frmAgenda
             lblTitle.Width = Util.IifT(item.ItemType = Enums.MinutesItemType.Motion, 64, 32)
 
             Dim sTitle As String = String.Empty
-            Select Case moCurrentItem.MinutesItemTypeID
+            Select Case item.ItemType
                 Case Enums.MinutesItemType.Resolution,
                     MinuteTraqMisc.Enums.MinutesItemType.Ordinance,
                     MinuteTraqMisc.Enums.MinutesItemType.Statement,
@@ -67,7 +68,7 @@ Partial Public Class frmAgenda
                     ' full-title view setting. The stored Title column is not shown.
                     sTitle = Main.Data.Cache.Util.GetItemTitle(AgendaItemWrapperUtil.AsAgendaItem(item), ViewFullTitle, True, True)
                 Case MinuteTraqMisc.Enums.MinutesItemType.CustomSection,
-                    MinuteTraqMisc.Enums.MinutesItemType.Convene
+                    MinuteTraqMisc.Enums.MinutesItemType.Convene, MinuteTraqMisc.Enums.MinutesItemType.SpeakerSignup
                     sTitle = item.GetItemTitle()
                 Case Else
                     ' A null Title shows as an empty box. SaveEditorTitle turns an empty box
@@ -81,20 +82,20 @@ Partial Public Class frmAgenda
             txtTitle.Text = sTitle
             ' This flag also decides where focus goes on open and whether SaveEditorTitle
             ' writes anything.
-            txtTitle.ReadOnly = Not Main.Data.Cache.Util.CanRenameItem(Util.Cast(Of M2Common.MinutesItemType)(moCurrentItem.MinutesItemTypeID), True)
+            txtTitle.ReadOnly = Not Main.Data.Cache.Util.CanRenameItem(Util.Cast(Of M2Common.MinutesItemType)(item.ItemType), True)
 
-            If moCurrentItem.IsDurationNull Then
+            If item.Duration Is Nothing Then
                 txtDuration.Text = String.Empty
             Else
                 ' Duration is stored in seconds and shown in whole minutes. Integer division
                 ' drops the remainder, so 150 seconds shows as 2.
-                txtDuration.ValueInt32 = moCurrentItem.Duration \ 60
+                txtDuration.ValueInt32 = item.Duration.Value \ 60
             End If
-            If moCurrentItem.IsStartNull Then
+            If item.StartTime Is Nothing Then
                 lblStart.Text = String.Empty
             Else
                 ' Start is shown as a 12-hour clock time, for example 2:05 PM.
-                lblStart.Text = moCurrentItem.Start.ToString("h:mm tt")
+                lblStart.Text = item.StartTime.Value.ToString("h:mm tt")
             End If
 
             ' The item's own comments format is used, with the agency's resolution default as
@@ -220,7 +221,7 @@ Partial Public Class frmAgenda
     Private ReadOnly Property IsEditorOpen As Boolean
         Get
             ' True only while an item is loaded and its editor tab is the one showing.
-            Return moCurrentItem IsNot Nothing AndAlso pgeEditor.Tab.Selected
+            Return mCurrentItemNew IsNot Nothing AndAlso pgeEditor.Tab.Selected
         End Get
     End Property
 

@@ -424,6 +424,31 @@ Public Class AgendaWizardTests
             End Sub)
     End Sub
 
+    ''' <summary>By Item, with the item editor open, a click on a speaker's node under its section opens the editor on the speaker with no error, and the editor follows the next node clicked.</summary>
+    <Test>
+    Public Sub ByItemASpeakersNodeClickedWithTheEditorOpenOpensTheEditorOnTheSpeaker()
+        MinutesMakerTests.ByItem(
+            Sub()
+                Dim iMeeting = ClientSession.AddMeeting(UniqueDay())
+                Dim frm = NewAgendaWithItems(iMeeting)
+                MinuteTraqMisc.FieldsWithoutSchema.SetSpeakerSignupPolicy(frm.dsMain.AgendaItem.Cast(Of M2Common.DB_1_0.AgendaItemRow).First(Function(i) i.Title = "New Section"), MinuteTraqMisc.Enums.SpeakerSignupPolicy.AllowSignupOnSectionOnly)
+                ClientSession.ClickTool(frm.tbForm, "FileSave")
+                frm.Close()
+                Dim sName = SignUpToSpeak(iMeeting, Main.Data.AgendaGet(0, iMeeting).AgendaItem.Cast(Of M2Common.DB_1_0.AgendaItemRow).Where(Function(i) i.Title = "New Section").OrderBy(Function(i) i.ItemNum).First().AgendaItemID)
+                Main.App.OpenAgenda(0, iMeeting)
+                frm = Main.App.Agenda
+                frm.WindowState = FormWindowState.Maximized
+                ClientSession.DoEvents()
+                ClientSession.ClickNode(frm.treeMain.Nodes(2), 500)
+                ClientSession.ClickTool(frm.tbForm, "AgendaEditMode")
+                ClientSession.ClickNode(frm.treeMain.Nodes(2).Nodes(0), 500)
+                Assert.AreEqual(sName, frm.txtTitle.Text, "The editor shows the speaker.")
+                Assert.AreSame(frm.treeMain.Nodes(2).Nodes(0), frm.treeMain.SelectedNode, "The speaker's node stays selected.")
+                ClientSession.ClickNode(frm.treeMain.Nodes(3), 500)
+                Assert.AreEqual("New Section", frm.txtTitle.Text, "The editor follows the next node.")
+            End Sub)
+    End Sub
+
     ''' <summary>A meeting at a location saved in its window with only a name generates its minutes and its agenda.</summary>
     <Test>
     Public Sub AMeetingAtALocationWithOnlyANameGeneratesItsMinutesAndAgenda()
