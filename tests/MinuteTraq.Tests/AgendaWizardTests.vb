@@ -373,6 +373,23 @@ Public Class AgendaWizardTests
         fnNewItemsList()
     End Sub
 
+    ''' <summary>A new meeting's agenda whose two sections take sign-ups, saved, a kiosk sign-up for each section, the wizard opened again (frm). Gives the speakers' names.</summary>
+    Private Shared Function AgendaWithASpeakerSignedUpForEachSection(ByRef frm As frmAgenda) As String()
+        Dim iMeeting = ClientSession.AddMeeting(UniqueDay())
+        frm = NewAgendaWithItems(iMeeting)
+        For Each oSection In frm.dsMain.AgendaItem.Cast(Of M2Common.DB_1_0.AgendaItemRow).Where(Function(i) i.Title = "New Section")
+            MinuteTraqMisc.FieldsWithoutSchema.SetSpeakerSignupPolicy(oSection, MinuteTraqMisc.Enums.SpeakerSignupPolicy.AllowSignupOnSectionOnly)
+        Next
+        ClientSession.ClickTool(frm.tbForm, "FileSave")
+        frm.Close()
+        Dim aNames = Main.Data.AgendaGet(0, iMeeting).AgendaItem.Cast(Of M2Common.DB_1_0.AgendaItemRow).Where(Function(i) i.Title = "New Section").OrderBy(Function(i) i.ItemNum).Select(Function(i) SignUpToSpeak(iMeeting, i.AgendaItemID)).ToArray()
+        Main.App.OpenAgenda(0, iMeeting)
+        frm = Main.App.Agenda
+        frm.WindowState = FormWindowState.Maximized ' its tree and speakers grid on the screen
+        ClientSession.DoEvents()
+        Return aNames
+    End Function
+
     ''' <summary>
     ''' By Item (the agency's Speaker Signup autofill), kiosk sign-ups for the two sections of a saved agenda: the wizard's outline
     ''' shows each speaker under its section, and a click on one gives no error; an item added and saved, Generate makes the agenda;
@@ -383,18 +400,8 @@ Public Class AgendaWizardTests
     Public Sub ByItemTheSpeakersStandUnderTheirItemsAndTheWizardGoesOnAfterASaveAndASectionAdded()
         MinutesMakerTests.ByItem(
             Sub()
-                Dim iMeeting = ClientSession.AddMeeting(UniqueDay())
-                Dim frm = NewAgendaWithItems(iMeeting)
-                For Each oSection In frm.dsMain.AgendaItem.Cast(Of M2Common.DB_1_0.AgendaItemRow).Where(Function(i) i.Title = "New Section")
-                    MinuteTraqMisc.FieldsWithoutSchema.SetSpeakerSignupPolicy(oSection, MinuteTraqMisc.Enums.SpeakerSignupPolicy.AllowSignupOnSectionOnly)
-                Next
-                ClientSession.ClickTool(frm.tbForm, "FileSave")
-                frm.Close()
-                Dim aNames = Main.Data.AgendaGet(0, iMeeting).AgendaItem.Cast(Of M2Common.DB_1_0.AgendaItemRow).Where(Function(i) i.Title = "New Section").OrderBy(Function(i) i.ItemNum).Select(Function(i) SignUpToSpeak(iMeeting, i.AgendaItemID)).ToArray()
-                Main.App.OpenAgenda(0, iMeeting)
-                frm = Main.App.Agenda
-                frm.WindowState = FormWindowState.Maximized ' its tree and speakers grid on the screen
-                ClientSession.DoEvents()
+                Dim frm As frmAgenda = Nothing
+                Dim aNames = AgendaWithASpeakerSignedUpForEachSection(frm)
                 Dim fnUnder = Function(iSection As Integer) frm.treeMain.Nodes(2 + iSection).Nodes.Cast(Of TreeNode).Select(Function(n) n.Text).ToArray()
                 CollectionAssert.AreEqual({aNames(0)}, fnUnder(0), "The first section's speaker stands under it.")
                 CollectionAssert.AreEqual({aNames(1)}, fnUnder(1), "The second section's speaker stands under it.")
@@ -429,16 +436,8 @@ Public Class AgendaWizardTests
     Public Sub ByItemASpeakersNodeClickedWithTheEditorOpenOpensTheEditorOnTheSpeaker()
         MinutesMakerTests.ByItem(
             Sub()
-                Dim iMeeting = ClientSession.AddMeeting(UniqueDay())
-                Dim frm = NewAgendaWithItems(iMeeting)
-                MinuteTraqMisc.FieldsWithoutSchema.SetSpeakerSignupPolicy(frm.dsMain.AgendaItem.Cast(Of M2Common.DB_1_0.AgendaItemRow).First(Function(i) i.Title = "New Section"), MinuteTraqMisc.Enums.SpeakerSignupPolicy.AllowSignupOnSectionOnly)
-                ClientSession.ClickTool(frm.tbForm, "FileSave")
-                frm.Close()
-                Dim sName = SignUpToSpeak(iMeeting, Main.Data.AgendaGet(0, iMeeting).AgendaItem.Cast(Of M2Common.DB_1_0.AgendaItemRow).Where(Function(i) i.Title = "New Section").OrderBy(Function(i) i.ItemNum).First().AgendaItemID)
-                Main.App.OpenAgenda(0, iMeeting)
-                frm = Main.App.Agenda
-                frm.WindowState = FormWindowState.Maximized
-                ClientSession.DoEvents()
+                Dim frm As frmAgenda = Nothing
+                Dim sName = AgendaWithASpeakerSignedUpForEachSection(frm)(0)
                 ClientSession.ClickNode(frm.treeMain.Nodes(2), 500)
                 ClientSession.ClickTool(frm.tbForm, "AgendaEditMode")
                 ClientSession.ClickNode(frm.treeMain.Nodes(2).Nodes(0), 500)
