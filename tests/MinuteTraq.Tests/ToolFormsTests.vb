@@ -270,6 +270,24 @@ Public Class ToolFormsTests
     End Sub
 
     <Test>
+    Public Sub ArchiveCDsRightAndLeftKeysAtItsOpeningLeaveThePageWhereItIs()
+        ' The wizard opens with the keyboard on its tab control, whose pages its buttons alone switch.
+        Dim sSeen As String = Nothing
+        Dim oMessages = ClientSession.AnswerMessageBoxes(DialogResult.OK)
+        ClientSession.OnShown(Of frmArchiveCD)(Sub(f)
+                                                   sSeen = f.TabMain.Focused.ToString
+                                                   For Each sKey In {"Right", "Left"}
+                                                       ClientSession.PressKeys(500, sKey)
+                                                       sSeen &= " " & f.TabMain.SelectedTab.Key
+                                                   Next
+                                                   f.Close()
+                                               End Sub)
+        ClientSession.ClickMainTool("ToolsArchiveCD")
+        Assert.AreEqual("True Build Build", sSeen, String.Join(" | ", oMessages))
+        CollectionAssert.IsEmpty(oMessages)
+    End Sub
+
+    <Test>
     Public Sub QuickFindBoxSearchesTheFilesOnEnter()
         Dim sWord As String = "Zoning" & Guid.NewGuid.ToString("N").Substring(0, 10)
         For Each sTitle In {sWord & " east", sWord & " west"}
