@@ -357,12 +357,16 @@ namespace Infragistics.Win.UltraWinTree
             foreach (var o in selected.list) Paint(o, false);
             selected.list.Clear();
         }
-        /// <summary>Removes nodes with no selection of the others (TreeView's own moves on from a removed selected node).</summary>
+        static readonly System.Reflection.FieldInfo editNode = typeof(TreeView).GetField("edit_node", System.Reflection.BindingFlags.Instance | System.Reflection.BindingFlags.NonPublic);
+        static readonly System.Reflection.MethodInfo cancelEdit = typeof(TreeView).GetMethod("CancelEdit", System.Reflection.BindingFlags.Instance | System.Reflection.BindingFlags.NonPublic);
+        /// <summary>Removes nodes with no selection of the others (TreeView's own moves on from a removed selected node); a label edit ends with its node,
+        /// cancelled (TreeView's kept its box drawn over the tree, and ended the edit on the removed node at the next click).</summary>
         internal void RemoveNodes(Action remove)
         {
             inRemove = true;
             try { remove(); } finally { inRemove = false; }
             foreach (var o in selected.list.Where(o => o.TreeView != this).ToList()) { selected.list.Remove(o); Paint(o, false); }
+            if (editNode.GetValue(this) is TreeNode e && e.TreeView != this) cancelEdit.Invoke(this, new object[] { null });
         }
         protected override void OnBeforeSelect(TreeViewCancelEventArgs e)
         {

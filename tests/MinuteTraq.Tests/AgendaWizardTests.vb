@@ -83,6 +83,26 @@ Public Class AgendaWizardTests
         StringAssert.StartsWith("Agenda Generated", oMessages.Single())
     End Sub
 
+    ''' <summary>A new section's title typed and left in its edit box, then the toolbar's Save: no edit box stays over the outline and a click on it gives no error; another section renamed with Return is saved.</summary>
+    <Test>
+    Public Sub ATitleLeftInEditAndSavedLeavesNoEditBoxAndTheOutlineGoesOn()
+        Dim iMeeting = ClientSession.AddMeeting(UniqueDay())
+        ClientSession.StartMessageWatch()
+        Main.App.OpenAgenda(0, iMeeting)
+        Dim frm As frmAgenda = Main.App.Agenda
+        ClientSession.DoEvents()
+        ClientSession.ClickTool(frm.tbForm, "AgendaTreeNewSection")
+        ClientSession.PressKeys(500, "o", "p", "e", "n")
+        ClientSession.ClickTool(frm.tbForm, "FileSave")
+        Assert.IsFalse(frm.treeMain.Controls.OfType(Of TextBox).Any(Function(c) c.Visible), "No edit box stays over the outline.")
+        ClientSession.ClickNode(frm.treeMain.Nodes(0), 500) ' an error here fails the test as it ends
+        ClientSession.ClickTool(frm.tbForm, "AgendaTreeNewSection")
+        ClientSession.PressKeys(500, "b", "u", "d", "g", "e", "t", "Return")
+        ClientSession.ClickTool(frm.tbForm, "FileSave")
+        ClientSession.ClickNode(frm.treeMain.Nodes(1), 500)
+        CollectionAssert.AreEqual({"New Section", "budget"}, Main.Data.AgendaGet(0, iMeeting).AgendaItem.Select("", "ItemNum").Select(Function(r) r("Title")))
+    End Sub
+
     ''' <summary>Save while the item editor shows a newly added item: the editor goes on with the saved item, whose title typed then is saved on closing.</summary>
     <Test>
     Public Sub SaveWithTheEditorOnANewItemGoesOnWithTheSavedItem()
