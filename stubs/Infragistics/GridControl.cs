@@ -419,12 +419,14 @@ namespace Infragistics.Win.UltraWinGrid
             if (initializing || configuring) return;
             // A list bound amid the view's commit of a cell (code rebinding from that cell's own change) is shown once the commit
             // is over, at the same cell: Mono's view goes on with a cell of its rows and columns as they were (Enter's move to the next row).
+            // A cell still in edit then (no commit under way: a save rebinding the grid) has its edit ended, its typing dropped, the grid keeping the keyboard, as the real grid's edit ends as its data is replaced (this waited for it without end).
             if (View.DataSource != list && View.IsCurrentCellInEditMode)
             {
                 if (!viewPending) BeginInvoke((Action)(() =>
                 {
                     viewPending = false; var at = View.CurrentCellAddress;
                     if (IsDisposed) return;
+                    if (View.IsCurrentCellInEditMode) { View.CancelEdit(); View.Focus(); }
                     ConfigureView();
                     if (at.Y >= 0 && at.Y < View.RowCount && at.X >= 0 && at.X < View.ColumnCount) try { View.CurrentCell = View[at.X, at.Y]; } catch { }
                 }));

@@ -717,6 +717,21 @@ Public Class AgendaWizardTests
         CollectionAssert.AreEqual({"mary"}, MinutesMakerTests.SavedSpeakers(iMeeting))
     End Sub
 
+    ''' <summary>A new speaker's e-mail left in edit in the speakers grid, then the toolbar's Save: the wizard goes on (it hung), the speaker is stored as the save has it (it commits no speaker's cell) and the cell's edit is ended.</summary>
+    <Test>
+    Public Sub ASpeakersCellLeftInEditAndTheToolbarsSaveStoreTheSpeakerAndTheWizardGoesOn()
+        Dim iMeeting = ClientSession.AddMeeting(UniqueDay())
+        Main.App.OpenAgenda(0, iMeeting)
+        Dim frm As frmAgenda = Main.App.Agenda
+        ClientSession.DoEvents()
+        ClientSession.ClickTool(frm.tbForm, "AgendaAddSpeaker")
+        MinutesMakerTests.ClickContextMenu(frm.gridSpeakers, "New")
+        ClientSession.PressKeys(500, "m", "a", "r", "y", "Tab", "m")
+        ClientSession.ClickTool(frm.tbForm, "FileSave")
+        CollectionAssert.AreEqual({"mary"}, MinutesMakerTests.SavedSpeakers(iMeeting))
+        Assert.IsFalse(frm.gridSpeakers.Controls.OfType(Of DataGridView).Single.IsCurrentCellInEditMode, "The grid's cell left its edit.")
+    End Sub
+
     ''' <summary>Changes of an agenda never generated nor uploaded lists its items changed since two weeks ago, the date its box then shows: the file just put on it, not the statement (no log, no change date).</summary>
     <Test>
     Public Sub ChangesListsTheItemsChangedSinceTwoWeeksAgo()
