@@ -723,9 +723,10 @@ Public Class AgendaWizardTests
         Assert.AreEqual(0, oMessages.Count, String.Join(" | ", oMessages))
     End Sub
 
-    ''' <summary>A speaker added on the wizard's Public Speakers page (New, the name typed) is kept by Save: the meeting's speakers read anew list it.</summary>
+    ''' <summary>A speaker added on the wizard's Public Speakers page (New, the name typed) is kept by Save: the meeting's speakers read anew list it. Another's e-mail
+    ''' left in edit, then the toolbar's Save: the wizard goes on (it hung), the speaker is stored as the save has it (it commits no speaker's cell) and the cell's edit is ended.</summary>
     <Test>
-    Public Sub ASpeakerAddedOnThePublicSpeakersPageIsSaved()
+    Public Sub ASpeakerAddedOnThePublicSpeakersPageIsSavedAlsoWithACellLeftInEdit()
         Dim iMeeting = ClientSession.AddMeeting(UniqueDay())
         Main.App.OpenAgenda(0, iMeeting)
         Dim frm As frmAgenda = Main.App.Agenda
@@ -735,20 +736,10 @@ Public Class AgendaWizardTests
         ClientSession.PressKeys(500, "m", "a", "r", "y", "Return")
         ClientSession.ClickTool(frm.tbForm, "FileSave")
         CollectionAssert.AreEqual({"mary"}, MinutesMakerTests.SavedSpeakers(iMeeting))
-    End Sub
-
-    ''' <summary>A new speaker's e-mail left in edit in the speakers grid, then the toolbar's Save: the wizard goes on (it hung), the speaker is stored as the save has it (it commits no speaker's cell) and the cell's edit is ended.</summary>
-    <Test>
-    Public Sub ASpeakersCellLeftInEditAndTheToolbarsSaveStoreTheSpeakerAndTheWizardGoesOn()
-        Dim iMeeting = ClientSession.AddMeeting(UniqueDay())
-        Main.App.OpenAgenda(0, iMeeting)
-        Dim frm As frmAgenda = Main.App.Agenda
-        ClientSession.DoEvents()
-        ClientSession.ClickTool(frm.tbForm, "AgendaAddSpeaker")
         MinutesMakerTests.ClickContextMenu(frm.gridSpeakers, "New")
-        ClientSession.PressKeys(500, "m", "a", "r", "y", "Tab", "m")
+        ClientSession.PressKeys(500, "a", "n", "n", "Tab", "a")
         ClientSession.ClickTool(frm.tbForm, "FileSave")
-        CollectionAssert.AreEqual({"mary"}, MinutesMakerTests.SavedSpeakers(iMeeting))
+        CollectionAssert.AreEquivalent({"mary", "ann"}, MinutesMakerTests.SavedSpeakers(iMeeting))
         Assert.IsFalse(frm.gridSpeakers.Controls.OfType(Of DataGridView).Single.IsCurrentCellInEditMode, "The grid's cell left its edit.")
     End Sub
 
