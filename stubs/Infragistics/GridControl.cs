@@ -72,6 +72,12 @@ namespace Infragistics.Win.UltraWinGrid
             int v = VerticalScrollBar.Visible ? tops.First(t => t >= Math.Min(Math.Max(was, top + Rows[y].Height - h), top)) : 0;
             if (v != VerticalScrollBar.Value) { VerticalScrollBar.Value = Math.Min(v, VerticalScrollBar.Maximum); OnResize(EventArgs.Empty); }
         }
+        /// <summary>A key its editor takes goes to the form's key preview first (the toolbars' shortcuts: Ctrl+S saves with a cell in edit), as it does from any other
+        /// box: Mono's view, in edit, kept such a key from the form.</summary>
+        protected override bool ProcessKeyPreview(ref Message m)
+        {
+            return m.Msg == 0x100 && EditingControl is IDataGridViewEditingControl c && c.EditingControlWantsInputKey((Keys)m.WParam.ToInt32() | ModifierKeys, false) && Parent is UltraGridBase g ? g.PreviewKey(ref m) : base.ProcessKeyPreview(ref m);
+        }
         public override BindingContext BindingContext { get { return Unbound ? null : base.BindingContext; } set { base.BindingContext = value; } }
         /// <summary>Rows that all fit again (the add row's blank item dropped as the grid is left): Mono's view, painting, hides its scroll bar but keeps
         /// its scroll, so the first rows stayed above the view with no scroll bar to reach them; the view then shows from the top.</summary>
@@ -202,6 +208,7 @@ namespace Infragistics.Win.UltraWinGrid
         internal DataGridView View { get; private set; }
         internal bool ClickEdits { get; private set; }
         internal bool ClickSelectsRow { get; private set; }
+        internal bool PreviewKey(ref Message m) { return ProcessKeyPreview(ref m); }
 
         protected UltraGridBase()
         {

@@ -724,7 +724,8 @@ Public Class AgendaWizardTests
     End Sub
 
     ''' <summary>A speaker added on the wizard's Public Speakers page (New, the name typed) is kept by Save: the meeting's speakers read anew list it. Another's e-mail
-    ''' left in edit, then the toolbar's Save: the wizard goes on (it hung), the speaker is stored as the save has it (it commits no speaker's cell) and the cell's edit is ended.</summary>
+    ''' left in edit, then the toolbar's Save: the wizard goes on (it hung), the speaker is stored as the save has it (it commits no speaker's cell) and the cell's edit is ended;
+    ''' Save's shortcut, Ctrl+S, typed with a cell in edit saves too (the grid kept it from the form).</summary>
     <Test>
     Public Sub ASpeakerAddedOnThePublicSpeakersPageIsSavedAlsoWithACellLeftInEdit()
         Dim iMeeting = ClientSession.AddMeeting(UniqueDay())
@@ -741,6 +742,9 @@ Public Class AgendaWizardTests
         ClientSession.ClickTool(frm.tbForm, "FileSave")
         CollectionAssert.AreEquivalent({"mary", "ann"}, MinutesMakerTests.SavedSpeakers(iMeeting))
         Assert.IsFalse(frm.gridSpeakers.Controls.OfType(Of DataGridView).Single.IsCurrentCellInEditMode, "The grid's cell left its edit.")
+        MinutesMakerTests.ClickContextMenu(frm.gridSpeakers, "New")
+        ClientSession.PressKeys(500, "b", "o", "Tab", "b", "Control_L+s")
+        CollectionAssert.AreEquivalent({"mary", "ann", "bo"}, MinutesMakerTests.SavedSpeakers(iMeeting), "Ctrl+S saves with a cell in edit too.")
     End Sub
 
     ''' <summary>Changes of an agenda never generated nor uploaded lists its items changed since two weeks ago, the date its box then shows: the file just put on it, not the statement (no log, no change date).</summary>

@@ -216,7 +216,7 @@ Public Module ClientSession
     Private Declare Ansi Function XStringToKeysym Lib "libX11.so.6" (ByVal sName As String) As IntPtr
 
     ''' <summary>
-    ''' Keys (X key names: "Escape", "End", "x") pressed and released in turn as real X input, to the window that has the
+    ''' Keys (X key names: "Escape", "End", "x"; a chord's joined by "+", "Control_L+s", held together) pressed and released in turn as real X input, to the window that has the
     ''' keyboard, then the forms' messages handled for the time given in a message loop, as the program's own runs (which gives
     ''' keys to the menu that has the keyboard); within a program's own loop that runs already, no dialog open (the kiosk's: a test's
     ''' steps run from its timer), as ClickScreen does, since a loop run here would end that one as it ends (Mono).
@@ -224,9 +224,9 @@ Public Module ClientSession
     Public Sub PressKeys(iThenMilliseconds As Integer, ParamArray aKeys As String())
         If mpDisplay = IntPtr.Zero Then mpDisplay = XOpenDisplay(IntPtr.Zero)
         For Each sKey In aKeys
-            Dim iCode = XKeysymToKeycode(mpDisplay, XStringToKeysym(sKey))
-            XTestFakeKeyEvent(mpDisplay, iCode, 1, 0)
-            XTestFakeKeyEvent(mpDisplay, iCode, 0, 0)
+            Dim aCodes = sKey.Split("+"c).Select(Function(s) CUInt(XKeysymToKeycode(mpDisplay, XStringToKeysym(s)))).ToArray()
+            For Each iCode In aCodes : XTestFakeKeyEvent(mpDisplay, iCode, 1, 0) : Next
+            For Each iCode In aCodes.Reverse() : XTestFakeKeyEvent(mpDisplay, iCode, 0, 0) : Next
         Next
         XFlush(mpDisplay)
         If Application.MessageLoop AndAlso Not Application.OpenForms.Cast(Of Form).Any(Function(f) f.Modal) Then
