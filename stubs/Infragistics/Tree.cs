@@ -446,11 +446,17 @@ namespace Infragistics.Win.UltraWinTree
         protected override void OnAfterCollapse(TreeViewEventArgs e) { base.OnAfterCollapse(e); if (e.Node is UltraTreeNode n) AfterCollapse?.Invoke(this, new NodeEventArgs(n)); }
         protected override void OnBeforeExpand(TreeViewCancelEventArgs e) { base.OnBeforeExpand(e); if (e.Node is UltraTreeNode n) { var a = new CancelableNodeEventArgs(n); BeforeExpand?.Invoke(this, a); e.Cancel = a.Cancel; } }
         protected override void OnBeforeCollapse(TreeViewCancelEventArgs e) { base.OnBeforeCollapse(e); if (e.Node is UltraTreeNode n) { var a = new CancelableNodeEventArgs(n); BeforeCollapse?.Invoke(this, a); e.Cancel = a.Cancel; } }
-        protected override void OnBeforeLabelEdit(NodeLabelEditEventArgs e) { base.OnBeforeLabelEdit(e); if (e.Node is UltraTreeNode n) { var a = new CancelableNodeEventArgs(n); BeforeLabelEdit?.Invoke(this, a); e.CancelEdit = a.Cancel; } }
+        static readonly System.Reflection.FieldInfo editBox = typeof(TreeView).GetField("edit_text_box", System.Reflection.BindingFlags.Instance | System.Reflection.BindingFlags.NonPublic);
+        /// <summary>The edit box takes the node's text as it stands after BeforeLabelEdit, as the real tree's editor does (Mono's BeginEdit fills its box before
+        /// it raises the event: the outline number that the wizard's handler takes off the node stayed in the box, and was stored with the title).</summary>
+        protected override void OnBeforeLabelEdit(NodeLabelEditEventArgs e) { base.OnBeforeLabelEdit(e); if (e.Node is UltraTreeNode n) { var a = new CancelableNodeEventArgs(n); BeforeLabelEdit?.Invoke(this, a); e.CancelEdit = a.Cancel; if (!a.Cancel && editBox.GetValue(this) is TextBox b && b.Text != n.Text) { b.Text = n.Text; b.SelectAll(); } } }
+        static readonly System.Reflection.MethodInfo setLabel = typeof(NodeLabelEditEventArgs).GetMethod("SetLabel", System.Reflection.BindingFlags.Instance | System.Reflection.BindingFlags.NonPublic);
+        /// <summary>AfterLabelEdit is raised with the label as the node's text, and the node keeps the text its handlers leave (Mono's EndEdit set the
+        /// label again after it: the number that the Minutes Maker's handler puts back before the title was lost).</summary>
         protected override void OnAfterLabelEdit(NodeLabelEditEventArgs e)
         {
             base.OnAfterLabelEdit(e);
-            if (e.Node is UltraTreeNode n && !e.CancelEdit && e.Label != null) { n.Text = e.Label; AfterLabelEdit?.Invoke(this, new NodeEventArgs(n)); }
+            if (e.Node is UltraTreeNode n && !e.CancelEdit && e.Label != null) { n.Text = e.Label; AfterLabelEdit?.Invoke(this, new NodeEventArgs(n)); setLabel.Invoke(e, new object[] { n.Text }); }
         }
     }
 }

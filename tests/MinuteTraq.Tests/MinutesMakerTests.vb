@@ -869,7 +869,8 @@ Public Class MinutesMakerTests
         Assert.IsTrue(aSaved.Single(Function(i) i.Title = "Motion (moved to New Section)").IsParentItemIDNull, "Its placeholder is saved at the top level.")
     End Sub
 
-    ''' <summary>An item renamed by the outline's menu (Rename, the title typed, Return): the editor shows the new title and the save stores it.</summary>
+    ''' <summary>An item renamed by the outline's menu (Rename, the title typed, Return): the editor shows the new title and the save stores it;
+    ''' renamed again once numbered, the edit box holds the title alone (End, words typed, Return: the outline shows them after the number, which stays out of the title).</summary>
     <Test>
     Public Sub AnItemRenamedInTheOutlineKeepsTheTitleTyped()
         Dim oMinutes = OpenNewMinutes()
@@ -879,6 +880,13 @@ Public Class MinutesMakerTests
         Assert.AreEqual("budget", oMinutes.txtTitle.Text)
         ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
         Assert.AreEqual("budget", Main.Data.MinutesGet(0, oMinutes.dsMain.Minutes.Single().MeetingID).MinutesItem(0).Title)
+        StringAssert.EndsWith(". budget", oMinutes.treeMain.Nodes(0).Text, "The saved item is numbered.")
+        ClientSession.ClickNode(oMinutes.treeMain.Nodes(0), 500)
+        ClickContextMenu(oMinutes.treeMain, "Rename")
+        ClientSession.PressKeys(500, "End", "space", "t", "w", "o", "Return")
+        StringAssert.EndsWith(". budget two", oMinutes.treeMain.Nodes(0).Text, "The outline shows the new title after its number.")
+        ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
+        Assert.AreEqual("budget two", Main.Data.MinutesGet(0, oMinutes.dsMain.Minutes.Single().MeetingID).MinutesItem(0).Title)
     End Sub
 
     <Test>
