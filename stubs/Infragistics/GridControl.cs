@@ -819,6 +819,7 @@ namespace Infragistics.Win.UltraWinGrid
         {
             if (added == null) return;
             var item = added; int at = AddedIndex(); added = null;
+            if (at < 0) { Reload(true); (View.BindingContext?[list] as CurrencyManager)?.Refresh(); return; } // taken from its list untold (a save dropping the blank values): the rows are the list's as it stands (the view kept a blank row, whose click its binding manager refused)
             // (a BindingList's CancelNew goes by the index IndexOf gave its new item, found by Equals: for a lookup value another unsaved one's, IDs 0, so it removed none)
             Action<bool> end = keep => { if (item is IEditableObject eo) { if (keep) eo.EndEdit(); else eo.CancelEdit(); } else if (list is ICancelAddNew c) { if (keep) c.EndNew(at); else { c.CancelNew(at); if (IndexOfItem(item) >= 0) list.RemoveAt(IndexOfItem(item)); } } };
             if (!addedTyped) { dropped = !amidMove && View.CurrentCellAddress.Y == at ? View.CurrentCellAddress : new Point(-1, -1); end(false); if (sortPending) ApplySort(layout.Bands[0]); return; } // before the edits end (the binding manager, ending them, would keep it blank)

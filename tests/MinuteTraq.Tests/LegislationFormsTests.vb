@@ -491,6 +491,28 @@ Public Class LegislationFormsTests
         Assert.AreEqual({"north", "west"}, frm.gridLegiLookup.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Select(Function(r) CStr(r.Cells("Name").Value)).ToArray())
     End Sub
 
+    ''' <summary>A lookup value left in edit in the values grid's add row, then Ctrl+S (real X keys): the save, committing no cell, drops the add row's
+    ''' blank value from the list, and the grid shows the list as it stands (no blank row; a click on it goes on). The next typed with Return (which
+    ''' makes another blank below it) and Ctrl+S is saved, the grid again with no blank row. (A type saved counts as changed once opened: closed quietly.)</summary>
+    <Test>
+    Public Sub LookupValueLeftInEditThenCtrlSLeavesNoBlankRowAndTheNextIsSaved()
+        Dim iType = NewLegiFileType()
+        Dim frm = LookupValuesAddRowClicked(iType)
+        PressKeys(500, "n", "o", "r", "t", "h", "Control_L+s")
+        Assert.AreEqual(1, frm.gridLegiLookup.Controls.OfType(Of DataGridView).Single.RowCount, "The add row alone.")
+        ClickCell(frm.gridLegiLookup, 0, "Name")
+        frm.Close(True)
+
+        frm = LookupValuesAddRowClicked(iType)
+        PressKeys(500, "s", "o", "u", "t", "h", "Return", "Control_L+s")
+        Assert.AreEqual(2, frm.gridLegiLookup.Controls.OfType(Of DataGridView).Single.RowCount, "south and the add row.")
+        frm.Close(True)
+        Main.App.OpenLegiFileType(iType)
+        frm = OpenedForm(Of frmLegiFileType)()
+        frm.txtUserLookup1Label.Controls.OfType(Of Button).Single.PerformClick()
+        Assert.AreEqual({"south"}, frm.gridLegiLookup.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Select(Function(r) CStr(r.Cells("Name").Value)).ToArray())
+    End Sub
+
     ''' <summary>A lookup value's Inactive box (a Boolean field the designer does not list) ticked by a click (real X input), then OK: the value is saved inactive.</summary>
     <Test>
     Public Sub LookupValueTickedInactiveByAClickIsSavedInactive()
