@@ -401,8 +401,7 @@ Partial Public Class frmMinutes
 
     Private Function FillGenerationParameters(ByVal showPrompt As Boolean) As Tuple(Of DialogResult, frmGenerateParameters)
         ' Option Compare Text makes this check case-insensitive, so "DOCX" also counts as Word.
-        ' Minutes not generated yet get their Word document too (the PDF is made from it).
-        Dim fWordInclude As Boolean = moRecord.IsFileFormatNull OrElse (moRecord.FileFormat = "doc" Or moRecord.FileFormat = "docx")
+        Dim fWordInclude As Boolean = Not moRecord.IsFileFormatNull AndAlso (moRecord.FileFormat = "doc" Or moRecord.FileFormat = "docx")
         Dim dtWebUpload As Date
         ' When WebUpload is null, dtWebUpload keeps the default Date value.
         If Not moRecord.IsWebUploadNull Then dtWebUpload = moRecord.WebUpload

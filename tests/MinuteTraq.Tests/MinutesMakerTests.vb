@@ -18,11 +18,13 @@ Public Class MinutesMakerTests
         Return Main.App.Minutes
     End Function
 
-    ''' <summary>The toolbar's Generate with the dialog's choices (a first build: the Word document and, unless fPdf is False, its PDF); gives the Word document's text.</summary>
-    Friend Shared Function GenerateText(oMinutes As frmMinutes, Optional fPdf As Boolean = True) As String
+    ''' <summary>The toolbar's Generate with the dialog's choices (a first build: the Word document and, unless fPdf is False, its PDF;
+    ''' fClickWord: the Word box clicked first, by real X input); gives the Word document's text.</summary>
+    Friend Shared Function GenerateText(oMinutes As frmMinutes, Optional fPdf As Boolean = True, Optional fClickWord As Boolean = False) As String
         Dim lMessages = ClientSession.AnswerMessageBoxes(DialogResult.OK)
         ClientSession.OnShown(Of frmGenerateParameters)(Sub(f)
                                                             f.chkBuildPDF.Checked = fPdf
+                                                            If fClickWord Then ClientSession.ClickScreen(f.chkBuildWord.PointToScreen(New Point(8, f.chkBuildWord.Height \ 2)), 300)
                                                             f.cmdOK.PerformClick()
                                                         End Sub)
         ClientSession.ClickTool(oMinutes, oMinutes.tbForm, "MinutesGenerate2")
@@ -1005,8 +1007,8 @@ Public Class MinutesMakerTests
         ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
         Dim iMinutesID = oMinutes.dsMain.Minutes.Single().MinutesID
 
-        ' Generated from the supplied templates.
-        Dim sText = GenerateText(oMinutes)
+        ' Generated from the supplied templates, the Word box clicked to ask for the PDF alone: minutes with no document yet keep it ticked (greyed), the PDF is made from it.
+        Dim sText = GenerateText(oMinutes, fClickWord:=True)
         For Each sTitle In {"Roll Call", "Statement", "Motion"}
             StringAssert.Contains(sTitle, sText, "The minutes document holds the " & sTitle & ".")
         Next
