@@ -78,6 +78,10 @@ namespace Infragistics.Win.UltraWinGrid
         {
             return m.Msg == 0x100 && EditingControl is IDataGridViewEditingControl c && c.EditingControlWantsInputKey((Keys)m.WParam.ToInt32() | ModifierKeys, false) && Parent is UltraGridBase g ? g.PreviewKey(ref m) : base.ProcessKeyPreview(ref m);
         }
+        /// <summary>A key's release begins no edit, as in the real grid, where a key typed does: Mono's view began one on a release too (Ctrl+S's S, let go
+        /// amid the save's reload of a user's Departments: the edit was then committed into the rows the reload removed, and the grid broke).</summary>
+        protected override bool ProcessKeyEventArgs(ref Message m) { KeyReleased = m.Msg == 0x101; try { return base.ProcessKeyEventArgs(ref m); } finally { KeyReleased = false; } }
+        internal bool KeyReleased;
         public override BindingContext BindingContext { get { return Unbound ? null : base.BindingContext; } set { base.BindingContext = value; } }
         /// <summary>Rows that all fit again (the add row's blank item dropped as the grid is left): Mono's view, painting, hides its scroll bar but keeps
         /// its scroll, so the first rows stayed above the view with no scroll bar to reach them; the view then shows from the top.</summary>
@@ -128,6 +132,7 @@ namespace Infragistics.Win.UltraWinGrid
     {
         ValueList List { get { return (DataGridView?.Parent as UltraGridBase)?.ColumnFor(OwningColumn)?.ValueList as ValueList; } }
         public override Type EditType { get { return List != null ? typeof(ValueListEditor) : base.EditType; } }
+        public override bool KeyEntersEditMode(KeyEventArgs e) { return (DataGridView as RowsView)?.KeyReleased != true && base.KeyEntersEditMode(e); }
         public override void InitializeEditingControl(int rowIndex, object initialFormattedValue, DataGridViewCellStyle dataGridViewCellStyle)
         {
             var e = DataGridView.EditingControl as ValueListEditor; var vl = List;

@@ -556,6 +556,26 @@ Public Class PeopleFormsTests
         Assert.AreEqual(0, oGrid.ActiveRow?.Index, "Up again goes to the first row.")
     End Sub
 
+    ''' <summary>A user's Departments (real X input), Ctrl+S with the keyboard on the grid: after a click on Voter, after a Title typed and Return, and with a Title left in edit: each save stores it, no box, and the grid goes on with its row.</summary>
+    <Test>
+    Public Sub CtrlSOnTheDepartmentsGridStoresTheAccountAndTheGridGoesOn()
+        Dim oGrid = DepartmentsGrid(ClientSession.MeetingGroupID())
+        Dim oEditor = CType(oGrid.FindForm(), frmUserAccount)
+        ClientSession.StartMessageWatch()
+        ClickCellOnScreen(oGrid, 0, "Prime")
+        ClickCellOnScreen(oGrid, 0, "Voter")
+        ClientSession.PressKeys(1500, "Control_L+s")
+        ClickCellOnScreen(oGrid, 0, "Title")
+        ClientSession.PressKeys(500, "a", "Return")
+        ClientSession.PressKeys(1500, "Control_L+s")
+        ClickCellOnScreen(oGrid, 0, "Title")
+        ClientSession.PressKeys(500, "b")
+        ClientSession.PressKeys(1500, "Control_L+s")
+        Dim oSaved = Main.Data.UserAccountGet(oEditor.dsMain.UserAccount(0).UserID).UserDepartment.Cast(Of M2Common.DB_1_0.UserDepartmentRow).Single()
+        Assert.IsTrue(oSaved.Voter AndAlso oSaved.Title = "b", "Voter and the last Title are stored.")
+        Assert.AreEqual(1, oGrid.Rows.Count, "The grid shows the department.")
+    End Sub
+
     ''' <summary>A user's Departments (real X input): Down from the only row's Title makes a blank row, its Title in edit; a click on the add row below stays in that row.</summary>
     <Test>
     Public Sub TheAddRowClickedBelowABlankRowWhoseTitleIsInEditStaysInIt()
