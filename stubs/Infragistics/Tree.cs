@@ -385,8 +385,13 @@ namespace Infragistics.Win.UltraWinTree
             if (e.Button == MouseButtons.Left && e.Node == base.SelectedNode && e.Node is UltraTreeNode n && !selected.Contains(n)) SelectNode(n, (ModifierKeys & Keys.Control) == 0);
         }
         /// <summary>A press gives the tree the keyboard: after a message box opened from it (the Delete key's question) Mono left the tree the active
-        /// control with no focus, and the click set none (Delete, Up and Down then reached it no more).</summary>
-        protected override void OnMouseDown(MouseEventArgs e) { if (!ContainsFocus) Focus(); base.OnMouseDown(e); }
+        /// control with no focus, and the click set none (Delete, Up and Down then reached it no more).
+        /// A press on another node that ends a label edit selects that node, as the real tree's does: Mono's EndEdit handles the messages waiting
+        /// (DoEvents) as the press takes the focus, so TreeView took the release before the press (the node was drawn selected, the edited one
+        /// stayed the active one, and the tree kept the mouse, taking the next click elsewhere); that release is handled after the press.</summary>
+        protected override void OnMouseDown(MouseEventArgs e) { if (!ContainsFocus) Focus(); base.OnMouseDown(e); if (release is Message r) { release = null; base.WndProc(ref r); } }
+        Message? release;
+        protected override void WndProc(ref Message m) { if (m.Msg == 0x202 && editNode.GetValue(this) != null && editBox.GetValue(this) is TextBox b && !b.Visible) release = m; else base.WndProc(ref m); }
         /// <summary>The Delete key raises BeforeDelete. The tree then takes the keyboard back: Mono gives it to no control as the question (BeforeDelete's
         /// box) closes, where Windows gives it back to the control that had it, so once the box was answered by a key, Up, Down and Delete reached nothing.</summary>
         protected override void OnKeyDown(KeyEventArgs e)

@@ -889,6 +889,16 @@ Public Class MinutesMakerTests
         StringAssert.EndsWith(". budget two", oMinutes.treeMain.Nodes(0).Text, "The outline shows the new title after its number.")
         ClientSession.ClickTool(oMinutes.tbForm, "FileSave")
         Assert.AreEqual("budget two", Main.Data.MinutesGet(0, oMinutes.dsMain.Minutes.Single().MeetingID).MinutesItem(0).Title)
+        ' Renamed, then another item clicked instead of Return: the title is kept, the item clicked is the one shown, and the tree lets the mouse go.
+        ClientSession.ClickTool(oMinutes.tbForm, "MinutesAddStatement")
+        ClientSession.ClickNode(oMinutes.treeMain.Nodes(0), 500)
+        ClickContextMenu(oMinutes.treeMain, "Rename")
+        ClientSession.PressKeys(500, "End", "space", "x")
+        ClientSession.ClickNode(oMinutes.treeMain.Nodes(1), 500)
+        StringAssert.EndsWith(". budget two x", oMinutes.treeMain.Nodes(0).Text)
+        Assert.AreSame(oMinutes.treeMain.Nodes(1), oMinutes.treeMain.ActiveNode, "The item clicked is the active one.")
+        Assert.AreEqual("Statement", oMinutes.txtTitle.Text)
+        Assert.IsFalse(oMinutes.treeMain.Capture, "The tree lets the mouse go.")
     End Sub
 
     <Test>
