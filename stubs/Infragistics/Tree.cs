@@ -262,7 +262,7 @@ namespace Infragistics.Win.UltraWinTree
     }
 
     /// <summary>Tree on WinForms' TreeView with keyed nodes and multi-selection.</summary>
-    public class UltraTree : TreeView, ISupportInitialize
+    public class UltraTree : TreeView, ISupportInitialize, IMessageFilter
     {
         readonly SelectedNodesCollection selected;
         readonly Dictionary<object, string> imageKeys = new Dictionary<object, string>();
@@ -385,13 +385,14 @@ namespace Infragistics.Win.UltraWinTree
             if (e.Button == MouseButtons.Left && e.Node == base.SelectedNode && e.Node is UltraTreeNode n && !selected.Contains(n)) SelectNode(n, (ModifierKeys & Keys.Control) == 0);
         }
         /// <summary>A press gives the tree the keyboard: after a message box opened from it (the Delete key's question) Mono left the tree the active
-        /// control with no focus, and the click set none (Delete, Up and Down then reached it no more).
-        /// A press on another node that ends a label edit selects that node, as the real tree's does: Mono's EndEdit handles the messages waiting
-        /// (DoEvents) as the press takes the focus, so TreeView took the release before the press (the node was drawn selected, the edited one
-        /// stayed the active one, and the tree kept the mouse, taking the next click elsewhere); that release is handled after the press.</summary>
-        protected override void OnMouseDown(MouseEventArgs e) { if (!ContainsFocus) Focus(); base.OnMouseDown(e); if (release is Message r) { release = null; base.WndProc(ref r); } }
+        /// control with no focus, and the click set none (Delete, Up and Down then reached it no more).</summary>
+        protected override void OnMouseDown(MouseEventArgs e) { if (!ContainsFocus) Focus(); base.OnMouseDown(e); }
+        /// <summary>A press that ends a label edit (on another node, a tab, a grid, a box) acts once, as the real tree's does: Mono's EndEdit handles the
+        /// messages waiting (DoEvents) as the press takes the focus, among them the press's own release, before the control pressed took the mouse (the
+        /// edited node stayed the active one, and the control kept the mouse, taking the next click); that release is handed on after the press.</summary>
+        bool IMessageFilter.PreFilterMessage(ref Message m) { if (m.Msg == 0x202 && editNode.GetValue(this) != null && editBox.GetValue(this) is TextBox b && !b.Visible) { release = m; return true; } return false; }
         Message? release;
-        protected override void WndProc(ref Message m) { if (m.Msg == 0x202 && editNode.GetValue(this) != null && editBox.GetValue(this) is TextBox b && !b.Visible) release = m; else base.WndProc(ref m); }
+        static readonly System.Reflection.MethodInfo wndProc = typeof(Control).GetMethod("WndProc", System.Reflection.BindingFlags.Instance | System.Reflection.BindingFlags.NonPublic);
         /// <summary>The Delete key raises BeforeDelete. The tree then takes the keyboard back: Mono gives it to no control as the question (BeforeDelete's
         /// box) closes, where Windows gives it back to the control that had it, so once the box was answered by a key, Up, Down and Delete reached nothing.</summary>
         protected override void OnKeyDown(KeyEventArgs e)
@@ -410,7 +411,8 @@ namespace Infragistics.Win.UltraWinTree
         int plainHeight; bool relayout;
         /// <summary>A node's Multiline or MaxLabelWidth was set: the rows are laid out again once the code setting them is done (RefreshEntireTree sets every node's).</summary>
         internal void Relayout() { if (relayout) return; relayout = true; if (IsHandleCreated) BeginInvoke((Action)LayOutRows); }
-        protected override void OnHandleCreated(EventArgs e) { base.OnHandleCreated(e); if (relayout) LayOutRows(); }
+        protected override void OnHandleCreated(EventArgs e) { base.OnHandleCreated(e); Application.AddMessageFilter(this); if (relayout) LayOutRows(); }
+        protected override void OnHandleDestroyed(EventArgs e) { Application.RemoveMessageFilter(this); base.OnHandleDestroyed(e); }
         static IEnumerable<UltraTreeNode> AllNodes(TreeNodeCollection nodes) { foreach (TreeNode n in nodes) { if (n is UltraTreeNode u) yield return u; foreach (var c in AllNodes(n.Nodes)) yield return c; } }
         static readonly System.Reflection.MethodInfo updateScrollBars = typeof(TreeView).GetMethod("UpdateScrollBars", System.Reflection.BindingFlags.Instance | System.Reflection.BindingFlags.NonPublic);
         /// <summary>While a node wraps, the tree draws the nodes' text itself, and its rows (TreeView's rows are of one height) take the height of the tallest wrapped text;
@@ -462,6 +464,7 @@ namespace Infragistics.Win.UltraWinTree
         {
             base.OnAfterLabelEdit(e);
             if (e.Node is UltraTreeNode n && !e.CancelEdit && e.Label != null) { n.Text = e.Label; AfterLabelEdit?.Invoke(this, new NodeEventArgs(n)); setLabel.Invoke(e, new object[] { n.Text }); }
+            if (release is Message r) { release = null; BeginInvoke((Action)(() => { if (FromHandle(r.HWnd) is Control c) wndProc.Invoke(c, new object[] { r }); })); }
         }
     }
 }

@@ -899,6 +899,13 @@ Public Class MinutesMakerTests
         Assert.AreSame(oMinutes.treeMain.Nodes(1), oMinutes.treeMain.ActiveNode, "The item clicked is the active one.")
         Assert.AreEqual("Statement", oMinutes.txtTitle.Text)
         Assert.IsFalse(oMinutes.treeMain.Capture, "The tree lets the mouse go.")
+        ' Renamed, then a tab clicked instead: the title is kept, the tab shown, and the tab lets the mouse go (else it takes the next click).
+        ClickContextMenu(oMinutes.treeMain, "Rename")
+        ClientSession.PressKeys(500, "End", "space", "y")
+        ClientSession.ClickScreen(oMinutes.tabDetails.PointToScreen(oMinutes.tabDetails.GetTabRect(0).Location + New Size(8, 8)), 500)
+        StringAssert.EndsWith(". Statement y", oMinutes.treeMain.Nodes(1).Text)
+        Assert.AreEqual("Minutes Information", oMinutes.tabDetails.SelectedTab.Text)
+        Assert.IsFalse(oMinutes.tabDetails.Capture, "The tab lets the mouse go.")
     End Sub
 
     <Test>
