@@ -961,7 +961,7 @@ Public Class AgendaWizardTests
         ClientSession.ClickScreen(frm.treeMain.PointToScreen(New Point(oFirst.Bounds.X + oFirst.Bounds.Width \ 2, oFirst.Bounds.Y + oFirst.Bounds.Height \ 2)), 500)
         Dim oView = New Rectangle(0, 0, frm.treeMain.ClientSize.Width - SystemInformation.VerticalScrollBarWidth, frm.treeMain.ClientSize.Height)
         For Each oNode As Infragistics.Win.UltraWinTree.UltraTreeNode In frm.treeMain.Nodes
-            If oNode.Index > 0 Then ClientSession.PressKeys(300, "Down")
+            If oNode.Index > 0 Then ClientSession.PressKeys(Function() frm.treeMain.ActiveNode Is oNode AndAlso oView.Contains(oNode.Bounds), "Down")
             Assert.AreSame(oNode, frm.treeMain.ActiveNode)
             Assert.IsTrue(oView.Contains(oNode.Bounds), oNode.Text & " " & oNode.Bounds.ToString() & " lies in the view " & oView.ToString())
         Next

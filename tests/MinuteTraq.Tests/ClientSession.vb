@@ -66,10 +66,10 @@ Public Module ClientSession
         Next
     End Sub
 
-    ''' <summary>Lets the forms handle their messages for the time given.</summary>
-    Private Sub HandleMessagesFor(iMilliseconds As Integer)
+    ''' <summary>Lets the forms handle their messages for the time given (fnUntil: until it holds, within that time).</summary>
+    Private Sub HandleMessagesFor(iMilliseconds As Integer, Optional fnUntil As Func(Of Boolean) = Nothing)
         Dim dEnd = Date.Now.AddMilliseconds(iMilliseconds)
-        Do While Date.Now < dEnd
+        Do While Date.Now < dEnd AndAlso Not (fnUntil IsNot Nothing AndAlso fnUntil())
             DoEvents()
             Threading.Thread.Sleep(20)
         Loop
@@ -222,6 +222,15 @@ Public Module ClientSession
     ''' steps run from its timer), as ClickScreen does, since a loop run here would end that one as it ends (Mono).
     ''' </summary>
     Public Sub PressKeys(iThenMilliseconds As Integer, ParamArray aKeys As String())
+        PressKeys(Nothing, iThenMilliseconds, aKeys)
+    End Sub
+
+    ''' <summary>PressKeys, the forms' messages then handled until the keys' result shows (fnHandled holds; a busy machine takes its time), 30 s at most: the test's assert then tells what the keys did not reach.</summary>
+    Public Sub PressKeys(fnHandled As Func(Of Boolean), ParamArray aKeys As String())
+        PressKeys(fnHandled, 30000, aKeys)
+    End Sub
+
+    Private Sub PressKeys(fnHandled As Func(Of Boolean), iThenMilliseconds As Integer, aKeys As String())
         If mpDisplay = IntPtr.Zero Then mpDisplay = XOpenDisplay(IntPtr.Zero)
         For Each sKey In aKeys
             Dim aCodes = sKey.Split("+"c).Select(Function(s) CUInt(XKeysymToKeycode(mpDisplay, XStringToKeysym(s)))).ToArray()
@@ -230,12 +239,13 @@ Public Module ClientSession
         Next
         XFlush(mpDisplay)
         If Application.MessageLoop AndAlso Not Application.OpenForms.Cast(Of Form).Any(Function(f) f.Modal) Then
-            HandleMessagesFor(iThenMilliseconds)
+            HandleMessagesFor(iThenMilliseconds, fnHandled)
             Exit Sub
         End If
         Dim oLoop As New ApplicationContext
-        Using oEnd As New Timer With {.Interval = iThenMilliseconds}
-            AddHandler oEnd.Tick, Sub() oLoop.ExitThread()
+        Dim dEnd = Date.Now.AddMilliseconds(iThenMilliseconds)
+        Using oEnd As New Timer With {.Interval = If(fnHandled Is Nothing, iThenMilliseconds, 50)}
+            AddHandler oEnd.Tick, Sub() If fnHandled Is Nothing OrElse fnHandled() OrElse Date.Now >= dEnd Then oLoop.ExitThread()
             oEnd.Start()
             Application.Run(oLoop)
         End Using

@@ -222,7 +222,7 @@ Public Class MainWindowTests
         Dim lMessages = ClientSession.AnswerMessageBoxes(DialogResult.No)
         Try
             ClientSession.ClickScreen(oMain.cmdMeetingGroup.PointToScreen(New Point(oMain.cmdMeetingGroup.Width \ 2, oMain.cmdMeetingGroup.Height \ 2)), 1000)
-            ClientSession.PressKeys(1000, Enumerable.Repeat("Down", aGroups.IndexOf(oOther) + 1).Concat({"Return"}).ToArray())
+            ClientSession.PressKeys(Function() oMain.cmdMeetingGroup.Text = oOther.DepartmentName, Enumerable.Repeat("Down", aGroups.IndexOf(oOther) + 1).Concat({"Return"}).ToArray())
             Assert.AreEqual(oOther.DepartmentID, M2Common.Main.Master.CurrentMeetingGroupID, "The group picked is the session's.")
             Assert.AreEqual(oOther.DepartmentName, oMain.cmdMeetingGroup.Text)
             Main.App.MinutesMakerLastMeeting = 0

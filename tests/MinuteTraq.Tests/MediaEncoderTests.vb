@@ -461,6 +461,7 @@ Public Class MediaEncoderTests
                                                                 f.Close()
                                                             End Sub)
             ClickOn(frm.btnEncoderStart)
+            Within(Function() sOffered IsNot Nothing)
             Assert.AreEqual(oEvent.UID, sOffered, "Start offers the meeting's event.")
         End Sub)
     End Sub
@@ -486,6 +487,7 @@ Public Class MediaEncoderTests
 
             Assert.AreEqual({sEncoder & GPEncoderRemoteControlUI.CArrowChar, "Recording", oEvent.Name}, {oGroup.Text, frm.lblEncoderStatus.Text, frm.lblMediaDescription.Text})
             ClickOn(frm.btnPauseG1)
+            Within(Function() frm.lblEncoderStatus.Text = "Paused")
             Assert.AreEqual({"Paused", "Paused"}, {oPlatform.GetEncoderStatusAPI(oEvent.UID).EncoderStatus.ToString, frm.lblEncoderStatus.Text})
             ' Stop asks first: its window offers Stop for the paused meeting (closed here unanswered).
             Dim aOffered As Boolean() = Nothing
@@ -495,8 +497,10 @@ Public Class MediaEncoderTests
                                                                 f.Close()
                                                             End Sub)
             ClickOn(frm.btnStopEncoder)
+            Within(Function() aOffered IsNot Nothing)
             Assert.AreEqual({True, False}, aOffered)
             ClickOn(frm.btnResume)
+            Within(Function() frm.lblEncoderStatus.Text = "Recording")
             Assert.AreEqual({"Recording", "Recording"}, {oPlatform.GetEncoderStatusAPI(oEvent.UID).EncoderStatus.ToString, frm.lblEncoderStatus.Text})
             ' The header's menu (the other encoders, by name) is picked from as the user does.
             Dim oHeader = oGroup.UIElement.Rect
@@ -547,6 +551,7 @@ Public Class MediaEncoderTests
                                                                 f.Close()
                                                             End Sub)
             ClickOn(frm.btnEncoderStart)
+            Within(Function() frm.lblEncoderStatus.Text = "Recording")
             Assert.AreEqual({"Recording", oEvent.Name}, {frm.lblEncoderStatus.Text, frm.lblMediaDescription.Text}, sError)
             Dim oClip = oPlatform.SearchForClipByEventUID(oEvent.FolderID, oEvent.UID)
             Assert.AreEqual(oClip.UID, oSync.GetMeeting(iMeetingID).ClipSyncDetails?.RemoteClipUId)
@@ -559,6 +564,7 @@ Public Class MediaEncoderTests
                                                                 f.Close()
                                                             End Sub)
             ClickOn(frm.btnStopEncoder)
+            Within(Function() frm.lblEncoderStatus.Text = "Stopped")
             Assert.AreEqual({"Stopped", oClip.ID.ToString, oClip.UID}, {frm.lblEncoderStatus.Text, oSync.GetMeeting(iMeetingID).ClipSyncDetails.GPRemoteID.ToString, oSync.GetMeeting(iMeetingID).ClipSyncDetails.RemoteClipUId}, sError)
             Assert.AreEqual(MinuteTraqMisc.Enums.MediaStatus.PublishMsg, oMedia.GetRecordingView(iMeetingID).Status)
         End Sub)

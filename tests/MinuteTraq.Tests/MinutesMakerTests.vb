@@ -1358,7 +1358,7 @@ Public Class MinutesMakerTests
         ClientSession.ClickScreen(oView.PointToScreen(New Point(oCell.X + oCell.Width \ 2, oCell.Y + oCell.Height \ 2)), 500)
         ClientSession.PressKeys(500, "Down")
         Assert.Greater(oView.GetCellDisplayRectangle(oView.Columns("VoteID").Index, aVoters.Last, False).Height, 0, "The last voter shows above the add row.")
-        ClientSession.PressKeys(500, aVoters.Select(Function(i) "Up").ToArray())
+        ClientSession.PressKeys(Function() oGrid.ActiveRow IsNot Nothing AndAlso oGrid.ActiveRow.Index = aVoters.First, aVoters.Select(Function(i) "Up").ToArray())
 
         Assert.AreEqual(aVoters.First, oGrid.ActiveRow.Index, "Up goes back to the first voter.")
         Assert.Greater(oView.GetCellDisplayRectangle(oView.Columns("VoteID").Index, aVoters.First, False).Height, 0, "The first voter shows.")
@@ -1827,7 +1827,7 @@ Public Class MinutesMakerTests
             ClientSession.ClickTool(oMinutes.tbForm, sTool)
         Next
         ClientSession.ClickNode(oMinutes.treeMain.Nodes(0), 500)
-        ClientSession.PressKeys(1500, "Down", "Down")
+        ClientSession.PressKeys(Function() oMinutes.treeMain.ActiveNode Is oMinutes.treeMain.Nodes(2), "Down", "Down")
         Assert.AreSame(oMinutes.treeMain.Nodes(2), oMinutes.treeMain.ActiveNode)
     End Sub
 

@@ -115,7 +115,7 @@ Public Class SettingsFormTests
         Dim sLast As String = Nothing, sActive As String = Nothing
         ClientSession.OnShown(Of frmSettings)(Sub(f)
                                                   ClientSession.ClickNode(f.treeMain.Nodes(0), 500)
-                                                  ClientSession.PressKeys(1500, Enumerable.Repeat("Down", f.treeMain.Nodes.Count - 1).ToArray())
+                                                  ClientSession.PressKeys(Function() f.treeMain.ActiveNode Is f.treeMain.Nodes(f.treeMain.Nodes.Count - 1), Enumerable.Repeat("Down", f.treeMain.Nodes.Count - 1).ToArray())
                                                   sLast = f.treeMain.Nodes(f.treeMain.Nodes.Count - 1).Key
                                                   sActive = f.treeMain.ActiveNode.Key
                                                   f.cmdCancel.PerformClick()
