@@ -389,8 +389,11 @@ namespace Infragistics.Win.UltraWinTree
         protected override void OnMouseDown(MouseEventArgs e) { if (!ContainsFocus) Focus(); base.OnMouseDown(e); }
         /// <summary>A press that ends a label edit (on another node, a tab, a grid, a box) acts once, as the real tree's does: Mono's EndEdit handles the
         /// messages waiting (DoEvents) as the press takes the focus, among them the press's own release, before the control pressed took the mouse (the
-        /// edited node stayed the active one, and the control kept the mouse, taking the next click); that release is handed on after the press.</summary>
+        /// edited node stayed the active one, and the control kept the mouse, taking the next click); that release is handed on after the press.
+        /// The control pressed keeps the keyboard: EndEdit gives it to the tree as it hides the box, after the press gave it to the control (a combo box's list
+        /// opened, but Down and Return went to the tree, moving the outline, and the list stayed open, taking the next click); the tree hands it back.</summary>
         bool IMessageFilter.PreFilterMessage(ref Message m) { if (m.Msg == 0x202 && editNode.GetValue(this) != null && editBox.GetValue(this) is TextBox b && !b.Visible) { release = m; return true; } return false; }
+        protected override void WndProc(ref Message m) { if (m.Msg == 7 && editNode.GetValue(this) != null && editBox.GetValue(this) is TextBox b && !b.Visible && FromHandle(m.WParam) is Control c && c != b) BeginInvoke((Action)(() => { if (ContainsFocus) c.Focus(); })); base.WndProc(ref m); }
         Message? release;
         static readonly System.Reflection.MethodInfo wndProc = typeof(Control).GetMethod("WndProc", System.Reflection.BindingFlags.Instance | System.Reflection.BindingFlags.NonPublic);
         /// <summary>The Delete key raises BeforeDelete. The tree then takes the keyboard back: Mono gives it to no control as the question (BeforeDelete's

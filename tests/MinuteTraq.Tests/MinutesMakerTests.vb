@@ -906,6 +906,12 @@ Public Class MinutesMakerTests
         StringAssert.EndsWith(". Statement y", oMinutes.treeMain.Nodes(1).Text)
         Assert.AreEqual("Minutes Information", oMinutes.tabDetails.SelectedTab.Text)
         Assert.IsFalse(oMinutes.tabDetails.Capture, "The tab lets the mouse go.")
+        ' Renamed, then a combo box's arrow clicked instead: the combo box has the keyboard (else its list's Down and Return went to the outline, moving it).
+        ClickContextMenu(oMinutes.treeMain, "Rename")
+        ClientSession.PressKeys(500, "End", "space", "z")
+        ClientSession.ClickScreen(oMinutes.cboOpenedUserID.PointToScreen(New Point(oMinutes.cboOpenedUserID.Width - 8, oMinutes.cboOpenedUserID.Height \ 2)), 500)
+        StringAssert.EndsWith(". Statement y z", oMinutes.treeMain.Nodes(1).Text)
+        Assert.IsTrue(oMinutes.cboOpenedUserID.ContainsFocus, "The combo box takes the keyboard.")
     End Sub
 
     <Test>
