@@ -483,7 +483,8 @@ Public Class MediaEncoderTests
             oPlatform.StartEventAPI(oEvent.UID)
             frm.ToggleMediaTraqControls(True)
             Dim oGroup = frm.pnlTaskPane.Groups("MediatraqControl")
-            Within(Function() frm.lblEncoderStatus.Text = "Recording")
+            ' the reload's end opens the event's stream beside the panel, moving the panel down: Pause is clicked after that
+            Within(Function() frm.lblEncoderStatus.Text = "Recording" AndAlso frm.pnlMediaArea.Visible)
 
             Assert.AreEqual({sEncoder & GPEncoderRemoteControlUI.CArrowChar, "Recording", oEvent.Name}, {oGroup.Text, frm.lblEncoderStatus.Text, frm.lblMediaDescription.Text})
             ClickOn(frm.btnPauseG1)
@@ -536,12 +537,15 @@ Public Class MediaEncoderTests
             Dim oEvent = oPlatform.GetEventByID(oPlatform.CreateEvent(New Tallerio.MediaManager.SDK.EventData With {.Name = ClientSession.UniqueName("Council"), .StartTime = Now, .MeetingTime = Now, .CameraID = iEncoder, .FolderID = oPlatform.CreateFolder("Council", Nothing)}))
             ' the meeting's event, as the agenda's platform sync records it (012 OneWaySyncMeetingToEvent)
             oSync.UpdateMeeting(New ElteVia.Models.PresentationModels.TallerioModels.MeetingSyncUpdateModel With {.MeetingID = iMeetingID, .GPEventRemoteID = oEvent.ID})
-            ' Start is clicked once the panel's encoder list has reloaded (a Start shown from an earlier test is clicked on no encoder).
+            ' Start is clicked once the panel's encoder list has reloaded (a Start shown from an earlier test is clicked on no encoder) and
+            ' that reload's end has shown it: its refresh starts the panel's poll (stopped here) again; until then the classic panel of the
+            ' earlier tests, which follows the meeting just added, may show its own page there.
             Dim oUI = GetType(frmMain).GetProperty("RemoteControlUI", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(frm)
             Dim fnReloaded = Function() CType(GetType(GPEncoderRemoteControlUI).GetField("mLastCameraReloadTime", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(oUI), Date?)
             Dim dBefore = Now
             frm.ToggleMediaTraqControls(True)
-            Assert.IsTrue(Within(Function() fnReloaded() >= dBefore AndAlso frm.btnEncoderStart.Visible), "The panel offers Start.")
+            frm.tmrEncoderUI.Enabled = False
+            Assert.IsTrue(Within(Function() fnReloaded() >= dBefore AndAlso frm.tmrEncoderUI.Enabled AndAlso frm.btnEncoderStart.Visible), "The panel offers Start.")
             ClientSession.OnShown(Of frmGPMediaEncoderPopup)(Sub(f)
                                                                 Within(Function() f.ControlBox AndAlso f.cboEvent.Items.Count > 0)
                                                                 f.cboEvent.SelectedValue = oEvent.UID
