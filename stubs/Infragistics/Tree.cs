@@ -392,8 +392,10 @@ namespace Infragistics.Win.UltraWinTree
         /// edited node stayed the active one, and the control kept the mouse, taking the next click); that release is handed on after the press.
         /// The control pressed keeps the keyboard: EndEdit gives it to the tree as it hides the box, after the press gave it to the control (a combo box's list
         /// opened, but Down and Return went to the tree, moving the outline, and the list stayed open, taking the next click); the tree hands it back.</summary>
-        bool IMessageFilter.PreFilterMessage(ref Message m) { if (m.Msg == 0x202 && editNode.GetValue(this) != null && editBox.GetValue(this) is TextBox b && !b.Visible) { release = m; return true; } return false; }
-        protected override void WndProc(ref Message m) { if (m.Msg == 7 && editNode.GetValue(this) != null && editBox.GetValue(this) is TextBox b && !b.Visible && FromHandle(m.WParam) is Control c && c != b) BeginInvoke((Action)(() => { if (ContainsFocus) c.Focus(); })); base.WndProc(ref m); }
+        bool IMessageFilter.PreFilterMessage(ref Message m) { if (m.Msg == 0x202 && EndingEditBox != null) { release = m; return true; } return false; }
+        protected override void WndProc(ref Message m) { if (m.Msg == 7 && EndingEditBox is TextBox b && FromHandle(m.WParam) is Control c && c != b) BeginInvoke((Action)(() => { if (ContainsFocus) c.Focus(); })); base.WndProc(ref m); }
+        /// <summary>The label edit's box while Mono's EndEdit runs (its node still set, the box hidden), else null.</summary>
+        TextBox EndingEditBox => editNode.GetValue(this) != null && editBox.GetValue(this) is TextBox b && !b.Visible ? b : null;
         Message? release;
         static readonly System.Reflection.MethodInfo wndProc = typeof(Control).GetMethod("WndProc", System.Reflection.BindingFlags.Instance | System.Reflection.BindingFlags.NonPublic);
         /// <summary>The Delete key raises BeforeDelete. The tree then takes the keyboard back: Mono gives it to no control as the question (BeforeDelete's
