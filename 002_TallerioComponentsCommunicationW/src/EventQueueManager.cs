@@ -55,27 +55,30 @@ namespace Tallerio.Components.CommunicationWrapper
                 m_thread = null;
             }
 
-            if (null != m_queue)
+            lock (m_lock)
             {
-                m_queue.Clear();
-                m_queue = null;
+                if (null != m_queue)
+                {
+                    m_queue.Clear();
+                    m_queue = null;
+                }
             }
         }
 
         public void Enqueue(T item)
         {
-            if (null != m_queue)
+            lock (m_lock)
             {
-                lock (m_lock)
+                if (null != m_queue)
                 {
                     m_queue.Enqueue(item);
                     m_signal.Set();
                 }
-            }
-            else
-            {
-                // Enqueue before Start, or after Stop, throws instead of losing the item.
-                throw new Exception("Queue Thread was not started.");
+                else
+                {
+                    // Enqueue before Start, or after Stop, throws instead of losing the item.
+                    throw new Exception("Queue Thread was not started.");
+                }
             }
         }
 
@@ -131,6 +134,7 @@ namespace Tallerio.Components.CommunicationWrapper
         public void Dispose()
         {
             Stop();
+            m_signal.Close();
         }
 
         #endregion
