@@ -69,15 +69,27 @@ namespace Tallerio.Components.CommunicationWrapper
                 // compile time. Because parameterNames is passed as named parameters, each name
                 // must also match the interface's parameter name. The binder may reorder arguments
                 // by name but cannot repair a misspelling.
-                returnValue = typeof(IMeetingManager).InvokeMember(
-                    methodName,
-                    System.Reflection.BindingFlags.InvokeMethod,
-                    null,
-                    MeetingManagerChannel,
-                    args,
-                    null,
-                    null,
-                    parameterNames);
+                try
+                {
+                    returnValue = typeof(IMeetingManager).InvokeMember(
+                        methodName,
+                        System.Reflection.BindingFlags.InvokeMethod,
+                        null,
+                        MeetingManagerChannel,
+                        args,
+                        null,
+                        null,
+                        parameterNames);
+                }
+                catch (System.Reflection.TargetInvocationException wrapped)
+                {
+                    // Reflection wraps what the channel threw. The inner exception is rethrown
+                    // with its stack trace, so the handlers below see its real type.
+                    if (wrapped.InnerException == null)
+                        throw;
+                    System.Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(wrapped.InnerException).Throw();
+                    throw;
+                }
             }
             catch (CommunicationException exception)
             {
@@ -119,7 +131,7 @@ namespace Tallerio.Components.CommunicationWrapper
             {
                 // Collections are logged one element per line so that list replies are readable.
                 // For example, a List<string> of "a" and "b" logs "a" and "b" on separate lines.
-                var returnIEnumerable = returnValue as IEnumerable;
+                var returnIEnumerable = returnValue is string ? null : returnValue as IEnumerable;
                 if (returnIEnumerable != null)
                 {
                     var returnValueBuilder = new StringBuilder();
