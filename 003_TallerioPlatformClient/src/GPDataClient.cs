@@ -132,6 +132,7 @@ namespace TallerioPlatformClient
             // An upload is started and registered with no chunks, so the clip is created without
             // media, under the default mp4 extension.
             var uploadID = folder.StartUpload();
+            folder.FinishUpload(uploadID);
             var clipID = folder.RegisterUploadedFile(uploadID, folderID, clipTitle, _defaultClipExtension);
 
             // The registered clip is fetched again so that event UID and dates can be set on it.
@@ -318,11 +319,21 @@ namespace TallerioPlatformClient
 
                     wc.DownloadFileCompleted += (x, y) =>
                     {
-                        complete = true;
                         downloadError = y.Error;
+                        complete = true;
                     };
 
-                    wc.DownloadFileAsync(new Uri(urlToDownload), destPath);
+                    // Events are raised on pool threads so the blocking wait below can see them.
+                    var syncContext = System.Threading.SynchronizationContext.Current;
+                    System.Threading.SynchronizationContext.SetSynchronizationContext(null);
+                    try
+                    {
+                        wc.DownloadFileAsync(new Uri(urlToDownload), destPath);
+                    }
+                    finally
+                    {
+                        System.Threading.SynchronizationContext.SetSynchronizationContext(syncContext);
+                    }
 
                     // blocking wait
                     while (!complete || downloadError != null)
@@ -331,6 +342,7 @@ namespace TallerioPlatformClient
                         {
                             throw downloadError;
                         }
+                        System.Threading.Thread.Sleep(10);
                     }
                 }
 
