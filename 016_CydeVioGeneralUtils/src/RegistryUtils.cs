@@ -32,12 +32,14 @@ namespace CydeVio.GeneralUtils
                     if (regKey != null)
                     {
                         // access sub-key value
-                        RegistryKey tmpKey =
-                            regKey.OpenSubKey(subKey);
-                        // Any exception from reading or converting the value is swallowed below,
-                        // and the result stays empty.
-                        if (tmpKey != null)
-                            keyValue = tmpKey.GetValue(valueKey).ToString();
+                        using (RegistryKey tmpKey =
+                            regKey.OpenSubKey(subKey))
+                        {
+                            // Any exception from reading or converting the value is swallowed below,
+                            // and the result stays empty.
+                            if (tmpKey != null)
+                                keyValue = tmpKey.GetValue(valueKey).ToString();
+                        }
 
                     }
                 }
