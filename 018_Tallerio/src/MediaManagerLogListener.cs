@@ -22,6 +22,7 @@ namespace Tallerio
     {
         private Tallerio.MediaManager.SDK.MediaManager _userSDK = null;
         private string _siteId = null;
+        private IWebProxy _webProxy = null;
 
         public enum MediaManagerCategories { Audit, Info, Warning, Error };
 
@@ -173,6 +174,8 @@ namespace Tallerio
                 }
                 catch (Exception)
                 {
+                    try { _userSDK.Disconnect(); } catch (Exception) { }
+                    try { _userSDK.Dispose(); } catch (Exception) { }
                     // Clearing the connection makes the next entry reconnect; the entry that
                     // failed is not retried.
                     _userSDK = null;
@@ -184,22 +187,23 @@ namespace Tallerio
         {
             // Reconnects only when there is no connection; a proxy change alone is applied to the
             // existing connection.
-            if (_userSDK != null && !s_proxyConfigurationChanged)
+            if (_userSDK != null && _webProxy == s_webProxy)
                 return;
 
             try
             {
                 //Cache proxy information at this level
-                if (_userSDK != null && s_proxyConfigurationChanged)
+                if (_userSDK != null && _webProxy != s_webProxy)
                 {
                     _userSDK.Proxy = s_webProxy;
-                    s_proxyConfigurationChanged = false;
+                    _webProxy = s_webProxy;
                 }
 
                 if (_userSDK == null)
                 {
                     _userSDK = new Tallerio.MediaManager.SDK.MediaManager();
                     _userSDK.Proxy = s_webProxy;
+                    _webProxy = s_webProxy;
 
                     var md5 = System.Security.Cryptography.MD5.Create();
                     // The site id is sent alongside its MD5 hash as 32 lowercase hex characters
@@ -208,11 +212,15 @@ namespace Tallerio
                     string encryptedSiteId = BitConverter.ToString(md5.ComputeHash(System.Text.Encoding.ASCII.GetBytes(_siteId))).Replace("-", "").ToLower();						
                     // The connection is requested with an expiry one day from now in local time.
                     _userSDK.ServerConnect(_siteId, encryptedSiteId, DateTime.Now.AddDays(1));
-                    s_proxyConfigurationChanged = false;
                 }
             }
             catch (Exception)
             {
+                if (_userSDK != null)
+                {
+                    try { _userSDK.Disconnect(); } catch (Exception) { }
+                    try { _userSDK.Dispose(); } catch (Exception) { }
+                }
                 _userSDK = null;
             }
         }
@@ -222,10 +230,9 @@ namespace Tallerio
         #region ProxyConfiguration
         
         /// <summary>
-        /// Static, so a proxy change is shared by all listener instances; whichever instance
-        /// applies it first clears this flag for the others.
+        /// Static, so a proxy change is shared by all listener instances; each instance applies it
+        /// while s_webProxy is not the proxy it applied last (_webProxy).
         /// </summary>
-        private static bool s_proxyConfigurationChanged = true;
         private static IWebProxy s_webProxy = WebRequest.DefaultWebProxy;
        
         public static void UpdateProxyInformation(bool isProxyEnabled, string proxyServerName, int proxyPort,
@@ -247,8 +254,6 @@ namespace Tallerio
             // This error is logged through the same pipeline, so it can reach this listener before
             // the new proxy is applied.
             if (exceptionString != string.Empty) Log.LogMessage("Error", exceptionString);
-
-            s_proxyConfigurationChanged = true;
         }
         
         #endregion
