@@ -281,6 +281,8 @@ Namespace Communication
             End If
 
             SyncLock Me
+            SyncLock mSendLock
+            SyncLock mRecieveLock
                 If Me.IsClosed Then Exit Sub
 
                 Me.mClient.Client().Close(10)
@@ -289,6 +291,8 @@ Namespace Communication
                 Me.mStream = Nothing
                 Me.mClient.Close()
                 Me.mClient = Nothing
+            End SyncLock
+            End SyncLock
             End SyncLock
         End Sub
 
