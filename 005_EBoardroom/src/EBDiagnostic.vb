@@ -17,7 +17,7 @@ Public Class EBDiagnostic
     End Function
 
     Public Shared Sub Initialize(sName As String)
-        If NotNullOrEmpty(msName) Then
+        If NotNullOrEmpty(msName) AndAlso msName <> sName Then
             Exit Sub
         End If
         If msName = sName Then
