@@ -19,7 +19,7 @@ Namespace Logic
         ''' <returns>The data transfer object</returns>
         Public Function ToDTO() As SpeakerQueueMessage Implements ITransferable(Of SpeakerQueueMessage).ToDTO
             Return New SpeakerQueueMessage() With {
-                .CurrentlySpeaking = IsSomeoneSpeaking,
+                .CurrentlySpeaking = mCurrentlySpeaking,
                 .UnfilteredSpeakers = mUnfilteredSpeakers.ToArray
             }
         End Function
@@ -228,7 +228,7 @@ Namespace Logic
             ' The first call only starts the first speaker without removing anyone. Later calls
             ' remove that speaker, and speaking continues only if someone visible remains.
             If IsSomeoneSpeaking = False Then
-                IsSomeoneSpeaking = True
+                If Not IsEmpty(Speakers) Then IsSomeoneSpeaking = True
             Else
                 Dim currentSpeaker = FirstSpeaker
                 mUnfilteredSpeakers.Remove(currentSpeaker)
