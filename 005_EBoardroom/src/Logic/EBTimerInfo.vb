@@ -128,7 +128,7 @@ Namespace Logic
             ' local stop of 10:11:30.
             Dim secRemaining = StopTimeClerk - mdPausedTime
 
-            StopTimeClerk = CurrentTimeClerk + secRemaining
+            StopTimeClerk = DateTime.Now + secRemaining
             StopTimeLocal = DateTime.Now + secRemaining
 
             mfPaused = False
