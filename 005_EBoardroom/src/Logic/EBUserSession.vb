@@ -55,13 +55,17 @@ Namespace Logic
 
 #Region " ITransferable(Of UsersMessage) Implementation "
         Public Function ToDTO() As UsersMessage Implements ITransferable(Of UsersMessage).ToDTO
-            Return New UsersMessage() With {
-                .Attendance = mAttendants
-            }
+            SyncLock mLock
+                Return New UsersMessage() With {
+                    .Attendance = mAttendants?.ToArray()
+                }
+            End SyncLock
         End Function
 
         Public Sub FromDTO(message As UsersMessage) Implements ITransferable(Of UsersMessage).FromDTO
-            mAttendants = message.Attendance
+            SyncLock mLock
+                mAttendants = message.Attendance?.ToArray()
+            End SyncLock
         End Sub
 
 #End Region
