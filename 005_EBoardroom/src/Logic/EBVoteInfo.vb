@@ -96,7 +96,9 @@ Public Class EBVoteInfo
   End Sub
 
   Public Function GetUserVote(ByVal userID As Integer) As EBVote
-    Return mResults.DictionaryGet(userID, EBVote.Undefined)
+    SyncLock mResultLock
+      Return mResults.DictionaryGet(userID, EBVote.Undefined)
+    End SyncLock
   End Function
 
 
@@ -719,13 +721,16 @@ Public Class EBVoteInfo
     End If
 
     ' A single-item vote that is part of the incoming multi-item vote takes that vote's result.
-    ' mResults then refers to the same dictionary object as the other instance, so later votes on
-    ' either one appear in both.
+    ' mResults then refers to the same dictionary object and lock as the other instance, so later
+    ' votes on either one appear in both.
     If VoteItems.Length = 1 AndAlso
        other.Value.VoteItems.Contains(VoteItemID) Then
 
-      Result = other.Value.Result
-      mResults = other.Value.mResults
+      SyncLock mResultLock
+        Result = other.Value.Result
+        mResultLock = other.Value.mResultLock
+        mResults = other.Value.mResults
+      End SyncLock
 
     End If
 
