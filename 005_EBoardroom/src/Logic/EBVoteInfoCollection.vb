@@ -70,11 +70,12 @@ Public Class EBVoteInfoCollection
     If items.Length = 1 AndAlso mLookup.ContainsKey(items(0)) Then
 			' Cache as we go; this will greatly speed up lookups
 			Dim result = mLookup(items(0))
-			' Nothing marks an earlier miss. Here defaultInfo itself is returned, unlike the copy
-			' returned on a first miss.
+			' Nothing marks an earlier miss. Here a copy of defaultInfo is returned, as on a
+			' first miss.
 			If result Is Nothing Then
 				' See below for explanation.
-				Return defaultInfo
+				If defaultInfo Is Nothing Then Return Nothing
+				Return defaultInfo.Copy()
 			Else
 				Return result
 			End If
@@ -99,8 +100,8 @@ Public Class EBVoteInfoCollection
           End If
         Next
       End If
-      ' A miss is cached as Nothing, so repeated lookups of that ID skip both scans.
-      If items.Length = 1 Then
+      ' A miss of both scans is cached as Nothing, so repeated lookups of that ID skip both scans.
+      If items.Length = 1 AndAlso Not matchExactOnly Then
         ' Only add null answers to the lookup (not copied values)
         mLookup.Add(items(0), Nothing)
       End If
