@@ -58,7 +58,7 @@ Public Module OutlineMappingUtil
     rez.ItemNumFormatted = item.ItemNumFormatted
     rez.ItemType = item.ItemType
     rez.Title = item.Title
-    rez.ItemType = item.ItemType
+    rez.VideoSeekTime = item.VideoSeekTime
     rez.PageNumbers = (From o In Util.Ne(item.AgendaPageNumbers) Select o.ToPageNumber).ToList
 
     rez.Child = New TypedLookup() With {.ID = item.ReferencedItemID,
