@@ -55,7 +55,7 @@ Namespace Messages
                         mLastReceivedChunkOrder = chunk.ChunkOrder
 
                         'Remove processed chunk from the pipeline
-                        mFutureReceivedChunks = mFutureReceivedChunks.Skip(1).ToList()
+                        mFutureReceivedChunks.RemoveAt(0)
                     Loop
                 Else
                     'We received a chunk but it was not the next one in the pipeline; we need to sort it in properly
