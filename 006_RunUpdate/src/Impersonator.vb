@@ -12,7 +12,7 @@ Public Class Impersonator
                                                        ByVal dwLogonProvider As Integer, _
                                                        ByRef phToken As IntPtr) As Boolean
 
-    Private Declare Function FormatMessage Lib "kernel32.dll" Alias "FormatMessage" (ByVal dwFlags As Integer, _
+    Private Declare Function FormatMessage Lib "kernel32.dll" Alias "FormatMessageA" (ByVal dwFlags As Integer, _
                                                                              ByRef lpSource As IntPtr, _
                                                                              ByVal dwMessageId As Integer, _
                                                                              ByVal dwLanguageId As Integer, _
@@ -223,6 +223,7 @@ Public Class Impersonator
 
         If Not DuplicateToken(moTokenHandle, SecurityImpersonation, moDupTokenHandle) Then
             CloseHandle(moTokenHandle)
+            moTokenHandle = IntPtr.Zero
             Throw New System.Exception("Unable to duplicate Security Impersonation token.")
         End If
 
@@ -239,6 +240,9 @@ Public Class Impersonator
         End If
 
         moImpContext = Nothing
+        If moWinIdentity IsNot Nothing Then
+            moWinIdentity.Dispose()
+        End If
         moWinIdentity = Nothing
 
         'Free Duplicate Token Handle
@@ -309,7 +313,12 @@ Public Class Impersonator
             'http://www.codeproject.com/KB/system/RunAsUser.aspx
             'https://msdn.microsoft.com/en-us/library/windows/desktop/ms682434(v=vs.85).aspx
             ' CreateProcessWithLogonW
-            CreateProcessWithLogonW(sUsername, sDomain, sPassword, 1, sProgram, sCommandLine, 0, 0, Nothing, Nothing, poProcInfo)
+            If CreateProcessWithLogonW(sUsername, sDomain, sPassword, 1, sProgram, sCommandLine, 0, 0, Nothing, Nothing, poProcInfo) Then
+                CloseHandle(poProcInfo.thread)
+                CloseHandle(poProcInfo.process)
+            Else
+                Throw New System.ComponentModel.Win32Exception()
+            End If
         Catch ex As Exception
             Throw New System.Exception("Unable to launch process as " & sUsername & vbCr & ex.Message)
         End Try
