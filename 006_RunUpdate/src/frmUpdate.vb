@@ -456,6 +456,7 @@ Public Class frmUpdate
             'Normal operation - do nothing
 
         Catch ex As Exception
+            If SilentMode Then Throw
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "Error Running Update")
         Finally
             StopProgressLoop()
@@ -525,7 +526,8 @@ Public Class frmUpdate
 
         'Second check subfolders
         For Each folderSub As DirectoryInfo In folderInfo.GetDirectories
-            AllFoldersHavePermissions(folderSub.FullName)
+            Dim sFailedFolder As String = AllFoldersHavePermissions(folderSub.FullName)
+            If sFailedFolder <> String.Empty Then Return sFailedFolder
         Next
         Return String.Empty
 
@@ -725,8 +727,8 @@ Public Class frmUpdate
         If VerboseMode Then General.LogMessage("Locating program. Filename= " & sProgram)
 
         Dim processes() As Process = Process.GetProcessesByName("Downloaded Update")
-        If processes.Length = 1 AndAlso File.Exists(processes(0).StartInfo.WorkingDirectory & "\" & sProgram) Then
-            Return processes(0).StartInfo.WorkingDirectory & "\" & sProgram
+        If processes.Length = 1 AndAlso File.Exists(IO.Path.GetDirectoryName(processes(0).MainModule.FileName) & "\" & sProgram) Then
+            Return IO.Path.GetDirectoryName(processes(0).MainModule.FileName) & "\" & sProgram
         End If
 
         Dim sDefaultInstallDir As String = ""
