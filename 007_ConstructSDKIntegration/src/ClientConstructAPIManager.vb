@@ -124,9 +124,9 @@ Friend Class ClientConstructAPIManager
     Private Function CheckSearchTerms(rec As Record, query As String) As Boolean
         If Util.IsNullOrEmptyOrWhitespace(query) Then Return True
 
-        ' Terms are split on single spaces. A record matches when any one term appears in any
-        ' checked field.
-        Dim terms = query.Split(" "c)
+        ' Terms are split on spaces, with empty terms dropped. A record matches when any one
+        ' term appears in any checked field.
+        Dim terms = query.Split(New Char() {" "c}, StringSplitOptions.RemoveEmptyEntries)
 
         If Util.NotNullOrEmpty(rec.customId) AndAlso CheckSearchTerms(rec.customId, terms) Then Return True
         If rec.type IsNot Nothing AndAlso
