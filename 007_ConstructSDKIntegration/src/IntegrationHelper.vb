@@ -180,12 +180,16 @@ Public Class IntegrationHelper
 
     Public Sub DoTest()
         Dim editModel = New ElteVia.Models.PresentationModels.AttachmentModels.AttachmentEditModel With {.ID = 2068}
-        Dim fileToken = mAttachmentService.UploadTemporaryFile(IO.File.OpenRead("C:\projects\threadlog.txt"), "txt", Nothing)
-        editModel.Token = fileToken
-        mAttachmentService.CreateOrUpdate(editModel)
-        fileToken = mAttachmentService.UploadTemporaryFile(IO.File.OpenRead("C:\projects\test.doc"), "doc", Nothing)
-        editModel.Token = fileToken
-        mAttachmentService.CreateOrUpdate(editModel)
+        Using threadLogStream = IO.File.OpenRead("C:\projects\threadlog.txt")
+            Dim fileToken = mAttachmentService.UploadTemporaryFile(threadLogStream, "txt", Nothing)
+            editModel.Token = fileToken
+            mAttachmentService.CreateOrUpdate(editModel)
+            Using testDocStream = IO.File.OpenRead("C:\projects\test.doc")
+                fileToken = mAttachmentService.UploadTemporaryFile(testDocStream, "doc", Nothing)
+                editModel.Token = fileToken
+                mAttachmentService.CreateOrUpdate(editModel)
+            End Using
+        End Using
     End Sub
 
 End Class
