@@ -69,10 +69,10 @@ Public Class RecordExtraFieldsToDictionary
 
     Private Function TryAddObjectProperties(key As String, propertyValue As Object) As Boolean
         Dim ret As Boolean = False
-        If propertyValue IsNot Nothing Then
+        If propertyValue IsNot Nothing AndAlso Not IsObserved(propertyValue) Then
             mObservedObjects.Add(propertyValue)
             Dim type = propertyValue.GetType
-            For Each childPropInfo In type.GetProperties
+            For Each childPropInfo In type.GetProperties(BindingFlags.Public Or BindingFlags.Instance)
                 Dim childKey = GetPropertyKey(childPropInfo, key)
 
                 ' Each child is added through AddObjectPropertyValue, so nested failures are
@@ -81,6 +81,13 @@ Public Class RecordExtraFieldsToDictionary
             Next
         End If
         Return ret
+    End Function
+
+    Private Function IsObserved(value As Object) As Boolean
+        For Each observed In mObservedObjects
+            If ReferenceEquals(observed, value) Then Return True
+        Next
+        Return False
     End Function
 
     Private Function TryAddListValues(key As String, propertyValue As Object) As Boolean
@@ -113,12 +120,12 @@ Public Class RecordExtraFieldsToDictionary
 
         ' An element that is a dictionary with an "id" entry is keyed by that id, for example
         ' "Items.42".
-        If d IsNot Nothing AndAlso d.Contains("id") Then
+        If d IsNot Nothing AndAlso d.Contains("id") AndAlso d("id") IsNot Nothing Then
             ret = d("id").ToString
         End If
         ' The type name prefix matches the generic KeyValuePair types, so dictionary entries are
         ' keyed by their Key.
-        If element.GetType.Name.StartsWith("KeyValuePair") Then
+        If element IsNot Nothing AndAlso element.GetType.Name.StartsWith("KeyValuePair") Then
             Dim keyProp = element.GetType.GetProperty("Key")
             If keyProp IsNot Nothing Then
                 ret = keyProp.GetValue(element).ToString
