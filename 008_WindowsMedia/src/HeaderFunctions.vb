@@ -208,7 +208,9 @@ Public Class HeaderFunctions
 	  As String
 		Dim encoding As New UnicodeEncoding
 		' Header strings are UTF-16, so UnicodeEncoding decodes them.
-		Return encoding.GetString(barray, 0, UBound(barray) - 1)
+		' The value ends with a two-byte null, which is left out of the decoded count; an empty
+		' value gives an empty string.
+		Return encoding.GetString(barray, 0, Math.Max(0, UBound(barray) - 1))
 	End Function
 
 	''' <summary>
