@@ -68,7 +68,7 @@ Public Class AsposeHelper
         'replace all spaces with underscore inside parens (name="First Last" -> name="First_Last")
         startPattern = Util.ReplaceInsideParens(startPattern, " ", "_")
 
-        Dim properties = New Dictionary(Of String, String)
+        Dim properties = New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
         ' Picks out key="value" pairs, with the value ending at the next quote. The class also
         ' admits a literal "|".
         For Each regexMatch As Match In Regex.Matches(startPattern, "[\w|\d|_|\{|\}|:|\(|\)]+="".*?""", RegexOptions.IgnoreCase)
@@ -97,8 +97,8 @@ Public Class AsposeHelper
             ' include the parent paragraph it will also bring in everything else
             ' so instead we clone the paragraph and remove stuff not inside the tags
             Dim content = nodeStart.ParentNode.Clone(True)
-            content.Range.Replace(New Regex(strStartPattern, RegexOptions.IgnoreCase), "")
-            content.Range.Replace(New Regex(strEndPattern, RegexOptions.IgnoreCase), "")
+            content.Range.Replace(New Regex(strEndPattern & "[^\r]*", RegexOptions.IgnoreCase), "")
+            content.Range.Replace(New Regex("[^\r]*?" & strStartPattern, RegexOptions.IgnoreCase), "")
 
             arrNodes.Add(content)
         Else
@@ -126,7 +126,7 @@ Public Class AsposeHelper
             Next
         End If
 
-        ' Dictionary keys are case-sensitive, so only "Name" is found; a missing name gives
+        ' Dictionary keys ignore case, so "name" is found too; a missing name gives
         ' "untitled_block".
         Dim blockName As String = Util.TryGet(properties, "Name", "untitled_block")
         Dim block As TemplateBlock = New TemplateBlock(tagName, blockName, oContainer, properties)
@@ -138,7 +138,7 @@ Public Class AsposeHelper
             ' paragraphs lying between them go too, but the paragraphs holding the tags stay,
             ' minus their tag runs.
             While current IsNot Nothing AndAlso Not current.Equals(nodeEnd)
-                removeNodes.Add(current)
+                If Not IsAncestorOf(current, nodeEnd) Then removeNodes.Add(current)
                 current = current.NextPreOrder(source)
             End While
             ' If the loop ended without meeting nodeEnd, current is Nothing and every node after
@@ -153,6 +153,15 @@ Public Class AsposeHelper
         End If
         Return block
 
+    End Function
+
+    Private Shared Function IsAncestorOf(candidate As Node, node As Node) As Boolean
+        Dim parent As Node = node.ParentNode
+        While parent IsNot Nothing
+            If parent.Equals(candidate) Then Return True
+            parent = parent.ParentNode
+        End While
+        Return False
     End Function
 
     Private Shared Function GetInsertionNode(node As Node) As Node
@@ -487,7 +496,7 @@ Public Class AsposeHelper
             Case NodeType.Run : oNode = oNode.ParentNode 'if we reach a run, return the paragraph containing it
             Case Else
                 While oNode IsNot Nothing AndAlso oNode.NodeType <> NodeType.Paragraph
-                    oNode = oNode.PreviousPreOrder(oPrevious)
+                    oNode = oNode.PreviousPreOrder(oPrevious.Document)
                 End While
         End Select
         oBuilder.MoveTo(oNode)
@@ -503,11 +512,11 @@ Public Class AsposeHelper
     'oNode is an Aspose node (paragraph or merge field)
     Public Shared Sub DocumentWriteText(oBuilder As DocumentBuilder, oNode As Node, sText As String)
         If oNode IsNot Nothing Then DocumentBuilderMoveToParagraph(oBuilder, oNode)
-        ' Splitting only on CR leaves the LF at the start of every line after the first. Writeln
+        ' Lines are split on CRLF. Writeln
         ' ends a paragraph after each line, including the last. Text with a lone LF or CR is
         ' written as it is.
         If sText.IndexOf(vbCrLf) > -1 Then
-            For Each sLine In sText.Split(ChrW(13))
+            For Each sLine In sText.Split(New String() {vbCrLf}, StringSplitOptions.None)
                 If Not Util.Empty(sLine) Then oBuilder.Writeln(sLine)
             Next
         Else
@@ -524,7 +533,7 @@ Public Class AsposeHelper
         ' and size stay set for later writes.
         oBuilder.Bold = fBold
         If sText.IndexOf(vbCrLf) > -1 Then
-            For Each sLine In sText.Split(ChrW(13))
+            For Each sLine In sText.Split(New String() {vbCrLf}, StringSplitOptions.None)
                 If Not Util.Empty(sLine) Then oBuilder.Writeln(sLine)
             Next
         Else
