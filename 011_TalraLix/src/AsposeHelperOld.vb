@@ -144,7 +144,7 @@ Module AsposeHelperOld
 
       currentNode = currentNode.NextSibling
       'if we have reached the end of the section then lets get the next section and add it to the new doc
-      If currentNode Is Nothing AndAlso currentParentSection IsNot Nothing AndAlso currentParentSection.NodeType = NodeType.Section Then
+      If currentNode Is Nothing AndAlso currentParentSection IsNot Nothing AndAlso currentParentSection.NodeType = NodeType.Section AndAlso currentParentSection.NextSibling IsNot Nothing Then
 
         ' At the end of a source section, the next destination section is opened and the walk goes
         ' down to that section's body.
@@ -170,6 +170,20 @@ Module AsposeHelperOld
     End While
 
     Return doc
+  End Function
+
+  ''' <summary>
+  ''' Returns True when candidate is a parent, grandparent or higher ancestor of target.
+  ''' </summary>
+  Private Function IsAncestorOfNode(ByVal candidate As Node, ByVal target As Node) As Boolean
+    Dim parent As Node = target.ParentNode
+    While parent IsNot Nothing
+      If parent.Equals(candidate) Then
+        Return True
+      End If
+      parent = parent.ParentNode
+    End While
+    Return False
   End Function
 
   ''' <summary>
@@ -201,13 +215,16 @@ Module AsposeHelperOld
         currentNode = (currentSection).NextPreOrder(sourceNode)
         removeSection.Remove()
       Else
-        ' Section and Body nodes themselves are not collected, since removing them would drop
-        ' content after the end node.
-        If currentNode.NodeType <> NodeType.Section AndAlso currentNode.NodeType <> NodeType.Body Then
+        ' Section and Body nodes themselves are not collected, nor are the nodes that hold the end
+        ' node, since removing them would drop content after the end node.
+        If currentNode.NodeType <> NodeType.Section AndAlso currentNode.NodeType <> NodeType.Body AndAlso Not IsAncestorOfNode(currentNode, endNode) Then
           nodeList.Add(currentNode)
         End If
 
         currentNode = currentNode.NextPreOrder(sourceNode)
+        If currentNode IsNot Nothing AndAlso currentNode.NodeType = NodeType.Section Then
+          currentSection = CType(currentNode, Section)
+        End If
       End If
 
     End While
