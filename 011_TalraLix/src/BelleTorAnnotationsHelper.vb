@@ -85,11 +85,11 @@ Public Module BelleTorAnnotationsHelper
                                     oAnnotation.Rectangle.Height) With {.NoteType = CType(5, PageElements.NoteType)}
             Case AnnotationType.Highlight
                 ' The negative height makes the box extend downward from the flipped top edge.
-                ' Both sizes gain 2 of padding; for example, height 12 becomes -10.
+                ' Both sizes gain 2 of padding; for example, height 12 becomes -14.
                 Dim oRect As New PageElements.Rectangle(oAnnotation.Rectangle.X, _
                                 oPage.Dimensions.Height - oAnnotation.Rectangle.Y, _
                                 oAnnotation.Rectangle.Width + 2, _
-                                (-1 * oAnnotation.Rectangle.Height) + 2)
+                                (-1 * oAnnotation.Rectangle.Height) - 2)
 
                 Dim bColor As System.Drawing.Color = Util.ColorFromString(oAnnotation.Contents)
                 oRect.FillColor = New RgbColor(bColor.R, bColor.G, bColor.B)
