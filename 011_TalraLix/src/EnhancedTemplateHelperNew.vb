@@ -24,8 +24,8 @@ Friend Class EnhancedTemplateHelperNew
 
             Dim iIndent As Double
             ' GlobalAutoIndent stays Nothing unless the attribute is present and parses as a
-            ' number under the current culture. For example, AutoIndent="1.5" gives 1.5.
-            If oTemplateBlock.Attributes.ContainsKey("AutoIndent") AndAlso Double.TryParse(oTemplateBlock.Attributes("AutoIndent"), iIndent) Then
+            ' number under the invariant culture. For example, AutoIndent="1.5" gives 1.5.
+            If oTemplateBlock.Attributes.ContainsKey("AutoIndent") AndAlso Double.TryParse(oTemplateBlock.Attributes("AutoIndent"), System.Globalization.NumberStyles.Float, System.Globalization.CultureInfo.InvariantCulture, iIndent) Then
                 oThis.GlobalAutoIndent = iIndent
             End If
 
