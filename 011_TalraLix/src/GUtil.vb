@@ -24,10 +24,11 @@ Friend Module GUtil
 		Dim sFont As String = ""
 
 		Dim oFontLib As New Drawing.Text.InstalledFontCollection
+		Dim aFamilies() As System.Drawing.FontFamily = oFontLib.Families
 
 		'Check for best fonts first
 		For Each sTempFont As String In aBestFonts
-			For Each oFF As System.Drawing.FontFamily In oFontLib.Families
+			For Each oFF As System.Drawing.FontFamily In aFamilies
 				If oFF.Name = sTempFont Then
 					sFont = sTempFont
 					Exit For
@@ -40,7 +41,7 @@ Friend Module GUtil
 		If Util.Empty(sFont) Then
 
 			'Check installed fonts for any other script font
-			For Each oFF As System.Drawing.FontFamily In oFontLib.Families
+			For Each oFF As System.Drawing.FontFamily In aFamilies
 				If oFF.Name.ToLower.Contains("script") Then
 					sFont = oFF.Name
 					Exit For
@@ -48,6 +49,11 @@ Friend Module GUtil
 			Next
 
 		End If
+
+		For Each oFF As System.Drawing.FontFamily In aFamilies
+			oFF.Dispose()
+		Next
+		oFontLib.Dispose()
 
 		'Worst case
 		If Util.Empty(sFont) Then sFont = "Arial"
