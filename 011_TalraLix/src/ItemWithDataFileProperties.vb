@@ -47,8 +47,11 @@ Public Class ItemWithDataFileProperties
   End Function
 
   Public Function ReplaceMergeFields(LocalFileHelper As ILocalFileHelperService, Replacer As MinuteTraqMisc.MergeFieldReplacer) As Enums.MergeFieldReplaceResult Implements IWithMergeFields.ReplaceMergeFields
+    Dim result As Enums.MergeFieldReplaceResult = Nothing
     For Each file In mObject.GetFiles
-      GetMergeDocument(file, LocalFileHelper).ReplaceMergeFields(LocalFileHelper, Replacer)
+      Dim fileresult = GetMergeDocument(file, LocalFileHelper).ReplaceMergeFields(LocalFileHelper, Replacer)
+      If result = CType(Nothing, Enums.MergeFieldReplaceResult) Then result = fileresult
     Next
+    Return result
   End Function
 End Class
