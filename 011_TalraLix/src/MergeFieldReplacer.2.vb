@@ -207,8 +207,8 @@ Partial Friend Class MergeFieldReplacer
         Next
 
         ' Strips separators left at the ends, e.g. {"A","B"} gives "A, B, " and then "A, B".
-        ' Commas or spaces at the outer edges of the first or last item are stripped too.
-        Return sFormattedText.Trim(New Char() {","c, " "c})
+        ' Commas, spaces or line breaks at the outer edges of the first or last item are stripped too.
+        Return sFormattedText.Trim(New Char() {","c, " "c, vbVerticalTab.Chars(0)})
     End Function
 
     '/// <summary> Takes the current formatting list and returns a NameCondenseOption Enumaration based off of the results. </summary>
@@ -564,11 +564,11 @@ Partial Friend Class MergeFieldReplacer
             If currentitem.IsMinutesItem Then
                 sSelect &= "MinutesID=" & CType(currentitem.DataRow, MinutesItemRow).MinutesID
                 Dim nMinutesItem As MinutesItemRow = CType(moGenerator.DataCache.MinutesItem.Select(sSelect, "Sort").FirstOrDefault(), MinutesItemRow)
-                nNewItem = New AgendaOrMinutesItem(nMinutesItem, moGenerator.DataCache)
+                If nMinutesItem IsNot Nothing Then nNewItem = New AgendaOrMinutesItem(nMinutesItem, moGenerator.DataCache)
             Else
                 sSelect &= "AgendaID=" & CType(currentitem.DataRow, AgendaItemRow).AgendaID
                 Dim nAgendaItem As AgendaItemRow = CType(moGenerator.DataCache.AgendaItem.Select(sSelect, "Sort").FirstOrDefault(), AgendaItemRow)
-                nNewItem = New AgendaOrMinutesItem(nAgendaItem, moGenerator.DataCache)
+                If nAgendaItem IsNot Nothing Then nNewItem = New AgendaOrMinutesItem(nAgendaItem, moGenerator.DataCache)
             End If
 
             If nNewItem IsNot Nothing Then Return nNewItem
