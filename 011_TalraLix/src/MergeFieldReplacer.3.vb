@@ -179,8 +179,7 @@ Partial Friend Class MergeFieldReplacer
         End If
         Dim oHistoryItems As DB.MinutesItemRow() = moGenerator.DataCacheUtil.GetMeetingHistory(moGenerator.CurrentItem.ItemType, moGenerator.CurrentItem.ChildID, oHistoryMeeting)
 
-        ' Declared outside the loop, so a history item whose MinutesRow is Nothing is written
-        ' under the meeting of the item before it. If the first item has no MinutesRow, it is
+        ' Reset for each history item, so a history item whose MinutesRow is Nothing is
         ' skipped.
         Dim oHistoryMeetingRow As DB.MeetingRow = Nothing
 
@@ -210,6 +209,7 @@ Partial Friend Class MergeFieldReplacer
             End If
 
             'Get the parent meeting row
+            oHistoryMeetingRow = Nothing
             If oHistoryItem.MinutesRow IsNot Nothing Then
                 oHistoryMeetingRow = oHistoryItem.MinutesRow.MeetingRowByMeetingMinutes
             End If
@@ -365,11 +365,11 @@ Partial Friend Class MergeFieldReplacer
                 Case 0, NameCondenseOption.FullName
                     cName = moGenerator.DataCacheUtil.GetUserFullName(oRow, "Unknown")
                 Case NameCondenseOption.FullNameTitle
-                    cName = moGenerator.DataCacheUtil.GetUserFullNameTitle(oRow.UserID, 0, moGenerator.MeetingRow.MeetingID, "Unknown")
+                    cName = moGenerator.DataCacheUtil.GetUserFullNameTitle(oUpdateReq.CreatedUserID, 0, moGenerator.MeetingRow.MeetingID, "Unknown")
                 Case NameCondenseOption.TitleLastName
-                    cName = moGenerator.DataCacheUtil.GetUserTitleLastName(oRow.UserID, 0, moGenerator.MeetingRow.MeetingID, "Unknown")
+                    cName = moGenerator.DataCacheUtil.GetUserTitleLastName(oUpdateReq.CreatedUserID, 0, moGenerator.MeetingRow.MeetingID, "Unknown")
                 Case NameCondenseOption.LastName
-                    cName = oRow.LastName
+                    cName = If(oRow IsNot Nothing, oRow.LastName, "Unknown")
             End Select
 
             DocumentWriteText(oBuilder, Nothing, cName)
