@@ -511,6 +511,8 @@ Partial Friend Class MergeFieldReplacer
 
         Next
 
+        If selectFirst Then Return CReplacingSkip
+
         ' If no signer matched the filter, the field is still erased and nothing is left in its
         ' place.
         EraseMergeField(CType(node, Run), True)
@@ -571,6 +573,7 @@ Partial Friend Class MergeFieldReplacer
             + moGenerator.Document.FirstSection.PageSetup.RightMargin), Single)
 
             Dim path = FillSingleSignature(modifiers)
+            If path = CReplacingSkip Then Return CReplacingSkip
 
             Dim oBuilder As New DocumentBuilder(node.Document)
             oBuilder.MoveTo(node)
