@@ -420,8 +420,8 @@ Partial Friend Class MergeFieldReplacer
       'will cause a rescan of the entire document for each attendee!
       Return CReplacingSkip
     Else
-      ' The modifier is placed directly inside single quotes in the filter expression.
-      oAttendance = moGenerator.GetAttendee("Title='" & sModifier & "'", "")
+      ' The modifier is placed inside single quotes in the filter expression, with any single quote doubled.
+      oAttendance = moGenerator.GetAttendee("Title='" & sModifier.Replace("'", "''") & "'", "")
     End If
 
     If oAttendance Is Nothing Then Return FormatValue(String.Empty, oModifiers)
