@@ -43,13 +43,13 @@ Implements IReplacingCallback
           sPerson &= vbTab
           ' Only these three status IDs add a suffix. Other statuses print just the tab-separated
           ' name and title.
-          If oAttendee.AttendanceStatusRow.AttendanceStatusID = 30 Then
+          If Not oAttendee.IsAttendanceStatusIDNull AndAlso oAttendee.AttendanceStatusRow.AttendanceStatusID = 30 Then
             sPerson &= " (Absent)"
           End If
-          If oAttendee.AttendanceStatusRow.AttendanceStatusID = 40 Then
+          If Not oAttendee.IsAttendanceStatusIDNull AndAlso oAttendee.AttendanceStatusRow.AttendanceStatusID = 40 Then
             sPerson &= " (Excused)"
           End If
-          If oAttendee.AttendanceStatusRow.AttendanceStatusID = 50 Then
+          If Not oAttendee.IsAttendanceStatusIDNull AndAlso oAttendee.AttendanceStatusRow.AttendanceStatusID = 50 Then
             sPerson &= " (Remote)"
           End If
           oDocBuilder.Writeln(sPerson)
@@ -62,7 +62,7 @@ Implements IReplacingCallback
         Dim oDocBuilder As New DocumentBuilder(oNode.Document)
         oDocBuilder.MoveTo(oNode)
         For Each oAttendee In oAttendees
-          sPerson = moGenerator.DataCacheUtil.GetAttendeeFormalName(oAttendee) & ": " & oAttendee.AttendanceStatusRow.AttendanceStatusName
+          sPerson = moGenerator.DataCacheUtil.GetAttendeeFormalName(oAttendee) & ": " & If(oAttendee.IsAttendanceStatusIDNull, String.Empty, oAttendee.AttendanceStatusRow.AttendanceStatusName)
           If Not oAttendee.IsArrivedNull Then
             sPerson &= " (" & oAttendee.Arrived.ToString("h:mm tt") & ")"
           End If
@@ -499,6 +499,9 @@ skipAssignColumns:
     End If
 
     Dim oRow = moGenerator.CurrentItem.GetAcceptMinutes
+    If oRow Is Nothing Then
+      Return FormatValue(String.Empty, oModifiers)
+    End If
     Return FormatValue(moGenerator.DataCacheUtil.GetMeetingTypeName(oRow.MeetingRowByMeetingMinutes.MeetingTypeID, "Unknown"), oModifiers)
 
   End Function
