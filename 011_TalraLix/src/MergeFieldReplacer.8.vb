@@ -459,10 +459,10 @@ Partial Friend Class MergeFieldReplacer
 
         Dim row As DB_1_0.LegalNoticeRow = moGenerator.CurrentLegalNotice
 
-        If row Is Nothing Then
+        If row Is Nothing OrElse row.LegalNoticeTypeRow Is Nothing Then
             Return FormatValue(String.Empty, oModifiers)
         Else
-            Return row.LegalNoticeTypeRow.LegalNoticeTypeName
+            Return FormatValue(row.LegalNoticeTypeRow.LegalNoticeTypeName, oModifiers)
         End If
 
     End Function
