@@ -103,7 +103,7 @@ Partial Friend Class MergeFieldReplacer
             ' compile time rather than recursing into this Node overload.
             ReplaceImages(oShape)
         ElseIf oParent IsNot Nothing Then
-            For Each oChild As Node In oParent.ChildNodes
+            For Each oChild As Node In oParent.ChildNodes.ToArray()
                 ReplaceImages(oChild)
             Next
         End If
@@ -112,6 +112,7 @@ Partial Friend Class MergeFieldReplacer
     Public Function Replacing(ByVal args As ReplacingArgs) _
                               As ReplaceAction _
                               Implements IReplacingCallback.Replacing
+        Dim fReplacedBefore As Boolean = mfReplacedSomething
         mfReplacedSomething = True
         Dim sField As String = args.Match.Value.Trim()
         sField = sField.Substring(1, sField.Length - 2)
@@ -142,9 +143,9 @@ Partial Friend Class MergeFieldReplacer
             End If
 
             If args.Replacement = CReplacingSkip Then
-                ' A Skip clears the flag so that a pass which only skips cannot make ProcessNode
-                ' loop forever.
-                mfReplacedSomething = False
+                ' A Skip restores the flag to its value before this match so that a pass which
+                ' only skips cannot make ProcessNode loop forever.
+                mfReplacedSomething = fReplacedBefore
 
                 Return ReplaceAction.Skip
             ElseIf args.Replacement = CReplacingClearLineAndPrevLine Then
@@ -161,7 +162,8 @@ Partial Friend Class MergeFieldReplacer
             ElseIf args.Replacement = CReplacingClearPrevLine Then
                 Call ClearPreviousLine(args.MatchNode)
 
-                Return ReplaceAction.Stop
+                args.Replacement = String.Empty
+                Return ReplaceAction.Replace
             ElseIf args.Replacement = CReplacingClearTableRow Then
                 Call ClearTableRow(args.MatchNode)
 
@@ -473,13 +475,15 @@ Partial Friend Class MergeFieldReplacer
                     Next child
 
                     'now add new paragraphs from the document at merge position
+                    Dim oImportedList = New List(Of Node)()
                     For Each sourceNode As Node In oNodeList
                         ' UseDestinationStyles makes imported nodes use the target document's
                         ' style definitions where style names clash.
                         Dim importedNode As Node = New NodeImporter(oNodeList(0).Document, oNode.Document, ImportFormatMode.UseDestinationStyles).ImportNode(sourceNode, True)
                         oBuilder.InsertNode(importedNode)
+                        oImportedList.Add(importedNode)
                     Next sourceNode
-                    moGenerator.InsertInspectorComments(oNodeList, oTuple.Item2)
+                    moGenerator.InsertInspectorComments(oImportedList, oTuple.Item2)
                 End If
             End If
         End If
