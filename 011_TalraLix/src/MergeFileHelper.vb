@@ -37,6 +37,7 @@ Friend Class MergeFileHelper
                 ' one file to delete.
                 File.Move(sTempFile, sTempFileRenamed)
             Else
+                If File.Exists(sTempFile) Then File.Delete(sTempFile)
                 ' This returns before the Try, so nothing has been copied and there is nothing
                 ' to clean up.
                 If Not File.Exists(oHelper.msFilePath) Then Return Nothing
@@ -110,8 +111,8 @@ Friend Class MergeFileHelper
             ' only when useStyle is set.
             If nodeStyle IsNot Nothing AndAlso Not nodeStyle.Name = "Normal" Then
                 insertStyle = nodeStyle
-            Else If Not M2Common.Util.Empty(style) Then
-                If useStyle Then insertStyle = node.Document.Styles(style)
+            Else If Not M2Common.Util.Empty(helper.msStyle) Then
+                If useStyle Then insertStyle = node.Document.Styles(helper.msStyle)
             End If
             If insertStyle IsNot Nothing Then
                 For Each o In nodes
@@ -158,6 +159,7 @@ Friend Class MergeFileHelper
             M2Common.Util.WriteBinaryFile(sTempFile, maFileData)
             IO.File.Move(sTempFile, sTempFileRenamed)
         Else
+            If IO.File.Exists(sTempFile) Then IO.File.Delete(sTempFile)
             If Not IO.File.Exists(msFilePath) Then
                 Return New List(Of Node)
             End If
