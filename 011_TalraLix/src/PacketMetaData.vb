@@ -8,11 +8,11 @@ Public Class PacketMetaData
     Public GenerateParams As GenerateParams
 
     Public Shared Sub Serialize(sFilePath As String, oData As PacketMetaData)
-        ' The file is created or overwritten. If Serialize throws, the writer is not closed.
-        Dim oWriter As New StreamWriter(sFilePath)
-        Dim oSerializer As New XmlSerializer(GetType(PacketMetaData))
-        oSerializer.Serialize(oWriter, oData)
-        oWriter.Close()
+        ' The file is created or overwritten. The writer is closed even if Serialize throws.
+        Using oWriter As New StreamWriter(sFilePath)
+            Dim oSerializer As New XmlSerializer(GetType(PacketMetaData))
+            oSerializer.Serialize(oWriter, oData)
+        End Using
     End Sub
 
     Public Shared Function Serialize(data As PacketMetaData) As String
@@ -28,8 +28,8 @@ Public Class PacketMetaData
 
     Public Shared Function Deserialize(sXML As String) As PacketMetaData
         Dim str As New IO.MemoryStream
-        ' ASCII encoding turns every non-ASCII character into '?' before parsing.
-        Dim tmp() As Byte = System.Text.Encoding.ASCII.GetBytes(sXML)
+        ' UTF-8 encoding keeps every character intact before parsing.
+        Dim tmp() As Byte = System.Text.Encoding.UTF8.GetBytes(sXML)
         str.Write(tmp, 0, tmp.Length)
         str.Seek(0, SeekOrigin.Begin)
 
