@@ -411,6 +411,7 @@ Friend MustInherit Class RepeaterBase(Of T As IRepeaterItem)
                         'this is either a beginning or an ending tag.
                         While Not firstRunInTag.Text.Contains(">")
                             AsposeHelper.CombineRunWithNextSibling(firstRunInTag)
+                            child = firstRunInTag
                         End While
                     Else
                         'This is unrelated to the thing we're parsing.
