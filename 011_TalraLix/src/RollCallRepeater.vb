@@ -93,7 +93,7 @@ Friend Class RollCallRepeater
         'Get the list of attendees matching attributes from the block
         Dim attendeesQuery As New Text.StringBuilder
         ' "1=1" lets every filter clause begin with AND.
-        attendeesQuery.Append("1=1")
+        attendeesQuery.Append("1=1 ")
 
         Select Case mVoterFilter
             Case VoterVisibility.VotersOnly
@@ -106,15 +106,19 @@ Friend Class RollCallRepeater
 
             ' The "(1=2)" seed lets every term begin with OR, so the group matches only rows that
             ' some term matches. For example, Title "Chair,Vice*" adds OR (Title LIKE 'Chair') and
-            ' OR (Title LIKE 'Vice%').
-            attendeesQuery.Append(" AND ( (1=2) ")
+            ' OR (Title LIKE 'Vice%'). A negated filter uses a "(1=1)" seed and joins terms with AND.
+            If mTitleFilter.StartsWith("~") Then
+                attendeesQuery.Append(" AND ( (1=1) ")
+            Else
+                attendeesQuery.Append(" AND ( (1=2) ")
+            End If
 
             Dim titles As String() = mTitleFilter.Split(",")
             For Each title As String In titles
                 ' A leading "~" on the whole filter negates every title term; "~" is also stripped
                 ' from each term.
                 If mTitleFilter.StartsWith("~") Then
-                    attendeesQuery.Append(" OR (Title is NULL OR Title NOT LIKE '")
+                    attendeesQuery.Append(" AND (Title is NULL OR Title NOT LIKE '")
                 Else
                     attendeesQuery.Append(" OR (Title LIKE '")
                 End If
@@ -126,16 +130,20 @@ Friend Class RollCallRepeater
 
         If Not Empty(mStatusFilter) Then
 
-            attendeesQuery.Append(" AND ( (1=2) ")
+            If mStatusFilter.StartsWith("~") Then
+                attendeesQuery.Append(" AND ( (1=1) ")
+            Else
+                attendeesQuery.Append(" AND ( (1=2) ")
+            End If
 
             Dim statuses As String() = mStatusFilter.Split(",")
             For Each status As String In statuses
                 ' Status names that resolve to no ID are skipped. If none resolve, the group stays
-                ' (1=2) and matches no attendees.
+                ' (1=2) and matches no attendees, or (1=1) and excludes none when negated.
                 Dim statusID As Integer = generator.GetStatusID(status.Replace("~", "").Replace("*", "%"))
                 If statusID > 0 Then
                     If mStatusFilter.StartsWith("~") Then
-                        attendeesQuery.Append(" OR (NOT AttendanceStatusID = ")
+                        attendeesQuery.Append(" AND (NOT AttendanceStatusID = ")
                     Else
                         attendeesQuery.Append(" OR (AttendanceStatusID = ")
                     End If
