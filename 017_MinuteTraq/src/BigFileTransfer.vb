@@ -59,6 +59,7 @@ Public Class BigFileTransfer
         If Not Idle Then Throw New Exception("You cannot change the file transfer parameters while a transfer is in progress.")
 
         moData = oData
+        mfHasUserCancelled = False
         Me.Direction = Direction
         Me.FileType = FileType
 
@@ -373,6 +374,7 @@ Public Class BigFileTransfer
                 End If
             End While
         Catch ex As Exception
+            ExUtil.ExLog(ex, MTErrorLevel.Error, True)
         End Try
 
         ' Any exception above ends the retry loop; the result below still comes from the per-file
@@ -465,6 +467,7 @@ Public Class BigFileTransfer
             Loop While oTransferInfo.IsBusy
 
             OnTranferProgress()
+            If oClient.IsBusy Then oClient.CancelAsync()
             oClient.Dispose()
 
             ' Still Pending means the completion handler never ran and only the 15-second idle
