@@ -119,7 +119,6 @@ Friend Class HttpWebResponseDecompressed
     End Property
 
     Public Overloads Overrides Sub Close()
-        MyBase.Close()
         If Not moDecompressedStream Is Nothing Then
             moDecompressedStream.Close()
         End If
