@@ -415,9 +415,9 @@ Partial Public Class MinuteTraqData
             If MTSCUtil.Empty(sBigFilePath) Then
                 ' FileMode.Create truncates any older cached copy, so a shorter new document
                 ' leaves no trailing bytes.
-                Dim fsReso As New IO.FileStream(CachePath, System.IO.FileMode.Create)
-                fsReso.Write(FileData, 0, FileData.Length)
-                fsReso.Close()
+                Using fsReso As New IO.FileStream(CachePath, System.IO.FileMode.Create)
+                    fsReso.Write(FileData, 0, FileData.Length)
+                End Using
             Else
                 If File.Exists(sBigFilePath) Then File.Copy(sBigFilePath, CachePath, True)
             End If
