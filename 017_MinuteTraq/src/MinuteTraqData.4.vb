@@ -177,6 +177,7 @@ Partial Public Class MinuteTraqData
         ' Clear This Directory Of Expired Files
         If Directory.Exists(sPath) Then
             For Each sFile As String In Directory.GetFiles(sPath)
+                Try
                 If UseLastWriteTime Then
                     ' With RetentionDays 7, a file written 10 days ago is deleted and one written
                     ' 3 days ago is kept. Now comes from TimeSyncManager, not the local clock.
@@ -184,6 +185,9 @@ Partial Public Class MinuteTraqData
                 Else
                     If File.GetLastAccessTime(sFile).AddDays(RetentionDays) < M2Common.TimeSyncManager.GetCurrentLocalTime() Then File.Delete(sFile)
                 End If
+                Catch
+                    ' A file that is locked or open is skipped and left for a later cleanup.
+                End Try
             Next
             ' Recurse Into SubFolders
             For Each sSubPath As String In Directory.GetDirectories(sPath)
@@ -419,7 +423,7 @@ Partial Public Class MinuteTraqData
     Public Function CreateNewSaveFile(ByVal FileType As DataFileType, ByVal ID As Long, ByVal FileFormat As String) As String
         ' Return the full path and filename of the new work file
         Dim NewWorkFilePath As String
-        NewWorkFilePath = GetWorkFilePath(FileType, ID, FileFormat)
+        NewWorkFilePath = GetSaveFilePath(FileType, ID, FileFormat)
         System.IO.File.Create(NewWorkFilePath).Close()
         Return NewWorkFilePath
     End Function
@@ -505,9 +509,9 @@ Partial Public Class MinuteTraqData
     End Property
 
     Private Sub CacheMerge(ByVal dsOriginal As DataSet, ByVal dsReturn As DataSet)
+        Dim bEnforceConstraints As Object = moDataCache.EnforceConstraints
         Try
             ' Merge The Cached Rows With The Data In The DataSet
-            Dim bEnforceConstraints As Object = moDataCache.EnforceConstraints
             ' Constraints are turned off so merged rows that arrive before their parents, or that
             ' briefly break keys, do not throw. The earlier setting is restored after both merges.
             moDataCache.EnforceConstraints = False
@@ -528,7 +532,13 @@ Partial Public Class MinuteTraqData
             End If
             moDataCache.EnforceConstraints = CBool(bEnforceConstraints)
         Catch obErr As Exception
-            ' Do Nothing - Just Errors On The Merge Of Deleted Rows
+            ' Errors On The Merge Are Logged And The Earlier Setting Is Restored
+            ExLog(obErr, MTErrorLevel.Warning, True)
+            Try
+                moDataCache.EnforceConstraints = CBool(bEnforceConstraints)
+            Catch obErr2 As Exception
+                ExLog(obErr2, MTErrorLevel.Warning, True)
+            End Try
         End Try
     End Sub
 
