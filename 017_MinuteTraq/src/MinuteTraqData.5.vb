@@ -210,7 +210,7 @@ Partial Public Class MinuteTraqData
             ' must be numeric. Added rows have no original version and get no fallback.
             If dFileRow Is Nothing AndAlso dRow.HasVersion(DataRowVersion.Original) Then dFileRow = (From row In dFileTable.Select()
                                                                                                     Where CDec(dRow(IDColumn, DataRowVersion.Original)) = CDec(row(IDColumn)) _
-                                                                                                        OrElse Not (row.RowState = DataRowState.Added Or
+                                                                                                        AndAlso Not (row.RowState = DataRowState.Added Or
                                                                                                             row.RowState = DataRowState.Detached Or row.RowState = DataRowState.Deleted)).FirstOrDefault
             If (dFileRow Is Nothing) = False AndAlso dFileRow.IsNull(FileDataColumn) = False Then SaveCachedFile(FileType, dRow(IDColumn), DirectCast(dFileRow(FileDataColumn), Byte()), dRow(FileUpdatedColumn))
         Next
@@ -281,6 +281,7 @@ Partial Public Class MinuteTraqData
         RaiseEvent BigFileNeededMulti(FileType, aFileIDs.ToArray, aPaths.ToArray(), bResult)
         ' Failure throws unless IgnoreFileDownloadIssues is set.
         If IgnoreFileDownloadIssues = False AndAlso bResult = False Then M2Common.ExUtil.ExRethrow(New Exception("Unable to download files from server."), True)
+        Return bResult
     End Function
 
     Public Function GetBigFileIfNeeded(ByVal FileType As M2Common.DataFileType, ByVal ID As Long, ByVal FileUpdated As Date, Optional ByVal FileFormat As String = Nothing) As Boolean
