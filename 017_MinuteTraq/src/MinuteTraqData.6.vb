@@ -255,8 +255,8 @@ Partial Public Class MinuteTraqData
       dsChanges.Merge(MyBase.AgendaGet_FromIDList(AgendaIDs))
       SaveCachedFiles(DataFileType.Agenda, dsChanges, "Agenda", "FileData", "FileUpdated", Nothing, Filter)
       SaveCachedFiles(DataFileType.AgendaPublic, dsChanges, "Agenda", "FileDataPublic", "FileUpdatedPublic", Nothing, Filter)
-      SaveCachedFiles(DataFileType.AgendaBoard, dsChanges, "Agenda", "FileDataBoard", "FileUpdatedBoard", Nothing, Nothing)
-      SaveCachedFiles(DataFileType.AgendaStaff, dsChanges, "Agenda", "FileDataStaff", "FileUpdatedStaff", Nothing, Nothing)
+      SaveCachedFiles(DataFileType.AgendaBoard, dsChanges, "Agenda", "FileDataBoard", "FileUpdatedBoard", Nothing, Filter)
+      SaveCachedFiles(DataFileType.AgendaStaff, dsChanges, "Agenda", "FileDataStaff", "FileUpdatedStaff", Nothing, Filter)
 
       CacheMerge(Nothing, dsChanges)
       RaiseEvent RefreshAgendas(MTDataAction.AgendaGet, dsChanges)
