@@ -144,11 +144,10 @@ Partial Public Class MinuteTraqData
 
       'If a file was returned, cache it!
       If (dsReturn.Communication.Count > 0) Then
-        ' Only the first returned row is checked here, and it is saved under the CommunicationID
-        ' argument, not under the row's own ID.
+        ' Only the first returned row is checked here, and it is saved under the row's own ID.
         If (Not dsReturn.Communication.Item(0).IsFileDataNull) Then
           'Save it then clear out the blob data from the local table!
-          SaveCachedCommunication(CommunicationID, dsReturn.Communication.Item(0).FileData, dsReturn.Communication.Item(0).FileUpdated)
+          SaveCachedCommunication(dsReturn.Communication.Item(0).CommunicationID, dsReturn.Communication.Item(0).FileData, dsReturn.Communication.Item(0).FileUpdated)
           ' The blob is cleared once it is on disk, so neither the cached set nor event listeners
           ' hold the file bytes. It also happens before SaveCachedFiles runs over the same rows
           ' below.
