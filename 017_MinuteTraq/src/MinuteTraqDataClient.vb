@@ -102,7 +102,7 @@ Partial Public Class MinuteTraqData
         NetStatAddRequest(Request.ContentLength)
 
         ' get the response
-        Dim response As System.Net.WebResponse = MyBase.GetWebResponse(Request)
+        Dim response As System.Net.WebResponse = MyBase.GetWebResponse(Request, result)
         M2Common.Main.Master.ConnectionInfo.ConnectionID = MTSCUtil.HexLong(response.Headers.Get("ConnectionID"))
 
         'return a decompressing version
