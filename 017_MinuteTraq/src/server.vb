@@ -212,8 +212,8 @@ Partial Public Class MinuteTraqData
 	End Function
 
 	''' <summary>
-	''' Unknown visibility values fall through to False. Confidential and Public return True here
-	''' for every user.
+	''' Unknown visibility values fall through to False. Public returns True here for every user;
+	''' Confidential needs the owning department or clerk rights.
 	''' </summary>
 	Public Function CanUserView(oAttachment As DB.AttachmentRow) As Boolean
 		Select Case oAttachment.AttachmentVisibilityID
@@ -222,7 +222,7 @@ Partial Public Class MinuteTraqData
 			Case AttachmentVisibility.Departmental
 				Return Main.Master.CurrentUserDepartment(oAttachment.DepartmentID) IsNot Nothing
 			Case AttachmentVisibility.Confidential
-				Return True
+				Return Main.Master.CurrentUserDepartment(oAttachment.DepartmentID) IsNot Nothing OrElse Main.Master.CurrentUser.Clerk
 			Case AttachmentVisibility.Internal
 				' Only accounts of UserType.User see Internal attachments.
 				Return Main.Master.CurrentUser.UserTypeID = LM.Auth.Models.UserType.User
