@@ -180,7 +180,7 @@ Public Class AgendaMinutesDocuments
             Case AgendaMinutesType.Public
                 Return moDocument.WebUploadVersions = WebUploadVersions.Both Or moDocument.WebUploadVersions = WebUploadVersions.Public
             Case AgendaMinutesType.Board
-                Return moDocument.WebUploadVersions = WebUploadVersions.Both Or moDocument.WebUploadVersions = WebUploadVersions.Both
+                Return moDocument.WebUploadVersions = WebUploadVersions.Both Or moDocument.WebUploadVersions = WebUploadVersions.Full
             Case Else
         End Select
         ' Otherwise, it was published
