@@ -54,8 +54,10 @@ Public Class AsyncResult(Of T)
     End Property
 
     Public Sub MarkCompleted()
+        SyncLock moLock
+            mfFinished = True
+        End SyncLock
         moWaitHandle.Set()
-        mfFinished = True
     End Sub
 
 End Class
