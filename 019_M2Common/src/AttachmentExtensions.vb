@@ -34,7 +34,7 @@ Public Module AttachmentExtensions
 	Public Sub SetIncludeAgendaID(oAttachment As AttachmentRow, iIncludeID As Object)
 		If oAttachment Is Nothing OrElse iIncludeID Is Nothing Then Exit Sub
 		Dim iNew As AttachmentIncludeOptionX = AttachmentIncludeOptionX.Include
-		If IsNumeric(iIncludeID) AndAlso [Enum].IsDefined(GetType(AttachmentIncludeOptionX), iIncludeID) Then
+		If IsNumeric(iIncludeID) AndAlso CDec(iIncludeID) >= Byte.MinValue AndAlso CDec(iIncludeID) <= Byte.MaxValue AndAlso [Enum].IsDefined(GetType(AttachmentIncludeOptionX), CByte(iIncludeID)) Then
 			iNew = CByte(iIncludeID)
 		Else
 			' Unrecognised text falls back to Include.
