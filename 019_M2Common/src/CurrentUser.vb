@@ -78,7 +78,7 @@ Public Class CurrentUser
 
     Public ReadOnly Property UserPassword() As String
         Get
-            Return UserRow.UserLogin
+            Return UserRow.Password
         End Get
     End Property
 
@@ -479,7 +479,7 @@ Public Class CurrentUser
         Dim iCurrentStage As Short = ds.Util.GetResolutionCurrentStage(res)
         Dim oMostRecentNonPendingStep As ResolutionApprovalRow = CType( _
             Util.FindRow(ds.ResolutionApproval, _
-                "ResolutionApprovalStatusID <> " & 10, _
+                "ResolutionID=" & res.ResolutionID & " AND ResolutionApprovalStatusID <> " & 10, _
                 "StageNum DESC, StatusUpdated DESC", _
                 DataViewRowState.CurrentRows), _
             ResolutionApprovalRow)
@@ -562,9 +562,9 @@ Public Class CurrentUser
             Return True
         End If
 
-        ' Skipping needs no role and runs before the stage rules, so it is allowed at any stage
-        ' for any status below 120.
-        If iAction = ResolutionApprovalStatus.Skipped AndAlso oApproval.ResolutionApprovalStatusID < 120 Then
+        ' Skipping needs the routing clerk or approver role and runs before the stage rules, so it
+        ' is allowed at any stage for any status below 120.
+        If (isRoutingClerk OrElse userCanApprove) AndAlso iAction = ResolutionApprovalStatus.Skipped AndAlso oApproval.ResolutionApprovalStatusID < 120 Then
             Return True
         End If
 
