@@ -192,12 +192,18 @@ Public Class TemplateSetSettings
 
 			Dim otsDataEntry = otsData.FindByTemplateSetIDSettingName(moTS.TemplateSetID, foProp.Name)
 			If otsDataEntry Is Nothing Then
-				otsData.AddTemplateSetSettingRow(moTS, foProp.Name, CStr(foProp.GetValue(Me)))
+				otsData.AddTemplateSetSettingRow(moTS, foProp.Name, FormatSettingValue(foProp.GetValue(Me)))
 			Else
-				otsDataEntry.SettingValue = CStr(foProp.GetValue(Me))
+				otsDataEntry.SettingValue = FormatSettingValue(foProp.GetValue(Me))
 			End If
 		Next
 	End Sub
+
+	Private Function FormatSettingValue(ByVal oValue As Object) As String
+		' Singles are written with the invariant culture to match Load.
+		If TypeOf oValue Is Single Then Return DirectCast(oValue, Single).ToString(Globalization.CultureInfo.InvariantCulture.NumberFormat)
+		Return CStr(oValue)
+	End Function
 
 	Public ReadOnly Property AttachmentNumberingSequential() As Boolean
 		Get
@@ -407,9 +413,9 @@ Public MustInherit Class DataPoolBase(Of RowType As LiteRow)
 					Dim skType As Type = System.Type.GetType("M2Common.LiteModel." & sKey.Replace("Table", "Row[]"))
 					Dim skJSON As String = SerializationHelper.ToJSON(dictionary(sKey))
 					Dim oData As Object = SerializationHelper.FromJSONLateBound(skType, skJSON)
-					' AddRange skips the index, so rows read here are not found by GetRow(id,
-					' tableName) or by duplicate checks in Add.
-					oPool.moRows.AddRange(DirectCast(oData, IEnumerable(Of LiteRow)))
+					' Rows are added through Add, so they are indexed for GetRow(id, tableName)
+					' and duplicate checks.
+					oPool.Add(DirectCast(oData, IEnumerable(Of LiteRow)))
 					' Set TrackChanges to True
 					'This way when the object is send via JSON for save it sends all rows
 					For Each oRow As LiteRow In oPool.moRows
