@@ -94,7 +94,7 @@ Public Module DBExtensions
 	<System.Runtime.CompilerServices.Extension()>
 	Public Function FieldValueSafe(Of T)(ByVal oRow As DataRow, ByVal sCol As String) As T
 		If oRow.RowState = DataRowState.Deleted Then
-			Return oRow(sCol, DataRowVersion.Original)
+			Return If(Convert.IsDBNull(oRow(sCol, DataRowVersion.Original)), Nothing, oRow(sCol, DataRowVersion.Original))
 		ElseIf oRow.RowState = DataRowState.Detached Then
 			Return Nothing
 		Else
