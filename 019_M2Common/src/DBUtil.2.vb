@@ -61,7 +61,7 @@ Partial Public Class DBUtil
         ' The encoder row is looked up in dsEncoders, not in DS, so the encoder table may come
         ' from a different dataset than the media row.
         oEncoder = dsEncoders.MediaEncoder.FindByMediaEncoderID(oMedia.MediaEncoderID)
-        If oEncoder.IsVersionNull Then Return False
+        If oEncoder Is Nothing OrElse oEncoder.IsVersionNull Then Return False
 
         ' A two-part version string such as "8.5" parses with undefined build and revision. Those
         ' compare lower than 0, so it counts as older than 8.5.0.0. A string that cannot be parsed
@@ -236,12 +236,15 @@ Partial Public Class DBUtil
         ' With fOperatingYear False the window starts in January. Otherwise it starts in the
         ' agency's OperatingYearMonth, or 1 when that setting is absent.
         If fOperatingYear Then iMonth = GetAgencySetting("OperatingYearMonth", 1)
+        Dim iYear As Integer = oMeeting.MeetingDate.Year
+        If oMeeting.MeetingDate.Month < iMonth Then iYear -= 1
 
-        ' Counts this department's meetings from the first of month iMonth of the meeting's own
-        ' calendar year up to and including this meeting's date and time. The meeting itself is
-        ' counted, so the first meeting in the window returns 1. For example, iMonth 7 and year Y
-        ' give a start of "7/1/Y". Meetings with MeetingStatusID 110 are not counted.
-        Return Util.Nz(DS.Meeting.Compute("COUNT(MeetingID)", "DepartmentID=" & oMeeting.DepartmentID & " AND MeetingDate >= " & Util.SQLDate(iMonth & "/1/" & oMeeting.MeetingDate.Year, False) & " AND MeetingDate <= " & Util.SQLDateTime(oMeeting.MeetingDate) & " AND MeetingStatusID <> " & 110), 0)
+        ' Counts this department's meetings from the latest first of month iMonth on or before the
+        ' meeting up to and including this meeting's date and time. The meeting itself is
+        ' counted, so the first meeting in the window returns 1. For example, iMonth 7 and a
+        ' meeting in August of year Y give a start of "7/1/Y". Meetings with MeetingStatusID 110
+        ' are not counted.
+        Return Util.Nz(DS.Meeting.Compute("COUNT(MeetingID)", "DepartmentID=" & oMeeting.DepartmentID & " AND MeetingDate >= " & Util.SQLDate(iMonth & "/1/" & iYear, False) & " AND MeetingDate <= " & Util.SQLDateTime(oMeeting.MeetingDate) & " AND MeetingStatusID <> " & 110), 0)
     End Function
 #End Region
 
@@ -365,6 +368,7 @@ Partial Public Class DBUtil
         Dim Snt As String = String.Empty
         Dim oLocation As DB_1_0.MeetingLocationRow
         oLocation = GetMeetingLocation(oMeeting.MeetingLocationID)
+        If oLocation Is Nothing Then Return NotAvailableText
 
         Snt = oLocation.Address1
         If Not oLocation.IsAddress2Null Then Snt &= Separator & oLocation.Address2
