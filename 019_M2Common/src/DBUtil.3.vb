@@ -86,12 +86,12 @@ Partial Public Class DBUtil
         ' not read.
         Dim sNameList() As String = GetResolutionSponsorNames(ResolutionID, True, Condense, MeetingGroupID, MeetingID)
         For Each sName As String In sNameList
-            sNames &= sName & ", "
+            sNames &= sName & Separator
         Next
-        ' Trim strips the trailing ", ", but it also strips any commas or spaces at the very start
-        ' of the first name or the end of the last name. For example, "Smith" and "Jones" give
-        ' "Smith, Jones". With no sponsors the result is an empty string.
-        Return sNames.Trim(","c, " "c)
+        ' The trailing separator is cut after the last name. For example, "Smith" and "Jones" give
+        ' "Smith, Jones" with the default separator. With no sponsors the result is an empty string.
+        If sNameList.Length = 0 Then Return String.Empty
+        Return sNames.Substring(0, sNames.Length - Len(Separator))
     End Function
 
     ''' <summary>
