@@ -445,6 +445,7 @@ Partial Public Class DBUtil
                     If oSpeakerSignup Is Nothing OrElse Util.IsNullOrEmpty(oSpeakerSignup.Name) Then
                         If Not oItem.IsTitleNull Then Return oItem.Title
                     End If
+                    If oSpeakerSignup Is Nothing Then Return String.Empty
                     Return oSpeakerSignup.Name
                 End If
 
@@ -509,6 +510,7 @@ Partial Public Class DBUtil
                 If oSpeakerSignup Is Nothing OrElse Util.IsNullOrEmpty(oSpeakerSignup.Name) Then
                     If Not oItem.IsTitleNull Then Return oItem.Title
                 End If
+                If oSpeakerSignup Is Nothing Then Return String.Empty
                 Return oSpeakerSignup.Name
 
             Case Else
