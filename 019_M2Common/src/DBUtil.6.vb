@@ -87,9 +87,10 @@ Partial Public Class DBUtil
         Return Nothing
     End Function
     Private Function _SnapshotGetFromMeetingCalcLookupTable(oAgenda As DB_1_0.AgendaRow, oMinutes As DB_1_0.MinutesRow) As DataTable
-        ' The lookup table is cached in DS under this name. Rows are added only when the table is
-        ' first created, and later calls reuse it as it stands.
+        ' The lookup table is kept in DS under this name. It is built again on each call so that
+        ' it matches the meeting and usages passed in.
         Dim oTable As DataTable = DS.Tables("SnapshotGetFromMeeting_Lookup")
+        If Not oTable Is Nothing Then DS.Tables.Remove(oTable) : oTable = Nothing
         If oTable Is Nothing Then
             oTable = DS.Tables.Add("SnapshotGetFromMeeting_Lookup")
             oTable.Columns.Add("SnapshotUsageID", GetType(Integer))
@@ -247,9 +248,10 @@ Partial Public Class DBUtil
 
     ''' <summary>
     ''' Names are not case-sensitive here, so ds in this method is the parameter and not the class
-    ''' field DS; every count reads from the table set passed in.
+    ''' field DS; every count reads from the table set passed in, or from the class field when none is passed.
     ''' </summary>
     Public Function QuorumCount(iMeetingID As Integer, iMinutesItemId As Integer, iUnanimousVoteOption As UnanimousVoteOption, Optional ds As DB = Nothing) As Integer
+        If ds Is Nothing Then ds = Me.DS
         If iUnanimousVoteOption = UnanimousVoteOption.AllMembers Then
             Return Util.Nz(ds.Attendance.Compute("COUNT(AttendanceID)", "MeetingID=" & iMeetingID & " AND Voter=True"), 0)
         ElseIf iUnanimousVoteOption = UnanimousVoteOption.AyeNaysOnly Then
