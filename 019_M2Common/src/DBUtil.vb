@@ -236,9 +236,9 @@ Partial Public Class DBUtil
 			Else
 				' No matching items.
 				If sParentFilter IsNot Nothing Then
-					' This replaces the whole filter, so the agenda and item-type conditions are
-					' dropped. Only ItemNum and the parent position are used.
-					sFilter = "ItemNum=" & oMinutesItem.ItemNum & sParentFilter
+					' This replaces the link condition with ItemNum and the parent position; the
+					' agenda and item-type conditions are kept.
+					sFilter = "AgendaID = " & oAgenda.AgendaID & " AND MinutesItemTypeID=" & oMinutesItem.MinutesItemTypeID & " AND ItemNum=" & oMinutesItem.ItemNum & sParentFilter
 				End If
 				Return Util.FindRow(DS.AgendaItem, sFilter)
 			End If
