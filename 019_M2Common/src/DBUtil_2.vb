@@ -676,7 +676,7 @@ Partial Public Class DBUtil
 
     Public Function GetResolutionSkippedStepsCSV(ByVal ResolutionID As String) As String
         Dim sbSteps As New StringBuilder
-        For Each row As DB_1_0.ResolutionApprovalRow In DS.ResolutionApproval.Select("ResolutionID=" & ResolutionID & " AND ResolutionApprovalStatusID=" & CInt(ResolutionApprovalStatus.Rejected), "StageNum")
+        For Each row As DB_1_0.ResolutionApprovalRow In DS.ResolutionApproval.Select("ResolutionID=" & ResolutionID & " AND ResolutionApprovalStatusID=" & CInt(ResolutionApprovalStatus.Skipped), "StageNum")
             sbSteps.Append("#" & row.StageNum & " " & GetResolutionApprovalName(row, "Not Available", False) & "; ")
         Next
         ' Each entry ends with "; ". Trim removes the final space and TrimEnd the last semicolon,
