@@ -1,5 +1,7 @@
 Option Compare Text
 
+Imports System.Globalization
+
 
 Public Class DataRowItemComparer
 	Implements IEqualityComparer(Of Object)
@@ -30,6 +32,20 @@ Public Class DataRowItemComparer
 	End Function
 
 	Public Overloads Function GetHashCode(dataRowItem As Object) As Integer Implements IEqualityComparer(Of Object).GetHashCode
+		Dim aBytes As Byte() = TryCast(dataRowItem, Byte())
+		If aBytes IsNot Nothing Then
+			Dim iHash As Integer = aBytes.Length
+			For Each b As Byte In aBytes
+				iHash = ((iHash << 5) Xor (iHash >> 27)) Xor b
+			Next
+			Return iHash
+		End If
+
+		Dim sText As String = TryCast(dataRowItem, String)
+		If sText IsNot Nothing Then
+			Return CultureInfo.CurrentCulture.CompareInfo.GetSortKey(sText, CompareOptions.IgnoreCase Or CompareOptions.IgnoreKanaType Or CompareOptions.IgnoreWidth).GetHashCode()
+		End If
+
 		Return dataRowItem.GetHashCode()
 	End Function
 End Class
