@@ -44,7 +44,7 @@ Public Structure ErrorLog
         ' Important only when the message starts with "ERROR:".
         Me.Important = sMessage.StartsWith("ERROR:")
 
-        Me.TimeStamp = Date.Now
+        Me.TimeStamp = dTime
         Me.Error = New Exception(sMessage)
     End Sub
 
