@@ -116,12 +116,14 @@ Public Class FileTransactionManager
 
                 Case FileTransactionOperation.Update
                     'Overwrite whatever we did with its backup.
-                    If OperationPerformed Then
+                    If BackupPerformed Then
                         MoveFileAndLog(BackupPath, FilePath, True)
+                    ElseIf OperationPerformed Then
+                        DeleteFileAndLog(FilePath)
                     End If
 
                 Case FileTransactionOperation.Delete
-                    If OperationPerformed Then
+                    If BackupPerformed Then
                         MoveFileAndLog(BackupPath, FilePath, True)
                     End If
 
