@@ -93,13 +93,13 @@ Public Class FileUtil
 
     Public Sub WriteAllText(ByVal sPath As String, ByVal sText As String)
         Try
-            SyncLock sPath.Trim().ToUpper()
+            SyncLock String.Intern(sPath.Trim().ToUpper())
                 Log("Writing text to " & sPath)
                 IO.File.WriteAllText(sPath, sText)
                 Log("Finished writing text to " & sPath)
             End SyncLock
         Catch ex As Exception
-            Log("Error writing text to " & sPath)
+            LogError("Error writing text to " & sPath)
             Throw ex
         End Try
     End Sub
