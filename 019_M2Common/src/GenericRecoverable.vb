@@ -140,27 +140,31 @@ Public Class GenericRecoverable(Of T As Class)
     ''' The flag is set before cleanup so no later reset creates a new value.
     ''' </summary>
     Public Sub Terminate()
-        Try
-            mfTerminated = True
+        SyncLock moLock
+            Try
+                mfTerminated = True
 
-            Cleanup()
-        Catch ex As Exception
-            moReportError(New Exception("Error terminating " & msName, ex))
-        End Try
+                Cleanup()
+            Catch ex As Exception
+                moReportError(New Exception("Error terminating " & msName, ex))
+            End Try
+        End SyncLock
     End Sub
 
     Public Sub Cleanup()
-        Try
-            ' Cleanup leaves the value in place; ResetIfNeeded replaces it.
-            If moValue Is Nothing Then Return
+        SyncLock moLock
+            Try
+                ' Cleanup leaves the value in place; ResetIfNeeded replaces it.
+                If moValue Is Nothing Then Return
 
-            If mfFirstReset = False Then _
-                moReportMessage("Performing cleanup on " & msName)
+                If mfFirstReset = False Then _
+                    moReportMessage("Performing cleanup on " & msName)
 
-            moCleanup(moValue)
-        Catch ex As Exception
-            moReportError(New Exception("Unable to cleanup " & msName, ex))
-        End Try
+                moCleanup(moValue)
+            Catch ex As Exception
+                moReportError(New Exception("Unable to cleanup " & msName, ex))
+            End Try
+        End SyncLock
     End Sub
 
     Public Sub ResetIfNeeded()
@@ -177,7 +181,10 @@ Public Class GenericRecoverable(Of T As Class)
                         mdResetDelayEnd = New DateTime(864000000000L)
                         moValue = Reset()
                     Case Else
-                        If IsValid Then Return
+                        If IsValid Then
+                            mfFirstReset = False
+                            Return
+                        End If
 
                         If mfFirstReset = False Then _
                             moReportError(New Exception(msName & " is invalid, restarting."))
