@@ -135,7 +135,7 @@ Namespace LiteModel
 
 				If mAgendaItemID <> mAgendaItemID_original Then Return True
 				If mAgendaID <> mAgendaID_original Then Return True
-				If mParentItemID <> mParentItemID_original Then Return True
+				If Not Nullable.Equals(mParentItemID, mParentItemID_original) Then Return True
 				If mItemNum <> mItemNum_original Then Return True
 				If mSort <> mSort_original Then Return True
 				If mDoNotNumber <> mDoNotNumber_original Then Return True
@@ -158,10 +158,10 @@ Namespace LiteModel
 				If mAcceptMinutesID <> mAcceptMinutesID_original Then Return True
 				If mAttachmentID <> mAttachmentID_original Then Return True
 				If mSpeakerSignupID <> mSpeakerSignupID_original Then Return True
-				' Option Compare Text makes this and the FileFormat comparison case-insensitive.
-				' Changing a title only in letter case, for example "Budget" to "BUDGET", is not
-				' reported as a change.
-				If mTitle <> mTitle_original Then Return True
+				' Option Compare Text makes the FileFormat comparison case-insensitive. The title
+				' is compared ordinally, so changing it only in letter case, for example "Budget"
+				' to "BUDGET", is reported as a change.
+				If Not String.Equals(If(mTitle, String.Empty), If(mTitle_original, String.Empty), StringComparison.Ordinal) Then Return True
 				If mGUIExpanded <> mGUIExpanded_original Then Return True
 				If mFileFormat <> mFileFormat_original Then Return True
 				If mFileUpdated <> mFileUpdated_original Then Return True
