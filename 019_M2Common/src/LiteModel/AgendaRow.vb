@@ -47,14 +47,14 @@ Namespace LiteModel
                 If mFileFormatPublic <> mFileFormatPublic_Original Then return true
                 If mFileFormatBoard <> mFileFormatBoard_Original Then return true
                 If mFileFormatStaff <> mFileFormatStaff_Original Then return true
-                If mFileUpdated <> mFileUpdated_Original Then return true
-                If mFileUpdatedPublic <> mFileUpdatedPublic_Original Then return true
-                If mFileUpdatedBoard <> mFileUpdatedBoard_Original Then return true
-                If mFileUpdatedStaff <> mFileUpdatedStaff_Original Then return true
-                If mGenerated <> mGenerated_Original Then return true
-                If mWebUpload <> mWebUpload_Original Then return true
+                If Not Nullable.Equals(mFileUpdated, mFileUpdated_Original) Then return true
+                If Not Nullable.Equals(mFileUpdatedPublic, mFileUpdatedPublic_Original) Then return true
+                If Not Nullable.Equals(mFileUpdatedBoard, mFileUpdatedBoard_Original) Then return true
+                If Not Nullable.Equals(mFileUpdatedStaff, mFileUpdatedStaff_Original) Then return true
+                If Not Nullable.Equals(mGenerated, mGenerated_Original) Then return true
+                If Not Nullable.Equals(mWebUpload, mWebUpload_Original) Then return true
                 If mWebUploadVersions <> mWebUploadVersions_Original Then return true
-                If mFinalized <> mFinalized_Original Then return true
+                If Not Nullable.Equals(mFinalized, mFinalized_Original) Then return true
                 If mUpdated <> mUpdated_Original Then return true
                 If mUpdatedUserID <> mUpdatedUserID_Original Then return true
                 Return false
