@@ -62,13 +62,13 @@ Public Class AgendaUpdateRequestRow
         Get
             If Me.mAgendaUpdateRequestID <> Me.mAgendaUpdateRequestID_Original Then Return True
             If Me.mAgendaID <> Me.mAgendaID_Original Then Return True
-            If (Me.mAgendaItemID <> Me.mAgendaItemID_Original) Then Return True
+            If Not System.Nullable.Equals(Me.mAgendaItemID, Me.mAgendaItemID_Original) Then Return True
             If Me.mCreatorComment <> Me.mCreatorComment_Original Then Return True
-            If (Me.mClerkUserID <> Me.mClerkUserID_Original) Then Return True
+            If Not System.Nullable.Equals(Me.mClerkUserID, Me.mClerkUserID_Original) Then Return True
             If Me.mClerkComments <> Me.mClerkComments_Original Then Return True
-            If (Me.mReviewed <> Me.mReviewed_Original) Then Return True
+            If Not System.Nullable.Equals(Me.mReviewed, Me.mReviewed_Original) Then Return True
             If Me.mCreatedUserID <> Me.mCreatedUserID_Original Then Return True
-            If (Me.mCreated <> Me.mCreated_Original) Then Return True
+            If Not System.Nullable.Equals(Me.mCreated, Me.mCreated_Original) Then Return True
             Return False
         End Get
     End Property
