@@ -89,15 +89,15 @@ Namespace LiteModel
 				' a change.
 				If mDescription <> mDescription_Original Then Return True
 				If mInstructions <> mInstructions_Original Then Return True
-				If mDepartmentID <> mDepartmentID_Original Then Return True
-				If mUserID <> mUserID_Original Then Return True
-				If mDueDate <> mDueDate_Original Then Return True
+				If Not mDepartmentID.Equals(mDepartmentID_Original) Then Return True
+				If Not mUserID.Equals(mUserID_Original) Then Return True
+				If Not mDueDate.Equals(mDueDate_Original) Then Return True
 				If mAttachmentReviewStatusID <> mAttachmentReviewStatusID_Original Then Return True
 				If mUpdated <> mUpdated_Original Then Return True
 				If mUpdatedUserID <> mUpdatedUserID_Original Then Return True
-				If mStatusUpdated <> mStatusUpdated_Original Then Return True
-				If mStatusUpdatedUserID <> mStatusUpdatedUserID_Original Then Return True
-				If mStatusUpdatedConnectionID <> mStatusUpdatedConnectionID_Original Then Return True
+				If Not mStatusUpdated.Equals(mStatusUpdated_Original) Then Return True
+				If Not mStatusUpdatedUserID.Equals(mStatusUpdatedUserID_Original) Then Return True
+				If Not mStatusUpdatedConnectionID.Equals(mStatusUpdatedConnectionID_Original) Then Return True
 				If mComment <> mComment_Original Then Return True
 
 				Return False
