@@ -53,9 +53,9 @@ Namespace LiteModel
 		Protected Overrides ReadOnly Property HasChangesEX() As Boolean
 			Get
 				If mAttachmentReviewStatusID <> mAttachmentReviewStatusID_Original Then Return True
-				' Under Option Compare Text, a name change that alters only letter case is not
+				' The name is compared in binary mode, so a change that alters only letter case is
 				' reported.
-				If mAttachmentReviewStatusName <> mAttachmentReviewStatusName_Original Then Return True
+				If StrComp(mAttachmentReviewStatusName, mAttachmentReviewStatusName_Original, CompareMethod.Binary) <> 0 Then Return True
 
 				Return False
 			End Get
