@@ -105,7 +105,7 @@ Public Class AttachmentRow
             If Me.mResolutionID <> Me.mResolutionID_Original Then Return True
             If Me.mSort <> Me.mSort_Original Then Return True
             If Me.mAttachmentTypeID <> Me.mAttachmentTypeID_Original Then Return True
-            If (Me.mAttachmentCategoryID <> Me.mAttachmentCategoryID_Original) Then Return True
+            If Not System.Nullable.Equals(Me.mAttachmentCategoryID, Me.mAttachmentCategoryID_Original) Then Return True
             If Me.mTitle <> Me.mTitle_Original Then Return True
             If Me.mFormalNumber <> Me.mFormalNumber_Original Then Return True
             If Me.mAttachmentVisibilityID <> Me.mAttachmentVisibilityID_Original Then Return True
@@ -114,10 +114,10 @@ Public Class AttachmentRow
             If Me.mIncludeRange <> Me.mIncludeRange_Original Then Return True
             If Me.mPath <> Me.mPath_Original Then Return True
             If Me.mFileFormat <> Me.mFileFormat_Original Then Return True
-            If (Me.mFileUpdated <> Me.mFileUpdated_Original) Then Return True
-            If (Me.mFileSize <> Me.mFileSize_Original) Then Return True
-            If (Me.mLocked <> Me.mLocked_Original) Then Return True
-            If (Me.mLockedUserID <> Me.mLockedUserID_Original) Then Return True
+            If Not System.Nullable.Equals(Me.mFileUpdated, Me.mFileUpdated_Original) Then Return True
+            If Not System.Nullable.Equals(Me.mFileSize, Me.mFileSize_Original) Then Return True
+            If Not System.Nullable.Equals(Me.mLocked, Me.mLocked_Original) Then Return True
+            If Not System.Nullable.Equals(Me.mLockedUserID, Me.mLockedUserID_Original) Then Return True
             If Me.mDepartmentID <> Me.mDepartmentID_Original Then Return True
             If Me.mRevisionNum <> Me.mRevisionNum_Original Then Return True
             If Me.mCreated <> Me.mCreated_Original Then Return True
