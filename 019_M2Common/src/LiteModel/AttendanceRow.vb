@@ -77,7 +77,7 @@ Namespace LiteModel
 			Get
 				If mAttendanceID <> mAttendanceID_Original Then Return True
 				If mMeetingID <> mMeetingID_Original Then Return True
-				If mUserID <> mUserID_Original Then Return True
+				If Not Nullable.Equals(mUserID, mUserID_Original) Then Return True
 				If mAttendanceStatusID <> mAttendanceStatusID_Original Then Return True
 				If mSort <> mSort_Original Then Return True
 				If mVoter <> mVoter_Original Then Return True
@@ -86,8 +86,8 @@ Namespace LiteModel
 				If mFullName <> mFullName_Original Then Return True
 				If mTitle <> mTitle_Original Then Return True
 				If mOrganization <> mOrganization_Original Then Return True
-				If mArrived <> mArrived_Original Then Return True
-				If mDeparted <> mDeparted_Original Then Return True
+				If Not Nullable.Equals(mArrived, mArrived_Original) Then Return True
+				If Not Nullable.Equals(mDeparted, mDeparted_Original) Then Return True
 
 				Return False
 			End Get
