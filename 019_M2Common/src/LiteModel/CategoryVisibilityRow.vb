@@ -62,8 +62,8 @@ Namespace LiteModel
 			Get
 				If mCategoryVisibilityID <> mCategoryVisibilityID_Original Then Return True
 				If mCategoryID <> mCategoryID_Original Then Return True
-				If mDepartmentID <> mDepartmentID_Original Then Return True
-				If mLegiFileTypeID <> mLegiFileTypeID_Original Then Return True
+				If Not Nullable.Equals(mDepartmentID, mDepartmentID_Original) Then Return True
+				If Not Nullable.Equals(mLegiFileTypeID, mLegiFileTypeID_Original) Then Return True
 
 				Return False
 			End Get
