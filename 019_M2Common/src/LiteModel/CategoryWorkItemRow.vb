@@ -45,19 +45,19 @@ Namespace LiteModel
 		Protected Overrides ReadOnly Property HasChangesEX() As Boolean
 			Get
 				If mCategoryWorkItemID <> mCategoryWorkItemID_Original Then Return True
-				If mResolutionCategoryID <> mResolutionCategoryID_Original Then Return True
-				If mFromDepartmentID <> mFromDepartmentID_Original Then Return True
-				If mProjectID <> mProjectID_Original Then Return True
-				If mFunctionalCategoryID <> mFunctionalCategoryID_Original Then Return True
-				If mLegiFileTypeID <> mLegiFileTypeID_Original Then Return True
+				If Not Nullable.Equals(mResolutionCategoryID, mResolutionCategoryID_Original) Then Return True
+				If Not Nullable.Equals(mFromDepartmentID, mFromDepartmentID_Original) Then Return True
+				If Not Nullable.Equals(mProjectID, mProjectID_Original) Then Return True
+				If Not Nullable.Equals(mFunctionalCategoryID, mFunctionalCategoryID_Original) Then Return True
+				If Not Nullable.Equals(mLegiFileTypeID, mLegiFileTypeID_Original) Then Return True
 				If mStageNum <> mStageNum_Original Then Return True
 				If mWorkItemTypeID <> mWorkItemTypeID_Original Then Return True
 				If mDescription <> mDescription_Original Then Return True
 				If mInstructions <> mInstructions_Original Then Return True
-				If mDepartmentID <> mDepartmentID_Original Then Return True
-				If mUserID <> mUserID_Original Then Return True
+				If Not Nullable.Equals(mDepartmentID, mDepartmentID_Original) Then Return True
+				If Not Nullable.Equals(mUserID, mUserID_Original) Then Return True
 				If mSpecialDestination <> mSpecialDestination_Original Then Return True
-				If mRelativeDueDate <> mRelativeDueDate_Original Then Return True
+				If Not Nullable.Equals(mRelativeDueDate, mRelativeDueDate_Original) Then Return True
 				Return False
 			End Get
 		End Property
