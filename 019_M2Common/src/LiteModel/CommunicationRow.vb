@@ -39,14 +39,14 @@ Namespace LiteModel
 				If mCommunicationID <> mCommunicationID_Original Then Return True
 				If mMeetingID <> mMeetingID_Original Then Return True
 				If mCommunicationTypeID <> mCommunicationTypeID_Original Then Return True
-				If mCommunicationStatusID <> mCommunicationStatusID_Original Then Return True
+				If Not mCommunicationStatusID.Equals(mCommunicationStatusID_Original) Then Return True
 				If mReceived <> mReceived_Original Then Return True
 				If mSubject <> mSubject_Original Then Return True
 				If mDetails <> mDetails_Original Then Return True
-				If mCalendarStart <> mCalendarStart_Original Then Return True
-				If mCalendarEnd <> mCalendarEnd_Original Then Return True
+				If Not mCalendarStart.Equals(mCalendarStart_Original) Then Return True
+				If Not mCalendarEnd.Equals(mCalendarEnd_Original) Then Return True
 				If mFileFormat <> mFileFormat_Original Then Return True
-				If mFileUpdated <> mFileUpdated_Original Then Return True
+				If Not mFileUpdated.Equals(mFileUpdated_Original) Then Return True
 				Return False
 			End Get
 		End Property
