@@ -58,9 +58,9 @@ Namespace LiteModel
                 If mDocumentLookupID <> mDocumentLookupID_Original Then Return True
                 If mDocumentTypeID <> mDocumentTypeID_Original Then Return True
                 If mRefNum <> mRefNum_Original Then Return True
-                ' Under Option Compare Text the comparison ignores case, and Nothing equals "", so
-                ' renaming "invoice" to "Invoice" is not a change.
-                If mDocumentLookupName <> mDocumentLookupName_Original Then Return True
+                ' The comparison is binary, so case counts and renaming "invoice" to "Invoice" is a
+                ' change; Nothing still equals "".
+                If Microsoft.VisualBasic.Strings.StrComp(mDocumentLookupName, mDocumentLookupName_Original, Microsoft.VisualBasic.CompareMethod.Binary) <> 0 Then Return True
                 If mInactive <> mInactive_Original Then Return True
                 Return False
             End Get
