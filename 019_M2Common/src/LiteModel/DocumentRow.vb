@@ -123,16 +123,16 @@ Namespace LiteModel
                 If mRefText1 <> mRefText1_Original Then Return True
                 If mRefText2 <> mRefText2_Original Then Return True
                 If mRefText3 <> mRefText3_Original Then Return True
-                If mRefLookup1 <> mRefLookup1_Original Then Return True
-                If mRefLookup2 <> mRefLookup2_Original Then Return True
-                If mRefNum1 <> mRefNum1_Original Then Return True
-                If mRefNum2 <> mRefNum2_Original Then Return True
-                If mRefDate1 <> mRefDate1_Original Then Return True
-                If mRefDate2 <> mRefDate2_Original Then Return True
+                If Not System.Nullable.Equals(mRefLookup1, mRefLookup1_Original) Then Return True
+                If Not System.Nullable.Equals(mRefLookup2, mRefLookup2_Original) Then Return True
+                If Not System.Nullable.Equals(mRefNum1, mRefNum1_Original) Then Return True
+                If Not System.Nullable.Equals(mRefNum2, mRefNum2_Original) Then Return True
+                If Not System.Nullable.Equals(mRefDate1, mRefDate1_Original) Then Return True
+                If Not System.Nullable.Equals(mRefDate2, mRefDate2_Original) Then Return True
                 If mRefMemo1 <> mRefMemo1_Original Then Return True
                 If mRefMemo2 <> mRefMemo2_Original Then Return True
                 If mFileFormat <> mFileFormat_Original Then Return True
-                If mFileUpdated <> mFileUpdated_Original Then Return True
+                If Not System.Nullable.Equals(mFileUpdated, mFileUpdated_Original) Then Return True
                 If mCreated <> mCreated_Original Then Return True
                 If mCreatedUserID <> mCreatedUserID_Original Then Return True
                 If mUpdated <> mUpdated_Original Then Return True
