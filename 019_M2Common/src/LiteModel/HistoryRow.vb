@@ -86,16 +86,16 @@ Public Class HistoryRow
       If (Me.mRecordTypeID <> Me.mRecordTypeID_Original) Then
         Return True
       End If
-      If (Me.mTemplateID <> Me.mTemplateID_Original) Then
+      If Not System.Nullable.Equals(Me.mTemplateID, Me.mTemplateID_Original) Then
         Return True
       End If
-      If (Me.mAgendaID <> Me.mAgendaID_Original) Then
+      If Not System.Nullable.Equals(Me.mAgendaID, Me.mAgendaID_Original) Then
         Return True
       End If
-      If (Me.mMinutesID <> Me.mMinutesID_Original) Then
+      If Not System.Nullable.Equals(Me.mMinutesID, Me.mMinutesID_Original) Then
         Return True
       End If
-      If (Me.mMediaEncoderID <> Me.mMediaEncoderID_Original) Then
+      If Not System.Nullable.Equals(Me.mMediaEncoderID, Me.mMediaEncoderID_Original) Then
         Return True
       End If
       If (Me.mSeverityID <> Me.mSeverityID_Original) Then
