@@ -84,7 +84,7 @@ Public Class LegalNoticeRow
       If (Me.mDescription <> Me.mDescription_Original) Then
         Return True
       End If
-      If (Me.mOriginResolutionID <> Me.mOriginResolutionID_Original) Then
+      If Not System.Nullable.Equals(Me.mOriginResolutionID, Me.mOriginResolutionID_Original) Then
         Return True
       End If
       If (Me.mPublish <> Me.mPublish_Original) Then
@@ -96,7 +96,7 @@ Public Class LegalNoticeRow
       If (Me.mFileFormat <> Me.mFileFormat_Original) Then
         Return True
       End If
-      If (Me.mFileUpdated <> Me.mFileUpdated_Original) Then
+      If Not System.Nullable.Equals(Me.mFileUpdated, Me.mFileUpdated_Original) Then
         Return True
       End If
       Return False
