@@ -67,7 +67,7 @@ Public Class LegalNoticeTypeRow
       If (Me.mLegalNoticeTypeName <> Me.mLegalNoticeTypeName_Original) Then
         Return True
       End If
-      If (Me.mDistributionListID <> Me.mDistributionListID_Original) Then
+      If Not System.Nullable.Equals(Me.mDistributionListID, Me.mDistributionListID_Original) Then
         Return True
       End If
       If (Me.mInactive <> Me.mInactive_Original) Then
