@@ -48,9 +48,9 @@ Namespace LiteModel
 				If (mLegiLookupID <> mLegiLookupID_Original) Then Return True
 				If (mLegiFileTypeID <> mLegiFileTypeID_Original) Then Return True
 				If (mRefNum <> mRefNum_Original) Then Return True
-				' Option Compare Text makes this test ignore case, and Nothing compares equal to
-				' "". Neither a case-only edit nor Nothing becoming "" counts as a change.
-				If (mLegiLookupName <> mLegiLookupName_Original) Then Return True
+				' This test is case-sensitive, and Nothing compares equal to "". A case-only edit
+				' counts as a change; Nothing becoming "" does not.
+				If Not String.Equals(If(mLegiLookupName, ""), If(mLegiLookupName_Original, ""), StringComparison.Ordinal) Then Return True
 				If (mInactive <> mInactive_Original) Then Return True
 				Return False
 			End Get
