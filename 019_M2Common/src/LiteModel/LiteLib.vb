@@ -1,4 +1,4 @@
-Option Compare Text
+Option Compare Binary
 
 #Region "Imports statements"
 
@@ -52,9 +52,9 @@ Namespace LiteModel
         End Property
 
         ''' <summary>
-        ''' Option Compare Text makes the String comparisons here case-insensitive, so renaming
-        ''' "Planning" to "PLANNING" is not reported. VB string comparison also treats Nothing and
-        ''' "" as equal, so a name going from Nothing to "" is not reported either. The check
+        ''' Option Compare Binary makes the String comparisons here case-sensitive, so renaming
+        ''' "Planning" to "PLANNING" is reported. VB string comparison still treats Nothing and
+        ''' "" as equal, so a name going from Nothing to "" is not reported. The check
         ''' returns at the first field that differs, so the order of the lines does not change the
         ''' result.
         ''' </summary>
@@ -554,8 +554,8 @@ Namespace LiteModel
         End Property
 
         ''' <summary>
-        ''' DefaultText is compared under Option Compare Text. A case-only edit, or a swap between
-        ''' Nothing and "", is not reported as a change.
+        ''' DefaultText is compared under Option Compare Binary. A case-only edit is reported, but a
+        ''' swap between Nothing and "" is not reported as a change.
         ''' </summary>
         Protected Overrides ReadOnly Property HasChangesEX() As Boolean
             Get
@@ -915,8 +915,8 @@ Namespace LiteModel
         End Property
 
         ''' <summary>
-        ''' Filters and Layout are compared as text under Option Compare Text. A change only in
-        ''' letter case, or between Nothing and "", is not reported. Created and Updated are
+        ''' Filters and Layout are compared under Option Compare Binary. A change only in letter
+        ''' case is reported, but one between Nothing and "" is not. Created and Updated are
         ''' compared exactly, so any new timestamp marks the row changed.
         ''' </summary>
         Protected Overrides ReadOnly Property HasChangesEX() As Boolean
