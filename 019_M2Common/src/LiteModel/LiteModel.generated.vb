@@ -1,4 +1,4 @@
-Option Compare Text
+Option Compare Binary
 Option Strict Off
 Option Explicit On
 Imports System.Web.Script.Serialization
@@ -40,10 +40,10 @@ Namespace LiteModel
 				' Returns True at the first field that differs, so the order of the checks does
 				' not change the result. Every field that has an _Original copy is compared.
 				If (Me.mTaskID <> Me.mTaskID_Original) Then Return True
-				' Option Compare Text makes this string comparison case-insensitive, so changing
-				' only the letter case of Subject is not reported as a change. VB also treats
+				' Option Compare Binary makes this string comparison case-sensitive, so changing
+				' only the letter case of Subject is reported as a change. VB also treats
 				' Nothing and an empty string as equal here, so going from Nothing to "" or back
-				' is not a change either.
+				' is not a change.
 				If (Me.mSubject <> Me.mSubject_Original) Then Return True
 				If (Me.mTaskStatusID <> Me.mTaskStatusID_Original) Then Return True
 				If (Me.mTaskPriorityID <> Me.mTaskPriorityID_Original) Then Return True
@@ -526,7 +526,7 @@ Partial Public Class TaskAssignmentRow
 			Get
 
 				If (Me.mTaskPriorityID <> Me.mTaskPriorityID_Original) Then Return True
-				' Case-insensitive under Option Compare Text, so renaming "high" to "High" is not
+				' Case-sensitive under Option Compare Binary, so renaming "high" to "High" is
 				' reported as a change.
 				If (Me.mTaskPriorityName <> Me.mTaskPriorityName_Original) Then Return True
 
@@ -594,8 +594,8 @@ Partial Public Class TaskAssignmentRow
 			Get
 
 				If (Me.mTaskStatusID <> Me.mTaskStatusID_Original) Then Return True
-				' Case-insensitive under Option Compare Text, so a rename that only changes letter
-				' case is not reported as a change.
+				' Case-sensitive under Option Compare Binary, so a rename that only changes letter
+				' case is reported as a change.
 				If (Me.mTaskStatusName <> Me.mTaskStatusName_Original) Then Return True
 
 
@@ -662,7 +662,7 @@ Partial Public Class TaskAssignmentRow
 
 				If (Me.mTemplateID <> Me.mTemplateID_Original) Then Return True
 				If (Me.mTemplateTypeID <> Me.mTemplateTypeID_Original) Then Return True
-				' TemplateName, FileFormat and Description are compared case-insensitively, and
+				' TemplateName, FileFormat and Description are compared case-sensitively, and
 				' Nothing equals "" for each of them.
 				If (Me.mTemplateName <> Me.mTemplateName_Original) Then Return True
 				If (Me.mFileFormat <> Me.mFileFormat_Original) Then Return True
@@ -1031,8 +1031,8 @@ Partial Public Class TaskAssignmentRow
 			Get
 
 				If (Me.mTemplateSetDocTypeID <> Me.mTemplateSetDocTypeID_Original) Then Return True
-				' Case-insensitive under Option Compare Text, and Nothing equals "", so neither a
-				' case-only rename nor clearing Nothing to "" is reported as a change.
+				' Case-sensitive under Option Compare Binary, so a case-only rename is reported as a
+				' change, but Nothing equals "", so clearing Nothing to "" is not.
 				If (Me.mTemplateSetDocTypeName <> Me.mTemplateSetDocTypeName_Original) Then Return True
 
 
