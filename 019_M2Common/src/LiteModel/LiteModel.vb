@@ -80,7 +80,7 @@ Namespace LiteModel
             Get
                 'Tests each column for changes
                 If mMediaRoutingID <> mMediaRoutingID_Original Then Return True
-                If mMediaEncoderID <> mMediaEncoderID_Original Then Return True
+                If Not System.Nullable.Equals(mMediaEncoderID, mMediaEncoderID_Original) Then Return True
                 If mMediaServerTypeID <> mMediaServerTypeID_Original Then Return True
                 If mPrioritySort <> mPrioritySort_Original Then Return True
                 ' Under Option Compare Text this comparison ignores letter case, and Nothing
@@ -93,7 +93,7 @@ Namespace LiteModel
                 ' Case-insensitive as above, so a URL that differs only in letter case counts as
                 ' unchanged, and Nothing equals "".
                 If mMediaURL <> mMediaURL_Original Then Return True
-                If mDestinationEncoderID <> mDestinationEncoderID_Original Then Return True
+                If Not System.Nullable.Equals(mDestinationEncoderID, mDestinationEncoderID_Original) Then Return True
                 If mAutoDetected <> mAutoDetected_Original Then Return True
                 If mInactive <> mInactive_Original Then Return True
                 ' Reached only when every column equals its baseline under the comparison rules
@@ -763,7 +763,7 @@ Namespace LiteModel
                 If mAddressCity <> mAddressCity_Original Then Return True
                 If mAddressState <> mAddressState_Original Then Return True
                 If mAddressPostal <> mAddressPostal_Original Then Return True
-                If mMediaEncoderID <> mMediaEncoderID_Original Then Return True
+                If Not System.Nullable.Equals(mMediaEncoderID, mMediaEncoderID_Original) Then Return True
                 If mInactive <> mInactive_Original Then Return True
                 ' Reached only when every column equals its baseline under text comparison.
                 Return False
@@ -1205,7 +1205,7 @@ Namespace LiteModel
                 If mMeetingGroupID <> mMeetingGroupID_Original Then Return True
                 ' Text comparison: a rename that only changes letter case is not seen as an edit.
                 If mMeetingTypeName <> mMeetingTypeName_Original Then Return True
-                If mTemplateSetID <> mTemplateSetID_Original Then Return True
+                If Not System.Nullable.Equals(mTemplateSetID, mTemplateSetID_Original) Then Return True
                 ' The outline array is compared by reference, not by content. Writing bytes into
                 ' the same array leaves this check False. Assigning a new array with identical
                 ' bytes makes it True.
@@ -1213,7 +1213,7 @@ Namespace LiteModel
                 If mPublicMeeting <> mPublicMeeting_Original Then Return True
                 If mReviewMeeting <> mReviewMeeting_Original Then Return True
                 If mRecordedMeeting <> mRecordedMeeting_Original Then Return True
-                If mVotePassBasisID <> mVotePassBasisID_Original Then Return True
+                If Not System.Nullable.Equals(mVotePassBasisID, mVotePassBasisID_Original) Then Return True
                 If mInactive <> mInactive_Original Then Return True
                 ' Reached only when every column matches and the outline is still the same array
                 ' instance.
