@@ -125,7 +125,7 @@ Partial Public Class UserAccountRow
 	End Property
 
 		''' <summary>
-		''' Option Compare Text makes each string test below ignore letter case and treat Nothing
+		''' Option Compare Text makes each &lt;&gt; string test below ignore letter case and treat Nothing
 		''' and an empty string as equal. Changing "smith" to "Smith", or Nothing to "", leaves this
 		''' False.
 		''' </summary>
@@ -135,9 +135,9 @@ Partial Public Class UserAccountRow
 				If Me.mUserTypeID <> Me.mUserTypeID_Original Then Return True
 				If Me.mUserName <> Me.mUserName_Original Then Return True
 				If Me.mUserLogin <> Me.mUserLogin_Original Then Return True
-				' Password follows the same comparison, so a new value differing from the loaded
-				' one only in letter case does not mark the row changed.
-				If Me.mPassword <> Me.mPassword_Original Then Return True
+				' Password is compared ordinally, so a new value differing from the loaded one
+				' only in letter case marks the row changed.
+				If Not String.Equals(Me.mPassword, Me.mPassword_Original, StringComparison.Ordinal) Then Return True
 				If Me.mSalutation <> Me.mSalutation_Original Then Return True
 				If Me.mFirstName <> Me.mFirstName_Original Then Return True
 				If Me.mMiddleName <> Me.mMiddleName_Original Then Return True
@@ -828,9 +828,9 @@ Partial Public Class UserCommentRow
 				If Not Nullable.Equals(Me.mAttachmentID, Me.mAttachmentID_Original) Then Return True
 				If Not Nullable.Equals(Me.mAcceptMinutesID, Me.mAcceptMinutesID_Original) Then Return True
 				If Not Nullable.Equals(Me.mMeetingID, Me.mMeetingID_Original) Then Return True
-				' Under Option Compare Text, editing a comment only in letter case, e.g. "ok" to
-				' "OK", or from Nothing to "", is not reported as a change.
-				If Me.mComment <> Me.mComment_Original Then Return True
+				' Compared ordinally, so editing a comment only in letter case, e.g. "ok" to
+				' "OK", or from Nothing to "", is reported as a change.
+				If Not String.Equals(Me.mComment, Me.mComment_Original, StringComparison.Ordinal) Then Return True
 				If Me.mCreated <> Me.mCreated_Original Then Return True
 				If Me.mUpdated <> Me.mUpdated_Original Then Return True
 				Return False
