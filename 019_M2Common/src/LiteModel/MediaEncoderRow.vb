@@ -107,7 +107,7 @@ Namespace LiteModel
 				If (Me.mMediaEncoderID <> Me.mMediaEncoderID_Original) Then Return True
 				If (Me.mMediaEncoderName <> Me.mMediaEncoderName_Original) Then Return True
 				If (Me.mNetworkName <> Me.mNetworkName_Original) Then Return True
-				If (Me.mBroadcastPort.HasValue And Me.mBroadcastPort_Original.HasValue) AndAlso (Me.mBroadcastPort <> Me.mBroadcastPort_Original) Then Return True
+				If (Me.mBroadcastPort.HasValue <> Me.mBroadcastPort_Original.HasValue) OrElse ((Me.mBroadcastPort.HasValue And Me.mBroadcastPort_Original.HasValue) AndAlso (Me.mBroadcastPort <> Me.mBroadcastPort_Original)) Then Return True
 				If (Me.mBroadcastURL <> Me.mBroadcastURL_Original) Then Return True
 				If (Me.mDirectURL <> Me.mDirectURL_Original) Then Return True
 				If (Me.mStatus <> Me.mStatus_Original) Then Return True
@@ -115,19 +115,21 @@ Namespace LiteModel
 				If (Me.mRemoteCommand <> Me.mRemoteCommand_Original) Then Return True
 				If (Me.mRemoteCommandUpdated <> Me.mRemoteCommandUpdated_Original) Then Return True
 				If (Me.mVersion <> Me.mVersion_Original) Then Return True
-				If (Me.mSupportAlert.HasValue And Me.mSupportAlert_Original.HasValue) AndAlso (Me.mSupportAlert <> Me.mSupportAlert_Original) Then Return True
-				If (Me.mMediaEncoderPresetID.HasValue And Me.mMediaEncoderPresetID_Original.HasValue) AndAlso (Me.mMediaEncoderPresetID <> Me.mMediaEncoderPresetID_Original) Then Return True
+				If (Me.mSupportAlert.HasValue <> Me.mSupportAlert_Original.HasValue) OrElse ((Me.mSupportAlert.HasValue And Me.mSupportAlert_Original.HasValue) AndAlso (Me.mSupportAlert <> Me.mSupportAlert_Original)) Then Return True
+				If (Me.mMediaEncoderPresetID.HasValue <> Me.mMediaEncoderPresetID_Original.HasValue) OrElse ((Me.mMediaEncoderPresetID.HasValue And Me.mMediaEncoderPresetID_Original.HasValue) AndAlso (Me.mMediaEncoderPresetID <> Me.mMediaEncoderPresetID_Original)) Then Return True
 				If (Me.mDefaultVideoDevice <> Me.mDefaultVideoDevice_Original) Then Return True
 				If (Me.mDefaultAudioDevice <> Me.mDefaultAudioDevice_Original) Then Return True
 				If (Me.mLocalURI <> Me.mLocalURI_Original) Then Return True
 				If (Me.mPublicIP <> Me.mPublicIP_Original) Then Return True
-				If (Me.mServiceUserID.HasValue And Me.mServiceUserID_Original.HasValue) AndAlso (Me.mServiceUserID <> Me.mServiceUserID_Original) Then Return True
+				If (Me.mServiceUserID.HasValue <> Me.mServiceUserID_Original.HasValue) OrElse ((Me.mServiceUserID.HasValue And Me.mServiceUserID_Original.HasValue) AndAlso (Me.mServiceUserID <> Me.mServiceUserID_Original)) Then Return True
 				If (Me.mLiveStream <> Me.mLiveStream_Original) Then Return True
 				If (Me.mAutoPublish <> Me.mAutoPublish_Original) Then Return True
 				If (Me.mIsEncoder <> Me.mIsEncoder_Original) Then Return True
 				If (Me.mIsReplicator <> Me.mIsReplicator_Original) Then Return True
 				If (Me.mIsVault <> Me.mIsVault_Original) Then Return True
 				If (Me.mInactive <> Me.mInactive_Original) Then Return True
+				If (Me.mAudioLevelling <> Me.mAudioLevelling_Original) Then Return True
+				If (Me.mAudioGain <> Me.mAudioGain_Original) Then Return True
 				Return False
 			End Get
 		End Property
@@ -161,6 +163,8 @@ Namespace LiteModel
 			Me.mIsReplicator_Original = Me.mIsReplicator
 			Me.mIsVault_Original = Me.mIsVault
 			Me.mInactive_Original = Me.mInactive
+			Me.mAudioLevelling_Original = Me.mAudioLevelling
+			Me.mAudioGain_Original = Me.mAudioGain
 		End Sub
 
 		''' <summary>
