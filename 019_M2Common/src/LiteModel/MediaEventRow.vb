@@ -66,8 +66,8 @@ Namespace LiteModel
 				If (Me.mDescription <> Me.mDescription_Original) Then Return True
 				If (Me.mContentURL <> Me.mContentURL_Original) Then Return True
 				If (Me.mFileFormat <> Me.mFileFormat_Original) Then Return True
-				If (Me.mFileUpdated.HasValue And Me.mFileUpdated_Original.HasValue) AndAlso (Me.mFileUpdated <> Me.mFileUpdated_Original) Then Return True
-				If (Me.mFileSize.HasValue And Me.mFileSize_Original.HasValue) AndAlso (Me.mFileSize <> Me.mFileSize_Original) Then Return True
+				If Not System.Nullable.Equals(Me.mFileUpdated, Me.mFileUpdated_Original) Then Return True
+				If Not System.Nullable.Equals(Me.mFileSize, Me.mFileSize_Original) Then Return True
 				Return False
 			End Get
 		End Property
