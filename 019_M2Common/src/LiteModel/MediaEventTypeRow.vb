@@ -55,7 +55,7 @@ Namespace LiteModel
 				If (Me.mMediaEventTypeName <> Me.mMediaEventTypeName_Original) Then Return True
 				If (Me.mPluralName <> Me.mPluralName_Original) Then Return True
 				If (Me.mDateFormat <> Me.mDateFormat_Original) Then Return True
-				If (Me.mSort.HasValue And Me.mSort_Original.HasValue) AndAlso (Me.mSort <> Me.mSort_Original) Then Return True
+				If (Me.mSort.HasValue <> Me.mSort_Original.HasValue) OrElse (Me.mSort.HasValue AndAlso Me.mSort.Value <> Me.mSort_Original.Value) Then Return True
 				If (Me.mInactive <> Me.mInactive_Original) Then Return True
 				Return False
 			End Get
