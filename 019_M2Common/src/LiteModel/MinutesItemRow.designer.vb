@@ -145,7 +145,7 @@ Partial Public Class MinutesItemRow
                 Return True
             End If
         
-            If mParentItemID <> mParentItemID_Original Then
+            If Not Nullable.Equals(mParentItemID, mParentItemID_Original) Then
                 Return True
             End If
         
@@ -169,43 +169,43 @@ Partial Public Class MinutesItemRow
                 Return True
             End If
         
-            If mStart <> mStart_Original Then
+            If Not Nullable.Equals(mStart, mStart_Original) Then
                 Return True
             End If
         
-            If mDuration <> mDuration_Original Then
+            If Not Nullable.Equals(mDuration, mDuration_Original) Then
                 Return True
             End If
         
-            If mPageNum <> mPageNum_Original Then
+            If Not Nullable.Equals(mPageNum, mPageNum_Original) Then
                 Return True
             End If
         
-            If mPageNumAppendix <> mPageNumAppendix_Original Then
+            If Not Nullable.Equals(mPageNumAppendix, mPageNumAppendix_Original) Then
                 Return True
             End If
         
-            If mPageNumPublic <> mPageNumPublic_Original Then
+            If Not Nullable.Equals(mPageNumPublic, mPageNumPublic_Original) Then
                 Return True
             End If
         
-            If mPageNumPublicAppendix <> mPageNumPublicAppendix_Original Then
+            If Not Nullable.Equals(mPageNumPublicAppendix, mPageNumPublicAppendix_Original) Then
                 Return True
             End If
         
-            If mPageNumBoard <> mPageNumBoard_Original Then
+            If Not Nullable.Equals(mPageNumBoard, mPageNumBoard_Original) Then
                 Return True
             End If
         
-            If mPageNumBoardAppendix <> mPageNumBoardAppendix_Original Then
+            If Not Nullable.Equals(mPageNumBoardAppendix, mPageNumBoardAppendix_Original) Then
                 Return True
             End If
         
-            If mPageNumStaff <> mPageNumStaff_Original Then
+            If Not Nullable.Equals(mPageNumStaff, mPageNumStaff_Original) Then
                 Return True
             End If
         
-            If mPageNumStaffAppendix <> mPageNumStaffAppendix_Original Then
+            If Not Nullable.Equals(mPageNumStaffAppendix, mPageNumStaffAppendix_Original) Then
                 Return True
             End If
         
@@ -213,39 +213,39 @@ Partial Public Class MinutesItemRow
                 Return True
             End If
         
-            If mResolutionID <> mResolutionID_Original Then
+            If Not Nullable.Equals(mResolutionID, mResolutionID_Original) Then
                 Return True
             End If
         
-            If mPublicHearingID <> mPublicHearingID_Original Then
+            If Not Nullable.Equals(mPublicHearingID, mPublicHearingID_Original) Then
                 Return True
             End If
         
-            If mAcceptMinutesID <> mAcceptMinutesID_Original Then
+            If Not Nullable.Equals(mAcceptMinutesID, mAcceptMinutesID_Original) Then
                 Return True
             End If
         
-            If mCommunicationID <> mCommunicationID_Original Then
+            If Not Nullable.Equals(mCommunicationID, mCommunicationID_Original) Then
                 Return True
             End If
         
-            If mAttachmentID <> mAttachmentID_Original Then
+            If Not Nullable.Equals(mAttachmentID, mAttachmentID_Original) Then
                 Return True
             End If
         
-            If mSpeakerSignupID <> mSpeakerSignupID_Original Then
+            If Not Nullable.Equals(mSpeakerSignupID, mSpeakerSignupID_Original) Then
                 Return True
             End If
         
-            If mVoteResultID <> mVoteResultID_Original Then
+            If Not Nullable.Equals(mVoteResultID, mVoteResultID_Original) Then
                 Return True
             End If
         
-            If mNextMeetingID <> mNextMeetingID_Original Then
+            If Not Nullable.Equals(mNextMeetingID, mNextMeetingID_Original) Then
                 Return True
             End If
         
-            If mTitle <> mTitle_Original Then
+            If Not String.Equals(mTitle, mTitle_Original) Then
                 Return True
             End If
         
@@ -257,19 +257,19 @@ Partial Public Class MinutesItemRow
                 Return True
             End If
         
-            If mFileUpdated <> mFileUpdated_Original Then
+            If Not Nullable.Equals(mFileUpdated, mFileUpdated_Original) Then
                 Return True
             End If
         
-            If mMediaPosition <> mMediaPosition_Original Then
+            If Not Nullable.Equals(mMediaPosition, mMediaPosition_Original) Then
                 Return True
             End If
         
-            If mFlagStatusID <> mFlagStatusID_Original Then
+            If Not Nullable.Equals(mFlagStatusID, mFlagStatusID_Original) Then
                 Return True
             End If
         
-            If mTagID <> mTagID_Original Then
+            If Not Nullable.Equals(mTagID, mTagID_Original) Then
                 Return True
             End If
         
