@@ -40,9 +40,9 @@ Public Class ProductsRow
     Protected Overrides ReadOnly Property HasChangesEX As Boolean
         Get
             If mProductID <> mProductID_Original Then Return True
-            ' Option Compare Text makes this ignore letter case, and VB treats Nothing and "" as
-            ' equal, so neither edit counts as a change.
-            If mProductName <> mProductName_Original Then Return True
+            ' String.Equals compares ordinally and tells Nothing from "", so a letter case edit or
+            ' a switch between Nothing and "" counts as a change.
+            If Not String.Equals(mProductName, mProductName_Original) Then Return True
             Return False
 
         End Get
