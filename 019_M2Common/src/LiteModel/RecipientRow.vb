@@ -1,4 +1,4 @@
-Option Compare Text
+Option Compare Binary
 
 Namespace LiteModel
 
@@ -389,9 +389,9 @@ Namespace LiteModel
         End Property
 
         ''' <summary>
-        ''' Option Compare Text makes every string &lt;&gt; below compare as text, ignoring case.
-        ''' Changing "smith" to "Smith" is therefore not reported as a change. VB string comparison
-        ''' also treats Nothing as equal to an empty string, so that switch is not reported either.
+        ''' Option Compare Binary makes every string &lt;&gt; below compare by character code, so case counts.
+        ''' Changing "smith" to "Smith" is therefore reported as a change. VB string comparison
+        ''' still treats Nothing as equal to an empty string, so that switch is not reported.
         ''' The first difference found returns True.
         ''' </summary>
         Protected Overrides ReadOnly Property HasChangesEX() As Boolean
