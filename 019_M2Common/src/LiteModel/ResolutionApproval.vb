@@ -32,15 +32,15 @@ Namespace LiteModel
 
 		''' <summary>
 		''' Under VB rules, &lt;&gt; between two nullables yields Nothing when either side is
-		''' Nothing, and If treats Nothing as False. So a field that moves between Nothing and a
-		''' value, such as AttachmentID going from Nothing to 5, is not reported here. Only a change
-		''' from one value to another counts.
+		''' Nothing, and If treats Nothing as False. So nullable fields are compared with
+		''' Nullable.Equals, and a field that moves between Nothing and a value, such as
+		''' AttachmentID going from Nothing to 5, is reported here.
 		''' </summary>
 		Protected Overrides ReadOnly Property HasChangesEX() As Boolean
 			Get
 				If (Me.mResolutionApprovalID <> Me.mResolutionApprovalID_Original) Then Return True
 				If (Me.mResolutionID <> Me.mResolutionID_Original) Then Return True
-				If (Me.mAttachmentID <> Me.mAttachmentID_Original) Then Return True
+				If (Not Nullable.Equals(Me.mAttachmentID, Me.mAttachmentID_Original)) Then Return True
 				If (Me.mStageNum <> Me.mStageNum_Original) Then Return True
 				If (Me.mWorkItemTypeID <> Me.mWorkItemTypeID_Original) Then Return True
 				' The file uses Option Compare Text, so string fields compare case-insensitively.
@@ -49,23 +49,23 @@ Namespace LiteModel
 				' reported.
 				If (Me.mDescription <> Me.mDescription_Original) Then Return True
 				If (Me.mInstructions <> Me.mInstructions_Original) Then Return True
-				If (Me.mDepartmentID <> Me.mDepartmentID_Original) Then Return True
-				If (Me.mUserID <> Me.mUserID_Original) Then Return True
-				If (Me.mDueDate <> Me.mDueDate_Original) Then Return True
-				If (Me.mMeetingID <> Me.mMeetingID_Original) Then Return True
-				If (Me.mMeetingFixed <> Me.mMeetingFixed_Original) Then Return True
-				If (Me.mMeetingSegmentID <> Me.mMeetingSegmentID_Original) Then Return True
-				If (Me.mOriginWorkItemID <> Me.mOriginWorkItemID_Original) Then Return True
-				If (Me.mOriginTargetMeeting <> Me.mOriginTargetMeeting_Original) Then Return True
-				If (Me.mOriginCategoryID <> Me.mOriginCategoryID_Original) Then Return True
-				If (Me.mOriginDepartmentID <> Me.mOriginDepartmentID_Original) Then Return True
-				If (Me.mOriginMinutesItemID <> Me.mOriginMinutesItemID_Original) Then Return True
+				If (Not Nullable.Equals(Me.mDepartmentID, Me.mDepartmentID_Original)) Then Return True
+				If (Not Nullable.Equals(Me.mUserID, Me.mUserID_Original)) Then Return True
+				If (Not Nullable.Equals(Me.mDueDate, Me.mDueDate_Original)) Then Return True
+				If (Not Nullable.Equals(Me.mMeetingID, Me.mMeetingID_Original)) Then Return True
+				If (Not Nullable.Equals(Me.mMeetingFixed, Me.mMeetingFixed_Original)) Then Return True
+				If (Not Nullable.Equals(Me.mMeetingSegmentID, Me.mMeetingSegmentID_Original)) Then Return True
+				If (Not Nullable.Equals(Me.mOriginWorkItemID, Me.mOriginWorkItemID_Original)) Then Return True
+				If (Not Nullable.Equals(Me.mOriginTargetMeeting, Me.mOriginTargetMeeting_Original)) Then Return True
+				If (Not Nullable.Equals(Me.mOriginCategoryID, Me.mOriginCategoryID_Original)) Then Return True
+				If (Not Nullable.Equals(Me.mOriginDepartmentID, Me.mOriginDepartmentID_Original)) Then Return True
+				If (Not Nullable.Equals(Me.mOriginMinutesItemID, Me.mOriginMinutesItemID_Original)) Then Return True
 				If (Me.mResolutionApprovalStatusID <> Me.mResolutionApprovalStatusID_Original) Then Return True
 				If (Me.mUpdated <> Me.mUpdated_Original) Then Return True
 				If (Me.mUpdatedUserID <> Me.mUpdatedUserID_Original) Then Return True
-				If (Me.mStatusUpdated <> Me.mStatusUpdated_Original) Then Return True
-				If (Me.mStatusUpdatedUserID <> Me.mStatusUpdatedUserID_Original) Then Return True
-				If (Me.mStatusUpdatedConnectionID <> Me.mStatusUpdatedConnectionID_Original) Then Return True
+				If (Not Nullable.Equals(Me.mStatusUpdated, Me.mStatusUpdated_Original)) Then Return True
+				If (Not Nullable.Equals(Me.mStatusUpdatedUserID, Me.mStatusUpdatedUserID_Original)) Then Return True
+				If (Not Nullable.Equals(Me.mStatusUpdatedConnectionID, Me.mStatusUpdatedConnectionID_Original)) Then Return True
 				If (Me.mComment <> Me.mComment_Original) Then Return True
 				Return False
 			End Get
@@ -305,7 +305,7 @@ Namespace LiteModel
 		End Property
 
 		''' <summary>
-		''' Three states: True, False and Nothing. A move to or from Nothing is not reported by
+		''' Three states: True, False and Nothing. A move to or from Nothing is reported by
 		''' HasChangesEX.
 		''' </summary>
 		Private mMeetingFixed As Boolean?
