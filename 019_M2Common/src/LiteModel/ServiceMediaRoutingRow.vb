@@ -28,7 +28,7 @@ Public Class ServiceMediaRoutingRow
     Public Overrides Sub SetNewID(oPool As DataPool)
         ' The ID is set through the property, so with tracking on the new ID alone makes the row
         ' report a change.
-        MediaRoutingID = oPool.GetNextFreeNewRecordID(Of MediaRoutingRow)
+        MediaRoutingID = oPool.GetNextFreeNewRecordID(Of ServiceMediaRoutingRow)
     End Sub
 
     Public Overrides ReadOnly Property IDNumber() As Long
