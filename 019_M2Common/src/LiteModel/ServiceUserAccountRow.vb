@@ -24,7 +24,7 @@ Public Class ServiceUserAccountRow
     Public Overrides Sub SetNewID(oPool As DataPool)
         ' The ID is set through the UserID property, so with tracking on the row reports a change
         ' until AcceptChanges runs.
-        UserID = oPool.GetNextFreeNewRecordID(Of UserAccountRow)
+        UserID = oPool.GetNextFreeNewRecordID(Of ServiceUserAccountRow)
     End Sub
 
     Public Overrides ReadOnly Property IDNumber() As Long
