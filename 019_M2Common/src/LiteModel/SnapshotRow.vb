@@ -72,26 +72,22 @@ Namespace LiteModel
                 ' Returns at the first column that differs. The order changes only which check
                 ' ends the scan, not the result.
                 If Me.mSnapshotID <> Me.mSnapshotID_Original Then Return True
-                ' Option Compare Text makes this string test ignore case, so changing "PDF" to
-                ' "pdf" is not reported. VB string comparison also treats Nothing as "", so a
-                ' change between Nothing and "" is not reported either, even though
-                ' IsFileFormatNull differs.
-                If Me.mFileFormat <> Me.mFileFormat_Original Then Return True
-                ' Both sides are Nullable, so the comparison is lifted. If either side has no
-                ' value, the result is Nothing, which If treats as False. This line returns True
-                ' only when both sides hold dates and the dates differ.
-                If Me.mFileUpdated <> Me.mFileUpdated_Original Then Return True
+                ' String.Equals compares ordinally, so changing "PDF" to "pdf" is reported, and a
+                ' change between Nothing and "" is reported too, in line with IsFileFormatNull.
+                If Not String.Equals(Me.mFileFormat, Me.mFileFormat_Original) Then Return True
+                ' Nullable.Equals reports a change when exactly one side has a value, or when
+                ' both sides hold dates and the dates differ.
+                If Not Nullable.Equals(Me.mFileUpdated, Me.mFileUpdated_Original) Then Return True
                 ' DateTime equality compares ticks only, so the same clock value with a different
                 ' Kind is not reported as a change.
                 If Me.mCreated <> Me.mCreated_Original Then Return True
-                ' Lifted Nullable comparison: it returns True only when both sides hold a value
-                ' and the values differ, e.g. 5 against 7. A change from or to no value gives
-                ' Nothing here, which If treats as False.
-                If Me.mAttachmentID <> Me.mAttachmentID_Original Then Return True
-                ' Same lifted Nullable rule as the AttachmentID check.
-                If Me.mCommunicationID <> Me.mCommunicationID_Original Then Return True
-                ' Same lifted Nullable rule as the AttachmentID check.
-                If Me.mResolutionID <> Me.mResolutionID_Original Then Return True
+                ' Nullable.Equals reports a change when the values differ, e.g. 5 against 7, and
+                ' also a change from or to no value.
+                If Not Nullable.Equals(Me.mAttachmentID, Me.mAttachmentID_Original) Then Return True
+                ' Same Nullable.Equals rule as the AttachmentID check.
+                If Not Nullable.Equals(Me.mCommunicationID, Me.mCommunicationID_Original) Then Return True
+                ' Same Nullable.Equals rule as the AttachmentID check.
+                If Not Nullable.Equals(Me.mResolutionID, Me.mResolutionID_Original) Then Return True
                 Return False
             End Get
         End Property
@@ -157,7 +153,7 @@ Namespace LiteModel
         Public ReadOnly Property IsFileFormatNull() As Boolean
             Get
                 ' Only Nothing counts as null here, so an empty string is not null. HasChangesEX
-                ' still treats Nothing and "" as equal.
+                ' also tells Nothing and "" apart.
                 Return mFileFormat Is Nothing
             End Get
         End Property
@@ -349,12 +345,11 @@ Namespace LiteModel
                 ' Returns at the first difference; the order does not affect the result.
                 If Me.mSnapshotUsageID <> Me.mSnapshotUsageID_Original Then Return True
                 If Me.mSnapshotID <> Me.mSnapshotID_Original Then Return True
-                ' Lifted Nullable comparison: it returns True only when both sides hold an ID and
-                ' the IDs differ. If either side has no value, the result is Nothing, which If
-                ' treats as False.
-                If Me.mAgendaItemID <> Me.mAgendaItemID_Original Then Return True
-                ' Same lifted Nullable rule as the AgendaItemID check.
-                If Me.mMinutesItemID <> Me.mMinutesItemID_Original Then Return True
+                ' Nullable.Equals reports a change when the IDs differ, and also a change from or
+                ' to no value.
+                If Not Nullable.Equals(Me.mAgendaItemID, Me.mAgendaItemID_Original) Then Return True
+                ' Same Nullable.Equals rule as the AgendaItemID check.
+                If Not Nullable.Equals(Me.mMinutesItemID, Me.mMinutesItemID_Original) Then Return True
                 Return False
             End Get
         End Property
@@ -470,8 +465,8 @@ Namespace LiteModel
         Inherits LiteRow
 
         ''' <summary>
-        ''' Current and _Original pairs. The string columns are compared under Option Compare Text,
-        ''' and the Nullable column under lifted comparison.
+        ''' Current and _Original pairs. The string columns are compared ordinally with String.Equals,
+        ''' and the Nullable column with Nullable.Equals.
         ''' </summary>
         Private mSpeakerSignupID As Integer
         Private mSpeakerSignupID_Original As Integer
@@ -529,18 +524,17 @@ Namespace LiteModel
                 ' Returns at the first difference; the order does not affect the result.
                 If Me.mSpeakerSignupID <> Me.mSpeakerSignupID_Original Then Return True
                 If Me.mMeetingID <> Me.mMeetingID_Original Then Return True
-                ' Text comparison ignores case, so correcting "smith" to "Smith" is not reported
-                ' as a change. Nothing and "" also compare equal.
-                If Me.mName <> Me.mName_Original Then Return True
-                ' Lifted Nullable comparison: it returns True only when both sides hold a user ID
-                ' and they differ. If either side has no value, the result is Nothing, treated as
-                ' False.
-                If Me.mUserID <> Me.mUserID_Original Then Return True
+                ' Ordinal comparison, so correcting "smith" to "Smith" is reported as a change.
+                ' Nothing and "" also compare unequal.
+                If Not String.Equals(Me.mName, Me.mName_Original) Then Return True
+                ' Nullable.Equals reports a change when the user IDs differ, and also a change
+                ' from or to no value.
+                If Not Nullable.Equals(Me.mUserID, Me.mUserID_Original) Then Return True
                 ' Phone, Address and Comment follow the same text rule: case-only edits and
-                ' Nothing versus "" are not reported.
-                If Me.mPhone <> Me.mPhone_Original Then Return True
-                If Me.mAddress <> Me.mAddress_Original Then Return True
-                If Me.mComment <> Me.mComment_Original Then Return True
+                ' Nothing versus "" are reported.
+                If Not String.Equals(Me.mPhone, Me.mPhone_Original) Then Return True
+                If Not String.Equals(Me.mAddress, Me.mAddress_Original) Then Return True
+                If Not String.Equals(Me.mComment, Me.mComment_Original) Then Return True
                 ' Compares ticks only; DateTime Kind is ignored.
                 If Me.mCreated <> Me.mCreated_Original Then Return True
                 Return False
@@ -693,8 +687,8 @@ Namespace LiteModel
         ''' </remarks>
         Public ReadOnly Property IsCommentNull() As Boolean
             Get
-                ' Only Nothing counts as null; an empty comment is not null. HasChangesEX still
-                ' treats the two as equal.
+                ' Only Nothing counts as null; an empty comment is not null. HasChangesEX also
+                ' tells the two apart.
                 Return mComment Is Nothing
             End Get
         End Property
@@ -776,10 +770,10 @@ Namespace LiteModel
             Get
                 ' Returns at the first difference; the order does not affect the result.
                 If Me.mTagID <> Me.mTagID_Original Then Return True
-                ' Option Compare Text makes tag names differing only in case compare equal, so
-                ' such an edit is not reported. Nothing and "" also compare equal.
-                If Me.mTagName <> Me.mTagName_Original Then Return True
-                ' Same text rule as TagName.
+                ' String.Equals compares ordinally, so a case-only edit of the tag name is
+                ' reported. Nothing and "" also compare unequal.
+                If Not String.Equals(Me.mTagName, Me.mTagName_Original) Then Return True
+                ' Option Compare Text: case-only edits are not reported, and Nothing equals "".
                 If Me.mDescription <> Me.mDescription_Original Then Return True
                 ' Plain Boolean comparison, so any flip of Inactive is reported.
                 If Me.mInactive <> Me.mInactive_Original Then Return True
@@ -1212,12 +1206,11 @@ Namespace LiteModel
                 If Me.mAllowSpeak <> Me.mAllowSpeak_Original Then Return True
                 If Me.mAllowVote <> Me.mAllowVote_Original Then Return True
                 If Me.mUseTimer <> Me.mUseTimer_Original Then Return True
-                ' Option Compare Text: case-only edits are not reported, and Nothing equals "".
-                If Me.mDescription <> Me.mDescription_Original Then Return True
-                ' Lifted Nullable comparison: it returns True only when both sides hold a user ID
-                ' and they differ. If either side has no value, the result is Nothing, treated as
-                ' False.
-                If Me.mUserID <> Me.mUserID_Original Then Return True
+                ' Ordinal comparison: case-only edits are reported, and Nothing differs from "".
+                If Not String.Equals(Me.mDescription, Me.mDescription_Original) Then Return True
+                ' Nullable.Equals reports a change when the user IDs differ, and also a change
+                ' from or to no value.
+                If Not Nullable.Equals(Me.mUserID, Me.mUserID_Original) Then Return True
                 Return False
             End Get
         End Property
