@@ -45,8 +45,8 @@ Namespace LiteModel
     Protected Overrides ReadOnly Property HasChangesEX() As Boolean
       Get
         ' The first difference returns True. MediaPosition compares Decimals by value, so 12.5 to
-        ' 12.50 is not a change. Text compares under Option Compare Text, so a case-only edit is
-        ' not reported, and Nothing equals "". OriginalMediaPosition and Time are nullable and use
+        ' 12.50 is not a change. Text compares with a binary StrComp, so a case-only edit is
+        ' reported, and Nothing equals "". OriginalMediaPosition and Time are nullable and use
         ' Nullable.Equals, so a change to or from null is still caught.
         If mTranscriptLineID <> mTranscriptLineID_Original Then
           Return True
@@ -63,7 +63,7 @@ Namespace LiteModel
         ElseIf mTranscriptLineTypeID <> mTranscriptLineTypeID_Original Then
           Return True
 
-        ElseIf mText <> mText_Original Then
+        ElseIf StrComp(mText, mText_Original, CompareMethod.Binary) <> 0 Then
           Return True
 
         ElseIf Not Nullable.Equals(mTime, mTime_Original) Then
