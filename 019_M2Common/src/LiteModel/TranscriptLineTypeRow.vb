@@ -43,12 +43,12 @@ Namespace LiteModel
     '----------------------------------------------------------------
     Protected Overrides ReadOnly Property HasChangesEX() As Boolean
       Get
-        ' The name compares under Option Compare Text, so a case-only rename is not reported, and
+        ' The name compares in binary mode, so a case-only rename is reported, and
         ' Nothing equals "".
         If mTranscriptLineTypeID <> mTranscriptLineTypeID_Original Then
           Return True
 
-        ElseIf mTranscriptLineTypeName <> mTranscriptLineTypeName_Original Then
+        ElseIf StrComp(mTranscriptLineTypeName, mTranscriptLineTypeName_Original, CompareMethod.Binary) <> 0 Then
           Return True
 
         Else
