@@ -50,11 +50,10 @@ Namespace LiteModel
         Protected Overrides ReadOnly Property HasChangesEX As Boolean
             Get
                 If mUserID <> mUserID_Original Then Return True
-                ' With text compare, renaming a setting only in case leaves HasChangesEX False.
-                If mSettingName <> mSettingName_Original Then Return True
-                ' Nothing and "" are equal here. Changing a value from Nothing to "" leaves the
-                ' row unchanged, although IsSettingValueNull flips.
-                If mSettingValue <> mSettingValue_Original Then Return True
+                ' Ordinal compare, so renaming a setting only in case counts as a change.
+                If Not String.Equals(mSettingName, mSettingName_Original, StringComparison.Ordinal) Then Return True
+                ' Nothing and "" differ here, matching IsSettingValueNull.
+                If Not String.Equals(mSettingValue, mSettingValue_Original, StringComparison.Ordinal) Then Return True
                 Return False
             End Get
         End Property
