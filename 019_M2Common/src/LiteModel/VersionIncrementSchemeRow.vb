@@ -1540,8 +1540,8 @@ Public Class FunctionVisibilityRow
 		Get
 			If Me.mFunctionVisibilityID <> Me.mFunctionVisibilityID_Original Then Return True
 			If Me.mFunctionID <> Me.mFunctionID_Original Then Return True
-			If Me.mDepartmentID <> Me.mDepartmentID_Original Then Return True
-			If Me.mCategoryID <> Me.mCategoryID_Original Then Return True
+			If Not System.Nullable.Equals(Me.mDepartmentID, Me.mDepartmentID_Original) Then Return True
+			If Not System.Nullable.Equals(Me.mCategoryID, Me.mCategoryID_Original) Then Return True
 			Return False
 		End Get
 	End Property
