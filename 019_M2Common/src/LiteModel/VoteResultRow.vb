@@ -69,7 +69,7 @@ Namespace LiteModel
       Get
         If mVoteResultID <> mVoteResultID_Original Then Return True
         If mMinutesItemTypeID <> mMinutesItemTypeID_Original Then Return True
-        If mLegiFileTypeID <> mLegiFileTypeID_Original Then Return True
+        If Not Nullable.Equals(mLegiFileTypeID, mLegiFileTypeID_Original) Then Return True
         ' Option Compare Text makes this and the MotionName check case-insensitive. A rename that
         ' only changes letter case is not detected.
         If mVoteResultName <> mVoteResultName_Original Then Return True
@@ -80,7 +80,7 @@ Namespace LiteModel
         If mCancelled <> mCancelled_Original Then Return True
         If mAssignNumber <> mAssignNumber_Original Then Return True
         If mControllingGroupOnly <> mControllingGroupOnly_Original Then Return True
-        If mStatusUpdate <> mStatusUpdate_Original Then Return True
+        If Not Nullable.Equals(mStatusUpdate, mStatusUpdate_Original) Then Return True
         If mSort <> mSort_Original Then Return True
         If mDefaultResult <> mDefaultResult_Original Then Return True
         If mInactive <> mInactive_Original Then Return True
