@@ -168,7 +168,7 @@ Public Class Media
 
 
 	Public Function CalcStartTimeFromMediaPosition(ByVal iPosition As Decimal, ByVal fIsTrimmedVideo As Boolean) As Date
-		If Transcript Is Nothing Then
+		If Not HasTranscriptRow() Then
 			' Fallback treats the position as seconds after the row was created, e.g. 90 gives
 			' Created plus 1:30. fIsTrimmedVideo only matters on the transcript path.
 			Return MediaRow.Created.AddSeconds(iPosition)
@@ -177,7 +177,7 @@ Public Class Media
 		End If
 	End Function
 	Public Function CalcMediaPositionFromStartTime(dTime As Date, ByVal fUseOriginalTime As Boolean) As Nullable(Of Decimal)
-		If Transcript Is Nothing Then
+		If Not HasTranscriptRow() Then
 			' Inverse of the fallback above, e.g. 150 seconds after Created gives 150. Times
 			' before Created give negative positions.
 			Return New Nullable(Of Decimal)(CType((dTime - MediaRow.Created).TotalSeconds, Decimal))
@@ -187,12 +187,16 @@ Public Class Media
 	End Function
 
 	Public Function CalcMediaPositionFromStartTimeEx(dTime As Date, ByVal fUseOriginalTime As Boolean) As MediaPositionEstimate
-		If Transcript Is Nothing Then
+		If Not HasTranscriptRow() Then
 			' Tagged Unrecognized because no transcript line took part in the estimate.
 			Return New MediaPositionEstimate(New Nullable(Of Decimal)(CType((dTime - MediaRow.Created).TotalSeconds, Decimal)), TranscriptLineType.Unrecognized)
 		Else
 			Return Transcript.GetMediaPositionFromTimeEx(dTime, fUseOriginalTime)
 		End If
+	End Function
+
+	Private Function HasTranscriptRow() As Boolean
+		Return Me.Data.GetRow(Of LiteModel.TranscriptRow)(Function(m) m.MeetingID = Me.MeetingID) IsNot Nothing
 	End Function
 
 #End Region
