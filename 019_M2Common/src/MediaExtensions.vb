@@ -34,6 +34,7 @@ Public Module MediaExtensions
 
 	<Runtime.CompilerServices.Extension()>
 	Public Function MediaURLForViewing(ByVal oMedia As MediaRow, ByVal fCanViewWMV As Boolean) As String
+		If oMedia.IsFileFormatNull() Then Return oMedia.MediaURLAny()
 		' ISMV always plays the MP4 address, even when it is null.
 		If oMedia.FileFormat.ToLower() = "ismv" Then
 			Return oMedia.MediaURLMP4
