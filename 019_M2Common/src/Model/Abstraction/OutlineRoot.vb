@@ -32,7 +32,7 @@ Public Class OutlineRoot
 
   Public ReadOnly Property TotalItemCount As Integer
     Get
-      ' The sum is worked out once and cached. Only BuildLookup clears the cache. With no children
+      ' The sum is worked out once and cached. Only BuildLookup and Merge clear the cache. With no children
       ' the count is 0.
       If Me.Children IsNot Nothing AndAlso Not mTotalItemCount.HasValue Then
         mTotalItemCount = Me.Children.Sum(Function(o) o.TotalItemCount)
@@ -118,6 +118,10 @@ Public Class OutlineRoot
 
   Public Sub Merge(ByVal other As OutlineRoot)
     Me.Children = MergeUtil.Merge(Me.Children, other.Children, False).ToArray
+    SyncLock mLookupLock
+      mLookup = Nothing
+      mTotalItemCount = Nothing
+    End SyncLock
   End Sub
 
   Public Property Children As OutlineItem() Implements IOutlineNode.Children
