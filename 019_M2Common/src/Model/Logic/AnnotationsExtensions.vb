@@ -29,6 +29,7 @@ Public Module AnnotationsExtensions
             }
             .AgendaVersion = oRow.AgendaVersion
             .CreatedUserID = oRow.CreatedUserID
+            .ReferencedItemUpdated = oRow.ChildFileUpdated
         End With
         Return group
     End Function
@@ -217,9 +218,8 @@ Public Module AnnotationsExtensions
         row.RectangleTop = oData.Rectangle.Top
         row.RectangleRight = oData.Rectangle.Right
         row.RectangleBottom = oData.Rectangle.Bottom
-        ' Created is not taken from oData. Every row written here gets this fixed date, the same
-        ' value GetLatestAnnotationCreatedDate returns for an empty group.
-        row.Created = #1/2/0001#
+        ' Created is taken from oData.
+        row.Created = oData.Created
         Return row
     End Function
 
@@ -246,8 +246,8 @@ Public Module AnnotationsExtensions
         row.RectangleTop = oData.Rectangle.Top
         row.RectangleRight = oData.Rectangle.Right
         row.RectangleBottom = oData.Rectangle.Bottom
-        ' Same fixed Created date as in the abstraction overload. oData.Created is ignored.
-        row.Created = #1/2/0001#
+        ' Created is taken from oData, as in the abstraction overload.
+        row.Created = oData.Created
         Return row
     End Function
 
