@@ -63,7 +63,7 @@ Public Module MediaExtensions
         Dim oMeeting = oMedia.MeetingRow
         If oMeeting IsNot Nothing Then
             oView.Date = oMeeting.MeetingDate
-            oView.Description = oMedia.Util().GetMeetingGroupName(oMedia.MeetingRow.DepartmentID, "Unknown") & " - " & oMedia.MeetingRow.MeetingTypeRow.MeetingTypeName & " @ " & oMedia.MeetingRow.MeetingLocationRow.MeetingLocationName
+            oView.Description = oMedia.Util().GetMeetingGroupName(oMedia.MeetingRow.DepartmentID, "Unknown") & " - " & If(oMeeting.MeetingTypeRow IsNot Nothing, oMeeting.MeetingTypeRow.MeetingTypeName, "Unknown") & " @ " & If(oMeeting.MeetingLocationRow IsNot Nothing, oMeeting.MeetingLocationRow.MeetingLocationName, "Unknown")
             oView.WebcastURL = Main.Master.GetWebcastUrl(oMeeting)
             oView.MeetingOrEvent = oMeeting.ToTypedLookup()
             If oMeeting.MeetingTypeRow IsNot Nothing Then
