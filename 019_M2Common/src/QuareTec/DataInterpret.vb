@@ -543,7 +543,7 @@ Public MustInherit Class MasterData
 		''' <summary>Get the web URL address to a meeting webcast.</summary>
 		''' <param name="oMeeting">A meeting.</param>
 		Public Function GetWebcastUrl(oMeeting As DB_1_0.MeetingRow) As String
-			Return WebURL & "/Citizens/SplitView.aspx?DVR=True&Mode=Video&MeetingID=" & oMeeting.MeetingID
+			Return WebURL & "Citizens/SplitView.aspx?DVR=True&Mode=Video&MeetingID=" & oMeeting.MeetingID
 		End Function
 
 		Public Function GetWebcastUrl(oMediaEvent As DB_1_0.MediaEventRow) As String
@@ -555,10 +555,10 @@ Public MustInherit Class MasterData
 			' Split view is chosen when either ContentURL or FileFormat is set. Only when both are
 			' null does the link fall back to the raw media URL.
 			If Not (oMediaEvent.IsContentURLNull AndAlso oMediaEvent.IsFileFormatNull) Then
-				Return WebURL & "/Citizens/SplitView.aspx?Mode=Video&MediaID=" & oMedia.MediaID
+				Return WebURL & "Citizens/SplitView.aspx?Mode=Video&MediaID=" & oMedia.MediaID
 			End If
 			' The media URL is escaped because it becomes a query value.
-			Return WebURL & "/Citizens/VideoScreen.aspx?DVR=True&MediaURL=" & Uri.EscapeUriString(oMedia.MediaURL)
+			Return WebURL & "Citizens/VideoScreen.aspx?DVR=True&MediaURL=" & Uri.EscapeDataString(oMedia.MediaURL)
 		End Function
 
 #End Region
