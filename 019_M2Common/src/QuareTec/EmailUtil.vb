@@ -23,13 +23,21 @@ Public Module EmailUtil
         If oUser.NoEmailNotices Then Return
         ' Whoever performs the action does not receive their own notice.
         If oUser.UserID = Main.Master.CurrentUser.UserID Then Return
-        If sEmail.IndexOf(oUser.Email) >= 0 Then Return
-        If SkipList.IndexOf(oUser.Email) >= 0 Then Return
+        If ContainsAddress(sEmail, oUser.Email) Then Return
+        If ContainsAddress(SkipList, oUser.Email) Then Return
 
         ' Separator goes only between entries, giving "a@x; b@y" with no leading "; ".
         If sEmail.Length > 0 Then sEmail &= "; "
         sEmail &= oUser.Email
     End Sub
+
+    Private Function ContainsAddress(ByVal sList As String, ByVal sAddress As String) As Boolean
+        If sList Is Nothing Then Return False
+        For Each sEntry As String In sList.Split(";"c)
+            If String.Equals(sEntry.Trim(), sAddress.Trim(), StringComparison.Ordinal) Then Return True
+        Next
+        Return False
+    End Function
 
     ''' <summary>
     ''' Builds an empty scratch table. RecordID and EmailNotificationMethod are Long; the other five
@@ -321,7 +329,7 @@ Public Module EmailUtil
         Dim sActor As String = String.Empty
         ' For Pending the named actor is the target approval. Here ToID must name an existing row,
         ' and for a department approval its department must exist too.
-        If (Action = ResolutionApprovalStatus.Pending) And (ToID <> 0) Then
+        If (Action = ResolutionApprovalStatus.Pending) And (ToID > 0) Then
             Dim oAppToname As DB_1_0.ResolutionApprovalRow = ds.ResolutionApproval.FindByResolutionApprovalID(ToID)
             If Not oAppToname.IsUserIDNull() Then
                 sActor = ds.Util.GetUserFullName(oAppToname.UserID)
