@@ -45,10 +45,10 @@ Public Class ErrorLogger
     Public Sub LogCleanup()
         On Error Resume Next
         Dim dThreashold As Date = Now.AddMonths(-6)
-        ' This searches the process's current directory for "Error *.log", not msErrorFolder.
+        ' This searches msErrorFolder for "*.log".
         ' Files older than six months are removed, and On Error Resume Next keeps one failed
         ' delete from stopping the rest.
-        For Each sLogFile In System.IO.Directory.GetFiles(".\", "Error *.log")
+        For Each sLogFile In System.IO.Directory.GetFiles(msErrorFolder, "*.log")
             If System.IO.File.GetLastWriteTime(sLogFile) < dThreashold Then
                 System.IO.File.Delete(sLogFile)
             End If
@@ -178,12 +178,12 @@ Public Class ErrorLogger
         Try
             '' Load the data into XML
             Dim ser As New XmlSerializer(oLogEntry.GetType)
-            Dim xw As New XmlTextWriter(oMemStream, System.Text.Encoding.ASCII)
+            Dim xw As New XmlTextWriter(oMemStream, New System.Text.UTF8Encoding(False))
             ser.Serialize(xw, oLogEntry)
 
             '' Rewind
             oMemStream.Seek(0, SeekOrigin.Begin)
-            Dim SendBuf(oMemStream.Length) As Byte
+            Dim SendBuf(CInt(oMemStream.Length) - 1) As Byte
             oMemStream.Read(SendBuf, 0, SendBuf.Length)
 
             '' Push to the server
