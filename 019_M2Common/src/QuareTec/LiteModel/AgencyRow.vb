@@ -1,4 +1,4 @@
-Option Compare Text
+Option Compare Binary
 
 Imports M2Common
 Namespace Global.M2Common.LiteModel
@@ -61,10 +61,10 @@ Namespace Global.M2Common.LiteModel
 
         ''' <summary>
         ''' The first differing pair returns True, so the order of checks affects only speed, not
-        ''' the result. Option Compare Text at the top of the file makes every string &lt;&gt; here
-        ''' a case-insensitive text comparison, so changing "Main" to "MAIN" is not a change. VB's
-        ''' string &lt;&gt; also treats Nothing and "" as equal, so replacing Nothing with "" is not
-        ''' a change either.
+        ''' the result. Option Compare Binary at the top of the file makes every string &lt;&gt; here
+        ''' a case-sensitive binary comparison, so changing "Main" to "MAIN" is a change. VB's
+        ''' string &lt;&gt; still treats Nothing and "" as equal, so replacing Nothing with "" is not
+        ''' a change.
         ''' </summary>
         Protected Overrides ReadOnly Property HasChangesEX() As Boolean
             Get
@@ -294,8 +294,8 @@ Namespace Global.M2Common.LiteModel
         End Property
 
         ''' <summary>
-        ''' This is compared like any other string, case-insensitively, so a password edit that
-        ''' changes only letter case leaves HasChangesEX False.
+        ''' This is compared like any other string, case-sensitively, so a password edit that
+        ''' changes only letter case makes HasChangesEX True.
         ''' </summary>
         Private mSQLPassword As String
         Private mSQLPassword_Original As String
@@ -521,8 +521,8 @@ Namespace Global.M2Common.LiteModel
         End Property
 
         ''' <summary>
-        ''' Like SQLPassword, this compares case-insensitively, so a change of letter case alone is
-        ''' not a change.
+        ''' Like SQLPassword, this compares case-sensitively, so a change of letter case alone is
+        ''' a change.
         ''' </summary>
         Private mMediaFTPPassword As String
         Private mMediaFTPPassword_Original As String
