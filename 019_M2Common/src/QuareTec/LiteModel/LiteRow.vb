@@ -116,9 +116,9 @@ Namespace Global.M2Common.LiteModel
                     Return True
                 ElseIf mSendEmail <> mSendEmail_Original Then
                     Return True
-                ElseIf mSentMail <> mSentMail_Original Then
+                ElseIf Not mSentMail.Equals(mSentMail_Original) Then
                     Return True
-                ElseIf mSentEMail <> mSentEMail_Original Then
+                ElseIf Not mSentEMail.Equals(mSentEMail_Original) Then
                     Return True
                 Else
                     Return False
@@ -435,9 +435,9 @@ Namespace Global.M2Common.LiteModel
                     Return True
                 ElseIf mItemNum <> mItemNum_Original Then
                     Return True
-                ElseIf mResolutionID <> mResolutionID_Original Then
+                ElseIf Not mResolutionID.Equals(mResolutionID_Original) Then
                     Return True
-                ElseIf mLegalNoticeID <> mLegalNoticeID_Original Then
+                ElseIf Not mLegalNoticeID.Equals(mLegalNoticeID_Original) Then
                     Return True
                 Else
                     Return False
@@ -661,33 +661,33 @@ Namespace Global.M2Common.LiteModel
             Get
                 If mMediaID <> mMediaID_Original Then
                     Return True
-                ElseIf mMeetingID <> mMeetingID_Original Then
+                ElseIf Not mMeetingID.Equals(mMeetingID_Original) Then
                     Return True
-                ElseIf mMediaEventID <> mMediaEventID_Original Then
+                ElseIf Not mMediaEventID.Equals(mMediaEventID_Original) Then
                     Return True
                 ElseIf mMediaStatusID <> mMediaStatusID_Original Then
                     Return True
                 ElseIf mMediaStatusMessage <> mMediaStatusMessage_Original Then
                     Return True
-                ElseIf mMediaEncoderID <> mMediaEncoderID_Original Then
+                ElseIf Not mMediaEncoderID.Equals(mMediaEncoderID_Original) Then
                     Return True
                 ElseIf mFileFormat <> mFileFormat_Original Then
                     Return True
-                ElseIf mFileUpdated <> mFileUpdated_Original Then
+                ElseIf Not mFileUpdated.Equals(mFileUpdated_Original) Then
                     Return True
-                ElseIf mFileSize <> mFileSize_Original Then
+                ElseIf Not mFileSize.Equals(mFileSize_Original) Then
                     Return True
-                ElseIf mFileSizeMP4 <> mFileSizeMP4_Original Then
+                ElseIf Not mFileSizeMP4.Equals(mFileSizeMP4_Original) Then
                     Return True
                 ElseIf mStarted <> mStarted_Original Then
                     Return True
                 ElseIf mDuration <> mDuration_Original Then
                     Return True
-                ElseIf mPublished <> mPublished_Original Then
+                ElseIf Not mPublished.Equals(mPublished_Original) Then
                     Return True
                 ElseIf mLocalVaultStatusID <> mLocalVaultStatusID_Original Then
                     Return True
-                ElseIf mMediaEncoderPresetID <> mMediaEncoderPresetID_Original Then
+                ElseIf Not mMediaEncoderPresetID.Equals(mMediaEncoderPresetID_Original) Then
                     Return True
                 ElseIf mCreated <> mCreated_Original Then
                     Return True
