@@ -49,6 +49,7 @@ Public Class SerializationHelper
         Public Overrides Function ReadJson(reader As Newtonsoft.Json.JsonReader, objectType As Type, existingValue As Object, serializer As Newtonsoft.Json.JsonSerializer) As Object
             Try
                 ' The value is read as text, and the parsed date is shifted to local time.
+                If reader.Value Is Nothing Then Return Nothing
                 Return Util.TryParseDate(reader.Value.ToString, #1/2/0001#).ToLocalTime
             Catch ex As Exception
                 Throw New Exception("Unable to read Date from JSON: " & reader.Path, ex)
@@ -79,7 +80,7 @@ Public Class SerializationHelper
         Dim sTName As String = GetType(T).Name
         ' ToXML returns the root's inner XML only, so the root element named after the type is
         ' restored here before deserializing.
-        If Not xml.StartsWith("<" & sTName) Then
+        If Not System.Text.RegularExpressions.Regex.IsMatch(xml, "^<" & System.Text.RegularExpressions.Regex.Escape(sTName) & "[\s/>]") Then
             xml = "<" & sTName & ">" & xml & "</" & sTName & ">"
         End If
         Dim rdr As New StringReader(xml)
