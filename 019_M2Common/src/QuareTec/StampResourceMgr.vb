@@ -42,7 +42,9 @@ Public Class StampResourceManager
     Private Function LoadStampImage(ByVal sKey As String) As Bitmap
         Dim lsResourceName As String = Me.Assembly.GetManifestResourceNames().FirstOrDefault(Function(s) s.StartsWith("QuareTec." + sKey))
         Dim loRStream As System.IO.Stream = Assembly.GetManifestResourceStream(lsResourceName)
-        Dim loBmp As New Bitmap(loRStream)
+        Dim loSrcBmp As New Bitmap(loRStream)
+        Dim loBmp As New Bitmap(loSrcBmp)
+        loSrcBmp.Dispose()
         loRStream.Close()
         Return loBmp
     End Function
