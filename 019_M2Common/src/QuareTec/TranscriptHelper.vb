@@ -215,7 +215,7 @@ Public Class TranscriptHelper
         Dim iStart As Decimal = _
             (From l In oLines Where l.TimeInSeconds <= oLine.TimeInSeconds AndAlso _
                                   l.Type = TranscriptLineType.Pause _
-             Select CDec(l.CalcPauseDuration(oLines, True).TotalSeconds) - iSecondsPerPauseToKeep).Sum
+             Select Math.Max(0D, CDec(l.CalcPauseDuration(oLines, True).TotalSeconds) - iSecondsPerPauseToKeep)).Sum
 
         ' allow the decrement to go to a max of 0
         Dim decrement As Decimal = Math.Max(0, oLine.TimeInSeconds - iStart)
