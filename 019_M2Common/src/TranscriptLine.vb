@@ -104,7 +104,7 @@ Public Class TranscriptLine
 			End If
 
 			' Get delimited text
-			Dim sTokens() As String = oRow("Text").ToString().Split("~")
+			Dim sTokens() As String = oRow("Text").ToString().Split(New Char() {"~"c}, 2)
 			If sTokens.Length > 1 Then
 				Data = sTokens(1)
 			End If
@@ -138,7 +138,7 @@ Public Class TranscriptLine
 					Type = TranscriptLineType.Pause
 			End Select
 
-			Dim sTokens() As String = oRow("Text").ToString().Split("~")
+			Dim sTokens() As String = oRow("Text").ToString().Split(New Char() {"~"c}, 2)
 			If sTokens.Length > 0 Then
 				Try
 					' A failed parse leaves UTCTime at its default. RoundtripKind keeps the
