@@ -216,7 +216,7 @@ Public Module WorkflowExtensions
         '--- Check attachment reviews
         Dim aryArReview() As AttachmentReviewRow = oRes.DS.AttachmentReview.Select(Util.SQLIn(oRes.DS.Attachment, "ResolutionID=" & iResolutionID) &
                             " AND AttachmentReviewStatusID < " & CByte(AttachmentReviewStatus.Final) &
-                            " AND (UserID IN (" & Main.Master.CurrentUserCSV & ") OR DepartmentID IN (" & Main.Master.CurrentUserApprovingDepartmentsCSV & "))")
+                            " AND (UserID IN (" & sUserCSV & ") OR DepartmentID IN (" & sDeptCSV & "))")
         If DirectCast(aryArReview, Array).Length > 0 Then
             Return WorkflowExtensions.ResolutionApprovalGroup.Now
         End If
@@ -289,10 +289,10 @@ Public Module WorkflowExtensions
                     If iResolutionCurrentStageNum = 1 OrElse oStages.Count <= 2 Then
                         Return oStages.FirstOrDefault(Function(o) o.SpecialType = WorkItemSpecialType.Submitter)
                     Else
-                        Return oStages.FirstOrDefault()
+                        Return oStages.FirstOrDefault(Function(o) o.SpecialType = WorkItemSpecialType.Normal)
                     End If
                 Case DefaultRejectTo.PriorStage
-                    Dim iPrevStageWorkItemID As Long = Util.FindLong(oWorkItem.DS.ResolutionApproval, "ResolutionApprovalID", "StageNum < " & iResolutionCurrentStageNum, "StageNum DESC", 0)
+                    Dim iPrevStageWorkItemID As Long = Util.FindLong(oWorkItem.DS.ResolutionApproval, "ResolutionApprovalID", "ResolutionID=" & oWorkItem.ResolutionID & " AND StageNum < " & iResolutionCurrentStageNum, "StageNum DESC", 0)
                     ' A 0 result means no lower stage exists, so the rejection goes back to the
                     ' submitter.
                     If iPrevStageWorkItemID = 0 Then Return oStages.FirstOrDefault(Function(o) o.SpecialType = WorkItemSpecialType.Submitter)
@@ -308,8 +308,7 @@ Public Module WorkflowExtensions
     Private Function GetApprovalToStagesEx(ByVal oWorkItem As DB_1_0.ResolutionApprovalRow,
                         ByVal iAction As ResolutionApprovalStatus,
                         Optional fResetApprovals As Boolean = False) As DB_1_0.ResolutionApprovalRow()
-        ' Only Rejected and Completed produce a list. Any other action returns Nothing, and
-        ' GetApprovalToStages would then call Select on Nothing.
+        ' Only Rejected and Completed produce a list. Any other action returns an empty array.
         Select Case iAction
             Case ResolutionApprovalStatus.Rejected
                 ' With a reset, only stages after the highest completed package approval can be
@@ -326,7 +325,7 @@ Public Module WorkflowExtensions
                 ' caller then turns it into a Finished entry through the row constructor.
                 Return {NextUncompletedStages(oWorkItem).FirstOrDefault}
         End Select
-        Return Nothing
+        Return New DB_1_0.ResolutionApprovalRow() {}
     End Function
     <System.Runtime.CompilerServices.Extension>
     Public Function NextUncompletedStages(ByVal oApproval As ResolutionApprovalRow) As IEnumerable(Of ResolutionApprovalRow)
