@@ -32,7 +32,7 @@ Public Module ADUtil
                                           ByVal sProperty As String) As String()
 
     If Not oResult.Properties.Contains(sProperty) Then
-      Dim sRet(0) As String
+      Dim sRet(-1) As String
       Return sRet
     End If
 
@@ -147,7 +147,7 @@ Public Module ADUtil
     Dim baData() As Byte = System.Text.Encoding.ASCII.GetBytes(Data)
     Dim baHash() As Byte = oMD5.ComputeHash(baData)
 
-    Return System.Text.Encoding.ASCII.GetString(baHash)
+    Return Convert.ToBase64String(baHash)
 
   End Function
 
