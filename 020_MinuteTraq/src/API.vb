@@ -27,7 +27,7 @@ Module API
     Public Const WS_EX_TOOLWINDOW As Integer = &H80
 
     Private Declare Function PlaySound Lib "WinMM.dll" _
-    Alias "PlaySoundA" (ByVal lpszName As String, ByVal hModule As Long, ByVal dwFlags As Long) As Long
+    Alias "PlaySoundA" (ByVal lpszName As String, ByVal hModule As IntPtr, ByVal dwFlags As Integer) As Integer
     Private Const SND_SYNC As Integer = &H0
     Private Const SND_ASYNC As Integer = &H1
     Private Const SND_NODEFAULT As Integer = &H2
@@ -58,8 +58,8 @@ Module API
       ByVal lpFileSystemNameBuffer As StringBuilder,
       ByVal nFileSystemNameSize As Int32) As Int32
 
-    Public Declare Function OpenIcon Lib "user32" (ByVal hwnd As Long) As Long
-    Public Declare Function SetForegroundWindow Lib "user32" (ByVal hwnd As Long) As Long
+    Public Declare Function OpenIcon Lib "user32" (ByVal hwnd As IntPtr) As Integer
+    Public Declare Function SetForegroundWindow Lib "user32" (ByVal hwnd As IntPtr) As Integer
 
     ''' <summary>
     ''' Returns immediately because the sound plays asynchronously. Any failure ends in a beep or is
@@ -70,11 +70,11 @@ Module API
             If SystemSound Then
                 ' strFile is a sound alias here. SND_NODEFAULT stops the default sound from
                 ' playing when the alias is unknown, so a failure gives a beep instead.
-                If PlaySound(strFile, 0, SND_ALIAS Or SND_NODEFAULT Or SND_ASYNC) = 0 Then Beep()
+                If PlaySound(strFile, IntPtr.Zero, SND_ALIAS Or SND_NODEFAULT Or SND_ASYNC) = 0 Then Beep()
             Else
                 ' strFile is taken relative to the application startup folder, not the current
                 ' directory.
-                If PlaySound(System.Windows.Forms.Application.StartupPath & "\" & strFile, 0, SND_FILENAME Or SND_ASYNC) = 0 Then Beep()
+                If PlaySound(System.Windows.Forms.Application.StartupPath & "\" & strFile, IntPtr.Zero, SND_FILENAME Or SND_ASYNC) = 0 Then Beep()
             End If
         Catch ex As System.Exception
         End Try
@@ -86,8 +86,8 @@ Module API
     ''' </summary>
     Public Function RestoreWindow(ByVal hwnd As Long) As Boolean
         On Error Resume Next
-        If OpenIcon(hwnd) = 0 Then Return False
-        If SetForegroundWindow(hwnd) = 0 Then Return False
+        If OpenIcon(New IntPtr(hwnd)) = 0 Then Return False
+        If SetForegroundWindow(New IntPtr(hwnd)) = 0 Then Return False
         Return True
     End Function
 End Module
