@@ -87,6 +87,8 @@ Public Class MinutesItemWrapper : Implements MinuteTraqMisc.IOutlineItem
                     mDataRow.SetResolutionIDNull()
                     mDataRow.SetAttachmentIDNull()
                     mDataRow.SetCommunicationIDNull()
+                    mDataRow.SetPublicHearingIDNull()
+                    mDataRow.SetAcceptMinutesIDNull()
                     ' The ID is narrowed to an Integer for the column.
                     mDataRow.SpeakerSignupID = M2Common.CommonUtil.CommonUtilMod.ToInt(Value.ID)
 
