@@ -108,6 +108,10 @@ Module AmyuniUtil
             Next
             oPDF.EndSave()
         Catch ex As System.Exception
+            If Not oDestinationFS Is Nothing Then
+                oDestinationFS.Close()
+                oDestinationFS = Nothing
+            End If
             If Not sDatabasePath Is Nothing AndAlso File.Exists(sDatabasePath) Then File.Delete(sDatabasePath)
             Throw ex
         Finally
