@@ -28,7 +28,7 @@ Public Class AwsS3TransferManager
     End Function
 
     Public Function UploadToAmazonS3(file As System.IO.FileInfo, uploadProgressAction As EventHandler(Of UploadProgressArgs)) As String
-        Return UploadToAmazonS3(file, file.Name, uploadProgressAction)
+        Return UploadToAmazonS3(file, System.IO.Path.GetFileNameWithoutExtension(file.Name), uploadProgressAction)
     End Function
 
     ''' <summary>
