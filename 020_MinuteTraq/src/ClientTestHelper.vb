@@ -16,8 +16,8 @@ Public Class ClientTestHelper
                 Do
                     Try
                         s = sr.ReadLine()
-                        ' The value is added before the loop condition is checked.
-                        lines.Add(s)
+                        ' A null value marks the end of the file and is not added.
+                        If s IsNot Nothing Then lines.Add(s)
                     Catch ex As Exception
                         s = Nothing
                         Console.WriteLine(ex.Message)
