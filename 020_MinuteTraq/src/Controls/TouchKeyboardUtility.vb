@@ -37,6 +37,7 @@ Namespace GarnoDor.Controls
             If IsTouchEnabled Then
                 Dim touchKeyProcess As Process
                 touchKeyProcess = Process.Start(TouchKeyPath)
+                If touchKeyProcess IsNot Nothing Then touchKeyProcess.Dispose()
             End If
         End Sub
 
