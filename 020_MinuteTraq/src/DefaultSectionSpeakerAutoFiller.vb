@@ -30,10 +30,14 @@ Class DefaultSectionSpeakerAutoFiller
         Try
             Dim speakers = mSpeakerHandler.SpeakerCollection
             If speakers IsNot Nothing AndAlso speakers.Any Then
-                ' Only the last speaker passes True, so sort orders across the whole tree are
-                ' recalculated once per batch. A null or empty collection does nothing.
+                ' Only the last speaker that can be filled passes True, so sort orders across the
+                ' whole tree are recalculated once per batch. A null or empty collection does nothing.
+                Dim lastFillable As Integer = -1
                 For a As Integer = 0 To speakers.Count - 1
-                    Dim setGlobalSort As Boolean = (a = speakers.Count - 1)
+                    If CanAutoFill(speakers(a)) Then lastFillable = a
+                Next
+                For a As Integer = 0 To speakers.Count - 1
+                    Dim setGlobalSort As Boolean = (a = lastFillable)
                     Fill(speakers(a), setGlobalSort)
                 Next
             End If
