@@ -100,7 +100,7 @@ Public Class DiagnosticScriptManager
                     Next
                 Case DiagnosticScriptCommand.StartEBKiosk
                     Dim oForm As New frmEBKiosk()
-                    frmEBKiosk.Show()
+                    oForm.Show()
                 Case DiagnosticScriptCommand.EBStats
                     Select Case sArgs(0)
                         ' Under Option Compare Text this match, and the "async" check below,
