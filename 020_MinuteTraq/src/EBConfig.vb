@@ -230,7 +230,7 @@ Public Class EBConfig
 	''' <remarks></remarks>
 	Public Function FormatRequestUrl(ByVal range As String) As String
 		' With no agency set, an empty string is returned rather than a URL.
-		If Me.Agency IsNot Nothing Then
+		If Not String.IsNullOrEmpty(Me.Agency) Then
 			' Replace is case-sensitive, so the placeholders must match "<agency>" and
 			' "<EBRange>" exactly.
 			Return (Me.RequestUrl.Replace("<agency>", Agency).Replace("<EBRange>", range))
