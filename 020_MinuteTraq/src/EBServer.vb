@@ -136,8 +136,7 @@ Partial Public Class EBServer
 			If mMeetingInfo Is Nothing Then
 				Return 0
 			Else
-				Static lClient As Integer = mMeetingInfo.MeetingID
-				Return lClient
+				Return mMeetingInfo.MeetingID
 			End If
 		End Get
 	End Property
@@ -750,7 +749,7 @@ Partial Public Class EBServer
 
 		Do
 			Thread.Sleep(SERVER_POLL_INTERVAL)
-		Loop While Not SendMessageToMinutesMakerClerk(oMessage, False)
+		Loop While EBServerRunningFlag AndAlso Not SendMessageToMinutesMakerClerk(oMessage, False)
 	End Sub
 
 	Private Overloads Sub SendMessageAll(Of T As IEBoardroomMessage)(ByVal messageType As EBMessageType, ByVal message As Mapping.ITransferable(Of T))
