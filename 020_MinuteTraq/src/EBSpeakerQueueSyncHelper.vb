@@ -43,18 +43,31 @@ Public Class EBSpeakerQueueSyncHelper
     ''' If a needed sync flag was set, sync the appropriate data stores
     ''' <remarks>This must be called only from the UI Thread</remarks>
     Public Sub SyncIfNeeded()
-        Select Case mNeededSyncSource
-            ' Tree and SpeakerList changes both rebuild the queue from the outline.
-            Case SyncSource.Tree
-                SyncQueueWithSpeakerSignups()
-            Case SyncSource.SpeakerList
-                SyncQueueWithSpeakerSignups()
-            Case SyncSource.SpeakerQueue
-                SyncTreeWithSpeakerQueue()
-        End Select
-        ' This is only reached when the sync returns normally. If it throws, the flag stays set
-        ' and the next call retries.
-        mNeededSyncSource = SyncSource.None
+        Dim source As SyncSource
+        SyncLock Me
+            source = mNeededSyncSource
+            mNeededSyncSource = SyncSource.None
+        End SyncLock
+        Try
+            Select Case source
+                ' Tree and SpeakerList changes both rebuild the queue from the outline.
+                Case SyncSource.Tree
+                    SyncQueueWithSpeakerSignups()
+                Case SyncSource.SpeakerList
+                    SyncQueueWithSpeakerSignups()
+                Case SyncSource.SpeakerQueue
+                    SyncTreeWithSpeakerQueue()
+            End Select
+        Catch
+            ' The flag is cleared before the sync runs. If it throws, the flag is set again
+            ' and the next call retries.
+            SyncLock Me
+                If mNeededSyncSource = SyncSource.None Then
+                    mNeededSyncSource = source
+                End If
+            End SyncLock
+            Throw
+        End Try
     End Sub
 
     ''' Set the data store that needs to be synced next time SyncIfNeeded is called
