@@ -210,7 +210,7 @@ Public Class EBServerInfo
             If Not M2Common.Util.Empty(msServerIP) AndAlso System.Net.IPAddress.TryParse(msServerIP, msIPAddr) Then
                 ' Only the address is taken from the announced IP; the port still comes from
                 ' the endpoint the announcement arrived on.
-                moIP = New IPEndPoint(msIPAddr.Address, oIP.Port)
+                moIP = New IPEndPoint(msIPAddr, oIP.Port)
             Else
                 moIP = oIP
             End If
@@ -225,17 +225,18 @@ Public Class EBServerInfo
 
     Public Sub UpdateIp(address As IPEndPoint)
         moIP = address
+        If msDescription Is Nothing Then Return
 
-        ' This uses the first "(" and the first ")" in the description. If they are missing or
+        ' This uses the last "(" and the last ")" in the description. If they are missing or
         ' out of order, only the endpoint changes and the text is left as it is.
-        Dim originalAddressIndex = msDescription.IndexOf("(")
-        Dim originalAddressEndIndex = msDescription.IndexOf(")")
+        Dim originalAddressIndex = msDescription.LastIndexOf("(")
+        Dim originalAddressEndIndex = msDescription.LastIndexOf(")")
         Dim bothBracketsExist = originalAddressIndex >= 0 And originalAddressEndIndex >= 0
         Dim isOpeningBracketBeforeClosingBracket = originalAddressEndIndex > originalAddressIndex
         If bothBracketsExist And isOpeningBracketBeforeClosingBracket Then
             Dim originalAddress As String = msDescription.Substring(originalAddressIndex, originalAddressEndIndex - originalAddressIndex + 1)
             Dim newAddress As String = "(" & address.ToString() & ")"
-            msDescription = msDescription.Replace(originalAddress, newAddress)
+            msDescription = msDescription.Substring(0, originalAddressIndex) & newAddress & msDescription.Substring(originalAddressIndex + originalAddress.Length)
         End If
     End Sub
 End Class
