@@ -94,7 +94,7 @@ Public Class EBoardRoomMeetingPresentationServiceCollection
         Next
 
         'remove servers no longer on network
-        For Each service In mServiceList
+        For Each service In mServiceList.ToList()
             ' A service whose server was not located this time is disposed, which stops its
             ' client. If it was the current one, the current service is cleared.
             If Not mServers.ContainsKey(service.CurrentServer) Then
@@ -102,6 +102,7 @@ Public Class EBoardRoomMeetingPresentationServiceCollection
                     mCurrentService = Nothing
                 End If
                 service.Dispose()
+                mServiceList.Remove(service)
             End If
         Next
 
@@ -121,7 +122,7 @@ Public Class EBoardRoomMeetingPresentationServiceCollection
             ' Locks on the service instance, so this check is serialized with any other code that
             ' locks the same service.
             SyncLock service
-                If Not service.IsOffline Then
+                If service.IsOffline Then
                     service.CheckAutoStart()
                 End If
             End SyncLock
