@@ -485,7 +485,10 @@ Public Class EBClient
                            MinutesCurrentItems(i) = statusResponseMessage.CurrentItems(i)
                        End If
                    Else
-                       MinutesCurrentItems(i) = statusResponseMessage.CurrentItems(i)
+                       Dim items As Int64() = MinutesCurrentItems
+                       ReDim Preserve items(i)
+                       items(i) = statusResponseMessage.CurrentItems(i)
+                       mCurrentItems.Items = items
                    End If
                Next
            End If
@@ -761,8 +764,10 @@ Public Class EBClient
        End Function
 
        Public Function GetFileResource(ResourcePath As String) As EBFileResource
-           SyncLock mFileResources
-               Return If(Not mFileResources.ContainsKey(ResourcePath), Nothing, mFileResources(ResourcePath))
+           Dim resources As FileResourceList = mFileResources
+           If resources Is Nothing Then Return Nothing
+           SyncLock resources
+               Return If(Not resources.ContainsKey(ResourcePath), Nothing, resources(ResourcePath))
            End SyncLock
        End Function
 
@@ -1071,10 +1076,10 @@ Public Class EBClient
                    End If
                ElseIf currentClientVersion.CompareTo(serverVersion) < 0 AndAlso serverVersion.CompareTo(availableVersion) <> 0 Then 'if client version is less than server version, and the server version is different than the available version, assume that the user has not installed the latest version, recommend they install the latest version
                    message2 &= " It is highly recommended that you update to version " & serverVersion.ToString & " as soon as possible."
-                   MsgBox(message2, MsgBoxStyle.Critical Or MsgBoxStyle.Question Or MsgBoxStyle.SystemModal, "Software Version Conflicts")
+                   Threading.ThreadPool.QueueUserWorkItem(Sub(state) MsgBox(message2, MsgBoxStyle.Critical Or MsgBoxStyle.Question Or MsgBoxStyle.SystemModal, "Software Version Conflicts"))
                ElseIf currentClientVersion.CompareTo(serverVersion) > 0 Then 'if client version is greater than server version, recommend the presenter and attendee install the latest version
                    message2 &= " It is highly recommended that the presenter update to version " & currentClientVersion.ToString & " as soon as possible."
-                   MsgBox(message2, MsgBoxStyle.Critical Or MsgBoxStyle.Question Or MsgBoxStyle.SystemModal, "Software Version Conflicts")
+                   Threading.ThreadPool.QueueUserWorkItem(Sub(state) MsgBox(message2, MsgBoxStyle.Critical Or MsgBoxStyle.Question Or MsgBoxStyle.SystemModal, "Software Version Conflicts"))
                End If
            End If
 
