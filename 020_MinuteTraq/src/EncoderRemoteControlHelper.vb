@@ -346,7 +346,7 @@ Partial Public Class EncoderRemoteControlHelper
     Public ReadOnly Property RecentEncoderErrors() As IEnumerable(Of EncoderErrorView) Implements IEncoderRemoteControl.RecentEncoderErrors
         Get
             SyncLock mRecentErrors
-                Return mRecentErrors
+                Return mRecentErrors.ToArray()
             End SyncLock
         End Get
     End Property
@@ -433,7 +433,9 @@ Partial Public Class EncoderRemoteControlHelper
     End Function
 
     Public Function GetEncoder(ByVal ID As Integer) As EncoderSummaryView Implements IEncoderRemoteControl.GetEncoder
-        Return mEncoders.FirstOrDefault(Function(m) m.ID = ID)
+        SyncLock mEncoders
+            Return mEncoders.FirstOrDefault(Function(m) m.ID = ID)
+        End SyncLock
     End Function
 
     Public Function GetMeetingMedia(ByVal MeetingID As Integer) As MediaRecordingView Implements IEncoderRemoteControl.GetMeetingMedia
