@@ -550,9 +550,9 @@ Friend Class EncoderRemoteControlUI
 
         If Not Visible Then Exit Sub
         Dim media As MediaRecordingView = Main.App.EncoderRemoteControl.Media
-        ' sLastRecord holds the ID the viewer was last opened for. When media is Nothing, this
-        ' check does not stop the method.
-        If media IsNot Nothing AndAlso media.ID = sLastRecord Then Exit Sub 'state change has not happened, no need for work.
+        ' sLastRecord holds the ID the viewer was last opened for, or -1 when a 24x7 channel was
+        ' opened with no media.
+        If (media IsNot Nothing AndAlso media.ID = sLastRecord) OrElse (media Is Nothing AndAlso sLastRecord = -1) Then Exit Sub 'state change has not happened, no need for work.
 
         'from here, the media may have been changed.
 
@@ -569,7 +569,7 @@ Friend Class EncoderRemoteControlUI
         ' A 24x7 channel is tried first. The DVR media is opened directly only when that
         ' attempt returns False.
         If OpenMediaViewerForLiveOrDVRMeeting(True) Then
-            If media IsNot Nothing Then sLastRecord = media.ID
+            If media IsNot Nothing Then sLastRecord = media.ID Else sLastRecord = -1
         Else
             If EncoderRemoteControlHelper.IsMediaViewable(media) Then
                 sLastRecord = media.ID
@@ -748,6 +748,8 @@ Friend Class EncoderRemoteControlUI
         Dim item As ToolStripItem = TryCast(sender, ToolStripItem)
         If item Is Nothing OrElse item.Tag Is Nothing Then Exit Sub
 
+        Dim channel As Live24x7ChannelSummary = TryCast(item.Tag, Live24x7ChannelSummary)
+        If channel IsNot Nothing Then SwitchMediaViewer(channel)
         Dim media As MediaListView = TryCast(item.Tag, MediaListView)
         If media IsNot Nothing Then SwitchMediaViewer(media)
     End Sub
