@@ -29,7 +29,7 @@ Public Class FootPedal
     End Property
 
     ''' <summary>
-    ''' -1 means no pedal is connected; otherwise an index into devices, and only 0 is ever set.
+    ''' -1 means no pedal is connected; otherwise an index into devices.
     ''' </summary>
     Dim selecteddevice As Integer
 
@@ -98,20 +98,27 @@ Public Class FootPedal
     End Sub
 
     ''' <summary>
-    ''' Registers callbacks on the first enumerated device only; returns False when none was found
+    ''' Registers callbacks on the first enumerated pedal only; returns False when none was found
     ''' or registration throws.
     ''' </summary>
     Private Function SetFootPedalCallBack() As Boolean
+        Dim dev As Integer = -1
         Try
             If Util.Empty(devices) Then Return False
-            devices(0).SetDataCallback(Me, DataCallbackFilterType.callbackAllDataReports)
-            devices(0).SetErrorCallback(Me)
+            dev = Array.FindIndex(devices, Function(d As PIEDevice) IsFootPedal(d))
+            If dev = -1 Then Return False
+            devices(dev).SetDataCallback(Me, DataCallbackFilterType.callbackAllDataReports)
+            devices(dev).SetErrorCallback(Me)
         Catch exp As Exception
             Return False
         End Try
 
-        selecteddevice = 0
+        selecteddevice = dev
         Return True
+    End Function
+
+    Private Function IsFootPedal(ByVal d As PIEDevice) As Boolean
+        Return d.HidUsagePage = 12 AndAlso (d.Pid > 250 And d.Pid < 256)
     End Function
 
     Private Sub EnumerateFootPedalDevices()
@@ -138,7 +145,11 @@ Public Class FootPedal
     End Sub
 
     Public Sub Disconnect()
-        ' Closes only the first device; does nothing when none was enumerated.
-        If Util.Empty(devices) = False Then devices(0).CloseInterface()
+        ' Closes each device set up during enumeration; does nothing when none was enumerated.
+        If Util.Empty(devices) = False Then
+            For Each d As PIEDevice In devices
+                If IsFootPedal(d) Then d.CloseInterface()
+            Next
+        End If
     End Sub
 End Class
