@@ -199,7 +199,7 @@ Friend Class FormalNumberingHelper
         If moAgenda IsNot Nothing Then
             For Each oItem As M2Common.DB_1_0.AgendaItemRow In _
                 dsMain.AgendaItem.Select("AgendaID=" & moAgenda.AgendaID &
-                                         " AND MinutesItemTypeID=" & M2Common.MinutesItemType.Resolution)
+                                         " AND MinutesItemTypeID=" & M2Common.MinutesItemType.Resolution & " AND ResolutionID is not null")
                 Dim oRes As M2Common.DB_1_0.ResolutionRow = dsMain.Resolution.FindByResolutionID(oItem.ResolutionID)
                 If oRes IsNot Nothing Then
                     If oRes.LegiFileTypeID = LegiFileTypeID Then
@@ -215,7 +215,7 @@ Friend Class FormalNumberingHelper
                 End If
             Next
         ElseIf moMinutes IsNot Nothing Then
-            For Each oItem As M2Common.DB_1_0.MinutesItemRow In dsMain.MinutesItem.Select("MinutesID=" & moMinutes.MinutesID & " AND MinutesItemTypeID=" & M2Common.MinutesItemType.Resolution)
+            For Each oItem As M2Common.DB_1_0.MinutesItemRow In dsMain.MinutesItem.Select("MinutesID=" & moMinutes.MinutesID & " AND MinutesItemTypeID=" & M2Common.MinutesItemType.Resolution & " AND ResolutionID is not null")
                 Dim oRes As M2Common.DB_1_0.ResolutionRow = dsMain.Resolution.FindByResolutionID(oItem.ResolutionID)
                 If oRes IsNot Nothing Then
                     If oRes.LegiFileTypeID = LegiFileTypeID Then
@@ -267,10 +267,10 @@ Friend Class FormalNumberingHelper
         If dsMain.AgendaItem.Select("ResolutionID=" & oResolution.ResolutionID, "", DataViewRowState.Added).Length > 0 Then iCount += 1
         If dsMain.MinutesItem.Select("ResolutionID=" & oResolution.ResolutionID, "", DataViewRowState.Added).Length > 0 Then iCount += 1
 
-        ' Any count of one or more returns True. The exception is a row that still has an original
+        ' Any count of two or more returns True. The exception is a row that still has an original
         ' version whose number was null, meaning the number was set after the row's changes were
         ' last accepted.
-        If iCount <= 0 Then Return False Else If _
+        If iCount <= 1 Then Return False Else If _
         oResolution.HasVersion(DataRowVersion.Original) AndAlso TypeOf (oResolution("ResolutionNum", DataRowVersion.Original)) Is DBNull Then Return False Else Return True
     End Function
 
@@ -496,10 +496,11 @@ Friend Class FormalNumberingHelper
             ' which is also what Cancel returns, leaves the file as it is.
             Dim strNewNum As String = InputBox(strPrompt, "Enter New " & Main.Data.Cache.Util.GetLegiFileTypeName(oResolution.LegiFileTypeID, "Legislative File") & " #", CStr(oSuggestedNumber.Number))
 
+            Dim iNewNum As Long
             If strNewNum Is Nothing OrElse strNewNum.Length = 0 Then
                 Exit Sub
-            ElseIf IsNumeric(strNewNum) Then
-                oSuggestedNumber.Number = Convert.ToInt64(strNewNum)
+            ElseIf Long.TryParse(strNewNum, iNewNum) Then
+                oSuggestedNumber.Number = iNewNum
                 ' Entering the same value again is skipped, so no events fire for an unchanged
                 ' number.
                 If oResolution.IsResolutionNumNull OrElse oSuggestedNumber.Value <> oResolution.ResolutionNum Then
@@ -567,7 +568,7 @@ Friend Class FormalNumberingHelper
     End Sub
 
     Private Sub AssignToAll(frmOptions As frmNumberResolutions, oItem As M2Common.DB_1_0.AgendaItemRow)
-        If oItem.MinutesItemTypeID = M2Common.MinutesItemType.Resolution Then
+        If oItem.MinutesItemTypeID = M2Common.MinutesItemType.Resolution AndAlso Not oItem.IsResolutionIDNull Then
             Dim oResolution As M2Common.DB_1_0.ResolutionRow = dsMain.Resolution.FindByResolutionID(oItem.ResolutionID)
             If frmOptions.ShouldNumber(oResolution) Then
                 If CanNumberResolutionWithDSChecks(oResolution, True, False, Nothing) Then
@@ -584,7 +585,7 @@ Friend Class FormalNumberingHelper
         Next
     End Sub
     Private Sub AssignToAll(frmOptions As frmNumberResolutions, oItem As M2Common.DB_1_0.MinutesItemRow)
-        If oItem.MinutesItemTypeID = M2Common.MinutesItemType.Resolution Then
+        If oItem.MinutesItemTypeID = M2Common.MinutesItemType.Resolution AndAlso Not oItem.IsResolutionIDNull Then
             Dim oResolution As M2Common.DB_1_0.ResolutionRow = dsMain.Resolution.FindByResolutionID(oItem.ResolutionID)
             If frmOptions.ShouldNumber(oResolution) Then
                 If CanNumberResolutionWithDSChecks(oResolution, True, False, oItem) Then
