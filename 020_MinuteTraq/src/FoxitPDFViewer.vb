@@ -35,6 +35,7 @@ Public Class FoxitPDFViewer
         Catch ex As Exception
             ExUtil.ExLog("Error closing file before opening " & ex.Message)
         End Try
+        mReady = False
 
         Dim i As Integer = 1
         Dim fileName As String
