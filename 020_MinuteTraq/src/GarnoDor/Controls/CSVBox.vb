@@ -171,7 +171,7 @@ Namespace GarnoDor.Controls
           End If
         Next
 
-        If lsCSV.Length > 0 Then lsCSV = lsCSV.Substring(1)
+        If lsCSV.Length > 0 Then lsCSV = lsCSV.Substring(DefaultDelimiter.Length)
 
         Return lsCSV
       End Get
@@ -364,8 +364,11 @@ Namespace GarnoDor.Controls
       mfRefreshingChecks = True
       For i As Integer = 0 To moCheckedList.Items.Count - 1
         Dim lsItem As String = CStr(moCheckedList.Items(i))
-        ' An entry is checked when a parsed item with exactly this text exists.
-        Dim lfChecked As Boolean = (moItems(lsItem) IsNot Nothing)
+        ' An entry is checked when a parsed item with this text, compared ignoring case, exists.
+        Dim lfChecked As Boolean = False
+        For Each lsKey As String In moItems.Keys
+          If lsKey = lsItem Then lfChecked = True
+        Next
         If moCheckedList.GetItemChecked(i) <> lfChecked Then
           moCheckedList.SetItemChecked(i, lfChecked)
         End If
