@@ -180,7 +180,7 @@ Public Class ComboBox
         Set(ByVal value As Object)
             If value Is Nothing OrElse value Is DBNull.Value Then
                 SelectedRow = Nothing
-            ElseIf IsNumeric(value) Then
+            ElseIf IsNumeric(value) AndAlso CStr(CLng(value)) = CStr(value) Then
                 Me.Value = CLng(value)
             Else
                 Me.Value = value
