@@ -278,7 +278,7 @@ Namespace GarnoDor.Controls
                 ' Without a space, an a, p or colon after the first character marks a time, and a
                 ' slash marks a date. Otherwise DateFormat decides: a format holding neither M nor
                 ' d treats the entry as a time.
-                If sDate.IndexOf("a") > 0 OrElse sDate.IndexOf("p") > 0 OrElse sDate.IndexOf(":") > 0 Then
+                If sDate.IndexOf("a", StringComparison.OrdinalIgnoreCase) > 0 OrElse sDate.IndexOf("p", StringComparison.OrdinalIgnoreCase) > 0 OrElse sDate.IndexOf(":") > 0 Then
                     idx = -1
                 ElseIf sDate.IndexOf("/") > 0 Then
                     idx = sDate.Length
@@ -309,7 +309,7 @@ Namespace GarnoDor.Controls
                 ' With only a time typed, the stored date is kept. If there is none, the joined
                 ' string has no date part and Date.Parse supplies the current date.
                 If Me.ValueDateTime.Date.Ticks > 0 Then
-                    sDate = Me.ValueDateTime.Date.ToString("M/d/yyyy")
+                    sDate = Me.ValueDateTime.Date.ToString("yyyy-MM-dd", Globalization.CultureInfo.InvariantCulture)
                 Else
                     sDate = String.Empty
                 End If
