@@ -98,7 +98,7 @@ Namespace GarnoDor.Controls
 
         End Property
 
-        <System.ComponentModel.Description("Sound that is played when and error is detected."), System.ComponentModel.Category("Behavior"), System.ComponentModel.DefaultValue(ApplicationSound.SystemErrorInvisible)>
+        <System.ComponentModel.Description("Sound that is played when and error is detected."), System.ComponentModel.Category("Behavior"), System.ComponentModel.DefaultValue(ApplicationSound.SystemError)>
         Public Property ErrorSound() As ApplicationSound
             Get
                 Return miErrorSound
