@@ -1604,7 +1604,7 @@ Partial Public Class FragmentEditor
         ' A run holding a second '#' is cut before that '#', keeping only the first index.
         i = oMatch.Value.IndexOf("#", i + 1)
         If i > -1 Then
-            Return oMatch.Value.Substring(0, i) + "\v"
+            Return oMatch.Value.Substring(0, i) + "\v0"
         End If
 
         ' A hidden run whose preceding RTF, ignoring whitespace, does not end in ">>" no longer
