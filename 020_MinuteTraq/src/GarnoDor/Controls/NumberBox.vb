@@ -340,6 +340,12 @@ Namespace GarnoDor.Controls
 
 		Protected Overrides Sub OnValidating(ByVal e As CancelEventArgs)
 			Dim msText As String = PrepNumberString()
+			Dim miHex As Integer
+
+			' In hex format the shown text is read back as hex, so "10" becomes 16.
+			If msNumberFormat.Chars(0) = "X"c AndAlso Integer.TryParse(msText, Globalization.NumberStyles.HexNumber, Globalization.CultureInfo.CurrentCulture, miHex) Then
+				msText = miHex.ToString()
+			End If
 
 			If msText.Length <> 0 Then
 				' Cancelling keeps focus in the box and skips the base Validating, leaving Value
