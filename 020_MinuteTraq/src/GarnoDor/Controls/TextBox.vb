@@ -214,6 +214,7 @@ Namespace GarnoDor.Controls
             End Get
             Set(ByVal Value As CharacterCasing)
                 miCharacterCasing = Value
+                OnCharacterCasingChanged()
             End Set
         End Property
 
