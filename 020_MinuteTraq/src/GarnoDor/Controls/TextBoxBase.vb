@@ -72,7 +72,7 @@ Namespace GarnoDor.Controls
 					' control.
 					Dim foForm As Windows.Forms.Form = FindForm()
 					' Text set from code while another control has focus leaves focus where it is.
-					If foForm.ActiveControl Is Me Then
+					If foForm IsNot Nothing AndAlso foForm.ActiveControl Is Me Then
 						' Forward through tab stops, into nested containers, wrapping past the
 						' last control.
 						foForm.SelectNextControl(Me, True, True, True, True)
@@ -176,6 +176,7 @@ Namespace GarnoDor.Controls
 
 
 		Private moErrorProvider As Windows.Forms.ErrorProvider
+		Private moOwnedErrorProvider As Windows.Forms.ErrorProvider
 		<ComponentModel.Description("The Error Provider used during the Required Field and Control related validation during the Validate event or ReValidate method."), _
 		 ComponentModel.Browsable(False), _
 		 ComponentModel.Bindable(False)> _
@@ -189,7 +190,10 @@ Namespace GarnoDor.Controls
 				End If
 
 				If moErrorProvider Is Nothing Then
-					moErrorProvider = New System.Windows.Forms.ErrorProvider
+					If moOwnedErrorProvider Is Nothing Then
+						moOwnedErrorProvider = New System.Windows.Forms.ErrorProvider
+					End If
+					moErrorProvider = moOwnedErrorProvider
 				End If
 
 				Return moErrorProvider
@@ -198,6 +202,14 @@ Namespace GarnoDor.Controls
 				moErrorProvider = Value
 			End Set
 		End Property
+
+		Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+			If disposing AndAlso moOwnedErrorProvider IsNot Nothing Then
+				moOwnedErrorProvider.Dispose()
+				moOwnedErrorProvider = Nothing
+			End If
+			MyBase.Dispose(disposing)
+		End Sub
 
 		Public Function ReValidate() As Boolean Implements FormValidator.ReValidate
 			Return ReValidate(FormValidationStage.ControlRefresh)
