@@ -109,9 +109,10 @@ Public Module GeneratorUtil
             Dim m2DB = Main.Data.MiniPacketGet_FromIDList(sList, IncludeAttachments)
 
             'Fill PDFPrint Task List
+            Dim DeniedAttachmentList As SecurityAuditEntry() = New SecurityAuditEntry() {}
             If IncludeAttachments Then
                 ' Hidden attachments are found first so they are never queued for conversion.
-                Dim DeniedAttachmentList As SecurityAuditEntry() = WarnUserAboutDeniedAttachmentsInMiniPacket(m2DB)
+                DeniedAttachmentList = WarnUserAboutDeniedAttachmentsInMiniPacket(m2DB)
 
                 'Add all attachments in this list to the pending tasks list.
                 Dim sAttachmentList As String = Util.CSV(Main.Data.Cache.Attachment, "AttachmentID", Util.SQLIn("ResolutionID", sList, False, False) & " AND IncludeAgendaID = " & CStr(CByte(30)) & " AND FileFormat Is Not Null")
@@ -181,6 +182,9 @@ Public Module GeneratorUtil
                 Dim oOutline As ceTe.BelleTor.Outline = BelleTorUtil.AddBookmark(moMergeDoc, Nothing, Main.Data.Cache.Util.GetResolutionNumShortTitle(moRes, True), lPage, Nothing)
                 If IncludeAttachments Then
                     For Each oatt As DB_1_0.AttachmentRow In Main.Data.Cache.Attachment.Select("ResolutionID=" & moRes.ResolutionID & " AND IncludeAgendaID = " & CStr(CByte(30)) & " AND FileFormat Is Not Null", "Sort, Title")
+                        If DeniedAttachmentList.Any(Function(x) x.ID = oatt.AttachmentID) Then
+                            Continue For
+                        End If
                         sFilePath = Main.Data.GetWorkFilePath(DataFileType.MiniPacket, oatt.AttachmentID, "pdf")
 
                         If CanAppendPDFToMergeDocument(sFilePath) <> PDFAppendResult.Success Then
