@@ -327,6 +327,7 @@ Public Class Impersonator
                               moDupTokenHandle) Then
             ' Closes the first token before throwing; the duplicate handle stays zero.
             CloseHandle(moTokenHandle)
+            moTokenHandle = IntPtr.Zero
             Throw New System.Exception("Unable to duplicate Security Impersonation token.")
         End If
 
