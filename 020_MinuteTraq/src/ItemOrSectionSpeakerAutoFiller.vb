@@ -155,7 +155,7 @@ Friend Class ItemOrSectionSpeakerAutoFiller
         Return WasSpeakerFilled(speaker)
     End Function
     Private Function isp_WasItemFilled1(ByVal speaker As SpeakerSignupModels.SpeakerSignupItemOutlineView) As Boolean Implements ISpeakerAutofiller.WasItemFilled
-        Return speaker.AutofillMinutes.GetValueOrDefault()
+        Return If(mForm.TableType = Enums.M2Table.Agenda, speaker.AutofillAgenda, speaker.AutofillMinutes).GetValueOrDefault()
     End Function
     ''' <summary>
     ''' Determines if the Autofill Agenda or Minutes flag has not yet been selected
