@@ -70,13 +70,13 @@ Namespace Global.MinuteTraq
                             logger.Debug("FindServers IP = " + oIPEndPoint.ToString)
                             ' Checked before each endpoint so that no new request is queued after
                             ' Stop.
-                            If Not (mRunning) OrElse mStopPending Then Exit Sub
+                            If Not (mRunning) OrElse mStopPending Then Exit While
                             ThreadPool.QueueUserWorkItem(AddressOf RequestServerInfo, oIPEndPoint)
                         Next
                     Else
                         logger.Debug("FindServers - no endpoints")
                     End If
-                    If Not (mRunning) OrElse mStopPending Then Exit Sub
+                    If Not (mRunning) OrElse mStopPending Then Exit While
                 Catch e As Exception
                     logger.Error("FindServers Error = " + e.ToString)
                     ExUtil.ExLog(e, MTErrorLevel.Error, True)
