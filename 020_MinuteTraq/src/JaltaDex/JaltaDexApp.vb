@@ -482,6 +482,7 @@ Partial Public Class MinuteTraqApp
     Public Sub OpenUploadTranscript(ByVal iMediaID As Integer)
         Dim transcriptform As New frmTranscriptUpload(Main.Data.Cache.Media.FindByMediaID(iMediaID))
         transcriptform.ShowDialog()
+        transcriptform.Dispose()
     End Sub
 
     ''' <summary>
