@@ -32,7 +32,7 @@ namespace Tallerio.Components.CommunicationWrapper
         {
             if (m_eventQueueManager != null)
             {
-                m_eventQueueManager.Stop();
+                m_eventQueueManager.Dispose();
             }
             m_eventQueueManager = null;
         }
