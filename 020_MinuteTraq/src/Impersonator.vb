@@ -347,6 +347,7 @@ Public Class Impersonator
             moImpContext.Undo()
         End If
         moImpContext = Nothing
+        If moWinIdentity IsNot Nothing Then moWinIdentity.Dispose()
         moWinIdentity = Nothing
         If moDupTokenHandle <> IntPtr.Zero Then CloseHandle(moDupTokenHandle)
         moDupTokenHandle = Nothing
