@@ -106,6 +106,34 @@ namespace TallerioPlatformClient.Tests
             CollectionAssert.AreEqual(bytes, File.ReadAllBytes(dest));
         }
 
+        // A thread with a synchronization context (a UI thread) is busy inside the call, so what is
+        // posted to it does not run until the call returns.
+        private class BusyThreadContext : System.Threading.SynchronizationContext
+        {
+            public override void Post(System.Threading.SendOrPostCallback d, object state) { }
+        }
+
+        [Test]
+        public void DownloadClipByID_ReturnsOnAThreadWithASynchronizationContext()
+        {
+            int folderID = _client.CreateFolder("Council", null);
+            var video = new FileInfo(Path.Combine(_tempDir, "meeting.mp4"));
+            File.WriteAllBytes(video.FullName, new byte[1024]);
+            int clipID = _client.CreateClipFromVideoFile(video, folderID, DateTime.Today, "Council", "event-uid-5");
+            var dest = Path.Combine(_tempDir, "clip.mp4");
+            bool downloaded = false;
+            var thread = new System.Threading.Thread(() =>
+            {
+                System.Threading.SynchronizationContext.SetSynchronizationContext(new BusyThreadContext());
+                downloaded = _client.DownloadClipByID(clipID, dest);
+            }) { IsBackground = true };
+
+            thread.Start();
+
+            Assert.IsTrue(thread.Join(TimeSpan.FromSeconds(30)), "DownloadClipByID did not return");
+            Assert.IsTrue(downloaded);
+        }
+
         // The caption service of a platform host that is the stand-in MinuteTraq server (MINUTETRAQ_SERVER,
         // else localhost:8002: Mono matches the https certificate by the name localhost, not by the address),
         // over https as the program's config binds it.
