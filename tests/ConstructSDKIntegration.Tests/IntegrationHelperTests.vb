@@ -157,4 +157,25 @@ Public Class IntegrationHelperTests
         StringAssert.Contains("invalid_grant", oError.Message)
     End Sub
 
+    <Test>
+    Public Sub SearchTermsWithTwoSpacesInARowStillFilter()
+        Assert.IsEmpty(moHelper.GetRecordsForImport(#1/1/2015#, #12/31/2015#, "porch  patio", True))
+    End Sub
+
+    <Test, Timeout(60000)>
+    Public Sub ExtraFieldsOfADateWithOffsetAreItsOwnValues()
+        Dim oFields = RecordExtraFieldsToDictionary.Convert(New With {.opened = New DateTimeOffset(2015, 4, 22, 9, 30, 0, TimeSpan.Zero)})
+
+        Assert.AreEqual("2015", oFields("opened.Year"))
+        Assert.AreEqual("0", oFields("opened.Offset.Hours"))
+    End Sub
+
+    <Test>
+    Public Sub ExtraFieldsKeepTheListAfterAnEmptyElement()
+        Dim oRecord As New Accela.Web.SDK.Models.Record With {.addresses = New List(Of Accela.Web.SDK.Models.Address) From {
+            Nothing, New Accela.Web.SDK.Models.Address With {.city = "Springfield"}}}
+
+        Assert.AreEqual("Springfield", RecordExtraFieldsToDictionary.Convert(oRecord)("addresses.1.city"))
+    End Sub
+
 End Class
