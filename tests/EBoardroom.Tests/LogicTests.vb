@@ -74,6 +74,15 @@ Public Class LogicTests
     End Sub
 
     <Test>
+    Public Sub ItemMissedByAnExactLookupStillFindsItsGroupLater()
+        Dim consent As New EBVoteInfo(New Long() {3, 1, 2})
+        Dim history As New EBVoteInfoCollection With {.Items = {consent}}
+
+        Assert.IsNull(history.GetVoteInfo({2L}, Nothing, True))
+        Assert.AreSame(consent, history.GetVoteInfo({2L}, Nothing, False))
+    End Sub
+
+    <Test>
     Public Sub GroupVoteMergedIntoTheHistoryGivesItsResultToItsItems()
         Dim motion As New EBVoteInfo(100L)
         Dim item As New EBVoteInfo(201L)
@@ -130,6 +139,36 @@ Public Class LogicTests
 
         Assert.AreEqual({"A", "C", "B"}, queue.Speakers.Select(Function(s) s.UserName).ToArray())
         Assert.IsTrue(queue.IsSpeaking(a))
+    End Sub
+
+    <Test>
+    Public Sub NextSpeakerOnAnEmptyQueueStartsNobodyWhoJoinsLater()
+        Dim queue As New EBSpeakerQueue(New CurrentItem With {.ID = 7})
+        queue.NextSpeaker()
+        queue.AddSpeaker(New EBSpeakerInQueue With {.UserName = "Citizen A", .Key = "S1", .MinutesItemID = 7})
+
+        Assert.IsFalse(queue.IsSpeaking("Citizen A"))
+        Assert.AreEqual("You are next in line to speak", queue.GetUserPlaceString("Citizen A"))
+    End Sub
+
+    <Test>
+    Public Sub TheSpeakerStillHasTheFloorForTheVoterAfterAnItemWithoutSpeakers()
+        Dim oClerkItem As New CurrentItem With {.ID = 7}
+        Dim serverQueue As New EBSpeakerQueue(oClerkItem)
+        serverQueue.AddSpeaker(New EBSpeakerInQueue With {.UserName = "Citizen A", .Key = "S1", .MinutesItemID = 7})
+        serverQueue.NextSpeaker()
+
+        ' The clerk moves on to item 8, where nobody signed up; the queue goes out then, and the
+        ' clerk comes back to item 7.
+        oClerkItem.ID = 8
+        Dim oVoterItem As New CurrentItem With {.ID = 8}
+        Dim voterQueue As New EBSpeakerQueue(oVoterItem)
+        voterQueue.FromDTO(serverQueue.ToDTO())
+        oClerkItem.ID = 7
+        oVoterItem.ID = 7
+
+        Assert.IsTrue(serverQueue.IsSpeaking("Citizen A"))
+        Assert.IsTrue(voterQueue.IsSpeaking("Citizen A"))
     End Sub
 
     <Test>
