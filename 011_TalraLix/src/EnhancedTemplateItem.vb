@@ -31,14 +31,14 @@ Friend Class EnhancedTemplateItem
     End Function
 
     ''' <summary>
-    ''' Nothing when the attribute is absent or not a number; parsing follows the current culture.
+    ''' Nothing when the attribute is absent or not a number; parsing follows the invariant culture.
     ''' </summary>
     Public ReadOnly Property AutoIndent As Double?
         Get
             Dim sVal = GetAttribute("AutoIndent")
             If Util.Empty(sVal) Then Return Nothing
             Dim d As Double
-            If Double.TryParse(sVal, d) = False Then
+            If Double.TryParse(sVal, System.Globalization.NumberStyles.Float, System.Globalization.CultureInfo.InvariantCulture, d) = False Then
                 Return Nothing
             End If
             Return d
