@@ -210,7 +210,7 @@ Partial Module WordUtil
         Select Case Master.AgencySettings.MinutesRollCallFormat
             Case RollCallFormat.NamesOnly
                 For Each oAttendee In oAttendees
-                    sText = Main.Data.Cache.Util.GetAttendeeFormalName(oAttendee) & ": " & oAttendee.AttendanceStatusRow.AttendanceStatusName
+                    sText = Main.Data.Cache.Util.GetAttendeeFormalName(oAttendee) & ": " & If(oAttendee.IsAttendanceStatusIDNull, String.Empty, oAttendee.AttendanceStatusRow.AttendanceStatusName)
                     If Not oAttendee.IsArrivedNull Then
                         ' Arrival is written as hour, minutes and AM/PM, for example "7:05 PM". A
                         ' null time adds nothing.
@@ -229,9 +229,9 @@ Partial Module WordUtil
 
                     ' Only statuses 30, 40 and 50 get a suffix. Any other status, and a present
                     ' attendee, shows no suffix.
-                    If oAttendee.AttendanceStatusRow.AttendanceStatusID = 30 Then sText &= " (Absent)"
-                    If oAttendee.AttendanceStatusRow.AttendanceStatusID = 40 Then sText &= " (Excused)"
-                    If oAttendee.AttendanceStatusRow.AttendanceStatusID = 50 Then sText &= " (Remote)"
+                    If Not oAttendee.IsAttendanceStatusIDNull AndAlso oAttendee.AttendanceStatusRow.AttendanceStatusID = 30 Then sText &= " (Absent)"
+                    If Not oAttendee.IsAttendanceStatusIDNull AndAlso oAttendee.AttendanceStatusRow.AttendanceStatusID = 40 Then sText &= " (Excused)"
+                    If Not oAttendee.IsAttendanceStatusIDNull AndAlso oAttendee.AttendanceStatusRow.AttendanceStatusID = 50 Then sText &= " (Remote)"
 
                     oRange.InsertAfter(sText & vbCrLf)
                 Next
