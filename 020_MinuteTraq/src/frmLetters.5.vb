@@ -46,7 +46,7 @@ Partial Public Class frmLetters
         If sTemplatePath Is Nothing Then Exit Sub
         rg.InsertFile(sTemplatePath)
         Word_ReplaceField(rg, "LegalPublish", oLeg.Publish)
-        Word_ReplaceField(rg, "LegalType", oLeg.LegalNoticeTypeRow.LegalNoticeTypeName)
+        Word_ReplaceField(rg, "LegalType", If(oLeg.LegalNoticeTypeRow Is Nothing, String.Empty, oLeg.LegalNoticeTypeRow.LegalNoticeTypeName))
         Dim oMinItem As MinutesItemRow = FindMinutesItem(oRes)
         Word_MergeResolution(rg, oRes, moRecord.MeetingRowByMeetingMinutes, oMinItem)
         ' The search covers the whole document. On success Find.Execute moves rg onto the
