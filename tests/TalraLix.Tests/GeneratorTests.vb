@@ -153,4 +153,111 @@ Public Class GeneratorTests
     StringAssert.Contains("The Ordinance must have a target meeting", ex.Message)
   End Sub
 
+  <Test>
+  Public Sub TheMinutesRollCallListsAnAttendeeWhoseStatusIsNotSet()
+    mMaster.Settings.Values("MinutesRollCallFormat") = CInt(RollCallFormat.Formal)
+    WriteTemplate(mRetriever.ItemTemplatePath(40), "{DocType} of the {MeetName}")
+    WriteItemTemplates()
+    WriteTemplate(mRetriever.ItemTemplatePath(TemplateType.InsertRollCall), "{RollCall}")
+    Dim ds = FillMeeting()
+    AddRow(ds.MinutesItem, "MinutesItemID", 23, "MinutesID", 1, "ItemNum", 3, "Sort", 3, "Title", "Roll Call", "MinutesItemTypeID", CInt(MinutesItemType.RollCall))
+    AddRow(ds.AttendanceStatus, "AttendanceStatusID", 30, "AttendanceStatusName", "Absent")
+    AddRow(ds.Attendance, "AttendanceID", 1, "MeetingID", 1, "FullName", "Ana Rivera", "Title", "Mayor", "Sort", 1, "Voter", True, "AttendanceStatusID", 30)
+    AddRow(ds.Attendance, "AttendanceID", 2, "MeetingID", 1, "FullName", "Bo Chen", "Title", "Clerk", "Sort", 2, "Voter", False)
+    Dim dest = Path.Combine(mFolder, "minutes.docx")
+
+    M2Generator.GenerateMinutesOrAgendaOrLetter(mRetriever, dest, TemplateSetDocType.Minutes, 1, New GenerateParams, ds)
+
+    Dim text = ReadDocxText(dest)
+    StringAssert.Contains("Ana Rivera" & vbTab & "Mayor" & vbTab & " (Absent)", text)
+    StringAssert.Contains("Bo Chen" & vbTab & "Clerk" & vbTab, text)
+  End Sub
+
+  <Test>
+  Public Sub ARollCallListWhoseTagsAreSplitIntoRunsIsFilledIn()
+    Dim header As New Aspose.Words.Document()
+    Dim builder As New Aspose.Words.DocumentBuilder(header)
+    For Each part In {"Present: ", "<RollCall", "List>", "{Attendee(*):Full}", "</RollCall", "List>", "."}
+      builder.Write(part)
+    Next
+    header.Save(mRetriever.ItemTemplatePath(40), Aspose.Words.SaveFormat.Docx)
+    WriteItemTemplates()
+    Dim ds = FillMeeting()
+    AddRow(ds.Attendance, "AttendanceID", 1, "MeetingID", 1, "FullName", "Ana Rivera", "Sort", 1, "Voter", True)
+    AddRow(ds.Attendance, "AttendanceID", 2, "MeetingID", 1, "FullName", "Bo Chen", "Sort", 2, "Voter", True)
+    Dim dest = Path.Combine(mFolder, "minutes.docx")
+
+    M2Generator.GenerateMinutesOrAgendaOrLetter(mRetriever, dest, TemplateSetDocType.Minutes, 1, New GenerateParams, ds)
+
+    StringAssert.Contains("Present: Ana Rivera, Bo Chen.", ReadDocxText(dest))
+  End Sub
+
+  <Test>
+  Public Sub ARollCallBlockKeepsTheTextAfterItsEndTag()
+    Dim header As New Aspose.Words.Document()
+    Dim builder As New Aspose.Words.DocumentBuilder(header)
+    builder.Writeln("Present:")
+    builder.Writeln("<RollCallList>")
+    builder.Writeln("{Attendee(*):Full}")
+    builder.Write("</RollCallList>")
+    builder.Writeln(" A quorum was present.")
+    header.Save(mRetriever.ItemTemplatePath(40), Aspose.Words.SaveFormat.Docx)
+    WriteItemTemplates()
+    Dim ds = FillMeeting()
+    AddRow(ds.Attendance, "AttendanceID", 1, "MeetingID", 1, "FullName", "Ana Rivera", "Sort", 1, "Voter", True)
+    AddRow(ds.Attendance, "AttendanceID", 2, "MeetingID", 1, "FullName", "Bo Chen", "Sort", 2, "Voter", True)
+    Dim dest = Path.Combine(mFolder, "minutes.docx")
+
+    M2Generator.GenerateMinutesOrAgendaOrLetter(mRetriever, dest, TemplateSetDocType.Minutes, 1, New GenerateParams, ds)
+
+    Dim text = ReadDocxText(dest)
+    StringAssert.Contains("Ana Rivera", text)
+    StringAssert.Contains("A quorum was present.", text)
+  End Sub
+
+  <Test>
+  Public Sub AnAttendeeIsFoundByATitleWithAnApostrophe()
+    WriteTemplate(mRetriever.ItemTemplatePath(40), "Aide: {Attendee(Mayor's Aide):Full}")
+    WriteItemTemplates()
+    Dim ds = FillMeeting()
+    AddRow(ds.Attendance, "AttendanceID", 1, "MeetingID", 1, "FullName", "Ana Rivera", "Title", "Mayor's Aide", "Sort", 1)
+    Dim dest = Path.Combine(mFolder, "minutes.docx")
+
+    M2Generator.GenerateMinutesOrAgendaOrLetter(mRetriever, dest, TemplateSetDocType.Minutes, 1, New GenerateParams, ds)
+
+    StringAssert.Contains("Aide: Ana Rivera", ReadDocxText(dest))
+  End Sub
+
+  <Test>
+  Public Sub ASignatureFieldOfAnUnknownUserInsertsNoImage()
+    WriteTemplate(mRetriever.GetTemplatePath(7), "{ResTitle}", "{Signature(99)}")
+    Dim ds = FillMeeting()
+    AddRow(ds.LegiFileType, "LegiFileTypeID", 1, "LegiFileTypeName", "Ordinance", "PrintoutTemplateID", 7)
+    AddRow(ds.Template, "TemplateID", 7, "TemplateName", "Printout", "FileFormat", "docx")
+    Dim res = CType(AddRow(ds.Resolution, "ResolutionID", 5, "LegiFileTypeID", 1, "Title", "Street Lighting", "ShortTitle", "Lighting", "MeetingGroupID", 1, "DepartmentID", 1, "MeetingID", 1), DB_1_0.ResolutionRow)
+
+    Dim printout = M2Generator.GenerateResolutionPrintout(res, mRetriever, GenerateMode.Agenda, ResolutionTemplateSetting.PrintoutTemplate, False, True)
+
+    Dim doc As New Aspose.Words.Document(printout)
+    StringAssert.Contains("Street Lighting", doc.GetText())
+    Assert.AreEqual(0, doc.GetChildNodes(Aspose.Words.NodeType.Shape, True).Count)
+  End Sub
+
+  <Test>
+  Public Sub ASignatureThatAnAttendeeFieldWritesIsStampedThoughALaterFieldIsUnknown()
+    WriteTemplate(mRetriever.GetTemplatePath(7), "{ResTitle}", "{Attendee(1):Signature} {NoSuchField}")
+    Dim ds = FillMeeting()
+    AddRow(ds.UserAccount, "UserID", 42, "UserName", "Ana Rivera", "UserLogin", "arivera", "FirstName", "Ana", "LastName", "Rivera", "Title", "Mayor")
+    AddRow(ds.Attendance, "AttendanceID", 1, "MeetingID", 1, "UserID", 42, "FullName", "Ana Rivera", "Sort", 1)
+    AddRow(ds.LegiFileType, "LegiFileTypeID", 1, "LegiFileTypeName", "Ordinance", "PrintoutTemplateID", 7)
+    AddRow(ds.Template, "TemplateID", 7, "TemplateName", "Printout", "FileFormat", "docx")
+    Dim res = CType(AddRow(ds.Resolution, "ResolutionID", 5, "LegiFileTypeID", 1, "Title", "Street Lighting", "ShortTitle", "Lighting", "MeetingGroupID", 1, "DepartmentID", 1, "MeetingID", 1), DB_1_0.ResolutionRow)
+
+    Dim printout = M2Generator.GenerateResolutionPrintout(res, mRetriever, GenerateMode.Agenda, ResolutionTemplateSetting.PrintoutTemplate, False, True)
+
+    Dim doc As New Aspose.Words.Document(printout)
+    StringAssert.DoesNotContain("{Signature", doc.GetText())
+    Assert.AreEqual(1, doc.GetChildNodes(Aspose.Words.NodeType.Shape, True).Count)
+  End Sub
+
 End Class

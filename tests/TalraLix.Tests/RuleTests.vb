@@ -89,4 +89,43 @@ Public Class RuleTests
     Assert.AreEqual({"Before", "After Special Meeting"}, lines)
   End Sub
 
+  <Test>
+  Public Sub TakingOutABlockKeepsTheTextAfterItsEndTag()
+    Dim doc As New Aspose.Words.Document()
+    Dim builder As New Aspose.Words.DocumentBuilder(doc)
+    builder.Writeln("<Var Name=""closing"">")
+    builder.Writeln("Respectfully")
+    builder.Write("</Var>")
+    builder.Writeln(" Signed by the clerk")
+
+    Dim block = AsposeHelper.ExtractBlock(doc, "Var", True)
+
+    StringAssert.Contains("Respectfully", block.Node.GetText())
+    StringAssert.Contains("Signed by the clerk", doc.GetText())
+    StringAssert.DoesNotContain("Respectfully", doc.GetText())
+  End Sub
+
+  <Test>
+  Public Sub ABlockWithinALineHoldsOnlyTheTextBetweenItsTags()
+    Dim doc As New Aspose.Words.Document()
+    Dim builder As New Aspose.Words.DocumentBuilder(doc)
+    builder.Writeln("Dear <Var Name=""first"">Ana</Var> and <Var Name=""second"">Bo</Var>,")
+
+    Dim block = AsposeHelper.ExtractBlock(doc, "Var", False)
+
+    Assert.AreEqual("first", block.Name)
+    Assert.AreEqual("Ana", block.Node.GetText().Trim())
+  End Sub
+
+  <Test>
+  Public Sub TextOfSeveralLinesIsWrittenWithoutBlankLinesBetween()
+    Dim doc As New Aspose.Words.Document()
+    Dim builder As New Aspose.Words.DocumentBuilder(doc)
+
+    AsposeHelper.DocumentWriteText(builder, Nothing, "Approved as read" & vbCrLf & "Carried unanimously")
+
+    Dim lines = doc.GetText().Replace(vbCrLf, vbLf).Replace(vbCr, vbLf).TrimEnd(vbLf(0)).Split(vbLf(0))
+    Assert.AreEqual({"Approved as read", "Carried unanimously"}, lines)
+  End Sub
+
 End Class
