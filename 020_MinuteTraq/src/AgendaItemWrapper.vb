@@ -78,14 +78,15 @@ Public Class AgendaItemWrapper
             Return mChild
         End Get
         Set(value As INamedItem)
-            ' Only speaker sign-up children can be assigned; any other type throws. Clearing the
-            ' three links checked before SpeakerSignupID makes the getter's precedence return the
-            ' new child.
+            ' Only speaker sign-up children can be assigned; any other type throws. Every other
+            ' link is cleared, so the row keeps only the new child.
             Select Case value.TableType
                 Case Enums.M2Table.SpeakerSignup
                     mDataRow.SetResolutionIDNull()
                     mDataRow.SetAttachmentIDNull()
                     mDataRow.SetCommunicationIDNull()
+                    mDataRow.SetPublicHearingIDNull()
+                    mDataRow.SetAcceptMinutesIDNull()
                     mDataRow.SpeakerSignupID = value.ID.ToInt()
                 Case Else
                     Throw New NotImplementedException
