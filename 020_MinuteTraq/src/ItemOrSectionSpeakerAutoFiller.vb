@@ -67,10 +67,14 @@ Friend Class ItemOrSectionSpeakerAutoFiller
         Try
             Dim l = mSpeakerHandler.SpeakerCollection
             If l IsNot Nothing AndAlso l.Any() Then
+                ' Only the last speaker that goes to the default section gets True, so sort orders
+                ' across the whole tree are recalculated once per batch.
+                Dim lastDefault As Integer = -1
                 For i As Integer = 0 To l.Count - 1
-                    ' Only the last speaker gets True. With 3 speakers, indexes 0 and 1 pass False
-                    ' and index 2 passes True.
-                    Fill(l(i), i = l.Count - 1)
+                    If CanAutoFill(l(i)) AndAlso Not l(i).Items.Any(Function(o) Not o.WasDeleted) Then lastDefault = i
+                Next
+                For i As Integer = 0 To l.Count - 1
+                    Fill(l(i), i = lastDefault)
                 Next
             End If
         Finally
