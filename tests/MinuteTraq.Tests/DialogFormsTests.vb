@@ -291,6 +291,65 @@ Public Class DialogFormsTests
         Assert.IsTrue(oFiles(1).IsResolutionNumNull, "The motion's type was not checked.")
     End Sub
 
+    ''' <summary>A new agenda of today's meeting with an item holding a new submitted file of the type given, and the numbers in use from the server.</summary>
+    Private Function AgendaWithAFile(ByVal iType As Short, ByRef oAgenda As M2Common.DB_1_0.AgendaRow) As M2Common.DB_1_0.ResolutionRow
+        Dim ds As New M2Common.DB With {.EnforceConstraints = False}
+        Dim oMeeting = ds.Meeting.NewMeetingRow
+        oMeeting.MeetingDate = Today
+        ds.Meeting.AddMeetingRow(oMeeting)
+        oAgenda = ds.Agenda.NewAgendaRow
+        oAgenda.MeetingID = oMeeting.MeetingID
+        ds.Agenda.AddAgendaRow(oAgenda)
+        Dim oFile = ds.Resolution.NewResolutionRow
+        oFile.LegiFileTypeID = iType
+        oFile.ResolutionStatusID = M2Common.ResolutionStatus.Submitted
+        oFile.DepartmentID = 0
+        ds.Resolution.AddResolutionRow(oFile)
+        Dim oItem = ds.AgendaItem.NewAgendaItemRow
+        oItem.AgendaID = oAgenda.AgendaID
+        oItem.MinutesItemTypeID = M2Common.MinutesItemType.Resolution
+        oItem.ResolutionID = oFile.ResolutionID
+        oItem.ItemNum = 1
+        ds.AgendaItem.AddAgendaItemRow(oItem)
+        ds.Merge(Main.Data.AgendaGet(NewAgenda(Nothing, 0), 0, #12/29/9999#, #12/29/9999#, #12/29/9999#, #12/29/9999#).Tables("ResolutionNumbers"))
+        Return oFile
+    End Function
+
+    <Test>
+    Public Sub NumberResolutionsPassesOverAFileItemThatHoldsNoFile()
+        ' Beside the file's item, an item of the legislative-file kind whose file is not set.
+        Dim oAgenda As M2Common.DB_1_0.AgendaRow = Nothing
+        Dim oFile = AgendaWithAFile(NewLegiFileType(), oAgenda)
+        Dim ds = CType(oFile.Table.DataSet, M2Common.DB)
+        Dim oEmpty = ds.AgendaItem.NewAgendaItemRow
+        oEmpty.AgendaID = oAgenda.AgendaID
+        oEmpty.MinutesItemTypeID = M2Common.MinutesItemType.Resolution
+        oEmpty.ItemNum = 2
+        ds.AgendaItem.AddAgendaItemRow(oEmpty)
+
+        Dim oHelper As New FormalNumberingHelper(ds, oAgenda, Nothing, Today.Year)
+        ClientSession.OnShown(Of frmNumberResolutions)(Sub(f) f.cmdOK.PerformClick())
+        oHelper.AssignToAll()
+
+        Assert.IsFalse(oFile.IsResolutionNumNull, "The file is numbered.")
+        Assert.AreEqual(1, oFile.ResolutionNum Mod 100000000000L)
+    End Sub
+
+    <Test>
+    Public Sub SetDocumentNumberPassesOverANumberWithAFraction()
+        ' The agenda's Set Document #: the number is asked for in an input box, and 7.5 is no document number.
+        Dim oAgenda As M2Common.DB_1_0.AgendaRow = Nothing
+        Dim oFile = AgendaWithAFile(NewLegiFileType(), oAgenda)
+        Dim oHelper As New FormalNumberingHelper(CType(oFile.Table.DataSet, M2Common.DB), oAgenda, Nothing, Today.Year)
+        ClientSession.OnDialog("Form", Sub(f)
+                                           f.Controls.OfType(Of TextBox).Single().Text = "7.5"
+                                           f.Controls.OfType(Of Button).First(Function(b) b.Text.Replace("&", "") = "OK").PerformClick()
+                                       End Sub)
+        oHelper.PromptForNumber(oFile)
+
+        Assert.IsTrue(oFile.IsResolutionNumNull, "The file keeps no number.")
+    End Sub
+
     <Test>
     Public Sub HistoryShowsTheChangesOfTheAgenda()
         ' The agenda's History command: App.OpenHistory(AgendaRecord, AgendaID).

@@ -51,6 +51,25 @@ Public Class MeetingFormsTests
     End Sub
 
     <Test>
+    Public Sub ATimeTypedAloneIntoTheMeetingDateKeepsTheDayInADayFirstCulture()
+        Main.App.OpenMeetingList()
+        Dim frmList = ClientSession.OpenedForm(Of frmMeetingList)()
+        ClientSession.ClickTool(frmList, frmList.tbForm, "MeetingNew")
+        Dim frm = ClientSession.OpenedForm(Of frmMeeting)()
+        frm.txtMeetingDate.ValueDateTime = New Date(2027, 3, 5, 18, 0, 0)
+        Dim oCulture = Threading.Thread.CurrentThread.CurrentCulture
+        Try
+            Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-GB")
+            frm.txtMeetingDate.Text = "19:30"
+            Assert.AreEqual(New Date(2027, 3, 5, 19, 30, 0), frm.txtMeetingDate.GetDateTime(), "5 March stays 5 March.")
+            frm.txtMeetingDate.ValueDateTime = frm.txtMeetingDate.GetDateTime()
+            Assert.AreEqual(New Date(2027, 3, 5, 19, 30, 0), frm.txtMeetingDate.GetDateTime(), "The box's own text, read again as the box is left, stays 5 March.")
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = oCulture
+        End Try
+    End Sub
+
+    <Test>
     Public Sub MeetingListOpensAndDeletesAMeeting()
         Dim oRecord = SaveMeeting(UniqueMeetingDate())
         Main.App.OpenMeetingList()
