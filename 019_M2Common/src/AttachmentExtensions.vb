@@ -21,7 +21,7 @@ Public Module AttachmentExtensions
 		Dim iNew As AttachmentVisibilityX = AttachmentVisibilityX.Public
 		' A defined numeric value is used directly. Any other value is parsed as a name, and
 		' unrecognised text falls back to Private.
-		If IsNumeric(iVisibilityID) AndAlso [Enum].IsDefined(GetType(AttachmentVisibilityX), iVisibilityID) Then
+		If IsNumeric(iVisibilityID) AndAlso CDec(iVisibilityID) >= Byte.MinValue AndAlso CDec(iVisibilityID) <= Byte.MaxValue AndAlso [Enum].IsDefined(GetType(AttachmentVisibilityX), CByte(iVisibilityID)) Then
 			iNew = CByte(iVisibilityID)
 		Else
 			iNew = ParseEnum(Of AttachmentVisibilityX)(iVisibilityID.ToString(), AttachmentVisibilityX.Private)
