@@ -528,7 +528,7 @@ Public Class CurrentUser
         If oMostRecentNonPendingStep Is Nothing Then
             oMostRecentNonPendingStep = CType( _
                 Util.FindRow(ds.ResolutionApproval, _
-                             "ResolutionApprovalStatusID <> " & 10, _
+                             "ResolutionID=" & res.ResolutionID & " AND ResolutionApprovalStatusID <> " & 10, _
                              "StageNum DESC, StatusUpdated DESC", _
                              DataViewRowState.CurrentRows), _
                 ResolutionApprovalRow)
