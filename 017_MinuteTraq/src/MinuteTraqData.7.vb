@@ -263,9 +263,9 @@ Partial Public Class MinuteTraqData
       If (MTSCUtil.Empty(sBigFilePath)) Then
         ' FileMode.Create truncates any earlier copy, so a shorter new file leaves no old bytes
         ' behind.
-        Dim fs As New FileStream(sPath, FileMode.Create)
-        fs.Write(FileData, 0, FileData.Length)
-        fs.Close()
+        Using fs As New FileStream(sPath, FileMode.Create)
+          fs.Write(FileData, 0, FileData.Length)
+        End Using
       Else
         If (File.Exists(sBigFilePath)) Then
           File.Copy(sBigFilePath, sPath, True)
@@ -486,9 +486,9 @@ Partial Public Class MinuteTraqData
 
     'If there's any data to store, then save a local copy
     If (Not FileData Is Nothing) Then
-      Dim fs As New FileStream(sPath, FileMode.Create)
-      fs.Write(FileData, 0, FileData.Length)
-      fs.Close()
+      Using fs As New FileStream(sPath, FileMode.Create)
+        fs.Write(FileData, 0, FileData.Length)
+      End Using
     End If
 
     'Set the Last Write Time On the disk file so we can look it up next time before retreiving the data
