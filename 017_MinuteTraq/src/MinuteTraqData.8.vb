@@ -156,9 +156,9 @@ Partial Public Class MinuteTraqData
 	Public Sub SaveCachedLegalNotice(ByVal LegalNoticeID As Integer, ByVal FileData As Byte(), ByVal Updated As DateTime)
 		Dim sPath As String = GetCachedLegalNoticePath(LegalNoticeID)
 		If FileData IsNot Nothing Then
-			Dim fs As New FileStream(sPath, FileMode.Create)
-			fs.Write(FileData, 0, FileData.Length)
-			fs.Close()
+			Using fs As New FileStream(sPath, FileMode.Create)
+				fs.Write(FileData, 0, FileData.Length)
+			End Using
 		End If
 		If File.Exists(sPath) Then
 			File.SetLastWriteTime(sPath, Updated)
