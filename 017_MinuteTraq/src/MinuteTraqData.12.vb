@@ -388,9 +388,9 @@ Partial Public Class MinuteTraqData
     Sub SaveCachedTask(ByVal TaskID As Integer, ByVal FileData() As Byte, ByVal Updated As DateTime)
         Dim sPath As String = GetCachedTaskPath(TaskID)
         If FileData IsNot Nothing Then
-            Dim stm As New IO.FileStream(sPath, IO.FileMode.Create)
-            stm.Write(FileData, 0, FileData.Length)
-            stm.Close()
+            Using stm As New IO.FileStream(sPath, IO.FileMode.Create)
+                stm.Write(FileData, 0, FileData.Length)
+            End Using
         End If
         If IO.File.Exists(sPath) Then
             ' Stamping the server's Updated time makes the next GetCachedTaskDate return that time
@@ -602,9 +602,9 @@ Partial Public Class MinuteTraqData
     Sub SaveCachedTemplate(ByVal TemplateID As Integer, ByVal FileData() As Byte, ByVal Updated As DateTime)
         Dim sPath As String = GetCachedTemplatePath(TemplateID)
         If FileData IsNot Nothing Then
-            Dim stm As New IO.FileStream(sPath, IO.FileMode.Create)
-            stm.Write(FileData, 0, FileData.Length)
-            stm.Close()
+            Using stm As New IO.FileStream(sPath, IO.FileMode.Create)
+                stm.Write(FileData, 0, FileData.Length)
+            End Using
         End If
         If IO.File.Exists(sPath) Then
             IO.File.SetLastWriteTime(sPath, Updated)
