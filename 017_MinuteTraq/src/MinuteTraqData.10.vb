@@ -83,12 +83,10 @@ Partial Public Class MinuteTraqData
             ' The result is cast to DataSet so the base DataSet.Merge overload is used for the
             ' whole service reply.
             CType(MinutesGet_FromIDList, System.Data.DataSet).Merge(CType(MyBase.MinutesGet_FromIDList(MinutesIDs), System.Data.DataSet))
-            ' Filter is passed only for the full and public file sets. Board and staff files
-            ' are always saved with Nothing.
             Me.SaveCachedFiles(M2Common.DataFileType.Minutes, MinutesGet_FromIDList, "Minutes", "FileData", "FileUpdated", Nothing, Filter)
             Me.SaveCachedFiles(M2Common.DataFileType.MinutesPublic, MinutesGet_FromIDList, "Minutes", "FileDataPublic", "FileUpdatedPublic", Nothing, Filter)
-            Me.SaveCachedFiles(M2Common.DataFileType.MinutesBoard, MinutesGet_FromIDList, "Minutes", "FileDataBoard", "FileUpdatedBoard", Nothing, Nothing)
-            Me.SaveCachedFiles(M2Common.DataFileType.MinutesStaff, MinutesGet_FromIDList, "Minutes", "FileDataStaff", "FileUpdatedStaff", Nothing, Nothing)
+            Me.SaveCachedFiles(M2Common.DataFileType.MinutesBoard, MinutesGet_FromIDList, "Minutes", "FileDataBoard", "FileUpdatedBoard", Nothing, Filter)
+            Me.SaveCachedFiles(M2Common.DataFileType.MinutesStaff, MinutesGet_FromIDList, "Minutes", "FileDataStaff", "FileUpdatedStaff", Nothing, Filter)
             CacheMerge(Nothing, MinutesGet_FromIDList)
             RaiseEvent RefreshMinutes(MTDataAction.MinutesGet, MinutesGet_FromIDList)
         Catch ex As Exception
