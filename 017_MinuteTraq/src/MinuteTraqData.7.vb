@@ -425,7 +425,7 @@ Partial Public Class MinuteTraqData
       If (dsReturn.ContentFile.Count > 0) Then
         If (Not dsReturn.ContentFile.Item(0).IsFileDataNull) Then
           'Save it then clear out the blob data from the local table!
-          SaveCachedContentFile(ContentFileID, dsReturn.ContentFile.Item(0).FileData, dsReturn.ContentFile.Item(0).FileUpdated)
+          SaveCachedContentFile(dsReturn.ContentFile.Item(0).ContentFileID, dsReturn.ContentFile.Item(0).FileData, dsReturn.ContentFile.Item(0).FileUpdated)
           ' The bytes now live on disk, so they are dropped before the rows go into the cache and
           ' out to listeners.
           dsReturn.ContentFile.Item(0).SetFileDataNull()
