@@ -87,6 +87,32 @@ Public Class NumberingTests
         Assert.AreEqual(String.Empty, OutlineUtil.GetOutlineNumFull(oHidden))
     End Sub
 
+    <Test>
+    Public Sub MeetingNumberForTheOperatingYearCountsFromTheYearsStartBeforeTheMeeting()
+        ' The operating year starts in July: the August 2013 and March 2014 meetings are the first
+        ' and second of the year begun in July 2013.
+        Dim oData As New DB()
+        oData.EnforceConstraints = False
+        Dim oSetting As DB_1_0.AgencySettingRow = oData.AgencySetting.NewAgencySettingRow()
+        oSetting.SettingName = "OperatingYearMonth"
+        oSetting.SettingValue = "7"
+        oData.AgencySetting.AddAgencySettingRow(oSetting)
+        AddMeeting(oData, 1, #8/6/2013 7:00:00 PM#)
+        Dim oMarch As DB_1_0.MeetingRow = AddMeeting(oData, 2, #3/4/2014 7:00:00 PM#)
+
+        Assert.AreEqual(2, oData.Util.GetMeetingNumForYear(oMarch, True))
+    End Sub
+
+    Private Shared Function AddMeeting(ByVal oData As DB, ByVal iMeetingID As Integer, ByVal dDate As Date) As DB_1_0.MeetingRow
+        Dim oMeeting As DB_1_0.MeetingRow = oData.Meeting.NewMeetingRow()
+        oMeeting.MeetingID = iMeetingID
+        oMeeting.DepartmentID = 3
+        oMeeting.MeetingDate = dDate
+        oMeeting.MeetingStatusID = 10
+        oData.Meeting.AddMeetingRow(oMeeting)
+        Return oMeeting
+    End Function
+
     Private Shared Function AddAgenda(ByVal oData As DB, ByVal iAgendaID As Integer) As DB_1_0.AgendaRow
         oData.EnforceConstraints = False
         Dim oAgenda As DB_1_0.AgendaRow = oData.Agenda.NewAgendaRow()

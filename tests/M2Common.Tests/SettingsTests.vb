@@ -46,4 +46,24 @@ Public Class SettingsTests
         Assert.AreEqual(String.Empty, oSettings.AutoUpdateRunAsPassword)
     End Sub
 
+    <Test>
+    Public Sub TemplateSetMarginSavedUnderACommaCultureReadsBackTheSame()
+        Dim oData As New DB()
+        oData.EnforceConstraints = False
+        Dim oSet As DB_1_0.TemplateSetRow = oData.TemplateSet.NewTemplateSetRow()
+        oSet.TemplateSetID = 1
+        oData.TemplateSet.AddTemplateSetRow(oSet)
+        Dim oCulture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+        Try
+            Dim oWriter As New TemplateSetSettings(oSet, False)
+            oWriter.AppendixWatermarkMarginLeft = 0.3F
+            oWriter.Save()
+
+            Assert.AreEqual(0.3F, New TemplateSetSettings(oSet, True).AppendixWatermarkMarginLeft)
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = oCulture
+        End Try
+    End Sub
+
 End Class
