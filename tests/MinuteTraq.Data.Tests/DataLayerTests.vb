@@ -121,6 +121,24 @@ Public Class DataLayerTests
     End Sub
 
     <Test>
+    Public Sub CommunicationGet_OfAll_CachesTheReturnedFileUnderItsOwnID()
+        moServer.Answer("Connect", StartupData("admin"))
+        Dim ds As New DB_1_0
+        ds.EnforceConstraints = False
+        Dim oCommunication As DB_1_0.CommunicationRow = ds.Communication.NewCommunicationRow()
+        oCommunication.CommunicationID = 31
+        oCommunication.FileData = New Byte() {1, 2, 3}
+        oCommunication.FileUpdated = #3/5/2024 10:00:00 AM#
+        ds.Communication.AddCommunicationRow(oCommunication)
+        moServer.Answer("CommunicationGet", ds)
+        Connect()
+
+        moData.CommunicationGet(0, #1/2/0001#)
+
+        Assert.AreEqual(New Byte() {1, 2, 3}, IO.File.ReadAllBytes(moData.GetCachedCommunicationPath(31)))
+    End Sub
+
+    <Test>
     Public Sub Disconnect_TellsTheServerAndClearsTheCaches()
         moServer.Answer("Connect", StartupData("admin"))
         moServer.Answer("Disconnect", Nothing)
