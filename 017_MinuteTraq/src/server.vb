@@ -318,13 +318,12 @@ Partial Public Class MinuteTraqData
 			Return "Rejected"
 		End If
 
-		' This query always uses the current user's CSVs, not sUserCSV or sDeptCSV. It counts any
-		' attachment review on this resolution below Final as current work.
+		' It counts any attachment review on this resolution below Final as current work.
 		Dim oOtherWork1() As DB.AttachmentReviewRow = Me.Cache.AttachmentReview.Select( _
 			SQLIn(Me.Cache.Attachment, "ResolutionID=" & ResolutionID) & _
 			" AND AttachmentReviewStatusID < " & CByte(AttachmentReviewStatus.Final) & _
-			" AND (UserID IN (" & Main.Master.CurrentUserCSV & ") OR " & _
-			"DepartmentID IN (" & Main.Master.CurrentUserApprovingDepartmentsCSV & "))")
+			" AND (UserID IN (" & sUserCSV & ") OR " & _
+			"DepartmentID IN (" & sDeptCSV & "))")
 
 		If oOtherWork1.Length > 0 Then Return "Now"
 
