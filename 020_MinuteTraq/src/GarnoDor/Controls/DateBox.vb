@@ -272,6 +272,9 @@ Namespace GarnoDor.Controls
             ' Length means it is all date.
             sDate = Me.Text.Trim.Replace("  ", " ")
             If sDate.Length = 0 Then Return Nothing
+            ' The box's own text (its value written with DateFormat) stands for that value, in a
+            ' day-first culture too.
+            If mdValue.Ticks > 0 AndAlso Me.Text = mdValue.ToString(msDateFormat) Then Return mdValue
 
             idx = sDate.IndexOf(" ")
             If idx < 0 Then
