@@ -144,11 +144,10 @@ Partial Public Class MinuteTraqData
 
       'If a file was returned, cache it!
       If (dsReturn.Communication.Count > 0) Then
-        ' Only the first returned row is checked here, and it is saved under the CommunicationID
-        ' argument, not under the row's own ID.
+        ' Only the first returned row is checked here, and it is saved under the row's own ID.
         If (Not dsReturn.Communication.Item(0).IsFileDataNull) Then
           'Save it then clear out the blob data from the local table!
-          SaveCachedCommunication(CommunicationID, dsReturn.Communication.Item(0).FileData, dsReturn.Communication.Item(0).FileUpdated)
+          SaveCachedCommunication(dsReturn.Communication.Item(0).CommunicationID, dsReturn.Communication.Item(0).FileData, dsReturn.Communication.Item(0).FileUpdated)
           ' The blob is cleared once it is on disk, so neither the cached set nor event listeners
           ' hold the file bytes. It also happens before SaveCachedFiles runs over the same rows
           ' below.
@@ -264,9 +263,9 @@ Partial Public Class MinuteTraqData
       If (MTSCUtil.Empty(sBigFilePath)) Then
         ' FileMode.Create truncates any earlier copy, so a shorter new file leaves no old bytes
         ' behind.
-        Dim fs As New FileStream(sPath, FileMode.Create)
-        fs.Write(FileData, 0, FileData.Length)
-        fs.Close()
+        Using fs As New FileStream(sPath, FileMode.Create)
+          fs.Write(FileData, 0, FileData.Length)
+        End Using
       Else
         If (File.Exists(sBigFilePath)) Then
           File.Copy(sBigFilePath, sPath, True)
@@ -426,7 +425,7 @@ Partial Public Class MinuteTraqData
       If (dsReturn.ContentFile.Count > 0) Then
         If (Not dsReturn.ContentFile.Item(0).IsFileDataNull) Then
           'Save it then clear out the blob data from the local table!
-          SaveCachedContentFile(ContentFileID, dsReturn.ContentFile.Item(0).FileData, dsReturn.ContentFile.Item(0).FileUpdated)
+          SaveCachedContentFile(dsReturn.ContentFile.Item(0).ContentFileID, dsReturn.ContentFile.Item(0).FileData, dsReturn.ContentFile.Item(0).FileUpdated)
           ' The bytes now live on disk, so they are dropped before the rows go into the cache and
           ' out to listeners.
           dsReturn.ContentFile.Item(0).SetFileDataNull()
@@ -487,9 +486,9 @@ Partial Public Class MinuteTraqData
 
     'If there's any data to store, then save a local copy
     If (Not FileData Is Nothing) Then
-      Dim fs As New FileStream(sPath, FileMode.Create)
-      fs.Write(FileData, 0, FileData.Length)
-      fs.Close()
+      Using fs As New FileStream(sPath, FileMode.Create)
+        fs.Write(FileData, 0, FileData.Length)
+      End Using
     End If
 
     'Set the Last Write Time On the disk file so we can look it up next time before retreiving the data

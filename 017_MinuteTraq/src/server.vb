@@ -212,8 +212,8 @@ Partial Public Class MinuteTraqData
 	End Function
 
 	''' <summary>
-	''' Unknown visibility values fall through to False. Confidential and Public return True here
-	''' for every user.
+	''' Unknown visibility values fall through to False. Public returns True here for every user;
+	''' Confidential needs the owning department or clerk rights.
 	''' </summary>
 	Public Function CanUserView(oAttachment As DB.AttachmentRow) As Boolean
 		Select Case oAttachment.AttachmentVisibilityID
@@ -222,7 +222,7 @@ Partial Public Class MinuteTraqData
 			Case AttachmentVisibility.Departmental
 				Return Main.Master.CurrentUserDepartment(oAttachment.DepartmentID) IsNot Nothing
 			Case AttachmentVisibility.Confidential
-				Return True
+				Return Main.Master.CurrentUserDepartment(oAttachment.DepartmentID) IsNot Nothing OrElse Main.Master.CurrentUser.Clerk
 			Case AttachmentVisibility.Internal
 				' Only accounts of UserType.User see Internal attachments.
 				Return Main.Master.CurrentUser.UserTypeID = LM.Auth.Models.UserType.User
@@ -318,13 +318,12 @@ Partial Public Class MinuteTraqData
 			Return "Rejected"
 		End If
 
-		' This query always uses the current user's CSVs, not sUserCSV or sDeptCSV. It counts any
-		' attachment review on this resolution below Final as current work.
+		' It counts any attachment review on this resolution below Final as current work.
 		Dim oOtherWork1() As DB.AttachmentReviewRow = Me.Cache.AttachmentReview.Select( _
 			SQLIn(Me.Cache.Attachment, "ResolutionID=" & ResolutionID) & _
 			" AND AttachmentReviewStatusID < " & CByte(AttachmentReviewStatus.Final) & _
-			" AND (UserID IN (" & Main.Master.CurrentUserCSV & ") OR " & _
-			"DepartmentID IN (" & Main.Master.CurrentUserApprovingDepartmentsCSV & "))")
+			" AND (UserID IN (" & sUserCSV & ") OR " & _
+			"DepartmentID IN (" & sDeptCSV & "))")
 
 		If oOtherWork1.Length > 0 Then Return "Now"
 

@@ -272,13 +272,16 @@ Namespace GarnoDor.Controls
             ' Length means it is all date.
             sDate = Me.Text.Trim.Replace("  ", " ")
             If sDate.Length = 0 Then Return Nothing
+            ' The box's own text (its value written with DateFormat) stands for that value, in a
+            ' day-first culture too.
+            If mdValue.Ticks > 0 AndAlso Me.Text = mdValue.ToString(msDateFormat) Then Return mdValue
 
             idx = sDate.IndexOf(" ")
             If idx < 0 Then
                 ' Without a space, an a, p or colon after the first character marks a time, and a
                 ' slash marks a date. Otherwise DateFormat decides: a format holding neither M nor
                 ' d treats the entry as a time.
-                If sDate.IndexOf("a") > 0 OrElse sDate.IndexOf("p") > 0 OrElse sDate.IndexOf(":") > 0 Then
+                If sDate.IndexOf("a", StringComparison.OrdinalIgnoreCase) > 0 OrElse sDate.IndexOf("p", StringComparison.OrdinalIgnoreCase) > 0 OrElse sDate.IndexOf(":") > 0 Then
                     idx = -1
                 ElseIf sDate.IndexOf("/") > 0 Then
                     idx = sDate.Length
@@ -309,7 +312,7 @@ Namespace GarnoDor.Controls
                 ' With only a time typed, the stored date is kept. If there is none, the joined
                 ' string has no date part and Date.Parse supplies the current date.
                 If Me.ValueDateTime.Date.Ticks > 0 Then
-                    sDate = Me.ValueDateTime.Date.ToString("M/d/yyyy")
+                    sDate = Me.ValueDateTime.Date.ToString("yyyy-MM-dd", Globalization.CultureInfo.InvariantCulture)
                 Else
                     sDate = String.Empty
                 End If
