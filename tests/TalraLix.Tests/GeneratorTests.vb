@@ -27,6 +27,14 @@ Public Class GeneratorTests
     WriteTemplate(mRetriever.ItemTemplatePath(TemplateType.InsertStatement), "{OutlineNum} {ItemTitle}")
   End Sub
 
+  ''' <summary>The printout (template 7) of ordinance 5, "Street Lighting", of meeting 1.</summary>
+  Private Function PrintoutOf(ds As DB) As Aspose.Words.Document
+    AddRow(ds.LegiFileType, "LegiFileTypeID", 1, "LegiFileTypeName", "Ordinance", "PrintoutTemplateID", 7)
+    AddRow(ds.Template, "TemplateID", 7, "TemplateName", "Printout", "FileFormat", "docx")
+    Dim res = CType(AddRow(ds.Resolution, "ResolutionID", 5, "LegiFileTypeID", 1, "Title", "Street Lighting", "ShortTitle", "Lighting", "MeetingGroupID", 1, "DepartmentID", 1, "MeetingID", 1), DB_1_0.ResolutionRow)
+    Return New Aspose.Words.Document(M2Generator.GenerateResolutionPrintout(res, mRetriever, GenerateMode.Agenda, ResolutionTemplateSetting.PrintoutTemplate, False, True))
+  End Function
+
   <Test>
   Public Sub GeneratesAnAgendaFromTheMeetingData()
     WriteTemplate(mRetriever.ItemTemplatePath(30), "{DocType} of the {MeetName}", "{MeetType}, {MeetDate:MMMM d, yyyy}")
@@ -129,13 +137,8 @@ Public Class GeneratorTests
     WriteTemplate(mRetriever.GetTemplatePath(7), "{ResTitle}", "{Signature(42)}")
     Dim ds = FillMeeting()
     AddRow(ds.UserAccount, "UserID", 42, "UserName", "Ana Rivera", "UserLogin", "arivera", "FirstName", "Ana", "LastName", "Rivera", "Title", "Mayor")
-    AddRow(ds.LegiFileType, "LegiFileTypeID", 1, "LegiFileTypeName", "Ordinance", "PrintoutTemplateID", 7)
-    AddRow(ds.Template, "TemplateID", 7, "TemplateName", "Printout", "FileFormat", "docx")
-    Dim res = CType(AddRow(ds.Resolution, "ResolutionID", 5, "LegiFileTypeID", 1, "Title", "Street Lighting", "ShortTitle", "Lighting", "MeetingGroupID", 1, "DepartmentID", 1, "MeetingID", 1), DB_1_0.ResolutionRow)
 
-    Dim printout = M2Generator.GenerateResolutionPrintout(res, mRetriever, GenerateMode.Agenda, ResolutionTemplateSetting.PrintoutTemplate, False, True)
-
-    Dim doc As New Aspose.Words.Document(printout)
+    Dim doc = PrintoutOf(ds)
     StringAssert.DoesNotContain("{Signature", doc.GetText())
     Assert.AreEqual(1, doc.GetChildNodes(Aspose.Words.NodeType.Shape, True).Count)
   End Sub
@@ -232,13 +235,8 @@ Public Class GeneratorTests
   Public Sub ASignatureFieldOfAnUnknownUserInsertsNoImage()
     WriteTemplate(mRetriever.GetTemplatePath(7), "{ResTitle}", "{Signature(99)}")
     Dim ds = FillMeeting()
-    AddRow(ds.LegiFileType, "LegiFileTypeID", 1, "LegiFileTypeName", "Ordinance", "PrintoutTemplateID", 7)
-    AddRow(ds.Template, "TemplateID", 7, "TemplateName", "Printout", "FileFormat", "docx")
-    Dim res = CType(AddRow(ds.Resolution, "ResolutionID", 5, "LegiFileTypeID", 1, "Title", "Street Lighting", "ShortTitle", "Lighting", "MeetingGroupID", 1, "DepartmentID", 1, "MeetingID", 1), DB_1_0.ResolutionRow)
 
-    Dim printout = M2Generator.GenerateResolutionPrintout(res, mRetriever, GenerateMode.Agenda, ResolutionTemplateSetting.PrintoutTemplate, False, True)
-
-    Dim doc As New Aspose.Words.Document(printout)
+    Dim doc = PrintoutOf(ds)
     StringAssert.Contains("Street Lighting", doc.GetText())
     Assert.AreEqual(0, doc.GetChildNodes(Aspose.Words.NodeType.Shape, True).Count)
   End Sub
@@ -249,13 +247,8 @@ Public Class GeneratorTests
     Dim ds = FillMeeting()
     AddRow(ds.UserAccount, "UserID", 42, "UserName", "Ana Rivera", "UserLogin", "arivera", "FirstName", "Ana", "LastName", "Rivera", "Title", "Mayor")
     AddRow(ds.Attendance, "AttendanceID", 1, "MeetingID", 1, "UserID", 42, "FullName", "Ana Rivera", "Sort", 1)
-    AddRow(ds.LegiFileType, "LegiFileTypeID", 1, "LegiFileTypeName", "Ordinance", "PrintoutTemplateID", 7)
-    AddRow(ds.Template, "TemplateID", 7, "TemplateName", "Printout", "FileFormat", "docx")
-    Dim res = CType(AddRow(ds.Resolution, "ResolutionID", 5, "LegiFileTypeID", 1, "Title", "Street Lighting", "ShortTitle", "Lighting", "MeetingGroupID", 1, "DepartmentID", 1, "MeetingID", 1), DB_1_0.ResolutionRow)
 
-    Dim printout = M2Generator.GenerateResolutionPrintout(res, mRetriever, GenerateMode.Agenda, ResolutionTemplateSetting.PrintoutTemplate, False, True)
-
-    Dim doc As New Aspose.Words.Document(printout)
+    Dim doc = PrintoutOf(ds)
     StringAssert.DoesNotContain("{Signature", doc.GetText())
     Assert.AreEqual(1, doc.GetChildNodes(Aspose.Words.NodeType.Shape, True).Count)
   End Sub
