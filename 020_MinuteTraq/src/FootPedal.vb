@@ -129,7 +129,7 @@ Public Class FootPedal
         If devices.Length <> 0 Then
             For dev = 0 To devices.Length - 1
                 ' Only devices on HID usage page 12 with a Pid from 251 to 255 get SetupInterface.
-                If devices(dev).HidUsagePage = 12 AndAlso (devices(dev).Pid > 250 And devices(dev).Pid < 256) Then
+                If IsFootPedal(devices(dev)) Then
                     devices(dev).SetupInterface()
                 End If
             Next
