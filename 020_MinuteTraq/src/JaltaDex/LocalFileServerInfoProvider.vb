@@ -61,9 +61,9 @@ Namespace Global.MinuteTraq
                     ' is skipped.
                     If sIP.Contains(":") Then
                         Dim aIPWithPort() = sIP.Split(":")
-                        ' A port above 65535 makes IPEndPoint throw. The catch below then returns
-                        ' only the entries read before that line.
-                        If aIPWithPort.Length = 2 AndAlso IPAddress.TryParse(aIPWithPort(0), oIP) AndAlso IsNumeric(aIPWithPort(1)) Then
+                        ' A port outside the valid range would make IPEndPoint throw, so such a line
+                        ' is skipped.
+                        If aIPWithPort.Length = 2 AndAlso IPAddress.TryParse(aIPWithPort(0), oIP) AndAlso IsNumeric(aIPWithPort(1)) AndAlso CDbl(aIPWithPort(1)) >= IPEndPoint.MinPort AndAlso CDbl(aIPWithPort(1)) <= IPEndPoint.MaxPort Then
                             logger.Debug("LocalFileServerInfoProvider Add ServerIP to list. Has port" & oIP.ToString & " Port=" & If(aIPWithPort(1) Is Nothing, "Nothing", aIPWithPort(1)))
                             lstEndpoints.Add(New IPEndPoint(oIP, CInt(aIPWithPort(1))))
                         End If
