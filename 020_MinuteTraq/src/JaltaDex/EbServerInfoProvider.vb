@@ -102,7 +102,12 @@ Namespace Global.MinuteTraq
         ''' socket.
         ''' </summary>
         Public Sub RequestServerInfo(ip As IPEndPoint)
-            RequestServerInfo(ip, New UdpServerInfo())
+            Dim oServerInfo As New UdpServerInfo()
+            Try
+                RequestServerInfo(ip, oServerInfo)
+            Finally
+                oServerInfo.Close()
+            End Try
         End Sub
 
         ''' <summary>

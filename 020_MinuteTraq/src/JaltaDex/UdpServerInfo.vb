@@ -29,8 +29,9 @@ Namespace Global.MinuteTraq
         Public Sub SendData(ByVal aData() As Byte, ip As IPEndPoint, waitTimeMs As Integer) Implements IServerInfo.SendData
             ' A new client is created for every send, so one instance serves one request at a
             ' time.
+            If moLocator IsNot Nothing Then moLocator.Close()
             moLocator = CreateLocator(waitTimeMs)
-            moLocator.Send(aData, 1, ip)
+            moLocator.Send(aData, aData.Length, ip)
         End Sub
 
         ''' <summary>
@@ -40,6 +41,14 @@ Namespace Global.MinuteTraq
         Public Function ReceiveData(ByVal ip As IPEndPoint) As Byte() Implements IServerInfo.ReceiveData
             Return moLocator.Receive(ip)
         End Function
+
+        ''' <summary>
+        ''' Closes the client of the last send, once the request is over.
+        ''' </summary>
+        Public Sub Close()
+            If moLocator IsNot Nothing Then moLocator.Close()
+            moLocator = Nothing
+        End Sub
 
     End Class
 End Namespace
