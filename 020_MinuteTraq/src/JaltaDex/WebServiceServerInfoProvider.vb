@@ -58,13 +58,14 @@ Namespace Global.MinuteTraq
         Protected Overrides Function GetIPEndPoints() As IEnumerable(Of IPEndPoint)
             Dim lstEndpoints As New List(Of IPEndPoint)
             logger.InfoFormat("WebServiceServerInfoProvider ServerUrl - EBServerDiscovery.vb, GetIPEndPoints() method")
-            Dim sEBServerListingURL = String.Concat(IIf(msLastConnectedServer.StartsWith("https://"), String.Empty, "https://"), msLastConnectedServer.TrimEnd(New Char() {"/"}), "/Services/EBVoterService.ashx?Action=GetEBServers")
+            Dim sServer As String = If(msLastConnectedServer.StartsWith("http://", StringComparison.OrdinalIgnoreCase), msLastConnectedServer.Substring(7), msLastConnectedServer)
+            Dim sEBServerListingURL = String.Concat(IIf(sServer.StartsWith("https://"), String.Empty, "https://"), sServer.TrimEnd(New Char() {"/"}), "/Services/EBVoterService.ashx?Action=GetEBServers")
             logger.InfoFormat("WebServiceServerInfoProvider after http to https change - ServerUrl is {0} - EBServerDiscovery.vb, GetIPEndPoints() method", sEBServerListingURL)
             logger.Debug("WebServiceServerInfoProvider ServerUrl=" & If(sEBServerListingURL Is Nothing, "Nothing", sEBServerListingURL))
             ' Without an agency no request is made. The empty list makes each 30 s pass only log
             ' "no endpoints".
             If Not (Util.Empty(msLastConnectedAgency)) Then
-                sEBServerListingURL += "&AgencyName=" & msLastConnectedAgency
+                sEBServerListingURL += "&AgencyName=" & Uri.EscapeDataString(msLastConnectedAgency)
                 logger.Debug("WebServiceServerInfoProvider msLastConnectedAgency not null. ServerUrl=" & If(sEBServerListingURL Is Nothing, "Nothing", sEBServerListingURL))
             Else
                 logger.Debug("WebServiceServerInfoProvider msLastConnectedAgency null. Return 0 size list.")
