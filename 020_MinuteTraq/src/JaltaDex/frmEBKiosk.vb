@@ -231,13 +231,15 @@ Partial Public Class frmEBKiosk
                 Case EBMessageType.Authenticate
                     mKioskPresentationService.HandleAuthenticate()
 
-                    lblSignupMeetingTitle.Text = mKioskPresentationService.CurrentMeeting.Title
-
                     If Not mAvailableMeetings.Any() Then
                         ' With no cloud meetings, the kiosk goes straight to signup for the live
                         ' meeting.
                         mKioskPresentationService.CurrentMeeting = mKioskPresentationService.CurrentLiveMeeting
                         SetPage(KioskPage.Signup)
+                    End If
+
+                    If mKioskPresentationService.CurrentMeeting IsNot Nothing Then
+                        lblSignupMeetingTitle.Text = mKioskPresentationService.CurrentMeeting.Title
                     End If
 
                     FetchSignupItemsAsync(Of Integer?, List(Of MinuteTraq.EBoardroom.MeetingsDisplayModel))(AddressOf FetchLiveSignupMeetingSync, AddressOf OnLiveMeetingsListReceived, mLiveRequestGate)
@@ -246,7 +248,7 @@ Partial Public Class frmEBKiosk
 
                     ' The page is left only when the user is on the live meeting that was
                     ' deauthenticated.
-                    If mKioskPresentationService.CurrentLiveMeeting.Id = mKioskPresentationService.CurrentMeeting.Id Then
+                    If mKioskPresentationService.CurrentMeeting Is Nothing OrElse (mKioskPresentationService.CurrentLiveMeeting IsNot Nothing AndAlso mKioskPresentationService.CurrentLiveMeeting.Id = mKioskPresentationService.CurrentMeeting.Id) Then
                         SetPage(KioskPage.MeetingsSelection)
                     End If
 
@@ -475,29 +477,33 @@ Partial Public Class frmEBKiosk
         StandardUtil.PerformBackgroundOperation(Of TInput, TResult)(Me, meetingId, fetchItems, itemsReceived)
     End Sub
     Private Function FetchSignupItemsSync(Optional ByVal meetingId? As Integer = Nothing) As SpeakerSignupInfoModel()
-        Dim retVal() As SpeakerSignupInfoModel
-        If meetingId.HasValue Then
-            ' A single meeting is wrapped in a one-element array so both branches return the same
-            ' shape.
-            retVal = {mKioskPresentationService.GetSpeakerSignupInfo(meetingId.Value)}
-        Else
-            retVal = mKioskPresentationService.GetSpeakerSignupInfo
-        End If
-
-        ' This always releases mRequestGate, whichever gate the caller passed. It is released
-        ' here, on the background side, before the result handler runs. If the service call
-        ' throws, this line is not reached and later non-forced fetches through mRequestGate are
-        ' skipped.
-        mRequestGate.Set()
+        Dim retVal() As SpeakerSignupInfoModel = Nothing
+        Try
+            If meetingId.HasValue Then
+                ' A single meeting is wrapped in a one-element array so both branches return the same
+                ' shape.
+                retVal = {mKioskPresentationService.GetSpeakerSignupInfo(meetingId.Value)}
+            Else
+                retVal = mKioskPresentationService.GetSpeakerSignupInfo
+            End If
+        Finally
+            ' This always releases mRequestGate, whichever gate the caller passed. It is released
+            ' here, on the background side, before the result handler runs, even if the service
+            ' call throws.
+            mRequestGate.Set()
+        End Try
         ' Callers get an empty array instead of Nothing when the service returns nothing.
         Return If(retVal, New SpeakerSignupInfoModel() {})
     End Function
 
     Private Function FetchLiveSignupMeetingSync(Optional ByVal meetingId? As Integer = Nothing) As List(Of MeetingsDisplayModel)
-        Dim Meetings = mKioskPresentationService.GetLiveMeetingSignupInfo()
-        mLiveRequestGate.Set()
-        ' Callers get an empty list instead of Nothing.
-        Return If(Meetings, New List(Of MeetingsDisplayModel))
+        Try
+            Dim Meetings = mKioskPresentationService.GetLiveMeetingSignupInfo()
+            ' Callers get an empty list instead of Nothing.
+            Return If(Meetings, New List(Of MeetingsDisplayModel))
+        Finally
+            mLiveRequestGate.Set()
+        End Try
     End Function
 
 #End Region
