@@ -208,9 +208,11 @@ Partial Public Class frmMinutes
             ' Items without a parent are left out; repeated parent IDs are harmless in the IN
             ' list.
             Dim parent_ids = String.Join(",", (From x In items Where x.Parent IsNot Nothing Select ParentID = x.Parent.ID.ToString))
-            Dim filter As String = String.Format("ParentItemID in ({0})", parent_ids)
+            If parent_ids.Length > 0 Then
+                Dim filter As String = String.Format("ParentItemID in ({0})", parent_ids)
 
-            RefreshEntireTree(filter)
+                RefreshEntireTree(filter)
+            End If
         End If
     End Sub
 
