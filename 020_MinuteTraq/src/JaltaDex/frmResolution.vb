@@ -73,7 +73,7 @@ Partial Public Class frmResolution
                 Dim oRv As M2Common.DB_1_0.MeetingRow = Util.FindRow(Data.Cache.Meeting, GetMeetingFilterForAutoCalc(oPreviousStepMeeting.MeetingDate, True, oWorkItem), "MeetingDate DESC", DataViewRowState.CurrentRows)
 
                 'meeting is after due date
-                If Not oRv Is Nothing AndAlso HasAnchorStepBefore(oWorkItem) Then
+                If Not oRv Is Nothing AndAlso HasAnchorStepBefore(oWorkItem) AndAlso Not GetAnchorStepBefore(oWorkItem).IsMeetingIDNull Then
                     Dim oMeetingRow As M2Common.DB_1_0.MeetingRow = Data.Cache.Meeting.FindByMeetingID(GetAnchorStepBefore(oWorkItem).MeetingID)
                     If Not oMeetingRow Is Nothing AndAlso oMeetingRow.MeetingDate >= oRv.MeetingDate Then Return Nothing
                 End If
@@ -249,6 +249,7 @@ Partial Public Class frmResolution
         ' MeasureString does not count an empty last line, so a trailing line break adds one line
         ' height to keep the caret line visible.
         If txtTitle.Text.EndsWith(vbCrLf) Then iHeight += CInt(g.MeasureString("T", txtTitle.Font, txtTitle.Width, StringFormat.GenericDefault).Height)
+        g.Dispose()
 
         pnlBodyHeading.Height = txtTitle.Top + iHeight + 8
         txtTitle.Height = iHeight
