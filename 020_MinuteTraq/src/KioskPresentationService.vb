@@ -240,7 +240,9 @@ Partial Public Class KioskPresentationService : Implements IDisposable
         ' live server has none, and a RemoteClientException from it yields Nothing.
         If Not mEBoardRoomServices.CurrentEBService.TryGetLogo(logo) Then
             Try
-                logo = New Bitmap(mAgencyService.GetLogo)
+                Using fetchedLogo As Image = mAgencyService.GetLogo
+                    logo = New Bitmap(fetchedLogo)
+                End Using
             Catch ex As RemoteClientException
                 logo = Nothing
             End Try
