@@ -82,7 +82,7 @@ Public Class InfragistsDataUtil
                     sToolTip += " (" & oAttachRow.FileFormat & ")"
                 End If
             Next
-            oRow.Cells("AttachmentCount").ToolTipText &= sToolTip
+            oRow.Cells("AttachmentCount").ToolTipText = sToolTip
         Else
             InfragisticsUtil.UltraGrid_SetCellValue(Of Object)(oRow, "AttachmentCount", Nothing, False)
             If (oRow.Cells.Exists("AttachmentCount")) Then
@@ -162,7 +162,7 @@ Public Class InfragistsDataUtil
         ' A dataset without this table yields an empty choice list for every multiselect column.
         Dim dtResolutionMultiselect As DataTable = ds.Tables("ResolutionMultiselect")
         If dtResolutionMultiselect IsNot Nothing Then
-            Dim resolutionMultiselectRows() As DataRow = dtResolutionMultiselect.Select("ResolutionID=" & row.Cells("ResolutionID").Value)
+            Dim resolutionMultiselectRows() As DataRow = dtResolutionMultiselect.Select("ResolutionID=" & Nz(row.Cells("ResolutionID").Value, 0))
             For Each row1 As DataRow In resolutionMultiselectRows
                 Dim legiLookupRow As LegiLookupRow = ds.LegiLookup.FindByLegiLookupID(CShort(row1("LegiLookupID")))
                 ' Only active lookups whose RefNum matches this column contribute. Rows whose
