@@ -56,19 +56,26 @@ Public Module InfragisticsUtil
         If oLabel.Appearance.FontData.SizeInPoints = 0 Then
             fntLabel = oLabel.Font
         Else
-            fntLabel = InfragisticsUtil.ToSystemFont(oLabel.Appearance.FontData)
+            fntLabel = InfragisticsUtil.ToSystemFont(oLabel.Appearance.FontData, oLabel.Font.Name)
         End If
         ' Wrapping labels are measured at their own width. Other labels get an unlimited width so
         ' the text stays on one line.
         If measureWidth = 0 Then measureWidth = IIf(oLabel.WrapText, oLabel.Width, Integer.MaxValue)
         sizF = grfLabel.MeasureString(sText, fntLabel, measureWidth)
         grfLabel.Dispose()
+        If oLabel.Appearance.FontData.SizeInPoints <> 0 Then fntLabel.Dispose()
         Return sizF
     End Function
     Public Function ToSystemFont(ByVal oFontData As FontData) As Font
-        ' Only the name and size carry over. Bold, italic and underline from FontData are not
-        ' applied.
-        Return New Font(oFontData.Name, oFontData.SizeInPoints)
+        ' The name and size carry over, along with bold, italic and underline from FontData.
+        Return ToSystemFont(oFontData, oFontData.Name)
+    End Function
+    Private Function ToSystemFont(ByVal oFontData As FontData, ByVal sDefaultName As String) As Font
+        Dim style As FontStyle = FontStyle.Regular
+        If oFontData.Bold = DefaultableBoolean.True Then style = style Or FontStyle.Bold
+        If oFontData.Italic = DefaultableBoolean.True Then style = style Or FontStyle.Italic
+        If oFontData.Underline = DefaultableBoolean.True Then style = style Or FontStyle.Underline
+        Return New Font(If(String.IsNullOrEmpty(oFontData.Name), sDefaultName, oFontData.Name), oFontData.SizeInPoints, style)
     End Function
     Public Function IsChecked(tool As ToolBase) As Boolean
         ' Tools that are not state buttons always report False.
@@ -391,7 +398,7 @@ Public Module InfragisticsUtil
         ' Returns the first data row whose cell equals Val, or Nothing. String values match
         ' case-insensitively under Option Compare Text.
         For Each row In col.Band.Layout.Grid.Rows.GetRowEnumerator(GridRowType.DataRow, Nothing, Nothing)
-            If row.Cells.Item(col).Value = Val Then Return row
+            If Not IsDBNull(row.Cells.Item(col).Value) AndAlso row.Cells.Item(col).Value = Val Then Return row
         Next
         Return Nothing
     End Function
@@ -708,8 +715,8 @@ Public Module InfragisticsUtil
         ' lacks can be rebuilt from their present settings.
         oldLayout = gridmain.DisplayLayout.Clone
 
-        ' Encoding.ASCII turns any non-ASCII character in the saved layout into "?".
-        Dim str2 As New MemoryStream(System.Text.Encoding.ASCII.GetBytes(oView.Layout))
+        ' Encoding.UTF8 keeps any non-ASCII character in the saved layout.
+        Dim str2 As New MemoryStream(System.Text.Encoding.UTF8.GetBytes(oView.Layout))
 
         gridmain.DisplayLayout.LoadFromXml(str2)
 
