@@ -176,7 +176,7 @@ Namespace MTCUtil
             If Title IsNot Nothing Then oDlg.Title = Title
             oDlg.Filter = Filter
             oDlg.FilterIndex = FilterIndex
-            If InitialDirectory IsNot Nothing Then oDlg.InitialDirectory = InitialDirectory
+            oDlg.InitialDirectory = DefaultDirectory
             oDlg.RestoreDirectory = True
             oDlg.ShowReadOnly = True
             If oDlg.ShowDialog = DialogResult.Cancel Then
@@ -234,7 +234,7 @@ Namespace MTCUtil
             Dim oDlg As New SaveFileDialog
             If Title IsNot Nothing Then oDlg.Title = Title
             oDlg.Filter = Filter
-            If InitialDirectory IsNot Nothing Then oDlg.InitialDirectory = InitialDirectory
+            oDlg.InitialDirectory = DefaultDirectory
             oDlg.RestoreDirectory = True
 
             If oDlg.ShowDialog = DialogResult.Cancel Then
@@ -769,16 +769,20 @@ Namespace MTCUtil
             If regMailClientFull Is Nothing Then Return String.Empty
 
             Dim regShellMailClientFull As Microsoft.Win32.RegistryKey = regMailClientFull.OpenSubKey("shell")
+            regMailClientFull.Close()
             If regShellMailClientFull Is Nothing Then Return String.Empty
 
             Dim regShellOpen As Microsoft.Win32.RegistryKey = regShellMailClientFull.OpenSubKey("open")
+            regShellMailClientFull.Close()
             If regShellOpen Is Nothing Then Return String.Empty
 
             Dim regShellOpenCommand As Microsoft.Win32.RegistryKey = regShellOpen.OpenSubKey("command")
+            regShellOpen.Close()
             If regShellOpenCommand Is Nothing Then Return String.Empty
 
             '' Read the value of the '(Default)' key (data type REG_SZ)
             Dim sMailClientFull As String = CStr(regShellOpenCommand.GetValue(""))
+            regShellOpenCommand.Close()
             If Not Util.Empty(sMailClientFull) Then
                 Return sMailClientFull
             Else
@@ -1167,6 +1171,7 @@ Namespace MTCUtil
                 End If
 
                 If oLocalMachine IsNot Nothing Then
+                    If oKey IsNot Nothing Then oKey.Close()
                     oKey = oLocalMachine.OpenSubKey(sKey)
                     If oKey IsNot Nothing Then
                         sPath = CType(oKey.GetValue(Nothing), String)
