@@ -648,12 +648,17 @@ Partial Public Class MinuteTraqApp
 
   Public Sub WordPrintDocument(ByVal sPath As String)
     ' Opened hidden and read-only, so printing does not bring Word forward.
+    Dim fWasOpen As Boolean = WordFindDocument(sPath) IsNot Nothing
     Dim oDoc As Word.Document = WordOpenDocument(sPath, Nothing, True, True)
-    ' Fields are refreshed so the printout shows current field values. The document is then closed
-    ' without saving, so these updates are not kept.
+    ' Fields are refreshed so the printout shows current field values. A document opened here is
+    ' then closed without saving, so these updates are not kept; one already open is left open.
     oDoc.Fields.Update()
     oDoc.PrintOut()
-    WordCloseDocument(oDoc)
+    If fWasOpen Then
+      WordOnDocumentClosed()
+    Else
+      WordCloseDocument(oDoc)
+    End If
   End Sub
   Private Sub WordDocBeforeClose(ByVal Doc As Word.Document, ByRef Cancel As Boolean)
     If moWordApp IsNot Nothing Then
