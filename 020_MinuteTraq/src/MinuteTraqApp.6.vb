@@ -392,7 +392,7 @@ UsingRunAs:
             oStr.AppendLine("OVERWRITE(1)")
             oStr.AppendLine()
             oStr.AppendLine("FOLDERS(Meetings)")
-            oStr.AppendLine("FOLDERS(" & oMeeting.MeetingGroupName & ")")
+            oStr.AppendLine("FOLDERS(" & EscapeLaserFicheText(oMeeting.MeetingGroupName) & ")")
             oStr.AppendLine("FOLDERS(" & oMeeting.MeetingDate.ToString("yyyy") & ")")
             oStr.AppendLine("FOLDERS(" & oMeeting.MeetingDate.ToString("MM-dd-yyyy hh:mm tt") & ")")
             oStr.AppendLine()
