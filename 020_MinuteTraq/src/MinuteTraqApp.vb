@@ -389,9 +389,11 @@ Partial Public Class MinuteTraqApp
         If Not Util.Empty(sEmail) Then
             Body += vbCrLf & vbCrLf & "Title: " & Resolution.ShortTitle &
        vbCrLf & "Department: " & Main.Data.Cache.Util.GetDepartmentName(Resolution.DepartmentID, "Unknown") &
-       vbCrLf & "Category: " & Main.Data.Cache.Util.GetResolutionCategoryName(Resolution.ResolutionCategoryID, "Unknown") &
-       vbCrLf & "Meeting: " & Main.Data.Cache.Util.GetMeetingDescription(Resolution.MeetingID, _
+       vbCrLf & "Category: " & Main.Data.Cache.Util.GetResolutionCategoryName(Resolution.ResolutionCategoryID, "Unknown")
+            If Not Resolution.IsMeetingIDNull Then
+                Body += vbCrLf & "Meeting: " & Main.Data.Cache.Util.GetMeetingDescription(Resolution.MeetingID, _
            "{MeetingGroupName} - {MeetingTypeName} - {MeetingDate:dddd, MMMM d, yyyy h:mm tt}")
+            End If
             SendEmail(sEmail, Nothing, Subject, Body, SendOption)
         End If
     End Sub
