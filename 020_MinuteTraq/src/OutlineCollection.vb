@@ -200,10 +200,10 @@ Public Class OutlineCollection
 
     Public Sub AddVirtualItem(item As SpeakerSignupOutlineItem)
         If mVirtualItems Is Nothing Then
-            mVirtualItems = New List(Of SpeakerSignupOutlineItem)
+            GetVirtualItems()
         End If
         If mVirtualItemsByID Is Nothing Then
-            mVirtualItemsByID = New Dictionary(Of Long, IOutlineItem)
+            mVirtualItemsByID = GetVirtualItems.ToDictionarySafe(Function(x) x.ID, Function(x) x)
         End If
         ' A speaker item whose ID is already known is ignored. The parent cache is dropped so that
         ' a new item shows up under its parent.
