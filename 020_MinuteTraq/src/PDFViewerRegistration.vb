@@ -84,10 +84,11 @@ Module PDFViewerRegistration
             info.FileName = dllName
             info.Arguments = arguments
 
-            Dim proc As Process = Process.Start(info)
+            Using proc As Process = Process.Start(info)
 
-            ' Waiting up to one second for the thing to exit
-            proc.WaitForExit(1000)
+                ' Waiting up to one second for the thing to exit
+                proc.WaitForExit(1000)
+            End Using
 
             ' The attempt is recorded even if regsvr32 is still running after the one-second wait
             ' or has failed.
@@ -96,10 +97,12 @@ Module PDFViewerRegistration
     End Sub
 
     Private Function IsAlreadyRegistered(clsid As String) As Boolean
-        Using rootKey As Object = Registry.ClassesRoot
-            If rootKey.OpenSubKey("TypeLib\" & clsid) IsNot Nothing Then
-                Return True
-            End If
+        Using rootKey As RegistryKey = Registry.ClassesRoot
+            Using subKey As RegistryKey = rootKey.OpenSubKey("TypeLib\" & clsid)
+                If subKey IsNot Nothing Then
+                    Return True
+                End If
+            End Using
             Return False
         End Using
     End Function
