@@ -587,7 +587,7 @@ Class SpeakerSignupGridHelper
             If row.IsAddRow Then Return row
 
             For Each subrow As UltraGridRow In row.ChildBands(0).Rows
-                If subrow.IsAddRow Then Return row
+                If subrow.IsAddRow Then Return subrow
             Next
         Next
 
