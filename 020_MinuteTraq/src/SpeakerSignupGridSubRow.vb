@@ -128,13 +128,13 @@ Friend Class SpeakerSignupGridSubRow
     Public Function ToOutlineView(ByVal speaker As SpeakerSignupOutlineView, ByVal agendaOrMinutes As M2Table) As SpeakerSignupItemOutlineView
         Dim d As New SpeakerSignupItemDetail
         If agendaOrMinutes = M2Table.Agenda Then
-            d.AgendaItem = New Lookup(ID)
+            d.AgendaItem = New Lookup(ItemOrSection)
         Else
-            d.MinutesItem = New Lookup(ID)
+            d.MinutesItem = New Lookup(ItemOrSection)
         End If
         d.SpeakerApproves = Position
         d.Comments = Comments
-        Dim i As New SpeakerSignupItemOutlineView With {.SpeakerID = speaker.ID, .Details = d, .ID = SpeakerItemID}
+        Dim i As New SpeakerSignupItemOutlineView With {.SpeakerID = speaker.ID, .Details = d, .ID = ID}
         Return i
     End Function
 End Class
