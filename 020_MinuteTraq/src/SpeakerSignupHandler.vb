@@ -270,6 +270,7 @@ Public Class SpeakerSignupHandler
         ' 12}: length 2 against 1 distinct, so the check throws.
         Dim itemIDs = (
             From i In speaker.Items
+            Where Not i.WasDeleted
             Select id = i.Details.AgendaOrMinutesItem(mForm.TableType).IDOrDefault(0)
             Where id <> 0
             ).ToArray
