@@ -58,7 +58,7 @@ Public Class SpeakerSignupTreeHandler
                 If InfragisticsUtil.GetCheckTool(toolbarsManager, key, False).Checked Then
                     ' Only one item may be the speaker-signup default, so every other item is
                     ' cleared before this one is set.
-                    For Each item In mForm.GetTreeOutlineItems().Where(Function(i) i.ID <> selectedItem.ID)
+                    For Each item In mForm.GetTreeOutlineItems().Where(Function(i) i.ID <> selectedItem.ID AndAlso i.ItemType <> Enums.MinutesItemType.Speaker AndAlso i.ItemType <> Enums.MinutesItemType.SpeakerSignupItem)
                         item.IsSpeakerSignupDefault = False
                     Next
                     selectedItem.IsSpeakerSignupDefault = True
