@@ -69,21 +69,21 @@ Partial Public Class ClientTestHelper
             Main.Data.Connect(connectionInfo.Secure, connectionInfo.ConnectServer, connectionInfo.ConnectAgency, connectionInfo.Timeout, connectionInfo.ConnectUserType, connectionInfo.ConnectUserLogin, connectionInfo.ConnectPassword, Integer.MaxValue)
             testFunction(connectionInfo)
             timeSpan = timer.Elapsed
-            ' Seconds is the whole-seconds part (0–59) of the elapsed time, so 2.9 s compares as
+            ' The whole seconds of the elapsed time are compared, so 2.9 s compares as
             ' 2.
-            Assert.IsTrue(timeSpan.Seconds <= expectedTimeoutSecounds, $"Expected = {expectedTimeoutSecounds} seconds, Actual = {timeSpan.Seconds} seconds")
+            Assert.IsTrue(CInt(Math.Truncate(timeSpan.TotalSeconds)) <= expectedTimeoutSecounds, $"Expected = {expectedTimeoutSecounds} seconds, Actual = {CInt(Math.Truncate(timeSpan.TotalSeconds))} seconds")
         Catch e As RemoteClientException
             timeSpan = timer.Elapsed
             If expectedResult = True Then
-                Assert.IsTrue(timeSpan.Seconds >= expectedTimeoutSecounds, $"Expected = {expectedTimeoutSecounds} seconds, Actual = {timeSpan.Seconds} seconds")
+                Assert.IsTrue(CInt(Math.Truncate(timeSpan.TotalSeconds)) >= expectedTimeoutSecounds, $"Expected = {expectedTimeoutSecounds} seconds, Actual = {CInt(Math.Truncate(timeSpan.TotalSeconds))} seconds")
             Else
-                Assert.IsTrue(timeSpan.Seconds < expectedTimeoutSecounds, $"Expected = {expectedTimeoutSecounds} seconds, Actual = {timeSpan.Seconds} seconds")
+                Assert.IsTrue(CInt(Math.Truncate(timeSpan.TotalSeconds)) < expectedTimeoutSecounds, $"Expected = {expectedTimeoutSecounds} seconds, Actual = {CInt(Math.Truncate(timeSpan.TotalSeconds))} seconds")
             End If
         Finally
             ' Disconnects after every run, so the next run connects anew with its own timeout.
             Main.Data.Disconnect()
         End Try
-        Return timeSpan.Seconds
+        Return CInt(Math.Truncate(timeSpan.TotalSeconds))
     End Function
 
 End Class
