@@ -29,6 +29,7 @@ Namespace Tests
         Private mMessageWaiter As New EBMessageWaiter
         Private mFakeForm As IFormWithOutline
         Private mTreeHelper As SpeakerSignupTreeHandler
+        Private mStopPolling As Boolean
 
         ''' <summary>
         ''' Runs once per fixture. All tests share one server, clerk, voter set and queue, so
@@ -43,6 +44,7 @@ Namespace Tests
         <OneTimeTearDown()>
         Public Sub TestCleanup()
             ' The server is stopped before the clerk and voters.
+            mStopPolling = True
             mServer.Stop()
 
             mClerk.Stop("")
@@ -71,7 +73,7 @@ Namespace Tests
 
         <TestCase()>
         Public Sub TestSpeakerQueueReorderWithinItem()
-            Dim minutesItemID As Long = mFakeForm.GetTreeOutlineItems.FirstOrDefault(Function(o As IOutlineItem) GetItemSpeakerCount(o.MinutesItemID) >= 2).MinutesItemID
+            Dim minutesItemID As Long = If(mFakeForm.GetTreeOutlineItems.FirstOrDefault(Function(o As IOutlineItem) GetItemSpeakerCount(o.MinutesItemID) >= 2)?.MinutesItemID, 0L)
             Assert.AreNotEqual(0L, minutesItemID, "No items found with two speakers")
             'Set current item to item with speaker signups
             SetCurrentItem(minutesItemID)
@@ -339,7 +341,7 @@ Namespace Tests
         End Sub
 
         Private Sub StartClerkPollingLoopInternal(state As Object)
-            ' Runs on a thread-pool worker for the rest of the fixture and never exits. Only this
+            ' Runs on a thread-pool worker until fixture teardown. Only this
             ' loop passes clerk messages to the queue manager and the waiter, so every wait on the
             ' clerk depends on it.
             Do
@@ -354,7 +356,7 @@ Namespace Tests
                 ' Polling every 200 ms means a message can be seen up to that late, which the 5 to
                 ' 15 second waits absorb.
                 System.Threading.Thread.Sleep(200)
-            Loop
+            Loop Until mStopPolling
         End Sub
 
         Private Sub OnError(ex As Exception)
