@@ -141,6 +141,7 @@ Friend Class TimeGridRow
             ' A lookup by ID alone may hit an item of another table type, so search again matching
             ' both ID and table type.
             If obj.TableType <> TableType Then obj = items.FirstOrDefault(Function(i) i.ID = ID AndAlso i.TableType = TableType)
+            If obj Is Nothing Then Return Nothing
             Return New TimeGridRow(obj, helper)
         End If
     End Function
