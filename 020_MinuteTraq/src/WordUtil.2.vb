@@ -225,7 +225,11 @@ Partial Module WordUtil
             Call Word_ReplaceImages(oDoc.Shapes, oPicture, Field, Path)
         Next oPicture
         'Replace the pictures in the document too in case the user has placed a graphic in the document
+        Dim aDocShapes As New System.Collections.Generic.List(Of Word.Shape)
         For Each oPicture As Word.Shape In oDoc.Shapes
+            aDocShapes.Add(oPicture)
+        Next oPicture
+        For Each oPicture As Word.Shape In aDocShapes
             Call Word_ReplaceImages(oDoc.Shapes, oPicture, Field, Path)
         Next oPicture
     End Sub
@@ -243,6 +247,7 @@ Partial Module WordUtil
                     ' The new picture takes the old shape's position, size and anchor.
                     ' PickUp/Apply then copies the old shape's formatting onto it, so this must
                     ' happen before the old shape is deleted.
+                    oNewImage = Nothing
                     oNewImage = oShapes.AddPicture(Path, LinkToFile:=False, SaveWithDocument:=True, Left:=oShape.Left, Top:=oShape.Top, Width:=oShape.Width, Height:=oShape.Height, Anchor:=oShape.Anchor)
                     oShape.PickUp()
                     oNewImage.Apply()
@@ -250,6 +255,7 @@ Partial Module WordUtil
                 Catch ex As Exception
                     Select Case MsgBox("An error occurred trying to merge an image into the Word document." & vbCrLf & ex.Message & vbCrLf & vbCrLf & "To Retry merging the image, click Yes. To Skip the image, click No.", MsgBoxStyle.OkCancel Or MsgBoxStyle.AbortRetryIgnore Or MsgBoxStyle.Critical Or MsgBoxStyle.Question, "Error Merging Image")
                         Case MsgBoxResult.Yes
+                            If oNewImage IsNot Nothing Then oNewImage.Delete()
                             Continue Do
                         Case MsgBoxResult.No
                             Exit Sub
@@ -567,7 +573,11 @@ Partial Module WordUtil
             Return False
         End If
 
-        oStyle = oDoc.Styles.Item(StyleName)
+        Try
+            oStyle = oDoc.Styles.Item(StyleName)
+        Catch ex As System.Runtime.InteropServices.COMException
+            Return False
+        End Try
         If oStyle Is Nothing Then
             Return False
         End If
