@@ -57,9 +57,9 @@ Partial Module WordUtil
     '      and by then we know there is < MAX_THREADS sections
 
     'old way of doing it, first section starts the document didnt move it intro temp doc
-    If oDoc.Sections.Count - iStartingSection > 1 Then
-      ' The section-count test above uses the value before this clamp. For example, 3 sections
-      ' from section 1 gives 3 - 1 = 2, so it runs. 2 sections from section 1 gives 1, so nothing
+    If oDoc.Sections.Count - iStartingSection > 0 Then
+      ' The section-count test above uses the value before this clamp. For example, 2 sections
+      ' from section 1 gives 2 - 1 = 1, so it runs. 1 section from section 1 gives 0, so nothing
       ' happens.
       If iStartingSection < 1 Then iStartingSection = 1
 
