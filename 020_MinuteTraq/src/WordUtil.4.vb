@@ -159,6 +159,7 @@ Partial Friend Module WordUtil
                 oRange2.Text = Data.Cache.Util.GetResolutionNum(oPublicHearing.OriginResolutionID, False)
             End If
         End If
+        oRange2 = oRange.Duplicate
         If Word_FindField(oRange2, "OriginTitle", sTemp) Then
             If oPublicHearing.IsOriginResolutionIDNull Then
                 If sTemp.IndexOf("Required") >= 0 Then
@@ -430,10 +431,14 @@ Partial Friend Module WordUtil
         If oResolution.IsMeetingIDNull = True Then
             Word_ReplaceField(oRange, "ResTargetMeeting", #1/2/0001#)
         Else
-            ' A MeetingID missing from the meeting cache leaves oMeeting2 as Nothing, and the next
-            ' line then throws.
+            ' A MeetingID missing from the meeting cache leaves oMeeting2 as Nothing, and the
+            ' missing-date value is used then.
             Dim oMeeting2 As M2Common.DB_1_0.MeetingRow = Data.Cache.Meeting.FindByMeetingID(oResolution.MeetingID)
-            Word_ReplaceField(oRange, "ResTargetMeeting", oMeeting2.MeetingDate)
+            If oMeeting2 Is Nothing Then
+                Word_ReplaceField(oRange, "ResTargetMeeting", #1/2/0001#)
+            Else
+                Word_ReplaceField(oRange, "ResTargetMeeting", oMeeting2.MeetingDate)
+            End If
         End If
 
         Word_ReplaceField(oRange, "ResCreated", oResolution.Created)
