@@ -49,6 +49,7 @@ Partial Module WordUtil
           Dim iWidth = doc.PageSetup.PageWidth - (doc.PageSetup.LeftMargin + doc.PageSetup.RightMargin)
 
           Dim sImage = Word_CreateSignature(oApproval, iWidth)
+          If Empty(sImage) Then Continue For
           ' SaveWithDocument is True, so the picture is embedded rather than linked to the temp
           ' PNG.
           Dim oShape = doc.InlineShapes.AddPicture(sImage, , True, orig)
@@ -116,8 +117,7 @@ Partial Module WordUtil
     End If
     ' Word measures in points. 96/72 gives pixels at 96 per inch, e.g. 468 pt -> 624 px -> 306 x
     ' 107.
-    iPageWidth = iPageWidth * 96 / 72
-    iWidth = iPageWidth * 0.49F
+    iWidth = iPageWidth * 96 / 72 * 0.49F
     iHeight = iWidth * 0.35F
     If srcImage Is Nothing Then
       srcImage = SignatureCreate(Main.Data.Cache.Util.GetUserFullName(oUser.UserID, ""), iWidth, iHeight)
@@ -125,7 +125,9 @@ Partial Module WordUtil
     ' Baseline detection looks for pixels with nonzero alpha, so white paper must become
     ' transparent to count as empty.
     srcImage.MakeTransparent(Drawing.Color.White)
-    Return Word_CreateSignature(srcImage, sNameAndTitle, sDate, iPageWidth)
+    Dim sResult = Word_CreateSignature(srcImage, sNameAndTitle, sDate, iPageWidth)
+    srcImage.Dispose()
+    Return sResult
   End Function
   Private Function Word_CreateSignature(ByVal oSrcImage As System.Drawing.Bitmap, ByVal sNameAndTitle As String, ByVal sDate As String, ByVal iPageWidth As Single) As String
     Dim iWidth As Integer
@@ -211,9 +213,14 @@ Partial Module WordUtil
 
     'Release the Buffer.
     oBufferGraphics.Dispose()
+    bufBmp.Dispose()
+    oPen.Dispose()
+    oBrush.Dispose()
+    oFont.Dispose()
 
     sFilePath = Main.Data.CreateTempFile("png", "signature")
     oImage.Save(sFilePath, ImageFormat.Png)
+    oImage.Dispose()
 
     Return sFilePath
   End Function
@@ -264,7 +271,9 @@ Partial Module WordUtil
     'Calculate the Standard Deviation.
     dStdDeviation = 0
     For Each i In oBaselines
-      dStdDeviation += (i - iBaselineSum) * (i - iBaselineSum)
+      If i > 0 Then
+        dStdDeviation += (i - iBaselineSum) * (i - iBaselineSum)
+      End If
     Next
     If iBaselineCount > 0 Then
       dStdDeviation /= iBaselineCount
@@ -581,7 +590,7 @@ Partial Module WordUtil
 
       If Not oTask.IsSummaryNull AndAlso sFormat.IndexOf("NoComments") < 0 Then
         oRange.InsertAfter(oTask.Summary)
-        If Not oTask.Summary.Trim.EndsWith(vbNewLine) Then
+        If Not oTask.Summary.TrimEnd(" "c, ControlChars.Tab).EndsWith(vbNewLine) Then
           oRange.InsertAfter(vbNewLine)
         End If
         If bStyles Then Call Word_AssignStyle(oRange, "Task Summary")
