@@ -57,7 +57,7 @@ Partial Friend Module WordUtil
                 ' The memo follows its link line and gets the Link Comments style. The
                 ' NoComments switch suppresses it.
                 oRange.InsertAfter(oLink.Memo)
-                If Not oLink.Memo.Trim().EndsWith(ControlChars.CrLf) Then oRange.InsertAfter(ControlChars.CrLf)
+                If Not oLink.Memo.EndsWith(ControlChars.CrLf) Then oRange.InsertAfter(ControlChars.CrLf)
 
 
                 ' apply the comments style
@@ -181,7 +181,7 @@ Partial Friend Module WordUtil
             ' insert the Memo if present
             If Not oLine.IsMemoNull AndAlso sFormat.IndexOf("NoComments") < 0 Then
                 oRange.InsertAfter(oLine.Memo)
-                If Not oLine.Memo.Trim().EndsWith(ControlChars.CrLf) Then oRange.InsertAfter(ControlChars.CrLf)
+                If Not oLine.Memo.EndsWith(ControlChars.CrLf) Then oRange.InsertAfter(ControlChars.CrLf)
                 If bApplyStyle Then Word_AssignStyle(oRange, "Fiscal Memo")
                 oRange.Collapse(Word.WdCollapseDirection.wdCollapseEnd)
             End If
@@ -386,11 +386,10 @@ Partial Friend Module WordUtil
         ' all. An empty title, produced above when there are no vote results or for a consent
         ' vote, suppresses the table unless ShowAlways is given.
         While Word_FindField(oFRange, "MotionTable", sFormat, True)
-            ' Option Compare Text makes this comparison case-insensitive and whole-value. The
-            ' IndexOf switch tests elsewhere in this module are case-sensitive substring
-            ' matches instead. The table is built when a title exists or the field says
-            ' ShowAlways; otherwise the field is replaced with nothing.
-            If Title.Length = 0 AndAlso sFormat <> "ShowAlways" Then
+            ' This test is a case-insensitive substring match, unlike the case-sensitive
+            ' IndexOf switch tests elsewhere in this module. The table is built when a title
+            ' exists or the field says ShowAlways; otherwise the field is replaced with nothing.
+            If Title.Length = 0 AndAlso sFormat.IndexOf("ShowAlways", StringComparison.OrdinalIgnoreCase) < 0 Then
                 Word_ReplaceFieldEx(oFRange, "MotionTable", String.Empty, False)
             Else
                 Word_GenerateVoteRecordTable(oFRange, sFormat, Title, iType, oLegiFileType, iMeetingGroupID, oMinutesItem)
