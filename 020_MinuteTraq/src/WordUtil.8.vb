@@ -25,7 +25,7 @@ Partial Friend Module WordUtil
             Word_ReplaceFieldEx(oDoc, "Board", oCustomField)
         End If
         Word_ReplaceField(oDoc, "BoardName", Main.Data.AgencySettings.BoardName(MeetingGroupID))
-        Word_ReplaceField(oDoc, "BoardName", Main.Data.AgencySettings.BoardInit(MeetingGroupID))
+        Word_ReplaceField(oDoc, "BoardInit", Main.Data.AgencySettings.BoardInit(MeetingGroupID))
         Word_ReplaceField(oDoc, "BoardPhone", Main.Data.AgencySettings.BoardPhone(MeetingGroupID))
         Word_ReplaceField(oDoc, "BoardWebsite", Main.Data.AgencySettings.AgencyWebsite)
         Word_ReplaceField(oDoc, "BoardAddress1", Main.Data.AgencySettings.BoardAddress1(MeetingGroupID))
