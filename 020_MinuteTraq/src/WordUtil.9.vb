@@ -427,8 +427,11 @@ Partial Module WordUtil
         If sFormat = "doc" Or sFormat = "docx" Then
             ' oDocument is declared As Object, so SaveAs2 is a late-bound call.
             Dim oDocument As Object = Main.App.WordOpenDocument(sOriginalPath, sOriginalPath, True, True)
-            oDocument.SaveAs2(sDestinationPath, Word.WdSaveFormat.wdFormatPDF)
-            Main.App.WordCloseDocument(oDocument)
+            Try
+                oDocument.SaveAs2(sDestinationPath, Word.WdSaveFormat.wdFormatPDF)
+            Finally
+                Main.App.WordCloseDocument(oDocument)
+            End Try
         End If
 
         Return True
@@ -501,6 +504,8 @@ Partial Module WordUtil
                         IO.File.Delete(source)
                         IO.File.Move(newLocation, source)
                     End If
+                Else
+                    fOriginal = False
                 End If
             Catch ex As Exception
                 fOriginal = False
