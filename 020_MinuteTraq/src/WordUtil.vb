@@ -22,6 +22,7 @@ Partial Module WordUtil
                 oFindRange.Delete()
             Else
                 oFindRange.Text = Replacement
+                oFindRange.Collapse(WdCollapseDirection.wdCollapseEnd)
             End If
             ' Widen the range back to the caller's end so the next Execute searches the rest of
             ' the text.
