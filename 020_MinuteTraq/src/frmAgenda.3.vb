@@ -46,10 +46,10 @@ Partial Public Class frmAgenda
                     ' Only changed rows are sent, and the saved result is merged back into dsMain.
                     dsMain.Merge(Main.Data.AttachmentUpdate(oAttach.DS.GetChanges))
                 Catch ex As Exception
-                    ' On failure the old option is put back and pending changes are rejected, so
+                    ' On failure the old option is put back and this row's pending changes are rejected, so
                     ' the row is not left dirty with a value the database never accepted.
                     oAttach.IncludeAgendaID = originalIncludeAgendaId
-                    oAttach.DS.RejectChanges()
+                    oAttach.RejectChanges()
                     ExUtil.ExBox(ex, "There was an error in ToolClick" & vbNewLine & ex.Message, MsgBoxStyle.Exclamation, "Error Performing Command")
                 Finally
                     ' The loading dialog is closed whether the update worked or failed.
@@ -65,7 +65,7 @@ Partial Public Class frmAgenda
             Dim thisAttach As AttachmentRow = dsMain.Attachment.FirstOrDefault(Function(x) x.AttachmentID = attach.AttachmentID)
             UpdateTreeItem(GetAgendaItem(thisAttach), False)
             ' Large-file totals only shrink when an attachment leaves LargeFile for DeadLink or
-            ' Unmapped, and only grow when it is set to LargeFile. Example: setting a
+            ' Unmapped, and only grow when it is changed to LargeFile. Example: setting a
             ' 5,000,000-byte attachment to LargeFile adds 5,000,000 to mLargeTotalSize and
             ' mTotalSize and 1 to mLargeTotalCount.
             If (includeOption = AttachmentIncludeOption.DeadLink OrElse includeOption = AttachmentIncludeOption.Unmapped) AndAlso originalIncludeAgendaId = AttachmentIncludeOption.LargeFile Then
@@ -73,7 +73,7 @@ Partial Public Class frmAgenda
                 mLargeTotalSize -= size
                 mLargeTotalCount -= 1
                 mTotalSize -= size
-            ElseIf includeOption = AttachmentIncludeOption.LargeFile Then
+            ElseIf includeOption = AttachmentIncludeOption.LargeFile AndAlso originalIncludeAgendaId <> AttachmentIncludeOption.LargeFile Then
                 Dim size As Long = attach.FileSize
                 mLargeTotalSize += size
                 mLargeTotalCount += 1
@@ -96,7 +96,9 @@ Partial Public Class frmAgenda
                 ' before this call and the estimate is adjusted against the value the attachment
                 ' had before the change.
                 App.OpenLoading("Loading...", AddressOf UpdateIncludeAgendaID, New Object() {selectedItem, attachOption})
-                UpdateAttachmentAndEstimate(oAttach, attachOption, originalIncludeAgendaId)
+                If oAttach.IncludeAgendaID = attachOption Then
+                    UpdateAttachmentAndEstimate(oAttach, attachOption, originalIncludeAgendaId)
+                End If
                 treeMain.ResumeLayout()
             End If
         End If
