@@ -85,7 +85,7 @@ Partial Public Class frmAgenda
                         oNewNode.Override.NodeAppearance.ForeColor = Color.Navy
                         ' Attachments whose include setting is None show a link icon and are not
                         ' added to any size total.
-                        If oItem.AttachmentRow.IncludeAgendaID = CType(AttachmentIncludeAgenda.None, Byte) Then
+                        If oItem.AttachmentRow IsNot Nothing AndAlso oItem.AttachmentRow.IncludeAgendaID = CType(AttachmentIncludeAgenda.None, Byte) Then
                             oNewNode.LeftImages.Add(TreeIconLink)
                         Else
                             Dim iFileString As Long = 0
@@ -108,7 +108,7 @@ Partial Public Class frmAgenda
                     Else
                         'If the node conditions change, update the icon
                         oNewNode.Override.NodeAppearance.ForeColor = Color.Navy
-                        If oItem.AttachmentRow.IncludeAgendaID = CType(AttachmentIncludeAgenda.None, Byte) Then
+                        If oItem.AttachmentRow IsNot Nothing AndAlso oItem.AttachmentRow.IncludeAgendaID = CType(AttachmentIncludeAgenda.None, Byte) Then
                             ' An existing node already carries its type icon at LeftImages(0), so
                             ' the icon is replaced in place. The size totals are changed only when
                             ' a node is added, not here.
@@ -562,7 +562,7 @@ Partial Public Class frmAgenda
 
                     ' Totals are reduced only for include values 10 and 20, using the same 8 MiB
                     ' split that was used when the nodes were added.
-                    If oHistRow.IncludeAgendaID = 20 OrElse oHistRow.IncludeAgendaID = 10 Then
+                    If oHistRow IsNot Nothing AndAlso (oHistRow.IncludeAgendaID = 20 OrElse oHistRow.IncludeAgendaID = 10) Then
                         'If it has already been removed, this will not run
                         If iFileSize > 8 * 1024 * 1024 Then
                             mLargeTotalSize -= iFileSize
@@ -573,7 +573,7 @@ Partial Public Class frmAgenda
                     End If
 
                     ' set to prevention of future inclusion
-                    If oHistRow.IncludeAgendaID <> CType(AttachmentIncludeAgenda.None, Byte) Then
+                    If oHistRow IsNot Nothing AndAlso oHistRow.IncludeAgendaID <> CType(AttachmentIncludeAgenda.None, Byte) Then
                         ' The change is made on the row returned by MergeRow for oAttachUpd. That
                         ' set is sent to AttachmentUpdate after the loop.
                         oHistRow = M2Common.Util.Cast(Of M2Common.DB_1_0.AttachmentRow)(M2Common.Util.MergeRow(oAttachUpd, oHistRow))
