@@ -185,10 +185,10 @@ Partial Public Class frmAgenda
 
 		' Each open option needs a generated agenda plus either a local work path or a stored
 		' file format for that version.
-		tbForm.Tools("AgendaOpenFull").SharedProps.Enabled = (Not moRecord.IsGeneratedNull) AndAlso ((msWorkPath IsNot Nothing) OrElse Not moRecord.IsFileFormatNull)
-		tbForm.Tools("AgendaOpenPublic").SharedProps.Enabled = (Not moRecord.IsGeneratedNull) AndAlso ((msWorkPathPublic IsNot Nothing) OrElse Not moRecord.IsFileFormatPublicNull)
-		tbForm.Tools("AgendaOpenBoard").SharedProps.Enabled = (Not moRecord.IsGeneratedNull) AndAlso ((msWorkPathBoard IsNot Nothing) OrElse Not moRecord.IsFileFormatBoardNull)
-		tbForm.Tools("AgendaOpenStaff").SharedProps.Enabled = (Not moRecord.IsGeneratedNull) AndAlso ((msWorkPathStaff IsNot Nothing) OrElse Not moRecord.IsFileFormatStaffNull)
+		tbForm.Tools("AgendaOpenFull").SharedProps.Enabled = (moRecord IsNot Nothing) AndAlso (Not moRecord.IsGeneratedNull) AndAlso ((msWorkPath IsNot Nothing) OrElse Not moRecord.IsFileFormatNull)
+		tbForm.Tools("AgendaOpenPublic").SharedProps.Enabled = (moRecord IsNot Nothing) AndAlso (Not moRecord.IsGeneratedNull) AndAlso ((msWorkPathPublic IsNot Nothing) OrElse Not moRecord.IsFileFormatPublicNull)
+		tbForm.Tools("AgendaOpenBoard").SharedProps.Enabled = (moRecord IsNot Nothing) AndAlso (Not moRecord.IsGeneratedNull) AndAlso ((msWorkPathBoard IsNot Nothing) OrElse Not moRecord.IsFileFormatBoardNull)
+		tbForm.Tools("AgendaOpenStaff").SharedProps.Enabled = (moRecord IsNot Nothing) AndAlso (Not moRecord.IsGeneratedNull) AndAlso ((msWorkPathStaff IsNot Nothing) OrElse Not moRecord.IsFileFormatStaffNull)
 
 		' The parent Open tool is enabled when any one version can be opened.
 		tbForm.Tools("AgendaOpen").SharedProps.Enabled = tbForm.Tools("AgendaOpenFull").SharedProps.Enabled _
@@ -221,7 +221,7 @@ Partial Public Class frmAgenda
 		tbForm.Tools("AgendaOpenBoard").SharedProps.Caption = Main.App.Terminology.BoardAgenda
 		tbForm.Tools("AgendaOpenStaff").SharedProps.Caption = Main.App.Terminology.StaffAgenda
 		' History is available only once the agenda has a positive AgendaID.
-		tbForm.Tools("ViewAgendaHistory").SharedProps.Enabled = (moRecord.AgendaID > 0)
+		tbForm.Tools("ViewAgendaHistory").SharedProps.Enabled = (moRecord IsNot Nothing AndAlso moRecord.AgendaID > 0)
 
 		InfragisticsUtil.AddSupplementalReportTemplates(InfragisticsUtil.GetListTool(tbForm, "ListReports", False), TemplateType.SupplementalReports)
 	End Sub
