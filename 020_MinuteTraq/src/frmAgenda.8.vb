@@ -238,7 +238,7 @@ Partial Public Class frmAgenda
             Dim freshView As Boolean = (_ResDataViewCache Is Nothing)
 
             If freshView Then
-                _ResDataViewCache = New DataView(dsMain.AgendaItem, "TagID IS NOT NULL", "ResolutionID ASC", DataViewRowState.None)
+                _ResDataViewCache = New DataView(dsMain.AgendaItem, "TagID IS NOT NULL", "ResolutionID ASC", DataViewRowState.CurrentRows)
             End If
 
             UltraGrid_FillResolutionRow(gridResolutions, dsMain, e.Row, _ResDataViewCache)
