@@ -158,13 +158,16 @@ Partial Public Class frmAgenda
 
     Private Sub SaveEditorDuration()
         If moCurrentItem IsNot Nothing AndAlso Not txtDuration.ReadOnly Then
+            ' The box still showing the stored value in whole minutes means it was not edited,
+            ' so the stored seconds are kept as they are.
+            If Not txtDuration.IsEmpty AndAlso Not moCurrentItem.IsDurationNull AndAlso moCurrentItem.Duration \ 60 = txtDuration.ValueInt32 Then Return
             ' An empty, zero or negative duration clears the column instead of storing a
             ' non-positive value.
             If txtDuration.IsEmpty OrElse txtDuration.ValueInt32 <= 0 Then
                 If Not moCurrentItem.IsDurationNull Then moCurrentItem.SetDurationNull()
             Else
                 ' Minutes go back to seconds, so 2 becomes 120. A stored value that was not a
-                ' multiple of 60 comes back rounded down once the item is saved.
+                ' multiple of 60 is kept unless the minutes shown are changed.
                 Dim value As Integer = txtDuration.ValueInt32 * 60
                 If moCurrentItem.IsDurationNull OrElse moCurrentItem.Duration <> value Then moCurrentItem.Duration = value
             End If
