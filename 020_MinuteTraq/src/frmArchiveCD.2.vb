@@ -109,7 +109,7 @@ Partial Public Class frmArchiveCD
             ' Agendas
             If System.IO.Directory.Exists(sArchiveDirectory & AgendasDir & sDocPath) Then
                 For Each sFile In System.IO.Directory.GetFiles(sArchiveDirectory & AgendasDir)
-                    CD.AddFile(sFile, "/" & sFile.Remove(0, sArchiveDirectory.Length).Replace("/", "\"))
+                    CD.AddFile(sFile, "\" & sFile.Remove(0, sArchiveDirectory.Length).Replace("/", "\"))
                 Next
 
                 For Each sFile In System.IO.Directory.GetFiles(sArchiveDirectory & AgendasDir & sDocPath)
@@ -121,7 +121,7 @@ Partial Public Class frmArchiveCD
             ' Legal Notices
             If System.IO.Directory.Exists(sArchiveDirectory & LegalNoticesDir & sDocPath) Then
                 For Each sFile In System.IO.Directory.GetFiles(sArchiveDirectory & LegalNoticesDir)
-                    CD.AddFile(sFile, sFile.Remove(0, sArchiveDirectory.Length).Replace("/", "\"))
+                    CD.AddFile(sFile, "\" & sFile.Remove(0, sArchiveDirectory.Length).Replace("/", "\"))
                 Next
 
                 For Each sFile In System.IO.Directory.GetFiles(sArchiveDirectory & LegalNoticesDir & sDocPath)
@@ -549,9 +549,10 @@ Partial Public Class frmArchiveCD
         Try
             ' The file name is appended directly to FilePath, so FilePath needs a trailing
             ' separator.
-            Dim newTextfile As New System.IO.StreamWriter(FilePath & FileName)
-            AddStyle(newTextfile)
-            newTextfile.Close()
+            Using newTextfile As New System.IO.StreamWriter(FilePath & FileName)
+                AddStyle(newTextfile)
+                newTextfile.Close()
+            End Using
         Catch exp1 As System.Threading.ThreadAbortException
            
         Catch ex As Exception
@@ -567,7 +568,7 @@ Partial Public Class frmArchiveCD
     'Create Default page for display
     Private Sub BuilingDefaultHtml(ByVal FileName As String, ByVal FilePath As String)
         ' Creating CD HTML
-        Dim newTextfile As New System.IO.StreamWriter(FilePath & FileName)
+        Using newTextfile As New System.IO.StreamWriter(FilePath & FileName)
         newTextfile.WriteLine("<html><body>")
 
         ' Calling common funtions
@@ -579,6 +580,7 @@ Partial Public Class frmArchiveCD
         ' Adding Closing tags and closing
         newTextfile.WriteLine("</body></html>")
         newTextfile.Close()
+        End Using
 
     End Sub
 
