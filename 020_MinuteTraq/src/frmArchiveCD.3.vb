@@ -86,7 +86,7 @@ Partial Public Class frmArchiveCD
 
         For Each mrMeetings In mTable
             SetUpdateStatus(sStatuBarPecentage, "Making Detail Pages (Meeting-" & mrMeetings.MeetingID & ".html")
-            Dim sw As New System.IO.StreamWriter(FilePath + "Meeting-" & mrMeetings.MeetingID & ".html")
+            Using sw As New System.IO.StreamWriter(FilePath + "Meeting-" & mrMeetings.MeetingID & ".html")
             sw.WriteLine("<html><body>")
             AddHeader(sw)
             AddLeftControl(sw)
@@ -198,6 +198,7 @@ Partial Public Class frmArchiveCD
 
             sw.WriteLine("</body></html>")
             sw.Close()
+            End Using
         Next
 
 
@@ -519,7 +520,7 @@ Partial Public Class frmArchiveCD
 
         sw.WriteLine("<TR>")
         sw.WriteLine("<TD WIDTH = '255px' HEIGHT ='20px'  bgcolor = 'eeeeee' align ='RIGHT'></TD>")
-        sw.WriteLine("<TD WIDTH = '380px' HEIGHT ='20px'  bgcolor = 'eeeeee' align ='CENTER'><FONT><I><a target='_blank' href='http://www.vendor.example/'>Powered by MinuteTraq<a></I></FONT></TD>")
+        sw.WriteLine("<TD WIDTH = '380px' HEIGHT ='20px'  bgcolor = 'eeeeee' align ='CENTER'><FONT><I><a target='_blank' href='http://www.vendor.example/'>Powered by MinuteTraq</a></I></FONT></TD>")
         sw.WriteLine("<TD WIDTH = '145px' HEIGHT ='20px'  bgcolor = 'eeeeee' align ='RIGHT'><FONT><A target='_blank' Href='http://www.vendor.example/'>www.vendor.example</a></FONT></TD>")
         sw.WriteLine("</TR>")
 
@@ -595,8 +596,6 @@ Partial Public Class frmArchiveCD
         ' tables are.
         sw.WriteLine(".TableStyle TD          {padding: 2px; }")
 
-
-        sw.WriteLine("}")
 
         sw.WriteLine("THEAD {")
         sw.WriteLine("FONT-SIZE:" & vbTab & vbTab & "    11px;")
