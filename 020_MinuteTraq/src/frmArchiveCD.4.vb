@@ -332,9 +332,9 @@ Partial Public Class frmArchiveCD
                     Case 0
                         GetOS_Version = "Windows 95"
                     Case 10
-                        revision = os.Version.Revision.ToString()
+                        revision = os.Version.Build.ToString()
                         Select Case revision
-                            Case "2222A"
+                            Case "2222"
                                 GetOS_Version = "Windows 98 Second Edition"
                             Case Else
                                 GetOS_Version = "Windows 98"
@@ -489,7 +489,7 @@ Partial Public Class frmArchiveCD
                 ' QueryDosDevice returns the count of characters it wrote, including the
                 ' terminating null and the extra null that ends its list, so dropping the last two
                 ' leaves the bare device name to compare with OsPath.
-                sPath = sPath.Substring(0, iReturn - 2)
+                If iReturn >= 2 Then sPath = sPath.Substring(0, iReturn - 2)
                 If sPath.Equals(OsDrive) Then
                     sLetter = sLogicalDrive
                     Exit For
