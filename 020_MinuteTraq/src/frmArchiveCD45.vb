@@ -52,7 +52,7 @@ Partial Public Class frmArchiveCD
         Dim aAgendaRows() As DB_1_0.AgendaRow = AgendaTable.Select(SQLIn(DS.Meeting))
         Dim LegalNoticeRow As DB_1_0.LegalNoticeRow
         Dim CommunicationRow As DB_1_0.CommunicationRow
-        Dim dMajorSteps As Integer = 5
+        Dim dMajorSteps As Integer = 6
 
         ' The old archive is removed first so files from an earlier run are not burned with this
         ' one. If both files and folders fail to delete, the file failure is reported; if the
@@ -75,9 +75,9 @@ Partial Public Class frmArchiveCD
         If Not (Directory.Exists(sArchiveDirectory & ResolutionsDir & sDocPath)) Then Directory.CreateDirectory(sArchiveDirectory & ResolutionsDir & sDocPath)
         Dim iResCount As Integer = ResolutionTable.Rows.Count
         If iResCount = 0 Then
-            ' Each of the five major steps has a budget of dTotalStatusBarPercentage / 5. An empty
+            ' Each of the six major steps has a budget of dTotalStatusBarPercentage / 6. An empty
             ' table adds its whole share at once; otherwise each row adds an equal part. With a
-            ' total of 50 and 4 rows, each row adds 2.5, and the four add up to 10.
+            ' total of 60 and 4 rows, each row adds 2.5, and the four add up to 10.
             sStatuBarPecentage += dTotalStatusBarPercentage / dMajorSteps
             SetUpdateStatus(sStatuBarPecentage, "Copying Documents")
         End If
@@ -143,6 +143,7 @@ Start1:
         End If
         DownloadAttachments(AttachmentTable)
         For Each AttachmentRow In AttachmentTable.Rows
+            sStatuBarPecentage += dTotalStatusBarPercentage / dMajorSteps / iResCount
             If AttachmentRow.RowState <> DataRowState.Deleted AndAlso Not AttachmentRow.IsFileFormatNull Then
                 SetUpdateStatus(sStatuBarPecentage, "Copying Attachment-" & AttachmentRow.AttachmentID & "." & AttachmentRow.FileFormat)
                 File.Copy(Main.Data.GetCachedFilePath(DataFileType.Attachment, AttachmentRow.AttachmentID, Nothing), sArchiveDirectory & AttachmentsDir & "Attachment-" & AttachmentRow.AttachmentID & "." & AttachmentRow.FileFormat, True)
@@ -156,17 +157,20 @@ Start1:
             SetUpdateStatus(sStatuBarPecentage, "Copying Minutes Documents")
         End If
         ' Download errors are swallowed, and copying goes on with whatever is already cached.
-        ' File.Copy throws if a cached file is absent.
+        ' Files absent from the cache are skipped.
         Try
             DownloadMinutes(aMinutesRows, SQLIn(DS.Meeting))
         Catch
         End Try
         For Each MinutesRow In MinutesTable.Select(SQLIn(DS.Meeting))
             If MinutesRow.RowState <> DataRowState.Deleted Then
+                sStatuBarPecentage += dTotalStatusBarPercentage / dMajorSteps / iResCount
                 '-------------------- Download Minutes---------------------------
                 If Not DBNull.Value.Equals(MinutesRow.Item("FileFormat")) Then
                     SetUpdateStatus(sStatuBarPecentage, "Copying Minutes-" & MinutesRow.MinutesID & "." & MinutesRow.FileFormat)
-                    File.Copy(Main.Data.GetCachedFilePath(DataFileType.Minutes, MinutesRow.MinutesID, Nothing), sArchiveDirectory & MinutesDir & sDocPath & "Minutes-" & MinutesRow.MinutesID & "." & MinutesRow.FileFormat, True)
+                    If File.Exists(Main.Data.GetCachedFilePath(DataFileType.Minutes, MinutesRow.MinutesID, Nothing)) Then
+                        File.Copy(Main.Data.GetCachedFilePath(DataFileType.Minutes, MinutesRow.MinutesID, Nothing), sArchiveDirectory & MinutesDir & sDocPath & "Minutes-" & MinutesRow.MinutesID & "." & MinutesRow.FileFormat, True)
+                    End If
                 ElseIf Not DBNull.Value.Equals(MinutesRow.Item("FileFormatPublic")) Then
                     For Each MeetingRow In MeetingTable.Rows
                         If MinutesRow.Item("MeetingID") = MeetingRow.Item("MeetingID") Then
@@ -176,7 +180,9 @@ Start1:
                             ' 2015.
                             If dd.Year <= 2015 Then
                                 SetUpdateStatus(sStatuBarPecentage, "Copying Minutes-" & MinutesRow.MinutesID & "." & MinutesRow.FileFormatPublic)
-                                File.Copy(Main.Data.GetCachedFilePath(DataFileType.PublicMinutes, MinutesRow.MinutesID, Nothing), sArchiveDirectory & MinutesDir & sDocPath & "PublicMinutes-" & MinutesRow.MinutesID & "." & MinutesRow.FileFormatPublic, True)
+                                If File.Exists(Main.Data.GetCachedFilePath(DataFileType.PublicMinutes, MinutesRow.MinutesID, Nothing)) Then
+                                    File.Copy(Main.Data.GetCachedFilePath(DataFileType.PublicMinutes, MinutesRow.MinutesID, Nothing), sArchiveDirectory & MinutesDir & sDocPath & "PublicMinutes-" & MinutesRow.MinutesID & "." & MinutesRow.FileFormatPublic, True)
+                                End If
                             End If
                         End If
                     Next
@@ -198,8 +204,8 @@ Start1:
         For Each AgendaRow In AgendaTable.Select(SQLIn(DS.Meeting))
             If AgendaRow.RowState <> DataRowState.Deleted Then
                 sStatuBarPecentage += dTotalStatusBarPercentage / dMajorSteps / iResCount
-                ' The public agenda is also copied when cached, but it is named with the private
-                ' format's extension.
+                ' The public agenda is also copied when cached, named with the public format's
+                ' extension when one is set.
                 If Not DBNull.Value.Equals(AgendaRow.Item("FileFormat")) Then
                     SetUpdateStatus(sStatuBarPecentage, "Copying Agendas-" & AgendaRow.AgendaID & "." & AgendaRow.FileFormat)
                     ' Each agenda copy is skipped when its cached file does not exist, so a
@@ -208,7 +214,7 @@ Start1:
                         File.Copy(Main.Data.GetCachedFilePath(DataFileType.Agenda, AgendaRow.AgendaID, Nothing), sArchiveDirectory & AgendasDir & sDocPath & "Agenda-" & AgendaRow.AgendaID & "." & AgendaRow.FileFormat, True)
                     End If
                     If File.Exists(Main.Data.GetCachedFilePath(DataFileType.PublicAgenda, AgendaRow.AgendaID, Nothing)) Then
-                        File.Copy(Main.Data.GetCachedFilePath(DataFileType.PublicAgenda, AgendaRow.AgendaID, Nothing), sArchiveDirectory & AgendasDir & sDocPath & "PublicAgenda-" & AgendaRow.AgendaID & "." & AgendaRow.FileFormat, True)
+                        File.Copy(Main.Data.GetCachedFilePath(DataFileType.PublicAgenda, AgendaRow.AgendaID, Nothing), sArchiveDirectory & AgendasDir & sDocPath & "PublicAgenda-" & AgendaRow.AgendaID & "." & If(DBNull.Value.Equals(AgendaRow.Item("FileFormatPublic")), AgendaRow.FileFormat, AgendaRow.FileFormatPublic), True)
                     End If
                 ElseIf Not DBNull.Value.Equals(AgendaRow.Item("FileFormatPublic")) Then
                     For Each MeetingRow In MeetingTable.Rows
@@ -249,13 +255,13 @@ Start1:
         If Not (Directory.Exists(sArchiveDirectory & CommunicationsDir & sDocPath)) Then Directory.CreateDirectory(sArchiveDirectory & CommunicationsDir & sDocPath)
         iResCount = CommunicationTable.Rows.Count
         If iResCount = 0 Then
-            sStatuBarPecentage += dTotalStatusBarPercentage / 5
+            sStatuBarPecentage += dTotalStatusBarPercentage / dMajorSteps
             SetUpdateStatus(sStatuBarPecentage, "")
         End If
         DownloadCommunications(CommunicationTable)
         For Each CommunicationRow In CommunicationTable.Rows
             If CommunicationRow.RowState <> DataRowState.Deleted Then
-                sStatuBarPecentage += dTotalStatusBarPercentage / 5 / iResCount
+                sStatuBarPecentage += dTotalStatusBarPercentage / dMajorSteps / iResCount
                 If Not DBNull.Value.Equals(CommunicationRow.Item("FileFormat")) Then
                     SetUpdateStatus(sStatuBarPecentage, "Copying Communication-" & CommunicationRow.CommunicationID & "." & CommunicationRow.FileFormat)
                     File.Copy(Main.Data.GetCachedCommunicationPath(CommunicationRow.CommunicationID), sArchiveDirectory & CommunicationsDir & sDocPath & "Communcation-" & CommunicationRow.CommunicationID & "." & CommunicationRow.FileFormat, True)
