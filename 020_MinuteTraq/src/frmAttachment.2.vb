@@ -142,7 +142,7 @@ Partial Public Class frmAttachment
             e.Cancel = (SaveRecord(True, True, False, False) = MsgBoxResult.Cancel) ' User tried to close, prompt them to save.
         End If
 
-        If mfAutoUnlock Then
+        If mfAutoUnlock AndAlso Not e.Cancel Then
             AutoUnlock()
         End If
 
