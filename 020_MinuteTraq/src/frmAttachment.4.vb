@@ -576,6 +576,8 @@ Partial Public Class frmAttachment
       e.Row.Cells("DueDate").Appearance.ForeColor = Color.Red
     ElseIf Now.AddDays(2) >= Row.DueDate Then
       e.Row.Cells("DueDate").Appearance.ForeColor = Color.Purple
+    Else
+      e.Row.Cells("DueDate").Appearance.ForeColor = Nothing
     End If
 
     ' Set after the current user's row colouring, so the status cell always uses its own status
