@@ -326,7 +326,7 @@ Partial Public Class frmAttachment
         If oReview.IsDepartmentIDNull Then Exit Sub
 
         'Expand
-        Dim oUsers() As UserAccountRow = DirectCast(Main.Data.Cache.UserAccount.Select(SQLIn("UserID", Main.Data.Cache.UserDepartment, "DepartmentID=" & oReview.DepartmentID & " AND Approver=True") & " AND " & SQLIn("UserID", dsMain.AttachmentReview)), UserAccountRow())
+        Dim oUsers() As UserAccountRow = DirectCast(Main.Data.Cache.UserAccount.Select(SQLIn("UserID", Main.Data.Cache.UserDepartment, "DepartmentID=" & oReview.DepartmentID & " AND Approver=True") & " AND NOT (" & SQLIn("UserID", dsMain.AttachmentReview) & ")"), UserAccountRow())
 
         'Msgbox if nobody to add
         If oUsers.Length = 0 Then
