@@ -40,6 +40,11 @@ Public Class frmContentFile
 
     End Sub
 
+    Protected Overrides Sub OnClosed(ByVal e As System.EventArgs)
+        DisposeFile()
+        MyBase.OnClosed(e)
+    End Sub
+
     ''' <summary>
     ''' The OK and Cancel buttons pass True so OnClosing does not prompt a second time.
     ''' </summary>
@@ -132,20 +137,16 @@ Public Class frmContentFile
         End If
 
         moRecord.Inactive = chkInactive.Checked
-        moRecord.FileUpdated = Now
 
 
         If sFilePath <> String.Empty Then
             moRecord.FileData = Util.ReadBinaryFile(sFilePath)
         End If
-        ' Image.FromFile keeps the picture file locked until the image is disposed, so the preview
-        ' is released once its bytes are read.
-        DisposeFile()
-
         If Not Util.HasChanges(dsMain.ContentFile, Nothing) Then Return MsgBoxResult.Yes
 
         Dim Answer As MsgBoxResult = PromptSave("Content File Type Record", Prompt)
         If Answer <> MsgBoxResult.Yes Then Return Answer
+        moRecord.FileUpdated = Now
         If Not ValidateAll(True, Nothing) Then Return MsgBoxResult.Cancel
 
         ' A file is required unless the record already holds one.
@@ -156,6 +157,9 @@ Public Class frmContentFile
 
         'Perform Save
         Try
+            ' Image.FromFile keeps the picture file locked until the image is disposed, so the preview
+            ' is released once the save goes ahead.
+            DisposeFile()
             Dim mdsResults As M2Common.DB = Main.Data.ContentFileUpdate(CType(dsMain.GetChanges, M2Common.DB))
             dsMain.ContentFile.Clear()
             dsMain.Merge(mdsResults)
@@ -196,6 +200,7 @@ Public Class frmContentFile
                 ' For "C:\pics\logo.png" this gives "png".
                 Dim ext As String = Path.GetExtension(sPath).Replace(".", "")
 
+                DisposeFile()
                 oImage = Image.FromFile(sPath)
                 sFilePath = sPath
                 FileFormat = ext
