@@ -89,6 +89,7 @@ Partial Public Class frmDashboard
                         sOutput &= liResID & ","
                     End If
                     oFormApp.Close()
+                    oFormApp.Dispose()
                 End If
             End If
         Next
