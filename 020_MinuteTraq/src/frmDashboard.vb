@@ -503,6 +503,7 @@ Partial Public Class frmDashboard
             Select Case CType(oRev.AttachmentReviewStatusID, AttachmentReviewStatus)
                 Case AttachmentReviewStatus.Pending : iPendingCount += 1
                 Case AttachmentReviewStatus.Rejected : iRejectedCount += 1
+                Case AttachmentReviewStatus.Skipped : iSkippedCount += 1
                 Case AttachmentReviewStatus.Completed : iCompletedCount += 1
             End Select
             If oRev.AttachmentReviewStatusID >= AttachmentReviewStatusGroup.Resolved Then iAppr += 1
