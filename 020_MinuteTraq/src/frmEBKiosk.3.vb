@@ -256,6 +256,7 @@ Partial Public Class frmEBKiosk
                             Exit For
                         End If
                     Next
+                    If current Is Nothing Then Exit Sub
                     Dim nextControl As Control = Nothing
                     For Each c As Control In pnlKioskCenter.Controls
                         If Not TypeOf (c) Is GarnoDor.Controls.Label AndAlso Not TypeOf (c) Is Windows.Forms.Label Then
@@ -362,9 +363,8 @@ Partial Public Class frmEBKiosk
                 Dim v = pair.Value
                 Dim addedItem = cboServer.Items.Add(k, v)
                 ' Option Compare Text makes this match case-insensitive. With nothing previously
-                ' selected, every added item is selected in turn, so the last one wins. For
-                ' example, servers A, B and C end with C selected.
-                If selectedValue Is Nothing OrElse k = selectedValue Then
+                ' selected, no item is selected here and the first item is chosen below.
+                If selectedValue IsNot Nothing AndAlso k = selectedValue Then
                     'Reselect the value
                     cboServer.SelectedItem = addedItem
                 End If
@@ -372,7 +372,7 @@ Partial Public Class frmEBKiosk
 
             'If Nothing is selected then select the first item
             If cboServer.SelectedItem Is Nothing AndAlso cboServer.Items.Count > 0 Then
-                ' Reached only when the earlier selection is not in the new list.
+                ' Reached when nothing was selected or the earlier selection is not in the new list.
                 cboServer.SelectedIndex = 0
             End If
 
