@@ -160,13 +160,13 @@ Partial Public Class frmEBVoter
                         ' The horizontal position is saved before the zoom change and restored
                         ' afterwards. Alignment is otherwise lost when the page scales.
                         PDFRememberHorizontalAlignment()
-                        ' Zooming in (1.25) and then out (0.75) is not a round trip. 100% becomes
-                        ' 125% and then 93.75%.
+                        ' Zooming in (times 1.25) and then out (divided by 1.25) is a round trip.
+                        ' 100% becomes 125% and then 100% again.
                         PDFAgenda.ZoomLevel *= 1.25
                         PDFAlignCurrentPage(False)
                     Case Keys.OemMinus ' zoom out
                         PDFRememberHorizontalAlignment()
-                        PDFAgenda.ZoomLevel *= 0.75
+                        PDFAgenda.ZoomLevel /= 1.25
                         PDFAlignCurrentPage(False)
                 End Select
             End If
@@ -376,10 +376,9 @@ Partial Public Class frmEBVoter
 
             Me.Location = New Point(oScreen.WorkingArea.X + (oScreen.WorkingArea.Width - Me.Width) \ 2, oScreen.WorkingArea.Y + (oScreen.WorkingArea.Height - Me.Height) \ 2)
         Else
-            ' The size comes from the working area so the taskbar stays uncovered. The position
-            ' comes from the screen bounds.
+            ' The size and position come from the working area so the taskbar stays uncovered.
             If Main.EBClientShowTaskBar Then
-                Me.Location = New Point(oScreen.Bounds.X, oScreen.Bounds.Y)
+                Me.Location = New Point(oScreen.WorkingArea.X, oScreen.WorkingArea.Y)
                 Me.Width = oScreen.WorkingArea.Width
                 Me.Height = oScreen.WorkingArea.Height
             Else
