@@ -33,7 +33,7 @@ Partial Public Class frmEBVoter
         If msRequestedFile IsNot Nothing AndAlso moClient.IsFileResourceReady(msRequestedFile) Then
             Dim resource As Global.EBoardroom.Logic.EBFileResource = moClient.GetFileResource(msRequestedFile)
 
-            If resource.IsLocal And resource.ResourcePath.StartsWith("UserPortrait_") Then
+            If resource IsNot Nothing AndAlso resource.IsLocal AndAlso resource.ResourcePath.StartsWith("UserPortrait_") Then
                 RefreshSpeakerQueue()
             End If
 
@@ -366,7 +366,11 @@ Partial Public Class frmEBVoter
         If cboServer.IsInEditMode Then Return
         If cboServer.InvokeRequired Then
             If Me.IsDisposed Then Return
-            cboServer.Invoke(New Action(Of List(Of EBServerInfo))(AddressOf RefreshServerList), oServers)
+            Try
+                cboServer.Invoke(New Action(Of List(Of EBServerInfo))(AddressOf RefreshServerList), oServers)
+            Catch ex As InvalidOperationException When Me.IsDisposed OrElse Me.Disposing OrElse cboServer.IsDisposed
+                ' The form closed while the scan was running, so there is nothing left to update.
+            End Try
             Return
         End If
         Dim SaveValue = cboServer.Value
