@@ -248,8 +248,9 @@ Partial Public Class frmEBVoter
     End Sub
 
     Private Sub cmdSettings_Click(sender As Object, e As EventArgs) Handles cmdSettings.Click
-        Dim oSettings As New frmEBSettings(LastConnectedAgencyName)
-        oSettings.ShowDialog()
+        Using oSettings As New frmEBSettings(LastConnectedAgencyName)
+            oSettings.ShowDialog()
+        End Using
     End Sub
 End Class
 
