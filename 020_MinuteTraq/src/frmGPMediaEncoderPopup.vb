@@ -107,7 +107,7 @@ Public Class frmGPMediaEncoderPopup
             moEventList.Add(evt.UID, evt)
          Next
 
-         Me.ControlBox = True
+         Me.Invoke(New Action(Sub() Me.ControlBox = True))
          progMessage = "Checking encoder's status"
 
          SendProgressToWorker(senderW, progMessage)
@@ -138,7 +138,7 @@ Public Class frmGPMediaEncoderPopup
       Dim senderW = DirectCast(sender, BackgroundWorker)
       Dim workerError As String = Nothing
       Try
-         Me.ControlBox = False
+         Me.Invoke(New Action(Sub() Me.ControlBox = False))
          If moGPDClient Is Nothing Then
 
          ElseIf moChosenEvent Is Nothing Then
@@ -320,7 +320,7 @@ Public Class frmGPMediaEncoderPopup
       Dim progMessage = "Stopping encoder "
       Dim senderW = DirectCast(sender, BackgroundWorker)
       Try
-         Me.ControlBox = False
+         Me.Invoke(New Action(Sub() Me.ControlBox = False))
 
          If moGPMSClient IsNot Nothing Then
             SendProgressToWorker(senderW, progMessage)
@@ -391,7 +391,7 @@ Public Class frmGPMediaEncoderPopup
    ''' </summary>
    Public Sub ConnectGPClient()
       If moGPDClient Is Nothing Then
-         If Not Main.App.TallerioSystemSettings Is Nothing OrElse M2Common.Util.Empty(Main.App.TallerioSystemSettings.TallerioPlatformHost) Then
+         If Main.App.TallerioSystemSettings IsNot Nothing AndAlso Not M2Common.Util.Empty(Main.App.TallerioSystemSettings.TallerioPlatformHost) Then
             moGPDClient = TallerioPlatformClient.GPDataClient.CreateAndConnect(Main.App.TallerioSystemSettings.TallerioPlatformHost,
                                 Main.App.TallerioSystemSettings.MemaPresharedKey,
                                      Main.App.TallerioSystemSettings.MemaPresharedKeyType)
