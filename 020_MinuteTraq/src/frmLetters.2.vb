@@ -581,18 +581,18 @@ Partial Public Class frmLetters
                                          "YES - Create a new letter for each recipient" & vbCrLf &
                                          "NO - Append to the existing letter of each recipient and clear the timestamps",
                                          MsgBoxStyle.Question Or MsgBoxStyle.YesNoCancel, "Letter Already Sent")
-                moNewLegalNoticeLetterSelectedChoice(oLegalNotice.LegalNoticeID) = iSelectedChoice
-            End If
 
-            ' This confirmation is asked on every call for a sent letter, before the cached choice
-            ' is applied. Cancel here returns Nothing whatever that choice was.
-            If MsgBox("WARNING: A Letter was already sent to this Recipient." & vbCrLf &
+                ' This confirmation is asked once, only when No was just chosen, and is cached with
+                ' that choice. Cancel here is cached as Cancel.
+                If iSelectedChoice = MsgBoxResult.No AndAlso MsgBox("WARNING: A Letter was already sent to this Recipient." & vbCrLf &
                       "If this Legal Notice is added to their Letter the Time-Stamp fields will be cleared." & vbCrLf &
                       "Do you want to continue and clear the Timestamps?",
                       MsgBoxStyle.Question Or MsgBoxStyle.OkCancel Or MsgBoxStyle.Critical Or
                       MsgBoxStyle.DefaultButton2, "Letter Already Sent") = MsgBoxResult.Cancel Then
 
-                Return Nothing
+                    iSelectedChoice = MsgBoxResult.Cancel
+                End If
+                moNewLegalNoticeLetterSelectedChoice(oLegalNotice.LegalNoticeID) = iSelectedChoice
             End If
 
 
