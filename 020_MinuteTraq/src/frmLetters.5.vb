@@ -35,15 +35,15 @@ Partial Public Class frmLetters
         ' there.
         Dim rg As Microsoft.Office.Interop.Word.Range = oDoc.Paragraphs.Last.Range
         rg.Collapse(Microsoft.Office.Interop.Word.WdCollapseDirection.wdCollapseEnd)
+        Dim sTemplatePath As String
+        sTemplatePath = GetTemplatePath(oLetItem.LetterRow, M2Common.TemplateType.Legal, 0)
+        ' Without a template path this notice is not inserted.
+        If sTemplatePath Is Nothing Then Exit Sub
         ' A page break is added only when the document already has more than one paragraph, so a
         ' notice in an otherwise empty document does not open on a blank page.
         If oDoc.Paragraphs.Count > 1 Then
             rg.InsertBreak(Microsoft.Office.Interop.Word.WdBreakType.wdPageBreak)
         End If
-        Dim sTemplatePath As String
-        sTemplatePath = GetTemplatePath(oLetItem.LetterRow, M2Common.TemplateType.Legal, 0)
-        ' Without a template path this notice is not inserted.
-        If sTemplatePath Is Nothing Then Exit Sub
         rg.InsertFile(sTemplatePath)
         Word_ReplaceField(rg, "LegalPublish", oLeg.Publish)
         Word_ReplaceField(rg, "LegalType", If(oLeg.LegalNoticeTypeRow Is Nothing, String.Empty, oLeg.LegalNoticeTypeRow.LegalNoticeTypeName))
@@ -151,7 +151,8 @@ Partial Public Class frmLetters
         Dim oField As Microsoft.Office.Interop.Word.Field
         ' Only barcode fields whose code holds 00000 past its first character are touched. The zip
         ' replaces 00000, and the field is deleted when the letter has no zip.
-        For Each oField In oDoc.Fields
+        For iField As Integer = oDoc.Fields.Count To 1 Step -1
+            oField = oDoc.Fields.Item(iField)
             If oField.Type = Microsoft.Office.Interop.Word.WdFieldType.wdFieldBarCode AndAlso _
             oField.Code.Text.IndexOf("00000") > 0 Then
                 If oLetter.IsZipNull Then
