@@ -11,6 +11,7 @@ Partial Public Class frmMain
 
     Private mThreadChecker As New ThreadChecker("Main Window")
     Private mEncoderUI As IEncoderRemoteControlUI
+    Private mFunctionalCategoriesCaption As String
 
     Friend WithEvents dockMain As Infragistics.Win.UltraWinDock.UltraDockManager
     Friend WithEvents pnlTaskPane As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBar
@@ -132,7 +133,7 @@ Partial Public Class frmMain
             tbMain.Tools("FileNewAgenda").SharedProps.Enabled = blnCanCreateAdministrative And blnLicensedForAgendasAndMinutes
             tbMain.Tools("FileNewMinutes").SharedProps.Enabled = blnCanCreateMinutes
             tbMain.Tools("FileNewBudgetSource").SharedProps.Enabled = blnCanEditMeetings And blnLicensedForAgendasAndMinutes
-            tbMain.Tools("FileNewCommunication").SharedProps.Enabled = M2Common.Main.Master.CurrentUser.CanSubmitCommunications
+            tbMain.Tools("FileNewCommunication").SharedProps.Enabled = blnConnected AndAlso M2Common.Main.Master.CurrentUser.CanSubmitCommunications
             tbMain.Tools("FileNewCommunicationType").SharedProps.Enabled = blnCanCreateClerksForPrimeMtgGrp
             tbMain.Tools("FileNewPublicHearing").SharedProps.Enabled = blnCanEditClerks
             tbMain.Tools("FileNewLegalNotice").SharedProps.Enabled = blnCanEditClerks
@@ -253,7 +254,10 @@ Partial Public Class frmMain
             tbMain.Tools("HelpUpdatesOnWeb").SharedProps.Enabled = blnConnected
 
             ' Change as per user-defined terminology.
-            tbMain.Tools("ListsFunctionalCategories").SharedProps.Caption = tbMain.Tools("ListsFunctionalCategories").SharedProps.Caption.Replace("Function", Main.App.Terminology.Function)
+            If mFunctionalCategoriesCaption Is Nothing Then
+                mFunctionalCategoriesCaption = tbMain.Tools("ListsFunctionalCategories").SharedProps.Caption
+            End If
+            tbMain.Tools("ListsFunctionalCategories").SharedProps.Caption = mFunctionalCategoriesCaption.Replace("Function", Main.App.Terminology.Function)
             tbMain.Tools("FileNewFunctionalCategory").SharedProps.Caption = Main.App.Terminology.Function
 
         Finally
