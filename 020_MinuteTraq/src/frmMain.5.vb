@@ -328,14 +328,17 @@ Partial Public Class frmMain
         ' set the enabled property based upon the status at close
         Main.App.PDFPrintManagerEnabled = Me.PDFPrintManager.IsMonitoring
 
-        ' IsMonitoring must be read into the setting before Dispose stops the monitor, or the
-        ' enabled state saved at close would be lost.
-        moPDFPrintManager.Dispose()
-
-
       Catch ex As Exception
         MsgBox("An error occurred while trying to save PDF Inbox." & vbNewLine & ex.Message, MsgBoxStyle.Exclamation, "Error Saving PDF Inbox")
       Finally
+        ' IsMonitoring must be read into the setting before Dispose stops the monitor, or the
+        ' enabled state saved at close would be lost.
+        Try
+          moPDFPrintManager.Dispose()
+        Catch ex As Exception
+          MsgBox("An error occurred while trying to save PDF Inbox." & vbNewLine & ex.Message, MsgBoxStyle.Exclamation, "Error Saving PDF Inbox")
+        End Try
+
         ' The field is cleared even when saving fails, so later calls see no manager and the
         ' status reads "Unavailable".
         moPDFPrintManager = Nothing
