@@ -192,7 +192,7 @@ Partial Public Class frmMain
                 If CInt(intWidth / aspectRatio.Value) >= heightMinimum Then Exit While 'don't go bigger than necessary
                 intWidth += 16
             End While
-            intWidth = Math.Min(intWidth, widthMinimum)
+            intWidth = Math.Min(intWidth, widthMaximum)
 
             Dim oScreen As Screen = StandardUtil.GetFormScreen(Me)
             If oScreen Is Nothing Then Exit Sub
