@@ -65,14 +65,14 @@ Partial Public Class frmMain
         Try
 
             ' Only the MediaTraqControl group has click handling. Any exception from it is
-            ' swallowed here, so a failed click leaves no message.
+            ' shown to the user as a message.
             Select Case e.Group.Key
                 Case "MediaTraqControl"
                     RemoteControlUI.HandleGroupClick(e)
             End Select
 
         Catch ex As Exception
-
+            ExUtil.ExBox(ex, MsgBoxStyle.Exclamation, "Error on Task Pane")
         End Try
     End Sub
 
@@ -247,6 +247,7 @@ Partial Public Class frmMain
         ' This overload handles its own errors, so the history below is updated whether or not
         ' anything was found.
         QuickFindResolution(sFind)
+        If sFind.Length = 0 Then Exit Sub
 
         ' Any exact duplicate is removed before the insert, so each search appears once, most
         ' recent first.
