@@ -14,6 +14,8 @@ Imports ElteVia.PresentationModels.MediaEncoderModels
 Partial Public Class frmMediaEncoder
     Inherits GarnoDor.Controls.Form
 
+    Private mRoutingPanelTop As Integer = -1
+
     Private Sub LoadFields()
 
         If IWithIDExtensions.IsNullOrEmpty(Record) Then
@@ -31,6 +33,8 @@ Partial Public Class frmMediaEncoder
         ' box.
         If Record.NetworkInfo.BroadcastPort > 0 Then
             Me.txtBroadcastPort.Value = Record.NetworkInfo.BroadcastPort
+        Else
+            Me.txtBroadcastPort.Value = Nothing
         End If
         Me.txtBroadcastURL.Value = Util.Ne(Record.NetworkInfo.BroadcastURL, "")
         Me.txtEncoderURL.Value = Util.Ne(Record.NetworkInfo.DirectURL, "")
@@ -131,10 +135,18 @@ Partial Public Class frmMediaEncoder
             ' panel takes over the space of the hidden security panels while its bottom edge stays
             ' put.
             Dim prevBottom As Integer = Me.pnlRouting.Bottom
+            If mRoutingPanelTop < 0 Then mRoutingPanelTop = Me.pnlRouting.Top
             Me.pnlRouting.Top = Me.pnlSecurityPublish.Top
             Me.pnlRouting.Height = prevBottom - Me.pnlRouting.Top
         Else
             Me.pgeG2Settings.Tab.Selected = True
+            Me.pnlSecurityPublish.Visible = True
+            Me.pnlSecurityStream.Visible = True
+            If mRoutingPanelTop >= 0 Then
+                Dim prevBottom As Integer = Me.pnlRouting.Bottom
+                Me.pnlRouting.Top = mRoutingPanelTop
+                Me.pnlRouting.Height = prevBottom - Me.pnlRouting.Top
+            End If
         End If
 
         Me.rdoSecurityPublic.Checked = Record.AutoPublish
