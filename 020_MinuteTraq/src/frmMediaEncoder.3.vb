@@ -110,10 +110,11 @@ Partial Public Class frmMediaEncoder
                 End If
                 msCellUpdateValue = ""
                 ' Validate the text is a number.
-                If IsNumeric(sDestination) Then
+                Dim nEncoder As Short
+                If Short.TryParse(sDestination, nEncoder) Then
                     detail.MediaURL = Nothing
-                    ' The encoder number must fit in an Int16, or Convert.ToInt16 throws.
-                    detail.DestinationEncoder = Convert.ToInt16(sDestination)
+                    ' Only text that parses as an Int16 is taken as an encoder number.
+                    detail.DestinationEncoder = nEncoder
                 Else
                     detail.MediaURL = sDestination
                     detail.DestinationEncoder = Nothing
