@@ -490,10 +490,10 @@ Partial Public Class frmMinutes
 #End Region
 
   Private Sub CheckStart(Optional ByVal setStartTime As Boolean = True)
-    ' Runs only while the start box is empty, and never while the encoder is stopped, stopping,
-    ' waiting on the streaming server or recording. A missing encoder does not block it.
+    ' Runs only while the start box is empty, and never while the encoder is stopped, stopping
+    ' or waiting on the streaming server. A missing encoder does not block it.
     If IsNullOrEmptyOrWhitespace(txtStart.Text) Then
-      If MeetingEncoder Is Nothing OrElse Not EqualsAny(MeetingEncoder.Status, EncoderStatus.Stopped, EncoderStatus.StoppedPending, EncoderStatus.StreamingServerNotReady, EncoderStatus.Recording) Then
+      If MeetingEncoder Is Nothing OrElse Not EqualsAny(MeetingEncoder.Status, EncoderStatus.Stopped, EncoderStatus.StoppedPending, EncoderStatus.StreamingServerNotReady) Then
         ' With setStartTime False, no time is filled in, but the start value is still saved and
         ' copied to consent items.
         If setStartTime Then
@@ -557,6 +557,7 @@ Partial Public Class frmMinutes
       dsReturn = Main.Data.AgendaUpdate(AI_DB, False)
     Else
       MsgBox("Error in saving MinutesItem and Agenda Item")
+      Return Nothing
     End If
     ' Returns the first agenda item in the dataset that AgendaUpdate returned.
     Return dsReturn.AgendaItem(0)
