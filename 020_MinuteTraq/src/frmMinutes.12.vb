@@ -91,7 +91,7 @@ Partial Public Class frmMinutes
             Dim pe As ElteVia.PresentationModels.MediaModels.MediaPositionEstimate = MeetingMedia.CalcMediaPositionFromStartTimeEx(item.StartTime.GetValueOrDefault, MeetingMedia.Status <> Enums.MediaStatus.NoMedia)
             If pe IsNot Nothing Then
                 If updateDataRow = False Then
-                    Return pe.PositionEstimate.Value
+                    Return pe.PositionEstimate
                 End If
 
                 If pe.PositionEstimate.HasValue Then
@@ -412,7 +412,7 @@ Partial Public Class frmMinutes
             Dim oAttendance As DB_1_0.AttendanceRow = dsMain.Attendance.FindByAttendanceID(NzL(e.Cell.Row.Cells("AttendanceID").Value, 0))
             ' The permissions module is updated as soon as the checkbox changes, not when the row
             ' is committed.
-            Dim fCheck As Boolean = CType(e.Cell.Row.Cells("Chairperson").Value, Boolean)
+            Dim fCheck As Boolean = CType(e.Cell.EditorResolved.Value, Boolean)
             If oAttendance IsNot Nothing Then
                 UserEBPermissionsViewModule.SetChairperson(oAttendance, fCheck)
             End If
