@@ -110,7 +110,7 @@ Partial Public Class frmMinutes
             ' and cleared right after, so it never outlives the call.
             Dim fTempDataView As Boolean = _ResDataViewCache Is Nothing
             If fTempDataView Then
-                _ResDataViewCache = New DataView(dsMain.AgendaItem, "TagID IS NOT NULL", "ResolutionID ASC", DataViewRowState.None)
+                _ResDataViewCache = New DataView(dsMain.AgendaItem, "TagID IS NOT NULL", "ResolutionID ASC", DataViewRowState.CurrentRows)
             End If
 
             MTCUtil.InfragistsDataUtil.UltraGrid_FillResolutionRow(gridResolutions, dsMain, e.Row, _ResDataViewCache)
@@ -288,13 +288,15 @@ Partial Public Class frmMinutes
         Dim _result As Tuple(Of DialogResult, frmGenerateParameters) = FillGenerationParameters(True)
         Dim oDialogResult As DialogResult = _result.Item1
         Dim Params As frmGenerateParameters = _result.Item2
+        Dim fSaveOutlineBeforeGenerate As Boolean = Params.chkSaveOutlineBeforeGenerate.Checked
+        Params.Dispose()
 
         Select Case oDialogResult
             Case DialogResult.OK 'The user clicked generate (DialogResult.Retry is the other option here)
                 ' A save is offered only for outline changes outside the page-number and
                 ' GUIExpanded columns, or for vote changes. Any save result other than Yes cancels
                 ' generation.
-                If Params.chkSaveOutlineBeforeGenerate.Checked AndAlso ((M2Common.Util.HasChanges(dsMain.MinutesItem, "PageNum, PageNumAppendix, PageNumPublic, PageNumPublicAppendix, PageNumBoard, PageNumBoardAppendix, PageNumStaff, PageNumStaffAppendix, GUIExpanded") OrElse M2Common.Util.HasChanges(dsMain.MinutesItemVote, Nothing)) AndAlso SaveRecord(False) <> MsgBoxResult.Yes) Then
+                If fSaveOutlineBeforeGenerate AndAlso ((M2Common.Util.HasChanges(dsMain.MinutesItem, "PageNum, PageNumAppendix, PageNumPublic, PageNumPublicAppendix, PageNumBoard, PageNumBoardAppendix, PageNumStaff, PageNumStaffAppendix, GUIExpanded") OrElse M2Common.Util.HasChanges(dsMain.MinutesItemVote, Nothing)) AndAlso SaveRecord(False) <> MsgBoxResult.Yes) Then
                     Exit Sub
                 End If
                 Try
