@@ -127,6 +127,8 @@ Partial Public Class frmMinutes
                 MsgBox("Minutes Maker can not load the Agenda Item (ID " & oItem.AgendaItemID & ").", MsgBoxStyle.Exclamation, "Unhandled Agenda Item")
         End Select
 
+        If oNewItem Is Nothing Then Exit Sub
+
         ' Only rows still in the Added state get the agenda item's outline settings and comments,
         ' so minutes items that already existed keep their own edits when the agenda is loaded
         ' again.
