@@ -26,7 +26,7 @@ Partial Public Class frmMinutes
 
   Private Sub ImportAgenda()
     Try
-      Dim frmImport As frmAgendaImport = New frmAgendaImport(True)
+      Using frmImport As frmAgendaImport = New frmAgendaImport(True)
       frmImport.cboVersionToParse.SelectedValue = "Public"
       If frmImport.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
 
@@ -110,6 +110,7 @@ Partial Public Class frmMinutes
         AttendanceFill()
         RefreshEntireTree()
       End If
+      End Using
 
     Catch ex As Exception
       MsgBox(ex.Message, MsgBoxStyle.Exclamation, "Error Importing Agenda")
