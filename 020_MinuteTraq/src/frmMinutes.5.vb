@@ -72,13 +72,14 @@ Partial Public Class frmMinutes
         Dim liSelectedItems As New List(Of DB_1_0.MinutesItemRow)
 
         For Each oNode As UltraTreeNode In treeMain.SelectedNodes
-            oFirstItem = GetMinutesItem(oNode)
-            If oFirstItem.ItemType = MinutesItemType.Attachment Then
+            Dim oNodeItem As IOutlineItem = GetMinutesItem(oNode)
+            If oNodeItem.ItemType = MinutesItemType.Attachment Then
                 Continue For
             End If
 
             Dim oItem As DB_1_0.MinutesItemRow = AgendaItemWrapperUtil.AsMinutesItem(GetMinutesItem(oNode))
             If oItem IsNot Nothing Then
+                If oFirstItem Is Nothing Then oFirstItem = oNodeItem
                 liSelectedItems.Add(oItem)
             End If
         Next
@@ -235,7 +236,8 @@ Partial Public Class frmMinutes
 
                     Dim oMinutesItemRow As DB_1_0.MinutesItemRow = AgendaItemWrapperUtil.AsMinutesItem(GetMinutesItem(oDeletedNode))
 
-                    If fRemoveAttachments AndAlso Not oMinutesItemRow.IsAttachmentIDNull Then
+                    If fRemoveAttachments AndAlso oMinutesItemRow IsNot Nothing AndAlso oMinutesItemRow.RowState <> DataRowState.Deleted _
+                    AndAlso Not oMinutesItemRow.IsAttachmentIDNull Then
                         Dim ar As DB_1_0.AttachmentRow = Main.Data.Cache.Attachment.FindByAttachmentID(oMinutesItemRow.AttachmentID)
 
                         ' Only attachments with include setting 20 or 10 count toward the totals.
@@ -266,7 +268,8 @@ Partial Public Class frmMinutes
 
                     ' The clerk lock is cleared only if the user asked to unlock or a lock is
                     ' pending, and only when the current user owns the lock.
-                    If Not oMinutesItemRow.IsResolutionIDNull() _
+                    If oMinutesItemRow IsNot Nothing AndAlso oMinutesItemRow.RowState <> DataRowState.Deleted _
+                    AndAlso Not oMinutesItemRow.IsResolutionIDNull() _
                     AndAlso (fUnlockItem OrElse dsMain.Util.HasPendingLock(ToInt(oMinutesItemRow.ResolutionID))) Then
                         Dim oResoRow As DB_1_0.ResolutionRow = dsMain.Resolution.FindByResolutionID(oMinutesItemRow.ResolutionID)
                         If Main.Master.CurrentUserIsLockOwner(oResoRow, Main.Master.AgencySettings.ResolutionsAllowClerksInRoutingToEdit) Then
