@@ -54,6 +54,7 @@ Partial Class frmMinutes
         If mfDatasetListenersInitialized Then
             RemoveHandler dsMain.MinutesItem.MinutesItemRowChanged, AddressOf MinutesItemChanged
             RemoveHandler dsMain.MinutesItem.MinutesItemRowDeleting, AddressOf MinutesItemDeleting
+            RemoveHandler dsMain.MinutesItem.MinutesItemRowDeleted, AddressOf MinutesItemDeleted
             RemoveHandler Data.RefreshUserAccounts, AddressOf RefreshUserAccounts
 
             RemoveHandler Data.RefreshVotePassBasis, AddressOf RefreshVotePassBasis
@@ -175,6 +176,7 @@ Partial Class frmMinutes
 
 
     Private Sub RefreshEntireTree(Optional ByVal minutesItemWhere As String = Nothing)
+        Dim fGuardSet As Boolean = False
         Try
             If InvokeRequired Then
                 Invoke(Sub() RefreshEntireTree(minutesItemWhere))
@@ -186,8 +188,9 @@ Partial Class frmMinutes
                 '' by the amount of temp memory required.
                 If _currentlyRefreshingTree Then Return
                 ' The guard is raised before the suppression check, and the Finally block
-                ' clears it on every exit from the Try, including the early returns.
+                ' clears it on every later exit from the Try, including the early return.
                 _currentlyRefreshingTree = True
+                fGuardSet = True
 
                 If mfSuppressRefreshTree Then Return
 
@@ -239,7 +242,7 @@ Partial Class frmMinutes
                 Throw
             End If
         Finally
-            _currentlyRefreshingTree = False
+            If fGuardSet Then _currentlyRefreshingTree = False
         End Try
 
         ' Reached only when the refresh runs to the end. The Returns inside the Try and the
