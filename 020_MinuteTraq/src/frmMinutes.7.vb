@@ -342,9 +342,10 @@ Partial Public Class frmMinutes
 
                 Main.App.MinutesMakerLastMeeting = moRecord.MeetingID
 
-                ' Media and encoder views are fetched only once per form, so they carry over when
-                ' another record is opened. The media view falls back to an empty one, but the
-                ' encoder may stay Nothing.
+                ' Media and encoder views are fetched again for each opened record. The media view
+                ' falls back to an empty one, but the encoder may stay Nothing.
+                mMeetingMedia = Nothing
+                mMeetingEncoder = Nothing
                 If mMeetingMedia Is Nothing Then
                     mMeetingMedia = Main.App.EncoderRemoteControl.GetMeetingMedia(ToInt(moMeeting.ID))
                     If mMeetingMedia Is Nothing Then mMeetingMedia = New MediaRecordingView()
