@@ -501,7 +501,7 @@ Partial Public Class frmMinutes
             FixData(moRecord, Nothing, False)
 
         Catch ex As Exception
-
+            Throw
         Finally
             InitDatasetListeners()
         End Try
