@@ -371,6 +371,7 @@ Partial Public Class frmMinutes
                 End If
 
             Catch ex As Exception
+                MsgBox("There was an error syncing the start time." & vbCrLf & vbCrLf & ex.Message, MsgBoxStyle.Exclamation, "Error Syncing Start Time")
             End Try
         End If
     End Sub
