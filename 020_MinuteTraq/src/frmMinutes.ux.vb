@@ -247,8 +247,8 @@ Partial Public Class frmMinutes
 		End If
 
 		' This view exists only while DataBind runs and is Nothing at every other time, so code
-		' reading it must allow for Nothing. With DataViewRowState.None it holds no rows.
-		_ResDataViewCache = New DataView(dsMain.AgendaItem, "TagID IS NOT NULL", "ResolutionID ASC", DataViewRowState.None)
+		' reading it must allow for Nothing. With DataViewRowState.CurrentRows it holds the current rows.
+		_ResDataViewCache = New DataView(dsMain.AgendaItem, "TagID IS NOT NULL", "ResolutionID ASC", DataViewRowState.CurrentRows)
 
 		Me.gridResolutions.DataBind()
 		_ResDataViewCache = Nothing
