@@ -264,12 +264,12 @@ Partial Public Class frmPlanner
 
             gridMain.DisplayLayout.SaveAsXml(stream)
 
-            ' The getter and setter both use ASCII, so the setter expects text produced by this
+            ' The getter and setter both use UTF-8, so the setter expects text produced by this
             ' getter.
-            Return System.Text.Encoding.ASCII.GetString(stream.ToArray())
+            Return System.Text.Encoding.UTF8.GetString(stream.ToArray())
         End Get
         Set(ByVal value As String)
-            Dim stream As New MemoryStream(System.Text.Encoding.ASCII.GetBytes(value))
+            Dim stream As New MemoryStream(System.Text.Encoding.UTF8.GetBytes(value))
 
             gridMain.DisplayLayout.LoadFromXml(stream)
         End Set
@@ -309,13 +309,13 @@ Partial Public Class frmPlanner
             txtDateFrom.Value = M2Common.Util.CTGet(ctFilters, "DateFrom")
             txtDateTo.Value = M2Common.Util.CTGet(ctFilters, "DateTo")
             cboCategory.Value = M2Common.Util.CTGet(ctFilters, "Category")
-            cboDepartment.Text = M2Common.Util.CTGet(ctFilters, "Department")
+            cboDepartment.Value = M2Common.Util.CTGet(ctFilters, "Department")
             cboMeetingGroups.Value = M2Common.Util.CTGet(ctFilters, "MeetingGroups")
             InfragisticsUtil.GetCheckTool(tbForm, M2Common.Util.CTGet(ctFilters, "OtherField", "SearchOtherType"), False).Checked = True
             cboOther.Value = M2Common.Util.CTGet(ctFilters, "Other")
-            cboStatus.Text = M2Common.Util.CTGet(ctFilters, "Status")
+            cboStatus.Value = M2Common.Util.CTGet(ctFilters, "Status")
             InfragisticsUtil.GetCheckTool(tbForm, M2Common.Util.CTGet(ctFilters, "UserField", "SearchUserAll"), False).Checked = True
-            cboUser.Text = M2Common.Util.CTGet(ctFilters, "User")
+            cboUser.Value = M2Common.Util.CTGet(ctFilters, "User")
             txtLimit.Value = M2Common.Util.CTGet(ctFilters, "Limit")
         End Set
     End Property
@@ -380,7 +380,7 @@ Partial Public Class frmPlanner
         ' Both date bounds are inclusive. The results are sorted by MeetingDate, so the columns
         ' appear in date order.
         For Each rowMeeting As MeetingRow In Main.Data.Cache.Meeting.Select("MeetingDate >= " & M2Common.Util.SQLDate(dtFrom, False) & _
-                                                                            " AND MeetingDate <= " & M2Common.Util.SQLDate(dtTo, False) & strDepts, "MeetingDate")
+                                                                            " AND MeetingDate < " & M2Common.Util.SQLDate(dtTo.Date.AddDays(1), False) & strDepts, "MeetingDate")
 
             colColumns = gridMain.DisplayLayout.Bands(0).Columns
             ' Column keys take the form "MeetingID-" plus the ID. Planner_InitRow looks cells up
