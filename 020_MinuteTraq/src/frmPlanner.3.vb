@@ -28,8 +28,10 @@ Partial Public Class frmPlanner
                 _ResolutionApprovalID = _ResolutionApproval.ResolutionApprovalID
             End If
 
-            Dim frmWorkItemOBJ As New frmWorkItem(_ResolutionID, _iMeetingID)
-            Dim res As DialogResult = frmWorkItemOBJ.ShowDialog(Me)
+            Dim res As DialogResult
+            Using frmWorkItemOBJ As New frmWorkItem(_ResolutionID, _iMeetingID)
+                res = frmWorkItemOBJ.ShowDialog(Me)
+            End Using
 
             ' On Cancel the row's meeting cells are left as they were.
             If res = DialogResult.Cancel Then
