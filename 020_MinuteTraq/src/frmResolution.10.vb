@@ -80,7 +80,7 @@ Partial Public Class frmResolution
                 emailTo += Main.Data.Cache.Util.GetUserEmail(moRecord.InitiatorUserID, "***") + ";"
                 emailTo = emailTo.Replace("***;", "")
 
-                Dim Subject As String = "Preparer of " & dsMain.Util.GetResolutionTypeAndNum(moRecord, False) & " changed to " & Main.Data.Cache.Util.GetUserFullName(moRecord.PreparerUserID, "Unknown")
+                Dim Subject As String = "Preparer of " & dsMain.Util.GetResolutionTypeAndNum(moRecord, False) & " changed to " & Main.Data.Cache.Util.GetUserFullName(dlg.NewPreparer, "Unknown")
                 Dim Body As String = "The Preparer of " & dsMain.Util.GetResolutionTypeAndNum(moRecord, False) & " has been changed from " & Main.Data.Cache.Util.GetUserFullName(dlg.OldPreparer, "Unknown") & " to " & _
                         Main.Data.Cache.Util.GetUserFullName(dlg.NewPreparer, "Unknown") & " in " & _
                         Main.Data.Cache.Util.GetDepartmentName(moRecord.DepartmentID, "Unknown") & " and " & _
@@ -194,6 +194,8 @@ Partial Public Class frmResolution
                     Dim rows() As DB_1_0.LegiLookupRow = dsMain.LegiLookup.Select(String.Format("LegiFileTypeID = {0} AND LegiLookupName like {1} AND RefNum=1 AND Inactive=0", newLegiTypeID, SQLDTLikeStr(If(oOldUsrLookUp Is Nothing, "", oOldUsrLookUp.LegiLookupName))))
                     If Not IsEmpty(rows) Then
                         res.UserLookup1 = rows(0).LegiLookupID
+                    Else
+                        res.SetUserLookup1Null()
                     End If
                 Else
                     res.SetUserLookup1Null()
@@ -203,6 +205,8 @@ Partial Public Class frmResolution
                     Dim rows() As DB_1_0.LegiLookupRow = dsMain.LegiLookup.Select(String.Format("LegiFileTypeID = {0} AND LegiLookupName like {1} AND RefNum=2 AND Inactive=0", newLegiTypeID, SQLDTLikeStr(If(oOldUsrLookUp Is Nothing, "", oOldUsrLookUp.LegiLookupName))))
                     If Not IsEmpty(rows) Then
                         res.UserLookup2 = rows(0).LegiLookupID
+                    Else
+                        res.SetUserLookup2Null()
                     End If
                 Else
                     res.SetUserLookup2Null()
@@ -212,6 +216,8 @@ Partial Public Class frmResolution
                     Dim rows() As DB_1_0.LegiLookupRow = dsMain.LegiLookup.Select(String.Format("LegiFileTypeID = {0} AND LegiLookupName like {1} AND RefNum=3 AND Inactive=0", newLegiTypeID, SQLDTLikeStr(If(oOldUsrLookUp Is Nothing, "", oOldUsrLookUp.LegiLookupName))))
                     If Not IsEmpty(rows) Then
                         res.UserLookup3 = rows(0).LegiLookupID
+                    Else
+                        res.SetUserLookup3Null()
                     End If
                 Else
                     res.SetUserLookup3Null()
@@ -221,6 +227,8 @@ Partial Public Class frmResolution
                     Dim rows() As DB_1_0.LegiLookupRow = dsMain.LegiLookup.Select(String.Format("LegiFileTypeID = {0} AND LegiLookupName like {1} AND RefNum=4 AND Inactive=0", newLegiTypeID, SQLDTLikeStr(If(oOldUsrLookUp Is Nothing, "", oOldUsrLookUp.LegiLookupName))))
                     If Not IsEmpty(rows) Then
                         res.UserLookup4 = rows(0).LegiLookupID
+                    Else
+                        res.SetUserLookup4Null()
                     End If
                 Else
                     res.SetUserLookup4Null()
