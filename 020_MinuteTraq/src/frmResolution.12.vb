@@ -485,9 +485,10 @@ Partial Public Class frmResolution
 
    Private Sub lnkSelectRecipients_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lnkSelectRecipients.LinkClicked
       ' The array matches the current link count. With no links, it is an empty array.
-      Dim oRecipientsDataSource As DB_1_0.RecipientRow() = New DB_1_0.RecipientRow(dsMain.ResolutionRecipient.Count - 1) {}
+      Dim oLinks As DB_1_0.ResolutionRecipientRow() = CType(dsMain.ResolutionRecipient.Select(), DB_1_0.ResolutionRecipientRow())
+      Dim oRecipientsDataSource As DB_1_0.RecipientRow() = New DB_1_0.RecipientRow(oLinks.Length - 1) {}
       For I As Integer = 0 To oRecipientsDataSource.Length - 1
-         oRecipientsDataSource(I) = dsMain.ResolutionRecipient(I).RecipientRow
+         oRecipientsDataSource(I) = oLinks(I).RecipientRow
       Next
       ' Nothing means the selection was cancelled, and no links change.
       oRecipientsDataSource = App.OpenSelectRecipients(String.Empty, oRecipientsDataSource)
