@@ -173,6 +173,7 @@ Partial Public Class frmResolution
         ' Set the due date / meeting
         e.Row.Cells("DueDateMeeting").Appearance.Image = Nothing
         e.Row.Cells("DueDateMeeting").ToolTipText = Nothing
+        e.Row.Cells("DueDateMeeting").Activation = Activation.AllowEdit
 
         If Me.ShouldCalcMeetingDate(oApproval) Then
             Dim oMeeting As MeetingRow = Me.CalcMeetingFromWorkItem(oApproval, 100)
