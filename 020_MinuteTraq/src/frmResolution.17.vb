@@ -273,7 +273,7 @@ Partial Public Class frmResolution
 		Return userId <> workItem.User.ID
 	End Function
 
-	Private Function SetCustomFieldWorkItemValue(ByRef resApprovalRow As DB_1_0.resolutionApprovalRow, ByVal workItem As CategoryWorkItemModel, ByVal meetingId As Integer) As Boolean
+	Private Function SetCustomFieldWorkItemValue(ByRef resApprovalRow As DB_1_0.resolutionApprovalRow, ByVal workItem As CategoryWorkItemModel, ByVal meetingId As Integer, Optional ByVal CheckOnly As Boolean = False) As Boolean
 		' Starts at -1 and is advanced only once per call, so the sponsor case always reads
 		' index 0, the first sponsor in Sort order.
 		Dim nSponsorItemPos As Integer = -1
@@ -319,7 +319,7 @@ Partial Public Class frmResolution
 				If meetingId = 0 Then Return False
 				' Set before the department is chosen, so it sticks even if the row is later
 				' replaced.
-				resApprovalRow.OriginTargetMeeting = True
+				If Not CheckOnly Then resApprovalRow.OriginTargetMeeting = True
 				deptID = MeetingGroupID
 		End Select
 
@@ -331,11 +331,6 @@ Partial Public Class frmResolution
 		' both dept id and userid
 
 		Dim retDeptID As Integer = 0
-		' The change test compares the row with the default work item's own Department, not
-		' with the custom-field value chosen below.
-		If HasDepartmentChanged(resApprovalRow, workItem) Then
-			hasChanged = True
-		End If
 
 		' A department fixed on the default work item wins; the custom-field value in deptID
 		' is used only when the default has none. Example: default department empty and the
@@ -347,15 +342,22 @@ Partial Public Class frmResolution
 			retDeptID = deptID
 		End If
 
-		Dim retUserID As Integer = 0
-		If HasUserChanged(resApprovalRow, workItem) Then
+		' The change test compares the row with the department value chosen above.
+		If If(resApprovalRow.IsDepartmentIDNull, 0, CInt(resApprovalRow.DepartmentID)) <> retDeptID Then
 			hasChanged = True
 		End If
+
+		Dim retUserID As Integer = 0
 		If Not workItem.User.IsNullOrEmpty Then
 			retUserID = CInt(workItem.User.ID)
 		ElseIf userID > 0 Then
 			retUserID = userID
 		End If
+		If If(resApprovalRow.IsUserIDNull, 0, CInt(resApprovalRow.UserID)) <> retUserID Then
+			hasChanged = True
+		End If
+		' Check mode only reports whether the row would change; it leaves the row as it is.
+		If CheckOnly Then Return hasChanged
 
 		' A zero result leaves the row's existing DepartmentID as it is rather than clearing
 		' it.
@@ -447,7 +449,7 @@ Partial Public Class frmResolution
 					'this workitem already exists, thus we need to verify the deptid and/or userid of it
 					If Not FailsCustomFieldSponsorRequirement(defaultWorkItem.SpecialDestination) Then
 						'not update when checkonly
-						retVal = SetCustomFieldWorkItemValue(rowApproval, defaultWorkItem, MeetingID) Or retVal
+						retVal = SetCustomFieldWorkItemValue(rowApproval, defaultWorkItem, MeetingID, CheckOnly) Or retVal
 					End If
 				End If
 			Else
