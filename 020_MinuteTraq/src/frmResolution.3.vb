@@ -71,12 +71,18 @@ Partial Public Class frmResolution
     End Sub
 
     Protected Overrides Sub OnClosing(ByVal e As System.ComponentModel.CancelEventArgs)
+        Dim fTimerWasEnabled As Boolean = timLockInfo.Enabled
         timLockInfo.Enabled = False
         mfClosing = True
         ' Only a Cancel answer to the save prompt keeps the form open. The timer is stopped and
         ' mfClosing is set first so nothing else runs while the prompt is up.
         If Not mfQuietClose Then e.Cancel = (SaveRecord(True, False, False) = vbCancel)
-        If mfAutoUnlock Then AutoUnlock()
+        If e.Cancel Then
+            mfClosing = False
+            timLockInfo.Enabled = fTimerWasEnabled
+        ElseIf mfAutoUnlock Then
+            AutoUnlock()
+        End If
         MyBase.OnClosing(e)
     End Sub
 
