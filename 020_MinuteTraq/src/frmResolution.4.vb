@@ -393,7 +393,7 @@ Partial Public Class frmResolution
       tbForm.Tools("FileSave").SharedProps.Enabled = CanSave
       tbForm.Tools("ResolutionSaveClose").SharedProps.Enabled = CanSave
       tbForm.Tools("ResolutionAction").SharedProps.Enabled = True
-      tbForm.Tools("ResolutionTrackChanges").SharedProps.Enabled = CanSave
+      tbForm.Tools("ResolutionTrackChanges").SharedProps.Enabled = CanSave AndAlso Not (M2Common.Main.Master.CurrentUser.Admin = 0)
       tbForm.Tools("ResolutionAddComment").SharedProps.Enabled = CanSave
       tbForm.Tools("ResolutionConfidential").SharedProps.Enabled = CanSave
       tbForm.Tools("FilePrintPreview").SharedProps.Visible = False
