@@ -347,7 +347,7 @@ Partial Public Class frmSettings
 
 
             'Login Messages Tab.
-            If Me.pgeLoginMessage.Visible Then
+            If Me.pgeLoginMessage.Tab.Visible Then
                 Master.AgencySettings.LoginMessageTitle = Me.txtLoginMessageTitle.Text
                 Master.AgencySettings.LoginMessageText = Me.txtLoginMessageText.Text
                 If (Util.Empty(dtLoginMessageExpiration.Text)) Then

@@ -331,7 +331,7 @@ Partial Public Class frmSettings
 
 
             'Login Messages Tab.
-            If Me.pgeLoginMessage.Visible Then
+            If Me.pgeLoginMessage.Tab.Visible Then
                 txtLoginMessageTitle.Text = Master.AgencySettings.LoginMessageTitle
                 txtLoginMessageText.Text = Master.AgencySettings.LoginMessageText
                 ' 12/30/9999 is what SaveFields stores for no expiration; it shows as empty.
