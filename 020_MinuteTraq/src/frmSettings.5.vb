@@ -80,8 +80,10 @@ Partial Public Class frmSettings
 	Private Sub lnkAgencyLogoBrowse_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lnkAgencyLogoBrowse.LinkClicked
 		ofdBrowse.Title = "Select Logo Image"
 		If ofdBrowse.ShowDialog() = Windows.Forms.DialogResult.Cancel Then Exit Sub
+		Dim oOldLogo As Image = If(Not M2Common.Util.Empty(msAgencyLogoNewPath), pbAgencyLogo.Image, Nothing)
 		LoadAgencyLogo(ofdBrowse.FileName)
 		msAgencyLogoNewPath = ofdBrowse.FileName
+		If oOldLogo IsNot Nothing AndAlso oOldLogo IsNot pbAgencyLogo.Image Then oOldLogo.Dispose()
 	End Sub
 
 	Private Sub LoadAgencyLogo(ByVal sPath As String)
@@ -91,7 +93,7 @@ Partial Public Class frmSettings
 		' The format comes from the file extension alone, so "logo.PNG" shows "PNG" whatever the
 		' real encoding is.
 		Dim sFormat As String = IO.Path.GetExtension(sPath).Replace(".", "")
-		Dim oImage As Image = Image.FromFile(sPath)
+		Dim oImage As Image = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(sPath)))
 
 		LoadAgencyLogo(oImage, sFormat)
 	End Sub
@@ -451,7 +453,6 @@ Partial Public Class frmSettings
 	End Sub
 
     Private Sub userAccountSalutationCheckbox_CheckedChanged(sender As Object, e As EventArgs) Handles userAccountSalutationCheckbox.CheckedChanged
-        Main.Master.AgencySettings.UserAccountSalutation = userAccountSalutationCheckbox.Checked
     End Sub
 
 #Region "TallerioSettings"
@@ -512,6 +513,10 @@ Partial Public Class frmSettings
     End Sub
 
     Private Sub RunWorkerCompleteLoadGPData(ByVal sender As Object, ByVal e As RunWorkerCompletedEventArgs)
+        If e IsNot Nothing AndAlso e.Error IsNot Nothing Then
+            MsgBox(e.Error.Message, vbExclamation, "Error Loading Settings")
+            Exit Sub
+        End If
         If e IsNot Nothing Then
             If e.Result IsNot Nothing AndAlso TypeOf e.Result Is LoadDPDataResult Then
 
@@ -550,7 +555,7 @@ Partial Public Class frmSettings
     Public Sub ConnectGPClient()
         ' The client is created once and then reused for the life of the form.
         If moGPClient Is Nothing Then
-            If (Main.App.TallerioSystemSettings IsNot Nothing OrElse M2Common.Util.Empty(Main.App.TallerioSystemSettings.TallerioPlatformHost)) Then
+            If (Main.App.TallerioSystemSettings IsNot Nothing AndAlso Not M2Common.Util.Empty(Main.App.TallerioSystemSettings.TallerioPlatformHost)) Then
                 moGPClient = GPDataClient.CreateAndConnect(Main.App.TallerioSystemSettings.TallerioPlatformHost,
                                                            Main.App.TallerioSystemSettings.MemaPresharedKey,
                                                            Main.App.TallerioSystemSettings.MemaPresharedKeyType)
