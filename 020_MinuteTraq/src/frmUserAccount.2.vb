@@ -103,10 +103,13 @@ Partial Public Class frmUserAccount
         If Not Empty(sPath) Then
             ' Drawing into a new Bitmap gives a 32bpp ARGB copy that SetPixel can write to.
             ' Disposing the source releases the file.
-            Dim oSource As New Bitmap(sPath)
-            Dim oImage As New Bitmap(oSource.Width, oSource.Height)
-            Graphics.FromImage(oImage).DrawImage(oSource, New Rectangle(0, 0, oSource.Width, oSource.Height))
-            oSource.Dispose()
+            Dim oImage As Bitmap
+            Using oSource As New Bitmap(sPath)
+                oImage = New Bitmap(oSource.Width, oSource.Height)
+                Using oDraw As Graphics = Graphics.FromImage(oImage)
+                    oDraw.DrawImage(oSource, New Rectangle(0, 0, oSource.Width, oSource.Height))
+                End Using
+            End Using
 
             Dim cTransparent As Color = Color.FromArgb(0, 255, 255, 255)
             ' Sentinels that the first dark pixel replaces.
@@ -144,14 +147,20 @@ Partial Public Class frmUserAccount
             Next
 
             ' The crop starts 8 pixels before the first dark pixel on each axis. For dark pixels
-            ' spanning x 20 to 120 and y 10 to 50, the rectangle is (12, 2) with a size of 108 by
-            ' 48.
-            rCrop = New Rectangle(iLeft - 8, iTop - 8, iRight - iLeft + 8, iBottom - iTop + 8)
+            ' spanning x 20 to 120 and y 10 to 50, the rectangle is (12, 2) with a size of 109 by
+            ' 49. An image with no dark pixels keeps its full size.
+            If iRight < iLeft Then
+                rCrop = New Rectangle(0, 0, oImage.Width, oImage.Height)
+            Else
+                rCrop = New Rectangle(iLeft - 8, iTop - 8, iRight - iLeft + 9, iBottom - iTop + 9)
+            End If
             Dim oCropped As New Bitmap(rCrop.Width, rCrop.Height)
             Dim oGraphics As Graphics = Graphics.FromImage(oCropped)
             oGraphics.DrawImage(oImage, New Rectangle(0, 0, rCrop.Width, rCrop.Height), rCrop, GraphicsUnit.Pixel)
             oGraphics.Dispose()
+            oImage.Dispose()
             oCropped.Save(sTempFile, System.Drawing.Imaging.ImageFormat.Png)
+            oCropped.Dispose()
 
             ' Only reached when a path was processed.
             MinuteTraqApp.CloseLoading(Nothing)
