@@ -36,8 +36,9 @@ Public Class AsyncResource(Of T)
         Return mData
     End Function
     Public Sub SetData(data As T)
-        mDataLoaded = True
         mData = data
+        Threading.Thread.MemoryBarrier()
+        mDataLoaded = True
     End Sub
     Public Sub InvalidateData()
         mDataLoaded = False
