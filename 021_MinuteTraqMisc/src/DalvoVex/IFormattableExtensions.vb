@@ -32,7 +32,7 @@ Public Module IFormattableExtensions
     ' Empty values leave runs of spaces and commas. For example, "A,,B " becomes "A,B", and a
     ' trailing comma is dropped.
     result = Regex.Replace(result, "\s+", " ")
-    result = Regex.Replace(result, ",+", ",")
+    result = Regex.Replace(result, ",(\s*,)+", ",")
     result = result.Trim
     result = result.TrimEnd(","c)
 
