@@ -83,9 +83,10 @@ Public Module FileTokenUtil
         ' Reached by tokens without a local path, such as Memory.
         logger.LogUpdate(destPath)
         Using stream As Stream = OpenTokenStream(svc, token)
-            Dim output = File.OpenWrite(destPath)
-            stream.CopyTo(output)
-            output.Close()
+            Using output = File.Open(destPath, FileMode.Create, FileAccess.Write)
+                stream.CopyTo(output)
+                output.Close()
+            End Using
         End Using
         'remove annoying 0-byte files
         Dim fi = New FileInfo(destPath)
