@@ -47,7 +47,8 @@ Public Class MeetingDocFilter
     ''' and as an external key.
     ''' </summary>
     Public Sub New(key As String)
-        If IsNumeric(key) Then ResolutionIDs = {Long.Parse(key)}
+        Dim id As Long
+        If IsNumeric(key) AndAlso Long.TryParse(key, id) Then ResolutionIDs = {id}
         FormalNumber = key
         ExternalFilter = New ExternalFilter With {.ExternalKeys = {key}}
     End Sub
