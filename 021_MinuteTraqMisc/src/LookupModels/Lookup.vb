@@ -125,9 +125,12 @@ Public Class Lookup
     ''' <returns></returns>
     ''' <remarks></remarks>
     Public Function CompareTo(ByVal obj As Object) As Integer Implements IComparable.CompareTo
-        ' Returns only 0 or -1; it tells equal from unequal but gives no ordering.
+        ' Empty lookups sort first; otherwise lookups are ordered by ID.
         If Me.Equals(obj) Then Return 0
-        Return -1
+        Dim that As Lookup = TryCast(obj, Lookup)
+        If IWithIDExtensions.IsNullOrEmpty(that) Then Return 1
+        If IWithIDExtensions.IsNullOrEmpty(Me) Then Return -1
+        Return Me.ID.CompareTo(that.ID)
     End Function
 
     Public Overrides Function ToString() As String
