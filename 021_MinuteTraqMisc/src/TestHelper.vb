@@ -126,8 +126,13 @@ Public Class TestHelper
                                                   list.OrderByDescending(keySelector),
                                                   list.OrderBy(keySelector)))
         For Each item As T In list
-            ' AreSame checks reference identity, not equality.
-            Assert.AreSame(item, remaining.First.Value, "List is not sorted!")
+            ' Value types are compared by equality, since each is boxed separately; reference
+            ' types are compared by identity.
+            If GetType(T).IsValueType Then
+                Assert.AreEqual(item, remaining.First.Value, "List is not sorted!")
+            Else
+                Assert.AreSame(item, remaining.First.Value, "List is not sorted!")
+            End If
             remaining.RemoveFirst()
         Next
     End Sub
@@ -147,6 +152,7 @@ Public Class TestHelper
         timer.Start()
         action.Invoke()
         timer.Stop()
+        Assert.LessOrEqual(timer.ElapsedMilliseconds, maxSeconds * 1000L, actionDescription & " took longer than " & CStr(maxSeconds) & " seconds.")
 
         Return timer.ElapsedMilliseconds
 
