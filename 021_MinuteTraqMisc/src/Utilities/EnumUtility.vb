@@ -49,7 +49,7 @@ Public Class EnumUtility
         If (FoundItem Is Nothing) Then Return Nothing
 
         ' Parses the numeric text of the matching constant, not the field name.
-        Return [Enum].Parse(Type.GetType(T.FullName), CStr(FoundItem.Field.GetRawConstantValue))
+        Return [Enum].Parse(T, CStr(FoundItem.Field.GetRawConstantValue))
     End Function
 
     ''' <summary>
