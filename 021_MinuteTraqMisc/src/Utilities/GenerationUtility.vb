@@ -7,6 +7,8 @@ Public NotInheritable Class GenerationUtility
     Const DigitalAmount As Integer = 90
     ''' <summary>Available Characters</summary>
     Private Shared ReadOnly mAvailableCharacters As Char() = "abcdefghijklmnopqrstuvwxyzABCDEFGHIJKLMNOPQRSTUVWXYZ0123456789!@#$%^&*()_-+=~.,/?;:{}[]|\'`".ToCharArray()
+    ''' <summary>Shared random generator</summary>
+    Private Shared ReadOnly mRandom As New Random()
     ''' <summary>Returns string at random length</summary>
     Public Shared Function GetRandomString(MinLength As Integer, MaxLength As Integer) As String
         ' Validate parameter
@@ -25,17 +27,19 @@ Public NotInheritable Class GenerationUtility
         Dim stringBuilder As New StringBuilder()
 
         ' Random
-        Dim random As New Random()
+        Dim random As Random = mRandom
 
-        ' Random 1 int MinLength <= value < MaxLength
-        Dim length As Integer = random.[Next](MinLength, MaxLength)
+        SyncLock mRandom
+            ' Random 1 int MinLength <= value < MaxLength
+            Dim length As Integer = random.[Next](MinLength, MaxLength)
 
-        ' Append letter from available characters array at random index
-        For i As Integer = 1 To length
-            ' Indexes are drawn below DigitalAmount, which must not exceed the character array
-            ' length.
-            stringBuilder.Append(mAvailableCharacters(random.[Next](DigitalAmount)))
-        Next
+            ' Append letter from available characters array at random index
+            For i As Integer = 1 To length
+                ' Indexes are drawn below DigitalAmount, which must not exceed the character array
+                ' length.
+                stringBuilder.Append(mAvailableCharacters(random.[Next](DigitalAmount)))
+            Next
+        End SyncLock
         Return stringBuilder.ToString()
     End Function
 End Class
