@@ -200,7 +200,7 @@ Public Class PrintableAppointment
 
     ReadOnly Property PrintoutTitle As String Implements IPrintable.PrintoutTitle
         Get
-            Return Me.Agency.Name & "Appointments"
+            Return Me.Agency.Name & " Appointments"
         End Get
     End Property
 
