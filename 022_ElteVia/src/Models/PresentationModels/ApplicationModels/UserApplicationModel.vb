@@ -22,7 +22,7 @@ Public Class UserApplicationModel
     ''' Salutation is checked only by this pattern, and the result is read from the
     ''' ValidationMessages resources under "Incorrect_Prefix".
     ''' </summary>
-    <RegularExpression("^Mr\.|Mrs\.|Ms\.|Mr|Mrs|Ms$",
+    <RegularExpression("^(Mr\.|Mrs\.|Ms\.|Mr|Mrs|Ms)$",
                        ErrorMessageResourceType:=GetType(My.Resources.ValidationMessages),
                        ErrorMessageResourceName:="Incorrect_Prefix")>
     Property Salutation As String Implements IUserName.Salutation
