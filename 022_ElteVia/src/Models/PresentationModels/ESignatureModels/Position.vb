@@ -1,4 +1,7 @@
+Imports System
+
 Namespace Models.PresentationModels.ESignatureModels
+<Serializable>
 Public Class Position
     Public Property PageNumber As Integer
     Public Property PositionX As Integer
