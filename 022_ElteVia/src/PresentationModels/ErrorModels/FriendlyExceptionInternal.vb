@@ -159,7 +159,7 @@ Namespace PresentationModels.ErrorModels
                     ' Only rows with no mismatched field may supply text. The current best row
                     ' overwrites the fields; a lower-scoring row only fills ones still empty.
                     If iScore >= 0 Then
-                        If (iScore >= iMaxScore Or miSeverity = -1) And Not oTranslationRow.IsErrorLevelNull Then miSeverity = oTranslationRow.ErrorLevel
+                        If iMsgBoxStyle = -1 And (iScore >= iMaxScore Or miSeverity = -1) And Not oTranslationRow.IsErrorLevelNull Then miSeverity = oTranslationRow.ErrorLevel
                         If (iScore >= iMaxScore Or Util.Empty(msFriendlyTitle)) And Not oTranslationRow.IsFriendlyTitleNull Then msFriendlyTitle = oTranslationRow.FriendlyTitle
                         If (iScore >= iMaxScore Or Util.Empty(msFriendlyMessage)) And Not oTranslationRow.IsFriendlyTextNull Then msFriendlyMessage = oTranslationRow.FriendlyText
                     End If
@@ -410,7 +410,8 @@ Namespace PresentationModels.ErrorModels
                 Do
                     ' +3 skips "at " so the frame text starts at the type name. Frames inside
                     ' MinuteTraqWeb.Util, the server error logger, are passed over.
-                    fSkip = sMessage.IndexOf("at MinuteTraqWeb", fSkip) + 3
+                    fSkip = sMessage.IndexOf("at MinuteTraqWeb", fSkip)
+                    If fSkip > -1 Then fSkip += 3
                 Loop While fSkip > -1 AndAlso sMessage.Substring(fSkip).StartsWith("MinuteTraqWeb.Util")
 
                 ' A frame's text ends at the next "at MinuteTraqWeb", else at the
