@@ -183,6 +183,8 @@ Namespace PresentationModels.MediaModels
                 Dim rv = x.Quality.CompareTo(y.Quality)
                 If rv <> 0 Then
                     Return rv
+                ElseIf x.Format.ToLower = y.Format.ToLower Then
+                    Return 0
                 ElseIf x.Format.ToLower = "mp4" Then
                     Return 1
                 ElseIf y.Format.ToLower = "mp4" Then
@@ -295,7 +297,7 @@ Namespace PresentationModels.MediaModels
             Dim CStream As String = ".stream"
             If id <> 0 Then
                 If Not String.IsNullOrEmpty(URL) AndAlso URL.ToLower.EndsWith(CStream) Then
-                    Dim i As Integer = URL.IndexOf(".stream")
+                    Dim i As Integer = URL.Length - CStream.Length
                     URL = URL.Substring(0, i) & "_" & MediaID.ToString & URL.Substring(i)
                 End If
             End If
@@ -417,7 +419,7 @@ Namespace PresentationModels.MediaModels
                     If UseTallerioStreamingEngine Then
                         ' When an earlier branch has already produced a ".m3u8" URL, no second
                         ' playlist is appended.
-                        If Not url.EndsWith(".m3u8") Then
+                        If Not url.EndsWith(".m3u8") AndAlso Not url.EndsWith("/playlist.m3u8?DVR") Then
                             url = url & "/playlist.m3u8"
                         End If
                         Dim iRTMPIndex As Integer = IsRTMPUrl(url)
@@ -570,7 +572,7 @@ Namespace PresentationModels.MediaModels
         Public Function GetFTPURL(agency As MinuteTraqAgencyModel) As String
             Dim OutputURLBuilder = New System.Text.StringBuilder
             OutputURLBuilder.Append("ftp://")
-            OutputURLBuilder.Append(agency.MediaFtpUserName).Append(":").Append(agency.MediaFtpPassword)
+            OutputURLBuilder.Append(Uri.EscapeDataString(If(agency.MediaFtpUserName, ""))).Append(":").Append(Uri.EscapeDataString(If(agency.MediaFtpPassword, "")))
             OutputURLBuilder.Append("@").Append(agency.MediaFtpServer)
             ' The folder is added directly after the server name, so MediaFtpFolder needs its own
             ' leading "/".
