@@ -86,7 +86,6 @@ Namespace PresentationModels.SpeakerSignupModels
         Private Function MergeNewValue(other As IMergeable(Of SpeakerSignupOutlineView)) As IMergeable(Of SpeakerSignupOutlineView) Implements IMergeable(Of SpeakerSignupOutlineView).MergeNewValue
             For Each item In other.Value.Items
                 item.SpeakerID = Me.ID
-                Me.WasDeleted = item.WasDeleted
             Next
             other.Value.Items = MergeUtil.MergeArray(Of SpeakerSignupItemOutlineView)(Me.Items.ToArray, other.Value.Items.ToArray, True).ToList
             Return other
