@@ -16,8 +16,8 @@ Namespace RemoteClient
         End Sub
 
         Public Function FindAgencies(searchText As String) As AgencySummaryView() Implements IAgencyPresentationService.FindAgencies
-            ' searchText is appended as given, without escaping.
-            Return [Get](Of AgencySummaryView())("?Text=" + searchText, Nothing)
+            ' searchText is escaped as query data before it is appended.
+            Return [Get](Of AgencySummaryView())("?Text=" + System.Uri.EscapeDataString(If(searchText, String.Empty)), Nothing)
         End Function
 
         Public Function StartupData() As StartupData Implements IAgencyPresentationService.StartupData
