@@ -43,7 +43,7 @@ Namespace RemoteClient
                 stub.Append("&Template=").Append(Template.IDorName)
             End If
             If DocType IsNot Nothing Then
-                stub.Append("&DocTypee=").Append(DocType.IDorName)
+                stub.Append("&DocType=").Append(DocType.IDorName)
             End If
             Return [Get](Of MeetingDocGeneralModel)("new?" & stub.ToString.TrimStart("&"c), Nothing)
         End Function
