@@ -87,6 +87,7 @@ Namespace RemoteClient
                 ' AppendFormat writes the enum by its member name, not its numeric value.
                 query.AppendFormat("&RecordType={0}", recordType.Value)
             End If
+            query.AppendFormat("&Limit={0}", limit)
             Return [Get](Of SyncHistoryLogResult)(String.Format("SyncHistory{0}", query.ToString), Nothing)
         End Function
 
