@@ -187,8 +187,8 @@ Namespace Services.Remote
             ' Every part delimiter below must be "--" followed by Boundary, and the closing
             ' delimiter adds a trailing "--".
             mCurrentContentType = $"multipart/form-data;  boundary={Boundary}"
-            ' This is not cleared when CreateFolder finishes. Later requests from this instance
-            ' keep sending the JaltaDexAuthToken header until UpdateFolderStatus resets it.
+            ' This is cleared only if CreateFolder fails. After a success, later requests from this
+            ' instance keep sending the JaltaDexAuthToken header until UpdateFolderStatus resets it.
             mAttachmentId = attachmentID
 
             Dim stringPayload = New Text.StringBuilder()
@@ -210,6 +210,7 @@ Namespace Services.Remote
 
             streamList.Add(StringToStream(stringPayload.ToString()))
 
+            Try
             ' Union puts the document first and the signature images after it, and drops duplicate
             ' paths, so each file is sent only once. signatureFilePaths must not be Nothing, or
             ' Union throws before any request is made.
@@ -233,7 +234,6 @@ Namespace Services.Remote
             '--message end --
             streamList.Add(StringToStream("---------------------------acebdf13572468--"))
 
-            Try
                 Dim response = UploadStream(Of ESignatureResponseContainer)(FolderAction, streamList, String.Empty, Nothing, "POST", AddressOf HandleESignatureServiceRequestError)
 
                 ' This is Nothing when the service returns no body.
@@ -241,6 +241,7 @@ Namespace Services.Remote
 
             Catch ex As Exception
                 ' The original stack trace is kept, and Finally still disposes the streams.
+                mAttachmentId = Nothing
                 Throw
             Finally
 
