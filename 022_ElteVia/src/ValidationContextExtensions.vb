@@ -7,7 +7,7 @@ Public Module ValidationContextExtensions
     ''' reaches the framework property.
     ''' </summary>
     Function ObjectInstance(obj As ValidationContext) As Object
-        Return obj
+        Return obj.ObjectInstance
     End Function
 
 End Module
