@@ -610,8 +610,6 @@ Partial Public Class frmArchiveCD
         sw.WriteLine("}")
         sw.WriteLine(".LeftControlTableStyle TD          {padding: 2px; }")
 
-        sw.WriteLine("}")
-
         sw.WriteLine("THEAD {")
         sw.WriteLine("FONT-SIZE:" & vbTab & vbTab & "    11px;")
         sw.WriteLine("FONT-WEIGHT:" & vbTab & vbTab & "BOLD;")
