@@ -146,12 +146,13 @@ Partial Public Class frmArchiveCD
 
 
                     ' The public agenda is checked on its own. A meeting can show a full agenda, a
-                    ' public agenda, both, or neither.
-                    Dim sPath1 As String = sArchiveDirectory & AgendasDir & sDocPath & "PublicAgenda-" & mrMeetings.GetAgendaRows(0).AgendaID & "." & mrAgedas.FileFormat
+                    ' public agenda, both, or neither. It was copied in its own format when it has one.
+                    Dim sPublicFormat As String = If(mrAgedas.IsFileFormatPublicNull, mrAgedas.FileFormat, mrAgedas.FileFormatPublic)
+                    Dim sPath1 As String = sArchiveDirectory & AgendasDir & sDocPath & "PublicAgenda-" & mrMeetings.GetAgendaRows(0).AgendaID & "." & sPublicFormat
                     If System.IO.File.Exists(sPath1) = True Then
 
                         sw.WriteLine("<TR>")
-                        sw.WriteLine("<TD WIDTH ='100px'  align ='LEFT'><FONT><a href= ../" & AgendasDir & sDocPath & "PublicAgenda-" & mrAgedas.AgendaID & "." & mrAgedas.FileFormat & ">Public Agenda</a></FONT></TD>")
+                        sw.WriteLine("<TD WIDTH ='100px'  align ='LEFT'><FONT><a href= ../" & AgendasDir & sDocPath & "PublicAgenda-" & mrAgedas.AgendaID & "." & sPublicFormat & ">Public Agenda</a></FONT></TD>")
                         sw.WriteLine("</TR>")
                     End If
                 End If
