@@ -18,15 +18,13 @@ Public Class ConnectionTest
             Assert.Fail("Need to redo this code")
 
             elapsedTime = watch.Elapsed
-            ' TimeSpan.Seconds is the 0 to 59 seconds component, not the total; 61 seconds elapsed
-            ' reads as 1.
-            Assert.IsTrue(elapsedTime.Seconds <= timeoutSeconds)
+            Assert.IsTrue(Math.Truncate(elapsedTime.TotalSeconds) <= timeoutSeconds)
         Catch ex As Exception
             elapsedTime = watch.Elapsed
             If expectedTimeout Then
-                Assert.IsTrue(elapsedTime.Seconds >= timeoutSeconds)
+                Assert.IsTrue(Math.Truncate(elapsedTime.TotalSeconds) >= timeoutSeconds)
             Else
-                Assert.IsTrue(elapsedTime.Seconds < timeoutSeconds)
+                Assert.IsTrue(Math.Truncate(elapsedTime.TotalSeconds) < timeoutSeconds)
             End If
         Finally
             ' Runs on both the pass and the exception path, so each case ends with Disconnect
