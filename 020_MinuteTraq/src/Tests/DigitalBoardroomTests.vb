@@ -105,7 +105,7 @@ Namespace Tests
         ''' </summary>
         <TestCase()>
         Public Sub TestPublicSpeakerTreeOrder()
-            Dim minutesItemID As Long = mFakeForm.GetTreeOutlineItems.FirstOrDefault(Function(o As IOutlineItem) GetItemSpeakerCount(o.MinutesItemID) >= 2).MinutesItemID
+            Dim minutesItemID As Long = If(mFakeForm.GetTreeOutlineItems.FirstOrDefault(Function(o As IOutlineItem) GetItemSpeakerCount(o.MinutesItemID) >= 2)?.MinutesItemID, 0L)
             Assert.AreNotEqual(0L, minutesItemID, "No items found with two speakers")
             'Set current item to item with speaker signups
             SetCurrentItem(minutesItemID)
