@@ -221,7 +221,7 @@ Partial Module WordUtil
     Public Sub Word_ReplaceImages(ByVal oDoc As Word.Document, ByVal Field As String, ByVal Path As String)
         'Replace the picture
         'Alt Text of Image must match {Field} in template
-        For Each oPicture As Word.Shape In oDoc.Sections.First.Headers(WdHeaderFooterIndex.wdHeaderFooterPrimary).Shapes
+        For Each oPicture As Word.Shape In oDoc.Sections.First.Headers(WdHeaderFooterIndex.wdHeaderFooterPrimary).Shapes.Cast(Of Word.Shape).ToList()
             Call Word_ReplaceImages(oDoc.Shapes, oPicture, Field, Path)
         Next oPicture
         'Replace the pictures in the document too in case the user has placed a graphic in the document
