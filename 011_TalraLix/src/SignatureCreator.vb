@@ -137,8 +137,7 @@ Public Class SignatureCreator
 
       ' Page width arrives in points. For example, 612 pt gives 816 px, a width of 400 and a
       ' height of 140.
-      iPageWidth = ConvertTo96DpiPixels(CShort(iPageWidth))
-      Dim iWidth As Integer = CInt(iPageWidth * 0.49F)
+      Dim iWidth As Integer = CInt(ConvertTo96DpiPixels(CShort(iPageWidth)) * 0.49F)
       Dim iHeight As Integer = CInt(iWidth * 0.35F)
       If oImage Is Nothing Then
         oImage = DirectCast(SignatureCreate(moGenerator.DataCacheUtil.GetUserFullName(oUser.UserID, String.Empty), iWidth, iHeight), Bitmap)
@@ -352,7 +351,7 @@ Public Class SignatureCreator
     'Get standard deviation
     Dim iSumSQ As Double = 0.0
     For Each iY As Integer In iLYs
-      iSumSQ += (iY - iAVG) * (iY - iAVG)
+      If iY > 0 Then iSumSQ += (iY - iAVG) * (iY - iAVG)
     Next
 
     'Must clear out empty slices before doing this
