@@ -44,6 +44,7 @@ Partial Friend Class MergeFieldReplacer
                 'Create the signature
                 Dim oSignatureCreator As New SignatureCreator(moGenerator)
                 Dim lsImgLoc As String = oSignatureCreator.CreateSignature(oSponsorDr, lfPageWidth, lbHancockOnly)
+                If Util.Empty(lsImgLoc) Then Continue For
 
                 Dim oBuilder As New DocumentBuilder(oNode.Document)
                 oBuilder.MoveTo(oNode)
@@ -502,6 +503,7 @@ Partial Friend Class MergeFieldReplacer
                 If selectFirst Then
                     Return imgPath
                 End If
+                If Util.Empty(imgPath) Then Continue For
 
                 Dim oBuilder As New DocumentBuilder(node.Document)
                 oBuilder.MoveTo(node)
