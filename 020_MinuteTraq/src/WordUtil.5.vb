@@ -454,7 +454,7 @@ Partial Module WordUtil
                 ' belongs to.
                 If Not oRow.IsCommentNull AndAlso sFormat.IndexOf("NoComments") < 0 Then
                     oRange.InsertAfter(oRow.Comment)
-                    If Not oRow.Comment.Trim.EndsWith(vbCrLf) Then oRange.InsertAfter(vbCrLf)
+                    If Not oRow.Comment.TrimEnd(" "c, ControlChars.Tab).EndsWith(vbCrLf) Then oRange.InsertAfter(vbCrLf)
                     If bStyleText Then Word_AssignStyle(oRange, "Review Comments")
                     oRange.Collapse(WdCollapseDirection.wdCollapseEnd)
                 End If
