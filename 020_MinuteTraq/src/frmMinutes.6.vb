@@ -338,7 +338,7 @@ Partial Class frmMinutes
                         ' refreshing existing nodes does not count a file twice.
                         If fNewNode Then
                             oNode.Override.NodeAppearance.ForeColor = Color.Navy
-                            If oItem.AttachmentRow.IncludeAgendaID = M2Common.AttachmentIncludeOption.None Then
+                            If oItem.AttachmentRow IsNot Nothing AndAlso oItem.AttachmentRow.IncludeAgendaID = M2Common.AttachmentIncludeOption.None Then
                                 nLeft = TreeIconAttachmentExclude
                             Else
                                 Dim size As Long = 0
@@ -364,7 +364,7 @@ Partial Class frmMinutes
                             End If
                         Else
                             oNode.Override.NodeAppearance.ForeColor = Color.Navy
-                            If oItem.AttachmentRow.IncludeAgendaID = M2Common.AttachmentIncludeOption.None Then
+                            If oItem.AttachmentRow IsNot Nothing AndAlso oItem.AttachmentRow.IncludeAgendaID = M2Common.AttachmentIncludeOption.None Then
                                 nLeft = TreeIconAttachmentExclude
                             Else
                                 Dim size As Long = 0
