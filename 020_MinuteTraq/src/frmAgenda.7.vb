@@ -63,7 +63,7 @@ Partial Public Class frmAgenda
 
 		' This sorted view exists only while the grid binds and reinitializes. It is reset to
 		' Nothing right after so no later code reads a stale view.
-		_ResDataViewCache = New DataView(dsMain.AgendaItem, "TagID IS NOT NULL", "ResolutionID ASC", DataViewRowState.None)
+		_ResDataViewCache = New DataView(dsMain.AgendaItem, "TagID IS NOT NULL", "ResolutionID ASC", DataViewRowState.CurrentRows)
 		gridResolutions.DataBind()
 		InfragisticsUtil.Grid_ReInitializeAll(gridResolutions)
 		_ResDataViewCache = Nothing
