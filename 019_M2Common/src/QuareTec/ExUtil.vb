@@ -637,7 +637,8 @@ Public Class MTFriendlyException
             Do
                 ' The +3 skips "at ". Frames inside MinuteTraqWeb.Util are passed over, so the
                 ' first application frame is used.
-                iStart = sMsg.IndexOf("at MinuteTraqWeb", iStart) + 3
+                iStart = sMsg.IndexOf("at MinuteTraqWeb", iStart)
+                If iStart > -1 Then iStart += 3
             Loop While iStart > -1 AndAlso sMsg.Substring(iStart).StartsWith("MinuteTraqWeb.Util")
 
             'Find where our stack trace ends
