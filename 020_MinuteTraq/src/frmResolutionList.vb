@@ -628,10 +628,10 @@ Partial Public Class frmResolutionList
         Get
             Dim stream As New MemoryStream()
             gridMain.DisplayLayout.SaveAsXml(stream)
-            Return System.Text.Encoding.ASCII.GetString(stream.ToArray())
+            Return System.Text.Encoding.UTF8.GetString(stream.ToArray())
         End Get
         Set(ByVal value As String)
-            Dim stream As New MemoryStream(System.Text.Encoding.ASCII.GetBytes(value))
+            Dim stream As New MemoryStream(System.Text.Encoding.UTF8.GetBytes(value))
             gridMain.DisplayLayout.LoadFromXml(stream)
         End Set
     End Property
