@@ -673,15 +673,15 @@ Partial Public Class frmResolutionList
             txtDateFrom.Value = M2Common.Util.CTGet(ctFilters, "DateFrom")
             txtDateTo.Value = M2Common.Util.CTGet(ctFilters, "DateTo")
             cboCategory.Value = M2Common.Util.CTGet(ctFilters, "Category")
-            cboDepartment.Text = M2Common.Util.CTGet(ctFilters, "Department")
+            cboDepartment.Value = M2Common.Util.CTGet(ctFilters, "Department")
             cboMeetingGroup.Value = M2Common.Util.CTGet(ctFilters, "MeetingGroup")
             InfragisticsUtil.GetCheckTool(tbForm, M2Common.Util.CTGet(ctFilters, "OtherField", "SearchOtherType"), False).Checked = True
             cboOther.Value = M2Common.Util.CTGet(ctFilters, "Other")
             InfragisticsUtil.GetCheckTool(tbForm, M2Common.Util.CTGet(ctFilters, "StatusField", "SearchByStatus"), False).Checked = True
-            cboStatus.Text = M2Common.Util.CTGet(ctFilters, "Status")
+            cboStatus.Value = M2Common.Util.CTGet(ctFilters, "Status")
             cboVoteResult.Value = M2Common.Util.CTGet(ctFilters, "VoteResult")
             InfragisticsUtil.GetCheckTool(tbForm, M2Common.Util.CTGet(ctFilters, "UserField", "SearchUserAll"), False).Checked = True
-            cboUser.Text = M2Common.Util.CTGet(ctFilters, "User")
+            cboUser.Value = M2Common.Util.CTGet(ctFilters, "User")
             txtLimit.Value = M2Common.Util.CTGet(ctFilters, "Limit")
         End Set
     End Property
