@@ -118,9 +118,13 @@ Partial Public Class frmMediaEncoder
         Else
             If Util.NotNullOrEmpty(Record.DefaultAudioDevice) Then
                 Me.cboAudioDevice.Value = Record.DefaultAudioDevice
+            Else
+                Me.cboAudioDevice.Value = Nothing
             End If
             If Util.NotNullOrEmpty(Record.DefaultVideoDevice) Then
                 Me.cboVideoDevice.Value = Record.DefaultVideoDevice
+            Else
+                Me.cboVideoDevice.Value = Nothing
             End If
         End If
 
