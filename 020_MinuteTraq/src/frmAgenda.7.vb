@@ -124,7 +124,7 @@ Partial Public Class frmAgenda
 
 		' This view lives only for the bind, sorted by AcceptMinutesID and limited to this
 		' agenda's items.
-		_MinutesDataViewCache = New DataView(dsMain.AgendaItem, "AgendaID=" & moRecord.AgendaID, "AcceptMinutesID ASC", DataViewRowState.None)
+		_MinutesDataViewCache = New DataView(dsMain.AgendaItem, "AgendaID=" & moRecord.AgendaID, "AcceptMinutesID ASC", DataViewRowState.CurrentRows)
 		gridMinutes.DataBind()
 		_MinutesDataViewCache = Nothing
 
