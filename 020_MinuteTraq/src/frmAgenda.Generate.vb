@@ -123,10 +123,12 @@ Partial Class frmAgenda
         Dim _result As M2Common.Tuple(Of DialogResult, frmGenerateParameters) = FillGenerationParameters(True)
         Dim oDialogResult As DialogResult = _result.Item1
         Dim Params As frmGenerateParameters = _result.Item2
+        Dim fSaveOutlineBeforeGenerate As Boolean = Params.chkSaveOutlineBeforeGenerate.Checked
+        Params.Dispose()
 
         Select Case oDialogResult
             Case DialogResult.OK, DialogResult.Yes
-                If Params.chkSaveOutlineBeforeGenerate.Checked AndAlso M2Common.Util.HasChanges(dsMain.AgendaItem, "PageNum, PageNumAppendix, PageNumPublic, PageNumPublicAppendix, PageNumBoard, PageNumBoardAppendix, PageNumStaff, PageNumStaffAppendix, GUIExpanded") AndAlso SaveRecord(False) <> MsgBoxResult.Yes Then
+                If fSaveOutlineBeforeGenerate AndAlso M2Common.Util.HasChanges(dsMain.AgendaItem, "PageNum, PageNumAppendix, PageNumPublic, PageNumPublicAppendix, PageNumBoard, PageNumBoardAppendix, PageNumStaff, PageNumStaffAppendix, GUIExpanded") AndAlso SaveRecord(False) <> MsgBoxResult.Yes Then
                     Exit Sub
                 End If
                 Try
