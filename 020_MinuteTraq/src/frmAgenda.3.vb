@@ -122,7 +122,7 @@ Partial Public Class frmAgenda
 
     Private Sub ImportAgenda()
         Try
-            Dim oAgendImport As New frmAgendaImport(True)
+            Using oAgendImport As New frmAgendaImport(True)
             oAgendImport.cboVersionToParse.SelectedValue = "Public"
             If (oAgendImport.ShowDialog() <> Windows.Forms.DialogResult.OK) Then Return
             ' The overwrite prompt is only shown for an agenda that already exists; a newly added
@@ -182,6 +182,7 @@ Partial Public Class frmAgenda
                 dsMain.Merge((CType(oldData, M2Common.DB_1_0)).AgendaItem)
                 RefreshEntireTree()
             End If
+            End Using
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "Error Importing Agenda")
         End Try
