@@ -66,6 +66,22 @@ Public Class MediaEncoderTests
         Assert.IsTrue(oSaved.IsVault, "The usage is saved.")
     End Sub
 
+    ''' <summary>An encoder with no port or devices opened in the editor left open on one with them (as the list's Edit opens the next) shows none of them.</summary>
+    <Test>
+    Public Sub AnEncoderWithoutAPortOrDevicesOpenedInTheSameEditorShowsNone()
+        Dim ds As New M2Common.DB
+        Dim oPorted = ds.MediaEncoder.NewMediaEncoderRow
+        oPorted.MediaEncoderName = ClientSession.UniqueName("Ported encoder")
+        oPorted.IsEncoder = True : oPorted.NetworkName = "Lobby" : oPorted.BroadcastPort = 9090 : oPorted.DefaultAudioDevice = "Lectern microphone" : oPorted.DefaultVideoDevice = "Dais camera"
+        ds.MediaEncoder.AddMediaEncoderRow(oPorted)
+        Main.App.OpenMediaEncoder(Main.Data.MediaEncoderUpdate(ds).MediaEncoder(0).MediaEncoderID)
+        Main.App.OpenMediaEncoder(SavedEncoderID(ClientSession.UniqueName("Portless encoder")))
+        Dim frm = ClientSession.OpenedForm(Of frmMediaEncoder)()
+        Dim aShown = {frm.txtBroadcastPort.Text, frm.cboAudioDevice.Text, frm.cboVideoDevice.Text}
+        frm.cmdCancel.PerformClick()
+        Assert.AreEqual({"", "", ""}, aShown)
+    End Sub
+
     <Test>
     Public Sub MediaEncoderNeedsAUsage()
         Dim oBoxes = ClientSession.AnswerMessageBoxes(DialogResult.OK)
