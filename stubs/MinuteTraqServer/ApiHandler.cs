@@ -470,7 +470,7 @@ namespace MinuteTraqServer
                 foreach (var item in v["Items"] as Newtonsoft.Json.Linq.JArray ?? new Newtonsoft.Json.Linq.JArray())
                 {
                     var d = item["Details"];
-                    DataRow ir = own.FirstOrDefault(i => Convert.ToInt64(i["SpeakerSignupItemID"]) == ((long?)d["ID"] ?? 0));
+                    DataRow ir = own.FirstOrDefault(i => i.RowState != DataRowState.Deleted && i.RowState != DataRowState.Detached && Convert.ToInt64(i["SpeakerSignupItemID"]) == ((long?)d["ID"] ?? 0));
                     if ((bool?)item["WasDeleted"] == true) { ir?.Delete(); continue; }
                     if (ir == null) ir = AddSpeakerItem(c, r);
                     Func<string, object> outline = table =>
