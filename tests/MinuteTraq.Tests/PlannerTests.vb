@@ -137,6 +137,44 @@ Public Class PlannerTests
         frm.Close()
     End Sub
 
+    ''' <summary>A meeting in the evening of the planner's To date has its column: the To date is inclusive.</summary>
+    <Test>
+    Public Sub PlannerShowsAMeetingInTheEveningOfItsToDate()
+        Dim dDay = Today.AddYears(200).AddDays(New Random(Guid.NewGuid.GetHashCode).Next(1, 30000))
+        Dim iMeeting = ClientSession.AddMeeting(dDay.AddHours(18))
+        Main.App.OpenPlanner(0)
+        Dim frm As frmPlanner = Main.App.Planner
+        ClientSession.DoEvents()
+        frm.cboMeetingGroups.Value = Nothing
+        frm.cboMeetingGroups.ParseAndValidate()
+        frm.txtDateFrom.Text = dDay.AddDays(-3).ToString(frm.txtDateFrom.DateFormat)
+        frm.txtDateTo.Text = dDay.ToString(frm.txtDateTo.DateFormat)
+        ClientSession.ClickTool(frm.tbForm, "ResolutionRefreshList")
+        Assert.IsTrue(frm.gridMain.DisplayLayout.Bands(0).Columns.Exists("MeetingID-" & iMeeting))
+        frm.Close()
+    End Sub
+
+    ''' <summary>A saved view of the planner whose layout holds a caption with an accent opens with that caption as it was.</summary>
+    <Test>
+    Public Sub PlannerSavedViewKeepsACaptionWithAnAccent()
+        Main.App.OpenPlanner(0)
+        Dim frm As frmPlanner = Main.App.Planner
+        ClientSession.DoEvents()
+        Dim oColumn = frm.gridMain.DisplayLayout.Bands(0).Columns("Title")
+        oColumn.Header.Caption = "Réunion"
+        Dim ds As New M2Common.DB
+        Dim oView = ds.SavedView.NewSavedViewRow
+        oView.SavedViewName = "View " & Guid.NewGuid.ToString("N")
+        oView.Layout = frm.GridLayout
+        oView.Filters = frm.Filters
+        ds.SavedView.AddSavedViewRow(oView)
+        Main.Data.SavedViewUpdate(ds)
+        oColumn.Header.Caption = "Title"
+        frm.OpenSavedView(Main.Data.Cache.SavedView.Single(Function(r) r.SavedViewName = oView.SavedViewName).SavedViewID)
+        Assert.AreEqual("Réunion", frm.gridMain.DisplayLayout.Bands(0).Columns("Title").Header.Caption)
+        frm.Close()
+    End Sub
+
     ''' <summary>A new file's review step waiting for the user's approval, on the server.</summary>
     Private Shared Function AddStepWaitingForTheUser() As M2Common.DB_1_0.ResolutionApprovalRow
         Dim ds As New M2Common.DB

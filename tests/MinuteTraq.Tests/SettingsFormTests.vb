@@ -43,6 +43,24 @@ Public Class SettingsFormTests
         Assert.AreEqual(sName, ServerSetting("AgencyName"))
     End Sub
 
+    ''' <summary>The login message title typed on its page is saved with OK, another page shown; a later OK without the page keeps it.</summary>
+    <Test>
+    Public Sub LoginMessageTitleIsSavedAndKeptByALaterOK()
+        Dim sTitle As String = "Council notice " & Guid.NewGuid.ToString("N").Substring(0, 8)
+        ClientSession.OnShown(Of frmSettings)(Sub(f)
+                                                  ShowPage(f, "LoginMessage")
+                                                  f.txtLoginMessageTitle.Text = sTitle
+                                                  ShowPage(f, "Agency")
+                                                  f.cmdOK.PerformClick()
+                                              End Sub)
+        Main.App.OpenSettings()
+        Assert.AreEqual(sTitle, ServerSetting("LoginMessageTitle"))
+
+        ClientSession.OnShown(Of frmSettings)(Sub(f) f.cmdOK.PerformClick())
+        Main.App.OpenSettings()
+        Assert.AreEqual(sTitle, ServerSetting("LoginMessageTitle"), "An OK with the page never shown keeps the title.")
+    End Sub
+
     <Test>
     Public Sub UnconfirmedClerkPasswordSavesNothing()
         Dim sOldName As String = ServerSetting("AgencyName")

@@ -125,6 +125,19 @@ Public Class FileTokenTests
         Assert.IsFalse(File.Exists(destination))
     End Sub
 
+    ''' <summary>An in-memory token written over an older, longer file leaves none of the old file's tail.</summary>
+    <Test>
+    Public Sub AnInMemoryTokenWrittenOverALongerFileReplacesItWhole()
+        Dim destination As String = mFiles.GetDataFilePath(DataFileType.Attachment, 9, "txt")
+        File.WriteAllText(destination, "Exhibit A, second draft")
+        Dim memory As New FileToken(DataFileType.Attachment)
+        memory.SetData(New MemoryStream(M2Common.Util.StringToFileData("Exhibit A")))
+
+        FileTokenUtil.MoveTokenToDisk(mFiles, memory, destination, New RecordingLogger)
+
+        Assert.AreEqual("Exhibit A", File.ReadAllText(destination))
+    End Sub
+
     <Test>
     Public Sub ABigFileIsFoundUnderTheBigFileFolder()
         Dim token As New FileToken(DataFileType.Media) With {.TokenType = FileTokenType.BigFile, .Value = "council.mp4"}
