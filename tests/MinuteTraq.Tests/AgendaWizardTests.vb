@@ -803,6 +803,23 @@ Public Class AgendaWizardTests
         Assert.AreEqual(1, Main.Data.AgendaGet(0, iMeeting).AgendaItem.Select("Title = 'Call to order' AND Duration = 900").Length)
     End Sub
 
+    ''' <summary>An item's stored duration of 150 seconds, shown in the item editor as 2 minutes and left so, is kept by the toolbar's Save.</summary>
+    <Test>
+    Public Sub AnUnchangedDurationInSecondsIsKeptByTheEditorsSave()
+        Dim iMeeting = ClientSession.AddMeeting(UniqueDay())
+        Dim ds = ClientSession.AddAgendaOfSections(iMeeting, {"Call to order", "Public comment"})
+        ds.AgendaItem.Cast(Of M2Common.DB_1_0.AgendaItemRow).Single(Function(r) r.Title = "Call to order").Duration = 150
+        Main.Data.AgendaUpdate(ds, False)
+        ClientSession.StartMessageWatch()
+        Main.App.OpenAgenda(0, iMeeting)
+        Dim frm As frmAgenda = Main.App.Agenda
+        ClientSession.DoEvents()
+        frm.treeMain.Nodes(0).Selected = True
+        ClientSession.ClickTool(frm.tbForm, "AgendaEditMode")
+        ClientSession.ClickTool(frm.tbForm, "FileSave")
+        Assert.AreEqual(1, Main.Data.AgendaGet(0, iMeeting).AgendaItem.Select("Title = 'Call to order' AND Duration = 150").Length)
+    End Sub
+
     ''' <summary>
     ''' A file row (or another record's row, found by its key column sKey) dragged from its list onto the outline with the mouse
     ''' (real X input) at a point of a node's row (iAt: 0 to 15 down it), or with no node onto the empty space below the nodes.

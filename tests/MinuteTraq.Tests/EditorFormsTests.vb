@@ -234,6 +234,41 @@ Public Class EditorFormsTests
         Assert.AreEqual(1, Main.Data.ResolutionGet(iResolution).ResLog.Select("AttachmentID=" & iAttachment & " AND Comment=" & M2Common.Util.SQLStr(sComment)).Length, "The comment was saved in the file's log.")
     End Sub
 
+    ''' <summary>A department put on an attachment's review list with Expand ticked: its approver takes its place.</summary>
+    <Test>
+    Public Sub AReviewGroupExpandsIntoItsApprovers()
+        Dim sName = "Reviewers " & Guid.NewGuid.ToString
+        Dim ds As New M2Common.DB
+        Dim oDepartment = ds.Department.NewDepartmentRow
+        oDepartment.DepartmentName = sName
+        ds.Department.AddDepartmentRow(oDepartment)
+        Dim iDepartment = Main.Data.DepartmentUpdate(ds).Department.Cast(Of M2Common.DB_1_0.DepartmentRow).Single(Function(d) d.DepartmentName = sName).DepartmentID
+        ds = New M2Common.DB
+        Dim oUser = ds.UserAccount.NewUserAccountRow
+        oUser.UserName = sName
+        oUser.UserLogin = sName
+        oUser.FirstName = "Approver"
+        oUser.LastName = sName
+        ds.UserAccount.AddUserAccountRow(oUser)
+        Dim oApprover = ds.UserDepartment.NewUserDepartmentRow
+        oApprover.UserID = oUser.UserID
+        oApprover.DepartmentID = iDepartment
+        oApprover.Approver = True
+        ds.UserDepartment.AddUserDepartmentRow(oApprover)
+        Dim iUser = Main.Data.UserAccountUpdate(ds).UserAccount.Cast(Of M2Common.DB_1_0.UserAccountRow).Single(Function(u) u.UserLogin = sName).UserID
+        Dim iAttachment = NewAttachment(AddResolution("Reviewed " & Guid.NewGuid.ToString))
+
+        ClientSession.StartMessageWatch()
+        Main.App.OpenAttachment(iAttachment)
+        Dim oForm As frmAttachment = DirectCast(Main.App.Attachments(iAttachment), frmAttachment)
+        ClientSession.DoEvents()
+        oForm.cboReviewer.Value = "D" & iDepartment
+        oForm.chkReviewExpand.Checked = True
+        ClickOn(oForm.cmdReviewUpdate)
+        CollectionAssert.AreEqual({iUser}, oForm.dsMain.AttachmentReview.Select().Select(Function(r) r("UserID")))
+        ClientSession.CloseOpenForms()
+    End Sub
+
     ''' <summary>Each Security and Agendas option of an attachment's Options tab lies within its set, and the ones clicked are saved.</summary>
     <Test>
     Public Sub AttachmentSecurityAndAgendaOptionsCanEachBePickedAndAreSaved()

@@ -269,6 +269,43 @@ Public Class ToolFormsTests
         StringAssert.Contains("Please Insert Blank CD.", oCDMessages(1), "Burn finds no disc to write.")
     End Sub
 
+    ''' <summary>Archive CD builds a day whose meeting's minutes name a document that the server does not hold (so none is cached): the minutes are skipped.</summary>
+    <Test>
+    Public Sub ArchiveCDBuildsWhenAMinutesDocumentIsNotCached()
+        Dim dMeeting = Today.AddYears(170).AddDays(New Random(Guid.NewGuid.GetHashCode).Next(0, 30000)).AddHours(18)
+        Dim ds As New M2Common.DB
+        Dim oMinutes = ds.Minutes.NewMinutesRow
+        oMinutes.MeetingID = ClientSession.SaveMeeting(dMeeting).MeetingID
+        oMinutes.FileFormat = "docx"
+        ds.Minutes.AddMinutesRow(oMinutes)
+        Main.Data.MinutesUpdate(ds)
+        Dim sBefore = Main.App.ArchiveCDDirectory
+        Main.App.ArchiveCDDirectory = IO.Path.Combine(msFolder, "Archive")
+        Dim sStatus As String = Nothing
+        Dim oMessages = ClientSession.AnswerMessageBoxes(DialogResult.OK)
+        ClientSession.OnShown(Of frmArchiveCD)(Sub(f)
+                                                   f.txtDateFrom.Value = dMeeting.Date
+                                                   f.txtDateTo.Value = dMeeting.Date
+                                                   f.chkIncludeUnfinalizedMinustes.Checked = True
+                                                   f.cmdBuild.PerformClick()
+                                                   Dim oThread = GetType(frmArchiveCD).GetField("oCopyThread", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                                                   Dim oPoll As New Timer With {.Interval = 200}
+                                                   AddHandler oPoll.Tick, Sub()
+                                                                              If CType(oThread.GetValue(f), Threading.Thread).IsAlive Then Exit Sub
+                                                                              oPoll.Dispose()
+                                                                              sStatus = f.lblStatus.Text
+                                                                              f.cmdCancel.PerformClick()
+                                                                          End Sub
+                                                   oPoll.Start()
+                                               End Sub)
+        Try
+            ClientSession.ClickMainTool("ToolsArchiveCD")
+        Finally
+            Main.App.ArchiveCDDirectory = sBefore
+        End Try
+        Assert.AreEqual("Build Completed.", sStatus, String.Join(" | ", oMessages))
+    End Sub
+
     <Test>
     Public Sub ArchiveCDsRightAndLeftKeysAtItsOpeningLeaveThePageWhereItIs()
         ' The wizard opens with the keyboard on its tab control, whose pages its buttons alone switch.
