@@ -86,7 +86,7 @@ Partial Public Class frmArchiveCD
 
         For Each mrMeetings In mTable
             SetUpdateStatus(sStatuBarPecentage, "Making Detail Pages (Meeting-" & mrMeetings.MeetingID & ".html")
-            Dim sw As New System.IO.StreamWriter(FilePath + "Meeting-" & mrMeetings.MeetingID & ".html")
+            Using sw As New System.IO.StreamWriter(FilePath + "Meeting-" & mrMeetings.MeetingID & ".html")
             sw.WriteLine("<html><body>")
             AddHeader(sw)
             AddLeftControl(sw)
@@ -146,12 +146,13 @@ Partial Public Class frmArchiveCD
 
 
                     ' The public agenda is checked on its own. A meeting can show a full agenda, a
-                    ' public agenda, both, or neither.
-                    Dim sPath1 As String = sArchiveDirectory & AgendasDir & sDocPath & "PublicAgenda-" & mrMeetings.GetAgendaRows(0).AgendaID & "." & mrAgedas.FileFormat
+                    ' public agenda, both, or neither. It was copied in its own format when it has one.
+                    Dim sPublicFormat As String = If(mrAgedas.IsFileFormatPublicNull, mrAgedas.FileFormat, mrAgedas.FileFormatPublic)
+                    Dim sPath1 As String = sArchiveDirectory & AgendasDir & sDocPath & "PublicAgenda-" & mrMeetings.GetAgendaRows(0).AgendaID & "." & sPublicFormat
                     If System.IO.File.Exists(sPath1) = True Then
 
                         sw.WriteLine("<TR>")
-                        sw.WriteLine("<TD WIDTH ='100px'  align ='LEFT'><FONT><a href= ../" & AgendasDir & sDocPath & "PublicAgenda-" & mrAgedas.AgendaID & "." & mrAgedas.FileFormat & ">Public Agenda</a></FONT></TD>")
+                        sw.WriteLine("<TD WIDTH ='100px'  align ='LEFT'><FONT><a href= ../" & AgendasDir & sDocPath & "PublicAgenda-" & mrAgedas.AgendaID & "." & sPublicFormat & ">Public Agenda</a></FONT></TD>")
                         sw.WriteLine("</TR>")
                     End If
                 End If
@@ -198,6 +199,7 @@ Partial Public Class frmArchiveCD
 
             sw.WriteLine("</body></html>")
             sw.Close()
+            End Using
         Next
 
 
@@ -519,7 +521,7 @@ Partial Public Class frmArchiveCD
 
         sw.WriteLine("<TR>")
         sw.WriteLine("<TD WIDTH = '255px' HEIGHT ='20px'  bgcolor = 'eeeeee' align ='RIGHT'></TD>")
-        sw.WriteLine("<TD WIDTH = '380px' HEIGHT ='20px'  bgcolor = 'eeeeee' align ='CENTER'><FONT><I><a target='_blank' href='http://www.vendor.example/'>Powered by MinuteTraq<a></I></FONT></TD>")
+        sw.WriteLine("<TD WIDTH = '380px' HEIGHT ='20px'  bgcolor = 'eeeeee' align ='CENTER'><FONT><I><a target='_blank' href='http://www.vendor.example/'>Powered by MinuteTraq</a></I></FONT></TD>")
         sw.WriteLine("<TD WIDTH = '145px' HEIGHT ='20px'  bgcolor = 'eeeeee' align ='RIGHT'><FONT><A target='_blank' Href='http://www.vendor.example/'>www.vendor.example</a></FONT></TD>")
         sw.WriteLine("</TR>")
 
@@ -596,8 +598,6 @@ Partial Public Class frmArchiveCD
         sw.WriteLine(".TableStyle TD          {padding: 2px; }")
 
 
-        sw.WriteLine("}")
-
         sw.WriteLine("THEAD {")
         sw.WriteLine("FONT-SIZE:" & vbTab & vbTab & "    11px;")
         sw.WriteLine("FONT-WEIGHT:" & vbTab & vbTab & "BOLD;")
@@ -610,8 +610,6 @@ Partial Public Class frmArchiveCD
         sw.WriteLine("FONT-FAMILY:" & vbTab & vbTab & " Arial;")
         sw.WriteLine("}")
         sw.WriteLine(".LeftControlTableStyle TD          {padding: 2px; }")
-
-        sw.WriteLine("}")
 
         sw.WriteLine("THEAD {")
         sw.WriteLine("FONT-SIZE:" & vbTab & vbTab & "    11px;")

@@ -14,6 +14,8 @@ Imports ElteVia.PresentationModels.MediaEncoderModels
 Partial Public Class frmMediaEncoder
     Inherits GarnoDor.Controls.Form
 
+    Private mRoutingPanelTop As Integer = -1
+
     Private Sub LoadFields()
 
         If IWithIDExtensions.IsNullOrEmpty(Record) Then
@@ -31,6 +33,8 @@ Partial Public Class frmMediaEncoder
         ' box.
         If Record.NetworkInfo.BroadcastPort > 0 Then
             Me.txtBroadcastPort.Value = Record.NetworkInfo.BroadcastPort
+        Else
+            Me.txtBroadcastPort.Value = Nothing
         End If
         Me.txtBroadcastURL.Value = Util.Ne(Record.NetworkInfo.BroadcastURL, "")
         Me.txtEncoderURL.Value = Util.Ne(Record.NetworkInfo.DirectURL, "")
@@ -114,9 +118,13 @@ Partial Public Class frmMediaEncoder
         Else
             If Util.NotNullOrEmpty(Record.DefaultAudioDevice) Then
                 Me.cboAudioDevice.Value = Record.DefaultAudioDevice
+            Else
+                Me.cboAudioDevice.Value = Nothing
             End If
             If Util.NotNullOrEmpty(Record.DefaultVideoDevice) Then
                 Me.cboVideoDevice.Value = Record.DefaultVideoDevice
+            Else
+                Me.cboVideoDevice.Value = Nothing
             End If
         End If
 
@@ -131,10 +139,18 @@ Partial Public Class frmMediaEncoder
             ' panel takes over the space of the hidden security panels while its bottom edge stays
             ' put.
             Dim prevBottom As Integer = Me.pnlRouting.Bottom
+            If mRoutingPanelTop < 0 Then mRoutingPanelTop = Me.pnlRouting.Top
             Me.pnlRouting.Top = Me.pnlSecurityPublish.Top
             Me.pnlRouting.Height = prevBottom - Me.pnlRouting.Top
         Else
             Me.pgeG2Settings.Tab.Selected = True
+            Me.pnlSecurityPublish.Visible = True
+            Me.pnlSecurityStream.Visible = True
+            If mRoutingPanelTop >= 0 Then
+                Dim prevBottom As Integer = Me.pnlRouting.Bottom
+                Me.pnlRouting.Top = mRoutingPanelTop
+                Me.pnlRouting.Height = prevBottom - Me.pnlRouting.Top
+            End If
         End If
 
         Me.rdoSecurityPublic.Checked = Record.AutoPublish
