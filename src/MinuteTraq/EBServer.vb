@@ -343,7 +343,7 @@ Partial Public Class EBServer
 			Dim oClientAddress As New IPEndPoint(IPAddress.Broadcast, miPortNum)
 			Dim oBytes() As Byte = moLocator.Receive(oClientAddress)
 
-			Dim lLogins As String = String.Join(",", maBoardMemberLogins) '#295 - Adding LoginName 
+			Dim lLogins As String = String.Join(",", maBoardMemberLogins) 'Adding LoginName 
 			oBytes = UTF8Encoding.UTF8.GetBytes(My.Computer.Name + vbTab + LocatorDescription + vbTab + lLogins + vbTab + mLocalIpAddress + vbTab + CStr(MeetingID))
 
 			moLocator.Send(oBytes, oBytes.Length, oClientAddress)

@@ -547,7 +547,7 @@ Public Class GPEncoderRemoteControlUI
         End SyncLock
     End Sub
 
-    ' MT-540 enforcing a single streamURL
+    ' enforcing a single streamURL
     Public Sub GetLiveEvent()
         ' Takes only the first running event (of the picked encoder, once one is picked) whose
         ' status is not 5, and only while no event is chosen, so a chosen event is never replaced.

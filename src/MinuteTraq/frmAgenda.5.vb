@@ -592,7 +592,7 @@ Partial Public Class frmAgenda
                     ' in previous passes.
                     If bCancel OrElse dsMain.Util.HasPendingLock(AgendaItemWrapperUtil.ResolutionID(oItem)) Then
 
-                        'Case 4884 Delete agenda item unlocks selected locked resolutions
+                        'Delete agenda item unlocks selected locked resolutions
                         Dim oHistRow As M2Common.DB_1_0.ResolutionRow = dsMain.Resolution.FindByResolutionID(CLng(AgendaItemWrapperUtil.ResolutionID(oItem)))
                         If M2Common.Main.Master.CurrentUserIsLockOwner(oHistRow, M2Common.Main.Master.AgencySettings.ResolutionsAllowClerksInRoutingToEdit) Then
                             oHistRow.SetClerkLockedNull()

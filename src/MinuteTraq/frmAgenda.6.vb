@@ -739,7 +739,7 @@ Partial Public Class frmAgenda
         End Try
 
         'kill all deleted rows, not sure what happens if not
-        'as deleted can mess up latest timestamp CSC-6334
+        'as deleted can mess up latest timestamp
         For Each table As DataTable In ds.Tables
             ' Select returns an array, so RejectChanges can restore rows here without disturbing
             ' the loop. Deletes in the incoming set are then not carried into dsMain.

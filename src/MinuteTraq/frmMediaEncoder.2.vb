@@ -79,7 +79,7 @@ Partial Public Class frmMediaEncoder
 
         chkUsageReplicator.Checked = Record.Abilities.IsReplicator
 
-        chkUsageVault.Checked = Record.Abilities.IsVault 'MTC-955
+        chkUsageVault.Checked = Record.Abilities.IsVault
 
         chk24x7.Checked = Record.Abilities.CanStream24x7
 

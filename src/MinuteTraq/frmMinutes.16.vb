@@ -243,7 +243,7 @@ ByVal oState As System.IAsyncResult _
             ' Autosave is skipped while the form loads, is read-only, or is saving an item, to
             ' avoid writing a half-updated dataset.
             If moRecord Is Nothing OrElse mfLoading OrElse [ReadOnly] OrElse mfSavingCurrentItem Then Exit Sub
-            'MT-867 - if the EB server is running, another computer is actively editing an item (item or form), we should not be autosaving any data. (and definitely not the full dataset which would update the lingering record to contain nothing)
+            'if the EB server is running, another computer is actively editing an item (item or form), we should not be autosaving any data. (and definitely not the full dataset which would update the lingering record to contain nothing)
             If moEBServer IsNot Nothing AndAlso moEBServer.IsRunning Then Exit Sub
 
             Main.App.MainForm.AutoSaveUpdate(True, Nothing, "Saving Minutes...")

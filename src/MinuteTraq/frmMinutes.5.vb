@@ -462,7 +462,7 @@ NextReso:
 
             SynchronizeAttachments(False)
 
-            ' GCS-2879: Automatically Mark All as Present
+            ' Automatically Mark All as Present
             AttendanceMarkAllPresentIfNeeded()
         Finally
             mfSuppressRefreshTree = False
@@ -575,7 +575,7 @@ NextReso:
                 'Validate items to ensure all status progresses properly
                 ValidateItem(oDst, True, Nothing)
 
-                ' Bug 2364 - Recalculate coloring & numbers
+                ' Recalculate coloring & numbers
                 NumberingHelper.AssignNumberIfNeeded(oDst, True)
 
             End If
@@ -609,7 +609,7 @@ NextReso:
             Else
                 If (FieldName = "VoteResultID") Then
 
-                    'GCS-81 - Wrong name reported for the vote result if registry is modified
+                    'Wrong name reported for the vote result if registry is modified
                     Dim iValue As Integer? = FindMatchingVoteResultID(CInt(vValue), oDstR)
                     ' When no vote result fits this item's type, the item is skipped completely,
                     ' including the ValidateItem call below.
@@ -620,7 +620,7 @@ NextReso:
                     If oDstR.IsNull(FieldName) OrElse CType(oDstR(FieldName), Integer) <> iValue.Value Then
                         oDstR(FieldName) = iValue.Value
                     End If
-                    'Bug 2364 - Recalculate coloring & numbers
+                    'Recalculate coloring & numbers
                     If oDstR.GetMinutesItemVoteRows.Length = 0 Then
                         FillVoteRecords(oDstR) ' No vote assignment (vote records) yet; they are needed for the vote rows
                     End If

@@ -178,7 +178,6 @@ Partial Public Class frmMinutes
             ' Read before LoadFields so the Speakers tab can be set up again afterwards.
             Dim fSelectSpeakers As Boolean = ActiveFilter = "Speakers"
 
-            'MTC-1059
             If IsMinutesPublished Then
                 SyncMinutesWithTallerioPlatform()
             End If
@@ -313,7 +312,7 @@ Partial Public Class frmMinutes
             End If
 
 
-            'include department in heading for MTC-924
+            'include department in heading
             Dim mtgGroupName As String = Data.Cache.Util.GetDepartmentName(CurrentMeetingGroupID, "")
             ' A group name longer than 20 characters is replaced by its initials to keep the
             ' heading short.

@@ -240,7 +240,6 @@ Partial Public Class frmMinutes
 			For Each er As M2Common.DB_1_0.ResolutionApprovalRow In dsMain.ResolutionApproval.Select("", "", DataViewRowState.Deleted)
 				If (Not resolutionApprovalsList.Contains(er)) Then
 					'rejects changes if it was an element that isn't referenced any longer
-					'Issue 164
 					er.RejectChanges()
 				End If
 			Next
@@ -331,7 +330,7 @@ Partial Public Class frmMinutes
 		TableToValueList(gridMinutes.DisplayLayout.ValueLists("Meeting"), Main.Data.Cache.Meeting, "{MeetingDate:M/d/yyyy h:mm tt (ddd)}", Nothing, Nothing)
 		TableToValueList(gridMinutesItemVote.DisplayLayout.ValueLists("Voters"), Main.Data.Cache.UserAccount, "{FirstName} {MiddleName} {LastName}", Nothing, Nothing)
 
-		'find the "@legistarfirstname legistarmiddlename legistarlastname" for cbo Opened User (case 84989)
+		'find the "@legistarfirstname legistarmiddlename legistarlastname" for cbo Opened User
 		If moRecord Is Nothing OrElse moRecord.IsOpenedUserIDNull Then
 			TableToValueList(Me.cboOpenedUserID, Main.Data.Cache.UserAccount, "{FirstName} {MiddleName} {LastName}", "(Inactive = False AND UserTypeID=" & RowItemType.PublicUser & " AND " & M2Common.Util.SQLIn("UserID", Main.Data.Cache.UserDepartment, ("DepartmentID=" & (CurrentMeetingGroupID & " AND (Voter=True OR RollCallSort IS NOT null)"))) & ")", Nothing, Nothing, False)
 		Else

@@ -331,7 +331,7 @@ Partial Public Class frmResolution
             If moRecord Is Nothing Then
                 Return False
             Else
-                'DBL-498 Check against Cache
+                'Check against Cache
                 Dim rowLegiType As DB_1_0.LegiFileTypeRow = Main.Data.Cache.LegiFileType.FindByLegiFileTypeID(moRecord.LegiFileTypeID)
 
                 If rowLegiType Is Nothing Then
@@ -355,7 +355,7 @@ Partial Public Class frmResolution
             If moRecord Is Nothing Then
                 Return False
             Else
-                'DBL-498 Check against Cache
+                'Check against Cache
                 Dim rowLegiType As DB_1_0.LegiFileTypeRow = Main.Data.Cache.LegiFileType.FindByLegiFileTypeID(moRecord.LegiFileTypeID)
 
                 If rowLegiType Is Nothing Then
@@ -378,7 +378,7 @@ Partial Public Class frmResolution
             If moRecord Is Nothing Then
                 Return False
             Else
-                'DBL-498 Check against Cache
+                'Check against Cache
                 Dim rowLegiType As DB_1_0.LegiFileTypeRow = Main.Data.Cache.LegiFileType.FindByLegiFileTypeID(moRecord.LegiFileTypeID)
 
                 If rowLegiType Is Nothing Then
@@ -400,7 +400,7 @@ Partial Public Class frmResolution
             If moRecord Is Nothing Then
                 Return False
             Else
-                'DBL-498 Check against Cache
+                'Check against Cache
                 Dim rowLegiType As DB_1_0.LegiFileTypeRow = Main.Data.Cache.LegiFileType.FindByLegiFileTypeID(moRecord.LegiFileTypeID)
 
                 If rowLegiType Is Nothing Then
@@ -525,7 +525,7 @@ Partial Public Class frmResolution
             If Me.IsClerkLocked Then Return False
 
             If (ServerRecord.IsClerkLockedMeetingIDNull) Then Return False
-            'DBL-1676 If superlocked, can't be clerk locked
+            'If superlocked, can't be clerk locked
             If ServerRecord.SuperLocked Then Return False
 
             Dim rowMeeting As DB_1_0.MeetingRow = Data.Cache.Meeting.FindByMeetingID(ServerRecord.ClerkLockedMeetingID)

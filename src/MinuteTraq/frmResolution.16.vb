@@ -205,7 +205,7 @@ Partial Public Class frmResolution
 
 #Region "NEW API"
 
-    'MT-4521/5428. We now force work items to display only if they have a filter to lookup and multiselect. These will continue to
+    'We now force work items to display only if they have a filter to lookup and multiselect. These will continue to
     'be used for auto-routing because we want to mimic the legacy behavior and only populate auto-routing based on lookup and multi-select.
     Private ReadOnly Property LookupAndMultiselectDefaultWorkItems() As CategoryWorkItemModel()
         Get
@@ -213,7 +213,7 @@ Partial Public Class frmResolution
         End Get
     End Property
 
-    'MT-5428 Some sort of wrapper for mCustomFields.Item
+    'Some sort of wrapper for mCustomFields.Item
     Private ReadOnly Property CustomFields As MeetingDocCustomFieldsModel
         Get
             Dim customFieldsValue = mCustomFields.Item

@@ -50,7 +50,7 @@ Partial Public Class frmResolution
             If OpenLogEntry(ForceTrackChanges) = DialogResult.Cancel Then
                 Return MsgBoxResult.Cancel
             Else
-                'Add a Log for any rich fields being deleted (bug 5218)
+                'Add a Log for any rich fields being deleted
                 AddRichFieldDeletionLog()
             End If
         End If
@@ -71,7 +71,6 @@ Partial Public Class frmResolution
             ' When GetChanges finds nothing, the record update is skipped, but custom fields are
             ' still sent and the form is still reloaded.
             If oChanged IsNot Nothing Then
-                'begin bug #2141
                 Dim recordFooBarHashCodeToSortMapping As New Dictionary(Of String, Short)
                 'Before we save, if the record is a duplicated record, keep reference to all the files,
                 'so we can mark them to the correct sort order later
@@ -85,11 +84,10 @@ Partial Public Class frmResolution
                         recordFooBarHashCodeToSortMapping(attachmentHashCode) = attachment.Sort
                     Next
                 End If
-                'end bug #2141
 
                 UpdateAndRefreshResolutionRecord(oChanged)
 
-                'begin bug #2141 changed this code to set attachment sort order correctly
+                'Set attachment sort order correctly
                 If _IsDuplicate Then
                     Dim resolutionAttachmentRows As DB_1_0.AttachmentRow() = moRecord.GetAttachmentRows()
                     For Each attachment As DB_1_0.AttachmentRow In resolutionAttachmentRows

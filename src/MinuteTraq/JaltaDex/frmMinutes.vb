@@ -536,7 +536,7 @@ Partial Public Class frmMinutes
         ' to 12:30 AM".
         Dim ec As DateTime = sc.AddSeconds(TotalMeetingTime)
 
-        ' MTS-16912 Use the total meeting's start time
+        ' Use the total meeting's start time
         lblMeetingTime.Text = sc.ToString("h:mm tt") & " to " & ec.ToString("h:mm tt") & "  [" & Util.Duration(sc, ec, True) & "]"
     End Sub
 
@@ -609,7 +609,7 @@ Partial Public Class frmMinutes
 
     ''' <summary>
     ''' Quickly and efficiently cancels an already saved/created branded Minutes which has not had any
-    ''' items added. MTS-10964
+    ''' items added.
     ''' </summary>
     ''' <param name="request">CancelMeetingRequestView details</param>
     ''' <remarks></remarks>

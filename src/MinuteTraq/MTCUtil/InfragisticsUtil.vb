@@ -1036,7 +1036,7 @@ Public Module InfragisticsUtil
 
         Next
 
-        ' MT-3774 If there are no user reports, then tell them we have no reports
+        ' If there are no user reports, then tell them we have no reports
         If list.ListToolItems.Count = 0 Then
             ' The placeholder uses its text as its key, so callers can tell it apart from usage
             ' IDs.

@@ -445,7 +445,6 @@ Namespace GarnoDor.Controls
             ' Only the first selected range counts. Its last day becomes active and is passed with
             ' the existing ValueDateTime to set Value.
             If moCalendarInfo.SelectedDateRanges.Count > 0 Then
-                '#4440
                 moCalendarInfo.ActiveDay = moCalendarInfo.SelectedDateRanges(0).LastDay
                 Me.Value = M2Common.Util.DateTimeMerge(moCalendarInfo.ActiveDay.Date, Me.ValueDateTime)
             End If
@@ -459,7 +458,6 @@ Namespace GarnoDor.Controls
 
         Private Sub moCalendarInfo_InitializeDay(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinSchedule.InitializeDayEventArgs) Handles moCalendarInfo.InitializeDay
             If Not Me.IsEmpty AndAlso Date.Compare(e.Day.Date, Me.ValueDateTime) = 0 Then
-                'bug #3509, 10/25/2011
                 'no reason to add the day to the selection, the 
                 'AfterSelectedDateRangeChange event handles that exact case.
             End If
