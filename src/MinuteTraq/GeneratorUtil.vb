@@ -130,7 +130,7 @@ Public Module GeneratorUtil
             End If
 
             For Each lResID In ResList
-                oRes = Main.Data.Cache.Resolution.FindByResolutionID(CLng(lResID))
+                oRes = Main.Data.Cache.Resolution.FindByResolutionID(lResID)
 
                 ' -1 means no template override, used when TemplateMap is Nothing or has no entry
                 ' for this file type.
@@ -162,7 +162,7 @@ Public Module GeneratorUtil
             Dim FailedConversions As New StringBuilder '  Cache error message about which documents failed due to file protection.
 
             For Each lResID In ResList
-                Dim moRes = Main.Data.Cache.Resolution.FindByResolutionID(CLng(lResID))
+                Dim moRes = Main.Data.Cache.Resolution.FindByResolutionID(lResID)
 
                 'Retrieve path
                 sFilePath = CStr(RidMap(lResID))

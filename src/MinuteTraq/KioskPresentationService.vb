@@ -283,7 +283,7 @@ Partial Public Class KioskPresentationService : Implements IDisposable
             mIsRemoteClientOnline = True
             ' This always asks the cloud service, never BestSpeakerService. A failure returns
             ' Nothing, which callers must handle.
-            Return CType(mRemoteSpeakerService, ISpeakerSignupPresentationService).GetSpeakerSignupInfo
+            Return mRemoteSpeakerService.GetSpeakerSignupInfo
         Catch ex As RemoteClientException
             mIsRemoteClientOnline = False
             Return Nothing

@@ -363,7 +363,7 @@ Partial Public Class frmPlanner
         Dim Dept As DB.DepartmentRow = dr(0)
         ' Replaces the typed text with the stored name and stores the DepartmentID as the value,
         ' which ValueCSV later passes to the search.
-        e.DisplayText = CStr(Dept.DepartmentName)
+        e.DisplayText = Dept.DepartmentName
         e.Value = Dept.DepartmentID
         e.Valid = True
 

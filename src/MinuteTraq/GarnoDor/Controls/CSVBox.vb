@@ -241,7 +241,7 @@ Namespace GarnoDor.Controls
       Dim lsNewText As String = String.Empty
 
       ' Only ";" splits entries; parts that are empty after trimming are dropped.
-      lsParts = Me.Text.Split(CStr(Me.Delimiters).ToCharArray)
+      lsParts = Me.Text.Split(Me.Delimiters.ToCharArray)
       loHash = New Hashtable(lsParts.Length)
 
       For Each lsPart In lsParts
@@ -392,7 +392,7 @@ Namespace GarnoDor.Controls
       Dim lsText As String = String.Empty
       If Not mfRefreshingChecks Then
         Dim lsItemText As String = CStr(moCheckedList.Items(e.Index))
-        Dim lsParts As String() = Me.Text.Split(CStr(Me.Delimiters).ToCharArray)
+        Dim lsParts As String() = Me.Text.Split(Me.Delimiters.ToCharArray)
         Dim lsPart As String
 
         If e.NewValue = CheckState.Checked Then
