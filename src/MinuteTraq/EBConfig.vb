@@ -126,8 +126,7 @@ Public Class EBConfig
 	End Sub
 
 	Private Shared Function ConfigFilePath() As String
-		Dim filePath As String = IO.Path.Combine(MinuteTraqApp.PathUserDataFolder, "EBConfig.xml")
-		Return filePath
+		Return IO.Path.Combine(MinuteTraqApp.PathUserDataFolder, "EBConfig.xml")
 	End Function
 
 	''' <summary>

@@ -439,8 +439,7 @@ Partial Public Class EncoderRemoteControlHelper
     End Function
 
     Public Function GetMeetingMedia(ByVal MeetingID As Integer) As MediaRecordingView Implements IEncoderRemoteControl.GetMeetingMedia
-        Dim media As MediaRecordingView = mMediaService.GetRecordingView(MeetingID)
-        Return media
+        Return mMediaService.GetRecordingView(MeetingID)
     End Function
 
     Public Function PickBestMeetingForEncoder() As Integer Implements IEncoderRemoteControl.PickBestMeetingForEncoder

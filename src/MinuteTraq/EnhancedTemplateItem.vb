@@ -410,8 +410,7 @@ Class AMClientGeneratorInterop
   End Function
 
   Public Function ResolutionGet(ByVal iResolutionID As Integer) As M2Common.DB Implements IGeneratorInterop.ResolutionGet
-    Dim dataset As M2Common.DB = Main.Data.ResolutionGet(iResolutionID, False)
-    Return dataset
+    Return Main.Data.ResolutionGet(iResolutionID, False)
   End Function
 
   Public Sub ProgressBegin(ByVal sMessage As String) Implements IGeneratorInterop.ProgressBegin

@@ -31,8 +31,7 @@ Class PDFViewer
     ''' </summary>
     Private Function FindNext() As PDFFindResult Implements IPDFViewer.FindNext
         Try
-            Dim result As PDFFindResult = New PDFFindResult(FindFileNext)
-            Return result
+            Return New PDFFindResult(FindFileNext)
         Catch ex As Exception
             Return Nothing
         End Try

@@ -54,8 +54,7 @@ Partial Public Class frmAgenda
     Private Function GetItemPageNum(ByVal oItem As AgendaItemRow, ByVal Appendix As Boolean) As Integer
         Dim colName As String = MTUtil.GetPageNumColName(miVersion, Appendix)
         ' A null page number reads as 0, the same value SetItemPageNum treats as "no page".
-        Dim PageNum As Integer = M2Common.Util.NzI(oItem(colName), 0)
-        Return PageNum
+        Return M2Common.Util.NzI(oItem(colName), 0)
     End Function
 
     Private Sub SetItemPageNum(ByVal oItem As AgendaItemRow, ByVal Appendix As Boolean, ByVal PageNum As Integer, Optional ByVal iVersion As TemplateSetDocType = Nothing)

@@ -18,9 +18,7 @@ Partial Public Class frmDashboard
     'RESOLUTION TAB
     '****************************************************************************************************************************************************************************************************
     Private Function GetFilterSkipped() As String
-        Dim sFilter As String
-        sFilter = SQLIn("ResolutionID", Me.dsMain.ResolutionApproval, "(UserID=" & CurrentUser.UserID & " OR DepartmentID in (" & CurrentUserDepartmentsCSV & ")) AND ResolutionApprovalStatusID=" & 130)
-        Return sFilter
+        Return SQLIn("ResolutionID", Me.dsMain.ResolutionApproval, "(UserID=" & CurrentUser.UserID & " OR DepartmentID in (" & CurrentUserDepartmentsCSV & ")) AND ResolutionApprovalStatusID=" & 130)
     End Function
 
     'Filter by selected department and reso status of more than New
