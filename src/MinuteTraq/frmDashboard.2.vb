@@ -30,7 +30,6 @@ Partial Public Class frmDashboard
                         & " AND DepartmentID=" & iDepartmentID)
         Return sFilter
     End Function
-    'Jira 329:  Added sFilter parameter
     Private Sub FilterResolutionList(ByVal sFilter As String, ByVal fEnableSelection As Boolean, ByVal fEnableApproval As Boolean)
         Me.gridRes.DataSource = Me.dsMain.Resolution.Select(sFilter)
         Me.gridRes.DisplayLayout.Bands(0).Columns("ResolutionSelect").Hidden = Not fEnableSelection
@@ -169,7 +168,7 @@ Partial Public Class frmDashboard
         If oRes.ResolutionStatusID < 20 Then Return False
         Return CanUpdateStatusEx(oRes, ResolutionApprovalStatus.Approved)
     End Function
-	Public Sub ResolutionFilterChange(ByVal sFilter As String)  'Jira 329: Changed sView to sFilter
+	Public Sub ResolutionFilterChange(ByVal sFilter As String)
 		'This routine is complete alternative to MTMIS
 
 		'Setup the description in the toolbar item
@@ -189,14 +188,10 @@ Partial Public Class frmDashboard
 			End With
 
 			'Setup the filters
-			'Jira 329: Changed sView to sFilter
 			If sFilter.StartsWith("ResolutionViewUser") Then FilterResolutionList(Me.GetFilterUserApprovals(Convert.ToInt32(sFilter.Substring(sFilter.IndexOf(":") + 1))), True, True)
 			If sFilter.StartsWith("ResolutionViewDepartment") Then FilterResolutionList(Me.GetFilterDepartmentApproval(Convert.ToInt32(sFilter.Substring(sFilter.IndexOf(":") + 1))), True, True)
-			'Jira 329: Changed sView to sFilter
 			If sFilter = "ResolutionViewAllApprovals" Then FilterResolutionList(Me.GetFilterAllApprovals(), True, True)
-			'Jira 329: Changed sView to sFilter
 			If sFilter = "ResolutionViewActive" Then FilterResolutionList("", False, False)
-			'Jira 329: Changed sView to sFilter
 			If sFilter = "ResolutionViewSkipped" Then FilterResolutionList(Me.GetFilterSkipped(), True, True)
 
 			'Setup the textbox width

@@ -39,7 +39,6 @@ Partial Public Class frmResolution
     ''' stepping to other steps ends with no meeting rather than a stack overflow.
     ''' </summary>
     Private Function CalcMeetingFromWorkItem(oWorkItem As M2Common.DB_1_0.ResolutionApprovalRow, Optional iStackOverflowProtection As Integer = 100) As M2Common.DB_1_0.MeetingRow
-        'For autocalc specs See FB 8037
 
         'If ReferenceMeetingID
         'Null: Calculate the Meeting value based on other out of the box logic
