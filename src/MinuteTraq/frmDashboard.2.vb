@@ -18,7 +18,7 @@ Partial Public Class frmDashboard
     'RESOLUTION TAB
     '****************************************************************************************************************************************************************************************************
     Private Function GetFilterSkipped() As String
-        Return SQLIn("ResolutionID", Me.dsMain.ResolutionApproval, "(UserID=" & CurrentUser.UserID & " OR DepartmentID in (" & CurrentUserDepartmentsCSV & ")) AND ResolutionApprovalStatusID=" & 130)
+        Return SQLIn("ResolutionID", Me.dsMain.ResolutionApproval, "(UserID=" & CurrentUser.UserID & " OR DepartmentID in (" & CurrentUserDepartmentsCSV & ")) AND ResolutionApprovalStatusID=" & ResolutionApprovalStatus.Skipped)
     End Function
 
     'Filter by selected department and reso status of more than New

@@ -463,7 +463,7 @@ Partial Public Class frmLetters
             lblUpdated.Text = "Minutes Last Updated " & moRecord.Updated.ToString("dddd, MMMM d, yyyy @ h:mm tt") & " by " & Main.Data.Cache.Util.GetUserFullName(moRecord.UpdatedUserID, "Unknown")
         End If
 
-        lblMeetingCancelledAlert.Visible = Me.moRecord.MeetingRowByMeetingMinutes.MeetingStatusID = 110
+        lblMeetingCancelledAlert.Visible = Me.moRecord.MeetingRowByMeetingMinutes.MeetingStatusID = MeetingStatus.Cancelled
 
         LoadTree()
         ' The factory view opens when this Minutes already has letters. Otherwise the start

@@ -449,7 +449,7 @@ Partial Public Class frmMinutes
 
                     For Each toApp As DB_1_0.ResolutionApprovalRow In dsMain.ResolutionApproval.Select("ResolutionID = " & oReso.ResolutionID & " AND MeetingID = " & moRecord.MeetingID)
                         'Inactive approval
-                        If (toApp.ResolutionApprovalStatusID = 130) Then
+                        If (toApp.ResolutionApprovalStatusID = M2Common.ResolutionApprovalStatus.Skipped) Then
                             GoTo NextReso
                         End If
                     Next

@@ -427,7 +427,7 @@ Partial Public Class frmPlanner
                 colColumn = gridMain.DisplayLayout.Bands(0).Columns("MeetingID-" & row_Approval.MeetingID)
                 row.Cells(colColumn).Value = row_Approval.Description
 
-                If row_Approval.ResolutionApprovalStatusID = 130 Then
+                If row_Approval.ResolutionApprovalStatusID = M2Common.ResolutionApprovalStatus.Skipped Then
                     row.Cells(colColumn).Appearance.ForeColor = System.Drawing.Color.Gray
                     row.Cells(colColumn).Appearance.FontData.Strikeout = DefaultableBoolean.True
                 Else

@@ -461,7 +461,7 @@ Partial Public Class frmUserAccount
                 If moPortrait Is Nothing Then
                     moPortrait = dsMain.ContentFile.NewContentFileRow
                     ' The portrait uses 20 and the signature uses 30.
-                    moPortrait.ContentFileTypeID = 20
+                    moPortrait.ContentFileTypeID = M2Common.ContentFileType.UserPortrait
                     moPortrait.ContentFileTitle = Path.GetFileNameWithoutExtension(sPath)
                     dsMain.ContentFile.AddContentFileRow(moPortrait)
                     moRecord.PortraitCFID = moPortrait.ContentFileID()
@@ -507,7 +507,7 @@ Partial Public Class frmUserAccount
             If Update Then
                 If moSignature Is Nothing Then
                     moSignature = dsMain.ContentFile.NewContentFileRow
-                    moSignature.ContentFileTypeID = 30
+                    moSignature.ContentFileTypeID = M2Common.ContentFileType.UserSignature
                     moSignature.ContentFileTitle = Path.GetFileNameWithoutExtension(sPath)
                     dsMain.ContentFile.AddContentFileRow(moSignature)
                     moRecord.SignatureCFID = moSignature.ContentFileID
