@@ -499,7 +499,7 @@ Partial Public Class frmResolution : Inherits GarnoDor.Controls.Form : Implement
     ''' </summary>
     ''' <param name="attachmentRow">the attachment to extract the values from</param>
     ''' <returns>The combined key string</returns>
-    Private Function GetFooBarAttachmentHashCode(ByVal attachmentRow As DB_1_0.AttachmentRow) As String
+    Private Function GetAttachmentHashCode(ByVal attachmentRow As DB_1_0.AttachmentRow) As String
 
         Dim stringBuilder As New StringBuilder()
         ' Parts are appended without separators, and null parts are skipped. For example, type 3,

@@ -71,17 +71,17 @@ Partial Public Class frmResolution
             ' When GetChanges finds nothing, the record update is skipped, but custom fields are
             ' still sent and the form is still reloaded.
             If oChanged IsNot Nothing Then
-                Dim recordFooBarHashCodeToSortMapping As New Dictionary(Of String, Short)
+                Dim attachmentHashCodeToSortMapping As New Dictionary(Of String, Short)
                 'Before we save, if the record is a duplicated record, keep reference to all the files,
                 'so we can mark them to the correct sort order later
                 If _IsDuplicate AndAlso dsMain.Attachment IsNot Nothing AndAlso dsMain.Attachment.Count > 0 Then
-                    ' for each attachment record, store attachment fooBarHashCode along with sort order
+                    ' for each attachment record, store attachment hash code along with sort order
                     For Each attachment As DB_1_0.AttachmentRow In dsMain.Attachment
-                        Dim attachmentHashCode As String = GetFooBarAttachmentHashCode(attachment)
+                        Dim attachmentHashCode As String = GetAttachmentHashCode(attachment)
                         ' Sort is keyed by content hash, not by row, because the rows are read
                         ' again from moRecord after the save. If two attachments share a hash, the
                         ' later one's Sort wins for both.
-                        recordFooBarHashCodeToSortMapping(attachmentHashCode) = attachment.Sort
+                        attachmentHashCodeToSortMapping(attachmentHashCode) = attachment.Sort
                     Next
                 End If
 
@@ -95,7 +95,7 @@ Partial Public Class frmResolution
                             ' When a re-read attachment's hash is not in the map, the lookup
                             ' throws; the error is logged, that row keeps its current Sort, and
                             ' the loop continues with the next attachment.
-                            attachment.Sort = recordFooBarHashCodeToSortMapping(GetFooBarAttachmentHashCode(attachment))
+                            attachment.Sort = attachmentHashCodeToSortMapping(GetAttachmentHashCode(attachment))
                         Catch ex As Exception
                             ExLog(ex)
                         End Try
