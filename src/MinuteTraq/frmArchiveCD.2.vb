@@ -346,7 +346,7 @@ Partial Public Class frmArchiveCD
                 ' of 120".
                 If nResolution = lResolutionIDs.Count - 1 OrElse lResolutionIDs_ToGet.Count >= nBatchSize Then
                     Dim sStatus As String = String.Format("Downloading Documents ... {0} of {1}", nResolution + 1, lResolutionIDs.Count)
-                    SetUpdateStatus(sStatuBarPecentage, sStatus)
+                    SetUpdateStatus(dStatusBarPercentage, sStatus)
 
                     Dim sResolutionIDs As String = M2Common.Util.ToCSV(lResolutionIDs_ToGet.ToArray)
                     Main.Data.ResolutionGet_FromIDList(sResolutionIDs)
@@ -369,7 +369,7 @@ Partial Public Class frmArchiveCD
 
                 If nMinutes = lMinutesIDs.Count - 1 OrElse lMinutesIDs_ToGet.Count >= nBatchSize Then
                     Dim sStatus As String = String.Format("Downloading Minutes ... {0} of {1}", nMinutes + 1, lMinutesIDs.Count)
-                    SetUpdateStatus(sStatuBarPecentage, sStatus)
+                    SetUpdateStatus(dStatusBarPercentage, sStatus)
 
                     Dim sMinutesIDs As String = M2Common.Util.ToCSV(lMinutesIDs_ToGet.ToArray)
                     Main.Data.MinutesGet_FromIDList(sMinutesIDs)
@@ -400,7 +400,7 @@ Partial Public Class frmArchiveCD
             ' partial batch.
             If nMinutes = lMinutesIDs.Count - 1 OrElse lMinutesIDs_ToGet.Count >= nBatchSize Then
                 Dim sStatus As String = String.Format("Downloading Minutes ... {0} of {1}", nMinutes + 1, lMinutesIDs.Count)
-                SetUpdateStatus(sStatuBarPecentage, sStatus)
+                SetUpdateStatus(dStatusBarPercentage, sStatus)
 
                 Dim sMinutesIDs As String = String.Join(",", lMinutesIDs_ToGet.Select(Function(x) x.ToString()).ToArray)
                 Main.Data.MinutesGet_FromIDList(sMinutesIDs, Filter)
@@ -423,7 +423,7 @@ Partial Public Class frmArchiveCD
 
                 If nAgenda = lAgendaIDs.Count - 1 OrElse lAgendaIDs_ToGet.Count >= nBatchSize Then
                     Dim sStatus As String = String.Format("Downloading Agendas ... {0} of {1}", nAgenda + 1, lAgendaIDs.Count)
-                    SetUpdateStatus(sStatuBarPecentage, sStatus)
+                    SetUpdateStatus(dStatusBarPercentage, sStatus)
 
                     Dim sAgendaIDs As String = M2Common.Util.ToCSV(lAgendaIDs_ToGet.ToArray)
                     Main.Data.AgendaGet_FromIDList(sAgendaIDs, Nothing)
@@ -452,7 +452,7 @@ Partial Public Class frmArchiveCD
             ' partial batch.
             If nAgenda = lAgendaIDs.Count - 1 OrElse lAgendaIDs_ToGet.Count >= nBatchSize Then
                 Dim sStatus As String = String.Format("Downloading Agendas ... {0} of {1}", nAgenda + 1, lAgendaIDs.Count)
-                SetUpdateStatus(sStatuBarPecentage, sStatus)
+                SetUpdateStatus(dStatusBarPercentage, sStatus)
 
                 Dim sAgendaIDs As String = String.Join(",", lAgendaIDs_ToGet.Select(Function(x) x.ToString()).ToArray)
                 Main.Data.AgendaGet_FromIDList(sAgendaIDs, Filter)
@@ -474,7 +474,7 @@ Partial Public Class frmArchiveCD
 
                 If nLegalNotices = lLegalNoticeIDs.Count - 1 OrElse lLegalNoticeIDs_ToGet.Count >= nBatchSize Then
                     Dim sStatus As String = String.Format("Downloading Legal Notices ... {0} of {1}", nLegalNotices + 1, lLegalNoticeIDs.Count)
-                    SetUpdateStatus(sStatuBarPecentage, sStatus)
+                    SetUpdateStatus(dStatusBarPercentage, sStatus)
 
                     Dim sLegalNoticeIDs As String = M2Common.Util.ToCSV(lLegalNoticeIDs_ToGet.ToArray)
                     Main.Data.LegalNoticeGet_FromIDList(sLegalNoticeIDs)
@@ -497,7 +497,7 @@ Partial Public Class frmArchiveCD
 
                 If nCommunication = lCommunicationIDs.Count - 1 OrElse lCommunicationIDs_ToGet.Count >= nBatchSize Then
                     Dim sStatus As String = String.Format("Downloading Communications ... {0} of {1}", nCommunication + 1, lCommunicationIDs.Count)
-                    SetUpdateStatus(sStatuBarPecentage, sStatus)
+                    SetUpdateStatus(dStatusBarPercentage, sStatus)
 
                     Dim sCommunicationIDs As String = M2Common.Util.ToCSV(lCommunicationIDs_ToGet.ToArray)
                     Main.Data.CommunicationGet_FromIDList(sCommunicationIDs)
@@ -520,7 +520,7 @@ Partial Public Class frmArchiveCD
 
                 If nAttachment = lAttachmentIDs.Count - 1 OrElse lAttachmentIDs_ToGet.Count >= nBatchSize Then
                     Dim sStatus As String = String.Format("Downloading Attachments ... {0} of {1}", nAttachment + 1, lAttachmentIDs.Count)
-                    SetUpdateStatus(sStatuBarPecentage, sStatus)
+                    SetUpdateStatus(dStatusBarPercentage, sStatus)
 
                     Dim sAttachmentIDs As String = M2Common.Util.ToCSV(lAttachmentIDs_ToGet.ToArray)
                     Main.Data.AttachmentGet_FromIDList(sAttachmentIDs)

@@ -85,7 +85,7 @@ Partial Public Class frmArchiveCD
         Dim mrCommunications As M2Common.DB.CommunicationDataTable = DS.Communication
 
         For Each mrMeetings In mTable
-            SetUpdateStatus(sStatuBarPecentage, "Making Detail Pages (Meeting-" & mrMeetings.MeetingID & ".html")
+            SetUpdateStatus(dStatusBarPercentage, "Making Detail Pages (Meeting-" & mrMeetings.MeetingID & ".html")
             Using sw As New System.IO.StreamWriter(FilePath + "Meeting-" & mrMeetings.MeetingID & ".html")
             sw.WriteLine("<html><body>")
             AddHeader(sw)
@@ -227,7 +227,7 @@ Partial Public Class frmArchiveCD
                 ' The file name comes from FormatYearNum rather than the ID. Two resolutions that
                 ' format to the same name write the same file, and the last one wins.
                 Dim sName As String = FormatYearNum(rResolution)
-                SetUpdateStatus(sStatuBarPecentage, "Making Detail Pages (Resolution-" & sName & ".html")
+                SetUpdateStatus(dStatusBarPercentage, "Making Detail Pages (Resolution-" & sName & ".html")
                 Dim sw As New System.IO.StreamWriter(FilePath + "Resolution-" & sName & ".html")
                 sw.WriteLine("<html><body>")
                 AddHeader(sw)
@@ -258,7 +258,7 @@ Partial Public Class frmArchiveCD
             arrPublicHearings = CType(rPublicHearings.Select("PublicHearingID = " & rMinutesItems.PublicHearingID), M2Common.DB.PublicHearingRow())
             If arrPublicHearings.Length > 0 Then
                 PublicHearing = arrPublicHearings(0)
-                SetUpdateStatus(sStatuBarPecentage, "Making Detail Pages (PublicHearing-" & PublicHearing.PublicHearingID & ".html")
+                SetUpdateStatus(dStatusBarPercentage, "Making Detail Pages (PublicHearing-" & PublicHearing.PublicHearingID & ".html")
                 Dim sw As New System.IO.StreamWriter(FilePath + "PublicHearing-" & PublicHearing.PublicHearingID & ".html")
                 sw.WriteLine("<html><body>")
                 AddHeader(sw)
@@ -314,7 +314,7 @@ Partial Public Class frmArchiveCD
         ' line then fails, so each media row's meeting must be loaded.
         rMeetings = rMeeting.FindByMeetingID(oMedia.MeetingID)
         For Each rResolution In rResolutions.Select("MeetingID=" & rMeetings.MeetingID)
-            SetUpdateStatus(sStatuBarPecentage, "Making Media Pages (Resolution-" & rResolution.ResolutionID & ".html)")
+            SetUpdateStatus(dStatusBarPercentage, "Making Media Pages (Resolution-" & rResolution.ResolutionID & ".html)")
             Dim sw As New System.IO.StreamWriter(FilePath + "Resolution-" & rResolution.ResolutionID & ".html")
             ' These pages are written two levels below the root, so the stylesheet is reached with
             ' "../../".
@@ -342,7 +342,7 @@ Partial Public Class frmArchiveCD
 
         rMeetings = rMeeting.FindByMeetingID(oMedia.MeetingID)
         For Each rPublicHearing In rPublicHearings.Select("MeetingID=" & rMeetings.MeetingID)
-            SetUpdateStatus(sStatuBarPecentage, "Making Media Pages (PublicHearing-" & rPublicHearing.PublicHearingID & ".html)")
+            SetUpdateStatus(dStatusBarPercentage, "Making Media Pages (PublicHearing-" & rPublicHearing.PublicHearingID & ".html)")
             Dim sw As New System.IO.StreamWriter(FilePath + "PublicHearing-" & rPublicHearing.PublicHearingID & ".html")
             sw.WriteLine("<html><LINK href=../../Styles.css type=text/css rel=stylesheet><body>")
             sw.WriteLine("<Center>")

@@ -62,7 +62,7 @@ Partial Public Class frmArchiveCD
     Private bEjectCD As Boolean
     Private bShowCD As Boolean
     Private bIsBuiltIndex As Boolean
-    Private sStatuBarPecentage As Double
+    Private dStatusBarPercentage As Double
     Private dGeneratedTime As DateTime
     Private oCopyThread As Threading.Thread
 
@@ -244,7 +244,7 @@ Partial Public Class frmArchiveCD
 
     Private Sub Build()
         SetUpdateStatus(0, "")
-        sStatuBarPecentage = 0
+        dStatusBarPercentage = 0
         ' The earlier timeout is kept so the Finally block can put it back once the long archive
         ' queries finish.
         Dim previousTimeout As Integer = Data.Timeout
@@ -308,85 +308,85 @@ Partial Public Class frmArchiveCD
             ' CopyDocuments and CopyLogo move the bar first. What remains is split evenly over the
             ' 18 steps below. For example, if 35 points remain, each step adds about 1.94 and the
             ' XML step ends at 100.
-            Dim dStatusRemaining As Double = 100 - sStatuBarPecentage
+            Dim dStatusRemaining As Double = 100 - dStatusBarPercentage
             ' This must equal the number of "+= dStatusRemaining / iQueryCnt" lines below. If it
             ' doesn't, the bar will not finish at 100.
             Dim iQueryCnt As Integer = 18
 
-            sStatuBarPecentage += dStatusRemaining / iQueryCnt
-            SetUpdateStatus(sStatuBarPecentage, "Making Index.Html")
+            dStatusBarPercentage += dStatusRemaining / iQueryCnt
+            SetUpdateStatus(dStatusBarPercentage, "Making Index.Html")
             BuilingDefaultHtml("Index.html", sArchiveDirectory)
 
-            sStatuBarPecentage += dStatusRemaining / iQueryCnt
-            SetUpdateStatus(sStatuBarPecentage, "Making Style.css and Autorun.inf")
+            dStatusBarPercentage += dStatusRemaining / iQueryCnt
+            SetUpdateStatus(dStatusBarPercentage, "Making Style.css and Autorun.inf")
             BuilingStyleSheet("Styles.css", sArchiveDirectory)
             BuildingAutoRun(sArchiveDirectory)
 
             ' Detail pages reuse the percentage of the previous step and are not one of the 18
             ' counted steps.
-            SetUpdateStatus(sStatuBarPecentage, "Making Detail Pages")
+            SetUpdateStatus(dStatusBarPercentage, "Making Detail Pages")
             BuildingAllByEachMeeting(sArchiveDirectory & MeetingsDir)
             BuildingDetailResolutionHtml(sArchiveDirectory & ResolutionsDir)
             BuildingDetailPublicHearingHtml(sArchiveDirectory & PublicHearingsDir)
 
-            sStatuBarPecentage += dStatusRemaining / iQueryCnt
-            SetUpdateStatus(sStatuBarPecentage, "ResolutionsByMeeting.html")
+            dStatusBarPercentage += dStatusRemaining / iQueryCnt
+            SetUpdateStatus(dStatusBarPercentage, "ResolutionsByMeeting.html")
             BuilingIndexHtml("Meetings.html", sArchiveDirectory & MeetingsDir)
 
-            sStatuBarPecentage += dStatusRemaining / iQueryCnt
-            SetUpdateStatus(sStatuBarPecentage, "ResolutionsByMeeting.html")
+            dStatusBarPercentage += dStatusRemaining / iQueryCnt
+            SetUpdateStatus(dStatusBarPercentage, "ResolutionsByMeeting.html")
             BuilingIndexHtml("ResolutionsByMeeting.html", sArchiveDirectory & ResolutionsDir)
 
-            sStatuBarPecentage += dStatusRemaining / iQueryCnt
-            SetUpdateStatus(sStatuBarPecentage, "MinutesByMeeting.html")
+            dStatusBarPercentage += dStatusRemaining / iQueryCnt
+            SetUpdateStatus(dStatusBarPercentage, "MinutesByMeeting.html")
             BuilingIndexHtml("MinutesByMeeting.html", sArchiveDirectory & MinutesDir)
 
-            sStatuBarPecentage += dStatusRemaining / iQueryCnt
-            SetUpdateStatus(sStatuBarPecentage, "AgendasByMeeting.html")
+            dStatusBarPercentage += dStatusRemaining / iQueryCnt
+            SetUpdateStatus(dStatusBarPercentage, "AgendasByMeeting.html")
             BuilingIndexHtml("AgendasByMeeting.html", sArchiveDirectory & AgendasDir)
 
-            sStatuBarPecentage += dStatusRemaining / iQueryCnt
-            SetUpdateStatus(sStatuBarPecentage, "LegalNoticesByMeeting.html")
+            dStatusBarPercentage += dStatusRemaining / iQueryCnt
+            SetUpdateStatus(dStatusBarPercentage, "LegalNoticesByMeeting.html")
             BuilingIndexHtml("LegalNoticesByMeeting.html", sArchiveDirectory & LegalNoticesDir)
 
-            sStatuBarPecentage += dStatusRemaining / iQueryCnt
-            SetUpdateStatus(sStatuBarPecentage, "PublicHearingsByMeeting.html")
+            dStatusBarPercentage += dStatusRemaining / iQueryCnt
+            SetUpdateStatus(dStatusBarPercentage, "PublicHearingsByMeeting.html")
             BuilingIndexHtml("PublicHearingsByMeeting.html", sArchiveDirectory & PublicHearingsDir)
 
-            sStatuBarPecentage += dStatusRemaining / iQueryCnt
-            SetUpdateStatus(sStatuBarPecentage, "CommunicationsByMeeting.html")
+            dStatusBarPercentage += dStatusRemaining / iQueryCnt
+            SetUpdateStatus(dStatusBarPercentage, "CommunicationsByMeeting.html")
             BuilingIndexHtml("CommunicationsByMeeting.html", sArchiveDirectory & CommunicationsDir)
 
-            sStatuBarPecentage += dStatusRemaining / iQueryCnt
-            SetUpdateStatus(sStatuBarPecentage, "ResolutionsByNumber.html")
+            dStatusBarPercentage += dStatusRemaining / iQueryCnt
+            SetUpdateStatus(dStatusBarPercentage, "ResolutionsByNumber.html")
             BuilingIndexHtml("ResolutionsByNumber.html", sArchiveDirectory & ResolutionsDir)
 
-            sStatuBarPecentage += dStatusRemaining / iQueryCnt
-            SetUpdateStatus(sStatuBarPecentage, "ResolutionsBySponsor.html")
+            dStatusBarPercentage += dStatusRemaining / iQueryCnt
+            SetUpdateStatus(dStatusBarPercentage, "ResolutionsBySponsor.html")
             BuilingIndexHtml("ResolutionsBySponsor.html", sArchiveDirectory & ResolutionsDir)
 
-            sStatuBarPecentage += dStatusRemaining / iQueryCnt
-            SetUpdateStatus(sStatuBarPecentage, "ResolutionsByCategory.html")
+            dStatusBarPercentage += dStatusRemaining / iQueryCnt
+            SetUpdateStatus(dStatusBarPercentage, "ResolutionsByCategory.html")
             BuilingIndexHtml("ResolutionsByCategory.html", sArchiveDirectory & ResolutionsDir)
 
-            sStatuBarPecentage += dStatusRemaining / iQueryCnt
-            SetUpdateStatus(sStatuBarPecentage, "ResolutionsByFunctionalCategory.html")
+            dStatusBarPercentage += dStatusRemaining / iQueryCnt
+            SetUpdateStatus(dStatusBarPercentage, "ResolutionsByFunctionalCategory.html")
             BuilingIndexHtml("ResolutionsByFunctionalCategory.html", sArchiveDirectory & ResolutionsDir)
 
-            sStatuBarPecentage += dStatusRemaining / iQueryCnt
-            SetUpdateStatus(sStatuBarPecentage, "ResolutionsByProject.html")
+            dStatusBarPercentage += dStatusRemaining / iQueryCnt
+            SetUpdateStatus(dStatusBarPercentage, "ResolutionsByProject.html")
             BuilingIndexHtml("ResolutionsByProject.html", sArchiveDirectory & ResolutionsDir)
 
-            sStatuBarPecentage += dStatusRemaining / iQueryCnt
-            SetUpdateStatus(sStatuBarPecentage, "ResolutionsByName.html")
+            dStatusBarPercentage += dStatusRemaining / iQueryCnt
+            SetUpdateStatus(dStatusBarPercentage, "ResolutionsByName.html")
             BuilingIndexHtml("ResolutionsByName.html", sArchiveDirectory & ResolutionsDir)
 
-            sStatuBarPecentage += dStatusRemaining / iQueryCnt
-            SetUpdateStatus(sStatuBarPecentage, "ResolutionsByTitle.html")
+            dStatusBarPercentage += dStatusRemaining / iQueryCnt
+            SetUpdateStatus(dStatusBarPercentage, "ResolutionsByTitle.html")
             BuilingIndexHtml("ResolutionsByTitle.html", sArchiveDirectory & ResolutionsDir)
 
-            sStatuBarPecentage += dStatusRemaining / iQueryCnt
-            SetUpdateStatus(sStatuBarPecentage, "VideoByMeetings.html")
+            dStatusBarPercentage += dStatusRemaining / iQueryCnt
+            SetUpdateStatus(dStatusBarPercentage, "VideoByMeetings.html")
             BuilingIndexHtml("VideoByMeetings.html", sArchiveDirectory & MediaDir)
 
             ' A media row gets its own folder and pages only when GetDataFileFromMediaRow finds a
@@ -397,7 +397,7 @@ Partial Public Class frmArchiveCD
                         Directory.CreateDirectory(sArchiveDirectory & MediaDir & drMedia.MediaID)
                     End If
 
-                    SetUpdateStatus(sStatuBarPecentage, "Creating Webcast.Html")
+                    SetUpdateStatus(dStatusBarPercentage, "Creating Webcast.Html")
                     ' Every per-media page goes into the MediaDir\MediaID folder and carries the
                     ' MediaID in its file name.
                     BuildingMainVideoHtml("VideoMain-" & drMedia.MediaID & ".html", sArchiveDirectory & MediaDir & drMedia.MediaID & "/")
@@ -415,8 +415,8 @@ Partial Public Class frmArchiveCD
                 End If
             Next drMedia
 
-            sStatuBarPecentage += dStatusRemaining / iQueryCnt
-            SetUpdateStatus(sStatuBarPecentage, "XML File")
+            dStatusBarPercentage += dStatusRemaining / iQueryCnt
+            SetUpdateStatus(dStatusBarPercentage, "XML File")
             XMLwrite("archive.xml", sArchiveDirectory & sXMLPath)
 
             SetUpdateStatus(-1, "Build Completed.")
@@ -476,7 +476,7 @@ Partial Public Class frmArchiveCD
     Private Sub CopyToFolder()
         Try
             SetUpdateStatus(0, "")
-            sStatuBarPecentage = 0
+            dStatusBarPercentage = 0
             mfRunning = True
             RefreshControls(True)
             ' The target is deleted as a whole before copying, so the File.Copy below, which does
@@ -494,7 +494,7 @@ Partial Public Class frmArchiveCD
                 For Each fi As System.IO.FileInfo In aryFI
                     iFilesCopied += 1
 
-                    sStatuBarPecentage = iFilesCopied / aryFI.Length * 100
+                    dStatusBarPercentage = iFilesCopied / aryFI.Length * 100
                     ' The archive root is swapped for the target root to get each file's new
                     ' folder. Trailing separators are trimmed from both roots so the swap works
                     ' whether or not either path ends in a slash.
@@ -506,8 +506,8 @@ Partial Public Class frmArchiveCD
 
                     ' Status is shown only when the percentage lands exactly on a multiple of 5.
                     ' With 20 files every file reports. With 7 files only the last one does.
-                    If sStatuBarPecentage Mod 5 = 0 Then
-                        SetUpdateStatus(sStatuBarPecentage, "Copying " & fi.FullName)
+                    If dStatusBarPercentage Mod 5 = 0 Then
+                        SetUpdateStatus(dStatusBarPercentage, "Copying " & fi.FullName)
                     End If
                 Next
                 ' This runs even when the archive holds no files, so an empty archive still ends

@@ -78,20 +78,20 @@ Partial Public Class frmArchiveCD
             ' Each of the six major steps has a budget of dTotalStatusBarPercentage / 6. An empty
             ' table adds its whole share at once; otherwise each row adds an equal part. With a
             ' total of 60 and 4 rows, each row adds 2.5, and the four add up to 10.
-            sStatuBarPecentage += dTotalStatusBarPercentage / dMajorSteps
-            SetUpdateStatus(sStatuBarPecentage, "Copying Documents")
+            dStatusBarPercentage += dTotalStatusBarPercentage / dMajorSteps
+            SetUpdateStatus(dStatusBarPercentage, "Copying Documents")
         End If
         DownloadResolutions(ResolutionTable)
         For Each ResolutionRow In ResolutionTable.Rows
             If ResolutionRow.RowState <> DataRowState.Deleted Then
                 ' iResCount is never zero here, because the loop only runs when the table has
                 ' rows.
-                sStatuBarPecentage += dTotalStatusBarPercentage / dMajorSteps / iResCount
+                dStatusBarPercentage += dTotalStatusBarPercentage / dMajorSteps / iResCount
 
                 Dim sResolutionFormat = FormatYearNum(ResolutionRow)
                 Dim sPrintPreviewPath As String = Nothing
                 If chkResolutionsPrintPreview.Checked Then
-                    SetUpdateStatus(sStatuBarPecentage, "Generating Document-" & sResolutionFormat & ".doc with Print Preview")
+                    SetUpdateStatus(dStatusBarPercentage, "Generating Document-" & sResolutionFormat & ".doc with Print Preview")
 ' Retry jumps back here and runs the generation again after Word has been quit in the handler
 ' below.
 Start1:
@@ -113,7 +113,7 @@ Start1:
                             AbortThread()
                         End If
                     End Try
-                    SetUpdateStatus(sStatuBarPecentage, "Copying Document-" & sResolutionFormat & ".doc")
+                    SetUpdateStatus(dStatusBarPercentage, "Copying Document-" & sResolutionFormat & ".doc")
                     ' Stays Nothing when generation failed, so nothing is copied for this row.
                     If sPrintPreviewPath IsNot Nothing Then
                         File.Copy(sPrintPreviewPath, sArchiveDirectory & ResolutionsDir & sDocPath & "Resolution-" & sResolutionFormat & ".doc", True)
@@ -124,7 +124,7 @@ Start1:
                         ' in DS after this method.
                         ResolutionRow.FileFormat = "doc"
                     End If
-                    SetUpdateStatus(sStatuBarPecentage, "Copying Document-" & sResolutionFormat & "." & IIf(ResolutionRow.IsFileFormatNull, "doc", ResolutionRow.FileFormat))
+                    SetUpdateStatus(dStatusBarPercentage, "Copying Document-" & sResolutionFormat & "." & IIf(ResolutionRow.IsFileFormatNull, "doc", ResolutionRow.FileFormat))
                     Try
                         ' A failed copy is swallowed, and that resolution is simply missing from
                         ' the archive.
@@ -138,14 +138,14 @@ Start1:
         If Not (Directory.Exists(sArchiveDirectory & AttachmentsDir)) Then Directory.CreateDirectory(sArchiveDirectory & AttachmentsDir)
         iResCount = AttachmentTable.Rows.Count
         If iResCount = 0 Then
-            sStatuBarPecentage += dTotalStatusBarPercentage / dMajorSteps
-            SetUpdateStatus(sStatuBarPecentage, "Copying Attachments Documents")
+            dStatusBarPercentage += dTotalStatusBarPercentage / dMajorSteps
+            SetUpdateStatus(dStatusBarPercentage, "Copying Attachments Documents")
         End If
         DownloadAttachments(AttachmentTable)
         For Each AttachmentRow In AttachmentTable.Rows
-            sStatuBarPecentage += dTotalStatusBarPercentage / dMajorSteps / iResCount
+            dStatusBarPercentage += dTotalStatusBarPercentage / dMajorSteps / iResCount
             If AttachmentRow.RowState <> DataRowState.Deleted AndAlso Not AttachmentRow.IsFileFormatNull Then
-                SetUpdateStatus(sStatuBarPecentage, "Copying Attachment-" & AttachmentRow.AttachmentID & "." & AttachmentRow.FileFormat)
+                SetUpdateStatus(dStatusBarPercentage, "Copying Attachment-" & AttachmentRow.AttachmentID & "." & AttachmentRow.FileFormat)
                 File.Copy(Main.Data.GetCachedFilePath(DataFileType.Attachment, AttachmentRow.AttachmentID, Nothing), sArchiveDirectory & AttachmentsDir & "Attachment-" & AttachmentRow.AttachmentID & "." & AttachmentRow.FileFormat, True)
             End If
         Next
@@ -153,8 +153,8 @@ Start1:
         If Not (Directory.Exists(sArchiveDirectory & MinutesDir & sDocPath)) Then Directory.CreateDirectory(sArchiveDirectory & MinutesDir & sDocPath)
         iResCount = aMinutesRows.Count
         If iResCount = 0 Then
-            sStatuBarPecentage += dTotalStatusBarPercentage / dMajorSteps
-            SetUpdateStatus(sStatuBarPecentage, "Copying Minutes Documents")
+            dStatusBarPercentage += dTotalStatusBarPercentage / dMajorSteps
+            SetUpdateStatus(dStatusBarPercentage, "Copying Minutes Documents")
         End If
         ' Download errors are swallowed, and copying goes on with whatever is already cached.
         ' Files absent from the cache are skipped.
@@ -164,10 +164,10 @@ Start1:
         End Try
         For Each MinutesRow In MinutesTable.Select(SQLIn(DS.Meeting))
             If MinutesRow.RowState <> DataRowState.Deleted Then
-                sStatuBarPecentage += dTotalStatusBarPercentage / dMajorSteps / iResCount
+                dStatusBarPercentage += dTotalStatusBarPercentage / dMajorSteps / iResCount
                 '-------------------- Download Minutes---------------------------
                 If Not DBNull.Value.Equals(MinutesRow.Item("FileFormat")) Then
-                    SetUpdateStatus(sStatuBarPecentage, "Copying Minutes-" & MinutesRow.MinutesID & "." & MinutesRow.FileFormat)
+                    SetUpdateStatus(dStatusBarPercentage, "Copying Minutes-" & MinutesRow.MinutesID & "." & MinutesRow.FileFormat)
                     If File.Exists(Main.Data.GetCachedFilePath(DataFileType.Minutes, MinutesRow.MinutesID, Nothing)) Then
                         File.Copy(Main.Data.GetCachedFilePath(DataFileType.Minutes, MinutesRow.MinutesID, Nothing), sArchiveDirectory & MinutesDir & sDocPath & "Minutes-" & MinutesRow.MinutesID & "." & MinutesRow.FileFormat, True)
                     End If
@@ -179,7 +179,7 @@ Start1:
                             ' Public-only minutes are copied only for meetings dated in or before
                             ' 2015.
                             If dd.Year <= 2015 Then
-                                SetUpdateStatus(sStatuBarPecentage, "Copying Minutes-" & MinutesRow.MinutesID & "." & MinutesRow.FileFormatPublic)
+                                SetUpdateStatus(dStatusBarPercentage, "Copying Minutes-" & MinutesRow.MinutesID & "." & MinutesRow.FileFormatPublic)
                                 If File.Exists(Main.Data.GetCachedFilePath(DataFileType.PublicMinutes, MinutesRow.MinutesID, Nothing)) Then
                                     File.Copy(Main.Data.GetCachedFilePath(DataFileType.PublicMinutes, MinutesRow.MinutesID, Nothing), sArchiveDirectory & MinutesDir & sDocPath & "PublicMinutes-" & MinutesRow.MinutesID & "." & MinutesRow.FileFormatPublic, True)
                                 End If
@@ -194,8 +194,8 @@ Start1:
         If Not (Directory.Exists(sArchiveDirectory & AgendasDir & sDocPath)) Then Directory.CreateDirectory(sArchiveDirectory & AgendasDir & sDocPath)
         iResCount = aAgendaRows.Count
         If iResCount = 0 Then
-            sStatuBarPecentage += dTotalStatusBarPercentage / dMajorSteps
-            SetUpdateStatus(sStatuBarPecentage, "Downloading Agendas")
+            dStatusBarPercentage += dTotalStatusBarPercentage / dMajorSteps
+            SetUpdateStatus(dStatusBarPercentage, "Downloading Agendas")
         End If
         Try
             DownloadAgendas(aAgendaRows, SQLIn(DS.Meeting))
@@ -203,11 +203,11 @@ Start1:
         End Try
         For Each AgendaRow In AgendaTable.Select(SQLIn(DS.Meeting))
             If AgendaRow.RowState <> DataRowState.Deleted Then
-                sStatuBarPecentage += dTotalStatusBarPercentage / dMajorSteps / iResCount
+                dStatusBarPercentage += dTotalStatusBarPercentage / dMajorSteps / iResCount
                 ' The public agenda is also copied when cached, named with the public format's
                 ' extension when one is set.
                 If Not DBNull.Value.Equals(AgendaRow.Item("FileFormat")) Then
-                    SetUpdateStatus(sStatuBarPecentage, "Copying Agendas-" & AgendaRow.AgendaID & "." & AgendaRow.FileFormat)
+                    SetUpdateStatus(dStatusBarPercentage, "Copying Agendas-" & AgendaRow.AgendaID & "." & AgendaRow.FileFormat)
                     ' Each agenda copy is skipped when its cached file does not exist, so a
                     ' missing download does not stop the run.
                     If File.Exists(Main.Data.GetCachedFilePath(DataFileType.Agenda, AgendaRow.AgendaID, Nothing)) Then
@@ -222,7 +222,7 @@ Start1:
                             Dim dd As DateTime = DateTime.Parse(MeetingRow.Item("MeetingDate"))
                             ' The same 2015 cutoff applies to public-only agendas.
                             If dd.Year <= 2015 Then
-                                SetUpdateStatus(sStatuBarPecentage, "Copying Agendas-" & AgendaRow.AgendaID & "." & AgendaRow.FileFormatPublic)
+                                SetUpdateStatus(dStatusBarPercentage, "Copying Agendas-" & AgendaRow.AgendaID & "." & AgendaRow.FileFormatPublic)
                                 If File.Exists(Main.Data.GetCachedFilePath(DataFileType.PublicAgenda, AgendaRow.AgendaID, Nothing)) Then
                                     File.Copy(Main.Data.GetCachedFilePath(DataFileType.PublicAgenda, AgendaRow.AgendaID, Nothing), sArchiveDirectory & AgendasDir & sDocPath & "PublicAgenda-" & AgendaRow.AgendaID & "." & AgendaRow.FileFormatPublic, True)
                                 End If
@@ -237,15 +237,15 @@ Start1:
         If Not (Directory.Exists(sArchiveDirectory & LegalNoticesDir & sDocPath)) Then Directory.CreateDirectory(sArchiveDirectory & LegalNoticesDir & sDocPath)
         iResCount = LegalNoticeTable.Rows.Count
         If iResCount = 0 Then
-            sStatuBarPecentage += dTotalStatusBarPercentage / dMajorSteps
-            SetUpdateStatus(sStatuBarPecentage, "")
+            dStatusBarPercentage += dTotalStatusBarPercentage / dMajorSteps
+            SetUpdateStatus(dStatusBarPercentage, "")
         End If
         DownloadLegalNotices(LegalNoticeTable)
         For Each LegalNoticeRow In LegalNoticeTable.Rows
             If LegalNoticeRow.RowState <> DataRowState.Deleted Then
-                sStatuBarPecentage += dTotalStatusBarPercentage / dMajorSteps / iResCount
+                dStatusBarPercentage += dTotalStatusBarPercentage / dMajorSteps / iResCount
                 If Not DBNull.Value.Equals(LegalNoticeRow.Item("FileFormat")) Then
-                    SetUpdateStatus(sStatuBarPecentage, "Copying Legal Notice-" & LegalNoticeRow.LegalNoticeID & "." & LegalNoticeRow.FileFormat)
+                    SetUpdateStatus(dStatusBarPercentage, "Copying Legal Notice-" & LegalNoticeRow.LegalNoticeID & "." & LegalNoticeRow.FileFormat)
                     File.Copy(Main.Data.GetCachedLegalNoticePath(LegalNoticeRow.LegalNoticeID), sArchiveDirectory & LegalNoticesDir & sDocPath & "LegalNotice-" & LegalNoticeRow.LegalNoticeID & "." & LegalNoticeRow.FileFormat, True)
                 End If
             End If
@@ -255,15 +255,15 @@ Start1:
         If Not (Directory.Exists(sArchiveDirectory & CommunicationsDir & sDocPath)) Then Directory.CreateDirectory(sArchiveDirectory & CommunicationsDir & sDocPath)
         iResCount = CommunicationTable.Rows.Count
         If iResCount = 0 Then
-            sStatuBarPecentage += dTotalStatusBarPercentage / dMajorSteps
-            SetUpdateStatus(sStatuBarPecentage, "")
+            dStatusBarPercentage += dTotalStatusBarPercentage / dMajorSteps
+            SetUpdateStatus(dStatusBarPercentage, "")
         End If
         DownloadCommunications(CommunicationTable)
         For Each CommunicationRow In CommunicationTable.Rows
             If CommunicationRow.RowState <> DataRowState.Deleted Then
-                sStatuBarPecentage += dTotalStatusBarPercentage / dMajorSteps / iResCount
+                dStatusBarPercentage += dTotalStatusBarPercentage / dMajorSteps / iResCount
                 If Not DBNull.Value.Equals(CommunicationRow.Item("FileFormat")) Then
-                    SetUpdateStatus(sStatuBarPecentage, "Copying Communication-" & CommunicationRow.CommunicationID & "." & CommunicationRow.FileFormat)
+                    SetUpdateStatus(dStatusBarPercentage, "Copying Communication-" & CommunicationRow.CommunicationID & "." & CommunicationRow.FileFormat)
                     File.Copy(Main.Data.GetCachedCommunicationPath(CommunicationRow.CommunicationID), sArchiveDirectory & CommunicationsDir & sDocPath & "Communcation-" & CommunicationRow.CommunicationID & "." & CommunicationRow.FileFormat, True)
                 End If
             End If
@@ -278,7 +278,7 @@ Start1:
                 ' rows.
                 iCurrentDownload += 1
                 If MediaRow.RowState <> DataRowState.Deleted Then
-                    SetUpdateStatus(sStatuBarPecentage, $"Downloading video {iCurrentDownload} of {iRowCount}")
+                    SetUpdateStatus(dStatusBarPercentage, $"Downloading video {iCurrentDownload} of {iRowCount}")
                     If Not (Directory.Exists(sArchiveDirectory & MediaDir & MediaRow.MediaID)) Then Directory.CreateDirectory(sArchiveDirectory & MediaDir & MediaRow.MediaID)
                     ' Videos are written straight into their own folder, one per MediaID. The
                     ' status bar value does not change while they download.
@@ -291,7 +291,7 @@ Start1:
         If Not (Directory.Exists(sArchiveDirectory & MinutesItemDir & sDocPath)) Then Directory.CreateDirectory(sArchiveDirectory & MinutesItemDir & sDocPath)
         For Each MinutesItemRow In MinutesItemTable.Rows
             If MinutesItemRow.RowState <> DataRowState.Deleted AndAlso Not MinutesItemRow.IsFileDataNull Then
-                SetUpdateStatus(sStatuBarPecentage, "Copying MinutesItem-" & MinutesItemRow.MinutesItemID & "." & MinutesItemRow.FileFormat)
+                SetUpdateStatus(dStatusBarPercentage, "Copying MinutesItem-" & MinutesItemRow.MinutesItemID & "." & MinutesItemRow.FileFormat)
                 ' Minutes items come from the bytes stored in the row, not from the file cache.
                 WriteBinaryFile(sArchiveDirectory & MinutesItemDir & sDocPath & "MinutesItem-" & MinutesItemRow.MinutesItemID & "." & MinutesItemRow.FileFormat, MinutesItemRow.FileData)
             End If
@@ -306,13 +306,13 @@ Start1:
         If Not (Directory.Exists(sArchiveDirectory & sLogoPath)) Then Directory.CreateDirectory(sArchiveDirectory & sLogoPath)
         Try
             ' Progress is added before the copy, so the bar still advances when the copy fails.
-            sStatuBarPecentage += dTotalStatusBarPercentage
+            dStatusBarPercentage += dTotalStatusBarPercentage
             ' -1 is sent first, before the copy, and the real value only after it succeeds.
             SetUpdateStatus(-1, "Copying Logo")
             ' Always saved as Logo.gif, whatever the source file's format. Any failure is
             ' swallowed, so the archive can end up without a logo.
             File.Copy(sLogoLoc, sArchiveDirectory & sLogoPath & "Logo.gif", True)
-            SetUpdateStatus(sStatuBarPecentage, "Copying Logo")
+            SetUpdateStatus(dStatusBarPercentage, "Copying Logo")
         Catch
         End Try
     End Sub
@@ -336,8 +336,8 @@ Start1:
         End If
 
         For Each sOrgLogo In Directory.GetFiles(OriginalPath)
-            sStatuBarPecentage += dPercentage
-            SetUpdateStatus(sStatuBarPecentage, "Copying " & sOrgLogo.Replace(OriginalPath, ""))
+            dStatusBarPercentage += dPercentage
+            SetUpdateStatus(dStatusBarPercentage, "Copying " & sOrgLogo.Replace(OriginalPath, ""))
             ' The destination is made by replacing OriginalPath inside the full source path with
             ' DestinationPath.
             sDestXml = sOrgLogo.Replace(OriginalPath, DestinationPath)
