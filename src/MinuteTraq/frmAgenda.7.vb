@@ -140,9 +140,9 @@ Partial Public Class frmAgenda
 		Main.App.RefreshTemplatesForAgendaOrMinutes(tbForm, True)
 	End Sub
 	Private Sub RefreshValueLists()
-		' The lists in this block load once per form. After jl is set they are skipped, while
+		' The lists in this block load once per form. After mfStaticValueListsLoaded is set they are skipped, while
 		' the lists below reload on every call.
-		If Not jl Then
+		If Not mfStaticValueListsLoaded Then
 			InfragisticsUtil.TableToValueList(gridResolutions.DisplayLayout.ValueLists("ResolutionStatus"), Main.Data.Cache.ResolutionStatus, "ResolutionStatusName", Nothing, Nothing)
 
 			InfragisticsUtil.TableToValueList(gridPublicHearings.DisplayLayout.ValueLists("PublicHearingStatus"), Main.Data.Cache.PublicHearingStatus, "PublicHearingStatusName", Nothing, Nothing)
@@ -153,7 +153,7 @@ Partial Public Class frmAgenda
 			InfragisticsUtil.TableToValueList(gridResolutions.DisplayLayout.ValueLists("UserUser"), Main.Data.Cache.UserAccount, "UserName", Nothing, Nothing)
 			InfragisticsUtil.TableToValueList(gridResolutions.DisplayLayout.ValueLists("UserDepartment"), Main.Data.Cache.Department, "DepartmentName", Nothing, Nothing)
 
-			jl = True
+			mfStaticValueListsLoaded = True
 		End If
 
 		InfragisticsUtil.TableToValueList(gridResolutions.DisplayLayout.ValueLists("LegiFileType"), Main.Data.Cache.LegiFileType, "LegiFileTypeName", Nothing, Nothing)

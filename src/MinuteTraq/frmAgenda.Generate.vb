@@ -21,7 +21,7 @@ Partial Class frmAgenda
     ''' <summary>
     ''' Set once the value lists that never change for this form (statuses, lookups) are loaded.
     ''' </summary>
-    Private jl As Boolean
+    Private mfStaticValueListsLoaded As Boolean
 
     ''' <summary>
     ''' Published once a WebUpload date at or before now is set.

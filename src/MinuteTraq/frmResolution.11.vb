@@ -75,9 +75,9 @@ Partial Public Class frmResolution
         picClerkLock.Visible = IsClerkLocked
         If IsClerkLocked Then
 
-            Dim ass As Object
-            ass = Main.Data.Cache.Util.GetClerkLockToolTip(moRecord)
-            tipMain.SetUltraToolTip(picClerkLock, New Infragistics.Win.UltraWinToolTip.UltraToolTipInfo(ass, Infragistics.Win.ToolTipImage.Error, "Locked by Clerk", Infragistics.Win.DefaultableBoolean.Default))
+            Dim oClerkLockToolTip As Object
+            oClerkLockToolTip = Main.Data.Cache.Util.GetClerkLockToolTip(moRecord)
+            tipMain.SetUltraToolTip(picClerkLock, New Infragistics.Win.UltraWinToolTip.UltraToolTipInfo(oClerkLockToolTip, Infragistics.Win.ToolTipImage.Error, "Locked by Clerk", Infragistics.Win.DefaultableBoolean.Default))
 
         End If
 
