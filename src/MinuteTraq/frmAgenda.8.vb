@@ -192,7 +192,7 @@ Partial Public Class frmAgenda
 
             ' This path keeps the row visible and checks only the lower status bound; iStatusMax
             ' is not applied here.
-            If (sVal = "0-255" Or (oRes.ResolutionStatusID <> 110 AndAlso oRes.ResolutionStatusID <> 115)) AndAlso Main.Data.Cache.Util.IsResolutionForMeeting(oRes, moRecord.MeetingID, fShowAddedOnly) AndAlso oRes.ResolutionStatusID >= iStatusMin Then
+            If (sVal = "0-255" Or (oRes.ResolutionStatusID <> M2Common.ResolutionStatus.Abandoned AndAlso oRes.ResolutionStatusID <> M2Common.ResolutionStatus.FileCompleted)) AndAlso Main.Data.Cache.Util.IsResolutionForMeeting(oRes, moRecord.MeetingID, fShowAddedOnly) AndAlso oRes.ResolutionStatusID >= iStatusMin Then
                 Return
             ElseIf Not fCheckAllMeetings AndAlso oRes.MeetingGroupID <> miMeetingGroupID Then
                 e.RowFilteredOut = True

@@ -126,8 +126,7 @@ Partial Public Class frmEBVoter
     End Sub
 
     Private Function FormKeyPressed(keyCode As Integer, shift As Boolean, control As Boolean, alt As Boolean, raisedByPDFControl As Boolean) As Boolean
-        ' 116 is Keys.F5; 78, 65 and 89 below are Keys.N, Keys.A and Keys.Y, used with Alt.
-        If keyCode = 116 Then
+        If keyCode = Keys.F5 Then
             '-- F5 - Regoto the current item  --
             lblGotoCurrent_Click(Nothing, Nothing)
             Return True
@@ -142,11 +141,11 @@ Partial Public Class frmEBVoter
             ' Vote keys count only while a vote is open. The function still returns False after
             ' sending a vote, so the key is not marked handled.
             Select Case keyCode
-                Case 78 ' Vote No
+                Case Keys.N ' Vote No
                     VoteSend(EBVote.No)
-                Case 65 ' vote abstain
+                Case Keys.A ' vote abstain
                     VoteSend(EBVote.Abstain)
-                Case 89 ' vote yes
+                Case Keys.Y ' vote yes
                     VoteSend(EBVote.Yes)
             End Select
         End If

@@ -467,7 +467,7 @@ Retry2:
 
             ' Letter type 20 uses the Ordinance template set, and every other type uses the Letter
             ' set.
-            Dim generateType As TemplateSetDocType = IIf(oLetter.LetterTypeID = 20, TemplateSetDocType.Ordinance, TemplateSetDocType.Letter)
+            Dim generateType As TemplateSetDocType = IIf(oLetter.LetterTypeID = LetterType.LegalNoticeLetter, TemplateSetDocType.Ordinance, TemplateSetDocType.Letter)
             Dim generateParams As GenerateParams = New GenerateParams
             dsMain.Merge(Main.Data.LegiFileTypeGet(0))
             M2Generator.GenerateMinutesOrAgendaOrLetter(New AMClientGeneratorInterop(New MinuteTraqMisc.NewApiModelsForOldGenerator(dsMain)), sWorkPath, generateType, oLetter.LetterID, generateParams, dsMain)

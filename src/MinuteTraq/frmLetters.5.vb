@@ -268,7 +268,7 @@ Partial Public Class frmLetters
             rg.Delete()
             ' Only letter type 10 gets summary content; for any other type the field is simply
             ' deleted.
-            If oLetter.LetterTypeID = 10 Then
+            If oLetter.LetterTypeID = LetterType.ResolutionLetter Then
                 Dim aoItems() As LetterItemRow = oLetter.GetLetterItemRows
                 ' Items are sorted by LetterItemComparer so the summary order does not depend on
                 ' row order.
@@ -348,7 +348,7 @@ Partial Public Class frmLetters
     Private Function GetTemplatePath(ByVal oLetter As LetterRow, ByVal TemplateType As M2Common.TemplateType, Optional ByVal LegiFileType As Integer = 0) As String
         ' Letter type 20 uses the Law templates of the set; every other type uses the Committee
         ' templates.
-        Dim iSetItemDocType As M2Common.TemplateSetDocType = IIf(oLetter.LetterTypeID = 20, M2Common.TemplateSetDocType.Law, M2Common.TemplateSetDocType.Committee)
+        Dim iSetItemDocType As M2Common.TemplateSetDocType = IIf(oLetter.LetterTypeID = LetterType.LegalNoticeLetter, M2Common.TemplateSetDocType.Law, M2Common.TemplateSetDocType.Committee)
         Return Main.Data.GetTemplateSetItemTemplatePath(miTemplateSetID, iSetItemDocType, TemplateType, LegiFileType)
     End Function
 

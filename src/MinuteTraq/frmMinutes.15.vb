@@ -89,7 +89,7 @@ Partial Public Class frmMinutes
                     If Not bSnapshotStoredInPacket Then
                         If Not oAttachment.IsFileFormatNull Then
                             sPDF = Main.Data.CreateWorkFileFromCached(Main.Data.GetCachedFilePath(DataFileType.Attachment, oItem.AttachmentID, Nothing), oAttachment.FileFormat, "")
-                        ElseIf oAttachment.AttachmentTypeID = 20 AndAlso IO.File.Exists(oAttachment.Path) Then
+                        ElseIf oAttachment.AttachmentTypeID = AttachmentType.FileLink AndAlso IO.File.Exists(oAttachment.Path) Then
                             sPDF = Main.Data.CreateNewWorkFile(DataFileType.Attachment, oAttachment.AttachmentID, IO.Path.GetExtension(oAttachment.Path).TrimStart("."c))
                             IO.File.Copy(oAttachment.Path, sPDF, True)
                         Else
