@@ -106,12 +106,12 @@ Partial Public Class frmSettings
                     Data.AgencySettings.StickyNotePurgeDays = -1
                 End If
                 If chkCloseMeetingsAfterAccepted.Checked Then
-                    Data.AgencySettings.MeetingCloseAfterAcceptedDays = CInt(txtCloseMeetingAfterMinutesAcceptedDays.ValueInt32)
+                    Data.AgencySettings.MeetingCloseAfterAcceptedDays = txtCloseMeetingAfterMinutesAcceptedDays.ValueInt32
                 Else
                     Data.AgencySettings.MeetingCloseAfterAcceptedDays = -1
                 End If
                 If chkCloseMeetingsAfterFinalized.Checked Then
-                    Data.AgencySettings.MeetingCloseAfterFinalizedDays = CInt(txtCloseMeetingAfterFinalizedDays.ValueInt32)
+                    Data.AgencySettings.MeetingCloseAfterFinalizedDays = txtCloseMeetingAfterFinalizedDays.ValueInt32
                 Else
                     Data.AgencySettings.MeetingCloseAfterFinalizedDays = -1
                 End If
