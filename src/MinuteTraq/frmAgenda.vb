@@ -143,7 +143,7 @@ Partial Public Class frmAgenda
             If moCurrentItem.MinutesItemTypeID = MinuteTraqMisc.Enums.MinutesItemType.Resolution Then
                 ' Resolution titles go through ResolutionUpdateTitle with trimmed text. Other
                 ' types store the text untrimmed below.
-                ResolutionUpdateTitle(CType(txtTitle.Text.Trim, String), moCurrentItem)
+                ResolutionUpdateTitle(txtTitle.Text.Trim, moCurrentItem)
             Else
                 If txtTitle.IsEmpty Then
                     If Not moCurrentItem.IsTitleNull Then moCurrentItem.SetTitleNull()

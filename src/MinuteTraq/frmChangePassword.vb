@@ -29,7 +29,7 @@ Public Class frmChangePassword
         'This call is required by the Windows Form Designer.
         InitializeComponent()
 
-        miUserID = CInt(M2Common.Main.Master.CurrentUser.UserID)
+        miUserID = M2Common.Main.Master.CurrentUser.UserID
         msUserLogin = M2Common.Main.Master.CurrentUserAccount.UserLogin
         msOldPassword = M2Common.Main.Master.ConnectionInfo.ConnectPassword
         mfAskOldPassword = Not fDontAskForOldPassword
@@ -68,7 +68,7 @@ Public Class frmChangePassword
 
         msUserLogin = UserName
         msOldPassword = CurrentPassword
-        miUserID = CInt(M2Common.Main.Master.CurrentUser.UserID)
+        miUserID = M2Common.Main.Master.CurrentUser.UserID
         Dim aoRows() As DataRow = Main.Data.Cache.UserAccount.Select("UserLogin = " & M2Common.Util.Quote(UserName))
         If aoRows.Length = 1 Then miUserID = CType(aoRows(0), UserAccountRow).UserID
         mfAskOldPassword = False

@@ -445,7 +445,7 @@ Partial Public Class frmResolution
     End Property
     Private ReadOnly Property IsLockedByOther() As Boolean
         Get
-            Return IsLocked AndAlso CBool(Me.LockedUserID <> M2Common.Main.Master.CurrentUser.UserID)
+            Return IsLocked AndAlso Me.LockedUserID <> M2Common.Main.Master.CurrentUser.UserID
         End Get
     End Property
     Private ReadOnly Property LockedDate() As Date
@@ -479,7 +479,7 @@ Partial Public Class frmResolution
 
             ' ServerUpdated is Date.MinValue when the server row or its Updated value is missing,
             ' so such a record also reads as modified.
-            Return CBool(Me.ServerUpdated <> moRecord.Updated)
+            Return Me.ServerUpdated <> moRecord.Updated
         End Get
     End Property
 
@@ -508,7 +508,7 @@ Partial Public Class frmResolution
             ' IsClerkLocked is False when ServerRecord is Nothing, so this early return also stops
             ' the SuperLocked read below from reaching a missing row.
             If Not Me.IsClerkLocked Then Return False
-            Return Not CBool(ServerRecord.SuperLocked) AndAlso _
+            Return Not ServerRecord.SuperLocked AndAlso _
                     M2Common.Main.Master.CurrentUserIsLockOwner(ServerRecord, M2Common.Main.Master.AgencySettings.ResolutionsAllowClerksInRoutingToEdit)
         End Get
     End Property
