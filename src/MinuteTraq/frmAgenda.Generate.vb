@@ -106,7 +106,7 @@ Partial Class frmAgenda
     ''' </summary>
     Private Function IsLarge(ByVal node As UltraTreeNode) As Boolean
         Dim item = AgendaItemWrapperUtil.AsAgendaItem(GetAgendaItem(node))
-        If item IsNot Nothing AndAlso item.MinutesItemTypeID = 90 AndAlso item.AttachmentRow IsNot Nothing AndAlso item.AttachmentRow.IncludeAgendaID <> 20 AndAlso Not item.AttachmentRow.IsFileSizeNull AndAlso item.AttachmentRow.FileSize > 8 * 1024 * 1024 Then
+        If item IsNot Nothing AndAlso item.MinutesItemTypeID = M2Common.MinutesItemType.Attachment AndAlso item.AttachmentRow IsNot Nothing AndAlso item.AttachmentRow.IncludeAgendaID <> 20 AndAlso Not item.AttachmentRow.IsFileSizeNull AndAlso item.AttachmentRow.FileSize > 8 * 1024 * 1024 Then
             Return True
         End If
         Return False

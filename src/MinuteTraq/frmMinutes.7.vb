@@ -456,7 +456,7 @@ Partial Public Class frmMinutes
         Dim item = AgendaItemWrapperUtil.AsMinutesItem(GetMinutesItem(node))
         ' The limit is 8 * 1024 * 1024 = 8,388,608 bytes, and it is strict, so a file of exactly 8
         ' MiB is not large. A null FileSize is never large.
-        If item IsNot Nothing AndAlso item.MinutesItemTypeID = 90 AndAlso item.AttachmentRow IsNot Nothing AndAlso item.AttachmentRow.IncludeAgendaID <> 20 AndAlso Not item.AttachmentRow.IsFileSizeNull AndAlso item.AttachmentRow.FileSize > 8 * 1024 * 1024 Then
+        If item IsNot Nothing AndAlso item.MinutesItemTypeID = M2Common.MinutesItemType.Attachment AndAlso item.AttachmentRow IsNot Nothing AndAlso item.AttachmentRow.IncludeAgendaID <> 20 AndAlso Not item.AttachmentRow.IsFileSizeNull AndAlso item.AttachmentRow.FileSize > 8 * 1024 * 1024 Then
             Return True
         End If
         Return False
