@@ -52,8 +52,7 @@ Partial Public Class frmEBVoter
                 Return New OutlineItem() {}
             End If
 
-            Dim oItems = moClient.MinutesCurrentItems.Select(Function(id) Agenda.FindItemByID(id))
-            Return oItems.WhereNotNull.ToArray
+            Return moClient.MinutesCurrentItems.Select(Function(id) Agenda.FindItemByID(id)).WhereNotNull.ToArray
         End Get
     End Property
 

@@ -657,8 +657,7 @@ Public Class frmGPMediaEncoderPopup
                moLoadedEventList.Add(moChosenEvent.UID, New GPMeetingListItem(elmt))
             End If
          End If
-         Dim CU = If(moChosenEvent Is Nothing, "", moChosenEvent.Name)
-         lblEventTitle.Text = CU
+         lblEventTitle.Text = If(moChosenEvent Is Nothing, "", moChosenEvent.Name)
 
       End If
 

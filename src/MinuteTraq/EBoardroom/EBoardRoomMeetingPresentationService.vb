@@ -356,8 +356,7 @@ Public Class EBoardRoomMeetingPresentationService
         While queue.Count > 0
             Dim message = queue.Dequeue
             Try
-                Dim obj = EBDataConversion.ToMessageWrapper(message)
-                mClient.SendMessage(obj, True, False)
+                mClient.SendMessage(EBDataConversion.ToMessageWrapper(message), True, False)
             Catch ex As Exception
                 queue.Enqueue(message)
 

@@ -603,8 +603,7 @@ Partial Public Class frmMinutes
 
     Public Function GetAttendance() As AttendanceRow() Implements IEBVoteRefresher.GetAttendance
         ' Only attendance rows for this meeting are returned, cast to the typed rows.
-        Dim attendanceRows = dsMain.Attendance.Select("MeetingID=" & moMeeting.ID)
-        Return attendanceRows.Cast(Of AttendanceRow).ToArray
+        Return dsMain.Attendance.Select("MeetingID=" & moMeeting.ID).Cast(Of AttendanceRow).ToArray
     End Function
 
     ''' <summary>
