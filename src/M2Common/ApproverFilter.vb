@@ -80,7 +80,6 @@ Public Class ApproverFilter
 
             moItems = moCache.Resolution.Select(sWhere)
 
-            ' Issue #1036 - We're not filtering correctly for My Pending Items.
             If FilterType = ApproverFilterType.MyPendingItems Then
                 ' Keeps resolutions in a department the current user belongs to. This runs one
                 ' UserDepartment query per row.

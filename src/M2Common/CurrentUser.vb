@@ -729,11 +729,10 @@ Public Class CurrentUser
 
 
     ''' <summary>
-    ''' GM 61
     ''' user has permission to media (audio/video) for the specified department
     ''' </summary>
     ''' <returns>True if the user has media permissions for the specified department, or is an administrator</returns>
-    ''' <remarks>GM 322 Client Media Manager
+    ''' <remarks>Client Media Manager
     '''      - if user is type external (i.e., public media), returns True
     '''      - if user is type Board Member, returns False
     '''      - if user is type internal:
@@ -746,7 +745,6 @@ Public Class CurrentUser
     ''' </remarks>
     Public Function CanEditMedia(Optional ByVal departmentID As Integer = -1) As Boolean
 
-        'GM 322
         If UserRow.UserTypeID = 40 Then Return True
         ' Other user types are refused even when their row is flagged MediaManager.
         If UserRow.UserTypeID <> 10 Then Return False

@@ -176,7 +176,7 @@ Partial Public Class DBUtil
         Dim iVoteAbsentCount As Integer
         Dim iVoteExcusedCount As Integer
         Dim iVoteAbstainCount As Integer
-        Dim iVoteAwayCount As Integer 'RFE-1428
+        Dim iVoteAwayCount As Integer
         Dim iVoterCount As Integer
         ' Counts read the item's own child vote rows, not the shared DS.
         For Each oVote As DB_1_0.MinutesItemVoteRow In oItem.GetMinutesItemVoteRows
@@ -190,7 +190,7 @@ Partial Public Class DBUtil
                     Case dpc_Vote.Yes : iVoteYesCount += 1
                     ' Away and Recused share one counter, so both break unanimity the same
                     ' way.
-                    Case dpc_Vote.Away, dpc_Vote.Recused : iVoteAwayCount += 1 'RFE-1428
+                    Case dpc_Vote.Away, dpc_Vote.Recused : iVoteAwayCount += 1
                     ' Every vote with a VoteID must be one of the listed kinds; any other
                     ' value throws, so a new dpc_Vote member needs a case here before it is
                     ' recorded against an item.

@@ -32,7 +32,6 @@ Partial Public Class MinuteTraqData
 
 #End Region
 
-    ' #5863
 #Region " Custom Synchronization Object Access "
 
 #End Region

@@ -11,7 +11,7 @@ Public Class EBVoteInfo
 
 #Region " ----------------------- Public variables ----------------- "
 
-  Public VoteItems() As Long = New Long() {}   'IS-194
+  Public VoteItems() As Long = New Long() {}
   Public MoverID As Integer
   Public SeconderID As Integer
   Public Result As VoteResultView
@@ -620,13 +620,13 @@ Public Class EBVoteInfo
 
   ''' <summary>
   ''' 
-  ''' Bug 679 Calcuate the Vote Result for the current MinutesItemID
+  ''' Calculate the Vote Result for the current MinutesItemID
   ''' 
   ''' </summary>
   ''' <param name="minutesItem">Current drMinutesItem Record</param>
   Public Sub CalcResults(ByVal minutesItem As DB_1_0.MinutesItemRow,
                          ByVal meetingInfo As MeetingInfoMessage)
-    'ISSUE-179 Set the vote result to something if votes were cast without calculated results
+    ' Set the vote result to something if votes were cast without calculated results
     Dim voteResults = CType(minutesItem.DS, DB_1_0).MinutesItemVote
     ' When no vote rows exist for this item, the result is reset to Undefined with empty text, and
     ' the lookups below are skipped.
@@ -641,12 +641,12 @@ Public Class EBVoteInfo
     ' Undefined success is reported as "Motion Carried". Only Failed gives the NOT text.
     Dim sResultText = IifT(iVoteSuccess <> voteSuccess.Failed, "Motion Carried", "Motion NOT Carried")
 
-    'Bug-733 If manually entered vote result text is matching with DB vote result record text then change the successful value according the DB Value
+    'If manually entered vote result text is matching with DB vote result record text then change the successful value according the DB Value
     Dim drVoteResult = minutesItem.Util.GetVoteResult(minutesItem)
     If drVoteResult IsNot Nothing Then
       sResultText = drVoteResult.VoteResultName
       If Not drVoteResult.IsSuccessfulNull Then
-        'Bug 695 Change the VoteSuccess based on Actual Bol success value in dbo.VoteResult
+        'Change the VoteSuccess based on Actual Bol success value in dbo.VoteResult
         If iVoteSuccess = VoteSuccess.Undefined OrElse iVoteSuccess = VoteSuccess.Failed Then
           If drVoteResult.Successful Then
             iVoteSuccess = VoteSuccess.Carried
