@@ -54,7 +54,7 @@ Public Class AgendaOrMinutesItem
     moPrintoutResolution = oPrintoutResolution
     moCache = oCache
     If oPrintoutResolution.MeetingRow IsNot Nothing Then
-      Dim o = CType(oPrintoutResolution.MeetingRow, DB_1_0.MeetingRow)
+      Dim o = oPrintoutResolution.MeetingRow
       Dim oMinutes As DB_1_0.MinutesRow = Nothing
       Dim oAgenda As DB_1_0.AgendaRow = Nothing
 
@@ -969,7 +969,7 @@ Public Class AgendaOrMinutesItem
       Select Case Me.ItemType
         Case MinutesItemType.Communication : Return Util.Ne(GetCommunication()("FileUpdated"), New Date(1, 1, 2))
         Case MinutesItemType.Resolution : Return GetResolution.Updated
-        Case MinutesItemType.Attachment : Return CType(GetAttachment.Updated, Date)
+        Case MinutesItemType.Attachment : Return GetAttachment.Updated
         Case Else : Return New Date(1, 1, 2)
       End Select
     End Get
@@ -993,7 +993,7 @@ Public Class AgendaOrMinutesItem
       Select Case Me.ItemType
         Case MinutesItemType.Communication : Return -1
         Case MinutesItemType.Resolution : Return GetResolution.UpdatedUserID
-        Case MinutesItemType.Attachment : Return CInt(GetAttachment.UpdatedUserID)
+        Case MinutesItemType.Attachment : Return GetAttachment.UpdatedUserID
         Case Else : Return -1
       End Select
     End Get

@@ -411,7 +411,7 @@ Public Module OutlineUtil
                     ' 4 and 2 with formats upper roman, upper letter and lower roman give "2.D.2"
                     ' instead of "II.D.ii".
                     If ((oFormat = OutlineFormat.RomanNumeralLower) OrElse (oFormat = OutlineFormat.RomanNumeralUpper)) Then
-                        strNum = strNum & Separator & CInt(OutlineUtil.GetPosition(oItem))
+                        strNum = strNum & Separator & OutlineUtil.GetPosition(oItem)
                     Else
                         strNum = strNum & Separator & OutlineUtil.GetOutlineNum(oItem)
                     End If
@@ -448,7 +448,7 @@ Public Module OutlineUtil
                 Dim oFormat As OutlineFormat
                 oFormat = GetOutlineFormat(oItem)
                 If (fUndoRomanNumerals) And ((oFormat = OutlineFormat.RomanNumeralLower) OrElse (oFormat = OutlineFormat.RomanNumeralUpper)) Then
-                    strNum = strNum & Separator & CInt(OutlineUtil.GetPosition(oItem))
+                    strNum = strNum & Separator & OutlineUtil.GetPosition(oItem)
                 Else
                     strNum = strNum & Separator & OutlineUtil.GetOutlineNum(oItem)
                 End If

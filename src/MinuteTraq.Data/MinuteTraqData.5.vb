@@ -468,7 +468,7 @@ Partial Public Class MinuteTraqData
         Dim dsSend As New M2Common.DB
         ' Only pending AgencySetting changes from the cache are sent. With no changes, an
         ' empty DB is returned and the service is not called.
-        Dim dtChanges As DataTable = DirectCast(Cache, M2Common.DB).AgencySetting.GetChanges()
+        Dim dtChanges As DataTable = Cache.AgencySetting.GetChanges()
         If dtChanges Is Nothing Then Return dsSend
         dsSend.Merge(dtChanges)
         Return AutoLoginCredentialsUpdate(dsSend)

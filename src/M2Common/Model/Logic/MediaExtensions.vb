@@ -185,7 +185,7 @@ Public Module MediaExtensions
             Return False
         End If
 
-        If Media.MediaStatusID = CType(MediaStatus.Complete, MediaStatus) Then
+        If Media.MediaStatusID = MediaStatus.Complete Then
             Return True
         End If
 
