@@ -121,8 +121,7 @@ Public Class EBInspector
     End Sub
 
     Private Shared Function InspectAttendance(message As Messages.MessageWrapper) As String
-        Dim errorMessage As String = Nothing
-        Return errorMessage
+        Return Nothing
     End Function
 
 

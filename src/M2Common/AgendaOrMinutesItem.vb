@@ -1027,8 +1027,7 @@ Public Class AgendaOrMinutesItem
       If FileTypeSupportsNotes(oInnerItem.MinutesItemTypeID) Then Return True
       If oInnerItem.MinutesItemTypeID = MinutesItemType.Monthly Or oInnerItem.MinutesItemTypeID = MinutesItemType.OtherReports Then
         'look at monthly reports INSIDE monthly reports - eventually cross into procedural or consent items perhaps
-        Dim hasNotes = CheckNotesInside(oInnerItem)
-        Return hasNotes
+        Return CheckNotesInside(oInnerItem)
       End If
     Next
     Return False
@@ -1040,8 +1039,7 @@ Public Class AgendaOrMinutesItem
       If FileTypeSupportsNotes(oInnerItem.MinutesItemTypeID) Then Return True
       If oInnerItem.MinutesItemTypeID = MinutesItemType.Monthly Or oInnerItem.MinutesItemTypeID = MinutesItemType.OtherReports Then
         'look at monthly reports INSIDE monthly reports - eventually cross into procedural or consent items perhaps
-        Dim hasNotes = CheckNotesInside(oInnerItem)
-        Return hasNotes
+        Return CheckNotesInside(oInnerItem)
       End If
     Next
     Return False

@@ -387,8 +387,7 @@ Public Class CurrentUser
         If oResolution.ClerkLockedUserID() = UserRow.UserID Then
             Return True
         End If
-        Dim userIsClerk As Boolean = CanEdit(oResolution, Permissions)
-        Return userIsClerk
+        Return CanEdit(oResolution, Permissions)
     End Function
 
     '''<summary>

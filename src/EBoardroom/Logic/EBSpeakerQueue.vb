@@ -45,15 +45,13 @@ Namespace Logic
             Get
                 ' This is lazy, so each enumeration re-filters against the provider's current
                 ' item.
-                Dim result = mUnfilteredSpeakers.Where(AddressOf ShouldShowSpeaker)
-                Return result
+                Return mUnfilteredSpeakers.Where(AddressOf ShouldShowSpeaker)
             End Get
         End Property
 
         Private ReadOnly Property SpeakerNames() As IEnumerable(Of String)
             Get
-                Dim names = Speakers.Select(Function(s) s.UserName)
-                Return names
+                Return Speakers.Select(Function(s) s.UserName)
             End Get
         End Property
 
