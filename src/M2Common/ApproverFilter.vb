@@ -107,7 +107,7 @@ Public Class ApproverFilter
         Return Util.SQLIn("ResolutionID", moCache.ResolutionApproval, "(" &
                           "UserID=" & Main.Master.CurrentUser.UserID &
                           " OR DepartmentID in (" & Main.Master.CurrentUserDepartmentsCSV & "))" &
-                          " AND ResolutionApprovalStatusID=" & 130)
+                          " AND ResolutionApprovalStatusID=" & ResolutionApprovalStatus.Skipped)
     End Function
     Private Function GetFilterDepartmentApproval(ByVal iDepartmentID As Long) As String
         Return Util.SQLIn("ResolutionID", moCache.ResolutionApproval, "ResolutionApprovalStatusID in (" & 10 & "," & 110 & IIf(IncludeSkippedItems, "," & 130, "") & ") AND DepartmentID=" & iDepartmentID)

@@ -429,7 +429,7 @@ Public Class CurrentUser
         ' Only approval steps with WorkItemTypeID 20 and a department count. The user must be a
         ' clerk of that department.
         For Each oApproval As ResolutionApprovalRow In oResolution.GetResolutionApprovalRows
-            If oApproval.WorkItemTypeID = 20 AndAlso Not oApproval.IsDepartmentIDNull Then
+            If oApproval.WorkItemTypeID = WorkItemType.Meeting AndAlso Not oApproval.IsDepartmentIDNull Then
                 If IsClerk(oApproval.DepartmentID) Then Return True
             End If
         Next
@@ -478,7 +478,7 @@ Public Class CurrentUser
         Dim iCurrentStage As Short = ds.Util.GetResolutionCurrentStage(res)
         Dim oMostRecentNonPendingStep As ResolutionApprovalRow = CType( _
             Util.FindRow(ds.ResolutionApproval, _
-                "ResolutionID=" & res.ResolutionID & " AND ResolutionApprovalStatusID <> " & 10, _
+                "ResolutionID=" & res.ResolutionID & " AND ResolutionApprovalStatusID <> " & ResolutionApprovalStatus.Pending, _
                 "StageNum DESC, StatusUpdated DESC", _
                 DataViewRowState.CurrentRows), _
             ResolutionApprovalRow)
@@ -517,7 +517,7 @@ Public Class CurrentUser
         If CInt(iAction) = oApproval.ResolutionApprovalStatusID Then
             Return False
         End If
-        If oApproval.WorkItemTypeID = 60 Then
+        If oApproval.WorkItemTypeID = WorkItemType.eSignature Then
             Return False
         End If
         Dim ds As DB = CType(oApproval.Table.DataSet, DB)
@@ -527,7 +527,7 @@ Public Class CurrentUser
         If oMostRecentNonPendingStep Is Nothing Then
             oMostRecentNonPendingStep = CType( _
                 Util.FindRow(ds.ResolutionApproval, _
-                             "ResolutionID=" & res.ResolutionID & " AND ResolutionApprovalStatusID <> " & 10, _
+                             "ResolutionID=" & res.ResolutionID & " AND ResolutionApprovalStatusID <> " & ResolutionApprovalStatus.Pending, _
                              "StageNum DESC, StatusUpdated DESC", _
                              DataViewRowState.CurrentRows), _
                 ResolutionApprovalRow)
@@ -544,9 +544,9 @@ Public Class CurrentUser
         ' An approver completing a non-routing step in status 130 is decided here, before the
         ' stage rules below. A super-locked resolution blocks it. Otherwise it is allowed unless
         ' order is enforced and the step is in a later stage.
-        If userCanApprove AndAlso oApproval.WorkItemTypeID <> 20 _
+        If userCanApprove AndAlso oApproval.WorkItemTypeID <> WorkItemType.Meeting _
             AndAlso iAction = ResolutionApprovalStatus.Completed AndAlso _
-            oApproval.ResolutionApprovalStatusID = 130 Then
+            oApproval.ResolutionApprovalStatusID = ResolutionApprovalStatus.Skipped Then
 
             If res.SuperLocked Then
                 Return False
@@ -557,13 +557,13 @@ Public Class CurrentUser
 
         ' Only the most recent non-pending step can be set back to Pending, and only from a status
         ' above 10.
-        If (isRoutingClerk OrElse userCanApprove) AndAlso (isMostRecentNonPendingStep AndAlso iAction = ResolutionApprovalStatus.Pending AndAlso oApproval.ResolutionApprovalStatusID > 10) Then
+        If (isRoutingClerk OrElse userCanApprove) AndAlso (isMostRecentNonPendingStep AndAlso iAction = ResolutionApprovalStatus.Pending AndAlso oApproval.ResolutionApprovalStatusID > ResolutionApprovalStatus.Pending) Then
             Return True
         End If
 
         ' Skipping needs the routing clerk or approver role and runs before the stage rules, so it
         ' is allowed at any stage for any status below 120.
-        If (isRoutingClerk OrElse userCanApprove) AndAlso iAction = ResolutionApprovalStatus.Skipped AndAlso oApproval.ResolutionApprovalStatusID < 120 Then
+        If (isRoutingClerk OrElse userCanApprove) AndAlso iAction = ResolutionApprovalStatus.Skipped AndAlso oApproval.ResolutionApprovalStatusID < ResolutionApprovalStatus.Completed Then
             Return True
         End If
 
@@ -581,8 +581,8 @@ Public Class CurrentUser
         ' Steps in earlier stages are closed even when order is not enforced.
         If oApproval.StageNum < iCurrentStage Then Return False
         ' The last rule: only status 110 or 10, and only for a user who can approve the step.
-        If oApproval.ResolutionApprovalStatusID = 110 Or _
-            oApproval.ResolutionApprovalStatusID = 10 Then
+        If oApproval.ResolutionApprovalStatusID = ResolutionApprovalStatus.Rejected Or _
+            oApproval.ResolutionApprovalStatusID = ResolutionApprovalStatus.Pending Then
 
             Return userCanApprove
         End If
@@ -618,7 +618,7 @@ Public Class CurrentUser
     Public Function CanApprove(ByVal oApproval As ResolutionApprovalRow) As Boolean
         ' When a step names a user, its department is ignored: only that user or their delegates
         ' may approve.
-        If oApproval.WorkItemTypeID = 20 Then Return False
+        If oApproval.WorkItemTypeID = WorkItemType.Meeting Then Return False
         If Not oApproval.IsUserIDNull Then
             If Not CanBe(oApproval.UserID) Then Return False
             Return True

@@ -194,39 +194,39 @@ Public Module EmailUtil
             ' if the resolution has been rejected,
             ' clear it all or ToID = -1 which means "All"
             sFilterApprovals = "ResolutionID = " & oResolution.ResolutionID & " AND " _
-                      & "WorkItemTypeID <> " & CByte(20) _
+                      & "WorkItemTypeID <> " & WorkItemType.Meeting _
                       & IIf(ToID = -1, String.Empty, " AND ResolutionApprovalStatusID < " _
-                            & 120) & " AND ResolutionApprovalID <> " _
+                            & ResolutionApprovalStatus.Completed) & " AND ResolutionApprovalID <> " _
                             & FromID & " AND StageNum <= " & iActionStageNum & " AND StageNum >= " & iAction
 
         ElseIf (FromID = -1) And (ToID = -1) Then
             ' General notice: every approval of the file except work item type 20, with no stage
             ' or status limit.
             sFilterApprovals = "ResolutionID = " & oResolution.ResolutionID & " AND " _
-                    & "WorkItemTypeID <> " & CByte(20)
+                    & "WorkItemTypeID <> " & WorkItemType.Meeting
 
         ElseIf (Action = ResolutionApprovalStatus.Skipped) Then
             ' Skipped: open approvals up to the target stage, plus the skipped row itself through
             ' the OR.
             sFilterApprovals = "(ResolutionID = " & oResolution.ResolutionID & " AND " _
-                            & "WorkItemTypeID <> " & CByte(20) & " AND " _
-                            & "ResolutionApprovalStatusID < " & 120 & " AND " _
+                            & "WorkItemTypeID <> " & WorkItemType.Meeting & " AND " _
+                            & "ResolutionApprovalStatusID < " & ResolutionApprovalStatus.Completed & " AND " _
                             & "StageNum <= " & iAction & ") OR " _
                             & "(ResolutionApprovalID = " & FromID & ")"
         ElseIf Action = ResolutionApprovalStatus.Pending Then
             ' Pending: open approvals up to one stage past the acting stage, excluding the acting
             ' row.
             sFilterApprovals = "ResolutionID = " & oResolution.ResolutionID & " AND " _
-                            & "WorkItemTypeID <> " & CByte(20) & " AND " _
-                            & "ResolutionApprovalStatusID < " & 120 & " AND " _
+                            & "WorkItemTypeID <> " & WorkItemType.Meeting & " AND " _
+                            & "ResolutionApprovalStatusID < " & ResolutionApprovalStatus.Completed & " AND " _
                             & "ResolutionApprovalID <> " & FromID & " AND " _
                             & "StageNum <= " & (iActionStageNum + 1)
         ElseIf (Action <> ResolutionApprovalStatus.Rejected) Then
             ' Other non-rejected actions: open approvals up to the target stage, excluding the
             ' acting row.
             sFilterApprovals = "ResolutionID = " & oResolution.ResolutionID & " AND " _
-                            & "WorkItemTypeID <> " & CByte(20) & " AND " _
-                            & "ResolutionApprovalStatusID < " & 120 & " AND " _
+                            & "WorkItemTypeID <> " & WorkItemType.Meeting & " AND " _
+                            & "ResolutionApprovalStatusID < " & ResolutionApprovalStatus.Completed & " AND " _
                             & "ResolutionApprovalID <> " & FromID & " AND " _
                             & "StageNum <= " & iAction
         Else
