@@ -105,18 +105,18 @@ Public Class Transcript
 
                 '-- G3 Diff From original movement method
                 Dim encoderDeltaMilli = 0
-                Dim aG31o_Delta = 0
+                Dim timeStampDeltaMilli = 0
                 ' Abs makes the argument order irrelevant. For example, 1500 and 400 give 1100 ms,
                 ' so the base time is 1.1 s before timeStampStart.
                 Dim encOffset As Integer = Math.Abs(timeStampStartDelta - encoderStartDelta)
 
-                Dim aG31o_mtgCreated = timeStampStart.AddMilliseconds(0 - encOffset)
+                Dim timeStampMtgCreated = timeStampStart.AddMilliseconds(0 - encOffset)
 
-                aG31o_Delta = GetTimeAdjustmentDelta(mtgEvtStart.AddMilliseconds(timeStampStartDelta), aG31o_mtgCreated) 'G2
+                timeStampDeltaMilli = GetTimeAdjustmentDelta(mtgEvtStart.AddMilliseconds(timeStampStartDelta), timeStampMtgCreated) 'G2
                 encoderDeltaMilli = GetTimeAdjustmentDelta(mtgEvtStart.AddMilliseconds(encoderStartDelta), mtgCreated) 'G2
                 ' The absolute gap between the two adjusted start points. It is never negative and
                 ' is added to every interpolated duration below.
-                Dim mtgAdjFromNow = TimeSpan.FromMilliseconds(Math.Abs(CInt(GetTimeAdjustmentDelta(mtgCreated.AddMilliseconds(encoderDeltaMilli), aG31o_mtgCreated.AddMilliseconds(aG31o_Delta)))))
+                Dim mtgAdjFromNow = TimeSpan.FromMilliseconds(Math.Abs(CInt(GetTimeAdjustmentDelta(mtgCreated.AddMilliseconds(encoderDeltaMilli), timeStampMtgCreated.AddMilliseconds(timeStampDeltaMilli)))))
 
                 Dim length As Integer = lst.Count
                 Dim deltaEffectStartTime As Date = lst(0).TranscriptLineRow.Time.Value.AddMilliseconds(encoderDeltaMilli)
@@ -133,7 +133,7 @@ Public Class Transcript
                         If minutesItem.Start IsNot Nothing Then
                             ' Shifts the item start onto the same adjusted clock as the transcript
                             ' times shifted by encoderDeltaMilli.
-                            dItemDateTime = minutesItem.Start.Value.AddMilliseconds(aG31o_Delta)
+                            dItemDateTime = minutesItem.Start.Value.AddMilliseconds(timeStampDeltaMilli)
 
                             tupleResult = transcript.FindTimeInTranscriptLines(lst, dItemDateTime, encoderDeltaMilli)
 
@@ -148,7 +148,7 @@ Public Class Transcript
                                     ' For example, a 90 s duration plus a 2 s adjustment gives 92.
                                     ' Item1's original position of 80 leaves 12, and Item1's
                                     ' position of 70 on the chosen timeline gives 82, then 82.5.
-                                    Dim duration = dItemDateTime - aG31o_mtgCreated.AddMilliseconds(aG31o_Delta)
+                                    Dim duration = dItemDateTime - timeStampMtgCreated.AddMilliseconds(timeStampDeltaMilli)
 
                                     duration = duration.Add(mtgAdjFromNow)
                                     iMediaPos = CDec(duration.TotalSeconds)
