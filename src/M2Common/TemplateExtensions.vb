@@ -9,10 +9,10 @@ Public Module TemplateExtensions
     <Extension()>
     Function GetUsableTemplateTypeRows(oTemplate As DB_1_0.TemplateRow, Optional fStrict As Boolean = False) As IEnumerable(Of DB_1_0.TemplateTypeRow)
         If oTemplate Is Nothing Then Return Nothing
-        Dim sotto As List(Of DB_1_0.TemplateTypeRow) = oTemplate.GetUsableTemplateTypes(fStrict).Select(Function(x) oTemplate.DS.TemplateType.FindByTemplateTypeID(CByte(x))).ToList()
-        sotto.RemoveAll(Function(x) x Is Nothing)
-        sotto.Sort(Function(x, y) x.TemplateTypeName.CompareTo(y.TemplateTypeName))
-        Return sotto
+        Dim oTypeRows As List(Of DB_1_0.TemplateTypeRow) = oTemplate.GetUsableTemplateTypes(fStrict).Select(Function(x) oTemplate.DS.TemplateType.FindByTemplateTypeID(CByte(x))).ToList()
+        oTypeRows.RemoveAll(Function(x) x Is Nothing)
+        oTypeRows.Sort(Function(x, y) x.TemplateTypeName.CompareTo(y.TemplateTypeName))
+        Return oTypeRows
     End Function
 
     <Extension()>
