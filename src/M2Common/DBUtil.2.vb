@@ -183,17 +183,17 @@ Partial Public Class DBUtil
         ret = ret.Replace("{MeetingTypeName}", GetMeetingTypeName(oMeeting.MeetingTypeID, "Unknown"))
 
 
-        Dim fid As Integer
-        Dim sid As Integer
-        Dim ffmt As String
+        Dim iStart As Integer
+        Dim iEnd As Integer
+        Dim sDateFormat As String
         Dim d As Date
 
         ' Each pass replaces the first remaining "{MeetingDate:...}" token, so a format may hold
         ' several date tokens, each with its own date format.
         Do
-            fid = ret.IndexOf("{MeetingDate:")
-            If fid >= 0 Then
-                sid = ret.IndexOf("}", fid)
+            iStart = ret.IndexOf("{MeetingDate:")
+            If iStart >= 0 Then
+                iEnd = ret.IndexOf("}", iStart)
 
                 ' The token prefix "{MeetingDate:" is 13 characters, so this is the length of the
                 ' format between it and the next "}". For "{MeetingDate:MMM d}" at index 0, the
@@ -201,8 +201,8 @@ Partial Public Class DBUtil
                 ' IndexOf returns -1 and the value is negative. An empty format also gives 0.
                 ' Either case must leave the loop, or the same token would be found forever, so it
                 ' and any later date tokens stay unreplaced.
-                If sid - fid - 13 > 0 Then
-                    ffmt = ret.Substring(fid + 13, sid - fid - 13)
+                If iEnd - iStart - 13 > 0 Then
+                    sDateFormat = ret.Substring(iStart + 13, iEnd - iStart - 13)
 
                     d = oMeeting.MeetingDate
 
@@ -214,7 +214,7 @@ Partial Public Class DBUtil
                         d = TimeZone.ToLocalTime(d.ToUniversalTime())
                     End If
 
-                    ret = ret.Substring(0, fid) & d.ToString(ffmt) & ret.Substring(sid + 1)
+                    ret = ret.Substring(0, iStart) & d.ToString(sDateFormat) & ret.Substring(iEnd + 1)
                 Else
                     Exit Do
                 End If
