@@ -200,10 +200,10 @@ Partial Public Class MinuteTraqData
   End Function
 
   Public Overloads Function AgendaGet(ByVal AgendaID As Long, ByVal FileType As M2Common.DataFileType) As M2Common.DB
-    Dim GetPrivateFileDataIfNewerThan As DateTime = IIf(FileType = DataFileType.Agenda, GetCachedFileDate(FileType, AgendaID), #12/29/9999#)
-    Dim GetPublicFileDataIfNewerThan As DateTime = IIf(FileType = DataFileType.AgendaPublic, GetCachedFileDate(FileType, AgendaID), #12/29/9999#)
-    Dim GetBoardFileDataIfNewerThan As DateTime = IIf(FileType = DataFileType.AgendaBoard, GetCachedFileDate(FileType, AgendaID), #12/29/9999#)
-    Dim GetStaffFileDataIfNewerThan As DateTime = IIf(FileType = DataFileType.AgendaStaff, GetCachedFileDate(FileType, AgendaID), #12/29/9999#)
+    Dim GetPrivateFileDataIfNewerThan As DateTime = IIf(FileType = DataFileType.Agenda, GetCachedFileDate(FileType, AgendaID), CDateNoFileData)
+    Dim GetPublicFileDataIfNewerThan As DateTime = IIf(FileType = DataFileType.AgendaPublic, GetCachedFileDate(FileType, AgendaID), CDateNoFileData)
+    Dim GetBoardFileDataIfNewerThan As DateTime = IIf(FileType = DataFileType.AgendaBoard, GetCachedFileDate(FileType, AgendaID), CDateNoFileData)
+    Dim GetStaffFileDataIfNewerThan As DateTime = IIf(FileType = DataFileType.AgendaStaff, GetCachedFileDate(FileType, AgendaID), CDateNoFileData)
     ' MeetingID 0 keeps the filter to AgendaID alone. Only the requested file type gets a real
     ' cached date; the other three get the 12/29/9999 value.
     Return AgendaGet(AgendaID, 0, GetPrivateFileDataIfNewerThan, GetPublicFileDataIfNewerThan, GetBoardFileDataIfNewerThan, GetStaffFileDataIfNewerThan)
@@ -228,16 +228,16 @@ Partial Public Class MinuteTraqData
       ' A date of 12/29/9999 means that file type was not asked for, so its file data is not saved
       ' locally. The single-type AgendaGet overload passes this value for the three types it
       ' skips.
-      If GetFileDataIfNewerThan <> #12/29/9999# Then
+      If GetFileDataIfNewerThan <> CDateNoFileData Then
         SaveCachedFiles(DataFileType.Agenda, dsChanges, "Agenda", "FileData", "FileUpdated", Nothing, Filter)
       End If
-      If GetPublicFileDataIfNewerThan <> #12/29/9999# Then
+      If GetPublicFileDataIfNewerThan <> CDateNoFileData Then
         SaveCachedFiles(DataFileType.AgendaPublic, dsChanges, "Agenda", "FileDataPublic", "FileUpdatedPublic", Nothing, Filter)
       End If
-      If GetBoardFileDataIfNewerThan <> #12/29/9999# Then
+      If GetBoardFileDataIfNewerThan <> CDateNoFileData Then
         SaveCachedFiles(DataFileType.AgendaBoard, dsChanges, "Agenda", "FileDataBoard", "FileUpdatedBoard", Nothing, Filter)
       End If
-      If GetStaffFileDataIfNewerThan <> #12/29/9999# Then
+      If GetStaffFileDataIfNewerThan <> CDateNoFileData Then
         SaveCachedFiles(DataFileType.AgendaStaff, dsChanges, "Agenda", "FileDataStaff", "FileUpdatedStaff", Nothing, Filter)
       End If
 

@@ -700,7 +700,7 @@ Partial Public Class MinuteTraqData
       dsReturn.Merge(MyBase.DocumentGet(DocumentID, GetFileDataIfNewerThan))
 
       'Save the Document files that were returned in the get
-      If (GetFileDataIfNewerThan <> #12/29/9999#) Then
+      If (GetFileDataIfNewerThan <> CDateNoFileData) Then
         SaveCachedFiles(M2Common.DataFileType.DocumentFile, dsReturn, "Document", "FileData", "FileUpdated", Nothing, Nothing)
       End If
 

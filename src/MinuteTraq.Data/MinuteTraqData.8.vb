@@ -368,7 +368,7 @@ Partial Public Class MinuteTraqData
 		Dim dsReturn As New M2Common.DB
 		Try
 			dsReturn.Merge(MyBase.MediaGet(CInt(MediaID), 0, 0, False))
-			If GetFileDataIfNewerThan <> #12/29/9999# Then
+			If GetFileDataIfNewerThan <> CDateNoFileData Then
 				SaveCachedFiles(M2Common.DataFileType.Media, dsReturn, ListMedia, "FileData", "FileUpdated", Nothing, Nothing)
 			End If
 			CacheMerge(Nothing, dsReturn)

@@ -517,10 +517,10 @@ Partial Public Class MinuteTraqData
     ' MeetingID is passed as 0, so the file filter uses MinutesID alone.
     Return MinutesGet(MinutesID, _
                       0, _
-                      IIf(FileType = DataFileType.Minutes, GetCachedFileDate(FileType, MinutesID), #12/29/9999#), _
-                      IIf(FileType = DataFileType.MinutesPublic, GetCachedFileDate(FileType, MinutesID), #12/29/9999#), _
-                      IIf(FileType = DataFileType.MinutesBoard, GetCachedFileDate(FileType, MinutesID), #12/29/9999#), _
-                      IIf(FileType = DataFileType.MinutesStaff, GetCachedFileDate(FileType, MinutesID), #12/29/9999#))
+                      IIf(FileType = DataFileType.Minutes, GetCachedFileDate(FileType, MinutesID), CDateNoFileData), _
+                      IIf(FileType = DataFileType.MinutesPublic, GetCachedFileDate(FileType, MinutesID), CDateNoFileData), _
+                      IIf(FileType = DataFileType.MinutesBoard, GetCachedFileDate(FileType, MinutesID), CDateNoFileData), _
+                      IIf(FileType = DataFileType.MinutesStaff, GetCachedFileDate(FileType, MinutesID), CDateNoFileData))
   End Function
 
   ''' <summary>
@@ -553,10 +553,10 @@ Partial Public Class MinuteTraqData
         sAdditionalFilter = "MinutesID=" & MinutesID
       End If
 
-      If GetFileDataIfNewerThan <> #12/29/9999# Then Call SaveCachedFiles(DataFileType.Minutes, dsCache, "Minutes", "FileData", "FileUpdated", Nothing, sAdditionalFilter)
-      If GetPublicFileDataIfNewerThan <> #12/29/9999# Then Call SaveCachedFiles(DataFileType.MinutesPublic, dsCache, "Minutes", "FileDataPublic", "FileUpdatedPublic", Nothing, sAdditionalFilter)
-      If GetBoardFileDataIfNewerThan <> #12/29/9999# Then Call SaveCachedFiles(DataFileType.MinutesBoard, dsCache, "Minutes", "FileDataBoard", "FileUpdatedBoard", Nothing, sAdditionalFilter)
-      If GetStaffFileDataIfNewerThan <> #12/29/9999# Then Call SaveCachedFiles(DataFileType.MinutesStaff, dsCache, "Minutes", "FileDataStaff", "FileUpdatedStaff", Nothing, sAdditionalFilter)
+      If GetFileDataIfNewerThan <> CDateNoFileData Then Call SaveCachedFiles(DataFileType.Minutes, dsCache, "Minutes", "FileData", "FileUpdated", Nothing, sAdditionalFilter)
+      If GetPublicFileDataIfNewerThan <> CDateNoFileData Then Call SaveCachedFiles(DataFileType.MinutesPublic, dsCache, "Minutes", "FileDataPublic", "FileUpdatedPublic", Nothing, sAdditionalFilter)
+      If GetBoardFileDataIfNewerThan <> CDateNoFileData Then Call SaveCachedFiles(DataFileType.MinutesBoard, dsCache, "Minutes", "FileDataBoard", "FileUpdatedBoard", Nothing, sAdditionalFilter)
+      If GetStaffFileDataIfNewerThan <> CDateNoFileData Then Call SaveCachedFiles(DataFileType.MinutesStaff, dsCache, "Minutes", "FileDataStaff", "FileUpdatedStaff", Nothing, sAdditionalFilter)
 
       ' Update Cache
       CacheMerge(Nothing, dsCache)
