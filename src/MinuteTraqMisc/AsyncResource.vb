@@ -43,9 +43,8 @@ Public Class AsyncResource(Of T)
     Public Sub InvalidateData()
         mDataLoaded = False
         mData = Nothing
-        ' Same value as DateUtil.CMinDate. Clearing the access time lets the next Item read start
-        ' a fresh timeout.
-        mAccessTime = #0001-01-02#
+        ' Clearing the access time lets the next Item read start a fresh timeout.
+        mAccessTime = DateUtil.CMinDate
     End Sub
     Public ReadOnly Property IsWaitingForData As Boolean
         Get
