@@ -404,7 +404,7 @@ Partial Public Class DBUtil
 
   Public Shared Function IsUserProtected(ByVal oUser As DB_1_0.UserAccountRow, ByVal fIsSelfUpdate As Boolean) As Boolean
     ' User 40 may update itself. Other IDs from 0 to 999, and UserTypeID 30, are protected.
-    If oUser.UserID = 40 AndAlso fIsSelfUpdate Then Return False
+    If oUser.UserID = CIQM2AdminUserID AndAlso fIsSelfUpdate Then Return False
     If oUser.UserID >= 0 AndAlso oUser.UserID < 1000 Then Return True
     If oUser.UserTypeID = 30 Then Return True
     Return False
