@@ -189,12 +189,12 @@ Public Class Impersonator
 
     Public Shared Function CanLogon(ByVal Domain As String, ByVal UserName As String, ByVal Password As String) As Boolean
         ' Logon to network
-        Dim TokenHande As New IntPtr(0)
-        Dim fLoggedOn As Boolean = LogonUser(UserName, Domain, Password, LOGON32_LOGON_INTERACTIVE, LOGON32_PROVIDER_DEFAULT, TokenHande)
+        Dim TokenHandle As New IntPtr(0)
+        Dim fLoggedOn As Boolean = LogonUser(UserName, Domain, Password, LOGON32_LOGON_INTERACTIVE, LOGON32_PROVIDER_DEFAULT, TokenHandle)
 
         ' Close any newly-opened handle
-        If TokenHande <> IntPtr.Zero Then
-            CloseHandle(TokenHande)
+        If TokenHandle <> IntPtr.Zero Then
+            CloseHandle(TokenHandle)
         End If
 
         Return fLoggedOn
