@@ -93,15 +93,15 @@ Public Class Transcript
                                 encoderStartDelta As Integer,
                                 mtgEvtStart As Date)
 
-        Dim lTypeCheck As List(Of TranscriptLineEx) = transcript.TranscriptLines.ToList
+        Dim lLines As List(Of TranscriptLineEx) = transcript.TranscriptLines.ToList
 
         Try
-            If lTypeCheck.Count >= 0 Then
+            If lLines.Count >= 0 Then
                 ' Reorders the copy by TranscriptLineID and drops the RealTime order. lst(0),
                 ' lst(length - 1) and the Last/First picks in FindTimeInTranscriptLines all follow
                 ' ID order.
-                lTypeCheck.Sort(Function(e1, e2) If(e1.TranscriptLineRow.TranscriptLineID = e2.TranscriptLineRow.TranscriptLineID, 0, If(e1.TranscriptLineRow.TranscriptLineID < e2.TranscriptLineRow.TranscriptLineID, -1, 1)))
-                Dim lst As TranscriptLineEx() = lTypeCheck.ToArray
+                lLines.Sort(Function(e1, e2) If(e1.TranscriptLineRow.TranscriptLineID = e2.TranscriptLineRow.TranscriptLineID, 0, If(e1.TranscriptLineRow.TranscriptLineID < e2.TranscriptLineRow.TranscriptLineID, -1, 1)))
+                Dim lst As TranscriptLineEx() = lLines.ToArray
 
                 '-- G3 Diff From original movement method
                 Dim encoderDeltaMilli = 0
