@@ -589,7 +589,6 @@ Partial Public Class MinuteTraqApp
       moWordApp.Visible = True
     End If
 
-    ' MINUT-1368 Spell checking not turned off
     If fHidden Then
       WordMinimize()
       ' set spell checking off

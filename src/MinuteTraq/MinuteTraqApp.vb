@@ -107,7 +107,7 @@ Partial Public Class MinuteTraqApp
         End Try
     End Sub
 
-    ''' <summary>RTM-530: when duplicating a document, make sure that the sponsors added based on the DocType default are valid</summary>
+    ''' <summary>When duplicating a document, make sure that the sponsors added based on the DocType default are valid</summary>
     Private Sub RemoveInvalidSponsors(ByVal resolution As DB_1_0.ResolutionRow)
         ' Select returns a separate array, so rows can be removed from the table while looping
         ' over it.
