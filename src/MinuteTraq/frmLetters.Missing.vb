@@ -15,7 +15,7 @@ Partial Public Class frmLetters
         Recipient
     End Enum
 
-    ' (NodeDetail is declared in frmLetters.2.vb with the same members; this repeat is left as a comment)
+    ' (NodeDetail is declared in frmLetters.Refresh.vb with the same members; this repeat is left as a comment)
     ' Private Enum NodeDetail
     '     [Default]
     '     Letter

@@ -397,7 +397,7 @@ Partial Public Class frmMain
 #End Region
 
 #Region "encoder methods"
-    ' (RemoteControlUI is the property in frmMain.5.vb, which builds the panel's UI; a second, empty declaration stood here.)
+    ' (RemoteControlUI is the property in frmMain.PDFPrinting.vb, which builds the panel's UI; a second, empty declaration stood here.)
     Private Sub tmrEncoderUI_Tick(sender As Object, e As EventArgs) Handles tmrEncoderUI.Tick
         RemoteControlUI.TimerTick()
     End Sub
