@@ -59,7 +59,7 @@ Public Class InfragistsDataUtil
         InfragisticsUtil.UltraGrid_SetCellValue(oRow, "ReviewGroup", Main.Data.GetResolutionApprovalGroup(iResolutionID, "", ""), False)
         InfragisticsUtil.UltraGrid_SetCellValue(oRow, "Placement", Main.Data.Cache.Util.GetResolutionPlacement(iResolutionID, ""), False)
 
-        ' IC78 / CS0020: this is also handled in the ResolutionDataGridManager
+        ' This is also handled in the ResolutionDataGridManager
         Dim oAttachments() As AttachmentRow = ds.Attachment.Select("ResolutionID=" & iResolutionID)
         ' The else branch covers both the no-attachment case and a grid without an AttachmentCount
         ' column, which is why the tooltip reset below checks Exists again.
