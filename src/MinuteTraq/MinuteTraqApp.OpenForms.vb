@@ -161,14 +161,12 @@ Partial Public Class MinuteTraqApp
 
     Public Function OpenListItemNotFound(ByVal ListName As String, ByVal EnteredText As String) As ListItemNotFoundResult
         Dim RecipientListItemNotFound As New frmListItemNotFound(ListName, EnteredText)
-        Dim res As ListItemNotFoundResult = RecipientListItemNotFound.ShowDialog(MainForm)
-        Return res
+        Return RecipientListItemNotFound.ShowDialog(MainForm)
     End Function
 
     Public Function OpenInactiveItemFound(ByVal ListName As String, ByVal EnteredText As String) As InactiveItemFoundResult
         Dim InactiveListItemFound As New frmInactiveItemFound(ListName, EnteredText)
-        Dim res As InactiveItemFoundResult = InactiveListItemFound.ShowDialog(MainForm)
-        Return res
+        Return InactiveListItemFound.ShowDialog(MainForm)
     End Function
 
     Public Function OpenChangePassword(ByVal UserID As Long) As DialogResult

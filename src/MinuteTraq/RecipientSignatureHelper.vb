@@ -62,8 +62,7 @@ Public Class RecipientSignatureHelper
             Main.Data.ContentFileGet(contentFile.ContentFileID, New DateTime(864000000000L))
         End If
 
-        Dim customSignatureFile As String = Main.Data.CreateWorkFileFromCached(cachedImagePath, contentFile.FileFormat, "")
-        Return customSignatureFile
+        Return Main.Data.CreateWorkFileFromCached(cachedImagePath, contentFile.FileFormat, "")
 
     End Function
 
