@@ -125,7 +125,7 @@ Partial Class frmAgenda
         For Each oChild As AgendaItemRow In dsMain.AgendaItem.Select("ParentItemID=" & oItem.AgendaItemID, "ItemNum")
             RefreshTreeBranch(oChild)
         Next
-        ' The speakers' items under it (By Item), as the Minutes Maker's outline fills them (frmMinutes.6.vb RefreshEntireTree).
+        ' The speakers' items under it (By Item), as the Minutes Maker's outline fills them (frmMinutes.TreeRefresh.vb RefreshEntireTree).
         If mSpeakerSignupTreeHandler.FillVirtualChildrenIntoTree(AgendaItemWrapperUtil.Wrap(oItem)).Count > 0 Then GetNode(oItem).Expanded = True
     End Sub
 

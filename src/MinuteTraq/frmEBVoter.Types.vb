@@ -155,9 +155,9 @@ Partial Public Class frmEBVoter
 		Return False
 	End Function
 
-	' (DiagnosticUpdateTime is declared in frmEBVoter.2.vb; this repeat is left as a comment)
+	' (DiagnosticUpdateTime is declared in frmEBVoter.FormManagement.vb; this repeat is left as a comment)
 	' Private Property DiagnosticUpdateTime As Integer
-	' (DiagnosticDoLogout is declared in frmEBVoter.2.vb; this repeat is left as a comment)
+	' (DiagnosticDoLogout is declared in frmEBVoter.FormManagement.vb; this repeat is left as a comment)
 	' Private Property DiagnosticDoLogout As Boolean
 
 

@@ -578,7 +578,7 @@ Partial Public Class frmSettings
 #End Region
 
 #Region "Classes"
-    ' (LoadDPDataResult is declared in frmSettings.6.vb, with the same fields; this repeat is left as a comment)
+    ' (LoadDPDataResult is declared in frmSettings.GP.vb, with the same fields; this repeat is left as a comment)
     ' Private Class LoadDPDataResult
     '
     '     Public GPViews As ViewData()

@@ -33,7 +33,7 @@ Public Partial Class frmSettings
     ''' <summary>
     ''' Hides rather than closes, unlike Cancel, so this form instance can be shown again.
     ''' </summary>
-    ' (cmdOK_Click is frmSettings.5.vb's, which saves the settings; this second one is left as a comment)
+    ' (cmdOK_Click is frmSettings.Events.vb's, which saves the settings; this second one is left as a comment)
     ' Private Sub cmdOK_Click(sender As Object, e As EventArgs)
     '     Me.Hide()
     ' End Sub
