@@ -55,8 +55,8 @@ namespace MinuteTraqServer
         /// named default for the printout, the legislative file insert and the public hearing), under 017's
         /// DefaultTemplates numbers that 011 and the Word generation ask for: the headers (agenda 30, minutes 40,
         /// letter 50), the sign-off sheet 55, the legal notice 75, the item inserts (DBUtil.MinutesItemTypeToInsertTemplateType,
-        /// frmMinutes.14: 90-130, 011's legislative file insert 23, the public hearing's 95) and the legislative file printout 17
-        /// (type LegiFile, offered by the file type editor; the Minutes Maker's Word generation inserts it for a file, frmMinutes.14
+        /// frmMinutes.WordMinutes.vb: 90-130, 011's legislative file insert 23, the public hearing's 95) and the legislative file printout 17
+        /// (type LegiFile, offered by the file type editor; the Minutes Maker's Word generation inserts it for a file, frmMinutes.WordMinutes.vb
         /// GenerateResolution, so its first line is the item's {OutlineNum}, which a printout of no item drops with its line).
         /// Each is a small .docx of the merge fields ({Field}) that 011 and WordUtil fill. Also the default template sets
         /// (DefaultTemplateSets.Default, and .Letters for the letters), which a meeting whose type and group name none
