@@ -256,10 +256,7 @@ Partial Public Class MinuteTraqApp
     End Function
 
     Public Function OpenUserSettings(ByVal Mode As SettingsMode) As DialogResult
-        Dim dr As DialogResult = OpenDialog(New frmSettings, False)
-
-
-        Return dr
+        Return OpenDialog(New frmSettings, False)
     End Function
 
     Public Function OpenMinutesIndex() As DialogResult

@@ -144,8 +144,7 @@ Friend Class SpeakerSignupGridRow
     Public Function ToOutlineView(ByVal meetingID As Integer) As SpeakerSignupOutlineView
         Dim c As New SpeakerContactInfo With {.Name = Name, .Phone = Phone, .Address = Address}
 
-        Dim s As New SpeakerSignupOutlineView With {.ID = ID, .ContactInfo = c, .Date = Requested, .Meeting = New Lookup(meetingID), .Items = New List(Of SpeakerSignupItemOutlineView)}
-        Return s
+        Return New SpeakerSignupOutlineView With {.ID = ID, .ContactInfo = c, .Date = Requested, .Meeting = New Lookup(meetingID), .Items = New List(Of SpeakerSignupItemOutlineView)}
     End Function
 
     ''' <summary>

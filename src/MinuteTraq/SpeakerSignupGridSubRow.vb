@@ -134,7 +134,6 @@ Friend Class SpeakerSignupGridSubRow
         End If
         d.SpeakerApproves = Position
         d.Comments = Comments
-        Dim i As New SpeakerSignupItemOutlineView With {.SpeakerID = speaker.ID, .Details = d, .ID = ID}
-        Return i
+        Return New SpeakerSignupItemOutlineView With {.SpeakerID = speaker.ID, .Details = d, .ID = ID}
     End Function
 End Class
