@@ -329,7 +329,7 @@ Partial Public Class MinuteTraqApp
 
             ' Agendas in the Added state get a placeholder title and an empty Extra, and the
             ' meeting and group lookups are skipped.
-            If CType(oAgenda, DataRow).RowState = DataRowState.Added Then
+            If oAgenda.RowState = DataRowState.Added Then
                 Title = "New Agenda"
                 Extra = String.Empty
                 Exit Sub
@@ -369,7 +369,7 @@ Partial Public Class MinuteTraqApp
 
             ' Minutes in the Added state get a placeholder title and an empty Extra, and the
             ' lookups below are skipped.
-            If CType(oMinutes, DataRow).RowState = DataRowState.Added Then
+            If oMinutes.RowState = DataRowState.Added Then
                 Title = "New Minutes"
                 Extra = String.Empty
                 Exit Sub
@@ -439,7 +439,7 @@ Partial Public Class MinuteTraqApp
 
             ' Detached rows have not been added to any table. They get a placeholder title, and
             ' the related-row lookups below are skipped.
-            If CType(oItem, DataRow).RowState = DataRowState.Detached Then
+            If oItem.RowState = DataRowState.Detached Then
                 Title = "New Item"
                 Extra = String.Empty
                 Exit Sub
@@ -492,7 +492,7 @@ Partial Public Class MinuteTraqApp
 
         If oItem IsNot Nothing Then
 
-            If CType(oItem, DataRow).RowState = DataRowState.Detached Then
+            If oItem.RowState = DataRowState.Detached Then
                 Title = "New Item"
                 Extra = String.Empty
                 Exit Sub
@@ -540,7 +540,7 @@ Partial Public Class MinuteTraqApp
 
         If oMotion IsNot Nothing Then
 
-            If CType(oMotion, DataRow).RowState = DataRowState.Detached Then
+            If oMotion.RowState = DataRowState.Detached Then
                 Title = "New Motion"
                 Extra = String.Empty
                 Exit Sub
@@ -577,7 +577,7 @@ Partial Public Class MinuteTraqApp
 
         If oMotion IsNot Nothing Then
 
-            If CType(oMotion, DataRow).RowState = DataRowState.Detached Then
+            If oMotion.RowState = DataRowState.Detached Then
                 Title = "New Motion"
                 Extra = String.Empty
                 Exit Sub
@@ -603,7 +603,7 @@ Partial Public Class MinuteTraqApp
 
         If oSection IsNot Nothing Then
 
-            If CType(oSection, DataRow).RowState = DataRowState.Detached Then
+            If oSection.RowState = DataRowState.Detached Then
                 Title = "New Statement"
                 Extra = String.Empty
                 Exit Sub
@@ -632,7 +632,7 @@ Partial Public Class MinuteTraqApp
 
         If oSection IsNot Nothing Then
 
-            If CType(oSection, DataRow).RowState = DataRowState.Detached Then
+            If oSection.RowState = DataRowState.Detached Then
                 Title = "New Statement"
                 Extra = String.Empty
                 Exit Sub

@@ -482,7 +482,7 @@ Partial Module WordUtil
             Try
                 ' This is True when no destination was given. In that case the conversion goes to
                 ' a temp file, which then replaces the source.
-                Dim fDestinationDefined = CBool(String.IsNullOrEmpty(destination))
+                Dim fDestinationDefined = String.IsNullOrEmpty(destination)
                 ' GetTempFileName creates a zero-byte file, so the existence check below passes.
                 ' An explicit destination must already exist, or no conversion runs.
                 Dim newLocation = If(fDestinationDefined, IO.Path.GetTempFileName(), destination)

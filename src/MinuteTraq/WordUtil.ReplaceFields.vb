@@ -169,12 +169,12 @@ Partial Module WordUtil
         For Each oSection As Word.Section In oDoc.Sections
             ' A header linked to the previous section shares its text. Once the field is replaced
             ' there, later passes over that header find nothing.
-            Call Word_ReplaceField(oSection.Range, Field, CStr(Value))
+            Call Word_ReplaceField(oSection.Range, Field, Value)
             For Each oHeader As Word.HeaderFooter In oSection.Headers
-                If oHeader.Exists Then Call Word_ReplaceField(oHeader.Range, Field, CStr(Value))
+                If oHeader.Exists Then Call Word_ReplaceField(oHeader.Range, Field, Value)
             Next oHeader
             For Each oFooter As Word.HeaderFooter In oSection.Footers
-                If oFooter.Exists Then Call Word_ReplaceField(oFooter.Range, Field, CStr(Value))
+                If oFooter.Exists Then Call Word_ReplaceField(oFooter.Range, Field, Value)
             Next oFooter
         Next oSection
     End Sub

@@ -74,7 +74,7 @@ Partial Module WordUtil
       srcImage = SignatureCreate(Main.Data.Cache.Util.GetUserFullName(oUser.UserID, ""), iWidth, iHeight)
       ' 600 is treated as points. It becomes 800 px, a 392 x 137 signature and a 1176 x 411 canvas
       ' at the 3x rate.
-      Return Word_CreateSignature(CType(srcImage, System.Drawing.Bitmap), Main.Data.Cache.Util.GetUserFullName(oUser, "Unknown"), Date.Now, 600)
+      Return Word_CreateSignature(srcImage, Main.Data.Cache.Util.GetUserFullName(oUser, "Unknown"), Date.Now, 600)
     Else
       Return Word_CreateSignature(CType(oImage, System.Drawing.Bitmap), Main.Data.Cache.Util.GetUserFullName(oUser, "Unknown"), Date.Now, 600)
     End If

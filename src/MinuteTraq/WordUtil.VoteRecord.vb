@@ -195,7 +195,7 @@ Partial Friend Module WordUtil
         End If
 
         'Create the Voters table
-        tblVoter = oRange.Tables.Add(tblMain.Rows.Last.Cells.Item(2).Range, 1, CInt(aRow.Length + 2))
+        tblVoter = oRange.Tables.Add(tblMain.Rows.Last.Cells.Item(2).Range, 1, aRow.Length + 2)
         tblVoter.Borders.InsideLineStyle = Microsoft.Office.Interop.Word.WdLineStyle.wdLineStyleSingle
         tblVoter.Borders.InsideColor = Microsoft.Office.Interop.Word.WdColor.wdColorGray25
 

@@ -57,7 +57,7 @@ Namespace GarnoDor.Controls
         <ComponentModel.Description("Minimum number of characters that must be present."), _
         ComponentModel.Category("Behavior"), _
         ComponentModel.Bindable(True), _
-        ComponentModel.DefaultValue(CType(0, Integer))> _
+        ComponentModel.DefaultValue(0)> _
         Public Property MinLength() As Integer
             Get
                 Return miMinLength
