@@ -60,7 +60,7 @@ Partial Public Class MinuteTraqApp
         ' the filter binds only to the status branch. With iCurID 5 and sFilter "DepartmentID =
         ' 3", the result is "(MeetingID=5) OR (MeetingStatusID = 10 AND DepartmentID = 3)". The
         ' current meeting is therefore always listed, whatever its status or department.
-        Dim sExpand As String = "(MeetingID=" & iCurID & ") OR (MeetingStatusID = " & CStr(10)
+        Dim sExpand As String = "(MeetingID=" & iCurID & ") OR (MeetingStatusID = " & CInt(M2Common.MeetingStatus.Scheduled)
         'apply user department filter
         If sFilter Is Nothing AndAlso Not M2Common.Main.Master.CurrentUser.Clerk Then
             sFilter = M2Common.Util.SQLIn("DepartmentID", M2Common.Main.Master.CurrentUserClerkDepartmentsCSV, False, False)

@@ -203,7 +203,7 @@ Partial Module WordUtil
                 Dim sApprovalName As String = Main.Data.Cache.Util.GetResolutionApprovalName(oApproval, "Not Available", False)
 
                 'Have we already loaded this Approval Name? If not, add the data. If we have, then check if this is the first outcome (based on Status), and if it is, then add it. Otherwise ignore.
-                If Not LookupList.ContainsKey(sApprovalName) OrElse oApproval.ResolutionApprovalStatusID > 10 Then
+                If Not LookupList.ContainsKey(sApprovalName) OrElse oApproval.ResolutionApprovalStatusID > M2Common.ResolutionApprovalStatus.Pending Then
                     ' In date mode the stored values mix Dates and String.Empty, so consumers of
                     ' GetValue must handle both types.
                     If LoadDates Then
@@ -211,7 +211,7 @@ Partial Module WordUtil
                         mfDateType = True
 
                         'Get either the Meeting Date, or the Activity Updated date
-                        If oApproval.WorkItemTypeID = 20 Then
+                        If oApproval.WorkItemTypeID = M2Common.WorkItemType.Meeting Then
                             'This is a Meeting, get the Meeting Date
                             If oApproval.MeetingRow Is Nothing Then
                                 ' An empty string stands in for a missing meeting so that the key
@@ -223,7 +223,7 @@ Partial Module WordUtil
                         Else
                             'This is either a Resolution or a ResolutionVersion
                             'Get the Activity Updated date
-                            If oApproval.IsStatusUpdatedNull OrElse oApproval.ResolutionApprovalStatusID = 10 Then
+                            If oApproval.IsStatusUpdatedNull OrElse oApproval.ResolutionApprovalStatusID = M2Common.ResolutionApprovalStatus.Pending Then
                                 LookupList.Item(sApprovalName) = String.Empty
                             Else
                                 LookupList.Item(sApprovalName) = oApproval.StatusUpdated
@@ -353,7 +353,7 @@ Partial Module WordUtil
             ' marker, ignoring case.
             Return oDoc.Range.Find.Execute(FindText:="<Templates>", MatchCase:=False, MatchWholeWord:=False, Forward:=True, Replace:=False)
         Else
-            Return (oTemplate.TemplateTypeID = 135) 'Not Yet exposed in SharedControls..Enums.TemplateType.EnhancedTemplate)
+            Return (oTemplate.TemplateTypeID = M2Common.TemplateType.EnhancedTemplate)
         End If
     End Function
 

@@ -229,9 +229,9 @@ Partial Module WordUtil
 
                     ' Only statuses 30, 40 and 50 get a suffix. Any other status, and a present
                     ' attendee, shows no suffix.
-                    If Not oAttendee.IsAttendanceStatusIDNull AndAlso oAttendee.AttendanceStatusRow.AttendanceStatusID = 30 Then sText &= " (Absent)"
-                    If Not oAttendee.IsAttendanceStatusIDNull AndAlso oAttendee.AttendanceStatusRow.AttendanceStatusID = 40 Then sText &= " (Excused)"
-                    If Not oAttendee.IsAttendanceStatusIDNull AndAlso oAttendee.AttendanceStatusRow.AttendanceStatusID = 50 Then sText &= " (Remote)"
+                    If Not oAttendee.IsAttendanceStatusIDNull AndAlso oAttendee.AttendanceStatusRow.AttendanceStatusID = M2Common.AttendanceStatus.Absent Then sText &= " (Absent)"
+                    If Not oAttendee.IsAttendanceStatusIDNull AndAlso oAttendee.AttendanceStatusRow.AttendanceStatusID = M2Common.AttendanceStatus.Excused Then sText &= " (Excused)"
+                    If Not oAttendee.IsAttendanceStatusIDNull AndAlso oAttendee.AttendanceStatusRow.AttendanceStatusID = M2Common.AttendanceStatus.Remote Then sText &= " (Remote)"
 
                     oRange.InsertAfter(sText & vbCrLf)
                 Next
@@ -252,12 +252,12 @@ Partial Module WordUtil
                     oTable.Cell(iRow, 1).Range.InsertAfter(oAttendee.FullName)
 
                     ' When the status is null, every checkbox in the row stays unchecked.
-                    Word_GenerateCheckBox(oTable.Cell(iRow, 2).Range, (Not oAttendee.IsAttendanceStatusIDNull AndAlso oAttendee.AttendanceStatusID = 10), 13)
-                    Word_GenerateCheckBox(oTable.Cell(iRow, 3).Range, (Not oAttendee.IsAttendanceStatusIDNull AndAlso oAttendee.AttendanceStatusID = 30), 13)
+                    Word_GenerateCheckBox(oTable.Cell(iRow, 2).Range, (Not oAttendee.IsAttendanceStatusIDNull AndAlso oAttendee.AttendanceStatusID = M2Common.AttendanceStatus.Present), 13)
+                    Word_GenerateCheckBox(oTable.Cell(iRow, 3).Range, (Not oAttendee.IsAttendanceStatusIDNull AndAlso oAttendee.AttendanceStatusID = M2Common.AttendanceStatus.Absent), 13)
 
                     ' This text replaces the Absent checkbox just drawn, so it must run after that
                     ' checkbox is generated.
-                    If Not oAttendee.IsAttendanceStatusIDNull AndAlso oAttendee.AttendanceStatusID = 40 Then
+                    If Not oAttendee.IsAttendanceStatusIDNull AndAlso oAttendee.AttendanceStatusID = M2Common.AttendanceStatus.Excused Then
                         oTable.Cell(iRow, 3).Range.Text = "Excused"
                         oTable.Cell(iRow, 3).Range.Font.Name = "Verdana"
                         oTable.Cell(iRow, 3).Range.Font.Size = 8
@@ -265,14 +265,14 @@ Partial Module WordUtil
 
                     ' This text likewise replaces the Present checkbox, so an attendee with status
                     ' 50 shows "Remote" instead of a box.
-                    If Not oAttendee.IsAttendanceStatusIDNull AndAlso oAttendee.AttendanceStatusID = 50 Then
+                    If Not oAttendee.IsAttendanceStatusIDNull AndAlso oAttendee.AttendanceStatusID = M2Common.AttendanceStatus.Remote Then
                         oTable.Cell(iRow, 2).Range.Text = "Remote"
                         oTable.Cell(iRow, 2).Range.Font.Name = "Verdana"
                         oTable.Cell(iRow, 2).Range.Font.Size = 8
                     End If
 
                     ' Late is checked only for status 20.
-                    Word_GenerateCheckBox(oTable.Cell(iRow, 4).Range, (Not oAttendee.IsAttendanceStatusIDNull AndAlso oAttendee.AttendanceStatusID = 20), 13)
+                    Word_GenerateCheckBox(oTable.Cell(iRow, 4).Range, (Not oAttendee.IsAttendanceStatusIDNull AndAlso oAttendee.AttendanceStatusID = M2Common.AttendanceStatus.Late), 13)
 
                     ' The Arrived column is shaded but left empty in this layout, even when an
                     ' arrival time is recorded.
@@ -426,7 +426,7 @@ Partial Module WordUtil
         For Each oRow As ResolutionApprovalRow In oApprovals
             ' If formatted for signatures only we omit approvals that are NOT signing
             ' ----------
-            If Not bSignsOnly OrElse (oRow.WorkItemTypeID = 40 OrElse oRow.WorkItemTypeID = 50) Then
+            If Not bSignsOnly OrElse (oRow.WorkItemTypeID = M2Common.WorkItemType.Sign OrElse oRow.WorkItemTypeID = M2Common.WorkItemType.AttachSign) Then
                 ' Each line is tab-separated: name, status, then date and time. With ExtraInfo,
                 ' the name is split into department and user, which adds one column.
                 If Not bExtraInfo Then

@@ -34,7 +34,7 @@ Partial Module WordUtil
       ' Only approvals of this resolution with status 120 are drawn.
       Dim crit As String = "ResolutionID = " & oResolution.ResolutionID & " and " &
         "WorkItemTypeID=" & CType(TaskType.ResolutionApproval, Byte) & " and " &
-        "ResolutionApprovalStatusID = " & 120
+        "ResolutionApprovalStatusID = " & CInt(M2Common.ResolutionApprovalStatus.Completed)
 
       ' Latest stage first, and within a stage the most recent status change first, so pictures
       ' appear in that order.
