@@ -45,7 +45,7 @@ Public Class NayVoteTests
         mDS.Merge(Main.Data.ResolutionGet(mResolutionID, False))
         ' Loads the meeting's minutes so the minutes ID can be found by meeting ID on the next
         ' line.
-        mDS.Merge(Main.Data.MinutesGet_Wizard(0, mMeetingID, Nothing, CType(0, MinuteTraqService.MeetingFilter)))
+        mDS.Merge(Main.Data.MinutesGet_Wizard(0, mMeetingID, Nothing, MinuteTraqService.MeetingFilter.All))
         ' Throws if the merged data has no minutes row for this meeting.
         mMinutesID = mDS.Minutes.FindTableRow(Of MinutesRow)("MeetingID=" & mMeetingID, "", DataViewRowState.CurrentRows).MinutesID
     End Sub

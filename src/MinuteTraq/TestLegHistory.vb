@@ -40,7 +40,7 @@ Public Class TestLegHistory
 
         mDS.Merge(Main.Data.ResolutionGet(mResolutionID, False))
         ' Loads the meeting's agenda so the agenda ID can be found by meeting ID on the next line.
-        mDS.Merge(Main.Data.AgendaGet_Wizard(0, mMeetingID, Nothing, CType(0, MinuteTraqService.MeetingFilter)))
+        mDS.Merge(Main.Data.AgendaGet_Wizard(0, mMeetingID, Nothing, MinuteTraqService.MeetingFilter.All))
         ' Throws if the merged data has no agenda row for this meeting.
         mAgendaID = mDS.Agenda.FindTableRow(Of AgendaRow)("MeetingID=" & mMeetingID, "", DataViewRowState.CurrentRows).AgendaID
     End Sub
