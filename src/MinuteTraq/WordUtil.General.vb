@@ -476,16 +476,16 @@ Partial Module WordUtil
         'to false and then we do not need to duplicate the File.SetAttributes call.
         'If the destination is an empty string or null, then we will just do the conversion in a temporary
         'file and then move it back to the original location.
-        Dim fOriginal As Boolean = True
+        Dim fSuccess As Boolean = True
 
         If TalraLix.M2Generator.DoesAgencySupportDocx AndAlso Not M2Common.Util.IsNullOrEmptyOrWhitespace(source) AndAlso File.Exists(source) Then
             Try
                 ' This is True when no destination was given. In that case the conversion goes to
                 ' a temp file, which then replaces the source.
-                Dim fDestinationDefined = String.IsNullOrEmpty(destination)
+                Dim fNoDestination = String.IsNullOrEmpty(destination)
                 ' GetTempFileName creates a zero-byte file, so the existence check below passes.
                 ' An explicit destination must already exist, or no conversion runs.
-                Dim newLocation = If(fDestinationDefined, IO.Path.GetTempFileName(), destination)
+                Dim newLocation = If(fNoDestination, IO.Path.GetTempFileName(), destination)
 
                 If IO.File.Exists(newLocation) Then
                     ' The format value picks the converter. Any other value skips conversion and
@@ -495,30 +495,30 @@ Partial Module WordUtil
                     ElseIf wordFormat = Microsoft.Office.Interop.Word.WdSaveFormat.wdFormatDocumentDefault Then
                         CydeVio.DocxConverter.DocxConverter.ConvertToDoc(source, newLocation)
                     Else
-                        fOriginal = False
+                        fSuccess = False
                     End If
 
                     ' The converted file takes the source's name and place only when no
                     ' destination was given.
-                    If fOriginal AndAlso fDestinationDefined Then
+                    If fSuccess AndAlso fNoDestination Then
                         IO.File.Delete(source)
                         IO.File.Move(newLocation, source)
                     End If
                 Else
-                    fOriginal = False
+                    fSuccess = False
                 End If
             Catch ex As Exception
-                fOriginal = False
+                fSuccess = False
                 ' Errors are logged and reported as False rather than rethrown.
                 ex.ExLog(M2Common.MTErrorLevel.Error, True)
             End Try
         Else
             ' Without docx support, or with a missing or blank source, nothing is touched and the
             ' result is False.
-            fOriginal = False
+            fSuccess = False
         End If
 
-        Return fOriginal
+        Return fSuccess
     End Function
 #End Region
 

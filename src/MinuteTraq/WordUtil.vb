@@ -342,7 +342,7 @@ Partial Module WordUtil
         Dim bLineList As Boolean = Format.IndexOf("List") >= 0
 
         ' 11/10/2014: This will stop the tag replacement from using/removing/replacing in line style. Currently just used for IQM2 to use its static content which spans multiple quill style bullets per line.
-        Dim bNoStyle As Object = Format.IndexOf("NoStyle") < 0
+        Dim bUseStyle As Object = Format.IndexOf("NoStyle") < 0
 
         ' Flags are matched case-sensitively anywhere in Format, including inside Translate(...)
         ' text. The flags are removed before Format is used as a date or RefText pattern.
@@ -381,9 +381,9 @@ Partial Module WordUtil
             ' like any blank value.
             If Not oMergeFileData.IsEmpty Then
                 If oMergeFileData.IsPath Then
-                    Word_CleanAndInsertDocument(oFindRange, oMergeFileData.FilePath, oMergeFileData.FileFormat, CBool(bNoStyle), oMergeFileData.Style)
+                    Word_CleanAndInsertDocument(oFindRange, oMergeFileData.FilePath, oMergeFileData.FileFormat, CBool(bUseStyle), oMergeFileData.Style)
                 Else
-                    Word_CleanAndInsertDocument(oFindRange, oMergeFileData.FileData, oMergeFileData.FileFormat, CBool(bNoStyle), oMergeFileData.Style)
+                    Word_CleanAndInsertDocument(oFindRange, oMergeFileData.FileData, oMergeFileData.FileFormat, CBool(bUseStyle), oMergeFileData.Style)
                 End If
 
                 ' Don't process it any further
@@ -394,8 +394,8 @@ Partial Module WordUtil
             If Format.StartsWith("RefText") Then
                 ' Format must be RefText followed only by an integer. RefText3 reads field 3; any
                 ' other suffix makes Convert.ToInt32 throw.
-                Dim intOne As Object = Convert.ToInt32(Format.Replace("RefText", ""))
-                sFormatValue = oCustomFieldsHelper.GetFieldValue(Of String)(CType(intOne, Int32), "")
+                Dim oFieldIndex As Object = Convert.ToInt32(Format.Replace("RefText", ""))
+                sFormatValue = oCustomFieldsHelper.GetFieldValue(Of String)(CType(oFieldIndex, Int32), "")
             Else
                 sFormatValue = oCustomFieldsHelper.DefaultValue
             End If
