@@ -203,7 +203,7 @@ Partial Module WordUtil
                 Dim sApprovalName As String = Main.Data.Cache.Util.GetResolutionApprovalName(oApproval, "Not Available", False)
 
                 'Have we already loaded this Approval Name? If not, add the data. If we have, then check if this is the first outcome (based on Status), and if it is, then add it. Otherwise ignore.
-                If Not LookupList.ContainsKey(sApprovalName) OrElse oApproval.ResolutionApprovalStatusID > 10 Then
+                If Not LookupList.ContainsKey(sApprovalName) OrElse oApproval.ResolutionApprovalStatusID > M2Common.ResolutionApprovalStatus.Pending Then
                     ' In date mode the stored values mix Dates and String.Empty, so consumers of
                     ' GetValue must handle both types.
                     If LoadDates Then
@@ -211,7 +211,7 @@ Partial Module WordUtil
                         mfDateType = True
 
                         'Get either the Meeting Date, or the Activity Updated date
-                        If oApproval.WorkItemTypeID = 20 Then
+                        If oApproval.WorkItemTypeID = M2Common.WorkItemType.Meeting Then
                             'This is a Meeting, get the Meeting Date
                             If oApproval.MeetingRow Is Nothing Then
                                 ' An empty string stands in for a missing meeting so that the key
@@ -223,7 +223,7 @@ Partial Module WordUtil
                         Else
                             'This is either a Resolution or a ResolutionVersion
                             'Get the Activity Updated date
-                            If oApproval.IsStatusUpdatedNull OrElse oApproval.ResolutionApprovalStatusID = 10 Then
+                            If oApproval.IsStatusUpdatedNull OrElse oApproval.ResolutionApprovalStatusID = M2Common.ResolutionApprovalStatus.Pending Then
                                 LookupList.Item(sApprovalName) = String.Empty
                             Else
                                 LookupList.Item(sApprovalName) = oApproval.StatusUpdated
@@ -353,7 +353,7 @@ Partial Module WordUtil
             ' marker, ignoring case.
             Return oDoc.Range.Find.Execute(FindText:="<Templates>", MatchCase:=False, MatchWholeWord:=False, Forward:=True, Replace:=False)
         Else
-            Return (oTemplate.TemplateTypeID = 135) 'Not Yet exposed in SharedControls..Enums.TemplateType.EnhancedTemplate)
+            Return (oTemplate.TemplateTypeID = M2Common.TemplateType.EnhancedTemplate)
         End If
     End Function
 
@@ -476,16 +476,16 @@ Partial Module WordUtil
         'to false and then we do not need to duplicate the File.SetAttributes call.
         'If the destination is an empty string or null, then we will just do the conversion in a temporary
         'file and then move it back to the original location.
-        Dim fOriginal As Boolean = True
+        Dim fSuccess As Boolean = True
 
         If TalraLix.M2Generator.DoesAgencySupportDocx AndAlso Not M2Common.Util.IsNullOrEmptyOrWhitespace(source) AndAlso File.Exists(source) Then
             Try
                 ' This is True when no destination was given. In that case the conversion goes to
                 ' a temp file, which then replaces the source.
-                Dim fDestinationDefined = CBool(String.IsNullOrEmpty(destination))
+                Dim fNoDestination = String.IsNullOrEmpty(destination)
                 ' GetTempFileName creates a zero-byte file, so the existence check below passes.
                 ' An explicit destination must already exist, or no conversion runs.
-                Dim newLocation = If(fDestinationDefined, IO.Path.GetTempFileName(), destination)
+                Dim newLocation = If(fNoDestination, IO.Path.GetTempFileName(), destination)
 
                 If IO.File.Exists(newLocation) Then
                     ' The format value picks the converter. Any other value skips conversion and
@@ -495,30 +495,30 @@ Partial Module WordUtil
                     ElseIf wordFormat = Microsoft.Office.Interop.Word.WdSaveFormat.wdFormatDocumentDefault Then
                         CydeVio.DocxConverter.DocxConverter.ConvertToDoc(source, newLocation)
                     Else
-                        fOriginal = False
+                        fSuccess = False
                     End If
 
                     ' The converted file takes the source's name and place only when no
                     ' destination was given.
-                    If fOriginal AndAlso fDestinationDefined Then
+                    If fSuccess AndAlso fNoDestination Then
                         IO.File.Delete(source)
                         IO.File.Move(newLocation, source)
                     End If
                 Else
-                    fOriginal = False
+                    fSuccess = False
                 End If
             Catch ex As Exception
-                fOriginal = False
+                fSuccess = False
                 ' Errors are logged and reported as False rather than rethrown.
                 ex.ExLog(M2Common.MTErrorLevel.Error, True)
             End Try
         Else
             ' Without docx support, or with a missing or blank source, nothing is touched and the
             ' result is False.
-            fOriginal = False
+            fSuccess = False
         End If
 
-        Return fOriginal
+        Return fSuccess
     End Function
 #End Region
 
