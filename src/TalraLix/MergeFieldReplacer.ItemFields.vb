@@ -514,9 +514,7 @@ Partial Friend Class MergeFieldReplacer
 
         ' The True argument is passed to GetResolutionNum; the prefix stripping done in ResNum is
         ' not applied here.
-        Dim cResNum As String = moGenerator.DataCacheUtil.GetResolutionNum(oResolutionRow, True)
-
-        Return cResNum
+        Return moGenerator.DataCacheUtil.GetResolutionNum(oResolutionRow, True)
 
     End Function
     ''' <summary>

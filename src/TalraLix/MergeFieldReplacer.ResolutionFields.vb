@@ -439,9 +439,7 @@ Partial Friend Class MergeFieldReplacer
         'Create the signature
         Dim creator As New SignatureCreator(moGenerator)
         ' The image path is returned, and the caller inserts it.
-        Dim imgPath As String = creator.CreateSignature(user, moGenerator.MeetingRow, pageWidth, lbHancockOnly)
-
-        Return imgPath
+        Return creator.CreateSignature(user, moGenerator.MeetingRow, pageWidth, lbHancockOnly)
 
     End Function
 

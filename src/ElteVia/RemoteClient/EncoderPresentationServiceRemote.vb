@@ -183,8 +183,7 @@ Namespace RemoteClient
     End Function
 
     Public Function GetActive24x7Channels(Optional IncludeRoutingInfo As Boolean = False) As Live24x7ChannelSummary() Implements IEncoderPresentationService.GetActive24x7Channels
-      Dim retVal As Live24x7ChannelSummary() = [Get](Of Live24x7ChannelSummary())("LiveChannels?IncludeRoutingInfo=" & IncludeRoutingInfo.ToString(), Nothing)
-      Return retVal
+      Return [Get](Of Live24x7ChannelSummary())("LiveChannels?IncludeRoutingInfo=" & IncludeRoutingInfo.ToString(), Nothing)
     End Function
 
     Public Sub GetActive24x7ChannelsAsync(IncludeRoutingInfo As Boolean, fnResponse As Action(Of Live24x7ChannelSummary()), fnError As Action(Of Exception))

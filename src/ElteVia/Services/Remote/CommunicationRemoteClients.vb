@@ -120,9 +120,7 @@ Namespace Services.Remote
                 ' from an earlier call is not sent with this GET.
                 mCurrentContentType = String.Empty
                 Dim serviceAction = $"{FolderAction}/{folderId}"
-                Dim response = [Get](Of ESignatureServiceFolder)(serviceAction, AddressOf HandleESignatureServiceRequestError)
-
-                Return response
+                Return [Get](Of ESignatureServiceFolder)(serviceAction, AddressOf HandleESignatureServiceRequestError)
             Catch ex As Exception
                 ExUtil.ExLog(ex, MTErrorLevel.Err, True)
                 ' Any failure, including a folder that is not found, comes back as Nothing.
@@ -266,8 +264,7 @@ Namespace Services.Remote
                 mAddExtraHeaderForWorkflow = inWorkflow
 
                 Dim serviceAction = $"{FolderAction}"
-                Dim response = [Put](Of UpdateStatusModel, ESignatureUpdateStatusResponse)(serviceAction, New UpdateStatusModel() With {.Id = folder.Id, .Status = folder.Status}, AddressOf HandleESignatureServiceRequestError)
-                Return response
+                Return [Put](Of UpdateStatusModel, ESignatureUpdateStatusResponse)(serviceAction, New UpdateStatusModel() With {.Id = folder.Id, .Status = folder.Status}, AddressOf HandleESignatureServiceRequestError)
             Catch ex As Exception
                 ExUtil.ExLog(ex, MTErrorLevel.Err, True)
                 Throw
