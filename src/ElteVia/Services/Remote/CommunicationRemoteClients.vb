@@ -263,8 +263,7 @@ Namespace Services.Remote
                 mAttachmentId = attachmentID
                 mAddExtraHeaderForWorkflow = inWorkflow
 
-                Dim serviceAction = $"{FolderAction}"
-                Return [Put](Of UpdateStatusModel, ESignatureUpdateStatusResponse)(serviceAction, New UpdateStatusModel() With {.Id = folder.Id, .Status = folder.Status}, AddressOf HandleESignatureServiceRequestError)
+                Return [Put](Of UpdateStatusModel, ESignatureUpdateStatusResponse)(FolderAction, New UpdateStatusModel() With {.Id = folder.Id, .Status = folder.Status}, AddressOf HandleESignatureServiceRequestError)
             Catch ex As Exception
                 ExUtil.ExLog(ex, MTErrorLevel.Err, True)
                 Throw
