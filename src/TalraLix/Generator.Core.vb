@@ -374,9 +374,9 @@ Public Class Generator
             If Not Util.IsNullOrEmpty(mHeaderOverride) Then Return mHeaderOverride
             If miSupplementalReportTemplateId > 0 Then Return FileRetriever.GetTemplatePath(miSupplementalReportTemplateId)
             If GeneratingPrintout Then Return FileRetriever.GetTemplatePath(miLegiFileTemplateID)
-            If GeneratingLetter Then Return FileRetriever.GetTemplateSetItemPath(50, 0) ' letter header
-            If GeneratingAgenda Then Return FileRetriever.GetTemplateSetItemPath(30, 0) ' agenda header
-            Return FileRetriever.GetTemplateSetItemPath(40, 0) ' minutes header
+            If GeneratingLetter Then Return FileRetriever.GetTemplateSetItemPath(TemplateType.HeaderLetter, 0) ' letter header
+            If GeneratingAgenda Then Return FileRetriever.GetTemplateSetItemPath(TemplateType.HeaderAgenda, 0) ' agenda header
+            Return FileRetriever.GetTemplateSetItemPath(TemplateType.HeaderMinutes, 0) ' minutes header
         End Get
     End Property
 
@@ -1148,7 +1148,7 @@ Public Class Generator
 
         Dim sItemTemplate As String = ""
         If CurrentLegalNotice IsNot Nothing Then
-            sItemTemplate = FileRetriever.GetTemplateSetItemPath(75, 0) ' legal notice insert
+            sItemTemplate = FileRetriever.GetTemplateSetItemPath(TemplateType.InsertLegalNotice, 0) ' legal notice insert
         Else
             Dim oRes As DB_1_0.ResolutionRow = CurrentItem.GetResolution()
             ' Items without a resolution use legislative file type 0 when the insert template
@@ -1314,7 +1314,7 @@ Public Class Generator
         If EnhancedTemplateHelper IsNot Nothing Then signoffTemplate = EnhancedTemplateHelper.GetBestSignoffSheetTemplate(MergeFieldReplacer)
 
         If signoffTemplate Is Nothing Then
-            Dim sTemplatePath As String = FileRetriever.GetTemplateSetItemPath(55, 0) ' signoff sheet
+            Dim sTemplatePath As String = FileRetriever.GetTemplateSetItemPath(TemplateType.InsertSignOffSheet, 0) ' signoff sheet
             signoffDoc = AsposeHelper.LoadDocument(sTemplatePath)
         End If
 
