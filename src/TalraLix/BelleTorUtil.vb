@@ -153,7 +153,7 @@ Module BelleTorUtil
     If oColor Is Nothing Then Return String.Empty
     ' Components are fractions scaled by 255 and padded to two digits: R = 1 gives "FF", and 10
     ' gives "0A". A Nothing colour gives an empty string.
-    Return "#" & CInt(oColor.R * CInt(255)).ToString("X").PadLeft(2, "0"c) & CInt(oColor.G * CInt(255)).ToString("X").PadLeft(2, "0"c) & CInt(oColor.B * CInt(255)).ToString("X").PadLeft(2, "0"c)
+    Return "#" & CInt(oColor.R * 255).ToString("X").PadLeft(2, "0"c) & CInt(oColor.G * 255).ToString("X").PadLeft(2, "0"c) & CInt(oColor.B * 255).ToString("X").PadLeft(2, "0"c)
   End Function
 
 End Module

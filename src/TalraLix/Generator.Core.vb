@@ -106,7 +106,7 @@ Public Class Generator
         moGenerateParams = oGenerateParams
 
         Dim r As DB_1_0.ResolutionRow = DataCache.Resolution.FindByResolutionID(iResolutionID)
-        CurrentItem = New AgendaOrMinutesItem(r, DataCache, CLng(iMeetingID), GeneratingFromAgenda)
+        CurrentItem = New AgendaOrMinutesItem(r, DataCache, iMeetingID, GeneratingFromAgenda)
 
         If EnhancedTemplateHelper IsNot Nothing Then
             Dim nodes = InsertBestTemplate().OfType(Of CompositeNode).ToArray()
@@ -1155,7 +1155,7 @@ Public Class Generator
             ' is looked up.
             Dim iLegiFileTypeID As Integer = If(oRes Is Nothing, 0, oRes.LegiFileTypeID)
 
-            sItemTemplate = FileRetriever.GetTemplateSetItemPath(CInt(DBUtil.MinutesItemTypeToInsertTemplateType(CurrentItem.ItemType)),
+            sItemTemplate = FileRetriever.GetTemplateSetItemPath(DBUtil.MinutesItemTypeToInsertTemplateType(CurrentItem.ItemType),
                                                                  iLegiFileTypeID)
         End If
 

@@ -15,7 +15,7 @@ Public Class MeetingDetailModel
     Public Function GetDescription() As String
         ' Gives the formatted date, then department name, then type name, joined by " - ". It
         ' throws if Department or Type is Nothing.
-        Return Util.ToStandardDateFormat(Me.Date) & " - " & CType(Department, Lookup).Name & " - " & Me.Type.Name
+        Return Util.ToStandardDateFormat(Me.Date) & " - " & Department.Name & " - " & Me.Type.Name
     End Function
 
 End Class
@@ -32,7 +32,7 @@ Public Class MeetingDetailModelWithMeetingType
     Public Property Status As M2Common.MeetingStatus
 
     Public Function GetDescription() As String
-        Return Util.ToStandardDateFormat([Date]) & " - " & CType(Department, Lookup).Name & " - " & Type.Name
+        Return Util.ToStandardDateFormat([Date]) & " - " & Department.Name & " - " & Type.Name
     End Function
 End Class
 
