@@ -145,8 +145,7 @@ namespace Infragistics.Win.UltraWinToolbars
         internal virtual ToolStripItem CreateItem(bool inMenu)
         {
             var sp = SharedProps;
-            ToolStripItem item = inMenu ? new ToolStripMenuItem() : (ToolStripItem)new ToolStripButton();
-            return item;
+            return inMenu ? new ToolStripMenuItem() : (ToolStripItem)new ToolStripButton();
         }
         internal virtual void UpdateItem(ToolStripItem item, bool inMenu)
         {
