@@ -24,8 +24,7 @@ Public Class WMPlayerLibrary
       Next
 
 
-      Dim dv As New System.Data.DataView(dt)
-      Return dv
+      Return New System.Data.DataView(dt)
 
    End Function
 
