@@ -39,7 +39,7 @@ namespace FoxitPDFSDKProLib
             // ID. Both fields then stay null, and the add that called Init fails before any sink
             // is created or advised.
             this.m_ConnectionPointContainer.FindConnectionPoint(ref g, out pCP);
-            this.m_ConnectionPoint = (System.Runtime.InteropServices.ComTypes.IConnectionPoint)pCP;
+            this.m_ConnectionPoint = pCP;
             // The list is created only after the lookup has succeeded. A failed lookup therefore
             // leaves it null, and every remove call keeps returning early.
             this.m_aEventSinkHelpers = new System.Collections.ArrayList();

@@ -110,7 +110,7 @@ namespace MinuteTraqServer
                                           }).ToList();
             }
             if (sController == "media" && verb == "GET" && sAction.Equals("FromMeeting", StringComparison.OrdinalIgnoreCase) && route.Count == 3)
-                return (object)MediaRecordingView(db, LatestMedia(db, "MeetingID", int.Parse(route[2], CultureInfo.InvariantCulture))) ?? JValue.CreateNull();
+                return MediaRecordingView(db, LatestMedia(db, "MeetingID", int.Parse(route[2], CultureInfo.InvariantCulture))) ?? JValue.CreateNull();
             if (sController == "media" && verb == "POST" && sAction.Equals("List", StringComparison.OrdinalIgnoreCase))
                 return MediaList(db, Body(context));
             return null;
