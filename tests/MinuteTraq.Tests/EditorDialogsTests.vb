@@ -231,7 +231,7 @@ Public Class EditorDialogsTests
                                                               iOffered = f.cboSectionID.Items.Count
                                                               f.cmdOK.PerformClick()
                                                               fRefused = f.Visible
-                                                              f.cboSectionID.SelectedValue = CLng(oNew.MinutesItemID)
+                                                              f.cboSectionID.SelectedValue = oNew.MinutesItemID
                                                               f.txtPlaceholderText.Text = "[Title] ([ItemNum]) moved to [Section]"
                                                               f.cmdOK.PerformClick()
                                                           End Sub)

@@ -310,7 +310,7 @@ Public Class EditorFormsTests
         Dim iAgenda = dsSaved.Agenda(0).AgendaID
         Dim iItem = dsSaved.AgendaItem(0).AgendaItemID
 
-        Main.App.OpenAgenda(CInt(iAgenda), 0)
+        Main.App.OpenAgenda(iAgenda, 0)
         Dim frm As frmAgenda = Main.App.Agenda
         ClientSession.DoEvents()
         frm.treeMain.GetNodeByKey(CStr(iItem)).Selected = True
@@ -374,7 +374,7 @@ Public Class EditorFormsTests
         ds.Agenda.AddAgendaRow(oAgenda)
         Dim iAgenda = Main.Data.AgendaUpdate(ds, False).Agenda(0).AgendaID
 
-        Main.App.OpenAgenda(CInt(iAgenda), 0)
+        Main.App.OpenAgenda(iAgenda, 0)
         Dim frm As frmAgenda = Main.App.Agenda
         ClientSession.DoEvents()
         ClickTool(frm.tbForm, "AgendaTreeNewSection")

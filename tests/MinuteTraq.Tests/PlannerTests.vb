@@ -54,7 +54,7 @@ Public Class PlannerTests
 
         Dim fMeeting As Boolean
         ClientSession.OnShown(Of frmWorkItem)(Sub(f)
-                                                  fMeeting = CLng(f.cboMeetingID.SelectedValueLong) = iMeeting
+                                                  fMeeting = f.cboMeetingID.SelectedValueLong = iMeeting
                                                   f.txtDescription.Text = "Council vote"
                                                   f.cmdOK.PerformClick()
                                               End Sub)
@@ -239,7 +239,7 @@ Public Class PlannerTests
     Public Sub RightClickOnAnAgendaItemSelectsItAndTheTaskPaneShowsIt()
         Dim dsSaved = ClientSession.AddAgendaOfSections(ClientSession.AddMeeting(Today.AddYears(150).AddMinutes(New Random(Guid.NewGuid.GetHashCode).Next(1, 500000))), {"Call to order", "Public comment"})
 
-        Main.App.OpenAgenda(CInt(dsSaved.Agenda(0).AgendaID), 0)
+        Main.App.OpenAgenda(dsSaved.Agenda(0).AgendaID, 0)
         Dim frm As frmAgenda = Main.App.Agenda
         ClientSession.DoEvents()
         Dim oSecond = dsSaved.AgendaItem.Cast(Of M2Common.DB_1_0.AgendaItemRow).Single(Function(i) i.Title = "Public comment")
@@ -276,7 +276,7 @@ Public Class PlannerTests
         dsSpeaker.SpeakerSignup.AddSpeakerSignupRow(oSpeaker)
         Main.Data.SpeakerSignupUpdate(dsSpeaker)
 
-        Main.App.OpenAgenda(CInt(dsSaved.Agenda(0).AgendaID), 0)
+        Main.App.OpenAgenda(dsSaved.Agenda(0).AgendaID, 0)
         Dim frm As frmAgenda = Main.App.Agenda
         ClientSession.DoEvents()
         Assert.AreEqual({oSpeaker.Name}, frm.gridSpeakers.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Select(Function(r) CStr(r.Cells("Name").Value)).ToArray(), "The speakers grid lists the meeting's speaker.")

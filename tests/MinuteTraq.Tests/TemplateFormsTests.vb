@@ -71,7 +71,7 @@ Public Class TemplateFormsTests
         Dim sName = "Template Set " & Guid.NewGuid.ToString("N")
         frm.txtTemplateSetName.Text = sName
         Dim oItem = frm.dsMain.TemplateSetItem.NewTemplateSetItemRow
-        oItem.TemplateSetDocTypeID = CByte(Main.Data.Cache.TemplateSetDocType(0).TemplateSetDocTypeID)
+        oItem.TemplateSetDocTypeID = Main.Data.Cache.TemplateSetDocType(0).TemplateSetDocTypeID
         oItem.TemplateTypeID = CByte(M2Common.TemplateType.HeaderLetter)
         oItem.TemplateID = CInt(iTemplateID)
         frm.dsMain.TemplateSetItem.AddTemplateSetItemRow(oItem)
