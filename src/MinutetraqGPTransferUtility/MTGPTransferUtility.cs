@@ -1090,10 +1090,10 @@ namespace MinutetraqGPTransferUtility
 
         private int OneWaySyncTranscriptToCaptions(List<TranscriptLineRow> iqTranscriptLines, string memaClipUID)
         {
-            // Only lines of type 10 are turned into captions, and they are sent in
+            // Only Text lines are turned into captions, and they are sent in
             // TranscriptLineID order rather than by MediaPosition, so the caption order follows
             // the order the lines were stored.
-            List<TranscriptLineRow> timeCodedTranscriptLines = iqTranscriptLines.Where(x => x.TranscriptLineTypeID == 10).OrderBy(y => y.TranscriptLineID).ToList();
+            List<TranscriptLineRow> timeCodedTranscriptLines = iqTranscriptLines.Where(x => x.TranscriptLineTypeID == (byte)TranscriptLineType.Text).OrderBy(y => y.TranscriptLineID).ToList();
 
             List<GPCaptionService.Caption> captions = new List<GPCaptionService.Caption>();
             // Each caption is built with the time and text of one line, in order.
