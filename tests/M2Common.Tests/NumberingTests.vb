@@ -108,7 +108,7 @@ Public Class NumberingTests
         oMeeting.MeetingID = iMeetingID
         oMeeting.DepartmentID = 3
         oMeeting.MeetingDate = dDate
-        oMeeting.MeetingStatusID = 10
+        oMeeting.MeetingStatusID = MeetingStatus.Scheduled
         oData.Meeting.AddMeetingRow(oMeeting)
         Return oMeeting
     End Function
