@@ -220,16 +220,14 @@ namespace ceTe.BelleTor.AxViewer.Control {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("SetLogFile", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool SetLogFileRetVal = this.ocx.SetLogFile(filePath);
-            return SetLogFileRetVal;
+            return this.ocx.SetLogFile(filePath);
         }
 
         public virtual bool ConvertClientCoordToPageCoord(int nClientX, int nClientY, ref int pnPageNum, ref float pPageX, ref float pPageY) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("ConvertClientCoordToPageCoord", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool ConvertClientCoordToPageCoordRetVal = this.ocx.ConvertClientCoordToPageCoord(nClientX, nClientY, ref pnPageNum, ref pPageX, ref pPageY);
-            return ConvertClientCoordToPageCoordRetVal;
+            return this.ocx.ConvertClientCoordToPageCoord(nClientX, nClientY, ref pnPageNum, ref pPageX, ref pPageY);
         }
 
         public virtual void SetFacingCoverLeft(bool bLeft) {
@@ -271,24 +269,21 @@ namespace ceTe.BelleTor.AxViewer.Control {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("EnableToolTip", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool EnableToolTipRetVal = this.ocx.EnableToolTip(bEnable);
-            return EnableToolTipRetVal;
+            return this.ocx.EnableToolTip(bEnable);
         }
 
         public virtual bool OpenFtpFile(string ftpName, string userName, string userPassword, int port, string filePath, string filePassword, bool passive) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("OpenFtpFile", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool OpenFtpFileRetVal = this.ocx.OpenFtpFile(ftpName, userName, userPassword, port, filePath, filePassword, passive);
-            return OpenFtpFileRetVal;
+            return this.ocx.OpenFtpFile(ftpName, userName, userPassword, port, filePath, filePassword, passive);
         }
 
         public virtual bool SetPDFMeasureUnit(short nType) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("SetPDFMeasureUnit", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool SetPDFMeasureUnitRetVal = this.ocx.SetPDFMeasureUnit(nType);
-            return SetPDFMeasureUnitRetVal;
+            return this.ocx.SetPDFMeasureUnit(nType);
         }
 
         public virtual void GetScrollLocation(ref int hPos, ref int vPos) {
@@ -309,24 +304,21 @@ namespace ceTe.BelleTor.AxViewer.Control {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("ShowNavigationPanels", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool ShowNavigationPanelsRetVal = this.ocx.ShowNavigationPanels(bShow);
-            return ShowNavigationPanelsRetVal;
+            return this.ocx.ShowNavigationPanels(bShow);
         }
 
         public virtual int GetCurrentWnd() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("GetCurrentWnd", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int GetCurrentWndRetVal = this.ocx.GetCurrentWnd();
-            return GetCurrentWndRetVal;
+            return this.ocx.GetCurrentWnd();
         }
 
         public virtual int GetCtrlInstance() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("GetCtrlInstance", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int GetCtrlInstanceRetVal = this.ocx.GetCtrlInstance();
-            return GetCtrlInstanceRetVal;
+            return this.ocx.GetCtrlInstance();
         }
 
         public virtual void GetLayoutShowMode(ref short pnShowMode, ref short pnFacingCount) {
@@ -340,8 +332,7 @@ namespace ceTe.BelleTor.AxViewer.Control {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("GetPanelStatus", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool GetPanelStatusRetVal = this.ocx.GetPanelStatus();
-            return GetPanelStatusRetVal;
+            return this.ocx.GetPanelStatus();
         }
 
         public virtual void AboutBox() {
@@ -355,24 +346,21 @@ namespace ceTe.BelleTor.AxViewer.Control {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("FindFileNext", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            FindResult FindFileNextRetVal = this.ocx.FindFileNext();
-            return FindFileNextRetVal;
+            return this.ocx.FindFileNext();
         }
 
         public virtual bool GoForwardStack() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("GoForwardStack", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool GoForwardStackRetVal = this.ocx.GoForwardStack();
-            return GoForwardStackRetVal;
+            return this.ocx.GoForwardStack();
         }
 
         public virtual bool GoBackwardStack() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("GoBackwardStack", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool GoBackwardStackRetVal = this.ocx.GoBackwardStack();
-            return GoBackwardStackRetVal;
+            return this.ocx.GoBackwardStack();
         }
 
         public virtual void SetLayoutShowMode(BrowseMode nShowMode, short nFacingCount) {
@@ -386,16 +374,14 @@ namespace ceTe.BelleTor.AxViewer.Control {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("ExistForwardStack", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool ExistForwardStackRetVal = this.ocx.ExistForwardStack();
-            return ExistForwardStackRetVal;
+            return this.ocx.ExistForwardStack();
         }
 
         public virtual bool ExistBackwardStack() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("ExistBackwardStack", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool ExistBackwardStackRetVal = this.ocx.ExistBackwardStack();
-            return ExistBackwardStackRetVal;
+            return this.ocx.ExistBackwardStack();
         }
 
         public virtual void PrintWithDialog() {
@@ -416,32 +402,28 @@ namespace ceTe.BelleTor.AxViewer.Control {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CountTools", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            short CountToolsRetVal = this.ocx.CountTools();
-            return CountToolsRetVal;
+            return this.ocx.CountTools();
         }
 
         public virtual string GetToolByIndex(short nIndex) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("GetToolByIndex", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            string GetToolByIndexRetVal = this.ocx.GetToolByIndex(nIndex);
-            return GetToolByIndexRetVal;
+            return this.ocx.GetToolByIndex(nIndex);
         }
 
         public virtual PDFPrinter OpenFileForPrinter(string file_path) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("OpenFileForPrinter", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            PDFPrinter OpenFileForPrinterRetVal = this.ocx.OpenFileForPrinter(file_path);
-            return OpenFileForPrinterRetVal;
+            return this.ocx.OpenFileForPrinter(file_path);
         }
 
         public virtual bool ConvertPageCoordToClientCoord(int nPageNum, float pageX, float pageY, ref int pnClientX, ref int pnClientY) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("ConvertPageCoordToClientCoord", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool ConvertPageCoordToClientCoordRetVal = this.ocx.ConvertPageCoordToClientCoord(nPageNum, pageX, pageY, ref pnClientX, ref pnClientY);
-            return ConvertPageCoordToClientCoordRetVal;
+            return this.ocx.ConvertPageCoordToClientCoord(nPageNum, pageX, pageY, ref pnClientX, ref pnClientY);
         }
 
         public virtual void SaveAs(string fileName) {
@@ -462,8 +444,7 @@ namespace ceTe.BelleTor.AxViewer.Control {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("FindFirst", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool FindFirstRetVal = this.ocx.FindFirst(search_string, bMatchCase, bMatchWholeWord);
-            return FindFirstRetVal;
+            return this.ocx.FindFirst(search_string, bMatchCase, bMatchWholeWord);
         }
 
         public virtual void ShowTitleBar(bool bShow) {
@@ -477,32 +458,28 @@ namespace ceTe.BelleTor.AxViewer.Control {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("OpenCustomFile", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool OpenCustomFileRetVal = this.ocx.OpenCustomFile(password);
-            return OpenCustomFileRetVal;
+            return this.ocx.OpenCustomFile(password);
         }
 
         public virtual string GetPageText(int nPage) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("GetPageText", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            string GetPageTextRetVal = this.ocx.GetPageText(nPage);
-            return GetPageTextRetVal;
+            return this.ocx.GetPageText(nPage);
         }
 
         public virtual bool OpenBuffer(object buffer, int size, string password) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("OpenBuffer", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool OpenBufferRetVal = this.ocx.OpenBuffer(buffer, size, password);
-            return OpenBufferRetVal;
+            return this.ocx.OpenBuffer(buffer, size, password);
         }
 
         public virtual string GetSelectedText() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("GetSelectedText", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            string GetSelectedTextRetVal = this.ocx.GetSelectedText();
-            return GetSelectedTextRetVal;
+            return this.ocx.GetSelectedText();
         }
 
         public virtual void ShowDocumentInfoDialog() {
@@ -523,8 +500,7 @@ namespace ceTe.BelleTor.AxViewer.Control {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("SaveToStream", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            object SaveToStreamRetVal = this.ocx.SaveToStream();
-            return SaveToStreamRetVal;
+            return this.ocx.SaveToStream();
         }
 
         public virtual void SetViewRect(float left, float top, float width, float height) {
@@ -545,40 +521,35 @@ namespace ceTe.BelleTor.AxViewer.Control {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("GetDocPermissions", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int GetDocPermissionsRetVal = this.ocx.GetDocPermissions();
-            return GetDocPermissionsRetVal;
+            return this.ocx.GetDocPermissions();
         }
 
         public virtual int GetVisibleLeftTopPage() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("GetVisibleLeftTopPage", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int GetVisibleLeftTopPageRetVal = this.ocx.GetVisibleLeftTopPage();
-            return GetVisibleLeftTopPageRetVal;
+            return this.ocx.GetVisibleLeftTopPage();
         }
 
         public virtual bool OpenStream(object stream, string password) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("OpenStream", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool OpenStreamRetVal = this.ocx.OpenStream(stream, password);
-            return OpenStreamRetVal;
+            return this.ocx.OpenStream(stream, password);
         }
 
         public virtual float GetPageHeight(short nPageIndex) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("GetPageHeight", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            float GetPageHeightRetVal = this.ocx.GetPageHeight(nPageIndex);
-            return GetPageHeightRetVal;
+            return this.ocx.GetPageHeight(nPageIndex);
         }
 
         public virtual float GetPageWidth(short nPageIndex) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("GetPageWidth", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            float GetPageWidthRetVal = this.ocx.GetPageWidth(nPageIndex);
-            return GetPageWidthRetVal;
+            return this.ocx.GetPageWidth(nPageIndex);
         }
 
         public virtual void GoToNextPage() {
@@ -599,8 +570,7 @@ namespace ceTe.BelleTor.AxViewer.Control {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("OpenFile", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool OpenFileRetVal = this.ocx.OpenFile(file_path, password);
-            return OpenFileRetVal;
+            return this.ocx.OpenFile(file_path, password);
         }
 
         public virtual void ShowToolbarButton(short nIndex, bool bShow) {
@@ -657,40 +627,35 @@ namespace ceTe.BelleTor.AxViewer.Control {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("OpenMemFile", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool OpenMemFileRetVal = this.ocx.OpenMemFile(pBuffer, size, password);
-            return OpenMemFileRetVal;
+            return this.ocx.OpenMemFile(pBuffer, size, password);
         }
 
         public virtual bool FindNext(bool bSearchDown) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("FindNext", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool FindNextRetVal = this.ocx.FindNext(bSearchDown);
-            return FindNextRetVal;
+            return this.ocx.FindNext(bSearchDown);
         }
 
         public virtual PDFOutline GetOutlineFirstChild(PDFOutline outline) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("GetOutlineFirstChild", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            PDFOutline GetOutlineFirstChildRetVal = this.ocx.GetOutlineFirstChild(outline);
-            return GetOutlineFirstChildRetVal;
+            return this.ocx.GetOutlineFirstChild(outline);
         }
 
         public virtual PDFOutline GetOutlineNextSibling(PDFOutline outline) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("GetOutlineNextSibling", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            PDFOutline GetOutlineNextSiblingRetVal = this.ocx.GetOutlineNextSibling(outline);
-            return GetOutlineNextSiblingRetVal;
+            return this.ocx.GetOutlineNextSibling(outline);
         }
 
         public virtual FindResult FindFileFirst(string file_path, string search_string, bool bMatchCase, bool bMatchWholeWord) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("FindFileFirst", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            FindResult FindFileFirstRetVal = this.ocx.FindFileFirst(file_path, search_string, bMatchCase, bMatchWholeWord);
-            return FindFileFirstRetVal;
+            return this.ocx.FindFileFirst(file_path, search_string, bMatchCase, bMatchWholeWord);
         }
 
         public event _IPDFViewerEvents_BeforeDrawEventHandler BeforeDraw;
