@@ -497,7 +497,7 @@ Public Class AgendaWizardTests
     ''' <summary>The text of the agenda's document that the server keeps, as a second user reads it (no local files).</summary>
     Private Shared Function StoredAgendaText(iAgenda As Integer) As String
         ClientSession.RemoveLocalFiles()
-        Main.Data.AgendaGet(iAgenda, 0, #1/2/0001#, #12/29/9999#, #12/29/9999#, #12/29/9999#)
+        Main.Data.AgendaGet(iAgenda, 0, #1/2/0001#, M2Common.M2Constants.CDateNoFileData, M2Common.M2Constants.CDateNoFileData, M2Common.M2Constants.CDateNoFileData)
         Dim sText As String = ""
         Using oPdf = PdfSharp.Pdf.IO.PdfReader.Open(Main.Data.GetCachedFilePath(M2Common.DataFileType.Agenda, iAgenda, Nothing), PdfSharp.Pdf.IO.PdfDocumentOpenMode.ReadOnly)
             For Each oPage As PdfSharp.Pdf.PdfPage In oPdf.Pages

@@ -274,7 +274,7 @@ Public Class DialogFormsTests
         oNumbered.ResolutionNum = Today.Year * 1000000000000000L + 5L
         dsNumbered.Resolution.AddResolutionRow(oNumbered)
         Main.Data.ResolutionUpdate(dsNumbered)
-        ds.Merge(Main.Data.AgendaGet(NewAgenda(Nothing, 0), 0, #12/29/9999#, #12/29/9999#, #12/29/9999#, #12/29/9999#).Tables("ResolutionNumbers"))
+        ds.Merge(Main.Data.AgendaGet(NewAgenda(Nothing, 0), 0, M2Common.M2Constants.CDateNoFileData, M2Common.M2Constants.CDateNoFileData, M2Common.M2Constants.CDateNoFileData, M2Common.M2Constants.CDateNoFileData).Tables("ResolutionNumbers"))
 
         Dim oHelper As New FormalNumberingHelper(ds, oAgenda, Nothing, Today.Year)
         Dim oOffered As New List(Of String)
@@ -311,7 +311,7 @@ Public Class DialogFormsTests
         oItem.ResolutionID = oFile.ResolutionID
         oItem.ItemNum = 1
         ds.AgendaItem.AddAgendaItemRow(oItem)
-        ds.Merge(Main.Data.AgendaGet(NewAgenda(Nothing, 0), 0, #12/29/9999#, #12/29/9999#, #12/29/9999#, #12/29/9999#).Tables("ResolutionNumbers"))
+        ds.Merge(Main.Data.AgendaGet(NewAgenda(Nothing, 0), 0, M2Common.M2Constants.CDateNoFileData, M2Common.M2Constants.CDateNoFileData, M2Common.M2Constants.CDateNoFileData, M2Common.M2Constants.CDateNoFileData).Tables("ResolutionNumbers"))
         Return oFile
     End Function
 
