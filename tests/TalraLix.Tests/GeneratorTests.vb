@@ -37,7 +37,7 @@ Public Class GeneratorTests
 
   <Test>
   Public Sub GeneratesAnAgendaFromTheMeetingData()
-    WriteTemplate(mRetriever.ItemTemplatePath(30), "{DocType} of the {MeetName}", "{MeetType}, {MeetDate:MMMM d, yyyy}")
+    WriteTemplate(mRetriever.ItemTemplatePath(TemplateType.HeaderAgenda), "{DocType} of the {MeetName}", "{MeetType}, {MeetDate:MMMM d, yyyy}")
     WriteItemTemplates()
     Dim ds = FillMeeting()
     Dim dest = Path.Combine(mFolder, "agenda.docx")
@@ -53,7 +53,7 @@ Public Class GeneratorTests
 
   <Test>
   Public Sub GeneratesMinutesAndWritesBackThePageOfEachItem()
-    WriteTemplate(mRetriever.ItemTemplatePath(40), "{DocType} of the {MeetName}", "{MeetDate:dddd, MMMM d, yyyy}")
+    WriteTemplate(mRetriever.ItemTemplatePath(TemplateType.HeaderMinutes), "{DocType} of the {MeetName}", "{MeetDate:dddd, MMMM d, yyyy}")
     WriteItemTemplates()
     Dim ds = FillMeeting()
     Dim dest = Path.Combine(mFolder, "minutes.pdf")
@@ -70,7 +70,7 @@ Public Class GeneratorTests
 
   <Test>
   Public Sub GeneratesALetterForItsAddresseeAndFiles()
-    WriteTemplate(mRetriever.ItemTemplatePath(50), "Dear {LetterAddressee},", "{LetterSummary}")
+    WriteTemplate(mRetriever.ItemTemplatePath(TemplateType.HeaderLetter), "Dear {LetterAddressee},", "{LetterSummary}")
     WriteTemplate(mRetriever.ItemTemplatePath(TemplateType.InsertLegislativeFile, 1), "File {ResNumFull}: {ResTitle}")
     Dim ds = FillMeeting()
     AddRow(ds.LegiFileType, "LegiFileTypeID", 1, "LegiFileTypeName", "Ordinance", "NumPrefix", "ORD")
@@ -91,7 +91,7 @@ Public Class GeneratorTests
   <Test>
   Public Sub BuildsAPacketFromTheAgendaAndTheAcceptedMinutes()
     mMaster.Settings.Values("MinutesAcceptanceInclude") = CByte(MinutesAcceptanceInclude.Full)
-    WriteTemplate(mRetriever.ItemTemplatePath(30), "Agenda of {MeetDate:MMMM d, yyyy}")
+    WriteTemplate(mRetriever.ItemTemplatePath(TemplateType.HeaderAgenda), "Agenda of {MeetDate:MMMM d, yyyy}")
     WriteItemTemplates()
     Dim ds = FillMeeting()
     AddRow(ds.Meeting, "MeetingID", 2, "MeetingDate", New Date(2026, 2, 4, 18, 30, 0), "MeetingTypeID", 1, "DepartmentID", 1)
@@ -159,7 +159,7 @@ Public Class GeneratorTests
   <Test>
   Public Sub TheMinutesRollCallListsAnAttendeeWhoseStatusIsNotSet()
     mMaster.Settings.Values("MinutesRollCallFormat") = CInt(RollCallFormat.Formal)
-    WriteTemplate(mRetriever.ItemTemplatePath(40), "{DocType} of the {MeetName}")
+    WriteTemplate(mRetriever.ItemTemplatePath(TemplateType.HeaderMinutes), "{DocType} of the {MeetName}")
     WriteItemTemplates()
     WriteTemplate(mRetriever.ItemTemplatePath(TemplateType.InsertRollCall), "{RollCall}")
     Dim ds = FillMeeting()
@@ -183,7 +183,7 @@ Public Class GeneratorTests
     For Each part In {"Present: ", "<RollCall", "List>", "{Attendee(*):Full}", "</RollCall", "List>", "."}
       builder.Write(part)
     Next
-    header.Save(mRetriever.ItemTemplatePath(40), Aspose.Words.SaveFormat.Docx)
+    header.Save(mRetriever.ItemTemplatePath(TemplateType.HeaderMinutes), Aspose.Words.SaveFormat.Docx)
     WriteItemTemplates()
     Dim ds = FillMeeting()
     AddRow(ds.Attendance, "AttendanceID", 1, "MeetingID", 1, "FullName", "Ana Rivera", "Sort", 1, "Voter", True)
@@ -204,7 +204,7 @@ Public Class GeneratorTests
     builder.Writeln("{Attendee(*):Full}")
     builder.Write("</RollCallList>")
     builder.Writeln(" A quorum was present.")
-    header.Save(mRetriever.ItemTemplatePath(40), Aspose.Words.SaveFormat.Docx)
+    header.Save(mRetriever.ItemTemplatePath(TemplateType.HeaderMinutes), Aspose.Words.SaveFormat.Docx)
     WriteItemTemplates()
     Dim ds = FillMeeting()
     AddRow(ds.Attendance, "AttendanceID", 1, "MeetingID", 1, "FullName", "Ana Rivera", "Sort", 1, "Voter", True)
@@ -220,7 +220,7 @@ Public Class GeneratorTests
 
   <Test>
   Public Sub AnAttendeeIsFoundByATitleWithAnApostrophe()
-    WriteTemplate(mRetriever.ItemTemplatePath(40), "Aide: {Attendee(Mayor's Aide):Full}")
+    WriteTemplate(mRetriever.ItemTemplatePath(TemplateType.HeaderMinutes), "Aide: {Attendee(Mayor's Aide):Full}")
     WriteItemTemplates()
     Dim ds = FillMeeting()
     AddRow(ds.Attendance, "AttendanceID", 1, "MeetingID", 1, "FullName", "Ana Rivera", "Title", "Mayor's Aide", "Sort", 1)

@@ -25,7 +25,7 @@ Public Class RuleTests
 
   ''' <summary>An agenda of one meeting whose items the test gives as (id, parent, number, title, type).</summary>
   Private Function GenerateAgenda(header As String(), ParamArray items()() As Object) As String
-    WriteTemplate(mRetriever.ItemTemplatePath(30), header)
+    WriteTemplate(mRetriever.ItemTemplatePath(TemplateType.HeaderAgenda), header)
     WriteTemplate(mRetriever.ItemTemplatePath(TemplateType.InsertSection), "{OutlineNum} {ItemTitle}")
     WriteTemplate(mRetriever.ItemTemplatePath(TemplateType.InsertStatement), "{OutlineNumFull} {ItemTitle}")
     Dim ds As New DB
