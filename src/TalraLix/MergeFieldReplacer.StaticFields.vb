@@ -594,14 +594,14 @@ Partial Friend Class MergeFieldReplacer
             Return FormatValue(sOutlineNum, oModifiers)
         Else
             'Remove the period
-            Dim ofcurrentnode As Node = oNode
-            Do Until ofcurrentnode Is Nothing
-                Dim ofcurrentruntoause As Run = TryCast(ofcurrentnode, Run)
-                If Not ofcurrentruntoause Is Nothing AndAlso ofcurrentruntoause.Text.Contains(".") Then
-                    ofcurrentruntoause.Text = ofcurrentruntoause.Text.Replace(".", "")
+            Dim oCurrentNode As Node = oNode
+            Do Until oCurrentNode Is Nothing
+                Dim oCurrentRun As Run = TryCast(oCurrentNode, Run)
+                If Not oCurrentRun Is Nothing AndAlso oCurrentRun.Text.Contains(".") Then
+                    oCurrentRun.Text = oCurrentRun.Text.Replace(".", "")
                     Exit Do
                 End If
-                ofcurrentnode = ofcurrentnode.NextSibling
+                oCurrentNode = oCurrentNode.NextSibling
             Loop
             Dim oPara As Node = oNode.ParentNode
             ' Unlike FormatValue, ClearPrevLine here does not also clear this line. Each
