@@ -29,10 +29,10 @@ Implements IReplacingCallback
     ' (RichTextEditControl.ItemRollCallFormatDefault)
     Select Case moGenerator.RollCallFormat
       ' Format 0 writes nothing, and asColumns stays Nothing, so no table is built.
-      Case 0
+      Case M2Common.RollCallFormat.None
         '(Legacy - no grid table - Will be removed in later build versions.)
 
-      Case 5
+      Case M2Common.RollCallFormat.Formal
         'One line per attendee.
         Dim oDocBuilder As New DocumentBuilder(oNode.Document)
         oDocBuilder.MoveTo(oNode)
@@ -43,19 +43,19 @@ Implements IReplacingCallback
           sPerson &= vbTab
           ' Only these three status IDs add a suffix. Other statuses print just the tab-separated
           ' name and title.
-          If Not oAttendee.IsAttendanceStatusIDNull AndAlso oAttendee.AttendanceStatusRow.AttendanceStatusID = 30 Then
+          If Not oAttendee.IsAttendanceStatusIDNull AndAlso oAttendee.AttendanceStatusRow.AttendanceStatusID = M2Common.AttendanceStatus.Absent Then
             sPerson &= " (Absent)"
           End If
-          If Not oAttendee.IsAttendanceStatusIDNull AndAlso oAttendee.AttendanceStatusRow.AttendanceStatusID = 40 Then
+          If Not oAttendee.IsAttendanceStatusIDNull AndAlso oAttendee.AttendanceStatusRow.AttendanceStatusID = M2Common.AttendanceStatus.Excused Then
             sPerson &= " (Excused)"
           End If
-          If Not oAttendee.IsAttendanceStatusIDNull AndAlso oAttendee.AttendanceStatusRow.AttendanceStatusID = 50 Then
+          If Not oAttendee.IsAttendanceStatusIDNull AndAlso oAttendee.AttendanceStatusRow.AttendanceStatusID = M2Common.AttendanceStatus.Remote Then
             sPerson &= " (Remote)"
           End If
           oDocBuilder.Writeln(sPerson)
         Next
 
-      Case 1
+      Case M2Common.RollCallFormat.List
         ' All attendees on one line.
         Dim bNotFirst = False
         Dim sPerson As String
@@ -73,7 +73,7 @@ Implements IReplacingCallback
         ' The closing period is written even when there are no attendees.
         oDocBuilder.Write(".")
 
-      Case 6
+      Case M2Common.RollCallFormat.TableSimple
         Dim sPresentNames As String = ""
         Dim sAbsentNames As String = ""
         ' With no condense modifier, names default to last name only.
@@ -120,7 +120,7 @@ Implements IReplacingCallback
         oDocBuilder.ParagraphFormat.Style = orgStyle
         oDocBuilder.Writeln(vbTab & sAbsentNames)
 
-      Case 3
+      Case M2Common.RollCallFormat.Table
         For Each oAttendee In oAttendees
           If Not oAttendee.IsDepartedNull Then
             asColumns = New String() {"Attendee Name", "Organization", "Title", "Status", "Arrived", "Departed"}
@@ -131,10 +131,10 @@ Implements IReplacingCallback
         Next
         asColumns = New String() {"Attendee Name", "Organization", "Title", "Status", "Arrived"}
 
-      Case 4
+      Case M2Common.RollCallFormat.TableNoOrg
         asColumns = New String() {"Attendee Name", "Title", "Status", "Arrived"}
 
-      Case 2
+      Case M2Common.RollCallFormat.TableCheckbox
         asColumns = New String() {"Attendee Name", "Present", "Absent", "Late", "Arrived"}
     End Select
 skipAssignColumns:
@@ -158,7 +158,7 @@ skipAssignColumns:
         ' The column indexes written below must match the order of asColumns for the same format.
         ' A null value leaves its cell blank.
         Select Case moGenerator.RollCallFormat
-          Case 4
+          Case M2Common.RollCallFormat.TableNoOrg
             oTable.WriteText(oAttendeeRow, 0, oAttendee.FullName, "", 0, False)
             If Not oAttendee.IsTitleNull Then
               oTable.WriteText(oAttendeeRow, 1, oAttendee.Title, "", 0, False)
@@ -170,7 +170,7 @@ skipAssignColumns:
               oTable.WriteText(oAttendeeRow, 3, oAttendee.Arrived.ToString("h:mm tt"), "", 0, False)
             End If
 
-          Case 3
+          Case M2Common.RollCallFormat.Table
             oTable.WriteText(oAttendeeRow, 0, oAttendee.FullName, "", 0, False)
             If Not oAttendee.IsOrganizationNull Then
               oTable.WriteText(oAttendeeRow, 1, oAttendee.Organization, "", 0, False)
@@ -188,7 +188,7 @@ skipAssignColumns:
               oTable.WriteText(oAttendeeRow, 5, oAttendee.Departed.ToString("h:mm tt"), "", 0, False)
             End If
 
-          Case 2
+          Case M2Common.RollCallFormat.TableCheckbox
             oTable.WriteText(oAttendeeRow, 0, oAttendee.FullName, "", 0, False)
             oTable.DrawCheckbox(oAttendeeRow, 1, Not oAttendee.IsAttendanceStatusIDNull AndAlso oAttendee.AttendanceStatusID = M2Common.AttendanceStatus.Present, 13)
             oTable.DrawCheckbox(oAttendeeRow, 2, Not oAttendee.IsAttendanceStatusIDNull AndAlso oAttendee.AttendanceStatusID = M2Common.AttendanceStatus.Absent, 13)
