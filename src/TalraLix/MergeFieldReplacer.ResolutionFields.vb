@@ -348,9 +348,9 @@ Partial Friend Class MergeFieldReplacer
 
             If lbAsTable Then SetStyle(oBuilder, "Review Line")
 
-            If Not onlySignatures OrElse oRow.WorkItemTypeID = 40 OrElse oRow.WorkItemTypeID = 50 Then
+            If Not onlySignatures OrElse oRow.WorkItemTypeID = M2Common.WorkItemType.Sign OrElse oRow.WorkItemTypeID = M2Common.WorkItemType.AttachSign Then
 
-                If Not lbSkipGMER OrElse (oRow.WorkItemTypeID <> 40 AndAlso oRow.WorkItemTypeID <> 50) Then
+                If Not lbSkipGMER OrElse (oRow.WorkItemTypeID <> M2Common.WorkItemType.Sign AndAlso oRow.WorkItemTypeID <> M2Common.WorkItemType.AttachSign) Then
                     If Not lbExtraInfo Then
                         oBuilder.Write(moGenerator.DataCacheUtil.GetResolutionApprovalName(oRow, "Not Available", False) _
                             & vbTab)

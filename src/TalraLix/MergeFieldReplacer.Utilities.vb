@@ -50,7 +50,7 @@ Partial Friend Class MergeFieldReplacer
       dtReview = oApproval.StatusUpdated
     End If
     'Check for special meeting (20) items as they are reviewed from a different field
-    If oApproval.WorkItemTypeID = 20 Then
+    If oApproval.WorkItemTypeID = M2Common.WorkItemType.Meeting Then
       If oApproval.MeetingRow Is Nothing = False Then
         dtReview = oApproval.MeetingRow.MeetingDate
       End If
