@@ -474,14 +474,14 @@ Public Class PacketGenerator
 
 					Select Case moGenerator.Version
                            Case TemplateSetDocType.FullAgenda, TemplateSetDocType.FullMinutes
-                               bConversionIncludeOnBoard = .IncludeAgendaID = 30 AndAlso Not bIncludeConversionInPacket AndAlso (.AttachmentVisibilityID = AttachmentVisibility.Public OrElse Main.Master.AgencySettings.AttachmentIncludeInternalInFullPacket)
+                               bConversionIncludeOnBoard = .IncludeAgendaID = MinuteTraqMisc.Enums.AttachmentIncludeOption.Include AndAlso Not bIncludeConversionInPacket AndAlso (.AttachmentVisibilityID = AttachmentVisibility.Public OrElse Main.Master.AgencySettings.AttachmentIncludeInternalInFullPacket)
                            Case TemplateSetDocType.PublicAgenda, TemplateSetDocType.PublicMinutes
-                               bConversionIncludeOnBoard = .IncludeAgendaID = 30 AndAlso Not bIncludeConversionInPacket AndAlso .AttachmentVisibilityID = AttachmentVisibility.Public
+                               bConversionIncludeOnBoard = .IncludeAgendaID = MinuteTraqMisc.Enums.AttachmentIncludeOption.Include AndAlso Not bIncludeConversionInPacket AndAlso .AttachmentVisibilityID = AttachmentVisibility.Public
                            Case TemplateSetDocType.BoardAgenda, TemplateSetDocType.BoardMinutes
                                'If any attachment is posted to the board, include it
-                               bConversionIncludeOnBoard = .IncludeAgendaID = 30
+                               bConversionIncludeOnBoard = .IncludeAgendaID = MinuteTraqMisc.Enums.AttachmentIncludeOption.Include
                            Case TemplateSetDocType.StaffAgenda, TemplateSetDocType.StaffMinutes
-                               bConversionIncludeOnBoard = .IncludeAgendaID = 30 AndAlso Not bIncludeConversionInPacket
+                               bConversionIncludeOnBoard = .IncludeAgendaID = MinuteTraqMisc.Enums.AttachmentIncludeOption.Include AndAlso Not bIncludeConversionInPacket
 
 					End Select
 				End With
@@ -702,7 +702,7 @@ Public Class PacketGenerator
            Dim sLink As String = Nothing
 		If oItem.ItemType = M2Common.MinutesItemType.Attachment Then
 			Dim oAtt As DB_1_0.AttachmentRow = oItem.GetAttachment
-			If oAtt.AttachmentTypeID = M2Common.AttachmentType.Legislative OrElse oAtt.IncludeAgendaID = 20 Then
+			If oAtt.AttachmentTypeID = M2Common.AttachmentType.Legislative OrElse oAtt.IncludeAgendaID = MinuteTraqMisc.Enums.AttachmentIncludeOption.ReferenceOnly Then
                    sLink = Main.Master.WebURL & "Citizens/FileOpen.aspx?Type=" & M2Common.DataFileType.Attachment & "&ID=" & oAtt.AttachmentID
 			End If
 		End If
