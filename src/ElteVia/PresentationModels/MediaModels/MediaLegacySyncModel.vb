@@ -25,7 +25,7 @@ Public Class MediaLegacySyncModel
             FileUpdated = media.FileUpdated
         End If
         ' True only for a status ID of exactly 150; every other value counts as unfinished.
-        TranscodeFinished = (media.TranscodeStatusID = 150)
+        TranscodeFinished = (media.TranscodeStatusID = MinuteTraqMisc.Enums.TranscodeStatus.Available)
     End Sub
 
     Public ID As Integer
