@@ -307,7 +307,7 @@ Public Class frmUpdate
 
         Select Case tfResult
             Case TransferFilesResult.FolderPermissionFailure
-                General.LogMessage("Install Folder needs full control permissions to the Everyone group: Unable to execute installer")
+                General.LogMessage("Install Folder needs full control permissions for the install user: Unable to execute installer")
             Case TransferFilesResult.UserPermissionFailure
                 General.LogMessage("User must be local admin: Unable to execute installer")
             Case TransferFilesResult.UnknownError
@@ -496,37 +496,38 @@ Public Class frmUpdate
         Return General.MinuteTraqSettings.AutoUpdateRunAsPassword
     End Function
 
-    Private Function FolderHasPermissions(ByVal filePath As String) As Boolean
+    Private Function FolderHasPermissions(ByVal filePath As String, ByVal user As String) As Boolean
         Dim fileExists As Boolean = False
         Dim folderInfo As New DirectoryInfo(filePath)
         Dim fileSecurity As DirectorySecurity = folderInfo.GetAccessControl()
+        Dim userSid As Principal.IdentityReference = New Principal.NTAccount(user).Translate(GetType(Principal.SecurityIdentifier))
         Dim rule As FileSystemAccessRule
 
-        For Each rule In fileSecurity.GetAccessRules(True, True, GetType(Principal.NTAccount))
+        For Each rule In fileSecurity.GetAccessRules(True, True, GetType(Principal.SecurityIdentifier))
 
             If rule.AccessControlType = AccessControlType.Allow Then
                 If rule.FileSystemRights = FileSystemRights.FullControl Then
-                    If rule.IdentityReference.ToString().ToLower = "everyone" Then
+                    If rule.IdentityReference.Equals(userSid) Then
                         fileExists = True
                         Exit For
                     End If
                 End If
             End If
         Next
-        General.LogMessage("Folder " & filePath & " has permissions to everyone group=" & fileExists.ToString)
+        General.LogMessage("Folder " & filePath & " has permissions to user " & user & "=" & fileExists.ToString)
         Return fileExists
     End Function
 
-    Private Function AllFoldersHavePermissions(ByVal folder As String) As String
+    Private Function AllFoldersHavePermissions(ByVal folder As String, ByVal user As String) As String
 
         'First check base folder
-        If Not FolderHasPermissions(folder) Then Return folder
+        If Not FolderHasPermissions(folder, user) Then Return folder
 
         Dim folderInfo As New DirectoryInfo(folder)
 
         'Second check subfolders
         For Each folderSub As DirectoryInfo In folderInfo.GetDirectories
-            Dim sFailedFolder As String = AllFoldersHavePermissions(folderSub.FullName)
+            Dim sFailedFolder As String = AllFoldersHavePermissions(folderSub.FullName, user)
             If sFailedFolder <> String.Empty Then Return sFailedFolder
         Next
         Return String.Empty
@@ -544,15 +545,15 @@ Public Class frmUpdate
             Dim sLogin As String = ""
             Dim sDomain As String = ""
 
-            'Give full control permissions to all subdirectories of install folder to avoid permission install errors
-            GrantFullControlOfDirectory(Util.DownloadedUpdateFolderPath)
+            'Give the user the installer runs as full control of all subdirectories of install folder to avoid permission install errors
+            GrantFullControlOfDirectory(Util.DownloadedUpdateFolderPath, user)
 
-            Dim PermissionErrorFolder As String = AllFoldersHavePermissions(Util.DownloadedUpdateFolderPath)
+            Dim PermissionErrorFolder As String = AllFoldersHavePermissions(Util.DownloadedUpdateFolderPath, user)
             If PermissionErrorFolder <> String.Empty Then
-                General.LogMessage("Folder " & PermissionErrorFolder & " does not have permissions for the Everyone group")
+                General.LogMessage("Folder " & PermissionErrorFolder & " does not have permissions for user " & user)
                 Return TransferFilesResult.FolderPermissionFailure
             End If
-            General.LogMessage("All Folder and subfolders have permissions for the Everyone group")
+            General.LogMessage("All Folder and subfolders have permissions for user " & user)
 
             General.LogMessage("User " & user & " credentials used for install")
 
@@ -588,9 +589,9 @@ Public Class frmUpdate
 
     End Function
 
-    Private Sub GrantFullControlOfDirectory(ByVal sDirectoryName As String)
+    Private Sub GrantFullControlOfDirectory(ByVal sDirectoryName As String, ByVal sUser As String)
         Dim dInfo As New DirectoryInfo(sDirectoryName)
-        Dim accRule As AccessRule = New FileSystemAccessRule("everyone", FileSystemRights.FullControl, InheritanceFlags.ObjectInherit Or InheritanceFlags.ContainerInherit, PropagationFlags.NoPropagateInherit, AccessControlType.Allow)
+        Dim accRule As AccessRule = New FileSystemAccessRule(sUser, FileSystemRights.FullControl, InheritanceFlags.ObjectInherit Or InheritanceFlags.ContainerInherit, PropagationFlags.NoPropagateInherit, AccessControlType.Allow)
         Try
             General.LogMessage("GrantFullControlOfDirectory For : " & sDirectoryName)
             Dim dSecurity As DirectorySecurity = dInfo.GetAccessControl()
@@ -601,7 +602,7 @@ Public Class frmUpdate
         End Try
 
         For Each di In dInfo.GetDirectories
-            GrantFullControlOfDirectory(di.FullName)
+            GrantFullControlOfDirectory(di.FullName, sUser)
         Next
     End Sub
 
