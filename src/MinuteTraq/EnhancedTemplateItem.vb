@@ -257,10 +257,8 @@ Friend Class EnhancedTemplateItem
         sPattern = sPattern.Replace("\*", ".*")
       End If
     End If
-    sText = Regex.Escape(sText)
-    ' Regex.Escape turns a space into "\ ", so both sides get plain spaces back.
+    ' Regex.Escape turns a space into "\ ", so the pattern gets plain spaces back.
     sPattern = sPattern.Replace("\ ", " ")
-    sText = sText.Replace("\ ", " ")
     If Regex.IsMatch(sText, sPattern, RegexOptions.IgnoreCase) Then Return True
 
     'Consider the plausible (perhaps likely) scenario that the user has entered

@@ -521,13 +521,11 @@ Friend Class EnhancedTemplateItem
             sPattern = Regex.Replace(sPattern, "(\\\*)\1+", "$1")
             If sPattern.Contains("*") Then sPattern = sPattern.Replace("\*", ".*")
         End If
-        ' Regex.Escape turns each space into "\ ". The lines below undo that on both sides so
-        ' patterns with spaces stay readable.
-        sText = Regex.Escape(sText)
+        ' Regex.Escape turns each space into "\ ". The line below undoes that in the pattern so
+        ' patterns with spaces stay readable; the text is matched as it is.
 
         'allow spaces in regular expressions
         sPattern = sPattern.Replace("\ ", " ")
-        sText = sText.Replace("\ ", " ")
 
         If RegexIsPerfectMatch(sText, sPattern, RegexOptions.IgnoreCase) Then Return True
 #End Region

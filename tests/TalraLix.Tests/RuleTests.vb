@@ -82,6 +82,14 @@ Public Class RuleTests
   End Sub
 
   <Test>
+  Public Sub AWildcardFilterMatchesATitleWithPeriodsAndParentheses()
+    Dim text = GenerateAgenda({"Agenda", "<Templates>", "<Template Title=""Budget*(2026)."">", "Chosen {ItemTitle}", "</Template>", "</Templates>"},
+      {11, Nothing, 1, "Budget Report (2026).", MinutesItemType.Statement})
+
+    StringAssert.Contains("Chosen Budget Report (2026).", text)
+  End Sub
+
+  <Test>
   Public Sub AnEmptyClearLineFieldTakesItsLineAwayAndReplaceRewritesAValue()
     Dim text = GenerateAgenda({"Before", "{ClerkName:ClearLine}", "After {MeetType:Replace(Regular,Special)}"})
 
