@@ -467,6 +467,7 @@ Public Class PacketGenerator
 					End With
 
 				End If
+				bIncludeConversionInPacket = bConversionIncludeOnBoard
 
 			Case M2Common.MinutesItemType.Attachment
 				With oItem.GetAttachment
@@ -484,6 +485,7 @@ Public Class PacketGenerator
                                bConversionIncludeOnBoard = .IncludeAgendaID = MinuteTraqMisc.Enums.AttachmentIncludeOption.Include AndAlso Not bIncludeConversionInPacket
 
 					End Select
+					bIncludeConversionInPacket = bConversionIncludeOnBoard
 				End With
 
 			Case M2Common.MinutesItemType.AcceptMinutes
