@@ -48,7 +48,7 @@ Public Class MeetingRange
                     Return Date.Now.AddMonths(-6)
 
                 Case MeetingRangeType.Scheduled
-                    Return Date.Now.AddMonths(-6)
+                    Return Date.Now
 
                 Case MeetingRangeType.CurrentMonth
                     Return Date.Now
@@ -75,7 +75,7 @@ Public Class MeetingRange
                     Return Date.Now.AddMonths(1)
 
                 Case MeetingRangeType.Scheduled
-                    Return Date.Now
+                    Return Date.Now.AddMonths(6)
 
                 Case MeetingRangeType.CurrentMonth
                     Return Date.Now.AddDays(14)
