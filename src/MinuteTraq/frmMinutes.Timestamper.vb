@@ -55,9 +55,9 @@ Partial Public Class frmMinutes
 
                 ' dsReturn is a field. UpdatedAgendaItemFromMinutesItem filters
                 ' dsReturn.AgendaItem and the grandparent lookup below reads dsReturn.MinutesItem,
-                ' so it must be loaded before either runs.
+                ' so the agenda and the minutes are loaded into it before either runs.
                 dsReturn = Main.Data.AgendaGet(0, gpTMinutesItem.MinutesRow.MeetingID)
-                dsReturn = Main.Data.MinutesGet(0, gpTMinutesItem.MinutesRow.MeetingID)
+                dsReturn.Merge(Main.Data.MinutesGet(0, gpTMinutesItem.MinutesRow.MeetingID))
 
                 If gpTAgendaItem IsNot Nothing Then
                     oAgendaItem = gpTAgendaItem
