@@ -74,7 +74,7 @@ Partial Class frmResolution
         Me.txtTitle.CharacterCasing = MinuteTraq.GarnoDor.Controls.CharacterCasing.[Proper]
         Me.txtTitle.EnableSpellChecking = True
         Me.txtTitle.Location = New System.Drawing.Point(4, 52)
-        Me.txtTitle.MaxLength = CAutoLockInterval
+        Me.txtTitle.MaxLength = 2000
         Me.txtTitle.Multiline = True
         Me.txtTitle.Name = "txtTitle"
         Me.txtTitle.RequiredField = True
