@@ -26,7 +26,7 @@ Public Class DepartmentPresentationServiceRemote
 
     Public Function GetLookups(SearchString As String, Filter As DepartmentFilterOptions, PositionDetailFilter As DepartmentPositionsDetail) As IEnumerable(Of MeetingGroupLookupModel) Implements IDepartmentPresentationService.GetLookups
         ' Deserialized as a List and returned through the IEnumerable interface.
-        Return Me.Get(Of List(Of MeetingGroupLookupModel))("Lookups", Nothing)
+        Return Me.Get(Of List(Of MeetingGroupLookupModel))("Lookups?SearchString=" & Uri.EscapeDataString(If(SearchString, String.Empty)) & "&Filter=" & Filter.ToString() & "&PositionDetailFilter=" & PositionDetailFilter.ToString(), Nothing)
     End Function
 
     Public Function GetLookupsWithMeetings() As IEnumerable(Of Lookup) Implements IDepartmentPresentationService.GetLookupsWithMeetings
