@@ -102,6 +102,19 @@ Public Class UtilTests
     End Sub
 
     <Test>
+    Public Sub ATrackedRowReportsAnEditOfANullableValueOrOfLetterCaseOnly()
+        Dim oResolution As New LiteModel.ResolutionRow With {.ResolutionID = 5}
+        oResolution.TrackChanges = True
+        oResolution.MeetingID = 7
+        Assert.IsTrue(oResolution.HasChanges)
+
+        Dim oServer As New LiteModel.MediaServerRow With {.MediaServerID = 2, .PublicURL = "http://localhost/Clips"}
+        oServer.TrackChanges = True
+        oServer.PublicURL = "http://localhost/clips"
+        Assert.IsTrue(oServer.HasChanges)
+    End Sub
+
+    <Test>
     Public Sub SavedFiltersComeBackFromTheirXML()
         Dim oFilters As DataTable = Util.CTCreate("Filters")
         Util.CTAdd(oFilters, "Text", "budget")

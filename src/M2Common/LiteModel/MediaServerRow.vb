@@ -1,4 +1,4 @@
-Option Compare Text
+Option Compare Binary
 
 Namespace LiteModel
 ''' <summary>
@@ -42,8 +42,8 @@ Public Class MediaServerRow
         Get
             If mMediaServerID <> mMediaServerID_Original Then Return True
             If mMediaServerName <> mMediaServerName_Original Then Return True
-            ' Under Option Compare Text, a URL edit that only changes letter case, in the host or
-            ' the path, is not reported as a change. Nothing and "" also compare equal.
+            ' Under Option Compare Binary, a URL edit that only changes letter case, in the host or
+            ' the path, is reported as a change. Nothing and "" still compare equal.
             If mPublicURL <> mPublicURL_Original Then Return True
             If mInactive <> mInactive_Original Then Return True
             Return False
