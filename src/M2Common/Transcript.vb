@@ -127,7 +127,7 @@ Public Class Transcript
                 Dim dItemDateTime As Date
                 Dim tupleResult As Tuple(Of TranscriptLineEx, TranscriptLineEx)
 
-                For Index As Integer = 0 To length - 1
+                For Index As Integer = 0 To transcript.MinutesItems.Count - 1
                     Dim minutesItem As M2Common.LiteModel.MinutesItemRow = transcript.MinutesItems(Index)
                     If minutesItem IsNot Nothing Then
                         If minutesItem.Start IsNot Nothing Then
