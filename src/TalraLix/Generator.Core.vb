@@ -1181,8 +1181,9 @@ Public Class Generator
         ElseIf oTargetNode.ParentNode.NodeType = NodeType.Paragraph Then
             oCompositeNode = oTargetNode.ParentNode
         Else
-            ' Otherwise the search stays inside the target's own subtree. When no paragraph is
-            ' found there, a new empty one is inserted after the target to hold the bookmark.
+            ' Otherwise the search stays inside the target's own subtree: a start marker takes its
+            ' first paragraph, an end marker its last. When no paragraph is found there, a new
+            ' empty one is inserted after the target to hold the bookmark.
             Dim oNextPreOrderNode As Node = oTargetNode
             If oBookmarkNode.NodeType = NodeType.BookmarkStart Then
                 Do
@@ -1190,13 +1191,12 @@ Public Class Generator
                         oCompositeNode = DirectCast(oNextPreOrderNode, CompositeNode)
                         Exit Do
                     End If
-                    oNextPreOrderNode = oNextPreOrderNode.PreviousPreOrder(oTargetNode)
+                    oNextPreOrderNode = oNextPreOrderNode.NextPreOrder(oTargetNode)
                 Loop Until oNextPreOrderNode Is Nothing
             Else
                 Do
                     If oNextPreOrderNode.NodeType = NodeType.Paragraph Then
                         oCompositeNode = DirectCast(oNextPreOrderNode, CompositeNode)
-                        Exit Do
                     End If
                     oNextPreOrderNode = oNextPreOrderNode.NextPreOrder(oTargetNode)
                 Loop Until oNextPreOrderNode Is Nothing
