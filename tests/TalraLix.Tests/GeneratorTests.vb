@@ -253,4 +253,25 @@ Public Class GeneratorTests
     Assert.AreEqual(1, doc.GetChildNodes(Aspose.Words.NodeType.Shape, True).Count)
   End Sub
 
+  <Test>
+  Public Sub AnItemBookmarkSpansItsContentWhenItBeginsAndEndsWithATable()
+    Dim header As New Aspose.Words.Document()
+    Dim builder As New Aspose.Words.DocumentBuilder(header)
+    builder.Writeln("Agenda")
+    builder.Writeln("<Templates>")
+    builder.Writeln("<Template Title=""Budget*"">")
+    builder.InsertCell() : builder.Write("Top {ItemTitle}") : builder.EndRow()
+    builder.InsertCell() : builder.Write("Bottom") : builder.EndTable()
+    builder.Writeln("</Template>")
+    builder.Writeln("</Templates>")
+    header.Save(mRetriever.ItemTemplatePath(TemplateType.HeaderAgenda), Aspose.Words.SaveFormat.Docx)
+    WriteItemTemplates()
+    Dim dest = Path.Combine(mFolder, "agenda.docx")
+
+    M2Generator.GenerateMinutesOrAgendaOrLetter(mRetriever, dest, TemplateSetDocType.Agenda, 1, New GenerateParams, FillMeeting())
+
+    Dim doc As New Aspose.Words.Document(dest)
+    Assert.AreEqual("Top Budget ReportBottom", doc.Range.Bookmarks("AgendaItem_12").Text)
+  End Sub
+
 End Class
