@@ -118,6 +118,31 @@ Public Class GeneratorTests
   End Sub
 
   <Test>
+  Public Sub APacketTakesInAnIncludedPublicAttachmentAndLeavesOutAConfidentialOne()
+    WriteTemplate(mRetriever.ItemTemplatePath(TemplateType.HeaderAgenda), "Agenda of {MeetDate:MMMM d, yyyy}")
+    WriteItemTemplates()
+    Dim ds = FillMeeting()
+    M2Generator.GenerateMinutesOrAgendaOrLetter(mRetriever, mRetriever.GetPacketHeaderPath(TemplateSetDocType.Agenda, 1), TemplateSetDocType.Agenda, 1, New GenerateParams, ds)
+    AddRow(ds.Resolution, "ResolutionID", 5, "Title", "Street Lighting", "MeetingGroupID", 1, "DepartmentID", 1)
+    For Each att In {(31, MinuteTraqMisc.Enums.AttachmentVisibility.Public, "Map of the new lights"), (32, MinuteTraqMisc.Enums.AttachmentVisibility.Confidential, "Bids of the contractors")}
+      AddRow(ds.Attachment, "AttachmentID", att.Item1, "ResolutionID", 5, "Title", "Exhibit", "AttachmentVisibilityID", CByte(att.Item2), "IncludeAgendaID", CByte(MinuteTraqMisc.Enums.AttachmentIncludeOption.Include))
+      AddRow(ds.AgendaItem, "AgendaItemID", att.Item1, "AgendaID", 1, "ItemNum", att.Item1, "Sort", att.Item1, "Title", "Exhibit", "MinutesItemTypeID", CInt(MinutesItemType.Attachment), "AttachmentID", att.Item1)
+      AddRow(ds.Snapshot, "SnapshotID", att.Item1)
+      AddRow(ds.SnapshotUsage, "SnapshotUsageID", att.Item1, "SnapshotID", att.Item1, "AgendaItemID", att.Item1)
+      Dim snapshot As New Aspose.Words.Document()
+      Call New Aspose.Words.DocumentBuilder(snapshot).Writeln(att.Item3)
+      snapshot.Save(mRetriever.GetSnapshotPath(att.Item1, Nothing), Aspose.Words.SaveFormat.Pdf)
+    Next
+    Dim dest = Path.Combine(mFolder, "packet.pdf")
+
+    M2Generator.GeneratePacket(mRetriever, TemplateSetDocType.Agenda, 1, New GenerateParams With {.BuildAppendix = True}, ds).SavePacket(dest)
+
+    Dim text = ReadPdfText(dest)
+    StringAssert.Contains("Map of the new lights", text)
+    StringAssert.DoesNotContain("Bids of the contractors", text)
+  End Sub
+
+  <Test>
   Public Sub GeneratesAResolutionPrintoutFromItsTemplate()
     WriteTemplate(mRetriever.GetTemplatePath(7), "{ResTypeName} {ResNumFull}", "{ResTitle}", "Meeting: {ResMeeting}")
     Dim ds = FillMeeting()
