@@ -118,6 +118,31 @@ Public Class GeneratorTests
   End Sub
 
   <Test>
+  Public Sub APacketTakesInAnIncludedPublicAttachmentAndLeavesOutAConfidentialOne()
+    WriteTemplate(mRetriever.ItemTemplatePath(TemplateType.HeaderAgenda), "Agenda of {MeetDate:MMMM d, yyyy}")
+    WriteItemTemplates()
+    Dim ds = FillMeeting()
+    M2Generator.GenerateMinutesOrAgendaOrLetter(mRetriever, mRetriever.GetPacketHeaderPath(TemplateSetDocType.Agenda, 1), TemplateSetDocType.Agenda, 1, New GenerateParams, ds)
+    AddRow(ds.Resolution, "ResolutionID", 5, "Title", "Street Lighting", "MeetingGroupID", 1, "DepartmentID", 1)
+    For Each att In {(31, MinuteTraqMisc.Enums.AttachmentVisibility.Public, "Map of the new lights"), (32, MinuteTraqMisc.Enums.AttachmentVisibility.Confidential, "Bids of the contractors")}
+      AddRow(ds.Attachment, "AttachmentID", att.Item1, "ResolutionID", 5, "Title", "Exhibit", "AttachmentVisibilityID", CByte(att.Item2), "IncludeAgendaID", CByte(MinuteTraqMisc.Enums.AttachmentIncludeOption.Include))
+      AddRow(ds.AgendaItem, "AgendaItemID", att.Item1, "AgendaID", 1, "ItemNum", att.Item1, "Sort", att.Item1, "Title", "Exhibit", "MinutesItemTypeID", CInt(MinutesItemType.Attachment), "AttachmentID", att.Item1)
+      AddRow(ds.Snapshot, "SnapshotID", att.Item1)
+      AddRow(ds.SnapshotUsage, "SnapshotUsageID", att.Item1, "SnapshotID", att.Item1, "AgendaItemID", att.Item1)
+      Dim snapshot As New Aspose.Words.Document()
+      Call New Aspose.Words.DocumentBuilder(snapshot).Writeln(att.Item3)
+      snapshot.Save(mRetriever.GetSnapshotPath(att.Item1, Nothing), Aspose.Words.SaveFormat.Pdf)
+    Next
+    Dim dest = Path.Combine(mFolder, "packet.pdf")
+
+    M2Generator.GeneratePacket(mRetriever, TemplateSetDocType.Agenda, 1, New GenerateParams With {.BuildAppendix = True}, ds).SavePacket(dest)
+
+    Dim text = ReadPdfText(dest)
+    StringAssert.Contains("Map of the new lights", text)
+    StringAssert.DoesNotContain("Bids of the contractors", text)
+  End Sub
+
+  <Test>
   Public Sub GeneratesAResolutionPrintoutFromItsTemplate()
     WriteTemplate(mRetriever.GetTemplatePath(7), "{ResTypeName} {ResNumFull}", "{ResTitle}", "Meeting: {ResMeeting}")
     Dim ds = FillMeeting()
@@ -251,6 +276,27 @@ Public Class GeneratorTests
     Dim doc = PrintoutOf(ds)
     StringAssert.DoesNotContain("{Signature", doc.GetText())
     Assert.AreEqual(1, doc.GetChildNodes(Aspose.Words.NodeType.Shape, True).Count)
+  End Sub
+
+  <Test>
+  Public Sub AnItemBookmarkSpansItsContentWhenItBeginsAndEndsWithATable()
+    Dim header As New Aspose.Words.Document()
+    Dim builder As New Aspose.Words.DocumentBuilder(header)
+    builder.Writeln("Agenda")
+    builder.Writeln("<Templates>")
+    builder.Writeln("<Template Title=""Budget*"">")
+    builder.InsertCell() : builder.Write("Top {ItemTitle}") : builder.EndRow()
+    builder.InsertCell() : builder.Write("Bottom") : builder.EndTable()
+    builder.Writeln("</Template>")
+    builder.Writeln("</Templates>")
+    header.Save(mRetriever.ItemTemplatePath(TemplateType.HeaderAgenda), Aspose.Words.SaveFormat.Docx)
+    WriteItemTemplates()
+    Dim dest = Path.Combine(mFolder, "agenda.docx")
+
+    M2Generator.GenerateMinutesOrAgendaOrLetter(mRetriever, dest, TemplateSetDocType.Agenda, 1, New GenerateParams, FillMeeting())
+
+    Dim doc As New Aspose.Words.Document(dest)
+    Assert.AreEqual("Top Budget ReportBottom", doc.Range.Bookmarks("AgendaItem_12").Text)
   End Sub
 
 End Class
