@@ -431,4 +431,18 @@ Public Class EditorFormsTests
         Assert.IsTrue(oSaved.All(Function(a) a.IncludeAgendaID = 10), "Agendas None is kept.")
     End Sub
 
+    ''' <summary>A plain-text document with accented letters keeps them when saved and loaded again.</summary>
+    <Test>
+    Public Sub APlainTextDocumentKeepsItsAccentedLetters()
+        Dim sText = "Café naïve, Müller"
+        Dim sPath = IO.Path.GetTempFileName()
+        Dim oEditor As New GarnoDor.Controls.FragmentEditor
+        oEditor.LoadFile(sPath, "txt", True)
+        oEditor.Text = sText
+        IO.File.WriteAllBytes(sPath, oEditor.FileData)
+        Dim oReloaded As New GarnoDor.Controls.FragmentEditor
+        oReloaded.LoadFile(sPath, "txt", False)
+        StringAssert.StartsWith(sText, oReloaded.Text)
+    End Sub
+
 End Class

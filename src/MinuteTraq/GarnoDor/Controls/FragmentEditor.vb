@@ -877,7 +877,7 @@ Partial Public Class FragmentEditor
             Dim iSize As Long
             Select Case FileFormat
                 Case "txt"
-                    abData = System.Text.ASCIIEncoding.ASCII.GetBytes(MyBase.Text)
+                    abData = System.Text.Encoding.Default.GetBytes(MyBase.Text)
                     iSize = abData.Length
                 Case "rtf"
                     ' A locked rtf editor may show the placeholder instead of the document, so its
