@@ -389,7 +389,7 @@ Partial Public Class frmUserAccount
         ' With no Prime row, an error is raised only if the table has rows; otherwise exactly one
         ' Prime row is required.
         If rowsPRIME Is Nothing OrElse rowsPRIME.Length < 1 Then
-            If dsMain.UserDepartment.Count > 0 Then
+            If dsMain.UserDepartment.Select().Length > 0 Then
                 e.SetError("A User must have at least one Primary Department.")
             End If
         Else

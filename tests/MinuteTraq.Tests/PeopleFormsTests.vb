@@ -192,6 +192,28 @@ Public Class PeopleFormsTests
         Assert.AreEqual("Deputy Clerk", Main.Data.UserAccountGet(oDepartment.UserID).UserDepartment.Single()("Title"))
     End Sub
 
+    ''' <summary>A user's only department removed, then OK: the removed row asks for no Primary Department and the server drops it.</summary>
+    <Test>
+    Public Sub TheUsersOnlyDepartmentRemovedIsSaved()
+        Dim sLogin As String = NewUser("Start-9q")
+        Dim ds As New M2Common.DB
+        Dim oDepartment = ds.UserDepartment.NewUserDepartmentRow
+        oDepartment.UserID = Main.Data.UserAccountGet(0).UserAccount.Single(Function(u) u.UserLogin = sLogin).UserID
+        oDepartment.DepartmentID = M2Common.Main.Master.CurrentUserPrimeDepartmentID()
+        oDepartment.Prime = True
+        ds.UserDepartment.AddUserDepartmentRow(oDepartment)
+        Main.Data.UserAccountUpdate(ds)
+
+        Main.App.OpenUserAccount(oDepartment.UserID)
+        Dim oEditor = ClientSession.OpenedForm(Of frmUserAccount)()
+        oEditor.dsMain.UserDepartment(0).Delete()
+        oEditor.cmdOK.PerformClick()
+        ClientSession.DoEvents()
+
+        Assert.IsTrue(oEditor.IsDisposed, "Saved, the editor closes. " & If(oEditor.IsDisposed, "", ClientSession.Errors(oEditor)))
+        Assert.AreEqual(0, Main.Data.UserAccountGet(oDepartment.UserID).UserDepartment.Count)
+    End Sub
+
     ''' <summary>A department given to a user through the Departments grid's add row (clicked, the department typed, Prime ticked), then OK: the server keeps it.</summary>
     <Test>
     Public Sub ADepartmentAddedThroughTheDepartmentsGridsAddRowIsSaved()
