@@ -144,7 +144,9 @@ Friend Class TimeGridHelper
                 If oMItem.StartTime Is Nothing OrElse oMItem.StartTime.Value <> dNewDateTime Then
                     oMItem.StartTime = dNewDateTime
                 End If
-                CalcMediaPositionFromStartTime(oMItem.StartTime.Value, True)
+                ' The media point follows the new start. The empty view kept for a meeting with no
+                ' recording (ID 0) has no recording start to reckon it from.
+                If MeetingMedia.ID > 0 Then oMItem.MediaPosition = CalcMediaPositionFromStartTime(oMItem.StartTime.Value, True)
 
             End If
         ElseIf e.Cell.Column.Key = "MediaPoint" Then

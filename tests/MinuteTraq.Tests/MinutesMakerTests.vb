@@ -419,6 +419,22 @@ Public Class MinutesMakerTests
         CollectionAssert.AreEqual({-1D, -1D}, fnPoints())
     End Sub
 
+    ''' <summary>A Start typed into the Time Dimensions grid of a recorded meeting moves the item's media point with it.</summary>
+    <Test>
+    Public Sub AStartTypedInTheTimeGridMovesTheMediaPoint()
+        Dim dMeeting = New Date(2300, 1, 1).AddDays(New Random(Guid.NewGuid.GetHashCode).Next(1, 300000)).AddHours(18)
+        Dim oMinutes = RecordedMinutes(dMeeting)
+        ClientSession.StartMessageWatch()
+        ClientSession.ClickTool(oMinutes.tbForm, "MinutesTimeMode")
+        Dim oView = oMinutes.gridTime.Controls.OfType(Of DataGridView).Single
+        oView.CurrentCell = oView("Start", 0)
+        oView.BeginEdit(True)
+        oView.EditingControl.Text = "6:01:30 PM"
+        GetType(Control).GetMethod("ProcessDialogKey", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(oView.EditingControl, {Keys.Enter})
+        ClientSession.DoEvents()
+        Assert.AreEqual(90D, oMinutes.dsMain.MinutesItem(0).MediaPosition)
+    End Sub
+
 
     ''' <summary>
     ''' Sync to Media (All Blank) finds a recording this program did not store (the encoder's, another program's) once the lists are
