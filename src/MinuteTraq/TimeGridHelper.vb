@@ -669,11 +669,12 @@ Friend Class TimeGridHelper
             vOffset = InputBox(sText, "Time Dimensions", "0")
             ' An empty entry, as returned when the box is cancelled, aborts the change.
             If M2Common.Util.Empty(vOffset) Then Exit Sub
-            If IsNumeric(vOffset) Then Exit Do
+            If IsNumeric(vOffset) AndAlso Math.Abs(CDbl(vOffset)) <= Integer.MaxValue Then Exit Do
             MessageBox.Show("Please enter a number.", "Time Dimensions", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         Loop
 
-        Dim iOffset As Integer = Convert.ToInt32(vOffset)
+        ' A fractional entry is rounded to whole seconds.
+        Dim iOffset As Integer = CInt(vOffset)
         ' Subtraction is carried out as adding a negative offset.
         If Not fAdd Then iOffset *= -1
 
@@ -726,11 +727,12 @@ Friend Class TimeGridHelper
         Do
             vOffset = InputBox(sText, "Time Dimensions", "0")
             If M2Common.Util.Empty(vOffset) Then Exit Sub
-            If IsNumeric(vOffset) Then Exit Do
+            If IsNumeric(vOffset) AndAlso Math.Abs(CDbl(vOffset)) <= Integer.MaxValue Then Exit Do
             MessageBox.Show("Please enter a number.", "Time Dimensions", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         Loop
 
-        Dim iOffset As Integer = Convert.ToInt32(vOffset)
+        ' A fractional entry is rounded to whole seconds.
+        Dim iOffset As Integer = CInt(vOffset)
         If Not fAdd Then iOffset *= -1
 
         TimeDimensionDoChange(iOffset)

@@ -435,6 +435,17 @@ Public Class MinutesMakerTests
         Assert.AreEqual(90D, oMinutes.dsMain.MinutesItem(0).MediaPosition)
     End Sub
 
+    ''' <summary>Add Seconds to All Times with a fractional number of seconds (15.4) moves every start by the whole seconds (15).</summary>
+    <Test>
+    Public Sub AddSecondsToAllTimesTakesAFractionalNumber()
+        Dim dMeeting = New Date(2300, 1, 1).AddDays(New Random(Guid.NewGuid.GetHashCode).Next(1, 300000)).AddHours(18)
+        Dim oMinutes = RecordedMinutes(dMeeting)
+        ClientSession.StartMessageWatch()
+        ClientSession.ClickTool(oMinutes.tbForm, "MinutesTimeMode")
+        ClickTimeMenu(oMinutes, "Add Seconds to All Times", "15.4")
+        CollectionAssert.AreEqual({dMeeting.AddSeconds(75), dMeeting.AddSeconds(135)}, oMinutes.dsMain.MinutesItem.Cast(Of M2Common.DB_1_0.MinutesItemRow).Select(Function(i) i.Start).ToArray())
+    End Sub
+
 
     ''' <summary>
     ''' Sync to Media (All Blank) finds a recording this program did not store (the encoder's, another program's) once the lists are
