@@ -144,7 +144,9 @@ Friend Class TimeGridHelper
                 If oMItem.StartTime Is Nothing OrElse oMItem.StartTime.Value <> dNewDateTime Then
                     oMItem.StartTime = dNewDateTime
                 End If
-                CalcMediaPositionFromStartTime(oMItem.StartTime.Value, True)
+                ' The media point follows the new start. The empty view kept for a meeting with no
+                ' recording (ID 0) has no recording start to reckon it from.
+                If MeetingMedia.ID > 0 Then oMItem.MediaPosition = CalcMediaPositionFromStartTime(oMItem.StartTime.Value, True)
 
             End If
         ElseIf e.Cell.Column.Key = "MediaPoint" Then
@@ -667,11 +669,12 @@ Friend Class TimeGridHelper
             vOffset = InputBox(sText, "Time Dimensions", "0")
             ' An empty entry, as returned when the box is cancelled, aborts the change.
             If M2Common.Util.Empty(vOffset) Then Exit Sub
-            If IsNumeric(vOffset) Then Exit Do
+            If IsNumeric(vOffset) AndAlso Math.Abs(CDbl(vOffset)) <= Integer.MaxValue Then Exit Do
             MessageBox.Show("Please enter a number.", "Time Dimensions", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         Loop
 
-        Dim iOffset As Integer = Convert.ToInt32(vOffset)
+        ' A fractional entry is rounded to whole seconds.
+        Dim iOffset As Integer = CInt(vOffset)
         ' Subtraction is carried out as adding a negative offset.
         If Not fAdd Then iOffset *= -1
 
@@ -724,11 +727,12 @@ Friend Class TimeGridHelper
         Do
             vOffset = InputBox(sText, "Time Dimensions", "0")
             If M2Common.Util.Empty(vOffset) Then Exit Sub
-            If IsNumeric(vOffset) Then Exit Do
+            If IsNumeric(vOffset) AndAlso Math.Abs(CDbl(vOffset)) <= Integer.MaxValue Then Exit Do
             MessageBox.Show("Please enter a number.", "Time Dimensions", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         Loop
 
-        Dim iOffset As Integer = Convert.ToInt32(vOffset)
+        ' A fractional entry is rounded to whole seconds.
+        Dim iOffset As Integer = CInt(vOffset)
         If Not fAdd Then iOffset *= -1
 
         TimeDimensionDoChange(iOffset)
