@@ -20,6 +20,7 @@ Partial Public Class MinuteTraqApp
     Public Sub OpenTaidenConfig(Optional ByVal TaidenConfigID As Int32 = 0)
         If TaidenConfig Is Nothing Then
             TaidenConfig = OpenForm(New frmTaidenConfig)
+            If TaidenConfig Is Nothing Then Exit Sub
             AddHandler TaidenConfig.Closed, AddressOf Form_Closed
         Else
             TaidenConfig.Focus()
