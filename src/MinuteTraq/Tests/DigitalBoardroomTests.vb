@@ -297,6 +297,7 @@ Namespace Tests
             mFakeForm = New FakeForm(meetingID)
             mSpeakerHandler = New Main_Windows.SpeakerSignupHandler(mFakeForm)
             mSpeakerHandler.ReloadData(False)
+            mSpeakerQueueSyncHelper = New EBSpeakerQueueSyncHelper
             mServer = CreateServer(meetingID, settings)
             mClerk = New EBClient
             mClerk.Start("localhost", M2Common.Main.Master.CurrentUser.UserLogin, M2Common.Main.Master.CurrentUserAccount.Password)
