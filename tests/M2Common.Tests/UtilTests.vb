@@ -115,6 +115,14 @@ Public Class UtilTests
     End Sub
 
     <Test>
+    Public Sub ATrackedResolutionReportsATitleEditOfLetterCaseOnly()
+        Dim oResolution As New LiteModel.ResolutionRow With {.ResolutionID = 5, .Title = "budget"}
+        oResolution.TrackChanges = True
+        oResolution.Title = "Budget"
+        Assert.IsTrue(oResolution.HasChanges)
+    End Sub
+
+    <Test>
     Public Sub SavedFiltersComeBackFromTheirXML()
         Dim oFilters As DataTable = Util.CTCreate("Filters")
         Util.CTAdd(oFilters, "Text", "budget")

@@ -1,4 +1,4 @@
-Option Compare Text
+Option Compare Binary
 
 Namespace LiteModel
     ''' <summary>
@@ -212,9 +212,9 @@ Namespace LiteModel
 
 
         ''' <summary>
-        ''' True when any working value differs from its original. Option Compare Text at the top of
-        ''' the file makes every String &lt;&gt; here a case-insensitive text comparison. Changing a
-        ''' title from "budget" to "Budget" therefore reports no change and is not saved as one.
+        ''' True when any working value differs from its original. Option Compare Binary at the top of
+        ''' the file makes every String &lt;&gt; here a case-sensitive comparison. Changing a
+        ''' title from "budget" to "Budget" therefore reports a change and is saved as one.
         ''' </summary>
         Protected Overrides ReadOnly Property HasChangesEX As Boolean
             Get
