@@ -421,7 +421,7 @@ Public Class MinutesMakerTests
 
     ''' <summary>A Start typed into the Time Dimensions grid of a recorded meeting moves the item's media point with it.</summary>
     <Test>
-    Public Sub AStartTypedInTheTimeGridMovesTheMediaPoint()
+    Public Sub TheTimeGridsStartTypedMovesTheMediaPoint()
         Dim dMeeting = New Date(2300, 1, 1).AddDays(New Random(Guid.NewGuid.GetHashCode).Next(1, 300000)).AddHours(18)
         Dim oMinutes = RecordedMinutes(dMeeting)
         ClientSession.StartMessageWatch()
@@ -437,7 +437,7 @@ Public Class MinutesMakerTests
 
     ''' <summary>Add Seconds to All Times with a fractional number of seconds (15.4) moves every start by the whole seconds (15).</summary>
     <Test>
-    Public Sub AddSecondsToAllTimesTakesAFractionalNumber()
+    Public Sub TheTimeGridsTimesShiftByAFractionalNumberOfSeconds()
         Dim dMeeting = New Date(2300, 1, 1).AddDays(New Random(Guid.NewGuid.GetHashCode).Next(1, 300000)).AddHours(18)
         Dim oMinutes = RecordedMinutes(dMeeting)
         ClientSession.StartMessageWatch()
