@@ -1028,8 +1028,9 @@ Public Class Generator
 
         ' Merge field replacement may have removed or replaced oNode. When it has been
         ' detached, resume from the node after the one that preceded the ancestor paragraph or
-        ' table. Those neighbours were recorded before the replacement ran.
-        If oNextNode IsNot Nothing AndAlso (oNode Is Nothing OrElse oNode.ParentNode Is Nothing) Then oNode = oPreviousNode.NextSibling
+        ' table, or from its parent's first child when nothing preceded it. Those neighbours
+        ' were recorded before the replacement ran.
+        If oNextNode IsNot Nothing AndAlso (oNode Is Nothing OrElse oNode.ParentNode Is Nothing) Then oNode = If(oPreviousNode Is Nothing, oNextNode.ParentNode.FirstChild, oPreviousNode.NextSibling)
 
         ' Walk the siblings up to the node that followed the ancestor before replacement. This
         ' covers every node the replacement produced in its place, and each one gets merge

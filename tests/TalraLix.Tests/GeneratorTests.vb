@@ -299,4 +299,14 @@ Public Class GeneratorTests
     Assert.AreEqual("Top Budget ReportBottom", doc.Range.Bookmarks("AgendaItem_12").Text)
   End Sub
 
+  <Test>
+  Public Sub AnItemTemplateWhoseLinesClearThemselvesAtTheTopOfTheBodyIsGenerated()
+    WriteTemplate(mRetriever.ItemTemplatePath(TemplateType.HeaderAgenda), "<Templates>", "<Template>", "{ItemComments:ClearPrevLine}", "{ItemComments}", "{ItemTitle}", "</Template>", "</Templates>")
+    Dim dest = Path.Combine(mFolder, "agenda.docx")
+
+    M2Generator.GenerateMinutesOrAgendaOrLetter(mRetriever, dest, TemplateSetDocType.Agenda, 1, New GenerateParams, FillMeeting())
+
+    StringAssert.Contains("Budget Report", ReadDocxText(dest))
+  End Sub
+
 End Class
