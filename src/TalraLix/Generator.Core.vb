@@ -200,7 +200,7 @@ Public Class Generator
                 oStdStyle.Font.Size = Main.Master.AgencySettings.DefaultFontSize
             End If
             If fUpdateLineSpacing Then
-                If Main.Master.AgencySettings.DefaultLineSpacing >= 0 Then
+                If Main.Master.AgencySettings.DefaultLineSpacing > 0 Then
                     ' With LineSpacingRule.Multiple the value is in points, where 12 means one
                     ' line. A setting of 1.5 becomes 18.
                     oStdStyle.ParagraphFormat.LineSpacing = 12 * Main.Master.AgencySettings.DefaultLineSpacing 'Apparently, this one is measured in really twips (each line is 12)

@@ -309,4 +309,19 @@ Public Class GeneratorTests
     StringAssert.Contains("Budget Report", ReadDocxText(dest))
   End Sub
 
+  <Test>
+  Public Sub AnUnsetLineSpacingKeepsTheTemplatesWhenOnlyTheParagraphSpacingChanges()
+    mMaster.Settings.Values("DefaultLineSpacing") = 0
+    mMaster.Settings.Values("DefaultParagraphSpacingBefore") = 6
+    WriteTemplate(mRetriever.ItemTemplatePath(TemplateType.HeaderAgenda), "Agenda")
+    WriteItemTemplates()
+    Dim dest = Path.Combine(mFolder, "agenda.docx")
+
+    M2Generator.GenerateMinutesOrAgendaOrLetter(mRetriever, dest, TemplateSetDocType.Agenda, 1, New GenerateParams, FillMeeting())
+
+    Dim normal = New Aspose.Words.Document(dest).Styles(Aspose.Words.StyleIdentifier.Normal).ParagraphFormat
+    Assert.AreEqual(6, normal.SpaceBefore)
+    Assert.AreEqual(New Aspose.Words.Document(mRetriever.ItemTemplatePath(TemplateType.HeaderAgenda)).Styles(Aspose.Words.StyleIdentifier.Normal).ParagraphFormat.LineSpacing, normal.LineSpacing)
+  End Sub
+
 End Class
