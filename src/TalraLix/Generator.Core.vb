@@ -404,7 +404,7 @@ Public Class Generator
 
     Public ReadOnly Property CurrentLetter() As DB_1_0.LetterRow
         Get
-            ' Looked up once by miDocumentID and then kept for the life of this instance.
+            ' Looked up once by miDocumentID and then kept until the next generation's CleanUp.
             If moCurrentLetter Is Nothing Then
                 moCurrentLetter = DataCache.Letter.FindByLetterID(miDocumentID)
             End If
@@ -1000,7 +1000,7 @@ Public Class Generator
     End Sub
 
     ''' <summary>
-    ''' CleanUp leaves miDocType, miSupplementalReportTemplateId, moCurrentLetter,
+    ''' CleanUp leaves miDocType, miSupplementalReportTemplateId,
     ''' moTemplateSettings, dsAttendance, mGenericModel and the mini packet, appendix and
     ''' workflow flags as they were. A reused Generator carries them into the next call.
     ''' </summary>
@@ -1011,6 +1011,7 @@ Public Class Generator
         mfEnhancedTemplateHelperLoaded = False
         mfIsPrintout = False
         moMergeFieldReplacer = Nothing
+        moCurrentLetter = Nothing
     End Sub
 
     Public Sub ProcessNode(oNode As Node)

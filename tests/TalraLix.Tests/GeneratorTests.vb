@@ -324,4 +324,16 @@ Public Class GeneratorTests
     Assert.AreEqual(New Aspose.Words.Document(mRetriever.ItemTemplatePath(TemplateType.HeaderAgenda)).Styles(Aspose.Words.StyleIdentifier.Normal).ParagraphFormat.LineSpacing, normal.LineSpacing)
   End Sub
 
+  <Test>
+  Public Sub AGeneratorUsedAgainGeneratesTheSecondLetterForItsOwnAddressee()
+    WriteTemplate(mRetriever.ItemTemplatePath(TemplateType.HeaderLetter), "Dear {LetterAddressee},")
+    Dim ds = FillMeeting()
+    AddRow(ds.Letter, "LetterID", 3, "MinutesID", 1, "Addressee", "Ms. Rivera")
+    AddRow(ds.Letter, "LetterID", 4, "MinutesID", 1, "Addressee", "Mr. Chen")
+    Dim oGenerator As New Generator(mRetriever)
+    oGenerator.GenerateDocument(TemplateSetDocType.Letter, New GenerateParams, 3, ds)
+
+    StringAssert.Contains("Dear Mr. Chen,", oGenerator.GenerateDocument(TemplateSetDocType.Letter, New GenerateParams, 4, ds).GeneratedDocument.GetText())
+  End Sub
+
 End Class
