@@ -678,10 +678,15 @@ Public Class Generator
     '             at runtime by the user.
     Public Function GenerateSupplementalReport(iDocType As TemplateSetDocType, oParams As GenerateParams, iDocumentID As Long, iTemplateID As Integer, sReportName As String, ds As DB) As GeneratorOutput
         msSupplementalReportTemplateName = sReportName
-        ' Kept after the call, so HeaderTemplatePath keeps preferring this template on later
-        ' generations with the same instance.
+        ' Cleared after the call, so later generations with the same instance use their own
+        ' header template and document type.
         miSupplementalReportTemplateId = iTemplateID
-        Return GenerateDocument(iDocType, oParams, CInt(iDocumentID), ds)
+        Try
+            Return GenerateDocument(iDocType, oParams, CInt(iDocumentID), ds)
+        Finally
+            miSupplementalReportTemplateId = 0
+            msSupplementalReportTemplateName = Nothing
+        End Try
     End Function
 
     Private Sub HandleRepeaterBlock()
@@ -1000,7 +1005,7 @@ Public Class Generator
     End Sub
 
     ''' <summary>
-    ''' CleanUp leaves miDocType, miSupplementalReportTemplateId,
+    ''' CleanUp leaves miDocType,
     ''' moTemplateSettings, dsAttendance, mGenericModel and the mini packet, appendix and
     ''' workflow flags as they were. A reused Generator carries them into the next call.
     ''' </summary>

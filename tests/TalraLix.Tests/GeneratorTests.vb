@@ -336,4 +336,16 @@ Public Class GeneratorTests
     StringAssert.Contains("Dear Mr. Chen,", oGenerator.GenerateDocument(TemplateSetDocType.Letter, New GenerateParams, 4, ds).GeneratedDocument.GetText())
   End Sub
 
+  <Test>
+  Public Sub AGeneratorUsedAgainAfterASupplementalReportBuildsTheAgendaOnItsOwnTemplate()
+    WriteTemplate(mRetriever.GetTemplatePath(8), "Monthly Report")
+    WriteTemplate(mRetriever.ItemTemplatePath(TemplateType.HeaderAgenda), "Agenda of {MeetDate:MMMM d, yyyy}")
+    WriteItemTemplates()
+    Dim ds = FillMeeting()
+    Dim oGenerator As New Generator(mRetriever)
+    oGenerator.GenerateSupplementalReport(TemplateSetDocType.Minutes, New GenerateParams, 1, 8, "Monthly Report", ds)
+
+    StringAssert.Contains("Agenda of March 4, 2026", oGenerator.GenerateDocument(TemplateSetDocType.Agenda, New GenerateParams, 1, ds).GeneratedDocument.GetText())
+  End Sub
+
 End Class
