@@ -200,7 +200,7 @@ Public Class Generator
                 oStdStyle.Font.Size = Main.Master.AgencySettings.DefaultFontSize
             End If
             If fUpdateLineSpacing Then
-                If Main.Master.AgencySettings.DefaultLineSpacing >= 0 Then
+                If Main.Master.AgencySettings.DefaultLineSpacing > 0 Then
                     ' With LineSpacingRule.Multiple the value is in points, where 12 means one
                     ' line. A setting of 1.5 becomes 18.
                     oStdStyle.ParagraphFormat.LineSpacing = 12 * Main.Master.AgencySettings.DefaultLineSpacing 'Apparently, this one is measured in really twips (each line is 12)
@@ -404,7 +404,7 @@ Public Class Generator
 
     Public ReadOnly Property CurrentLetter() As DB_1_0.LetterRow
         Get
-            ' Looked up once by miDocumentID and then kept for the life of this instance.
+            ' Looked up once by miDocumentID and then kept until the next generation's CleanUp.
             If moCurrentLetter Is Nothing Then
                 moCurrentLetter = DataCache.Letter.FindByLetterID(miDocumentID)
             End If
@@ -678,10 +678,15 @@ Public Class Generator
     '             at runtime by the user.
     Public Function GenerateSupplementalReport(iDocType As TemplateSetDocType, oParams As GenerateParams, iDocumentID As Long, iTemplateID As Integer, sReportName As String, ds As DB) As GeneratorOutput
         msSupplementalReportTemplateName = sReportName
-        ' Kept after the call, so HeaderTemplatePath keeps preferring this template on later
-        ' generations with the same instance.
+        ' Cleared after the call, so later generations with the same instance use their own
+        ' header template and document type.
         miSupplementalReportTemplateId = iTemplateID
-        Return GenerateDocument(iDocType, oParams, CInt(iDocumentID), ds)
+        Try
+            Return GenerateDocument(iDocType, oParams, CInt(iDocumentID), ds)
+        Finally
+            miSupplementalReportTemplateId = 0
+            msSupplementalReportTemplateName = Nothing
+        End Try
     End Function
 
     Private Sub HandleRepeaterBlock()
@@ -1000,7 +1005,7 @@ Public Class Generator
     End Sub
 
     ''' <summary>
-    ''' CleanUp leaves miDocType, miSupplementalReportTemplateId, moCurrentLetter,
+    ''' CleanUp leaves miDocType,
     ''' moTemplateSettings, dsAttendance, mGenericModel and the mini packet, appendix and
     ''' workflow flags as they were. A reused Generator carries them into the next call.
     ''' </summary>
@@ -1011,6 +1016,7 @@ Public Class Generator
         mfEnhancedTemplateHelperLoaded = False
         mfIsPrintout = False
         moMergeFieldReplacer = Nothing
+        moCurrentLetter = Nothing
     End Sub
 
     Public Sub ProcessNode(oNode As Node)
@@ -1028,8 +1034,9 @@ Public Class Generator
 
         ' Merge field replacement may have removed or replaced oNode. When it has been
         ' detached, resume from the node after the one that preceded the ancestor paragraph or
-        ' table. Those neighbours were recorded before the replacement ran.
-        If oNextNode IsNot Nothing AndAlso (oNode Is Nothing OrElse oNode.ParentNode Is Nothing) Then oNode = oPreviousNode.NextSibling
+        ' table, or from its parent's first child when nothing preceded it. Those neighbours
+        ' were recorded before the replacement ran.
+        If oNextNode IsNot Nothing AndAlso (oNode Is Nothing OrElse oNode.ParentNode Is Nothing) Then oNode = If(oPreviousNode Is Nothing, oNextNode.ParentNode.FirstChild, oPreviousNode.NextSibling)
 
         ' Walk the siblings up to the node that followed the ancestor before replacement. This
         ' covers every node the replacement produced in its place, and each one gets merge

@@ -299,4 +299,53 @@ Public Class GeneratorTests
     Assert.AreEqual("Top Budget ReportBottom", doc.Range.Bookmarks("AgendaItem_12").Text)
   End Sub
 
+  <Test>
+  Public Sub AnItemTemplateWhoseLinesClearThemselvesAtTheTopOfTheBodyIsGenerated()
+    WriteTemplate(mRetriever.ItemTemplatePath(TemplateType.HeaderAgenda), "<Templates>", "<Template>", "{ItemComments:ClearPrevLine}", "{ItemComments}", "{ItemTitle}", "</Template>", "</Templates>")
+    Dim dest = Path.Combine(mFolder, "agenda.docx")
+
+    M2Generator.GenerateMinutesOrAgendaOrLetter(mRetriever, dest, TemplateSetDocType.Agenda, 1, New GenerateParams, FillMeeting())
+
+    StringAssert.Contains("Budget Report", ReadDocxText(dest))
+  End Sub
+
+  <Test>
+  Public Sub AnUnsetLineSpacingKeepsTheTemplatesWhenOnlyTheParagraphSpacingChanges()
+    mMaster.Settings.Values("DefaultLineSpacing") = 0
+    mMaster.Settings.Values("DefaultParagraphSpacingBefore") = 6
+    WriteTemplate(mRetriever.ItemTemplatePath(TemplateType.HeaderAgenda), "Agenda")
+    WriteItemTemplates()
+    Dim dest = Path.Combine(mFolder, "agenda.docx")
+
+    M2Generator.GenerateMinutesOrAgendaOrLetter(mRetriever, dest, TemplateSetDocType.Agenda, 1, New GenerateParams, FillMeeting())
+
+    Dim normal = New Aspose.Words.Document(dest).Styles(Aspose.Words.StyleIdentifier.Normal).ParagraphFormat
+    Assert.AreEqual(6, normal.SpaceBefore)
+    Assert.AreEqual(New Aspose.Words.Document(mRetriever.ItemTemplatePath(TemplateType.HeaderAgenda)).Styles(Aspose.Words.StyleIdentifier.Normal).ParagraphFormat.LineSpacing, normal.LineSpacing)
+  End Sub
+
+  <Test>
+  Public Sub AGeneratorUsedAgainGeneratesTheSecondLetterForItsOwnAddressee()
+    WriteTemplate(mRetriever.ItemTemplatePath(TemplateType.HeaderLetter), "Dear {LetterAddressee},")
+    Dim ds = FillMeeting()
+    AddRow(ds.Letter, "LetterID", 3, "MinutesID", 1, "Addressee", "Ms. Rivera")
+    AddRow(ds.Letter, "LetterID", 4, "MinutesID", 1, "Addressee", "Mr. Chen")
+    Dim oGenerator As New Generator(mRetriever)
+    oGenerator.GenerateDocument(TemplateSetDocType.Letter, New GenerateParams, 3, ds)
+
+    StringAssert.Contains("Dear Mr. Chen,", oGenerator.GenerateDocument(TemplateSetDocType.Letter, New GenerateParams, 4, ds).GeneratedDocument.GetText())
+  End Sub
+
+  <Test>
+  Public Sub AGeneratorUsedAgainAfterASupplementalReportBuildsTheAgendaOnItsOwnTemplate()
+    WriteTemplate(mRetriever.GetTemplatePath(8), "Monthly Report")
+    WriteTemplate(mRetriever.ItemTemplatePath(TemplateType.HeaderAgenda), "Agenda of {MeetDate:MMMM d, yyyy}")
+    WriteItemTemplates()
+    Dim ds = FillMeeting()
+    Dim oGenerator As New Generator(mRetriever)
+    oGenerator.GenerateSupplementalReport(TemplateSetDocType.Minutes, New GenerateParams, 1, 8, "Monthly Report", ds)
+
+    StringAssert.Contains("Agenda of March 4, 2026", oGenerator.GenerateDocument(TemplateSetDocType.Agenda, New GenerateParams, 1, ds).GeneratedDocument.GetText())
+  End Sub
+
 End Class
