@@ -315,7 +315,7 @@ Public Class SignatureCreator
     'Create list to hold sample
     'Double the scan size to increase data size and accuracly
     'Divids up the image into x slices to get a good sample
-    Dim iSeg As Integer = CInt(oImage.Width / 80)
+    Dim iSeg As Integer = Math.Max(1, CInt(oImage.Width / 80))
     Dim iLYs As New List(Of Integer)
     Dim oP As New Point(0, oImage.Height)
 

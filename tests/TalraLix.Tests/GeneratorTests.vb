@@ -299,4 +299,21 @@ Public Class GeneratorTests
     Assert.AreEqual("Top Budget ReportBottom", doc.Range.Bookmarks("AgendaItem_12").Text)
   End Sub
 
+  <Test>
+  Public Sub ATallNarrowSignatureImageIsStampedWithoutHanging()
+    WriteTemplate(mRetriever.GetTemplatePath(7), "{ResTitle}", "{Attendee(1):Signature}")
+    Dim ds = FillMeeting()
+    AddRow(ds.ContentFile, "ContentFileID", 5, "FileFormat", "png")
+    AddRow(ds.UserAccount, "UserID", 42, "UserName", "Ana Rivera", "UserLogin", "arivera", "FirstName", "Ana", "LastName", "Rivera", "SignatureCFID", 5)
+    AddRow(ds.Attendance, "AttendanceID", 1, "MeetingID", 1, "UserID", 42, "FullName", "Ana Rivera", "Sort", 1)
+    Using image As New Drawing.Bitmap(10, 1000)
+      Drawing.Graphics.FromImage(image).FillRectangle(Drawing.Brushes.Black, 0, 0, 10, 1000)
+      image.Save(mRetriever.GetContentFilePath(5, "png"))
+    End Using
+
+    Dim work = Task.Run(Function() PrintoutOf(ds))
+    Assert.IsTrue(work.Wait(TimeSpan.FromSeconds(30)))
+    Assert.AreEqual(1, work.Result.GetChildNodes(Aspose.Words.NodeType.Shape, True).Count)
+  End Sub
+
 End Class
