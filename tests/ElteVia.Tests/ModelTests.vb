@@ -28,6 +28,13 @@ Public Class ModelTests
     End Sub
 
     <Test>
+    Public Sub RecordingOfAnEventWithNoMeetingReportsItsEvent()
+        Dim oMedia As PresentationModels.MediaModels.IMediaLite = New PresentationModels.MediaModels.MediaRecordingView With {.[Event] = New PresentationModels.MediaEventModels.MediaEventSummary With {.ID = 7}}
+
+        Assert.AreEqual(New TypedLookup(7, M2Table.MediaEvent), oMedia.MeetingOrEvent)
+    End Sub
+
+    <Test>
     Public Sub DescriptionTextNamesTheMemberAndNullLeavesANullableEmpty()
         Dim oConverter As New DescriptionEnumConverter
 

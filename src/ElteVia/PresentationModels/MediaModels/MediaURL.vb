@@ -155,13 +155,13 @@ Namespace PresentationModels.MediaModels
         End Property
 
         ''' <summary>
-        ''' This always reports a meeting, even for event media; with no meeting set, meeting 0.
+        ''' Reports the meeting; event media with no meeting reports its event. With neither set, meeting 0.
         ''' </summary>
         Private ReadOnly Property MeetingOrEvent As TypedLookup Implements IMediaLite.MeetingOrEvent
             Get
                 Return New TypedLookup() With {
-                    .ID = MeetingID,
-                    .TableType = MinuteTraqMisc.Enums.M2Table.Meeting
+                    .ID = If(MeetingID = 0 AndAlso MediaEventID <> 0, MediaEventID, MeetingID),
+                    .TableType = If(MeetingID = 0 AndAlso MediaEventID <> 0, MinuteTraqMisc.Enums.M2Table.MediaEvent, MinuteTraqMisc.Enums.M2Table.Meeting)
                 }
             End Get
         End Property
