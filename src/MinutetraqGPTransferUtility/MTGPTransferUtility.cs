@@ -1168,8 +1168,8 @@ namespace MinutetraqGPTransferUtility
                         foreach (AgendaOutlineItem child in item.Children)
                         {
                             // Children that reference a document are downloaded and attached as
-                            // document metadata. Any other kind of child sends the whole child
-                            // list through recursion.
+                            // document metadata. Any other kind of child is added through
+                            // recursion on that child alone.
                             if (child.PayloadDetails != null && child.PayloadDetails.PayloadType == M2Common.GPPayloadType.DocumentReference)
                             {
                                 MinuteTraq.MinuteTraqData mtd = new MinuteTraq.MinuteTraqData();
@@ -1213,10 +1213,7 @@ namespace MinutetraqGPTransferUtility
                             }
                             else
                             {
-                                // This assignment replaces the whole Children collection. Any
-                                // document children added earlier in this loop are discarded, and
-                                // the recursion runs once per non-document child.
-                                mdData.Children = AgendaItemsToMetadatas(item.Children); //recursion (children need children too)
+                                mdData.Children.AddRange(AgendaItemsToMetadatas(new[] { child })); //recursion (children need children too)
                             }
                             
                         }

@@ -4,6 +4,7 @@ using System.IO;
 using System.Linq;
 using ElteVia.Models.PresentationModels.TallerioModels;
 using M2Common;
+using Abstraction = M2Common.Model.Abstraction;
 using MinutetraqDataClient;
 using MinutetraqDataClient.Tests;
 using NUnit.Framework;
@@ -118,6 +119,22 @@ namespace MinutetraqGPTransferUtility.Tests
             var clip = _gp.SearchForClipByEventUID(folderID, ev.UID);
             Assert.AreEqual("No Video - Council", clip.Name);
             StringAssert.Contains("\"GPClipRemoteID\":" + clip.ID, _host.Requests.Single(r => r.Method == "PATCH").Body);
+        }
+
+        [Test]
+        public void OneWaySyncAgendaOutlineToEventMetadata_KeepsADocumentChildBesideAnOrdinaryChild()
+        {
+            _host.AnswerRest("GET", "/Citizens/FileOpen.aspx?Type=" + (int)DocumentLinkType.Agenda + "&ID=7", "%PDF");
+            _host.AnswerRest("PATCH", "/api/Internal/TallerioIntegration/Agenda/3", "null");
+            var doc = new Abstraction.AgendaOutlineItem { AgendaItemID = 2, Name = "Staff report", PayloadDetails = new Abstraction.GPMetadataPayloadCreationDetails { PayloadType = GPPayloadType.DocumentReference, DocumentDownloadURL = "7~pdf" } };
+            var plain = new Abstraction.AgendaOutlineItem { AgendaItemID = 4, Name = "Public comment" };
+            var item = new Abstraction.AgendaOutlineItem { AgendaItemID = 1, Name = "Zoning", Children = new List<Abstraction.AgendaOutlineItem> { doc, plain } };
+
+            int eventID = _gp.CreateEvent(new Tallerio.MediaManager.SDK.EventData { Name = "Zoning", StartTime = DateTime.Now, MeetingTime = DateTime.Now, FolderID = _gp.CreateFolder("Zoning Appeals", null) });
+
+            var keys = _sync.OneWaySyncAgendaOutlineToEventMetadata(new Abstraction.AgendaSyncReadModel { AgendaID = 3, Outline = new List<Abstraction.AgendaOutlineItem> { item } }, eventID);
+
+            CollectionAssert.AreEqual(new[] { 1, 1, 4 }, keys.Select(k => k.ForeignID).ToArray(), "the item, its document (under the item's ID) and its ordinary child");
         }
 
         // The agenda's sync as frmAgenda runs it, against the stand-in MinuteTraq server (MINUTETRAQ_SERVER,
