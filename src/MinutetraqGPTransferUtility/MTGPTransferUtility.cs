@@ -85,7 +85,7 @@ namespace MinutetraqGPTransferUtility
 
             int folderID = OneWaySyncDepartmentNameToFolder(meetingSyncDetails.MeetingGroupFormalName);
 
-            if (meetingSyncDetails.EventSyncDetails == null)
+            if (meetingSyncDetails.EventSyncDetails == null || _gpClient.GetEventByID((int)meetingSyncDetails.EventSyncDetails.GPRemoteID) == null)
             {
                 ReportProgress($"Creating Event for Meeting ({meetingSyncDetails.MeetingID})");
                 meetingSyncDetails = OneWaySyncMeetingToEvent(meetingSyncDetails, folderID);
@@ -295,7 +295,7 @@ namespace MinutetraqGPTransferUtility
 
             int folderID = OneWaySyncDepartmentNameToFolder(meetingSyncDetails.MeetingGroupFormalName);
 
-            if (meetingSyncDetails.EventSyncDetails == null)
+            if (meetingSyncDetails.EventSyncDetails == null || _gpClient.GetEventByID((int)meetingSyncDetails.EventSyncDetails.GPRemoteID) == null)
             {
                 ReportProgress($"Creating Event for Meeting ({meetingSyncDetails.MeetingID})");
                 meetingSyncDetails = OneWaySyncMeetingToEvent(meetingSyncDetails, folderID);

@@ -217,6 +217,24 @@ namespace MinutetraqGPTransferUtility.Tests
             });
         }
 
+        // A meeting whose recorded event is gone from the platform gets a new event, as one with none does.
+        [Test]
+        public void OneWaySyncMeetingContentsToGP_OnTheServer_MakesTheEventAgainWhenTheRecordedOneIsGone()
+        {
+            OnTheServer((data, mt, type, date, meetingID) =>
+            {
+                mt.UpdateMeetingSyncDetails(new MeetingSyncUpdateModel { MeetingID = meetingID, GPEventRemoteID = 999999 });
+                var ds = new DB { EnforceConstraints = false };
+                var meeting = FillMeeting(ds.Meeting.NewMeetingRow(), type, date);
+                meeting.MeetingID = meetingID;
+                ds.Meeting.AddMeetingRow(meeting);
+
+                new MTGPTransferUtility(mt, _gp, _tempDir).OneWaySyncMeetingContentsToGP(ds, meetingID);
+
+                Assert.IsNotNull(_gp.GetEventByID((int)mt.GetMeetingSyncDetails(meetingID).EventSyncDetails.GPRemoteID));
+            });
+        }
+
         /// <summary>Connects to the stand-in server as 020 does, sets the portal views and adds a meeting of a new date.</summary>
         private void OnTheServer(Action<MinuteTraq.MinuteTraqData, MTDataClient, DB_1_0.MeetingTypeRow, DateTime, int> test)
         {
