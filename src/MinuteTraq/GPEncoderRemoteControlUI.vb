@@ -467,7 +467,7 @@ Public Class GPEncoderRemoteControlUI
             ' only on a change do we set the gui elements
             Dim tmpStatus As DTO.GPEncoderStatus = moGPClient.GetEncoderStatusAPI(moChosenEvent.UID)
 
-            If moLastEncoderStatus.EncoderStatus <> tmpStatus.EncoderStatus Then
+            If tmpStatus IsNot Nothing AndAlso moLastEncoderStatus.EncoderStatus <> tmpStatus.EncoderStatus Then
                 SetEncoderStatus(tmpStatus)
                 RefreshDisplay()
                 ' Disabling must come after RefreshDisplay, because RefreshDisplay turns the timer
