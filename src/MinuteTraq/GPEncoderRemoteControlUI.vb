@@ -523,10 +523,10 @@ Public Class GPEncoderRemoteControlUI
     ''' the live event's encoder, else the first key, is selected.
     ''' </summary>
     Private Sub RefreshWorkerDoWork(ByVal sender As Object, ByVal e As DoWorkEventArgs)
+        mLastCameraReloadTime = Date.Now
         ConnectGPClient()
 
         SyncLock mLockObj
-            mLastCameraReloadTime = Date.Now
             mCameras.Clear()
             Dim encoders = moGPClient.GetEncoders
             EncoderService.GetList()
