@@ -467,7 +467,7 @@ Public Class GPEncoderRemoteControlUI
             ' only on a change do we set the gui elements
             Dim tmpStatus As DTO.GPEncoderStatus = moGPClient.GetEncoderStatusAPI(moChosenEvent.UID)
 
-            If moLastEncoderStatus.EncoderStatus <> tmpStatus.EncoderStatus Then
+            If tmpStatus IsNot Nothing AndAlso moLastEncoderStatus.EncoderStatus <> tmpStatus.EncoderStatus Then
                 SetEncoderStatus(tmpStatus)
                 RefreshDisplay()
                 ' Disabling must come after RefreshDisplay, because RefreshDisplay turns the timer
@@ -523,10 +523,10 @@ Public Class GPEncoderRemoteControlUI
     ''' the live event's encoder, else the first key, is selected.
     ''' </summary>
     Private Sub RefreshWorkerDoWork(ByVal sender As Object, ByVal e As DoWorkEventArgs)
+        mLastCameraReloadTime = Date.Now
         ConnectGPClient()
 
         SyncLock mLockObj
-            mLastCameraReloadTime = Date.Now
             mCameras.Clear()
             Dim encoders = moGPClient.GetEncoders
             EncoderService.GetList()
