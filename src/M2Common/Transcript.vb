@@ -172,7 +172,7 @@ Public Class Transcript
             End If
 
         Catch ex As Exception
-
+            Throw
         End Try
     End Sub
 
