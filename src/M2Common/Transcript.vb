@@ -218,8 +218,8 @@ Public Class Transcript
     End Function
 
     ''' <summary>
-    ''' Pause lines are skipped only in the first search. The fallback can return any positioned
-    ''' line, including a pause.
+    ''' Pause lines are skipped only in the first search. The fallback returns the last positioned
+    ''' line, which can be a pause.
     ''' </summary>
     Private Function GetNextSyncedNonPausePoint(ByVal dRealTime As Date, ByVal fUseOriginalTime As Boolean) As TranscriptLineEx
         Dim foundLine As TranscriptLineEx = (From line In Me.TranscriptLines
@@ -227,7 +227,7 @@ Public Class Transcript
 
         If foundLine Is Nothing Then
             foundLine = (From line In TranscriptLines
-                         Where Not line.GetMediaPosition(fUseOriginalTime) Is Nothing).FirstOrDefault
+                         Where Not line.GetMediaPosition(fUseOriginalTime) Is Nothing).LastOrDefault
         End If
 
         Return foundLine

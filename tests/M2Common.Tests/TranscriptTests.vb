@@ -19,6 +19,13 @@ Public Class TranscriptTests
         Assert.Throws(Of InvalidOperationException)(Sub() oTranscript.SyncG3MediaPoints(True, oTranscript, T0, T0, 0, 0, T0))
     End Sub
 
+    <Test>
+    Public Sub TimeBeforeATrailingPauseDoesNotJumpToTheStart()
+        Dim oTranscript As Transcript = NewTranscript(New DataPool, NewLine(1, TranscriptLineType.Time, 0, 0, 0), NewLine(2, TranscriptLineType.Time, 60, 60, 60), NewLine(3, TranscriptLineType.Pause, 100, 100, 100))
+
+        Assert.AreEqual(100D, oTranscript.GetMediaPositionFromTime(T0.AddSeconds(80), False))
+    End Sub
+
     Private Shared Function NewLine(iID As Long, eType As TranscriptLineType, iSeconds As Integer, iPosition As Decimal, iOriginal As Decimal?) As LiteModel.TranscriptLineRow
         Return New LiteModel.TranscriptLineRow With {.TranscriptLineID = iID, .TranscriptID = 1, .TranscriptLineTypeID = eType, .Time = T0.AddSeconds(iSeconds), .MediaPosition = iPosition, .OriginalMediaPosition = iOriginal}
     End Function
