@@ -320,7 +320,7 @@ Public Class Transcript
     ''' </summary>
     Public Function CalcStartTimeFromMediaPosition(ByVal iPosition As Decimal, ByVal fIsTrimmedVideo As Boolean) As Date
         Dim oPositiveTimeLine As TranscriptLineEx = (From oLine In TranscriptLines
-                                                     Where oLine.RealTime >= #1/2/0001# AndAlso Util.Ne(Of Decimal)(oLine.GetMediaPosition(Not fIsTrimmedVideo), 0D) <= iPosition).LastOrDefault
+                                                     Where oLine.RealTime >= #1/2/0001# AndAlso oLine.GetMediaPosition(Not fIsTrimmedVideo) <= iPosition).LastOrDefault
 
         If oPositiveTimeLine Is Nothing Then
             Return #1/2/0001#

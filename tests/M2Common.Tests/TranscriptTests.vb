@@ -26,6 +26,13 @@ Public Class TranscriptTests
         Assert.AreEqual(100D, oTranscript.GetMediaPositionFromTime(T0.AddSeconds(80), False))
     End Sub
 
+    <Test>
+    Public Sub StartTimeSkipsALaterLineWithoutAnOriginalPosition()
+        Dim oTranscript As Transcript = NewTranscript(New DataPool, NewLine(1, TranscriptLineType.Time, 0, 0, 0), NewLine(2, TranscriptLineType.Time, 100, 100, Nothing))
+
+        Assert.AreEqual(T0.AddSeconds(50), oTranscript.CalcStartTimeFromMediaPosition(50D, False))
+    End Sub
+
     Private Shared Function NewLine(iID As Long, eType As TranscriptLineType, iSeconds As Integer, iPosition As Decimal, iOriginal As Decimal?) As LiteModel.TranscriptLineRow
         Return New LiteModel.TranscriptLineRow With {.TranscriptLineID = iID, .TranscriptID = 1, .TranscriptLineTypeID = eType, .Time = T0.AddSeconds(iSeconds), .MediaPosition = iPosition, .OriginalMediaPosition = iOriginal}
     End Function
