@@ -94,8 +94,8 @@ Public Class Wmi
 
     Public ReadOnly Property CpuUsage() As String
         Get
-            ' Uses the first instance returned, which need not be the _Total instance.
-            Return GetWmiProperty("Win32_PerfFormattedData_PerfOS_Processor", "PercentProcessorTime")
+            ' Only the _Total instance is asked for, so this is the load of all processors.
+            Return GetWmiProperty("Win32_PerfFormattedData_PerfOS_Processor WHERE Name = '_Total'", "PercentProcessorTime")
         End Get
     End Property
 End Class
