@@ -477,9 +477,10 @@ Partial Public Class frmEBKiosk
         Me.CheckReset = True
         Me.mLiveMeetingResetTimeStart = Date.Now
         Dim region = grid.ActiveRowScrollRegion
-        ' Drag distance converted to whole rows using the first row's height, so the grid must
-        ' have at least one row. Example: a 130 px drag down with 65 px rows gives delta 2,
+        ' Drag distance converted to whole rows using the first row's height; a grid with no
+        ' rows has nothing to scroll. Example: a 130 px drag down with 65 px rows gives delta 2,
         ' scrolling back two rows.
+        If grid.DisplayLayout.Rows.Count = 0 Then Return
         Dim delta = CInt((args.Location.Y - args.LastBeginEvent.Location.Y) / grid.DisplayLayout.Rows(0).Height)
         Dim newPos = mScrollBegin - delta
         ' Clamped to 0 .. mMaxScrollPosition, the cap InitPan or PositionAndCommentsPanBegin set
