@@ -172,7 +172,7 @@ Public Class Transcript
             End If
 
         Catch ex As Exception
-
+            Throw
         End Try
     End Sub
 
@@ -218,8 +218,8 @@ Public Class Transcript
     End Function
 
     ''' <summary>
-    ''' Pause lines are skipped only in the first search. The fallback can return any positioned
-    ''' line, including a pause.
+    ''' Pause lines are skipped only in the first search. The fallback returns the last positioned
+    ''' line, which can be a pause.
     ''' </summary>
     Private Function GetNextSyncedNonPausePoint(ByVal dRealTime As Date, ByVal fUseOriginalTime As Boolean) As TranscriptLineEx
         Dim foundLine As TranscriptLineEx = (From line In Me.TranscriptLines
@@ -227,7 +227,7 @@ Public Class Transcript
 
         If foundLine Is Nothing Then
             foundLine = (From line In TranscriptLines
-                         Where Not line.GetMediaPosition(fUseOriginalTime) Is Nothing).FirstOrDefault
+                         Where Not line.GetMediaPosition(fUseOriginalTime) Is Nothing).LastOrDefault
         End If
 
         Return foundLine
@@ -320,7 +320,7 @@ Public Class Transcript
     ''' </summary>
     Public Function CalcStartTimeFromMediaPosition(ByVal iPosition As Decimal, ByVal fIsTrimmedVideo As Boolean) As Date
         Dim oPositiveTimeLine As TranscriptLineEx = (From oLine In TranscriptLines
-                                                     Where oLine.RealTime >= #1/2/0001# AndAlso Util.Ne(Of Decimal)(oLine.GetMediaPosition(Not fIsTrimmedVideo), 0D) <= iPosition).LastOrDefault
+                                                     Where oLine.RealTime >= #1/2/0001# AndAlso oLine.GetMediaPosition(Not fIsTrimmedVideo) <= iPosition).LastOrDefault
 
         If oPositiveTimeLine Is Nothing Then
             Return #1/2/0001#
