@@ -165,6 +165,12 @@ Partial Public Class frmUserAccount
                 chkSecurityLock.CheckedValue = False
                 chkSecurityUserMustChangePW.Checked = False
                 txtSecurityExpires.Value = String.Empty
+
+                ' The previous record's portrait and signature rows stay with it (after Next).
+                moPortrait = Nothing
+                moSignature = Nothing
+                ClearUserPortrait()
+                pbSignature.Image = Nothing
             Else
                 'Name
                 txtUserName.Value = moRecord.UserName

@@ -214,6 +214,32 @@ Public Class PeopleFormsTests
         Assert.AreEqual(0, Main.Data.UserAccountGet(oDepartment.UserID).UserDepartment.Count)
     End Sub
 
+    ''' <summary>A new user saved with a portrait by Next, then the next new user given a portrait of its own: each keeps its own.</summary>
+    <Test>
+    Public Sub TheUserAfterNextGetsAPortraitOfItsOwn()
+        ClientSession.ClickMainTool("FileNewUserAccount")
+        Dim oEditor = ClientSession.OpenedForm(Of frmUserAccount)()
+        Dim aLogins As New List(Of String)
+        For i = 1 To 2
+            aLogins.Add("clerk" & Guid.NewGuid.ToString("N").Substring(0, 12))
+            oEditor.txtUserName.Text = aLogins.Last
+            oEditor.txtFirstName.Text = "Dana"
+            oEditor.txtLastName.Text = "Reyes"
+            oEditor.txtUserLogin.Text = aLogins.Last
+            oEditor.txtPassword.Text = "Start-9q"
+            oEditor.txtPasswordConfirm.Text = "Start-9q"
+            oEditor.cboMeetingGroupID.SelectedValue = 0
+            ClientSession.OnFileDialog(ClientSession.TempPicture())
+            ClientSession.ClickTool(oEditor.tbForm, "PictureBoxSelect")
+            If i = 1 Then ClientSession.OnMessageBox(Sub(m) m.DialogResult = DialogResult.Yes) ' Save Changes?
+            If i = 1 Then oEditor.cmdNext.PerformClick() Else oEditor.cmdOK.PerformClick()
+            ClientSession.DoEvents()
+        Next
+
+        Dim oUsers = Main.Data.UserAccountGet(0).UserAccount.Where(Function(u) aLogins.Contains(u.UserLogin)).ToList()
+        Assert.AreEqual(2, oUsers.Where(Function(u) Not u.IsPortraitCFIDNull).Select(Function(u) u.PortraitCFID).Distinct().Count(), "Each user links a portrait of its own.")
+    End Sub
+
     ''' <summary>A department given to a user through the Departments grid's add row (clicked, the department typed, Prime ticked), then OK: the server keeps it.</summary>
     <Test>
     Public Sub ADepartmentAddedThroughTheDepartmentsGridsAddRowIsSaved()
