@@ -150,7 +150,7 @@ Public Class PacketSnapshotCollection
   ''' <returns>The path where the document exists, locally, if it exists in this collection.  Returns nothing if it does not exist locally.</returns>
   ''' <remarks></remarks>
   Public Function GetLocalPath(id As Long, table As Enums.M2Table, docType As TemplateSetDocType) As String
-    Return TryGet(id, table, docType).GetFilePath(DataFileType.Attachment, False)
+    Return TryGet(id, table, docType)?.GetFilePath(DataFileType.Attachment, False)
   End Function
 
 End Class

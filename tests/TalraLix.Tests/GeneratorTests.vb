@@ -143,6 +143,13 @@ Public Class GeneratorTests
   End Sub
 
   <Test>
+  Public Sub APacketsSnapshotsGiveNoLocalPathForAFileTheyHoldNoSnapshotOf()
+    Dim snapshots = PacketSnapshotCollection.FromDataset(FillMeeting(), True)
+
+    Assert.IsNull(snapshots.GetLocalPath(5, M2Table.tResolution, TemplateSetDocType.Staff))
+  End Sub
+
+  <Test>
   Public Sub GeneratesAResolutionPrintoutFromItsTemplate()
     WriteTemplate(mRetriever.GetTemplatePath(7), "{ResTypeName} {ResNumFull}", "{ResTitle}", "Meeting: {ResMeeting}")
     Dim ds = FillMeeting()
