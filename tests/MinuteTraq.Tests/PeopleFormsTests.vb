@@ -214,9 +214,10 @@ Public Class PeopleFormsTests
         Assert.AreEqual(0, Main.Data.UserAccountGet(oDepartment.UserID).UserDepartment.Count)
     End Sub
 
-    ''' <summary>A new user saved with a portrait by Next, then the next new user given a portrait of its own: each keeps its own.</summary>
+    ''' <summary>A new user given a portrait and saved by Next, then the next new user's portrait cleared and that user saved: the first user keeps its portrait.</summary>
     <Test>
-    Public Sub TheUserAfterNextGetsAPortraitOfItsOwn()
+    Public Sub TheUserAfterNextClearsNoPortraitButItsOwn()
+        ClientSession.AnswerMessageBoxes(DialogResult.Yes) ' Save Changes?, as often as it is asked
         ClientSession.ClickMainTool("FileNewUserAccount")
         Dim oEditor = ClientSession.OpenedForm(Of frmUserAccount)()
         Dim aLogins As New List(Of String)
@@ -229,15 +230,14 @@ Public Class PeopleFormsTests
             oEditor.txtPassword.Text = "Start-9q"
             oEditor.txtPasswordConfirm.Text = "Start-9q"
             oEditor.cboMeetingGroupID.SelectedValue = 0
-            ClientSession.OnFileDialog(ClientSession.TempPicture())
-            ClientSession.ClickTool(oEditor.tbForm, "PictureBoxSelect")
-            If i = 1 Then ClientSession.OnMessageBox(Sub(m) m.DialogResult = DialogResult.Yes) ' Save Changes?
+            If i = 1 Then ClientSession.OnFileDialog(ClientSession.TempPicture())
+            ClientSession.ClickTool(oEditor.tbForm, If(i = 1, "PictureBoxSelect", "PictureBoxClear"))
             If i = 1 Then oEditor.cmdNext.PerformClick() Else oEditor.cmdOK.PerformClick()
             ClientSession.DoEvents()
         Next
 
-        Dim oUsers = Main.Data.UserAccountGet(0).UserAccount.Where(Function(u) aLogins.Contains(u.UserLogin)).ToList()
-        Assert.AreEqual(2, oUsers.Where(Function(u) Not u.IsPortraitCFIDNull).Select(Function(u) u.PortraitCFID).Distinct().Count(), "Each user links a portrait of its own.")
+        Dim oFirst = Main.Data.UserAccountGet(0).UserAccount.Single(Function(u) u.UserLogin = aLogins.First)
+        Assert.AreEqual(1, Main.Data.ContentFileGet(oFirst.PortraitCFID, Date.MinValue).ContentFile.Count, "The first user keeps its portrait.")
     End Sub
 
     ''' <summary>A department given to a user through the Departments grid's add row (clicked, the department typed, Prime ticked), then OK: the server keeps it.</summary>
