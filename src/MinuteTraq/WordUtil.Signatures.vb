@@ -513,11 +513,12 @@ Partial Module WordUtil
     End If
 
     For Each oItem In oItems
-      ' An item without minutes reuses the meeting of the item before it.
+      ' An item without minutes reuses the meeting of the item before it. A first item
+      ' without minutes has no meeting, and its date reads Unknown, as its group name does.
       If oItem.MinutesRow IsNot Nothing Then
         prevMeeting = oItem.MinutesRow.MeetingRowByMeetingMinutes
       End If
-      oRange.InsertAfter(prevMeeting.MeetingDate.ToString("MM/dd/yy"))
+      oRange.InsertAfter(If(prevMeeting Is Nothing, "Unknown", prevMeeting.MeetingDate.ToString("MM/dd/yy")))
       oRange.InsertAfter(vbTab & Main.Data.Cache.Util.GetMeetingGroupName(prevMeeting, "Unknown"))
       oRange.InsertAfter(vbTab)
       If Not oItem.IsVoteResultIDNull Then oRange.InsertAfter(Main.Data.Cache.Util.GetVoteResultName(oItem.VoteResultID, "Unknown").ToUpper)

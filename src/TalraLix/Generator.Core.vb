@@ -94,6 +94,9 @@ Public Class Generator
                                   fIsMiniPacket As Boolean, fIsAppendix As Boolean, fIsWorkflowPrintout As Boolean,
                                   GeneratingFromAgenda As Boolean) As Aspose.Words.Document
         CleanUp()
+        ' A printout has no document type of its own, so one left by an earlier agenda,
+        ' minutes or letter run on this instance is cleared.
+        miDocType = Nothing
         mfIsPrintout = True
         mfGeneratingMiniPacket = fIsMiniPacket
         mfGeneratingAppendix = fIsAppendix
@@ -759,7 +762,7 @@ Public Class Generator
         ' Move to each bookmark and insert a PAGE field there.
         For Each bookmark As Bookmark In bookmarkNameArr
             documentBuilder.MoveToBookmark(bookmark.Name)
-            fieldArr.Add(documentBuilder.InsertField("PAGE"))
+            fieldArr.Add(documentBuilder.InsertField("PAGE \* Arabic"))
         Next
 
         ' Update the page layout so that we get accurate PAGE fields.
@@ -770,8 +773,8 @@ Public Class Generator
         Dim curPageNum As Integer
         For cntr = 0 To fieldArr.Count - 1
             fieldArr(cntr).Update()
-            ' Integer.Parse throws if a field result is not a plain number. The caller wraps
-            ' any such failure as a bookmark error.
+            ' The \* Arabic switch gives plain numbers even in a section numbered with roman
+            ' numerals or letters.
             curPageNum = Integer.Parse(fieldArr(cntr).Result)
             fieldArr(cntr).Remove()
             ' Make sure that the key (bookmark names) aren't added twice.
@@ -1006,8 +1009,9 @@ Public Class Generator
 
     ''' <summary>
     ''' CleanUp leaves miDocType,
-    ''' moTemplateSettings, dsAttendance, mGenericModel and the mini packet, appendix and
+    ''' moTemplateSettings, mGenericModel and the mini packet, appendix and
     ''' workflow flags as they were. A reused Generator carries them into the next call.
+    ''' The attendance set is cleared, so each call reads its own data set and meeting.
     ''' </summary>
     Private Sub CleanUp()
         moDocument = Nothing
@@ -1017,6 +1021,7 @@ Public Class Generator
         mfIsPrintout = False
         moMergeFieldReplacer = Nothing
         moCurrentLetter = Nothing
+        dsAttendance = Nothing
     End Sub
 
     Public Sub ProcessNode(oNode As Node)
@@ -1680,8 +1685,8 @@ Public Class Generator
     Public Function GetAttendees(sFilter As String, sSort As String) As DB_1_0.AttendanceRow()
         If dsAttendance Is Nothing Then
             ' With no attendance rows for the meeting on an agenda, members are filled into a
-            ' merged copy so DataCache itself is not changed. The chosen set is cached for the
-            ' life of this instance.
+            ' merged copy so DataCache itself is not changed. The chosen set is cached until
+            ' the next generation's CleanUp.
             If DataCache.Attendance.Select("MeetingID = " & MeetingRow.MeetingID).Length = 0 AndAlso GeneratingAgenda Then
                 ' If attendance we may need to fake it for an agenda
                 dsAttendance = New DB

@@ -356,6 +356,41 @@ Public Class GeneratorTests
   End Sub
 
   <Test>
+  Public Sub AGeneratorUsedAgainReadsTheAttendanceOfItsNewDataSet()
+    WriteTemplate(mRetriever.ItemTemplatePath(TemplateType.HeaderMinutes), "Mayor: {Attendee(Mayor):Full}")
+    WriteItemTemplates()
+    Dim first = FillMeeting()
+    AddRow(first.Attendance, "AttendanceID", 1, "MeetingID", 1, "FullName", "Ana Rivera", "Title", "Mayor", "Sort", 1)
+    Dim second = FillMeeting()
+    AddRow(second.Attendance, "AttendanceID", 1, "MeetingID", 1, "FullName", "Bo Chen", "Title", "Mayor", "Sort", 1)
+    Dim oGenerator As New Generator(mRetriever)
+    oGenerator.GenerateDocument(TemplateSetDocType.Minutes, New GenerateParams, 1, first)
+
+    StringAssert.Contains("Mayor: Bo Chen", oGenerator.GenerateDocument(TemplateSetDocType.Minutes, New GenerateParams, 1, second).GeneratedDocument.GetText())
+  End Sub
+
+  <Test>
+  Public Sub APrintoutAfterAnAgendaOnTheSameGeneratorRepeatsItsOwnMinutesItems()
+    WriteTemplate(mRetriever.GetTemplatePath(7), "{ResTitle}", "<ItemRepeat>", "Item: {ItemTitle}", "</ItemRepeat>")
+    WriteTemplate(mRetriever.ItemTemplatePath(TemplateType.HeaderAgenda), "Agenda")
+    WriteItemTemplates()
+    Dim ds = FillMeeting()
+    AddRow(ds.LegiFileType, "LegiFileTypeID", 1, "LegiFileTypeName", "Ordinance", "PrintoutTemplateID", 7)
+    AddRow(ds.Template, "TemplateID", 7, "TemplateName", "Printout", "FileFormat", "docx")
+    AddRow(ds.Resolution, "ResolutionID", 5, "LegiFileTypeID", 1, "Title", "Street Lighting", "ShortTitle", "Lighting", "MeetingGroupID", 1, "DepartmentID", 1, "MeetingID", 1)
+    AddRow(ds.MinutesItem, "MinutesItemID", 23, "MinutesID", 1, "ItemNum", 3, "Sort", 3, "Title", "Lighting Contract", "ResolutionID", 5)
+    AddRow(ds.Meeting, "MeetingID", 2, "MeetingDate", New Date(2026, 4, 1, 18, 30, 0), "MeetingTypeID", 1, "DepartmentID", 1)
+    AddRow(ds.Agenda, "AgendaID", 5, "MeetingID", 2, "OutlineFormatID", 10)
+    AddRow(ds.AgendaItem, "AgendaItemID", 51, "AgendaID", 5, "ItemNum", 1, "Sort", 1, "Title", "April Hearing", "ResolutionID", 5)
+    Dim oGenerator As New Generator(mRetriever)
+    oGenerator.GenerateDocument(TemplateSetDocType.Agenda, New GenerateParams, 1, ds)
+
+    Dim text = oGenerator.GeneratePrintout(New GenerateParams, 5, 1, 7, ds, False, False, False, False).GetText()
+    StringAssert.Contains("Item: Lighting Contract", text)
+    StringAssert.DoesNotContain("April Hearing", text)
+  End Sub
+
+  <Test>
   Public Sub ATallNarrowSignatureImageIsStampedWithoutHanging()
     WriteTemplate(mRetriever.GetTemplatePath(7), "{ResTitle}", "{Attendee(1):Signature}")
     Dim ds = FillMeeting()
